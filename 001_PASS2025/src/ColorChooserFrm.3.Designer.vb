@@ -1,0 +1,52 @@
+Partial Class ColorChooserFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrimaryColorBox As GALVITRO2.PictureBoxNC
+    Friend WithEvents SecondaryColorBox As GALVITRO2.PictureBoxNC
+    Friend WithEvents PreviewColorBox As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorPanel2 As GALVITRO2.PanelNC
+    Friend WithEvents OkButton2 As GALVITRO2.ButtonNC
+    Friend WithEvents ColorSampleBox As GALVITRO2.PictureBoxNC
+    Friend WithEvents CancelButton2 As GALVITRO2.ButtonNC
+    Friend WithEvents AlphaSpinBox As GALVITRO2.SpinBoxNC
+    Friend WithEvents HintLabel As GALVITRO2.LabelNC
+    Friend WithEvents ResetButton As GALVITRO2.ButtonNC
+    Friend WithEvents ColorSwatch1 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch2 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch3 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch4 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch5 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch6 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch7 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch8 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch9 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch10 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch11 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch12 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch13 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch14 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch15 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch16 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch17 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch18 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch19 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch20 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch21 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch22 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch23 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch24 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch25 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch26 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch27 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch28 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch29 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch30 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch31 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch32 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch33 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch34 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch35 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch36 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch37 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ColorSwatch38 As GALVITRO2.PictureBoxNC
+End Class

@@ -1,0 +1,181 @@
+Module CoxPowerWorkflowAlt
+    ''' <summary>
+    ''' This is the same load as CoxPowerWorkflow.LoadInputs, but it also reads HeteroInputType and
+    ''' HI. Here KK2 is stored in row ConstantHashValue(48) and MM2 in row ConstantHashValue(18),
+    ''' while row ConstantHashValue(31) is read as HI.
+    ''' </summary>
+    Private Sub LoadInputs(ByRef status As Integer, ByRef subStatus As Integer, ByRef col As Integer, ByRef cox As PowerTypes.CoxRegType, ByRef values As Double(,), ByRef inputs As PowerTypes.PASSLogRankType)
+        status = ConstantTable2.ConstantHashValue(0)
+        subStatus = ConstantTable2.ConstantHashValue(0)
+        cox.AltHypo = inputs.AltHypo
+        cox.HeteroInputType = inputs.HeteroInputType
+        cox.Power = values(ConstantTable2.ConstantHashValue(1), col)
+        If cox.Power <> ConstantTable2.ConstantKeyValue(9) Then
+            cox.Beta = ConstantTable2.ConstantKeyValue(0) - cox.Power
+        Else
+            cox.Beta = ConstantTable2.ConstantKeyValue(9)
+        End If
+        cox.Alpha = values(ConstantTable2.ConstantHashValue(2), col)
+
+        cox.Ks = values(ConstantTable2.ConstantHashValue(12), col)
+        cox.K1 = values(ConstantTable2.ConstantHashValue(7), col)
+        cox.M1 = values(ConstantTable2.ConstantHashValue(15), col)
+        cox.K2 = values(ConstantTable2.ConstantHashValue(8), col)
+        cox.M2 = values(ConstantTable2.ConstantHashValue(6), col)
+        SurvivalPowerCalc.SumOfAbsProducts(cox.K1, cox.K2, cox.KK2, cox.K, cox.M1, cox.M2, cox.MM2, cox.N1, cox.N2, cox.N)
+        values(ConstantTable2.ConstantHashValue(48), col) = cox.KK2
+        values(ConstantTable2.ConstantHashValue(18), col) = cox.MM2
+        values(ConstantTable2.ConstantHashValue(26), col) = cox.N1
+        values(ConstantTable2.ConstantHashValue(68), col) = cox.N2
+        values(ConstantTable2.ConstantHashValue(64), col) = cox.N
+        cox.COV = values(ConstantTable2.ConstantHashValue(24), col)
+        cox.Deviation0 = values(ConstantTable2.ConstantHashValue(25), col)
+        cox.Deviation1 = values(ConstantTable2.ConstantHashValue(4), col)
+        cox.Rho = values(ConstantTable2.ConstantHashValue(3), col)
+        cox.HI = values(ConstantTable2.ConstantHashValue(31), col)
+
+        ' The value being solved for is replaced only after the derived sizes above are written
+        ' back, so they use the worksheet K1.
+        Select Case inputs.SolveFor
+            Case ConstantTable2.ConstantHashValue(1)
+                cox.Power = ConstantTable2.ConstantKeyValue(11)
+                cox.Beta = ConstantTable2.ConstantKeyValue(11)
+            Case ConstantTable2.ConstantHashValue(7)
+                cox.K1 = ConstantTable2.ConstantKeyValue(80)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' This follows CoxPowerWorkflow.ComputePower, but the heterogeneity variance VB is added to VW
+    ''' before the standard deviation is taken.
+    ''' </summary>
+    Private Sub ComputePower(ByRef cox As PowerTypes.CoxRegType, ByRef tailType As Integer)
+        Dim sdValue As Double
+        Dim effect As Double
+
+        cox.K = cox.K1 + cox.KK2
+        cox.DE1 = ConstantTable2.ConstantKeyValue(0) + ((cox.COV * cox.COV + ConstantTable2.ConstantKeyValue(0)) * cox.M1 - ConstantTable2.ConstantKeyValue(0)) * cox.Rho
+        cox.DE2 = ConstantTable2.ConstantKeyValue(0) + ((cox.COV * cox.COV + ConstantTable2.ConstantKeyValue(0)) * cox.MM2 - ConstantTable2.ConstantKeyValue(0)) * cox.Rho
+        ' The unadjusted sizes must be saved before the design-effect divisions below. SNO1, SNO2
+        ' and SNO depend on them.
+        cox.NO1 = cox.N1
+        cox.NO2 = cox.N2
+        cox.NOTot = cox.NO1 + cox.NO2
+        cox.N1 = cox.N1 / cox.DE1
+        cox.N2 = cox.N2 / cox.DE2
+        cox.N = cox.N1 + cox.N2
+        cox.SN1 = cox.N1 * cox.Ks
+        cox.SN2 = cox.N2 * cox.Ks
+        cox.SN = cox.SN1 + cox.SN2
+        cox.SNO1 = cox.NO1 * cox.Ks
+        cox.SNO2 = cox.NO2 * cox.Ks
+        cox.SNO = cox.SNO1 + cox.SNO2
+        cox.C1 = cox.Ks * cox.K1
+        cox.C2 = cox.Ks * cox.KK2
+        cox.SC = cox.C1 + cox.C2
+        ' VW uses the adjusted N1 and N2, and VB is built from VW, so both must follow the
+        ' divisions above.
+        cox.VW = (cox.N1 + cox.N2) / (cox.N1 * cox.N2) + cox.Deviation1 * cox.Deviation1 / (ConstantTable2.ConstantKeyValue(8) * (cox.N1 + cox.N2))
+
+        ' HeteroInputType decides how HI is read. Case 0 takes it as R and derives I2, and case
+        ' ConstantHashValue(1) takes it as I2 and derives R. Any other value leaves VB, R and I2
+        ' as they were before this call, and sdValue below then uses that earlier VB.
+        Select Case cox.HeteroInputType
+            Case 0
+                cox.VB = cox.VW * cox.HI
+                cox.R = cox.HI
+                ' The guard skips the division by R when R equals ConstantKeyValue(5).
+                If cox.R <> ConstantTable2.ConstantKeyValue(5) Then
+                    cox.I2 = ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / cox.R
+                    cox.I2 = ConstantTable2.ConstantKeyValue(0) / cox.I2
+                Else
+                    cox.I2 = ConstantTable2.ConstantKeyValue(5)
+                End If
+            Case ConstantTable2.ConstantHashValue(1)
+                cox.R = cox.HI / (ConstantTable2.ConstantKeyValue(0) - cox.HI)
+                cox.VB = cox.VW * cox.R
+                cox.I2 = cox.HI
+        End Select
+
+        ' Ks is a divisor here. At or below ConstantKeyValue(5), the marker replaces the standard
+        ' deviation and no effect is formed.
+        If cox.Ks > ConstantTable2.ConstantKeyValue(5) Then
+            sdValue = Math.Sqrt(Math.Abs((cox.VW + cox.VB) / cox.Ks))
+        Else
+            sdValue = ConstantTable2.ConstantKeyValue(9)
+        End If
+
+        ' An effect needs sdValue above ConstantKeyValue(5) and both deviations free of the
+        ' ConstantKeyValue(9) marker.
+        If sdValue > ConstantTable2.ConstantKeyValue(5) And If(cox.Deviation1 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(cox.Deviation0 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
+            effect = (cox.Deviation1 - cox.Deviation0) / sdValue
+        Else
+            effect = ConstantTable2.ConstantKeyValue(9)
+        End If
+
+        If effect <> ConstantTable2.ConstantKeyValue(9) Then
+            Select Case tailType
+                Case ConstantTable2.ConstantHashValue(1)
+                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+                    cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(cox.ZAlpha - effect)
+                Case ConstantTable2.ConstantHashValue(2)
+                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+                    cox.PowerTrial = ApproximationMath.ComputeTailValue(-cox.ZAlpha - effect)
+                Case Else
+                    ' Only this branch divides Alpha by ConstantKeyValue(8) and adds both tail
+                    ' terms.
+                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+                    cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(cox.ZAlpha - effect) + ApproximationMath.ComputeTailValue(-cox.ZAlpha - effect)
+            End Select
+            ' The clamp keeps PowerTrial between ConstantKeyValue(5) and ConstantKeyValue(0), so
+            ' BetaTrial stays in the same range.
+            If cox.PowerTrial < ConstantTable2.ConstantKeyValue(5) Then
+                cox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
+            End If
+            If cox.PowerTrial > ConstantTable2.ConstantKeyValue(0) Then
+                cox.PowerTrial = ConstantTable2.ConstantKeyValue(0)
+            End If
+            cox.BetaTrial = ConstantTable2.ConstantKeyValue(0) - cox.PowerTrial
+            Return
+        End If
+
+        cox.BetaTrial = ConstantTable2.ConstantKeyValue(0)
+        cox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
+    End Sub
+
+    Private Enum CoxSlotIndexAlt As Integer
+        Slot0 = 0
+        Slot1 = 1
+        Slot2 = 2
+        Slot3 = 3
+        Slot4 = 4
+        M1 = 5
+        Slot6 = 6
+        M2 = 7
+        Slot8 = 8
+        D0 = 9
+        D1 = 10
+        Slot11 = 11
+        Slot12 = 12
+        Slot13 = 13
+        Slot14 = 14
+        Slot15 = 15
+        N1 = 16
+        Slot17 = 17
+        N = 18
+        K = 19
+        R = 20
+        Slot21 = 21
+        Slot22 = 22
+        S1 = 23
+        S2 = 24
+        M = 25
+        Slot26 = 26
+        Slot27 = 27
+        CS = 28
+        Slot29 = 29
+        Slot30 = 30
+        Slot31 = 31
+        Slot32 = 32
+    End Enum
+End Module

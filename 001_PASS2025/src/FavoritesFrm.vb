@@ -1,0 +1,42 @@
+Public Class FavoritesFrm
+    Public ProcNum() As Integer
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Load, AddressOf FavoritesFrm_Load
+    End Sub
+
+
+    Private Sub cmdRemoveProc_Click(sender As Object, e As EventArgs) Handles RemoveButton.Click
+        '	Sub to remove highlighted procedures from procedure list (not from file)
+
+        Dim ProcIdx As Integer
+
+        ProcIdx = FavoritesList.SelectedIndex
+        If ProcIdx = -1 Then Exit Sub
+        FavoritesList.Items.Remove(FavoritesList.Items(ProcIdx))
+        ' The next item shifts into ProcIdx; if the last was removed, select the new last, or
+        ' nothing once empty.
+        If FavoritesList.Items.Count > ProcIdx Then
+            FavoritesList.SelectedIndex = ProcIdx
+        Else
+            If FavoritesList.Items.Count > 0 Then FavoritesList.SelectedIndex = FavoritesList.Items.Count - 1
+        End If
+    End Sub
+
+
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles MoveUpButton.Click
+        Close()
+    End Sub
+
+    Friend Sub ShowDialogAndDispose()
+
+
+        ShowDialog()
+
+        ' ShowDialog leaves the closed form undisposed, so release it here.
+        Call Dispose()
+
+    End Sub
+
+End Class

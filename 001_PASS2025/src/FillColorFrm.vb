@@ -1,0 +1,227 @@
+Option Explicit On
+Imports System.ComponentModel
+Imports GALVITRO2
+Imports ChartModel
+
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class FillColorFrm
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' DebuggerNonUserCode makes the debugger step over this method, so breakpoints inside it may
+    ''' not stop by default.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' When disposing is False, the call comes from the finalizer, and other managed
+            ' objects must not be touched then.
+            If disposing Then
+                ' The components container can be Nothing, so it is checked before it is disposed.
+                If Not components Is Nothing Then
+                    components.Dispose()
+                End If
+            End If
+        Finally
+            ' This is in Finally so the base form still releases its handle and child controls
+            ' even if disposing the container throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' WithEvents fields are properties in Visual Basic. Assigning a new control here detaches
+    ''' Handles-clause handlers from the old one and attaches them to the new one. Setting a field
+    ''' to Nothing silently stops its handlers.
+    ''' </summary>
+    Friend WithEvents _colorPicture As GALVITRO2.PictureBoxNC
+    Friend WithEvents _colorPanel As GALVITRO2.PanelNC
+    Friend WithEvents _presetContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _presetItemSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _presetItemDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _okButton As GALVITRO2.ButtonNC
+    Friend WithEvents _cancelButton As GALVITRO2.ButtonNC
+    Friend WithEvents _redSpinBox As GALVITRO2.SpinBoxNC
+    Friend WithEvents _redLabel As GALVITRO2.LabelNC
+    Friend WithEvents _helpButton As GALVITRO2.ButtonNC
+    Friend WithEvents _defaultButton As GALVITRO2.ButtonNC
+    Friend WithEvents _huePicture As GALVITRO2.PictureBoxNC
+    Friend WithEvents _colorSpaceComboBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents _greenSpinBox As GALVITRO2.SpinBoxNC
+    Friend WithEvents _patternComboBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents _greenLabel As GALVITRO2.LabelNC
+    Friend WithEvents _blueLabel As GALVITRO2.LabelNC
+    ''' <summary>
+    ''' A Windows Forms Timer raises Tick on the UI thread, so its handler can update controls
+    ''' without marshalling. A slow handler blocks the dialog while it runs.
+    ''' </summary>
+    Friend WithEvents _refreshTimer As System.Windows.Forms.Timer
+    Friend WithEvents _rgbRadioButton As GALVITRO2.RadioButtonNC
+    Friend WithEvents _hsvRadioButton As GALVITRO2.RadioButtonNC
+    Friend WithEvents _gradientComboBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents _hslRadioButton As GALVITRO2.RadioButtonNC
+    Friend WithEvents _blueSpinBox As GALVITRO2.SpinBoxNC
+    Friend WithEvents _alphaSpinBox As GALVITRO2.SpinBoxNC
+    Friend WithEvents _hueLabel As GALVITRO2.LabelNC
+    Friend WithEvents _gradientPicture As GALVITRO2.PictureBoxNC
+    Friend WithEvents _gradientPanel As GALVITRO2.PanelNC
+    Friend WithEvents _saturationLabel As GALVITRO2.LabelNC
+    Friend WithEvents _brightnessLabel As GALVITRO2.LabelNC
+    Friend WithEvents _fillSplitButton As GALVITRO2.SplitButton
+    Friend WithEvents _spaceDropDown As GALVITRO2.DropDownButton
+    Friend WithEvents _addPresetButton As GALVITRO2.ButtonNC
+    Friend WithEvents _removePresetButton As GALVITRO2.ButtonNC
+    Friend WithEvents _borderColorDropDown As GALVITRO2.DropDownButton
+    Friend WithEvents _alphaLabel As GALVITRO2.LabelNC
+    Friend WithEvents _fillColorPreview As GALVITRO2.PictureBoxNC
+    Friend WithEvents _borderColorPreview As GALVITRO2.PictureBoxNC
+    Friend WithEvents _previewLabel As GALVITRO2.LabelNC
+    Friend WithEvents _applyButton As GALVITRO2.ButtonNC
+    Friend WithEvents _blueBorderPanel As GALVITRO2.PanelBlueBorder
+    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
+    Friend WithEvents _buttonPanel As GALVITRO2.PanelNC
+    Friend WithEvents _presetPanel As GALVITRO2.PanelNC
+    Friend WithEvents _strokeSplitButton As GALVITRO2.SplitButton
+    Friend WithEvents _presetLabel As GALVITRO2.LabelNC
+    Friend WithEvents _optionsPanel As GALVITRO2.PanelNC
+    Friend WithEvents _spinPanel As GALVITRO2.PanelNC
+    Friend WithEvents _presetItemRename As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _presetItemImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _presetItemExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _presetItemClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _fillItemSolid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemLinear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemRadial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemHatch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemPattern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemTexture As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemTransparent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemCustom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _fillItemDefault As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _warmPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _coolPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _pastelPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _vividPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _neutralPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemShare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemLoad As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _recentItemRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _strokeItemNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemSolid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemDashed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemWidthThin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemWidthMedium As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemWidthThick As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemDotted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemStyle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemWidth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemOpacity As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemShadow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _strokeItemGlow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _spaceItemRgb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemHsl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemHsv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemCmyk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemLab As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemHex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemConvert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemNormalize As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemInvert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemGray As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemSepia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemAlpha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemReset As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _spaceItemDefault As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _menuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _footerPanel As GALVITRO2.PanelNC
+    Friend WithEvents _footerLabel As GALVITRO2.LabelNC
+    Friend WithEvents _summaryPanel As GALVITRO2.PanelNC
+    Friend WithEvents _summaryLabel As GALVITRO2.LabelNC
+    Friend WithEvents _headingPanel As GALVITRO2.PanelNC
+    Friend WithEvents _headingUnderline As GALVITRO2.HeadingUnderline
+    Friend WithEvents _headingLabel As GALVITRO2.LabelNC
+    Friend WithEvents _headingTopPanel As GALVITRO2.PanelHeadingUnderlineTop
+    Friend WithEvents _headerPanel As GALVITRO2.PanelNC
+    Friend WithEvents _headerLabel As GALVITRO2.LabelNC
+    ''' <summary>
+    ''' The PowerPacks oval and line shapes are not Controls. They are drawn and hit-tested by this
+    ''' ShapeContainer and need it as their parent to appear.
+    ''' </summary>
+    Friend WithEvents _shapeContainer As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents _ovalShape As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents _horizontalLine As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents _verticalLine As Microsoft.VisualBasic.PowerPacks.LineShape
+
+    ''' <summary>
+    ''' Friend fields here can be written by any code in the assembly, so nothing in this class
+    ''' limits their values.
+    ''' </summary>
+    Friend _isUpdating As Boolean
+    ''' <summary>
+    ''' Both arrays are Nothing until assigned, so indexing or looping over them before that raises
+    ''' NullReferenceException.
+    ''' </summary>
+    Private _colorButtons As ButtonNC()
+    Private _presetValues As Integer()
+    Private _selectedPreset As Integer
+    Friend _currentFill As FillStructure
+    Friend _selectedSpace As Integer
+    ''' <summary>
+    ''' This is a public field with no property behind it. No range is enforced, and it starts at 0.
+    ''' </summary>
+    Public ColorCount As Integer
+    ''' <summary>
+    ''' Dim at class level declares a Private field. All numeric fields below start at 0 and all
+    ''' Booleans at False until code sets them.
+    ''' </summary>
+    Dim _redValue As Integer
+    Dim _greenValue As Integer
+    Dim _blueValue As Integer
+    Dim _hueValue As Integer
+    Dim _saturationValue As Integer
+    Dim _brightnessValue As Integer
+    Dim _alphaValue As Integer
+    Dim _isDragging As Boolean
+    Dim _isHovering As Boolean
+    Dim _lastX As Integer
+    Dim _lastY As Integer
+    ''' <summary>
+    ''' The scale and offset fields are Single and start at 0.0. Anything dividing by a scale must
+    ''' run only after it has been given a nonzero value.
+    ''' </summary>
+    Dim _scaleX As Single
+    Dim _scaleY As Single
+    Dim _isPressed As Boolean
+    Dim _pressedIndex As Integer
+    Dim _offsetX As Single
+    Dim _offsetY As Single
+    Dim _clickCount As Integer
+    Dim _dragStartX As Integer
+    Dim _dragStartY As Integer
+    Dim _suppressEvents As Boolean
+    Dim _isLoaded As Boolean
+    Friend _fillMode As Integer
+    ''' <summary>
+    ''' This starts at 0, the same as _selectedSpace, so the two compare equal until one of them is
+    ''' changed.
+    ''' </summary>
+    Dim _lastSpace As Integer
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class GSPlotFrm
+    Inherits System.Windows.Forms.Form
+
+End Class

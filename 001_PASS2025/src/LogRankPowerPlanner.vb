@@ -1,0 +1,3 @@
+Module LogRankPowerPlanner
+
+End Module

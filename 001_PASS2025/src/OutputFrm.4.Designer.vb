@@ -1,0 +1,71 @@
+Imports GALVITRO2
+
+Partial Class OutputFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TitleLabel2 As LabelNC
+    Friend WithEvents StatusBar As StatusStrip
+    Friend WithEvents MainPanel As PanelNC
+    Friend WithEvents LeftPanel2 As PanelNC
+    Friend WithEvents RightPanel2 As PanelNC
+    Friend WithEvents FooterPanel3 As PanelNC
+    Friend WithEvents FooterLabel As LabelNC
+    Public WithEvents Menu_Help As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_OutputHelp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_MoreHelp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_MoreHelp_QuickStart As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_MoreHelp_References As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Help_Support As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_Citation As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Help_LicenseKey As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_Updates As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Help_PurchaseInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowMenu As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_PASSHome As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Window_Output As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputGallery As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputSpreadsheet As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Separator2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Window_OutputSaved1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputSaved2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputSaved3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputSaved4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_OutputSaved5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Window_Favorites As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Recent As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Separator As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents Menu_Window_Last1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Last2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Last3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Last4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Last5 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Last6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowMoreMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorAfterMore As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeparatorBeforeExit As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorBeforeOptions As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusLabel2 As LabelNC
+    Friend WithEvents ActionButton As ButtonOrange
+    Friend WithEvents ViewMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorAfterView As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeparatorAfterTools As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SettingsMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents SeparatorBeforeTheme As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents SeparatorAfterTheme As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContentPanel As PanelNC
+    Friend WithEvents SeparatorBeforeRecent As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeparatorAfterRecent As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FindMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ReplaceMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

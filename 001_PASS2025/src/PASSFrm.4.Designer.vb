@@ -1,0 +1,66 @@
+Partial Class PASSFrm
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+    Friend WithEvents ButtonPanel As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents OpenButton As GALVITRO2.ButtonOrange
+    Friend WithEvents SidebarPanel As GALVITRO2.PanelNC
+    Friend WithEvents HeaderPanel As GALVITRO2.PanelCurvedNC
+    Friend WithEvents FooterPanel As GALVITRO2.PanelNC
+    Friend WithEvents StatusPanel As GALVITRO2.PanelNC
+    Friend WithEvents SaveButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ListPanel As GALVITRO2.PanelNC
+    Friend WithEvents DetailPanel As GALVITRO2.PanelNC
+    Friend WithEvents SearchPanel As GALVITRO2.PanelNC
+    Friend WithEvents PreviewPanel As GALVITRO2.PanelNC
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TreePanel As GALVITRO2.PanelNC
+    Friend WithEvents SplitterPanel As GALVITRO2.PanelNC
+    Friend WithEvents MainSplitter As System.Windows.Forms.SplitContainer
+    Friend WithEvents ProcedureTree As System.Windows.Forms.TreeView
+    Friend WithEvents NavigationPanel As GALVITRO2.PanelNC
+    Friend WithEvents RunButton As GALVITRO2.ButtonOrange
+    Friend WithEvents StopButton As GALVITRO2.ButtonOrange
+    Friend WithEvents FileSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TitlePanel As GALVITRO2.PanelNC
+    Friend WithEvents TitleLabel As GALVITRO2.LabelNC
+    Public WithEvents Menu_Procedures As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportButton As GALVITRO2.ButtonOrange
+    Friend WithEvents PrintButton As GALVITRO2.ButtonOrange
+    Friend WithEvents CloseButton As GALVITRO2.ButtonOrange
+    Friend WithEvents HelpButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ToolPanel As GALVITRO2.PanelNC
+    Friend WithEvents NextButton As GALVITRO2.ButtonOrange
+    Friend WithEvents PreviousButton As GALVITRO2.ButtonOrange
+    Friend WithEvents SettingsButton As GALVITRO2.ButtonOrange
+    Friend WithEvents MessagePanel As GALVITRO2.PanelNC
+    Friend WithEvents MessageLabel As GALVITRO2.LabelNC
+    Friend WithEvents InfoPanel As GALVITRO2.PanelNC
+    Friend WithEvents ContentCurvedPanel As GALVITRO2.PanelCurvedNC
+    Friend WithEvents ActionPanel As GALVITRO2.PanelNC
+    Friend WithEvents FilterPanel As GALVITRO2.PanelNC
+    Friend WithEvents SummaryPanel As GALVITRO2.PanelCurvedNC
+    Friend WithEvents GridPanel As GALVITRO2.PanelNC
+    Friend WithEvents LegendPanel As GALVITRO2.PanelNC
+    Friend WithEvents HintToolTip As GALVITRO2.ToolTipNC
+    Friend WithEvents ApplyButton As GALVITRO2.ButtonOrange
+    Public WithEvents CurrentButton As GALVITRO2.DropDownButtonOrange
+    Friend WithEvents ResetButton As GALVITRO2.ButtonOrange
+    Friend WithEvents RefreshButton As GALVITRO2.ButtonOrange
+    Friend WithEvents BottomStatusStrip As System.Windows.Forms.StatusStrip
+    Public WithEvents P_186_MeansTwoPoissonRatio As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents P_185_MeansTwoPoissonDiff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackPanel As GALVITRO2.PanelNC
+    Friend WithEvents BackButton As GALVITRO2.ButtonOrange
+    Friend WithEvents CascadeMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Menu_Window_Separator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArrangeMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArrangeSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CloseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseSeparator As System.Windows.Forms.ToolStripSeparator
+#End Region
+End Class

@@ -1,0 +1,440 @@
+Imports GALVITRO2
+
+Partial Public Class PanelFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend PanelObjects() As PassStructures.PanelObjType '' basic panel objects, windows and variables
+
+    Private schemeSettings As PassStructures.ColorScheme
+    Private highlightActiveTab As Boolean
+    Friend spreadsheetForm As SpreadsheetFrm
+    Friend currentRow As Integer '' keeps track of which row we are working with
+    Private enteredTextBoxIndex, mouseTextBoxIndex As Integer '' to sort out mouse events in textboxes
+    Friend columnCount As Integer
+    Friend columnIds() As Integer
+    Private comboText As String
+
+    Public WithEvents Menu_Window_Assurance_Proc As ToolStripMenuItem
+    Public WithEvents Menu_Window_MultiArm_Proc As ToolStripMenuItem
+
+    Friend Sub EnsureProcIdListed()
+        Dim index As Integer
+        Dim found As Integer = 0
+        ' Slot 0 of akev holds a count, and ids start at slot 1. A ProcIdNum already present is
+        ' not added twice.
+        For index = 1 To GlobalState.akev.Length - 1
+            If ProcIdNum = GlobalState.akev(index) Then
+                found = 1
+                Exit For
+            End If
+        Next
+        If found = 0 Then
+            ' Grows the array by one slot, writes the id into the new last slot and bumps the
+            ' count in slot 0 to match.
+            ReDim Preserve GlobalState.akev(GlobalState.akev.Length)
+            GlobalState.akev(GlobalState.akev.Length - 1) = ProcIdNum
+            GlobalState.akev(0) = GlobalState.akev(0) + 1
+            FormReferenceHelper.ajqb()
+        End If
+    End Sub
+
+    Private Sub UpdateCheckedState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bija.DropDownOpening
+        ' Any nonzero akfl shows checked, while AutoSaveProcSettings saves only when akfl equals
+        ' 1. The check is refreshed each time the menu opens.
+        LanguageMenuItem.Checked = GlobalState.akfl <> 0
+    End Sub
+
+    Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        RunProcedure()
+    End Sub
+
+    Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click
+        anif()
+    End Sub
+
+    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bilo.Click
+        anhj()
+    End Sub
+
+    Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click
+        anhx()
+    End Sub
+
+    Private Sub OnShowAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles binz.Click
+        ResourceBootstrap.aikd()
+    End Sub
+
+    Private Sub OnShowCaptionClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tools_Spreadsheet.Click
+        Dim frm As PanelFrm = Me
+        SpreadsheetNative.alon(frm, PanelObjects(currentRow).LblCaption)
+    End Sub
+
+    Private Sub OnNotesFontBoldClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_Assurance_Proc.Click
+        GlobalState.ajvz.stq.stl(9)
+        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).atbz)
+    End Sub
+
+    Private Sub OnNotesFontItalicClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_MultiArm_Proc.Click
+        GlobalState.ajvz.stq.stl(9)
+        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).atca)
+    End Sub
+
+    Private Sub ApplyMenuFonts()
+        Dim menuList As ContextMenuStrip
+        Dim menuItem As ToolStripMenuItem
+        Dim menuFont As Font
+        menuList = RecentList
+
+        menuItem = WindowMenuItem
+        menuFont = menuItem.Font
+        ' All three lists take the font of WindowMenuItem.
+        LayoutMetrics.aiwb(menuList, menuFont)
+        menuItem.Font = menuFont
+        '' copy over the recent
+        RecentList = menuList
+
+        menuList = CurrentsList
+        menuItem = WindowMenuItem
+        menuFont = menuItem.Font
+        LayoutMetrics.aiwb(menuList, menuFont)
+        menuItem.Font = menuFont
+        CurrentsList = menuList
+
+        menuList = FavoritesList
+        menuItem = WindowMenuItem
+        menuFont = menuItem.Font
+        LayoutMetrics.aiwb(menuList, menuFont)
+        menuItem.Font = menuFont
+        '' copy over the favorites
+        FavoritesList = menuList
+    End Sub
+
+    Private Sub OnEmptyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub OnPanelMouseClick(ByVal sender As Object,
+                     ByVal e As System.Windows.Forms.MouseEventArgs) Handles bimr.MouseDown
+        If CInt(e.Button) = NumericConstants.atph(3205) Then
+            anhx()
+        End If
+    End Sub
+
+    Private Sub OnPanelKeyDown(ByVal sender As Object,
+                     ByVal e As System.Windows.Forms.KeyEventArgs) Handles bimr.KeyDown
+        If ((CInt(e.KeyData) = NumericConstants.atph(112)) Or (CInt(e.KeyData) = NumericConstants.atph(48))) Then
+            ' Passes the same button constant the click handler tests for, so these keys take the
+            ' same path as that click.
+            OnPanelMouseClick(sender, New MouseEventArgs(CType(NumericConstants.atph(3205), MouseButtons), 1, 0, 0, 0))
+        End If
+
+    End Sub
+
+    Private Sub OnAssuranceMenuClick(ByVal sender As System.Object,
+                     ByVal e As System.EventArgs)
+        Menu_Window_Assurance_Proc.PerformClick()
+    End Sub
+
+    Private Sub OnMultiArmMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Menu_Window_MultiArm_Proc.PerformClick()
+    End Sub
+
+    Private Sub OnTabEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles biko.Enter
+        Dim index As Integer
+        index = Array.IndexOf(TabButton1, sender)
+
+        ' Styles the tab at ActiveTabIndex, not the sender. Leave always returns it to plain bold.
+        If highlightActiveTab Then
+            TabButton1(ActiveTabIndex).Font = New _
+                    Font(TabButton1(ActiveTabIndex).Font, FontStyle.Bold Or FontStyle.Underline)
+
+        End If
+
+    End Sub
+
+    Private Sub OnTabLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles biko.Leave
+        TabButton1(ActiveTabIndex).Font = New _
+                 Font(TabButton1(ActiveTabIndex).Font, FontStyle.Bold)
+
+
+    End Sub
+
+    Private Sub OnEmptyHandler1(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub OnEmptyHandler2(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub OnEmptyHandler3(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub OnTextBoxChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim index As Integer
+        index = Array.IndexOf(Textbox1, sender)
+
+        ' Textbox1 and PanelObjects share indexes, so box i always feeds
+        ' PanelObjects(i).ValueArray(0).
+        PanelObjects(index).ValueArray(0) = Trim(Textbox1(index).Text)
+    End Sub
+
+    Private Sub OnButton2Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim index As Integer
+        index = Array.IndexOf(Button2, sender)
+
+    End Sub
+
+    Private Sub OnButton1Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim index As Integer
+        index = Array.IndexOf(Button1, sender)
+
+    End Sub
+
+    Friend Sub ClickButton(ByRef button As Button)
+
+        '' simulate a mouse click
+        anja(button,
+                       New _
+                        MouseEventArgs(CType(NumericConstants.atph(3205), MouseButtons), 1, 0, 0, 0))
+
+    End Sub
+
+
+    Private Sub OnPictureBoxClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim index As Integer
+        index = Array.IndexOf(Picturebox1, sender)
+    End Sub
+
+    Private Sub OnComboBoxChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim index As Integer
+        index = Array.IndexOf(Combobox1, sender)
+        comboText = Combobox1(index).Text
+    End Sub
+
+    Private Sub OnTextBoxEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        '' select everything in the textbox
+        CType(sender, TextBox).SelectAll()
+        enteredTextBoxIndex = Array.IndexOf(Textbox1, sender)
+    End Sub
+
+    Private Sub OnTextBoxLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        mouseTextBoxIndex = -1
+    End Sub
+
+    Private Sub OnTextBoxMouseUp(ByVal sender As Object,
+                    ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Selection is applied again on mouse-up only when the entered box and the pressed box
+        ' differ. Either index set to -1 means no box.
+        If (enteredTextBoxIndex <> mouseTextBoxIndex) Then
+            CType(sender, TextBox).SelectAll()
+            mouseTextBoxIndex = -1
+        End If
+    End Sub
+
+    Private Sub OnTextBoxMouseDown(ByVal sender As Object,
+                    ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (enteredTextBoxIndex <> -1) Then
+            mouseTextBoxIndex = Array.IndexOf(Textbox1, sender)
+        Else
+            enteredTextBoxIndex = -1
+        End If
+
+    End Sub
+
+    Private Sub RestoreColumnOrder(ByVal columnIdList() As Integer)
+        Dim listIndex As Integer
+        Dim positions() As Integer
+        Dim columns() As Integer
+        Dim savedOrder() As Integer
+        ' Matches each listed id to a column, records that column's current slot, then sorts only
+        ' the slots. Columns are written back in list order into the sorted slots, so unlisted
+        ' columns keep their places. With ids 10, 20, 30 in order 1,2,3 and list {30,10}, slots
+        ' {3,1} become {1,3} and the order becomes 3,2,1.
+        savedOrder = _columnOrder.Clone
+        ' Any exception puts back the cloned order, so a failed restore leaves the columns as they
+        ' were.
+        Try
+
+        Dim upper As Integer
+        Dim col, pos, k As Integer
+        upper = columnIdList.GetUpperBound(0)
+        ReDim columns(upper)
+        ReDim positions(upper)
+        listIndex = 0
+        '' sort the list into order
+        Do While listIndex <= upper
+            ' columnIds and _columnOrder are used from index 1 to columnCount; slot 0 is never
+            ' read.
+            For col = 1 To columnCount
+                If columnIds(col) = columnIdList(listIndex) Then
+                    For pos = 1 To columnCount
+                        If _columnOrder(pos) = col Then
+                            positions(listIndex) = pos
+                            columns(listIndex) = col
+                            Exit For
+                        End If
+                    Next
+                    '' jump to the next one
+                    listIndex = listIndex + 1
+                    Exit For
+                End If
+            Next
+        Loop
+
+        '' sort the indices
+        Array.Sort(positions)
+        For k = 0 To upper
+            _columnOrder(positions(k)) = columns(k)
+        Next
+        Catch ex As Exception
+            _columnOrder = savedOrder
+        End Try
+    End Sub
+
+    Public Sub MacroSaveSettingsFile()
+        Dim saveStatus As Integer
+        Dim saveMode As Integer
+        Dim notes As RichTextBox
+        tfilename = System.IO.Path.Combine(GlobalState.AppSettings.aicl,
+                                           Trim(GlobalState.AppSettings.aics))
+        ' Mode 2 here and mode 3 in AutoSaveProcSettings are the only difference between the two
+        ' anju calls.
+        saveMode = 2
+        PanelLayoutHelper.anju(saveStatus, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
+        ' A status of 1 gets one note and returns; any other status gets the other note.
+        If saveStatus = 1 Then
+            notes = RichTextBox_Notes
+            RichTextFormatter.InsertTaggedText(notes, StringTable.atpd(3126339))
+            RichTextBox_Notes = notes
+            Return
+        End If
+
+        notes = RichTextBox_Notes
+        RichTextFormatter.InsertTaggedText(notes, StringTable.atpd(3126421))
+        RichTextBox_Notes = notes
+
+    End Sub
+
+    Public Sub LoadMacro()
+        Dim notes As RichTextBox
+        ' Runs only when akeb is 0; otherwise nothing loads and no note is written.
+        If GlobalState.akeb = 0 Then
+            tfilename = GlobalState.AppSettings.aicr
+            PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            notes = RichTextBox_Notes
+            RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & "has not been found.")
+            RichTextBox_Notes = notes
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If '' finished automating loading a macro
+    End Sub
+
+    Public Sub PanelResetStuff()
+        If GlobalState.akeb = 0 Then
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            PanelLayoutHelper.anka(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+
+    Public Sub MacroOptionUpdate()
+        Dim fieldIndex As Integer
+        Dim valueIndex As Integer
+        fieldIndex = GlobalState.AppSettings.aicf
+
+        ' fieldIndex must lie in 1..NumFields, or nothing is changed.
+        If (fieldIndex < 1) Or (fieldIndex > NumFields) Then Exit Sub
+
+        ' aicg is read from 1 and ValueArray written from 0, so aicg(1) lands in ValueArray(0).
+        ' When aice is 0 the loop is skipped but ankc still redraws.
+        For valueIndex = 1 To GlobalState.AppSettings.aice
+            PanelObjects(fieldIndex).ValueArray(valueIndex - 1) = GlobalState.AppSettings.aicg(valueIndex)
+        Next
+        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+    End Sub
+
+
+    Public Sub AutoSaveProcSettings()
+        '' save the current batch of panel settings for the autosubmit
+        '' feature
+        Dim saveMode As Integer
+        Dim stamp As String
+        Dim notes As RichTextBox
+        ' Cleared first, so akfo stays 0 whenever aibe is not 0 or akfl is not 1 and nothing is
+        ' saved.
+        GlobalState.akfo = 0
+        If GlobalState.AppSettings.aibe = 0 Then
+            anjr()
+
+            If GlobalState.akfl = 1 Then
+                Dim started As Date = Date.Now
+                ' The fields are joined without zero padding, so a plain text sort of these names
+                ' will not follow time order. Two saves in the same second get the same name.
+                stamp = started.Year &
+                                    " " & started.Month & " " &
+                                    started.Day & "_" &
+                                    started.Hour &
+                                    " " &
+                                    started.Minute &
+                                    " " &
+                                    started.Second
+                tfilename = System.IO.Path.Combine(GlobalState.akfm,
+                                                   PanelLayoutHelper.CleanText(GlobalState.akec(ProcIdNum).atbq) &
+                                                   " " & stamp)
+                saveMode = 3
+                PanelLayoutHelper.anju(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
+
+                ' A status of 1 gets its own note and returns early; any other value falls through
+                ' to the saved note.
+                If GlobalState.akfo = 1 Then
+                    notes = RichTextBox_Notes
+                    RichTextFormatter.InsertTaggedText(notes,
+                              "Procedure has not been re-saved.")
+                    RichTextBox_Notes = notes
+                    Return
+                End If
+
+                notes = RichTextBox_Notes
+                RichTextFormatter.InsertTaggedText(notes, "Current procedure has been saved.")
+                RichTextBox_Notes = notes
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Current settings are saved to the temp file before anjt loads fileName into PanelObjects,
+    ''' which would otherwise overwrite them.
+    ''' </summary>
+    Friend Sub SaveAndLoadProcedure(ByVal fileName As String)
+        WindowHelpers.HighlightSelectionRed()
+
+        If GlobalState.aked.sws.Contains(ProcIdNum) Then
+            If schemeSettings.aqxv > 0 Then
+                anjp("Automatic macro $$$")
+                WindowHelpers.HighlightSelectionRed()
+            End If
+
+            SaveTempProcSettingsFile()
+        End If
+
+        ' Loaded values reach the controls only through ankc, so it must run before RunProcedure.
+        PanelLayoutHelper.anjt(fileName, NumFields, ProcIdNum, PanelObjects)
+        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        WindowHelpers.HighlightSelectionRed()
+        RunProcedure()
+        WindowHelpers.HighlightSelectionRed()
+
+        ' Notes are saved only after RunProcedure, so they hold this run's output.
+        If GlobalState.aked.sws.Contains(ProcIdNum) Then
+            SaveNotesToTempFile()
+            WindowHelpers.HighlightSelectionRed()
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            WindowHelpers.HighlightSelectionRed()
+        End If
+    End Sub
+
+
+End Class

@@ -1,0 +1,217 @@
+Module PowerSolver3
+#Region "大数据"
+    ''' <summary>
+    ''' Finds the smallest first-group size N1 whose power reaches inputs.Power, setting the second
+    ''' group aroc from N1 and ratio according to arog on every trial.
+    ''' </summary>
+    Private Sub SolveSampleSizeByRatio(ByVal ratio As Double, ByRef inputs As PassStructures.CurveInputs)
+        Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
+        Dim upperN As Double, trial As PassStructures.CurveInputs, found As Integer
+        upperN = ConstantTable2.ConstantKeyValue(19)
+        trial = inputs
+        found = ConstantTable2.ConstantHashValue(0)
+        ' Widening phase: grow upperN until power is reached, remembering the last failing size in
+        ' lowerN so the later splitting starts from a valid bracket.
+        For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
+            trial.N1 = upperN
+            ' aroc depends on N1 and must be recomputed for each trial. For example, with arog 1,
+            ' N1 = 40 and ratio 0.5 give aroc = 20. Any other arog value keeps aroc as copied from
+            ' inputs.
+            Select Case trial.arog
+                Case 0
+                    trial.aroc = ratio
+                Case 1
+                    trial.aroc = trial.N1 * ratio
+                Case 2
+                    trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+            End Select
+            ComputePower(trial)
+            If trial.arob >= inputs.Power Then
+                upperN = trial.N1
+                found = ConstantTable2.ConstantHashValue(1)
+                Exit For
+            Else
+                upperN = upperN * ConstantTable2.ConstantKeyValue(20)
+                lowerN = trial.N1
+            End If
+
+            ' Gives up once even the failing size exceeds GlobalState.akbh, leaving found unset.
+            If lowerN > GlobalState.akbh Then Exit For
+        Next
+        If found = ConstantTable2.ConstantHashValue(1) Then
+            Dim upperPower As Double = ConstantTable2.ConstantKeyValue(20)
+            Dim lowerPower As Double = ConstantTable2.ConstantKeyValue(27)
+
+            ' Splitting phase: upperN always reaches the target power and lowerN always falls
+            ' short, so the answer stays between them.
+            For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
+                trial.N1 = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
+                Select Case trial.arog
+                    Case 0
+                        trial.aroc = ratio
+                    Case 1
+                        trial.aroc = trial.N1 * ratio
+                    Case 2
+                        trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+                End Select
+                ComputePower(trial)
+                If trial.arob >= inputs.Power Then
+                    upperN = trial.N1
+                    upperPower = trial.arob
+                Else
+                    lowerN = trial.N1
+                    lowerPower = trial.arob
+                End If
+                ' Stops early once the powers at the two ends are close enough to count as
+                ' converged.
+                If upperPower - lowerPower < ConstantTable2.ConstantKeyValue(29) Then Exit For
+            Next
+            ' Rounds up to a whole count (37.2 becomes 38), then recomputes power and aroc so the
+            ' returned values match the returned size.
+            inputs.N1 = Math.Ceiling(upperN)
+            Select Case inputs.arog
+                Case 0
+                    inputs.aroc = ratio
+                Case 1
+                    inputs.aroc = inputs.N1 * ratio
+                Case 2
+                    inputs.aroc = inputs.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+            End Select
+            ComputePower(inputs)
+        Else
+            ' Not reached: this is the same value ComputePower writes when it has no result.
+            inputs.N1 = ConstantTable2.ConstantKeyValue(9)
+            inputs.Alpha = ConstantTable2.ConstantKeyValue(9)
+            inputs.Power = ConstantTable2.ConstantKeyValue(9)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same search as SolveSampleSizeByRatio, but holds N1 fixed and searches the second-group size
+    ''' aroc directly.
+    ''' </summary>
+    Private Sub SolveSecondSampleSize(ByRef inputs As PassStructures.CurveInputs)
+        Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
+        Dim upperN As Double, trial As PassStructures.CurveInputs, found As Integer
+        upperN = ConstantTable2.ConstantKeyValue(19)
+        ' This writes arog on the caller's inputs, not only on the trial copy.
+        inputs.arog = ConstantTable2.ConstantHashValue(0)
+        trial = inputs
+        found = ConstantTable2.ConstantHashValue(0)
+        For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
+            trial.aroc = upperN
+            ComputePower(trial)
+            If trial.arob >= inputs.Power Then
+                upperN = trial.aroc
+                found = ConstantTable2.ConstantHashValue(1)
+                Exit For
+            Else
+                upperN = upperN * ConstantTable2.ConstantKeyValue(20)
+                lowerN = trial.aroc
+            End If
+            If lowerN > GlobalState.akbh Then Exit For
+        Next
+        If found = ConstantTable2.ConstantHashValue(1) Then
+            Dim upperPower As Double = ConstantTable2.ConstantKeyValue(20)
+            Dim lowerPower As Double = ConstantTable2.ConstantKeyValue(27)
+            For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
+                trial.aroc = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
+                ComputePower(trial)
+                If trial.arob >= inputs.Power Then
+                    upperN = trial.aroc
+                    upperPower = trial.arob
+                Else
+                    lowerN = trial.aroc
+                    lowerPower = trial.arob
+                End If
+                If upperPower - lowerPower < ConstantTable2.ConstantKeyValue(29) Then Exit For
+            Next
+            inputs.aroc = Math.Ceiling(upperN)
+            ComputePower(inputs)
+        Else
+            inputs.aroc = ConstantTable2.ConstantKeyValue(9)
+            inputs.Alpha = ConstantTable2.ConstantKeyValue(9)
+            inputs.Power = ConstantTable2.ConstantKeyValue(9)
+        End If
+    End Sub
+
+    Private Sub ComputePower(ByRef inputs As PassStructures.CurveInputs)
+        Dim zAlpha As Double, ratio As Double, numer As Double, denom As Double, varRatio As Double
+        Dim zLower As Double
+        Dim adjAlpha As Double
+        Select Case inputs.arof
+            Case 1
+                adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
+                zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
+            Case 2
+                zAlpha = ApproximationMath.SolveLowerBound(inputs.Alpha)
+            Case 3
+                adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
+                zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
+        End Select
+        inputs.N = inputs.N1 + inputs.aroc
+        ratio = inputs.N1 / inputs.N
+        numer = ConstantTable2.ConstantKeyValue(50) * (ConstantTable2.ConstantKeyValue(0) + inputs.arnx)
+        denom = ConstantTable2.ConstantKeyValue(51) * ratio * (ConstantTable2.ConstantKeyValue(0) - ratio) * (ConstantTable2.ConstantKeyValue(0) - inputs.arnx)
+        ' Guards the division and the square root. When the guard fails, aroi gets the no-result
+        ' value and power is not computed.
+        If denom > ConstantTable2.ConstantKeyValue(5) Then
+            varRatio = numer / denom
+            If varRatio > ConstantTable2.ConstantKeyValue(5) Then
+                inputs.aroi = Math.Sqrt(varRatio)
+            Else
+                inputs.aroi = ConstantTable2.ConstantKeyValue(9)
+            End If
+        Else
+            inputs.aroi = ConstantTable2.ConstantKeyValue(9)
+        End If
+        ' Resets power first so a failed guard leaves the no-result value rather than a stale
+        ' power.
+        inputs.arob = ConstantTable2.ConstantKeyValue(9)
+        ' Math.Log needs arnw to be positive.
+        If inputs.aroi > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
+            Dim logEffect As Double = Math.Log(inputs.arnw)
+            Select Case inputs.arof
+                Case 1
+                    Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    inputs.arob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
+                Case 2
+                    Dim zTwo As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    inputs.arob = ApproximationMath.ComputeTailValue(zTwo)
+                Case 3
+                    Dim zUpper As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    zLower = -zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    ' Orders the two bounds so the tail difference is taken the same way whatever
+                    ' the sign of logEffect.
+                    If zLower < zUpper Then
+                        NumericHelpers.SwapDoubleRefs(zLower, zUpper)
+                    End If
+                    Dim upperTail As Double = ApproximationMath.ComputeTailValue(zUpper)
+                    Dim tailDiff As Double = ApproximationMath.ComputeTailValue(zLower) - upperTail
+                    inputs.arob = ConstantTable2.ConstantKeyValue(0) - tailDiff
+            End Select
+        End If
+    End Sub
+
+    Private Enum SolverField As Integer
+        Origin
+        Power
+        Drift
+        Variance
+        Horizon
+        Strike
+        Alpha
+        Tenor
+        Yield
+        Dividend
+        N
+        N1
+        Sigma
+        Rate
+        Carry
+        StdDev
+        Residual
+    End Enum
+
+#End Region
+End Module

@@ -1,0 +1,25 @@
+Friend Module PowerSolverFive
+
+  ''' <summary>
+  ''' Unlike the other four solver enums, no member here has the value 15.
+  ''' </summary>
+  Private Enum PowerStateFive As Integer
+    Idle = 0
+    Ready = 1
+    Running = 3
+    Paused = 4
+    Stopped = 5
+    NA = 6
+    N1 = 7
+    Waiting = 8
+    Failed = 9
+    Retry = 10
+    Cancelled = 11
+    Timeout = 13
+    Done = 14
+    Finalizing = 19
+    Closing = 20
+    Disposed = 21
+  End Enum
+
+End Module

@@ -1,0 +1,248 @@
+Imports Extreme.Statistics
+Imports Extreme.Mathematics                  ' Extreme Optimization Mathematics Library classes 
+Imports Extreme.Mathematics.Optimization     ' Extreme Optimization Mathematics Library classes
+Imports Extreme.Mathematics.Optimization.TestProblems
+
+Module SectionSolver3
+    ' Analysis:  Power
+
+    Private Sub ComputeStandardError(ByRef inputs As PassStructures.PrecisionInputs)
+        'Purpose:   Compute the standard error and the critical value.
+        '           Called by LoadPowerInputs.
+        inputs.arxz = inputs.arxs * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.arxy)
+
+        'Compute z_Alpha
+        Select Case inputs.arxk
+            Case 0
+                inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
+
+            ' An arxk that matches neither case leaves A at whatever value it already held.
+            Case ConstantTable2.ConstantHashValue(1)
+                inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
+
+        End Select
+        inputs.arye = ApproximationMath.SolveLowerBound(inputs.A)
+        inputs.aryb = inputs.arye * inputs.arxz
+    End Sub
+
+    ''' <summary>
+    ''' Normal approximation: z = (|arye| * phi - arxr) / sqrt(phi^2 + arxt^2), where phi^2 scales
+    ''' arxs^2 by the group-size ratio.
+    ''' </summary>
+    Private Sub ComputePower(ByRef inputs As PassStructures.PrecisionInputs)
+        Dim totalN As Double
+        Dim ratioFactor As Double
+        Dim scaledN As Double
+        Dim numerator As Double
+        Dim denominator As Double
+        Dim zValue As Double
+
+        'n ratio
+        Dim nRatio As Double = inputs.N1 / inputs.arxy
+
+        'D
+        totalN = inputs.N1 + inputs.arxy
+        ratioFactor = (ConstantTable2.ConstantKeyValue(0) + nRatio) ^ ConstantTable2.ConstantKeyValue(8)
+        scaledN = nRatio * totalN
+
+        'phi square
+        Dim phiSquare As Double = inputs.arxs * inputs.arxs * ratioFactor / scaledN
+
+        'phi
+        Dim phi As Double = System.Math.Sqrt(phiSquare)
+        ' The critical value enters only as a magnitude, so the sign returned by SolveLowerBound
+        ' does not change the result.
+        numerator = System.Math.Abs(inputs.arye) * phi - inputs.arxr
+        denominator = System.Math.Sqrt(System.Math.Abs(phiSquare + inputs.arxt * inputs.arxt))
+
+        zValue = numerator / denominator
+        inputs.arxw = ApproximationMath.ComputeTailValue(zValue)
+        ' arxx is the value CheckConvergence compares against the target Power.
+        inputs.arxx = ConstantTable2.ConstantKeyValue(0) - inputs.arxw
+    End Sub
+
+    Private Sub LoadPowerInputs(ByRef inputs As PassStructures.PrecisionInputs, ByRef grid(,) As Double, ByRef settings As PassStructures.EquivalenceInputSet)
+        'Purpose:   Put Power Input into Power Module; Do Calculations
+        Dim design As Integer
+        Dim sizeOption As Integer
+        Dim zAlpha As Double
+
+        ' arxm is the stop flag that CheckConvergence sets to -1.
+        inputs.arxm = ConstantTable2.ConstantHashValue(0)
+
+        'Set counter to 0
+        inputs.arxn = ConstantTable2.ConstantHashValue(0)
+
+        'Div M or R
+        inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.arxo)
+
+        inputs.arxk = CInt(settings.asah)
+
+        ' Standard deviation
+        inputs.arxs = grid(ConstantTable2.ConstantHashValue(8), inputs.arxo)
+
+        inputs.arxl = settings.arym
+        design = inputs.arxl
+
+        Select Case design
+            Case 0
+                inputs.arxt = grid(ConstantTable2.ConstantHashValue(6), inputs.arxo)
+                ' arxt becomes a divisor only when it is above ConstantKeyValue(5).
+                If inputs.arxt > ConstantTable2.ConstantKeyValue(5) Then
+                    inputs.arxu = ApproximationMath.ComputeTailValue(-inputs.arxr / inputs.arxt)
+                Else
+                    inputs.arxu = ConstantTable2.ConstantKeyValue(5)
+                End If
+
+            ' This design takes arxu as input and derives arxt from it, the reverse of design 0.
+            ' Inputs at or above ConstantKeyValue(11) are replaced by ConstantKeyValue(34) before
+            ' inversion.
+            Case ConstantTable2.ConstantHashValue(1)
+                inputs.arxu = grid(ConstantTable2.ConstantHashValue(6), inputs.arxo)
+                If inputs.arxu <= ConstantTable2.ConstantKeyValue(5) Then
+                    inputs.arxu = ConstantTable2.ConstantKeyValue(5)
+                    inputs.arxt = ConstantTable2.ConstantKeyValue(5)
+                ElseIf inputs.arxu < ConstantTable2.ConstantKeyValue(11) Then
+                    zAlpha = ApproximationMath.SolveLowerBound(inputs.arxu)
+                    inputs.arxt = System.Math.Abs(inputs.arxr / zAlpha)
+                Else
+                    zAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(34))
+                    inputs.arxt = System.Math.Abs(inputs.arxr / zAlpha)
+                End If
+        End Select
+
+        ' Alpha
+        inputs.Alpha = grid(ConstantTable2.ConstantHashValue(2), inputs.arxo)
+
+        inputs.arxv = grid(ConstantTable2.ConstantHashValue(1), inputs.arxo)
+        sizeOption = settings.arys
+
+        'Read sample size information
+        Select Case sizeOption
+
+            Case 0
+                ' Fix truncates toward zero, so a fractional size loses its fraction and is not
+                ' rounded.
+                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo))
+
+                ' Keep N1 at or above its lower bound
+                If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N1 = ConstantTable2.ConstantKeyValue(0)
+                End If
+                inputs.arxy = Fix(grid(ConstantTable2.ConstantHashValue(7), inputs.arxo)) 'Sample size group 2.
+
+            Case 1
+                ' Ratio of sample sizes specified.
+                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo))
+
+                ' Keep N1 at or above its lower bound
+                If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N1 = ConstantTable2.ConstantKeyValue(0)
+                End If
+                inputs.arxy = System.Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * grid(ConstantTable2.ConstantHashValue(7), inputs.arxo))) 'Sample size group 2.
+
+            ' N1 comes from the rounded total, but arxy subtracts it from the unrounded grid
+            ' value, so both are truncated afterwards. Abs keeps arxy non-negative when the
+            ' clamped N1 exceeds the total.
+            Case 2
+                ' Compute N1 and N2 from Total N
+                inputs.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo)) * grid(ConstantTable2.ConstantHashValue(7), inputs.arxo) / ConstantTable2.ConstantKeyValue(10)))
+
+                ' Keep N1 at or above its lower bound
+                If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N1 = ConstantTable2.ConstantKeyValue(0)
+                End If
+                inputs.arxy = System.Math.Abs(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo) - inputs.N1) 'Sample size group 2.
+
+                'Ensure that fractional N will not occur in simulation.
+                inputs.N1 = Fix(inputs.N1)
+                inputs.arxy = Fix(inputs.arxy)
+
+        End Select
+
+        ' This clamp applies to every size option before arxy is used as a divisor.
+        If inputs.arxy < ConstantTable2.ConstantKeyValue(0) Then
+            inputs.arxy = ConstantTable2.ConstantKeyValue(0)
+        End If
+
+        inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.arxv
+
+        ' Runs only after N1, arxy, arxs, Alpha and arxk are set, since all of them feed the
+        ' standard error and critical value.
+        ComputeStandardError(inputs)
+        inputs.arxp = ConstantTable2.ConstantKeyValue(9)
+        inputs.arxq = ConstantTable2.ConstantKeyValue(9)
+    End Sub
+
+    Private Sub CheckConvergence(ByRef inputs As PassStructures.PrecisionInputs, ByRef panel As PASS_2025.PanelFrm)
+        'This performs tasks that occur at the end of the power calculations.
+        Dim isAbove As Integer = CInt(inputs.Power - inputs.arxx > ConstantTable2.ConstantKeyValue(5))
+        Dim isBelow As Integer
+
+        isBelow = CInt(inputs.Power - inputs.arxx < ConstantTable2.ConstantKeyValue(5))
+
+        ' When aryf equals ConstantHashValue(2) the flags trade places, so excess power raises
+        ' aryg instead of lowering aryh.
+        If inputs.aryf = ConstantTable2.ConstantHashValue(2) Then
+            NumericHelpers.SwapInts(isAbove, isBelow)
+        End If
+
+        ' Is power greater than desired?
+        If isAbove <> 0 Then
+            If inputs.aryh > inputs.aryj Then inputs.aryh = inputs.aryj
+        ElseIf isBelow <> 0 Then
+            If inputs.aryg < inputs.aryj Then inputs.aryg = inputs.aryj
+        Else
+            ' Power is close.
+            inputs.arxm = -1
+        End If
+
+        ' arxq holds the aryj value from two calls back, so a repeat means the search is cycling
+        ' between two values and stops.
+        If inputs.arxq = inputs.aryj Then inputs.arxm = -1
+
+        'Has max iterations been exceeded.
+        If inputs.arxn > inputs.aryk Then
+            inputs.arxm = -1
+        End If
+
+        ' arxp moves into arxq before arxp is overwritten. In the other order both would hold
+        ' aryj, and the check above would compare with the previous value instead of the one two
+        ' calls back.
+        inputs.arxq = inputs.arxp
+        inputs.arxp = inputs.aryj
+
+        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(743458) & CStr(inputs.arxn) & StringTable.atpd(744147) & CStr(inputs.aryg) & StringTable.atpd(742716) & CStr(inputs.aryh))
+    End Sub
+
+    Private Enum PhaseKind As Integer
+        Idle = 0
+        Ready = 1
+        Waiting = 2
+        Active = 3
+        Paused = 4
+        Stopped = 5
+        Closed = 6
+        Reset = 7
+        Finished = 8
+        Failed = 9
+    End Enum
+
+    Private Enum LayoutKind As Integer
+        Standard = 1
+        Extended = 14
+        Compact = 2
+        Wide = 3
+        Narrow = 11
+        Tall = 4
+        [Short] = 5
+        Dense = 6
+        Sparse = 7
+        Sample = 8
+        Preview = 9
+        Final = 10
+        Hidden = 15
+        Bold = 12
+        Italic = 13
+    End Enum
+End Module

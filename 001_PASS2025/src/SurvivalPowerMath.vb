@@ -1,0 +1,3 @@
+Module SurvivalPowerMath
+
+End Module
