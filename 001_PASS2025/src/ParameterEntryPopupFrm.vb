@@ -29,7 +29,7 @@ Public Class ParameterEntryPopupFrm
     Dim _WorkbookMultiSelectIndex As Integer
     Dim _ButtonArray() As GALVITRO2.ButtonOrange
 
-    Private WithEvents PopupHelper As PopupWindowHelper = Nothing
+    Private WithEvents PopupHelper As GALVITRO2.PopupWindowHelper = Nothing
 
     Dim _timer As New Timer
     Dim _FunctionText As String
@@ -46,7 +46,7 @@ Public Class ParameterEntryPopupFrm
         InitializeComponent()
     End Sub
 
-    Private Sub PopupHelper_PopupCancel(sender As Object, e As PopupCancelEventArgs) Handles PopupHelper.PopupCancel
+    Private Sub PopupHelper_PopupCancel(sender As Object, e As GALVITRO2.PopupCancelEventArgs) Handles PopupHelper.PopupCancel
         Me.PopupHelper = Nothing
         MyBase.Dispose()
     End Sub
@@ -66,7 +66,7 @@ Public Class ParameterEntryPopupFrm
     Protected Overrides ReadOnly Property CreateParams As System.Windows.Forms.CreateParams
         Get
             Dim cp As System.Windows.Forms.CreateParams = MyBase.CreateParams
-            WindowShadowHelper.AddDropShadow(cp)
+            WindowShadowHelper.GetAllWindowsCreateParams(cp)
             Return cp
         End Get
     End Property

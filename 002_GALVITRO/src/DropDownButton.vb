@@ -917,6 +917,72 @@ Public Class DropDownButton
         skipNextOpen = False
     End Sub
 
+    ''' <summary>
+    ''' Paints the button face for the current State (flat buttons: BackColor and the
+    ''' FlatAppearance colours), the arrow in the split section at the right unless ArrowHide, the
+    ''' image and text in the rest, and the focus rectangle.
+    ''' </summary>
+    Protected Overrides Sub OnPaint(ByVal pevent As PaintEventArgs)
+        Dim g As Graphics = pevent.Graphics
+        Dim bounds As Rectangle = ClientRectangle
+
+        If FlatStyle = FlatStyle.Flat OrElse FlatStyle = FlatStyle.Popup Then
+            Dim face As Color = BackColor
+            If _state = Windows.Forms.VisualStyles.PushButtonState.Pressed AndAlso Not FlatAppearance.MouseDownBackColor.IsEmpty Then
+                face = FlatAppearance.MouseDownBackColor
+            ElseIf _state = Windows.Forms.VisualStyles.PushButtonState.Hot AndAlso Not FlatAppearance.MouseOverBackColor.IsEmpty Then
+                face = FlatAppearance.MouseOverBackColor
+            End If
+            If face.A > 0 Then
+                Using b As New SolidBrush(face)
+                    g.FillRectangle(b, bounds)
+                End Using
+            End If
+            If FlatAppearance.BorderSize > 0 Then
+                Dim bc As Color = If(FlatAppearance.BorderColor.IsEmpty, ForeColor, FlatAppearance.BorderColor)
+                Using p As New Pen(bc, FlatAppearance.BorderSize)
+                    p.Alignment = Drawing2D.PenAlignment.Inset
+                    g.DrawRectangle(p, 0, 0, bounds.Width - 1, bounds.Height - 1)
+                End Using
+            End If
+        Else
+            ButtonRenderer.DrawButton(g, bounds, _state)
+        End If
+
+        If ArrowHide Then
+            dropDownRectangle = Rectangle.Empty
+            BtnRect = bounds
+        Else
+            dropDownRectangle = New Rectangle(bounds.Right - SplitSectionWidth, 0, SplitSectionWidth, bounds.Height)
+            BtnRect = New Rectangle(0, 0, bounds.Width - SplitSectionWidth, bounds.Height)
+            ' The split line is shown while the button is hot or pressed.
+            If _state = Windows.Forms.VisualStyles.PushButtonState.Hot OrElse _state = Windows.Forms.VisualStyles.PushButtonState.Pressed Then
+                g.DrawLine(SystemPens.ButtonShadow, dropDownRectangle.Left, bounds.Top + 4, dropDownRectangle.Left, bounds.Bottom - 4)
+            End If
+            PaintArrow(g, dropDownRectangle)
+        End If
+        DDRect = dropDownRectangle
+
+        PaintTextandImage(g, BtnRect)
+
+        If _state <> Windows.Forms.VisualStyles.PushButtonState.Pressed AndAlso Focused AndAlso ShowFocusCues Then
+            Dim focusRect As Rectangle = BtnRect
+            focusRect.Inflate(-3, -3)
+            ControlPaint.DrawFocusRectangle(g, focusRect)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A small downward triangle centred in the split section, in ForeColor (grey when disabled).
+    ''' </summary>
+    Private Sub PaintArrow(ByVal g As Graphics, ByVal dropDownRect As Rectangle)
+        Dim middle As New Point(dropDownRect.Left + dropDownRect.Width \ 2, dropDownRect.Top + dropDownRect.Height \ 2)
+        Dim arrow As Point() = {New Point(middle.X - 3, middle.Y - 1), New Point(middle.X + 4, middle.Y - 1), New Point(middle.X, middle.Y + 3)}
+        Using b As New SolidBrush(If(Enabled, ForeColor, SystemColors.GrayText))
+            g.FillPolygon(b, arrow)
+        End Using
+    End Sub
+
     Private Sub PaintTextandImage(ByVal g As Graphics, ByVal bounds As Rectangle)
         Dim text_rect As Rectangle
         Dim image_rect As Rectangle

@@ -126,14 +126,21 @@ Public Class PopupWindowHelper
         If popupShowing Then
             If m.Msg = WM_NCACTIVATE Then
                 If m.WParam.Equals(IntPtr.Zero) Then
-                    SendMessage(Me.Handle, WM_NCACTIVATE, 1, IntPtr.Zero)
+                    ' Without user32 (Mono) the owner's caption is simply left as it is.
+                    Try
+                        SendMessage(Me.Handle, WM_NCACTIVATE, 1, IntPtr.Zero)
+                    Catch ex As DllNotFoundException
+                    End Try
                 End If
             ElseIf m.Msg = WM_ACTIVATEAPP Then
                 If m.WParam.Equals(IntPtr.Zero) Then
                     ' The popup closes first, which clears popupShowing. The posted inactive
                     ' message then gets through, so the owner finally paints as inactive.
                     ClosePopup()
-                    PostMessage(Me.Handle, WM_NCACTIVATE, 0, IntPtr.Zero)
+                    Try
+                        PostMessage(Me.Handle, WM_NCACTIVATE, 0, IntPtr.Zero)
+                    Catch ex As DllNotFoundException
+                    End Try
                 End If
             End If
         End If

@@ -226,7 +226,7 @@ Friend Module Subs
 
             oldBitmap = myImage
 
-            newBitmap = New Bitmap(oldBitmap.Width * ZoomScaleFactorX, oldBitmap.Height * ZoomScaleFactorY) 'create blank bitmap
+            newBitmap = New Bitmap(CInt(oldBitmap.Width * ZoomScaleFactorX), CInt(oldBitmap.Height * ZoomScaleFactorY)) 'create blank bitmap
             'Set resolution to new bitmap
             newBitmap.SetResolution(oldBitmap.HorizontalResolution, oldBitmap.VerticalResolution)
             'Create graphic from new bitmap

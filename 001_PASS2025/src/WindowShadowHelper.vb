@@ -1,6 +1,7 @@
-Friend Module PopupWindowHelper
+Friend Module WindowShadowHelper
 
     Private Const CS_DROPSHADOW As Integer = &H20000
+    Private Const WS_EX_TOPMOST As Integer = &H8
 
     ''' <summary>
     ''' Changes the caller's CreateParams in place. The drop-shadow class style is added only for OS
@@ -19,6 +20,13 @@ Friend Module PopupWindowHelper
                 param.ClassStyle = param.ClassStyle Or CS_DROPSHADOW
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Changes the caller's CreateParams in place so the window is created topmost.
+    ''' </summary>
+    Public Sub sTopWS_EX_TopMost(ByRef param As CreateParams)
+        param.ExStyle = param.ExStyle Or WS_EX_TOPMOST
     End Sub
 
 End Module
