@@ -22,9 +22,9 @@ Module BlandAltmanSolver
                                        ByVal mean As Double, _
                                        ByVal sd As Double) As Double
         Dim z As Double = (Abs(limit) - mean) / sd
-        Dim upperProb As Double = ApproximationMath.ComputeNormalCdf(z)
+        Dim upperProb As Double = ApproximationMath.ComputeTailValue(z)
         z = (-Abs(limit) - mean) / sd
-        Return upperProb - ApproximationMath.ComputeNormalCdf(z)
+        Return upperProb - ApproximationMath.ComputeTailValue(z)
     End Function
 
     ''' <summary>
@@ -87,10 +87,10 @@ Module BlandAltmanSolver
         End Select
         delta = parms.Delta
         Dim cp1 As Double = parms.CP1
-        ' prob depends on cp0 alone and only feeds ComputeZAlpha.
+        ' prob depends on cp0 alone and only feeds SolveLowerBound.
         Dim prob As Double = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - cp0) / ConstantTable2.ConstantKeyValue(8)
         parms.LoAP = ConstantTable2.ConstantKeyValue(0) - parms.CP0
-        Dim zAlpha As Double = ApproximationMath.ComputeZAlpha(prob)
+        Dim zAlpha As Double = ApproximationMath.SolveLowerBound(prob)
         Dim lowerLimit As Double = -delta
         Dim upperLimit As Double = delta
         parms.CP1 = cp1
@@ -160,7 +160,7 @@ Module BlandAltmanSolver
             Next
             Dim total As Double = ConstantTable2.ConstantKeyValue(5)
             For node As Double = ConstantTable2.ConstantKeyValue(0) To upperIndex
-                Dim term As Double = densityWeights(CInt(node)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeNormalCdf(tLimit(CInt(node))) - ConstantTable2.ConstantKeyValue(0))
+                Dim term As Double = densityWeights(CInt(node)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeTailValue(tLimit(CInt(node))) - ConstantTable2.ConstantKeyValue(0))
                 total += term
             Next
             ' This update assumes total falls as gam rises.
@@ -196,7 +196,7 @@ Module BlandAltmanSolver
             lowerArg(chiIndex) = lowerZ(chiIndex) * scale
             upperArg(chiIndex) = upperZ(chiIndex) * scale
             power += densityWeights(chiIndex) * _
-                (ApproximationMath.ComputeNormalCdf(upperArg(chiIndex)) - ApproximationMath.ComputeNormalCdf(lowerArg(chiIndex)))
+                (ApproximationMath.ComputeTailValue(upperArg(chiIndex)) - ApproximationMath.ComputeTailValue(lowerArg(chiIndex)))
         Next
         ' The computed power goes to PowerTrial, and Power keeps the input value.
         parms.PowerTrial = power

@@ -536,7 +536,7 @@ Partial Module BoundaryCalculator
             If i Mod ConstantTable2.ConstantHashValue(2449) = 0 Then
                 RichTextFormatter.InsertTaggedText(Notes.RichTextBox_Notes, StringTable.GetString(1440497) & CStr(i))
             End If
-            Base = NumericHelpers.SafePower(Values(i), -Exponent)
+            Base = MixedModelCalc.SafePower(Values(i), -Exponent)
             ' Term is multiplied before it is added, so the first sum filled receives Base
             ' squared, the next Base cubed, and so on. With Base 0.5 these are 0.25, then 0.125.
             ' Entries below the loop start stay zero.

@@ -19,6 +19,10 @@ Partial Class FillColorFrm
     Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents HeaderLabel As GALVITRO2.LabelNC
     Friend WithEvents FooterLabel As GALVITRO2.LabelNC
+    ''' <summary>
+    ''' A Windows Forms Timer raises Tick on the UI thread, so its handler can update controls
+    ''' without marshalling. A slow handler blocks the dialog while it runs.
+    ''' </summary>
     Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
     Friend WithEvents RgbRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents HsvRadioButton As GALVITRO2.RadioButtonNC

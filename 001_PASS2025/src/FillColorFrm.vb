@@ -37,34 +37,18 @@ Partial Public Class FillColorFrm
     ''' to Nothing silently stops its handlers.
     ''' </summary>
     Friend WithEvents _colorPicture As GALVITRO2.PictureBoxNC
-    Friend WithEvents _colorPanel As GALVITRO2.PanelNC
-    Friend WithEvents _presetContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _presetItemSave As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _presetItemDelete As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _okButton As GALVITRO2.ButtonNC
-    Friend WithEvents _cancelButton As GALVITRO2.ButtonNC
-    Friend WithEvents _redSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _redLabel As GALVITRO2.LabelNC
     Friend WithEvents _helpButton As GALVITRO2.ButtonNC
-    Friend WithEvents _defaultButton As GALVITRO2.ButtonNC
     Friend WithEvents _huePicture As GALVITRO2.PictureBoxNC
-    Friend WithEvents _colorSpaceComboBox As GALVITRO2.ComboBoxNC
-    Friend WithEvents _greenSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _patternComboBox As GALVITRO2.ComboBoxNC
     Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
     Friend WithEvents _greenLabel As GALVITRO2.LabelNC
     Friend WithEvents _blueLabel As GALVITRO2.LabelNC
-    ''' <summary>
-    ''' A Windows Forms Timer raises Tick on the UI thread, so its handler can update controls
-    ''' without marshalling. A slow handler blocks the dialog while it runs.
-    ''' </summary>
-    Friend WithEvents _refreshTimer As System.Windows.Forms.Timer
-    Friend WithEvents _rgbRadioButton As GALVITRO2.RadioButtonNC
-    Friend WithEvents _hsvRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _gradientComboBox As GALVITRO2.ComboBoxNC
-    Friend WithEvents _hslRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _blueSpinBox As GALVITRO2.SpinBoxNC
-    Friend WithEvents _alphaSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _hueLabel As GALVITRO2.LabelNC
     Friend WithEvents _gradientPicture As GALVITRO2.PictureBoxNC
     Friend WithEvents _gradientPanel As GALVITRO2.PanelNC
@@ -74,12 +58,8 @@ Partial Public Class FillColorFrm
     Friend WithEvents _spaceDropDown As GALVITRO2.DropDownButton
     Friend WithEvents _addPresetButton As GALVITRO2.ButtonNC
     Friend WithEvents _removePresetButton As GALVITRO2.ButtonNC
-    Friend WithEvents _borderColorDropDown As GALVITRO2.DropDownButton
     Friend WithEvents _alphaLabel As GALVITRO2.LabelNC
-    Friend WithEvents _fillColorPreview As GALVITRO2.PictureBoxNC
-    Friend WithEvents _borderColorPreview As GALVITRO2.PictureBoxNC
     Friend WithEvents _previewLabel As GALVITRO2.LabelNC
-    Friend WithEvents _applyButton As GALVITRO2.ButtonNC
     Friend WithEvents _blueBorderPanel As GALVITRO2.PanelBlueBorder
     Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
     Friend WithEvents _buttonPanel As GALVITRO2.PanelNC
@@ -92,7 +72,6 @@ Partial Public Class FillColorFrm
     Friend WithEvents _presetItemImport As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _presetItemExport As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _presetItemClear As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _fillItemSolid As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _fillItemNone As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _fillItemLinear As System.Windows.Forms.ToolStripMenuItem
@@ -105,11 +84,8 @@ Partial Public Class FillColorFrm
     Friend WithEvents _fillItemCustom As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _fillItemDefault As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _recentContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _warmPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _coolPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _pastelPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _vividPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _neutralPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _recentItemCopy As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _recentItemShare As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _recentItemPaste As System.Windows.Forms.ToolStripMenuItem
@@ -151,7 +127,6 @@ Partial Public Class FillColorFrm
     Friend WithEvents _spaceItemDefault As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _footerPanel As GALVITRO2.PanelNC
-    Friend WithEvents _footerLabel As GALVITRO2.LabelNC
     Friend WithEvents _summaryPanel As GALVITRO2.PanelNC
     Friend WithEvents _summaryLabel As GALVITRO2.LabelNC
     Friend WithEvents _headingPanel As GALVITRO2.PanelNC
@@ -159,7 +134,6 @@ Partial Public Class FillColorFrm
     Friend WithEvents _headingLabel As GALVITRO2.LabelNC
     Friend WithEvents _headingTopPanel As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _headerPanel As GALVITRO2.PanelNC
-    Friend WithEvents _headerLabel As GALVITRO2.LabelNC
     ''' <summary>
     ''' The PowerPacks oval and line shapes are not Controls. They are drawn and hit-tested by this
     ''' ShapeContainer and need it as their parent to appear.

@@ -22,10 +22,7 @@ Partial Class FillColorFrm2
     Friend WithEvents _previewPicture As GALVITRO2.PictureBoxNC
     Friend WithEvents _colorPanel As GALVITRO2.PanelNC
     Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _firstMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _palettePasteItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _okButton As GALVITRO2.ButtonNC
-    Friend WithEvents _cancelButton As GALVITRO2.ButtonNC
     Friend WithEvents _redSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _redLabel As GALVITRO2.LabelNC
     Friend WithEvents _addCustomButton As GALVITRO2.ButtonNC
@@ -35,9 +32,7 @@ Partial Class FillColorFrm2
     Friend WithEvents _greenSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _styleCombo As GALVITRO2.ComboBoxNC
     Friend WithEvents _hintTips As System.Windows.Forms.ToolTip
-    Friend WithEvents _heightLabel As GALVITRO2.LabelNC
     Friend WithEvents _saturationLabel As GALVITRO2.LabelNC
-    Friend WithEvents _refreshTimer As System.Windows.Forms.Timer
     Friend WithEvents _basicRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _customRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _modeCombo As GALVITRO2.ComboBoxNC
@@ -57,8 +52,6 @@ Partial Class FillColorFrm2
     Friend WithEvents _gradientLabel As GALVITRO2.LabelNC
     Friend WithEvents _swatchPictureBox As GALVITRO2.PictureBoxNC
     Friend WithEvents _samplePictureBox As GALVITRO2.PictureBoxNC
-    Friend WithEvents _opacityLabel As GALVITRO2.LabelNC
-    Friend WithEvents _resetButton As GALVITRO2.ButtonNC
     Friend WithEvents _blueBorderPanel As GALVITRO2.PanelBlueBorder
     Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
     Friend WithEvents _leftPanel As GALVITRO2.PanelNC
@@ -71,7 +64,6 @@ Partial Class FillColorFrm2
     Friend WithEvents _colorMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _colorMenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _colorMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _captionLabel As GALVITRO2.LabelNC
     Friend WithEvents _gradientContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _colorMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _colorMenuItem6 As System.Windows.Forms.ToolStripMenuItem
@@ -130,8 +122,6 @@ Partial Class FillColorFrm2
     Friend WithEvents _colorMenuItem56 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _colorMenuItem57 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _swatchPanel As GALVITRO2.PanelNC
-    Friend WithEvents _swatchLabel As GALVITRO2.LabelNC
     Friend WithEvents _rulePanel As GALVITRO2.PanelNC
     Friend WithEvents _ruleLabel As GALVITRO2.LabelNC
     Friend WithEvents _footerPanel As GALVITRO2.PanelNC

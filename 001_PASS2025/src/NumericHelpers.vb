@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Math
 
-Module NumericHelpers
+Partial Module NumericHelpers
     Public Sub SplitExponent(ByRef a As Double, ByRef b As String, ByRef d As Integer)
         Dim e As Integer
         Dim f As Integer

@@ -3,7 +3,6 @@ Partial Public Class OptionsFrm
     Inherits System.Windows.Forms.Form
 
     Private components As System.ComponentModel.IContainer
-    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
     Friend WithEvents PanelBlueBorder1 As GALVITRO2.PanelBlueBorder
     Friend WithEvents PanelSettings As GALVITRO2.PanelNC
     Friend WithEvents PanelFooter As GALVITRO2.PanelNC
@@ -13,7 +12,6 @@ Partial Public Class OptionsFrm
     Friend WithEvents PanelBlueBorder2 As GALVITRO2.PanelBlueBorder
     Friend WithEvents PanelFooterOptions As GALVITRO2.PanelNC
     Friend WithEvents ContextMenuStripToolTip As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _expandAllItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RemoveToolTipToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents EnableToolTipToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -29,7 +27,6 @@ Partial Public Class OptionsFrm
     Friend WithEvents DeleteNoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MoveNoteUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MoveNoteDownToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _listMenuSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaveNotesAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReloadNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CheckBoxToolTips As GALVITRO2.CheckBoxNC
@@ -57,28 +54,22 @@ Partial Public Class OptionsFrm
     Friend WithEvents ComboBoxOther1 As GALVITRO2.ComboBoxNC
     Friend WithEvents SpinBoxOther1 As GALVITRO2.SpinBoxNC
     Friend WithEvents ButtonOK As System.Windows.Forms.Button
-    Friend WithEvents _cancelButton As System.Windows.Forms.Button
     Friend WithEvents _labelTenth As GALVITRO2.LabelNC
     Friend WithEvents PanelNotes2 As GALVITRO2.PanelNC
     Friend WithEvents RichTextBox_Notes As System.Windows.Forms.RichTextBox
     Friend WithEvents PanelNotes As GALVITRO2.PanelNC
     Friend WithEvents SpinBoxNoteHeight As GALVITRO2.SpinBoxNC
-    Friend WithEvents _autoSaveLabel As GALVITRO2.LabelNC
     Friend WithEvents LabelNoteHeight As GALVITRO2.LabelNC
-    Friend WithEvents _maxHistorySpinBox As GALVITRO2.SpinBoxNC
-    Friend WithEvents _generalHeadingPanel As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop1 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop5 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _headingPanelFourth As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents LabelAppearance As GALVITRO2.LabelNC
-    Friend WithEvents _historyLabel As GALVITRO2.LabelNC
     Friend WithEvents _headingPanelFifth As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop4 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop7 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop8 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop9 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _checkBoxSeventh As GALVITRO2.CheckBoxNC
-    Friend WithEvents _advancedTab As System.Windows.Forms.TabPage
     Friend WithEvents PanelHeadingUnderlineTop11 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents PanelHeadingUnderlineTop12 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents CheckBox01 As GALVITRO2.CheckBoxNC

@@ -8,27 +8,19 @@ Partial Public Class OutputFrm
     ''' a field breaks every Handles clause that names it. Friend makes each control reachable from
     ''' anywhere in the assembly, so a rename must follow every such reference.
     ''' </summary>
-    Friend WithEvents _mainMenu As System.Windows.Forms.MenuStrip
     Friend WithEvents _menuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _firstSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _secondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuItem8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _copyMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _thirdSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _findMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fourthSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuItem14 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fifthSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _aboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem17 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _separator6 As System.Windows.Forms.ToolStripSeparator
@@ -43,14 +35,12 @@ Partial Public Class OutputFrm
     Friend WithEvents _menuItem25 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem26 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem27 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _helpMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _separator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _docsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _menuItem30 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem31 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem32 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _mainMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _panel1 As GALVITRO2.PanelNC
     Friend WithEvents _button1 As GALVITRO2.ButtonOrange
     Friend WithEvents _button2 As GALVITRO2.ButtonOrange
@@ -86,28 +76,17 @@ Partial Public Class OutputFrm
     Friend WithEvents _menuItem35 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _separator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuItem36 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _exitMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Friend WithEvents _button14 As GALVITRO2.ButtonOrange
     Friend WithEvents _contextMenu2 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _copyMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem39 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deleteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' These timers follow the same UI-thread rule, so their Tick handlers never overlap each other
-    ''' or a user event unless a handler pumps messages.
-    ''' </summary>
-    Friend WithEvents _autoSaveTimer As System.Windows.Forms.Timer
-    Friend WithEvents _refreshTimer As System.Windows.Forms.Timer
     Friend WithEvents _menuItem41 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _button15 As GALVITRO2.ButtonOrange
     Friend WithEvents _checkBox1 As GALVITRO2.CheckBoxNC
     Friend WithEvents _helpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _button16 As GALVITRO2.ButtonOrange
     Friend WithEvents _menuItem43 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _headerPanel As GALVITRO2.PanelNC
-    Friend WithEvents _footerPanel As GALVITRO2.PanelNC
-    Friend WithEvents _leftPanel As GALVITRO2.PanelNC
     Friend WithEvents _panel7 As GALVITRO2.PanelNC
     Friend WithEvents _panel8 As GALVITRO2.PanelNC
     Friend WithEvents _panel9 As GALVITRO2.PanelNC
@@ -241,7 +220,6 @@ Partial Public Class OutputFrm
     Friend WithEvents _menuItem83 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem84 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _appZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuEditOptionOne As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem86 As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' This Integer starts at 0, which is also a valid first index, so 0 alone does not mean "not

@@ -9,9 +9,7 @@ Partial Public Class PASSFrm
     Inherits System.Windows.Forms.Form
 
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents _mainMenu As System.Windows.Forms.MenuStrip
     Friend WithEvents _toolsMenuItemOne As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolsSeparatorTwo As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _toolsMenuItemTwo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolsSeparatorThree As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _menuToolsSimulator As System.Windows.Forms.ToolStripMenuItem
@@ -23,15 +21,8 @@ Partial Public Class PASSFrm
     Friend WithEvents _menuWindowLast3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuWindowLast4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuWindowFavorites As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentButton As DropDownButtonOrange
 
-    Friend WithEvents _panelOne As PanelNC
-    Friend WithEvents _buttonOne As ButtonOrange
 
-    Friend WithEvents _panelTwo As PanelNC
-    Friend WithEvents _panelThree As PanelNC
-    Friend WithEvents _buttonTwo As ButtonOrange
-    Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _contextMenuItemOne As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _contextMenuItemTwo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _contextPanel As GALVITRO2.PanelNC
@@ -60,17 +51,13 @@ Partial Public Class PASSFrm
     Friend WithEvents _contextLabelTwentyThree As GALVITRO2.LabelNC
     Friend WithEvents _contextLabelTwentyFour As GALVITRO2.LabelNC
     Friend WithEvents _contextLabelTwentyFive As GALVITRO2.LabelNC
-    Friend WithEvents _label2 As GALVITRO2.LabelNC
     Friend WithEvents _contextLabelTwentySix As GALVITRO2.LabelNC
     Friend WithEvents _contextLabelTwentySeven As GALVITRO2.LabelNC
     Friend WithEvents _contextMenuItemThree As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _contextSeparatorOne As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _contextMenuItemFour As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _panelFour As GALVITRO2.PanelNC
-    Friend WithEvents _labelOne As GALVITRO2.LabelNC
     Friend WithEvents _flowPanel As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents _buttonThree As GALVITRO2.ButtonOrange
-    Friend WithEvents _panelFive As GALVITRO2.PanelNC
     Friend WithEvents _curvedPanelOne As GALVITRO2.PanelCurvedNC
     Friend WithEvents _panelSix As GALVITRO2.PanelNC
     Friend WithEvents _panelSeven As GALVITRO2.PanelNC
@@ -79,8 +66,6 @@ Partial Public Class PASSFrm
     Friend WithEvents _panelNine As GALVITRO2.PanelNC
     Friend WithEvents _panelTen As GALVITRO2.PanelNC
     Friend WithEvents _panelEleven As GALVITRO2.PanelNC
-    Friend WithEvents _menuItemOne As ToolStripMenuItem
-    Friend WithEvents _menuItemTwo As ToolStripMenuItem
     Friend WithEvents _menuItemThree As ToolStripMenuItem
     Friend WithEvents _panelTwelve As PanelNC
     Friend WithEvents _panelThirteen As PanelNC
@@ -91,42 +76,20 @@ Partial Public Class PASSFrm
     Friend WithEvents _buttonSix As ButtonOrange
     Friend WithEvents _separatorOne As ToolStripSeparator
     Friend WithEvents _menuItemFour As ToolStripMenuItem
-    Friend WithEvents _openMenuItem As ToolStripMenuItem
     Friend WithEvents _procPanelOne As PanelNC
     Friend WithEvents _procLabelOne As LabelNC
     Friend WithEvents _proceduresMenuItem As ToolStripMenuItem
     Friend WithEvents _procButtonOne As ButtonOrange
     Friend WithEvents _procButtonTwo As ButtonOrange
-    Friend WithEvents _closeButton As ButtonOrange
-    Friend WithEvents _helpButton As ButtonOrange
     Friend WithEvents _procPanelTwo As PanelNC
-    Friend WithEvents _nextButton As ButtonOrange
-    Friend WithEvents _previousButton As ButtonOrange
     Friend WithEvents _procButtonThree As ButtonOrange
-    Friend WithEvents _messagePanel As PanelNC
-    Friend WithEvents _messageLabel As LabelNC
-    Friend WithEvents _infoPanel As PanelNC
-    Friend WithEvents _contentCurvedPanel As PanelCurvedNC
-    Friend WithEvents _actionPanel As PanelNC
     Friend WithEvents _procPanelThree As PanelNC
     Friend WithEvents _procCurvedPanelTwo As PanelCurvedNC
-    Friend WithEvents _gridPanel As PanelNC
-    Friend WithEvents _legendPanel As PanelNC
-    Friend WithEvents _hintToolTip As ToolTipNC
-    Friend WithEvents _applyButton As ButtonOrange
-    Friend WithEvents _currentButton As DropDownButtonOrange
     Friend WithEvents _procButtonNine As ButtonOrange
     Friend WithEvents _procButtonTen As ButtonOrange
-    Friend WithEvents _bottomStatusStrip As StatusStrip
     Friend WithEvents _meansTwoPoissonRatioMenuItem As ToolStripMenuItem
     Friend WithEvents _diffMenuItem As ToolStripMenuItem
-    Friend WithEvents _backPanel As PanelNC
-    Friend WithEvents _backButton As ButtonOrange
-    Friend WithEvents _cascadeMenuItem As ToolStripMenuItem
     Friend WithEvents _windowMenuItemOne As ToolStripMenuItem
-    Friend WithEvents _arrangeMenuItem As ToolStripMenuItem
-    Friend WithEvents _arrangeSeparator As ToolStripSeparator
-    Friend WithEvents _closeMenuItem As ToolStripMenuItem
     Friend WithEvents _windowSeparatorOne As ToolStripSeparator
     Friend WithEvents _toolsMenuItem As ToolStripMenuItem
     Friend WithEvents _passHomeHelpMenuItem As ToolStripMenuItem
@@ -178,29 +141,14 @@ Partial Public Class PASSFrm
     Friend WithEvents _installValidationToolMenuItem As ToolStripMenuItem
     Friend WithEvents _validationMenuItem As ToolStripMenuItem
     Friend WithEvents _actionPanelTwo As PanelNC
-    Friend WithEvents _orangeActionButton As ButtonOrange
-    Friend WithEvents _statusLabel As LabelNC
-    Friend WithEvents _sidePanel As PanelNC
-    Friend WithEvents _secondaryButton As ButtonNC
     Friend WithEvents _timer As Timer
-    Friend WithEvents _toolsSeparatorOne As ToolStripSeparator
     Friend WithEvents _sdEstimatorMenuItem As ToolStripMenuItem
     Friend WithEvents _means2SmMenuItem As ToolStripMenuItem
     Friend WithEvents _toolsSeparatorNine As ToolStripSeparator
     Friend WithEvents _randomizationListsMenuItem As ToolStripMenuItem
-    Friend WithEvents _contentPanel As PanelNC
     Friend WithEvents _randomizationSeparator As ToolStripSeparator
-    Friend WithEvents _extraMenuItemOne As ToolStripMenuItem
-    Friend WithEvents _extraMenuItemTwo As ToolStripMenuItem
-    Friend WithEvents _extraMenuItemThree As ToolStripMenuItem
-    Friend WithEvents _extraMenuItemFour As ToolStripMenuItem
-    Friend WithEvents _extraMenuItemFive As ToolStripMenuItem
     Friend WithEvents _appZoomMenuItem As ToolStripMenuItem
-    Friend WithEvents _viewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public MnuWindow() As ToolStripMenuItem
-    Friend WithEvents _recentList As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _favoritesList As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _currentsList As ContextMenuStrip
 
     Friend PageIndex As Integer
     Private _isLoaded As Boolean

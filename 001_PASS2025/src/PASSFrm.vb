@@ -25,7 +25,7 @@ Partial Public Class PASSFrm
     Public WithEvents FavoritesList As System.Windows.Forms.ContextMenuStrip
     Public WithEvents CurrentsList As System.Windows.Forms.ContextMenuStrip
 
-    Private Sub RunStartupSequence(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RunStartupSequence(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Shown
 
         LayoutMetrics.ApplyPanelStyle(PanelOne)
         ButtonPanel.Focus()

@@ -107,15 +107,15 @@ Module PassEquivalenceModule
 		Select Case DoledTempV.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				prob1 = DoledTempV.Alpha
-				t1 = ApproximationMath.ComputeZAlpha(prob1)
+				t1 = ApproximationMath.SolveLowerBound(prob1)
 			Case ConstantTable2.ConstantHashValue(2)
 				prob1 = ConstantTable2.ConstantKeyValue(0) - DoledTempV.Alpha
-				t1 = ApproximationMath.ComputeZAlpha(prob1)
+				t1 = ApproximationMath.SolveLowerBound(prob1)
 			Case Else
 				prob1 = DoledTempV.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZLower = ApproximationMath.ComputeZAlpha(prob1)
+				ZLower = ApproximationMath.SolveLowerBound(prob1)
 				Arg = ConstantTable2.ConstantKeyValue(0) - prob1
-				ZUpper = ApproximationMath.ComputeZAlpha(Arg)
+				ZUpper = ApproximationMath.SolveLowerBound(Arg)
 		End Select
 
 		RootN = System.Math.Sqrt(System.Math.Abs(DoledTempV.N))
@@ -123,15 +123,15 @@ Module PassEquivalenceModule
 		Select Case DoledTempV.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				Arg = (MeanDiff * RootN - t1 * SigmaNull + Correction) / SigmaAlt
-				DoledTempV.BetaTrial = ApproximationMath.ComputeNormalCdf(Arg)
+				DoledTempV.BetaTrial = ApproximationMath.ComputeTailValue(Arg)
 			Case ConstantTable2.ConstantHashValue(2)
 				Arg = (t1 * SigmaNull - MeanDiff * RootN + Correction) / SigmaAlt
-				DoledTempV.BetaTrial = ApproximationMath.ComputeNormalCdf(Arg)
+				DoledTempV.BetaTrial = ApproximationMath.ComputeTailValue(Arg)
 			Case Else
 				Arg = (MeanDiff * RootN - ZLower * SigmaNull + Correction) / SigmaAlt
-				PowerLower = ApproximationMath.ComputeNormalCdf(Arg)
+				PowerLower = ApproximationMath.ComputeTailValue(Arg)
 				Arg = (ZUpper * SigmaNull - MeanDiff * RootN + Correction) / SigmaAlt
-				PowerUpper = ApproximationMath.ComputeNormalCdf(Arg)
+				PowerUpper = ApproximationMath.ComputeTailValue(Arg)
 				' Beta in the two-sided case combines both tail probabilities minus
 				' ConstantKeyValue(0).
 				DoledTempV.BetaTrial = PowerLower + PowerUpper - ConstantTable2.ConstantKeyValue(0)

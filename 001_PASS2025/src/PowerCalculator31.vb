@@ -12,9 +12,9 @@ Module PowerCalculator31
         Dim Phix1 As Double, Phix2 As Double
         'Both N and M are pairs; design has N*M pairs
         A = Con.Alpha / ConstantTable2.ConstantKeyValue(8)
-        Power1 = ApproximationMath.ComputeZAlpha(A)
+        Power1 = ApproximationMath.SolveLowerBound(A)
         B = ConstantTable2.ConstantKeyValue(0) - A
-        Power2 = ApproximationMath.ComputeZAlpha(B)
+        Power2 = ApproximationMath.SolveLowerBound(B)
         ' ES is derived only when Sigma is above the table threshold; otherwise a fixed table
         ' value is stored.
         If Con.Sigma > ConstantTable2.ConstantKeyValue(5) Then
@@ -36,9 +36,9 @@ Module PowerCalculator31
                 ' Abs keeps Sqrt defined when MR comes out negative.
                 Drx = Sqrt(Abs(NR2 / MR))
                 B = Drx - Power2
-                Phix1 = ApproximationMath.ComputeNormalCdf(B)
+                Phix1 = ApproximationMath.ComputeTailValue(B)
                 B = Power1 - Drx
-                Phix2 = ApproximationMath.ComputeNormalCdf(B)
+                Phix2 = ApproximationMath.ComputeTailValue(B)
                 ' Power adds the normal tail probabilities on both sides of the test.
                 Con.PowerTrial = Phix1 + Phix2
                 Con.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Con.PowerTrial
@@ -54,9 +54,9 @@ Module PowerCalculator31
                 End If
                 Drx = Sqrt(Abs(NR2 / MR))
                 B = Drx - Power2
-                Phix1 = ApproximationMath.ComputeNormalCdf(B)
+                Phix1 = ApproximationMath.ComputeTailValue(B)
                 B = Power1 - Drx
-                Phix2 = ApproximationMath.ComputeNormalCdf(B)
+                Phix2 = ApproximationMath.ComputeTailValue(B)
                 Con.PowerTrial = Phix1 + Phix2
                 Con.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Con.PowerTrial
         End Select

@@ -9,7 +9,7 @@ Imports PASS_2025.Enums
 ''' arrays are independent. Because the module is Friend, these Public structures cannot be reached
 ''' from outside the assembly.
 ''' </summary>
-Friend Module PowerTypes
+Partial Friend Module PowerTypes
 #Region " Types definitions "
     ''' <summary>
     ''' Serializable only lets the runtime serializer write this structure if every field type can

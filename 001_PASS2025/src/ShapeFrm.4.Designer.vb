@@ -45,6 +45,10 @@ Partial Class ShapeFrm
     Friend WithEvents headingUnderline2 As GALVITRO2.HeadingUnderline
     Friend WithEvents comboBox4 As GALVITRO2.ComboBoxNC
     Friend WithEvents comboBox5 As GALVITRO2.ComboBoxNC
+    ''' <summary>
+    ''' A single ToolTip instance can carry separate text for many controls, because text is set per
+    ''' control on the tooltip. One field is therefore enough for the whole form.
+    ''' </summary>
     Friend WithEvents toolTip As ToolTip
     Friend WithEvents contextMenu1 As ContextMenuStrip
     Friend WithEvents menuItem1 As ToolStripMenuItem

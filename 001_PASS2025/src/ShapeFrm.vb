@@ -14,9 +14,6 @@ Partial Public Class ShapeFrm
     ''' assigning Nothing drops it. Renaming or removing a field breaks, at compile time, every
     ''' Handles clause that names it.
     ''' </summary>
-    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
-    Friend WithEvents _labelTopPanel As GALVITRO2.PanelLabelTop
-    Friend WithEvents _contentPanel As GALVITRO2.PanelNC
     ''' <summary>
     ''' The buttons are told apart only by their number. Any handler, lookup or array entry keyed to
     ''' a button must be updated if a button is renumbered or removed.
@@ -124,7 +121,6 @@ Partial Public Class ShapeFrm
     Friend WithEvents _ncButton100 As GALVITRO2.ButtonNC
     Friend WithEvents _ncButton101 As GALVITRO2.ButtonNC
     Friend WithEvents _ncButton102 As GALVITRO2.ButtonNC
-    Friend WithEvents _shapeSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _ncPanel2 As GALVITRO2.PanelNC
     Friend WithEvents _ncButton103 As GALVITRO2.ButtonNC
     Friend WithEvents _ncButton104 As GALVITRO2.ButtonNC
@@ -257,74 +253,17 @@ Partial Public Class ShapeFrm
     Friend WithEvents _ncButton231 As GALVITRO2.ButtonNC
     Friend WithEvents _ncButton232 As GALVITRO2.ButtonNC
     Friend WithEvents _ncButton233 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton234 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton235 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton236 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton237 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton238 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton239 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton240 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton241 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton242 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton243 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton244 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton245 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton246 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton247 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton248 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton249 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton250 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton251 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton252 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton253 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton254 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton255 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton256 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton257 As GALVITRO2.ButtonNC
-    Friend WithEvents _ncButton258 As GALVITRO2.ButtonNC
-    Friend WithEvents _pictureBox1 As GALVITRO2.PictureBoxNC
-    Friend WithEvents _pictureBox2 As GALVITRO2.PictureBoxNC
     Friend WithEvents _ncLabel1 As GALVITRO2.LabelNC
     Friend WithEvents _ncLabel2 As GALVITRO2.LabelNC
     Friend WithEvents _ncLabel3 As GALVITRO2.LabelNC
     Friend WithEvents _ncLabel4 As GALVITRO2.LabelNC
-    Friend WithEvents _blueBorderPanel1 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _comboBox2 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _comboBox3 As GALVITRO2.ComboBoxNC
     Friend WithEvents _ncLabel5 As GALVITRO2.LabelNC
-    Friend WithEvents _splitContainer1 As System.Windows.Forms.SplitContainer
-    Friend WithEvents _blueBorderPanel2 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _ncPanel3 As GALVITRO2.PanelNC
-    Friend WithEvents _blueBorderPanel3 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _ncPanel4 As GALVITRO2.PanelNC
-    Friend WithEvents _headingUnderline1 As GALVITRO2.HeadingUnderline
-    Friend WithEvents _headingUnderline2 As GALVITRO2.HeadingUnderline
-    Friend WithEvents _comboBox4 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _comboBox5 As GALVITRO2.ComboBoxNC
-    ''' <summary>
-    ''' A single ToolTip instance can carry separate text for many controls, because text is set per
-    ''' control on the tooltip. One field is therefore enough for the whole form.
-    ''' </summary>
-    Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
     ''' <summary>
     ''' Items show on the strip in the order they sit in its Items collection, not in the order of
     ''' their field numbers. Renumbering a menu item field does not move the item.
     ''' </summary>
     Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _menuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem12 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _ncTextBox1 As GALVITRO2.TextBoxNC
-    Friend WithEvents _ncPanel5 As GALVITRO2.PanelNC
     Friend WithEvents _ncPanel6 As GALVITRO2.PanelNC
     Friend WithEvents _ncPanel7 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel4 As GALVITRO2.PanelBlueBorder

@@ -35,6 +35,10 @@ Partial Class ShapeFrm2
     Friend WithEvents ComboBox01 As GALVITRO2.ComboBoxNC
     Friend WithEvents ComboBox02 As GALVITRO2.ComboBoxNC
     Friend WithEvents Label05 As GALVITRO2.LabelNC
+    ''' <summary>
+    ''' This is the only standard Windows Forms SplitContainer here. Its Panel1 and Panel2
+    ''' properties are the only way to reach its two panels.
+    ''' </summary>
     Friend WithEvents MainSplitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents BorderPanel02 As GALVITRO2.PanelBlueBorder
     Friend WithEvents Panel01 As GALVITRO2.PanelNC
@@ -45,6 +49,10 @@ Partial Class ShapeFrm2
     Friend WithEvents ComboBox03 As GALVITRO2.ComboBoxNC
     Friend WithEvents ComboBox04 As GALVITRO2.ComboBoxNC
     Friend WithEvents TipProvider As System.Windows.Forms.ToolTip
+    ''' <summary>
+    ''' The twelve menu item fields that follow are WithEvents on their own. A handler bound to the
+    ''' strip does not stand in for a handler on an individual item.
+    ''' </summary>
     Friend WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents MenuItem01 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem02 As System.Windows.Forms.ToolStripMenuItem

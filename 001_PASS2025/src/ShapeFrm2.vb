@@ -10,9 +10,6 @@ Partial Public Class ShapeFrm2
     ''' clause that names it fail to compile. Friend scope also exposes the control to other code in
     ''' the same assembly, so a rename can break files outside this form too.
     ''' </summary>
-    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
-    Friend WithEvents _labelTopPanel As GALVITRO2.PanelLabelTop
-    Friend WithEvents _contentPanel As GALVITRO2.PanelNC
     ''' <summary>
     ''' The _button001 to _button074 series is separate from the two-digit _button01 to _button08
     ''' series. A Handles clause or reference must use the exact spelling, so _button001 and
@@ -20,7 +17,6 @@ Partial Public Class ShapeFrm2
     ''' </summary>
     Friend WithEvents _button001 As GALVITRO2.ButtonNC
     Friend WithEvents _button002 As GALVITRO2.ButtonNC
-    Friend WithEvents _comboBox01 As GALVITRO2.ComboBoxNC
     Friend WithEvents _button003 As GALVITRO2.ButtonNC
     Friend WithEvents _button004 As GALVITRO2.ButtonNC
     Friend WithEvents _button005 As GALVITRO2.ButtonNC
@@ -263,78 +259,14 @@ Partial Public Class ShapeFrm2
     Friend WithEvents _button232 As GALVITRO2.ButtonNC
     Friend WithEvents _button233 As GALVITRO2.ButtonNC
     Friend WithEvents _button234 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton01 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton02 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton03 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton04 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton05 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton06 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton07 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton08 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton09 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton10 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton11 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton12 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton13 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton14 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton15 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton16 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton17 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton18 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton19 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton20 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton21 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton22 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton23 As GALVITRO2.ButtonNC
-    Friend WithEvents _actionButton24 As GALVITRO2.ButtonNC
-    Friend WithEvents _pictureBox01 As GALVITRO2.PictureBoxNC
-    Friend WithEvents _pictureBox02 As GALVITRO2.PictureBoxNC
-    Friend WithEvents _label01 As GALVITRO2.LabelNC
-    Friend WithEvents _label02 As GALVITRO2.LabelNC
-    Friend WithEvents _label03 As GALVITRO2.LabelNC
-    Friend WithEvents _label04 As GALVITRO2.LabelNC
     Friend WithEvents _blueBorderPanel01 As GALVITRO2.PanelBlueBorder
     ''' <summary>
     ''' _comboBox012 is a separate field from _comboBox01, not a second reference to it. Code meant
     ''' for one does not reach the other.
     ''' </summary>
     Friend WithEvents _comboBox012 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _comboBox02 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _label05 As GALVITRO2.LabelNC
-    ''' <summary>
-    ''' This is the only standard Windows Forms SplitContainer here. Its Panel1 and Panel2
-    ''' properties are the only way to reach its two panels.
-    ''' </summary>
-    Friend WithEvents _mainSplitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents _blueBorderPanel02 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel01 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel03 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel02 As GALVITRO2.PanelNC
-    Friend WithEvents _headingUnderline01 As GALVITRO2.HeadingUnderline
-    Friend WithEvents _headingUnderline02 As GALVITRO2.HeadingUnderline
-    Friend WithEvents _comboBox03 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _comboBox04 As GALVITRO2.ComboBoxNC
-    Friend WithEvents _tipProvider As System.Windows.Forms.ToolTip
-    ''' <summary>
-    ''' The twelve menu item fields that follow are WithEvents on their own. A handler bound to the
-    ''' strip does not stand in for a handler on an individual item.
-    ''' </summary>
-    Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _menuItem01 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem02 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem03 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem04 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem05 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem06 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem07 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem08 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem09 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _inputTextBox As GALVITRO2.TextBoxNC
-    Friend WithEvents _panel03 As GALVITRO2.PanelNC
-    Friend WithEvents _panel04 As GALVITRO2.PanelNC
     Friend WithEvents _panel07 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel04 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _blueBorderPanel05 As GALVITRO2.PanelBlueBorder

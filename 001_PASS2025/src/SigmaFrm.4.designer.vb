@@ -57,6 +57,10 @@ Partial Class SigmaFrm
     Friend WithEvents TextBox11 As GALVITRO2.TextBoxNC
 
 
+    ''' <summary>
+    ''' The sheet view is held in its own field apart from the grid. It keeps referring to whatever
+    ''' SheetView was last assigned to it, even if the grid's active sheet changes later.
+    ''' </summary>
     WithEvents SpreadGrid As FarPoint.Win.Spread.FpSpread
 
     WithEvents ActiveSheetView As FarPoint.Win.Spread.SheetView

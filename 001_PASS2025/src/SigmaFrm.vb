@@ -12,31 +12,17 @@ Partial Public Class SigmaFrm
     ''' control to a field detaches those handlers from the old control and attaches them to the new
     ''' one. Renaming a field means renaming it in every Handles clause as well, or the build fails.
     ''' </summary>
-    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
-    Friend WithEvents _contentPanel As GALVITRO2.PanelNC
-    Friend WithEvents _actionButton As GALVITRO2.ButtonNC
-    Friend WithEvents _mainSplitter As System.Windows.Forms.SplitContainer
     Friend WithEvents _blueBorderPanel6 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _leftContentPanel As GALVITRO2.PanelNC
     Friend WithEvents _panelNc8 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel9 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _settingsTabs As GALVITRO2.TabControlNC
-    Friend WithEvents _generalTab As System.Windows.Forms.TabPage
-    Friend WithEvents _generalHeadingUnderline As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _blueBorderPanel13 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _button14 As GALVITRO2.ButtonNC
-    Friend WithEvents _generalPanelOne As GALVITRO2.PanelNC
-    Friend WithEvents _generalPanelTwo As GALVITRO2.PanelNC
-    Friend WithEvents _nameTextBox As GALVITRO2.TextBoxNC
     Friend WithEvents _label18 As GALVITRO2.LabelNC
-    Friend WithEvents _descriptionTextBox As GALVITRO2.TextBoxNC
-    Friend WithEvents _descriptionLabel As GALVITRO2.LabelNC
     ''' <summary>
     ''' The strip and each of its items and separators are separate fields, which gives typed access
     ''' to each item's events. The order of these declarations has no effect on the order in which
     ''' the items appear.
     ''' </summary>
-    Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _menuItem22 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuItem23 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _menuSeparator24 As System.Windows.Forms.ToolStripSeparator
@@ -51,14 +37,12 @@ Partial Public Class SigmaFrm
     Friend WithEvents _blueBorderPanel33 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc34 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel35 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _listInnerPanelTwo As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel37 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _panelNc38 As GALVITRO2.PanelNC
     Friend WithEvents _tabPage39 As System.Windows.Forms.TabPage
     Friend WithEvents _tabPage40 As System.Windows.Forms.TabPage
     Friend WithEvents _tabPage41 As System.Windows.Forms.TabPage
     Friend WithEvents _tabPage42 As System.Windows.Forms.TabPage
-    Friend WithEvents _reportTab As System.Windows.Forms.TabPage
     Friend WithEvents _label44 As GALVITRO2.LabelNC
     Friend WithEvents _textBox45 As GALVITRO2.TextBoxNC
     Friend WithEvents _blueBorderPanel46 As GALVITRO2.PanelBlueBorder
@@ -67,7 +51,6 @@ Partial Public Class SigmaFrm
     Friend WithEvents _radioButton49 As GALVITRO2.RadioButtonNC
     Friend WithEvents _radioButton50 As GALVITRO2.RadioButtonNC
     Friend WithEvents _panelNc51 As GALVITRO2.PanelNC
-    Friend WithEvents _previewTab As System.Windows.Forms.TabPage
     Friend WithEvents _blueBorderPanel53 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc54 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel55 As GALVITRO2.PanelHeadingUnderlineTop
@@ -77,7 +60,6 @@ Partial Public Class SigmaFrm
     Friend WithEvents _blueBorderPanel59 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc60 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel61 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _footerPanelOne As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel63 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc64 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel65 As GALVITRO2.PanelHeadingUnderlineTop
@@ -85,41 +67,23 @@ Partial Public Class SigmaFrm
     Friend WithEvents _label67 As GALVITRO2.LabelNC
     Friend WithEvents _textBox68 As GALVITRO2.TextBoxNC
     Friend WithEvents _label69 As GALVITRO2.LabelNC
-    Friend WithEvents _cell05Input As GALVITRO2.TextBoxNC
     Friend WithEvents _blueBorderPanel71 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc72 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel73 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _cell09Label As GALVITRO2.LabelNC
     Friend WithEvents _textBox75 As GALVITRO2.TextBoxNC
-    Friend WithEvents _cell11Panel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel77 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell13Panel As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel79 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _cell15Label As GALVITRO2.LabelNC
-    Friend WithEvents _cell16Input As GALVITRO2.TextBoxNC
-    Friend WithEvents _cell17Input As GALVITRO2.TextBoxNC
     Friend WithEvents _label83 As GALVITRO2.LabelNC
-    Friend WithEvents _cell19Panel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel85 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc86 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel87 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _cell23Option As GALVITRO2.RadioButtonNC
-    Friend WithEvents _cell24Option As GALVITRO2.RadioButtonNC
     Friend WithEvents _blueBorderPanel90 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell26Panel As GALVITRO2.PanelNC
-    Friend WithEvents _cell27Panel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel93 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell29Panel As GALVITRO2.PanelNC
-    Friend WithEvents _cell30Heading As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label96 As GALVITRO2.LabelNC
     Friend WithEvents _textBox97 As GALVITRO2.TextBoxNC
     Friend WithEvents _textBox98 As GALVITRO2.TextBoxNC
-    Friend WithEvents _cell34Label As GALVITRO2.LabelNC
-    Friend WithEvents _cell35Panel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel101 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell37Panel As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel103 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _cell39Label As GALVITRO2.LabelNC
     Friend WithEvents _label105 As GALVITRO2.LabelNC
     Friend WithEvents _textBox106 As GALVITRO2.TextBoxNC
     Friend WithEvents _textBox107 As GALVITRO2.TextBoxNC
@@ -129,96 +93,54 @@ Partial Public Class SigmaFrm
     Friend WithEvents _textBox111 As GALVITRO2.TextBoxNC
     Friend WithEvents _blueBorderPanel112 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc113 As GALVITRO2.PanelNC
-    Friend WithEvents _cell49Heading As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label115 As GALVITRO2.LabelNC
     Friend WithEvents _textBox116 As GALVITRO2.TextBoxNC
     Friend WithEvents _panelNc117 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel118 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell54Panel As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel120 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _cell56Label As GALVITRO2.LabelNC
     Friend WithEvents _textBox122 As GALVITRO2.TextBoxNC
     Friend WithEvents _textBox123 As GALVITRO2.TextBoxNC
     Friend WithEvents _label124 As GALVITRO2.LabelNC
-    Friend WithEvents _cell60Panel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel126 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _cell62Panel As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel128 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label129 As GALVITRO2.LabelNC
     Friend WithEvents _blueBorderPanel130 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc131 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel132 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _label1 As GALVITRO2.LabelNC
-    Friend WithEvents _textBox1 As GALVITRO2.TextBoxNC
     Friend WithEvents _panelNc135 As GALVITRO2.PanelNC
-    Friend WithEvents _blueBorder1 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel3 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel138 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label139 As GALVITRO2.LabelNC
     Friend WithEvents _textBox140 As GALVITRO2.TextBoxNC
     Friend WithEvents _textBox141 As GALVITRO2.TextBoxNC
     Friend WithEvents _label142 As GALVITRO2.LabelNC
-    Friend WithEvents _panel4 As GALVITRO2.PanelNC
-    Friend WithEvents _blueBorder2 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel5 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel146 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label147 As GALVITRO2.LabelNC
     Friend WithEvents _label148 As GALVITRO2.LabelNC
     Friend WithEvents _textBox149 As GALVITRO2.TextBoxNC
     Friend WithEvents _textBox150 As GALVITRO2.TextBoxNC
     Friend WithEvents _label151 As GALVITRO2.LabelNC
-    Friend WithEvents _blueBorder3 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel6 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel154 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _label155 As GALVITRO2.LabelNC
     Friend WithEvents _textBox156 As GALVITRO2.TextBoxNC
     Friend WithEvents _label157 As GALVITRO2.LabelNC
     Friend WithEvents _textBox158 As GALVITRO2.TextBoxNC
-    Friend WithEvents _panel7 As GALVITRO2.PanelNC
-    Friend WithEvents _blueBorder4 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc161 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel162 As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _textBox163 As GALVITRO2.TextBoxNC
     Friend WithEvents _label164 As GALVITRO2.LabelNC
-    Friend WithEvents _label10 As GALVITRO2.LabelNC
     Friend WithEvents _textBox166 As GALVITRO2.TextBoxNC
-    Friend WithEvents _textBox10 As GALVITRO2.TextBoxNC
-    Friend WithEvents _label11 As GALVITRO2.LabelNC
-    Friend WithEvents _panel9 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel170 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel10 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel172 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _radioButton1 As GALVITRO2.RadioButtonNC
     Friend WithEvents _radioButton174 As GALVITRO2.RadioButtonNC
     Friend WithEvents _label175 As GALVITRO2.LabelNC
-    Friend WithEvents _label13 As GALVITRO2.LabelNC
-    Friend WithEvents _toolTip1 As GALVITRO2.ToolTipNC
-    Friend WithEvents _panel11 As GALVITRO2.PanelNC
-    Friend WithEvents _button1 As GALVITRO2.ButtonOrange
-    Friend WithEvents _button2 As GALVITRO2.ButtonOrange
-    Friend WithEvents _panel12 As GALVITRO2.PanelNC
     ''' <summary>
     ''' Unlike the controls around it, this is the plain Windows Forms RichTextBox, so code that
     ''' expects members of an GALVITRO2 control cannot treat it as one.
     ''' </summary>
     Friend WithEvents RichTextBox_Notes4 As System.Windows.Forms.RichTextBox
-    Friend WithEvents _label14 As GALVITRO2.LabelNC
-    Friend WithEvents _textBox11 As GALVITRO2.TextBoxNC
-    ''' <summary>
-    ''' The sheet view is held in its own field apart from the grid. It keeps referring to whatever
-    ''' SheetView was last assigned to it, even if the grid's active sheet changes later.
-    ''' </summary>
-    Friend WithEvents _spreadGrid As FarPoint.Win.Spread.FpSpread
-    Friend WithEvents _activeSheetView As FarPoint.Win.Spread.SheetView
     Friend WithEvents _tabPage187 As System.Windows.Forms.TabPage
-    Friend WithEvents _blueBorder6 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _panel13 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel190 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _firstLabel As GALVITRO2.LabelNC
-    Friend WithEvents _firstTextBox As GALVITRO2.TextBoxNC
     Friend WithEvents _label193 As GALVITRO2.LabelNC
-    Friend WithEvents _secondTextBox As GALVITRO2.TextBoxNC
-    Friend WithEvents _firstPanel As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel196 As GALVITRO2.PanelBlueBorder
     Friend WithEvents _panelNc197 As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel198 As GALVITRO2.PanelHeadingUnderlineTop
@@ -228,9 +150,7 @@ Partial Public Class SigmaFrm
     Friend WithEvents _label202 As GALVITRO2.LabelNC
     Friend WithEvents _panelNc203 As GALVITRO2.PanelNC
     Friend WithEvents _blueBorderPanel204 As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _fourthPanel As GALVITRO2.PanelNC
     Friend WithEvents _headingPanel206 As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _fifthLabel As GALVITRO2.LabelNC
 
     ''' <summary>
     ''' None of these fields is initialized here, so until code assigns them the Booleans are False,

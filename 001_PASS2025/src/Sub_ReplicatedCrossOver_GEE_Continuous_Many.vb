@@ -82,27 +82,27 @@ Module CountPowerModule
 			IAlt = FAlphaBetaPowerTemp.AltHypo
 
 			If IAlt = ConstantTable2.ConstantHashValue(1) Then
-				ZCrit = ApproximationMath.ComputeZAlpha(FAlphaBetaPowerTemp.Alpha)
+				ZCrit = ApproximationMath.SolveLowerBound(FAlphaBetaPowerTemp.Alpha)
 				Arg = Delta_No - ZCrit
-				FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeNormalCdf(Arg)
+				FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = FAlphaBetaPowerTemp.PowerTrial
 			ElseIf IAlt = ConstantTable2.ConstantHashValue(2) Then
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha
-				ZCrit = ApproximationMath.ComputeZAlpha(Prob)
+				ZCrit = ApproximationMath.SolveLowerBound(Prob)
 				Arg = Delta_No - ZCrit
-				FAlphaBetaPowerTemp.PowerTrial = ApproximationMath.ComputeNormalCdf(Arg)
+				FAlphaBetaPowerTemp.PowerTrial = ApproximationMath.ComputeTailValue(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.PowerTrial
 			Else
 				' In the two-sided case Alpha is divided by ConstantKeyValue(8) for each tail, and
 				' power is taken from the lower and upper critical values separately.
 				Prob = FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZLower = ApproximationMath.ComputeZAlpha(Prob)
+				ZLower = ApproximationMath.SolveLowerBound(Prob)
 				ArgLower = Delta_No - ZLower
-				PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeNormalCdf(ArgLower)
+				PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ArgLower)
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZUpper = ApproximationMath.ComputeZAlpha(Prob)
+				ZUpper = ApproximationMath.SolveLowerBound(Prob)
 				ArgUpper = Delta_No - ZUpper
-				PowerUpper = ApproximationMath.ComputeNormalCdf(ArgUpper)
+				PowerUpper = ApproximationMath.ComputeTailValue(ArgUpper)
 				' Abs keeps the combined power non-negative whichever tail term is larger.
 				FAlphaBetaPowerTemp.PowerTrial = System.Math.Abs(-PowerLower + PowerUpper)
 				FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.PowerTrial
@@ -185,7 +185,7 @@ Module GeeDetailModule
 		Divisor = FAlphaBetaPowerTemp.AltHypo + ConstantTable2.ConstantHashValue(1)
 
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / Divisor
-		ZCrit = ApproximationMath.ComputeZAlpha(Prob)
+		ZCrit = ApproximationMath.SolveLowerBound(Prob)
 
 		DeltaValue = FAlphaBetaPowerTemp.Delta
 		' Rbar is the K1 share of all clusters. For example, K1 = 10 and KK2 = 30 give Rbar = 10 /
@@ -203,10 +203,10 @@ Module GeeDetailModule
 		Numerator = ClusterCount * EffectiveSize * EffectiveSize * RbarVar
 		Denominator = SigmaSquared * ClusterVar
 		' aaa is an Object under Option Strict Off, so it is passed late-bound to
-		' ComputeNormalCdf. Abs makes the direction of Delta irrelevant.
+		' ComputeTailValue. Abs makes the direction of Delta irrelevant.
 		aaa = System.Math.Abs(DeltaValue) * System.Math.Sqrt(Numerator / Denominator) - ZCrit
 
-		FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeNormalCdf(aaa)
+		FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(aaa)
 		FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.BetaTrial
 
 	End Sub
@@ -225,9 +225,9 @@ Module GeeDetailModule
 		Divisor = FAlphaBetaPowerTemp.AltHypo + ConstantTable2.ConstantHashValue(1)
 
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / Divisor
-		ZAlpha = ApproximationMath.ComputeZAlpha(Prob)
+		ZAlpha = ApproximationMath.SolveLowerBound(Prob)
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Beta
-		ZBeta = ApproximationMath.ComputeZAlpha(Prob)
+		ZBeta = ApproximationMath.SolveLowerBound(Prob)
 
 		FAlphaBetaPowerTemp.Rbar = FAlphaBetaPowerTemp.K1 / (FAlphaBetaPowerTemp.K1 + FAlphaBetaPowerTemp.KK2)
 		RbarVar = FAlphaBetaPowerTemp.Rbar * (ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Rbar)

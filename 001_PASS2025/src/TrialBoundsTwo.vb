@@ -68,7 +68,7 @@ Friend Module TrialBoundsTwo
         N(ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(1)) = Power
         N(ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(1)) = Beta
 
-        TrialPowerCalculator.InitializeTrialSetup(B.Finish, B.iter, ConstantTable2.ConstantHashValue(1), B.Old1, B.Old2,
+        PowerCalculator13.SetupSinglePower(B.Finish, B.iter, ConstantTable2.ConstantHashValue(1), B.Old1, B.Old2,
                         x, N, y)
 
         '   Now that we have the sample sizes, compute the statistical power,
@@ -77,7 +77,7 @@ Friend Module TrialBoundsTwo
             B.PowerTrial = ConstantTable2.ConstantKeyValue(5)
         Else
             '         Now compute the power and set the output variables.
-            TrialPowerCalculator.ComputeExactPowerGrid(x, y, z)
+            PowerCalculator13.ComputeExactPower(x, y, z)
             ' Power is the complement of the active test's BetaTrial, read after the grid run.
             B.PowerTrial = ConstantTable2.ConstantKeyValue(0) - y.T(y.WhichTest).BetaTrial
         End If

@@ -1,0 +1,84 @@
+Namespace My
+
+    ''' <summary>
+    ''' Start-up of the program. The application framework raises Startup before it creates the
+    ''' main form (PASSFrm); PASSFrm's Shown handler (RunStartupSequence) then shows the start page
+    ''' or tips, applies the layout and starts the update check and the background tasks.
+    ''' </summary>
+    Partial Friend Class MyApplication
+
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+            ProgramStart.Initialize()
+            ProgramStart.CheckLicence()
+            ProgramStart.CreateWindows()
+        End Sub
+
+    End Class
+
+End Namespace
+
+''' <summary>
+''' The start sequence, in order: tables and resources, settings, procedure catalogue, licence
+''' objects (Initialize); the licence gate (CheckLicence); the two output windows and the ribbon
+''' (CreateWindows). Initialize shows no window, so a test can run it alone.
+''' </summary>
+Public Module ProgramStart
+
+    ''' <summary>
+    ''' Highest dispatch key of PanelFrm.RunProcedure; procedure ids are the key plus
+    ''' ConstantHashValue(15).
+    ''' </summary>
+    Private Const HighestDispatchKey As Integer = 938
+
+    Public Sub Initialize()
+        ' Embedded string tables into GlobalState.Table*, then the label, power and palette
+        ' tables, in the GUI layout.
+        ResourceBootstrap.InitializeResources()
+        ExpiryStatus.InitializeTables()
+        ExpiryStatus.SetLayoutMode(False)
+
+        ' Folders and settings: their defaults where nothing is stored.
+        GlobalState.ProgramFolder = My.Application.Info.DirectoryPath
+        GlobalState.TempPath = System.IO.Path.GetTempPath()
+        GlobalState.Options = New ReportModels.OptionSet
+        GlobalState.AppSettings = New PanelDataHelper.PanelState
+
+        ' Procedure catalogue and the arrays indexed by procedure id.
+        GlobalState.ProcedureCount = HighestDispatchKey + ConstantTable2.ConstantHashValue(15)
+        ReDim GlobalState.akec(GlobalState.ProcedureCount)
+        ReDim GlobalState.Procedures(GlobalState.ProcedureCount)
+        ReDim GlobalState.ProcedureStates(GlobalState.ProcedureCount)
+        ReDim GlobalState.ProcStates(GlobalState.ProcedureCount)
+        ReDim GlobalState.PanelForms(GlobalState.ProcedureCount)
+        ReDim GlobalState.ProcForms(GlobalState.ProcedureCount)
+        ReDim GlobalState.PanelContainers(GlobalState.ProcedureCount)
+        GlobalState.akad = GlobalState.ProcedureCount
+
+        ' Licence client and licence record, before the licence gate reads them.
+        GlobalState.ajvz = New LicenseGate.ActivationCheck
+        GlobalState.ajvy = New ReportModels.OptionSet
+    End Sub
+
+    ''' <summary>
+    ''' The licence gate of the start: the licence check, the status text, and the activation
+    ''' dialog when the product is not activated.
+    ''' </summary>
+    Public Sub CheckLicence()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        If Not GlobalState.ajvz.State.IsActivated Then
+            Dim registration As New RegistrationFrm
+            registration.ShowActivation()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The report windows that every Calculate writes to, and the ribbon.
+    ''' </summary>
+    Public Sub CreateWindows()
+        GlobalState.OutputForm = New OutputFrm
+        GlobalState.DocumentView = New OutputFrm
+        GlobalState.MainRibbon = New RibbonHost
+    End Sub
+
+End Module

@@ -1,0 +1,19 @@
+''' <summary>
+''' One entry of the procedure catalogue (GlobalState.akec, GlobalState.Procedures), indexed by
+''' procedure id. atbp, atbq and atbs are the names used in reports, sorted lists and messages;
+''' atbw is the text shown by ValueFiller; atbt and atbu are the two numbers that
+''' WindowMessenger.SendCellText formats; atby is the layout flag ArgumentPacker copies to
+''' GlobalState.akcu; atbz and atca are the ids of the procedures PanelFrm1 opens from this one.
+''' </summary>
+Friend Structure ProcedureEntry
+    Public Title As String
+    Public atbp As String
+    Public atbq As String
+    Public atbs As String
+    Public atbw As String
+    Public atbt As Double
+    Public atbu As Double
+    Public atby As Integer
+    Public atbz As Integer
+    Public atca As Integer
+End Structure

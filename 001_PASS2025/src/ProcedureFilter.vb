@@ -1,0 +1,7 @@
+''' <summary>
+''' Procedure filter (GlobalState.aked): when swj is not set, the ids listed in sws are checked.
+''' </summary>
+Friend Class ProcedureFilter
+    Public swj As Boolean
+    Public ReadOnly sws As New List(Of Integer)
+End Class

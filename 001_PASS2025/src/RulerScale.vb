@@ -1,0 +1,6 @@
+''' <summary>
+''' Ruler scale of the report layout (GlobalState.ajww): arai multiplies the ruler offsets.
+''' </summary>
+Friend Structure RulerScale
+    Public arai As Double
+End Structure

@@ -1,0 +1,12 @@
+''' <summary>
+''' Symbol lists of the split-button drop-downs (GlobalState.SplitSymbols): three lists, each with
+''' its count.
+''' </summary>
+Friend Structure SplitSymbolTable
+    Public NIBT2 As Integer
+    Public NIBi2 As Integer
+    Public NIBo2 As Integer
+    Public CBRTB2() As SymbolStructure2
+    Public CBRiBT2() As SymbolStructure2
+    Public CBRoBT2() As SymbolStructure2
+End Structure

@@ -1,0 +1,9 @@
+''' <summary>
+''' Two symbol lists saved to the settings (GlobalState.SymbolCatalog), each with its count.
+''' </summary>
+Friend Structure SymbolCatalogTable
+    Public PrimaryCount As Integer
+    Public SecondaryCount As Integer
+    Public PrimarySymbols() As SymbolStructure2
+    Public SecondarySymbols() As SymbolStructure2
+End Structure

@@ -1,0 +1,6 @@
+''' <summary>
+''' Sample symbols of the saved-symbol slots (GlobalState.PlotSettings).
+''' </summary>
+Friend Structure SymbolSampleSet
+    Public SymbolAnsiSJIS() As SymbolStructure2
+End Structure
