@@ -1,7 +1,7 @@
-Imports ConstantTable2
-Imports NumericHelpers
-Imports ApproximationMath
-Imports PassStructures
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.NumericHelpers
+Imports PASS_2025.ApproximationMath
+Imports PASS_2025.PassStructures
 
 ''' <summary>
 ''' Fills an AllocationResults from one column of a parameter table, splits the total sample between

@@ -2,9 +2,6 @@ Imports System.Xml.Serialization
 Imports Extreme.Numerics
 Imports Extreme.Mathematics.Curves
 Imports Extreme.Mathematics.Random
-Imports PASS_2025.DistributionShapeForm.JohnsonBox
-Imports PASS_2025.Helper_Functions
-Imports PASS_2025.Zip
 Imports System.Runtime
 
 Partial Module ArgumentPacker

@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class AxisExtendFrm

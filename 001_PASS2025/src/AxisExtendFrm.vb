@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 Imports Microsoft.VisualBasic.PowerPacks
 
 Public Class AxisExtendFrm

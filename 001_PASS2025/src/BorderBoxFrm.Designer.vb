@@ -1,6 +1,6 @@
 Option Strict Off
 
-Imports GALVITRO2
+Imports GALVITRO
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BorderBoxFrm

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports GALVITRO2
+Imports GALVITRO
 
 Public Class BorderBoxFrm
     Private vIsLoading As Boolean

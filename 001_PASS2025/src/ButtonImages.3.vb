@@ -1,5 +1,5 @@
 Imports System.Math
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Module ButtonImages
 

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Drawing.Drawing2D
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Module ChartRenderer
 #Region "Calculation Routines"

@@ -81,4 +81,15 @@ Partial Class ColorChooserFrm
     Friend WithEvents ColorSwatch78 As GALVITRO2.PictureBoxNC
     Friend WithEvents ColorSwatch79 As GALVITRO2.PictureBoxNC
     Friend WithEvents ColorSwatch80 As GALVITRO2.PictureBoxNC
+    Friend WithEvents LuminanceTrack As GALVITRO2.PictureBoxNC
+    Friend WithEvents SpectrumCursorPart1 As GALVITRO2.PictureBoxNC
+    Friend WithEvents SpectrumCursorPart2 As GALVITRO2.PictureBoxNC
+    Friend WithEvents SpectrumCursorPart3 As GALVITRO2.PictureBoxNC
+    Friend WithEvents SpectrumCursorPart4 As GALVITRO2.PictureBoxNC
+    Friend WithEvents ApplyButton As GALVITRO2.ButtonNC
+    Friend WithEvents ResetButtonA As GALVITRO2.ButtonNC
+    Friend WithEvents ResetButtonB As GALVITRO2.ButtonNC
+    Friend WithEvents MoreColorsButton As GALVITRO2.ButtonNC
+    Friend WithEvents LoadValuesButton As GALVITRO2.ButtonNC
+    Friend WithEvents CustomColorsButton As GALVITRO2.ButtonNC
 End Class

@@ -1,4 +1,4 @@
-Imports ConstantTable2
+Imports PASS_2025.ConstantTable2
 
 ''' <summary>
 ''' Module holding only BuildControls; it keeps no fields of its own, so every piece of state it

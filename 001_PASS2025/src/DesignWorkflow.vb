@@ -861,7 +861,7 @@ Partial Module DesignWorkflow
             header.FirstSectionTitle = 1
             ' Resizing discards any plot names from an earlier run.
             ReDim plotNames(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.AddPlotSection(sequential.NumPlots1, StringTable.GetText(890509), 2, ConstantTable2.ConstantHashValue(1358), 1, sequential.WmfName1, plotCount, plotNames, plotRulers, sectionList, header)
+            ArgumentPacker.amly(sequential.NumPlots1, StringTable.GetText(890509), 2, ConstantTable2.ConstantHashValue(1358), 1, sequential.WmfName1, plotCount, plotNames, plotRulers, sectionList, header)
         End If
 
         If showDetailReport <> 0 Then
@@ -1254,17 +1254,17 @@ Partial Module DesignWorkflow
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetText(1125596), 0, meanInfo.Sigma1(0), 0, header, 3)
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.AddRowFour("", 0, "", 0, StringTable.GetText(1125693), 0, StringTable.GetText(1125686), 0, header)
-                        ArgumentPacker.AddRowFour(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125693), 0, StringTable.GetText(1125686), 0, header)
+                        ArgumentPacker.amol(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.AddRowFour("", 0, "", 0, StringTable.GetText(1125639), 0, StringTable.GetText(1125740), 0, header)
-                        ArgumentPacker.AddRowSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125639), 0, StringTable.GetText(1125740), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 4
-                        ArgumentPacker.AddRowFour("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
-                        ArgumentPacker.AddRowSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     ' For designs 2, 5 and 8 this sets looks(0).AlternativeHypo to 2 on the shared
                     ' array. The change persists after return, so the later null-table call and
                     ' anything after it see 2 instead of the original 0.
@@ -1273,26 +1273,26 @@ Partial Module DesignWorkflow
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddRowSeven("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
                         Else
-                            ArgumentPacker.AddRowSeven("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
                         End If
-                        ArgumentPacker.AddRowNine("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
-                        ArgumentPacker.AddRowTen(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
                     Case 7
-                        ArgumentPacker.AddRowFour("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
-                        ArgumentPacker.AddRowSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddRowSeven("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
                         Else
-                            ArgumentPacker.AddRowSeven("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
                         End If
-                        ArgumentPacker.AddRowNine("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
-                        ArgumentPacker.AddRowTen(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
                 End Select
             End If
 
@@ -1303,15 +1303,15 @@ Partial Module DesignWorkflow
                 Case 1
                     ArgumentPacker.PackConvertedFour(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, header, "", 0)
                 Case 2, 3
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 4
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 5, 6
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
                 Case 7
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 8, 9
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
             End Select
         Next
 
@@ -1325,7 +1325,7 @@ Partial Module DesignWorkflow
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1129965) & value3, 0, header, 0)
         End If
-        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision),
+        ArgumentPacker.amrt(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision),
                                          ConstantTable2.ConstantFlagValue(0), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), 1,
                                          ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2),
                                          ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1),

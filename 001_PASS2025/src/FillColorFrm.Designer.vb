@@ -36,4 +36,5 @@ Partial Class FillColorFrm
     Friend WithEvents TitleLabel As GALVITRO2.LabelNC
     Friend WithEvents StatusLabel As GALVITRO2.LabelNC
     Friend WithEvents PickerSplitButton As GALVITRO2.SplitButton
+    Friend WithEvents PositionInput As GALVITRO2.SpinBoxNC
 End Class

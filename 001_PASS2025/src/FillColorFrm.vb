@@ -1,7 +1,7 @@
 Option Explicit On
 Imports System.ComponentModel
-Imports GALVITRO2
-Imports ChartModel
+Imports GALVITRO
+Imports PASS_2025.ChartModel
 
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class FillColorFrm

@@ -33,4 +33,5 @@ Partial Class FillColorFrm2
     Friend WithEvents CaptionLabel As GALVITRO2.LabelNC
     Friend WithEvents ColorSplitButton As GALVITRO2.SplitButton
     Friend WithEvents FillDropDownButton As GALVITRO2.DropDownButton
+    Friend WithEvents avut As GALVITRO2.SpinBoxNC
 End Class

@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Public Class PASSFrm
     Inherits Form
@@ -138,14 +138,14 @@ Partial Public Class PASSFrm
 
     End Sub
 
-    Private Sub RunAfterFocus(ByVal sender As Object, ByVal e As EventArgs) Handles bity.Click
+    Private Sub RunAfterFocus(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.Click
         ' Moving focus off the button raises its Leave handler first, so its text turns white
         ' unless the cursor is still over it.
         CType(ModeComboBox, Control).Focus()
         apmy()
     End Sub
 
-    Private Sub SetForeColorBlack(ByVal sender As Object, ByVal e As EventArgs) Handles bity.MouseEnter
+    Private Sub SetForeColorBlack(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.MouseEnter
         CType(sender, Button).ForeColor = Color.Black
     End Sub
 
@@ -153,17 +153,17 @@ Partial Public Class PASSFrm
     ''' The text stays black while the button has focus. Together with the Leave handler, it turns
     ''' white only when the button is neither hovered nor focused.
     ''' </summary>
-    Private Sub SetForeColorWhenUnfocused(ByVal sender As Object, ByVal e As EventArgs) Handles bity.MouseLeave
+    Private Sub SetForeColorWhenUnfocused(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.MouseLeave
         If Not CType(sender, Button).Focused Then
             CType(sender, Button).ForeColor = Color.White
         End If
     End Sub
 
-    Private Sub ResetForeColorBlack(ByVal sender As Object, ByVal e As EventArgs) Handles bity.Enter
+    Private Sub ResetForeColorBlack(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.Enter
         CType(sender, Button).ForeColor = Color.Black
     End Sub
 
-    Private Sub SetForeColorWhenHovered(ByVal sender As Object, ByVal e As EventArgs) Handles bity.Leave
+    Private Sub SetForeColorWhenHovered(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.Leave
         ' Bounds are in parent coordinates, so the cursor is mapped into the parent rather than
         ' the button.
         If Not CType(sender, Button).Bounds.Contains(CType(sender, Button).Parent.PointToClient(Cursor.Position)) Then

@@ -1,5 +1,5 @@
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 
 ''' <summary>
 ''' Fills the control description lists for each page kind of the main window. Every page writes its

@@ -2,7 +2,7 @@ Imports System.Math
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Drawing.Drawing2D
-Imports GALVITRO2
+Imports GALVITRO
 Imports Microsoft.Win32
 Imports Extreme.Numerics
 Imports TXTextControl

@@ -72,4 +72,31 @@ Partial Class GSPlotFrm
     Friend WithEvents DecimalsLabel2 As GALVITRO2.LabelNC
     Friend WithEvents ThemeSplitButton As GALVITRO2.SplitButton
     Friend WithEvents FooterStripPanel As GALVITRO2.PanelNC
+    Friend WithEvents SpinValueMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinValueMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinCountMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManualButton As GALVITRO2.ButtonNC
+    Friend WithEvents ManualMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TutorialMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -1,5 +1,5 @@
 Imports System.Math
-Imports ConstantTable2
+Imports PASS_2025.ConstantTable2
 
 Partial Module GroupSeqDesignModule
 
@@ -839,7 +839,7 @@ Partial Module GroupSeqDesignModule
             header.PictureSizeFlag = ConstantHashValue(25)
             header.FirstSectionTitle = 1
             ReDim plotTitles(ConstantHashValue(76) - 1)
-            ArgumentPacker.AddPlotSection(groupSeq.NumPlots1, StringTable.GetText(1237767), 2, ConstantHashValue(1358), 1, groupSeq.WmfName1, plotSection, plotTitles, plotRulers, sectionList, header)
+            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetText(1237767), 2, ConstantHashValue(1358), 1, groupSeq.WmfName1, plotSection, plotTitles, plotRulers, sectionList, header)
         End If
         If showBoundaries <> 0 Then
             WriteBoundaryReport(lookNo, finalStage, lookCount, looks, rulers, infinityValue, nFormat, zFormat, powerFormat, meanFormat, sigmaFormat, probFormat, reportItems, header)
@@ -1150,8 +1150,8 @@ Partial Module GroupSeqDesignModule
                 End If
                 Select Case looks(0).GSDesign - 1
                     Case 0
-                        ArgumentPacker.AddColumnHeadingsFour("", 0, "", 0, StringTable.GetText(1387735), 0, StringTable.GetText(1387805), 0, header)
-                        ArgumentPacker.AddColumnHeadingsFour(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1387735), 0, StringTable.GetText(1387805), 0, header)
+                        ArgumentPacker.amol(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 1, 2
                         ' GSDesign is 1-based, so GSDesign = 2 matches the first branch of this
                         ' case (GSDesign - 1 = 1). Setting AlternativeHypo here changes the
@@ -1159,11 +1159,11 @@ Partial Module GroupSeqDesignModule
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.AddColumnHeadingsFour("", 0, "", 0, StringTable.GetText(1386257), 0, StringTable.GetText(1384924), 0, header)
-                        ArgumentPacker.AddColumnHeadingsSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1386257), 0, StringTable.GetText(1384924), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 3
-                        ArgumentPacker.AddColumnHeadingsFour("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
-                        ArgumentPacker.AddColumnHeadingsSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 4, 5
                         ' Changes looks(0).AlternativeHypo in the caller's array. The heading
                         ' chosen just below depends on it.
@@ -1171,15 +1171,15 @@ Partial Module GroupSeqDesignModule
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddColumnHeadingsSeven("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
                         Else
-                            ArgumentPacker.AddColumnHeadingsSeven("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
                         End If
-                        ArgumentPacker.AddColumnHeadingsNine("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
-                        ArgumentPacker.AddColumnHeadingsTen(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
                     Case 6
-                        ArgumentPacker.AddColumnHeadingsFour("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
-                        ArgumentPacker.AddColumnHeadingsSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 7, 8
                         ' Same side effect on looks(0).AlternativeHypo as in the earlier branch.
                         ' The value tested is the 1-based GSDesign.
@@ -1187,12 +1187,12 @@ Partial Module GroupSeqDesignModule
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddColumnHeadingsSeven("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
                         Else
-                            ArgumentPacker.AddColumnHeadingsSeven("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
                         End If
-                        ArgumentPacker.AddColumnHeadingsNine("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
-                        ArgumentPacker.AddColumnHeadingsTen(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
                 End Select
             End If
             ' Incremented before the row is packed, so after the loop rowCount equals lookCount.
@@ -1203,15 +1203,15 @@ Partial Module GroupSeqDesignModule
                 Case 0
                     ArgumentPacker.PackConvertedFour(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, header, "", 0)
                 Case 1, 2
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 3
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 4, 5
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
                 Case 6
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 7, 8
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
             End Select
         Next
         ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1378110), 0, header, 0)
@@ -1224,7 +1224,7 @@ Partial Module GroupSeqDesignModule
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1378288) & CStr(extraValue1), 0, header, 0)
         End If
-        ArgumentPacker.FinishReport(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantTriStateValue(0), ConstantTriStateValue(1), ConstantTriStateValue(2), 1, ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(2), ConstantTriStateValue(2))
+        ArgumentPacker.amrt(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantTriStateValue(0), ConstantTriStateValue(1), ConstantTriStateValue(2), 1, ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(2), ConstantTriStateValue(2))
     End Sub
 
     ''' <summary>

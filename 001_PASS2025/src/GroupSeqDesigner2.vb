@@ -894,7 +894,7 @@ Module GroupSeqDesigner2
             header.PictureSizeFlag = 9
             header.FirstSectionTitle = 1
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.AddPlotSection(design.NumPlots1, StringTable.GetText(792140), 2, ConstantTable2.ConstantHashValue(1358), 1, design.WmfName1, plotCount, plotNames, rulerSet, sections, header)
+            ArgumentPacker.amly(design.NumPlots1, StringTable.GetText(792140), 2, ConstantTable2.ConstantHashValue(1358), 1, design.WmfName1, plotCount, plotNames, rulerSet, sections, header)
         End If
         If showBoundaryDetail <> 0 Then
             ReportBoundaryDetail(lookIdx, finalLook, numStages, looks, rulers, infiniteBound, boundFormat, probFormat, powerFormat, alphaFormat, zFormat, nominalFormat, reportObjects, header)
@@ -1239,8 +1239,8 @@ Module GroupSeqDesigner2
 
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.AddColumnHeadings4("", 0, "", 0, StringTable.GetText(981431), 0, StringTable.GetText(981382), 0, header)
-                        ArgumentPacker.AddColumnHeadings4(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981431), 0, StringTable.GetText(981382), 0, header)
+                        ArgumentPacker.amol(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             ' This write persists in looks(0) after the report. For designs 2, 5
@@ -1249,36 +1249,36 @@ Module GroupSeqDesigner2
                             ' Case Else branches in the title and subheading selects here.
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.AddColumnHeadings4("", 0, "", 0, StringTable.GetText(981471), 0, StringTable.GetText(981560), 0, header)
-                        ArgumentPacker.AddColumnHeadings6(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981471), 0, StringTable.GetText(981560), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 4
-                        ArgumentPacker.AddColumnHeadings4("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
-                        ArgumentPacker.AddColumnHeadings6(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddColumnHeadings7("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
                         Else
-                            ArgumentPacker.AddColumnHeadings7("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
                         End If
-                        ArgumentPacker.AddColumnHeadings9("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
-                        ArgumentPacker.AddColumnHeadings10(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
                     Case 7
-                        ArgumentPacker.AddColumnHeadings4("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
-                        ArgumentPacker.AddColumnHeadings6(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
+                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.AddColumnHeadings7("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
                         Else
-                            ArgumentPacker.AddColumnHeadings7("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
                         End If
-                        ArgumentPacker.AddColumnHeadings9("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
-                        ArgumentPacker.AddColumnHeadings10(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
+                        ArgumentPacker.amor(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
                 End Select
             End If
 
@@ -1287,15 +1287,15 @@ Module GroupSeqDesigner2
                 Case 1
                     ArgumentPacker.PackConvertedFour(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, header, "", 0)
                 Case 2, 3
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 4
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 5, 6
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, ConstantTable2.ConstantHashValue(4)), 0, table(row, ConstantTable2.ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, ConstantTable2.ConstantHashValue(4)), 0, table(row, ConstantTable2.ConstantHashValue(3)), 0, header, "", 0)
                 Case 7
-                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
+                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, header, "", 0)
                 Case 8, 9
-                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, ConstantTable2.ConstantHashValue(4)), 0, table(row, ConstantTable2.ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, ConstantTable2.ConstantHashValue(4)), 0, table(row, ConstantTable2.ConstantHashValue(3)), 0, header, "", 0)
             End Select
         Next
 
@@ -1308,7 +1308,7 @@ Module GroupSeqDesigner2
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(989400) & expectedValue, 0, header, 0)
         End If
-        ArgumentPacker.FinishReportSection(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Auto, ConstantTable2.ConstantFlagValue(0), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), 1, ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2))
+        ArgumentPacker.amrt(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Auto, ConstantTable2.ConstantFlagValue(0), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), 1, ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2))
     End Sub
 
     ''' <summary>

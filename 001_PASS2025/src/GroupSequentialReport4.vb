@@ -1,5 +1,5 @@
-Imports BoundaryCalculator
-Imports PassStructures
+Imports PASS_2025.BoundaryCalculator
+Imports PASS_2025.PassStructures
 
 Partial Module GroupSequentialReport4
     ''' <summary>

@@ -36,4 +36,31 @@ Partial Class HistogramFrm
     Friend WithEvents SecondMenuItemTen As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SecondMenuItemEleven As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BinComboBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents HistogramBtn As GALVITRO2.ButtonNC
+    Friend WithEvents HistogramMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesBntOpen As GALVITRO2.ButtonNC
+    Friend WithEvents SpinMenuItemA2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemA1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpinMenuItemB1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelFormBack As GALVITRO2.PanelFormBack
+    Friend WithEvents KeyInputControl As System.Windows.Forms.Control
 End Class

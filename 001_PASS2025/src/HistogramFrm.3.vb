@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 Imports System.IO
 Partial Public Class HistogramFrm
     Inherits Form

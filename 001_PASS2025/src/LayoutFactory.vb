@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 
 ''' <summary>
 ''' Builds the entry list for one tab of the form. Everything here is written into the caller's

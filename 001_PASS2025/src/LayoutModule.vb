@@ -1,5 +1,5 @@
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 Imports PASS_2025.Enums
 
 ''' <summary>

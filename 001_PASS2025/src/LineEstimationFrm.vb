@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 Public Class LineEstimationFrm
     Friend _isDirty As Boolean
     Friend _primaryIndex, _secondaryIndex, _inputA, SelectedDataLogger_Index As Integer

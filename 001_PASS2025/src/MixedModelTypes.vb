@@ -1,5 +1,5 @@
-Imports LinearModelTypes
-Imports MatrixOps
+Imports PASS_2025.LinearModelTypes
+Imports PASS_2025.MatrixOps
 
 ''' <summary>
 ''' Types declared in a Module are promoted to the enclosing namespace, so other code names them

@@ -601,10 +601,10 @@ Module ModelSolver3
                 ArgumentPacker.SetTreeReportTitle(title, StringTable.atpd(2523722), 0, header)
                 ' The rows are passed in the order row2, row3, row1. Reordering these calls
                 ' changes the sequence header receives.
-                ArgumentPacker.amnz(blank, blank, row2Label, blank, row2Value2, row2Value3, row2Value4, row2Value5, header)
-                ArgumentPacker.amnz(blank, blank, row3Label, blank, row3Value2, row3Value3, row3Value4, row3Value5, header)
-                ArgumentPacker.amnz(blank, blank, row1Label, row1Value1, row1Value2, row1Value3, row1Value4, row1Value5, header)
-                ArgumentPacker.amoa(head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
+                ArgumentPacker.PackEight(blank, blank, row2Label, blank, row2Value2, row2Value3, row2Value4, row2Value5, header)
+                ArgumentPacker.PackEight(blank, blank, row3Label, blank, row3Value2, row3Value3, row3Value4, row3Value5, header)
+                ArgumentPacker.PackEight(blank, blank, row1Label, row1Value1, row1Value2, row1Value3, row1Value4, row1Value5, header)
+                ArgumentPacker.PackNine(head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
                 optionFlag = workspace.yco
                 ' yco = 0 adds a single entry through amub. Any other value adds two entries
                 ' through SetReportEntries.
@@ -617,7 +617,7 @@ Module ModelSolver3
             Case 2
                 header.PageTitleSettings.Line1a = workspace.ybl
                 ArgumentPacker.SetReportTitle(StringTable.atpd(2523897), 0, header)
-                ArgumentPacker.amob(StringTable.atpd(2508517), head2, head9, StringTable.atpd(2523852), StringTable.atpd(2523962), StringTable.atpd(2523953), StringTable.atpd(2523968), StringTable.atpd(2530326), StringTable.atpd(2530524), StringTable.atpd(2530519), header)
+                ArgumentPacker.PackTen(StringTable.atpd(2508517), head2, head9, StringTable.atpd(2523852), StringTable.atpd(2523962), StringTable.atpd(2523953), StringTable.atpd(2523968), StringTable.atpd(2530326), StringTable.atpd(2530524), StringTable.atpd(2530519), header)
                 ArgumentPacker.AddFooter1Object(StringTable.atpd(2528373), header, 0)
                 workspace.ydc = 1
             Case 3
@@ -626,10 +626,10 @@ Module ModelSolver3
                 ' Only reportType 3 clears workspace.yah.
                 workspace.yah = ""
                 ArgumentPacker.SetReportTitle(title, 0, header)
-                ArgumentPacker.amoa(blank, blank, blank, row2Label, blank, row2Value2, row2Value3, row2Value4, row2Value5, header)
-                ArgumentPacker.amoa(blank, blank, blank, row3Label, blank, row3Value2, row3Value3, row3Value4, row3Value5, header)
-                ArgumentPacker.amoa(blank, blank, blank, row1Label, row1Value1, row1Value2, row1Value3, row1Value4, row1Value5, header)
-                ArgumentPacker.amob(headLead, head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
+                ArgumentPacker.PackNine(blank, blank, blank, row2Label, blank, row2Value2, row2Value3, row2Value4, row2Value5, header)
+                ArgumentPacker.PackNine(blank, blank, blank, row3Label, blank, row3Value2, row3Value3, row3Value4, row3Value5, header)
+                ArgumentPacker.PackNine(blank, blank, blank, row1Label, row1Value1, row1Value2, row1Value3, row1Value4, row1Value5, header)
+                ArgumentPacker.PackTen(headLead, head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
                 optionFlag = workspace.yco
                 If optionFlag = 0 Then
                     ArgumentPacker.amub(StringTable.atpd(2539276), header)

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Public Class OptionsFrm
 	Inherits System.Windows.Forms.Form

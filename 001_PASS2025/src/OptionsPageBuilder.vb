@@ -1,4 +1,4 @@
-Imports ConstantTable2
+Imports PASS_2025.ConstantTable2
 
 Module OptionsPageBuilder
 

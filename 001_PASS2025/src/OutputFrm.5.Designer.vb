@@ -62,4 +62,7 @@ Partial Class OutputFrm
     Public WithEvents Menu_Tools_RandomizationLists As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_Tools_Simulator As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SixteenthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZoomMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Normal As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -75,4 +75,14 @@ Partial Public Class PASSFrm
     Public WithEvents Menu_Tools_Validation As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_Help_ProcValidationTool As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_Help_InstallValidationTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsButton As GALVITRO2.ButtonOrange
+    Friend WithEvents FirstSlotButton As GALVITRO2.ButtonOrange
+    Friend WithEvents SecondSlotButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ThirdSlotButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ExpandButton As GALVITRO2.ButtonOrange
+    Friend WithEvents CollapseButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ReloadButton As GALVITRO2.ButtonOrange
+    Friend WithEvents ClearSelectionButton As GALVITRO2.ButtonOrange
+    Friend WithEvents StatusButton As GALVITRO2.ButtonOrange
+    Friend WithEvents AlternateStatusButton As GALVITRO2.ButtonOrange
 End Class

@@ -1,6 +1,6 @@
 #Region "APS USING"
 
-Imports GALVITRO2
+Imports GALVITRO
 
 #End Region
 

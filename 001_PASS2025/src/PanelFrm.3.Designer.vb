@@ -68,4 +68,11 @@ Partial Class PanelFrm
     Friend WithEvents WindowSeparator As System.Windows.Forms.ToolStripSeparator
     Public WithEvents Menu_Tools_RandomizationLists As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_Procedures As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bimr As System.Windows.Forms.Control
+    Friend WithEvents biko As GALVITRO2.ButtonNC
+    Friend WithEvents bija As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents biln As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bilo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bimm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents binz As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports ConstantTable2
+Imports PASS_2025.ConstantTable2
 Friend Module PowerReports
 
     ''' <summary>

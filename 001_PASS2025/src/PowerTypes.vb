@@ -1,6 +1,4 @@
 Option Explicit On
-Imports GALVITRO.s_RENLEVO_Ext1
-Imports GALVITRO.s_RENLEVO_Ext2
 Imports PASS_2025.Enums
 
 ''' <summary>

@@ -1,6 +1,6 @@
 Imports PASS_2025.Enums
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 
 ''' <summary>
 ''' Holds the single builder that fills a panel's text slots and drives a

@@ -1,5 +1,5 @@
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 
 ''' <summary>
 ''' Layout data for one family of procedures. The module keeps no state of its own, and everything

@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Public Class SaveFillFrm
 

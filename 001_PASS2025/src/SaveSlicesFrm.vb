@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports GALVITRO2
+Imports GALVITRO
 
 Public Class SaveSlicesFrm
 

@@ -57,4 +57,32 @@ Partial Public Class ScatterPlotFrm1
     Private WithEvents SaveMenuItem As Windows.Forms.ToolStripMenuItem
     Private WithEvents ExitMenuItem As Windows.Forms.ToolStripMenuItem
     Private WithEvents ExitSeparator As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ResetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadFileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadButton As GALVITRO2.ButtonNC
+    Friend WithEvents PercentItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PercentItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemListBox As GALVITRO2.ListBoxNC
+    Friend WithEvents sfTitle As GALVITRO2.TextBoxNC
+    Friend WithEvents ButtonOrange10 As GALVITRO2.ButtonOrange
 End Class

@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Class ScatterPlotFrm1
     Inherits System.Windows.Forms.Form

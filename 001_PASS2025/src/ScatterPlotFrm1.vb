@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Imports VB = Microsoft.VisualBasic
 Imports Nevron.GraphicsCore
-Imports GALVITRO2
+Imports GALVITRO
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ScatterPlotFrm1

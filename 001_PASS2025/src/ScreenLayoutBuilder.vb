@@ -1,6 +1,6 @@
 Imports PASS_2025.Enums
-Imports ConstantTable2
-Imports StringTable
+Imports PASS_2025.ConstantTable2
+Imports PASS_2025.StringTable
 
 ''' <summary>
 ''' ScreenLayoutBuilder has one entry point, BuildFields. It turns a screen code into the title, the

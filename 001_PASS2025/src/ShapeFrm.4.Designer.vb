@@ -65,4 +65,22 @@ Partial Class ShapeFrm
     Friend WithEvents menuItem12 As ToolStripMenuItem
     Friend WithEvents textBox1 As GALVITRO2.TextBoxNC
     Friend WithEvents ncPanel5 As GALVITRO2.PanelNC
+    Friend WithEvents SizeMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DuplicateCBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents FontListCBox As GALVITRO2.ComboBoxNC
+    Friend WithEvents CloseButton As GALVITRO2.ButtonNC
+    Friend WithEvents ShapeTextBox As GALVITRO2.TextBoxNC
+    Friend WithEvents cobTextWork As GALVITRO2.ComboBoxNC
+    Friend WithEvents cobFont As GALVITRO2.ComboBoxNC
 End Class

@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Public Class ShapeFrm2
     Inherits System.Windows.Forms.Form

@@ -69,4 +69,5 @@ Partial Class ShapeFrm2
     Friend WithEvents InputTextBox As GALVITRO2.TextBoxNC
     Friend WithEvents Panel03 As GALVITRO2.PanelNC
     Friend WithEvents Panel04 As GALVITRO2.PanelNC
+    Friend WithEvents CloseButton As GALVITRO2.ButtonNC
 End Class

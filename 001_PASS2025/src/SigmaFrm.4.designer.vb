@@ -68,4 +68,21 @@ Partial Class SigmaFrm
     Friend WithEvents BlueBorder6 As GALVITRO2.PanelBlueBorder
     Friend WithEvents Panel13 As GALVITRO2.PanelNC
     Friend WithEvents HeadingUnderline7 As GALVITRO2.PanelHeadingUnderlineTop
+    Friend WithEvents TxtSigma As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtSigmaUL As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportion1 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportion As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportionUL1 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportionUL As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportion2 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtProportionUL2 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtCorrelation1 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtCorrelationUL1 As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtCorrelation As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtSensit As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtSensitUL As GALVITRO2.TextBoxNC
+    Friend WithEvents TxtSensit2 As GALVITRO2.TextBoxNC
+    Friend WithEvents BtnExit As GALVITRO2.ButtonNC
+    Friend WithEvents BtnHelp As GALVITRO2.ButtonNC
+    Friend WithEvents BtnNotes As GALVITRO2.ButtonNC
 End Class

@@ -84,4 +84,29 @@ Partial Class SurfacePlot3DFrm
     Friend WithEvents PlotLabel36 As GALVITRO2.LabelNC
     Friend WithEvents PlotLabel37 As GALVITRO2.LabelNC
     Friend WithEvents PlotLabel38 As GALVITRO2.LabelNC
+    Friend WithEvents baao As GALVITRO2.ButtonNC
+    Friend WithEvents baaw As GALVITRO2.ButtonNC
+    Friend WithEvents aztn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztq As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztl As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azuc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azud As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azuf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azug As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azuh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aztx As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents azty As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewControl As System.Windows.Forms.Control
 End Class

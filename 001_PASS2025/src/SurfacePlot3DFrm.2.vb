@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 Imports Microsoft.VisualBasic.PowerPacks
 
 Partial Public Class SurfacePlot3DFrm

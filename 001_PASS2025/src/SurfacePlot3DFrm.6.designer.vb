@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Class SurfacePlot3DFrm
     Inherits System.Windows.Forms.Form

@@ -53,4 +53,8 @@ Partial Class SurviveFrm
     Friend WithEvents Option10 As GALVITRO2.RadioButtonNC
     Friend WithEvents Option11 As GALVITRO2.RadioButtonNC
     Friend WithEvents Option12 As GALVITRO2.RadioButtonNC
+    Friend WithEvents ButtonClose As GALVITRO2.ButtonOrange
+    Friend WithEvents ButtonWorksheet As GALVITRO2.ButtonOrange
+    Friend WithEvents ButtonHelp As GALVITRO2.ButtonOrange
+    Friend WithEvents bhgx As GALVITRO2.ButtonNC
 End Class

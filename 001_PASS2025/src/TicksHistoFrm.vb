@@ -1,4 +1,4 @@
-Imports GALVITRO2
+Imports GALVITRO
 
 Partial Public Class TicksHistoFrm
 

@@ -1,6 +1,6 @@
 #Region "Imports"
 
-Imports GALVITRO2
+Imports GALVITRO
 
 Imports System.Drawing.Drawing2D
 Imports System.ComponentModel.Design

@@ -1,0 +1,363 @@
+Partial Module ArgumentPacker
+
+    ''' <summary>
+    ''' Joins a value to its format code. Code 0 (what nearly every caller passes) keeps the value as
+    ''' it is, so the report later formats it by its column settings. A positive code is a number of
+    ''' decimal places (AddSubheading1Indexed passes "places" here): a numeric value is then turned into
+    ''' text with that many decimals. Non-numeric values and negative codes are returned unchanged.
+    ''' </summary>
+    Public Function amlp(ByVal value As Object, ByVal code As Integer) As Object
+        If code <= 0 OrElse value Is Nothing Then Return value
+        If TypeOf value Is String OrElse Not IsNumeric(value) Then Return value
+        Return CDbl(value).ToString("F" & CStr(code), Globalization.CultureInfo.CurrentCulture)
+    End Function
+
+    ''' <summary>
+    ''' Appends one row to the report table held in header.AutoReport. values is one-based (slot 0 is
+    ''' the Nothing placeholder the Pack routines put there); slot k goes to column k. A non-empty
+    ''' rowLabel is written into column 0, the column the one-based layout leaves free. rowFormat,
+    ''' when not 0, is stored as the decimal format of every column of this row that has none yet.
+    ''' </summary>
+    Public Sub amph(ByVal values() As Object, ByRef header As PassStructures.HeType, Optional ByVal rowLabel As String = "", Optional ByVal rowFormat As Integer = 0)
+        If values Is Nothing Then Exit Sub
+        Dim lastCol As Integer = values.GetUpperBound(0)
+        With header.AutoReport
+            .NumRows += 1
+            Dim cols As Integer = Math.Max(lastCol, .NumColumns)
+            If .TableData Is Nothing Then
+                ReDim .TableData(.NumRows, cols)
+            ElseIf .TableData.GetUpperBound(0) < .NumRows OrElse .TableData.GetUpperBound(1) < cols Then
+                Dim grown(Math.Max(.NumRows, .TableData.GetUpperBound(0)), Math.Max(cols, .TableData.GetUpperBound(1))) As Object
+                For r As Integer = 0 To .TableData.GetUpperBound(0)
+                    For c As Integer = 0 To .TableData.GetUpperBound(1)
+                        grown(r, c) = .TableData(r, c)
+                    Next
+                Next
+                .TableData = grown
+            End If
+            For c As Integer = 1 To lastCol
+                .TableData(.NumRows, c) = values(c)
+            Next
+            If rowLabel <> "" Then .TableData(.NumRows, 0) = rowLabel
+            If lastCol > .NumColumns Then .NumColumns = lastCol
+            If rowFormat <> 0 Then
+                If .AutoDecimalFormat Is Nothing OrElse .AutoDecimalFormat.GetUpperBound(0) < .NumColumns Then ReDim Preserve .AutoDecimalFormat(.NumColumns)
+                For c As Integer = 1 To lastCol
+                    If .AutoDecimalFormat(c) = 0 Then .AutoDecimalFormat(c) = rowFormat
+                Next
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Adds one row of column titles: titles(k), already joined to their codes through amlp, go to
+    ''' column k of a new title row. The family amoi .. ampc below takes 1 .. 21 (title, code) pairs;
+    ''' DispatchCall picks the member by the number of titles.
+    ''' </summary>
+    Private Sub AddColumnTitleRow(ByVal titles() As Object, ByRef header As PassStructures.HeType)
+        Dim lastCol As Integer = titles.GetUpperBound(0)
+        With header.AutoReport
+            .NumColumnTitleRows += 1
+            Dim cols As Integer = Math.Max(lastCol, .NumColumns)
+            If .ColumnTitles Is Nothing Then
+                ReDim .ColumnTitles(.NumColumnTitleRows, cols)
+            ElseIf .ColumnTitles.GetUpperBound(0) < .NumColumnTitleRows OrElse .ColumnTitles.GetUpperBound(1) < cols Then
+                Dim grown(Math.Max(.NumColumnTitleRows, .ColumnTitles.GetUpperBound(0)), Math.Max(cols, .ColumnTitles.GetUpperBound(1))) As Object
+                For r As Integer = 0 To .ColumnTitles.GetUpperBound(0)
+                    For c As Integer = 0 To .ColumnTitles.GetUpperBound(1)
+                        grown(r, c) = .ColumnTitles(r, c)
+                    Next
+                Next
+                .ColumnTitles = grown
+            End If
+            For c As Integer = 1 To lastCol
+                .ColumnTitles(.NumColumnTitleRows, c) = titles(c)
+            Next
+            If lastCol > .NumColumns Then .NumColumns = lastCol
+        End With
+    End Sub
+
+    ''' <summary>Column-title row of 1 (title, code) pair.</summary>
+    Public Sub amoi(ByVal title1 As Object, ByVal code1 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 2 (title, code) pairs.</summary>
+    Public Sub amoj(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 3 (title, code) pairs.</summary>
+    Public Sub amok(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 4 (title, code) pairs.</summary>
+    Public Sub amol(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 5 (title, code) pairs.</summary>
+    Public Sub amom(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 6 (title, code) pairs.</summary>
+    Public Sub amon(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 7 (title, code) pairs.</summary>
+    Public Sub amoo(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 8 (title, code) pairs.</summary>
+    Public Sub amop(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 9 (title, code) pairs.</summary>
+    Public Sub amoq(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 10 (title, code) pairs.</summary>
+    Public Sub amor(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 11 (title, code) pairs.</summary>
+    Public Sub amos(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 12 (title, code) pairs.</summary>
+    Public Sub amot(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 13 (title, code) pairs.</summary>
+    Public Sub amou(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 14 (title, code) pairs.</summary>
+    Public Sub amov(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 15 (title, code) pairs.</summary>
+    Public Sub amow(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 16 (title, code) pairs.</summary>
+    Public Sub amox(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 17 (title, code) pairs.</summary>
+    Public Sub amoy(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 18 (title, code) pairs.</summary>
+    Public Sub amoz(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 19 (title, code) pairs.</summary>
+    Public Sub ampa(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 20 (title, code) pairs.</summary>
+    Public Sub ampb(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByVal title20 As Object, ByVal code20 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19), amlp(title20, code20)}, header)
+    End Sub
+
+    ''' <summary>Column-title row of 21 (title, code) pairs.</summary>
+    Public Sub ampc(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByVal title20 As Object, ByVal code20 As Integer, ByVal title21 As Object, ByVal code21 As Integer, ByRef header As PassStructures.HeType)
+        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19), amlp(title20, code20), amlp(title21, code21)}, header)
+    End Sub
+
+    ' Data rows of (value, code) pairs, continuing PackConvertedOne .. PackConvertedFour: amqc .. amqi take
+    ' 5 .. 11 pairs (the report files' row writers of those widths are pointed here).
+    ''' <summary>5 (value, code) pairs give 5 entries and an array length of 6.</summary>
+    Public Sub amqc(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>6 (value, code) pairs give 6 entries and an array length of 7.</summary>
+    Public Sub amqd(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>7 (value, code) pairs give 7 entries and an array length of 8.</summary>
+    Public Sub amqe(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>8 (value, code) pairs give 8 entries and an array length of 9.</summary>
+    Public Sub amqf(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>9 (value, code) pairs give 9 entries and an array length of 10.</summary>
+    Public Sub amqg(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>10 (value, code) pairs give 10 entries and an array length of 11.</summary>
+    Public Sub amqh(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9), amlp(value10, code10)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>11 (value, code) pairs give 11 entries and an array length of 12.</summary>
+    Public Sub amqi(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByVal value11 As Object, ByVal code11 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
+        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9), amlp(value10, code10), amlp(value11, code11)}, hteIn, tcn, mdn)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the plots of one report section. fileNames(1 .. numPlots) are the picture files; each
+    ''' existing one is inserted through InsertPictureRecord with sizeMode as its size selector, and
+    ''' numAcross pictures share a line. Every inserted plot raises plotCount, records title in
+    ''' plotNames(plotCount) (grown when needed) and adds a section entry of kind sectionKind.
+    ''' rulers is kept for the caller's layout and is not changed here.
+    ''' </summary>
+    Public Sub amly(ByVal numPlots As Integer, ByVal title As String, ByVal sectionKind As Integer, ByVal sizeMode As Integer, ByVal numAcross As Integer,
+                    ByVal fileNames() As String, ByRef plotCount As Integer, ByRef plotNames() As String,
+                    ByRef rulers() As PassStructures.RulerType, ByRef sections() As PassStructures.SectionListType, ByRef header As PassStructures.HeType)
+        If numPlots <= 0 OrElse fileNames Is Nothing Then Exit Sub
+        Dim lastEntry As Integer = If(sections Is Nothing, -1, sections.GetUpperBound(0))
+        header.NumPicturesAcross = Math.Max(1, numAcross)
+        For i As Integer = 1 To Math.Min(numPlots, fileNames.GetUpperBound(0))
+            If IsBlank(fileNames(i)) Then Continue For
+            header.WmfName = fileNames(i)
+            header.AfterLF = If(i Mod header.NumPicturesAcross = 0 OrElse i = numPlots, 1, 0)
+            InsertPictureRecord(header, sizeMode)
+            plotCount += 1
+            If plotNames Is Nothing Then
+                ReDim plotNames(plotCount)
+            ElseIf plotNames.GetUpperBound(0) < plotCount Then
+                ReDim Preserve plotNames(plotCount)
+            End If
+            plotNames(plotCount) = title
+            AddSectionListItem(plotCount, sectionKind, lastEntry, sections)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Ends a report table built with the row writers: the first six settings are those of
+    ''' InitializeReport (default justification, default decimal format, tree title and its added
+    ''' text, title type, precision) and are stored in header.AutoReport before the table is written
+    ''' to the output document (title, subheadings, column titles, rows, footers, definitions). The
+    ''' thirteen option values after them are taken as given and not interpreted here. The table is
+    ''' cleared afterwards, so the next report starts empty.
+    ''' </summary>
+    Public Sub amrt(ByRef header As PassStructures.HeType, ByVal defaultColumnJustification As Integer, ByVal defaultAutoDecimalFormat As Integer,
+                    ByVal treeReportTitle As String, ByVal treeReportTitleAddText As String, ByVal reportTitleType As Integer,
+                    ByVal precision As PASS_2025.Enums._Precision,
+                    Optional ByVal option1 As Object = Nothing, Optional ByVal option2 As Object = Nothing, Optional ByVal option3 As Object = Nothing,
+                    Optional ByVal option4 As Object = Nothing, Optional ByVal option5 As Object = Nothing, Optional ByVal option6 As Object = Nothing,
+                    Optional ByVal option7 As Object = Nothing, Optional ByVal option8 As Object = Nothing, Optional ByVal option9 As Object = Nothing,
+                    Optional ByVal option10 As Object = Nothing, Optional ByVal option11 As Object = Nothing, Optional ByVal option12 As Object = Nothing,
+                    Optional ByVal option13 As Object = Nothing)
+        With header.AutoReport
+            .DefaultColumnJustification = defaultColumnJustification
+            .DefaultAutoDecimalFormat = defaultAutoDecimalFormat
+            If treeReportTitle <> "" Then .TreeReportTitle = treeReportTitle
+            If treeReportTitleAddText <> "" Then .TreeReportTitleAddText = treeReportTitleAddText
+            .ReportTitleType = reportTitleType
+            .Precision = precision
+        End With
+        WriteAutoReportTable(header.AutoReport)
+        header.AutoReport = New AutoReportType
+    End Sub
+
+    ''' <summary>
+    ''' Writes an AutoReport as tab-separated lines at the end of the output document: the title,
+    ''' the subheadings, each column-title row, each table row, then the footers and definitions.
+    ''' Numbers take the column's decimal format when it is positive, else up to six decimals.
+    ''' </summary>
+    Private Sub WriteAutoReportTable(ByVal report As AutoReportType)
+        If GlobalState.DocumentView Is Nothing Then Exit Sub
+        With report
+            If Not IsBlank(.ReportTitle) Then AppendDocumentLine(.ReportTitle)
+            If Not IsBlank(.TableSubTitle) Then AppendDocumentLine(.TableSubTitle)
+            WriteTextList(.Subheadings1, .NumSubheadings1)
+            WriteTextList(.Subheadings2, .NumSubheadings2)
+            WriteTextList(.Subheadings3, .NumSubheadings3)
+            WriteTextList(.Subheadings4, .NumSubheadings4)
+            WriteGrid(.ColumnTitles, .NumColumnTitleRows, .NumColumns, report)
+            WriteGrid(.TableData, .NumRows, .NumColumns, report)
+            WriteTextList(.BottomInfo1, .NumBottomInfos1)
+            WriteTextList(.BottomInfo2, .NumBottomInfos2)
+            WriteTextList(.Footers1, .NumFooters1)
+            WriteTextList(.Footers2, .NumFooters2)
+            WriteTextList(.Footers3, .NumFooters3)
+            WriteTextList(.Footers4, .NumFooters4)
+            WriteTextList(.Definitions, .NumDefinitions)
+        End With
+        AppendDocumentLine("")
+    End Sub
+
+    Private Sub WriteTextList(ByVal items() As Object, ByVal count As Integer)
+        If items Is Nothing Then Exit Sub
+        For i As Integer = 1 To Math.Min(count, items.GetUpperBound(0))
+            AppendDocumentLine(If(items(i) Is Nothing, "", CStr(items(i))))
+        Next
+    End Sub
+
+    Private Sub WriteGrid(ByVal grid(,) As Object, ByVal rows As Integer, ByVal cols As Integer, ByVal report As AutoReportType)
+        If grid Is Nothing Then Exit Sub
+        Dim lastCol As Integer = Math.Min(Math.Max(cols, 1), grid.GetUpperBound(1))
+        For r As Integer = 1 To Math.Min(rows, grid.GetUpperBound(0))
+            Dim parts As New List(Of String)
+            If grid(r, 0) IsNot Nothing Then parts.Add(CStr(grid(r, 0)))
+            For c As Integer = 1 To lastCol
+                parts.Add(FormatCell(grid(r, c), c, report))
+            Next
+            AppendDocumentLine(String.Join(vbTab, parts))
+        Next
+    End Sub
+
+    Private Function FormatCell(ByVal value As Object, ByVal col As Integer, ByVal report As AutoReportType) As String
+        If value Is Nothing Then Return ""
+        If TypeOf value Is String OrElse Not IsNumeric(value) Then Return CStr(value)
+        Dim places As Integer = report.DefaultAutoDecimalFormat
+        If report.AutoDecimalFormat IsNot Nothing AndAlso col <= report.AutoDecimalFormat.GetUpperBound(0) AndAlso report.AutoDecimalFormat(col) > 0 Then places = report.AutoDecimalFormat(col)
+        If places > 0 Then Return CDbl(value).ToString("F" & CStr(places))
+        Return CDbl(value).ToString("0.######")
+    End Function
+
+    ''' <summary>Puts the caret at the end of the output document and writes text and a line break.</summary>
+    Private Sub AppendDocumentLine(ByVal text As String)
+        Dim tc As TXTextControl.TextControl = GlobalState.DocumentView.textControl1
+        tc.Selection.Start = tc.Text.Length
+        tc.Selection.Length = 0
+        tc.Selection.Text = text & vbCrLf
+    End Sub
+
+    ''' <summary>True for Nothing, an empty string or one of spaces only.</summary>
+    Public Function IsBlank(ByVal text As String) As Boolean
+        Return text Is Nothing OrElse text.Trim().Length = 0
+    End Function
+
+    ''' <summary>
+    ''' True when the picture file is not a Windows metafile (.wmf/.emf), so it is inserted as a
+    ''' plain picture and never opened as a Metafile.
+    ''' </summary>
+    Public Function OSFpath(ByVal path As String) As Boolean
+        If IsBlank(path) Then Return True
+        Dim ext As String = IO.Path.GetExtension(path).ToLowerInvariant()
+        Return Not (ext = ".wmf" OrElse ext = ".emf")
+    End Function
+
+    ''' <summary>The one-entry form of SetReportEntries.</summary>
+    Public Sub amub(ByVal entry As String, ByRef info As PassStructures.HeType)
+        SetReportEntries(New String() {entry}, info)
+    End Sub
+
+End Module

@@ -1,0 +1,345 @@
+''' <summary>
+''' The program's number tables: one table of Integers, one of Doubles and one of Singles. Each
+''' spelling below reads one of the three; the spellings differ only in name (and NumericConstants
+''' reads the same tables). Only values worked out from the code are held, each with a note of its
+''' evidence. An index that is not held throws KeyNotFoundException naming the spelling and the
+''' index, so a job that reaches an unknown value stops there instead of running on a wrong one.
+''' </summary>
+Module ConstantTable2
+
+    ' Integer table.
+    Friend Function ConstantHashValue(ByVal index As Integer) As Integer
+        Return IntegerEntry("ConstantHashValue", index)
+    End Function
+    Friend Function IntConstant(ByVal index As Integer) As Integer
+        Return IntegerEntry("IntConstant", index)
+    End Function
+    Friend Function atph(ByVal index As Integer) As Integer
+        Return IntegerEntry("atph", index)
+    End Function
+    Friend Function IndexAt(ByVal index As Integer) As Integer
+        Return IntegerEntry("IndexAt", index)
+    End Function
+    Friend Function GetConstant(ByVal index As Integer) As Integer
+        Return IntegerEntry("GetConstant", index)
+    End Function
+    Friend Function GetValue(ByVal index As Integer) As Integer
+        Return IntegerEntry("GetValue", index)
+    End Function
+    Friend Function IntValue(ByVal index As Integer) As Integer
+        Return IntegerEntry("IntValue", index)
+    End Function
+    Friend Function ConstantEnumValue(ByVal index As Integer) As Integer
+        Return IntegerEntry("ConstantEnumValue", index)
+    End Function
+    Friend Function ConstantBaseValue(ByVal index As Integer) As Integer
+        Return IntegerEntry("ConstantBaseValue", index)
+    End Function
+
+    ' Double table.
+    Friend Function ConstantKeyValue(ByVal index As Integer) As Double
+        Return DoubleEntry("ConstantKeyValue", index)
+    End Function
+    Friend Function DoubleConstant(ByVal index As Integer) As Double
+        Return DoubleEntry("DoubleConstant", index)
+    End Function
+    Friend Function DoubleValue(ByVal index As Integer) As Double
+        Return DoubleEntry("DoubleValue", index)
+    End Function
+    Friend Function ValueAt(ByVal index As Integer) As Double
+        Return DoubleEntry("ValueAt", index)
+    End Function
+    Friend Function atpk(ByVal index As Integer) As Double
+        Return DoubleEntry("atpk", index)
+    End Function
+
+    ' Single table.
+    Friend Function ConstantSingleValue(ByVal index As Integer) As Single
+        Return SingleEntry("ConstantSingleValue", index)
+    End Function
+    Friend Function ConstantFloatValue(ByVal index As Integer) As Single
+        Return SingleEntry("ConstantFloatValue", index)
+    End Function
+    Friend Function atpj(ByVal index As Integer) As Single
+        Return SingleEntry("atpj", index)
+    End Function
+    Friend Function SingleValue(ByVal index As Integer) As Single
+        Return SingleEntry("SingleValue", index)
+    End Function
+    Friend Function GetSingle(ByVal index As Integer) As Single
+        Return SingleEntry("GetSingle", index)
+    End Function
+    Friend Function FloatConstant(ByVal index As Integer) As Single
+        Return SingleEntry("FloatConstant", index)
+    End Function
+    Friend Function ConstantFlagValue(ByVal index As Integer) As Single
+        Return SingleEntry("ConstantFlagValue", index)
+    End Function
+    Friend Function ConstantSetting(ByVal index As Integer) As Single
+        Return SingleEntry("ConstantSetting", index)
+    End Function
+
+    ''' <summary>
+    ''' The values are distinct, and 0 to 89 are all taken, so a value worked out later for an index
+    ''' not listed here lies outside 0 to 89. "machine" values are forced by the XOR state machines,
+    ''' "array fill" values by sequential array stores, "decided" values by the use named.
+    ''' </summary>
+    Friend Function IntegerEntry(ByVal caller As String, ByVal index As Integer) As Integer
+        Select Case index
+            Case 0 : Return 0 ' machine: ButtonSetLoader.12.vb:263 ChartSerializer.4.vb:684 (+25)
+            Case 1 : Return 1 ' machine: ApproximationMath.6.vb:62 BoundCalculator2.vb:177 (+16)
+            Case 2 : Return 2 ' machine: Block15.vb:403 ButtonSetLoader.vb:83 (+23)
+            Case 3 : Return 11 ' machine: ButtonSetLoader.vb:407 ChartSerializer.4.vb:555 (+10)
+            Case 4 : Return 10 ' machine: CrMatchPairSolver.vb:73 DetailSolver.vb:54 (+7)
+            Case 5 : Return 53 ' machine: PowerCalculator23.vb:8
+            Case 6 : Return 7 ' machine: ApproximationMath.6.vb:392 CellMetricCalculator.vb:335 (+17)
+            Case 7 : Return 4 ' machine: AlternateShapeCalculator.vb:59 ApproximationMath.6.vb:254 (+21)
+            Case 8 : Return 6 ' machine: ApproximationMath.6.vb:392 ApproximationMath.6.vb:988 (+15)
+            Case 9 : Return 31 ' machine: CrEventRateSolver.vb:92 ExtraPowerCalc.vb:43 (+11)
+            Case 10 : Return 33 ' array fill: ColorChooserFrm.3.vb:72 ColorChooserFrm.3.vb:202 (+1)
+            Case 11 : Return 161 ' machine: CellMetricCalculator.vb:93 PanelSolver3.vb:689 (+7)
+            Case 12 : Return 3 ' machine: ButtonSetLoader.5.vb:497 ButtonSetLoader.vb:83 (+16)
+            Case 14 : Return 117 ' machine: CrMatchPairSolver.vb:151
+            Case 15 : Return 5 ' machine: ApproximationMath.6.vb:600 Block15.vb:768 (+16)
+            Case 16 : Return 112 ' machine: SampleSizeMath.vb:311
+            Case 17 : Return 118 ' machine: CrMatchPairSolver.vb:73 PassSolver.vb:41
+            Case 18 : Return 14 ' machine: ApproximationMath.6.vb:62 Block15.vb:810 (+10)
+            Case 19 : Return 35 ' array fill: ColorChooserFrm.3.vb:74 ColorChooserFrm.3.vb:204 (+1)
+            Case 20 : Return 36 ' array fill: ColorChooserFrm.3.vb:75 ColorChooserFrm.3.vb:205 (+1)
+            Case 21 : Return 39 ' array fill: ColorChooserFrm.3.vb:78 ColorChooserFrm.3.vb:208
+            Case 22 : Return 37 ' array fill: ColorChooserFrm.3.vb:76 ColorChooserFrm.3.vb:206 (+1)
+            Case 23 : Return 38 ' machine: SampleSizeCalculator9.vb:173
+            Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.4.vb:555 (+6)
+            Case 25 : Return 9 ' machine: ApproximationMath.6.vb:1088 Block15.vb:837 (+13)
+            Case 26 : Return 16 ' machine: ChartSerializer.10.vb:126 CoxRegSolveFor.vb:300 (+3)
+            Case 27 : Return 47 ' array fill: ColorChooserFrm.3.vb:90 ColorChooserFrm.3.vb:218
+            Case 28 : Return 144 ' machine: CoxRegIRR.vb:305 CoxRegSolveFor.vb:361 (+3)
+            Case 30 : Return 28 ' machine: ButtonSetLoader.10.vb:156 DetailSolver.vb:133 (+16)
+            Case 31 : Return 12 ' machine: Block15.vb:403 CellMetricCalculator.vb:157 (+8)
+            Case 32 : Return 50 ' array fill: ColorChooserFrm.3.vb:97 ColorChooserFrm.3.vb:223
+            Case 33 : Return 51 ' array fill: ColorChooserFrm.3.vb:98 ColorChooserFrm.3.vb:224
+            Case 34 : Return 131 ' machine: CoxRegIRR.vb:22 CoxRegSolveFor.vb:21
+            Case 35 : Return 132 ' machine: Spread.BuildLogRankCase.vb:79
+            Case 36 : Return 133 ' machine: CoxRegIRR.vb:85 CoxRegIRR.vb:368
+            Case 37 : Return 135 ' machine: CoxPowerCalc.vb:187
+            Case 38 : Return 138 ' machine: Spread.BuildLogRankCase.vb:185
+            Case 39 : Return 136 ' machine: CoxRegSolveFor.vb:207 Spread.BuildLogRankCase.vb:19
+            Case 40 : Return 134 ' machine: clsCrsStudyMethods.vb:242
+            Case 41 : Return 21 ' machine: DetailSolver.vb:54 ExactTrendTest.vb:268 (+6)
+            Case 48 : Return 13 ' machine: AlternateShapeCalculator.vb:59 CurveSolver.vb:322 (+6)
+            Case 49 : Return 171 ' machine: ApproximationMath.8.vb:274 BlandAltmanHelpers.vb:231 (+28)
+            Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.10.vb:126 (+22)
+            Case 52 : Return 173 ' machine: Block15.vb:900 C4AltCalculator.vb:88 (+29)
+            Case 53 : Return 174 ' machine: ApproximationMath.6.vb:600 ArmParameterReader.vb:97 (+22)
+            Case 56 : Return 152 ' machine: PowerCalculations8.vb:209 PowerCalculatorAlt.vb:272 (+2)
+            Case 57 : Return 151 ' machine: PowerAnalysisHelpers.vb:371 PowerCalculations8.vb:805 (+3)
+            Case 58 : Return 153 ' machine: PowerCalculations8.vb:347 PowerSearchOne2.vb:92 (+3)
+            Case 59 : Return 154 ' machine: DetailSolver.vb:54 PowerAnalysisHelpers.vb:483 (+2)
+            Case 61 : Return 177 ' machine: ApproximationMath.6.vb:348 ApproximationMath.6.vb:1019 (+21)
+            Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.4.vb:555 (+9)
+            Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
+            Case 65 : Return 20 ' machine: ExactTrendTest.vb:268 ExactTrendTest.vb:475 (+7)
+            Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.10.vb:126 (+7)
+            Case 67 : Return 15 ' machine: ApproximationMath.6.vb:1088 Block15.vb:370 (+12)
+            Case 68 : Return 17 ' machine: ButtonSetLoader.12.vb:317 CoxRegSolveFor.vb:300 (+4)
+            Case 72 : Return 90 ' decided: sizes GlobalState.IndexTable, title slot in layout arrays; 0..89 are taken, so the lowest free value
+            Case 76 : Return 501 ' decided: GlobalState.EnabledFlags(CHV(76) - 1) is read at 1..500 by OutputFrm.FindFreeSlot
+            Case 80 : Return 128 ' machine: CoxRegSolveFor.vb:83
+            Case 82 : Return 124 ' machine: SampleSizeMath.vb:210
+            Case 85 : Return 150 ' machine: PowerCalculations14.vb:707 PowerCalculator28.vb:81
+            Case 86 : Return 23 ' machine: ButtonSetLoader.vb:350 CommandBuilder.vb:99 (+2)
+            Case 87 : Return 24 ' machine: CrmPowerSolver.vb:299 ExtraPowerCalc.vb:459 (+10)
+            Case 88 : Return 25 ' machine: ButtonSetLoader.10.vb:117 ButtonSetLoader.10.vb:138 (+6)
+            Case 89 : Return 70 ' array fill: ColorChooserFrm.3.vb:125 ColorChooserFrm.3.vb:247
+            Case 90 : Return 62 ' array fill: ColorChooserFrm.3.vb:113 ColorChooserFrm.3.vb:237
+            Case 91 : Return 63 ' array fill: ColorChooserFrm.3.vb:114 ColorChooserFrm.3.vb:238
+            Case 92 : Return 64 ' array fill: ColorChooserFrm.3.vb:115 ColorChooserFrm.3.vb:239
+            Case 93 : Return 71 ' array fill: ColorChooserFrm.3.vb:126 ColorChooserFrm.3.vb:248
+            Case 94 : Return 52 ' machine: PowerSolver7.vb:77
+            Case 95 : Return 55 ' array fill: ColorChooserFrm.3.vb:102 ColorChooserFrm.3.vb:228
+            Case 96 : Return 72 ' array fill: ColorChooserFrm.3.vb:127 ColorChooserFrm.3.vb:249
+            Case 97 : Return 54 ' array fill: ColorChooserFrm.3.vb:101 ColorChooserFrm.3.vb:227
+            Case 101 : Return 59 ' array fill: ColorChooserFrm.3.vb:110 ColorChooserFrm.3.vb:234
+            Case 102 : Return 29 ' machine: ButtonSetLoader.10.vb:156 ExactTrendTest.vb:157 (+13)
+            Case 103 : Return 58 ' array fill: ColorChooserFrm.3.vb:109 ColorChooserFrm.3.vb:233
+            Case 104 : Return 114 ' machine: ButtonSetLoader.5.vb:42 CrMatchPairSolver.vb:301 (+3)
+            Case 105 : Return 143 ' machine: AucPowerCalc.vb:85 CoxPowerCalc.vb:47 (+4)
+            Case 107 : Return 30 ' machine: ApproximationMath.6.vb:600 ApproximationMath.6.vb:665 (+7)
+            Case 108 : Return 45 ' array fill: ColorChooserFrm.3.vb:88 ColorChooserFrm.3.vb:216
+            Case 109 : Return 46 ' machine: PowerCalculations8.vb:492
+            Case 110 : Return 41 ' array fill: ColorChooserFrm.3.vb:84 ColorChooserFrm.3.vb:212
+            Case 111 : Return 43 ' array fill: ColorChooserFrm.3.vb:86 ColorChooserFrm.3.vb:214
+            Case 112 : Return 32 ' array fill: ColorChooserFrm.3.vb:67 ColorChooserFrm.3.vb:199 (+1)
+            Case 113 : Return 34 ' array fill: ColorChooserFrm.3.vb:73 ColorChooserFrm.3.vb:203 (+1)
+            Case 114 : Return 48 ' array fill: ColorChooserFrm.3.vb:91 ColorChooserFrm.3.vb:219
+            Case 116 : Return 160 ' machine: Block15.vb:164 Block15.vb:298 (+10)
+            Case 117 : Return 162 ' machine: Block15.vb:837
+            Case 118 : Return 44 ' array fill: ColorChooserFrm.3.vb:87 ColorChooserFrm.3.vb:215
+            Case 119 : Return 49 ' array fill: ColorChooserFrm.3.vb:96 ColorChooserFrm.3.vb:222
+            Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
+            Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
+            Case 135 : Return 119 ' machine: clsCrsStudyMethods.vb:96
+            Case 137 : Return 120 ' machine: SampleSizeMath.vb:436
+            Case 138 : Return 121 ' machine: CrMatchPairSolver.vb:287
+            Case 141 : Return 80 ' array fill: ColorChooserFrm.3.vb:139 ColorChooserFrm.3.vb:259
+            Case 146 : Return 65 ' array fill: ColorChooserFrm.3.vb:120 ColorChooserFrm.3.vb:242
+            Case 147 : Return 40 ' array fill: ColorChooserFrm.3.vb:79 ColorChooserFrm.3.vb:209
+            Case 149 : Return 100 ' machine: ExtraPowerCalc.vb:393
+            Case 164 : Return 88 ' array fill: ColorChooserFrm.3.vb:151 ColorChooserFrm.3.vb:269
+            Case 166 : Return 89 ' array fill: ColorChooserFrm.3.vb:19(bound) ColorChooserFrm.3.vb:155(bound)
+            Case 169 : Return 245 ' machine: clsCrsStudyMethods.vb:96
+            Case 170 : Return 57 ' array fill: ColorChooserFrm.3.vb:108 ColorChooserFrm.3.vb:232
+            Case 173 : Return 115 ' machine: CrMatchPairSolver.vb:448
+            Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
+            Case 191 : Return 180 ' machine: ApproximationMath.6.vb:392 BoundCalculator2.vb:28 (+19)
+            Case 198 : Return 74 ' array fill: ColorChooserFrm.3.vb:133 ColorChooserFrm.3.vb:253
+            Case 199 : Return 75 ' array fill: ColorChooserFrm.3.vb:134 ColorChooserFrm.3.vb:254
+            Case 203 : Return 85 ' array fill: ColorChooserFrm.3.vb:148 ColorChooserFrm.3.vb:266
+            Case 204 : Return 86 ' array fill: ColorChooserFrm.3.vb:149 ColorChooserFrm.3.vb:267
+            Case 206 : Return 60 ' array fill: ColorChooserFrm.3.vb:111 ColorChooserFrm.3.vb:235
+            Case 208 : Return 179 ' machine: AlternateShapeCalculator.vb:59 ArmParameterReader.vb:27 (+12)
+            Case 213 : Return 42 ' array fill: ColorChooserFrm.3.vb:85 ColorChooserFrm.3.vb:213
+            Case 214 : Return 68 ' array fill: ColorChooserFrm.3.vb:123 ColorChooserFrm.3.vb:245
+            Case 215 : Return 142 ' machine: CoxRegIRR.vb:211 DetailSolver.vb:133 (+3)
+            Case 218 : Return 170 ' machine: ApproximationMath.6.vb:27 ApproximationMath.6.vb:363 (+17)
+            Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
+            Case 233 : Return 164 ' machine: PowerStepsA.vb:231 PowerStepsA.vb:316 (+3)
+            Case 236 : Return 163 ' machine: CellMetricCalculator.vb:19 CellMetricCalculator.vb:157 (+4)
+            Case 238 : Return 165 ' machine: Block15.vb:38 Block15.vb:669 (+6)
+            Case 248 : Return 66 ' array fill: ColorChooserFrm.3.vb:121 ColorChooserFrm.3.vb:243
+            Case 249 : Return 77 ' array fill: ColorChooserFrm.3.vb:136 ColorChooserFrm.3.vb:256
+            Case 251 : Return 67 ' array fill: ColorChooserFrm.3.vb:122 ColorChooserFrm.3.vb:244
+            Case 252 : Return 83 ' array fill: ColorChooserFrm.3.vb:146 ColorChooserFrm.3.vb:264
+            Case 258 : Return 56 ' array fill: ColorChooserFrm.3.vb:103 ColorChooserFrm.3.vb:229
+            Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
+            Case 262 : Return 167 ' machine: Block15.vb:459 Block15.vb:768 (+6)
+            Case 271 : Return 175 ' machine: AlternateShapeCalculator.vb:285 AlternateShapeCalculator.vb:314 (+23)
+            Case 279 : Return 69 ' array fill: ColorChooserFrm.3.vb:124 ColorChooserFrm.3.vb:246
+            Case 309 : Return 140 ' machine: PowerAnalysisHelpers.vb:804 PowerCalculations14.vb:201 (+4)
+            Case 328 : Return 122 ' machine: MenuBuilder.vb:14
+            Case 329 : Return 123 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:726
+            Case 335 : Return 126 ' machine: clsCrsStudyMethods.vb:371
+            Case 338 : Return 110 ' machine: ExtraPowerCalc.vb:149 ExtraPowerCalc.vb:517
+            Case 339 : Return 130 ' machine: AucPowerCalc.vb:272 Spread.BuildLogRankCase.vb:232
+            Case 353 : Return 250 ' machine: clsCrsStudyMethods.vb:242 clsCrsStudyMethods.vb:371
+            Case 356 : Return 73 ' array fill: ColorChooserFrm.3.vb:132 ColorChooserFrm.3.vb:252
+            Case 420 : Return 105 ' machine: ExtraPowerCalc.vb:291
+            Case 458 : Return 27 ' machine: ChartSerializer.4.vb:278 ChartSerializer.4.vb:291 (+9)
+            Case 472 : Return 145 ' machine: DetailSolver.vb:305 PowerCalculator19.vb:211
+            Case 499 : Return 106 ' machine: ExtraPowerCalc.vb:124 ExtraPowerCalc.vb:459
+            Case 503 : Return 246 ' machine: CrMatchPairSolver.vb:301 clsCrsStudyMethods.vb:564 (+1)
+            Case 505 : Return 141 ' machine: AucPowerCalc.vb:234 DetailSolver.vb:347 (+3)
+            Case 523 : Return 139 ' machine: AucPowerCalc.vb:11
+            Case 525 : Return 149 ' machine: PowerAnalysisHelpers.vb:222 PowerCalculations14.vb:91 (+3)
+            Case 526 : Return 168 ' machine: PanelSolver3.vb:307 PowerProp2CalcB.vb:83
+            Case 527 : Return 169 ' machine: PanelSolver3.vb:79 PlugIns_Air.vb:74 (+5)
+            Case 541 : Return 1000 ' decided: iteration cap in ApproximationMath, preset Table7/Table15 size in ResourceBootstrap
+            Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
+            Case 633 : Return 183 ' machine: ApproximationMath.6.vb:62 ApproximationMath.6.vb:869 (+24)
+            Case 634 : Return 113 ' machine: ExtraPowerCalc.vb:180
+            Case 636 : Return 176 ' machine: ApproximationMath.6.vb:818 ArmParameterReader.vb:235 (+21)
+            Case 637 : Return 184 ' machine: ButtonSetLoader.12.vb:263 CommandBuilder.vb:99 (+12)
+            Case 644 : Return 84 ' array fill: ColorChooserFrm.3.vb:147 ColorChooserFrm.3.vb:265
+            Case 648 : Return 61 ' array fill: ColorChooserFrm.3.vb:112 ColorChooserFrm.3.vb:236
+            Case 678 : Return 181 ' machine: ApproximationMath.6.vb:194 ApproximationMath.6.vb:1088 (+8)
+            Case 681 : Return 182 ' machine: ApproximationMath.6.vb:988 ButtonSetLoader.5.vb:497 (+13)
+            Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
+            Case 768 : Return 104 ' machine: PanelBuilder.vb:501
+            Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
+            Case 816 : Return 107 ' machine: ApproximationMath.8.vb:256
+            Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
+            Case 821 : Return 87 ' array fill: ColorChooserFrm.3.vb:150 ColorChooserFrm.3.vb:268
+            Case 833 : Return 146 ' machine: PowerCalculator23.vb:175 PowerSearchOne2.vb:121 (+2)
+            Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
+            Case 1000 : Return 109 ' machine: ExtraPowerCalc.vb:43 FormLayoutBuilder.vb:1305
+            Case 1009 : Return 147 ' machine: PowerAnalysisHelpers.vb:600 PowerCalculator28.vb:190 (+3)
+            Case 1146 : Return 148 ' machine: DetailSolver.vb:167 PowerCalculator19.vb:560 (+5)
+            Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
+            Case 1326 : Return 78 ' array fill: ColorChooserFrm.3.vb:137 ColorChooserFrm.3.vb:257
+            Case 1358 : Return 79 ' array fill: ColorChooserFrm.3.vb:138 ColorChooserFrm.3.vb:258
+            Case 1514 : Return 200 ' decided: iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
+            Case 2087 : Return 2500 ' decided: first size of Table0Entries; ReDim Preserve to the loaded count follows
+            Case 2610 : Return 251 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:371 (+1)
+            Case 2773 : Return 237 ' machine: SampleSizeMath.vb:39
+            Case 3208 : Return 1500 ' decided: first size of Table1Entries; ReDim Preserve to the loaded count follows
+            Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
+            Case 4721 : Return 2000 ' decided: GlobalState.ItemCapacity, sizes ReportItems only
+        End Select
+        Throw NotHeld(caller, index)
+    End Function
+
+    ''' <summary>
+    ''' Index 9 is the "no value" mark. The other values come from the published numerical
+    ''' routines the math code follows (normal, bivariate normal, log-gamma, AS 111).
+    ''' </summary>
+    Friend Function DoubleEntry(ByVal caller As String, ByVal index As Integer) As Double
+        Select Case index
+            Case 0 : Return 1.0 ' certain: complement 1-p everywhere; increments (KTP += CKV(0)); log-binomial Log(FN-S0+...
+            Case 5 : Return 0.0 ' certain: initial sums, sign tests, LogGamma(0); bounds p<=0
+            Case 8 : Return 2.0 ' certain: alpha/2, exp(-x/2*x) normal density, LogGamma a=2 -> 0
+            Case 9 : Return -999999999.0 ' no-value sentinel: only compared with = / <>; distinct from every value below
+            Case 10 : Return 100.0 ' high: PercentN1 = N1/N*CKV(10)
+            Case 11 : Return 0.5 ' certain: AS111 q=p-0.5; t-dist incomplete beta b=1/2; (x-0.5)log x in Stirling; LogGamma
+            Case 20 : Return 10.0 ' high: lower = Pow(CKV(20), -exponent) (tail in decades); ALG462 CON/10 loop
+            Case 41 : Return 1E-15 ' high: ALG462: CON = TWOPI*1E-15/2 when IDIG = 15 (IDIG = CHV(67) = 15, machine-forced)
+            Case 49 : Return -1.0 ' high: ALG462 SGN = -1.0; DoubleConstant(49) SignTemp
+            Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
+            Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
+            Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
+            Case 267 : Return 0.25 ' high: ALG462 B = ATAN(R/SQR)/TWOPI + 0.25
+            Case 269 : Return 6.283185307179586 ' certain: twoPi in bivariate normal; density /Sqrt(CKV(269)) in A&S 26.2.17
+            Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
+            Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
+            Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400
+            Case 645 : Return 0.00641025641025641 ' high: Stirling series coefficient B2k/(2k(2k-1)) = 1/156
+            Case 646 : Return -0.0019175269175269176 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -691/360360
+            Case 647 : Return 0.0008417508417508417 ' high: Stirling series coefficient B2k/(2k(2k-1)) = 1/1188
+            Case 648 : Return -0.0005952380952380953 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -1/1680
+            Case 649 : Return 0.0007936507936507937 ' high: Stirling series coefficient B2k/(2k(2k-1)) = 1/1260
+            Case 650 : Return -0.002777777777777778 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -1/360
+            Case 651 : Return 0.08333333333333333 ' high: Stirling series coefficient B2k/(2k(2k-1)) = 1/12
+            Case 652 : Return 1.5707963267948966 ' high: Atan2Safe b=0, a>0
+            Case 653 : Return -1.5707963267948966 ' high: Atan2Safe b=0, a<0
+            Case 681 : Return 0.0 ' decided: GlobalState.DefaultDoubleValue, read nowhere
+            Case 1180 : Return 0.3989422804014327 ' certain: standard normal density GaussianKernel
+            Case 1181 : Return 0.7071067811865475 ' high: Phi(x) = (1+erf(x/sqrt(2)))/2 via ComputeMirroredValue(x*CKV(1181))
+            Case 1182 : Return 0.2316419 ' high: A&S 26.2.17 p
+            Case 1183 : Return 0.31938153 ' high: A&S 26.2.17 b1 (sign in code)
+            Case 1184 : Return 0.356563782 ' high: A&S 26.2.17 b2 (sign in code)
+            Case 1185 : Return 1.781477937 ' high: A&S 26.2.17 b3 (sign in code)
+            Case 1186 : Return 1.821255978 ' high: A&S 26.2.17 b4 (sign in code)
+            Case 1187 : Return 1.330274429 ' high: A&S 26.2.17 b5 (sign in code)
+            Case 1213 : Return 2.50662823884 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND a0
+            Case 1214 : Return -18.61500062529 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND a1
+            Case 1215 : Return 41.39119773534 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND a2
+            Case 1216 : Return -25.44106049637 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND a3
+            Case 1217 : Return -8.4735109309 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND b1
+            Case 1218 : Return 23.08336743743 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND b2
+            Case 1219 : Return -21.06224101826 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND b3
+            Case 1220 : Return 3.13082909833 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND b4
+            Case 1221 : Return -2.78718931138 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND c0
+            Case 1222 : Return -2.29796479134 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND c1
+            Case 1223 : Return 4.85014127135 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND c2
+            Case 1224 : Return 2.32121276858 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND c3
+            Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
+            Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
+            Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
+        End Select
+        Throw NotHeld(caller, index)
+    End Function
+
+    Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
+        Select Case index
+            Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
+            Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / atpj(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
+            Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.3.vb:35 lower clamp
+            Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.2.vb:100
+        End Select
+        Throw NotHeld(caller, index)
+    End Function
+
+    Private Function NotHeld(ByVal caller As String, ByVal index As Integer) As KeyNotFoundException
+        Return New KeyNotFoundException(caller & "(" & index.ToString() & "): no value is held for this index.")
+    End Function
+
+End Module
