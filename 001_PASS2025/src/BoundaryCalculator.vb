@@ -121,8 +121,8 @@ Partial Module BoundaryCalculator
                             Call ChartRenderer.DrawSymbol(symbol, xPos, yPos, gr)
                         End If
                         If textLine.Active = 1 Then
-                            formatString = (TextFormatter.DecimalFormat(textDecimals + 1, 0))
-                            textLine.Text = (TextFormatter.FormatNumber(yValue, formatString))
+                            formatString = (TextFormatter.alcc(textDecimals + 1, 0))
+                            textLine.Text = (TextFormatter.FormatWithPattern(yValue, formatString))
                             Call ChartRenderer.DrawTextAligned(xPos, yPos, textLine, textPosition, gr)
                         End If
                     End If

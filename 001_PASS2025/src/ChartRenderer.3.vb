@@ -239,34 +239,34 @@ Partial Friend Module ChartRenderer
     End Sub
 
     ''' <summary>
-    ''' Each of these handlers only forwards its own fixed code to MenuActions.ajer.
+    ''' Each of these handlers only forwards its own fixed code (a help topic number) to MenuActions.OpenTopic.
     ''' </summary>
     Private Sub OnPageLoaded(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(32))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(32))
     End Sub
 
     Private Sub OnPageUnloaded(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(33))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(33))
     End Sub
 
     Private Sub OnSelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(94))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(94))
     End Sub
 
     Private Sub OnZoomChanged(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(5))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(5))
     End Sub
 
     Private Sub OnScrollChanged(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(97))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(97))
     End Sub
 
     Private Sub OnResized(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(95))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(95))
     End Sub
 
     Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs)
-        MenuActions.ajer(ConstantTable2.ConstantHashValue(4))
+        MenuActions.OpenTopic(ConstantTable2.ConstantHashValue(4))
     End Sub
 
     ''' <summary>

@@ -597,7 +597,7 @@ Module CorrelationSimulator
 
          If (StepCount Mod ConstantTable2.ConstantHashValue(29)) = 0 Then
 
-            Call RichTextFormatter.InsertTaggedText(QForm.RichTextBox_Notes, "Simulation Step " & StepCount & " and Current Corr = " & TextFormatter.alcd(TempCurrentVal, "Decimal"))
+            Call RichTextFormatter.InsertTaggedText(QForm.RichTextBox_Notes, "Simulation Step " & StepCount & " and Current Corr = " & TextFormatter.FormatWithPattern(TempCurrentVal, "Decimal"))
             Call WindowHelpers.HighlightSelectionRed()
 
          End If

@@ -1386,7 +1386,7 @@ Partial Module DesignUtilities
         If count <= limit Then
             FormatAboveLimit = ""
         ElseIf value <> ConstantKeyValue(9) Then
-            FormatAboveLimit = TextFormatter.alcd(value, format)
+            FormatAboveLimit = TextFormatter.FormatWithPattern(value, format)
         End If
 
     End Function

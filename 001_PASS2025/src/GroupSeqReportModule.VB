@@ -1375,7 +1375,7 @@ Partial Module GroupSeqReportModule
         If stage <= limit Then
             result = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            result = TextFormatter.alcd(value, formatText)
+            result = TextFormatter.FormatWithPattern(value, formatText)
         End If
         Return result
     End Function

@@ -1449,7 +1449,7 @@ Partial Module GroupSequentialDesigner
         If stage <= lastStage Then
             text = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            text = TextFormatter.alcd(value, formatText)
+            text = TextFormatter.FormatWithPattern(value, formatText)
         End If
         Return text
     End Function

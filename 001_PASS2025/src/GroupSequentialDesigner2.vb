@@ -48,7 +48,7 @@ ByRef target() As BoundaryCalculator.LookType)                  ' /O/
             FormatStageValue = ""
         Else
             If value <> ConstantTable2.ConstantKeyValue(9) Then
-                FormatStageValue = TextFormatter.alcd(value, formatText)
+                FormatStageValue = TextFormatter.FormatWithPattern(value, formatText)
             End If
         End If
 

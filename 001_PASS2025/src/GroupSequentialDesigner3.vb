@@ -1325,7 +1325,7 @@ Partial Module GroupSequentialDesigner3
         If index <= limit Then
             result = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            result = TextFormatter.alcd(value, formatText)
+            result = TextFormatter.FormatWithPattern(value, formatText)
         End If
         Return result
     End Function

@@ -1407,7 +1407,7 @@ Partial Module GroupSequentialDesigner5
             ' on the Nothing result throws, so callers that do that must check first.
             text = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            text = TextFormatter.alcd(value, numberFormat)
+            text = TextFormatter.FormatWithPattern(value, numberFormat)
         End If
         Return text
     End Function

@@ -47,7 +47,7 @@ Friend Module GroupSequentialReport3
         If index <= limit Then
             result = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            result = TextFormatter.FormatNumberValue(value, formatText)
+            result = TextFormatter.FormatWithPattern(value, formatText)
         End If
         Return result
     End Function

@@ -1443,7 +1443,7 @@ StringTable.atpd(1640145), 0, header)
         If count <= limit Then
             FormatIfAbove = ""
         ElseIf value <> ConstantTable2.ConstantKeyValue(9) Then
-            FormatIfAbove = TextFormatter.alcd(value, formatText)
+            FormatIfAbove = TextFormatter.FormatWithPattern(value, formatText)
         End If
     End Function
     ''' <summary>

@@ -20,15 +20,15 @@ Partial Module MenuBinder
                 Case 0
                     ' Items at offset 0 are prepared before their handler is attached.
                     PrepareMenuItem(Itm1)
-                    AddHandler Itm1.Click, AddressOf MenuActions.MenuKindA_Click
+                    AddHandler Itm1.Click, AddressOf MenuActions.ActivateCurrentMenuItem
                 Case 1
-                    AddHandler Itm1.Click, AddressOf MenuActions.MenuKindB_Click
+                    AddHandler Itm1.Click, AddressOf MenuActions.ActivateToolStripMenu
                 Case 2
-                    AddHandler Itm1.Click, AddressOf MenuActions.MenuKindC_Click
+                    AddHandler Itm1.Click, AddressOf MenuActions.ActivateToolMenuItem
                 Case 3
-                    AddHandler Itm1.Click, AddressOf MenuActions.MenuKindD_Click
+                    AddHandler Itm1.Click, AddressOf MenuActions.ClickMenuItem
                 Case 6
-                    AddHandler Itm1.Click, AddressOf MenuActions.MenuKindE_Click
+                    AddHandler Itm1.Click, AddressOf MenuActions.ActivateCurrentMenuItem
             End Select
         ElseIf fDropDownItemEvent Then
             For Each Cti1 In DirectCast(Itm1, ToolStripMenuItem).DropDownItems

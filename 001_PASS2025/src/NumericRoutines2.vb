@@ -151,7 +151,7 @@ Module NumericRoutines2
         iteration = 0
         total = 0
         stepSize = ConstantTable2.ConstantKeyValue(267)
-        notesText = RichTextFormatter.GetText(panel.RichTextBox_Notes)
+        notesText = RichTextFormatter.GetTaggedText(panel.RichTextBox_Notes)
 
         Do
             iteration = iteration + 1
@@ -307,7 +307,7 @@ Module NumericRoutines2
         lowerProbs(1) = ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * information(1) / stdIncrements(1))
         ' The notes text is captured once and each progress line is written on top of it, so the
         ' panel shows only the latest look instead of a growing list.
-        notesText = RichTextFormatter.GetText(panel.RichTextBox_Notes)
+        notesText = RichTextFormatter.GetTaggedText(panel.RichTextBox_Notes)
 
         For look = 2 To lookCount
             RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, notesText & StringTable.GetString(3283846) & CStr(look))
@@ -412,7 +412,7 @@ Module NumericRoutines2
             ReDim Preserve density(capacity)
         End If
 
-        notesText = RichTextFormatter.GetText(panel.RichTextBox_Notes)
+        notesText = RichTextFormatter.GetTaggedText(panel.RichTextBox_Notes)
         For look = 2 To lookCount
             RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, notesText & StringTable.GetString(3305543) & CStr(look))
             If look = 2 Then

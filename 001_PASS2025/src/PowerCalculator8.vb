@@ -201,7 +201,7 @@ Module PowerCalculator8
                 y2 = logP0 - logQ0
                 x2 = logP1 - logQ1
                 frm = p1.RichTextBox_Notes
-                fndr = RichTextFormatter.GetNotesText(frm)
+                fndr = RichTextFormatter.GetTaggedText(frm)
                 p1.RichTextBox_Notes = frm
                 For n = 0 To lgr
                     ' A progress line is written every ConstantHashValue(149) outer rows. Each

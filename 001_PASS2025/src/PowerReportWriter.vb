@@ -507,7 +507,7 @@ Module PowerReportWriter
 
             ' The notes text is captured once, so each progress update replaces the previous
             ' progress line instead of appending to it.
-            NotesText = RichTextFormatter.ExtractText(Panel.RichTextBox_Notes)
+            NotesText = RichTextFormatter.GetTaggedText(Panel.RichTextBox_Notes)
 
             ' The progress note is rewritten once every ConstantHashValue(65) values of Count1.
             For Count1 = 0 To N1Int

@@ -339,7 +339,7 @@ Module PowerSolver15
             logit2 = logP2 - logQ2
             logit0 = logP0 - logQ0
             logit1 = logP1 - logQ1
-            prefix = RichTextFormatter.GetLinePrefix(panel.RichTextBox_Notes)
+            prefix = RichTextFormatter.GetTaggedText(panel.RichTextBox_Notes)
 
             For row = 0 To n1Count
                 ' Progress text is written every ConstantHashValue(65) rows, starting with row 0,

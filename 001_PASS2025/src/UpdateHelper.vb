@@ -7,7 +7,7 @@ Partial Module UpdateHelper
     Private Sub ApplyStatus(ByVal refresh As Boolean, ByRef options As ReportModels.OptionSet)
         ' Any exception is discarded, and if ema throws, emc is skipped.
         Try
-            If options.atec.IsBusy Then
+            If options.Status.IsBusy Then
                 ema(ConstantTable2.atph(1), options)
             End If
             emc(refresh, options)
@@ -20,14 +20,14 @@ Partial Module UpdateHelper
 #Region "Métodos"
     Friend Sub LoadLocation(ByRef location As String)
         ' Outside this range the caller's location is left unchanged.
-        Select Case GlobalState.ajvy.atec.Code
+        Select Case GlobalState.ajvy.Status.Code
             Case ConstantTable2.atph(12) To ConstantTable2.atph(12) + ConstantTable2.atph(2)
-                location = GlobalState.ajvy.atec.Location
+                location = GlobalState.ajvy.Status.Location
         End Select
     End Sub
 
     Friend Sub ShowResult(ByRef options As ReportModels.OptionSet)
-        With options.atec
+        With options.Status
             ' Select Case takes the first matching range, so codes in this range never reach the
             ' message branch even where the ranges overlap.
             Select Case .Code

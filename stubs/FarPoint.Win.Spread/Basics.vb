@@ -378,11 +378,13 @@ Namespace FarPoint.Win.Spread.Model
 
         Friend ReadOnly Property Count As Integer
             Get
+                _sheet.PullFromControl()
                 Return _ranges.Count
             End Get
         End Property
 
         Friend Function GetRange(index As Integer) As CellRange
+            _sheet.PullFromControl()
             If index < 0 OrElse index >= _ranges.Count Then Return Nothing
             Return _ranges(index)
         End Function
@@ -404,6 +406,7 @@ Namespace FarPoint.Win.Spread.Model
             Dim ar = _sheet.ActiveRowIndex, ac = _sheet.ActiveColumnIndex
             Dim range As New CellRange(Math.Min(ar, row), Math.Min(ac, column),
                                        Math.Abs(ar - row) + 1, Math.Abs(ac - column) + 1)
+            _sheet.PullFromControl()
             If _ranges.Count = 0 Then
                 _ranges.Add(range)
             Else

@@ -57,8 +57,6 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler _grid.CellEndEdit, AddressOf Grid_CellEndEdit
-            AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
-            AddHandler _grid.SelectionChanged, AddressOf Grid_SelectionChanged
             AddHandler _grid.CellMouseDoubleClick, AddressOf Grid_CellMouseDoubleClick
             AddHandler _grid.ColumnHeaderMouseClick, AddressOf Grid_ColumnHeaderMouseClick
             AddHandler _grid.RowHeaderMouseClick, AddressOf Grid_RowHeaderMouseClick
@@ -66,8 +64,8 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.RowPostPaint, AddressOf Grid_RowPostPaint
             AddHandler _grid.DataError, AddressOf Grid_DataError
             AddHandler _grid.MouseEnter, AddressOf Grid_MouseEnter
-            AddHandler _grid.GotFocus, AddressOf Inner_FocusChanged
-            AddHandler _grid.LostFocus, AddressOf Inner_FocusChanged
+            AddHandler _grid.GotFocus, AddressOf Inner_GotFocus
+            AddHandler _grid.LostFocus, AddressOf Inner_LostFocus
 
             Dim focused As New InputMap
             focused.Put(New Keystroke(Keys.C, Keys.Control), "ClipboardCopy")
@@ -235,28 +233,49 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             If Not _grid.Focused Then _grid.Focus()
-            UpdateFocusState()
+            NoteFocusGained()
         End Sub
 
         Protected Overrides Sub OnLostFocus(e As EventArgs)
-            UpdateFocusState()
+            CheckFocusLater()
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
             MyBase.OnEnter(e)
-            UpdateFocusState()
+            NoteFocusGained()
+            CheckFocusLater()
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
             MyBase.OnLeave(e)
-            UpdateFocusState()
+            CheckFocusLater()
         End Sub
 
-        Private Sub Inner_FocusChanged(sender As Object, e As EventArgs)
-            UpdateFocusState()
+        Private Sub Inner_GotFocus(sender As Object, e As EventArgs)
+            NoteFocusGained()
+        End Sub
+
+        Private Sub Inner_LostFocus(sender As Object, e As EventArgs)
+            CheckFocusLater()
+        End Sub
+
+        ''' <summary>Raises GotFocus as soon as the focus is inside.</summary>
+        Private Sub NoteFocusGained()
+            If ContainsFocus Then UpdateFocusState()
+        End Sub
+
+        ' A loss is only decided once the focus has settled: when the grid closes its editor the
+        ' focus passes through other controls on its way back to the grid.
+        Private Sub CheckFocusLater()
+            If IsHandleCreated AndAlso Not IsDisposed Then
+                BeginInvoke(New MethodInvoker(AddressOf UpdateFocusState))
+            Else
+                UpdateFocusState()
+            End If
         End Sub
 
         Private Sub UpdateFocusState()
+            If IsDisposed Then Return
             Dim now = ContainsFocus
             If now = _hasFocusState Then Return
             _hasFocusState = now
@@ -387,7 +406,7 @@ Namespace FarPoint.Win.Spread
         Private Sub SyncActiveCell()
             Dim sheet = _activeSheet
             If sheet Is Nothing Then Return
-            Dim r = sheet.ActiveRowIndex, c = sheet.ActiveColumnIndex
+            Dim r = sheet.StoredActiveRow, c = sheet.StoredActiveColumn
             Dim wasSyncing = _syncing
             _syncing = True
             Try
@@ -469,13 +488,13 @@ Namespace FarPoint.Win.Spread
             If editor IsNot _hookedEditor Then
                 If _hookedEditor IsNot Nothing Then
                     RemoveHandler _hookedEditor.TextChanged, AddressOf Editor_TextChanged
-                    RemoveHandler _hookedEditor.GotFocus, AddressOf Inner_FocusChanged
-                    RemoveHandler _hookedEditor.LostFocus, AddressOf Inner_FocusChanged
+                    RemoveHandler _hookedEditor.GotFocus, AddressOf Inner_GotFocus
+                    RemoveHandler _hookedEditor.LostFocus, AddressOf Inner_LostFocus
                 End If
                 _hookedEditor = editor
                 AddHandler editor.TextChanged, AddressOf Editor_TextChanged
-                AddHandler editor.GotFocus, AddressOf Inner_FocusChanged
-                AddHandler editor.LostFocus, AddressOf Inner_FocusChanged
+                AddHandler editor.GotFocus, AddressOf Inner_GotFocus
+                AddHandler editor.LostFocus, AddressOf Inner_LostFocus
             End If
             _editing = True
             RaiseEvent EditModeOn(Me, EventArgs.Empty)
@@ -495,18 +514,17 @@ Namespace FarPoint.Win.Spread
             RaiseEvent EditModeOff(Me, EventArgs.Empty)
         End Sub
 
-        Private Sub Grid_CurrentCellChanged(sender As Object, e As EventArgs)
-            If _syncing OrElse _activeSheet Is Nothing Then Return
+        ''' <summary>
+        ''' Brings the sheet's active cell and selection up to what the user did in the grid: the
+        ''' current cell, and one block around the selected cells. The sheet asks before it answers.
+        ''' </summary>
+        Friend Sub PullFromGrid(sheet As SheetView)
+            If sheet IsNot _activeSheet OrElse _initializing OrElse _syncing Then Return
             Dim address = _grid.CurrentCellAddress
-            If address.X >= 0 AndAlso address.Y >= 0 Then _activeSheet.SetActiveQuietly(address.Y, address.X)
-        End Sub
-
-        ''' <summary>The user's selection becomes the sheet's: the block around the selected cells.</summary>
-        Private Sub Grid_SelectionChanged(sender As Object, e As EventArgs)
-            If _syncing OrElse _activeSheet Is Nothing Then Return
+            If address.X >= 0 AndAlso address.Y >= 0 Then sheet.SetActiveQuietly(address.Y, address.X)
             Dim cells = _grid.SelectedCells
             If cells.Count = 0 Then
-                _activeSheet.Models.Selection.SetQuietly(Nothing)
+                sheet.Models.Selection.SetQuietly(Nothing)
                 Return
             End If
             Dim top = Integer.MaxValue, left = Integer.MaxValue, bottom = -1, right = -1
@@ -516,7 +534,7 @@ Namespace FarPoint.Win.Spread
                 left = Math.Min(left, cell.ColumnIndex)
                 right = Math.Max(right, cell.ColumnIndex)
             Next
-            _activeSheet.Models.Selection.SetQuietly(New CellRange(top, left, bottom - top + 1, right - left + 1))
+            sheet.Models.Selection.SetQuietly(New CellRange(top, left, bottom - top + 1, right - left + 1))
         End Sub
 
         Private Sub Grid_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs)
@@ -782,10 +800,20 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
+        ' Mono's text box cell keeps its own editor in a private field and puts that in place of
+        ' the one the grid made from EditType; handing it ours keeps the GeneralEditor in use.
+        ' The .NET Framework cell has no such field and uses the grid's editor as it is.
+        Private Shared ReadOnly MonoEditorField As Reflection.FieldInfo =
+            GetType(DataGridViewTextBoxCell).GetField("editingControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+
         Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            Dim editor = TryCast(DataGridView.EditingControl, CellType.GeneralEditor)
+            If editor IsNot Nothing AndAlso MonoEditorField IsNot Nothing AndAlso MonoEditorField.FieldType.IsInstanceOfType(editor) Then
+                MonoEditorField.SetValue(Me, editor)
+            End If
             MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
             Dim owner = Spread
-            Dim editor = TryCast(DataGridView.EditingControl, CellType.GeneralEditor)
+            editor = TryCast(DataGridView.EditingControl, CellType.GeneralEditor)
             If owner IsNot Nothing AndAlso editor IsNot Nothing Then owner.BeginEditorSession(rowIndex, ColumnIndex, editor)
         End Sub
 

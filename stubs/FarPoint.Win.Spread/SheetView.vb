@@ -391,11 +391,18 @@ Namespace FarPoint.Win.Spread
 
         ' ------------------------------------------------------------------------ active cell, selection
 
+        ''' <summary>Takes over the active cell and selection the user set in the control.</summary>
+        Friend Sub PullFromControl()
+            If Owner IsNot Nothing AndAlso _initDepth = 0 Then Owner.PullFromGrid(Me)
+        End Sub
+
         Public Property ActiveRowIndex As Integer
             Get
+                PullFromControl()
                 Return _activeRow
             End Get
             Set(value As Integer)
+                PullFromControl()
                 _activeRow = value
                 ClampActiveCell()
                 Changed(SheetChange.ActiveCell)
@@ -404,13 +411,28 @@ Namespace FarPoint.Win.Spread
 
         Public Property ActiveColumnIndex As Integer
             Get
+                PullFromControl()
                 Return _activeColumn
             End Get
             Set(value As Integer)
+                PullFromControl()
                 _activeColumn = value
                 ClampActiveCell()
                 Changed(SheetChange.ActiveCell)
             End Set
+        End Property
+
+        ''' <summary>The active cell as the sheet holds it (for the control).</summary>
+        Friend ReadOnly Property StoredActiveRow As Integer
+            Get
+                Return _activeRow
+            End Get
+        End Property
+
+        Friend ReadOnly Property StoredActiveColumn As Integer
+            Get
+                Return _activeColumn
+            End Get
         End Property
 
         Private Sub ClampActiveCell()
