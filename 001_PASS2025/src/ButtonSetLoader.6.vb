@@ -252,21 +252,21 @@ Partial Friend Module ButtonSetLoader
         ' also throws away whatever the caller's array held, so every slot that no branch below
         ' assigns stays Nothing.
         ReDim labels(count)
-        labels(ConstantTable2.ConstantHashValue(0)) = ResolveLabel(ConstantTable2.ConstantHashValue(0))
+        labels(ConstantTable2.ConstantHashValue(0)) = LookupMessage(ConstantTable2.ConstantHashValue(0))
         ' An optionKind outside 0 to 5 leaves slot 1 as Nothing.
         Select Case optionKind
             Case 0
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(98))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(98))
             Case 1
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(45))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(45))
             Case 2
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(340))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(340))
             Case 3
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(220))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(220))
             Case 4
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(209))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(209))
             Case 5
-                labels(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(212))
+                labels(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(212))
         End Select
 
         ' Select Case takes the first matching Case. If firstMode equals secondMode, only the
@@ -274,58 +274,58 @@ Partial Friend Module ButtonSetLoader
         ' neither, slot 2 and the variant slots stay Nothing.
         Select Case currentMode
             Case firstMode
-                labels(ConstantTable2.ConstantHashValue(2)) = ResolveLabel(ConstantTable2.ConstantHashValue(158))
+                labels(ConstantTable2.ConstantHashValue(2)) = LookupMessage(ConstantTable2.ConstantHashValue(158))
                 ' The variant values 0, 2 and 3 are the only ones handled. Any other firstVariant,
                 ' 1 included, leaves slots 24, 25, 4 and 31 as Nothing. Variants 0 and 3 fill the
                 ' same slots with the same labels.
                 Select Case firstVariant
                     Case 0
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 2
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(296))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(296))
                         ' Only variant 2 fills slot 4. Here slot 25 takes the label that variants
                         ' 0 and 3 put in slot 25.
-                        labels(ConstantTable2.ConstantHashValue(4)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(4)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 3
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                 End Select
             Case secondMode
                 ' The secondMode branch also fills slot 12, which the firstMode branch never sets.
-                labels(ConstantTable2.ConstantHashValue(2)) = ResolveLabel(ConstantTable2.ConstantHashValue(84))
-                labels(ConstantTable2.ConstantHashValue(12)) = ResolveLabel(ConstantTable2.ConstantHashValue(83))
+                labels(ConstantTable2.ConstantHashValue(2)) = LookupMessage(ConstantTable2.ConstantHashValue(84))
+                labels(ConstantTable2.ConstantHashValue(12)) = LookupMessage(ConstantTable2.ConstantHashValue(83))
                 ' secondVariant accepts 0 through 4. Any other value leaves the variant slots as
                 ' Nothing. Variants 0 and 1 are identical, and variants 2 and 4 are identical.
                 Select Case secondVariant
                     Case 0
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 1
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 2
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(296))
-                        labels(ConstantTable2.ConstantHashValue(4)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(296))
+                        labels(ConstantTable2.ConstantHashValue(4)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 3
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
                         ' Variant 3 fills slot 4 instead of slot 25, so slot 25 stays Nothing for
                         ' this variant.
-                        labels(ConstantTable2.ConstantHashValue(4)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(4)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                     Case 4
-                        labels(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(307))
-                        labels(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(296))
-                        labels(ConstantTable2.ConstantHashValue(4)) = ResolveLabel(ConstantTable2.ConstantHashValue(295))
-                        labels(ConstantTable2.ConstantHashValue(31)) = ResolveLabel(ConstantTable2.ConstantHashValue(136))
+                        labels(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(307))
+                        labels(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(296))
+                        labels(ConstantTable2.ConstantHashValue(4)) = LookupMessage(ConstantTable2.ConstantHashValue(295))
+                        labels(ConstantTable2.ConstantHashValue(31)) = LookupMessage(ConstantTable2.ConstantHashValue(136))
                 End Select
 
         End Select

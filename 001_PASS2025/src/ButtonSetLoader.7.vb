@@ -12,63 +12,63 @@ Partial Module ButtonSetLoader
         ' ReDim without Preserve drops whatever array the caller passed in. The upper bound is
         ' count + ConstantHashValue(1) - 1, so the array holds count + ConstantHashValue(1) slots.
         ReDim messages(count + ConstantTable2.ConstantHashValue(1) - 1)
-        messages(ConstantTable2.ConstantHashValue(0)) = ResolveLabel(ConstantTable2.ConstantHashValue(0))
+        messages(ConstantTable2.ConstantHashValue(0)) = LookupMessage(ConstantTable2.ConstantHashValue(0))
 
         setIndex = messageSet
         ' A messageSet outside 0 to 5 matches no case, and slot ConstantHashValue(1) stays
         ' Nothing.
         Select Case setIndex
             Case 0
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(98))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(98))
             Case 1
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(45))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(45))
             Case 2
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(340))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(340))
             Case 3
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(220))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(220))
             Case 4
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(209))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(209))
             Case 5
-                messages(ConstantTable2.ConstantHashValue(1)) = ResolveLabel(ConstantTable2.ConstantHashValue(212))
+                messages(ConstantTable2.ConstantHashValue(1)) = LookupMessage(ConstantTable2.ConstantHashValue(212))
         End Select
 
         ' The cases are tested in order, so if firstMode equals secondMode only the first branch
         ' runs. A mode matching neither sets no mode-specific lines.
         Select Case mode
             Case firstMode
-                messages(ConstantTable2.ConstantHashValue(8)) = ResolveLabel(ConstantTable2.ConstantHashValue(158))
+                messages(ConstantTable2.ConstantHashValue(8)) = LookupMessage(ConstantTable2.ConstantHashValue(158))
                 firstChoice = firstOption
                 ' Option 1 deliberately sets no line here, so slots ConstantHashValue(24) and
                 ' ConstantHashValue(25) stay Nothing for it. Only option 2 fills both slots.
                 Select Case firstChoice
                     Case 0
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
                     Case 1
                     Case 2
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
-                        messages(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(750))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(750))
                     Case 3
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
                 End Select
             Case secondMode
-                messages(ConstantTable2.ConstantHashValue(8)) = ResolveLabel(ConstantTable2.ConstantHashValue(84))
-                messages(ConstantTable2.ConstantHashValue(6)) = ResolveLabel(ConstantTable2.ConstantHashValue(83))
+                messages(ConstantTable2.ConstantHashValue(8)) = LookupMessage(ConstantTable2.ConstantHashValue(84))
+                messages(ConstantTable2.ConstantHashValue(6)) = LookupMessage(ConstantTable2.ConstantHashValue(83))
                 secondChoice = secondOption
                 ' Options 2 and 4 add the second line in slot ConstantHashValue(25). Any value
                 ' outside 0 to 4 leaves both slots empty.
                 Select Case secondChoice
                     Case 0
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
                     Case 1
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
                     Case 2
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
-                        messages(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(750))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(750))
                     Case 3
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
                     Case 4
-                        messages(ConstantTable2.ConstantHashValue(24)) = ResolveLabel(ConstantTable2.ConstantHashValue(42))
-                        messages(ConstantTable2.ConstantHashValue(25)) = ResolveLabel(ConstantTable2.ConstantHashValue(750))
+                        messages(ConstantTable2.ConstantHashValue(24)) = LookupMessage(ConstantTable2.ConstantHashValue(42))
+                        messages(ConstantTable2.ConstantHashValue(25)) = LookupMessage(ConstantTable2.ConstantHashValue(750))
                 End Select
         End Select
 
