@@ -113,7 +113,7 @@ Partial Class BorderDTraceFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(943, 578)
+        Me.FormBackPanel.Size = New System.Drawing.Size(981, 578)
         Me.FormBackPanel.TabIndex = 0
         '
         'FooterPanel
@@ -122,13 +122,13 @@ Partial Class BorderDTraceFrm
         Me.FooterPanel.Controls.Add(Me.CancelButton)
         Me.FooterPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.FooterPanel.Name = "FooterPanel"
-        Me.FooterPanel.Size = New System.Drawing.Size(923, 44)
+        Me.FooterPanel.Size = New System.Drawing.Size(961, 44)
         Me.FooterPanel.TabIndex = 0
         '
         'OkButton
         '
         Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OkButton.Location = New System.Drawing.Point(737, 9)
+        Me.OkButton.Location = New System.Drawing.Point(775, 9)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(90, 26)
         Me.OkButton.TabIndex = 0
@@ -137,7 +137,7 @@ Partial Class BorderDTraceFrm
         'CancelButton
         '
         Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(833, 9)
+        Me.CancelButton.Location = New System.Drawing.Point(871, 9)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(90, 26)
         Me.CancelButton.TabIndex = 1
@@ -169,7 +169,7 @@ Partial Class BorderDTraceFrm
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 438
-        Me.MainSplitContainer.Size = New System.Drawing.Size(943, 578)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(981, 578)
         Me.MainSplitContainer.TabIndex = 1
         '
         'BlueBorderPanel
@@ -584,7 +584,7 @@ Partial Class BorderDTraceFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(943, 578)
+        Me.ClientSize = New System.Drawing.Size(981, 578)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -112,7 +112,7 @@ Partial Class BorderDTraceFrm2
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10, 10, 10, 46)
-        Me.FormBackPanel.Size = New System.Drawing.Size(963, 578)
+        Me.FormBackPanel.Size = New System.Drawing.Size(1001, 578)
         Me.FormBackPanel.TabIndex = 0
         '
         'MainSplitContainer
@@ -146,7 +146,7 @@ Partial Class BorderDTraceFrm2
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 458
-        Me.MainSplitContainer.Size = New System.Drawing.Size(963, 578)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(1001, 578)
         Me.MainSplitContainer.TabIndex = 0
         '
         'BlueBorderPanel
@@ -547,7 +547,7 @@ Partial Class BorderDTraceFrm2
         'OkButton
         '
         Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OkButton.Location = New System.Drawing.Point(757, 542)
+        Me.OkButton.Location = New System.Drawing.Point(795, 542)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(90, 26)
         Me.OkButton.TabIndex = 1
@@ -556,7 +556,7 @@ Partial Class BorderDTraceFrm2
         'CancelButton
         '
         Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(853, 542)
+        Me.CancelButton.Location = New System.Drawing.Point(891, 542)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(90, 26)
         Me.CancelButton.TabIndex = 2
@@ -566,7 +566,7 @@ Partial Class BorderDTraceFrm2
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(963, 578)
+        Me.ClientSize = New System.Drawing.Size(1001, 578)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

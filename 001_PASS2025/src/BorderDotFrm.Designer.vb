@@ -109,7 +109,7 @@ Partial Class BorderDotFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(983, 672)
+        Me.FormBackPanel.Size = New System.Drawing.Size(1021, 672)
         Me.FormBackPanel.TabIndex = 0
         '
         'FooterPanel
@@ -118,13 +118,13 @@ Partial Class BorderDotFrm
         Me.FooterPanel.Controls.Add(Me.CancelButton)
         Me.FooterPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.FooterPanel.Name = "FooterPanel"
-        Me.FooterPanel.Size = New System.Drawing.Size(963, 44)
+        Me.FooterPanel.Size = New System.Drawing.Size(1001, 44)
         Me.FooterPanel.TabIndex = 0
         '
         'ApplyButton
         '
         Me.ApplyButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ApplyButton.Location = New System.Drawing.Point(777, 9)
+        Me.ApplyButton.Location = New System.Drawing.Point(815, 9)
         Me.ApplyButton.Name = "ApplyButton"
         Me.ApplyButton.Size = New System.Drawing.Size(90, 26)
         Me.ApplyButton.TabIndex = 0
@@ -133,7 +133,7 @@ Partial Class BorderDotFrm
         'CancelButton
         '
         Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(873, 9)
+        Me.CancelButton.Location = New System.Drawing.Point(911, 9)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(90, 26)
         Me.CancelButton.TabIndex = 1
@@ -180,7 +180,7 @@ Partial Class BorderDotFrm
         Me.SplitContainerMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainerMain.Name = "SplitContainerMain"
         Me.SplitContainerMain.SplitterDistance = 554
-        Me.SplitContainerMain.Size = New System.Drawing.Size(983, 672)
+        Me.SplitContainerMain.Size = New System.Drawing.Size(1021, 672)
         Me.SplitContainerMain.TabIndex = 1
         '
         'BlueBorderPanel
@@ -525,7 +525,7 @@ Partial Class BorderDotFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(983, 672)
+        Me.ClientSize = New System.Drawing.Size(1021, 672)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -105,7 +105,7 @@ Partial Class BorderDotFrm2
         Me.BackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.BackPanel.Name = "BackPanel"
         Me.BackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.BackPanel.Size = New System.Drawing.Size(941, 674)
+        Me.BackPanel.Size = New System.Drawing.Size(979, 674)
         Me.BackPanel.TabIndex = 0
         '
         'BottomPanel
@@ -114,13 +114,13 @@ Partial Class BorderDotFrm2
         Me.BottomPanel.Controls.Add(Me.CancelButton)
         Me.BottomPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.BottomPanel.Name = "BottomPanel"
-        Me.BottomPanel.Size = New System.Drawing.Size(921, 44)
+        Me.BottomPanel.Size = New System.Drawing.Size(959, 44)
         Me.BottomPanel.TabIndex = 0
         '
         'OkButton
         '
         Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OkButton.Location = New System.Drawing.Point(735, 9)
+        Me.OkButton.Location = New System.Drawing.Point(773, 9)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(90, 26)
         Me.OkButton.TabIndex = 0
@@ -129,7 +129,7 @@ Partial Class BorderDotFrm2
         'CancelButton
         '
         Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(831, 9)
+        Me.CancelButton.Location = New System.Drawing.Point(869, 9)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(90, 26)
         Me.CancelButton.TabIndex = 1
@@ -177,7 +177,7 @@ Partial Class BorderDotFrm2
         Me.MainSplit.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplit.Name = "MainSplit"
         Me.MainSplit.SplitterDistance = 554
-        Me.MainSplit.Size = New System.Drawing.Size(941, 674)
+        Me.MainSplit.Size = New System.Drawing.Size(979, 674)
         Me.MainSplit.TabIndex = 1
         '
         'BlueBorderPanel
@@ -510,7 +510,7 @@ Partial Class BorderDotFrm2
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(941, 674)
+        Me.ClientSize = New System.Drawing.Size(979, 674)
         Me.Controls.Add(Me.BackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

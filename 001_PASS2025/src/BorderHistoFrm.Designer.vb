@@ -108,7 +108,7 @@ Partial Class BorderHistoFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(825, 786)
+        Me.FormBackPanel.Size = New System.Drawing.Size(863, 786)
         Me.FormBackPanel.TabIndex = 0
         '
         'BottomPanel
@@ -117,13 +117,13 @@ Partial Class BorderHistoFrm
         Me.BottomPanel.Controls.Add(Me.CancelButton)
         Me.BottomPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.BottomPanel.Name = "BottomPanel"
-        Me.BottomPanel.Size = New System.Drawing.Size(805, 44)
+        Me.BottomPanel.Size = New System.Drawing.Size(843, 44)
         Me.BottomPanel.TabIndex = 0
         '
         'OkButton
         '
         Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OkButton.Location = New System.Drawing.Point(619, 9)
+        Me.OkButton.Location = New System.Drawing.Point(657, 9)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(90, 26)
         Me.OkButton.TabIndex = 0
@@ -132,7 +132,7 @@ Partial Class BorderHistoFrm
         'CancelButton
         '
         Me.CancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton.Location = New System.Drawing.Point(715, 9)
+        Me.CancelButton.Location = New System.Drawing.Point(753, 9)
         Me.CancelButton.Name = "CancelButton"
         Me.CancelButton.Size = New System.Drawing.Size(90, 26)
         Me.CancelButton.TabIndex = 1
@@ -186,7 +186,7 @@ Partial Class BorderHistoFrm
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 458
-        Me.MainSplitContainer.Size = New System.Drawing.Size(825, 786)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(863, 786)
         Me.MainSplitContainer.TabIndex = 1
         '
         'BlueBorderPanel
@@ -547,7 +547,7 @@ Partial Class BorderHistoFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(825, 786)
+        Me.ClientSize = New System.Drawing.Size(863, 786)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -104,7 +104,7 @@ Partial Class BorderHistoFrm2
         Me.PanelFormBack1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelFormBack1.Name = "PanelFormBack1"
         Me.PanelFormBack1.Padding = New System.Windows.Forms.Padding(10)
-        Me.PanelFormBack1.Size = New System.Drawing.Size(681, 846)
+        Me.PanelFormBack1.Size = New System.Drawing.Size(719, 846)
         Me.PanelFormBack1.TabIndex = 0
         '
         'SplitContainer2
@@ -150,7 +150,7 @@ Partial Class BorderHistoFrm2
         Me.SplitContainer2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer2.Name = "SplitContainer2"
         Me.SplitContainer2.SplitterDistance = 554
-        Me.SplitContainer2.Size = New System.Drawing.Size(681, 846)
+        Me.SplitContainer2.Size = New System.Drawing.Size(719, 846)
         Me.SplitContainer2.TabIndex = 0
         '
         'PanelNC2
@@ -526,7 +526,7 @@ Partial Class BorderHistoFrm2
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(681, 846)
+        Me.ClientSize = New System.Drawing.Size(719, 846)
         Me.Controls.Add(Me.PanelFormBack1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

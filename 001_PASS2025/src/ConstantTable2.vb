@@ -80,9 +80,14 @@ Module ConstantTable2
     End Function
 
     ''' <summary>
-    ''' The values are distinct, and 0 to 89 are all taken, so a value worked out later for an index
-    ''' not listed here lies outside 0 to 89. "machine" values are forced by the XOR state machines,
-    ''' "array fill" values by sequential array stores, "decided" values by the use named.
+    ''' The values are distinct. 0 to 331 are all taken except 241 and 321 (AssetBuilder palette slots
+    ''' that no index names), so a value worked out later for an index not listed here lies above 331
+    ''' or is 241 or 321. AssetBuilder's 331-slot palette (slots 0..330) is read off InitPalette and
+    ''' BuildTileMap: 0..181 generated, 182..196 F22, 197..210 and 239 F23, 211..225 F20, 226..237 the
+    ''' shade-15 extras, 240..254 F21, 255 white, 256..314 the fixed colours in write order, 315..329
+    ''' F5, 330 the top slot (F = family number in BuildTileMap). "machine" values are forced by the
+    ''' XOR state machines, "array fill" values by sequential array stores, "decided" values by the use
+    ''' named.
     ''' </summary>
     Friend Function IntegerEntry(ByVal caller As String, ByVal index As Integer) As Integer
         Select Case index
@@ -99,6 +104,7 @@ Module ConstantTable2
             Case 10 : Return 33 ' array fill: ColorChooserFrm.3.vb:72 ColorChooserFrm.3.vb:202 (+1)
             Case 11 : Return 161 ' machine: CellMetricCalculator.vb:93 PanelSolver3.vb:689 (+7)
             Case 12 : Return 3 ' machine: ButtonSetLoader.5.vb:497 ButtonSetLoader.vb:83 (+16)
+            Case 13 : Return 317 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 3, placed after the fixed colours
             Case 14 : Return 117 ' machine: CrMatchPairSolver.vb:151
             Case 15 : Return 5 ' machine: ApproximationMath.6.vb:600 Block15.vb:768 (+16)
             Case 16 : Return 112 ' machine: SampleSizeMath.vb:311
@@ -126,15 +132,25 @@ Module ConstantTable2
             Case 39 : Return 136 ' machine: CoxRegSolveFor.vb:207 Spread.BuildLogRankCase.vb:19
             Case 40 : Return 134 ' machine: clsCrsStudyMethods.vb:242
             Case 41 : Return 21 ' machine: DetailSolver.vb:54 ExactTrendTest.vb:268 (+6)
+            Case 42 : Return 309 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 43 : Return 312 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 44 : Return 99 ' AssetBuilder BuildTileMap shade-2 list: F13 = ramp 98 +1
+            Case 45 : Return 91 ' AssetBuilder shade-8 list: F12 cyan 84+7; F12 Case v To CHV(524)
+            Case 46 : Return 98 ' AssetBuilder: ramp start; ramps sit at 14,42,70,98,126,154 (14-slot gaps between cube blocks); F13 = v To 111; colour (98,190,0) F2 chartreuse
+            Case 47 : Return 96 ' AssetBuilder shade-13 list: F12 = 84+12
             Case 48 : Return 13 ' machine: AlternateShapeCalculator.vb:59 CurveSolver.vb:322 (+6)
             Case 49 : Return 171 ' machine: ApproximationMath.8.vb:274 BlandAltmanHelpers.vb:231 (+28)
             Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.10.vb:126 (+22)
+            Case 51 : Return 158 ' AssetBuilder shade-5 list: F17 = 154+4
             Case 52 : Return 173 ' machine: Block15.vb:900 C4AltCalculator.vb:88 (+29)
             Case 53 : Return 174 ' machine: ApproximationMath.6.vb:600 ArmParameterReader.vb:97 (+22)
+            Case 54 : Return 156 ' AssetBuilder shade-3 list: F17 = 154+2
+            Case 55 : Return 157 ' AssetBuilder shade-4 list: F17 = 154+3
             Case 56 : Return 152 ' machine: PowerCalculations8.vb:209 PowerCalculatorAlt.vb:272 (+2)
             Case 57 : Return 151 ' machine: PowerAnalysisHelpers.vb:371 PowerCalculations8.vb:805 (+3)
             Case 58 : Return 153 ' machine: PowerCalculations8.vb:347 PowerSearchOne2.vb:92 (+3)
             Case 59 : Return 154 ' machine: DetailSolver.vb:54 PowerAnalysisHelpers.vb:483 (+2)
+            Case 60 : Return 159 ' AssetBuilder shade-6 list: F17 = 154+5
             Case 61 : Return 177 ' machine: ApproximationMath.6.vb:348 ApproximationMath.6.vb:1019 (+21)
             Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.4.vb:555 (+9)
             Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
@@ -142,10 +158,15 @@ Module ConstantTable2
             Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.10.vb:126 (+7)
             Case 67 : Return 15 ' machine: ApproximationMath.6.vb:1088 Block15.vb:370 (+12)
             Case 68 : Return 17 ' machine: ButtonSetLoader.12.vb:317 CoxRegSolveFor.vb:300 (+4)
-            Case 72 : Return 90 ' decided: sizes GlobalState.IndexTable, title slot in layout arrays; 0..89 are taken, so the lowest free value
-            Case 76 : Return 501 ' decided: GlobalState.EnabledFlags(CHV(76) - 1) is read at 1..500 by OutputFrm.FindFreeSlot
+            Case 71 : Return 330 ' AssetBuilder: .aqzh, the top slot (F19, last write): 331 slots = 182 generated + 149 listed in BuildTileMap
+            Case 72 : Return 331 ' decided (moved from 90, which CHV(98) holds: AssetBuilder slot 90): sizes GlobalState.IndexTable, title slot in layout arrays; 0..330 are taken, so the lowest free value
+            Case 76 : Return 101 ' AssetBuilder shade-4 list: F13 = 98+3; colour (126,101,0) between (128,128,0) and (128,64,0) in the 128 hue wheel
+            Case 77 : Return 316 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 2, placed after the fixed colours
             Case 80 : Return 128 ' machine: CoxRegSolveFor.vb:83
+            Case 81 : Return 129 ' AssetBuilder shade-4 list: F15 = 126+3
             Case 82 : Return 124 ' machine: SampleSizeMath.vb:210
+            Case 83 : Return 202 ' AssetBuilder F23 shade 6 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 84 : Return 201 ' AssetBuilder F23 shade 5 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 85 : Return 150 ' machine: PowerCalculations14.vb:707 PowerCalculator28.vb:81
             Case 86 : Return 23 ' machine: ButtonSetLoader.vb:350 CommandBuilder.vb:99 (+2)
             Case 87 : Return 24 ' machine: CrmPowerSolver.vb:299 ExtraPowerCalc.vb:459 (+10)
@@ -159,11 +180,13 @@ Module ConstantTable2
             Case 95 : Return 55 ' array fill: ColorChooserFrm.3.vb:102 ColorChooserFrm.3.vb:228
             Case 96 : Return 72 ' array fill: ColorChooserFrm.3.vb:127 ColorChooserFrm.3.vb:249
             Case 97 : Return 54 ' array fill: ColorChooserFrm.3.vb:101 ColorChooserFrm.3.vb:227
+            Case 98 : Return 90 ' AssetBuilder: swap ajtg(11)=ss(v) must take light cyan 84+6 (QB colour 11); F6 red shade 8 and F12 cyan Case list 84..89,3,11,91..97
             Case 101 : Return 59 ' array fill: ColorChooserFrm.3.vb:110 ColorChooserFrm.3.vb:234
             Case 102 : Return 29 ' machine: ButtonSetLoader.10.vb:156 ExactTrendTest.vb:157 (+13)
             Case 103 : Return 58 ' array fill: ColorChooserFrm.3.vb:109 ColorChooserFrm.3.vb:233
             Case 104 : Return 114 ' machine: ButtonSetLoader.5.vb:42 CrMatchPairSolver.vb:301 (+3)
             Case 105 : Return 143 ' machine: AucPowerCalc.vb:85 CoxPowerCalc.vb:47 (+4)
+            Case 106 : Return 300 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 107 : Return 30 ' machine: ApproximationMath.6.vb:600 ApproximationMath.6.vb:665 (+7)
             Case 108 : Return 45 ' array fill: ColorChooserFrm.3.vb:88 ColorChooserFrm.3.vb:216
             Case 109 : Return 46 ' machine: PowerCalculations8.vb:492
@@ -172,6 +195,7 @@ Module ConstantTable2
             Case 112 : Return 32 ' array fill: ColorChooserFrm.3.vb:67 ColorChooserFrm.3.vb:199 (+1)
             Case 113 : Return 34 ' array fill: ColorChooserFrm.3.vb:73 ColorChooserFrm.3.vb:203 (+1)
             Case 114 : Return 48 ' array fill: ColorChooserFrm.3.vb:91 ColorChooserFrm.3.vb:219
+            Case 115 : Return 155 ' AssetBuilder shade-2 list: F17 = ramp 154 +1
             Case 116 : Return 160 ' machine: Block15.vb:164 Block15.vb:298 (+10)
             Case 117 : Return 162 ' machine: Block15.vb:837
             Case 118 : Return 44 ' array fill: ColorChooserFrm.3.vb:87 ColorChooserFrm.3.vb:215
@@ -179,17 +203,26 @@ Module ConstantTable2
             Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
             Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
             Case 135 : Return 119 ' machine: clsCrsStudyMethods.vb:96
+            Case 136 : Return 299 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 137 : Return 120 ' machine: SampleSizeMath.vb:436
             Case 138 : Return 121 ' machine: CrMatchPairSolver.vb:287
             Case 141 : Return 80 ' array fill: ColorChooserFrm.3.vb:139 ColorChooserFrm.3.vb:259
             Case 146 : Return 65 ' array fill: ColorChooserFrm.3.vb:120 ColorChooserFrm.3.vb:242
             Case 147 : Return 40 ' array fill: ColorChooserFrm.3.vb:79 ColorChooserFrm.3.vb:209
+            Case 148 : Return 220 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 10 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 149 : Return 100 ' machine: ExtraPowerCalc.vb:393
+            Case 152 : Return 323 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 9, placed after the fixed colours
+            Case 156 : Return 256 ' decided: AssetBuilder F3 grey, shade 1, placed in write order after white 255
+            Case 158 : Return 200 ' AssetBuilder F23 shade 4 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 159 : Return 272 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 160 : Return 270 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 164 : Return 88 ' array fill: ColorChooserFrm.3.vb:151 ColorChooserFrm.3.vb:269
             Case 166 : Return 89 ' array fill: ColorChooserFrm.3.vb:19(bound) ColorChooserFrm.3.vb:155(bound)
             Case 169 : Return 245 ' machine: clsCrsStudyMethods.vb:96
             Case 170 : Return 57 ' array fill: ColorChooserFrm.3.vb:108 ColorChooserFrm.3.vb:232
             Case 173 : Return 115 ' machine: CrMatchPairSolver.vb:448
+            Case 177 : Return 222 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 12 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (255,191,222)
+            Case 180 : Return 310 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
             Case 191 : Return 180 ' machine: ApproximationMath.6.vb:392 BoundCalculator2.vb:28 (+19)
             Case 198 : Return 74 ' array fill: ColorChooserFrm.3.vb:133 ColorChooserFrm.3.vb:253
@@ -198,14 +231,18 @@ Module ConstantTable2
             Case 204 : Return 86 ' array fill: ColorChooserFrm.3.vb:149 ColorChooserFrm.3.vb:267
             Case 206 : Return 60 ' array fill: ColorChooserFrm.3.vb:111 ColorChooserFrm.3.vb:235
             Case 208 : Return 179 ' machine: AlternateShapeCalculator.vb:59 ArmParameterReader.vb:27 (+12)
+            Case 209 : Return 94 ' AssetBuilder shade-11 list: F12 = 84+10; colour (0,94,190) F2 azure
+            Case 212 : Return 95 ' AssetBuilder shade-12 list: F12 = 84+11; colour (0,95,126) F1 and (95,0,192) F2
             Case 213 : Return 42 ' array fill: ColorChooserFrm.3.vb:85 ColorChooserFrm.3.vb:213
             Case 214 : Return 68 ' array fill: ColorChooserFrm.3.vb:123 ColorChooserFrm.3.vb:245
             Case 215 : Return 142 ' machine: CoxRegIRR.vb:211 DetailSolver.vb:133 (+3)
             Case 218 : Return 170 ' machine: ApproximationMath.6.vb:27 ApproximationMath.6.vb:363 (+17)
+            Case 220 : Return 93 ' AssetBuilder shade-10 list: F12 = 84+9
             Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
             Case 233 : Return 164 ' machine: PowerStepsA.vb:231 PowerStepsA.vb:316 (+3)
             Case 236 : Return 163 ' machine: CellMetricCalculator.vb:19 CellMetricCalculator.vb:157 (+4)
             Case 238 : Return 165 ' machine: Block15.vb:38 Block15.vb:669 (+6)
+            Case 245 : Return 185 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 4 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 248 : Return 66 ' array fill: ColorChooserFrm.3.vb:121 ColorChooserFrm.3.vb:243
             Case 249 : Return 77 ' array fill: ColorChooserFrm.3.vb:136 ColorChooserFrm.3.vb:256
             Case 251 : Return 67 ' array fill: ColorChooserFrm.3.vb:122 ColorChooserFrm.3.vb:244
@@ -213,27 +250,72 @@ Module ConstantTable2
             Case 258 : Return 56 ' array fill: ColorChooserFrm.3.vb:103 ColorChooserFrm.3.vb:229
             Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
             Case 262 : Return 167 ' machine: Block15.vb:459 Block15.vb:768 (+6)
+            Case 264 : Return 325 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 11, placed after the fixed colours
+            Case 265 : Return 230 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 268 : Return 296 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 271 : Return 175 ' machine: AlternateShapeCalculator.vb:285 AlternateShapeCalculator.vb:314 (+23)
+            Case 272 : Return 291 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 273 : Return 294 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 274 : Return 307 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 278 : Return 289 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 279 : Return 69 ' array fill: ColorChooserFrm.3.vb:124 ColorChooserFrm.3.vb:246
+            Case 282 : Return 293 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 287 : Return 304 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 290 : Return 286 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 291 : Return 288 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 292 : Return 287 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 293 : Return 290 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 294 : Return 298 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 295 : Return 301 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 296 : Return 306 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 297 : Return 303 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 298 : Return 305 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 299 : Return 308 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 300 : Return 297 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 301 : Return 314 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 303 : Return 125 ' AssetBuilder shade-14 list: F14 blue = 112+13, end of F14 range
+            Case 304 : Return 295 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 306 : Return 240 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 1 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 307 : Return 302 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 309 : Return 140 ' machine: PowerAnalysisHelpers.vb:804 PowerCalculations14.vb:201 (+4)
+            Case 316 : Return 221 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 11 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 328 : Return 122 ' machine: MenuBuilder.vb:14
             Case 329 : Return 123 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:726
             Case 335 : Return 126 ' machine: clsCrsStudyMethods.vb:371
+            Case 336 : Return 127 ' AssetBuilder shade-2 list: F15 = ramp 126 +1; colours (63,0,127),(0,63,127) in the 128 family
             Case 338 : Return 110 ' machine: ExtraPowerCalc.vb:149 ExtraPowerCalc.vb:517
             Case 339 : Return 130 ' machine: AucPowerCalc.vb:272 Spread.BuildLogRankCase.vb:232
+            Case 340 : Return 92 ' AssetBuilder shade-9 list: F12 = 84+8
+            Case 350 : Return 265 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 353 : Return 250 ' machine: clsCrsStudyMethods.vb:242 clsCrsStudyMethods.vb:371
             Case 356 : Return 73 ' array fill: ColorChooserFrm.3.vb:132 ColorChooserFrm.3.vb:252
+            Case 360 : Return 225 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 15 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour grey 225 (F3 shade 1), (255,225,192)
+            Case 364 : Return 238 ' decided: AssetBuilder F18 grey shade 14 (own slot, no range fixes it); the free slot between the extras and 239
+            Case 386 : Return 224 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 14 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (224,192,255)
+            Case 395 : Return 292 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 398 : Return 320 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 6, placed after the fixed colours
+            Case 416 : Return 218 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 8 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (192,255,218)
             Case 420 : Return 105 ' machine: ExtraPowerCalc.vb:291
             Case 458 : Return 27 ' machine: ChartSerializer.4.vb:278 ChartSerializer.4.vb:291 (+9)
             Case 472 : Return 145 ' machine: DetailSolver.vb:305 PowerCalculator19.vb:211
+            Case 476 : Return 260 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 499 : Return 106 ' machine: ExtraPowerCalc.vb:124 ExtraPowerCalc.vb:459
             Case 503 : Return 246 ' machine: CrMatchPairSolver.vb:301 clsCrsStudyMethods.vb:564 (+1)
             Case 505 : Return 141 ' machine: AucPowerCalc.vb:234 DetailSolver.vb:347 (+3)
+            Case 507 : Return 235 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order; colour 235 gives the shade-15 pastels (255,255,235),(235,255,235)
+            Case 518 : Return 311 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 519 : Return 329 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 15, placed after the fixed colours
+            Case 521 : Return 322 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 8, placed after the fixed colours
+            Case 522 : Return 328 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 14, placed after the fixed colours
             Case 523 : Return 139 ' machine: AucPowerCalc.vb:11
+            Case 524 : Return 97 ' AssetBuilder shade-14 list: F12 = 84+13, end of F12 range
             Case 525 : Return 149 ' machine: PowerAnalysisHelpers.vb:222 PowerCalculations14.vb:91 (+3)
             Case 526 : Return 168 ' machine: PanelSolver3.vb:307 PowerProp2CalcB.vb:83
             Case 527 : Return 169 ' machine: PanelSolver3.vb:79 PlugIns_Air.vb:74 (+5)
             Case 541 : Return 1000 ' decided: iteration cap in ApproximationMath, preset Table7/Table15 size in ResourceBootstrap
+            Case 584 : Return 195 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 14 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 614 : Return 188 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 7 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 615 : Return 189 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 8 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
             Case 633 : Return 183 ' machine: ApproximationMath.6.vb:62 ApproximationMath.6.vb:869 (+24)
             Case 634 : Return 113 ' machine: ExtraPowerCalc.vb:180
@@ -241,8 +323,27 @@ Module ConstantTable2
             Case 637 : Return 184 ' machine: ButtonSetLoader.12.vb:263 CommandBuilder.vb:99 (+12)
             Case 644 : Return 84 ' array fill: ColorChooserFrm.3.vb:147 ColorChooserFrm.3.vb:265
             Case 648 : Return 61 ' array fill: ColorChooserFrm.3.vb:112 ColorChooserFrm.3.vb:236
+            Case 654 : Return 326 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 12, placed after the fixed colours
+            Case 659 : Return 205 ' AssetBuilder F23 shade 9 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 674 : Return 102 ' AssetBuilder shade-5 list: F13 = 98+4; colour (0,255,102) F3 spring green
             Case 678 : Return 181 ' machine: ApproximationMath.6.vb:194 ApproximationMath.6.vb:1088 (+8)
             Case 681 : Return 182 ' machine: ApproximationMath.6.vb:988 ButtonSetLoader.5.vb:497 (+13)
+            Case 687 : Return 208 ' AssetBuilder F23 shade 12 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 705 : Return 266 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 708 : Return 211 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 1 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 728 : Return 190 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 9 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. (190,0,89) F2)
+            Case 729 : Return 191 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 10 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. (255,191,222) F4)
+            Case 730 : Return 192 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 11 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. 192, the 192 family F2)
+            Case 731 : Return 193 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 12 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. (193,225,255) F4)
+            Case 732 : Return 194 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 13 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 737 : Return 315 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 1, placed after the fixed colours
+            Case 740 : Return 213 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 3 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 743 : Return 223 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 13 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 745 : Return 318 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 4, placed after the fixed colours
+            Case 746 : Return 319 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 5, placed after the fixed colours
+            Case 748 : Return 324 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 10, placed after the fixed colours
+            Case 749 : Return 327 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 13, placed after the fixed colours
+            Case 750 : Return 313 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
             Case 768 : Return 104 ' machine: PanelBuilder.vb:501
             Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
@@ -250,18 +351,80 @@ Module ConstantTable2
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
             Case 821 : Return 87 ' array fill: ColorChooserFrm.3.vb:150 ColorChooserFrm.3.vb:268
             Case 833 : Return 146 ' machine: PowerCalculator23.vb:175 PowerSearchOne2.vb:121 (+2)
+            Case 843 : Return 203 ' AssetBuilder F23 shade 7 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22; colour (255,203,0) F3 gold
+            Case 845 : Return 199 ' AssetBuilder F23 shade 3 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 887 : Return 227 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 953 : Return 255 ' machine-like: AssetBuilder InitPalette cube loop 63+32k must equal it for the 8-step inner loop (14-slot blocks 0..13 the swaps read); white RGB(255,255,255); slot 255 = F4 shade 1
+            Case 956 : Return 243 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 4 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 963 : Return 209 ' AssetBuilder F23 shade 13 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
+            Case 984 : Return 204 ' AssetBuilder F23 shade 8 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1000 : Return 109 ' machine: ExtraPowerCalc.vb:43 FormLayoutBuilder.vb:1305
             Case 1009 : Return 147 ' machine: PowerAnalysisHelpers.vb:600 PowerCalculator28.vb:190 (+3)
+            Case 1067 : Return 244 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 5 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 1105 : Return 216 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 6 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1146 : Return 148 ' machine: DetailSolver.vb:167 PowerCalculator19.vb:560 (+5)
+            Case 1184 : Return 233 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
+            Case 1290 : Return 280 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1300 : Return 282 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1302 : Return 283 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1304 : Return 284 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1309 : Return 285 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1326 : Return 78 ' array fill: ColorChooserFrm.3.vb:137 ColorChooserFrm.3.vb:257
+            Case 1327 : Return 198 ' AssetBuilder F23 shade 2 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1358 : Return 79 ' array fill: ColorChooserFrm.3.vb:138 ColorChooserFrm.3.vb:258
-            Case 1514 : Return 200 ' decided: iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
+            Case 1370 : Return 217 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 7 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; row-7 list has one of F5/F20 missing, taken as F20
+            Case 1495 : Return 206 ' AssetBuilder F23 shade 10 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 1514 : Return 400 ' decided (moved from 200, which is palette slot F23 shade 4 = CHV(158)): iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
+            Case 1517 : Return 271 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1527 : Return 273 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1528 : Return 214 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 4 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1529 : Return 242 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 3 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (255,242,191) F4
+            Case 1542 : Return 254 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 15 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (0,191,254) F3 sky
+            Case 1543 : Return 253 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 14 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (235,255,253) pastel
+            Case 1550 : Return 215 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 5 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1790 : Return 196 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 15 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 1850 : Return 219 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 9 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1854 : Return 278 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1858 : Return 279 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1880 : Return 186 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 5 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 1884 : Return 239 ' AssetBuilder: ramp loops need condp 31..239 (14 slots per ramp, F7=16..27); shade-15 red RGB(255,v,v) lighter than slot 174 (255,224,224); slot F23 shade 15, 240..254 being F21
+            Case 1885 : Return 212 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 2 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1946 : Return 274 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1955 : Return 276 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1958 : Return 275 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1966 : Return 277 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2038 : Return 226 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 2043 : Return 231 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 2044 : Return 249 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 10 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 2045 : Return 259 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2046 : Return 262 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2059 : Return 232 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 2060 : Return 234 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2087 : Return 2500 ' decided: first size of Table0Entries; ReDim Preserve to the loaded count follows
+            Case 2226 : Return 258 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2288 : Return 263 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2290 : Return 264 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2295 : Return 267 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2397 : Return 187 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 6 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 2399 : Return 197 ' AssetBuilder F23 shade 1 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 2402 : Return 207 ' AssetBuilder F23 shade 11 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 2422 : Return 252 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 13 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 2579 : Return 269 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2600 : Return 210 ' AssetBuilder F23 shade 14, decided: the slot after the F23 run (211..225 go to F20)
             Case 2610 : Return 251 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:371 (+1)
             Case 2773 : Return 237 ' machine: SampleSizeMath.vb:39
+            Case 2774 : Return 257 ' decided: AssetBuilder F2 grey, shade 1, placed in write order after white 255
+            Case 2821 : Return 261 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3145 : Return 281 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3173 : Return 228 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3175 : Return 236 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3189 : Return 247 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 8 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour grey 247 between 240 and white (F18 shade 14)
+            Case 3197 : Return 229 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3198 : Return 268 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 3208 : Return 1500 ' decided: first size of Table1Entries; ReDim Preserve to the loaded count follows
+            Case 3247 : Return 248 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 9 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
             Case 4721 : Return 2000 ' decided: GlobalState.ItemCapacity, sizes ReportItems only
         End Select

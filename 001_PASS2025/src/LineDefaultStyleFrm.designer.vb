@@ -199,6 +199,7 @@ Partial Class LineDefaultStyleFrm
         '
         'HeaderPanel
         '
+        Me.HeaderPanel.Dock = System.Windows.Forms.DockStyle.None
         Me.HeaderPanel.Location = New System.Drawing.Point(10, 116)
         Me.HeaderPanel.Name = "HeaderPanel"
         Me.HeaderPanel.Size = New System.Drawing.Size(60, 30)

@@ -392,6 +392,7 @@ Partial Class LineDefaultStyleFrm2
         'OptionsBackPanel
         '
         Me.OptionsBackPanel.Controls.Add(Me.FillOptionsPanel)
+        Me.OptionsBackPanel.Dock = System.Windows.Forms.DockStyle.None
         Me.OptionsBackPanel.Location = New System.Drawing.Point(10, 10)
         Me.OptionsBackPanel.Name = "OptionsBackPanel"
         Me.OptionsBackPanel.Size = New System.Drawing.Size(80, 56)

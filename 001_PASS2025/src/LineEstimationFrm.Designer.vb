@@ -124,7 +124,7 @@ Partial Class LineEstimationFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(955, 570)
+        Me.FormBackPanel.Size = New System.Drawing.Size(993, 570)
         Me.FormBackPanel.TabIndex = 0
         '
         'ButtonPanel
@@ -132,13 +132,13 @@ Partial Class LineEstimationFrm
         Me.ButtonPanel.Controls.Add(Me.CloseButton)
         Me.ButtonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.ButtonPanel.Name = "ButtonPanel"
-        Me.ButtonPanel.Size = New System.Drawing.Size(935, 44)
+        Me.ButtonPanel.Size = New System.Drawing.Size(973, 44)
         Me.ButtonPanel.TabIndex = 0
         '
         'CloseButton
         '
         Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CloseButton.Location = New System.Drawing.Point(845, 9)
+        Me.CloseButton.Location = New System.Drawing.Point(883, 9)
         Me.CloseButton.Name = "CloseButton"
         Me.CloseButton.Size = New System.Drawing.Size(90, 26)
         Me.CloseButton.TabIndex = 0
@@ -181,7 +181,7 @@ Partial Class LineEstimationFrm
         Me.MainSplitter.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitter.Name = "MainSplitter"
         Me.MainSplitter.SplitterDistance = 546
-        Me.MainSplitter.Size = New System.Drawing.Size(955, 570)
+        Me.MainSplitter.Size = New System.Drawing.Size(993, 570)
         Me.MainSplitter.TabIndex = 1
         '
         'BlueBorderPanel
@@ -579,7 +579,7 @@ Partial Class LineEstimationFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(955, 570)
+        Me.ClientSize = New System.Drawing.Size(993, 570)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class LineFormatFrm
     Inherits System.Windows.Forms.Form
 
@@ -281,14 +282,14 @@ Partial Class LineFormatFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(721, 900)
+        Me.FormBackPanel.Size = New System.Drawing.Size(759, 900)
         Me.FormBackPanel.TabIndex = 0
         '
         'FooterPanel
         '
         Me.FooterPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.FooterPanel.Name = "FooterPanel"
-        Me.FooterPanel.Size = New System.Drawing.Size(701, 44)
+        Me.FooterPanel.Size = New System.Drawing.Size(739, 44)
         Me.FooterPanel.TabIndex = 0
         '
         'MainSplitContainer
@@ -514,7 +515,7 @@ Partial Class LineFormatFrm
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 554
-        Me.MainSplitContainer.Size = New System.Drawing.Size(721, 900)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(759, 900)
         Me.MainSplitContainer.TabIndex = 1
         '
         'FormLabel01
@@ -2387,7 +2388,7 @@ Partial Class LineFormatFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(721, 900)
+        Me.ClientSize = New System.Drawing.Size(759, 900)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class LineFormatFrm1
     Inherits System.Windows.Forms.Form
 
@@ -282,7 +283,7 @@ Partial Class LineFormatFrm1
         Me.PanelFormBack01.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelFormBack01.Name = "PanelFormBack01"
         Me.PanelFormBack01.Padding = New System.Windows.Forms.Padding(10)
-        Me.PanelFormBack01.Size = New System.Drawing.Size(681, 900)
+        Me.PanelFormBack01.Size = New System.Drawing.Size(719, 900)
         Me.PanelFormBack01.TabIndex = 0
         '
         'MainSplitContainer
@@ -508,7 +509,7 @@ Partial Class LineFormatFrm1
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 534
-        Me.MainSplitContainer.Size = New System.Drawing.Size(681, 900)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(719, 900)
         Me.MainSplitContainer.TabIndex = 0
         '
         'LineFormatLabel01
@@ -2399,7 +2400,7 @@ Partial Class LineFormatFrm1
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(681, 900)
+        Me.ClientSize = New System.Drawing.Size(719, 900)
         Me.Controls.Add(Me.PanelFormBack01)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

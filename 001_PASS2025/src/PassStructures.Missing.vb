@@ -404,4 +404,687 @@ Partial Module PassStructures
         Public Sigma As Double
     End Structure
 
+    Partial Public Structure PrecisionInputs
+        ' The callers reach the numbered slots by their original names, which run in step with the declaration
+        ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
+        ' arxk .. arxo, Value1 .. Value16 are arxp .. arye, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
+        ' arxo is the column index, arxy (Value10, after N1) the second group size, arxk the hypothesis.
+        Public Property arxk As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property arxl As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property arxm As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property arxn As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property arxo As Integer
+            Get
+                Return Flag5
+            End Get
+            Set(value As Integer)
+                Flag5 = value
+            End Set
+        End Property
+
+        Public Property arxp As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property arxq As Double
+            Get
+                Return Value2
+            End Get
+            Set(value As Double)
+                Value2 = value
+            End Set
+        End Property
+
+        Public Property arxr As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property arxs As Double
+            Get
+                Return Value4
+            End Get
+            Set(value As Double)
+                Value4 = value
+            End Set
+        End Property
+
+        Public Property arxt As Double
+            Get
+                Return Value5
+            End Get
+            Set(value As Double)
+                Value5 = value
+            End Set
+        End Property
+
+        Public Property arxu As Double
+            Get
+                Return Value6
+            End Get
+            Set(value As Double)
+                Value6 = value
+            End Set
+        End Property
+
+        Public Property arxv As Double
+            Get
+                Return Value7
+            End Get
+            Set(value As Double)
+                Value7 = value
+            End Set
+        End Property
+
+        Public Property arxw As Double
+            Get
+                Return Value8
+            End Get
+            Set(value As Double)
+                Value8 = value
+            End Set
+        End Property
+
+        Public Property arxx As Double
+            Get
+                Return Value9
+            End Get
+            Set(value As Double)
+                Value9 = value
+            End Set
+        End Property
+
+        Public Property arxy As Double
+            Get
+                Return Value10
+            End Get
+            Set(value As Double)
+                Value10 = value
+            End Set
+        End Property
+
+        Public Property arxz As Double
+            Get
+                Return Value11
+            End Get
+            Set(value As Double)
+                Value11 = value
+            End Set
+        End Property
+
+        Public Property arya As Double
+            Get
+                Return Value12
+            End Get
+            Set(value As Double)
+                Value12 = value
+            End Set
+        End Property
+
+        Public Property aryb As Double
+            Get
+                Return Value13
+            End Get
+            Set(value As Double)
+                Value13 = value
+            End Set
+        End Property
+
+        Public Property aryc As Double
+            Get
+                Return Value14
+            End Get
+            Set(value As Double)
+                Value14 = value
+            End Set
+        End Property
+
+        Public Property aryd As Double
+            Get
+                Return Value15
+            End Get
+            Set(value As Double)
+                Value15 = value
+            End Set
+        End Property
+
+        Public Property arye As Double
+            Get
+                Return Value16
+            End Get
+            Set(value As Double)
+                Value16 = value
+            End Set
+        End Property
+
+        Public Property aryf As Integer
+            Get
+                Return Flag6
+            End Get
+            Set(value As Integer)
+                Flag6 = value
+            End Set
+        End Property
+
+        Public Property aryg As Double
+            Get
+                Return Value17
+            End Get
+            Set(value As Double)
+                Value17 = value
+            End Set
+        End Property
+
+        Public Property aryh As Double
+            Get
+                Return Value18
+            End Get
+            Set(value As Double)
+                Value18 = value
+            End Set
+        End Property
+
+        Public Property aryi As Double
+            Get
+                Return Value19
+            End Get
+            Set(value As Double)
+                Value19 = value
+            End Set
+        End Property
+
+        Public Property aryj As Double
+            Get
+                Return Value20
+            End Get
+            Set(value As Double)
+                Value20 = value
+            End Set
+        End Property
+
+        Public Property aryk As Double
+            Get
+                Return Value21
+            End Get
+            Set(value As Double)
+                Value21 = value
+            End Set
+        End Property
+    End Structure
+
+    Partial Public Structure EquivalenceInputSet
+        ' The obfuscated names run in step with the whole declaration, starting with Children as aryl (just
+        ' after PrecisionInputs' aryk): Flag1 is arym, Flag2 arys, Value1 arzi, Flag14 .. Flag17 asad .. asag,
+        ' AltHypo asah, AltHypoDirection asai, Flag18 .. Flag24 asaj .. asap.
+        ' Roles, from the solvers: arys (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
+        ' ratio, 2 a total and a share); asad (Flag14) non-zero uses the normal rather than the t
+        ' distribution; asae (Flag15) non-zero takes the second standard deviation equal to the first;
+        ' asag (Flag17) is the tail code (1 upper, 2 lower, other two-sided) derived from asah or asai;
+        ' asak (Flag19) says which of the two (hypothesis or direction) was entered, and in the
+        ' share-entry case how the share is given.
+        Public Property arym As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property arys As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property arzi As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property asad As Integer
+            Get
+                Return Flag14
+            End Get
+            Set(value As Integer)
+                Flag14 = value
+            End Set
+        End Property
+
+        Public Property asae As Integer
+            Get
+                Return Flag15
+            End Get
+            Set(value As Integer)
+                Flag15 = value
+            End Set
+        End Property
+
+        Public Property asag As Integer
+            Get
+                Return Flag17
+            End Get
+            Set(value As Integer)
+                Flag17 = value
+            End Set
+        End Property
+
+        Public Property asah As PASS_2025.Enums._AltHypo2
+            Get
+                Return AltHypo
+            End Get
+            Set(value As PASS_2025.Enums._AltHypo2)
+                AltHypo = value
+            End Set
+        End Property
+
+        Public Property asai As PASS_2025.Enums._AltHypoDirection2
+            Get
+                Return AltHypoDirection
+            End Get
+            Set(value As PASS_2025.Enums._AltHypoDirection2)
+                AltHypoDirection = value
+            End Set
+        End Property
+
+        Public Property asak As Integer
+            Get
+                Return Flag19
+            End Get
+            Set(value As Integer)
+                Flag19 = value
+            End Set
+        End Property
+
+        Public Property asap As Integer
+            Get
+                Return Flag24
+            End Get
+            Set(value As Integer)
+                Flag24 = value
+            End Set
+        End Property
+
+        ' The same slots under the names the other solver and report files give them.
+        Public Property HypothesisCode As Integer
+            Get
+                Return Flag17
+            End Get
+            Set(value As Integer)
+                Flag17 = value
+            End Set
+        End Property
+
+        Public Property TailCode As Integer
+            Get
+                Return Flag17
+            End Get
+            Set(value As Integer)
+                Flag17 = value
+            End Set
+        End Property
+
+        Public Property Sides As Integer
+            Get
+                Return Flag17
+            End Get
+            Set(value As Integer)
+                Flag17 = value
+            End Set
+        End Property
+
+        Public Property UseNormal As Integer
+            Get
+                Return Flag14
+            End Get
+            Set(value As Integer)
+                Flag14 = value
+            End Set
+        End Property
+
+        Public Property EqualVariances As Integer
+            Get
+                Return Flag15
+            End Get
+            Set(value As Integer)
+                Flag15 = value
+            End Set
+        End Property
+
+        Public Property CopyValue As Integer
+            Get
+                Return Flag15
+            End Get
+            Set(value As Integer)
+                Flag15 = value
+            End Set
+        End Property
+
+        Public Property AllocationMode As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property ValueKind As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property InputMode As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property InputType As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property DirectionSource As Integer
+            Get
+                Return Flag19
+            End Get
+            Set(value As Integer)
+                Flag19 = value
+            End Set
+        End Property
+
+        Public Property ScaleKind As Integer
+            Get
+                Return Flag19
+            End Get
+            Set(value As Integer)
+                Flag19 = value
+            End Set
+        End Property
+
+        Public Property AltHypothesis As PASS_2025.Enums._AltHypo2
+            Get
+                Return AltHypo
+            End Get
+            Set(value As PASS_2025.Enums._AltHypo2)
+                AltHypo = value
+            End Set
+        End Property
+
+        Public Property AltDirection As PASS_2025.Enums._AltHypoDirection2
+            Get
+                Return AltHypoDirection
+            End Get
+            Set(value As PASS_2025.Enums._AltHypoDirection2)
+                AltHypoDirection = value
+            End Set
+        End Property
+    End Structure
+
+    Partial Public Structure SampleStats
+        ' The 2x2-table names the proportion routines use for the numbered slots: N2 is StatValue1 (between N1
+        ' and N), the four cells X11, X12, X21, X22 (successes and failures of group 1, then of group 2) are
+        ' StatValue2 .. StatValue5, also called A, B, C, D and Success1, Failure1, Success2, Failure2; the
+        ' zero-cell rule ZeroMethod is StatFlag1 and its amount is StatTail. NormalizeTable then leaves the
+        ' two group proportions in StatScale and StatShift and the pooled one in P.
+        Public Property N2 As Double
+            Get
+                Return StatValue1
+            End Get
+            Set(value As Double)
+                StatValue1 = value
+            End Set
+        End Property
+
+        Public Property X11 As Double
+            Get
+                Return StatValue2
+            End Get
+            Set(value As Double)
+                StatValue2 = value
+            End Set
+        End Property
+
+        Public Property X12 As Double
+            Get
+                Return StatValue3
+            End Get
+            Set(value As Double)
+                StatValue3 = value
+            End Set
+        End Property
+
+        Public Property X21 As Double
+            Get
+                Return StatValue4
+            End Get
+            Set(value As Double)
+                StatValue4 = value
+            End Set
+        End Property
+
+        Public Property X22 As Double
+            Get
+                Return StatValue5
+            End Get
+            Set(value As Double)
+                StatValue5 = value
+            End Set
+        End Property
+
+        Public Property A As Double
+            Get
+                Return StatValue2
+            End Get
+            Set(value As Double)
+                StatValue2 = value
+            End Set
+        End Property
+
+        Public Property B As Double
+            Get
+                Return StatValue3
+            End Get
+            Set(value As Double)
+                StatValue3 = value
+            End Set
+        End Property
+
+        Public Property C As Double
+            Get
+                Return StatValue4
+            End Get
+            Set(value As Double)
+                StatValue4 = value
+            End Set
+        End Property
+
+        Public Property D As Double
+            Get
+                Return StatValue5
+            End Get
+            Set(value As Double)
+                StatValue5 = value
+            End Set
+        End Property
+
+        Public Property Success1 As Double
+            Get
+                Return StatValue2
+            End Get
+            Set(value As Double)
+                StatValue2 = value
+            End Set
+        End Property
+
+        Public Property Failure1 As Double
+            Get
+                Return StatValue3
+            End Get
+            Set(value As Double)
+                StatValue3 = value
+            End Set
+        End Property
+
+        Public Property Success2 As Double
+            Get
+                Return StatValue4
+            End Get
+            Set(value As Double)
+                StatValue4 = value
+            End Set
+        End Property
+
+        Public Property Failure2 As Double
+            Get
+                Return StatValue5
+            End Get
+            Set(value As Double)
+                StatValue5 = value
+            End Set
+        End Property
+
+        Public Property ZeroMethod As Integer
+            Get
+                Return StatFlag1
+            End Get
+            Set(value As Integer)
+                StatFlag1 = value
+            End Set
+        End Property
+    End Structure
+
+    Partial Public Structure MomentStats
+        ' The names ModelFormulas.ComputeProbabilityBounds and NumericalMethods.ComputeRecurrence give the
+        ' leading slots: the integration range LowerBound, UpperBound (Value1, Value2), the accuracy Tolerance
+        ' (Value3), then MethodCode and IterationLimit (Flag1, Flag2); A and B keep their names.
+        Public Property LowerBound As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property UpperBound As Double
+            Get
+                Return Value2
+            End Get
+            Set(value As Double)
+                Value2 = value
+            End Set
+        End Property
+
+        Public Property Tolerance As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property MethodCode As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property IterationLimit As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+    End Structure
+
+    Partial Public Structure NoninferiorityInputs
+        ' N2 is the slot after N1 (Value25), as in the other input records.
+        Public Property N2 As Double
+            Get
+                Return Value25
+            End Get
+            Set(value As Double)
+                Value25 = value
+            End Set
+        End Property
+
+        ' Each remaining name is used by one solver family only (BoundsCalculator, StrataBounds,
+        ' SurvivalPowerSolver): its LoadInputs reads the column given by Column or ColumnIndex into them and
+        ' its ComputePower uses them. The codes (column, input mode, method, sides, status) are integers set
+        ' by the caller or the loader; the rest are numbers.
+        Public Column, ColumnIndex, InputMode, Method, Sides, Metric, TestMethod, Status, Counter, ErrorCode, WarningCode, AltHypo As Integer
+        Public Hazard1, Mean1, Mean2, AccrualTime, HistEvents, NewEvents, SD1, SD2 As Double
+        Public P2, Factor, P1, Hazard0, HazardRatio, TotalTime, ResultPower, ResultBeta As Double
+        Public Prob1, Prob2, ResultN1, ResultN2, ZAlpha, MeanDiff, PowerResult, BetaResult As Double
+        Public Level1, Level2, Output1, Output2, ZCritical, Difference, HistAlpha, TotalEvents As Double
+        Public HistBeta, ComputedBeta, ComputedPower, Aux1, Aux2, Aux3 As Double
+    End Structure
+
 End Module

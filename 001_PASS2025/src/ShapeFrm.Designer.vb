@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ShapeFrm
     Inherits System.Windows.Forms.Form
 
@@ -348,7 +349,7 @@ Partial Class ShapeFrm
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10, 10, 10, 46)
-        Me.FormBackPanel.Size = New System.Drawing.Size(645, 900)
+        Me.FormBackPanel.Size = New System.Drawing.Size(683, 900)
         Me.FormBackPanel.TabIndex = 0
         '
         'splitContainer1
@@ -406,7 +407,7 @@ Partial Class ShapeFrm
         Me.splitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.splitContainer1.Name = "splitContainer1"
         Me.splitContainer1.SplitterDistance = 538
-        Me.splitContainer1.Size = New System.Drawing.Size(645, 900)
+        Me.splitContainer1.Size = New System.Drawing.Size(683, 900)
         Me.splitContainer1.TabIndex = 0
         '
         'ShapePanel
@@ -2936,7 +2937,7 @@ Partial Class ShapeFrm
         'CloseButton
         '
         Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CloseButton.Location = New System.Drawing.Point(535, 864)
+        Me.CloseButton.Location = New System.Drawing.Point(573, 864)
         Me.CloseButton.Name = "CloseButton"
         Me.CloseButton.Size = New System.Drawing.Size(90, 26)
         Me.CloseButton.TabIndex = 1
@@ -3072,7 +3073,7 @@ Partial Class ShapeFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(645, 900)
+        Me.ClientSize = New System.Drawing.Size(683, 900)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

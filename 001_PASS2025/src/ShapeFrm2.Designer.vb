@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ShapeFrm2
     Inherits System.Windows.Forms.Form
 
@@ -351,7 +352,7 @@ Partial Class ShapeFrm2
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10, 10, 10, 46)
-        Me.FormBackPanel.Size = New System.Drawing.Size(1171, 900)
+        Me.FormBackPanel.Size = New System.Drawing.Size(1200, 900)
         Me.FormBackPanel.TabIndex = 0
         '
         'MainSplitContainer
@@ -399,7 +400,7 @@ Partial Class ShapeFrm2
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 530
-        Me.MainSplitContainer.Size = New System.Drawing.Size(1171, 900)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(1200, 900)
         Me.MainSplitContainer.TabIndex = 0
         '
         'ActionButton01
@@ -2903,7 +2904,7 @@ Partial Class ShapeFrm2
         'CloseButton
         '
         Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CloseButton.Location = New System.Drawing.Point(1061, 864)
+        Me.CloseButton.Location = New System.Drawing.Point(1090, 864)
         Me.CloseButton.Name = "CloseButton"
         Me.CloseButton.Size = New System.Drawing.Size(90, 26)
         Me.CloseButton.TabIndex = 1
@@ -2979,7 +2980,7 @@ Partial Class ShapeFrm2
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(1171, 900)
+        Me.ClientSize = New System.Drawing.Size(1200, 900)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

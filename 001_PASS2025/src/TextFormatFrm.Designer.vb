@@ -121,6 +121,7 @@ Partial Class TextFormatFrm
         '
         'SecondBackPanel
         '
+        Me.SecondBackPanel.Dock = System.Windows.Forms.DockStyle.None
         Me.SecondBackPanel.Location = New System.Drawing.Point(10, 62)
         Me.SecondBackPanel.Name = "SecondBackPanel"
         Me.SecondBackPanel.Size = New System.Drawing.Size(60, 30)

@@ -325,6 +325,7 @@ Partial Class TextFormatFrm2
         '
         'RightFormBack
         '
+        Me.RightFormBack.Dock = System.Windows.Forms.DockStyle.None
         Me.RightFormBack.Location = New System.Drawing.Point(10, 40)
         Me.RightFormBack.Name = "RightFormBack"
         Me.RightFormBack.Size = New System.Drawing.Size(60, 30)

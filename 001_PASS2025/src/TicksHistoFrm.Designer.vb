@@ -99,7 +99,7 @@ Partial Class TicksHistoFrm
         Me.FormBackPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel2.Name = "FormBackPanel2"
         Me.FormBackPanel2.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel2.Size = New System.Drawing.Size(925, 590)
+        Me.FormBackPanel2.Size = New System.Drawing.Size(963, 590)
         Me.FormBackPanel2.TabIndex = 0
         '
         'ButtonsPanel2
@@ -108,13 +108,13 @@ Partial Class TicksHistoFrm
         Me.ButtonsPanel2.Controls.Add(Me.ResetButton2)
         Me.ButtonsPanel2.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.ButtonsPanel2.Name = "ButtonsPanel2"
-        Me.ButtonsPanel2.Size = New System.Drawing.Size(905, 44)
+        Me.ButtonsPanel2.Size = New System.Drawing.Size(943, 44)
         Me.ButtonsPanel2.TabIndex = 0
         '
         'ApplyButton2
         '
         Me.ApplyButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ApplyButton2.Location = New System.Drawing.Point(719, 9)
+        Me.ApplyButton2.Location = New System.Drawing.Point(757, 9)
         Me.ApplyButton2.Name = "ApplyButton2"
         Me.ApplyButton2.Size = New System.Drawing.Size(90, 26)
         Me.ApplyButton2.TabIndex = 0
@@ -123,7 +123,7 @@ Partial Class TicksHistoFrm
         'ResetButton2
         '
         Me.ResetButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ResetButton2.Location = New System.Drawing.Point(815, 9)
+        Me.ResetButton2.Location = New System.Drawing.Point(853, 9)
         Me.ResetButton2.Name = "ResetButton2"
         Me.ResetButton2.Size = New System.Drawing.Size(90, 26)
         Me.ResetButton2.TabIndex = 1
@@ -173,7 +173,7 @@ Partial Class TicksHistoFrm
         Me.ContentSplitter2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentSplitter2.Name = "ContentSplitter2"
         Me.ContentSplitter2.SplitterDistance = 558
-        Me.ContentSplitter2.Size = New System.Drawing.Size(925, 590)
+        Me.ContentSplitter2.Size = New System.Drawing.Size(963, 590)
         Me.ContentSplitter2.TabIndex = 1
         '
         'AccentBorderPanel2
@@ -487,7 +487,7 @@ Partial Class TicksHistoFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(925, 590)
+        Me.ClientSize = New System.Drawing.Size(963, 590)
         Me.Controls.Add(Me.FormBackPanel2)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -81,14 +81,14 @@ Partial Class TicksScaleNumberFrm2
         Me.FormBackPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.FormBackPanel.Size = New System.Drawing.Size(645, 534)
+        Me.FormBackPanel.Size = New System.Drawing.Size(683, 534)
         Me.FormBackPanel.TabIndex = 0
         '
         'BottomPanel
         '
         Me.BottomPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.BottomPanel.Name = "BottomPanel"
-        Me.BottomPanel.Size = New System.Drawing.Size(625, 44)
+        Me.BottomPanel.Size = New System.Drawing.Size(663, 44)
         Me.BottomPanel.TabIndex = 0
         '
         'MainSplitContainer
@@ -126,7 +126,7 @@ Partial Class TicksScaleNumberFrm2
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
         Me.MainSplitContainer.SplitterDistance = 518
-        Me.MainSplitContainer.Size = New System.Drawing.Size(645, 534)
+        Me.MainSplitContainer.Size = New System.Drawing.Size(683, 534)
         Me.MainSplitContainer.TabIndex = 1
         '
         'BlueBorderPanel
@@ -365,7 +365,7 @@ Partial Class TicksScaleNumberFrm2
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ClientSize = New System.Drawing.Size(645, 534)
+        Me.ClientSize = New System.Drawing.Size(683, 534)
         Me.Controls.Add(Me.FormBackPanel)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
