@@ -80,9 +80,11 @@ Module ConstantTable2
     End Function
 
     ''' <summary>
-    ''' The values are distinct. 0 to 331 are all taken except 241 and 321 (AssetBuilder palette slots
-    ''' that no index names), so a value worked out later for an index not listed here lies above 331
-    ''' or is 241 or 321. AssetBuilder's 331-slot palette (slots 0..330) is read off InitPalette and
+    ''' The values are distinct. 0 to 331 are all taken (241 and 321, the two AssetBuilder palette
+    ''' slots that no palette index names, went to FormBuilder's CHV(527) colinfo slots), so a value
+    ''' worked out later for an index not listed here lies above 331. FormBuilder's decided values sit
+    ''' in 332..380, 450 and 401..562 (colinfo slots 332..351, Case labels 353 and 360..362, item
+    ''' numbers 401 up); ExpiryStatus's Case CHV(3960)+0..6 takes 370..376. AssetBuilder's 331-slot palette (slots 0..330) is read off InitPalette and
     ''' BuildTileMap: 0..181 generated, 182..196 F22, 197..210 and 239 F23, 211..225 F20, 226..237 the
     ''' shade-15 extras, 240..254 F21, 255 white, 256..314 the fixed colours in write order, 315..329
     ''' F5, 330 the top slot (F = family number in BuildTileMap). "machine" values are forced by the
@@ -162,6 +164,7 @@ Module ConstantTable2
             Case 72 : Return 331 ' decided (moved from 90, which CHV(98) holds: AssetBuilder slot 90): sizes GlobalState.IndexTable, title slot in layout arrays; 0..330 are taken, so the lowest free value
             Case 76 : Return 101 ' AssetBuilder shade-4 list: F13 = 98+3; colour (126,101,0) between (128,128,0) and (128,64,0) in the 128 hue wheel
             Case 77 : Return 316 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 2, placed after the fixed colours
+            Case 79 : Return 401 ' decided: FormBuilder.vb:400 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 80 : Return 128 ' machine: CoxRegSolveFor.vb:83
             Case 81 : Return 129 ' AssetBuilder shade-4 list: F15 = 126+3
             Case 82 : Return 124 ' machine: SampleSizeMath.vb:210
@@ -212,41 +215,57 @@ Module ConstantTable2
             Case 148 : Return 220 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 10 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 149 : Return 100 ' machine: ExtraPowerCalc.vb:393
             Case 152 : Return 323 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 9, placed after the fixed colours
+            Case 155 : Return 402 ' decided: FormBuilder.vb:862 BuildLabelSpin value1, stored in the item's DataArray (+1); distinct
             Case 156 : Return 256 ' decided: AssetBuilder F3 grey, shade 1, placed in write order after white 255
             Case 158 : Return 200 ' AssetBuilder F23 shade 4 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 159 : Return 272 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 160 : Return 270 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 161 : Return 403 ' decided: FormBuilder.vb:862 BuildLabelSpin value2, stored in the item's DataArray; distinct
             Case 164 : Return 88 ' array fill: ColorChooserFrm.3.vb:151 ColorChooserFrm.3.vb:269
             Case 166 : Return 89 ' array fill: ColorChooserFrm.3.vb:19(bound) ColorChooserFrm.3.vb:155(bound)
             Case 169 : Return 245 ' machine: clsCrsStudyMethods.vb:96
             Case 170 : Return 57 ' array fill: ColorChooserFrm.3.vb:108 ColorChooserFrm.3.vb:232
             Case 173 : Return 115 ' machine: CrMatchPairSolver.vb:448
+            Case 174 : Return 404 ' decided: FormBuilder.vb:84 BuildRangeButton value1, stored in the item's DataArray (+6); distinct
+            Case 175 : Return 405 ' decided: FormBuilder.vb:526 BuildRangeButton value2, stored in the item's DataArray (+2); distinct
+            Case 176 : Return 406 ' decided: FormBuilder.vb:453 BuildRangeButton value2, stored in the item's DataArray (+3); distinct
             Case 177 : Return 222 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 12 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (255,191,222)
+            Case 178 : Return 407 ' decided: FormBuilder.vb:760 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
             Case 180 : Return 310 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 181 : Return 408 ' decided: FormBuilder.vb:763 BuildRangeButton value1, stored in the item's DataArray (+2); distinct
+            Case 187 : Return 409 ' decided: FormBuilder.vb:152 BuildFullButtonHeight value1, stored in the item's DataArray (+8); distinct
             Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
             Case 191 : Return 180 ' machine: ApproximationMath.6.vb:392 BoundCalculator2.vb:28 (+19)
+            Case 192 : Return 410 ' decided: FormBuilder.vb:803 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
+            Case 194 : Return 241 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:316); must lie within 0..colcount = CHV(253) and be distinct
             Case 198 : Return 74 ' array fill: ColorChooserFrm.3.vb:133 ColorChooserFrm.3.vb:253
             Case 199 : Return 75 ' array fill: ColorChooserFrm.3.vb:134 ColorChooserFrm.3.vb:254
             Case 203 : Return 85 ' array fill: ColorChooserFrm.3.vb:148 ColorChooserFrm.3.vb:266
             Case 204 : Return 86 ' array fill: ColorChooserFrm.3.vb:149 ColorChooserFrm.3.vb:267
             Case 206 : Return 60 ' array fill: ColorChooserFrm.3.vb:111 ColorChooserFrm.3.vb:235
+            Case 207 : Return 411 ' decided: FormBuilder.vb:114 BuildLabelTextBasic value2, stored in the item's DataArray (+5); distinct
             Case 208 : Return 179 ' machine: AlternateShapeCalculator.vb:59 ArmParameterReader.vb:27 (+12)
             Case 209 : Return 94 ' AssetBuilder shade-11 list: F12 = 84+10; colour (0,94,190) F2 azure
+            Case 210 : Return 412 ' decided: FormBuilder.vb:145 MakeTitle value2, stored in the item's DataArray (+67); distinct
+            Case 211 : Return 413 ' decided: FormBuilder.vb:145 MakeTitle value3, stored in the item's DataArray (+35); distinct
             Case 212 : Return 95 ' AssetBuilder shade-12 list: F12 = 84+11; colour (0,95,126) F1 and (95,0,192) F2
             Case 213 : Return 42 ' array fill: ColorChooserFrm.3.vb:85 ColorChooserFrm.3.vb:213
             Case 214 : Return 68 ' array fill: ColorChooserFrm.3.vb:123 ColorChooserFrm.3.vb:245
             Case 215 : Return 142 ' machine: CoxRegIRR.vb:211 DetailSolver.vb:133 (+3)
             Case 218 : Return 170 ' machine: ApproximationMath.6.vb:27 ApproximationMath.6.vb:363 (+17)
+            Case 219 : Return 414 ' decided: FormBuilder.vb:161 MakeFooter value3, stored in the item's DataArray (+31); distinct
             Case 220 : Return 93 ' AssetBuilder shade-10 list: F12 = 84+9
             Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
             Case 233 : Return 164 ' machine: PowerStepsA.vb:231 PowerStepsA.vb:316 (+3)
             Case 236 : Return 163 ' machine: CellMetricCalculator.vb:19 CellMetricCalculator.vb:157 (+4)
             Case 238 : Return 165 ' machine: Block15.vb:38 Block15.vb:669 (+6)
+            Case 242 : Return 364 ' decided: FormBuilder.vb:889 SetPageLayout page id (CHV(575) branch); page ids are only stored (PanelState.NewPageCore)
             Case 245 : Return 185 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 4 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 248 : Return 66 ' array fill: ColorChooserFrm.3.vb:121 ColorChooserFrm.3.vb:243
             Case 249 : Return 77 ' array fill: ColorChooserFrm.3.vb:136 ColorChooserFrm.3.vb:256
             Case 251 : Return 67 ' array fill: ColorChooserFrm.3.vb:122 ColorChooserFrm.3.vb:244
             Case 252 : Return 83 ' array fill: ColorChooserFrm.3.vb:146 ColorChooserFrm.3.vb:264
+            Case 253 : Return 351 ' decided: FormBuilder CHV(527) branch colcount (FormBuilder.vb:212) and its top slot (FormatDefault, :287), as colcount is the top slot in the other branches; >= every slot of the branch (max 350)
             Case 258 : Return 56 ' array fill: ColorChooserFrm.3.vb:103 ColorChooserFrm.3.vb:229
             Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
             Case 262 : Return 167 ' machine: Block15.vb:459 Block15.vb:768 (+6)
@@ -275,12 +294,14 @@ Module ConstantTable2
             Case 301 : Return 314 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 303 : Return 125 ' AssetBuilder shade-14 list: F14 blue = 112+13, end of F14 range
             Case 304 : Return 295 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 305 : Return 415 ' decided: FormBuilder.vb:115 BuildLabelTextBasic value2, stored in the item's DataArray; distinct
             Case 306 : Return 240 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 1 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 307 : Return 302 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 309 : Return 140 ' machine: PowerAnalysisHelpers.vb:804 PowerCalculations14.vb:201 (+4)
             Case 316 : Return 221 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 11 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 328 : Return 122 ' machine: MenuBuilder.vb:14
             Case 329 : Return 123 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:726
+            Case 330 : Return 416 ' decided: FormBuilder.vb:257 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
             Case 335 : Return 126 ' machine: clsCrsStudyMethods.vb:371
             Case 336 : Return 127 ' AssetBuilder shade-2 list: F15 = ramp 126 +1; colours (63,0,127),(0,63,127) in the 128 family
             Case 338 : Return 110 ' machine: ExtraPowerCalc.vb:149 ExtraPowerCalc.vb:517
@@ -294,9 +315,15 @@ Module ConstantTable2
             Case 386 : Return 224 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 14 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (224,192,255)
             Case 395 : Return 292 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 398 : Return 320 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 6, placed after the fixed colours
+            Case 412 : Return 417 ' decided: FormBuilder.vb:990 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 416 : Return 218 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 8 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (192,255,218)
             Case 420 : Return 105 ' machine: ExtraPowerCalc.vb:291
+            Case 454 : Return 450 ' decided: FormBuilder.vb:1142 LayoutColumns left edge of the second button column (sibling CHV(264) = 325); also FormLayoutBuilder2 fieldCount
             Case 458 : Return 27 ' machine: ChartSerializer.4.vb:278 ChartSerializer.4.vb:291 (+9)
+            Case 463 : Return 418 ' decided: FormBuilder.vb:968 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 465 : Return 419 ' decided: FormBuilder.vb:976 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
+            Case 467 : Return 420 ' decided: FormBuilder.vb:972 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 471 : Return 421 ' decided: FormBuilder.vb:460 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 472 : Return 145 ' machine: DetailSolver.vb:305 PowerCalculator19.vb:211
             Case 476 : Return 260 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 499 : Return 106 ' machine: ExtraPowerCalc.vb:124 ExtraPowerCalc.vb:459
@@ -312,23 +339,50 @@ Module ConstantTable2
             Case 525 : Return 149 ' machine: PowerAnalysisHelpers.vb:222 PowerCalculations14.vb:91 (+3)
             Case 526 : Return 168 ' machine: PanelSolver3.vb:307 PowerProp2CalcB.vb:83
             Case 527 : Return 169 ' machine: PanelSolver3.vb:79 PlugIns_Air.vb:74 (+5)
+            Case 538 : Return 321 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:420); must lie within 0..colcount = CHV(253) and be distinct
+            Case 539 : Return 332 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:356); must lie within 0..colcount = CHV(253) and be distinct
+            Case 540 : Return 333 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:421); must lie within 0..colcount = CHV(253) and be distinct
             Case 541 : Return 1000 ' decided: iteration cap in ApproximationMath, preset Table7/Table15 size in ResourceBootstrap
+            Case 558 : Return 334 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:257); must lie within 0..colcount = CHV(253) and be distinct
+            Case 563 : Return 335 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:264); must lie within 0..colcount = CHV(253) and be distinct
+            Case 571 : Return 336 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:412); must lie within 0..colcount = CHV(253) and be distinct
+            Case 572 : Return 337 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:305); must lie within 0..colcount = CHV(253) and be distinct
+            Case 575 : Return 360 ' decided: FormBuilder BuildFormFields Case CHV(575) To CHV(575)+2 (FormBuilder.vb:883), variants code-360 = 0..2; 360..362 clear of the other labels
+            Case 577 : Return 338 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:258); must lie within 0..colcount = CHV(253) and be distinct
+            Case 579 : Return 339 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:411); must lie within 0..colcount = CHV(253) and be distinct
+            Case 581 : Return 340 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:256); must lie within 0..colcount = CHV(253) and be distinct
             Case 584 : Return 195 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 14 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 591 : Return 422 ' decided: FormBuilder.vb:908 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 599 : Return 423 ' decided: FormBuilder.vb:910 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 600 : Return 424 ' decided: FormBuilder.vb:967 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 614 : Return 188 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 7 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 615 : Return 189 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 8 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 629 : Return 363 ' decided: FormBuilder.vb:785 SetPageLayout page id (CHV(744) branch); page ids are only stored (PanelState.NewPageCore)
             Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
             Case 633 : Return 183 ' machine: ApproximationMath.6.vb:62 ApproximationMath.6.vb:869 (+24)
             Case 634 : Return 113 ' machine: ExtraPowerCalc.vb:180
             Case 636 : Return 176 ' machine: ApproximationMath.6.vb:818 ArmParameterReader.vb:235 (+21)
             Case 637 : Return 184 ' machine: ButtonSetLoader.12.vb:263 CommandBuilder.vb:99 (+12)
+            Case 641 : Return 425 ' decided: FormBuilder.vb:257 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 644 : Return 84 ' array fill: ColorChooserFrm.3.vb:147 ColorChooserFrm.3.vb:265
+            Case 645 : Return 426 ' decided: FormBuilder.vb:274 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
+            Case 646 : Return 427 ' decided: FormBuilder.vb:274 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 648 : Return 61 ' array fill: ColorChooserFrm.3.vb:112 ColorChooserFrm.3.vb:236
+            Case 649 : Return 428 ' decided: FormBuilder.vb:276 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
+            Case 650 : Return 429 ' decided: FormBuilder.vb:276 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 651 : Return 430 ' decided: FormBuilder.vb:421 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 652 : Return 431 ' decided: FormBuilder.vb:422 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 654 : Return 326 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 12, placed after the fixed colours
+            Case 658 : Return 341 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:265); must lie within 0..colcount = CHV(253) and be distinct
             Case 659 : Return 205 ' AssetBuilder F23 shade 9 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 670 : Return 432 ' decided: FormBuilder.vb:258 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 671 : Return 433 ' decided: FormBuilder.vb:273 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 672 : Return 434 ' decided: FormBuilder.vb:275 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 674 : Return 102 ' AssetBuilder shade-5 list: F13 = 98+4; colour (0,255,102) F3 spring green
             Case 678 : Return 181 ' machine: ApproximationMath.6.vb:194 ApproximationMath.6.vb:1088 (+8)
             Case 681 : Return 182 ' machine: ApproximationMath.6.vb:988 ButtonSetLoader.5.vb:497 (+13)
             Case 687 : Return 208 ' AssetBuilder F23 shade 12 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 691 : Return 342 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:276); must lie within 0..colcount = CHV(253) and be distinct
             Case 705 : Return 266 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 708 : Return 211 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 1 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 728 : Return 190 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 9 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. (190,0,89) F2)
@@ -336,16 +390,24 @@ Module ConstantTable2
             Case 730 : Return 192 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 11 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. 192, the 192 family F2)
             Case 731 : Return 193 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 12 = 181+shade; 182,183,184 machine-forced at shades 1-3; also a colour component (e.g. (193,225,255) F4)
             Case 732 : Return 194 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 13 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 734 : Return 343 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:422); must lie within 0..colcount = CHV(253) and be distinct
+            Case 736 : Return 344 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:275); must lie within 0..colcount = CHV(253) and be distinct
             Case 737 : Return 315 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 1, placed after the fixed colours
+            Case 739 : Return 345 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:308); must lie within 0..colcount = CHV(253) and be distinct
             Case 740 : Return 213 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 3 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 743 : Return 223 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 13 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 744 : Return 353 ' decided: FormBuilder BuildFormFields Case label (FormBuilder.vb:694); distinct from the labels 174,169,254,255,298 and 360..362
             Case 745 : Return 318 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 4, placed after the fixed colours
             Case 746 : Return 319 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 5, placed after the fixed colours
             Case 748 : Return 324 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 10, placed after the fixed colours
             Case 749 : Return 327 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 13, placed after the fixed colours
             Case 750 : Return 313 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 765 : Return 346 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:419); must lie within 0..colcount = CHV(253) and be distinct
             Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
             Case 768 : Return 104 ' machine: PanelBuilder.vb:501
+            Case 803 : Return 435 ' decided: FormBuilder.vb:834 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
+            Case 805 : Return 436 ' decided: FormBuilder.vb:96 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 806 : Return 437 ' decided: FormBuilder.vb:87 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
             Case 816 : Return 107 ' machine: ApproximationMath.8.vb:256
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
@@ -354,18 +416,24 @@ Module ConstantTable2
             Case 843 : Return 203 ' AssetBuilder F23 shade 7 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22; colour (255,203,0) F3 gold
             Case 845 : Return 199 ' AssetBuilder F23 shade 3 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 887 : Return 227 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 945 : Return 347 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:414); must lie within 0..colcount = CHV(253) and be distinct
             Case 953 : Return 255 ' machine-like: AssetBuilder InitPalette cube loop 63+32k must equal it for the 8-step inner loop (14-slot blocks 0..13 the swaps read); white RGB(255,255,255); slot 255 = F4 shade 1
             Case 956 : Return 243 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 4 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 963 : Return 209 ' AssetBuilder F23 shade 13 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
+            Case 980 : Return 438 ' decided: FormBuilder.vb:205 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 984 : Return 204 ' AssetBuilder F23 shade 8 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1000 : Return 109 ' machine: ExtraPowerCalc.vb:43 FormLayoutBuilder.vb:1305
             Case 1009 : Return 147 ' machine: PowerAnalysisHelpers.vb:600 PowerCalculator28.vb:190 (+3)
             Case 1067 : Return 244 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 5 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 1105 : Return 216 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 6 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1106 : Return 439 ' decided: FormBuilder.vb:865 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 1109 : Return 440 ' decided: FormBuilder.vb:834 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 1136 : Return 441 ' decided: FormBuilder.vb:1010 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 1146 : Return 148 ' machine: DetailSolver.vb:167 PowerCalculator19.vb:560 (+5)
             Case 1184 : Return 233 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
+            Case 1218 : Return 380 ' decided: FormBuilder.vb:1039 CreateField width (siblings CreateField(90|116|245, 60|100|120)); a plain field width
             Case 1290 : Return 280 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1300 : Return 282 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1302 : Return 283 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -375,6 +443,7 @@ Module ConstantTable2
             Case 1327 : Return 198 ' AssetBuilder F23 shade 2 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1358 : Return 79 ' array fill: ColorChooserFrm.3.vb:138 ColorChooserFrm.3.vb:258
             Case 1370 : Return 217 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 7 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; row-7 list has one of F5/F20 missing, taken as F20
+            Case 1460 : Return 442 ' decided: FormBuilder.vb:1020 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
             Case 1495 : Return 206 ' AssetBuilder F23 shade 10 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1514 : Return 400 ' decided (moved from 200, which is palette slot F23 shade 4 = CHV(158)): iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
             Case 1517 : Return 271 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -383,7 +452,10 @@ Module ConstantTable2
             Case 1529 : Return 242 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 3 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (255,242,191) F4
             Case 1542 : Return 254 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 15 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (0,191,254) F3 sky
             Case 1543 : Return 253 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 14 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (235,255,253) pastel
+            Case 1549 : Return 348 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:370); must lie within 0..colcount = CHV(253) and be distinct
             Case 1550 : Return 215 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 5 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
+            Case 1636 : Return 443 ' decided: FormBuilder.vb:545 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 1639 : Return 444 ' decided: FormBuilder.vb:547 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 1790 : Return 196 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 15 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 1850 : Return 219 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 9 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1854 : Return 278 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -395,6 +467,7 @@ Module ConstantTable2
             Case 1955 : Return 276 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1958 : Return 275 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1966 : Return 277 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1982 : Return 445 ' decided: FormBuilder.vb:400 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
             Case 2038 : Return 226 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2043 : Return 231 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2044 : Return 249 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 10 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
@@ -403,30 +476,149 @@ Module ConstantTable2
             Case 2059 : Return 232 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2060 : Return 234 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2087 : Return 2500 ' decided: first size of Table0Entries; ReDim Preserve to the loaded count follows
+            Case 2095 : Return 446 ' decided: FormBuilder.vb:742 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2171 : Return 447 ' decided: FormBuilder.vb:910 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2175 : Return 448 ' decided: FormBuilder.vb:972 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2183 : Return 449 ' decided: FormBuilder.vb:952 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2199 : Return 451 ' decided: FormBuilder.vb:908 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2201 : Return 452 ' decided: FormBuilder.vb:960 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2215 : Return 453 ' decided: FormBuilder.vb:967 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2217 : Return 454 ' decided: FormBuilder.vb:927 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2219 : Return 455 ' decided: FormBuilder.vb:982 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2220 : Return 456 ' decided: FormBuilder.vb:928 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2221 : Return 457 ' decided: FormBuilder.vb:929 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2226 : Return 258 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2228 : Return 458 ' decided: FormBuilder.vb:923 BuildTypedButtonLabel value3, stored in the item's DataArray; distinct
+            Case 2230 : Return 459 ' decided: FormBuilder.vb:934 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2232 : Return 460 ' decided: FormBuilder.vb:943 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2237 : Return 461 ' decided: FormBuilder.vb:924 BuildTypedButtonLabel value3, stored in the item's DataArray; distinct
+            Case 2241 : Return 462 ' decided: FormBuilder.vb:921 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 2244 : Return 463 ' decided: FormBuilder.vb:925 BuildTypedButtonLabel value3, stored in the item's DataArray; distinct
+            Case 2246 : Return 464 ' decided: FormBuilder.vb:935 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2250 : Return 465 ' decided: FormBuilder.vb:926 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2255 : Return 466 ' decided: FormBuilder.vb:922 BuildTypedButtonLabel value3, stored in the item's DataArray; distinct
+            Case 2261 : Return 467 ' decided: FormBuilder.vb:933 BuildTypedButtonLabel value3, stored in the item's DataArray; distinct
+            Case 2262 : Return 468 ' decided: FormBuilder.vb:931 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2263 : Return 469 ' decided: FormBuilder.vb:944 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2264 : Return 470 ' decided: FormBuilder.vb:987 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2271 : Return 471 ' decided: FormBuilder.vb:993 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2288 : Return 263 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2290 : Return 264 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2295 : Return 267 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2352 : Return 349 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:371); must lie within 0..colcount = CHV(253) and be distinct
+            Case 2356 : Return 350 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:413); must lie within 0..colcount = CHV(253) and be distinct
             Case 2397 : Return 187 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 6 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 2399 : Return 197 ' AssetBuilder F23 shade 1 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 2402 : Return 207 ' AssetBuilder F23 shade 11 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 2422 : Return 252 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 13 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 2484 : Return 472 ' decided: FormBuilder.vb:1029 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 2502 : Return 473 ' decided: FormBuilder.vb:1036 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 2512 : Return 474 ' decided: FormBuilder.vb:943 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 2513 : Return 475 ' decided: FormBuilder.vb:803 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2514 : Return 476 ' decided: FormBuilder.vb:816 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2575 : Return 477 ' decided: FormBuilder.vb:760 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2576 : Return 478 ' decided: FormBuilder.vb:763 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2579 : Return 269 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2600 : Return 210 ' AssetBuilder F23 shade 14, decided: the slot after the F23 run (211..225 go to F20)
             Case 2610 : Return 251 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:371 (+1)
+            Case 2618 : Return 479 ' decided: FormBuilder.vb:1056 BuildLabelTextOffset value2, stored in the item's DataArray; distinct
+            Case 2619 : Return 480 ' decided: FormBuilder.vb:1052 BuildLabelTextSimple value2, stored in the item's DataArray; distinct
             Case 2773 : Return 237 ' machine: SampleSizeMath.vb:39
             Case 2774 : Return 257 ' decided: AssetBuilder F2 grey, shade 1, placed in write order after white 255
             Case 2821 : Return 261 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2857 : Return 481 ' decided: FormBuilder.vb:976 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2947 : Return 482 ' decided: FormBuilder.vb:614 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3018 : Return 483 ' decided: FormBuilder.vb:956 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3043 : Return 484 ' decided: FormBuilder.vb:948 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3124 : Return 485 ' decided: FormBuilder.vb:452 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3125 : Return 486 ' decided: FormBuilder.vb:457 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3145 : Return 281 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 3173 : Return 228 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 3175 : Return 236 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3180 : Return 487 ' decided: FormBuilder.vb:532 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 3189 : Return 247 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 8 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour grey 247 between 240 and white (F18 shade 14)
             Case 3197 : Return 229 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 3198 : Return 268 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3203 : Return 488 ' decided: FormBuilder.vb:572 LayoutPanelA style number, stored as PlotSubType of each laid-out item; distinct
             Case 3208 : Return 1500 ' decided: first size of Table1Entries; ReDim Preserve to the loaded count follows
+            Case 3216 : Return 489 ' decided: FormBuilder.vb:1006 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3217 : Return 490 ' decided: FormBuilder.vb:1004 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
+            Case 3218 : Return 491 ' decided: FormBuilder.vb:1003 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
+            Case 3232 : Return 492 ' decided: FormBuilder.vb:1009 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
+            Case 3233 : Return 493 ' decided: FormBuilder.vb:1007 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 3247 : Return 248 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 9 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 3280 : Return 494 ' decided: FormBuilder.vb:520 FormatCellWithValue value2, stored in the item's DataArray; distinct
+            Case 3337 : Return 495 ' decided: FormBuilder.vb:488 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
+            Case 3339 : Return 496 ' decided: FormBuilder.vb:446 FormatCellWithValue value2, stored in the item's DataArray; distinct
+            Case 3361 : Return 497 ' decided: FormBuilder.vb:457 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 3362 : Return 498 ' decided: FormBuilder.vb:458 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
+            Case 3419 : Return 499 ' decided: FormBuilder.vb:96 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3452 : Return 500 ' decided: FormBuilder.vb:71 FormatCell value2, stored in the item's DataArray (+1); distinct
+            Case 3659 : Return 501 ' decided: FormBuilder.vb:102 BuildToolButtonIndex value1, stored in the item's DataArray (+1); distinct
+            Case 3960 : Return 370 ' decided: ExpiryStatus.FormatExpiryMessage Case CHV(3960)+0..6 (ExpiryStatus.vb:25-50); 370..376 stay clear of the literal arms 0,1,4,5,8..12, so Order 0 (never set) reaches Case 0
+            Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 4563 : Return 506 ' decided: FormBuilder.vb:154 LayoutGridB style number, stored as PlotSubType of each laid-out item; distinct
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
             Case 4721 : Return 2000 ' decided: GlobalState.ItemCapacity, sizes ReportItems only
+            Case 4962 : Return 507 ' decided: FormBuilder.vb:833 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 4963 : Return 508 ' decided: FormBuilder.vb:788 FormatCellRange value2, stored in the item's DataArray; distinct
+            Case 4964 : Return 509 ' decided: FormBuilder.vb:736 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
+            Case 4970 : Return 510 ' decided: FormBuilder.vb:460 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 4994 : Return 511 ' decided: FormBuilder.vb:718 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5032 : Return 512 ' decided: FormBuilder.vb:1019 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5046 : Return 513 ' decided: FormBuilder.vb:84 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5047 : Return 514 ' decided: FormBuilder.vb:85 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5048 : Return 515 ' decided: FormBuilder.vb:87 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5049 : Return 516 ' decided: FormBuilder.vb:89 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5050 : Return 517 ' decided: FormBuilder.vb:383 FormatCellWithValue value2, stored in the item's DataArray (+1); distinct
+            Case 5051 : Return 518 ' decided: FormBuilder.vb:386 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 5052 : Return 519 ' decided: FormBuilder.vb:203 BuildSpacedButtonSimple value1, stored in the item's DataArray; distinct
+            Case 5053 : Return 520 ' decided: FormBuilder.vb:205 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 5054 : Return 521 ' decided: FormBuilder.vb:334 LayoutGridC style number, stored as PlotSubType of each laid-out item; distinct
+            Case 5055 : Return 522 ' decided: FormBuilder.vb:624 BuildSpacedButtonSimple value1, stored in the item's DataArray; distinct
+            Case 5056 : Return 523 ' decided: FormBuilder.vb:674 LayoutPanelA style number, stored as PlotSubType of each laid-out item; distinct
+            Case 5057 : Return 524 ' decided: FormBuilder.vb:788 FormatCellRange value3, stored in the item's DataArray; distinct
+            Case 5058 : Return 525 ' decided: FormBuilder.vb:894 FormatCellRange value2, stored in the item's DataArray; distinct
+            Case 5059 : Return 526 ' decided: FormBuilder.vb:894 FormatCellRange value3, stored in the item's DataArray; distinct
+            Case 5060 : Return 527 ' decided: FormBuilder.vb:896 FormatCellRange value2, stored in the item's DataArray; distinct
+            Case 5061 : Return 528 ' decided: FormBuilder.vb:896 FormatCellRange value3, stored in the item's DataArray; distinct
+            Case 5062 : Return 529 ' decided: FormBuilder.vb:898 FormatCellRange value2, stored in the item's DataArray; distinct
+            Case 5063 : Return 530 ' decided: FormBuilder.vb:898 FormatCellRange value3, stored in the item's DataArray; distinct
+            Case 5064 : Return 531 ' decided: FormBuilder.vb:906 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 5065 : Return 532 ' decided: FormBuilder.vb:906 BuildTypedButtonHeight value3, stored in the item's DataArray; distinct
+            Case 5066 : Return 533 ' decided: FormBuilder.vb:921 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 5067 : Return 534 ' decided: FormBuilder.vb:922 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5068 : Return 535 ' decided: FormBuilder.vb:923 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5069 : Return 536 ' decided: FormBuilder.vb:924 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5070 : Return 537 ' decided: FormBuilder.vb:925 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5071 : Return 538 ' decided: FormBuilder.vb:933 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5072 : Return 539 ' decided: FormBuilder.vb:968 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5073 : Return 540 ' decided: FormBuilder.vb:982 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 5074 : Return 541 ' decided: FormBuilder.vb:983 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5075 : Return 542 ' decided: FormBuilder.vb:1003 BuildTypedButtonBasic value2, stored in the item's DataArray; distinct
+            Case 5076 : Return 543 ' decided: FormBuilder.vb:1004 BuildTypedButtonBasic value2, stored in the item's DataArray (+1); distinct
+            Case 5077 : Return 544 ' decided: FormBuilder.vb:1007 BuildTypedButtonBasic value2, stored in the item's DataArray; distinct
+            Case 5078 : Return 545 ' decided: FormBuilder.vb:1009 BuildTypedButtonBasic value2, stored in the item's DataArray; distinct
+            Case 5079 : Return 546 ' decided: FormBuilder.vb:1021 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5080 : Return 547 ' decided: FormBuilder.vb:1023 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5081 : Return 548 ' decided: FormBuilder.vb:1024 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5082 : Return 549 ' decided: FormBuilder.vb:1025 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5083 : Return 550 ' decided: FormBuilder.vb:1027 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5084 : Return 551 ' decided: FormBuilder.vb:1028 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 5085 : Return 552 ' decided: FormBuilder.vb:1034 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
+            Case 5086 : Return 553 ' decided: FormBuilder.vb:1041 BuildTypedButtonLabel value2, stored in the item's DataArray; distinct
+            Case 5087 : Return 554 ' decided: FormBuilder.vb:1085 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
+            Case 5088 : Return 555 ' decided: FormBuilder.vb:1087 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
+            Case 5089 : Return 556 ' decided: FormBuilder.vb:1089 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
+            Case 5090 : Return 557 ' decided: FormBuilder.vb:458 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5091 : Return 558 ' decided: FormBuilder.vb:461 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5092 : Return 559 ' decided: FormBuilder.vb:532 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5093 : Return 560 ' decided: FormBuilder.vb:533 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5094 : Return 561 ' decided: FormBuilder.vb:542 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 5095 : Return 562 ' decided: FormBuilder.vb:547 BuildRangeButton value2, stored in the item's DataArray; distinct
         End Select
         Throw NotHeld(caller, index)
     End Function

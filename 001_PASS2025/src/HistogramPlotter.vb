@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' The histogram window's plot model and the routines that build, read and draw it.
 ''' </summary>
-Friend Module HistogramPlotter
+Partial Friend Module HistogramPlotter
 
     ''' <summary>
     ''' The settings of one histogram. HistogramFrm keeps one and passes it, with its

@@ -862,6 +862,15 @@ Partial Module PassStructures
             End Set
         End Property
 
+        Public Property ScaleType As Integer
+            Get
+                Return Flag19
+            End Get
+            Set(value As Integer)
+                Flag19 = value
+            End Set
+        End Property
+
         Public Property AltHypothesis As PASS_2025.Enums._AltHypo2
             Get
                 Return AltHypo
@@ -1085,6 +1094,7 @@ Partial Module PassStructures
         Public Prob1, Prob2, ResultN1, ResultN2, ZAlpha, MeanDiff, PowerResult, BetaResult As Double
         Public Level1, Level2, Output1, Output2, ZCritical, Difference, HistAlpha, TotalEvents As Double
         Public HistBeta, ComputedBeta, ComputedPower, Aux1, Aux2, Aux3 As Double
+        Public ZLow, ZHigh, LowerZ, UpperZ As Double
     End Structure
 
 End Module
