@@ -131,7 +131,8 @@ Friend Module GroupSeqReportWriters
         Dim look As BoundaryCalculator.LookType = looks(li)
         Dim stages As Integer = GsStageCount(looks, li, numStages)
         Dim rows As Integer = stages
-        Dim cols As Integer = 8
+        ' The summary writers read further columns by their own indexes; those stay empty.
+        Dim cols As Integer = 31
         If table IsNot Nothing Then
             rows = Math.Max(rows, table.GetUpperBound(0))
             cols = Math.Max(cols, table.GetUpperBound(1))
@@ -188,8 +189,12 @@ Friend Module GroupSeqReportWriters
         Dim last As Integer = Math.Min(numStages, table.GetUpperBound(0))
         If last < 1 Then last = table.GetUpperBound(0)
         For stage As Integer = 1 To last
-            Dim row(table.GetUpperBound(1)) As Object
-            For c As Integer = 0 To table.GetUpperBound(1)
+            Dim lastCol As Integer = table.GetUpperBound(1)
+            While lastCol > 0 AndAlso table(stage, lastCol) Is Nothing
+                lastCol -= 1
+            End While
+            Dim row(lastCol) As Object
+            For c As Integer = 0 To lastCol
                 row(c) = table(stage, c)
             Next c
             ArgumentPacker.amph(row, header)

@@ -185,10 +185,12 @@ Partial Friend Module HistogramPlotter
     Public Sub ApplyFrameSettings(ByVal apply As Boolean, ByVal binCount As Integer, ByVal majorTicks As Integer, ByVal tickStep As Integer, ByVal decimalDigits As Integer, ByVal minorTicks As Integer, ByVal xAxis As ChartModel.AxisParmsType, ByVal yAxis As ChartModel.AxisParmsType)
         If Not apply Then Exit Sub
         If binCount > 0 Then _binCount = binCount
-        xAxis.Ref.NMajor = majorTicks
-        xAxis.Ref.NMinor = minorTicks
+        ' The counts and decimals are the ones the user typed (the "In" fields); tickStep is the
+        ' major unit when it is positive.
+        xAxis.Ref.MajorCountIn = majorTicks
+        xAxis.Ref.MinorCountIn = minorTicks
         xAxis.Ref.DecimalsIn = decimalDigits
-        If tickStep > 0 Then xAxis.Ref.MajorType = 1
+        If tickStep > 0 Then xAxis.Ref.MajorUnitIn = tickStep
         With My.Forms.HistogramFrm
             .BinCount = binCount
             .XAxisParms = WindowHelpers.DeepCopy(xAxis)

@@ -266,6 +266,14 @@ Module PlotDrawingHelpers
     End Sub
 
     ''' <summary>
+    ''' The same previews for the symbol lists kept as ChartRenderer symbols (GlobalState's split
+    ''' symbol tables): handed to ChartRenderer.RenderSymbolByKind, which has the same kinds.
+    ''' </summary>
+    Public Sub DrawSymbolByIndex(ByVal kind As Integer, ByRef symbol As ChartRenderer.SymbolStructure2, ByRef image As Image)
+        ChartRenderer.RenderSymbolByKind(kind, symbol, image)
+    End Sub
+
+    ''' <summary>
     ''' A file name in the program's temporary folder, built the way
     ''' FileAndDialogHelper.GenerateUniqueFileName builds its names.
     ''' </summary>
@@ -511,7 +519,9 @@ Module PlotDrawingHelpers
 
     ''' <summary>
     ''' Line groups go to the scatter window or, from a line dialog opened by a border dialog, to
-    ''' that dialog's _lineGroups (ids as in PlotStyleSetters.ApplyLineGroups).
+    ''' that dialog's _lineGroups (ids as in PlotStyleSetters.ApplyLineGroups). The border dialogs
+    ''' have no public redraw (their GhostReset is on the *Frm2 classes), so they show the new
+    ''' lines the next time they refresh.
     ''' </summary>
     Public Sub ApplyLineGroupSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.LineGroupsStructure)
         If Not apply Then Exit Sub
@@ -524,22 +534,18 @@ Module PlotDrawingHelpers
             Case ConstantTable2.ConstantHashValue(1636)
                 With FormRegistry.AppState.BorderBoxForm
                     ._lineGroups = settings.Clone
-                    .GhostReset()
                 End With
             Case ConstantTable2.ConstantHashValue(1636) + 1
                 With FormRegistry.AppState.BorderDotForm
                     ._lineGroups = settings.Clone
-                    .GhostReset()
                 End With
             Case ConstantTable2.ConstantHashValue(1636) + 2
                 With FormRegistry.AppState.BorderDTraceForm
                     ._lineGroups = settings.Clone
-                    .GhostReset()
                 End With
             Case ConstantTable2.ConstantHashValue(1636) + 3
                 With FormRegistry.AppState.BorderHistoForm
                     ._lineGroups = settings.Clone
-                    .GhostReset()
                 End With
         End Select
     End Sub
