@@ -1,7 +1,7 @@
 Public Class AxisExtendFrm2
     Private _suppressEvents As Boolean
     Friend _isReady As Boolean
-    Friend _settings As ChartRenderer.MetaType2
+    Friend _settings As ChartModel.MetaType
     Friend _titleText As String
     Friend _stateCode As Integer
     Private _spareCode As Integer

@@ -5,10 +5,10 @@ Partial Public Class BorderBoxFrm2
     Dim _isLoading As Boolean  'Loading form.
     Friend _isReady As Boolean
     Friend _caption As String
-    Friend _plotType As ChartRenderer.BorderBoxPlotType2
+    Friend _plotType As ChartModel.BorderBoxPlotType
     Friend _plotIndex As Integer
-    Friend _fillSettings As ChartRenderer.FillStructure2
-    Friend _lineGroupSettings As ChartRenderer.LineGroupsStructure2
+    Friend _fillSettings As ChartModel.FillStructure
+    Friend _lineGroupSettings As ChartModel.LineGroupsStructure
     Friend _outColor As Integer
     ''' <summary>
     ''' _splitterDistance holds the last accepted splitter position, and _maxSplitterDistance is
@@ -27,15 +27,15 @@ Partial Public Class BorderBoxFrm2
     ''' </summary>
     Public Sub GhostReset()  'CancelButton_Click
         Select Case _editIndex
-            Case 0 : _plotType.BoxFill = CType(_fillSettings.Clone, ChartRenderer.FillStructure2)
-            Case 1 : _plotType.BoxFrame = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
-            Case 2 : _plotType.Fence = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
-            Case 3 : _plotType.Median = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
+            Case 0 : _plotType.BoxFill = CType(_fillSettings.Clone, ChartModel.FillStructure)
+            Case 1 : _plotType.BoxFrame = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
+            Case 2 : _plotType.Fence = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
+            Case 3 : _plotType.Median = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
             ' Cases 4 and 5 both restore from the single saved _outColor.
             Case 4 : _plotType.OutColor = _outColor
             Case 5 : _plotType.OutColorSev = _outColor
-            Case 6 : _plotType.PlotFill = CType(_fillSettings.Clone, ChartRenderer.FillStructure2)
-            Case 7 : _plotType.PlotFrame = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
+            Case 6 : _plotType.PlotFill = CType(_fillSettings.Clone, ChartModel.FillStructure)
+            Case 7 : _plotType.PlotFrame = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
         End Select
         FillTheForm()
 
@@ -91,7 +91,7 @@ Partial Public Class BorderBoxFrm2
     ''' <summary>
     ''' Handlers are hooked only outside loading, but the preset is applied on every call.
     ''' </summary>
-    Private Sub AttachFillButton(ByRef button As GALVITRO2.SplitButton, ByRef fill As ChartRenderer.FillStructure2)
+    Private Sub AttachFillButton(ByRef button As GALVITRO2.SplitButton, ByRef fill As ChartModel.FillStructure)
         If Not _isLoading Then
             AddHandler button.CustomButtonClicked, AddressOf OnCustomButtonClicked
             AddHandler button.ButtonClicked, AddressOf OnButtonClicked
@@ -100,7 +100,7 @@ Partial Public Class BorderBoxFrm2
         ChartRenderer.ApplyFillPreset(ConstantTable2.GetValue(1), ConstantTable2.GetValue(0), button, fill)
     End Sub
 
-    Private Sub AttachLineButton(ByRef button As GALVITRO2.SplitButton, ByRef lines As ChartRenderer.LineGroupsStructure2)
+    Private Sub AttachLineButton(ByRef button As GALVITRO2.SplitButton, ByRef lines As ChartModel.LineGroupsStructure)
         If Not _isLoading Then
             AddHandler button.GetWindowReady, AddressOf OnGetWindowReady
             AddHandler button.ButtonClicked, AddressOf OnButtonClicked

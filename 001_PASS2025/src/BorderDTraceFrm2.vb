@@ -7,11 +7,11 @@ Partial Public Class BorderDTraceFrm2
     Friend _showBorder As Boolean
     Friend _traceName As String
 
-    Friend _traceSettings As ChartRenderer.BorderDTraceType2
+    Friend _traceSettings As ChartModel.BorderDTraceType
     Friend _shapeIndex As Integer
 
-    Friend _fillSettings As ChartRenderer.FillStructure2
-    Friend _lineGroupSettings As ChartRenderer.LineGroupsStructure2
+    Friend _fillSettings As ChartModel.FillStructure
+    Friend _lineGroupSettings As ChartModel.LineGroupsStructure
 
     Private GhostLevel As Integer
     Private ViewDrawOn As Integer
@@ -76,19 +76,19 @@ Partial Public Class BorderDTraceFrm2
 
         Select Case GhostLevel
             Case 0
-                _traceSettings.DTFill = CType(_fillSettings.Clone, ChartRenderer.FillStructure2)
+                _traceSettings.DTFill = CType(_fillSettings.Clone, ChartModel.FillStructure)
             Case 1
-                _traceSettings.PlotFill = CType(_fillSettings.Clone, ChartRenderer.FillStructure2)
+                _traceSettings.PlotFill = CType(_fillSettings.Clone, ChartModel.FillStructure)
             Case 2
-                _traceSettings.DTFrame = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
+                _traceSettings.DTFrame = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
             Case 3
-                _traceSettings.PlotFrame = CType(_lineGroupSettings.Clone, ChartRenderer.LineGroupsStructure2)
+                _traceSettings.PlotFrame = CType(_lineGroupSettings.Clone, ChartModel.LineGroupsStructure)
         End Select
 
         GenerateDisplay()
     End Sub
 
-    Private Sub FillDisplay(ByRef SplitButtonToFill As GALVITRO2.SplitButton, ByRef FillStructure As ChartRenderer.FillStructure2)
+    Private Sub FillDisplay(ByRef SplitButtonToFill As GALVITRO2.SplitButton, ByRef FillStructure As ChartModel.FillStructure)
         If Not PicksSwitch Then
             AddHandler SplitButtonToFill.ButtonClicked, AddressOf BorderDTraceFrm_SplitButton_Colors_ButtonClicked
             AddHandler SplitButtonToFill.CustomButtonClicked, AddressOf BorderDTraceFrm_SplitButtonColors_CustomButtonClicked
@@ -99,7 +99,7 @@ Partial Public Class BorderDTraceFrm2
         ChartRenderer.ApplyFillPreset(NumericConstants.ConstantHashValue(1), NumericConstants.ConstantHashValue(0), SplitButtonToFill, FillStructure)
     End Sub
 
-    Private Sub FrameDisplay(ByRef SplitButtonToFill As GALVITRO2.SplitButton, ByRef LineGroupsStr As ChartRenderer.LineGroupsStructure2)
+    Private Sub FrameDisplay(ByRef SplitButtonToFill As GALVITRO2.SplitButton, ByRef LineGroupsStr As ChartModel.LineGroupsStructure)
         If Not PicksSwitch Then
             AddHandler SplitButtonToFill.GetWindowReady, AddressOf BorderDTraceFrm_SplitButton_Colors_GetWindowReady
             AddHandler SplitButtonToFill.ButtonClicked, AddressOf BorderDTraceFrm_SplitButton_Colors_ButtonClicked

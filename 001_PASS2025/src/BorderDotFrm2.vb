@@ -3,9 +3,9 @@ Public Class BorderDotFrm2
     Private _3DGraph As Boolean
     Friend _hasChanges As Boolean
     Friend _statusText As String
-    Friend _dotPlot As ChartRenderer.BorderDotPlotType2
-    Friend _fillSettings As ChartRenderer.FillStructure2
-    Friend _lineGroups As ChartRenderer.LineGroupsStructure2
+    Friend _dotPlot As ChartModel.BorderDotPlotType
+    Friend _fillSettings As ChartModel.FillStructure
+    Friend _lineGroups As ChartModel.LineGroupsStructure
     Private yAxisNumber As Integer
     Friend _selection As Integer
     Friend _stage As Integer
@@ -73,7 +73,7 @@ Public Class BorderDotFrm2
         scomb1.SelectedIndex = selected
     End Sub
     '
-    Private Sub FillPatt(ByRef splitButton As GALVITRO2.SplitButton, ByRef fill As ChartRenderer.FillStructure2)
+    Private Sub FillPatt(ByRef splitButton As GALVITRO2.SplitButton, ByRef fill As ChartModel.FillStructure)
         If _3DGraph = False Then
             AddHandler splitButton.ButtonClicked, AddressOf SplitButton2_ButtonClicked
             AddHandler splitButton.CustomButtonClicked, AddressOf BorderDotFrm_CustomButtonClicked
@@ -82,7 +82,7 @@ Public Class BorderDotFrm2
         ChartRenderer.ApplyFillPreset(1, 0, splitButton, fill)
     End Sub
     '
-    Private Sub GridLinesPatt(ByRef splitButton As GALVITRO2.SplitButton, ByRef linestruc As ChartRenderer.LineGroupsStructure2)
+    Private Sub GridLinesPatt(ByRef splitButton As GALVITRO2.SplitButton, ByRef linestruc As ChartModel.LineGroupsStructure)
         If _3DGraph = False Then
             AddHandler splitButton.GetWindowReady, AddressOf BorderDotFrm_GetWindowReady
             AddHandler splitButton.ButtonClicked, AddressOf SplitButton2_ButtonClicked

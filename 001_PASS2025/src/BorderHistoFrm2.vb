@@ -7,10 +7,10 @@ Public Class BorderHistoFrm2
     Private Editing As Boolean
     Friend AbortEditing As Boolean
     Friend CurrentName As String
-    Friend BorderHisto As ChartRenderer.BorderHistoType2
+    Friend BorderHisto As ChartModel.BorderHistoType
     Friend CurrentColumn As Integer
-    Friend HistoFillBack As ChartRenderer.FillStructure2
-    Friend BorderFrameFillBack As ChartRenderer.LineGroupsStructure2
+    Friend HistoFillBack As ChartModel.FillStructure
+    Friend BorderFrameFillBack As ChartModel.LineGroupsStructure
     Private HistoFillCount As Integer
     Private BorderFrameFillCount As Integer
     Private SplitVal As Integer
@@ -88,7 +88,7 @@ Public Class BorderHistoFrm2
         PlotData()
     End Sub
 
-    Private Sub SetupFillColor(ByRef SButton As GALVITRO2.SplitButton,ByRef FillStruct As ChartRenderer.FillStructure2)
+    Private Sub SetupFillColor(ByRef SButton As GALVITRO2.SplitButton,ByRef FillStruct As ChartModel.FillStructure)
         ' Handlers are attached only on the first, non-editing setup. Each AddHandler adds another
         ' subscription, so repeated setups would fire the handler more than once per click.
         If Editing = False Then
@@ -99,7 +99,7 @@ Public Class BorderHistoFrm2
         ChartRenderer.ApplyFillPreset(ConstantTable2.ConstantHashValue(1),ConstantTable2.ConstantHashValue(0),SButton,FillStruct)
     End Sub
 
-    Private Sub SetupLineColor(ByRef SButton As GALVITRO2.SplitButton,ByRef LineStruct As ChartRenderer.LineGroupsStructure2)
+    Private Sub SetupLineColor(ByRef SButton As GALVITRO2.SplitButton,ByRef LineStruct As ChartModel.LineGroupsStructure)
         If Editing = False Then
             AddHandler SButton.ButtonClicked,AddressOf SplitLoadFromFrame
             AddHandler SButton.GetWindowReady,AddressOf GetReadyForSelection

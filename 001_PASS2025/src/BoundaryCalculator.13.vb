@@ -18,49 +18,49 @@ Partial Module BoundaryCalculator
 
         Public Version As Int32
 
-        Public Axis() As ChartRenderer.AxisParmsType2
+        Public Axis() As ChartModel.AxisParmsType
 
-        Public BorderBoxHort As ChartRenderer.BorderBoxPlotType2
-        Public BorderBoxVert As ChartRenderer.BorderBoxPlotType2
-        Public BorderDotHort As ChartRenderer.BorderDotPlotType2
-        Public BorderDotVert As ChartRenderer.BorderDotPlotType2
-        Public BorderDTraceHort As ChartRenderer.BorderDTraceType2
-        Public BorderDTraceVert As ChartRenderer.BorderDTraceType2
-        Public BorderHistoHort As ChartRenderer.BorderHistoType2
-        Public BorderHistoVert As ChartRenderer.BorderHistoType2
+        Public BorderBoxHort As ChartModel.BorderBoxPlotType
+        Public BorderBoxVert As ChartModel.BorderBoxPlotType
+        Public BorderDotHort As ChartModel.BorderDotPlotType
+        Public BorderDotVert As ChartModel.BorderDotPlotType
+        Public BorderDTraceHort As ChartModel.BorderDTraceType
+        Public BorderDTraceVert As ChartModel.BorderDTraceType
+        Public BorderHistoHort As ChartModel.BorderHistoType
+        Public BorderHistoVert As ChartModel.BorderHistoType
 
         Public BorderOrderHort() As Int32
         Public BorderOrderVert() As Int32
 
-        Public Ex As ChartRenderer.DataLimitsType2
-        Public ExtraSymbols As ChartRenderer.SymbolGroupsStructure2
+        Public Ex As ChartModel.DataLimitsType
+        Public ExtraSymbols As ChartModel.SymbolGroupsStructure
 
         Public ExtraLines() As ChartRenderer.ExtraLineStructure2
 
-        Public ExtraLineAddEnds() As ChartRenderer.LineAddEndsType2
+        Public ExtraLineAddEnds() As ChartModel.LineAddEndsType
 
-        Public GridLine1() As ChartRenderer.Line1Type2
-        Public GridLine2() As ChartRenderer.Line1Type2
+        Public GridLine1() As ChartModel.Line1Type
+        Public GridLine2() As ChartModel.Line1Type
         Public GSParms As ChartRenderer.SPL_GSType
-        Public Line() As ChartRenderer.ActiveLineStructure2
-        Public Labs As ChartRenderer.TitlesStructure2
-        Public Legend As ChartRenderer.LegendType2
+        Public Line() As ChartModel.ActiveLineStructure
+        Public Labs As ChartModel.TitlesStructure
+        Public Legend As ChartModel.LegendType
         Public NumBndOrder As Int32
         Public BndOrder() As Int32
 
-        Public LineZ As ChartRenderer.LineType2
-        Public LineEff1 As ChartRenderer.LineType2
-        Public LineEff2 As ChartRenderer.LineType2
-        Public LineFut1 As ChartRenderer.LineType2
-        Public LineFut2 As ChartRenderer.LineType2
-        Public VLineZ As ChartRenderer.LineType2
-        Public VLineEff1 As ChartRenderer.LineType2
-        Public VLineEff2 As ChartRenderer.LineType2
-        Public VLineFut1 As ChartRenderer.LineType2
-        Public VLineFut2 As ChartRenderer.LineType2
+        Public LineZ As ChartModel.LineType
+        Public LineEff1 As ChartModel.LineType
+        Public LineEff2 As ChartModel.LineType
+        Public LineFut1 As ChartModel.LineType
+        Public LineFut2 As ChartModel.LineType
+        Public VLineZ As ChartModel.LineType
+        Public VLineEff1 As ChartModel.LineType
+        Public VLineEff2 As ChartModel.LineType
+        Public VLineFut1 As ChartModel.LineType
+        Public VLineFut2 As ChartModel.LineType
 
 
-        Public Meta As ChartRenderer.MetaType2
+        Public Meta As ChartModel.MetaType
         Public MF As Metafile
         Public MFName As String
         Public NumExtraLines As Int32
@@ -72,7 +72,7 @@ Partial Module BoundaryCalculator
         Public NumSymRefs As Int32
 
         Public PaintListBoxOrder() As Int32
-        Public PD As ChartRenderer.PlotDataType2
+        Public PD As ChartModel.PlotDataType
         Public ShowSym() As Int32
 
         Public VLineExtent() As Int32
@@ -80,20 +80,20 @@ Partial Module BoundaryCalculator
 
         Public FillShow() As Int32
         Public FillDirection() As Int32
-        Public FillFmt() As ChartRenderer.FillStructure2
+        Public FillFmt() As ChartModel.FillStructure
         Public FillTrans() As Int32
-        Public SymZ As ChartRenderer.SymbolStructure2
-        Public SymZeff As ChartRenderer.SymbolStructure2
-        Public SymZfut As ChartRenderer.SymbolStructure2
-        Public SymEff1 As ChartRenderer.SymbolStructure2
-        Public SymEff2 As ChartRenderer.SymbolStructure2
-        Public SymFut1 As ChartRenderer.SymbolStructure2
-        Public SymFut2 As ChartRenderer.SymbolStructure2
-        Public TextZ As ChartRenderer.TextLineStructure2
-        Public TextEff1 As ChartRenderer.TextLineStructure2
-        Public TextEff2 As ChartRenderer.TextLineStructure2
-        Public TextFut1 As ChartRenderer.TextLineStructure2
-        Public TextFut2 As ChartRenderer.TextLineStructure2
+        Public SymZ As ChartModel.SymbolStructure
+        Public SymZeff As ChartModel.SymbolStructure
+        Public SymZfut As ChartModel.SymbolStructure
+        Public SymEff1 As ChartModel.SymbolStructure
+        Public SymEff2 As ChartModel.SymbolStructure
+        Public SymFut1 As ChartModel.SymbolStructure
+        Public SymFut2 As ChartModel.SymbolStructure
+        Public TextZ As ChartModel.TextLineStructure
+        Public TextEff1 As ChartModel.TextLineStructure
+        Public TextEff2 As ChartModel.TextLineStructure
+        Public TextFut1 As ChartModel.TextLineStructure
+        Public TextFut2 As ChartModel.TextLineStructure
         Public TextPositionZ As Int32
         Public TextPositionEff1 As Int32
         Public TextPositionEff2 As Int32
@@ -104,8 +104,8 @@ Partial Module BoundaryCalculator
         Public TextDecimalsEff2 As Int32
         Public TextDecimalsFut1 As Int32
         Public TextDecimalsFut2 As Int32
-        Public Symbols As ChartRenderer.SymbolGroupsStructure2
-        Public NLabel As ChartRenderer.TextLineStructure2
+        Public Symbols As ChartModel.SymbolGroupsStructure
+        Public NLabel As ChartModel.TextLineStructure
         Public NLabelPosition As Int32
         Public DataLabelOverrideColor As Int32
         Public DataLabelOverrideSize As Int32
@@ -162,18 +162,18 @@ Partial Module BoundaryCalculator
                 For i = 0 To LB
                     ' Each element is cloned on its own so nested data inside an axis is not
                     ' shared with the original.
-                    ret.Axis(i) = CType(Axis(i).Clone(), ChartRenderer.AxisParmsType2)
+                    ret.Axis(i) = CType(Axis(i).Clone(), ChartModel.AxisParmsType)
                 Next
             End If
 
-            ret.BorderBoxHort = CType(BorderBoxHort.Clone(), ChartRenderer.BorderBoxPlotType2)
-            ret.BorderBoxVert = CType(BorderBoxVert.Clone(), ChartRenderer.BorderBoxPlotType2)
-            ret.BorderDotHort = CType(BorderDotHort.Clone(), ChartRenderer.BorderDotPlotType2)
-            ret.BorderDotVert = CType(BorderDotVert.Clone(), ChartRenderer.BorderDotPlotType2)
-            ret.BorderDTraceHort = CType(BorderDTraceHort.Clone(), ChartRenderer.BorderDTraceType2)
-            ret.BorderDTraceVert = CType(BorderDTraceVert.Clone(), ChartRenderer.BorderDTraceType2)
-            ret.BorderHistoHort = CType(BorderHistoHort.Clone(), ChartRenderer.BorderHistoType2)
-            ret.BorderHistoVert = CType(BorderHistoVert.Clone(), ChartRenderer.BorderHistoType2)
+            ret.BorderBoxHort = CType(BorderBoxHort.Clone(), ChartModel.BorderBoxPlotType)
+            ret.BorderBoxVert = CType(BorderBoxVert.Clone(), ChartModel.BorderBoxPlotType)
+            ret.BorderDotHort = CType(BorderDotHort.Clone(), ChartModel.BorderDotPlotType)
+            ret.BorderDotVert = CType(BorderDotVert.Clone(), ChartModel.BorderDotPlotType)
+            ret.BorderDTraceHort = CType(BorderDTraceHort.Clone(), ChartModel.BorderDTraceType)
+            ret.BorderDTraceVert = CType(BorderDTraceVert.Clone(), ChartModel.BorderDTraceType)
+            ret.BorderHistoHort = CType(BorderHistoHort.Clone(), ChartModel.BorderHistoType)
+            ret.BorderHistoVert = CType(BorderHistoVert.Clone(), ChartModel.BorderHistoType)
 
             If BorderOrderHort Is Nothing = False Then
                 ' Int32 is a value type, so Array.Clone alone gives a fully independent copy of
@@ -185,8 +185,8 @@ Partial Module BoundaryCalculator
                 ret.BorderOrderVert = CType(BorderOrderVert.Clone(), System.Int32())
             End If
 
-            ret.Ex = CType(Ex.Clone(), ChartRenderer.DataLimitsType2)
-            ret.ExtraSymbols = CType(ExtraSymbols.Clone(), ChartRenderer.SymbolGroupsStructure2)
+            ret.Ex = CType(Ex.Clone(), ChartModel.DataLimitsType)
+            ret.ExtraSymbols = CType(ExtraSymbols.Clone(), ChartModel.SymbolGroupsStructure)
 
             If ExtraLines Is Nothing = False Then
                 Dim LB As Int32 = ExtraLines.GetUpperBound(0)
@@ -200,7 +200,7 @@ Partial Module BoundaryCalculator
                 Dim LB As Int32 = ExtraLineAddEnds.GetUpperBound(0)
                 ReDim ret.ExtraLineAddEnds(LB)
                 For i = 0 To LB
-                    ret.ExtraLineAddEnds(i) = CType(ExtraLineAddEnds(i).Clone(), ChartRenderer.LineAddEndsType2)
+                    ret.ExtraLineAddEnds(i) = CType(ExtraLineAddEnds(i).Clone(), ChartModel.LineAddEndsType)
                 Next
             End If
 
@@ -208,7 +208,7 @@ Partial Module BoundaryCalculator
                 Dim LB As Int32 = GridLine1.GetUpperBound(0)
                 ReDim ret.GridLine1(LB)
                 For i = 0 To LB
-                    ret.GridLine1(i) = CType(GridLine1(i).Clone(), ChartRenderer.Line1Type2)
+                    ret.GridLine1(i) = CType(GridLine1(i).Clone(), ChartModel.Line1Type)
                 Next
             End If
 
@@ -216,7 +216,7 @@ Partial Module BoundaryCalculator
                 Dim LB As Int32 = GridLine2.GetUpperBound(0)
                 ReDim ret.GridLine2(LB)
                 For i = 0 To LB
-                    ret.GridLine2(i) = CType(GridLine2(i).Clone(), ChartRenderer.Line1Type2)
+                    ret.GridLine2(i) = CType(GridLine2(i).Clone(), ChartModel.Line1Type)
                 Next
             End If
 
@@ -226,29 +226,29 @@ Partial Module BoundaryCalculator
                 Dim LB As Int32 = Line.GetUpperBound(0)
                 ReDim ret.Line(LB)
                 For i = 0 To LB
-                    ret.Line(i) = CType(Line(i).Clone(), ChartRenderer.ActiveLineStructure2)
+                    ret.Line(i) = CType(Line(i).Clone(), ChartModel.ActiveLineStructure)
                 Next
             End If
 
-            ret.Labs = CType(Labs.Clone(), ChartRenderer.TitlesStructure2)
-            ret.Legend = CType(Legend.Clone(), ChartRenderer.LegendType2)
+            ret.Labs = CType(Labs.Clone(), ChartModel.TitlesStructure)
+            ret.Legend = CType(Legend.Clone(), ChartModel.LegendType)
             ret.NumBndOrder = NumBndOrder
 
             If BndOrder Is Nothing = False Then
                 ret.BndOrder = CType(BndOrder.Clone(), System.Int32())
             End If
 
-            ret.LineZ = CType(LineZ.Clone(), ChartRenderer.LineType2)
-            ret.LineEff1 = CType(LineEff1.Clone(), ChartRenderer.LineType2)
-            ret.LineEff2 = CType(LineEff2.Clone(), ChartRenderer.LineType2)
-            ret.LineFut1 = CType(LineFut1.Clone(), ChartRenderer.LineType2)
-            ret.LineFut2 = CType(LineFut2.Clone(), ChartRenderer.LineType2)
-            ret.VLineZ = CType(VLineZ.Clone(), ChartRenderer.LineType2)
-            ret.VLineEff1 = CType(VLineEff1.Clone(), ChartRenderer.LineType2)
-            ret.VLineEff2 = CType(VLineEff2.Clone(), ChartRenderer.LineType2)
-            ret.VLineFut1 = CType(VLineFut1.Clone(), ChartRenderer.LineType2)
-            ret.VLineFut2 = CType(VLineFut2.Clone(), ChartRenderer.LineType2)
-            ret.Meta = CType(Meta.Clone(), ChartRenderer.MetaType2)
+            ret.LineZ = CType(LineZ.Clone(), ChartModel.LineType)
+            ret.LineEff1 = CType(LineEff1.Clone(), ChartModel.LineType)
+            ret.LineEff2 = CType(LineEff2.Clone(), ChartModel.LineType)
+            ret.LineFut1 = CType(LineFut1.Clone(), ChartModel.LineType)
+            ret.LineFut2 = CType(LineFut2.Clone(), ChartModel.LineType)
+            ret.VLineZ = CType(VLineZ.Clone(), ChartModel.LineType)
+            ret.VLineEff1 = CType(VLineEff1.Clone(), ChartModel.LineType)
+            ret.VLineEff2 = CType(VLineEff2.Clone(), ChartModel.LineType)
+            ret.VLineFut1 = CType(VLineFut1.Clone(), ChartModel.LineType)
+            ret.VLineFut2 = CType(VLineFut2.Clone(), ChartModel.LineType)
+            ret.Meta = CType(Meta.Clone(), ChartModel.MetaType)
             ' Metafile is a reference type and is not cloned here, so the copy and the original
             ' hold the same Metafile object. Disposing it or drawing into it through one affects
             ' the other. Assigning a new Metafile to MF on the copy leaves the original's field
@@ -270,7 +270,7 @@ Partial Module BoundaryCalculator
                 ret.PaintListBoxOrder = CType(PaintListBoxOrder.Clone(), System.Int32())
             End If
 
-            ret.PD = CType(PD.Clone(), ChartRenderer.PlotDataType2)
+            ret.PD = CType(PD.Clone(), ChartModel.PlotDataType)
 
             If ShowSym Is Nothing = False Then
                 ret.ShowSym = CType(ShowSym.Clone(), System.Int32())
@@ -292,28 +292,28 @@ Partial Module BoundaryCalculator
 
             If FillFmt Is Nothing = False Then
                 ' Array.Clone copies the elements as they are without calling each element's own
-                ' Clone, unlike the Axis, ExtraLines and Line loops. Anything a FillStructure2
+                ' Clone, unlike the Axis, ExtraLines and Line loops. Anything a FillStructure
                 ' element holds by reference stays shared with the original.
-                ret.FillFmt = CType(FillFmt.Clone(), ChartRenderer.FillStructure2())
+                ret.FillFmt = CType(FillFmt.Clone(), ChartModel.FillStructure())
             End If
 
             If FillTrans Is Nothing = False Then
                 ret.FillTrans = CType(FillTrans.Clone(), System.Int32())
             End If
 
-            ret.SymZ = CType(SymZ.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymZeff = CType(SymZeff.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymZfut = CType(SymZfut.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymEff1 = CType(SymEff1.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymEff2 = CType(SymEff2.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymFut1 = CType(SymFut1.Clone(), ChartRenderer.SymbolStructure2)
-            ret.SymFut2 = CType(SymFut2.Clone(), ChartRenderer.SymbolStructure2)
-            ret.Symbols = CType(Symbols.Clone(), ChartRenderer.SymbolGroupsStructure2)
-            ret.TextZ = CType(TextZ.Clone(), ChartRenderer.TextLineStructure2)
-            ret.TextEff1 = CType(TextEff1.Clone(), ChartRenderer.TextLineStructure2)
-            ret.TextEff2 = CType(TextEff2.Clone(), ChartRenderer.TextLineStructure2)
-            ret.TextFut1 = CType(TextFut1.Clone(), ChartRenderer.TextLineStructure2)
-            ret.TextFut2 = CType(TextFut2.Clone(), ChartRenderer.TextLineStructure2)
+            ret.SymZ = CType(SymZ.Clone(), ChartModel.SymbolStructure)
+            ret.SymZeff = CType(SymZeff.Clone(), ChartModel.SymbolStructure)
+            ret.SymZfut = CType(SymZfut.Clone(), ChartModel.SymbolStructure)
+            ret.SymEff1 = CType(SymEff1.Clone(), ChartModel.SymbolStructure)
+            ret.SymEff2 = CType(SymEff2.Clone(), ChartModel.SymbolStructure)
+            ret.SymFut1 = CType(SymFut1.Clone(), ChartModel.SymbolStructure)
+            ret.SymFut2 = CType(SymFut2.Clone(), ChartModel.SymbolStructure)
+            ret.Symbols = CType(Symbols.Clone(), ChartModel.SymbolGroupsStructure)
+            ret.TextZ = CType(TextZ.Clone(), ChartModel.TextLineStructure)
+            ret.TextEff1 = CType(TextEff1.Clone(), ChartModel.TextLineStructure)
+            ret.TextEff2 = CType(TextEff2.Clone(), ChartModel.TextLineStructure)
+            ret.TextFut1 = CType(TextFut1.Clone(), ChartModel.TextLineStructure)
+            ret.TextFut2 = CType(TextFut2.Clone(), ChartModel.TextLineStructure)
 
             ' Each of these is an independent Int32, so the order of the assignments does not
             ' matter.
@@ -327,7 +327,7 @@ Partial Module BoundaryCalculator
             ret.TextDecimalsEff2 = TextDecimalsEff2
             ret.TextPositionFut2 = TextPositionFut2
             ret.TextDecimalsFut1 = TextDecimalsFut1
-            ret.NLabel = CType(NLabel.Clone(), ChartRenderer.TextLineStructure2)
+            ret.NLabel = CType(NLabel.Clone(), ChartModel.TextLineStructure)
 
             ret.NLabelPosition = NLabelPosition
             ret.DataLabelOverrideColor = DataLabelOverrideColor

@@ -585,8 +585,8 @@ Partial Module BoundaryCalculator
         Public Version As Integer
         Public InString As String
         Public XaxisType As Integer
-        Public SplineParameters As ChartRenderer.SpInParmsType2
-        Public XYData() As ChartRenderer.PlotArrayType2
+        Public SplineParameters As ChartModel.SpInParmsType
+        Public XYData() As ChartModel.PlotArrayType
 
     End Structure
 

@@ -18,7 +18,7 @@ Partial Module BoundaryCalculator
                 MyClone.XaxisType = .XaxisType
                 ' Assigning this structure directly would copy it but leave any arrays inside it
                 ' shared with the source, so its own Clone is called instead.
-                MyClone.SplineParameters = CType(.SplineParameters.Clone, ChartRenderer.SpInParmsType2)
+                MyClone.SplineParameters = CType(.SplineParameters.Clone, ChartModel.SpInParmsType)
                 ' A Nothing XYData stays Nothing in the copy rather than becoming an empty array.
                 If .XYData Is Nothing = False Then
                     Dim i, i1 As Integer
@@ -29,7 +29,7 @@ Partial Module BoundaryCalculator
                     For i = 0 To i1
                         ' Each element is cloned rather than assigned, so the copy's elements are
                         ' separate from the source's.
-                        MyClone.XYData(i) = CType(.XYData(i).Clone, ChartRenderer.PlotArrayType2)
+                        MyClone.XYData(i) = CType(.XYData(i).Clone, ChartModel.PlotArrayType)
                     Next i
                 End If
             End With

@@ -2,7 +2,7 @@ Option Explicit On
 Imports System.Math
 
 Partial Module BoundaryCalculator
-    Public Sub PrepareGraphSettings(ByRef parms As ChartRenderer.SpInParmsType2, ByRef plotData As ChartRenderer.PlotArrayType2(), ByRef inString As String)
+    Public Sub PrepareGraphSettings(ByRef parms As ChartModel.SpInParmsType, ByRef plotData As ChartModel.PlotArrayType(), ByRef inString As String)
         Dim plot As GSPlotType
         Dim plotIn As GSPlotInType
         Dim worker As System.ComponentModel.BackgroundWorker
@@ -23,11 +23,11 @@ Partial Module BoundaryCalculator
         Dim yPos As Single
         Dim lineId As Integer
         Dim showSymbol As Integer = 0
-        Dim symbol As ChartRenderer.SymbolStructure2
-        Dim zSymbol As ChartRenderer.SymbolStructure2
-        Dim effSymbol As ChartRenderer.SymbolStructure2
-        Dim futSymbol As ChartRenderer.SymbolStructure2
-        Dim textLine As ChartRenderer.TextLineStructure2
+        Dim symbol As ChartModel.SymbolStructure
+        Dim zSymbol As ChartModel.SymbolStructure
+        Dim effSymbol As ChartModel.SymbolStructure
+        Dim futSymbol As ChartModel.SymbolStructure
+        Dim textLine As ChartModel.TextLineStructure
         Dim textPosition As Integer
         Dim textDecimals As Integer
         Dim formatString As String
@@ -151,7 +151,7 @@ Partial Module BoundaryCalculator
     End Function
 
 
-    Public Function CreateFillFormat(ByRef fill As ChartRenderer.FillStructure2, ByVal transparency As Integer) As ChartRenderer.FillFormatStructure
+    Public Function CreateFillFormat(ByRef fill As ChartModel.FillStructure, ByVal transparency As Integer) As ChartRenderer.FillFormatStructure
         Dim fillFormat As ChartRenderer.FillFormatStructure
         fillFormat.Fill = fill.Clone
         fillFormat.Transparency = transparency
@@ -163,7 +163,7 @@ Partial Module BoundaryCalculator
     End Function
 
 
-    Public Sub SwapOppositeAxisScale(ByRef axis As ChartRenderer.AxisParmsType2, ByRef oppositeAxis As ChartRenderer.AxisParmsType2)
+    Public Sub SwapOppositeAxisScale(ByRef axis As ChartModel.AxisParmsType, ByRef oppositeAxis As ChartModel.AxisParmsType)
         ' Each axis records the other axis's scale and log base. Neither axis's own Scale or
         ' LogBaseId changes.
         axis.ScaleOpposite = oppositeAxis.Scale
@@ -172,7 +172,7 @@ Partial Module BoundaryCalculator
         oppositeAxis.LogBaseIdOpposite = axis.LogBaseId
     End Sub
 
-    Public Sub ApplyAxisRange(ByRef axis As ChartRenderer.AxisParmsType2, ByRef oppositeAxis As ChartRenderer.AxisParmsType2, ByVal dataMin As Double, ByVal dataMax As Double)
+    Public Sub ApplyAxisRange(ByRef axis As ChartModel.AxisParmsType, ByRef oppositeAxis As ChartModel.AxisParmsType, ByVal dataMin As Double, ByVal dataMax As Double)
         Dim margin As Double
         Dim padding As Double
         Select Case axis.Scale
@@ -233,7 +233,7 @@ Partial Module BoundaryCalculator
         End Select
     End Sub
 
-    Private Sub SetLineUpDown(ByRef plotSubType As Integer, ByRef direction As Integer, ByRef parms As ChartRenderer.SpInParmsType2)
+    Private Sub SetLineUpDown(ByRef plotSubType As Integer, ByRef direction As Integer, ByRef parms As ChartModel.SpInParmsType)
         With parms.GSParms
             ' Direction 1 and 2 set each paired line opposite to its partner. Subtypes 2, 5 and 8
             ' ignore direction. Lines a subtype does not list keep their earlier setting.

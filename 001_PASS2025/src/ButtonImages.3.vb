@@ -5,9 +5,9 @@ Partial Module ButtonImages
 
     Public Sub ApplySplitButtonImages(ByRef obj As SplitButton)
         ' Domains are resized before the theme and symbols are drawn into them.
-        ResizeSplitButtonDrawingDomains(obj)
+        ApplySplitButtonStyle(obj)
         With obj.DDWT
-            MakeSplitButtonThemeDrawingDomain(obj.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4), StringTable.GetText(3145397), StringTable.GetText(3144470), StringTable.GetText(3144632), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), 0, FontStyle.Bold, FontStyle.Bold)
+            ConfigureWindow(obj.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4), StringTable.GetText(3145397), StringTable.GetText(3144470), StringTable.GetText(3144632), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), 0, FontStyle.Bold, FontStyle.Bold)
             ' B holds three runs back to back: NIBT2 symbols, then NIBi2, then NIBo2. With NIBT2 =
             ' 3 and NIBi2 = 2, the second run uses B(4) and B(5) and the third starts at B(6).
             For i = 1 To GlobalState.SplitSymbols.NIBT2
@@ -24,9 +24,9 @@ Partial Module ButtonImages
 
 
     Public Sub ApplyDropDownButtonImages(ByRef obj As DropDownButton)
-        ResizeDropDownButtonDrawingDomains(obj)
+        ApplyDropDownButtonStyle(obj)
         With obj.DDWT
-            MakeSplitButtonThemeDrawingDomain(obj.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4), StringTable.GetText(3144622), StringTable.GetText(3144612), StringTable.GetText(3144688), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), 0, FontStyle.Bold, FontStyle.Bold)
+            ConfigureWindow(obj.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4), StringTable.GetText(3144622), StringTable.GetText(3144612), StringTable.GetText(3144688), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), 0, FontStyle.Bold, FontStyle.Bold)
             For i = 1 To GlobalState.SplitSymbols.NIBT2
                 PlotDrawingHelpers.DrawSymbolByIndex(0, GlobalState.SplitSymbols.CBRTB2(i), .B(i).Image)
             Next i

@@ -518,19 +518,19 @@ Partial Module ButtonImages
 													TickActive = 0
 													If ScatterType.DataTickLeft.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(18) Then
 														TickActive = 1
-														SetPrim(ConstantTable2.ConstantHashValue(149), 0, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBaseSt)
+														SetLineGroups(ConstantTable2.ConstantHashValue(149), 0, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBaseSt)
 													End If
 													If ScatterType.DataTickRight.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(18) Then
 														TickActive = 1
-														SetPrim(ConstantTable2.ConstantHashValue(149), 0, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBase)
+														SetLineGroups(ConstantTable2.ConstantHashValue(149), 0, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBase)
 													End If
 													If ScatterType.DataTickTop.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(18) Then
 														TickActive = 1
-														SetPrim(ConstantTable2.ConstantHashValue(149), 1, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBaseEnd)
+														SetLineGroups(ConstantTable2.ConstantHashValue(149), 1, 0, 0, 1, 1, System.Drawing.Color.Black, TickLeftBaseEnd)
 													End If
 													If ScatterType.DataTickBottom.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(18) Then
 														TickActive = 1
-														SetPrim(ConstantTable2.ConstantHashValue(149), 1, 0, 0, 1, 1, System.Drawing.Color.Black, BarChartTickBottom)
+														SetLineGroups(ConstantTable2.ConstantHashValue(149), 1, 0, 0, 1, 1, System.Drawing.Color.Black, BarChartTickBottom)
 													End If
 													' Per-group tick styles are prepared once here,
 													' before the per-point loop uses them.

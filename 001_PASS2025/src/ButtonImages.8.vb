@@ -85,7 +85,7 @@ L7:
         stage = -30
         GoTo L0
 L8:
-        SetFillPattern(symbol.Fill, ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantFloatValue(15), ConstantTable2.ConstantFloatValue(83), ConstantTable2.ConstantFloatValue(69), fillIndex, -1)
+        SetPathGradientFill(symbol.Fill, ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantFloatValue(15), ConstantTable2.ConstantFloatValue(83), ConstantTable2.ConstantFloatValue(69), fillIndex, -1)
         stage = -29
         GoTo L0
 L9:
@@ -132,7 +132,7 @@ L18:
                 tail = 14
                 GoTo L18
             Case 184
-                ApplyFillIndex(symbol.Fill, fillIndex)
+                SetSolidFill(symbol.Fill, fillIndex)
                 tail = 13
                 GoTo L18
             Case 185

@@ -216,10 +216,10 @@ Partial Module ButtonImages
         ' Mode 0 builds the grid and draws the first group's images. Other modes only scale the
         ' cell size and redraw the optional groups.
         If mode = 0 Then
-            InitializeSplitButton(button)
+            ApplySplitButtonStyle(button)
             ' ConfigureButtonGrid receives the unscaled cell size plus ConstantHashValue(1). The
             ' sizes are scaled afterwards, only for drawing the images.
-            ConfigureButtonGrid(button.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4),
+            ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(4),
                 StringTable.GetString(3127439), StringTable.GetString(3127548), StringTable.GetString(3127928),
                 cellHeight + ConstantTable2.ConstantHashValue(1), cellWidth + ConstantTable2.ConstantHashValue(1),
                 ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(20), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6),
@@ -229,7 +229,7 @@ Partial Module ButtonImages
             cellWidth = MeasureHelper.ScaleX(cellWidth, ConstantTable2.ConstantHashValue(0))
             lastIndex = GlobalState.ButtonLayout.FirstGroupCount
             For index = ConstantTable2.ConstantHashValue(1) To lastIndex
-                DrawButtonImage(ConstantTable2.ConstantHashValue(1), cellHeight, cellWidth, Color.LightGray, GlobalState.ButtonLayout.FirstGroupItems(index), button.DDWT.B(index).Image)
+                DrawStateImage(ConstantTable2.ConstantHashValue(1), cellWidth, cellHeight, Color.LightGray, GlobalState.ButtonLayout.FirstGroupItems(index), button.DDWT.B(index).Image)
             Next index
         Else
             cellHeight = MeasureHelper.ScaleY(cellHeight, ConstantTable2.ConstantHashValue(0))
@@ -241,14 +241,14 @@ Partial Module ButtonImages
             ' second N1+1..N1+N2, then the third. The third group's slots come after the second
             ' group's even when the second group is not drawn.
             For secondIndex = ConstantTable2.ConstantHashValue(1) To GlobalState.ButtonLayout.SecondGroupCount
-                DrawButtonImage(ConstantTable2.ConstantHashValue(1), cellHeight, cellWidth, Color.LightGray, GlobalState.ButtonLayout.SecondGroupItems(secondIndex),
+                DrawStateImage(ConstantTable2.ConstantHashValue(1), cellWidth, cellHeight, Color.LightGray, GlobalState.ButtonLayout.SecondGroupItems(secondIndex),
                     button.DDWT.B(GlobalState.ButtonLayout.FirstGroupCount + secondIndex).Image)
             Next secondIndex
         End If
 
         If HasLayoutOption(mode, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1)) Then
             For thirdIndex = ConstantTable2.ConstantHashValue(1) To GlobalState.ButtonLayout.ThirdGroupCount
-                DrawButtonImage(ConstantTable2.ConstantHashValue(1), cellHeight, cellWidth, Color.LightGray, GlobalState.ButtonLayout.ThirdGroupItems(thirdIndex),
+                DrawStateImage(ConstantTable2.ConstantHashValue(1), cellWidth, cellHeight, Color.LightGray, GlobalState.ButtonLayout.ThirdGroupItems(thirdIndex),
                     button.DDWT.B(GlobalState.ButtonLayout.FirstGroupCount + GlobalState.ButtonLayout.SecondGroupCount + thirdIndex).Image)
             Next thirdIndex
         End If

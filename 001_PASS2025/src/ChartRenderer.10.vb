@@ -3,7 +3,7 @@ Imports System.Drawing.Text
 
 Partial Module ChartRenderer
 
-    Public Sub GetLabelOffset(yl As Integer, ByRef OffsetX As Integer, ByRef OffsetY As Integer, TitleLine As TextLineStructure2, g As Graphics, AxisInfo As AxisParmsType2, xx As String, ByRef nn As TextBlock)
+    Public Sub GetLabelOffset(yl As Integer, ByRef OffsetX As Integer, ByRef OffsetY As Integer, TitleLine As TextLineStructure, g As Graphics, AxisInfo As AxisParmsType, xx As String, ByRef nn As TextBlock)
         Dim Temp() As String
         Dim maxw As Single, maxh As Single, TotalW As Single, TotalH As Single
         Dim Factor As Double
@@ -53,7 +53,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Friend Sub FillSymbolArea(FillType As Integer, Transparency As Integer, Fill As FillStructure2, SymbolNo As Integer, Points() As Point, MinMaxCorners As ChartModel.XYMinMaxType, ByRef g As Graphics)
+    Friend Sub FillSymbolArea(FillType As Integer, Transparency As Integer, Fill As FillStructure, SymbolNo As Integer, Points() As Point, MinMaxCorners As ChartModel.XYMinMaxType, ByRef g As Graphics)
         Dim AreaWidth As Integer, AreaLeft As Integer, AreaTop As Integer
         Dim FillBrush As Brush
         ' Math.Abs keeps the size positive whatever the corner order, but the origin is always
@@ -82,7 +82,7 @@ Partial Module ChartRenderer
         End If
     End Sub
 
-    Public Sub LayoutLegend(ExtraColumns As Integer, ByRef AvailWidth As Integer, ByRef Leg As LegendType2, ByRef LegD As LegendTempType2)
+    Public Sub LayoutLegend(ExtraColumns As Integer, ByRef AvailWidth As Integer, ByRef Leg As LegendType, ByRef LegD As LegendTempType)
         Dim MaxAllowedWidth As Single, MaxRowWidth As Single, tempLeft As Single
         Dim SymbRowCount As Integer, FirstRowEntry As Integer
         Dim MaxSymBreak As Single, RowTop As Single, SymbolHeightBreak As Single, TitleTop As Single
@@ -248,7 +248,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Public Sub DrawLabelText(TX As TextLineStructure2, xj1 As Single, yj1 As Single, DrQ As Integer, HorT As Integer, Placement As Integer, ByRef g As Graphics)
+    Public Sub DrawLabelText(TX As TextLineStructure, xj1 As Single, yj1 As Single, DrQ As Integer, HorT As Integer, Placement As Integer, ByRef g As Graphics)
         Dim l As Integer, RotAngle As Integer
         Dim TurnAngle As Single
         Dim StringFormat1 As StringFormat
@@ -366,10 +366,10 @@ Partial Module ChartRenderer
     ''' A symbol is marked Valid only when both location values are numeric. Only shown, active and
     ''' valid entries are drawn.
     ''' </summary>
-    Friend Sub ValidateSymbolRefs(DrawMode As Integer, ByRef Leg As LegendType2, ByRef Symbols As SymbolGroupsStructure2, ByRef g As Graphics)
+    Friend Sub ValidateSymbolRefs(DrawMode As Integer, ByRef Leg As LegendType, ByRef Symbols As SymbolGroupsStructure, ByRef g As Graphics)
         Dim SymbolNo As Integer
         Dim EntryText As String
-        Dim GroupStruct As SymbolStructure2
+        Dim GroupStruct As SymbolStructure
         Dim Flag As Integer = ConstantTable2.ConstantHashValue(0)
 
         ' Symbols.Ref and Symbols.Group must hold at least NumSLab entries.

@@ -7,8 +7,8 @@ Imports System.Math
 Partial Module ChartRenderer
 
 #Region "Subprograms"
-    Public Sub DrawTracePlot(ByVal p As BorderDTraceType2, ByVal g As MetaType2, ByVal Data() As Double, ByVal Group() As Integer, ByVal GroupNum() As Integer, ByVal Sym As SymbolGroupsStructure2, ByRef gr As Graphics)
-        Dim D As DensityTraceType2
+    Public Sub DrawTracePlot(ByVal p As BorderDTraceType, ByVal g As MetaType, ByVal Data() As Double, ByVal Group() As Integer, ByVal GroupNum() As Integer, ByVal Sym As SymbolGroupsStructure, ByRef gr As Graphics)
+        Dim D As DensityTraceType
         Dim QRange As ChartModel.XYMinMaxType
 
         ' Nothing is drawn, not even the frame, when there are fewer than 15 observations.
@@ -261,10 +261,10 @@ Partial Module ChartRenderer
                         Case 0
                             FillSymbolArea(p.PolygonFillType, p.DTFillTransparency, p.DTFill, InPoints, PointVector(Z).PT, QRange, gr)
                         Case 1
-                            Dim Fl As New FillStructure2
+                            Dim Fl As New FillStructure
                             ' A symbol-matched fill follows the group index, so each group gets
                             ' its own symbol's fill.
-                            Fl = CType(SelectSymbol(SymbolIndex, Sym).Fill.Clone, FillStructure2)
+                            Fl = CType(SelectSymbol(SymbolIndex, Sym).Fill.Clone, FillStructure)
                             FillSymbolArea(p.PolygonFillType, p.DTFillTransparency, Fl, InPoints, PointVector(Z).PT, QRange, gr)
                     End Select
                 End If
@@ -281,12 +281,12 @@ Partial Module ChartRenderer
                         Case 0
                             DrawLinePolygon(p.PolygonFillType, p.DTFrame.Group(0).Transparency, p.DTFrame, p.NumCalcs, FP, QRange, gr)
                         Case 1
-                            Dim data As New LineGroupsStructure2
+                            Dim data As New LineGroupsStructure
                             ' A symbol-matched outline replaces the fill of line group 0 with the
                             ' symbol fill. Transparency is still read from p.DTFrame.
-                            data = CType(p.DTFrame.Clone, LineGroupsStructure2)
+                            data = CType(p.DTFrame.Clone, LineGroupsStructure)
                             With data.Group(0)
-                                .Fill = CType(SelectSymbol(SymbolIndex, Sym).Fill.Clone, FillStructure2)
+                                .Fill = CType(SelectSymbol(SymbolIndex, Sym).Fill.Clone, FillStructure)
                             End With
                             DrawLinePolygon(p.PolygonFillType, p.DTFrame.Group(0).Transparency, data, p.NumCalcs, FP, QRange, gr)
                     End Select

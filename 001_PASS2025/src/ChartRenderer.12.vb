@@ -1,10 +1,10 @@
 Partial Module ChartRenderer
-	Public Sub DrawHistogram(ByVal HistoArray As BorderHistoType2, _
-	ByVal MetaArray As MetaType2, _
+	Public Sub DrawHistogram(ByVal HistoArray As BorderHistoType, _
+	ByVal MetaArray As MetaType, _
 	ByVal X() As Double, _
 	ByVal G() As Integer, _
 	ByVal I() As Integer, _
-	ByVal Symbols As SymbolGroupsStructure2, _
+	ByVal Symbols As SymbolGroupsStructure, _
 	ByRef G2 As System.Drawing.Graphics)
 
 		' HistoStats is indexed as (group, bin), with bins running from 1 to NumBins. It gets no
@@ -152,8 +152,8 @@ Partial Module ChartRenderer
 
 										Case 1 ' color_by_group
 											With SelectSymbol(I1, Symbols)
-												Dim HistoFill2 As FillStructure2
-												HistoFill2 = DirectCast(.Fill.Clone, FillStructure2)
+												Dim HistoFill2 As FillStructure
+												HistoFill2 = DirectCast(.Fill.Clone, FillStructure)
 												FillGradientRectangle(HistoArray.HistoFillTransparency, HistoFill2, Right, Left, Up, Down, G2)
 											End With
 									End Select
@@ -221,8 +221,8 @@ Partial Module ChartRenderer
 								' Trimming to N + 1 points keeps the unused slots (all at 0,0) out
 								' of the step line.
 								ReDim Preserve P1(N)
-								Dim Frame1 As LineGroupsStructure2 = DirectCast(HistoArray.HistoFrame.Clone, LineGroupsStructure2)
-								If HistoArray.LineColorSource = 1 Then Frame1.Group(0).Fill = DirectCast(SelectSymbol(L, Symbols).Fill.Clone, FillStructure2)
+								Dim Frame1 As LineGroupsStructure = DirectCast(HistoArray.HistoFrame.Clone, LineGroupsStructure)
+								If HistoArray.LineColorSource = 1 Then Frame1.Group(0).Fill = DirectCast(SelectSymbol(L, Symbols).Fill.Clone, FillStructure)
 								' One pen per group is prepared by DrawLineGroup from Frame1 and
 								' disposed as soon as that group's outline is drawn.
 								Dim Pen1 As New System.Drawing.Pen(Color.Black, 0)
@@ -280,8 +280,8 @@ Partial Module ChartRenderer
 												FillGradientRectangle(HistoArray.HistoFillTransparency, HistoArray.HistoFill, Right, Left, Up, Down, G2)
 											Case 1 ' color_by_group
 												With SelectSymbol(M1, Symbols)
-													Dim HistoFill2 As FillStructure2
-													HistoFill2 = DirectCast(.Fill.Clone, FillStructure2)
+													Dim HistoFill2 As FillStructure
+													HistoFill2 = DirectCast(.Fill.Clone, FillStructure)
 													FillGradientRectangle(HistoArray.HistoFillTransparency, HistoFill2, Right, Left, Up, Down, G2)
 												End With
 										End Select
@@ -294,7 +294,7 @@ Partial Module ChartRenderer
 												DrawLineGroup(M1, Right, Left, Up, Down, A, HistoArray.HistoFrame, G2)
 											Case 1
 												Dim Line1 As LineStructure = GetDefaultLineGroupByIndex(M1, HistoArray.HistoFrame)
-												Line1.Fill = DirectCast(SelectSymbol(M1, Symbols).Fill.Clone, FillStructure2)
+												Line1.Fill = DirectCast(SelectSymbol(M1, Symbols).Fill.Clone, FillStructure)
 												' Transparency always comes from frame group 0,
 												' whichever group M1 selects.
 												Line1.Transparency = HistoArray.HistoFrame.Group(0).Transparency
@@ -444,8 +444,8 @@ Partial Module ChartRenderer
 											FillGradientRectangle(HistoArray.HistoFillTransparency, HistoArray.HistoFill, Right, Left, Up, Down, G2)
 										Case 1 ' color_by_group
 											With SelectSymbol(I1, Symbols)
-												Dim HistoFill2 As FillStructure2
-												HistoFill2 = DirectCast(.Fill.Clone, FillStructure2)
+												Dim HistoFill2 As FillStructure
+												HistoFill2 = DirectCast(.Fill.Clone, FillStructure)
 												FillGradientRectangle(HistoArray.HistoFillTransparency, HistoFill2, Right, Left, Up, Down, G2)
 											End With
 									End Select
@@ -504,8 +504,8 @@ Partial Module ChartRenderer
 							Next K
 							If N > 0 Then
 								ReDim Preserve P1(N)
-								Dim Frame1 As LineGroupsStructure2 = DirectCast(HistoArray.HistoFrame.Clone, LineGroupsStructure2)
-								If HistoArray.LineColorSource = 1 Then Frame1.Group(0).Fill = DirectCast(SelectSymbol(L, Symbols).Fill.Clone, FillStructure2)
+								Dim Frame1 As LineGroupsStructure = DirectCast(HistoArray.HistoFrame.Clone, LineGroupsStructure)
+								If HistoArray.LineColorSource = 1 Then Frame1.Group(0).Fill = DirectCast(SelectSymbol(L, Symbols).Fill.Clone, FillStructure)
 								Dim Pen1 As New System.Drawing.Pen(Color.Black, 0)
 								DrawLineGroup(0, HistoArray.LeftEdge, HistoArray.RightEdge, HistoArray.TopEdge, HistoArray.BottomEdge, Frame1, Symbols, Pen1)
 								DrawStepLine(HistoArray.VertHort, P, N, P1, Pen1, G2)
@@ -550,8 +550,8 @@ Partial Module ChartRenderer
 												FillGradientRectangle(HistoArray.HistoFillTransparency, HistoArray.HistoFill, Right, Left, Up, Down, G2)
 											Case 1 ' color_by_group
 												With SelectSymbol(M1, Symbols)
-													Dim HistoFill2 As FillStructure2
-													HistoFill2 = DirectCast(.Fill.Clone, FillStructure2)
+													Dim HistoFill2 As FillStructure
+													HistoFill2 = DirectCast(.Fill.Clone, FillStructure)
 													FillGradientRectangle(HistoArray.HistoFillTransparency, HistoFill2, Right, Left, Up, Down, G2)
 												End With
 										End Select
@@ -563,7 +563,7 @@ Partial Module ChartRenderer
 												DrawLineGroup(M1, Right, Left, Up, Down, A, HistoArray.HistoFrame, G2)
 											Case 1
 												Dim Line1 As LineStructure = GetDefaultLineGroupByIndex(M1, HistoArray.HistoFrame)
-												Line1.Fill = DirectCast(SelectSymbol(M1, Symbols).Fill.Clone, FillStructure2)
+												Line1.Fill = DirectCast(SelectSymbol(M1, Symbols).Fill.Clone, FillStructure)
 												Line1.Transparency = HistoArray.HistoFrame.Group(0).Transparency
 												qzt(Right, Left, Up, Down, A, Line1, G2)
 										End Select

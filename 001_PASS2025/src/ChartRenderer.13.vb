@@ -4,23 +4,23 @@ Partial Module ChartRenderer
     ''' Draws one box plot per active group into g, upright or sideways. groupOf and idat need
     ''' entries 1 to PointCount, and data must accept every index that idat holds.
     ''' </summary>
-    Public Sub DrawBoxPlot(plot As BorderBoxPlotType2, meta As MetaType2, data() As Double, idat() As Integer, groupOf() As Integer, symbols As SymbolGroupsStructure2, ByRef g As Graphics)
+    Public Sub DrawBoxPlot(plot As BorderBoxPlotType, meta As MetaType, data() As Double, idat() As Integer, groupOf() As Integer, symbols As SymbolGroupsStructure, ByRef g As Graphics)
 
         Dim frameLeft, frameRight, frameTop, frameBottom As Integer
         Dim extendLeft, extendRight, extendTop, extendBottom As Object
         Dim boxLeft, boxRight, capLeft, capRight, whiskerX As Integer
         Dim valueScale As Double
         Dim frameCenter, baseLine, groupStep As Integer
-        Dim fenceSymbols, medianSymbols As SymbolGroupsStructure2
+        Dim fenceSymbols, medianSymbols As SymbolGroupsStructure
         Dim boxTop, boxBottom, capTop, capBottom, whiskerY As Integer
         Dim hValueScale As Double
         Dim frameMiddle, hBaseLine, hGroupStep As Integer
-        Dim hFenceSymbols, hMedianSymbols As SymbolGroupsStructure2
+        Dim hFenceSymbols, hMedianSymbols As SymbolGroupsStructure
 
         ' With fewer points than this threshold nothing is drawn, not even the plot fill or the
         ' outer frame.
         If plot.PointCount >= ConstantTable2.ConstantHashValue(2) Then
-            Dim summaries() As FiveNumberSummaryType2
+            Dim summaries() As FiveNumberSummaryType
             Dim dataRange As Double
 
             ' GroupType 0 draws groups 1 to NumGroups; GroupType 1 draws a single summary at index
@@ -57,17 +57,17 @@ Partial Module ChartRenderer
 
             Dim symbolX, symbolY, grp, symbolGroup As Integer
             Dim q75Pos, q25Pos, medianPos, upperAdjPos, lowerAdjPos As Integer
-            Dim boxFillStyle As FillStructure2
-            Dim symbol As SymbolStructure2
-            Dim fenceLines, medianLines As LineGroupsStructure2
+            Dim boxFillStyle As FillStructure
+            Dim symbol As SymbolStructure
+            Dim fenceLines, medianLines As LineGroupsStructure
             Dim outlierBrush As Brush
             Dim symbolSize, halfSymbol As Integer
             Dim severeBrush As Brush
             Dim severeSize, severeHalf As Integer
             Dim hSymbolY, hGrp, hSymbolGroup As Integer
             Dim hQ75Pos, hQ25Pos, hMedianPos, hUpperAdjPos, hLowerAdjPos As Integer
-            Dim hBoxFillStyle As FillStructure2
-            Dim hFenceLines, hMedianLines As LineGroupsStructure2
+            Dim hBoxFillStyle As FillStructure
+            Dim hFenceLines, hMedianLines As LineGroupsStructure
             Dim hOutlierBrush As Brush
             Dim hSymbolSize, hHalfSymbol As Integer
             Dim hSevereBrush As Brush
@@ -150,7 +150,7 @@ Partial Module ChartRenderer
                                     symbol = SelectSymbol(symbolGroup, symbols)
                                     ' The symbol's fill is cloned so the box style does not share
                                     ' the symbol's own fill object.
-                                    boxFillStyle = CType(symbol.Fill.Clone(), FillStructure2)
+                                    boxFillStyle = CType(symbol.Fill.Clone(), FillStructure)
                                     FillGradientRectangle(plot.BoxFillTransparency, boxFillStyle, boxLeft, boxRight, q75Pos, q25Pos, g)
                             End Select
                         End If
@@ -169,10 +169,10 @@ Partial Module ChartRenderer
                                     ' The shared Fence style is cloned before its fill is
                                     ' replaced, so one group's symbol colour does not carry into
                                     ' plot.Fence or into the next group.
-                                    fenceLines = CType(plot.Fence.Clone(), LineGroupsStructure2)
+                                    fenceLines = CType(plot.Fence.Clone(), LineGroupsStructure)
                                     With fenceLines.Group(0)
                                         symbol = SelectSymbol(symbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(15), whiskerX, q75Pos, whiskerX, upperAdjPos, fenceLines, fenceSymbols, g)
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(15), whiskerX, q25Pos, whiskerX, lowerAdjPos, fenceLines, fenceSymbols, g)
@@ -188,10 +188,10 @@ Partial Module ChartRenderer
                                 Case 1
                                     ' Cloned for the same reason as the fence lines: plot.Median
                                     ' keeps its own fill for groups that use colour source 0.
-                                    medianLines = CType(plot.Median.Clone(), LineGroupsStructure2)
+                                    medianLines = CType(plot.Median.Clone(), LineGroupsStructure)
                                     With medianLines.Group(0)
                                         symbol = SelectSymbol(symbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(12), boxLeft, medianPos, boxRight, medianPos, medianLines, medianSymbols, g)
                             End Select
@@ -205,10 +205,10 @@ Partial Module ChartRenderer
                                 Case 1
                                     ' A fresh clone per group keeps plot.BoxFrame unchanged while
                                     ' each box frame takes its symbol's colour.
-                                    Dim frameLines As LineGroupsStructure2 = CType(plot.BoxFrame.Clone(), LineGroupsStructure2)
+                                    Dim frameLines As LineGroupsStructure = CType(plot.BoxFrame.Clone(), LineGroupsStructure)
                                     With frameLines.Group(0)
                                         symbol = SelectSymbol(symbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineGroups(frameLines, boxLeft, boxRight, q75Pos, q25Pos, g)
                             End Select
@@ -358,7 +358,7 @@ Partial Module ChartRenderer
                                     FillGradientRectangle(plot.BoxFillTransparency, plot.BoxFill, hQ75Pos, hQ25Pos, boxTop, boxBottom, g)
                                 Case 1
                                     symbol = SelectSymbol(hSymbolGroup, symbols)
-                                    hBoxFillStyle = CType(symbol.Fill.Clone(), FillStructure2)
+                                    hBoxFillStyle = CType(symbol.Fill.Clone(), FillStructure)
                                     FillGradientRectangle(plot.BoxFillTransparency, hBoxFillStyle, hQ75Pos, hQ25Pos, boxTop, boxBottom, g)
                             End Select
                         End If
@@ -374,10 +374,10 @@ Partial Module ChartRenderer
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(12), hUpperAdjPos, capTop, hUpperAdjPos, capBottom, plot.Fence, hFenceSymbols, g)
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(12), hLowerAdjPos, capTop, hLowerAdjPos, capBottom, plot.Fence, hFenceSymbols, g)
                                 Case 1
-                                    hFenceLines = CType(plot.Fence.Clone(), LineGroupsStructure2)
+                                    hFenceLines = CType(plot.Fence.Clone(), LineGroupsStructure)
                                     With hFenceLines.Group(0)
                                         symbol = SelectSymbol(hSymbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(15), hQ75Pos, whiskerY, hUpperAdjPos, whiskerY, hFenceLines, hFenceSymbols, g)
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(15), hQ25Pos, whiskerY, hLowerAdjPos, whiskerY, hFenceLines, hFenceSymbols, g)
@@ -391,10 +391,10 @@ Partial Module ChartRenderer
                                 Case 0
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(12), hMedianPos, boxTop, hMedianPos, boxBottom, plot.Median, hMedianSymbols, g)
                                 Case 1
-                                    hMedianLines = CType(plot.Median.Clone(), LineGroupsStructure2)
+                                    hMedianLines = CType(plot.Median.Clone(), LineGroupsStructure)
                                     With hMedianLines.Group(0)
                                         symbol = SelectSymbol(hSymbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineSeries(ConstantTable2.ConstantHashValue(12), hMedianPos, boxTop, hMedianPos, boxBottom, hMedianLines, hMedianSymbols, g)
                             End Select
@@ -406,10 +406,10 @@ Partial Module ChartRenderer
                                 Case 0
                                     DrawLineGroups(plot.BoxFrame, hQ75Pos, hQ25Pos, boxTop, boxBottom, g)
                                 Case 1
-                                    Dim hFrameLines As LineGroupsStructure2 = CType(plot.BoxFrame.Clone(), LineGroupsStructure2)
+                                    Dim hFrameLines As LineGroupsStructure = CType(plot.BoxFrame.Clone(), LineGroupsStructure)
                                     With hFrameLines.Group(0)
                                         symbol = SelectSymbol(hSymbolGroup, symbols)
-                                        .Fill = CType(symbol.Fill.Clone(), FillStructure2)
+                                        .Fill = CType(symbol.Fill.Clone(), FillStructure)
                                     End With
                                     DrawLineGroups(hFrameLines, hQ75Pos, hQ25Pos, boxTop, boxBottom, g)
                             End Select

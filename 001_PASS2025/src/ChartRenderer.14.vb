@@ -4,7 +4,7 @@ Partial Module ChartRenderer
     ''' Height is the measured text height plus 10, rounded to Integer. LineType 1 also adds the
     ''' margins for the line's LayType. For example, text 13.4 with margins 4 and 6 gives 33.
     ''' </summary>
-    Function MeasureTextLineHeight(ByVal LineType As Integer, ByRef TextLine As TextLineStructure2, ByRef g As Graphics) As Integer
+    Function MeasureTextLineHeight(ByVal LineType As Integer, ByRef TextLine As TextLineStructure, ByRef g As Graphics) As Integer
 
         Dim TextLength As Single
         Dim TextHeight As Single
@@ -22,7 +22,7 @@ Partial Module ChartRenderer
     ''' Spreads MajorCount references evenly between the axis limits, keeps those inside
     ''' Minimum..Maximum, and formats their labels. Only Scale 1 fills the arrays.
     ''' </summary>
-    Friend Sub BuildMajorReferences(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType2)
+    Friend Sub BuildMajorReferences(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType)
 
         Dim NumTicks As Integer
         Dim i As Integer = 0
@@ -178,7 +178,7 @@ Partial Module ChartRenderer
     ''' Steps from the lower limit by MajorUnitIn, adjusted for density by MajorUnitType, then
     ''' formats the references. Only Scale 1 fills the arrays.
     ''' </summary>
-    Friend Sub ComputeMajorUnitReferences(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType2)
+    Friend Sub ComputeMajorUnitReferences(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType)
 
         Dim t As Double
         Dim i As Integer = 0
@@ -390,7 +390,7 @@ Partial Module ChartRenderer
     ''' Sets Minimum and Maximum from the plot or data limits, then uses the explicit positions
     ''' XMajor(1..NMajor) that fall within user plot limits.
     ''' </summary>
-    Public Sub ApplyReferenceValues(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType2)
+    Public Sub ApplyReferenceValues(ByVal UnitValue As Double, ByRef AxisParms As AxisParmsType)
 
         Dim NumTicks As Integer
         Dim i As Integer
@@ -534,7 +534,7 @@ Partial Module ChartRenderer
     ''' Copies the minor positions XMinor(1..NMinor) that lie within user plot limits into
     ''' MinorValue(1..n), keeping their order.
     ''' </summary>
-    Public Sub BuildMinorValues(ByRef AxisParms As AxisParmsType2)
+    Public Sub BuildMinorValues(ByRef AxisParms As AxisParmsType)
 
         Dim n As Integer
         Dim i As Integer = 0
@@ -614,17 +614,17 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Public Sub DrawTickmarks(ByVal Direction As Integer, ByVal Center As Integer, ByVal StartPos As Integer, ByRef GroupsFill As LineGroupsStructure2, ByRef TickLine As TickmarkStructure2, ByRef f As Bitmap)
+    Public Sub DrawTickmarks(ByVal Direction As Integer, ByVal Center As Integer, ByVal StartPos As Integer, ByRef GroupsFill As LineGroupsStructure, ByRef TickLine As TickmarkStructure, ByRef f As Bitmap)
         'Draw tickmark onto visible bitmap
         Dim TickPen As New Pen(Color.Black)
         Dim TempPen As Pen
         Dim g As Graphics
-        Dim LinePoints As LinePointsStructure2
-        Dim LineGroups As LineGroupsStructure2
+        Dim LinePoints As LinePointsStructure
+        Dim LineGroups As LineGroupsStructure
 
         TempPen = New Pen(Color.Black)
-        LineGroups = New LineGroupsStructure2
-        LinePoints = New LinePointsStructure2
+        LineGroups = New LineGroupsStructure
+        LinePoints = New LinePointsStructure
         LineGroups.SetLineGroups(1, 1, 1, Color.Black)
         ' Matching GroupIndex makes every Group(...) access below address the slot that
         ' corresponds to the source group.

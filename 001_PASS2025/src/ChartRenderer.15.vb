@@ -6,7 +6,7 @@ Partial Module ChartRenderer
         ' case-insensitive.
         CleanText = Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(mss, String.Concat(Chr(11), Chr(4)), "(", , , vbTextCompare), String.Concat(Chr(11), Chr(2)), "(", , , vbTextCompare), String.Concat(Chr(11), Chr(6)), "(", , , vbTextCompare), String.Concat(Chr(11), Chr(13)), "(", , , vbTextCompare), String.Concat(Chr(11), Chr(15)), "(", , , vbTextCompare), String.Concat(Chr(11), Chr(7)), "(", , , vbTextCompare), String.Concat(Chr(11), "xT"), "(", , , vbTextCompare), "√(fr", "(", , , vbTextCompare), "∂(fr)", "(", , , vbTextCompare)
     End Function
-    Friend Sub RenderLineChart(ByRef CndlSMPLE As PictureBox, ByVal PatStyles As LineGroupsStructure2, ByRef Fill As FillGroupsStructure)
+    Friend Sub RenderLineChart(ByRef CndlSMPLE As PictureBox, ByVal PatStyles As LineGroupsStructure, ByRef Fill As FillGroupsStructure)
         Dim hh As Single
         Dim ww As Single
         ' The bitmap is 2 pixels smaller than the box each way. A box 2 pixels wide or less gives
@@ -17,7 +17,7 @@ Partial Module ChartRenderer
         Dim sp As Single
         Dim Del As Integer
         Dim mpt As LineStructure
-        Dim ps As LinePointsStructure2
+        Dim ps As LinePointsStructure
         Dim X1 As Single
         Dim X2 As Single
         Dim Y1 As Single

@@ -32,17 +32,17 @@ Partial Module ChartRenderer
         End Select
     End Sub
 
-    Sub BuildArrowLinePen(ByVal a As Integer, ByRef lg As LineGroupsStructure2, ByRef lp As LinePointsStructure2, ByRef inputpen As Pen, ByRef Groups As SymbolGroupsStructure2)
+    Sub BuildArrowLinePen(ByVal a As Integer, ByRef lg As LineGroupsStructure, ByRef lp As LinePointsStructure, ByRef inputpen As Pen, ByRef Groups As SymbolGroupsStructure)
         Dim LineBack, LineEndCap, LineStartCap As PenCapAdjStructure2
         ' The group index is passed through ClampIndex with NumGroups before it indexes lg.Group.
         ' The same Group value is then used for the fill, transparency and style reads below.
         Dim Group As Integer = ClampIndex(lg.GroupIndex, lg.NumGroups)
-        Dim LineFill As FillStructure2 = lg.Group(Group).Fill.Clone
+        Dim LineFill As FillStructure = lg.Group(Group).Fill.Clone
         Dim xl, x1, y1, y2 As Single
         Dim LinesBrush As Brush
         Dim ColorTrans As Integer = lg.Group(Group).Transparency
         ColorTrans = CInt(ConstantTable2.ConstantKeyValue(270) - ColorTrans * ConstantTable2.ConstantKeyValue(271))
-        Dim LineStyle As LineStyleStructure2 = lg.Group(Group).Style.Clone
+        Dim LineStyle As LineStyleStructure = lg.Group(Group).Style.Clone
         Dim CapLength, CapWidth As Single
         LineStyle.Width = lg.Group(Group).Style.Width
         ' A width at or below ConstantHashValue(1) with neither arrow set forces
@@ -196,12 +196,12 @@ Partial Module ChartRenderer
         End Try
     End Sub
 
-    Sub BuildGroupLinePen(ByVal a As Integer, ByRef lg As LineGroupsStructure2, ByRef lp As LinePointsStructure2, ByRef inputpen As Pen)
+    Sub BuildGroupLinePen(ByVal a As Integer, ByRef lg As LineGroupsStructure, ByRef lp As LinePointsStructure, ByRef inputpen As Pen)
         Dim LineBack, LineEndCap As PenCapAdjStructure2
         ' The group index is used as stored. It is not passed through ClampIndex as in
         ' BuildArrowLinePen.
         Dim Group As Integer = lg.GroupIndex
-        Dim LineFill As FillStructure2 = lg.Group(Group).Fill.Clone
+        Dim LineFill As FillStructure = lg.Group(Group).Fill.Clone
         Dim xl, x1, y1, y2 As Single
         Dim LinesBrush As Brush
         Dim CapLength, CapWidth As Single
@@ -320,7 +320,7 @@ Partial Module ChartRenderer
         End With
     End Sub
 
-    Sub RenderSymbolToImage(ByRef Symbol As SymbolStructure2, ByRef sbx As Single, ByRef sby As Single, ByVal themW As Integer, ByVal themH As Integer, ByRef previewimage As Image)
+    Sub RenderSymbolToImage(ByRef Symbol As SymbolStructure, ByRef sbx As Single, ByRef sby As Single, ByVal themW As Integer, ByVal themH As Integer, ByRef previewimage As Image)
         ' The bitmap width comes from themH and its height from themW. Callers pass equal values
         ' except for kinds 1 and 3.
         Dim bmp As Bitmap = New Bitmap(MeasureHelper.WidthFix(themH, ConstantTable2.ConstantHashValue(0)), MeasureHelper.HeightFix(themW, ConstantTable2.ConstantHashValue(0)))
@@ -332,8 +332,8 @@ Partial Module ChartRenderer
         previewimage = bmp
     End Sub
 
-    Friend Function CloneSymbolWithFill(ByVal a As Integer, ByVal picforshape As SymbolStructure2) As SymbolStructure2
-        Dim PictureBackup As SymbolStructure2 = picforshape.Clone
+    Friend Function CloneSymbolWithFill(ByVal a As Integer, ByVal picforshape As SymbolStructure) As SymbolStructure
+        Dim PictureBackup As SymbolStructure = picforshape.Clone
         ' Only when a equals GlobalState.BreakLabel is the fill set to DimGray. Otherwise the
         ' clone is returned without changes.
         If a = GlobalState.BreakLabel Then
@@ -342,7 +342,7 @@ Partial Module ChartRenderer
         Return PictureBackup
     End Function
 
-    Sub RenderSymbolByKind(ByVal a As Integer, ByRef Symbol As SymbolStructure2, ByRef pictureimage As Image)
+    Sub RenderSymbolByKind(ByVal a As Integer, ByRef Symbol As SymbolStructure, ByRef pictureimage As Image)
         ' Kinds outside 0 to 3 match no case and leave pictureimage as it was.
         Select Case a
             Case 0
@@ -361,7 +361,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Sub SetDropDownFromPattern(ByRef lg As LineGroupsStructure2, ByRef DropDown As GALVITRO2.DropDownButton)
+    Sub SetDropDownFromPattern(ByRef lg As LineGroupsStructure, ByRef DropDown As GALVITRO2.DropDownButton)
         ' The pattern shown is the one from the group at lg.GroupIndex. That index is not clamped
         ' here.
         DrawDropDownButton(lg.Group(lg.GroupIndex).Style.Pattern.PatternChoice, DropDown)

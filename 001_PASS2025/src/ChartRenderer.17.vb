@@ -109,10 +109,10 @@ Partial Module ChartRenderer
     ''' Vertical and horizontal segments are extended past both ends by Ends; any other slope is
     ''' drawn as given. The Graphics object is left anti-aliased afterwards.
     ''' </summary>
-    Friend Sub DrawLineWithEnds(ByVal View As Integer, ByVal X1 As Integer, ByVal Y1 As Integer, ByVal X2 As Integer, ByVal Y2 As Integer, ByVal LineType As LineStructure, ByVal Ends As LineAddEndsType2, ByRef gdraw As Graphics)
+    Friend Sub DrawLineWithEnds(ByVal View As Integer, ByVal X1 As Integer, ByVal Y1 As Integer, ByVal X2 As Integer, ByVal Y2 As Integer, ByVal LineType As LineStructure, ByVal Ends As LineAddEndsType, ByRef gdraw As Graphics)
 
         Dim YY As Pen
-        Dim LPts As LinePointsStructure2
+        Dim LPts As LinePointsStructure
         Dim LX1, LY1, LX2, LY2 As Single
 
         YY = New Pen(Color.Black, ConstantTable2.ConstantSingleValue(0))
@@ -238,10 +238,10 @@ Partial Module ChartRenderer
 
     End Function
 
-    Friend Function CloneSymbol(ByVal InSymbolGroups As SymbolGroupsStructure2) As SymbolStructure2
+    Friend Function CloneSymbol(ByVal InSymbolGroups As SymbolGroupsStructure) As SymbolStructure
         Dim SymbolSource As Integer
         Dim I As Integer
-        Dim OutSymbol As SymbolStructure2
+        Dim OutSymbol As SymbolStructure
         I = ClampIndex(InSymbolGroups.Grp, InSymbolGroups.NumGroups)
 
         'Select the symbol source
@@ -250,9 +250,9 @@ Partial Module ChartRenderer
         ' the clamped group. In every case Text comes from the clamped group.
         Select Case SymbolSource
             Case 0
-                OutSymbol = CType(InSymbolGroups.Group(0).Clone, SymbolStructure2)
+                OutSymbol = CType(InSymbolGroups.Group(0).Clone, SymbolStructure)
             Case 1
-                OutSymbol = CType(InSymbolGroups.Group(GlobalState.ColorSymbolIndex).Clone, SymbolStructure2)
+                OutSymbol = CType(InSymbolGroups.Group(GlobalState.ColorSymbolIndex).Clone, SymbolStructure)
             Case 2
                 OutSymbol = InSymbolGroups.Group(I)
         End Select
@@ -262,24 +262,24 @@ Partial Module ChartRenderer
         CloneSymbol = OutSymbol
     End Function
 
-    Friend Function SelectSymbol(ByVal Value As Integer, ByVal InSymbolGroups As SymbolGroupsStructure2) As SymbolStructure2
+    Friend Function SelectSymbol(ByVal Value As Integer, ByVal InSymbolGroups As SymbolGroupsStructure) As SymbolStructure
         ' Grp is set before cloning so that ClampIndex sees Value.
         InSymbolGroups.Grp = Value
         SelectSymbol = CloneSymbol(InSymbolGroups)
     End Function
 
-    Friend Sub DrawLegendEntry(ByVal PX As Integer, ByVal PY As Integer, ByVal WW As Integer, ByRef Lin As Integer, ByVal SecY As String, ByVal SymbolPoint As Boolean, ByVal BarType As Boolean, ByRef Lgnd As LegendType2, ByRef LineType As LineStructure, ByRef gdraw As Graphics)
+    Friend Sub DrawLegendEntry(ByVal PX As Integer, ByVal PY As Integer, ByVal WW As Integer, ByRef Lin As Integer, ByVal SecY As String, ByVal SymbolPoint As Boolean, ByVal BarType As Boolean, ByRef Lgnd As LegendType, ByRef LineType As LineStructure, ByRef gdraw As Graphics)
 
-        Dim SymbolType2 As New SymbolStructure2
-        Dim TickType2 As New TickmarkStructure2
+        Dim SymbolType2 As New SymbolStructure
+        Dim TickType2 As New TickmarkStructure
 
         ' Delegates with a default symbol and a default tickmark.
         DrawLegendEntry(PX, PY, WW, Lin, SecY, SymbolPoint, BarType, Lgnd, LineType, SymbolType2, TickType2, gdraw)
     End Sub
 
-    Public Sub DrawLineSeries(ByVal XX As Integer, ByVal PX As Integer, ByVal PY As Integer, ByVal WW As Integer, ByVal SecY As Integer, ByRef LineType As LineGroupsStructure2, ByRef SymbolType2 As SymbolGroupsStructure2, ByRef gdraw As Graphics)
+    Public Sub DrawLineSeries(ByVal XX As Integer, ByVal PX As Integer, ByVal PY As Integer, ByVal WW As Integer, ByVal SecY As Integer, ByRef LineType As LineGroupsStructure, ByRef SymbolType2 As SymbolGroupsStructure, ByRef gdraw As Graphics)
 
-        Dim LPts As LinePointsStructure2
+        Dim LPts As LinePointsStructure
         Dim X1, Y1, X2, Y2 As Single
         Dim LineKind As Integer
         Dim RichPen As Pen
@@ -338,7 +338,7 @@ Partial Module ChartRenderer
     ''' whole trace is built; with fewer than two values, or a zero X range, it stays 0 and all Y
     ''' values stay zero.
     ''' </summary>
-    Public Sub ComputeDensityTrace(ByVal N As Integer, ByVal NumGroups As Integer, ByVal Values() As Double, ByVal SortOrder() As Integer, ByVal GroupIds() As Integer, ByRef Trace(,) As LinearModelTypes.CoordinatePair, ByRef Density As DensityTraceType2)
+    Public Sub ComputeDensityTrace(ByVal N As Integer, ByVal NumGroups As Integer, ByVal Values() As Double, ByVal SortOrder() As Integer, ByVal GroupIds() As Integer, ByRef Trace(,) As LinearModelTypes.CoordinatePair, ByRef Density As DensityTraceType)
 
         Dim XPos As Double
         Dim Q1 As Integer
@@ -505,9 +505,9 @@ Partial Module ChartRenderer
     ''' This only prepares RichPen, always as kind 2, for the given group. It draws nothing, and the
     ''' caller owns the pen.
     ''' </summary>
-    Public Sub DrawLineGroup(ByVal Group As Integer, ByVal X1 As Integer, ByVal X2 As Integer, ByVal Y1 As Integer, ByVal Y2 As Integer, ByVal LineType As LineGroupsStructure2, ByVal SymbolType2 As SymbolGroupsStructure2, ByRef RichPen As Pen)
+    Public Sub DrawLineGroup(ByVal Group As Integer, ByVal X1 As Integer, ByVal X2 As Integer, ByVal Y1 As Integer, ByVal Y2 As Integer, ByVal LineType As LineGroupsStructure, ByVal SymbolType2 As SymbolGroupsStructure, ByRef RichPen As Pen)
 
-        Dim LPts As LinePointsStructure2
+        Dim LPts As LinePointsStructure
 
         LineType.GroupIndex = Group
 

@@ -103,7 +103,7 @@ Partial Module ChartRenderer
                              Value3 As Integer,
                              Value4 As Integer,
                              Value5 As Integer,
-                             ByRef LineGroup As LineGroupsStructure2,
+                             ByRef LineGroup As LineGroupsStructure,
                              ByRef gr As Graphics)
 
         Dim LineItem As LineStructure
@@ -119,11 +119,11 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Public Sub ComputeBoxPlotSummaries(BoxPlot As BorderBoxPlotType2,
+    Public Sub ComputeBoxPlotSummaries(BoxPlot As BorderBoxPlotType,
                                        ArrayDist() As Double,
                                        ArrayOrderColIndices() As Integer,
                                        ArrayBands() As Integer,
-                                       ByRef FiveSummary() As FiveNumberSummaryType2)
+                                       ByRef FiveSummary() As FiveNumberSummaryType)
 
         Dim GroupCount, IntCalc, TotalBands, i, J, MedianIndex, QuartileIndex, UpperJPoint, LowerJPoint As Integer
         Dim DeterList() As Integer
@@ -247,7 +247,7 @@ Partial Module ChartRenderer
         Return FormatS
     End Function
 
-    Public Sub AddLegendSection(ByRef SectionFlag As Integer, ItemCount As Integer, ByRef Legend As LegendType2)
+    Public Sub AddLegendSection(ByRef SectionFlag As Integer, ItemCount As Integer, ByRef Legend As LegendType)
 
         ' Only the first call with items while SectionFlag is 0 opens a new section, and
         ' SectionFlag then blocks further ones. Every call still counts one item in the current
@@ -260,7 +260,7 @@ Partial Module ChartRenderer
         Legend.SectionCount(Legend.NumSections) = Legend.SectionCount(Legend.NumSections) + 1
     End Sub
 
-    Public Function GetFillArgb(ByRef Fill As FillStructure2) As Integer
+    Public Function GetFillArgb(ByRef Fill As FillStructure) As Integer
 
         Dim ColorIndex As Integer
         Select Case Fill.BrushType
@@ -292,7 +292,7 @@ Partial Module ChartRenderer
     ''' <summary>
     ''' Only layout fields are copied. Text and Font on Target are left as they were.
     ''' </summary>
-    Public Sub CopyTextLineFormat(Source As TextLineStructure2, ByRef Target As TextLineStructure2)
+    Public Sub CopyTextLineFormat(Source As TextLineStructure, ByRef Target As TextLineStructure)
         Target.HortAlign = Source.HortAlign
         Target.Rotation = Source.Rotation
         Target.VertAlign = Source.VertAlign
@@ -302,10 +302,10 @@ Partial Module ChartRenderer
         Target.MarginBelow = Source.MarginBelow
     End Sub
 
-    Public Function GetSymbolSize(Symbol As SymbolStructure2, gr As Graphics) As Single
+    Public Function GetSymbolSize(Symbol As SymbolStructure, gr As Graphics) As Single
 
         Dim SymSize As Single
-        Dim TextLine As TextLineStructure2
+        Dim TextLine As TextLineStructure
         Dim TextHeight, TextWidth As Single
 
         If Symbol.Shape.Value = ConstantTable2.ConstantHashValue(3444) Then
@@ -399,7 +399,7 @@ Partial Module ChartRenderer
         End If
     End Sub
 
-    Public Sub SetSymbolText(ByRef ShapeText As String, ByRef FontName As String, ByRef Symbol As SymbolStructure2)
+    Public Sub SetSymbolText(ByRef ShapeText As String, ByRef FontName As String, ByRef Symbol As SymbolStructure)
         Try
             With Symbol
                 .ParseSymbol(MeasureHelper.aiwr(0, ShapeText, FontName, StringTable.atpd(1520591), ConstantTable2.ConstantHashValue(451)))

@@ -6,7 +6,7 @@ Partial Module ChartRenderer
     ''' or from parsing the reply is caught, and the gradient is then parsed from a fixed fallback
     ''' text instead, so the caller always gets a parse attempt.
     ''' </summary>
-    Public Sub ApplyGradientSafely(ByRef title As String, ByRef prompt As String, ByRef theGradient As GradientStructure2)
+    Public Sub ApplyGradientSafely(ByRef title As String, ByRef prompt As String, ByRef theGradient As GradientStructure)
         Try
             theGradient.ParseGradient(MeasureHelper.aiwr(ConstantTable2.ConstantHashValue(0), title, prompt, StringTable.atpd(1511021), ConstantTable2.ConstantHashValue(451)))
         Catch eee As Exception
@@ -102,8 +102,8 @@ Partial Module ChartRenderer
     ''' Rebuilds the split button's gallery. Marker previews come first, then symbol previews.
     ''' </summary>
     Sub RefreshSplitButtonImages(ByRef button As SplitButton)
-        ButtonImages.aqbs(button)
-        ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1507619), StringTable.atpd(1507594), StringTable.atpd(1508162), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ApplySplitButtonStyle(button)
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1507619), StringTable.atpd(1507594), StringTable.atpd(1508162), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ' The marker count also serves as the offset for the symbol items below.
         Dim LastCategory As Integer = GlobalState.ajtr.Index
         ' Marker i is drawn into item i.
@@ -121,8 +121,8 @@ Partial Module ChartRenderer
     ''' together so the two galleries keep the same item layout.
     ''' </summary>
     Sub RefreshDropDownButtonImages(ByRef button As DropDownButton)
-        ButtonImages.aqbt(button)
-        ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1514682), StringTable.atpd(1513814), StringTable.atpd(1513892), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ApplyDropDownButtonStyle(button)
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1514682), StringTable.atpd(1513814), StringTable.atpd(1513892), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         Dim LastCategory As Integer = GlobalState.ajtr.Index
         For i As Integer = ConstantTable2.ConstantHashValue(1) To LastCategory Step ConstantTable2.ConstantHashValue(1)
             RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Markers(i), button.DDWT.B(i).Image)
@@ -156,16 +156,16 @@ Partial Module ChartRenderer
         ' Or is not short-circuiting, so both comparisons are always evaluated. That does no harm
         ' here, since each is a plain comparison.
         If ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(0) Or ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(12) Then
-            ButtonImages.aqbs(button)
+            ButtonImages.ApplySplitButtonStyle(button)
             ' The third caption is set only when the flag is the literal 0, not the key 0;
             ' otherwise it is an empty string. The cell size comes from the raw width and height,
             ' before they are replaced by the MeasureHelper results below.
-            ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512643), StringTable.atpd(1512745), If(ReSizeInsertionFlag = 0, StringTable.atpd(1512770), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512643), StringTable.atpd(1512745), If(ReSizeInsertionFlag = 0, StringTable.atpd(1512770), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, so the shadows take items up to LineCount.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.LineCount Step ConstantTable2.ConstantHashValue(1)
-                qyk(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
             Next
         Else
             ' Both branches compute the same sizes. The line previews below are therefore drawn at
@@ -173,12 +173,12 @@ Partial Module ChartRenderer
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         End If
-        If ButtonImages.aqco(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
+        If ButtonImages.ModeIncludes(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
             ' Line i goes to item LineCount + i, after the shadow items. When the Else branch ran,
             ' no gallery was set up on this call, so these writes go into items from an earlier
             ' rebuild.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.Version2 Step ConstantTable2.ConstantHashValue(1)
-                qyk(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
             Next
         End If
     End Sub
@@ -191,23 +191,23 @@ Partial Module ChartRenderer
         Dim Thickness As Integer = ConstantTable2.ConstantHashValue(2)
         Dim ItemHeight As Integer = ConstantTable2.ConstantHashValue(206)
         If ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(0) Or ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(12) Then
-            ButtonImages.aqbt(button)
-            ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512947), StringTable.atpd(1512920), If(ReSizeInsertionFlag = 0, StringTable.atpd(1513051), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+            ButtonImages.ApplyDropDownButtonStyle(button)
+            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512947), StringTable.atpd(1512920), If(ReSizeInsertionFlag = 0, StringTable.atpd(1513051), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, up to LineCount.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.LineCount Step ConstantTable2.ConstantHashValue(1)
-                qyk(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
             Next
         Else
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         End If
-        If ButtonImages.aqco(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
+        If ButtonImages.ModeIncludes(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
             ' Line i goes to item LineCount + i. After the Else branch these items come from an
             ' earlier rebuild.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.Version2 Step ConstantTable2.ConstantHashValue(1)
-                qyk(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
             Next
         End If
     End Sub
@@ -216,21 +216,21 @@ Partial Module ChartRenderer
     ''' </summary>
     Sub PaintSplitButtonIcons(ByRef button As SplitButton)
         Dim ItemWidth As Integer = ConstantTable2.ConstantHashValue(88)
-        ButtonImages.aqbs(button)
+        ButtonImages.ApplySplitButtonStyle(button)
         ' The cell starts out square. Height and width are then passed through different
         ' MeasureHelper calls, so the drawn preview need not stay square.
         Dim ItemHeight As Integer = ItemWidth
-        ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513097), StringTable.atpd(1513202), StringTable.atpd(1513162), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513097), StringTable.atpd(1513202), StringTable.atpd(1513162), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
         ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxIndex Step ConstantTable2.ConstantHashValue(1)
-            qyw(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)
+            ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)
         Next
         ' Labels2 item i goes to item MaxIndex + i. The gallery must hold items up to MaxIndex +
         ' MaxCount2.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxCount2 Step ConstantTable2.ConstantHashValue(1)
-            qyw(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Labels2(i), button.DDWT.B(GlobalState.ShapeResources.MaxIndex + i).Image)
+            ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Labels2(i), button.DDWT.B(GlobalState.ShapeResources.MaxIndex + i).Image)
         Next
     End Sub
     ''' <summary>
@@ -239,18 +239,18 @@ Partial Module ChartRenderer
     ''' </summary>
     Sub PaintDropDownButtonIcons(ByRef button As DropDownButton)
         Dim ItemWidth As Integer = ConstantTable2.ConstantHashValue(88)
-        ButtonImages.aqbt(button)
+        ButtonImages.ApplyDropDownButtonStyle(button)
         Dim ItemHeight As Integer = ItemWidth
-        ButtonImages.aqcm(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513275), StringTable.atpd(1513269), StringTable.atpd(1513229), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513275), StringTable.atpd(1513269), StringTable.atpd(1513229), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
         ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxIndex Step ConstantTable2.ConstantHashValue(1)
-            qyw(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)
+            ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)
         Next
         ' Labels2 item i follows the fills at item MaxIndex + i.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxCount2 Step ConstantTable2.ConstantHashValue(1)
-            qyw(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Labels2(i), button.DDWT.B(GlobalState.ShapeResources.MaxIndex + i).Image)
+            ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Labels2(i), button.DDWT.B(GlobalState.ShapeResources.MaxIndex + i).Image)
         Next
     End Sub
     ''' <summary>
@@ -275,7 +275,7 @@ Partial Module ChartRenderer
         Implements ICloneable
         ''' <summary>
         ''' The structure is marked Serializable, so every field type, including
-        ''' LineGroupsStructure2 and LineAddEndsType2, must be serializable too. Otherwise binary
+        ''' LineGroupsStructure and LineAddEndsType, must be serializable too. Otherwise binary
         ''' serialization of a value throws.
         ''' </summary>
         Public Initialized As Boolean
@@ -285,7 +285,7 @@ Partial Module ChartRenderer
         Public StyleActive As Boolean
         Public ExtensionsActive As Boolean
         Public FillChangeType As Integer
-        Public Line As LineGroupsStructure2
-        Public LineAddEnds As LineAddEndsType2
+        Public Line As LineGroupsStructure
+        Public LineAddEnds As LineAddEndsType
     End Structure
 End Module

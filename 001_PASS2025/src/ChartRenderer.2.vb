@@ -275,7 +275,7 @@ Partial Module ChartRenderer
     ''' LCType. The caller owns the brush placed in FillBrush. Any brush that FillBrush held before
     ''' is replaced, not disposed here.
     ''' </summary>
-    Public Sub FitLinearGradientBrush(ByVal LCType As Integer, ByRef Fill1 As FillStructure2, ByRef FillBrush As Brush)
+    Public Sub FitLinearGradientBrush(ByVal LCType As Integer, ByRef Fill1 As FillStructure, ByRef FillBrush As Brush)
         Dim GradientBrush As LinearGradientBrush
         Dim Gb As ColorBlend
         Dim R1 As RectangleF = Fill1.Bounds
@@ -307,7 +307,7 @@ Partial Module ChartRenderer
     ''' from BuildColorBlend. The rectangle and the angle are worked out in the same way, so the two
     ''' stay in step.
     ''' </summary>
-    Public Sub CreateLinearGradientBrush(ByRef Fill1 As FillStructure2, ByRef FillBrush As Brush)
+    Public Sub CreateLinearGradientBrush(ByRef Fill1 As FillStructure, ByRef FillBrush As Brush)
         Dim GradientBrush As LinearGradientBrush
         Dim Gb As ColorBlend
         Dim R1 As RectangleF = Fill1.Bounds
@@ -327,7 +327,7 @@ Partial Module ChartRenderer
     ''' in place: X, Y and Nodes are reset on every call. The caller owns the brush placed in
     ''' FillBrush.
     ''' </summary>
-    Public Sub CreatePathGradientBrush(ByVal NewLCType As Integer, ByVal FrameType As Integer, ByRef Fill1 As FillStructure2, ByRef FillBrush As Brush)
+    Public Sub CreatePathGradientBrush(ByVal NewLCType As Integer, ByVal FrameType As Integer, ByRef Fill1 As FillStructure, ByRef FillBrush As Brush)
         Dim Center As New PointF
         Dim Gb6 As ColorBlend
         Dim GradientPath As GraphicsPath

@@ -163,7 +163,7 @@ Partial Module ChartRenderer
 
         Friend Sub LoadLines()
 
-            Dim fillValue As FillStructure2
+            Dim fillValue As FillStructure
 
             Header = 0
             ' GlobalState.DefaultColors.Colors must have at least LineCount plus one entries.
@@ -233,7 +233,7 @@ Partial Module ChartRenderer
 
         Public Header As Integer
         Public FillCount As Integer
-        Public Fills() As FillStructure2
+        Public Fills() As FillStructure
 
         Friend Function Clone() As Object
 
@@ -246,7 +246,7 @@ Partial Module ChartRenderer
                 ' The copy has FillCount plus one fills, each cloned separately.
                 ReDim .Fills(.FillCount)
                 For a = 0 To .FillCount
-                    .Fills(a) = CType(Fills(a).Clone, FillStructure2)
+                    .Fills(a) = CType(Fills(a).Clone, FillStructure)
                 Next
 
             End With

@@ -130,7 +130,7 @@ Partial Friend Module ChartRenderer
     ''' </summary>
     <Serializable()> Public Structure FillFormatStructure : Implements ICloneable
         Dim FillType As Integer
-        Dim Fill As FillStructure2
+        Dim Fill As FillStructure
         Dim Transparency, TransparencyType, Version As Integer
         ''' <summary>
         ''' Fill goes through its own Clone; the remaining fields are integers and copy by value.
@@ -139,7 +139,7 @@ Partial Friend Module ChartRenderer
             Dim result As New FillFormatStructure
             result.Version = Version
             result.FillType = FillType
-            result.Fill = CType(Fill.Clone, FillStructure2)
+            result.Fill = CType(Fill.Clone, FillStructure)
             result.Transparency = Transparency
             result.TransparencyType = TransparencyType
             Return result
@@ -166,7 +166,7 @@ Partial Friend Module ChartRenderer
         Dim Grp As Integer
         ''' <summary>
         ''' Group elements are cloned one by one, so each copy's Fill also goes through
-        ''' FillStructure2.Clone. A Group that is Nothing stays Nothing in the copy.
+        ''' FillStructure.Clone. A Group that is Nothing stays Nothing in the copy.
         ''' </summary>
         Public Function Clone() As Object Implements System.ICloneable.Clone
             Dim result As New FillGroupsStructure
@@ -208,12 +208,12 @@ Partial Friend Module ChartRenderer
                     ' With Duplicate False, the palette fill replaces Fill as a whole after the
                     ' colour was set. Transparency stays 0 in both cases.
                     If Not Duplicate Then
-                        Group(Idx).Fill = CType(GlobalState.FillPalette.Fills(Idx).Clone, FillStructure2)
+                        Group(Idx).Fill = CType(GlobalState.FillPalette.Fills(Idx).Clone, FillStructure)
                     End If
                 Else
                     Group(Idx).SetFillColor(GlobalState.ColorPalette.Colors(Idx), 0)
                     If Not Duplicate Then
-                        Group(Idx).Fill = CType(GlobalState.FillPalette.Fills(Idx).Clone, FillStructure2)
+                        Group(Idx).Fill = CType(GlobalState.FillPalette.Fills(Idx).Clone, FillStructure)
                     End If
                 End If
             Next g
@@ -244,7 +244,7 @@ Partial Friend Module ChartRenderer
     ''' </summary>
     <Serializable()> Public Structure LegendGroupType2 : Implements ICloneable
         Dim Version As Integer
-        Dim TxT, Title As TextLineStructure2
+        Dim TxT, Title As TextLineStructure
         Dim CustomFont, CustomLabel, CustomLayout, CustomLength, CustomSize, CustomWidth, CustomTitle As Integer
         Dim RefLineLabel As String
         Dim NewColumn, Show, ShowByGroups, ShowSymbols, SymbolSize As Integer
@@ -262,8 +262,8 @@ Partial Friend Module ChartRenderer
         Friend Function Clone() As Object Implements System.ICloneable.Clone
             Dim result As New LegendGroupType2
             result.Version = Version
-            result.TxT = CType(TxT.Clone, TextLineStructure2)
-            result.Title = CType(Title.Clone, TextLineStructure2)
+            result.TxT = CType(TxT.Clone, TextLineStructure)
+            result.Title = CType(Title.Clone, TextLineStructure)
             result.CustomTitle = CustomTitle
             result.RefLineLabel = RefLineLabel
             result.CombiningText = CombiningText
@@ -293,66 +293,6 @@ Partial Friend Module ChartRenderer
             result.SymWidth = SymWidth
             result.SymRadiusTrend = SymRadiusTrend
             result.ShowGroup = ShowGroup
-            Return result
-        End Function
-    End Structure
-
-    <Serializable()> Partial Public Structure TextLineStructure2 : Implements ICloneable
-        Dim Version, Active, Color As Integer
-        Dim Font As FontType2
-        Dim LayType As Integer
-        Dim Text, TextTemp As String
-        Dim Transparency As Integer
-        Dim HortAlign() As Integer
-        Dim LocationH(), LocationV() As String
-        Dim MarginAbove(), MarginBelow(), Rotation(), ShiftH(), ShiftV(), VertAlign(), VertPosition() As Integer
-        ''' <summary>
-        ''' Array.Clone makes a shallow copy: the Integer arrays become independent, and the String
-        ''' arrays share only immutable strings. An array that is Nothing stays Nothing instead of
-        ''' becoming empty.
-        ''' </summary>
-        Friend Function Clone() As Object Implements System.ICloneable.Clone
-            Dim result As New TextLineStructure2
-            result.Version = Version
-            result.Active = Active
-            result.Color = Color
-            ' Font is cloned through its own Clone rather than assigned, so the copy does not rely
-            ' on FontType2 holding only value-type fields.
-            result.Font = CType(Font.Clone, FontType2)
-            result.LayType = LayType
-            result.Text = Text
-            result.TextTemp = TextTemp
-            result.Transparency = Transparency
-            If Not HortAlign Is Nothing Then
-                result.HortAlign = CType(HortAlign.Clone, Integer())
-            End If
-            If Not LocationH Is Nothing Then
-                result.LocationH = CType(LocationH.Clone, String())
-            End If
-            If Not LocationV Is Nothing Then
-                result.LocationV = CType(LocationV.Clone, String())
-            End If
-            If Not MarginAbove Is Nothing Then
-                result.MarginAbove = CType(MarginAbove.Clone, Integer())
-            End If
-            If Not MarginBelow Is Nothing Then
-                result.MarginBelow = CType(MarginBelow.Clone, Integer())
-            End If
-            If Not Rotation Is Nothing Then
-                result.Rotation = CType(Rotation.Clone, Integer())
-            End If
-            If Not ShiftH Is Nothing Then
-                result.ShiftH = CType(ShiftH.Clone, Integer())
-            End If
-            If Not ShiftV Is Nothing Then
-                result.ShiftV = CType(ShiftV.Clone, Integer())
-            End If
-            If Not VertAlign Is Nothing Then
-                result.VertAlign = CType(VertAlign.Clone, Integer())
-            End If
-            If Not VertPosition Is Nothing Then
-                result.VertPosition = CType(VertPosition.Clone, Integer())
-            End If
             Return result
         End Function
     End Structure

@@ -7,7 +7,7 @@ Partial Friend Module ChartRenderer
     ''' colours is replaced. Blend.Colors and Blend.Positions are written up to slot .PointCount +
     ''' ConstantHashValue(1), so the caller must size both arrays for that.
     ''' </summary>
-    Public Sub BuildColorBlend(ByVal Alpha As Integer, ByRef Blend As ColorBlend, ByRef Fill As FillStructure2)
+    Public Sub BuildColorBlend(ByVal Alpha As Integer, ByRef Blend As ColorBlend, ByRef Fill As FillStructure)
         Dim Order() As Integer = Nothing
         Dim I As Integer
         Dim SortKeys() As Single
@@ -61,7 +61,7 @@ Partial Friend Module ChartRenderer
     ''' alpha. It has no case for an empty or single-stop gradient, so callers pass a fill whose
     ''' stops suit the sorted path.
     ''' </summary>
-    Public Sub SortGradientBlend(ByRef Blend As ColorBlend, ByRef Fill As FillStructure2)
+    Public Sub SortGradientBlend(ByRef Blend As ColorBlend, ByRef Fill As FillStructure)
         Dim I As Integer
         Dim Order() As Integer = Nothing
         Dim SortKeys() As Single = Nothing
@@ -88,7 +88,7 @@ Partial Friend Module ChartRenderer
     ''' The outline is the scaled bounds box. The results are written back through Fill: Nodes, the
     ''' two corners in X and Y, and AbsCenter.
     ''' </summary>
-    Public Sub DrawGradientEllipse(ByRef Fill As FillStructure2, ByRef Scale As Single, ByRef Path As GraphicsPath)
+    Public Sub DrawGradientEllipse(ByRef Fill As FillStructure, ByRef Scale As Single, ByRef Path As GraphicsPath)
         Dim W As Single
         Dim H As Single
         Dim X1 As Single
@@ -139,7 +139,7 @@ Partial Friend Module ChartRenderer
     ''' This traces a closed polygon with .Nodes vertices on an ellipse scaled from the bounds. The
     ''' vertices are left in Fill.X and Fill.Y, with the first vertex repeated at the end.
     ''' </summary>
-    Public Sub BuildRadialPath(ByRef Fill As FillStructure2, ByVal Scale As Single, ByRef Path As GraphicsPath)
+    Public Sub BuildRadialPath(ByRef Fill As FillStructure, ByVal Scale As Single, ByRef Path As GraphicsPath)
         Dim AngleStep As Single
         Dim CurrentAngle As Single
         Dim ShiftX As Single
@@ -285,7 +285,7 @@ Partial Friend Module ChartRenderer
     ''' Two axes take the Y data type and two take the X data type. DrawExtraSymbols pairs the axes
     ''' with the same indices.
     ''' </summary>
-    Friend Sub ApplyLabelSubstitutes(ByRef Axes() As AxisParmsType2, ByVal Labels As LabelSubstitutesType2)
+    Friend Sub ApplyLabelSubstitutes(ByRef Axes() As AxisParmsType, ByVal Labels As LabelSubstitutesType2)
         Axes(ConstantTable2.ConstantHashValue(0)).Ref.Format.VarDataType = Labels.YVarDataType
         Axes(ConstantTable2.ConstantHashValue(1)).Ref.Format.VarDataType = Labels.YVarDataType
         Axes(ConstantTable2.ConstantHashValue(12)).Ref.Format.VarDataType = Labels.XVarDataType
@@ -334,11 +334,11 @@ Partial Friend Module ChartRenderer
     ''' </summary>
     Public Sub BuildLineGroups(ByRef Index As Integer, _
     ByRef Line() As ExtraLineStructure2, _
-    ByRef AddEnds() As LineAddEndsType2, _
-    ByRef ALine1H As Line1Type2, _
-    ByRef BLine1H As Line1Type2, _
-    ByRef ALine1V As Line1Type2, _
-    ByRef BLine1V As Line1Type2)
+    ByRef AddEnds() As LineAddEndsType, _
+    ByRef ALine1H As Line1Type, _
+    ByRef BLine1H As Line1Type, _
+    ByRef ALine1V As Line1Type, _
+    ByRef BLine1V As Line1Type)
 
         ' This is the starting capacity. When A passes it, both arrays grow by
         ' ConstantHashValue(149) entries at a time.
@@ -378,7 +378,7 @@ Partial Friend Module ChartRenderer
                 .Active = ALine1H.Active
                 .LineDirection = ConstantTable2.ConstantHashValue(12)
                 ' Each entry receives its own Clone() of the list's line style.
-                .Line = CType(ALine1H.Line.Clone(), LineGroupsStructure2)
+                .Line = CType(ALine1H.Line.Clone(), LineGroupsStructure)
                 .Value = V(Q)
                 ' Double.ToString uses the current culture, so the label's decimal separator
                 ' follows the user's settings.
@@ -403,7 +403,7 @@ Partial Friend Module ChartRenderer
             With Line(A)
                 .Active = BLine1H.Active
                 .LineDirection = ConstantTable2.ConstantHashValue(12)
-                .Line = CType(BLine1H.Line.Clone(), LineGroupsStructure2)
+                .Line = CType(BLine1H.Line.Clone(), LineGroupsStructure)
                 .Value = DV(I)
                 .Label = StringTable.atpd(1344067) + DV(I).ToString
             End With
@@ -426,7 +426,7 @@ Partial Friend Module ChartRenderer
             With Line(A)
                 .Active = ALine1V.Active
                 .LineDirection = ConstantTable2.ConstantHashValue(15)
-                .Line = CType(ALine1V.Line.Clone(), LineGroupsStructure2)
+                .Line = CType(ALine1V.Line.Clone(), LineGroupsStructure)
                 .Value = XA(J)
                 .Label = StringTable.atpd(1344169) + XA(J).ToString
             End With
@@ -449,7 +449,7 @@ Partial Friend Module ChartRenderer
             With Line(A)
                 .Active = BLine1V.Active
                 .LineDirection = ConstantTable2.ConstantHashValue(15)
-                .Line = CType(BLine1V.Line.Clone(), LineGroupsStructure2)
+                .Line = CType(BLine1V.Line.Clone(), LineGroupsStructure)
                 .Value = XB(X)
                 .Label = StringTable.atpd(1344169) + XB(X).ToString
             End With
@@ -467,7 +467,7 @@ Partial Friend Module ChartRenderer
 
     End Sub
 
-    Friend Sub DrawLineGroups(ByVal Group As LineGroupsStructure2, ByVal Coord1 As Integer, ByVal Coord2 As Integer, ByVal Coord3 As Integer, ByVal Coord4 As Integer, ByRef g As Graphics)
+    Friend Sub DrawLineGroups(ByVal Group As LineGroupsStructure, ByVal Coord1 As Integer, ByVal Coord2 As Integer, ByVal Coord3 As Integer, ByVal Coord4 As Integer, ByRef g As Graphics)
         qsr(GetDefaultLineGroup(Group), Coord1, Coord2, Coord3, Coord4, g)
     End Sub
 
@@ -475,7 +475,7 @@ Partial Friend Module ChartRenderer
     ''' The corners may come in either order. Width and height are absolute differences: for
     ''' example, X1 = 50 and X2 = 10 give a width of 40.
     ''' </summary>
-    Friend Sub FillGradientRectangle(ByVal Transparency As Integer, ByVal Fill As FillStructure2, ByVal X1 As Integer, ByVal X2 As Integer, ByVal Y1 As Integer, ByVal Y2 As Integer, ByRef g As Graphics)
+    Friend Sub FillGradientRectangle(ByVal Transparency As Integer, ByVal Fill As FillStructure, ByVal X1 As Integer, ByVal X2 As Integer, ByVal Y1 As Integer, ByVal Y2 As Integer, ByRef g As Graphics)
         Dim FillBrush As Brush = Nothing
         Dim RectWidth As Integer
         Dim RectLeft As Integer

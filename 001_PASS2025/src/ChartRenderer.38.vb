@@ -78,10 +78,10 @@ Partial Module ChartRenderer
         Public AlphaL As Double
         Public AlphaU As Double
         Public Azero As Double
-        Public BandPn As PenType2
+        Public BandPn As PenType
         Public Beta() As Double
         Public CantCompute As Integer
-        Public ControlLimitPen As PenType2
+        Public ControlLimitPen As PenType
         Public CtotalSS As Double
         Public CorrInv(,) As Double
         Public DataFillClr As Integer
@@ -89,9 +89,9 @@ Partial Module ChartRenderer
         Public DataOutlineLnWd As Integer
         Public DataType As Integer
         Public DerivStep As Double
-        Public EllipsePen As PenType2
+        Public EllipsePen As PenType
         Public EditInteractive As Integer
-        Public FunctionPen As PenType2
+        Public FunctionPen As PenType
         ''' <summary>
         ''' String fields need no copying, since a .NET String cannot be changed in place.
         ''' </summary>
@@ -144,7 +144,7 @@ Partial Module ChartRenderer
         Public LabXs() As String
         Public LabY As String
         Public Loess As Double
-        Public LoessPn As PenType2
+        Public LoessPn As PenType
         Public LogSgm2 As Double
         Public MaxDpwr As Integer ' Maximum power of denominator allowed
         Public MaxNpwr As Integer ' Maximum power of numerator allowed
@@ -182,7 +182,7 @@ Partial Module ChartRenderer
         Public NumParmsNotMasked As Integer
         Public NumPlots As Integer
         Public NumRows As Integer
-        Public PredictionLimitPen As PenType2
+        Public PredictionLimitPen As PenType
         Public PlotModel As String
         Public PlotSubtitle As String
         Public PlotSubType As Integer
@@ -227,7 +227,7 @@ Partial Module ChartRenderer
         ' Note XTransNo may have logic considered backwards
         Public Xtransnos() As Integer
         Public XVar As Integer
-        Public XYPen As PenType2
+        Public XYPen As PenType
         Public YLab As String
         Public Ymaxflag As Integer
         Public YMaxIn As String
@@ -243,7 +243,7 @@ Partial Module ChartRenderer
         Public YTransNo As Integer ' Ranges from 1,4   If YTransNo=1, plot data differently
         ' Note YTransNo may have logic considered backwards
         Public YVar As Integer
-        Public YXPen As PenType2
+        Public YXPen As PenType
         Public ZValues() As Double
         Public ZLower As Double
         Public ZUpper As Double

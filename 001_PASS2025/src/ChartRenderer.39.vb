@@ -34,12 +34,12 @@ Partial Module ChartRenderer
             OutStruct.Azero = Azero
             ' The pen, label, scatter-input and format settings are structures with their own
             ' Clone, which returns Object. CType unboxes the result back to the structure type.
-            OutStruct.BandPn = CType(BandPn.Clone, PenType2)
+            OutStruct.BandPn = CType(BandPn.Clone, PenType)
             If Not (Beta Is Nothing) Then
                 OutStruct.Beta = CType(Beta.Clone, Double())
             End If
             OutStruct.CantCompute = CantCompute
-            OutStruct.ControlLimitPen = CType(ControlLimitPen.Clone, PenType2)
+            OutStruct.ControlLimitPen = CType(ControlLimitPen.Clone, PenType)
             OutStruct.CtotalSS = CtotalSS
             If Not (CorrInv Is Nothing) Then
                 ' Cloning a two-dimensional array keeps both dimensions, so a 3 by 3 CorrInv comes
@@ -51,9 +51,9 @@ Partial Module ChartRenderer
             OutStruct.DataOutlineLnWd = DataOutlineLnWd
             OutStruct.DataType = DataType
             OutStruct.DerivStep = DerivStep
-            OutStruct.EllipsePen = CType(EllipsePen.Clone, PenType2)
+            OutStruct.EllipsePen = CType(EllipsePen.Clone, PenType)
             OutStruct.EditInteractive = EditInteractive
-            OutStruct.FunctionPen = CType(FunctionPen.Clone, PenType2)
+            OutStruct.FunctionPen = CType(FunctionPen.Clone, PenType)
             ' Strings are copied by reference. They cannot be changed in place, so later changes
             ' to the original's string fields do not show in the copy.
             OutStruct.FormError = FormError
@@ -88,7 +88,7 @@ Partial Module ChartRenderer
             If Not (LabXs Is Nothing) Then OutStruct.LabXs = CType(LabXs.Clone, String())
             OutStruct.LabY = LabY
             OutStruct.Loess = Loess
-            OutStruct.LoessPn = CType(LoessPn.Clone, PenType2)
+            OutStruct.LoessPn = CType(LoessPn.Clone, PenType)
             OutStruct.LogSgm2 = LogSgm2
             OutStruct.MaxDpwr = MaxDpwr
             OutStruct.MaxNpwr = MaxNpwr
@@ -116,7 +116,7 @@ Partial Module ChartRenderer
             OutStruct.NumParmsNotMasked = NumParmsNotMasked
             OutStruct.NumPlots = NumPlots
             OutStruct.NumRows = NumRows
-            OutStruct.PredictionLimitPen = CType(PredictionLimitPen.Clone, PenType2)
+            OutStruct.PredictionLimitPen = CType(PredictionLimitPen.Clone, PenType)
             OutStruct.PlotModel = PlotModel
             OutStruct.PlotSubType = PlotSubType
             If Not (PPlotIndx Is Nothing) Then OutStruct.PPlotIndx = CType(PPlotIndx.Clone, Integer())
@@ -158,7 +158,7 @@ Partial Module ChartRenderer
             OutStruct.XTransNo = XTransNo
             If Not (Xtransnos Is Nothing) Then OutStruct.Xtransnos = CType(Xtransnos.Clone, Integer())
             OutStruct.XVar = XVar
-            OutStruct.XYPen = CType(XYPen.Clone, PenType2)
+            OutStruct.XYPen = CType(XYPen.Clone, PenType)
             OutStruct.YLab = YLab
             OutStruct.Ymaxflag = Ymaxflag
             OutStruct.YMaxIn = YMaxIn
@@ -173,7 +173,7 @@ Partial Module ChartRenderer
             If Not (Ytrans Is Nothing) Then OutStruct.Ytrans = CType(Ytrans.Clone, Integer())
             OutStruct.YTransNo = YTransNo
             OutStruct.YVar = YVar
-            OutStruct.YXPen = CType(YXPen.Clone, PenType2)
+            OutStruct.YXPen = CType(YXPen.Clone, PenType)
             If Not (ZValues Is Nothing) Then OutStruct.ZValues = CType(ZValues.Clone, Double())
             OutStruct.ZLower = ZLower
             OutStruct.ZUpper = ZUpper

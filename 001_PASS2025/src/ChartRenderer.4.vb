@@ -10,11 +10,11 @@ Partial Friend Module ChartRenderer
         Dim startPixel, endPixel, refStartPixel, refEndPixel As Integer
         Dim refStart, xEnd, refEnd, currentX, currentY As Double
         Dim pixelX, pixelY As Single
-        Dim xStart As Double = TransformValue(plot.Axis(0).Ref.Minimum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId)
+        Dim xStart As Double = TransformAxisValue(plot.Axis(0).Ref.Minimum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId)
 
-        refStart = TransformValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the Start of the line
-        xEnd = TransformValue(plot.Axis(0).Ref.Maximum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'Get the End of Line
-        refEnd = TransformValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Maximum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the End of Line
+        refStart = TransformAxisValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the Start of the line
+        xEnd = TransformAxisValue(plot.Axis(0).Ref.Maximum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'Get the End of Line
+        refEnd = TransformAxisValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Maximum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the End of Line
         startPixel = CInt(PlotLayoutMath.LinearValue(xStart, xStart, plot.Axis(0).Intercept, plot.Axis(0).Slope))
         endPixel = CInt(PlotLayoutMath.LinearValue(xEnd, xEnd, plot.Axis(0).Intercept, plot.Axis(0).Slope))
         refStartPixel = CInt(PlotLayoutMath.LinearValue(refStart, refStart, plot.Axis(ConstantTable2.ConstantHashValue(2)).Intercept, plot.Axis(ConstantTable2.ConstantHashValue(2)).Slope))
@@ -40,8 +40,8 @@ Partial Friend Module ChartRenderer
         If count > ConstantTable2.ConstantHashValue(1) Then
             ' The upper bound is inclusive, so xValues and yValues must both hold index count.
             For e = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1) 'Start looping through the items
-                currentX = TransformValue(xValues(e), plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'First what is the value of this one
-                currentY = TransformValue(yValues(e), plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'First what is the value of this one
+                currentX = TransformAxisValue(xValues(e), plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'First what is the value of this one
+                currentY = TransformAxisValue(yValues(e), plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'First what is the value of this one
                 ' A point is dropped if either transformed coordinate equals ConstantKeyValue(9).
                 ' The loop then continues, so later points still draw.
                 If currentX = ConstantTable2.ConstantKeyValue(9) Or currentY = ConstantTable2.ConstantKeyValue(9) Then Continue For 'This is a one position Zero line. The line may stack so goto the next line
@@ -73,7 +73,7 @@ Partial Friend Module ChartRenderer
     ''' Every active line is clipped to the rectangle between the axis locations. The caller's clip
     ''' is restored afterwards.
     ''' </summary>
-    Friend Sub DrawActiveLines(swapXY As Boolean, lineCount As Integer, activeLines() As ActiveLineStructure2, meta As MetaType2, yAxis As AxisParmsType2, xAxis As AxisParmsType2, ByRef c As Graphics)    'Produces Vertical Data/Pattern Line 
+    Friend Sub DrawActiveLines(swapXY As Boolean, lineCount As Integer, activeLines() As ActiveLineStructure, meta As MetaType, yAxis As AxisParmsType, xAxis As AxisParmsType, ByRef c As Graphics)    'Produces Vertical Data/Pattern Line 
         Dim leftX, rightX, topY, bottomY, plotWidth, plotHeight As Single
         Dim plotArea As RectangleF
         Dim status, clipX1, clipY1, clipX2, clipY2, pos1, pos2, pos3, pos4, i As Integer
@@ -103,10 +103,10 @@ Partial Friend Module ChartRenderer
                 If IsNumeric(.Y2) = False Then Continue For 'skip this line - no numeric value
                 If IsNumeric(.X1) = False Then Continue For 'skip this line - no numeric value
                 If IsNumeric(.X2) = False Then Continue For 'skip this line - no numeric value
-                Start = TransformValue(.Y1, yAxis.Scale, yAxis.LogBaseId) 'Our active line start value
-                _End = TransformValue(.Y2, yAxis.Scale, yAxis.LogBaseId) 'Our active line end value
-                Xstart = TransformValue(.X1, xAxis.Scale, xAxis.LogBaseId) 'Our active line start value
-                Xend = TransformValue(.X2, xAxis.Scale, xAxis.LogBaseId) 'Our active line end value
+                Start = TransformAxisValue(.Y1, yAxis.Scale, yAxis.LogBaseId) 'Our active line start value
+                _End = TransformAxisValue(.Y2, yAxis.Scale, yAxis.LogBaseId) 'Our active line end value
+                Xstart = TransformAxisValue(.X1, xAxis.Scale, xAxis.LogBaseId) 'Our active line start value
+                Xend = TransformAxisValue(.X2, xAxis.Scale, xAxis.LogBaseId) 'Our active line end value
                 If IsLineOutOfRange(Xstart, Xend, Start, _End) Then Continue For 'This line is out of range
 
                 ' With swapXY, the Y data values fill pos1/pos3 and the X data values fill
@@ -155,11 +155,11 @@ Partial Friend Module ChartRenderer
         Dim startPixel, endPixel, refStartPixel, refEndPixel As Integer
         Dim refStart, xEnd, refEnd, currentX, currentY As Double
         Dim pixelX, pixelY As Single
-        Dim xStart As Double = TransformValue(plot.Axis(0).Ref.Minimum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId)
+        Dim xStart As Double = TransformAxisValue(plot.Axis(0).Ref.Minimum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId)
 
-        refStart = TransformValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the Start of the line
-        xEnd = TransformValue(plot.Axis(0).Ref.Maximum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'Get the End of Line
-        refEnd = TransformValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Maximum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the End of Line
+        refStart = TransformAxisValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the Start of the line
+        xEnd = TransformAxisValue(plot.Axis(0).Ref.Maximum, plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'Get the End of Line
+        refEnd = TransformAxisValue(plot.Axis(ConstantTable2.ConstantHashValue(2)).Ref.Maximum, plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'Get the End of Line
         startPixel = CInt(PlotLayoutMath.LinearValue(xStart, xStart, plot.Axis(0).Intercept, plot.Axis(0).Slope))
         endPixel = CInt(PlotLayoutMath.LinearValue(xEnd, xEnd, plot.Axis(0).Intercept, plot.Axis(0).Slope))
         refStartPixel = CInt(PlotLayoutMath.LinearValue(refStart, refStart, plot.Axis(ConstantTable2.ConstantHashValue(2)).Intercept, plot.Axis(ConstantTable2.ConstantHashValue(2)).Slope))
@@ -183,8 +183,8 @@ Partial Friend Module ChartRenderer
         If count > ConstantTable2.ConstantHashValue(1) Then
             ' The upper bound is inclusive, so xValues and yValues must both hold index count.
             For e = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1) 'Start looping through the items
-                currentX = TransformValue(xValues(e), plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'First what is the value of this one
-                currentY = TransformValue(yValues(e), plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'First what is the value of this one
+                currentX = TransformAxisValue(xValues(e), plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId) 'First what is the value of this one
+                currentY = TransformAxisValue(yValues(e), plot.Axis(0).Scale, plot.Axis(0).LogBaseId) 'First what is the value of this one
                 ' A point is dropped if either transformed coordinate equals ConstantKeyValue(9).
                 ' Later points still draw.
                 If currentX = ConstantTable2.ConstantKeyValue(9) Or currentY = ConstantTable2.ConstantKeyValue(9) Then Continue For 'This is a one position Zero line. The line may stack so goto the next line
@@ -213,7 +213,7 @@ Partial Friend Module ChartRenderer
     ''' Draws one text label at a data position. Nothing is drawn unless Active equals
     ''' ConstantHashValue(1) and the anchor falls inside the plot rectangle.
     ''' </summary>
-    Friend Sub DrawTextLabel(swapXY As Boolean, textLine As TextLineStructure2, vAxis As AxisParmsType2, hAxis As AxisParmsType2, meta As MetaType2, ByRef g As Graphics)
+    Friend Sub DrawTextLabel(swapXY As Boolean, textLine As TextLineStructure, vAxis As AxisParmsType, hAxis As AxisParmsType, meta As MetaType, ByRef g As Graphics)
         Dim rightLimit, topLimit, bottomLimit As Single
         Dim hValue, vValue As Double
         Dim posX, posY As Integer
@@ -228,13 +228,13 @@ Partial Friend Module ChartRenderer
             ' A non-numeric position falls back to the sum of the untransformed Ref bounds divided
             ' by ConstantKeyValue(8). The result is not passed through TransformValue.
             If IsNumeric(textLine.LocationH(textLine.LayType)) Then
-                hValue = TransformValue(CDbl(textLine.LocationH(textLine.LayType)), hAxis.Scale, hAxis.LogBaseId)
+                hValue = TransformAxisValue(CDbl(textLine.LocationH(textLine.LayType)), hAxis.Scale, hAxis.LogBaseId)
             Else
                 hValue = (hAxis.Ref.Minimum + hAxis.Ref.Maximum) / ConstantTable2.ConstantKeyValue(8)
             End If
 
             If IsNumeric(textLine.LocationV(textLine.LayType)) Then
-                vValue = TransformValue(CDbl(textLine.LocationV(textLine.LayType)), vAxis.Scale, vAxis.LogBaseId)
+                vValue = TransformAxisValue(CDbl(textLine.LocationV(textLine.LayType)), vAxis.Scale, vAxis.LogBaseId)
             Else
                 vValue = (vAxis.Ref.Minimum + vAxis.Ref.Maximum) / ConstantTable2.ConstantKeyValue(8)
             End If
@@ -264,7 +264,7 @@ Partial Friend Module ChartRenderer
     ''' Draws only the lines whose LineDirection equals direction, so the caller runs this once per
     ''' direction. lineEnds is read with the same index m and must cover lineCount.
     ''' </summary>
-    Friend Sub DrawExtraLines(direction As Integer, meta As MetaType2, lineCount As Integer, extraLines() As ExtraLineStructure2, lineEnds() As LineAddEndsType2, yAxis As AxisParmsType2, xAxis As AxisParmsType2, ByRef g As Graphics)
+    Friend Sub DrawExtraLines(direction As Integer, meta As MetaType, lineCount As Integer, extraLines() As ExtraLineStructure2, lineEnds() As LineAddEndsType, yAxis As AxisParmsType, xAxis As AxisParmsType, ByRef g As Graphics)
         Dim endY As Integer
         Dim lineValue As Double
         Dim lineX As Integer
@@ -289,7 +289,7 @@ Partial Friend Module ChartRenderer
                             ' sit at opposite ends of the axis.
                             startY += meta.iExtend(ConstantTable2.ConstantHashValue(2)) + lineEnds(m).AddToStart
                             endY -= meta.iExtend(ConstantTable2.ConstantHashValue(12)) + lineEnds(m).AddToEnd
-                            lineValue = TransformValue(.Value, xAxis.Scale, xAxis.LogBaseId)
+                            lineValue = TransformAxisValue(.Value, xAxis.Scale, xAxis.LogBaseId)
                             ' A transformed value equal to ConstantKeyValue(9) draws nothing for
                             ' this line.
                             If lineValue = ConstantTable2.ConstantKeyValue(9) Then Continue For
@@ -300,7 +300,7 @@ Partial Friend Module ChartRenderer
                                 DrawLineGroup(ConstantTable2.ConstantHashValue(12), lineX, startY, lineX, endY, .Line, g)
                             End If
                         Case ConstantTable2.ConstantHashValue(15)
-                            Dim value As Double = TransformValue(.Value, yAxis.Scale, yAxis.LogBaseId)
+                            Dim value As Double = TransformAxisValue(.Value, yAxis.Scale, yAxis.LogBaseId)
                             rangeMin = xAxis.Ref.Minimum
                             rangeMax = xAxis.Ref.Maximum
                             If Not IsOutsideRange(value, rangeMin, rangeMax) Then
@@ -326,7 +326,7 @@ Partial Friend Module ChartRenderer
     ''' <summary>
     ''' Positions a label relative to the point (x, y) using alignment. Cases 0 to 4 are handled.
     ''' </summary>
-    Friend Sub DrawTextAligned(x As Single, y As Single, textLine As TextLineStructure2, alignment As Integer, ByRef g As Graphics)
+    Friend Sub DrawTextAligned(x As Single, y As Single, textLine As TextLineStructure, alignment As Integer, ByRef g As Graphics)
         Dim textWidth, textHeight As Single
         Dim posX, posY As Integer
 

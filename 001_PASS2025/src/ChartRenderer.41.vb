@@ -1,87 +1,5 @@
 Partial Module ChartRenderer
 
-    ''' <Summary>
-    ''' To store the brush props
-    ''' </Summary>
-    <Serializable()> _
-    Public Structure BrushType2
-        Implements System.ICloneable
-        ''' <summary>
-        ''' All five fields are value types, so copying them field by field gives a copy that shares
-        ''' nothing with the original. A field added here must also be copied in Clone, or the copy
-        ''' keeps its default value.
-        ''' </summary>
-        Public Version As Integer
-        Public Brush As Integer
-        Public Color As Integer
-        Public ColorX As System.Drawing.Color
-        Public Pattern As Integer
-
-        Friend Shadows Function Clone() As Object Implements System.ICloneable.Clone
-            Dim NewBrush As BrushType2
-            NewBrush.Version = Version
-            NewBrush.Brush = Brush
-            NewBrush.Color = Color
-            NewBrush.ColorX = ColorX
-            NewBrush.Pattern = Pattern
-            Return NewBrush
-
-        End Function
-        ''' <summary>
-        ''' Reads the text written by Serialize. Fields are taken by position, so the order here and
-        ''' in Serialize must stay the same.
-        ''' </summary>
-        Friend Sub Parse(ByVal Source As String)
-            Dim Values() As String = {StringTable.GetString(1375780)}
-            Dim i As Integer
-
-            'Set all the Brush variables
-            If DelimitedTextParser.SplitString(Source, GlobalState.DELIM_CHAR, Values) > 4 Then
-                ' Reached only when the split gave at least five fields. Any fields after the
-                ' fifth are ignored.
-                i = 0
-                Version = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
-                i += 1
-                Brush = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
-                i += 1
-                Color = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
-                i += 1
-                ' The fourth field is a signed ARGB integer that includes alpha. FromArgb always
-                ' yields an unnamed color, so comparing ColorX with = against a named color such
-                ' as Color.Black is False even when the ARGB values match. Compare ToArgb values
-                ' instead.
-                ColorX = System.Drawing.Color.FromArgb(CInt(ShapeDataIo.ParseNumericOrDefault(Values(i))))
-                i += 1
-                Pattern = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
-            Else
-                ' Four or fewer fields reset every member rather than keeping earlier values.
-                ' Color gets Black's ARGB integer, the same form that ColorX is built from.
-                Version = 0
-                Brush = 0
-                Color = System.Drawing.Color.Black.ToArgb
-                Pattern = 0
-                ColorX = System.Drawing.Color.FromArgb(System.Drawing.Color.Black.ToArgb)
-
-            End If
-        End Sub
-
-        ''' <summary>
-        ''' Writes Version, Brush, Color, ColorX and Pattern in that order, the order Parse expects.
-        ''' ColorX is written through ToArgb so its alpha survives the round trip.
-        ''' </summary>
-        Friend Function Serialize() As String
-            Dim Delim As String
-            Delim = GlobalState.DELIM_CHAR
-
-            Serialize = Version.ToString & Delim & _
-                        Brush.ToString & Delim & _
-                        Color.ToString & Delim & _
-                        ColorX.ToArgb.ToString & Delim & _
-                        Pattern.ToString
-
-        End Function
-    End Structure
-
     Public Structure FillLayout
         ''' <summary>
         ''' Builds the default fill table. ReDim without Preserve replaces both arrays, so calling
@@ -208,8 +126,8 @@ Partial Module ChartRenderer
         End Sub
         Public MaxIndex As Integer
         Public MaxCount2 As Integer
-        Public Labels2() As FillStructure2
-        Public Fills() As FillStructure2
+        Public Labels2() As FillStructure
+        Public Fills() As FillStructure
     End Structure
 
     Public Structure GradientRow
@@ -352,7 +270,7 @@ Partial Module ChartRenderer
 
         Public FillChangeType As Integer
 
-        Public Symbol As SymbolStructure2
+        Public Symbol As SymbolStructure
 
 
 #Region "Clone"
@@ -373,14 +291,14 @@ Partial Module ChartRenderer
             NewStructure.BorderWidthActive = BorderWidthActive
             NewStructure.SymbolSizeActive = SymbolSizeActive
             Dim TempClone As Object
-            Dim NewClone As SymbolStructure2
+            Dim NewClone As SymbolStructure
             TempClone = Symbol.Clone
-            ' If Symbol.Clone returns Nothing, a newly constructed SymbolStructure2 is stored in
+            ' If Symbol.Clone returns Nothing, a newly constructed SymbolStructure is stored in
             ' the copy in its place.
             If TempClone Is Nothing Then
-                NewClone = New SymbolStructure2
+                NewClone = New SymbolStructure
             Else
-                NewClone = CType(TempClone, SymbolStructure2)
+                NewClone = CType(TempClone, SymbolStructure)
             End If
             NewStructure.Symbol = NewClone
             Return NewStructure
@@ -394,7 +312,7 @@ Partial Module ChartRenderer
         Implements System.ICloneable
         Public Mode As Integer
         Public Count5 As Integer
-        Public Symbols() As SymbolStructure2
+        Public Symbols() As SymbolStructure
 
         ''' <summary>
         ''' Count5 is the highest index, not the element count. For Count5 = 3, four symbols are
@@ -408,7 +326,7 @@ Partial Module ChartRenderer
             NewList.Count5 = Count5
             ReDim NewList.Symbols(NewList.Count5)
             For i = 0 To NewList.Count5
-                NewList.Symbols(i) = CType(Symbols(i).Clone, SymbolStructure2)
+                NewList.Symbols(i) = CType(Symbols(i).Clone, SymbolStructure)
             Next
             Return NewList
         End Function

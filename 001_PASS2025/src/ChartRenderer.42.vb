@@ -10,7 +10,7 @@ Partial Module ChartRenderer
 
             Dim j As Integer
 
-            Dim FS2 As FillStructure2
+            Dim FS2 As FillStructure
 
             ' Count5 is the upper bound, not the length: ReDim Symbols(76) gives 77 slots, indices
             ' 0 to 76.

@@ -195,75 +195,6 @@ Partial Module ChartRenderer
     End Structure
 
     <Serializable>
-    Public Structure DensityTraceType2
-        Public Version As Integer
-        Public BarWidth As BarWidthType2
-        Public DensityPercent As Double
-        Public DSum As Double
-        Public MaxDensity As Double
-        Public MaxXDensity As Double
-        Public NumDensities As Integer
-        Public TraceDone As Integer
-        Public Type As Integer
-        Public Wide As Double
-        Public XMax As Double
-        Public XMin As Double
-        Public XY(,) As LinearModelTypes.CoordinatePair
-    End Structure
-
-    <Serializable>
-    Public Structure FiveNumberSummaryType2
-        Public Version As Integer
-        Public FenceType As Integer
-        Public InnerFencePcnt As Double
-        Public OuterFencePcnt As Double
-        Public OuterFence As Double
-        Public InnerFence As Double
-        Public Percentile As Integer
-        Public UpperAdjacent As Double
-        Public UpperSevere As Double
-        Public SampleSize As Double
-        Public Q95 As Double
-        Public Q90 As Double
-        Public Q75 As Double
-        Public Q50 As Double
-        Public Q25 As Double
-        Public Q10 As Double
-        Public Q5 As Double
-        Public LowerAdjacent As Double
-        Public LowerSevere As Double
-        Public Mean As Double
-    End Structure
-
-    <Serializable>
-    Public Structure LegendTempType2
-        Public CumHort() As Single
-        Public Orientation As Integer
-        Public Id(,) As Integer
-        Public MaxColHeight() As Single
-        Public MaxHeight As Integer
-        Public MaxRows As Integer
-        Public MaxSymWidth() As Single
-        Public MaxTitleWidth() As Single
-        Public MaxTextWidth() As Single
-        Public NumColumns As Integer
-        Public NumSections As Integer
-        Public RowsThisColumn() As Integer
-        Public SectionCount() As Integer
-    End Structure
-
-    <Serializable>
-    Public Structure LinePointsStructure2
-        Public X1 As Single
-        Public Y1 As Single
-        Public X2 As Single
-        Public Y2 As Single
-        Public BX1 As Single
-        Public BY1 As Single
-        Public BX2 As Single
-        Public BY2 As Single
-    End Structure
-
     Public Structure GroupInfo
         Public GroupCount As Integer
         Public Groups() As SeriesData
@@ -318,8 +249,8 @@ Partial Module ChartRenderer
         Public Length2 As Integer
         Public RowNumber As Integer
         Public ColumnNumber As Integer
-        Public FirstLine As TextLineStructure2
-        Public LastLine As TextLineStructure2
+        Public FirstLine As TextLineStructure
+        Public LastLine As TextLineStructure
     End Structure
 
     ''' <summary>
@@ -350,8 +281,8 @@ Partial Module ChartRenderer
     Public Structure ButtonTable
         Public Index As Integer
         Public Total2 As Integer
-        Public Symbols() As SymbolStructure2
-        Public Markers() As SymbolStructure2
+        Public Symbols() As SymbolStructure
+        Public Markers() As SymbolStructure
     End Structure
 
     Public Structure GradientBank
@@ -362,9 +293,9 @@ Partial Module ChartRenderer
     Public Structure GradientSet
         Public Count4 As Integer
         Public Version3 As Integer
-        Public Gradients() As GradientStructure2
-        Public Highlights() As GradientStructure2
-        Public Fills() As GradientStructure2
+        Public Gradients() As GradientStructure
+        Public Highlights() As GradientStructure
+        Public Fills() As GradientStructure
     End Structure
 
     Friend Structure Pair

@@ -1,8 +1,8 @@
 Partial Module ChartRenderer
 
-    Friend Sub DrawLineSeries(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal ls As LineStructure, ByVal m2 As MetaType2, ByRef g1 As Graphics)
+    Friend Sub DrawLineSeries(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal ls As LineStructure, ByVal m2 As MetaType, ByRef g1 As Graphics)
         Dim c As ItemSet
-        Dim pe As LinePointsStructure2
+        Dim pe As LinePointsStructure
         Dim p As Pen
         ' At least two points are needed, otherwise nothing is drawn.
         If last > 1 Then
@@ -60,7 +60,7 @@ Partial Module ChartRenderer
         End If
     End Sub
 
-    Public Sub DrawTextLine(ByVal variable As Integer, ByVal Ml1 As Integer, ByVal x As Integer, ByVal y As Integer, ByVal sty As Integer, ByVal ud As Integer, ByRef t As TextLineStructure2, ByRef g1 As Graphics)
+    Public Sub DrawTextLine(ByVal variable As Integer, ByVal Ml1 As Integer, ByVal x As Integer, ByVal y As Integer, ByVal sty As Integer, ByVal ud As Integer, ByRef t As TextLineStructure, ByRef g1 As Graphics)
 
         ' Len returns 0 for Nothing, so a null text draws nothing.
         If Len(t.Text) > 0 And t.Active Then
@@ -69,7 +69,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Public Sub DrawTextLineAt(ByVal variable As Integer, ByVal Ml1 As Integer, ByVal TextHeight As Integer, ByVal VerAlign As Integer, ByVal t As TextLineStructure2, ByRef g1 As Graphics)
+    Public Sub DrawTextLineAt(ByVal variable As Integer, ByVal Ml1 As Integer, ByVal TextHeight As Integer, ByVal VerAlign As Integer, ByVal t As TextLineStructure, ByRef g1 As Graphics)
 
         If Len(t.Text) > 0 And t.Active Then
             DrawTextLayout(t, variable, Ml1, TextHeight, VerAlign, g1)
@@ -82,7 +82,7 @@ Partial Module ChartRenderer
     ''' to xmin, 1 runs to xmax. Any other value adds no points, so nothing is filled. Points are
     ''' read from x(1) to x(last).
     ''' </summary>
-    Friend Sub FillClippedArea(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal xmin As Double, ByVal xmax As Double, ByVal ymin As Double, ByVal ymax As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType2, ByRef g1 As Graphics)
+    Friend Sub FillClippedArea(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal xmin As Double, ByVal xmax As Double, ByVal ymin As Double, ByVal ymax As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType, ByRef g1 As Graphics)
         'This function creates a region to be filled.  It is used mostly in histograms and
         'area fill shape graphs.
 
@@ -185,13 +185,13 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Friend Sub FillArea(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType2, ByRef g1 As Graphics)
+    Friend Sub FillArea(ByVal varibl As Integer, ByVal last As Integer, ByVal x() As Double, ByVal y() As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType, ByRef g1 As Graphics)
 
         FillClippedArea(varibl, last, x, y, ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), fm, m2, g1)
 
     End Sub
 
-    Friend Sub FillBetweenSeries(ByVal npup As Integer, ByVal npdn As Integer, ByVal UpperX() As Double, ByVal UpperY() As Double, ByVal LowerX() As Double, ByVal LowerY() As Double, ByVal xmin As Double, ByVal xmax As Double, ByVal ymin As Double, ByVal ymax As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType2, ByRef g1 As Graphics)
+    Friend Sub FillBetweenSeries(ByVal npup As Integer, ByVal npdn As Integer, ByVal UpperX() As Double, ByVal UpperY() As Double, ByVal LowerX() As Double, ByVal LowerY() As Double, ByVal xmin As Double, ByVal xmax As Double, ByVal ymin As Double, ByVal ymax As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType, ByRef g1 As Graphics)
         'This function is used to create both Region and Linear fill between two lines.
 
         If (npup > 1 = 0) And (npdn > 1 = 0) Then Exit Sub 'If both lines are less than 2 points then exit.
@@ -226,13 +226,13 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Friend Sub FillBetweenSeriesAuto(ByVal npup As Integer, ByVal npdn As Integer, ByVal UpperX() As Double, ByVal UpperY() As Double, ByVal LowerX() As Double, ByVal LowerY() As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType2, ByRef g1 As Graphics)
+    Friend Sub FillBetweenSeriesAuto(ByVal npup As Integer, ByVal npdn As Integer, ByVal UpperX() As Double, ByVal UpperY() As Double, ByVal LowerX() As Double, ByVal LowerY() As Double, ByVal fm As FillFormatStructure, ByVal m2 As MetaType, ByRef g1 As Graphics)
 
         FillBetweenSeries(npup, npdn, UpperX, UpperY, LowerX, LowerY, ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(9), fm, m2, g1)
 
     End Sub
 
-    Public Sub MeasureTextLine(ByRef t As TextLineStructure2, ByRef gw As Single, ByRef gh As Single, ByRef g1 As Graphics)
+    Public Sub MeasureTextLine(ByRef t As TextLineStructure, ByRef gw As Single, ByRef gh As Single, ByRef g1 As Graphics)
 
         Dim sizef As New SizeF
 
@@ -316,7 +316,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Public Sub ResetAxisParams(ByVal na As Integer, ByRef z() As AxisParmsType2)
+    Public Sub ResetAxisParams(ByVal na As Integer, ByRef z() As AxisParmsType)
 
         ' ReDim without Preserve throws away the old entries. The result has na+1 entries, 0 to
         ' na, all reset to defaults.
@@ -329,9 +329,9 @@ Partial Module ChartRenderer
         Next
     End Sub
 
-    Public Sub LayoutLegend(ByRef v1 As Integer, ByRef v2 As Integer, ByRef leg As LegendType2)
+    Public Sub LayoutLegend(ByRef v1 As Integer, ByRef v2 As Integer, ByRef leg As LegendType)
 
-        Dim ldup As LegendTempType2
+        Dim ldup As LegendTempType
 
         If leg.ShowLegend Then
             ' EntryDirection values other than 0, 1 and 2 leave Orientation as it was.
@@ -392,7 +392,7 @@ Partial Module ChartRenderer
     ''' extralegend from index 1 up. For example, vlast=3 and NumVLab=5 read extralegend(1) and
     ''' extralegend(2).
     ''' </summary>
-    Public Sub CountVisibleLegendLines(ByRef nf As Integer, ByRef vlast As Integer, ByRef Legend As LegendType2, ByRef extralegend() As ExtraLineStructure2, ByRef activel1() As ActiveLineStructure2)
+    Public Sub CountVisibleLegendLines(ByRef nf As Integer, ByRef vlast As Integer, ByRef Legend As LegendType, ByRef extralegend() As ExtraLineStructure2, ByRef activel1() As ActiveLineStructure)
 
         Dim topl As Integer = Legend.NumVLab
         Dim n As Integer = 1
@@ -418,7 +418,7 @@ Partial Module ChartRenderer
         Loop
     End Sub
 
-    Friend Sub CountVisibleSymbols(ByVal nf As Integer, ByRef Legend As LegendType2, ByRef symbolgroup As SymbolGroupsStructure2)
+    Friend Sub CountVisibleSymbols(ByVal nf As Integer, ByRef Legend As LegendType, ByRef symbolgroup As SymbolGroupsStructure)
 
         Dim topl As Integer = Legend.NumSLab
         Dim n As Integer = 1

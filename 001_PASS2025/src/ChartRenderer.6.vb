@@ -10,13 +10,13 @@ Partial Module ChartRenderer
     ''' draws. In every mode VertPosition ends just below the last active title, so later entry
     ''' layout starts from there.
     ''' </summary>
-    Public Sub LayoutLegendTitles(ByVal mode As Integer, ByRef legend As LegendType2, ByRef g As Graphics)
+    Public Sub LayoutLegendTitles(ByVal mode As Integer, ByRef legend As LegendType, ByRef g As Graphics)
         Dim textWidth As Single
         Dim textHeight As Single
         ' The labels are cloned so that forcing vertical alignment to 0 below does not change the
         ' legend's stored labels.
-        Dim LabelOne As TextLineStructure2 = legend.Label.Clone
-        Dim LabelTwo As TextLineStructure2 = legend.Label2.Clone
+        Dim LabelOne As TextLineStructure = legend.Label.Clone
+        Dim LabelTwo As TextLineStructure = legend.Label2.Clone
 
         LabelOne.VertAlign(LabelOne.LayType) = 0
         LabelTwo.VertAlign(LabelTwo.LayType) = 0
@@ -100,7 +100,7 @@ Partial Module ChartRenderer
                 Case 1
                     ' The array holds ConstantHashValue(24) elements, so each slot index used
                     ' below must stay under that count. Slot 0 is left unset.
-                    Dim LineEntries As LineType2() = New LineType2(ConstantTable2.ConstantHashValue(24) - 1) {}
+                    Dim LineEntries As LineType() = New LineType(ConstantTable2.ConstantHashValue(24) - 1) {}
                     LineEntries(1) = plot.LineZ.Clone
                     LineEntries(ConstantTable2.ConstantHashValue(2)) = plot.LineEff1.Clone
                     LineEntries(ConstantTable2.ConstantHashValue(12)) = plot.LineEff2.Clone
@@ -132,7 +132,7 @@ Partial Module ChartRenderer
     ''' Vertical borders use the transformed Y values from axis 0. Horizontal borders use the X
     ''' values from axis ConstantHashValue(12).
     ''' </summary>
-    Public Sub DrawBorderPlots(ByVal plot As BoundaryCalculator.GSPlotType, ByVal points() As PlotArrayType2, ByRef g As Graphics)
+    Public Sub DrawBorderPlots(ByVal plot As BoundaryCalculator.GSPlotType, ByVal points() As PlotArrayType, ByRef g As Graphics)
         ' The arrays are 1-based with N + 1 elements, matching points(1 To N).
         Dim xValues As Double() = New Double(plot.PD.N) {}
         Dim yValues As Double() = New Double(plot.PD.N) {}
@@ -426,7 +426,7 @@ Partial Module ChartRenderer
     ''' Applies the symbol style for the group with a fixed size constant, so callers supply only
     ''' the color.
     ''' </summary>
-    Friend Sub SetSymbolColor(ByRef symbol As SymbolStructure2, ByVal groupIndex As Integer, ByRef color As Color)
+    Friend Sub SetSymbolColor(ByRef symbol As SymbolStructure, ByVal groupIndex As Integer, ByRef color As Color)
         Call ApplySymbolStyle(symbol, groupIndex, ConstantTable2.ConstantFloatValue(9), color)
     End Sub
 

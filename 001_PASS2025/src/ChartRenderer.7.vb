@@ -9,7 +9,7 @@ Imports Microsoft.VisualBasic.ControlChars
 Partial Module ChartRenderer
 
 
-   Friend Sub ApplySymbolStyle(ByRef A As SymbolStructure2, ByVal SymbolIndex As Integer, ByVal PcntSize As Single, ByRef LineColor As Color)
+   Friend Sub ApplySymbolStyle(ByRef A As SymbolStructure, ByVal SymbolIndex As Integer, ByVal PcntSize As Single, ByRef LineColor As Color)
 
       A.Version = 0
 
@@ -35,7 +35,7 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Public Sub AccumulateTextLineMargin(ByRef Y As Integer, ByRef YBottom As Integer, ByRef g As Graphics, ByRef TL As TextLineStructure2)
+   Public Sub AccumulateTextLineMargin(ByRef Y As Integer, ByRef YBottom As Integer, ByRef g As Graphics, ByRef TL As TextLineStructure)
 
       ' Empty or inactive lines add no height or margins.
       If Len(TL.Text) > 0 And TL.Active Then
@@ -53,7 +53,7 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Public Sub LoadTitles(ByRef T As TitlesStructure2)
+   Public Sub LoadTitles(ByRef T As TitlesStructure)
 
       T.Title1(3).ApplyPlainStyle(0, "")
       T.Title1(3).ApplyLayoutDefaults(2)
@@ -91,7 +91,7 @@ Partial Module ChartRenderer
    ''' X walks across the strip in order: outside margin, frame pen, gap, boxes, gap, the rest of
    ''' the pen, inside margin. It is left unchanged unless this border box is active at plot_index.
    ''' </summary>
-   Public Sub LayoutBorderBoxes(ByRef X As Integer, ByRef BBP As BorderBoxPlotType2, ByVal plot_index As Integer, ByVal NumGroups As Integer)
+   Public Sub LayoutBorderBoxes(ByRef X As Integer, ByRef BBP As BorderBoxPlotType, ByVal plot_index As Integer, ByVal NumGroups As Integer)
 
       Dim O_M As Integer, I_M As Integer, PW As Integer
 
@@ -139,7 +139,7 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Public Function GetTickmarkLength(ByVal TB As TickmarkStructure2) As Integer
+   Public Function GetTickmarkLength(ByVal TB As TickmarkStructure) As Integer
 
       GetTickmarkLength = 0
 
@@ -158,44 +158,44 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Friend Sub EditTextLine(ByRef b As Button, ByRef TL As TextLineStructure2, ByVal FontLine As String, ByVal variable As Integer)
+   Friend Sub EditTextLine(ByRef b As Button, ByRef TL As TextLineStructure, ByVal FontLine As String, ByVal variable As Integer)
 
       Dim RE As PASS_2025.TextFormatFrm2
 
-      Dim OLD_FO As TextLineStructure2 = CType(TL.Clone, TextLineStructure2)
+      Dim OLD_FO As TextLineStructure = CType(TL.Clone, TextLineStructure)
 
       RE = My.Forms.TextFormatFrm2
       RE._selectionIndex = 0
       RE._fontName = FontLine
-      RE.TextLine = CType(TL.Clone, TextLineStructure2)
+      RE.TextLine = CType(TL.Clone, TextLineStructure)
       RE._fontSize = variable
 
       RE.ShowDialog()
 
       ' OLD_FO was cloned before the dialog opened, so a cancel puts back the settings as they
       ' were.
-      If RE.Cancelled = True Then TL = CType(OLD_FO.Clone, TextLineStructure2) Else TL = CType(RE.TextLine.Clone, TextLineStructure2)
+      If RE.Cancelled = True Then TL = CType(OLD_FO.Clone, TextLineStructure) Else TL = CType(RE.TextLine.Clone, TextLineStructure)
 
       ' The result is copied out before the form is disposed.
       RE.Dispose() : RE = Nothing
 
    End Sub
 
-   Public Sub EditAxisParms(ByRef AX As AxisParmsType2, ByRef AY As AxisParmsType2, ByVal d As Integer, ByVal dd As Integer, ByRef Title As String, ByVal C As Integer)
+   Public Sub EditAxisParms(ByRef AX As AxisParmsType, ByRef AY As AxisParmsType, ByVal d As Integer, ByVal dd As Integer, ByRef Title As String, ByVal C As Integer)
 
-      Dim AX_OFO As AxisParmsType2 = CType(AX.Clone, AxisParmsType2)
-      Dim AY_OFO As AxisParmsType2 = CType(AY.Clone, AxisParmsType2)
+      Dim AX_OFO As AxisParmsType = CType(AX.Clone, AxisParmsType)
+      Dim AY_OFO As AxisParmsType = CType(AY.Clone, AxisParmsType)
 
       Dim RE As PASS_2025.TicksScaleNumberFrm2 = My.Forms.TicksScaleNumberFrm2
 
       RE._pageLabel = Title
 
       With RE
-         ._primaryAxisParms = CType(AX.Clone, AxisParmsType2)
+         ._primaryAxisParms = CType(AX.Clone, AxisParmsType)
       End With
 
       With RE
-         ._secondaryAxisParms = CType(AY.Clone, AxisParmsType2)
+         ._secondaryAxisParms = CType(AY.Clone, AxisParmsType)
       End With
 
       RE._tickCount = d
@@ -207,27 +207,27 @@ Partial Module ChartRenderer
       ' When this flag is set, the copies taken before the dialog are restored. Otherwise the
       ' dialog's edited copies are taken.
       If RE._isModified = True Then
-         AX = CType(AX_OFO.Clone, AxisParmsType2)
-         AY = CType(AY_OFO.Clone, AxisParmsType2)
+         AX = CType(AX_OFO.Clone, AxisParmsType)
+         AY = CType(AY_OFO.Clone, AxisParmsType)
       Else
-         AX = CType(RE._primaryAxisParms.Clone, AxisParmsType2)
-         AY = CType(RE._secondaryAxisParms.Clone, AxisParmsType2)
+         AX = CType(RE._primaryAxisParms.Clone, AxisParmsType)
+         AY = CType(RE._secondaryAxisParms.Clone, AxisParmsType)
       End If
 
       RE.Dispose() : RE = Nothing
 
    End Sub
 
-   Public Sub EditMetaSettings(ByRef B As MetaType2, ByRef Title As String, ByVal TICKLINECOUNT As Integer)
+   Public Sub EditMetaSettings(ByRef B As MetaType, ByRef Title As String, ByVal TICKLINECOUNT As Integer)
 
-      Dim Start_B As MetaType2 = CType(B.Clone, MetaType2)
+      Dim Start_B As MetaType = CType(B.Clone, MetaType)
 
       Dim RE As PASS_2025.AxisExtendFrm2 = My.Forms.AxisExtendFrm2
 
       RE._titleText = Title
 
       With RE
-         ._settings = CType(B.Clone, MetaType2)
+         ._settings = CType(B.Clone, MetaType)
       End With
 
       RE._stateCode = TICKLINECOUNT
@@ -235,9 +235,9 @@ Partial Module ChartRenderer
       RE.ShowDialog()
 
       If RE._isReady = True Then
-         B = CType(Start_B.Clone, MetaType2)
+         B = CType(Start_B.Clone, MetaType)
       Else
-         B = CType(RE._settings.Clone, MetaType2)
+         B = CType(RE._settings.Clone, MetaType)
       End If
 
       RE.Dispose() : RE = Nothing
@@ -273,7 +273,7 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Public Sub RemoveActiveLineAt(ByRef AX_ACTIVE_DATES As Integer, ByVal CUR_ACTIVE_DATE As Integer, ByRef AACTIVE_DATES() As ActiveLineStructure2)
+   Public Sub RemoveActiveLineAt(ByRef AX_ACTIVE_DATES As Integer, ByVal CUR_ACTIVE_DATE As Integer, ByRef AACTIVE_DATES() As ActiveLineStructure)
 
       Dim J As Integer
 
@@ -287,7 +287,7 @@ Partial Module ChartRenderer
          ' Items above FieldPos each move down one slot. When FieldPos equals the count, the loop
          ' does not run and only the last item is dropped. For example, a count of 3 and a
          ' FieldPos of 1 move items 2 and 3 into 1 and 2, and the upper bound becomes 2.
-         For J = CUR_ACTIVE_DATE To AX_ACTIVE_DATES - 1 : AACTIVE_DATES(J) = CType(AACTIVE_DATES(J + 1).Clone, ActiveLineStructure2) : Next
+         For J = CUR_ACTIVE_DATE To AX_ACTIVE_DATES - 1 : AACTIVE_DATES(J) = CType(AACTIVE_DATES(J + 1).Clone, ActiveLineStructure) : Next
 
          AX_ACTIVE_DATES = AX_ACTIVE_DATES - 1
 
@@ -318,7 +318,7 @@ Partial Module ChartRenderer
 
    End Sub
 
-   Public Sub RemoveSymbolAt(ByRef NumSymbols As Integer, ByVal FieldPos As Integer, ByRef ASymbol() As SymbolStructure2)
+   Public Sub RemoveSymbolAt(ByRef NumSymbols As Integer, ByVal FieldPos As Integer, ByRef ASymbol() As SymbolStructure)
 
       Dim J As Integer
 
@@ -328,7 +328,7 @@ Partial Module ChartRenderer
 
          If FieldPos > NumSymbols Then Exit Sub
 
-         For J = FieldPos To NumSymbols - 1 : ASymbol(J) = CType(ASymbol(J + 1).Clone, SymbolStructure2) : Next
+         For J = FieldPos To NumSymbols - 1 : ASymbol(J) = CType(ASymbol(J + 1).Clone, SymbolStructure) : Next
 
          NumSymbols = NumSymbols - 1
 

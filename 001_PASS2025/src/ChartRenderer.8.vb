@@ -64,7 +64,7 @@ Partial Module ChartRenderer
     ''' <summary>
     ''' Same removal rule as RedimSymbolRefs, with TotalNum as the highest index.
     ''' </summary>
-    Public Sub RedimTextLines(ByRef TotalNum As Integer, ByVal Pos As Integer, ByRef dstrct() As TextLineStructure2)
+    Public Sub RedimTextLines(ByRef TotalNum As Integer, ByVal Pos As Integer, ByRef dstrct() As TextLineStructure)
         Dim Ct As Integer
 
         If TotalNum > 0 Then
@@ -73,7 +73,7 @@ Partial Module ChartRenderer
 
             '	Move the existing records one down
             For Ct = Pos To TotalNum - 1
-                dstrct(Ct) = CType(dstrct(Ct + 1).Clone, TextLineStructure2)
+                dstrct(Ct) = CType(dstrct(Ct + 1).Clone, TextLineStructure)
             Next Ct
 
             TotalNum -= 1
@@ -131,7 +131,7 @@ Partial Module ChartRenderer
     End Function
 
 #Region "Fill"
-    Public Sub ApplyFillPreset(ByVal Mode As Integer, ByVal Num As Integer, ByRef dr As GALVITRO2.SplitButton, ByRef Fil As FillStructure2)
+    Public Sub ApplyFillPreset(ByVal Mode As Integer, ByVal Num As Integer, ByRef dr As GALVITRO2.SplitButton, ByRef Fil As FillStructure)
         Dim Hgt, Wdth As Integer
 
         ' Num -1 paints the default button image and 0 keeps Fil as passed. A Num outside both
@@ -143,10 +143,10 @@ Partial Module ChartRenderer
             Case Else
                 Select Case Num
                     Case 1 To ConstantTable2.ConstantHashValue(89)
-                        Fil = CType(GlobalState.ShapeResources.Fills(Num).Clone, FillStructure2)
+                        Fil = CType(GlobalState.ShapeResources.Fills(Num).Clone, FillStructure)
                         FillType(Fil)
                     Case ConstantTable2.ConstantHashValue(93) To ConstantTable2.ConstantHashValue(98)
-                        Fil = CType(GlobalState.ShapeResources.Labels2(Num - ConstantTable2.ConstantHashValue(98)).Clone, FillStructure2)
+                        Fil = CType(GlobalState.ShapeResources.Labels2(Num - ConstantTable2.ConstantHashValue(98)).Clone, FillStructure)
                         FillType(Fil)
                 End Select
         End Select
@@ -160,14 +160,14 @@ Partial Module ChartRenderer
         DrawFillPreview(1, Hgt, Wdth, Color.LightGray, Fil, dr.Image)
     End Sub
 
-    Public Sub ShowFillDialog(ByRef Button As Windows.Forms.Button, ByRef Filli As FillStructure2, ByVal Mode As Integer)
+    Public Sub ShowFillDialog(ByRef Button As Windows.Forms.Button, ByRef Filli As FillStructure, ByVal Mode As Integer)
         Dim Dlg As PASS_2025.FillColorFrm2 = FormRegistry.AppState.FillColorFrm2
-        Dim CurrFill As FillStructure2
+        Dim CurrFill As FillStructure
 
         ' Save current Fill in case we need to restore it.
-        CurrFill = CType(Filli.Clone, FillStructure2)
+        CurrFill = CType(Filli.Clone, FillStructure)
         ' The dialog edits its own clone, so Filli stays untouched until the choice is accepted.
-        Dlg._fillSettings = CType(Filli.Clone, FillStructure2)
+        Dlg._fillSettings = CType(Filli.Clone, FillStructure)
 
         Dlg._mode = Mode
 
@@ -175,13 +175,13 @@ Partial Module ChartRenderer
 
         If Not Dlg._isUpdating Then
             ' Make a copy of the OK'd fills and return it to caller
-            Filli = CType(Dlg._fillSettings.Clone, FillStructure2)
+            Filli = CType(Dlg._fillSettings.Clone, FillStructure)
 
             ' Set up our Fill button's image
             ApplyFillPreset(1, 0, Button, Filli)
         Else
             ' Restore old Fill
-            Filli = CType(CurrFill.Clone, FillStructure2)
+            Filli = CType(CurrFill.Clone, FillStructure)
 
         End If
 
@@ -193,24 +193,24 @@ Partial Module ChartRenderer
 
 
 #Region "Symbol"
-    Friend Sub LoadSymbolDefault(ByVal n As Integer, ByRef symbstruct As SymbolStructure2)
+    Friend Sub LoadSymbolDefault(ByVal n As Integer, ByRef symbstruct As SymbolStructure)
         Select Case n
             ' An n outside both ranges leaves symbstruct as passed.
             Case 1 To ConstantTable2.ConstantHashValue(89)
-                symbstruct = CType(GlobalState.SymbolResources.Markers(n).Clone, SymbolStructure2)
+                symbstruct = CType(GlobalState.SymbolResources.Markers(n).Clone, SymbolStructure)
                 SymbolType(symbstruct)
             Case ConstantTable2.ConstantHashValue(93) To ConstantTable2.ConstantHashValue(98)
-                symbstruct = CType(GlobalState.SymbolResources.Symbols(n - GlobalState.SymbolResources.Index).Clone, SymbolStructure2)
+                symbstruct = CType(GlobalState.SymbolResources.Symbols(n - GlobalState.SymbolResources.Index).Clone, SymbolStructure)
                 SymbolType(symbstruct)
         End Select
     End Sub
 
-    Public Sub ShowSymbolEditor(ByRef symbol As SymbolStructure2, ByVal Txt As String, ByVal Location As Integer)
+    Public Sub ShowSymbolEditor(ByRef symbol As SymbolStructure, ByVal Txt As String, ByVal Location As Integer)
         Dim DRN As PASS_2025.SymbolFrm2
-        Dim CurSymb As SymbolStructure2
+        Dim CurSymb As SymbolStructure
 
         '	Save current Structure in case we need to restore it.
-        CurSymb = CType(symbol.Clone, SymbolStructure2)
+        CurSymb = CType(symbol.Clone, SymbolStructure)
 
         ' Set Up Marker Form
         DRN = FormRegistry.AppState.SymbolFrm2
@@ -218,17 +218,17 @@ Partial Module ChartRenderer
         DRN.Width = ConstantTable2.ConstantHashValue(667)
         DRN.Text = Txt
         ' The form works on a clone, so a cancelled edit cannot alter the caller's symbol.
-        DRN.CurrentSymbol = CType(symbol.Clone, SymbolStructure2)
+        DRN.CurrentSymbol = CType(symbol.Clone, SymbolStructure)
         DRN.SymbolLocation = Location
 
         ' load the dialog
         DRN.ShowDialog()
 
         If Not DRN.IsCancelled Then
-            symbol = CType(DRN.CurrentSymbol.Clone, SymbolStructure2)
+            symbol = CType(DRN.CurrentSymbol.Clone, SymbolStructure)
         Else
             ' restore old symbol
-            symbol = CType(CurSymb.Clone, SymbolStructure2)
+            symbol = CType(CurSymb.Clone, SymbolStructure)
         End If
 
         DRN.Dispose()
@@ -294,16 +294,16 @@ Partial Module ChartRenderer
 #End Region
 
 #Region "GroupTypes"
-    Public Sub ApplyLineStyle(ByRef Line As LineStructure, ByRef FillDefault As FillStructure2, ByRef DefaultStyle As LineStyleStructure2, ByVal Transparency As Integer)
+    Public Sub ApplyLineStyle(ByRef Line As LineStructure, ByRef FillDefault As FillStructure, ByRef DefaultStyle As LineStyleStructure, ByVal Transparency As Integer)
         ' Clones keep the line from sharing the default fill and style objects.
-        Line.Fill = CType(FillDefault.Clone, FillStructure2)
-        Line.Style = CType(DefaultStyle.Clone, LineStyleStructure2)
+        Line.Fill = CType(FillDefault.Clone, FillStructure)
+        Line.Style = CType(DefaultStyle.Clone, LineStyleStructure)
         Line.Transparency = Transparency
     End Sub
 
 #End Region
 #Region "LineText"
-    Friend Function GetLineGroup(ByVal Lines As LineGroupsStructure2, ByVal SymbGrp As SymbolGroupsStructure2) As LineStructure
+    Friend Function GetLineGroup(ByVal Lines As LineGroupsStructure, ByVal SymbGrp As SymbolGroupsStructure) As LineStructure
         Dim grp As New LineStructure
         Dim SymMember As Integer
 
@@ -335,13 +335,13 @@ Partial Module ChartRenderer
         GetLineGroup = grp
     End Function
 
-    Friend Function GetLineGroupByIndex(ByVal symbn As Integer, ByVal Lines As LineGroupsStructure2, ByVal SymbGrp As SymbolGroupsStructure2) As LineStructure
+    Friend Function GetLineGroupByIndex(ByVal symbn As Integer, ByVal Lines As LineGroupsStructure, ByVal SymbGrp As SymbolGroupsStructure) As LineStructure
         ' Sets GroupIndex to symbn, then defers to GetLineGroup.
         Lines.GroupIndex = symbn
         GetLineGroupByIndex = GetLineGroup(Lines, SymbGrp)
     End Function
 
-    Friend Function GetDefaultLineGroup(ByVal Lines As LineGroupsStructure2) As LineStructure
+    Friend Function GetDefaultLineGroup(ByVal Lines As LineGroupsStructure) As LineStructure
         Dim Grpr As New LineStructure
         Dim SymMember As Integer
 
@@ -359,14 +359,14 @@ Partial Module ChartRenderer
         GetDefaultLineGroup = Grpr
     End Function
 
-    Friend Function GetDefaultLineGroupByIndex(ByVal symbn As Integer, ByVal Lines As LineGroupsStructure2) As LineStructure
+    Friend Function GetDefaultLineGroupByIndex(ByVal symbn As Integer, ByVal Lines As LineGroupsStructure) As LineStructure
         Lines.GroupIndex = symbn
         GetDefaultLineGroupByIndex = GetDefaultLineGroup(Lines)
     End Function
 #End Region
 
 #Region "Fill Types"
-    Public Sub CreateBrush(ByVal Transparency As Integer, ByVal GroupIndex As Integer, ByRef FillDef As FillStructure2, ByRef brush As Brush)
+    Public Sub CreateBrush(ByVal Transparency As Integer, ByVal GroupIndex As Integer, ByRef FillDef As FillStructure, ByRef brush As Brush)
         Dim SaveAngle As Single
 
         ' Color bar fills ignore Transparency. A color bar fill with a BrushType other than 1 or 2

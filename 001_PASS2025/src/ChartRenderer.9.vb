@@ -1,6 +1,6 @@
 Partial Friend Module ChartRenderer
 
-    Public Sub CreateFillBrush(ByVal TicPos As Integer, ByRef FillParam As FillStructure2, ByVal TransparencyValue As Integer, ByRef TickBrush As Brush)
+    Public Sub CreateFillBrush(ByVal TicPos As Integer, ByRef FillParam As FillStructure, ByVal TransparencyValue As Integer, ByRef TickBrush As Brush)
         Dim TransparencyModified As Integer
         Dim Angle As Single
 
@@ -48,7 +48,7 @@ Partial Friend Module ChartRenderer
         ' Width 0 draws one device pixel wide in GDI+. LayoutLineWithCaps gets this pen together
         ' with the points before the line is drawn.
         Dim LinePen As Pen = New Pen(Color.Black, 0)
-        Dim LinePoints As LinePointsStructure2
+        Dim LinePoints As LinePointsStructure
         Dim XDistance As Single, YDistance As Single
         Dim LX1 As Single, LY1 As Single
         Dim LX2 As Single, LY2 As Single
@@ -106,7 +106,7 @@ Partial Friend Module ChartRenderer
     End Sub
 
     Friend Sub DrawLineGroup(ByVal LineMode As Integer, ByVal LNSEDrawLine_X1 As Integer, ByVal LNSEDrawLine_Y1 As Integer, ByVal LNSEDrawLine_X2 As Integer, ByVal LNSEDrawLine_Y2 As Integer _
-                         , ByRef LineParamsIN As LineGroupsStructure2, ByRef gObj As Graphics)
+                         , ByRef LineParamsIN As LineGroupsStructure, ByRef gObj As Graphics)
 
         Dim VBukMode As Integer
         Dim VBukLeft As Integer
@@ -139,7 +139,7 @@ Partial Friend Module ChartRenderer
     End Sub
 
     Friend Sub DrawLineWithEnds(ByVal LineMode As Integer, ByVal LNSEDrawLine_X1 As Integer, ByVal LNSEDrawLine_Y1 As Integer, ByVal LNSEDrawLine_X2 As Integer, ByVal LNSEDrawLine_Y2 As Integer _
-                         , ByVal LineParamsIN As LineGroupsStructure2, ByVal AddEndsType As LineAddEndsType2, ByRef gObj As Graphics)
+                         , ByVal LineParamsIN As LineGroupsStructure, ByVal AddEndsType As LineAddEndsType, ByRef gObj As Graphics)
 
         ' GetDefaultLineGroup returns a LineStructure, so this call must bind to the overload that
         ' takes that type. If it bound back to this overload, it would recurse without end.
@@ -159,7 +159,7 @@ Partial Friend Module ChartRenderer
 
     End Sub
 
-    Public Sub DrawTextLine(ByVal TextLineParams As TextLineStructure2 _
+    Public Sub DrawTextLine(ByVal TextLineParams As TextLineStructure _
                                  , ByVal VBukLeft As Single, ByVal VBukRight As Single _
                                  , ByVal BuffHBX As Integer, ByVal BuffHBY As Integer _
                                  , ByVal TextMode2 As Integer, ByRef gObj As Graphics)
@@ -318,7 +318,7 @@ Partial Friend Module ChartRenderer
     End Sub
 
     Friend Sub DrawMetaSeries(ByVal SeriesIndex As Integer, ByVal XData As Double(), ByVal YData As Double() _
-                             , ByVal MetaParams As MetaType2, ByRef Items As ItemSet)
+                             , ByVal MetaParams As MetaType, ByRef Items As ItemSet)
         ' Passes 0 for all four range arguments of DrawMetaSeriesRange.
         DrawMetaSeriesRange(SeriesIndex, XData, YData, 0, 0, 0, 0, MetaParams, Items)
     End Sub
@@ -326,7 +326,7 @@ Partial Friend Module ChartRenderer
     ''' <summary>
     ''' No transform is applied here, so the text is drawn level.
     ''' </summary>
-    Public Sub DrawRotatedText(ByVal TextLineParams As TextLineStructure2, _
+    Public Sub DrawRotatedText(ByVal TextLineParams As TextLineStructure, _
                                  ByVal LTaX As Integer, ByVal LTaRight As Integer, _
                                  ByVal BuffHBX As Integer, ByVal BuffHBRight As Integer, _
                                  ByVal LTaY As Integer, ByVal LineHeight As Integer, ByRef gObj As Graphics)
@@ -378,7 +378,7 @@ Partial Friend Module ChartRenderer
         nStringFormat.Dispose()
     End Sub
 
-    Public Sub DrawTextLayout(ByVal TextLineParams As TextLineStructure2, _
+    Public Sub DrawTextLayout(ByVal TextLineParams As TextLineStructure, _
                                  ByVal BuffHBX As Integer, ByVal BuffHBY As Integer, _
                                  ByVal LineBottom As Integer, _
                                  ByVal RotationNormalDirFlag As Integer, ByRef gObj As Graphics)
@@ -550,6 +550,6 @@ Partial Friend Module ChartRenderer
 
     End Sub
 
-    Public Sub ApplyFontType(ByRef FontParams As FontType2, ByRef FontIndex As Integer)
+    Public Sub ApplyFontType(ByRef FontParams As FontType, ByRef FontIndex As Integer)
     End Sub
 End Module

@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 
 Partial Module ChartRenderer
 
-    Public Sub ApplyFillSetting(ByRef aSection As String, ByRef aKey As String, ByRef aFill As FillStructure2)
+    Public Sub ApplyFillSetting(ByRef aSection As String, ByRef aKey As String, ByRef aFill As FillStructure)
         Try
             ' A failure in reading or in parsing both fall through to the built-in fill text
             ' below.
@@ -22,9 +22,9 @@ Partial Module ChartRenderer
         End Try
     End Sub
 
-    Friend Sub DrawDividerLine(ByVal aGroup As LineGroupsStructure2,
+    Friend Sub DrawDividerLine(ByVal aGroup As LineGroupsStructure,
                                ByRef aButton As GALVITRO2.SplitButton)
-        Dim LinePoints As LinePointsStructure2
+        Dim LinePoints As LinePointsStructure
         Dim BackgroundImage As Bitmap
         Dim LinePen As Pen = New Pen(Color.Black)
 
@@ -63,7 +63,7 @@ Partial Module ChartRenderer
 
     End Sub
 
-    Friend Function CloneLineForGroup(ByVal aGroup As LineGroupsStructure2) As LineStructure
+    Friend Function CloneLineForGroup(ByVal aGroup As LineGroupsStructure) As LineStructure
         Dim WorkButtonInstance As Object
 
         ' The stored group entry is cloned, so recolouring the inactive group below does not
@@ -78,25 +78,25 @@ Partial Module ChartRenderer
 
     Friend Sub LayoutLineWithCaps(ByVal aStyleNumber As Integer,
                                   ByRef aButton As LineStructure,
-                                  ByRef aLinePoints As LinePointsStructure2,
+                                  ByRef aLinePoints As LinePointsStructure,
                                   ByRef aLinePen As Pen)
 
-        Dim LineFillStruct As FillStructure2
+        Dim LineFillStruct As FillStructure
         Dim LineCStruct, LineD1Struct, LineD2Struct As PenCapAdjStructure2
         Dim ShftLen, LCnt, LCnt2 As Single
         Dim JoinX1, JoinX2, JoinY1, JoinY2 As Single
         Dim LineFill As Brush
         Dim WorkButtonInstance As Object
-        Dim LineStyle As LineStyleStructure2
+        Dim LineStyle As LineStyleStructure
         Dim Alpha As Integer
 
         ' Bounds, angle and line width below are written to the result of Clone, never to
         ' aButton.Fill or aButton.Style. A Nothing clone falls back to a new default structure.
         WorkButtonInstance = aButton.Fill.Clone
-        LineFillStruct = If(WorkButtonInstance Is Nothing, New FillStructure2, CType(WorkButtonInstance, FillStructure2))
+        LineFillStruct = If(WorkButtonInstance Is Nothing, New FillStructure, CType(WorkButtonInstance, FillStructure))
 
         WorkButtonInstance = aButton.Style.Clone
-        LineStyle = If(WorkButtonInstance Is Nothing, New LineStyleStructure2, CType(WorkButtonInstance, LineStyleStructure2))
+        LineStyle = If(WorkButtonInstance Is Nothing, New LineStyleStructure, CType(WorkButtonInstance, LineStyleStructure))
 
         ' Alpha falls linearly as Transparency rises.
         Alpha = CInt(ConstantTable2.ConstantKeyValue(270) - aButton.Transparency * ConstantTable2.ConstantKeyValue(271))

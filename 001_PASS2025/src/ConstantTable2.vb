@@ -161,7 +161,7 @@ Module ConstantTable2
             Case 67 : Return 15 ' machine: ApproximationMath.6.vb:1088 Block15.vb:370 (+12)
             Case 68 : Return 17 ' machine: ButtonSetLoader.12.vb:317 CoxRegSolveFor.vb:300 (+4)
             Case 71 : Return 330 ' AssetBuilder: .aqzh, the top slot (F19, last write): 331 slots = 182 generated + 149 listed in BuildTileMap
-            Case 72 : Return 331 ' decided (moved from 90, which CHV(98) holds: AssetBuilder slot 90): sizes GlobalState.IndexTable, title slot in layout arrays; 0..330 are taken, so the lowest free value
+            Case 72 : Return 331 ' decided (moved from 90, which CHV(98) holds: AssetBuilder slot 90): sizes GlobalState.ajtg (the AssetBuilder palette), title slot in layout arrays; 0..330 are taken, so the lowest free value
             Case 76 : Return 101 ' AssetBuilder shade-4 list: F13 = 98+3; colour (126,101,0) between (128,128,0) and (128,64,0) in the 128 hue wheel
             Case 77 : Return 316 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 2, placed after the fixed colours
             Case 79 : Return 401 ' decided: FormBuilder.vb:400 BuildRangeButton value1, stored in the item's DataArray (+1); distinct

@@ -1396,7 +1396,7 @@ Partial Module DesignSheetWriter
     ''' and ConstantHashValue(2); keep them mirrored when adding a case. Designs 2, 5 and 8 are
     ''' fixed. A hypothesis outside those two leaves the one-direction designs' lines unchanged.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef Parms As ChartRenderer.SpInParmsType2, ByRef Looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef Parms As ChartModel.SpInParmsType, ByRef Looks() As BoundaryCalculator.LookType)
         With Parms.GSParms
             Dim Hypo As Integer = Looks(ConstantHashValue(0)).AlternativeHypo
             Select Case Looks(ConstantHashValue(0)).GSDesign

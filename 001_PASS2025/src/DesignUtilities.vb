@@ -1396,7 +1396,7 @@ Partial Module DesignUtilities
     ''' 2, 5 and 8 ignore the hypothesis. Hypotheses other than 1 and ConstantHashValue(2) leave the
     ''' flags untouched.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
 
         Dim gsp As ChartRenderer.SPL_GSType = parms.GSParms
 

@@ -1352,7 +1352,7 @@ Partial Module DesignWorkflow
     ''' previous values. Two-sided designs 2, 5 and 8 set fixed directions whatever the alternative
     ''' is.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks As BoundaryCalculator.LookType())
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks As BoundaryCalculator.LookType())
         ' sets the associated line ups
         With parms.GSParms
             Dim alternative As Integer = looks(0).AlternativeHypo

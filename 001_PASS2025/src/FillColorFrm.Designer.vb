@@ -7,7 +7,7 @@ Partial Class FillColorFrm
     Friend WithEvents ColorMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlternateColorMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfirmButton As GALVITRO2.ButtonNC
-    Friend WithEvents CancelButton As GALVITRO2.ButtonNC
+    Friend Shadows WithEvents CancelButton As GALVITRO2.ButtonNC
     Friend WithEvents HueSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents ValueLabel As GALVITRO2.LabelNC
     Friend WithEvents ApplyButton As GALVITRO2.ButtonNC

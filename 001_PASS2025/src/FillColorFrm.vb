@@ -37,21 +37,21 @@ Partial Public Class FillColorFrm
     ''' to Nothing silently stops its handlers.
     ''' </summary>
     Friend WithEvents _colorPicture As GALVITRO2.PictureBoxNC
-    Friend WithEvents _presetItemSave As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _presetItemDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _okButton As GALVITRO2.ButtonNC
-    Friend WithEvents _redLabel As GALVITRO2.LabelNC
+    Friend WithEvents LeftCaptionLabel As GALVITRO2.LabelNC
     Friend WithEvents _helpButton As GALVITRO2.ButtonNC
     Friend WithEvents _huePicture As GALVITRO2.PictureBoxNC
     Friend WithEvents _patternComboBox As GALVITRO2.ComboBoxNC
     Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
-    Friend WithEvents _greenLabel As GALVITRO2.LabelNC
-    Friend WithEvents _blueLabel As GALVITRO2.LabelNC
+    Friend WithEvents DescriptionLabel As GALVITRO2.LabelNC
+    Friend WithEvents ColorModelLabel As GALVITRO2.LabelNC
     Friend WithEvents _gradientComboBox As GALVITRO2.ComboBoxNC
     Friend WithEvents _blueSpinBox As GALVITRO2.SpinBoxNC
-    Friend WithEvents _hueLabel As GALVITRO2.LabelNC
+    Friend WithEvents BorderColorCaptionLabel As GALVITRO2.LabelNC
     Friend WithEvents _gradientPicture As GALVITRO2.PictureBoxNC
-    Friend WithEvents _gradientPanel As GALVITRO2.PanelNC
+    Friend WithEvents GradientPanel As GALVITRO2.PanelNC
     Friend WithEvents _saturationLabel As GALVITRO2.LabelNC
     Friend WithEvents _brightnessLabel As GALVITRO2.LabelNC
     Friend WithEvents _fillSplitButton As GALVITRO2.SplitButton
@@ -62,49 +62,49 @@ Partial Public Class FillColorFrm
     Friend WithEvents _previewLabel As GALVITRO2.LabelNC
     Friend WithEvents _blueBorderPanel As GALVITRO2.PanelBlueBorder
     Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
-    Friend WithEvents _buttonPanel As GALVITRO2.PanelNC
-    Friend WithEvents _presetPanel As GALVITRO2.PanelNC
+    Friend WithEvents ColorModelPanel As GALVITRO2.PanelNC
+    Friend WithEvents BorderColorPanel As GALVITRO2.PanelNC
     Friend WithEvents _strokeSplitButton As GALVITRO2.SplitButton
     Friend WithEvents _presetLabel As GALVITRO2.LabelNC
     Friend WithEvents _optionsPanel As GALVITRO2.PanelNC
     Friend WithEvents _spinPanel As GALVITRO2.PanelNC
-    Friend WithEvents _presetItemRename As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _presetItemImport As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _presetItemExport As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _presetItemClear As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemSolid As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemNone As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemLinear As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemRadial As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemHatch As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemPattern As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemTexture As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemImage As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemTransparent As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemCustom As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fillItemDefault As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _pastelPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _vividPresetMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemCopy As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemShare As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemPaste As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemRemove As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemClear As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemSave As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemLoad As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _recentItemRefresh As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _strokeItemNone As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemSolid As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemDashed As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemWidthThin As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemWidthMedium As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemWidthThick As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemDotted As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemColor As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemStyle As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _strokeItemWidth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HueContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GreenMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GreenMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetMenuItem12 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _strokeItemOpacity As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _strokeItemShadow As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _strokeItemGlow As System.Windows.Forms.ToolStripMenuItem
@@ -125,23 +125,23 @@ Partial Public Class FillColorFrm
     Friend WithEvents _spaceItemAlpha As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _spaceItemReset As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _spaceItemDefault As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ColorMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _footerPanel As GALVITRO2.PanelNC
     Friend WithEvents _summaryPanel As GALVITRO2.PanelNC
     Friend WithEvents _summaryLabel As GALVITRO2.LabelNC
-    Friend WithEvents _headingPanel As GALVITRO2.PanelNC
-    Friend WithEvents _headingUnderline As GALVITRO2.HeadingUnderline
+    Friend WithEvents InnerPanel As GALVITRO2.PanelNC
+    Friend WithEvents LeftHeading As GALVITRO2.HeadingUnderline
     Friend WithEvents _headingLabel As GALVITRO2.LabelNC
-    Friend WithEvents _headingTopPanel As GALVITRO2.PanelHeadingUnderlineTop
+    Friend WithEvents HeadingPanel As GALVITRO2.PanelHeadingUnderlineTop
     Friend WithEvents _headerPanel As GALVITRO2.PanelNC
     ''' <summary>
     ''' The PowerPacks oval and line shapes are not Controls. They are drawn and hit-tested by this
     ''' ShapeContainer and need it as their parent to appear.
     ''' </summary>
-    Friend WithEvents _shapeContainer As Microsoft.VisualBasic.PowerPacks.ShapeContainer
-    Friend WithEvents _ovalShape As Microsoft.VisualBasic.PowerPacks.OvalShape
-    Friend WithEvents _horizontalLine As Microsoft.VisualBasic.PowerPacks.LineShape
-    Friend WithEvents _verticalLine As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents OvalShape1 As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
 
     ''' <summary>
     ''' Friend fields here can be written by any code in the assembly, so nothing in this class

@@ -19,131 +19,131 @@ Partial Class FillColorFrm2
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents _previewPicture As GALVITRO2.PictureBoxNC
-    Friend WithEvents _colorPanel As GALVITRO2.PanelNC
-    Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _palettePasteItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SideSwatch2Picture As GALVITRO2.PictureBoxNC
+    Friend WithEvents OptionsPanel As GALVITRO2.PanelNC
+    Friend WithEvents HeightContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _redSpinBox As GALVITRO2.SpinBoxNC
-    Friend WithEvents _redLabel As GALVITRO2.LabelNC
-    Friend WithEvents _addCustomButton As GALVITRO2.ButtonNC
-    Friend WithEvents _defineButton As GALVITRO2.ButtonNC
-    Friend WithEvents _basicColorPictureBox As GALVITRO2.PictureBoxNC
+    Friend WithEvents SideTitleLabel As GALVITRO2.LabelNC
+    Friend WithEvents InnerHiddenButton As GALVITRO2.ButtonNC
+    Friend WithEvents FooterHiddenButton As GALVITRO2.ButtonNC
+    Friend WithEvents SideSwatch1Picture As GALVITRO2.PictureBoxNC
     Friend WithEvents _colorCombo As GALVITRO2.ComboBoxNC
     Friend WithEvents _greenSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _styleCombo As GALVITRO2.ComboBoxNC
     Friend WithEvents _hintTips As System.Windows.Forms.ToolTip
-    Friend WithEvents _saturationLabel As GALVITRO2.LabelNC
+    Friend WithEvents SideInfoLabel As GALVITRO2.LabelNC
     Friend WithEvents _basicRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _customRadioButton As GALVITRO2.RadioButtonNC
     Friend WithEvents _modeCombo As GALVITRO2.ComboBoxNC
     Friend WithEvents _hatchRadio As GALVITRO2.RadioButtonNC
     Friend WithEvents _alphaSpinBox As GALVITRO2.SpinBoxNC
     Friend WithEvents _blueSpinBox As GALVITRO2.SpinBoxNC
-    Friend WithEvents _blueLabel As GALVITRO2.LabelNC
+    Friend WithEvents OptionsLabel As GALVITRO2.LabelNC
     Friend WithEvents _gradientPictureBox As GALVITRO2.PictureBoxNC
-    Friend WithEvents _gradientPanel As GALVITRO2.PanelNC
-    Friend WithEvents _greenLabel As GALVITRO2.LabelNC
-    Friend WithEvents _alphaLabel As GALVITRO2.LabelNC
-    Friend WithEvents _colorSplit As GALVITRO2.SplitButton
-    Friend WithEvents _fillDropDown As GALVITRO2.DropDownButton
-    Friend WithEvents _clearButton As GALVITRO2.ButtonNC
-    Friend WithEvents _applyButton As GALVITRO2.ButtonNC
+    Friend WithEvents GradientPanel As GALVITRO2.PanelNC
+    Friend WithEvents ColorsHintLabel As GALVITRO2.LabelNC
+    Friend WithEvents Label2 As GALVITRO2.LabelNC
+    Friend WithEvents GradientSplitButton As GALVITRO2.SplitButton
+    Friend WithEvents TopDropDownButton As GALVITRO2.DropDownButton
+    Friend WithEvents SystemButton As GALVITRO2.ButtonNC
+    Friend WithEvents ImageButton1 As GALVITRO2.ButtonNC
     Friend WithEvents _gradientDropDownButton As GALVITRO2.DropDownButton
-    Friend WithEvents _gradientLabel As GALVITRO2.LabelNC
+    Friend WithEvents GradientLabel As GALVITRO2.LabelNC
     Friend WithEvents _swatchPictureBox As GALVITRO2.PictureBoxNC
     Friend WithEvents _samplePictureBox As GALVITRO2.PictureBoxNC
-    Friend WithEvents _blueBorderPanel As GALVITRO2.PanelBlueBorder
-    Friend WithEvents _formBackPanel As GALVITRO2.PanelFormBack
-    Friend WithEvents _leftPanel As GALVITRO2.PanelNC
-    Friend WithEvents _rightPanel As GALVITRO2.PanelNC
+    Friend WithEvents BorderPanel As GALVITRO2.PanelBlueBorder
+    Friend WithEvents FormBackPanel As GALVITRO2.PanelFormBack
+    Friend WithEvents ColorsPanel As GALVITRO2.PanelNC
+    Friend WithEvents FillTypePanel As GALVITRO2.PanelNC
     Friend WithEvents _borderSplitButton As GALVITRO2.SplitButton
-    Friend WithEvents _borderLabel As GALVITRO2.LabelNC
-    Friend WithEvents _topPanel As GALVITRO2.PanelNC
-    Friend WithEvents _bottomPanel As GALVITRO2.PanelNC
-    Friend WithEvents _colorMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _gradientContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _colorMenuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem13 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _textureContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _colorMenuItem16 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem17 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem18 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem19 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem20 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem21 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem22 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem23 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem24 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem25 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem26 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem27 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem28 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _borderContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _colorMenuItem29 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem30 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem31 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem32 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem33 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem34 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem35 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem36 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem37 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem38 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem39 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem40 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem41 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FillTypeLabel As GALVITRO2.LabelNC
+    Friend WithEvents TopPanel As GALVITRO2.PanelNC
+    Friend WithEvents SidePanel As GALVITRO2.PanelNC
+    Friend WithEvents FourthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents HeightMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeightMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents WidthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents WidthMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WidthMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _patternContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _colorMenuItem42 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem43 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem44 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem45 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem46 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem47 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem48 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem49 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem50 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem51 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem52 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem53 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem54 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem55 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _colorMenuItem56 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpacityMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AngleMenuItem13 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _colorMenuItem57 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _menuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _rulePanel As GALVITRO2.PanelNC
-    Friend WithEvents _ruleLabel As GALVITRO2.LabelNC
-    Friend WithEvents _footerPanel As GALVITRO2.PanelNC
-    Friend WithEvents _headingUnderline As GALVITRO2.HeadingUnderline
+    Friend WithEvents TopLabel As GALVITRO2.LabelNC
+    Friend WithEvents FooterPanel As GALVITRO2.PanelNC
+    Friend WithEvents OptionsHeading As GALVITRO2.HeadingUnderline
     Friend WithEvents _headingLabel As GALVITRO2.LabelNC
-    Friend WithEvents _headingUnderlineTopPanel As GALVITRO2.PanelHeadingUnderlineTop
-    Friend WithEvents _contentPanel As GALVITRO2.PanelNC
+    Friend WithEvents MainHeadingPanel As GALVITRO2.PanelHeadingUnderlineTop
+    Friend WithEvents ContentPanel As GALVITRO2.PanelNC
     Friend WithEvents _hintLabel As GALVITRO2.LabelNC
-    Friend WithEvents _helpButton As GALVITRO2.ButtonNC
-    Friend WithEvents _moreButton As GALVITRO2.ButtonNC
-    Friend WithEvents _backButton As GALVITRO2.ButtonNC
+    Friend WithEvents ImageButton2 As GALVITRO2.ButtonNC
+    Friend WithEvents ImageButton3 As GALVITRO2.ButtonNC
+    Friend WithEvents ImageButton4 As GALVITRO2.ButtonNC
     Friend WithEvents _nextButton As GALVITRO2.ButtonNC
-    Friend WithEvents _shapeContainer As Microsoft.VisualBasic.PowerPacks.ShapeContainer
-    Friend WithEvents _ovalShape As Microsoft.VisualBasic.PowerPacks.OvalShape
-    Friend WithEvents _topLineShape As Microsoft.VisualBasic.PowerPacks.LineShape
-    Friend WithEvents _bottomLineShape As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents ShapeContainer As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents StopShape As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents TrackLine As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents TrackBackLine As Microsoft.VisualBasic.PowerPacks.LineShape
 
     Friend _isUpdating As Boolean
     Private _colorButtons As GALVITRO2.ButtonNC()
     Private _customColors As Integer()
     Private _selectedColorIndex As Integer
-    Friend _fillSettings As ChartRenderer.FillStructure2
+    Friend _fillSettings As ChartModel.FillStructure
     Friend _activeIndex As Integer
     Public Index As Integer
     Private _pageIndex As Integer

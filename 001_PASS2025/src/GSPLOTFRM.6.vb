@@ -67,7 +67,7 @@ Partial Public Class GSPlotFrm
     '   Moves each responsibility of dropdown=dropup and button click 
     '       into their specified void
 
-    Private Sub BindSplitButton(ByRef X As SplitButton, ByRef Y As ChartRenderer.FillStructure2)
+    Private Sub BindSplitButton(ByRef X As SplitButton, ByRef Y As ChartModel.FillStructure)
 
 
         If IsPictureEnabled = False Then
@@ -122,7 +122,7 @@ Partial Public Class GSPlotFrm
     End Sub
 
 
-    Private Sub BindLineGroupButton(ByRef X As SplitButton, ByRef Y As ChartRenderer.LineGroupsStructure2)
+    Private Sub BindLineGroupButton(ByRef X As SplitButton, ByRef Y As ChartModel.LineGroupsStructure)
 
         If IsPictureEnabled = False Then
             AddHandler X.GetWindowReady, AddressOf OnSplitButtonNumberSelected
@@ -132,7 +132,7 @@ Partial Public Class GSPlotFrm
         ChartRenderer.CreateGBLineGrpStructure(0, X, Y)
     End Sub
 
-    Private Sub BindSymbolButton(ByRef X As SplitButton, ByRef Y As ChartRenderer.SymbolStructure2)
+    Private Sub BindSymbolButton(ByRef X As SplitButton, ByRef Y As ChartModel.SymbolStructure)
 
 
         If IsPictureEnabled = False Then

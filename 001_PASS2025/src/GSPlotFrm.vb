@@ -212,21 +212,21 @@ Partial Public Class GSPlotFrm
     Private LabelCount As Integer
     Private _buttonCount As Integer
     Private _itemCount As Integer
-    Friend AxisParams As ChartRenderer.AxisParmsType2
-    Friend AxisParamsSecondary As ChartRenderer.AxisParmsType2
-    Friend SymbolGroups As ChartRenderer.SymbolGroupsStructure2
-    Friend SymbolStyle As ChartRenderer.SymbolStructure2
-    Friend TextLineStyle As ChartRenderer.TextLineStructure2
-    Friend TickmarkStyle As ChartRenderer.TickmarkStructure2
-    Friend FillStyle As ChartRenderer.FillStructure2
-    Friend LineGroups As ChartRenderer.LineGroupsStructure2
-    Friend LineEndStyle As ChartRenderer.LineAddEndsType2
+    Friend AxisParams As ChartModel.AxisParmsType
+    Friend AxisParamsSecondary As ChartModel.AxisParmsType
+    Friend SymbolGroups As ChartModel.SymbolGroupsStructure
+    Friend SymbolStyle As ChartModel.SymbolStructure
+    Friend TextLineStyle As ChartModel.TextLineStructure
+    Friend TickmarkStyle As ChartModel.TickmarkStructure
+    Friend FillStyle As ChartModel.FillStructure
+    Friend LineGroups As ChartModel.LineGroupsStructure
+    Friend LineEndStyle As ChartModel.LineAddEndsType
     Friend PlotOption As Integer
-    Friend BoxPlotBorder As ChartRenderer.BorderBoxPlotType2
-    Friend DotPlotBorder As ChartRenderer.BorderDotPlotType2
-    Friend DTraceBorder As ChartRenderer.BorderDTraceType2
-    Friend HistogramBorder As ChartRenderer.BorderHistoType2
-    Friend MetaStyle As ChartRenderer.MetaType2
+    Friend BoxPlotBorder As ChartModel.BorderBoxPlotType
+    Friend DotPlotBorder As ChartModel.BorderDotPlotType
+    Friend DTraceBorder As ChartModel.BorderDTraceType
+    Friend HistogramBorder As ChartModel.BorderHistoType
+    Friend MetaStyle As ChartModel.MetaType
     Friend NumberFormat As ChartRenderer.NumberFormatStructure
     ''' <summary>
     ''' Friend, so code anywhere in the assembly can set or clear it. It starts False.

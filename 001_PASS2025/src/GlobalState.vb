@@ -33,8 +33,8 @@ Module GlobalState
     ''' exactly the looked-up count of elements. The same rule applies to every sized array in this
     ''' module.
     ''' </summary>
-    Public IndexTable(ConstantTable2.ConstantHashValue(72) - 1) As Integer
-    Public MatrixIndexValue As PassStructures.MatrixIndex
+    Public ajtg(ConstantTable2.ConstantHashValue(72) - 1) As Integer
+    Public ajth As PassStructures.MatrixIndex
     Public Colors As ChartRenderer.ColorList
     Public FillStructures As ChartRenderer.FillStructureList
     Public LineStructures As ChartRenderer.LineStructureList

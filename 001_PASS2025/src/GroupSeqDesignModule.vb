@@ -1246,7 +1246,7 @@ Partial Module GroupSeqDesignModule
     ''' Sets the up or down direction of each boundary line for the chart, keyed by design and
     ''' hypothesis.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
         With parms.GSParms
             Dim altHypo As Integer = looks(0).AlternativeHypo
             ' Cases 1, 4 and 7 set fixed directions. The other cases flip between hypothesis 1 and

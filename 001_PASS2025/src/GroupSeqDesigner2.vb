@@ -1333,7 +1333,7 @@ Module GroupSeqDesigner2
     ''' the AlternativeHypo 2 values. Any other AlternativeHypo, and any slot not named, keeps its
     ''' previous value.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef inputs As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef inputs As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
         With inputs.GSParms
             Dim altHypo As Integer = looks(0).AlternativeHypo
             Select Case looks(0).GSDesign

@@ -1380,7 +1380,7 @@ Partial Module GroupSeqReportModule
         Return result
     End Function
 
-    Private Sub SetLineDirections(ByRef inputs As ChartRenderer.SpInParmsType2, ByRef lookData() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef inputs As ChartModel.SpInParmsType, ByRef lookData() As BoundaryCalculator.LookType)
         Dim hypo As Integer = lookData(0).AlternativeHypo
         With inputs.GSParms
             Select Case lookData(0).GSDesign

@@ -12,7 +12,7 @@ Option Explicit On
 Friend Module GroupSeqReportWriters
 
     ''' <summary>The module's own line-direction routine, handed to the plot builder.</summary>
-    Friend Delegate Sub LineDirectionSetter(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Friend Delegate Sub LineDirectionSetter(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
 
     ''' <summary>arr(index), or missingValue when the array is not there or too short.</summary>
     Friend Function GsValueAt(ByVal arr() As Double, ByVal index As Integer, ByVal missingValue As Double) As Double
@@ -290,7 +290,7 @@ Friend Module GroupSeqReportWriters
             If panelValues(entry).ValueArray Is Nothing OrElse panelValues(entry).ValueArray.Length = 0 Then Continue For
             If CDbl(panelValues(entry).ValueArray(0)) = 0 Then Continue For
 
-            Dim points As New List(Of ChartRenderer.PlotArrayType2)
+            Dim points As New List(Of ChartModel.PlotArrayType)
             For stage As Integer = 1 To stages
                 Dim bounds() As Double = { _
                     GsValueAt(look.BoundaryEfficacySpending.HighBoundZ, stage, missingValue), _
@@ -299,7 +299,7 @@ Friend Module GroupSeqReportWriters
                     GsValueAt(look.BoundaryFutilityHarmSpending.HighBoundZ, stage, missingValue)}
                 For line As Integer = 0 To bounds.Length - 1
                     If bounds(line) = missingValue OrElse Double.IsNaN(bounds(line)) Then Continue For
-                    Dim pt As New ChartRenderer.PlotArrayType2
+                    Dim pt As New ChartModel.PlotArrayType
                     pt.XValue = stage
                     pt.YValue = bounds(line)
                     pt.Group = line + 1
@@ -310,12 +310,12 @@ Friend Module GroupSeqReportWriters
             Next stage
             If points.Count = 0 Then Continue For
 
-            Dim parms As New ChartRenderer.SpInParmsType2
+            Dim parms As New ChartModel.SpInParmsType
             parms.PlotSubType = p + 1
             parms.NumRows = points.Count
             parms.MetaFileName = IO.Path.Combine(IO.Path.GetTempPath(), "gsplot" & CStr(names.Count + 1) & ".wmf")
             If setDirections IsNot Nothing Then setDirections(parms, looks)
-            Dim data() As ChartRenderer.PlotArrayType2 = points.ToArray()
+            Dim data() As ChartModel.PlotArrayType = points.ToArray()
             Dim inString As String = ""
             If panelValues(entry).DataArray IsNot Nothing AndAlso panelValues(entry).DataArray.Length > 0 AndAlso panelValues(entry).DataArray(0) IsNot Nothing Then
                 inString = CStr(panelValues(entry).DataArray(0))

@@ -1459,7 +1459,7 @@ Partial Module GroupSequentialDesigner
     ''' whatever the hypothesis. For the other designs, a hypothesis other than 1 or 2 leaves the
     ''' entries as they were.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
         Dim hypothesis As Integer = looks(0).AlternativeHypo
         With parms.GSParms
             Select Case looks(0).GSDesign

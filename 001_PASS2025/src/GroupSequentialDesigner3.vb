@@ -1335,7 +1335,7 @@ Partial Module GroupSequentialDesigner3
     ''' and 2 flips all of them. Slots not named for a design keep their earlier values. A
     ''' hypothesis other than 1 or 2 leaves the flags untouched in designs that switch on it.
     ''' </summary>
-    Private Sub SetPlotLineDirections(ByRef chartParams As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetPlotLineDirections(ByRef chartParams As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
         With chartParams.GSParms
             Dim altHypo As Integer = looks(0).AlternativeHypo
             Select Case looks(0).GSDesign

@@ -1418,7 +1418,7 @@ Partial Module GroupSequentialDesigner5
     ''' ConstantHashValue(2) leaves the lines unchanged, except in cases 1, 4 and 7, which set them
     ''' whatever the alternative.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As BoundaryCalculator.LookType)
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As BoundaryCalculator.LookType)
         With parms.GSParms
             Dim altHypo As Integer = looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo
             Select Case looks(ConstantTable2.ConstantHashValue(0)).GSDesign - ConstantTable2.ConstantHashValue(1)

@@ -1486,7 +1486,7 @@ Partial Module GroupSequentialReport2
     ''' for a design are written, and the rest keep whatever the caller had. Cases that test the
     ''' hypothesis write nothing when AlternativeHypo matches neither code.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks As BoundaryCalculator.LookType())
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks As BoundaryCalculator.LookType())
         With parms.GSParms
             Dim hypothesis As Integer = looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo
             Select Case looks(ConstantTable2.ConstantHashValue(0)).GSDesign - ConstantTable2.ConstantHashValue(1)

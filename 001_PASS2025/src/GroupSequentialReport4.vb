@@ -1451,7 +1451,7 @@ StringTable.atpd(1640145), 0, header)
     ''' 1 and 2 give opposite flags, and any other value leaves the entries untouched. Designs 2, 5
     ''' and 8 set fixed flags, and indices 0 and 1 are never written.
     ''' </summary>
-    Private Sub SetLineDirections(ByRef parms As ChartRenderer.SpInParmsType2, ByRef looks() As LookType)
+    Private Sub SetLineDirections(ByRef parms As ChartModel.SpInParmsType, ByRef looks() As LookType)
         With parms.GSParms
             Select Case looks(0).GSDesign
                 Case 1

@@ -3,10 +3,10 @@ Imports System.Windows.Forms
 Public Class LineDefaultStyleFrm2
 
     Private _applyToSelected As Boolean
-    Friend _lineGroups As ChartRenderer.LineGroupsStructure2
+    Friend _lineGroups As ChartModel.LineGroupsStructure
     Friend _fillGroups As ChartRenderer.FillGroupsStructure
-    Friend _addEndsSettings As ChartRenderer.LineAddEndsType2
-    Friend _fillSettings As ChartRenderer.FillStructure2
+    Friend _addEndsSettings As ChartModel.LineAddEndsType
+    Friend _fillSettings As ChartModel.FillStructure
 
     Friend _showPreview As Boolean
     Friend _groupIndex As Integer
@@ -18,9 +18,9 @@ Public Class LineDefaultStyleFrm2
 
     Private Pattern As Integer
     Private Lines As Integer
-    Private DefaultFill As ChartRenderer.FillStructure2
-    Private PrevLineGroups As ChartRenderer.LineGroupsStructure2
-    Private PrevDefaultLineAddEnds As ChartRenderer.LineAddEndsType2
+    Private DefaultFill As ChartModel.FillStructure
+    Private PrevLineGroups As ChartModel.LineGroupsStructure
+    Private PrevDefaultLineAddEnds As ChartModel.LineAddEndsType
 
     Private Sub FillD(ByVal sender As Object, ByVal e As EventArgs)
         ChartRenderer.ShowFillDialog(FillSplitButton, _lineGroups.Group(_lineGroups.GroupIndex).Fill, Lines)

@@ -228,10 +228,10 @@ Partial Public Class LineFormatFrm1
     ''' this class enforces the order in which callers set them.
     ''' </summary>
     Friend _isLineModeEnabled As Boolean
-    Friend _lineGroupsStructure As ChartRenderer.LineGroupsStructure2
-    Friend _lineAddEndsType As ChartRenderer.LineAddEndsType2
+    Friend _lineGroupsStructure As ChartModel.LineGroupsStructure
+    Friend _lineAddEndsType As ChartModel.LineAddEndsType
     Friend _fillGroupsStructure As ChartRenderer.FillGroupsStructure
-    Friend _lineGroupsStructure2 As ChartRenderer.LineGroupsStructure2
+    Friend _lineGroupsStructure2 As ChartModel.LineGroupsStructure
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string. A VB comparison with = "" treats
     ''' Nothing as equal to an empty string. Calling a member such as Length on Nothing throws

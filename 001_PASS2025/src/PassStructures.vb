@@ -1352,32 +1352,32 @@ Module PassStructures
     End Structure
 
     ''' <summary>
-    ''' Every array here, including the two-dimensional Grid1 and the Triples array, is shared when
+    ''' Every array here, including the two-dimensional aqzm and the aqzd array, is shared when
     ''' the record is assigned. None of the Flag fields is tied to an array length by code in this
     ''' module.
     ''' </summary>
     Public Structure MatrixIndex
-        Public List1() As Integer
+        Public aqza() As Integer
         Public Begin() As Integer
-        Public List2() As Integer
-        Public Flag1 As Integer
-        Public Triples() As IndexTriple
-        Public Flag2 As Integer
-        Public Flag3 As Integer
-        Public Flag4 As Integer
-        Public Flag5 As Integer
-        Public List3() As Integer
-        Public Flag6 As Integer
-        Public Flag7 As Integer
-        Public Flag8 As Integer
-        Public Grid1(,) As Integer
-        Public List4() As Integer
+        Public aqzb() As Integer
+        Public aqzc As Integer
+        Public aqzd() As IndexTriple
+        Public aqze As Integer
+        Public aqzf As Integer
+        Public aqzg As Integer
+        Public aqzh As Integer
+        Public aqzi() As Integer
+        Public aqzj As Integer
+        Public aqzk As Integer
+        Public aqzl As Integer
+        Public aqzm(,) As Integer
+        Public aqzn() As Integer
     End Structure
 
     Public Structure IndexTriple
-        Public Index1 As Integer
-        Public Index2 As Integer
-        Public Index3 As Integer
+        Public aqzo As Integer
+        Public aqzp As Integer
+        Public aqzq As Integer
     End Structure
 
     Public Structure MomentStats

@@ -250,7 +250,8 @@ Module PlotDrawingHelpers
     ''' <summary>
     ''' Draws a symbol preview into image for one of the button kinds, the ChartModel counterpart of
     ''' ChartRenderer.RenderSymbolByKind with the same positions and sizes. Kinds outside 0 to 3
-    ''' leave image as it was.
+    ''' leave image as it was. The renderer's symbols (GlobalState's split symbol tables) are the same
+    ''' record since the join, so they come here too.
     ''' </summary>
     Public Sub DrawSymbolByIndex(ByVal kind As Integer, ByRef symbol As ChartModel.SymbolStructure, ByRef image As Image)
         Select Case kind
@@ -263,14 +264,6 @@ Module PlotDrawingHelpers
             Case 3
                 ButtonImages.RenderSymbolImage(symbol, ConstantTable2.ConstantFloatValue(26), ConstantTable2.ConstantFloatValue(32), ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(107), image)
         End Select
-    End Sub
-
-    ''' <summary>
-    ''' The same previews for the symbol lists kept as ChartRenderer symbols (GlobalState's split
-    ''' symbol tables): handed to ChartRenderer.RenderSymbolByKind, which has the same kinds.
-    ''' </summary>
-    Public Sub DrawSymbolByIndex(ByVal kind As Integer, ByRef symbol As ChartRenderer.SymbolStructure2, ByRef image As Image)
-        ChartRenderer.RenderSymbolByKind(kind, symbol, image)
     End Sub
 
     ''' <summary>

@@ -6,7 +6,7 @@ Module PlotStyleSetters
 	''' Each setter stores the Clone of the settings on the form that asked for them and then calls
 	''' GhostReset so that form's preview redraws.
 	''' </summary>
-	Public Sub ApplyAxisParms(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.AxisParmsType2, ByVal secondarySettings As ChartRenderer.AxisParmsType2)
+	Public Sub ApplyAxisParms(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.AxisParmsType, ByVal secondarySettings As ChartModel.AxisParmsType)
 		' When apply is False nothing changes. A formId that matches no case is also ignored
 		' silently, with no error.
 		If apply Then
@@ -25,7 +25,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyTickmarks(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.TickmarkStructure2)
+	Public Sub ApplyTickmarks(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.TickmarkStructure)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -51,7 +51,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplySymbol(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.SymbolStructure2)
+	Public Sub ApplySymbol(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.SymbolStructure)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -64,7 +64,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyMetaType(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.MetaType2)
+	Public Sub ApplyMetaType(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.MetaType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -76,7 +76,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyLineGroups(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.LineGroupsStructure2)
+	Public Sub ApplyLineGroups(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.LineGroupsStructure)
 		If apply Then
 			Select Case formId
 				' The four border forms use consecutive ids from ConstantHashValue(1636): +0 box,
@@ -118,7 +118,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyLineAddEnds(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.LineAddEndsType2)
+	Public Sub ApplyLineAddEnds(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.LineAddEndsType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -133,7 +133,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyBorderBoxPlot(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.BorderBoxPlotType2)
+	Public Sub ApplyBorderBoxPlot(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderBoxPlotType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -145,7 +145,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyBorderDotPlot(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.BorderDotPlotType2)
+	Public Sub ApplyBorderDotPlot(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderDotPlotType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -157,7 +157,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyBorderDTrace(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.BorderDTraceType2)
+	Public Sub ApplyBorderDTrace(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderDTraceType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -169,7 +169,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyBorderHisto(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.BorderHistoType2)
+	Public Sub ApplyBorderHisto(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderHistoType)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -181,7 +181,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyFill(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.FillStructure2)
+	Public Sub ApplyFill(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.FillStructure)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1636)
@@ -228,7 +228,7 @@ Module PlotStyleSetters
 			End Select
 		End If
 	End Sub
-	Public Sub ApplyTextLine(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.TextLineStructure2)
+	Public Sub ApplyTextLine(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.TextLineStructure)
 		If apply Then
 			Select Case formId
 				Case ConstantTable2.ConstantHashValue(1988)

@@ -125,7 +125,7 @@ Partial Public Class ShapeFrm2
     End Sub
 
     Private Sub ApplyFillToShape()
-        _shapeSymbol.Fill = CType(GlobalState.ShapeResources.FillPresets(ConstantTable2.ConstantHashValue(120)).Clone(), ChartRenderer.FillStructure2)
+        _shapeSymbol.Fill = CType(GlobalState.ShapeResources.FillPresets(ConstantTable2.ConstantHashValue(120)).Clone(), ChartModel.FillStructure)
         _shapeSymbol.BorderColor = Color.Black
         _shapeSymbol.Shape.Value = ConstantTable2.ConstantHashValue(3444)
         _shapeSymbol.Shape.FontName = ComboBox04.Text

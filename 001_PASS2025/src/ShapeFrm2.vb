@@ -297,7 +297,7 @@ Partial Public Class ShapeFrm2
     ''' Friend scope lets callers in the assembly read or replace this value directly, without going
     ''' through the form.
     ''' </summary>
-    Friend _shapeSymbol As ChartRenderer.SymbolStructure2
+    Friend _shapeSymbol As ChartModel.SymbolStructure
     ''' <summary>
     ''' _offsetX and _offsetY are Friend Integers that start at 0 until assigned. Code that reads
     ''' them before setup sees 0, not a missing value.

@@ -6,7 +6,7 @@ Friend Structure SplitSymbolTable
     Public NIBT2 As Integer
     Public NIBi2 As Integer
     Public NIBo2 As Integer
-    Public CBRTB2() As SymbolStructure2
-    Public CBRiBT2() As SymbolStructure2
-    Public CBRoBT2() As SymbolStructure2
+    Public CBRTB2() As SymbolStructure
+    Public CBRiBT2() As SymbolStructure
+    Public CBRoBT2() As SymbolStructure
 End Structure

@@ -4,6 +4,6 @@
 Friend Structure SymbolCatalogTable
     Public PrimaryCount As Integer
     Public SecondaryCount As Integer
-    Public PrimarySymbols() As SymbolStructure2
-    Public SecondarySymbols() As SymbolStructure2
+    Public PrimarySymbols() As SymbolStructure
+    Public SecondarySymbols() As SymbolStructure
 End Structure

@@ -6,7 +6,7 @@ Public Class TextFormatFrm2
     '*** Public Variables for Permanent Storage up here
     Friend _selectionIndex As Integer
     Public FormLoaded As Boolean
-    Friend TextLine As ChartRenderer.TextLineStructure2
+    Friend TextLine As ChartModel.TextLineStructure
     Friend OriginalColor As Integer
     Public Cancelled As Boolean
     Friend _fontName As String

@@ -3,7 +3,7 @@ Public Class TextLayoutFrm2
     Friend _layoutIndex As Integer
     Friend _layoutRow As Integer
     Friend _layoutType As Integer
-    Friend _textLineSettings As ChartRenderer.TextLineStructure2
+    Friend _textLineSettings As ChartModel.TextLineStructure
     Friend _selectedText As String
     Friend _selectedIndex, _selectedValue As Integer
     ''' <summary>

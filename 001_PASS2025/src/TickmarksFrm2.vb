@@ -7,9 +7,9 @@ Partial Public Class TickmarksFrm2
 
     Friend _isModified As Boolean
     Friend _tickmarkIndex As Integer
-    Friend _lineGroups As ChartRenderer.LineGroupsStructure2
-    Friend _tickmark As ChartRenderer.TickmarkStructure2
-    Friend _fill As ChartRenderer.FillStructure2
+    Friend _lineGroups As ChartModel.LineGroupsStructure
+    Friend _tickmark As ChartModel.TickmarkStructure
+    Friend _fill As ChartModel.FillStructure
     Friend _statusText As String
     Friend _panelMode As Integer
     Friend _quality As Integer
@@ -26,7 +26,7 @@ Partial Public Class TickmarksFrm2
         End If
     End Sub
     Public Sub GhostReset()
-        _tickmark.TickFill = CType(_fill.Clone, ChartRenderer.FillStructure2)
+        _tickmark.TickFill = CType(_fill.Clone, ChartModel.FillStructure)
         DrawGraph()
     End Sub
     Private Sub DrawGraph()
@@ -61,7 +61,7 @@ Partial Public Class TickmarksFrm2
     ''' AddHandler does not check for duplicates, so calling this twice makes each click run its
     ''' handler twice.
     ''' </summary>
-    Private Sub SetColor(ByRef DrawButton As GALVITRO2.SplitButton, ByRef InTickFill As ChartRenderer.FillStructure2)
+    Private Sub SetColor(ByRef DrawButton As GALVITRO2.SplitButton, ByRef InTickFill As ChartModel.FillStructure)
         AddHandler DrawButton.ButtonClicked, AddressOf ButtonNC5_Click
         AddHandler DrawButton.CustomButtonClicked, AddressOf ButtonNC9_Click
         AddHandler DrawButton.GetWindowReady, AddressOf ButtonNC8_Click

@@ -13,8 +13,8 @@ Public Class TicksScaleNumberFrm2
 
     Private UseUnmodified As Boolean
     Friend _isModified As Boolean
-    Friend _primaryAxisParms As ChartRenderer.AxisParmsType2
-    Friend _secondaryAxisParms As ChartRenderer.AxisParmsType2
+    Friend _primaryAxisParms As ChartModel.AxisParmsType
+    Friend _secondaryAxisParms As ChartModel.AxisParmsType
     Friend _pageLabel As String
     Friend _axisIndex As Integer
     Friend _tickCount As Integer
