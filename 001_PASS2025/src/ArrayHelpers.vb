@@ -711,6 +711,12 @@ Module ArrayHelpers
         Public SymbolsC() As ChartModel.SymbolStructure
     End Structure
 
+    ''' <summary>
+    ''' The fill catalog behind the fill buttons (GlobalState.ButtonLayout): three lists of preset
+    ''' fills, each used from index 1 to its count. ChartSerializer.InitFillStyles fills the first
+    ''' list in BlueFills and sizes the second and third in FillsA and FillsB. The callers reach
+    ''' the same lists and counts under several names; the properties below are those names.
+    ''' </summary>
     Public Structure FillSet
         Public FirstCount As Int32
         Public SecondCount As Int32
@@ -718,6 +724,128 @@ Module ArrayHelpers
         Public FillsA() As ChartModel.FillStructure
         Public FillsB() As ChartModel.FillStructure
         Public FillsC() As ChartModel.FillStructure
+        Public BlueFills() As ChartModel.FillStructure
+
+        Public Property Fills() As ChartModel.FillStructure()
+            Get
+                Return BlueFills
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                BlueFills = value
+            End Set
+        End Property
+        Public Property PrimaryFills() As ChartModel.FillStructure()
+            Get
+                Return BlueFills
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                BlueFills = value
+            End Set
+        End Property
+        Public Property PrimaryItems() As ChartModel.FillStructure()
+            Get
+                Return BlueFills
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                BlueFills = value
+            End Set
+        End Property
+        Public Property FirstGroupItems() As ChartModel.FillStructure()
+            Get
+                Return BlueFills
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                BlueFills = value
+            End Set
+        End Property
+        Public Property SecondaryFills() As ChartModel.FillStructure()
+            Get
+                Return FillsA
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                FillsA = value
+            End Set
+        End Property
+        Public Property SecondaryItems() As ChartModel.FillStructure()
+            Get
+                Return FillsA
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                FillsA = value
+            End Set
+        End Property
+        Public Property SecondGroupItems() As ChartModel.FillStructure()
+            Get
+                Return FillsA
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                FillsA = value
+            End Set
+        End Property
+        Public Property TertiaryItems() As ChartModel.FillStructure()
+            Get
+                Return FillsB
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                FillsB = value
+            End Set
+        End Property
+        Public Property ThirdGroupItems() As ChartModel.FillStructure()
+            Get
+                Return FillsB
+            End Get
+            Set(ByVal value As ChartModel.FillStructure())
+                FillsB = value
+            End Set
+        End Property
+        Public Property PrimaryCount() As Int32
+            Get
+                Return FirstCount
+            End Get
+            Set(ByVal value As Int32)
+                FirstCount = value
+            End Set
+        End Property
+        Public Property FirstGroupCount() As Int32
+            Get
+                Return FirstCount
+            End Get
+            Set(ByVal value As Int32)
+                FirstCount = value
+            End Set
+        End Property
+        Public Property SecondaryCount() As Int32
+            Get
+                Return SecondCount
+            End Get
+            Set(ByVal value As Int32)
+                SecondCount = value
+            End Set
+        End Property
+        Public Property SecondGroupCount() As Int32
+            Get
+                Return SecondCount
+            End Get
+            Set(ByVal value As Int32)
+                SecondCount = value
+            End Set
+        End Property
+        Public Property TertiaryCount() As Int32
+            Get
+                Return ThirdCount
+            End Get
+            Set(ByVal value As Int32)
+                ThirdCount = value
+            End Set
+        End Property
+        Public Property ThirdGroupCount() As Int32
+            Get
+                Return ThirdCount
+            End Get
+            Set(ByVal value As Int32)
+                ThirdCount = value
+            End Set
+        End Property
     End Structure
 
     Public Structure ColorSettings
@@ -731,6 +859,10 @@ Module ArrayHelpers
         Public Values3() As Int32
     End Structure
 
+    ''' <summary>
+    ''' The gradient catalog behind the gradient buttons (GlobalState.GradientCatalog): three lists
+    ''' of preset gradients, each used from index 1 to its count, under the names the callers use.
+    ''' </summary>
     Public Structure GradientSet
         Public FirstCount As Int32
         Public SecondCount As Int32
@@ -738,6 +870,79 @@ Module ArrayHelpers
         Public GradientsA() As ChartModel.GradientStructure
         Public GradientsB() As ChartModel.GradientStructure
         Public GradientsC() As ChartModel.GradientStructure
+
+        Public Property Gradients() As ChartModel.GradientStructure()
+            Get
+                Return GradientsA
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsA = value
+            End Set
+        End Property
+        Public Property PrimaryGradients() As ChartModel.GradientStructure()
+            Get
+                Return GradientsA
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsA = value
+            End Set
+        End Property
+        Public Property PrimaryItems() As ChartModel.GradientStructure()
+            Get
+                Return GradientsA
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsA = value
+            End Set
+        End Property
+        Public Property SecondaryGradients() As ChartModel.GradientStructure()
+            Get
+                Return GradientsB
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsB = value
+            End Set
+        End Property
+        Public Property SecondaryItems() As ChartModel.GradientStructure()
+            Get
+                Return GradientsB
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsB = value
+            End Set
+        End Property
+        Public Property TertiaryItems() As ChartModel.GradientStructure()
+            Get
+                Return GradientsC
+            End Get
+            Set(ByVal value As ChartModel.GradientStructure())
+                GradientsC = value
+            End Set
+        End Property
+        Public Property PrimaryCount() As Int32
+            Get
+                Return FirstCount
+            End Get
+            Set(ByVal value As Int32)
+                FirstCount = value
+            End Set
+        End Property
+        Public Property SecondaryCount() As Int32
+            Get
+                Return SecondCount
+            End Get
+            Set(ByVal value As Int32)
+                SecondCount = value
+            End Set
+        End Property
+        Public Property TertiaryCount() As Int32
+            Get
+                Return ThirdCount
+            End Get
+            Set(ByVal value As Int32)
+                ThirdCount = value
+            End Set
+        End Property
     End Structure
 
     Public Structure SeriesCollection

@@ -362,4 +362,82 @@ Partial Module BoundaryCalculator
 
 #End Region
 
+#Region "Short names of the design records"
+
+    Partial Public Structure LookType
+        ' The solver files reach the four spending records by their short names, in declaration
+        ' order: BE efficacy, BH harm, BFE futility against efficacy, BFH futility against harm.
+        Public Property BE As SpendingFnType
+            Get
+                Return BoundaryEfficacySpending
+            End Get
+            Set(value As SpendingFnType)
+                BoundaryEfficacySpending = value
+            End Set
+        End Property
+
+        Public Property BH As SpendingFnType
+            Get
+                Return BoundaryHarmSpending
+            End Get
+            Set(value As SpendingFnType)
+                BoundaryHarmSpending = value
+            End Set
+        End Property
+
+        Public Property BFE As SpendingFnType
+            Get
+                Return BoundaryFutilityEfficacySpending
+            End Get
+            Set(value As SpendingFnType)
+                BoundaryFutilityEfficacySpending = value
+            End Set
+        End Property
+
+        Public Property BFH As SpendingFnType
+            Get
+                Return BoundaryFutilityHarmSpending
+            End Get
+            Set(value As SpendingFnType)
+                BoundaryFutilityHarmSpending = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Structure PowerSpendType
+        ' Short names the solver files use: the effective bounds and the stopping probabilities
+        ' (PD sits before PD_Beta, QPos and QNeg in the argument lists, as ProbabilityDensity does
+        ' in the declaration).
+        Public Property EffBndLow As Double()
+            Get
+                Return EffectiveBoundLow
+            End Get
+            Set(value As Double())
+                EffectiveBoundLow = value
+            End Set
+        End Property
+
+        Public Property EffBndUp As Double()
+            Get
+                Return EffectiveBoundUp
+            End Get
+            Set(value As Double())
+                EffectiveBoundUp = value
+            End Set
+        End Property
+
+        Public Property PD As Double()
+            Get
+                Return ProbabilityDensity
+            End Get
+            Set(value As Double())
+                ProbabilityDensity = value
+            End Set
+        End Property
+
+    End Structure
+
+#End Region
+
 End Module

@@ -606,4 +606,255 @@ Partial Module ButtonImages
 
 #End Region
 
+#Region "Other dialogs and plot routines"
+
+    ''' <summary>The surface-plot dialog's name for SetupSplitButtonLayout.</summary>
+    Public Sub aqbw(ByRef button As SplitButton)
+        SetupSplitButtonLayout(button)
+    End Sub
+
+    ''' <summary>The dot-plot and surface dialogs' name for SetFillButton.</summary>
+    Public Sub aqez(ByVal mode As Integer, ByVal kind As Integer, ByRef button As SplitButton, ByRef fill As ChartModel.FillStructure)
+        StyleApplier.InitiateFills(mode, kind, button, fill)
+    End Sub
+
+    ''' <summary>Shows the fill of layout slot index on button (nothing when the slot is empty).</summary>
+    Public Sub ApplyImage(ByVal mode As Integer, ByRef button As SplitButton, ByVal index As Integer)
+        Dim fill As ChartModel.FillStructure
+        If LayoutFill(index, fill) Then StyleApplier.InitiateFills(mode, 0, button, fill)
+    End Sub
+
+    ''' <summary>Gives symbol the shape chosen in the symbol window (1-based).</summary>
+    Public Sub SetSymbolStyle(ByVal shapeValue As Integer, ByRef symbol As ChartModel.SymbolStructure)
+        symbol.Shape.Value = shapeValue
+    End Sub
+
+    ''' <summary>Puts the axis label's text back from its held copy (RestoreOriginalText).</summary>
+    Public Sub RestoreAxisText(ByRef axis As ChartModel.AxisParmsType)
+        RestoreOriginalText(axis.Label)
+    End Sub
+
+    ''' <summary>
+    ''' Resets a scatter plot to an empty one: every field back to its initial value. The dialogs
+    ''' and the drawing code then fill the parts they use from their own defaults.
+    ''' </summary>
+    Public Sub ResetScatterPlotDefaults(ByRef plot As ChartModel.ScatterPlotType)
+        plot = New ChartModel.ScatterPlotType
+    End Sub
+
+    Public Sub ResetScatterPlot(ByRef plot As ChartModel.ScatterPlotType)
+        ResetScatterPlotDefaults(plot)
+    End Sub
+
+    ''' <summary>
+    ''' The tick mark preview: a horizontal (axis 0 or 2) or vertical axis line across the middle
+    ''' of a width x height picture and five tick marks of the tick's length, width and fill
+    ''' colour. Position 0 puts them outside, 1 inside, any other value across the line.
+    ''' </summary>
+    Public Sub DrawTickmarks(ByVal axisNumber As Integer, ByVal width As Integer, ByVal height As Integer, ByVal lineGroups As ChartModel.LineGroupsStructure, ByVal tick As ChartModel.TickmarkStructure, ByRef image As Bitmap)
+        If image Is Nothing Then image = New Bitmap(Math.Max(width, 1), Math.Max(height, 1))
+        Using g As Graphics = Graphics.FromImage(image)
+            g.Clear(Color.White)
+            Dim horizontal As Boolean = (axisNumber = 0 OrElse axisNumber = 2)
+            Dim mid As Integer = If(horizontal, height \ 2, width \ 2)
+            Using axisPen As New Pen(Color.Black, 1)
+                If horizontal Then g.DrawLine(axisPen, 4, mid, width - 4, mid) Else g.DrawLine(axisPen, mid, 4, mid, height - 4)
+            End Using
+            If tick.Active = 0 Then Exit Sub
+            Dim len As Integer = CInt(tick.Length)
+            Dim a As Integer, b As Integer
+            Select Case CInt(tick.Position)
+                Case 0 : a = 0 : b = len
+                Case 1 : a = -len : b = 0
+                Case Else : a = -len \ 2 : b = len - len \ 2
+            End Select
+            Using tickPen As New Pen(tick.TickFill.SolidColor, Math.Max(1, CInt(tick.Width)))
+                For k As Integer = 1 To 5
+                    If horizontal Then
+                        Dim x As Integer = k * width \ 6
+                        g.DrawLine(tickPen, x, mid + a, x, mid + b)
+                    Else
+                        Dim y As Integer = k * height \ 6
+                        g.DrawLine(tickPen, mid - a, y, mid - b, y)
+                    End If
+                Next
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Clips the segment (x1,y1)-(x2,y2) to the box left..right x top..bottom (Cohen-Sutherland).
+    ''' status 0: wholly inside, unchanged; 1: the start was moved; 2: the end (or both ends) was
+    ''' moved; 3: the segment misses the box and nothing is to be drawn.
+    ''' </summary>
+    Public Sub ClipLineToBox(ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer,
+                             ByVal left As Integer, ByVal top As Integer, ByVal right As Integer, ByVal bottom As Integer,
+                             ByRef status As Integer, ByRef clipX1 As Integer, ByRef clipY1 As Integer, ByRef clipX2 As Integer, ByRef clipY2 As Integer)
+        Dim xa As Double = x1, ya As Double = y1, xb As Double = x2, yb As Double = y2
+        Dim xl As Double = Math.Min(left, right), xr As Double = Math.Max(left, right)
+        Dim yt As Double = Math.Min(top, bottom), ybot As Double = Math.Max(top, bottom)
+        Dim movedA As Boolean = False, movedB As Boolean = False
+        Dim ca As Integer = OutCode(xa, ya, xl, xr, yt, ybot), cb As Integer = OutCode(xb, yb, xl, xr, yt, ybot)
+        Do
+            If (ca Or cb) = 0 Then Exit Do
+            If (ca And cb) <> 0 Then
+                status = 3
+                clipX1 = x1 : clipY1 = y1 : clipX2 = x2 : clipY2 = y2
+                Exit Sub
+            End If
+            Dim c As Integer = If(ca <> 0, ca, cb)
+            Dim x As Double, y As Double
+            If (c And 8) <> 0 Then
+                x = xa + (xb - xa) * (ybot - ya) / (yb - ya) : y = ybot
+            ElseIf (c And 4) <> 0 Then
+                x = xa + (xb - xa) * (yt - ya) / (yb - ya) : y = yt
+            ElseIf (c And 2) <> 0 Then
+                y = ya + (yb - ya) * (xr - xa) / (xb - xa) : x = xr
+            Else
+                y = ya + (yb - ya) * (xl - xa) / (xb - xa) : x = xl
+            End If
+            If c = ca Then
+                xa = x : ya = y : ca = OutCode(xa, ya, xl, xr, yt, ybot) : movedA = True
+            Else
+                xb = x : yb = y : cb = OutCode(xb, yb, xl, xr, yt, ybot) : movedB = True
+            End If
+        Loop
+        clipX1 = CInt(xa) : clipY1 = CInt(ya) : clipX2 = CInt(xb) : clipY2 = CInt(yb)
+        status = If(movedB, 2, If(movedA, 1, 0))
+    End Sub
+
+    Private Function OutCode(ByVal x As Double, ByVal y As Double, ByVal xl As Double, ByVal xr As Double, ByVal yt As Double, ByVal yb As Double) As Integer
+        Dim code As Integer = 0
+        If x < xl Then
+            code = code Or 1
+        ElseIf x > xr Then
+            code = code Or 2
+        End If
+        If y < yt Then
+            code = code Or 4
+        ElseIf y > yb Then
+            code = code Or 8
+        End If
+        Return code
+    End Function
+
+    ''' <summary>
+    ''' Draws symbol centred at (x, y): the shape of Shape.Value (2 square, 3 triangle, 4 diamond,
+    ''' others a circle; the text shape draws Shape.Text), GetSymbolSize across, filled with the
+    ''' symbol's fill at its transparency and framed in its border colour and width.
+    ''' </summary>
+    Public Sub DrawSymbol(ByVal symbol As ChartModel.SymbolStructure, ByVal x As Single, ByVal y As Single, ByRef g As Graphics)
+        Dim size As Single = Math.Max(GetSymbolSize(symbol, g), 1.0F)
+        Dim r As Single = size / 2.0F
+        Dim box As New RectangleF(x - r, y - r, size, size)
+        If symbol.Shape.Value = ConstantTable2.ConstantHashValue(3444) AndAlso Not String.IsNullOrEmpty(symbol.Shape.Text) Then
+            Using f As New Font(If(String.IsNullOrEmpty(symbol.Shape.FontName), "Arial", symbol.Shape.FontName), Math.Max(1.0F, CSng(symbol.FontSize)))
+                Dim sf As New StringFormat
+                sf.Alignment = StringAlignment.Center
+                sf.LineAlignment = StringAlignment.Center
+                Using b As New SolidBrush(symbol.BorderColor)
+                    g.DrawString(symbol.Shape.Text, f, b, x, y, sf)
+                End Using
+            End Using
+            Exit Sub
+        End If
+        Using path As New GraphicsPath
+            Select Case CInt(symbol.Shape.Value)
+                Case 2
+                    path.AddRectangle(box)
+                Case 3
+                    path.AddPolygon(New PointF() {New PointF(x, y - r), New PointF(x + r, y + r), New PointF(x - r, y + r)})
+                Case 4
+                    path.AddPolygon(New PointF() {New PointF(x, y - r), New PointF(x + r, y), New PointF(x, y + r), New PointF(x - r, y)})
+                Case Else
+                    path.AddEllipse(box)
+            End Select
+            Dim fill As ChartModel.FillStructure = symbol.Fill
+            fill.Bounds = box
+            Dim brush As Brush = Nothing
+            Try
+                CreateFillBrushWithAlpha(0, fill, symbol.FillTransparency, brush)
+                If brush IsNot Nothing Then g.FillPath(brush, path)
+            Catch ex As Exception
+            End Try
+            If brush IsNot Nothing Then brush.Dispose()
+            If symbol.BorderWidth > 0 Then
+                Using p As New Pen(symbol.BorderColor, symbol.BorderWidth)
+                    g.DrawPath(p, path)
+                End Using
+            End If
+        End Using
+    End Sub
+
+    ''' <summary>The scatter plot's name for DrawSymbol.</summary>
+    Public Sub PrintSymbols(ByVal symbol As ChartModel.SymbolStructure, ByVal x As Single, ByVal y As Single, ByRef g As Graphics)
+        DrawSymbol(symbol, x, y, g)
+    End Sub
+
+    ''' <summary>
+    ''' Least-squares line of one group from its sums: Slope = (n SumXY - SumX SumY) /
+    ''' (n SumX2 - SumX^2), Intercept = (SumY - Slope SumX) / n. Fewer than two points or no spread
+    ''' in X leave a flat line through the mean.
+    ''' </summary>
+    Public Sub ComputeLineFit(ByRef stats As ChartModel.GroupAccumulator, ByRef points As ChartModel.PlotPointSet)
+        Dim n As Double = stats.Count
+        If n <= 0 Then
+            stats.Slope = 0 : stats.Intercept = 0
+            Exit Sub
+        End If
+        Dim d As Double = n * stats.SumX2 - stats.SumX * stats.SumX
+        If n < 2 OrElse d = 0 Then
+            stats.Slope = 0
+            stats.Intercept = stats.SumY / n
+        Else
+            stats.Slope = (n * stats.SumXY - stats.SumX * stats.SumY) / d
+            stats.Intercept = (stats.SumY - stats.Slope * stats.SumX) / n
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The 95% confidence band of a group's regression line across the X axis range: kind 1 for
+    ''' individual values (s * sqrt(1 + 1/n + (x - xbar)^2 / Sxx)), any other kind for the mean
+    ''' (without the 1), drawn with the plot's CLInd or CLMean line in the group's position.
+    ''' </summary>
+    Public Sub DrawConfidenceBands(ByVal kind As Integer, ByVal group As Integer, ByVal stats As ChartModel.GroupAccumulator, ByRef g As Graphics, ByVal plot As ChartModel.ScatterPlotType)
+        Dim n As Double = stats.Count
+        If n < 3 Then Exit Sub
+        Dim xbar As Double = stats.SumX / n
+        Dim sxx As Double = stats.SumX2 - n * xbar * xbar
+        If sxx <= 0 Then Exit Sub
+        Dim sse As Double = stats.SumY2 - stats.Intercept * stats.SumY - stats.Slope * stats.SumXY
+        If sse < 0 Then sse = 0
+        Dim s As Double = Math.Sqrt(sse / (n - 2))
+        Dim t As Double = StudentT975(CInt(n - 2))
+        Dim lineSpec As ChartModel.LineType = If(kind = 1, plot.CLInd, plot.CLMean)
+        Dim xMin As Double = plot.AxisTop.Ref.Minimum, xMax As Double = plot.AxisTop.Ref.Maximum
+        Const steps As Integer = 40
+        For side As Integer = -1 To 1 Step 2
+            Dim prevX As Integer, prevY As Integer
+            For k As Integer = 0 To steps
+                Dim x As Double = xMin + (xMax - xMin) * k / steps
+                Dim se As Double = s * Math.Sqrt(If(kind = 1, 1.0, 0.0) + 1 / n + (x - xbar) ^ 2 / sxx)
+                Dim y As Double = stats.Intercept + stats.Slope * x + side * t * se
+                Dim px As Integer = CInt(x * plot.Meta.SlopeX + plot.Meta.InterceptX)
+                Dim py As Integer = CInt(y * plot.Meta.SlopeY + plot.Meta.InterceptY)
+                If k > 0 Then
+                    lineSpec.Line.Grp = group
+                    ChartHelpers.DrawSymbolLine(ConstantTable2.ConstantHashValue(2), prevX, prevY, px, py, lineSpec.Line, plot.Symbols, g)
+                End If
+                prevX = px : prevY = py
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Two-sided 95% t quantile for df degrees of freedom (Cornish-Fisher expansion about 1.96).</summary>
+    Private Function StudentT975(ByVal df As Integer) As Double
+        If df < 1 Then Return 12.706
+        Dim z As Double = 1.959964
+        Dim v As Double = df
+        Return z + (z ^ 3 + z) / (4 * v) + (5 * z ^ 5 + 16 * z ^ 3 + 3 * z) / (96 * v ^ 2) + (3 * z ^ 7 + 19 * z ^ 5 + 17 * z ^ 3 - 15 * z) / (384 * v ^ 3)
+    End Function
+
+#End Region
+
 End Module

@@ -254,6 +254,19 @@ Module ChartModel
         ''' Reads text written by Serialize, split on GlobalState.Delimiter3. Nested values are
         ''' handed to their own parse methods.
         ''' </summary>
+        ''' <summary>The record readers' name for Parse2.</summary>
+        Friend Sub Deserialize(ByVal s As String)
+            Parse2(s)
+        End Sub
+
+        ''' <summary>
+        ''' Every field at its default: Parse2 of an empty record takes its short-record path,
+        ''' which resets each stored field and reloads the nested settings from their defaults.
+        ''' </summary>
+        Friend Sub SetDefaults()
+            Parse2("")
+        End Sub
+
         Friend Sub Parse2(ByVal s As String)
             Dim u() As String
             Dim nc, Pos As Integer
@@ -1799,6 +1812,26 @@ Module ChartModel
         Public Version As Integer
         Public Active As Integer
         Public Tick As TickmarkStructure
+
+        ''' <summary>Where the data ticks sit and how long they are: the tick record's own fields.</summary>
+        Public Property Position() As Integer
+            Get
+                Return Tick.Position
+            End Get
+            Set(ByVal value As Integer)
+                Tick.Position = value
+            End Set
+        End Property
+
+        Public Property Length() As Integer
+            Get
+                Return Tick.Length
+            End Get
+            Set(ByVal value As Integer)
+                Tick.Length = value
+            End Set
+        End Property
+
         #Region "CODE SECTION 8"
 
         ''' <summary>
@@ -1909,6 +1942,177 @@ Module ChartModel
             O = O & C & Gradient.ToSettingString
             Return O
         End Function
+
+        ''' <summary>
+        ''' Reads back what Serialize writes: Version, BrushType, GradientType, Angle, Center.X,
+        ''' Center.Y, the ARGB of SolidColor and the gradient, joined with FieldDelimit. Text with
+        ''' fewer than eight items (an empty string, or an older record) gives a plain white solid
+        ''' fill, so a short record never leaves older settings in place.
+        ''' </summary>
+        Friend Sub ParseFill(ByVal Fill As String)
+            Dim Values() As String = {vbNullString}
+            If DelimitedTextParser.ParseString(Fill, GlobalState.FieldDelimit, Values) < 8 Then
+                SetColor(System.Drawing.Color.White)
+                Exit Sub
+            End If
+            Dim i As Integer = 0
+            i += 1
+            Version = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            i += 1
+            BrushType = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            i += 1
+            GradientType = CInt(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            i += 1
+            Angle = CSng(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            i += 1
+            Dim cx As Single = CSng(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            i += 1
+            Dim cy As Single = CSng(ShapeDataIo.ParseNumericOrDefault(Values(i)))
+            Center = New PointF(cx, cy)
+            i += 1
+            SolidColor = System.Drawing.Color.FromArgb(CInt(ShapeDataIo.ParseNumericOrDefault(Values(i))))
+            i += 1
+            Gradient.ParseGradient(Values(i))
+        End Sub
+
+        ''' <summary>The names the record readers use for ParseFill.</summary>
+        Friend Sub Deserialize(ByVal Fill As String)
+            ParseFill(Fill)
+        End Sub
+
+        Friend Sub FromString(ByVal Fill As String)
+            ParseFill(Fill)
+        End Sub
+
+        Friend Sub StrToFill(ByVal Fill As String)
+            ParseFill(Fill)
+        End Sub
+
+        Friend Sub rbu(ByVal Fill As String)
+            ParseFill(Fill)
+        End Sub
+
+        Friend Sub setF(ByVal Fill As String)
+            ParseFill(Fill)
+        End Sub
+
+        ''' <summary>
+        ''' A solid fill (BrushType 1, GradientType 0) of clr; the gradient keeps one stop of the
+        ''' same colour, so switching the fill to a gradient later starts from it.
+        ''' </summary>
+        Friend Sub SetColor(ByVal clr As System.Drawing.Color)
+            Version = 0
+            BrushType = 1
+            GradientType = 0
+            SolidColor = clr
+            Gradient.SetSingleColor(clr)
+        End Sub
+
+        ''' <summary>The solid fill of the packed colour Argb (-1 is opaque white).</summary>
+        Friend Sub SetSolid(ByVal Argb As Integer)
+            SetColor(System.Drawing.Color.FromArgb(Argb))
+        End Sub
+
+        ''' <summary>The other names the callers use for a solid fill of one colour.</summary>
+        Friend Sub setF(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub SetSolidColor(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub SetFillColor(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub SetBackColor(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub SetFill(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub rbx(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        Friend Sub klSet_BackShape(ByVal Argb As Integer)
+            SetSolid(Argb)
+        End Sub
+
+        Friend Sub klSet_BackShape(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        ''' <summary>
+        ''' Without an argument: the empty fill, a solid brush of fully transparent white, as
+        ''' ButtonImages.SetNoFill makes it. With a colour: the solid fill of that colour.
+        ''' </summary>
+        Friend Sub Reset()
+            SetColor(System.Drawing.Color.White)
+            SolidColor = System.Drawing.Color.FromArgb(0, System.Drawing.Color.White)
+        End Sub
+
+        Friend Sub Reset(ByVal clr As System.Drawing.Color)
+            SetColor(clr)
+        End Sub
+
+        ''' <summary>
+        ''' A linear two-stop gradient (BrushType 2, GradientType 0, angle 0) from Argb1 to Argb2,
+        ''' the preset that ButtonImages.SetTwoColorFill makes in the same slot of the fill table.
+        ''' </summary>
+        Friend Sub SetPattern(ByVal Argb1 As Integer, ByVal Argb2 As Integer)
+            Version = 0
+            BrushType = 2
+            GradientType = 0
+            Angle = 0
+            SolidColor = System.Drawing.Color.FromArgb(Argb1)
+            Gradient.SetArgbColors(Argb1, Argb2)
+        End Sub
+
+        ''' <summary>
+        ''' A linear three-stop gradient (colour, middle, colour), the preset that
+        ''' ButtonImages.SetGradientFill makes in the same slot of the fill table, at the same angle.
+        ''' </summary>
+        Friend Sub SetPatternColors(ByVal Argb1 As Integer, ByVal Argb2 As Integer, ByVal Argb3 As Integer)
+            Version = 0
+            BrushType = 2
+            GradientType = 0
+            Angle = ConstantTable2.ConstantSingleValue(15)
+            SolidColor = System.Drawing.Color.FromArgb(Argb1)
+            Gradient.ReadGradient(Argb1, Argb2, Argb3)
+        End Sub
+
+        ''' <summary>
+        ''' A gradient of the given type (0 linear, other values a path gradient round Center, in
+        ''' percent of the bounds) from Argb1 to Argb2.
+        ''' </summary>
+        Friend Sub SetGradient(ByVal Type As Integer, ByVal Angle As Single, ByVal CenterX As Single, ByVal CenterY As Single, ByVal Argb1 As Integer, ByVal Argb2 As Integer)
+            Version = 0
+            BrushType = 2
+            GradientType = Type
+            Me.Angle = Angle
+            Center = New PointF(CenterX, CenterY)
+            SolidColor = System.Drawing.Color.FromArgb(Argb1)
+            Gradient.SetArgbColors(Argb1, Argb2)
+        End Sub
+
+        ''' <summary>The symbol styles' name for SetGradient.</summary>
+        Friend Sub SetPatternFill(ByVal Type As Integer, ByVal Angle As Single, ByVal CenterX As Single, ByVal CenterY As Single, ByVal Argb1 As Integer, ByVal Argb2 As Integer)
+            SetGradient(Type, Angle, CenterX, CenterY, Argb1, Argb2)
+        End Sub
+
+        ''' <summary>A linear six-stop gradient at Angle (GradientStructure.ReadLineColors).</summary>
+        Friend Sub SetMultiGradient(ByVal Angle As Single, ByVal Argb1 As Integer, ByVal Argb2 As Integer, ByVal Argb3 As Integer, ByVal Argb4 As Integer, ByVal Argb5 As Integer, ByVal Argb6 As Integer)
+            Version = 0
+            BrushType = 2
+            GradientType = 0
+            Me.Angle = Angle
+            SolidColor = System.Drawing.Color.FromArgb(Argb1)
+            Gradient.ReadLineColors(Argb1, Argb2, Argb3, Argb4, Argb5, Argb6)
+        End Sub
 
         ''' <summary>
         ''' Assigning the structure directly would share the X, Y and gradient arrays between the
@@ -4004,6 +4208,28 @@ Module ChartModel
         Dim ShowAxisTop As Integer
         Dim ShowAxisBottom As Integer
         Dim TitleTop1 As Integer
+        ' Plot-area edges and per-axis positions as the layout routines (PlotLayoutMath) compute
+        ' and read them, next to the 4-element arrays the settings record writes.
+        Dim PlotLeft As Integer
+        Dim PlotRight As Integer
+        Dim PlotTop As Integer
+        Dim PlotBottom As Integer
+        Dim AxisActiveLeft As Integer
+        Dim AxisActiveRight As Integer
+        Dim AxisActiveTop As Integer
+        Dim AxisActiveBottom As Integer
+        Dim AxisLineLeft As Integer
+        Dim AxisLineRight As Integer
+        Dim AxisLineTop As Integer
+        Dim AxisLineBottom As Integer
+        Dim AxisLabelLeft As Integer
+        Dim AxisLabelRight As Integer
+        Dim AxisLabelTop As Integer
+        Dim AxisLabelBottom As Integer
+        Dim AxisExactLeft As Integer
+        Dim AxisExactRight As Integer
+        Dim AxisExactTop As Integer
+        Dim AxisExactBottom As Integer
     End Structure
 
     ''' <summary>

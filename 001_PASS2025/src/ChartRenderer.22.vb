@@ -123,6 +123,42 @@ Partial Module ChartRenderer
 
         End Sub
 
+        ''' <summary>
+        ''' Writes the line the way ParseLine reads it back, joined with LineDelimiter: Version,
+        ''' FillType, StyleType, TransparencyType, WidthType and Text; Transparency only when
+        ''' TransparencyType is 0; the width only when WidthType is 0; the arrows and pattern only
+        ''' when StyleType is 0, with the eight spaces and then the eight dashes only for a
+        ''' pattern other than 0; the fill last.
+        ''' </summary>
+        Friend Function ToText() As String
+            Dim D As String = GlobalState.LineDelimiter
+            Dim code As String = Version.ToString & D & FillType.ToString & D & StyleType.ToString & D &
+                TransparencyType.ToString & D & WidthType.ToString & D & Text
+            If TransparencyType = 0 Then code &= D & Transparency.ToString
+            If WidthType = 0 Then code &= D & Style.Width.ToString
+            If StyleType = 0 Then
+                With Style
+                    code &= D & .BeginArrow.ToString & D & .EndArrow.ToString
+                    With .Pattern
+                        code &= D & .PatternChoice.ToString
+                        If .PatternChoice <> 0 Then
+                            code &= D & .Space1.ToString & D & .Space2.ToString & D & .Space3.ToString & D & .Space4.ToString &
+                                D & .Space5.ToString & D & .Space6.ToString & D & .Space7.ToString & D & .Space8.ToString
+                            code &= D & .Dash1.ToString & D & .Dash2.ToString & D & .Dash3.ToString & D & .Dash4.ToString &
+                                D & .Dash5.ToString & D & .Dash6.ToString & D & .Dash7.ToString & D & .Dash8.ToString
+                        End If
+                    End With
+                End With
+            End If
+            code &= D & Fill.Serialize()
+            Return code
+        End Function
+
+        ''' <summary>The name the line-group writer uses for ToText.</summary>
+        Friend Function LineStr() As String
+            Return ToText()
+        End Function
+
     End Structure
 
 

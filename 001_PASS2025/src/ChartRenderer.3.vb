@@ -308,8 +308,8 @@ Partial Friend Module ChartRenderer
                     Dim YMax As Single = NumericHelpers.MaxIntValue(Plot.Meta.AxisLoc(ConstantTable2.ConstantHashValue(12)), Plot.Meta.AxisLoc(ConstantTable2.ConstantHashValue(2)))
                     ' Each location is first converted through the axis scale and log base, then
                     ' mapped to a pixel by the axis intercept and slope.
-                    Dim LocX As Double = qty(CDbl(.LocationX), Plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, Plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId)
-                    Dim LocY As Double = qty(CDbl(.LocationY), Plot.Axis(ConstantTable2.ConstantHashValue(0)).Scale, Plot.Axis(ConstantTable2.ConstantHashValue(0)).LogBaseId)
+                    Dim LocX As Double = TransformAxisValue(CDbl(.LocationX), Plot.Axis(ConstantTable2.ConstantHashValue(2)).Scale, Plot.Axis(ConstantTable2.ConstantHashValue(2)).LogBaseId)
+                    Dim LocY As Double = TransformAxisValue(CDbl(.LocationY), Plot.Axis(ConstantTable2.ConstantHashValue(0)).Scale, Plot.Axis(ConstantTable2.ConstantHashValue(0)).LogBaseId)
                     ' CInt rounds to the nearest pixel, with halves going to the even value,
                     ' rather than truncating.
                     Dim PixX As Integer = CInt(PlotLayoutMath.LinearValue(LocX, LocX, Plot.Axis(ConstantTable2.ConstantHashValue(2)).Intercept, Plot.Axis(ConstantTable2.ConstantHashValue(2)).Slope))

@@ -34,26 +34,26 @@ Partial Module ChartRenderer
             ' Scalar results copy by assignment. A field added to the structure must also be added
             ' to this method, or the copy keeps its default value.
             Rg.Corr = Corr
-            Rg.VarianceEY = VarianceEY : Rg.VarianceEX = VarianceEX
+            Rg.S2ey = S2ey : Rg.S2ex = S2ex
             Rg.Iters = Iters : Rg.MaxIters = MaxIters
-            Rg.XQuartile3 = XQuartile3 : Rg.YQuartile3 = YQuartile3
-            Rg.DMaximum = DMaximum : Rg.DiffQuartile1 = DiffQuartile1
-            Rg.SumYY = SumYY : Rg.SumD = SumD
+            Rg.XQ3 = XQ3 : Rg.YQ3 = YQ3
+            Rg.DMaximum = DMaximum : Rg.DQ1 = DQ1
+            Rg.SYY = SYY : Rg.SumD = SumD
             Rg.ConvergenceZero = ConvergenceZero
             If Not (Beta Is Nothing) Then Rg.Beta = CType(Beta.Clone, Double())
             Rg.XMedian = XMedian : Rg.YMedian = YMedian
             Rg.DMean = DMean : Rg.MaxCusum = MaxCusum
-            Rg.SumSquaresXY = SumSquaresXY : Rg.SumSquaresYY = SumSquaresYY
-            Rg.DiffQuartile3 = DiffQuartile3 : Rg.SumSquaresXX = SumSquaresXX
+            Rg.S2XY = S2XY : Rg.S2YY = S2YY
+            Rg.DQ3 = DQ3 : Rg.S2XX = S2XX
             Rg.TValue_CI = TValue_CI : Rg.BetaError = BetaError
             Rg.XMin = XMin : Rg.YMin = YMin
-            Rg.XQuartile1 = XQuartile1 : Rg.YQuartile1 = YQuartile1
+            Rg.XQ1 = XQ1 : Rg.YQ1 = YQ1
             Rg.CusumPValue = CusumPValue : Rg.CusumZ = CusumZ
             Rg.Alpha = Alpha : Rg.SumY = SumY
             Rg.XMax = XMax : Rg.YMax = YMax
             Rg.SumX = SumX : Rg.SumXX = SumXX
-            Rg.CenteredSumXX = CenteredSumXX : Rg.CenteredSumXY = CenteredSumXY
-            Rg.Lambda = Lambda : Rg.DegreesOfFreedom = DegreesOfFreedom
+            Rg.SXX = SXX : Rg.SXY = SXY
+            Rg.Lambda = Lambda : Rg.DF = DF
             Rg.XMean = XMean : Rg.YMean = YMean
             Rg.DMedian = DMedian : Rg.DMinimum = DMinimum
             If Not (BetaSE Is Nothing) Then Rg.BetaSE = CType(BetaSE.Clone, Double())
@@ -62,10 +62,10 @@ Partial Module ChartRenderer
             If Not (JackBeta Is Nothing) Then Rg.JackBeta = CType(JackBeta.Clone, Double(,))
             If Not (TStat Is Nothing) Then Rg.TStat = CType(TStat.Clone, Double())
             If Not (PValue Is Nothing) Then Rg.PValue = CType(PValue.Clone, Double())
-            Rg.StdDevX = StdDevX
-            Rg.Tau = Tau : Rg.TauUpperLimit = TauUpperLimit : Rg.StdErrD = StdErrD
-            Rg.StdDevDiff = StdDevDiff : Rg.StdDevY = StdDevY : Rg.COVX = COVX : Rg.TauPVal = TauPVal
-            Rg.COVY = COVY : Rg.TauLowerLimit = TauLowerLimit : Rg.TauZ = TauZ : Rg.StdErrY = StdErrY
+            Rg.SDX = SDX
+            Rg.Tau = Tau : Rg.TauUCL = TauUCL : Rg.StdErrD = StdErrD
+            Rg.SDD = SDD : Rg.SDY = SDY : Rg.COVX = COVX : Rg.TauPVal = TauPVal
+            Rg.COVY = COVY : Rg.TauLCL = TauLCL : Rg.TauZ = TauZ : Rg.StdErrY = StdErrY
             Rg.COVD = COVD : Rg.StdErrX = StdErrX
             Return Rg
         End Function

@@ -145,7 +145,7 @@ Partial Module ChartRenderer
 
       ' Only an active tickmark with Position 0 to 2 adds its length. Any other tickmark counts as
       ' 0.
-      If TB.Active Then If CBetween(TB.Position, 0, 2) Then GetTickmarkLength = TB.Length
+      If TB.Active Then If PlotDrawingHelpers.IsBetween(TB.Position, 0, 2) Then GetTickmarkLength = TB.Length
 
    End Function
 

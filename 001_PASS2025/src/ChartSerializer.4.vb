@@ -36,9 +36,9 @@ Partial Module ChartSerializer
 					index = index + ConstantTable2.ConstantHashValue(1)
 					state = 4
 				Case 174
-					LoadLine(fields(index), border.PlotFrame)
+					ParseLineGroups(fields(index), border.PlotFrame)
 					index = index + ConstantTable2.ConstantHashValue(1)
-					LoadLineAddEnds(fields(index), border.PlotFrameAddEnds)
+					ParseLineAddEnds(fields(index), border.PlotFrameAddEnds)
 					state = 0
 				Case 175
 					border.MarginInside = ShapeDataIo.ParseNumericOrDefault(fields(index))
@@ -114,7 +114,7 @@ Partial Module ChartSerializer
 					state = 15
 				Case 182
 					index = index + ConstantTable2.ConstantHashValue(1)
-					LoadLineAddEnds(fields(index), border.HistoFrameAddEnds)
+					ParseLineAddEnds(fields(index), border.HistoFrameAddEnds)
 					index = index + ConstantTable2.ConstantHashValue(1)
 					state = 7
 				Case 183
@@ -130,7 +130,7 @@ Partial Module ChartSerializer
 				Case 185
 					border.LineColorSource = ShapeDataIo.ParseNumericOrDefault(fields(index))
 					index = index + ConstantTable2.ConstantHashValue(1)
-					LoadLine(fields(index), border.HistoFrame)
+					ParseLineGroups(fields(index), border.HistoFrame)
 					state = 2
 				Case 186
 					index = index + ConstantTable2.ConstantHashValue(1)
@@ -765,7 +765,7 @@ Partial Module ChartSerializer
 							Case -180
 								' LoadLine reads lineText here. The chain must reach the
 								' string-table assignment first, or LoadLine receives Nothing.
-								LoadLine(lineText, grid.Line)
+								ParseLineGroups(lineText, grid.Line)
 								defaultState = -7
 							Case -179
 								' All three LoadLineAddEnds members are set, so no earlier values
@@ -815,7 +815,7 @@ Partial Module ChartSerializer
 				Case -169
 					' The add-ends field is handed whole to LoadLineAddEnds, so its internal
 					' layout is defined there and not by this split.
-					LoadLineAddEnds(fields(index), grid.LineAddEnds)
+					ParseLineAddEnds(fields(index), grid.LineAddEnds)
 					fieldState = -28
 				Case -168
 					index = index + ConstantTable2.ConstantHashValue(1)
@@ -827,7 +827,7 @@ Partial Module ChartSerializer
 					grid.Width = ShapeDataIo.ParseNumericOrDefault(fields(index))
 					fieldState = -45
 				Case -165
-					LoadLine(fields(index), grid.Line)
+					ParseLineGroups(fields(index), grid.Line)
 					fieldState = -18
 				Case -164
 					index = index + ConstantTable2.ConstantHashValue(1)

@@ -16,9 +16,9 @@ Partial Module ChartSerializer
             Legend.EntryOrder(12) = 12
             ReadTextLine("", Legend.Label)
             ReadTextLine("", Legend.Label2)
-            ReadFrame("", Legend.Frame)
+            ParseLineGroups("", Legend.Frame)
             Legend.FrameAddEnds.Active = 0
-            ReadRectangle("", Legend.Fill)
+            LoadFill("", Legend.Fill)
             Legend.GLabColorSource = 0
             Legend.GLabTextSource = 1
             ' This is an upper bound, not a count: the ReDim below makes 150 group labels, indices
@@ -151,8 +151,8 @@ Partial Module ChartSerializer
         I3 += 1 : Legend.ActiveOnlyIfMultiGroups = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.EntryDirection = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3)))
         ReDim Legend.EntryOrder(6) : I3 += 1 : Legend.EntryOrder(0) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
         Legend.EntryOrder(1) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.EntryOrder(2) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
-        Legend.EntryOrder(12) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : ReadRectangle(S(I3), Legend.Fill) : I3 += 1
-        ReadFrame(S(I3), Legend.Frame) : I3 += 1 : ReadFrameAddEnds(S(I3), Legend.FrameAddEnds) : I3 += 1
+        Legend.EntryOrder(12) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : LoadFill(S(I3), Legend.Fill) : I3 += 1
+        ParseLineGroups(S(I3), Legend.Frame) : I3 += 1 : ParseLineAddEnds(S(I3), Legend.FrameAddEnds) : I3 += 1
         Legend.Height = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.Inside = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
         ReadTextLine(S(I3), Legend.Label) : I3 += 1 : ReadTextLine(S(I3), Legend.Label2) : I3 += 1
         Legend.MarginInsideBetweenColumns = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.MarginInsideBetweenSymText = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1

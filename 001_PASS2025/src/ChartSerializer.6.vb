@@ -166,7 +166,7 @@ Partial Module ChartSerializer
             ' again.
             If .FillType = 0 Then
                 index = index + 1
-                ParseFill(parts(index), .Fill)
+                LoadFill(parts(index), .Fill)
             End If
         End With
     End Sub

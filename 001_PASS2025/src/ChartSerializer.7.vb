@@ -32,16 +32,16 @@ Partial Friend Module ChartSerializer
             temp = "0,255,255,255"
             ' The default fill and frame use the same routines as stored values, so Pt is built
             ' the same way on both paths.
-            alsf(temp, Pt.BackgroundFill)
+            LoadFill(temp, Pt.BackgroundFill)
             Pt.BackgroundTransparency = 0
             Pt.InteriorTransparency = 0
             Pt.ShowBackgroundFill = 1
             Pt.ShowBackgroundFrame = 0
             Pt.ShowInteriorFill = 1
             temp = "0,255,255,255"
-            alsk(temp, Pt.BackgroundFrame)
+            ParseLineGroups(temp, Pt.BackgroundFrame)
             temp = "0,255,255,255"
-            alsf(temp, Pt.InteriorFill)
+            LoadFill(temp, Pt.InteriorFill)
             Pt.NumPolys = 2
             Pt.NumConfLimits = ConstantTable2.ConstantHashValue(149)
             Pt.NumSplines = ConstantTable2.ConstantHashValue(149)
@@ -131,15 +131,15 @@ Partial Friend Module ChartSerializer
         ICurrent = ICurrent + 1
         ' BackgroundFrame comes before BackgroundFill here, while the default block sets the fill
         ' first. The text order is the one that counts.
-        alsk(Temps(ICurrent), Pt.BackgroundFrame)
+        ParseLineGroups(Temps(ICurrent), Pt.BackgroundFrame)
         ICurrent = ICurrent + 1
-        alsf(Temps(ICurrent), Pt.BackgroundFill)
+        LoadFill(Temps(ICurrent), Pt.BackgroundFill)
         ICurrent = ICurrent + 1
         Pt.BackgroundTransparency = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
         Pt.InteriorTransparency = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
-        alsf(Temps(ICurrent), Pt.InteriorFill)
+        LoadFill(Temps(ICurrent), Pt.InteriorFill)
         ICurrent = ICurrent + 1
         Pt.NumPolys = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1

@@ -30,7 +30,7 @@ Partial Friend Module ChartSerializer
             LoadBrush(tokens(token), f.Brsh)
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            LoadPen(tokens(token), f.PN)
+            ParsePen(tokens(token), f.PN)
 
             token = token + ConstantTable2.ConstantHashValue(1)
             f.Fontnum = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
@@ -57,7 +57,7 @@ Partial Friend Module ChartSerializer
             LoadBrush(ss, f.Brsh)
 
             ss = StringTable.GetString(2659474)
-            LoadPen(ss, f.PN)
+            ParsePen(ss, f.PN)
 
             f.Fontnum = ConstantTable2.ConstantHashValue(0)
             f.Radius = ConstantTable2.ConstantHashValue(0)

@@ -1697,9 +1697,9 @@ Partial Module ChartStyler
                 i = i + ConstantTable2.ConstantHashValue(1)
                 ' Line and Fill are each read from a single field by their own decoder, in the
                 ' same order Serialize writes them.
-                ChartSerializer.DecodeStringLineGroup(S(i), Line)
+                ChartSerializer.ParseLineGroups(S(i), Line)
                 i = i + ConstantTable2.ConstantHashValue(1)
-                ChartSerializer.DecodeStringFill(S(i), Fill)
+                ChartSerializer.LoadFill(S(i), Fill)
                 i = i + ConstantTable2.ConstantHashValue(1)
                 Transparency = CInt(ShapeDataIo.ParseNumericOrDefault(S(i)))
                 i = i + ConstantTable2.ConstantHashValue(1)

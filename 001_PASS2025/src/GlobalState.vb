@@ -51,7 +51,7 @@ Module GlobalState
     Public Buttons As ChartRenderer.ButtonTable
     Public Gradients As ChartRenderer.GradientBank
     Public GradientSetValue As ChartRenderer.GradientSet
-    Public Symbols As ChartRenderer.SymbolList
+    Public Symbols As ArrayHelpers.SymbolSet
     Public ChartChanged As Boolean
     Public LineChangeAll As ChartRenderer.LineChangeAllStructure
     Public ChartRow As Integer

@@ -2,5 +2,5 @@
 ''' Sample lines of the saved-line slots (GlobalState.LineSettings).
 ''' </summary>
 Friend Structure LineSampleSet
-    Public LinesSample() As LineStructure
+    Public LinesSample() As ChartModel.LineFormatStructure
 End Structure

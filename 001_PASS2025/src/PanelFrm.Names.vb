@@ -434,4 +434,61 @@ Partial Public Class PanelFrm
 
 #End Region
 
+#Region "Window members other modules call"
+
+    ''' <summary>
+    ''' True once the rows of the window are built and hold their values; until then the key
+    ''' handling of FormNavigator does not refresh the window (UpdatePanel).
+    ''' </summary>
+    Friend PanelLoaded As Boolean
+
+    ''' <summary>
+    ''' The data sheet the procedure reads its columns from: the sheet attached to this window, or
+    ''' else the program's spreadsheet window.
+    ''' </summary>
+    Friend ReadOnly Property anff() As SpreadsheetFrm
+        Get
+            If spreadsheetForm IsNot Nothing AndAlso Not spreadsheetForm.IsDisposed Then Return spreadsheetForm
+            Return FormRegistry.AppState.SpreadsheetForm
+        End Get
+    End Property
+
+    ''' <summary>Brings the window back on screen (from the favourites and window menus).</summary>
+    Friend Sub ShowPanel()
+        If Me.WindowState = FormWindowState.Minimized Then Me.WindowState = FormWindowState.Normal
+        Dim form As Form = Me
+        WindowHelpers.ShowAndActivate(form)
+    End Sub
+
+    ''' <summary>Every row shows its stored value again, and the window is redrawn.</summary>
+    Friend Sub UpdatePanel()
+        If PanelObjects Is Nothing Then Return
+        For index As Integer = 0 To PanelObjects.GetUpperBound(0)
+            ShowRowValue(index)
+        Next
+        Me.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' A tab button (TabButton1, one-based): its page (LayoutPanel1, zero-based) is shown, the
+    ''' others are hidden, and the button is drawn as the active tab.
+    ''' </summary>
+    Friend Sub TabButton_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If TabButton1 Is Nothing Then Return
+        Dim index As Integer = Array.IndexOf(TabButton1, sender)
+        If index < 1 Then Return
+        If ActiveTabIndex >= 1 AndAlso ActiveTabIndex <= TabButton1.GetUpperBound(0) AndAlso TabButton1(ActiveTabIndex) IsNot Nothing Then
+            TabButton1(ActiveTabIndex).Font = New Font(TabButton1(ActiveTabIndex).Font, FontStyle.Regular)
+        End If
+        ActiveTabIndex = index
+        TabButton1(index).Font = New Font(TabButton1(index).Font, FontStyle.Bold)
+        If LayoutPanel1 IsNot Nothing Then
+            For page As Integer = 0 To LayoutPanel1.GetUpperBound(0)
+                If LayoutPanel1(page) IsNot Nothing Then LayoutPanel1(page).Visible = (page = index - 1)
+            Next
+        End If
+    End Sub
+
+#End Region
+
 End Class

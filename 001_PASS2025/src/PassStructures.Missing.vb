@@ -1097,4 +1097,994 @@ Partial Module PassStructures
         Public ZLow, ZHigh, LowerZ, UpperZ As Double
     End Structure
 
+    Partial Public Structure ConfidenceInputs
+        ' The slope-power solvers (SectionSolver4 and its twin SectionSolverVariant) reach the numbered slots by
+        ' their own names, in the order of the declaration: the two slopes first (Value1, Value2), then the two
+        ' standard deviations entered (Value3 X, Value4 Y), the residual SD and R-squared after N (Value5, Value6),
+        ' the entered value (Value7), Beta between Alpha and Power (Value10), the computed power and beta last
+        ' (Value11, Value12), and the answer-matrix column in the integer slot (Flag1).
+        Public Property Slope_Null As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property Slope_Alt As Double
+            Get
+                Return Value2
+            End Get
+            Set(value As Double)
+                Value2 = value
+            End Set
+        End Property
+
+        Public Property StDev_X As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property StDev_Y As Double
+            Get
+                Return Value4
+            End Get
+            Set(value As Double)
+                Value4 = value
+            End Set
+        End Property
+
+        Public Property StDev_Resid As Double
+            Get
+                Return Value5
+            End Get
+            Set(value As Double)
+                Value5 = value
+            End Set
+        End Property
+
+        Public Property RSquared As Double
+            Get
+                Return Value6
+            End Get
+            Set(value As Double)
+                Value6 = value
+            End Set
+        End Property
+
+        Public Property InputValue As Double
+            Get
+                Return Value7
+            End Get
+            Set(value As Double)
+                Value7 = value
+            End Set
+        End Property
+
+        Public Property Beta As Double
+            Get
+                Return Value10
+            End Get
+            Set(value As Double)
+                Value10 = value
+            End Set
+        End Property
+
+        Public Property Power_Calc As Double
+            Get
+                Return Value11
+            End Get
+            Set(value As Double)
+                Value11 = value
+            End Set
+        End Property
+
+        Public Property Beta_Calc As Double
+            Get
+                Return Value12
+            End Get
+            Set(value As Double)
+                Value12 = value
+            End Set
+        End Property
+
+        Public Property Row As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure AllocationInputs
+        ' The callers (CurveSolver) reach the numbered slots by their original names, which run in step with the
+        ' numbered fields: Value1 .. Value14 are asgw .. ashj (Alpha, N1, N, Flag1 and Allocation keep their names).
+        ' ashf (Value10, between N1 and N) is the second group size: N = N1 + ashf, as in RiskInputs and
+        ' AllocationResults; ashd (Value8, after Alpha) receives the computed tail value.
+        Public Property asgw As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property asgx As Double
+            Get
+                Return Value2
+            End Get
+            Set(value As Double)
+                Value2 = value
+            End Set
+        End Property
+
+        Public Property asgy As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property asgz As Double
+            Get
+                Return Value4
+            End Get
+            Set(value As Double)
+                Value4 = value
+            End Set
+        End Property
+
+        Public Property asha As Double
+            Get
+                Return Value5
+            End Get
+            Set(value As Double)
+                Value5 = value
+            End Set
+        End Property
+
+        Public Property ashb As Double
+            Get
+                Return Value6
+            End Get
+            Set(value As Double)
+                Value6 = value
+            End Set
+        End Property
+
+        Public Property ashc As Double
+            Get
+                Return Value7
+            End Get
+            Set(value As Double)
+                Value7 = value
+            End Set
+        End Property
+
+        Public Property ashd As Double
+            Get
+                Return Value8
+            End Get
+            Set(value As Double)
+                Value8 = value
+            End Set
+        End Property
+
+        Public Property ashe As Double
+            Get
+                Return Value9
+            End Get
+            Set(value As Double)
+                Value9 = value
+            End Set
+        End Property
+
+        Public Property ashf As Double
+            Get
+                Return Value10
+            End Get
+            Set(value As Double)
+                Value10 = value
+            End Set
+        End Property
+
+        Public Property ashg As Double
+            Get
+                Return Value11
+            End Get
+            Set(value As Double)
+                Value11 = value
+            End Set
+        End Property
+
+        Public Property ashh As Double
+            Get
+                Return Value12
+            End Get
+            Set(value As Double)
+                Value12 = value
+            End Set
+        End Property
+
+        Public Property ashi As Double
+            Get
+                Return Value13
+            End Get
+            Set(value As Double)
+                Value13 = value
+            End Set
+        End Property
+
+        Public Property ashj As Double
+            Get
+                Return Value14
+            End Get
+            Set(value As Double)
+                Value14 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure AllocationInputSet
+        ' ashm follows AllocationInputs' ashj .. (Flag1 ashk) and Text1 (ashl): it is Flag1 here.
+        Public Property ashm As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure ChildGroup
+        ' The numbered fields of ChildSlot, ChildGroup and ColorScheme carry consecutive obfuscated names
+        ' (ChildGroup Flag1 .. Flag3 are aqxn .. aqxp, C, F and Value keep their names); PanelNavigator tests
+        ' aqxp for the tab kind and steps back to aqxn.
+        Public Property aqxn As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property aqxo As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property aqxp As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure ColorScheme
+        ' Color1 .. Color5 are aqxq .. aqxu, Flag1 and Flag2 aqxv and aqxw, Flag3 .. Flag6 aqxx .. aqya and
+        ' Flag7 aqyb (D and N keep their names). PanelNavigator: aqxv is the current tab stop, aqxz the previous
+        ' one, aqyb the done flag; aqxq, aqxs and aqxu are the colours it paints with.
+        Public Property aqxq As Color
+            Get
+                Return Color1
+            End Get
+            Set(value As Color)
+                Color1 = value
+            End Set
+        End Property
+
+        Public Property aqxr As Color
+            Get
+                Return Color2
+            End Get
+            Set(value As Color)
+                Color2 = value
+            End Set
+        End Property
+
+        Public Property aqxs As Color
+            Get
+                Return Color3
+            End Get
+            Set(value As Color)
+                Color3 = value
+            End Set
+        End Property
+
+        Public Property aqxt As Color
+            Get
+                Return Color4
+            End Get
+            Set(value As Color)
+                Color4 = value
+            End Set
+        End Property
+
+        Public Property aqxu As Color
+            Get
+                Return Color5
+            End Get
+            Set(value As Color)
+                Color5 = value
+            End Set
+        End Property
+
+        Public Property aqxv As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property aqxw As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property aqxx As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property aqxy As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property aqxz As Integer
+            Get
+                Return Flag5
+            End Get
+            Set(value As Integer)
+                Flag5 = value
+            End Set
+        End Property
+
+        Public Property aqya As Integer
+            Get
+                Return Flag6
+            End Get
+            Set(value As Integer)
+                Flag6 = value
+            End Set
+        End Property
+
+        Public Property aqyb As Integer
+            Get
+                Return Flag7
+            End Get
+            Set(value As Integer)
+                Flag7 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure NamedRange
+        ' The label style PanelFrm reads: its text, the index into GlobalState.ColorTable and the bold flag (-1).
+        Public Property Caption As String
+            Get
+                Return Text1
+            End Get
+            Set(value As String)
+                Text1 = value
+            End Set
+        End Property
+
+        Public Property ColorIndex As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property BoldFlag As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure ScaleSettings
+        ' GlobalState.ViewState, the report page layout. Its slots run on from CaptionEntry: Value1 is aqyq,
+        ' Flag1 .. Flag7 aqyr .. aqyx, IsSet1 aqyy (tested as a truth value in CheckSpaceAvailable), Flag8 aqyz.
+        ' aqys is the current line on the page and aqyt the last usable line (the report writers call them
+        ' CurrentLine / CurrentRow and MaxLines / NumberRows); aqyv is the height a picture line adds.
+        ' PageWidth is the one number slot; RowLabelWidth and TitleCount have no slot of their own here.
+        Public Property aqyq As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property aqyr As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property aqys As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property aqyt As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property aqyu As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property aqyv As Integer
+            Get
+                Return Flag5
+            End Get
+            Set(value As Integer)
+                Flag5 = value
+            End Set
+        End Property
+
+        Public Property aqyw As Integer
+            Get
+                Return Flag6
+            End Get
+            Set(value As Integer)
+                Flag6 = value
+            End Set
+        End Property
+
+        Public Property aqyx As Integer
+            Get
+                Return Flag7
+            End Get
+            Set(value As Integer)
+                Flag7 = value
+            End Set
+        End Property
+
+        Public Property aqyy As Boolean
+            Get
+                Return IsSet1
+            End Get
+            Set(value As Boolean)
+                IsSet1 = value
+            End Set
+        End Property
+
+        Public Property aqyz As Integer
+            Get
+                Return Flag8
+            End Get
+            Set(value As Integer)
+                Flag8 = value
+            End Set
+        End Property
+
+        Public Property CurrentLine As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property CurrentRow As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property MaxLines As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property NumberRows As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property PageWidth As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public RowLabelWidth As Double
+        Public TitleCount As Integer
+    End Structure
+
+    Partial Public Structure PowerInputs
+        ' RowCalculator's names for the numbered slots: Beta beside Alpha and Power (Value1), the two limits
+        ' (Value3, Value4), the second group size between N1 and N (Value5: N = N1 + Ndiff), the tested value
+        ' (Value6), the computed power and its complement (Value7, Value8); the five integer slots hold the
+        ' option, the calculation mode, the case (column), the step and the allocation code.
+        Public Property NegPower As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property LowerLimit As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property UpperLimit As Double
+            Get
+                Return Value4
+            End Get
+            Set(value As Double)
+                Value4 = value
+            End Set
+        End Property
+
+        Public Property Ndiff As Double
+            Get
+                Return Value5
+            End Get
+            Set(value As Double)
+                Value5 = value
+            End Set
+        End Property
+
+        Public Property TestValue As Double
+            Get
+                Return Value6
+            End Get
+            Set(value As Double)
+                Value6 = value
+            End Set
+        End Property
+
+        Public Property Ring_Force As Double
+            Get
+                Return Value7
+            End Get
+            Set(value As Double)
+                Value7 = value
+            End Set
+        End Property
+
+        Public Property Euler_Angle As Double
+            Get
+                Return Value8
+            End Get
+            Set(value As Double)
+                Value8 = value
+            End Set
+        End Property
+
+        Public Property OptionNo As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property N_lcalc As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property CaseNo As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property Current_Step As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property Allocation As Integer
+            Get
+                Return Flag5
+            End Get
+            Set(value As Integer)
+                Flag5 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure CurveInputs
+        ' The callers (PowerSolver3) reach the numbered slots by their original names, which run in step with the
+        ' numbered fields: Value1 .. Value5 are arnw .. aroa, Value6 .. Value8 arob .. arod, Flag1 .. Flag4
+        ' aroe .. aroh, Value9 aroi, Flag5 aroj. arob (after Power) is the computed power, aroc (between N1 and
+        ' N) the second group size, arof the sides code, arog the ratio mode, aroi the standard error term.
+        Public Property arnw As Double
+            Get
+                Return Value1
+            End Get
+            Set(value As Double)
+                Value1 = value
+            End Set
+        End Property
+
+        Public Property arnx As Double
+            Get
+                Return Value2
+            End Get
+            Set(value As Double)
+                Value2 = value
+            End Set
+        End Property
+
+        Public Property arny As Double
+            Get
+                Return Value3
+            End Get
+            Set(value As Double)
+                Value3 = value
+            End Set
+        End Property
+
+        Public Property arnz As Double
+            Get
+                Return Value4
+            End Get
+            Set(value As Double)
+                Value4 = value
+            End Set
+        End Property
+
+        Public Property aroa As Double
+            Get
+                Return Value5
+            End Get
+            Set(value As Double)
+                Value5 = value
+            End Set
+        End Property
+
+        Public Property arob As Double
+            Get
+                Return Value6
+            End Get
+            Set(value As Double)
+                Value6 = value
+            End Set
+        End Property
+
+        Public Property aroc As Double
+            Get
+                Return Value7
+            End Get
+            Set(value As Double)
+                Value7 = value
+            End Set
+        End Property
+
+        Public Property arod As Double
+            Get
+                Return Value8
+            End Get
+            Set(value As Double)
+                Value8 = value
+            End Set
+        End Property
+
+        Public Property aroe As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property arof As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property arog As Integer
+            Get
+                Return Flag3
+            End Get
+            Set(value As Integer)
+                Flag3 = value
+            End Set
+        End Property
+
+        Public Property aroh As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property aroi As Double
+            Get
+                Return Value9
+            End Get
+            Set(value As Double)
+                Value9 = value
+            End Set
+        End Property
+
+        Public Property aroj As Integer
+            Get
+                Return Flag5
+            End Get
+            Set(value As Integer)
+                Flag5 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure BinaryInputSet
+        ' asko is Flag1 (after Text1, continuing from RiskInputs' slots): the test-sides code that every solver
+        ' paired with a RiskInputs record reads, offset by ConstantHashValue(1). The other files call it Sides,
+        ' TestType, TestDirection, Alternative, Outcome or Power2.
+        Public Property asko As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property Sides As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property TestType As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property TestDirection As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property Alternative As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property Outcome As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+        Public Property Power2 As Integer
+            Get
+                Return Flag1
+            End Get
+            Set(value As Integer)
+                Flag1 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure CrossoverInputSet
+        ' asja is Flag2 (after Flag1 and Text1, continuing from AllocationResults' slots): the test-sides code
+        ' that the solvers paired with an AllocationResults record read; other files call it TestType or
+        ' TestDirection.
+        Public Property asja As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property TestType As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+        Public Property TestDirection As Integer
+            Get
+                Return Flag2
+            End Get
+            Set(value As Integer)
+                Flag2 = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Public Structure ReferenceInputSet
+        ' BoundaryCalculator3: arvg is the allocation code, arvq (non-zero: normal rather than t) and arvt (the
+        ' tail code) sit 10 and 13 numbered slots later, as Flag14 and Flag17 do in EquivalenceInputSet.
+        Public Property arvg As Integer
+            Get
+                Return Flag4
+            End Get
+            Set(value As Integer)
+                Flag4 = value
+            End Set
+        End Property
+
+        Public Property arvq As Integer
+            Get
+                Return Flag14
+            End Get
+            Set(value As Integer)
+                Flag14 = value
+            End Set
+        End Property
+
+        Public Property arvt As Integer
+            Get
+                Return Flag17
+            End Get
+            Set(value As Integer)
+                Flag17 = value
+            End Set
+        End Property
+
+    End Structure
+
+    ' No numbered slot of these option records is reached by its original name anywhere, so the codes their
+    ' solvers read are added as their own fields (all integer codes).
+    Partial Public Structure PlotInputSet
+        Public OptionNo As Integer
+        Public N_lcalc As Integer
+    End Structure
+
+    Partial Public Structure ReportInputSet
+        Public Sides As Integer
+    End Structure
+
+    Partial Public Structure SampleInputSet
+        Public Sides As Integer
+        Public UseRatio As Integer
+        Public DifferenceMode As Integer
+    End Structure
+
+    Partial Public Structure SurvivalInputSet
+        Public Sides As Integer
+        Public TestDirection As Integer
+        Public RowState As Integer
+        Public BoundMethod As Integer
+        Public ScaleType As Integer
+        Public StepFlag As Integer
+    End Structure
+
+    Partial Public Structure TrialInputSet
+        Public Sides As Integer
+        Public UseRatio As Integer
+        Public InputMode As Integer
+    End Structure
+
 End Module

@@ -125,10 +125,10 @@ Partial Module ShapeDataIo
             ' This reader takes no trailing argument, unlike the ReadSetting calls used for the
             ' other style kinds.
             text = MeasureHelper.ReadSettingText(ConstantTable2.ConstantHashValue(0), section, key, StringTable.GetString(2420220))
-            ChartSerializer.LoadLineFormat(text, value)
+            ChartSerializer.ParseLineFormat(text, value)
         Catch ex As Exception
             text = StringTable.GetString(2420199)
-            ChartSerializer.LoadLineFormat(text, value)
+            ChartSerializer.ParseLineFormat(text, value)
         End Try
     End Sub
     Sub ParseSymbol(ByRef section As String, ByRef key As String, ByRef value As ChartModel.SymbolStructure)

@@ -2,5 +2,5 @@
 ''' Sample symbols of the saved-symbol slots (GlobalState.PlotSettings).
 ''' </summary>
 Friend Structure SymbolSampleSet
-    Public SymbolAnsiSJIS() As SymbolStructure
+    Public SymbolAnsiSJIS() As ChartModel.SymbolStructure
 End Structure

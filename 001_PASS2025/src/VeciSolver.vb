@@ -114,10 +114,10 @@ Module VeciSolver
             .ValueX = g.P2 * g.N2
             .ValueY = (ConstantTable2.ConstantKeyValue(0) - g.P2) * g.N2
             .ValueP = g.P2
-            .F.CellA = .ValueV
-            .F.CellB = .ValueW
-            .F.CellC = .ValueX
-            .F.CellD = .ValueY
+            .FTest.CellA = .ValueV
+            .FTest.CellB = .ValueW
+            .FTest.CellC = .ValueX
+            .FTest.CellD = .ValueY
             .N1 = g.N1
             .ValueM = g.N2
             .M1 = .ValueV + .ValueX
@@ -144,13 +144,13 @@ Module VeciSolver
                     ' Alpha is the tail area multiplied by the constant that the two-sided branch
                     ' divides by for its ZValue. This keeps the alpha passed to the stratum
                     ' routines on the same scale in every branch.
-                    .F.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - g.CL)
+                    .FTest.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - g.CL)
 
                     Select Case g.Method
                         Case 0
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .F)
-                            UpperLim = .F.Limits15.Upper
-                            LowerLim = .F.Limits15.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .FTest)
+                            UpperLim = .FTest.Limits15.Upper
+                            LowerLim = .FTest.Limits15.Lower
                         Case 1
                             ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), _
                                 .ValueV, .ValueW, .ValueX, .ValueY, .ZValue, .LimitL)
@@ -162,25 +162,25 @@ Module VeciSolver
                             UpperLim = .LimitM.Upper
                             LowerLim = .LimitM.Lower
                         Case 3
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .F)
-                            UpperLim = .F.Upper12
-                            LowerLim = .F.Lower12
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .FTest)
+                            UpperLim = .FTest.Upper12
+                            LowerLim = .FTest.Lower12
                         Case 4
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .F)
-                            UpperLim = .F.Limits2.Upper
-                            LowerLim = .F.Limits2.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .FTest)
+                            UpperLim = .FTest.Limits2.Upper
+                            LowerLim = .FTest.Limits2.Lower
                         Case 5
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .F)
-                            UpperLim = .F.Limits8.Upper
-                            LowerLim = .F.Limits8.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .FTest)
+                            UpperLim = .FTest.Limits8.Upper
+                            LowerLim = .FTest.Limits8.Lower
                         Case 6
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .F)
-                            UpperLim = .F.Limits0.Upper
-                            LowerLim = .F.Limits0.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .FTest)
+                            UpperLim = .FTest.Limits0.Upper
+                            LowerLim = .FTest.Limits0.Lower
                         Case 7
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .F)
-                            UpperLim = .F.Limits1.Upper
-                            LowerLim = .F.Limits1.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .FTest)
+                            UpperLim = .FTest.Limits1.Upper
+                            LowerLim = .FTest.Limits1.Lower
                     End Select
 
                     ' VE limits are ConstantKeyValue(0) minus the ratio limits, so the lower ratio
@@ -210,13 +210,13 @@ Module VeciSolver
                     'Two-sided limits
                     .ZValue = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - _
                               (ConstantTable2.ConstantKeyValue(0) - g.CL) / ConstantTable2.ConstantKeyValue(8)))
-                    .F.Alpha = ConstantTable2.ConstantKeyValue(0) - g.CL
+                    .FTest.Alpha = ConstantTable2.ConstantKeyValue(0) - g.CL
 
                     Select Case g.Method
                         Case 0
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .F)
-                            UpperLim = .F.Limits15.Upper
-                            LowerLim = .F.Limits15.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .FTest)
+                            UpperLim = .FTest.Limits15.Upper
+                            LowerLim = .FTest.Limits15.Lower
                         Case 1
                             ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), _
                                 .ValueV, .ValueW, .ValueX, .ValueY, .ZValue, .LimitL)
@@ -228,25 +228,25 @@ Module VeciSolver
                             UpperLim = .LimitM.Upper
                             LowerLim = .LimitM.Lower
                         Case 3
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .F)
-                            UpperLim = .F.Upper12
-                            LowerLim = .F.Lower12
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .FTest)
+                            UpperLim = .FTest.Upper12
+                            LowerLim = .FTest.Lower12
                         Case 4
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .F)
-                            UpperLim = .F.Limits2.Upper
-                            LowerLim = .F.Limits2.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .FTest)
+                            UpperLim = .FTest.Limits2.Upper
+                            LowerLim = .FTest.Limits2.Lower
                         Case 5
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .F)
-                            UpperLim = .F.Limits8.Upper
-                            LowerLim = .F.Limits8.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .FTest)
+                            UpperLim = .FTest.Limits8.Upper
+                            LowerLim = .FTest.Limits8.Lower
                         Case 6
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .F)
-                            UpperLim = .F.Limits0.Upper
-                            LowerLim = .F.Limits0.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .FTest)
+                            UpperLim = .FTest.Limits0.Upper
+                            LowerLim = .FTest.Limits0.Lower
                         Case 7
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .F)
-                            UpperLim = .F.Limits1.Upper
-                            LowerLim = .F.Limits1.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .FTest)
+                            UpperLim = .FTest.Limits1.Upper
+                            LowerLim = .FTest.Limits1.Lower
                     End Select
 
                     If LowerLim <> ConstantTable2.ConstantKeyValue(9) Then
@@ -272,13 +272,13 @@ Module VeciSolver
 
                     'One-sided lower limit
                     .ZValue = Math.Abs(ApproximationMath.SolveLowerBound(g.CL))
-                    .F.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - g.CL)
+                    .FTest.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - g.CL)
 
                     Select Case g.Method
                         Case 0
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .F)
-                            UpperLim = .F.Limits15.Upper
-                            LowerLim = .F.Limits15.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(15), .FTest)
+                            UpperLim = .FTest.Limits15.Upper
+                            LowerLim = .FTest.Limits15.Lower
                         Case 1
                             ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), _
                                 .ValueV, .ValueW, .ValueX, .ValueY, .ZValue, .LimitL)
@@ -290,25 +290,25 @@ Module VeciSolver
                             UpperLim = .LimitM.Upper
                             LowerLim = .LimitM.Lower
                         Case 3
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .F)
-                            UpperLim = .F.Upper12
-                            LowerLim = .F.Lower12
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(12), .FTest)
+                            UpperLim = .FTest.Upper12
+                            LowerLim = .FTest.Lower12
                         Case 4
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .F)
-                            UpperLim = .F.Limits2.Upper
-                            LowerLim = .F.Limits2.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(2), .FTest)
+                            UpperLim = .FTest.Limits2.Upper
+                            LowerLim = .FTest.Limits2.Lower
                         Case 5
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .F)
-                            UpperLim = .F.Limits8.Upper
-                            LowerLim = .F.Limits8.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(8), .FTest)
+                            UpperLim = .FTest.Limits8.Upper
+                            LowerLim = .FTest.Limits8.Lower
                         Case 6
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .F)
-                            UpperLim = .F.Limits0.Upper
-                            LowerLim = .F.Limits0.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(0), .FTest)
+                            UpperLim = .FTest.Limits0.Upper
+                            LowerLim = .FTest.Limits0.Lower
                         Case 7
-                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .F)
-                            UpperLim = .F.Limits1.Upper
-                            LowerLim = .F.Limits1.Lower
+                            ConfidenceLimitCalc.ComputeStratumEstimates(ConstantTable2.ConstantHashValue(1), .FTest)
+                            UpperLim = .FTest.Limits1.Upper
+                            LowerLim = .FTest.Limits1.Lower
                     End Select
 
                     If LowerLim <> ConstantTable2.ConstantKeyValue(9) Then
