@@ -22,4 +22,29 @@ Partial Friend Module PowerTypes
         MoreThan = 2
     End Enum
 
+    Partial Public Structure WorkspaceState
+        ' SolverHelpers calls the two per-stratum arrays M (sizes, slot 0 their total) and P (proportions); its
+        ' twin SolverSteps calls them MatrixM and MatrixP.
+        ' Note: state.Counts in both files resolves to CountS (names are not case-sensitive in Visual Basic),
+        ' an Integer, where the callee wants an array (CountValues is the array field).
+        Public Property M As Double()
+            Get
+                Return MatrixM
+            End Get
+            Set(value As Double())
+                MatrixM = value
+            End Set
+        End Property
+
+        Public Property P As Double()
+            Get
+                Return MatrixP
+            End Get
+            Set(value As Double())
+                MatrixP = value
+            End Set
+        End Property
+
+    End Structure
+
 End Module

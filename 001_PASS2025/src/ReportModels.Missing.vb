@@ -59,4 +59,56 @@ Partial Module ReportModels
         Dim AlignButtons As Boolean
     End Structure
 
+    Partial Public Structure ParamSet
+        ' KappaStatistics reaches the numbered fields by their original names, which follow the declaration after
+        ' Kappa: atbd is Count (the number of categories), atbe the observed agreement (Lower), atbf the chance
+        ' agreement (Upper), atbg the standard error of Kappa (Delta) and atbh its standard error under the null
+        ' hypothesis (Ratio).
+        Public Property atbd As Integer
+            Get
+                Return Count
+            End Get
+            Set(value As Integer)
+                Count = value
+            End Set
+        End Property
+
+        Public Property atbe As Double
+            Get
+                Return Lower
+            End Get
+            Set(value As Double)
+                Lower = value
+            End Set
+        End Property
+
+        Public Property atbf As Double
+            Get
+                Return Upper
+            End Get
+            Set(value As Double)
+                Upper = value
+            End Set
+        End Property
+
+        Public Property atbg As Double
+            Get
+                Return Delta
+            End Get
+            Set(value As Double)
+                Delta = value
+            End Set
+        End Property
+
+        Public Property atbh As Double
+            Get
+                Return Ratio
+            End Get
+            Set(value As Double)
+                Ratio = value
+            End Set
+        End Property
+
+    End Structure
+
 End Module

@@ -138,7 +138,7 @@ Partial Module ScatterPlot3DConverter
             idx = idx + 1
             Me.UseCustomLightColor = CType(ShapeDataIo.ParseNumericOrDefault(delim(idx)), PASS_2025.Enums._YesNo)
             idx = idx + 1
-            ChartSerializer.ParseFill(delim(idx), Me.CustomLightColor)
+            ChartSerializer.LoadFill(delim(idx), Me.CustomLightColor)
             idx = idx + 1
             ' Only the first three FillStrip entries are stored, even though the array is sized
             ' from a table constant.
@@ -175,7 +175,7 @@ Partial Module ScatterPlot3DConverter
             idx = idx + 1
             Me.SurfaceColorType4Var = CInt(ShapeDataIo.ParseNumericOrDefault(delim(idx)))
             idx = idx + 1
-            ChartSerializer.ParseFill(delim(idx), Me.Custom4VarSurfaceFill)
+            ChartSerializer.LoadFill(delim(idx), Me.Custom4VarSurfaceFill)
             idx = idx + 1
             Me.GradientTransparency = CInt(ShapeDataIo.ParseNumericOrDefault(delim(idx)))
             idx = idx + 1

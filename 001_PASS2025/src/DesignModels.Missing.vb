@@ -1,0 +1,50 @@
+Partial Module DesignModels
+
+    Partial Structure MixedModelIndex
+        ' MixedModelCalc and TermTestBuilder use the record as Tmx.MR. assv (also called BaseModel) is the model
+        ' record the fixed and random models are cloned from: the Model field. asto (VarOffset) is the offset of
+        ' the raw variables in its Vars list, astm their count and asve the response index handed to
+        ' ClusterAnalysis.BuildExpressionLabels. The index and band tables are laid out by
+        ' TermTestBuilder.InitializeIndexTables.
+        Public Property assv As LinearModelTypes.MdlModelType
+            Get
+                Return Model
+            End Get
+            Set(value As LinearModelTypes.MdlModelType)
+                Model = value
+            End Set
+        End Property
+
+        Public Property BaseModel As LinearModelTypes.MdlModelType
+            Get
+                Return Model
+            End Get
+            Set(value As LinearModelTypes.MdlModelType)
+                Model = value
+            End Set
+        End Property
+
+        Public Property asto As Integer
+            Get
+                Return VarOffset
+            End Get
+            Set(value As Integer)
+                VarOffset = value
+            End Set
+        End Property
+
+        Public VarOffset As Integer
+        Public astm As Integer
+        Public asve As Integer
+        Public LastIndex As Integer
+        Public UpperIndex As Integer
+        Public CovDim As Integer
+        Public IndexCount As Integer
+        Public IndexList() As Integer
+        Public RangeStart As Integer
+        Public RangeEnd As Integer
+        Public BandStartTable(,) As Integer
+        Public BandLimitTable(,) As Integer
+    End Structure
+
+End Module

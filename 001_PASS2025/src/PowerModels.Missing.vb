@@ -1,0 +1,232 @@
+Partial Module PowerModels
+
+    Partial Structure PowerState
+        ' The record has sixteen fields: Alpha, K, N1, Power and T2 keep their names in SimulationMath2, and the
+        ' other eleven are reached as aoox .. aoph. From their use: aooy is beta (Power = 1 - aooy) and aoox the
+        ' target it must not fall below, aooz the numerator and aopa the denominator degrees of freedom (aooz is
+        ' copied from aopf), aopb the critical value, aopc the noncentrality, aopd the second group size, aope
+        ' the one-group switch, aopg the group-size ratio and aoph the switch that applies it.
+        Public Property aoox As Double
+            Get
+                Return BetaTrial
+            End Get
+            Set(value As Double)
+                BetaTrial = value
+            End Set
+        End Property
+
+        Public Property aooy As Double
+            Get
+                Return Beta
+            End Get
+            Set(value As Double)
+                Beta = value
+            End Set
+        End Property
+
+        Public Property aooz As Double
+            Get
+                Return DF
+            End Get
+            Set(value As Double)
+                DF = value
+            End Set
+        End Property
+
+        Public Property aopa As Double
+            Get
+                Return Delta
+            End Get
+            Set(value As Double)
+                Delta = value
+            End Set
+        End Property
+
+        Public Property aopb As Double
+            Get
+                Return F
+            End Get
+            Set(value As Double)
+                F = value
+            End Set
+        End Property
+
+        Public Property aopc As Double
+            Get
+                Return Effect
+            End Get
+            Set(value As Double)
+                Effect = value
+            End Set
+        End Property
+
+        Public Property aopd As Double
+            Get
+                Return N2
+            End Get
+            Set(value As Double)
+                N2 = value
+            End Set
+        End Property
+
+        Public Property aope As Integer
+            Get
+                Return NumGroups
+            End Get
+            Set(value As Integer)
+                NumGroups = value
+            End Set
+        End Property
+
+        Public Property aopf As Integer
+            Get
+                Return NumLevels
+            End Get
+            Set(value As Integer)
+                NumLevels = value
+            End Set
+        End Property
+
+        Public Property aopg As Double
+            Get
+                Return PowerTrial
+            End Get
+            Set(value As Double)
+                PowerTrial = value
+            End Set
+        End Property
+
+        Public Property aoph As Integer
+            Get
+                Return UseR
+            End Get
+            Set(value As Integer)
+                UseR = value
+            End Set
+        End Property
+
+    End Structure
+
+    Partial Structure ChartData
+        ' ChartCalculations reaches the fields by their original names, which run in step with the declaration
+        ' (T2 keeps its own): A is aoqp, and so on to X, aovs. Texts1 is aosf, Setting39 aoto (the number of
+        ' series points), Text13 and Text14 aotv and aotw (start and end text), Values5 aotx (the series),
+        ' Items aoul, Setting58 aoux (the fill mode), Texts2 .. Texts4 aouz .. aovb, Profiles aovg; the
+        ' optimisation solver calls Profiles Elements. Its other inputs have no field of their own here.
+        Public Property aosf As String()
+            Get
+                Return Texts1
+            End Get
+            Set(value As String())
+                Texts1 = value
+            End Set
+        End Property
+
+        Public Property aoto As Integer
+            Get
+                Return Setting39
+            End Get
+            Set(value As Integer)
+                Setting39 = value
+            End Set
+        End Property
+
+        Public Property aotv As String
+            Get
+                Return Text13
+            End Get
+            Set(value As String)
+                Text13 = value
+            End Set
+        End Property
+
+        Public Property aotw As String
+            Get
+                Return Text14
+            End Get
+            Set(value As String)
+                Text14 = value
+            End Set
+        End Property
+
+        Public Property aotx As Double()
+            Get
+                Return Values5
+            End Get
+            Set(value As Double())
+                Values5 = value
+            End Set
+        End Property
+
+        Public Property aoul As Object()
+            Get
+                Return Items
+            End Get
+            Set(value As Object())
+                Items = value
+            End Set
+        End Property
+
+        Public Property aoux As Integer
+            Get
+                Return Setting58
+            End Get
+            Set(value As Integer)
+                Setting58 = value
+            End Set
+        End Property
+
+        Public Property aouz As String()
+            Get
+                Return Texts2
+            End Get
+            Set(value As String())
+                Texts2 = value
+            End Set
+        End Property
+
+        Public Property aova As String()
+            Get
+                Return Texts3
+            End Get
+            Set(value As String())
+                Texts3 = value
+            End Set
+        End Property
+
+        Public Property aovb As String()
+            Get
+                Return Texts4
+            End Get
+            Set(value As String())
+                Texts4 = value
+            End Set
+        End Property
+
+        Public Property aovg As ModelElement()
+            Get
+                Return Profiles
+            End Get
+            Set(value As ModelElement())
+                Profiles = value
+            End Set
+        End Property
+
+        Public Property Elements As ModelElement()
+            Get
+                Return Profiles
+            End Get
+            Set(value As ModelElement())
+                Profiles = value
+            End Set
+        End Property
+
+        Public GroupCount As Integer
+        Public GroupSizes() As Double
+        Public MeanCols As Integer
+        Public MeanMatrix(,) As Double
+        Public CovarianceMatrix(,) As Double
+        Public Options As Integer
+    End Structure
+
+End Module
