@@ -360,4 +360,165 @@ Partial Module ArgumentPacker
         SetReportEntries(New String() {entry}, info)
     End Sub
 
+    ''' <summary>The ruler state for the default layout (no akec entry chosen).</summary>
+    Private Sub amkd()
+        UpdateRulerState()
+    End Sub
+
+    ''' <summary>Starts the layout at the top of a page: no line of it used yet.</summary>
+    Private Sub amkc()
+        GlobalState.ViewState.aqys = 0
+    End Sub
+
+    ''' <summary>
+    ''' Writes one line of text at the end of the output document. bold (or the header's Bold) sets
+    ''' the weight; size is the font size in points (0 keeps the current size); with newLine False
+    ''' the caret stays on the line. A finished line moves the page position aqys on by one.
+    ''' </summary>
+    Private Sub amkx(ByVal bold As Boolean, ByVal size As Integer, ByVal text As String, ByVal header As PassStructures.HeType, Optional ByVal newLine As Boolean = True)
+        If GlobalState.DocumentView Is Nothing Then Exit Sub
+        Dim tc As TXTextControl.TextControl = GlobalState.DocumentView.textControl1
+        tc.Selection.Start = tc.Text.Length
+        tc.Selection.Length = 0
+        tc.Selection.Bold = bold OrElse header.Bold <> 0
+        If size > 0 Then tc.Selection.FontSize = size
+        tc.Selection.Text = text & If(newLine, vbCrLf, "")
+        If newLine Then GlobalState.ViewState.aqys += 1
+    End Sub
+
+    ''' <summary>Joins values(1 ..) with their format codes through amlp into one tab-separated line.</summary>
+    Private Function JoinRecord(ByVal values() As Object, ByVal codes() As Integer) As String
+        Dim parts As New List(Of String)
+        For k As Integer = 1 To values.GetUpperBound(0)
+            Dim v As Object = amlp(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
+            parts.Add(If(v Is Nothing, "", CStr(v)))
+        Next
+        Return String.Join(vbTab, parts)
+    End Function
+
+    ''' <summary>Writes one record (values(1 ..) with their format codes) as a line of the output document.</summary>
+    Private Sub amld(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
+        amkx(False, 0, JoinRecord(values, codes), header)
+    End Sub
+
+    ''' <summary>Adds one record (values(1 ..) with their format codes) as a row of the report table.</summary>
+    Private Sub amle(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
+        Dim joined(values.GetUpperBound(0)) As Object
+        For k As Integer = 1 To values.GetUpperBound(0)
+            joined(k) = amlp(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
+        Next
+        amph(joined, header)
+    End Sub
+
+    ''' <summary>Writes a title followed by one record on the same line of the output document.</summary>
+    Private Sub amlf(ByVal values() As Object, ByVal title As String, ByVal codes() As Integer, ByRef header As PassStructures.HeType)
+        amkx(False, 0, title & vbTab & JoinRecord(values, codes), header)
+    End Sub
+
+    ''' <summary>Writes text (a number formatted by code through amlp), then the second text after a tab.</summary>
+    Private Sub amlt(ByVal text As Object, ByVal secondText As String, ByVal code As Integer, ByRef header As PassStructures.HeType)
+        Dim v As Object = amlp(text, code)
+        amkx(False, 0, If(v Is Nothing, "", CStr(v)) & If(String.IsNullOrEmpty(secondText), "", vbTab & secondText), header)
+    End Sub
+
+    ''' <summary>Writes a block of text in the given font and colour, then a line break when newLine is True.</summary>
+    Private Sub amlj(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
+        WriteFormattedRun(text, format, newLine)
+    End Sub
+
+    ''' <summary>Writes a run of text in the given font and colour; newLine ends the line after it.</summary>
+    Private Sub amli(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
+        WriteFormattedRun(text, format, newLine)
+    End Sub
+
+    Private Sub WriteFormattedRun(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
+        If GlobalState.DocumentView Is Nothing Then Exit Sub
+        Dim tc As TXTextControl.TextControl = GlobalState.DocumentView.textControl1
+        tc.Selection.Start = tc.Text.Length
+        tc.Selection.Length = 0
+        tc.Selection.Bold = format.FontStyleInfo.Bold <> 0
+        If format.FontStyleInfo.Size > 0 Then tc.Selection.FontSize = format.FontStyleInfo.Size
+        If Not format.Color1.IsEmpty Then tc.Selection.ForeColor = format.Color1
+        tc.Selection.Text = text & If(newLine, vbCrLf, "")
+        If newLine Then GlobalState.ViewState.aqys += 1
+    End Sub
+
+    ''' <summary>Sets ColumnJustification(columns(k)) to justifications(k) for every k.</summary>
+    Private Sub amms(ByVal columns() As Integer, ByVal justifications() As Integer, ByRef report As PassStructures.HeType)
+        For k As Integer = 0 To columns.GetUpperBound(0)
+            SetJustificationEntry(columns(k), justifications(k), report.AutoReport.ColumnJustification)
+        Next
+    End Sub
+
+    ''' <summary>A missing subheading is stored as an empty text.</summary>
+    Private Sub amne(ByRef text As Object)
+        If text Is Nothing Then text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Pads the value's text with leading spaces so it starts at the given character column
+    ''' (1-based). A column of 0 or 1 leaves it unchanged.
+    ''' </summary>
+    Public Function PadStringAtColumn(ByVal value As Object, ByVal column As Integer) As Object
+        Dim text As String = If(value Is Nothing, "", CStr(value))
+        If column <= 1 Then Return text
+        Return Space(column - 1) & text
+    End Function
+
+    ''' <summary>
+    ''' Stores the gathered report settings as the header's AutoReport. The counts of the lists and
+    ''' of the table that InitializeReport passes in whole are taken from their upper bounds.
+    ''' </summary>
+    Public Sub SetAutoReport(ByVal report As AutoReportType, ByRef header As PassStructures.HeType)
+        If report.Footers1 IsNot Nothing AndAlso report.NumFooters1 = 0 Then report.NumFooters1 = report.Footers1.GetUpperBound(0)
+        If report.Subheadings1 IsNot Nothing AndAlso report.NumSubheadings1 = 0 Then report.NumSubheadings1 = report.Subheadings1.GetUpperBound(0)
+        If report.TableData IsNot Nothing AndAlso report.NumRows = 0 Then report.NumRows = report.TableData.GetUpperBound(0)
+        If report.ColumnTitles IsNot Nothing AndAlso report.NumColumnTitleRows = 0 Then report.NumColumnTitleRows = report.ColumnTitles.GetUpperBound(0)
+        If report.TableData IsNot Nothing AndAlso report.NumColumns = 0 Then report.NumColumns = report.TableData.GetUpperBound(1)
+        header.AutoReport = report
+    End Sub
+
+    ''' <summary>
+    ''' Puts a text into the header line array at character column colNumber (device units, 120 a
+    ''' character on the 12 pitch row), or centred on centerColumn when that is given. Underlined
+    ''' adds a rule of the same length below it.
+    ''' </summary>
+    Private Sub WriteTextAtColumn(ByVal text As String, ByVal colNumber As Integer, ByRef underlined As Integer, ByRef lines() As String,
+                                  Optional ByVal centerColumn As Integer = 0, Optional ByVal style As FontStyle = FontStyle.Regular, Optional ByVal midLeftRight As String = " ")
+        Dim column As Integer = Math.Max(0, colNumber \ 120)
+        If centerColumn > 0 Then column = Math.Max(0, centerColumn - text.Length \ 2)
+        Dim n As Integer = If(lines Is Nothing, 0, lines.GetUpperBound(0) + 1)
+        ReDim Preserve lines(n)
+        lines(n) = Space(column) & text
+        If underlined <> 0 Then
+            ReDim Preserve lines(n + 1)
+            lines(n + 1) = Space(column) & New String("-"c, text.Length)
+        End If
+    End Sub
+
+    ''' <summary>A report entry goes below the table as a line of footer list 1.</summary>
+    Private Sub AddReportEntry(ByVal entry As String, ByRef info As PassStructures.HeType)
+        AddFooter1(entry, info)
+    End Sub
+
+    ''' <summary>
+    ''' Gets the output document ready for a run's report: the caret goes to its end so the report
+    ''' is appended. allowEdit is the caller's ProtectedMode test.
+    ''' </summary>
+    Public Sub PopulateSettingsPanel(ByVal view As OutputFrm, ByVal allowEdit As Boolean)
+        If view Is Nothing Then Exit Sub
+        Dim tc As TXTextControl.TextControl = view.textControl1
+        tc.Selection.Start = tc.Text.Length
+        tc.Selection.Length = 0
+    End Sub
+
+    ''' <summary>Mode 0 starts a plain paragraph (no indents); any other mode keeps the current one.</summary>
+    Public Sub ApplyParagraphFormat(ByRef header As PassStructures.HeType, ByVal mode As Integer)
+        If mode <> 0 OrElse GlobalState.DocumentView Is Nothing Then Exit Sub
+        With GlobalState.DocumentView.textControl1.ParagraphFormat
+            .LeftIndent = 0
+            .HangingIndent = 0
+        End With
+    End Sub
+
 End Module

@@ -408,7 +408,7 @@ Partial Module ArgumentPacker
     Public Sub ComputePictureSize(ByRef a As PassStructures.HeType, ByVal b As Integer)
         Dim j As Double
         Dim d, e As Double
-        If ammc(a.WmfName) Then
+        If OSFpath(a.WmfName) Then
             Dim x As Image
             ' Image.FromFile keeps the file open until Dispose, so the image is disposed as soon
             ' as its size is read.

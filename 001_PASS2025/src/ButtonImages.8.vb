@@ -356,11 +356,11 @@ L5:
 L6:
         Select Case stage
             Case -177
-                line.MarginAbove = marginAbove
+                line.MarginAbove(line.LayType) = marginAbove
                 stage = -30
                 GoTo L0
             Case -176
-                line.MarginBelow = marginBelow
+                line.MarginBelow(line.LayType) = marginBelow
                 stage = SampleSizeCalculator2.SelectConstant(73)
                 GoTo L0
             Case -175
@@ -370,15 +370,15 @@ L6:
                 stage = -32
                 GoTo L0
             Case -174
-                line.Rotation = rotation
+                line.Rotation(line.LayType) = rotation
                 stage = -26
                 GoTo L0
             Case -173
-                line.VertAlign = vertAlign
+                line.VertAlign(line.LayType) = vertAlign
                 stage = -3
                 GoTo L0
             Case -172
-                line.HortAlign = hortAlign
+                line.HortAlign(line.LayType) = hortAlign
                 stage = -31
                 GoTo L0
             Case -171
@@ -461,7 +461,7 @@ L4:
 L5:
         Select Case stage
             Case -181
-                line.MarginBelow = marginBelow
+                line.MarginBelow(line.LayType) = marginBelow
                 stage = -3
                 GoTo L0
             Case -180
@@ -469,11 +469,11 @@ L5:
                 stage = -31
                 GoTo L0
             Case -179
-                line.HortAlign = hortAlign
+                line.HortAlign(line.LayType) = hortAlign
                 stage = -2
                 GoTo L0
             Case -178
-                line.Rotation = rotation
+                line.Rotation(line.LayType) = rotation
                 stage = -1
                 GoTo L0
             Case -177
@@ -481,11 +481,11 @@ L5:
                 stage = -29
                 GoTo L0
             Case -176
-                line.VertAlign = vertAlign
+                line.VertAlign(line.LayType) = vertAlign
                 stage = -32
                 GoTo L0
             Case -175
-                line.MarginAbove = marginAbove
+                line.MarginAbove(line.LayType) = marginAbove
                 stage = PASS_2025.ShapeFrm2.ComputeSelectorCode(116)
                 GoTo L0
             Case -174

@@ -257,7 +257,7 @@ Module Calculations
         SetProportions(Detail.ParmType, Detail.H1, Detail.H1Out, Detail.Pt, Detail.Ps, Detail.Diff, Detail.Ratio, Detail.OddsRatio, Detail.ECode)
 
         If Detail.ECode = 0 Then
-            ShapeCalculator2.ComputeJointProportion(Detail.RhoType, Detail.RhoIn, Detail.Pt, Detail.Ps, Detail.P11, Detail.Rho, Detail.ECode)
+            ShapeCalculator2.ComputeJointProbability(Detail.RhoType, Detail.RhoIn, Detail.Pt, Detail.Ps, Detail.P11, Detail.Rho, Detail.ECode)
             If Detail.ECode = 0 Then
                 ComputeSigma(Detail)
                 ' Every branch divides by Sigma, so power is computed only when Sigma is positive.

@@ -8,7 +8,7 @@ Partial Module CellValidator
         Dim modelNumber, kind As Integer
         Dim cellText As String
 
-        cellText = PanelDataHelper.GetDisplayString(GlobalState.AppSettings.aibx(GlobalState.AppSettings.aibe).P(ConstantTable2.ConstantHashValue(2)))
+        cellText = PanelDataHelper.GetDisplayString(GlobalState.AppSettings.aibx(GlobalState.AppSettings.aibe).Cells(ConstantTable2.ConstantHashValue(2)))
         If (IsNumeric(cellText)) Then
             kind = 0
         Else

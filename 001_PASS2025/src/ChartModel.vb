@@ -2455,7 +2455,14 @@ Module ChartModel
 
 
         ' Also read and written by the settings forms and the plot routines under these names.
-        Dim N() As Integer
+        Property N As Integer
+            Get
+                Return PointCount
+            End Get
+            Set(value As Integer)
+                PointCount = value
+            End Set
+        End Property
     End Structure
 
     ''' <summary>
@@ -3619,7 +3626,7 @@ Module ChartModel
     End Structure
 
     <Serializable()> Public Structure LineFormatStructure
-        Public Style As Integer
+        Public Style As LineStyleStructure
         Public Fill As FillStructure
         Public Transparency As Integer
         Public FillType As Integer
@@ -3627,6 +3634,26 @@ Module ChartModel
         Public StyleType As Integer
         Public TransparencyType As Integer
         Public Version As Integer
+
+        ''' <summary>
+        ''' A line group's entry (LineGroupsStructure.Group) holds the same fields plus Text, so the
+        ''' format routines take it as a LineFormatStructure and hand it back; Text is kept as it was.
+        ''' </summary>
+        Public Shared Widening Operator CType(ByVal line As LineStructure) As LineFormatStructure
+            Dim f As LineFormatStructure
+            f.Version = line.Version : f.FillType = line.FillType : f.Fill = line.Fill
+            f.StyleType = line.StyleType : f.Style = line.Style
+            f.Transparency = line.Transparency : f.TransparencyType = line.TransparencyType : f.WidthType = line.WidthType
+            Return f
+        End Operator
+
+        Public Shared Widening Operator CType(ByVal f As LineFormatStructure) As LineStructure
+            Dim line As LineStructure
+            line.Version = f.Version : line.FillType = f.FillType : line.Fill = f.Fill
+            line.StyleType = f.StyleType : line.Style = f.Style
+            line.Transparency = f.Transparency : line.TransparencyType = f.TransparencyType : line.WidthType = f.WidthType
+            Return line
+        End Operator
     End Structure
 
     <Serializable()> Public Structure LineGroupsStructure
@@ -4407,9 +4434,9 @@ Module ChartModel
 
 
         ' Also read and written by the settings forms and the plot routines under these names.
-        Dim X As Integer
-        Dim Y() As Integer
-        Dim Z As Integer
+        Dim X As Double
+        Dim Y As Double
+        Dim Z As Double
         Dim iX As Integer
         Dim iZ As Integer
     End Structure
@@ -4864,8 +4891,28 @@ Module ChartModel
 
     <Serializable()> Public Structure PlotPointSet
         Public NumObservs As Integer
-        Public S() As Double
+        Public S() As GroupRankPoints
         Public CurrentGroup As Integer
+    End Structure
+
+    ''' <summary>
+    ''' One group's pass over its points in X order: Counter counts the group's points seen so far;
+    ''' Min, MinX and Max hold the target ranks (a rounded and a raised rank each, from
+    ''' MathHelpers.ComputeRoundedBounds); Min2, MinX2, Max2, MinY2, MaxX2 and MaxY2 hold the
+    ''' points found at those ranks.
+    ''' </summary>
+    <Serializable()> Public Structure GroupRankPoints
+        Public Counter As Integer
+        Public Min, MinX, Max As RankPair
+        Public Min2, MinX2, Max2, MinY2, MaxX2, MaxY2 As PointXY
+    End Structure
+
+    <Serializable()> Public Structure RankPair
+        Public X, Y As Integer
+    End Structure
+
+    <Serializable()> Public Structure PointXY
+        Public X, Y As Double
     End Structure
 
     <Serializable()> Public Structure PointVectorType
@@ -5207,22 +5254,22 @@ Module ChartModel
         Public Labs As TitlesStructure
         Public RegLine As LineType
         Public ConnLine As LineType
-        Public DataTickLeft As DataTickmarkStructure
-        Public DataTickRight As DataTickmarkStructure
-        Public DataTickTop As DataTickmarkStructure
-        Public DataTickBottom As DataTickmarkStructure
+        Public DataTickLeft As TickmarkStructure
+        Public DataTickRight As TickmarkStructure
+        Public DataTickTop As TickmarkStructure
+        Public DataTickBottom As TickmarkStructure
         Public ResidLine As LineType
         Public ExtraSymbols As SymbolGroupsStructure
         Public NumLines As Integer
         Public NumOrder As Integer
-        Public DataBarLeft As Bar0Type
-        Public DataBarRight As Bar0Type
-        Public DataBarTop As Bar0Type
-        Public DataBarBottom As Bar0Type
-        Public DataLineLeft As Line1Type
-        Public DataLineRight As Line1Type
-        Public DataLineTop As Line1Type
-        Public DataLineBottom As Line1Type
+        Public DataBarLeft As BarType
+        Public DataBarRight As BarType
+        Public DataBarTop As BarType
+        Public DataBarBottom As BarType
+        Public DataLineLeft As LineType
+        Public DataLineRight As LineType
+        Public DataLineTop As LineType
+        Public DataLineBottom As LineType
         Public BorderOrderHort() As Integer
         Public BorderOrderVert() As Integer
         Public Poly As LineType
@@ -5242,16 +5289,16 @@ Module ChartModel
         Public Order() As Integer
         Public CLInd As LineType
         Public CLMean As LineType
-        Public Line() As LineType
+        Public Line() As ActiveLineStructure
         Public Ex As DataLimitsType
         Public Version As Integer
         Public NumItems As Integer
         Public NumSyms As Integer
         Public NumSymRefs As Integer
-        Public Line1Hort As Integer
-        Public Line1Vert As Integer
-        Public Line2Hort As Integer
-        Public Line2Vert As Integer
+        Public Line1Hort As Line1Type
+        Public Line1Vert As Line1Type
+        Public Line2Hort As Line1Type
+        Public Line2Vert As Line1Type
         Public Xfactor As Double
         Public Yfactor As Double
         Public ExtraLines() As LineType
@@ -6546,7 +6593,14 @@ Module ChartModel
 
         ' Also read and written by the settings forms and the plot routines under these names.
         Dim AutoFlip As Integer
-        Dim LayoutType As Integer
+        Property LayoutType As Integer
+            Get
+                Return LayType
+            End Get
+            Set(value As Integer)
+                LayType = value
+            End Set
+        End Property
         Dim TextHold As String
     End Structure
 

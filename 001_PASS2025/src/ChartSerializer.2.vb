@@ -284,10 +284,10 @@ Partial Module ChartSerializer
         ' The record begins with a fixed marker string followed by 16 positional fields. CInt
         ' writes a Boolean True as -1, not 1.
         Dim g As String = sc + nl + textLine.Active.ToString + nl + textLine.Color.ToString + nl + SerializeFont(textLine.Font) _
-              + nl + textLine.HortAlign.ToString + nl + textLine.LocationH + nl + textLine.LocationV + nl + textLine.MarginAbove.ToString _
-              + nl + textLine.MarginBelow.ToString + nl + textLine.Rotation.ToString + nl + textLine.ShiftH.ToString _
-              + nl + textLine.ShiftV.ToString + nl + textLine.Text + nl + CStr(textLine.Transparency) _
-              + nl + textLine.VertAlign.ToString + nl + CInt(textLine.AutoFlip).ToString _
+              + nl + textLine.HortAlign(textLine.LayType).ToString + nl + textLine.LocationH(textLine.LayType) + nl + textLine.LocationV(textLine.LayType) + nl + textLine.MarginAbove(textLine.LayType).ToString _
+              + nl + textLine.MarginBelow(textLine.LayType).ToString + nl + textLine.Rotation(textLine.LayType).ToString + nl + textLine.ShiftH(textLine.LayType).ToString _
+              + nl + textLine.ShiftV(textLine.LayType).ToString + nl + textLine.Text + nl + CStr(textLine.Transparency) _
+              + nl + textLine.VertAlign(textLine.LayType).ToString + nl + CInt(textLine.AutoFlip).ToString _
             + nl + textLine.LayoutType.ToString
 
         Return g

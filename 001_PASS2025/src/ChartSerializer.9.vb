@@ -78,6 +78,8 @@ Partial Friend Module ChartSerializer
         Dim tokens(ConstantTable2.ConstantHashValue(1) - 1) As String
         tokens(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2659561)
         Dim token As Integer
+        ' The layout fields are kept per layout slot; the record fills the slot of t.LayType.
+        t.AllocateArrays()
         ' This minimum count is a different constant from the symbol and tick-mark readers.
         If DelimitedTextParser.SplitFields(s, StringTable.GetString(2659965), tokens) > ConstantTable2.ConstantHashValue(1) Then
             token = ConstantTable2.ConstantHashValue(0)
@@ -97,29 +99,29 @@ Partial Friend Module ChartSerializer
             LoadFont(tokens(token), t.Font)
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.HortAlign = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.HortAlign(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
             ' The locations are kept as raw strings, unlike the numeric fields around them.
-            t.LocationH = tokens(token)
+            t.LocationH(t.LayType) = tokens(token)
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.LocationV = tokens(token)
+            t.LocationV(t.LayType) = tokens(token)
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.MarginAbove = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.MarginAbove(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.MarginBelow = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.MarginBelow(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.Rotation = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.Rotation(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.ShiftH = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.ShiftH(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.ShiftV = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.ShiftV(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
             t.Text = tokens(token)
@@ -128,7 +130,7 @@ Partial Friend Module ChartSerializer
             t.Transparency = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             token = token + ConstantTable2.ConstantHashValue(1)
-            t.VertAlign = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
+            t.VertAlign(t.LayType) = CInt(ShapeDataIo.ParseNumericOrDefault(tokens(token)))
 
             ' Version gate. If the parsed Version fails this check, AutoFlip and LayoutType are
             ' not touched at all. They keep whatever t held when passed in, rather than the
@@ -153,17 +155,17 @@ Partial Friend Module ChartSerializer
             ss = StringTable.GetString(2659941)
             LoadFont(ss, t.Font)
 
-            t.HortAlign = ConstantTable2.ConstantHashValue(0)
-            t.LocationH = ""
-            t.LocationV = ""
-            t.MarginAbove = ConstantTable2.ConstantHashValue(0)
-            t.MarginBelow = ConstantTable2.ConstantHashValue(0)
-            t.Rotation = ConstantTable2.ConstantHashValue(0)
-            t.ShiftH = ConstantTable2.ConstantHashValue(0)
-            t.ShiftV = ConstantTable2.ConstantHashValue(0)
+            t.HortAlign(t.LayType) = ConstantTable2.ConstantHashValue(0)
+            t.LocationH(t.LayType) = ""
+            t.LocationV(t.LayType) = ""
+            t.MarginAbove(t.LayType) = ConstantTable2.ConstantHashValue(0)
+            t.MarginBelow(t.LayType) = ConstantTable2.ConstantHashValue(0)
+            t.Rotation(t.LayType) = ConstantTable2.ConstantHashValue(0)
+            t.ShiftH(t.LayType) = ConstantTable2.ConstantHashValue(0)
+            t.ShiftV(t.LayType) = ConstantTable2.ConstantHashValue(0)
             t.Text = ""
             t.Transparency = ConstantTable2.ConstantHashValue(0)
-            t.VertAlign = ConstantTable2.ConstantHashValue(0)
+            t.VertAlign(t.LayType) = ConstantTable2.ConstantHashValue(0)
             t.AutoFlip = CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._YesNo)
             t.LayoutType = ConstantTable2.ConstantHashValue(0)
         End If

@@ -140,30 +140,30 @@ Partial Module ChartStyler
     ''</summary>
     Friend Sub ApplyTextLineLayout(SizeCode As Integer, ByRef TextLine As ChartModel.TextLineStructure, Optional LayoutType As Integer = 0, Optional HortAlign As PASS_2025.Enums._Justification = PASS_2025.Enums._Justification.Center, Optional VertAlign As PASS_2025.Enums._Justification = PASS_2025.Enums._Justification.Center)
         TextLine.Version = ConstantTable2.ConstantHashValue(1)
-        TextLine.Rotation = ConstantTable2.ConstantHashValue(0)
+        TextLine.Rotation(TextLine.LayType) = ConstantTable2.ConstantHashValue(0)
         TextLine.LayoutType = LayoutType
-        TextLine.HortAlign = CInt(HortAlign)
-        TextLine.VertAlign = CInt(VertAlign)
-        TextLine.ShiftH = ConstantTable2.ConstantHashValue(0)
-        TextLine.ShiftV = ConstantTable2.ConstantHashValue(0)
-        TextLine.LocationH = CStr(ConstantTable2.ConstantHashValue(0))
-        TextLine.LocationV = CStr(ConstantTable2.ConstantHashValue(0))
+        TextLine.HortAlign(TextLine.LayType) = CInt(HortAlign)
+        TextLine.VertAlign(TextLine.LayType) = CInt(VertAlign)
+        TextLine.ShiftH(TextLine.LayType) = ConstantTable2.ConstantHashValue(0)
+        TextLine.ShiftV(TextLine.LayType) = ConstantTable2.ConstantHashValue(0)
+        TextLine.LocationH(TextLine.LayType) = CStr(ConstantTable2.ConstantHashValue(0))
+        TextLine.LocationV(TextLine.LayType) = CStr(ConstantTable2.ConstantHashValue(0))
         TextLine.AutoFlip = CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._YesNo)
         ' A SizeCode outside 0 to 7 leaves MarginAbove and MarginBelow as the caller's structure
         ' had them. Codes 0 and 7 share one margin pair.
         Select Case SizeCode
             Case 0
-                TextLine.MarginAbove = ConstantTable2.ConstantHashValue(15)
-                TextLine.MarginBelow = ConstantTable2.ConstantHashValue(15)
+                TextLine.MarginAbove(TextLine.LayType) = ConstantTable2.ConstantHashValue(15)
+                TextLine.MarginBelow(TextLine.LayType) = ConstantTable2.ConstantHashValue(15)
             Case 1, 2, 3
-                TextLine.MarginAbove = ConstantTable2.ConstantHashValue(8)
-                TextLine.MarginBelow = ConstantTable2.ConstantHashValue(8)
+                TextLine.MarginAbove(TextLine.LayType) = ConstantTable2.ConstantHashValue(8)
+                TextLine.MarginBelow(TextLine.LayType) = ConstantTable2.ConstantHashValue(8)
             Case 4, 5, 6
-                TextLine.MarginAbove = ConstantTable2.ConstantHashValue(2)
-                TextLine.MarginBelow = ConstantTable2.ConstantHashValue(2)
+                TextLine.MarginAbove(TextLine.LayType) = ConstantTable2.ConstantHashValue(2)
+                TextLine.MarginBelow(TextLine.LayType) = ConstantTable2.ConstantHashValue(2)
             Case 7
-                TextLine.MarginAbove = ConstantTable2.ConstantHashValue(15)
-                TextLine.MarginBelow = ConstantTable2.ConstantHashValue(15)
+                TextLine.MarginAbove(TextLine.LayType) = ConstantTable2.ConstantHashValue(15)
+                TextLine.MarginBelow(TextLine.LayType) = ConstantTable2.ConstantHashValue(15)
         End Select
     End Sub
 
@@ -391,7 +391,7 @@ Partial Module ChartStyler
         SetLabelAngle(TextLine, LabelStyle.Angle)
         ' HortAlign values 0 to 2 map to content alignments. Any other value keeps the current
         ' alignment.
-        Select Case TextLine.HortAlign
+        Select Case TextLine.HortAlign(TextLine.LayType)
             Case 0
                 LabelStyle.ContentAlignment = CType(ConstantTable2.ConstantHashValue(778), ContentAlignment)
             Case 1
@@ -400,7 +400,7 @@ Partial Module ChartStyler
                 LabelStyle.ContentAlignment = CType(ConstantTable2.ConstantHashValue(2), ContentAlignment)
         End Select
         ' The label's offset from the axis reuses MarginAbove.
-        LabelStyle.Offset = New NLength(TextLine.MarginAbove)
+        LabelStyle.Offset = New NLength(TextLine.MarginAbove(TextLine.LayType))
     End Sub
 
     ''<summary>
@@ -695,10 +695,10 @@ Partial Module ChartStyler
         If TextLine.Active <> 0 Then
             Text = TextLine.Text
             SetTextStyle(TextLine, TextStyle)
-            TextStyle.Orientation = CSng(TextLine.Rotation)
+            TextStyle.Orientation = CSng(TextLine.Rotation(TextLine.LayType))
             ' HortAlign values 0, 1 and 2 map to library alignments. Any other value keeps the
             ' alignment that SetTextStyle left.
-            Select Case TextLine.HortAlign
+            Select Case TextLine.HortAlign(TextLine.LayType)
                 Case 0
                     TextStyle.StringFormatStyle.HorzAlign = CType(ConstantTable2.ConstantHashValue(1), Nevron.HorzAlign)
                 Case 1
@@ -708,7 +708,7 @@ Partial Module ChartStyler
             End Select
             ' ToSizeL takes the vertical size first, so MarginAbove becomes the height and the
             ' fixed value becomes the width.
-            TextSize = ToSizeL(TextLine.MarginAbove, ConstantTable2.ConstantKeyValue(0))
+            TextSize = ToSizeL(TextLine.MarginAbove(TextLine.LayType), ConstantTable2.ConstantKeyValue(0))
         End If
     End Sub
 
@@ -976,7 +976,7 @@ Partial Module ChartStyler
         Else
             LableAngleMode = CType(ConstantTable2.ConstantHashValue(0), ScaleLabelAngleMode)
         End If
-        ScriptAngle = New NScaleLabelAngle(LableAngleMode, CSng(Input.Rotation), Not (Input.AutoFlip <> ConstantTable2.ConstantHashValue(0)))
+        ScriptAngle = New NScaleLabelAngle(LableAngleMode, CSng(Input.Rotation(Input.LayType)), Not (Input.AutoFlip <> ConstantTable2.ConstantHashValue(0)))
     End Sub
 
     ''<summary>

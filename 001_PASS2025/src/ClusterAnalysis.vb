@@ -269,7 +269,7 @@ Module ClusterAnalysis
 		Dim reference As String
 		Dim level, varIndex, j As Integer
 		Dim levelText As String
-		With model.df(term)
+		With model.DfGroups(term)
 			levelLabel = ""
 			For j = 1 To .NumVars
 				varIndex = .VarId(j)
@@ -380,16 +380,16 @@ Module ClusterAnalysis
 
 		For j = 1 To model.NumXs
 			termLabel = ""
-			If model.df(j).NumVars = 0 Then
+			If model.DfGroups(j).NumVars = 0 Then
 				termLabel = StringTable.GetString(3053235)
 				levelLabel = termLabel
 			Else
 				BuildVariableLabels(j, numericCount, model, termLabel, levelLabel)
 			End If
-			model.df(j).Label = termLabel
+			model.DfGroups(j).Label = termLabel
 
-			ReDim model.df(j).LSMean(0)
-			model.df(j).LSMean(0).Ls.Label = levelLabel
+			ReDim model.DfGroups(j).LSMean(0)
+			model.DfGroups(j).LSMean(0).Ls.Label = levelLabel
 		Next
 		' In mode 0, XLab(0) holds the intercept text and XLab(1..NumXs-1) come from df(2..NumXs).
 		' Otherwise XLab(1..NumXs) come from df(1..NumXs) and XLab(0) is not assigned. In both
@@ -403,7 +403,7 @@ Module ClusterAnalysis
 				model.XLab(0) = StringTable.GetString(3053235)
 				model.XLab(labelCount) = model.VLab(responseIndex)
 				For k = 1 To model.NumXs - 1
-					model.XLab(k) = model.df(k + 1).Label
+					model.XLab(k) = model.DfGroups(k + 1).Label
 				Next
 			End If
 		Else
@@ -413,7 +413,7 @@ Module ClusterAnalysis
 			ReDim model.XLab2(labelCount)
 			model.XLab(labelCount) = model.VLab(responseIndex)
 			For k = 1 To model.NumXs
-				model.XLab(k) = model.df(k).Label
+				model.XLab(k) = model.DfGroups(k).Label
 			Next
 		End If
 		' Order of the split rules: the first separator wins wherever it appears. Labels no longer

@@ -167,9 +167,9 @@ Partial Public Class ColorChooserFrm
 
             ' The palette is published through ColorConverter with the same 1-based layout, slot 0
             ' left empty.
-            ColorConverter.PaletteColors = New Color(Sections) {}
+            ColorConverter.ColorTable = New Color(Sections) {}
             For i As Integer = 1 To Sections
-                ColorConverter.PaletteColors(i) = SectionColors(i)
+                ColorConverter.ColorTable(i) = SectionColors(i)
             Next
 
             Dim Brushes(Sections) As SolidBrush
@@ -236,7 +236,7 @@ Partial Public Class ColorChooserFrm
     End Sub
 
     Private Sub OnBasicColorsChanged(sender As Object, e As EventArgs)
-        Me.UpdateColorPreview()
+        Me.ApplyColor()
     End Sub
 
     Private Sub PicBox_Click(sender As Object, e As EventArgs)
@@ -271,7 +271,7 @@ Partial Public Class ColorChooserFrm
     End Sub
 
     Private Sub OnPicBoxChanged(sender As Object, e As EventArgs)
-        Me.UpdateColorPreview()
+        Me.ApplyColor()
     End Sub
 
     Private Sub RecentColorsPB_Click(sender As Object, e As EventArgs)
@@ -306,7 +306,7 @@ Partial Public Class ColorChooserFrm
     End Sub
 
     Private Sub OnRecentColorsChanged(sender As Object, e As EventArgs)
-        Me.UpdateColorPreview()
+        Me.ApplyColor()
     End Sub
 
     Private Sub SelectBasicColor(ByVal Index As Integer)

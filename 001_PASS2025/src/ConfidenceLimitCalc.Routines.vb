@@ -14,8 +14,9 @@
 ''' <para>ComputeConfidenceInterval: 6 ratio, exact conditional interval (Clopper-Pearson limits
 ''' for the share of events in group 1, A / (A + C), turned into a ratio; exact for rare events).</para>
 ''' <para>ComputeStratumEstimates (the block carries the four cells and Alpha, the two-sided
-''' error rate): 5 odds ratio, exact conditional (Cornfield); 3 odds ratio, mid-P exact, and the
-''' ratio p1/p2 by the MOVER-R Wilson method (Donner and Zou); 2 odds ratio, Cornfield
+''' error rate): 5 odds ratio, exact conditional (Cornfield); 3 odds ratio, mid-P exact (and the
+''' ratio p1/p2 by the MOVER-R Wilson method of Donner and Zou, where the block keeps UCL and LCL
+''' apart from the odds-ratio limits); 2 odds ratio, Cornfield
 ''' approximate with continuity correction; 6 Woolf logit; 0 Gart adjusted logit (0.5 added to
 ''' each cell); 1 Miettinen test-based.</para>
 ''' <para>Limits that do not exist (a zero count puts a limit at 0 or at infinity) or cannot be
@@ -76,21 +77,22 @@ Partial Module ConfidenceLimitCalc
     ''' Wilson interval of the ratio). The block types of the procedures name their fields
     ''' differently, so they are found by name: the cells are var1, var2, varr, vars or aszb,
     ''' aszc, aszd, asze or CellA to CellD; the error rate is Alpha or aszf. The interval goes to
-    ''' the field(s) of the code: 5 aszz / Limits15, 3 atai and ataj / Upper12 and Lower12 (the
-    ''' ratio to UCL and LCL), 2 aszy / Limits2, 6 ataa / Limits8, 0 aszw / Limits0, 1 aszx /
-    ''' Limits1. A field the block does not have is skipped.
+    ''' the field(s) of the code: 5 aszz / Limits15, 3 atai and ataj / Upper12 and Lower12 (and
+    ''' the ratio to UCL and LCL where those are members of their own), 2 aszy / Limits2, 6 ataa
+    ''' / Limits8, 0 aszw / Limits0, 1 aszx / Limits1. A member the block does not have is
+    ''' skipped; names are matched in any case.
     ''' </summary>
     Public Sub ComputeStratumEstimates(ByVal Method As Integer, ByRef Block As Object)
         ' The block is worked on through a ValueType reference: a value passed on as Object would
         ' be copied (VB copies boxed structures it passes as Object), and the changes lost. The
         ' box goes back to the caller's structure through the ByRef parameter.
-        Dim box As ValueType = TryCast(Block, ValueType)
+        Dim box As System.ValueType = TryCast(Block, System.ValueType)
         If box Is Nothing Then Return
         FillStratumEstimates(Method, box)
         Block = box
     End Sub
 
-    Private Sub FillStratumEstimates(ByVal Method As Integer, ByVal Block As ValueType)
+    Private Sub FillStratumEstimates(ByVal Method As Integer, ByVal Block As System.ValueType)
         Dim a As Double = ReadMember(Block, 0.0, "var1", "aszb", "CellA")
         Dim b As Double = ReadMember(Block, 0.0, "var2", "aszc", "CellB")
         Dim c As Double = ReadMember(Block, 0.0, "varr", "aszd", "CellC")
@@ -105,13 +107,16 @@ Partial Module ConfidenceLimitCalc
                 OddsRatioExact(a, b, c, d, alpha, False, lower, upper, estimate)
                 WriteLimits(Block, lower, upper, estimate, se, "aszz", "Limits15")
             Case 3
-                OddsRatioExact(a, b, c, d, alpha, True, lower, upper, estimate)
-                WriteMember(Block, upper, "atai", "Upper12")
-                WriteMember(Block, lower, "ataj", "Lower12")
+                ' The ratio goes to UCL and LCL first and the odds ratio to atai and ataj after it:
+                ' where the block makes UCL and LCL other names of atai and ataj, the odds ratio
+                ' (which two of the three calling procedures want) is what stays.
                 Dim rl As Double = NoValue, ru As Double = NoValue, re As Double = NoValue
                 RatioMoverWilson(a, b, c, d, z, rl, ru, re)
                 WriteMember(Block, ru, "UCL")
                 WriteMember(Block, rl, "LCL")
+                OddsRatioExact(a, b, c, d, alpha, True, lower, upper, estimate)
+                WriteMember(Block, upper, "atai", "Upper12")
+                WriteMember(Block, lower, "ataj", "Lower12")
             Case 2
                 OddsRatioCornfield(a, b, c, d, z, lower, upper, estimate)
                 WriteLimits(Block, lower, upper, estimate, se, "aszy", "Limits2")
@@ -544,28 +549,32 @@ Partial Module ConfidenceLimitCalc
         Return x
     End Function
 
+    ''' <summary>Member lookup: public or not, instance, names in any case (VB names are not case-sensitive).</summary>
+    Private Const MemberFlags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or
+                                                          Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase
+
     ''' <summary>Reads the first of names that Block has (a field or a property), else fallback.</summary>
-    Private Function ReadMember(ByVal block As ValueType, ByVal fallback As Double, ParamArray names As String()) As Double
+    Private Function ReadMember(ByVal block As System.ValueType, ByVal fallback As Double, ParamArray names As String()) As Double
         Dim t As Type = block.GetType()
         For Each name As String In names
-            Dim fi As Reflection.FieldInfo = t.GetField(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim fi As Reflection.FieldInfo = t.GetField(name, MemberFlags)
             If fi IsNot Nothing Then Return Convert.ToDouble(fi.GetValue(block))
-            Dim pi As Reflection.PropertyInfo = t.GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim pi As Reflection.PropertyInfo = t.GetProperty(name, MemberFlags)
             If pi IsNot Nothing AndAlso pi.CanRead AndAlso pi.GetIndexParameters().Length = 0 Then Return Convert.ToDouble(pi.GetValue(block, Nothing))
         Next
         Return fallback
     End Function
 
     ''' <summary>Sets every one of names that Block has (a field or property) to value.</summary>
-    Private Sub WriteMember(ByVal block As ValueType, ByVal value As Double, ParamArray names As String())
+    Private Sub WriteMember(ByVal block As System.ValueType, ByVal value As Double, ParamArray names As String())
         Dim t As Type = block.GetType()
         For Each name As String In names
-            Dim fi As Reflection.FieldInfo = t.GetField(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim fi As Reflection.FieldInfo = t.GetField(name, MemberFlags)
             If fi IsNot Nothing Then
                 fi.SetValue(block, Convert.ChangeType(value, fi.FieldType))
                 Continue For
             End If
-            Dim pi As Reflection.PropertyInfo = t.GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim pi As Reflection.PropertyInfo = t.GetProperty(name, MemberFlags)
             If pi IsNot Nothing AndAlso pi.CanWrite AndAlso pi.GetIndexParameters().Length = 0 Then pi.SetValue(block, Convert.ChangeType(value, pi.PropertyType), Nothing)
         Next
     End Sub
@@ -574,20 +583,19 @@ Partial Module ConfidenceLimitCalc
     ''' Sets the Lower, Upper, Value and SE members of every interval member of Block named in
     ''' names (a ConLimType or any record with those members).
     ''' </summary>
-    Private Sub WriteLimits(ByVal block As ValueType, ByVal lower As Double, ByVal upper As Double, ByVal estimate As Double, ByVal se As Double,
+    Private Sub WriteLimits(ByVal block As System.ValueType, ByVal lower As Double, ByVal upper As Double, ByVal estimate As Double, ByVal se As Double,
                             ParamArray names As String())
         Dim t As Type = block.GetType()
-        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each name As String In names
-            Dim fi As Reflection.FieldInfo = t.GetField(name, flags)
+            Dim fi As Reflection.FieldInfo = t.GetField(name, MemberFlags)
             Dim pi As Reflection.PropertyInfo = Nothing
-            Dim limits As ValueType = Nothing
+            Dim limits As System.ValueType = Nothing
             If fi IsNot Nothing Then
-                limits = TryCast(fi.GetValue(block), ValueType)
+                limits = TryCast(fi.GetValue(block), System.ValueType)
             Else
-                pi = t.GetProperty(name, flags)
+                pi = t.GetProperty(name, MemberFlags)
                 If pi Is Nothing OrElse Not pi.CanRead OrElse Not pi.CanWrite OrElse pi.GetIndexParameters().Length > 0 Then Continue For
-                limits = TryCast(pi.GetValue(block, Nothing), ValueType)
+                limits = TryCast(pi.GetValue(block, Nothing), System.ValueType)
             End If
             ' Only interval records that are structures (such as ConLimType) are filled.
             If limits Is Nothing Then Continue For

@@ -1,6 +1,9 @@
 Imports System.Math
 
 Friend Module CorrelationCalculator
+    ' BigN is the sentinel for "no result": the value InverseTanhSafe returns out of range.
+    Private ReadOnly Property BigN As Double = ConstantTable2.ConstantKeyValue(9)
+
     ''' <summary>
     ''' Callers divide the returned variance by N-2. For |rho| &gt;= 1 the variance stays BigN and
     ''' concordance is left unchanged. rho and scaleShift are used as divisors.

@@ -206,7 +206,7 @@ Module CorrelationPowerSolver
             Data.BetaTrial = ConstantTable2.ConstantKeyValue(9)
             Exit Sub
         End If
-        ShapeCalculator2.P11(Data.RhoType, Data.RhoIn, Data.Pt, Data.Ps, Data.P11, Data.Rho, Data.ECode)
+        ShapeCalculator2.ComputeJointProbability(Data.RhoType, Data.RhoIn, Data.Pt, Data.Ps, Data.P11, Data.Rho, Data.ECode)
         If Data.ECode <> 0 Then
             Data.PowerTrial = ConstantTable2.ConstantKeyValue(9)
             Data.BetaTrial = ConstantTable2.ConstantKeyValue(9)

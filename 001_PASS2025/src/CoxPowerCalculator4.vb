@@ -55,8 +55,8 @@ Module CoxPowerCalculator4
         CoxReg.Alpha = PCString(2, loopj)
         CoxReg.N = PCString(ConstantTable2.ConstantHashValue(12), loopj)
         CoxReg.P1 = PCString(ConstantTable2.ConstantHashValue(7), loopj)
-        CoxReg.d1 = PCString(ConstantTable2.ConstantHashValue(15), loopj)
-        CoxReg.d2 = PCString(ConstantTable2.ConstantHashValue(8), loopj)
+        CoxReg.Pev1 = PCString(ConstantTable2.ConstantHashValue(15), loopj)
+        CoxReg.Pev2 = PCString(ConstantTable2.ConstantHashValue(8), loopj)
         VEType = CoxReg.VEType
 
         ' VEType says whether the ConstantHashValue(6) and (24) columns hold VE or HR values, and
@@ -112,11 +112,11 @@ Module CoxPowerCalculator4
         ' not P1, so it matches the whole-number group sizes.
         VRatio = CoxReg.N1 / CoxReg.N
         VRatioComplement = ConstantTable2.ConstantKeyValue(0) - VRatio
-        ' VReciprocal is the average of d1 and d2, weighted by each group's share of N.
-        VReciprocal = VRatio * CoxReg.d1 + VRatioComplement * CoxReg.d2
-        ' For example, d1 = 0.3 with N1 = 50 gives Events1 = 15.
-        CoxReg.Events1 = CoxReg.d1 * CoxReg.N1
-        CoxReg.Events2 = CoxReg.d2 * CoxReg.N2
+        ' VReciprocal is the average of Pev1 and Pev2, weighted by each group's share of N.
+        VReciprocal = VRatio * CoxReg.Pev1 + VRatioComplement * CoxReg.Pev2
+        ' For example, Pev1 = 0.3 with N1 = 50 gives Events1 = 15.
+        CoxReg.Events1 = CoxReg.Pev1 * CoxReg.N1
+        CoxReg.Events2 = CoxReg.Pev2 * CoxReg.N2
         CoxReg.Events = CoxReg.Events1 + CoxReg.Events2
 
         lnVRatio = ConstantTable2.ConstantKeyValue(5)

@@ -108,7 +108,7 @@ Partial Module FormNavigator
     Public Sub ParseRangeBounds(ByRef ar As String, ByRef j As Integer, ByRef iu As Integer)
         Dim i As Integer
         Dim temp() As String
-        i = DelimitedTextParser.SplitFields(ar, temp)
+        i = DelimitedTextParser.SplitWords(ar, temp)
         ' A single field gives equal bounds, so j = iu = that value.
         If i = 1 Then
             ' CInt rounds to the nearest integer, with halves going to the even one, so "2.5"

@@ -57,7 +57,7 @@ Module GeeCalculations
             '
             cell.Row = row
             '
-            cellValues(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.GetCellValue(cell, sheet)
+            cellValues(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.GetValue(cell, sheet)
             ' CDbl raises an exception, rather than setting ErrFlag, if the cell value cannot be
             ' converted to Double.
             column.Values(row) = CDbl(cellValues(ConstantTable2.ConstantHashValue(1)))

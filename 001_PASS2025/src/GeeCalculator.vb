@@ -46,7 +46,7 @@ Module GeeCalculator
         Dim k As Integer
         For k = 1 To count
             cell.Row = k
-            cellValues(1) = SpreadsheetNative.GetCellValue(cell, sheet)
+            cellValues(1) = SpreadsheetNative.GetValue(cell, sheet)
             ' A cell CDbl cannot convert raises an exception instead of setting ErrFlag.
             column.Values(k) = CDbl(cellValues(1))
             ' A cell equal to ConstantKeyValue(9) stops the read with an error.

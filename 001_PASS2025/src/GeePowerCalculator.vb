@@ -62,7 +62,7 @@ Module GeePowerCalculator
         node.VarNo = column.ColNum
         For rowIndex = 1 To column.NumValues
             node.Row = rowIndex
-            cellValues(1) = SpreadsheetNative.GetCellValue(node, sheet)
+            cellValues(1) = SpreadsheetNative.GetValue(node, sheet)
             column.Values(rowIndex) = CDbl(cellValues(1))
             ' A cell equal to ConstantKeyValue(9) is rejected outright rather than skipped. This
             ' keeps row positions aligned across paired columns.

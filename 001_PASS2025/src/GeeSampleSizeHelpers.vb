@@ -42,7 +42,7 @@ Friend Module GeeSampleSizeHelpers
         count = column.NumValues
         For index As Integer = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
             cell.Row = index
-            cellValues(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.GetCellValue(cell, sheet)
+            cellValues(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.GetValue(cell, sheet)
             column.Values(index) = CDbl(cellValues(ConstantTable2.ConstantHashValue(1)))
             ' A cell equal to the sentinel ConstantKeyValue(9) rejects the whole column. Values
             ' read before it stay in the array.

@@ -916,18 +916,18 @@ Partial Module GroupSequentialDesigner
             hsz(lookIndex, resultRow, stageTotal, looks, rulers, zeroBound, formatInfo, formatCount, formatBound, formatProb, formatPower, reportCells, testAlpha, formatStage, formatDelta, formatSigma, header)
         End If
         If reportAlphaSpending <> 0 Then
-            ReportAlphaSpending(lookIndex, stageTotal, looks, resultRow, boundaryMode, testAlpha, formatStage, formatInfo, formatPower, formatAlpha, formatBeta, reportCells, rulers, header)
+            GroupSequentialDesigner.ReportAlphaSpending(lookIndex, stageTotal, looks, resultRow, boundaryMode, testAlpha, formatStage, formatInfo, formatPower, formatAlpha, formatBeta, reportCells, rulers, header)
         End If
         If reportBetaSpending <> 0 Then
-            ReportBetaSpending(lookIndex, stageTotal, looks, resultRow, boundaryMode, testBeta, formatStage, formatInfo, formatPower, formatAlpha, formatBeta, reportCells, rulers, header)
+            GroupSequentialDesigner.ReportBetaSpending(lookIndex, stageTotal, looks, resultRow, boundaryMode, testBeta, formatStage, formatInfo, formatPower, formatAlpha, formatBeta, reportCells, rulers, header)
         End If
         ' Each summary receives the per-stage counts from its hte pass (countsH1 or countsH0) in
         ' its overlapCounts parameter. The H1 summary runs before the H0 summary. Since
         ' ReportSummary can change looks(0).AlternativeHypo, reordering these calls changes what
         ' the later ones see.
-        ReportSummary(1, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH1a, statH1b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, tolerance, precision, formatPower, formatProb, formatBound, formatDelta, tableH1, countsH1, rulers, header)
+        GroupSequentialDesigner.ReportSummary(1, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH1a, statH1b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, tolerance, precision, formatPower, formatProb, formatBound, formatDelta, tableH1, countsH1, rulers, header)
         htg(1, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH1a, statH1b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, formatPower, formatProb, formatBound, formatDelta, tableH1, countsH1, valuesH1a, valuesH1b, rulers, header)
-        ReportSummary(0, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH0a, statH0b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, tolerance, precision, formatPower, formatProb, formatBound, formatDelta, tableH0, countsH0, rulers, header)
+        GroupSequentialDesigner.ReportSummary(0, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH0a, statH0b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, tolerance, precision, formatPower, formatProb, formatBound, formatDelta, tableH0, countsH0, rulers, header)
         htg(0, lookIndex, stageTotal, looks, resultRow, resultA, resultB, statH0a, statH0b, simulationCount, seedValue, useSeed, panel, gsMean, sizeMode, zeroBound, iterationLimit, formatPower, formatProb, formatBound, formatDelta, tableH0, countsH0, valuesH0a, valuesH0b, rulers, header)
     End Sub
 

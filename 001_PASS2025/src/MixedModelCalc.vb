@@ -61,9 +61,9 @@ Partial Module MixedModelCalc
 
         N = TMx.NumRepeated
         For I = 1 To N
-            GL = TMx.Pool(TPList).ParmR(I).NGrps
+            GL = TMx.Pool(TPList).ParmR(I).GroupCount
             For L = 1 To GL
-                With TMx.Pool(TPList).ParmR(I).Grp(L)
+                With TMx.Pool(TPList).ParmR(I).RepeatedGroups(L)
                     ' Every group takes its repeated dimension from TMx.NTmU, so all groups are
                     ' sized by the same number of time points.
                     .RepeatedDimension = TMx.NTmU
@@ -533,7 +533,7 @@ Partial Module MixedModelCalc
                 Xcheck = Tmx.GR(N).NumGU
                 For I = 1 To Xcheck
                     If Tmx.GR(N).GuidList(I).NumTrms = 1 Then
-                        J = Tmx.GR(N).GuidList(I).Trm(1).GUid
+                        J = Tmx.GR(N).GuidList(I).Terms2(1).GUid
                         GroupVar = GroupVar + 1
                         If GroupVar > PListMx Then
                             PListMx = GroupVar + PListStep
@@ -577,8 +577,8 @@ Partial Module MixedModelCalc
                                 .Parm = I
                                 .DiagType = 0
                                 .FormR = 0
-                                .Guid1 = Tmx.GR(N).GuidList(I).Trm(1).GUid
-                                .Guid2 = Tmx.GR(N).GuidList(I).Trm(ConstantTable2.ConstantHashValue(2)).GUid
+                                .Guid1 = Tmx.GR(N).GuidList(I).Terms2(1).GUid
+                                .Guid2 = Tmx.GR(N).GuidList(I).Terms2(ConstantTable2.ConstantHashValue(2)).GUid
                                 .Name = StringTable.atpd(2460406) & N & StringTable.atpd(2460391) & I
                                 If Tmx.GR(N).NumGrpLevels > 1 Then
                                     .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
@@ -592,9 +592,9 @@ Partial Module MixedModelCalc
             Next
         Next
         For N = 1 To Tmx.NumRepeated
-            Xcheck = Tmx.Pool(0).ParmR(N).NGrps
+            Xcheck = Tmx.Pool(0).ParmR(N).GroupCount
             For K = 1 To Xcheck
-                With Tmx.Pool(0).ParmR(N).Grp(K)
+                With Tmx.Pool(0).ParmR(N).RepeatedGroups(K)
                     J = .Pattern
                     Het = .Hetero
                     Lrg = .NDiag
@@ -615,7 +615,7 @@ Partial Module MixedModelCalc
                             .FormR = 0
                             .grp = K
                             .Parm = I
-                            If Tmx.Pool(0).ParmR(N).NGrps > 1 Then
+                            If Tmx.Pool(0).ParmR(N).GroupCount > 1 Then
                                 .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
                             Else
                                 .Name = .Name & StringTable.atpd(2460377)
@@ -640,7 +640,7 @@ Partial Module MixedModelCalc
                             .Pattern = J
                             .Hetero = Het
                             .Name = StringTable.atpd(2460379) & N & StringTable.atpd(2460391) & I
-                            If Tmx.Pool(0).ParmR(N).NGrps > 1 Then
+                            If Tmx.Pool(0).ParmR(N).GroupCount > 1 Then
                                 .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
                             Else
                                 .Name = .Name & StringTable.atpd(2460377)
@@ -1023,8 +1023,8 @@ Partial Module MixedModelCalc
 
             For J = 1 To TMx.GR(TSub).NumGU
                 If TMx.GR(TSub).GuidList(J).NumTrms = ConstantTable2.ConstantHashValue(2) Then
-                    P = TMx.GR(TSub).GuidList(J).Trm(1).GUid
-                    Mg = TMx.GR(TSub).GuidList(J).Trm(ConstantTable2.ConstantHashValue(2)).GUid
+                    P = TMx.GR(TSub).GuidList(J).Terms2(1).GUid
+                    Mg = TMx.GR(TSub).GuidList(J).Terms2(ConstantTable2.ConstantHashValue(2)).GUid
 
                     'Matching is tested with either or both Groupings
                     K = 0

@@ -55,7 +55,7 @@ Module ModelEstimation
 							If r = s Then
 								For j = 1 To d.NumRepeated
 									i = d.Pool(b).Perm(r).PermutationGroups(j)
-									With d.Pool(b).ParmR(j).Grp(i).VDetails(x, z)
+									With d.Pool(b).ParmR(j).RepeatedGroups(i).VDetails(x, z)
 										If n = .Parm(1).PListId Then
 											ai(x, z) = ai(x, z) + .DerivativeMatrix(0, 1)
 										End If
@@ -116,7 +116,7 @@ Module ModelEstimation
 									If r = s Then
 										For j = 1 To d.NumRepeated
 											i = d.Pool(b).Perm(r).PermutationGroups(j)
-											With d.Pool(b).ParmR(j).Grp(i).VDetails(x, z)
+											With d.Pool(b).ParmR(j).RepeatedGroups(i).VDetails(x, z)
 												For u = 1 To 3
 													If n = .Parm(u).PListId Then
 														For v = 1 To 3

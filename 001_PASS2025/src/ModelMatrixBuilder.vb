@@ -88,7 +88,7 @@ Module ModelMatrixBuilder
                 Cell.Row = Row
                 For Col = 1 To .NumCols
                     Cell.VarNo = VarNos(Col)
-                    Value = CDbl(SpreadsheetNative.GetCellValue(Cell, Sheet))
+                    Value = CDbl(SpreadsheetNative.GetValue(Cell, Sheet))
                     ' A cell reading equal to ConstantKeyValue(9) is stored as 0.
                     If Value = ConstantTable2.ConstantKeyValue(9) Then
                         Value = 0

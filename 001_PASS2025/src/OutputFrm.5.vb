@@ -121,6 +121,10 @@ Partial Public Class OutputFrm
         Normal = 0
         FitToWidth = 1
         FitToWindow = 2
+        ' The resize handler names the width fit FitWidth; it is the same mode as FitToWidth.
+        FitWidth = FitToWidth
+        ' Two pages side by side; PageFitClick sizes it by the width, as FitToWidth.
+        FitTwoPages = 3
     End Enum
 
 End Class

@@ -29,4 +29,65 @@ Partial Module PanelDataHelper
 		Dim aicr As String          ' settings file LoadMacro reads
 	End Structure
 
+	''' <summary>
+	''' Moves to the next output line: LineIndex is raised and OutputLines grown to hold it, so the
+	''' caller's assignment to OutputLines(LineIndex) lands on a new line. OutputCount follows.
+	''' </summary>
+	Private Sub FileTitle()
+		With GlobalState.AppSettings
+			.LineIndex += 1
+			If .OutputLines Is Nothing Then
+				ReDim .OutputLines(.LineIndex)
+			ElseIf .OutputLines.GetUpperBound(0) < .LineIndex Then
+				ReDim Preserve .OutputLines(.LineIndex)
+			End If
+			.OutputCount = .LineIndex
+		End With
+	End Sub
+
+	''' <summary>
+	''' The index (1-based) of the combo list whose Caption is key, compared without case; 0 when
+	''' no list has that name.
+	''' </summary>
+	Private Function GetListIndex(ByVal key As String) As Integer
+		Dim lists() As PageInfo = GlobalState.AppSettings.ComboLists
+		If lists Is Nothing OrElse key Is Nothing Then Return 0
+		For i As Integer = 1 To lists.GetUpperBound(0)
+			If UCase(Trim(lists(i).Caption)) = UCase(Trim(key)) Then Return i
+		Next
+		Return 0
+	End Function
+
+	''' <summary>
+	''' Classifies one value text for AssignCellValue: 10 = a number (value in Number), 6 = a text
+	''' (in double quotes, or empty; the quotes are removed), 8 = the name of a text list (a name
+	''' ending in "$"), 9 = the name of a number list (any other name).
+	''' </summary>
+	Private Sub GetLineValue(ByVal text As String, ByRef classCode As Integer, ByRef value As String, ByRef number As Double)
+		value = Trim(If(text, ""))
+		number = 0
+		If value.Length = 0 Then
+			classCode = 6
+		ElseIf IsNumeric(value) Then
+			classCode = 10
+			number = CDbl(value)
+		ElseIf value.StartsWith("""") Then
+			classCode = 6
+			value = value.Trim(""""c)
+		ElseIf value.EndsWith("$") Then
+			classCode = 8
+		Else
+			classCode = 9
+		End If
+	End Sub
+
+	''' <summary>Writes one line at the end of the output document.</summary>
+	Private Sub AddReportLine(ByVal text As String)
+		If GlobalState.DocumentView Is Nothing Then Exit Sub
+		Dim tc As TXTextControl.TextControl = GlobalState.DocumentView.textControl1
+		tc.Selection.Start = tc.Text.Length
+		tc.Selection.Length = 0
+		tc.Selection.Text = text & vbCrLf
+	End Sub
+
 End Module

@@ -676,7 +676,7 @@ Partial Public Class PanelFrm
           .TextImageRelation = ConstantTable2.ConstantHashValue(0)
           .ForeColor = Color.Black
           ' The tooltip shows the same LblCaption that chose the image above.
-          ToolTipPainter.AssignToolTip(HelpToolTip, Button1(index), PanelItems(index).LblCaption)
+          HelpToolTip.SetToolTip(Button1(index), PanelItems(index).LblCaption)
           If PanelItems(index).Disabled = ConstantTable2.ConstantHashValue(1) Then
             .Enabled = ConstantTable2.ConstantHashValue(0)
           End If
@@ -1267,7 +1267,7 @@ Partial Public Class PanelFrm
                   .Image = MeasureHelper.ScaleImage(My.Resources.ResourceImage089, ConstantTable2.ConstantKeyValue(0), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1))
               End Select
           End Select
-          ToolTipPainter.AssignToolTip(HelpToolTip, Button1(index), PanelItems(index).LblCaption)
+          HelpToolTip.SetToolTip(Button1(index), PanelItems(index).LblCaption)
           If PanelItems(index).Disabled = ConstantTable2.ConstantHashValue(1) Then
             .Enabled = ConstantTable2.ConstantHashValue(0)
           End If
@@ -1297,7 +1297,7 @@ Partial Public Class PanelFrm
           .Dock = ConstantTable2.ConstantHashValue(0)
           .BackColor = Color.Transparent
           .Image = MeasureHelper.ScaleImage(My.Resources.ResourceImage090, ConstantTable2.ConstantKeyValue(0), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1))
-          ToolTipPainter.AssignToolTip(HelpToolTip, Button1(index), PanelItems(index).LblCaption)
+          HelpToolTip.SetToolTip(Button1(index), PanelItems(index).LblCaption)
           If PanelItems(index).Disabled = ConstantTable2.ConstantHashValue(1) Then
             .Enabled = ConstantTable2.ConstantHashValue(0)
           End If

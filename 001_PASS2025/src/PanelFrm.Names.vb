@@ -491,4 +491,96 @@ Partial Public Class PanelFrm
 
 #End Region
 
+#Region "Building the window (Panel_Init)"
+
+    ''' <summary>The form of every screen definition: id in, title, last item index, items and layout state out.</summary>
+    Private Delegate Sub ScreenDefinition(ByRef id As Integer, ByRef title As String, ByRef upperBound As Integer, ByRef items() As String, ByRef panel As PanelLayoutHelper.PanelState)
+
+    ''' <summary>
+    ''' The screen definition modules. Each answers only the ids of its own Select Case and leaves
+    ''' items Nothing for any other id, so they are asked in turn until one fills items.
+    ''' </summary>
+    Private Shared ReadOnly ScreenDefinitions() As ScreenDefinition = {
+        AddressOf FormBuilder.BuildFormFields, AddressOf FormDefinitions.BuildFormLayout, AddressOf FormLayoutModule.BuildFormControls,
+        AddressOf FormLayouts.BuildLayout, AddressOf FormLayoutBuilder3.BuildFormPages, AddressOf FormLayoutBuilder4.BuildFormControls,
+        AddressOf FormLayoutBuilder5.BuildFormLayout, AddressOf LayoutBuilder.BuildControlLayout, AddressOf LayoutBuilder3.BuildLayout,
+        AddressOf LayoutBuilder4.BuildPanelLayout, AddressOf LayoutBuilder5.BuildLayout, AddressOf LayoutBuilder6.BuildScreen,
+        AddressOf LayoutBuilder7.BuildControlLayout, AddressOf LayoutDefinitions.BuildLayout, AddressOf LayoutFactory.BuildLayoutEntries,
+        AddressOf LayoutModule.BuildButtonLayout, AddressOf LayoutModule2.BuildLayout, AddressOf MenuBuilder.BuildMenuItems,
+        AddressOf MenuBuilder2.BuildMenuEntries, AddressOf MenuScreens.BuildMenu, AddressOf RibbonBuilder.BuildRibbon,
+        AddressOf RibbonLayout.BuildEntries, AddressOf RibbonLayout2.BuildRibbonItems, AddressOf ToolbarBuilder.BuildLayout,
+        AddressOf ToolbarBuilder.BuildToolbar, AddressOf ToolbarBuilder2.BuildToolbar, AddressOf ToolbarLayoutBuilder.BuildLayout,
+        AddressOf ToolbarLayoutBuilder2.BuildLayout, AddressOf ControlLayoutBuilder.FillControlLayout, AddressOf ControlLayoutBuilder2.BuildControls,
+        AddressOf ControlLayoutBuilder3.BuildControlLayout, AddressOf DialogLayoutModule.BuildDialogItems, AddressOf CatalogBuilder.BuildCatalog,
+        AddressOf BuildSheet.BuildSheet2, AddressOf PanelBuilder.BuildPanelItems, AddressOf PanelBuilder2.BuildPanel,
+        AddressOf ScreenLayout.BuildControlLayout, AddressOf ScreenLayoutBuilder.BuildFields, AddressOf ReportLayoutBuilder.BuildReportLayout,
+        AddressOf ReportLayoutBuilder2.BuildLayout, AddressOf SheetRowBuilder.BuildRows, AddressOf OptionMenuBuilder.PopulateOptionItems,
+        AddressOf OptionsPageBuilder.BuildOptionRows, AddressOf UnitLabels.RunBuildStep}
+
+    ''' <summary>
+    ''' Builds the window of procedure ProcIdNum: the screen definition for the id gives the title
+    ''' and the item records, the layout calls inside it turn them into the row records
+    ''' (PanelObjects, 1 .. NumFields), one page (LayoutPanel1) is made per page the rows use, every
+    ''' row is built with BuildPanelRow, and the procedure's default settings file fills the values
+    ''' (locked trial fields stay locked). PanelLoaded is set last. An id no definition knows leaves
+    ''' an empty window.
+    ''' </summary>
+    Friend Sub Panel_Init()
+        PanelLoaded = False
+        Dim title As String = Nothing, upperBound As Integer, items() As String = Nothing
+        Dim layout As New PanelLayoutHelper.PanelState
+        For Each definition As ScreenDefinition In ScreenDefinitions
+            Dim id As Integer = ProcIdNum
+            definition(id, title, upperBound, items, layout)
+            If items IsNot Nothing Then Exit For
+            layout = New PanelLayoutHelper.PanelState
+        Next
+        _panelState = layout
+        If Not String.IsNullOrEmpty(title) Then Me.Text = title
+
+        ' The layout calls leave the decoded rows in layout.Items, one per item index.
+        NumFields = layout.NumItems
+        If layout.Items Is Nothing Then
+            ReDim PanelObjects(0)
+        Else
+            PanelObjects = layout.Items
+        End If
+        Proclist = PanelObjects
+        Dim upper As Integer = PanelObjects.GetUpperBound(0)
+        ReDim Textbox1(upper), Combobox1(upper), Checkbox1(upper), RadioButton1(upper), Label1(upper), Label2(upper), Listbox1(upper), Picturebox1(upper)
+        ReDim Button1(upper), Button2(upper), ButtonMV1(upper), ButtonMV2(upper), PanelBlue1(upper), HeadingPanel1(upper), HeadingPanel2(upper)
+
+        Dim lastPage As Integer = 0
+        For index As Integer = 1 To upper
+            lastPage = Math.Max(lastPage, PanelObjects(index).Page)
+        Next
+        ReDim LayoutPanel1(lastPage)
+        For page As Integer = 0 To lastPage
+            LayoutPanel1(page) = New GALVITRO2.PanelNC
+            LayoutPanel1(page).Dock = DockStyle.Fill
+            LayoutPanel1(page).AutoScroll = True
+            LayoutPanel1(page).Visible = (page = 0)
+            MainPanel.Controls.Add(LayoutPanel1(page))
+        Next
+        NumTabs = lastPage + 1
+
+        _fillingRows = True
+        For index As Integer = 1 To upper
+            With PanelObjects(index)
+                If .ControlType Is Nothing Then Continue For
+                BuildPanelRow(.Page, .Type, index, .LblCaption, .LblWidth, .LeftEdge, 0, .Height, .Width)
+            End With
+        Next
+        _fillingRows = False
+
+        ' The default settings file SaveDefaultProcSettingsFile writes for this procedure.
+        tfilename = PanelLayoutHelper.SettingsFolder() & "\DefaultPSFile" & Trim(Str(ProcIdNum))
+        PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+        PanelLayoutHelper.BuildFieldControls(PanelObjects, NumFields, Me)
+        ArrangeFields()
+        PanelLoaded = True
+    End Sub
+
+#End Region
+
 End Class

@@ -39,7 +39,7 @@ Module PanelPowerCalc
     End Function
 
     ''' <summary>
-    ''' Sizes state.xqr from state.xrk and gives each factor record its own MuVector, sized to
+    ''' Sizes state.MuiGroup from state.Groups and gives each factor record its own MuVector, sized to
     ''' state.G with the same offset as the group arrays.
     ''' </summary>
     Private Sub InitializeMultiFactor(ByRef panelObjects() As PassStructures.PanelObjType, ByRef state As SampleSizeCalc.MultiFactorState, ByRef form As PASS_2025.PanelFrm)
@@ -47,20 +47,20 @@ Module PanelPowerCalc
         Dim factorCount As Integer
         Dim lastIndex As Integer
         Dim index As Integer
-        state.xra = ConstantTable2.ConstantHashValue(12)
-        inType = state.xra
+        state.GrpIn = ConstantTable2.ConstantHashValue(12)
+        inType = state.GrpIn
         If inType <> ConstantTable2.ConstantHashValue(12) Then
             Return
         End If
         Dim scratch As Double() = New Double(ConstantTable2.ConstantHashValue(1) - 1) {}
         factorCount = ConstantTable2.ConstantHashValue(1)
-        state.xrk = factorCount
-        ' The upper bound adds the same offset used by the loop start, so indices up to xrk are
+        state.Groups = factorCount
+        ' The upper bound adds the same offset used by the loop start, so indices up to Groups are
         ' valid.
-        ReDim state.xqr(state.xrk + ConstantTable2.ConstantHashValue(1) - 1)
-        lastIndex = state.xrk
+        ReDim state.MuiGroup(state.Groups + ConstantTable2.ConstantHashValue(1) - 1)
+        lastIndex = state.Groups
         For index = ConstantTable2.ConstantHashValue(1) To lastIndex
-            With state.xqr(index)
+            With state.MuiGroup(index)
                 .InType = ConstantTable2.ConstantHashValue(12)
                 .G = state.G
                 .MuVector = New Double(.G + ConstantTable2.ConstantHashValue(1) - 1) {}

@@ -211,7 +211,7 @@ Partial Module PlotLayoutMath
       ' The fill takes its settings from fillBar, but the border is drawn only when bar has a
       ' positive BorderWidth.
       If bar.BorderWidth > 0 Then
-         DrawBorderFrame(bar.BorderColorTransparency, lineGroups, barLeft, barRight, barTop, barBottom, canvas)
+         DrawRectangleFrame(bar.BorderColorTransparency, lineGroups, barLeft, barRight, barTop, barBottom, canvas)
       End If
 
    End Sub
@@ -462,15 +462,15 @@ Partial Module PlotLayoutMath
 
          With plot.AxisTop.Ref
             If .Active <> 0 Then
-               If .Label.Rotation = 0 Then
+               If .Label.Rotation(.Label.LayType) = 0 Then
                   plot.Meta.AxisTop += .LabHeight
                Else
                   ' The angle is taken from ConstantTable2.ConstantHashValue(98) minus the
                   ' absolute rotation, so rotations of either sign reserve the same space.
-                  topAngle = ConstantTable2.ConstantHashValue(98) - Math.Abs(.Label.Rotation)
+                  topAngle = ConstantTable2.ConstantHashValue(98) - Math.Abs(.Label.Rotation(.Label.LayType))
                   plot.Meta.AxisTop += (.LabWidth * PenGeometry.CosineDegrees(topAngle) + .LabHeight / ConstantTable2.ConstantSingleValue(3) * PenGeometry.SineDegrees(topAngle))
                End If
-               plot.Meta.AxisTop += .Label.MarginAbove + .Label.MarginBelow
+               plot.Meta.AxisTop += .Label.MarginAbove(.Label.LayType) + .Label.MarginBelow(.Label.LayType)
             End If
          End With
 
@@ -488,7 +488,7 @@ Partial Module PlotLayoutMath
          ' The data area starts after ExtendYBottom, while the axis line stays at AxisLineTop,
          ' outside that extension.
          .AxisTop += plot.Meta.ExtendYBottom
-         .LegendTop = .AxisTop + plot.Legend.Label.MarginAbove + plot.Legend.Label.MarginBelow
+         .LegendTop = .AxisTop + plot.Legend.Label.MarginAbove(plot.Legend.Label.LayType) + plot.Legend.Label.MarginBelow(plot.Legend.Label.LayType)
          .LegendTop += ChartHelpers.ComputeLabelPadding(plot.Legend.Label.Font.Size)
 
          ' Bottom edge
@@ -509,13 +509,13 @@ Partial Module PlotLayoutMath
 
          With plot.AxisBottom.Ref
             If .Active <> 0 Then
-               If .Label.Rotation = 0 Then
+               If .Label.Rotation(.Label.LayType) = 0 Then
                   bottomPos += .LabHeight
                Else
-                  bottomAngle = ConstantTable2.ConstantHashValue(98) - Math.Abs(.Label.Rotation)
+                  bottomAngle = ConstantTable2.ConstantHashValue(98) - Math.Abs(.Label.Rotation(.Label.LayType))
                   bottomPos += (.LabWidth * PenGeometry.CosineDegrees(bottomAngle) + .LabHeight / ConstantTable2.ConstantSingleValue(3) * PenGeometry.SineDegrees(bottomAngle))
                End If
-               bottomPos += .Label.MarginAbove + .Label.MarginBelow
+               bottomPos += .Label.MarginAbove(.Label.LayType) + .Label.MarginBelow(.Label.LayType)
             End If
          End With
 
@@ -595,11 +595,11 @@ Partial Module PlotLayoutMath
          If Len(plot.AxisLeft.Label.Text) > 0 And plot.AxisLeft.Label.Active Then
             ' At this rotation the label is measured and its width is reserved directly. Other
             ' rotations go through AdjustTextOffset.
-            If plot.AxisLeft.Label.Rotation = ConstantTable2.ConstantHashValue(12) Then
+            If plot.AxisLeft.Label.Rotation(plot.AxisLeft.Label.LayType) = ConstantTable2.ConstantHashValue(12) Then
                MeasureTextExtent(plot.AxisLeft.Label, leftLabelWidth, leftLabelHeight, canvas)
-               .AxisLeft += plot.AxisLeft.Label.MarginAbove
+               .AxisLeft += plot.AxisLeft.Label.MarginAbove(plot.AxisLeft.Label.LayType)
                .AxisLabelLeft = .AxisLeft
-               .AxisLeft += leftLabelWidth + plot.AxisLeft.Label.MarginBelow
+               .AxisLeft += leftLabelWidth + plot.AxisLeft.Label.MarginBelow(plot.AxisLeft.Label.LayType)
             Else
                PlotDrawingHelpers.AdjustTextOffset(.AxisLeft, .AxisLabelLeft, canvas, plot.AxisLeft.Label)
             End If
@@ -611,17 +611,17 @@ Partial Module PlotLayoutMath
                ' width. Any other angle combines LabWidth and LabHeight through the cosine and
                ' sine of the rotation, with LabHeight scaled by
                ' ConstantTable2.ConstantSingleValue(3).
-               If .Label.Rotation = ConstantTable2.ConstantHashValue(98) Then
+               If .Label.Rotation(.Label.LayType) = ConstantTable2.ConstantHashValue(98) Then
                   plot.Meta.AxisLeft += .LabHeight
-               ElseIf .Label.Rotation = ConstantTable2.ConstantHashValue(3455) Then
+               ElseIf .Label.Rotation(.Label.LayType) = ConstantTable2.ConstantHashValue(3455) Then
                   plot.Meta.AxisLeft += .LabHeight
-               ElseIf .Label.Rotation = 0 Then
+               ElseIf .Label.Rotation(.Label.LayType) = 0 Then
                   plot.Meta.AxisLeft += .LabWidth
                Else
-                  leftAngle = Math.Abs(.Label.Rotation)
+                  leftAngle = Math.Abs(.Label.Rotation(.Label.LayType))
                   plot.Meta.AxisLeft += (.LabWidth * PenGeometry.CosineDegrees(leftAngle) + .LabHeight / ConstantTable2.ConstantSingleValue(3) * PenGeometry.SineDegrees(leftAngle))
                End If
-               plot.Meta.AxisLeft += .Label.MarginAbove + .Label.MarginBelow
+               plot.Meta.AxisLeft += .Label.MarginAbove(.Label.LayType) + .Label.MarginBelow(.Label.LayType)
             End If
          End With
 
@@ -651,26 +651,26 @@ Partial Module PlotLayoutMath
 
          With plot.AxisRight.Ref
             If .Active <> 0 Then
-               If .Label.Rotation = ConstantTable2.ConstantHashValue(98) Then
+               If .Label.Rotation(.Label.LayType) = ConstantTable2.ConstantHashValue(98) Then
                   rightPos += .LabHeight
-               ElseIf .Label.Rotation = ConstantTable2.ConstantHashValue(3455) Then
+               ElseIf .Label.Rotation(.Label.LayType) = ConstantTable2.ConstantHashValue(3455) Then
                   rightPos += .LabHeight
-               ElseIf .Label.Rotation = 0 Then
+               ElseIf .Label.Rotation(.Label.LayType) = 0 Then
                   rightPos += .LabWidth
                Else
-                  rightAngle = Math.Abs(.Label.Rotation)
+                  rightAngle = Math.Abs(.Label.Rotation(.Label.LayType))
                   rightPos += (.LabWidth * PenGeometry.CosineDegrees(rightAngle) + .LabHeight / ConstantTable2.ConstantSingleValue(3) * PenGeometry.SineDegrees(rightAngle))
                End If
-               rightPos += .Label.MarginAbove + .Label.MarginBelow
+               rightPos += .Label.MarginAbove(.Label.LayType) + .Label.MarginBelow(.Label.LayType)
             End If
          End With
 
          If Len(plot.AxisRight.Label.Text) > 0 And plot.AxisRight.Label.Active Then
-            If plot.AxisRight.Label.Rotation = ConstantTable2.ConstantHashValue(12) Then
+            If plot.AxisRight.Label.Rotation(plot.AxisRight.Label.LayType) = ConstantTable2.ConstantHashValue(12) Then
                MeasureTextExtent(plot.AxisRight.Label, rightLabelWidth, rightLabelHeight, canvas)
-               rightPos += plot.AxisRight.Label.MarginAbove
+               rightPos += plot.AxisRight.Label.MarginAbove(plot.AxisRight.Label.LayType)
                .AxisLabelRight = rightPos
-               rightPos += rightLabelWidth + plot.AxisRight.Label.MarginBelow
+               rightPos += rightLabelWidth + plot.AxisRight.Label.MarginBelow(plot.AxisRight.Label.LayType)
             Else
                PlotDrawingHelpers.AdjustTextOffset(rightPos, .AxisLabelRight, canvas, plot.AxisRight.Label)
             End If
@@ -844,29 +844,29 @@ Partial Module PlotLayoutMath
          End If
 
          ' Vertical axis labels
-         If plot.AxisLeft.Label.Rotation = ConstantTable2.ConstantHashValue(12) Then
+         If plot.AxisLeft.Label.Rotation(plot.AxisLeft.Label.LayType) = ConstantTable2.ConstantHashValue(12) Then
             ' These label positions read the final AxisTop and AxisBottom, so they must stay after
             ' all four edges are laid out.
             MeasureTextExtent(plot.AxisLeft.Label, leftTextWidth, leftTextHeight, canvas)
-            Select Case plot.AxisLeft.Label.HortAlign
+            Select Case plot.AxisLeft.Label.HortAlign(plot.AxisLeft.Label.LayType)
                Case 0
-                  plot.AxisLeft.Label.VertPosition = .AxisTop - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisLeft.Label.VertPosition(plot.AxisLeft.Label.LayType) = .AxisTop - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
                Case 1
-                  plot.AxisLeft.Label.VertPosition = (.AxisTop + .AxisBottom) / ConstantTable2.ConstantKeyValue(8) - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisLeft.Label.VertPosition(plot.AxisLeft.Label.LayType) = (.AxisTop + .AxisBottom) / ConstantTable2.ConstantKeyValue(8) - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
                Case 2
-                  plot.AxisLeft.Label.VertPosition = .AxisBottom - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisLeft.Label.VertPosition(plot.AxisLeft.Label.LayType) = .AxisBottom - leftTextHeight / ConstantTable2.ConstantKeyValue(8)
             End Select
          End If
 
-         If plot.AxisRight.Label.Rotation = ConstantTable2.ConstantHashValue(12) Then
+         If plot.AxisRight.Label.Rotation(plot.AxisRight.Label.LayType) = ConstantTable2.ConstantHashValue(12) Then
             MeasureTextExtent(plot.AxisRight.Label, rightTextWidth, rightTextHeight, canvas)
-            Select Case plot.AxisRight.Label.HortAlign
+            Select Case plot.AxisRight.Label.HortAlign(plot.AxisRight.Label.LayType)
                Case 0
-                  plot.AxisRight.Label.VertPosition = .AxisTop - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisRight.Label.VertPosition(plot.AxisRight.Label.LayType) = .AxisTop - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
                Case 1
-                  plot.AxisRight.Label.VertPosition = (.AxisTop + .AxisBottom) / ConstantTable2.ConstantKeyValue(8) - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisRight.Label.VertPosition(plot.AxisRight.Label.LayType) = (.AxisTop + .AxisBottom) / ConstantTable2.ConstantKeyValue(8) - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
                Case 2
-                  plot.AxisRight.Label.VertPosition = .AxisBottom - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
+                  plot.AxisRight.Label.VertPosition(plot.AxisRight.Label.LayType) = .AxisBottom - rightTextHeight / ConstantTable2.ConstantKeyValue(8)
             End Select
          End If
 

@@ -116,7 +116,7 @@ Partial Module PowerTestCalculator
                 If pSim.TestActive(r) <> ConstantTable2.ConstantHashValue(0) Then
                     Select Case r
                         Case 0
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(0), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(0), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             ' ConstantKeyValue(9) is the sentinel for an unusable bound. A trial
                             ' counts toward the denominator only when both bounds are usable. VB
                             ' And evaluates both sides, which does no harm here because both are
@@ -132,7 +132,7 @@ Partial Module PowerTestCalculator
                             End If
                             ' The same rule applied to the null samples feeds CUD and AP, so
                             ' AlphaTrial is measured with exactly the rule used for power.
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(0), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(0), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
                                 If tLower > Math.Abs(md.XaValue) And -tUpper > Math.Abs(md.XaValue) Then
@@ -140,7 +140,7 @@ Partial Module PowerTestCalculator
                                 End If
                             End If
                         Case 1
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             ' These types return their degrees of freedom in z. A trial is
                             ' therefore also skipped when z is below KeyValue(0), since that value
                             ' would otherwise go to EvaluateRegionA.
@@ -153,7 +153,7 @@ Partial Module PowerTestCalculator
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
                             End If
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
                                 Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
@@ -162,7 +162,7 @@ Partial Module PowerTestCalculator
                                 End If
                             End If
                         Case 2
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(2), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(2), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
                                 ' This slot uses the precomputed XgValue, which already reflects
@@ -172,7 +172,7 @@ Partial Module PowerTestCalculator
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
                             End If
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(2), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(2), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
                                 If tLower > Math.Abs(md.XgValue) And -tUpper > Math.Abs(md.XgValue) Then
@@ -180,7 +180,7 @@ Partial Module PowerTestCalculator
                                 End If
                             End If
                         Case 3
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
                                 Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
@@ -188,7 +188,7 @@ Partial Module PowerTestCalculator
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
                             End If
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
                                 Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
@@ -197,7 +197,7 @@ Partial Module PowerTestCalculator
                                 End If
                             End If
                         Case 4
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(7), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(7), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
                                 ' This slot compares against ZaValue, which UpdateAlphaLevels
@@ -206,7 +206,7 @@ Partial Module PowerTestCalculator
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
                             End If
-                            SimulationMath2.ComputeEquivalenceStatistic(ConstantTable2.ConstantHashValue(7), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
+                            SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(7), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
                                 If tLower > Math.Abs(md.ZaValue) And -tUpper > Math.Abs(md.ZaValue) Then

@@ -21,7 +21,7 @@ Partial Module SearchSteps
         FisherNR = New Double(NumTermPar, NumTermPar) {}
         For i1 = 1 To NumGrp
             For aloop2 = 1 To NumTermPar
-                With Mdl.ZrList(aloop2).H(i1)
+                With Mdl.ZrList(aloop2).HRows(i1)
                     ' Only aloop >= aloop2 is computed; the mirror assignment below copies each
                     ' value to the other triangle.
                     For aloop = aloop2 To NumTermPar
@@ -30,12 +30,12 @@ Partial Module SearchSteps
                             i2 = .RowIndices(aloop1)
                             Zik = .ZValues(aloop1)
                             If Zik <> 0.0 Then
-                                With Mdl.ZrList(aloop).H(i1)
+                                With Mdl.ZrList(aloop).HRows(i1)
                                     For neq2 = 1 To .RowCount
                                         ' The G block is chosen by the group index of term aloop,
                                         ' not aloop2.
                                         GPi = Mdl.zi(aloop).GroupIndices(i1)
-                                        GIJ = GrpD(i1).Grp(GPi).G(i2, .RowIndices(neq2))
+                                        GIJ = GrpD(i1).Grp(GPi).GMatrix(i2, .RowIndices(neq2))
                                         If GIJ = 0.0 Then Continue For
                                         FNRik = FNRik + .ZValues(neq2) * Zik * GIJ
                                     Next neq2
@@ -86,7 +86,7 @@ Partial Module SearchSteps
                     Tj = .Tmi(n)
                     PermJ = .Perm(n)
                     If PermI = PermJ Then
-                        RVal = MxModel.Pool(ThisPtr).Perm(PermI).RMat(Ti, Tj)
+                        RVal = MxModel.Pool(ThisPtr).Perm(PermI).PermutationMatrix(Ti, Tj)
                         If RVal <> 0.0 Then
                             NumNonZero = NumNonZero + 1
                             RowIdx(NumNonZero) = r

@@ -695,7 +695,7 @@ L2:
             Case 2
                 ' testType 2 is handled by PowerTestCalculator. testOption is used only on this
                 ' path.
-                PowerTestCalculator.ComputeAlternateStatistic(n1, n2, diff, sample1, sample2, testOption, statistic)
+                PowerTestCalculator.ComputeStatisticByType(n1, n2, diff, sample1, sample2, testOption, statistic)
                 Return
             Case 3
                 If n1 + n2 < ConstantTable2.ConstantHashValue(12) Or n1 < ConstantTable2.ConstantHashValue(1) Or n2 < ConstantTable2.ConstantHashValue(1) Then
@@ -931,7 +931,7 @@ L2:
                 statistic = ConstantTable2.ConstantKeyValue(9)
                 Return
             Case 2
-                PowerTestCalculator.ComputeAlternateStatistic(n1, n2, diff, sample1, sample2, testOption, statistic)
+                PowerTestCalculator.ComputeStatisticByType(n1, n2, diff, sample1, sample2, testOption, statistic)
                 Return
             Case 3
                 If n1 + n2 < ConstantTable2.ConstantHashValue(12) Or n1 < ConstantTable2.ConstantHashValue(1) Or n2 < ConstantTable2.ConstantHashValue(1) Then

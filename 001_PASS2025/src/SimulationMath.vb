@@ -83,6 +83,15 @@ Module SimulationMath
     Public Structure TextNumberType
         Public DType As Integer
         Public Number As Double
+        ' D is the name the simulation code uses for the value: the same field as Number.
+        Public Property D As Double
+            Get
+                Return Number
+            End Get
+            Set(value As Double)
+                Number = value
+            End Set
+        End Property
     End Structure
 
     <Serializable()>

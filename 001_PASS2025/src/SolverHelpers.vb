@@ -26,7 +26,7 @@ Friend Module SolverHelpers
             Dim term As Double
             Dim zArg As Double
             For m As Integer = ConstantTable2.ConstantHashValue(1) To state.CountS Step ConstantTable2.ConstantHashValue(1)
-                n = state.Counts(m)
+                n = state.CountValues(m)
                 r = state.M(m)
                 x = r - ConstantTable2.ConstantKeyValue(0)
                 y = state.P(m)
@@ -104,7 +104,7 @@ Friend Module SolverHelpers
             state.ValuesV(ConstantTable2.ConstantHashValue(0)) = Math.Ceiling(total / denominator)
         End If
 
-        DistributeByWeight(state.CountS, state.M, state.ValuesT, state.ValuesV, state.Counts)
+        DistributeByWeight(state.CountS, state.M, state.ValuesT, state.ValuesV, state.CountValues)
     End Sub
 
     ''' <summary>
@@ -210,9 +210,9 @@ Friend Module SolverHelpers
             state.ValuesV(ConstantTable2.ConstantHashValue(0)) = Math.Ceiling(numerator / denominator)
         End If
 
-        ' DistributeByShare writes into state.Counts without resizing it, so Counts must already
+        ' DistributeByShare writes into state.CountValues without resizing it, so Counts must already
         ' have a slot for every group.
-        DistributeByShare(state.CountS, state.M, spread, state.ValuesV, state.Counts)
+        DistributeByShare(state.CountS, state.M, spread, state.ValuesV, state.CountValues)
     End Sub
 
     ''' <summary>
@@ -277,8 +277,8 @@ Friend Module SolverHelpers
             status = ConstantTable2.ConstantHashValue(1)
             Return
         End If
-        ComputeProportionalShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.Counts, status)
-        totalSize = state.Counts(ConstantTable2.ConstantHashValue(0))
+        ComputeProportionalShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.CountValues, status)
+        totalSize = state.CountValues(ConstantTable2.ConstantHashValue(0))
     End Sub
 
     ''' <summary>
@@ -311,7 +311,7 @@ Friend Module SolverHelpers
             status = ConstantTable2.ConstantHashValue(1)
             Return
         End If
-        ComputeEqualShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.Counts, status)
+        ComputeEqualShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.CountValues, status)
     End Sub
 
     ''' <summary>
@@ -342,7 +342,7 @@ Friend Module SolverHelpers
             status = ConstantTable2.ConstantHashValue(1)
             Return
         End If
-        ComputeWeightedShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.ValuesV, state.Counts, status)
+        ComputeWeightedShares(method, totalSize, state.CountS, state.M, state.P, state.ValuesT, state.ValuesV, state.CountValues, status)
     End Sub
 
     ''' <summary>

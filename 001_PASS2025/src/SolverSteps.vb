@@ -33,7 +33,7 @@ Partial Friend Module SolverSteps
     ' ThresholdValue keeps its earlier value.
     If sampleTotal > state.CountS Then
       For index = 1 To state.CountS
-        population = state.Counts(index)
+        population = state.CountValues(index)
         weight = state.MatrixM(index)
         term = state.ValuesU(index) * state.ValuesU(index)
         ' Each group adds u squared times M times max(M minus n, 0), divided by n. For u = 2, M =
@@ -90,7 +90,7 @@ Partial Friend Module SolverSteps
       state.ValuesV(0) = Math.Ceiling(numerator / denominator)
     End If
 
-    AllocateByProportion(state.CountS, state.MatrixM, state.ValuesT, state.ValuesV, state.Counts)
+    AllocateByProportion(state.CountS, state.MatrixM, state.ValuesT, state.ValuesV, state.CountValues)
   End Sub
 
   ''' <summary>
@@ -196,7 +196,7 @@ Partial Friend Module SolverSteps
       state.ValuesV(0) = Math.Ceiling(numerator / denominator)
     End If
 
-    AllocateByWeight(state.CountS, state.MatrixM, scores, state.ValuesV, state.Counts)
+    AllocateByWeight(state.CountS, state.MatrixM, scores, state.ValuesV, state.CountValues)
   End Sub
 
   ''' <summary>
@@ -264,8 +264,8 @@ Partial Friend Module SolverSteps
       Return
     End If
 
-    AllocateProportional(method, total, state.CountS, state.MatrixM, state.ValuesT, state.Counts, status)
-    total = state.Counts(0)
+    AllocateProportional(method, total, state.CountS, state.MatrixM, state.ValuesT, state.CountValues, status)
+    total = state.CountValues(0)
   End Sub
 
   Private Sub AllocateProportional(ByRef method As Integer, ByRef total As Double, ByRef count As Integer, ByRef weights() As Double, ByRef proportions() As Double, ByRef allocation() As Double, ByRef status As Integer)
@@ -298,7 +298,7 @@ Partial Friend Module SolverSteps
       Return
     End If
 
-    AllocateEqual(method, total, state.CountS, state.MatrixM, state.ValuesT, state.Counts, status)
+    AllocateEqual(method, total, state.CountS, state.MatrixM, state.ValuesT, state.CountValues, status)
   End Sub
 
   Private Sub AllocateEqual(ByRef method As Integer, ByRef total As Double, ByRef count As Integer, ByRef weights() As Double, ByRef proportions() As Double, ByRef allocation() As Double, ByRef status As Integer)
@@ -333,7 +333,7 @@ Partial Friend Module SolverSteps
       Return
     End If
 
-    AllocateOptimal(method, total, state.CountS, state.MatrixM, state.ValuesU, state.ValuesT, state.ValuesV, state.Counts, status)
+    AllocateOptimal(method, total, state.CountS, state.MatrixM, state.ValuesU, state.ValuesT, state.ValuesV, state.CountValues, status)
   End Sub
 
   Private Sub AllocateOptimal(ByRef method As Integer, ByRef total As Double, ByRef count As Integer, ByRef weights() As Double, ByRef deviations() As Double, ByRef proportions() As Double, ByRef targets() As Double, ByRef allocation() As Double, ByRef status As Integer)

@@ -190,7 +190,7 @@ Partial Module SolverStepsAlternate
                             innerKey = -49
                             GoTo 10001
                         Case -159
-                            varianceFactor = ConstantTable2.ConstantKeyValue(0) - state.FactorE
+                            varianceFactor = ConstantTable2.ConstantKeyValue(0) - state.ValueE
                             innerKey = -54
                             GoTo 10001
                         Case -158
@@ -202,7 +202,7 @@ Partial Module SolverStepsAlternate
                             innerKey = -56
                             GoTo 10001
                         Case -156
-                            varianceFactor += state.FactorE * state.WeightsC(index) * (state.WeightsD(index) ^ ConstantTable2.ConstantKeyValue(8) + ConstantTable2.ConstantKeyValue(0))
+                            varianceFactor += state.ValueE * state.WeightsC(index) * (state.WeightsD(index) ^ ConstantTable2.ConstantKeyValue(8) + ConstantTable2.ConstantKeyValue(0))
                             innerKey = -16
                             GoTo 10001
                         Case -155

@@ -200,7 +200,7 @@ Partial Module SolverStepsPrimary
                             innerKey = 1
                             GoTo 10001
                         Case 173
-                            varianceFactor += state.FactorE * state.WeightsC(index) * (state.WeightsD(index) ^ ConstantTable2.ConstantKeyValue(8) + ConstantTable2.ConstantKeyValue(0))
+                            varianceFactor += state.ValueE * state.WeightsC(index) * (state.WeightsD(index) ^ ConstantTable2.ConstantKeyValue(8) + ConstantTable2.ConstantKeyValue(0))
                             innerKey = 0
                             GoTo 10001
                         Case 174
@@ -215,7 +215,7 @@ Partial Module SolverStepsPrimary
                             innerKey = 25
                             GoTo 10001
                         Case 176
-                            varianceFactor = ConstantTable2.ConstantKeyValue(0) - state.FactorE
+                            varianceFactor = ConstantTable2.ConstantKeyValue(0) - state.ValueE
                             innerKey = 4
                             GoTo 10001
                     End Select

@@ -185,6 +185,21 @@ Partial Friend Module SpreadsheetNative
         Return False
     End Function
 
+    ''' <summary>
+    ''' The number of the sheet's columns whose label is that of column column (compared in upper
+    ''' case, column itself included); 0 for a column outside the sheet.
+    ''' </summary>
+    Public Function CountDuplicateColumns(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
+        If sheetForm Is Nothing Then Return 0
+        Dim sheet As SheetData = sheetForm._sheetData
+        If sheet Is Nothing OrElse sheet.UpperLabels Is Nothing OrElse column < 1 OrElse column > Math.Min(sheet.ColumnCount, UBound(sheet.UpperLabels)) Then Return 0
+        Dim count As Integer = 0
+        For i As Integer = 1 To Math.Min(sheet.ColumnCount, UBound(sheet.UpperLabels))
+            If sheet.UpperLabels(i) = sheet.UpperLabels(column) Then count += 1
+        Next
+        Return count
+    End Function
+
 #End Region
 
 End Module

@@ -163,7 +163,7 @@ Partial Friend Module SpreadsheetNative
         newLabel = Trim(label)
         If makeUnique Then
             ' Uniqueness is checked against UpperLabels, so the match ignores case.
-            newLabel = MakeUniqueLabel(newLabel, column, sheetForm._sheetData.UpperLabels, sheetForm._sheetData.ColumnCount)
+            newLabel = CheckVariableInput(newLabel, column, sheetForm._sheetData.UpperLabels, sheetForm._sheetData.ColumnCount)
         End If
         ' The label is kept in three places: the grid header, ColumnLabels and UpperLabels. All
         ' three must change together, or later uniqueness checks compare against stale text.

@@ -34,7 +34,7 @@ Module TermTestBuilder
             For FOrder = 1 To Mdl.Terms(TermIdx).V.NumClassVars
                 VarIdx = Mdl.Terms(TermIdx).V.ClassVarId(FOrder)
                 VecIdx = MixedModelCalc.FindIndexOf(Mdl.H.NumMuCols, VarIdx, Mdl.H.VarId)
-                With .C.V(VecIdx)
+                With .C.Details(VecIdx)
                     .Nrows = Mdl.Vars(VarIdx).NumMixedContrasts
                     .NCols = Mdl.Vars(VarIdx).NumLevels
                     MatrixHelpers.CopyMatrixBlock(.Nrows, .NCols, Mdl.Vars(VarIdx).MixedContrast, _
@@ -90,7 +90,7 @@ Module TermTestBuilder
                 Next ColIdx
                 ' Set after the loop, the term's own first df column is always 1, even if the loop
                 ' wrote a weight there.
-                .L.X(1, Mdl.Terms(TermIdx).df(1)) = 1.0
+                .L.X(1, Mdl.Terms(TermIdx).DfList(1)) = 1.0
             End If
         End With
         With Mdl.Terms(TermIdx).Test0.L
@@ -131,17 +131,17 @@ Module TermTestBuilder
             For PermIdx = 1 To .NumPerms
                 ' RMat is reallocated, and so zeroed, before the repeated components are added
                 ' into it.
-                ReDim .Perm(PermIdx).RMat(.RDim, .RDim)
+                ReDim .Perm(PermIdx).PermutationMatrix(.RDim, .RDim)
                 NumRepeat = .NumRepeated
                 For Repeat = 1 To NumRepeat
-                    Level = .Perm(PermIdx).Grp(Repeat)
-                    Pattern = .ParmR(Repeat).Grp(Level).Pattern
-                    ModelEstimation.AccumulateRandomMatrix(.RDim, Pattern, .Perm(PermIdx), .ParmR(Repeat).Grp(Level))
+                    Level = .Perm(PermIdx).PermutationGroups(Repeat)
+                    Pattern = .ParmR(Repeat).RepeatedGroups(Level).Pattern
+                    ModelEstimation.AccumulateRandomMatrix(.RDim, Pattern, .Perm(PermIdx), .ParmR(Repeat).RepeatedGroups(Level))
                 Next Repeat
                 ' Factorization runs only when the components are not all diagonal.
                 If .RAllDiag = 0 Then
                     StartCol = 0
-                    MatrixOps.FactorizeCholesky(StartCol, .Perm(PermIdx).RMat, Work, .RDim, Det, Rank, .Azero)
+                    MatrixOps.FactorizeCholesky(StartCol, .Perm(PermIdx).PermutationMatrix, Work, .RDim, Det, Rank, .Azero)
                     If Det < 0.0 Then
                         .ROKay = 0
                         Exit Sub
@@ -322,7 +322,7 @@ Module TermTestBuilder
                 End With
             Next Obs
             For GU = 1 To NumGU
-                MatrixOps.MultiplyByTranspose(Ni, NumCols, Dense, Model.GR(IR).GD(GU).X, XR(IR, GU).Values)
+                MatrixOps.MultiplyByTranspose(Ni, NumCols, Dense, Model.GR(IR).GroupDesigns(GU).Values, XR(IR, GU).Values)
             Next GU
         Next IR
     End Sub

@@ -19,7 +19,7 @@ Public Class TextFormatFrm
         Dim temp_Color As Color = Color.FromArgb(_textLine.Color)
 
         ButtonImages.SelectColor(CType(a, GALVITRO2.SplitButton).SelectedIndex + ConstantTable2.ConstantHashValue(1), ColorSplitButton, temp_Color)
-        ShapeDataIo.SaveRecentColor(temp_Color)
+        ShapeDataIo.AddRecentColor(temp_Color)
         ' The colour is stored as an ARGB integer, so its alpha channel is kept.
         _textLine.Color = temp_Color.ToArgb
         UpdatePreview()
@@ -31,7 +31,7 @@ Public Class TextFormatFrm
         Dim temp_Color As Color = Color.FromArgb(_textLine.Color)
 
         ButtonImages.PickColor(ColorSplitButton, temp_Color, _colorOption)
-        ShapeDataIo.SaveRecentColor(temp_Color)
+        ShapeDataIo.AddRecentColor(temp_Color)
         _textLine.Color = temp_Color.ToArgb
         UpdatePreview()
     End Sub

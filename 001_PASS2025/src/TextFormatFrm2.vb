@@ -26,7 +26,7 @@ Public Class TextFormatFrm2
         ColorButton = CType(myButt, GALVITRO2.SplitButton)
         ' TextLine takes the chosen colour before GhostUpdate, so the preview shows it.
         TextLine.Color = myColor.ToArgb
-        ShapeDataIo.StoreColor(myColor)
+        ShapeDataIo.AddRecentColor(myColor)
         GhostUpdate()
 
     End Sub
@@ -48,7 +48,7 @@ Public Class TextFormatFrm2
         ButtonImages.PickColor(myButt, myColor, ColorCount)
         ColorButton = CType(myButt, GALVITRO2.SplitButton)
         TextLine.Color = myColor.ToArgb
-        ShapeDataIo.StoreColor(myColor)
+        ShapeDataIo.AddRecentColor(myColor)
         GhostUpdate()
 
     End Sub

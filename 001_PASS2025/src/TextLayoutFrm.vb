@@ -19,13 +19,13 @@ Public Class TextLayoutFrm
         ' Value changes raised while ControlsLoaded is False are ignored, so filling the controls
         ' from code neither writes into _layoutState nor redraws.
         If Not ControlsLoaded Then Return
-        _layoutState.ShiftV = ShiftVerticalBox.Value
+        _layoutState.ShiftV(_layoutState.LayType) = ShiftVerticalBox.Value
         UpdateLine()
     End Sub
 
     Private Sub SpinBoxNC8_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftHorizontalBox.ValueChanged
         If Not ControlsLoaded Then Return
-        _layoutState.ShiftH = ShiftHorizontalBox.Value
+        _layoutState.ShiftH(_layoutState.LayType) = ShiftHorizontalBox.Value
         UpdateLine()
     End Sub
 
@@ -35,25 +35,25 @@ Public Class TextLayoutFrm
     ''' </summary>
     Private Sub SpinBoxNCAngle_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RotationSpinBox.ValueChanged
         If Not ControlsLoaded Then Return
-        _layoutState.Rotation = RotationSpinBox.Value
+        _layoutState.Rotation(_layoutState.LayType) = RotationSpinBox.Value
         UpdateLine()
     End Sub
 
     Private Sub SpinBoxNCshape_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RotationUpDown.ValueChanged
         If Not ControlsLoaded Then Return
-        _layoutState.Rotation = RotationUpDown.Value
+        _layoutState.Rotation(_layoutState.LayType) = RotationUpDown.Value
         UpdateLine()
     End Sub
 
     Private Sub SpinBoxNC10_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarginAboveBox.ValueChanged
         If Not ControlsLoaded Then Return
-        _layoutState.MarginAbove = MarginAboveBox.Value
+        _layoutState.MarginAbove(_layoutState.LayType) = MarginAboveBox.Value
         UpdateLine()
     End Sub
 
     Private Sub SpinBoxNC9_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarginBelowBox.ValueChanged
         If Not ControlsLoaded Then Return
-        _layoutState.MarginBelow = MarginBelowBox.Value
+        _layoutState.MarginBelow(_layoutState.LayType) = MarginBelowBox.Value
         UpdateLine()
     End Sub
 
@@ -63,13 +63,13 @@ Public Class TextLayoutFrm
 
     Private Sub ComboBoxNC4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HortAlignCombo.SelectedIndexChanged
         If Not ControlsLoaded Then Return
-        _layoutState.HortAlign = HortAlignCombo.SelectedIndex
+        _layoutState.HortAlign(_layoutState.LayType) = HortAlignCombo.SelectedIndex
         UpdateLine()
     End Sub
 
     Private Sub ComboBoxNC2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RotationComboBox.SelectedIndexChanged
         If Not ControlsLoaded Then Return
-        _layoutState.Rotation = RotationComboBox.SelectedIndex
+        _layoutState.Rotation(_layoutState.LayType) = RotationComboBox.SelectedIndex
         UpdateLine()
     End Sub
 
@@ -89,13 +89,13 @@ Public Class TextLayoutFrm
     Private Sub CurrTextLayoutH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocationHBox.TextChanged
         If Not ControlsLoaded Then Return
         ' Location is stored as raw text without parsing and is applied on every keystroke.
-        _layoutState.LocationH = LocationHBox.Text
+        _layoutState.LocationH(_layoutState.LayType) = LocationHBox.Text
         UpdateLine()
     End Sub
 
     Private Sub CurrTextLayoutV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocationVBox.TextChanged
         If Not ControlsLoaded Then Return
-        _layoutState.LocationV = LocationVBox.Text
+        _layoutState.LocationV(_layoutState.LayType) = LocationVBox.Text
         UpdateLine()
     End Sub
 

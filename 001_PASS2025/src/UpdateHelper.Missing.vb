@@ -66,4 +66,21 @@ Partial Module UpdateHelper
         options.Separator = SanitizeMessage(options.Separator)
     End Sub
 
+    ''' <summary>
+    ''' Ends a running status request: the status takes the given code and is no longer busy.
+    ''' </summary>
+    Private Sub ema(ByVal code As Integer, ByRef options As ReportModels.OptionSet)
+        options.Status.Code = code
+        options.Status.IsBusy = False
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the status of the licence record as the session's update status and, when asked to
+    ''' refresh, reports it as ShowResult does.
+    ''' </summary>
+    Private Sub emc(ByVal refresh As Boolean, ByRef options As ReportModels.OptionSet)
+        GlobalState.UpdateInfo = options.Status
+        If refresh Then ShowResult(options)
+    End Sub
+
 End Module

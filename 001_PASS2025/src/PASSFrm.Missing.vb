@@ -1,0 +1,127 @@
+''' <summary>
+''' The main window's procedure navigator: the tree filler the mode combo, the Find button and
+''' ShowAllProcs call (FillListBoxfromNode), the context menu of the tree (apml), the search
+''' (apmy) and the Load handler that wires them and fills the tree once.
+''' </summary>
+Partial Public Class PASSFrm
+
+    Private Sub PASSFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        WireButtonClicks()
+        FillListBoxfromNode(Enums._OutLineTop.AllProcedures)
+        _isLoaded = True
+    End Sub
+
+    ''' <summary>
+    ''' Fills the procedure tree for a navigator mode. All procedures: one root node per category
+    ''' of _buttonCategories with its procedures beneath, or, while no category table is loaded,
+    ''' one root node per named procedure of the catalogue. Search: the named procedures whose
+    ''' name contains the text of InputTextBox (case ignored). Favorites and Recent: the entries
+    ''' of the matching context menu. The mode is kept in the licence client's mode bookkeeping
+    ''' (LicenseState.ApplyMode), which is where the code records it.
+    ''' </summary>
+    Private Sub FillListBoxfromNode(ByVal mode As Enums._OutLineTop)
+        GlobalState.ajvz.State.ApplyMode(CStr(CInt(mode)))
+
+        ProcedureTree.BeginUpdate()
+        ProcedureTree.Nodes.Clear()
+        Dim root As TreeNode = Nothing
+        Dim child As TreeNode = Nothing
+
+        Select Case mode
+            Case Enums._OutLineTop.Favorites
+                AddMenuEntries(FavoritesList)
+            Case Enums._OutLineTop.Recent
+                AddMenuEntries(RecentList)
+            Case Enums._OutLineTop.Search
+                Dim pattern As String = Trim(InputTextBox.Text)
+                For Each id As Integer In NamedProcedures()
+                    Dim name As String = ProcedureName(id)
+                    If pattern = "" OrElse name.IndexOf(pattern, StringComparison.OrdinalIgnoreCase) >= 0 Then
+                        AddTreeNode(id, name, root)
+                    End If
+                Next
+            Case Else
+                Dim categoryCount As Integer = 0
+                If _buttonCategories IsNot Nothing Then
+                    For c As Integer = 0 To _buttonCategories.GetUpperBound(0)
+                        Dim levels() As Integer = _buttonCategories(c).Levels
+                        If levels Is Nothing OrElse levels.Length < 2 Then Continue For
+                        AddTreeNode(c, _buttonCategories(c).LevelLabel, root)
+                        For i As Integer = 1 To levels.Length - 1
+                            BuildTreeNode(1, levels(i), ProcedureName(levels(i)), root, child)
+                        Next
+                        categoryCount += 1
+                    Next
+                End If
+                If categoryCount = 0 Then
+                    For Each id As Integer In NamedProcedures()
+                        AddTreeNode(id, ProcedureName(id), root)
+                    Next
+                End If
+        End Select
+
+        ProcedureTree.EndUpdate()
+    End Sub
+
+    Private Sub AddMenuEntries(ByVal menu As ContextMenuStrip)
+        If menu Is Nothing Then Return
+        Dim root As TreeNode = Nothing
+        For Each item As ToolStripItem In menu.Items
+            If TypeOf item Is ToolStripMenuItem AndAlso item.Tag IsNot Nothing AndAlso IsNumeric(item.Tag) Then
+                AddTreeNode(CInt(item.Tag), item.Text, root)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The name of procedure id: akec(id).atbq, else Procedures(id).Title, else "".</summary>
+    Private Function ProcedureName(ByVal id As Integer) As String
+        Dim name As String = Nothing
+        If GlobalState.akec IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.akec.GetUpperBound(0) Then name = GlobalState.akec(id).atbq
+        If String.IsNullOrEmpty(name) AndAlso GlobalState.Procedures IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.Procedures.GetUpperBound(0) Then name = GlobalState.Procedures(id).Title
+        Return If(name, "")
+    End Function
+
+    Private Function NamedProcedures() As List(Of Integer)
+        Dim ids As New List(Of Integer)
+        If GlobalState.akec Is Nothing Then Return ids
+        For id As Integer = 0 To GlobalState.akec.GetUpperBound(0)
+            If ProcedureName(id) <> "" Then ids.Add(id)
+        Next
+        Return ids
+    End Function
+
+    ''' <summary>
+    ''' The tree's context menu: Clear List empties the tree and the category window, Help opens
+    ''' the main window's help topic, Home returns to the start page.
+    ''' </summary>
+    Private Sub apml(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is MenuItemOne Then
+            ProcedureTree.Nodes.Clear()
+            ClearCategoryButtons()
+        ElseIf sender Is MenuItemTwo Then
+            MenuActions.ShowHelpTopic(NumericConstants.ConstantHashValue(6))
+        ElseIf sender Is ExtraMenuItemTwo Then
+            GetDocsClick()
+        End If
+    End Sub
+
+    ''' <summary>The Find button: the tree shows the procedures that match InputTextBox.</summary>
+    Private Sub apmy()
+        FillListBoxfromNode(Enums._OutLineTop.Search)
+    End Sub
+
+End Class
+
+Partial Public Class PASSFrm
+
+    ''' <summary>
+    ''' The label whose font the options window scales for its own sample text
+    ''' (FormRegistry.AppState.MainWindow.ReferenceLabel): the category window's caption.
+    ''' </summary>
+    Friend ReadOnly Property ReferenceLabel As Control
+        Get
+            Return LabelTwentySeven
+        End Get
+    End Property
+
+End Class
