@@ -521,4 +521,13 @@ Partial Module ArgumentPacker
         End With
     End Sub
 
+    ''' <summary>
+    ''' After a run the report layout settings are read again from the current options (the ruler
+    ''' state of the default layout), so the next run starts from them. switchingCase is True when
+    ''' the run switched the procedure's case; the layout is reloaded the same way.
+    ''' </summary>
+    Public Sub LoadSettings(ByVal switchingCase As Boolean)
+        UpdateRulerState()
+    End Sub
+
 End Module

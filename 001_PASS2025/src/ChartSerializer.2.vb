@@ -318,7 +318,7 @@ Partial Module ChartSerializer
             j += 1
             activeLine.Active = CInt(ShapeDataIo.ParseNumericOrDefault(b(j)))
             j += 1
-            ParseLine(b(j), activeLine.Line)
+            ParseLineGroups(b(j), activeLine.Line)
             j += 1
             ParseLineAddEnds(b(j), activeLine.LineAddEnds)
             j += 1
@@ -337,7 +337,7 @@ Partial Module ChartSerializer
         activeLine.Version = 0
         activeLine.Active = 0
         g = StringTable.GetString(2606711)
-        ParseLine(g, activeLine.Line)
+        ParseLineGroups(g, activeLine.Line)
         activeLine.X1 = ""
         activeLine.X2 = ""
         activeLine.Y1 = ""
@@ -383,7 +383,7 @@ Partial Module ChartSerializer
             axis.Level1 = 0
             axis.Level2 = 0
             g = StringTable.GetString(2606953)
-            ParseLine(g, axis.Line)
+            ParseLineGroups(g, axis.Line)
             With axis.LineAddEnds
                 ' On this fallback LineAddEnds starts active, whereas ParseActiveLine's fallback
                 ' marks it inactive.
@@ -447,7 +447,7 @@ Partial Module ChartSerializer
         j += 1
         axis.Level2 = CInt(ShapeDataIo.ParseNumericOrDefault(b(j)))
         j += 1
-        ParseLine(b(j), axis.Line)
+        ParseLineGroups(b(j), axis.Line)
         j += 1
         ParseLineAddEnds(b(j), axis.LineAddEnds)
         j += 1

@@ -48,4 +48,26 @@ Partial Module FileAndDialogHelper
         Return Not String.IsNullOrEmpty(filespec) AndAlso System.IO.File.Exists(filespec)
     End Function
 
+    ''' <summary>The folder part of a file name (no trailing separator); "" when it has none.</summary>
+    Public Function GetFolder(ByVal filespec As String) As String
+        If String.IsNullOrEmpty(filespec) Then Return ""
+        Dim cut As Integer = Math.Max(filespec.LastIndexOf("\"c), filespec.LastIndexOf("/"c))
+        Return If(cut < 0, "", filespec.Substring(0, cut))
+    End Function
+
+    ''' <summary>The name other modules use for GetFolder.</summary>
+    Public Function ajqp(ByVal filespec As String) As String
+        Return GetFolder(filespec)
+    End Function
+
+    ''' <summary>The name other modules use for GetFolder.</summary>
+    Public Function ExtractDirectory(ByVal filespec As String) As String
+        Return GetFolder(filespec)
+    End Function
+
+    ''' <summary>The length of a text without its surrounding blanks; 0 for Nothing.</summary>
+    Public Function StringLength(ByVal text As String) As Integer
+        Return Len(Trim(text))
+    End Function
+
 End Module

@@ -45,4 +45,17 @@ Partial Module GroupSeqDesignModule
         GroupSeqReportWriters.WriteSpendingSection(plotType, True, looks, lookNo, lookCount, testBeta, nFormat, alphaFormat, header)
     End Sub
 
+    ''' <summary>
+    ''' The table of the three-state option values the report calls pass to ArgumentPacker.amrt:
+    ''' 0 = False, 1 = True, 2 = the default; an index not held throws, as in ConstantTable2.
+    ''' </summary>
+    Private Function ConstantTriStateValue(ByVal n As Integer) As TriState
+        Select Case n
+            Case 0 : Return TriState.False
+            Case 1 : Return TriState.True
+            Case 2 : Return TriState.UseDefault
+        End Select
+        Throw New ArgumentOutOfRangeException(NameOf(n))
+    End Function
+
 End Module

@@ -90,4 +90,22 @@ Partial Module PanelDataHelper
 		tc.Selection.Text = text & vbCrLf
 	End Sub
 
+	''' <summary>
+	''' Reads a macro file: its non-blank lines become MacroCommands(1 ..) and their number
+	''' MacroCommandCount. A file that cannot be read leaves the macro empty.
+	''' </summary>
+	Public Sub OpenMacroFile(ByVal fileName As String)
+		Dim commands As New List(Of String)
+		commands.Add("")
+		Try
+			For Each line As String In System.IO.File.ReadAllLines(fileName)
+				If Len(Trim(line)) > 0 Then commands.Add(line)
+			Next
+		Catch ex As Exception
+			commands.RemoveRange(1, commands.Count - 1)
+		End Try
+		GlobalState.AppSettings.MacroCommands = commands.ToArray()
+		GlobalState.AppSettings.MacroCommandCount = commands.Count - 1
+	End Sub
+
 End Module

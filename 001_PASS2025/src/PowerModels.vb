@@ -50,13 +50,13 @@ Module PowerModels
         Dim Adjust As Double
         Dim Alpha As Double
         Dim B As Double
-        Dim Beta As Double
+        Dim Beta() As Double
         Dim Coefs() As Double
         Dim Contrasts() As Double
         Dim Counts() As Double
         Dim Delta As Double
-        Dim DF1 As Double
-        Dim DF2 As Double
+        Dim DF1() As Double
+        Dim DF2() As Double
         Dim Effect As Double
         Dim Lambda As Double
         Dim Means() As Double

@@ -47,7 +47,7 @@ Partial Module PseudoRandom
     ''' tick return the same seed.
     ''' </summary>
     Public Function GetTimeSeed() As Double
-        GetTimeSeed = Now.ToOADate * ConstantTable2.ConstantKeyValue(19) + Timer * ConstantTable2.ConstantKeyValue(10)
+        GetTimeSeed = Now.ToOADate * ConstantTable2.ConstantKeyValue(19) + DateAndTime.Timer * ConstantTable2.ConstantKeyValue(10)
     End Function
 
     Public Function NextRawValue() As Double
