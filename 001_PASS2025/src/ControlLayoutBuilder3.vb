@@ -64,12 +64,12 @@ Module ControlLayoutBuilder3
                 ' two change together.
                 ButtonSetLoader.FillToolbarLayout(ConstantTable2.ConstantHashValue(64), items, panel)
                 ButtonSetLoader.FillFooterField(-1, items, panel)
-                ButtonSetLoader.FillSessionValues(ConstantTable2.ConstantHashValue(0), items, panel)
+                ButtonSetLoader.FillDefaultEntries(ConstantTable2.ConstantHashValue(0), items, panel)
                 ' sme and smb take the same argument and sit on either side of PrepareSession.
                 ' Case 1 follows the same pattern with its own value.
-                ButtonSetLoader.sme(ConstantTable2.ConstantHashValue(26), items, panel)
-                ButtonSetLoader.PrepareSession(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1082), items, panel)
-                ButtonSetLoader.smb(ConstantTable2.ConstantHashValue(26), items, panel)
+                ButtonSetLoader.FillSectionEntries(ConstantTable2.ConstantHashValue(26), items, panel)
+                ButtonSetLoader.FillErrorMessages(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1082), items, panel)
+                ButtonSetLoader.LoadButtons(ConstantTable2.ConstantHashValue(26), items, panel)
                 ButtonSetLoader.FillButtonSet(ConstantTable2.ConstantHashValue(64), items, panel)
 
             ' Case 1 repeats case 0 with four differences. It calls anqf instead of
@@ -90,10 +90,10 @@ Module ControlLayoutBuilder3
                 ButtonSetLoader.FillStatusRanges(-1, items, panel)
                 ButtonSetLoader.FillToolbarLayout(ConstantTable2.ConstantHashValue(121), items, panel)
                 ButtonSetLoader.FillFooterField(-1, items, panel)
-                ButtonSetLoader.FillSessionValues(ConstantTable2.ConstantHashValue(0), items, panel)
-                ButtonSetLoader.sme(ConstantTable2.ConstantHashValue(68), items, panel)
-                ButtonSetLoader.PrepareSession(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1083), items, panel)
-                ButtonSetLoader.smb(ConstantTable2.ConstantHashValue(68), items, panel)
+                ButtonSetLoader.FillDefaultEntries(ConstantTable2.ConstantHashValue(0), items, panel)
+                ButtonSetLoader.FillSectionEntries(ConstantTable2.ConstantHashValue(68), items, panel)
+                ButtonSetLoader.FillErrorMessages(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1083), items, panel)
+                ButtonSetLoader.LoadButtons(ConstantTable2.ConstantHashValue(68), items, panel)
                 ButtonSetLoader.FillButtonSet(ConstantTable2.ConstantHashValue(121), items, panel)
 
             ' Case 2 builds its entries directly instead of through ButtonSetLoader, and sizes the

@@ -283,7 +283,7 @@ Partial Class PASSFrm
         'PanelThree
         '
         Me.PanelThree.AutoScroll = True
-        Me.PanelThree.BackColor = System.Drawing.Color.FromArgb(CType(956, Integer), CType(3189, Integer), CType(2422, Integer))
+        Me.PanelThree.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(956), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(2422))
         Me.PanelThree.Controls.Add(Me.PanelFour)
         Me.PanelThree.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelThree.Location = New System.Drawing.Point(0, 0)
@@ -294,7 +294,7 @@ Partial Class PASSFrm
         '
         'PanelFour
         '
-        Me.PanelFour.BackColor = System.Drawing.Color.FromArgb(CType(3189, Integer), CType(3189, Integer), CType(3189, Integer))
+        Me.PanelFour.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189))
         Me.PanelFour.Controls.Add(Me.SidebarPanel)
         Me.PanelFour.Controls.Add(Me.MainPanel)
         Me.PanelFour.Controls.Add(Me.SplitterPanel)
@@ -309,7 +309,7 @@ Partial Class PASSFrm
         '
         'SidebarPanel
         '
-        Me.SidebarPanel.BackColor = System.Drawing.Color.FromArgb(CType(584, Integer), CType(584, Integer), CType(584, Integer))
+        Me.SidebarPanel.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584))
         Me.SidebarPanel.Controls.Add(Me.FooterPanel)
         Me.SidebarPanel.Controls.Add(Me.HeaderPanel)
         Me.SidebarPanel.Controls.Add(Me.BottomStatusStrip)
@@ -344,7 +344,7 @@ Partial Class PASSFrm
         '
         'MainSplitter
         '
-        Me.MainSplitter.BackColor = System.Drawing.Color.FromArgb(CType(584, Integer), CType(584, Integer), CType(584, Integer))
+        Me.MainSplitter.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584))
         Me.MainSplitter.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.MainSplitter.Location = New System.Drawing.Point(0, 0)
@@ -356,7 +356,7 @@ Partial Class PASSFrm
         '
         'MainSplitter.Panel2
         '
-        Me.MainSplitter.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(584, Integer), CType(584, Integer), CType(584, Integer))
+        Me.MainSplitter.Panel2.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584))
         Me.MainSplitter.Panel2.Controls.Add(Me.SummaryPanel)
         Me.MainSplitter.Size = New System.Drawing.Size(3400, 1546)
         Me.MainSplitter.SplitterDistance = 299
@@ -434,7 +434,7 @@ Partial Class PASSFrm
         Me.NextButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.NextButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.NextButton.Font = New System.Drawing.Font("Calibri Light", 113.0!)
-        Me.NextButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.NextButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.NextButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.NextButton.Location = New System.Drawing.Point(678, 3)
         Me.NextButton.Margin = New System.Windows.Forms.Padding(2)
@@ -468,7 +468,7 @@ Partial Class PASSFrm
         Me.PreviousButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.PreviousButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.PreviousButton.Font = New System.Drawing.Font("Calibri Light", 113.0!)
-        Me.PreviousButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.PreviousButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.PreviousButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.PreviousButton.Location = New System.Drawing.Point(340, 3)
         Me.PreviousButton.Margin = New System.Windows.Forms.Padding(2)
@@ -492,7 +492,7 @@ Partial Class PASSFrm
         Me.HelpButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.HelpButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.HelpButton.Font = New System.Drawing.Font("Calibri Light", 113.0!)
-        Me.HelpButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.HelpButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.HelpButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.HelpButton.Location = New System.Drawing.Point(3, 3)
         Me.HelpButton.Margin = New System.Windows.Forms.Padding(2)
@@ -758,7 +758,7 @@ Partial Class PASSFrm
         Me.ExportButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ExportButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ExportButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ExportButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.ExportButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ExportButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage060
         Me.ExportButton.Location = New System.Drawing.Point(1232, 2)
         Me.ExportButton.Name = "Button_HomeApp"
@@ -779,7 +779,7 @@ Partial Class PASSFrm
         Me.SettingsButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.SettingsButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.SettingsButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.SettingsButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.SettingsButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.SettingsButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.SettingsButton.Location = New System.Drawing.Point(1544, 2)
         Me.SettingsButton.Margin = New System.Windows.Forms.Padding(2)
@@ -801,7 +801,7 @@ Partial Class PASSFrm
         Me.PrintButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.PrintButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.PrintButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.PrintButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.PrintButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.PrintButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage061
         Me.PrintButton.Location = New System.Drawing.Point(4542, 2)
         Me.PrintButton.Name = "Button_App_Left"
@@ -821,7 +821,7 @@ Partial Class PASSFrm
         Me.CloseButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.CloseButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.CloseButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.CloseButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.CloseButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.CloseButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage059
         Me.CloseButton.Location = New System.Drawing.Point(4293, 2)
         Me.CloseButton.Name = "Button_App_Right"
@@ -851,10 +851,10 @@ Partial Class PASSFrm
         '
         'HeaderPanel
         '
-        Me.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(458, Integer), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
-        Me.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(33, Byte), Integer), CType(CType(14, Byte), Integer), CType(1495, Integer))
+        Me.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(458), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
+        Me.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(33, Byte), Integer), CType(CType(14, Byte), Integer), ConstantTable2.ConstantHashValue(1495))
         Me.HeaderPanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(458, Integer), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
+        Me.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(458), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
         Me.HeaderPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.HeaderPanel.Controls.Add(Me.FooterPanel2)
         Me.HeaderPanel.Controls.Add(Me.SearchPanel)
@@ -943,7 +943,7 @@ Partial Class PASSFrm
         '
         'SearchPanel
         '
-        Me.SearchPanel.BackColor = System.Drawing.Color.FromArgb(CType(458, Integer), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
+        Me.SearchPanel.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(458), CType(CType(91, Byte), Integer), CType(CType(16, Byte), Integer))
         Me.SearchPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.SearchPanel.Location = New System.Drawing.Point(1543, 251)
         Me.SearchPanel.Name = "Panel_Loading2AA3"
@@ -978,7 +978,7 @@ Partial Class PASSFrm
         '
         Me.BottomStatusStrip.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BottomStatusStrip.AutoSize = False
-        Me.BottomStatusStrip.BackColor = System.Drawing.Color.FromArgb(CType(584, Integer), CType(584, Integer), CType(584, Integer))
+        Me.BottomStatusStrip.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(584))
         Me.BottomStatusStrip.Dock = System.Windows.Forms.DockStyle.None
         Me.BottomStatusStrip.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.BottomStatusStrip.Location = New System.Drawing.Point(1273, 3266)
@@ -991,7 +991,7 @@ Partial Class PASSFrm
         '
         'MainPanel
         '
-        Me.MainPanel.BackColor = System.Drawing.Color.FromArgb(CType(265, Integer), CType(265, Integer), CType(265, Integer))
+        Me.MainPanel.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(265), ConstantTable2.ConstantHashValue(265), ConstantTable2.ConstantHashValue(265))
         Me.MainPanel.Controls.Add(Me.OrangeActionButton)
         Me.MainPanel.Controls.Add(Me.SecondaryButton)
         Me.MainPanel.Controls.Add(Me.StatusLabel2)
@@ -1013,7 +1013,7 @@ Partial Class PASSFrm
         Me.OrangeActionButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.OrangeActionButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.OrangeActionButton.Font = New System.Drawing.Font("Calibri Light", 25.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OrangeActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.OrangeActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.OrangeActionButton.Location = New System.Drawing.Point(3370, 0)
         Me.OrangeActionButton.Name = "Button_HideRibbonToolbar"
         Me.OrangeActionButton.Size = New System.Drawing.Size(66, 21)
@@ -1032,7 +1032,7 @@ Partial Class PASSFrm
         Me.SecondaryButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.SecondaryButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.SecondaryButton.Font = New System.Drawing.Font("Calibri Light", 25.0!)
-        Me.SecondaryButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.SecondaryButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.SecondaryButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.SecondaryButton.Location = New System.Drawing.Point(0, 0)
         Me.SecondaryButton.Margin = New System.Windows.Forms.Padding(5)
@@ -1072,7 +1072,7 @@ Partial Class PASSFrm
         '
         'PanelOne
         '
-        Me.PanelOne.BackColor = System.Drawing.Color.FromArgb(CType(507, Integer), CType(507, Integer), CType(507, Integer))
+        Me.PanelOne.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(507))
         Me.PanelOne.Controls.Add(Me.ContentPanel)
         Me.PanelOne.Controls.Add(Me.InputTextBox)
         Me.PanelOne.Controls.Add(Me.ResetButton)
@@ -1119,7 +1119,7 @@ Partial Class PASSFrm
         Me.ResetButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ResetButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ResetButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.ResetButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.ResetButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ResetButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage056
         Me.ResetButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.ResetButton.Location = New System.Drawing.Point(170, 2)
@@ -1143,7 +1143,7 @@ Partial Class PASSFrm
         Me.RefreshButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.RefreshButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.RefreshButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.RefreshButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.RefreshButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RefreshButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage065
         Me.RefreshButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.RefreshButton.Location = New System.Drawing.Point(1, 2)
@@ -1184,11 +1184,11 @@ Partial Class PASSFrm
         Me.FavoritesButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.FavoritesButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.FavoritesButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.FavoritesButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.FavoritesButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.FavoritesButton.Image = Global.PASS_2025.My.Resources.Resources.Picture076
         Me.FavoritesButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.FavoritesButton.LabelFont = New System.Drawing.Font("Calibri Light", 92.0!)
-        Me.FavoritesButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.FavoritesButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.FavoritesButton.Location = New System.Drawing.Point(4562, 2)
         Me.FavoritesButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
         Me.FavoritesButton.Name = "Button_HomeFavorites"
@@ -1218,11 +1218,11 @@ Partial Class PASSFrm
         Me.RecentButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.RecentButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.RecentButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.RecentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.RecentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RecentButton.Image = Global.PASS_2025.My.Resources.Resources.Picture083
         Me.RecentButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.RecentButton.LabelFont = New System.Drawing.Font("Calibri Light", 92.0!)
-        Me.RecentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.RecentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RecentButton.Location = New System.Drawing.Point(791, 2)
         Me.RecentButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
         Me.RecentButton.Name = "Button_HomeRecent"
@@ -1247,7 +1247,7 @@ Partial Class PASSFrm
         Me.ButtonOne.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ButtonOne.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ButtonOne.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.ButtonOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.ButtonOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ButtonOne.Image = Global.PASS_2025.My.Resources.Resources.Picture118
         Me.ButtonOne.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.ButtonOne.Location = New System.Drawing.Point(3328, 2)
@@ -1272,7 +1272,7 @@ Partial Class PASSFrm
         Me.ButtonTwo.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ButtonTwo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ButtonTwo.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.ButtonTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.ButtonTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ButtonTwo.Image = Global.PASS_2025.My.Resources.Resources.Picture116
         Me.ButtonTwo.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.ButtonTwo.Location = New System.Drawing.Point(3378, 2)
@@ -1302,11 +1302,11 @@ Partial Class PASSFrm
         Me.CurrentButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.CurrentButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CurrentButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.CurrentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.CurrentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.CurrentButton.Image = Global.PASS_2025.My.Resources.Resources.Picture080
         Me.CurrentButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.CurrentButton.LabelFont = New System.Drawing.Font("Calibri Light", 92.0!)
-        Me.CurrentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.CurrentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.CurrentButton.Location = New System.Drawing.Point(859, 2)
         Me.CurrentButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
         Me.CurrentButton.Name = "Button_HomeCurrent"
@@ -1332,7 +1332,7 @@ Partial Class PASSFrm
         '
         'MainMenu
         '
-        Me.MainMenu.BackColor = System.Drawing.Color.FromArgb(CType(3189, Integer), CType(3189, Integer), CType(3189, Integer))
+        Me.MainMenu.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189))
         Me.MainMenu.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainMenu.Font = New System.Drawing.Font("Calibri Light", 6.0!)
         Me.MainMenu.ImageScalingSize = New System.Drawing.Size(20, 20)
@@ -2027,7 +2027,7 @@ Partial Class PASSFrm
         Me.ActionButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ActionButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.ActionButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.ActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.ActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ActionButton.Image = Global.PASS_2025.My.Resources.Resources.Picture095
         Me.ActionButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ActionButton.Location = New System.Drawing.Point(1, 1)
@@ -2051,7 +2051,7 @@ Partial Class PASSFrm
         Me.OkButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.OkButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.OkButton.Font = New System.Drawing.Font("Calibri Light", 85.0!)
-        Me.OkButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(1194, Integer), CType(CType(82, Byte), Integer))
+        Me.OkButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.OkButton.Image = Global.PASS_2025.My.Resources.Resources.Picture115
         Me.OkButton.Location = New System.Drawing.Point(164, 1)
         Me.OkButton.Name = "Button_HomeHelp"
@@ -2098,7 +2098,7 @@ Partial Class PASSFrm
         '
         'PanelTwo
         '
-        Me.PanelTwo.BackColor = System.Drawing.Color.FromArgb(CType(306, Integer), CType(CType(169, Byte), Integer), CType(353, Integer))
+        Me.PanelTwo.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(306), CType(CType(169, Byte), Integer), ConstantTable2.ConstantHashValue(353))
         Me.PanelTwo.Dock = System.Windows.Forms.DockStyle.Top
         Me.PanelTwo.Location = New System.Drawing.Point(0, 0)
         Me.PanelTwo.Margin = New System.Windows.Forms.Padding(2)
@@ -2110,7 +2110,7 @@ Partial Class PASSFrm
         '
         Me.LabelOne.AutoSize = True
         Me.LabelOne.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelOne.Location = New System.Drawing.Point(518, 206)
         Me.LabelOne.Name = "LabelNC0"
         Me.LabelOne.Size = New System.Drawing.Size(91, 16)
@@ -2120,7 +2120,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwo.AutoSize = True
         Me.LabelTwo.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwo.Location = New System.Drawing.Point(307, 147)
         Me.LabelTwo.Name = "Label233"
         Me.LabelTwo.Size = New System.Drawing.Size(84, 16)
@@ -2130,7 +2130,7 @@ Partial Class PASSFrm
         '
         Me.LabelThree.AutoSize = True
         Me.LabelThree.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelThree.Location = New System.Drawing.Point(458, 245)
         Me.LabelThree.Name = "Label5A"
         Me.LabelThree.Size = New System.Drawing.Size(2397, 16)
@@ -2140,7 +2140,7 @@ Partial Class PASSFrm
         '
         Me.LabelFour.AutoSize = True
         Me.LabelFour.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFour.Location = New System.Drawing.Point(518, 149)
         Me.LabelFour.Name = "LabelNCW1A"
         Me.LabelFour.Size = New System.Drawing.Size(527, 16)
@@ -2150,7 +2150,7 @@ Partial Class PASSFrm
         '
         Me.LabelFive.AutoSize = True
         Me.LabelFive.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFive.Location = New System.Drawing.Point(518, 137)
         Me.LabelFive.Name = "Label213"
         Me.LabelFive.Size = New System.Drawing.Size(199, 16)
@@ -2160,7 +2160,7 @@ Partial Class PASSFrm
         '
         Me.LabelSix.AutoSize = True
         Me.LabelSix.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelSix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelSix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSix.Location = New System.Drawing.Point(21, 3189)
         Me.LabelSix.Name = "Label155"
         Me.LabelSix.Size = New System.Drawing.Size(199, 16)
@@ -2170,7 +2170,7 @@ Partial Class PASSFrm
         '
         Me.LabelSeven.AutoSize = True
         Me.LabelSeven.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelSeven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelSeven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSeven.Location = New System.Drawing.Point(518, 309)
         Me.LabelSeven.Name = "Label4A18"
         Me.LabelSeven.Size = New System.Drawing.Size(17, 16)
@@ -2180,7 +2180,7 @@ Partial Class PASSFrm
         '
         Me.LabelEight.AutoSize = True
         Me.LabelEight.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelEight.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelEight.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEight.Location = New System.Drawing.Point(458, 147)
         Me.LabelEight.Name = "Label112A"
         Me.LabelEight.Size = New System.Drawing.Size(499, 16)
@@ -2190,7 +2190,7 @@ Partial Class PASSFrm
         '
         Me.LabelNine.AutoSize = True
         Me.LabelNine.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelNine.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelNine.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelNine.Location = New System.Drawing.Point(21, 887)
         Me.LabelNine.Name = "Label3A17"
         Me.LabelNine.Size = New System.Drawing.Size(98, 16)
@@ -2200,7 +2200,7 @@ Partial Class PASSFrm
         '
         Me.LabelTen.AutoSize = True
         Me.LabelTen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTen.Location = New System.Drawing.Point(518, 141)
         Me.LabelTen.Name = "Label5A1"
         Me.LabelTen.Size = New System.Drawing.Size(39, 16)
@@ -2210,7 +2210,7 @@ Partial Class PASSFrm
         '
         Me.LabelEleven.AutoSize = True
         Me.LabelEleven.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelEleven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelEleven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEleven.Location = New System.Drawing.Point(307, 290)
         Me.LabelEleven.Name = "Label19A1"
         Me.LabelEleven.Size = New System.Drawing.Size(110, 16)
@@ -2220,7 +2220,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwelve.AutoSize = True
         Me.LabelTwelve.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwelve.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwelve.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwelve.Location = New System.Drawing.Point(518, 116)
         Me.LabelTwelve.Name = "Label8AB"
         Me.LabelTwelve.Size = New System.Drawing.Size(138, 16)
@@ -2230,7 +2230,7 @@ Partial Class PASSFrm
         '
         Me.LabelThirteen.AutoSize = True
         Me.LabelThirteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelThirteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelThirteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelThirteen.Location = New System.Drawing.Point(21, 1495)
         Me.LabelThirteen.Name = "Label204"
         Me.LabelThirteen.Size = New System.Drawing.Size(91, 16)
@@ -2240,7 +2240,7 @@ Partial Class PASSFrm
         '
         Me.LabelFourteen.AutoSize = True
         Me.LabelFourteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelFourteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelFourteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFourteen.Location = New System.Drawing.Point(518, 191)
         Me.LabelFourteen.Name = "Label212By"
         Me.LabelFourteen.Size = New System.Drawing.Size(499, 16)
@@ -2250,7 +2250,7 @@ Partial Class PASSFrm
         '
         Me.LabelFifteen.AutoSize = True
         Me.LabelFifteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelFifteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelFifteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFifteen.Location = New System.Drawing.Point(458, 12)
         Me.LabelFifteen.Name = "Label5A13"
         Me.LabelFifteen.Size = New System.Drawing.Size(177, 16)
@@ -2260,7 +2260,7 @@ Partial Class PASSFrm
         '
         Me.LabelSixteen.AutoSize = True
         Me.LabelSixteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelSixteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelSixteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSixteen.Location = New System.Drawing.Point(213, 206)
         Me.LabelSixteen.Name = "Label3"
         Me.LabelSixteen.Size = New System.Drawing.Size(91, 16)
@@ -2271,7 +2271,7 @@ Partial Class PASSFrm
         '
         Me.LabelSeventeen.AutoSize = True
         Me.LabelSeventeen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelSeventeen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelSeventeen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSeventeen.Location = New System.Drawing.Point(213, 141)
         Me.LabelSeventeen.Name = "Label33a"
         Me.LabelSeventeen.Size = New System.Drawing.Size(527, 16)
@@ -2281,7 +2281,7 @@ Partial Class PASSFrm
         '
         Me.LabelEighteen.AutoSize = True
         Me.LabelEighteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelEighteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelEighteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEighteen.Location = New System.Drawing.Point(213, 149)
         Me.LabelEighteen.Name = "Label33"
         Me.LabelEighteen.Size = New System.Drawing.Size(199, 16)
@@ -2291,7 +2291,7 @@ Partial Class PASSFrm
         '
         Me.LabelNineteen.AutoSize = True
         Me.LabelNineteen.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelNineteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelNineteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelNineteen.Location = New System.Drawing.Point(213, 137)
         Me.LabelNineteen.Name = "Label3A"
         Me.LabelNineteen.Size = New System.Drawing.Size(17, 16)
@@ -2301,7 +2301,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwenty.AutoSize = True
         Me.LabelTwenty.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwenty.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwenty.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwenty.Location = New System.Drawing.Point(213, 309)
         Me.LabelTwenty.Name = "Label4A"
         Me.LabelTwenty.Size = New System.Drawing.Size(1000, 16)
@@ -2311,7 +2311,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentyOne.AutoSize = True
         Me.LabelTwentyOne.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwentyOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentyOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyOne.Location = New System.Drawing.Point(213, 116)
         Me.LabelTwentyOne.Name = "Label3A1"
         Me.LabelTwentyOne.Size = New System.Drawing.Size(261, 16)
@@ -2321,7 +2321,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentyTwo.AutoSize = True
         Me.LabelTwentyTwo.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwentyTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentyTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyTwo.Location = New System.Drawing.Point(518, 386)
         Me.LabelTwentyTwo.Name = "Label4"
         Me.LabelTwentyTwo.Size = New System.Drawing.Size(91, 16)
@@ -2331,7 +2331,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentyThree.AutoSize = True
         Me.LabelTwentyThree.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelTwentyThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentyThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyThree.Location = New System.Drawing.Point(307, 843)
         Me.LabelTwentyThree.Name = "Label7513"
         Me.LabelTwentyThree.Size = New System.Drawing.Size(1302, 16)
@@ -2341,7 +2341,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentyFour.AutoSize = True
         Me.LabelTwentyFour.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwentyFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentyFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyFour.Location = New System.Drawing.Point(518, 1529)
         Me.LabelTwentyFour.Name = "Label17"
         Me.LabelTwentyFour.Size = New System.Drawing.Size(527, 16)
@@ -2351,7 +2351,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentyFive.AutoSize = True
         Me.LabelTwentyFive.Font = New System.Drawing.Font("Calibri Light", 56.0!, System.Drawing.FontStyle.Underline)
-        Me.LabelTwentyFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentyFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyFive.Location = New System.Drawing.Point(518, 2046)
         Me.LabelTwentyFive.Name = "Label19"
         Me.LabelTwentyFive.Size = New System.Drawing.Size(199, 16)
@@ -2361,7 +2361,7 @@ Partial Class PASSFrm
         '
         Me.Label2.AutoSize = True
         Me.Label2.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.Label2.Location = New System.Drawing.Point(458, 1517)
         Me.Label2.Name = "Label3"
         Me.Label2.Size = New System.Drawing.Size(1528, 16)
@@ -2371,7 +2371,7 @@ Partial Class PASSFrm
         '
         Me.LabelTwentySix.AutoSize = True
         Me.LabelTwentySix.Font = New System.Drawing.Font("Calibri Light", 56.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
-        Me.LabelTwentySix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), CType(338, Integer))
+        Me.LabelTwentySix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentySix.Location = New System.Drawing.Point(458, 268)
         Me.LabelTwentySix.Name = "LabelNC4"
         Me.LabelTwentySix.Size = New System.Drawing.Size(36, 16)
@@ -2392,7 +2392,7 @@ Partial Class PASSFrm
         'PASSFrm
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.BackColor = System.Drawing.Color.FromArgb(CType(956, Integer), CType(3189, Integer), CType(2422, Integer))
+        Me.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(956), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(2422))
         Me.ClientSize = New System.Drawing.Size(1690, 3316)
         Me.Controls.Add(Me.PanelThree)
         Me.Controls.Add(Me.PanelTwo)
