@@ -21,6 +21,15 @@ Partial Class BorderBoxFrm
         PlotDialogSupport.PrepareDropDown(sender)
     End Sub
 
+    ''' <summary>
+    ''' Called after a format dialog opened from this one has stored its result in _fillSettings or _lineGroups:
+    ''' this piece keeps no record of which setting that dialog edits, so the plot is redrawn
+    ''' from the current settings (BorderBoxFrm2 restores by its edit index first).
+    ''' </summary>
+    Public Sub GhostReset()
+        RefreshAllControls()
+    End Sub
+
 End Class
 
 ''' <summary>

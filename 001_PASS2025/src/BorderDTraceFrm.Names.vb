@@ -16,4 +16,13 @@ Partial Class BorderDTraceFrm
         PlotDialogSupport.PrepareDropDown(sender)
     End Sub
 
+    ''' <summary>
+    ''' Called after a format dialog opened from this one has stored its result in _fill or _lineGroups:
+    ''' this piece keeps no record of which setting that dialog edits, so the plot is redrawn
+    ''' from the current settings (BorderDTraceFrm2 restores by its edit index first).
+    ''' </summary>
+    Public Sub GhostReset()
+        CheckChange()
+    End Sub
+
 End Class

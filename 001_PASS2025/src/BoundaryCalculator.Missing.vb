@@ -440,4 +440,17 @@ Partial Module BoundaryCalculator
 
 #End Region
 
+    Partial Structure GSPlotType
+
+        ''' <summary>
+        ''' The reader of a short (older) settings line, which holds no plot settings of its own:
+        ''' the structure keeps the values it has, and the group-sequential parameters take the
+        ''' plot's subtype as their plot type.
+        ''' </summary>
+        Private Sub GSPlotSubString_R(ByVal subType As Integer, ByRef GSPT As ChartRenderer.SPL_GSType)
+            GSPT.GSPlotType = subType
+        End Sub
+
+    End Structure
+
 End Module

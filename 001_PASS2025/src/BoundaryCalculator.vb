@@ -88,7 +88,7 @@ Partial Module BoundaryCalculator
 
         ' Only the first group of the layer is drawn.
         For groupIndex = 1 To 1
-            With layerData.Layers(lineId).G(groupIndex)
+            With layerData.Layers(lineId).Groups(groupIndex)
                 For pointIndex = 1 To .PointCount
                     inRange = True
                     yValue = .YValues(pointIndex)
@@ -112,13 +112,13 @@ Partial Module BoundaryCalculator
                     End If
                     ' X is checked against the limits of axis 3 but placed with the scale of axis
                     ' 2. A point outside either axis range gets neither symbol nor label.
-                    If Not ChartStyler.IsWithinRange(.XValues(pointIndex), plot.Axis(3).Ref.Minimum, plot.Axis(3).Ref.Maximum) Then inRange = False
-                    If Not ChartStyler.IsWithinRange(yValue, plot.Axis(0).Ref.Minimum, plot.Axis(0).Ref.Maximum) Then inRange = False
+                    If Not PlotDrawingHelpers.IsBetween(.XValues(pointIndex), plot.Axis(3).Ref.Minimum, plot.Axis(3).Ref.Maximum) Then inRange = False
+                    If Not PlotDrawingHelpers.IsBetween(yValue, plot.Axis(0).Ref.Minimum, plot.Axis(0).Ref.Maximum) Then inRange = False
                     If inRange Then
                         xPos = (PlotLayoutMath.LinearValue(.XValues(pointIndex), .XValues(pointIndex), plot.Axis(2).Intercept, plot.Axis(2).Slope))
                         yPos = (PlotLayoutMath.LinearValue(yValue, yValue, plot.Axis(0).Intercept, plot.Axis(0).Slope))
                         If showSymbol = 1 Then
-                            Call ChartRenderer.DrawSymbol(symbol, xPos, yPos, gr)
+                            Call ButtonImages.DrawSymbol(symbol, xPos, yPos, gr)
                         End If
                         If textLine.Active = 1 Then
                             formatString = (TextFormatter.alcc(textDecimals + 1, 0))

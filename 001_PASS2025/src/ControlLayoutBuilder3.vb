@@ -65,7 +65,7 @@ Module ControlLayoutBuilder3
                 ButtonSetLoader.FillToolbarLayout(ConstantTable2.ConstantHashValue(64), items, panel)
                 ButtonSetLoader.FillFooterField(-1, items, panel)
                 ButtonSetLoader.FillDefaultEntries(ConstantTable2.ConstantHashValue(0), items, panel)
-                ' sme and smb take the same argument and sit on either side of PrepareSession.
+                ' FillSectionEntries and LoadButtons take the same argument around FillErrorMessages.
                 ' Case 1 follows the same pattern with its own value.
                 ButtonSetLoader.FillSectionEntries(ConstantTable2.ConstantHashValue(26), items, panel)
                 ButtonSetLoader.FillErrorMessages(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1082), items, panel)
@@ -74,7 +74,7 @@ Module ControlLayoutBuilder3
 
             ' Case 1 repeats case 0 with four differences. It calls anqf instead of
             ' SetPageVisibility, passes another value to FillToolbarLayout and FillButtonSet,
-            ' another value to sme and smb, and another second argument to PrepareSession.
+            ' another value to FillSectionEntries and LoadButtons, and another second argument to FillErrorMessages.
             Case 1
                 screenTitle = StringTable.atpd(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)

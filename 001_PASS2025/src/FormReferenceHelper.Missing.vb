@@ -73,4 +73,18 @@ Partial Module FormReferenceHelper
         RefreshOpenForms()
     End Sub
 
+    ''' <summary>
+    ''' Lays one window out again: a window that is open and not minimised is moved, where it
+    ''' has to be, so that it lies on the working area of its screen (as far as its size
+    ''' allows). A missing or closed window is passed over.
+    ''' </summary>
+    Public Sub fl_PanelLocation(ByVal window As Form)
+        If window Is Nothing OrElse window.IsDisposed OrElse Not window.Visible Then Exit Sub
+        If window.WindowState <> FormWindowState.Normal Then Exit Sub
+        Dim area As Rectangle = Screen.FromControl(window).WorkingArea
+        Dim x As Integer = Math.Max(area.Left, Math.Min(window.Left, area.Right - window.Width))
+        Dim y As Integer = Math.Max(area.Top, Math.Min(window.Top, area.Bottom - window.Height))
+        If x <> window.Left OrElse y <> window.Top Then window.Location = New Point(x, y)
+    End Sub
+
 End Module

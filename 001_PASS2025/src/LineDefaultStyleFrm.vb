@@ -59,4 +59,12 @@ Public Class LineDefaultStyleFrm
         Dim text As String = ""
         WindowMessenger.SendText(text, 0)
     End Sub
+    ''' <summary>
+    ''' The fill dialog has stored its result in _fillSettings: it becomes the current group's fill
+    ''' and the preview is redrawn.
+    ''' </summary>
+    Public Sub GhostReset()
+        _lineGroups.Group(_lineGroups.Grp).Fill = _fillSettings.Clone
+        UpdatePreview()
+    End Sub
 End Class

@@ -116,4 +116,12 @@ Partial Public Class LineFormatFrm
     ''' or looping over it with For Each before then throws NullReferenceException.
     ''' </summary>
     Private _splitButtons() As GALVITRO2.SplitButton
+
+    ''' <summary>
+    ''' The line dialog has stored its result in _lineGroups2: it becomes the current line groups.
+    ''' This piece has no preview of its own to redraw.
+    ''' </summary>
+    Public Sub GhostReset()
+        _lineGroups = _lineGroups2.Clone
+    End Sub
 End Class

@@ -431,8 +431,8 @@ Partial Module LogRankPowerCalculator4
     End Function
     '
     Public Sub InitializeMarkovModel(ByRef T As PowerTypes.LogRank3Type)
-        ' This builds a single Markov description with two groups and passes it to apas and then
-        ' to apbg.
+        ' This builds a single Markov description with two groups and passes it to PrepareMarkovTransitions and then
+        ' to ComputeMarkovProbabilities.
         Dim DATASET(0) As PowerTypes.MarkovType
         DATASET(0).WtFlag = T.WtFlag
         DATASET(0).NumStates = ConstantTable2.ConstantHashValue(7)
@@ -440,8 +440,8 @@ Partial Module LogRankPowerCalculator4
         ' The time grid covers accrual and follow-up together.
         DATASET(0).NumTimes = T.NumFollowup + T.NumAccrual
         DATASET(0).NumIntervals = T.NumIntervals
-        Call apas(T, DATASET(0))
-        Call apbg(T, DATASET(0))
+        Call PrepareMarkovTransitions(T, DATASET(0))
+        Call ComputeMarkovProbabilities(T, DATASET(0))
     End Sub
     '
     Public Sub ComputeLogRankEvents(ByRef T As PowerTypes.LogRank3Type)
@@ -989,4 +989,184 @@ Partial Module LogRankPowerCalculator4
         Temp1.PowerTrial = ConstantTable2.ConstantKeyValue(0) - Temp1.BetaTrial
     End Sub
     '
+
+    ''' <summary>
+    ''' First half of the Markov (Lakatos) description of a two-group survival trial: fills M with
+    ''' the rates of T and one transition matrix per group and sub-interval. Each time unit is cut into
+    ''' NumIntervals sub-intervals (at least one), giving NumSubTimes = NumTimes * NumIntervals steps.
+    ''' The states are 1 at risk with the control hazard, 2 at risk with the treatment hazard, 3 event
+    ''' and 4 lost to follow-up; 3 and 4 absorb. Control patients start in state 1 and may drop in to
+    ''' state 2 (DropIn); treatment patients start in state 2 and may stop complying, moving to state 1
+    ''' (NonComp). Group(g).T(i, j) is the probability of moving from state i to state j in one step,
+    ''' and Group(g).T0 the starting distribution.
+    ''' </summary>
+    Public Sub PrepareMarkovTransitions(ByRef T As PowerTypes.LogRank3Type, ByRef M As PowerTypes.MarkovType)
+        Dim perUnit As Integer = Math.Max(1, M.NumIntervals)
+        Dim steps As Integer = Math.Max(1, M.NumTimes) * perUnit
+        Dim dt As Double = 1.0 / perUnit
+        Dim states As Integer = 4
+        Dim g As Integer, j As Integer
+
+        M.Haz1 = T.Hazard1
+        M.Haz2 = T.Hazard2
+        M.Loss1 = T.Loss1
+        M.Loss2 = T.Loss2
+        M.DropIn = T.DropIn
+        M.NonCompliance = T.NonComp
+        M.NumSubTimes = steps
+        If M.NumGroups < 2 Then M.NumGroups = 2
+        ReDim M.SubTime(steps)
+        ReDim M.D(steps)
+
+        For j = 1 To steps
+            M.SubTime(j).Tm = j
+            M.SubTime(j).Interval = (j - 1) \ perUnit + 1
+            M.SubTime(j).Seg = (j - 1) Mod perUnit + 1
+            ReDim M.SubTime(j).Group(M.NumGroups)
+            For g = 1 To M.NumGroups
+                Dim loss As Double = If(g = 1, M.Loss1, M.Loss2)
+                Dim toTreatment As Double = If(g = 1, M.DropIn, 0.0)
+                Dim toControl As Double = If(g = 1, 0.0, M.NonCompliance)
+                Dim tr(states, states) As Double
+                FillTransitionRow(tr, 1, 3, M.Haz1 * dt, 2, toTreatment * dt, loss * dt)
+                FillTransitionRow(tr, 2, 3, M.Haz2 * dt, 1, toControl * dt, loss * dt)
+                tr(3, 3) = 1.0
+                tr(4, 4) = 1.0
+                With M.SubTime(j).Group(g)
+                    .T = tr
+                    ReDim .T0(states)
+                    If g = 1 Then .T0(1) = 1.0 Else .T0(2) = 1.0
+                    ReDim .OtherProbs(states)
+                End With
+            Next g
+        Next j
+    End Sub
+
+    ''' <summary>
+    ''' Row from of a transition matrix for an at-risk state: the event, switch and loss rates
+    ''' (already multiplied by the step length) compete as exponential risks, and the rest stays.
+    ''' </summary>
+    Private Sub FillTransitionRow(ByRef tr(,) As Double, ByVal from As Integer, ByVal eventState As Integer, ByVal eventRate As Double,
+                                  ByVal switchState As Integer, ByVal switchRate As Double, ByVal lossRate As Double)
+        Dim totalRate As Double = eventRate + switchRate + lossRate
+        If totalRate <= 0.0 Then
+            tr(from, from) = 1.0
+            Exit Sub
+        End If
+        Dim leave As Double = 1.0 - Math.Exp(-totalRate)
+        tr(from, eventState) = leave * eventRate / totalRate
+        tr(from, switchState) = leave * switchRate / totalRate
+        tr(from, 4) = leave * lossRate / totalRate
+        tr(from, from) = 1.0 - leave
+    End Sub
+
+    ''' <summary>
+    ''' Second half of the Markov description: runs each group's state distribution through the
+    ''' sub-intervals of M. Administrative censoring follows uniform accrual over NumAccrual time units
+    ''' and NumFollowup further units: at time t a share min(1, (NumAccrual + NumFollowup - t) /
+    ''' NumAccrual) of the patients is still under observation once t passes NumFollowup. For each
+    ''' step, phi is the control-to-treatment ratio of patients at risk (allocated N1 : N2), theta the
+    ''' ratio of the treatment to the control hazard among them, rho the step's share of all events,
+    ''' gamma = phi theta / (1 + phi theta) - phi / (1 + phi) and eta = phi / (1 + phi)^2. With WtFlag
+    ''' 1 the step weights come from T.Wt (1 where missing), otherwise they are 1. T receives the event
+    ''' probabilities PC (control) and PE (treatment), PDeaths, SumRhoGamma = sum w rho gamma,
+    ''' SumRhoNeta = sum w^2 rho eta, SumRhoNeta2 = sum rho eta, and DGamma, DPhi (sum rho phi / (1 +
+    ''' phi)) and DPhiTheta (sum rho phi theta / (1 + phi theta)).
+    ''' </summary>
+    Public Sub ComputeMarkovProbabilities(ByRef T As PowerTypes.LogRank3Type, ByRef M As PowerTypes.MarkovType)
+        Dim steps As Integer = M.NumSubTimes
+        If steps < 1 OrElse M.SubTime Is Nothing Then Exit Sub
+        Dim perUnit As Integer = Math.Max(1, M.NumIntervals)
+        Dim dt As Double = 1.0 / perUnit
+        Dim accrual As Double = T.NumAccrual
+        Dim follow As Double = T.NumFollowup
+        Dim share1 As Double = 0.5
+        If T.N1 + T.N2 > 0.0 Then share1 = T.N1 / (T.N1 + T.N2)
+        Dim share2 As Double = 1.0 - share1
+        Dim dist(2, 4) As Double
+        Dim events(steps, 2) As Double
+        Dim phi(steps) As Double, theta(steps) As Double
+        Dim g As Integer, j As Integer, s As Integer, r As Integer
+        Dim totalEvents As Double = 0.0
+        Dim groupEvents(2) As Double
+
+        For g = 1 To 2
+            For s = 1 To 4
+                dist(g, s) = M.SubTime(1).Group(g).T0(s)
+            Next s
+        Next g
+
+        For j = 1 To steps
+            Dim tMid As Double = (j - 0.5) * dt
+            Dim observed As Double = 1.0
+            If tMid > follow Then
+                If accrual > 0.0 Then observed = Math.Max(0.0, (accrual + follow - tMid) / accrual) Else observed = 0.0
+            End If
+            Dim atRisk(2) As Double, hazard(2) As Double
+            For g = 1 To 2
+                Dim tr(,) As Double = M.SubTime(j).Group(g).T
+                Dim newDist(4) As Double
+                For s = 1 To 4
+                    For r = 1 To 4
+                        newDist(r) += dist(g, s) * tr(s, r)
+                    Next r
+                Next s
+                Dim stepEvents As Double = (newDist(3) - dist(g, 3)) * observed
+                atRisk(g) = (dist(g, 1) + dist(g, 2)) * observed
+                If dist(g, 1) + dist(g, 2) > 0.0 Then
+                    hazard(g) = (dist(g, 1) * M.Haz1 + dist(g, 2) * M.Haz2) / (dist(g, 1) + dist(g, 2))
+                End If
+                events(j, g) = stepEvents
+                groupEvents(g) += stepEvents
+                With M.SubTime(j).Group(g)
+                    .AtRisks = atRisk(g)
+                    .Active = dist(g, 1) + dist(g, 2)
+                    .Deaths = stepEvents
+                    .Censors = newDist(4) - dist(g, 4)
+                    .Hazard = hazard(g)
+                    .P = newDist(3)
+                End With
+                For s = 1 To 4
+                    dist(g, s) = newDist(s)
+                Next s
+            Next g
+            If atRisk(2) > 0.0 Then phi(j) = share1 * atRisk(1) / (share2 * atRisk(2))
+            If hazard(1) > 0.0 Then theta(j) = hazard(2) / hazard(1)
+            totalEvents += share1 * events(j, 1) + share2 * events(j, 2)
+        Next j
+
+        T.PC = groupEvents(1)
+        T.PE = groupEvents(2)
+        T.PDeaths = share1 * groupEvents(1) + share2 * groupEvents(2)
+        T.SumRhoGamma = 0.0
+        T.SumRhoNeta = 0.0
+        T.SumRhoNeta2 = 0.0
+        T.DPhi = 0.0
+        T.DPhiTheta = 0.0
+        For j = 1 To steps
+            Dim rho As Double = 0.0
+            If totalEvents > 0.0 Then rho = (share1 * events(j, 1) + share2 * events(j, 2)) / totalEvents
+            Dim weight As Double = 1.0
+            If T.WtFlag = 1 AndAlso T.Wt IsNot Nothing AndAlso j <= T.Wt.GetUpperBound(0) Then weight = T.Wt(j)
+            Dim p As Double = phi(j), pt As Double = phi(j) * theta(j)
+            Dim gamma As Double = pt / (1.0 + pt) - p / (1.0 + p)
+            Dim eta As Double = p / ((1.0 + p) * (1.0 + p))
+            With M.SubTime(j)
+                .Phi = p
+                .Theta = theta(j)
+                .Rho = rho
+                .Gamma = gamma
+                .Neta = eta
+                .Wt = weight
+            End With
+            M.D(j) = share1 * events(j, 1) + share2 * events(j, 2)
+            T.SumRhoGamma += weight * rho * gamma
+            T.SumRhoNeta += weight * weight * rho * eta
+            T.SumRhoNeta2 += rho * eta
+            T.DPhi += rho * p / (1.0 + p)
+            T.DPhiTheta += rho * pt / (1.0 + pt)
+        Next j
+        T.DGamma = T.SumRhoGamma
+    End Sub
+
 End Module

@@ -1218,4 +1218,175 @@ Partial Module MathHelpers
 
     End Sub
 
+    ''' <summary>
+    ''' Derivatives for a monotone piecewise cubic Hermite interpolant through (xValues(i),
+    ''' yValues(i)), i = 1..count, written to slopes(1..count). markers(1) and markers(2) choose the
+    ''' end conditions; 0 (what PrepareSplineWorkspace sets) uses the shape-preserving three-point
+    ''' formula at each end. Interior slopes are the Fritsch-Butland weighted harmonic mean of the
+    ''' neighbouring secants, and zero where the data turn or are flat, so the curve does not
+    ''' overshoot. workspace receives the interval widths and secants (1..count - 1). status is 0 on
+    ''' success, -1 for fewer than two points and -3 when the abscissas are not increasing.
+    ''' </summary>
+    Public Sub ComputeSplineSlopes(ByRef markers() As Integer, ByRef workspace() As Double, ByRef count As Integer, ByRef xValues() As Double, ByRef yValues() As Double, ByRef slopes() As Double, ByRef options As Integer, ByRef workSize As Integer, ByRef status As Integer)
+        Dim i As Integer
+        status = 0
+        If count < 2 Then
+            status = -1
+            Exit Sub
+        End If
+        For i = 2 To count
+            If xValues(i) <= xValues(i - 1) Then
+                status = -3
+                Exit Sub
+            End If
+        Next i
+        Dim h(count) As Double, delta(count) As Double
+        For i = 1 To count - 1
+            h(i) = xValues(i + 1) - xValues(i)
+            delta(i) = (yValues(i + 1) - yValues(i)) / h(i)
+        Next i
+        If workspace Is Nothing OrElse workspace.GetUpperBound(0) < 2 * count Then ReDim workspace(2 * count)
+        For i = 1 To count - 1
+            workspace(i) = h(i)
+            workspace(count + i) = delta(i)
+        Next i
+        If slopes Is Nothing OrElse slopes.GetUpperBound(0) < count Then ReDim Preserve slopes(count)
+        If count = 2 Then
+            slopes(1) = delta(1)
+            slopes(2) = delta(1)
+            Exit Sub
+        End If
+        ' Interior points.
+        For i = 2 To count - 1
+            If delta(i - 1) * delta(i) <= 0.0 Then
+                slopes(i) = 0.0
+            Else
+                Dim hSum As Double = h(i - 1) + h(i)
+                Dim w1 As Double = (hSum + h(i - 1)) / (3.0 * hSum)
+                Dim w2 As Double = (hSum + h(i)) / (3.0 * hSum)
+                Dim dMax As Double = Math.Max(Math.Abs(delta(i - 1)), Math.Abs(delta(i)))
+                Dim dMin As Double = Math.Min(Math.Abs(delta(i - 1)), Math.Abs(delta(i)))
+                Dim ratio1 As Double = delta(i - 1) / dMax
+                Dim ratio2 As Double = delta(i) / dMax
+                slopes(i) = dMin / (w1 * ratio1 + w2 * ratio2)
+            End If
+        Next i
+        ' End points: three-point formula, kept shape-preserving.
+        slopes(1) = EndSlope(h(1), h(2), delta(1), delta(2))
+        slopes(count) = EndSlope(h(count - 1), h(count - 2), delta(count - 1), delta(count - 2))
+        If markers IsNot Nothing AndAlso markers.GetUpperBound(0) >= 2 Then
+            ' A marker of 1 asks for the plain secant at that end instead.
+            If markers(1) = 1 Then slopes(1) = delta(1)
+            If markers(2) = 1 Then slopes(count) = delta(count - 1)
+        End If
+    End Sub
+
+    Private Function EndSlope(ByVal h1 As Double, ByVal h2 As Double, ByVal d1 As Double, ByVal d2 As Double) As Double
+        Dim slope As Double = ((2.0 * h1 + h2) * d1 - h1 * d2) / (h1 + h2)
+        If Math.Sign(slope) <> Math.Sign(d1) Then Return 0.0
+        If Math.Sign(d1) <> Math.Sign(d2) AndAlso Math.Abs(slope) > Math.Abs(3.0 * d1) Then Return 3.0 * d1
+        Return slope
+    End Function
+
+    ''' <summary>
+    ''' Least-squares polynomial through (xData(i), yData(i)), i = 1..count, of degree
+    ''' settings.Option1 + 1 (at most count - 1 and at most 6), evaluated at settings.NumCalcs evenly
+    ''' spaced abscissas from low to high into xOut and yOut (1-based). status is 0 when the curve
+    ''' was computed and 1 when there are too few points, too few output points or the normal
+    ''' equations are singular.
+    ''' </summary>
+    Public Sub GetCalcXY(ByVal count As Integer, ByVal settings As ChartModel.LineType, ByVal low As Double, ByVal high As Double, ByVal xData() As Double, ByVal yData() As Double, ByRef xOut() As Double, ByRef yOut() As Double, ByRef status As Integer)
+        Dim degree As Integer = Math.Min(Math.Min(settings.Option1 + 1, count - 1), 6)
+        Dim outCount As Integer = settings.NumCalcs
+        status = 1
+        If degree < 1 Or outCount < 2 Then Exit Sub
+        ' Centre and scale x to keep the normal equations well conditioned.
+        Dim center As Double = 0.0, spread As Double = 0.0
+        Dim i As Integer, j As Integer, k As Integer
+        For i = 1 To count
+            center += xData(i)
+        Next i
+        center /= count
+        For i = 1 To count
+            spread = Math.Max(spread, Math.Abs(xData(i) - center))
+        Next i
+        If spread = 0.0 Then Exit Sub
+        Dim size As Integer = degree + 1
+        Dim a(size, size + 1) As Double
+        For i = 1 To count
+            Dim u As Double = (xData(i) - center) / spread
+            Dim powers(2 * degree) As Double
+            powers(0) = 1.0
+            For k = 1 To 2 * degree
+                powers(k) = powers(k - 1) * u
+            Next k
+            For j = 0 To degree
+                For k = 0 To degree
+                    a(j + 1, k + 1) += powers(j + k)
+                Next k
+                a(j + 1, size + 1) += powers(j) * yData(i)
+            Next j
+        Next i
+        ' Gaussian elimination with partial pivoting.
+        For j = 1 To size
+            Dim pivot As Integer = j
+            For k = j + 1 To size
+                If Math.Abs(a(k, j)) > Math.Abs(a(pivot, j)) Then pivot = k
+            Next k
+            If Math.Abs(a(pivot, j)) < 0.000000000001 Then Exit Sub
+            If pivot <> j Then
+                For k = 1 To size + 1
+                    Dim swap As Double = a(j, k) : a(j, k) = a(pivot, k) : a(pivot, k) = swap
+                Next k
+            End If
+            For k = j + 1 To size
+                Dim factor As Double = a(k, j) / a(j, j)
+                For i = j To size + 1
+                    a(k, i) -= factor * a(j, i)
+                Next i
+            Next k
+        Next j
+        Dim coefficients(size) As Double
+        For j = size To 1 Step -1
+            Dim sum As Double = a(j, size + 1)
+            For k = j + 1 To size
+                sum -= a(j, k) * coefficients(k)
+            Next k
+            coefficients(j) = sum / a(j, j)
+        Next j
+        xOut = New Double(outCount) {}
+        yOut = New Double(outCount) {}
+        For i = 1 To outCount
+            Dim x As Double = low + (high - low) * (i - 1) / (outCount - 1)
+            Dim u As Double = (x - center) / spread
+            Dim value As Double = 0.0
+            For k = size To 1 Step -1
+                value = value * u + coefficients(k)
+            Next k
+            xOut(i) = x
+            yOut(i) = value
+        Next i
+        status = 0
+    End Sub
+
+    ''' <summary>
+    ''' Major tick increment for an axis spanning range: the range rounded to a nice number and
+    ''' split into ten, rounded again to a nice number. decimals at 0 or above rounds the increment
+    ''' to that many decimals (never to zero); a negative mode lets a rounded increment stay below
+    ''' the nice value, otherwise it is raised to the next multiple of 10^-decimals.
+    ''' </summary>
+    Public Function akhs(ByVal range As Double, ByVal decimals As Integer, ByVal mode As Integer) As Double
+        range = Math.Abs(range)
+        If range = 0.0 Then Return 1.0
+        Dim increment As Double = NiceNumberCeiling(NiceNumberCeiling(range, ConstantTable2.ConstantHashValue(0)) / 10.0, ConstantTable2.ConstantHashValue(1))
+        If decimals >= 0 AndAlso decimals <= 15 Then
+            Dim unit As Double = Math.Pow(10.0, -decimals)
+            Dim rounded As Double = Math.Round(increment / unit) * unit
+            If mode >= 0 AndAlso rounded < increment Then rounded += unit
+            If rounded < unit Then rounded = unit
+            increment = rounded
+        End If
+        Return increment
+    End Function
+
 End Module

@@ -89,4 +89,26 @@ Partial Module MichaelisMentenSolver
     Constant = ConstantTable2.ConstantKeyValue(9)
     Mark = ConstantTable2.ConstantKeyValue(9)
   End Sub    '       MichaelisMentenSolver.ReadMichaelisMentenDetail
+
+  ''' <summary>
+  ''' Splits the total n over groups: allocType 0 gives equal groups, any other value divides n in
+  ''' proportion to ratios(1..groups). sizes(0) receives the total and sizes(1..groups) the group
+  ''' sizes, which are not rounded. Ratios that are missing or sum to zero fall back to equal groups.
+  ''' </summary>
+  Private Sub ComputeGroupSizes(ByVal allocType As Integer, ByVal n As Double, ByVal groups As Integer, ByRef ratios() As Double, ByRef sizes() As Double)
+    Dim i As Integer
+    Dim ratioSum As Double = 0.0
+    If groups < 1 Then Exit Sub
+    ReDim sizes(groups)
+    If allocType <> 0 AndAlso ratios IsNot Nothing AndAlso ratios.GetUpperBound(0) >= groups Then
+      For i = 1 To groups
+        ratioSum += ratios(i)
+      Next i
+    End If
+    For i = 1 To groups
+      If ratioSum > 0.0 Then sizes(i) = n * ratios(i) / ratioSum Else sizes(i) = n / groups
+    Next i
+    sizes(0) = n
+  End Sub
+
 End Module    '       MichaelisMentenSolver

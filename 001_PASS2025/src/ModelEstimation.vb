@@ -288,17 +288,17 @@ SkipOffDiagonal:
 				If Len(a.FormError) > 0 Then Exit Sub
 				a.LastObj = a.Nr.LastLike
 				sLogInfo = ""
-				sLogInfo = sLogInfo & "After Iteration " & CStr(a.Nr.Likelihood) & bom.amt_Renamed
-				sLogInfo = "PANEL " & CStr(a.SimNo) & bom.amt_Renamed & " Common Factor Simulation Summary " & " Iteration: " & CStr(i) & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed
-				sLogInfo = sLogInfo & "Best Likelihood: " & CStr(a.Nr.BestLike) & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed
+				sLogInfo = sLogInfo & "After Iteration " & CStr(a.Nr.Likelihood) & vbCrLf
+				sLogInfo = "PANEL " & CStr(a.SimNo) & vbCrLf & " Common Factor Simulation Summary " & " Iteration: " & CStr(i) & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf
+				sLogInfo = sLogInfo & "Best Likelihood: " & CStr(a.Nr.BestLike) & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf
 				' This test comes before the notes are written, so the converging scoring
 				' iteration is not logged.
 				If a.Pool(j).HyData.ConvHRel < a.DE.MinObj Then Exit For
 				RichTextFormatter.InsertTaggedText(b.RichTextBox_Notes, sLogInfo)
-				sLogInfo = sLogInfo & "LastLike: " & CStr(a.Nr.LastLike) & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed & "Scaled BestLike = " & CStr(ConstantTable2.ConstantKeyValue(48) * a.Nr.BestLike)
+				sLogInfo = sLogInfo & "LastLike: " & CStr(a.Nr.LastLike) & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf & "Scaled BestLike = " & CStr(ConstantTable2.ConstantKeyValue(48) * a.Nr.BestLike)
 			Next i
 		End If
 		'tried BFGS method
@@ -314,13 +314,13 @@ SkipOffDiagonal:
 				If Len(a.FormError) > 0 Then Exit Sub
 				a.LastObj = a.Nr.LastLike
 
-				sLogInfo = "PANEL " & CStr(a.SimNo) & bom.amt_Renamed & " Common Factor Simulation Summary " & " Iteration: " & CStr(i) & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed
-				sLogInfo = sLogInfo & "After Iteration " & CStr(a.Nr.Likelihood) & bom.amt_Renamed
-				sLogInfo = sLogInfo & "LastLike: " & CStr(a.Nr.LastLike) & bom.amt_Renamed
-				sLogInfo = sLogInfo & "Best Likelihood: " & CStr(a.Nr.BestLike) & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed
-				sLogInfo = sLogInfo & bom.amt_Renamed & "Scaled BestLike = " & CStr(ConstantTable2.ConstantKeyValue(48) * a.Nr.BestLike)
+				sLogInfo = "PANEL " & CStr(a.SimNo) & vbCrLf & " Common Factor Simulation Summary " & " Iteration: " & CStr(i) & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf
+				sLogInfo = sLogInfo & "After Iteration " & CStr(a.Nr.Likelihood) & vbCrLf
+				sLogInfo = sLogInfo & "LastLike: " & CStr(a.Nr.LastLike) & vbCrLf
+				sLogInfo = sLogInfo & "Best Likelihood: " & CStr(a.Nr.BestLike) & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf
+				sLogInfo = sLogInfo & vbCrLf & "Scaled BestLike = " & CStr(ConstantTable2.ConstantKeyValue(48) * a.Nr.BestLike)
 				RichTextFormatter.InsertTaggedText(b.RichTextBox_Notes, sLogInfo)
 				sLogInfo = ""
 				' Here the notes are written before the convergence test, so every Newton-type

@@ -191,9 +191,9 @@ Module ModelMatrixBuilder
 
         End With
 
-        ' ComputeTermEffect reads the deviations above, so it must run last.
+        ' AdjustTermMeans reads the deviations above, so it must run last.
         For t = 1 To 15
-            MeanEffectAdjuster.ComputeTermEffect(t, MxM)
+            MeanEffectAdjuster.AdjustTermMeans(t, MxM)
         Next t
 
     End Sub

@@ -427,13 +427,13 @@ Module PenGeometry
 
     ''' <summary>
     ''' Returns Tickmark.Length only when the tick is active and its Position passes
-    ''' ChartHelpers.IsBetween for ConstantHashValue(0) to ConstantHashValue(2). Every other tick
+    ''' PlotDrawingHelpers.IsBetween for ConstantHashValue(0) to ConstantHashValue(2). Every other tick
     ''' contributes ConstantHashValue(0).
     ''' </summary>
     Public Function GetTickmarkLength(ByVal Tickmark As ChartModel.TickmarkStructure) As Integer
         Dim TickLength As Integer = ConstantTable2.ConstantHashValue(0)
         If Tickmark.Active <> ConstantTable2.ConstantHashValue(0) Then
-            If ChartHelpers.IsBetween(Tickmark.Position, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(2)) Then
+            If PlotDrawingHelpers.IsBetween(Tickmark.Position, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(2)) Then
                 TickLength = Tickmark.Length
             End If
         End If

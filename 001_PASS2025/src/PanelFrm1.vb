@@ -61,7 +61,9 @@ Partial Public Class PanelFrm
     End Sub
 
     Private Sub OnShowAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles binz.Click
-        ResourceBootstrap.aikd()
+        Using about As New AboutFrm
+            about.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub OnShowCaptionClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tools_Spreadsheet.Click

@@ -84,7 +84,7 @@ Module PlotStyleSetters
 				' must change together.
 				Case ConstantTable2.ConstantHashValue(1636)
 					With FormRegistry.AppState.BorderBoxForm
-						._lineGroupSettings = settings.Clone
+						._lineGroups = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(1636) + 1
@@ -96,17 +96,17 @@ Module PlotStyleSetters
 					End With
 				Case ConstantTable2.ConstantHashValue(1636) + 2
 					With FormRegistry.AppState.BorderDTraceForm
-						._lineGroupSettings = settings.Clone
+						._lineGroups = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(1636) + 3
 					With FormRegistry.AppState.BorderHistoForm
-						._lineGroupSettings = settings.Clone
+						._lineGroups = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(3370)
 					With FormRegistry.AppState.LineFormatForm
-						._lineGroupsStructure2 = settings.Clone
+						._lineGroups2 = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(1988)
@@ -196,12 +196,12 @@ Module PlotStyleSetters
 					End With
 				Case ConstantTable2.ConstantHashValue(1636) + 2
 					With FormRegistry.AppState.BorderDTraceForm
-						._fillSettings = settings.Clone
+						._fill = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(1636) + 3
 					With FormRegistry.AppState.BorderHistoForm
-						._fillSettings = settings.Clone
+						._fill = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(3206)
@@ -216,7 +216,7 @@ Module PlotStyleSetters
 					End With
 				Case ConstantTable2.ConstantHashValue(1987)
 					With FormRegistry.AppState.TickmarksForm
-						._fill = settings.Clone
+						.TheFill = settings.Clone
 						.GhostReset()
 					End With
 				Case ConstantTable2.ConstantHashValue(1988)

@@ -404,4 +404,13 @@ Partial Module PoissonSolver6
 
     End Sub
 
+    ''' <summary>
+    ''' True once the size from the first bound, a, no longer exceeds the size the second bound, b,
+    ''' allows; the searches over the critical count stop at the first count where this holds and
+    ''' take a, rounded up, as N.
+    ''' </summary>
+    Private Function SampleSizesMatch(ByVal a As Double, ByVal b As Double) As Boolean
+        Return a <= b
+    End Function
+
 End Module

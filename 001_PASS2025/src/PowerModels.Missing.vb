@@ -229,4 +229,67 @@ Partial Module PowerModels
         Public Options As Integer
     End Structure
 
+    Partial Structure DataPoint
+        ' ChartCalculations reads each factor's number of levels as aoow (levels - 1 gives its degrees of
+        ' freedom, the product of the levels is taken from N): the factor's group count.
+        Public Property aoow As Integer
+            Get
+                Return NumGroups
+            End Get
+            Set(value As Integer)
+                NumGroups = value
+            End Set
+        End Property
+    End Structure
+
+    Partial Structure ChartOptions
+        ' AllocateOptionArrays sizes these next to C, X and P with the lengths AllocateChartArrays gives
+        ' ChartData's aosf, aoul and aouz .. aovb. The names run in step with the declaration here as they do
+        ' in ChartData: Texts1 is aoxc, Items aozh, and Texts2 .. Texts4 are aozu .. aozw (T2 keeps its own).
+        Public Property aoxc As String()
+            Get
+                Return Texts1
+            End Get
+            Set(value As String())
+                Texts1 = value
+            End Set
+        End Property
+
+        Public Property aozh As Object()
+            Get
+                Return Items
+            End Get
+            Set(value As Object())
+                Items = value
+            End Set
+        End Property
+
+        Public Property aozu As String()
+            Get
+                Return Texts2
+            End Get
+            Set(value As String())
+                Texts2 = value
+            End Set
+        End Property
+
+        Public Property aozv As String()
+            Get
+                Return Texts3
+            End Get
+            Set(value As String())
+                Texts3 = value
+            End Set
+        End Property
+
+        Public Property aozw As String()
+            Get
+                Return Texts4
+            End Get
+            Set(value As String())
+                Texts4 = value
+            End Set
+        End Property
+    End Structure
+
 End Module

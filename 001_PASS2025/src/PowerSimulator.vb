@@ -313,8 +313,8 @@ Module PowerSimulator
                 SimB(k).MeanT = SimB(k).MeanT / NCnt
             Next 'k
 
-            Call SimulationHelpers.MeanCv(sd.NGroups, SimA)
-            Call SimulationHelpers.MeanCv(sd.NGroups, SimB)
+            Call SimulationHelpers.ComputeSigmaStats(sd.NGroups, SimA)
+            Call SimulationHelpers.ComputeSigmaStats(sd.NGroups, SimB)
 
             For J = 0 To sd.NumTests - 1
 

@@ -90,4 +90,63 @@ Partial Module PriorDistributionBuilder
 
     End Structure
 
+    Partial Public Structure BAPSubType
+
+        ''' <summary>
+        ''' Reads a prior from its screen block (see AddControls): the distribution list at
+        ''' listAddress gives PriorDistType (0 None, 1 Beta, 2 Gamma, 3 InvGamma, 4 Logistic,
+        ''' 5 LogNorm, 6 LogT, 7 Normal, 8 StudentT, 9 Triangle, 10 Uniform, 11 Weibull,
+        ''' 12 Custom1), and the entries from firstAddress + 1 on give its parameters into
+        ''' PriorParmsDbl from index 1, in the order ComputePriorProbabilities reads them: the
+        ''' distribution's own entries, then Min and Max for Beta (Triangle: Min, Mode, Max;
+        ''' Uniform: Min, Max), or the bounds type and the two bounds for the others. Custom1 reads
+        ''' the names of its two data columns into ColName(1) and (2). An entry that is not a
+        ''' number sets ErrFlag 11 and ErrMsg; reading goes on.
+        ''' </summary>
+        Public Sub ReadPriorParms(ByVal listAddress As Integer, ByVal firstAddress As Integer, ByRef panelObjects() As PassStructures.PanelObjType)
+            Dim parts As New List(Of Integer)
+            PriorDistType = CInt(panelObjects(listAddress).ValueArray(0))
+            Xstart = firstAddress
+            ConfigureDetailType(0)
+            Select Case PriorDistType
+                Case 0 : AddIndexes(parts, XNone)
+                Case 1 : AddIndexes(parts, XBeta) : AddIndexes(parts, XMinMax)
+                Case 2 : AddIndexes(parts, XGamma) : AddIndexes(parts, XBoundaries)
+                Case 3 : AddIndexes(parts, XInvGamma) : AddIndexes(parts, XBoundaries)
+                Case 4 : AddIndexes(parts, XLogistic) : AddIndexes(parts, XBoundaries)
+                Case 5 : AddIndexes(parts, XLogNorm) : AddIndexes(parts, XBoundaries)
+                Case 6 : AddIndexes(parts, XLogT) : AddIndexes(parts, XBoundaries)
+                Case 7 : AddIndexes(parts, XNormal) : AddIndexes(parts, XBoundaries)
+                Case 8 : AddIndexes(parts, XStudentT) : AddIndexes(parts, XBoundaries)
+                Case 9
+                    parts.Add(XMinMax.PointIndexes(1))
+                    AddIndexes(parts, XTriangle)
+                    parts.Add(XMinMax.PointIndexes(2))
+                Case 10 : AddIndexes(parts, XMinMax)
+                Case 11 : AddIndexes(parts, XWeibull) : AddIndexes(parts, XBoundaries)
+                Case 12
+                    ReDim ColName(2)
+                    ColName(1) = CStr(panelObjects(XCustom1.PointIndexes(1)).ValueArray(0))
+                    ColName(2) = CStr(panelObjects(XCustom1.PointIndexes(2)).ValueArray(0))
+            End Select
+            NPriorParms = parts.Count
+            ReDim PriorParmsDbl(NPriorParms)
+            For k As Integer = 1 To NPriorParms
+                Dim failed As Integer = 0
+                NumericHelpers.TryGetNumber(panelObjects(parts(k - 1)).ValueArray(0), PriorParmsDbl(k), failed)
+                If failed <> 0 Then
+                    ErrFlag = 11
+                    ErrMsg = StringTable.atpd(502239) & ParmSymbol & StringTable.atpd(502327)
+                End If
+            Next
+        End Sub
+
+        Private Shared Sub AddIndexes(ByVal parts As List(Of Integer), ByVal detail As BAPDetailType)
+            For i As Integer = 1 To detail.PointCount
+                parts.Add(detail.PointIndexes(i))
+            Next
+        End Sub
+
+    End Structure
+
 End Module

@@ -58,4 +58,54 @@ Partial Module RichTextFormatter
         RegisterHelpTargets(parent, kind)
     End Sub
 
+    ''' <summary>
+    ''' Formats the selected text of the rich text box the sender is (or, for another control,
+    ''' the notes box of the sender's panel window) in the style of kind as SetRunFont sizes it
+    ''' (1 title, 2 note, 0 and others normal), in the matching colour. Returns the number of
+    ''' characters formatted; 0 when there is no box or no selection.
+    ''' </summary>
+    Friend Function ApplyFormatting(ByVal sender As Object, ByVal kind As Integer) As Integer
+        Dim box As RichTextBox = TryCast(sender, RichTextBox)
+        If box Is Nothing AndAlso TypeOf sender Is Control Then
+            Dim panel As PASS_2025.PanelFrm = TryCast(CType(sender, Control).FindForm(), PASS_2025.PanelFrm)
+            If panel IsNot Nothing Then box = panel.RichTextBox_Notes
+        End If
+        If box Is Nothing OrElse box.SelectionLength = 0 Then Return 0
+        Dim run As New TextRun
+        Dim runColor As Color = If(kind = 1, TitleColor, If(kind = 2, NoteColor, BodyColor))
+        SetRunFont(run, kind, runColor, If(kind = 1, FontStyle.Bold, FontStyle.Regular), fontSize:=ConstantTable2.FloatConstant(15))
+        box.SelectionFont = run.RunFont
+        box.SelectionColor = run.ForeColor
+        Return box.SelectionLength
+    End Function
+
+    ''' <summary>
+    ''' Appends state.Text to the end of box: numbered references are filled in from
+    ''' GlobalState.Messages (ReplaceReferences source 1), the markup tags are taken out
+    ''' (ParseMarkup), and the text is written as one normal run in the body font and colour.
+    ''' state.Text keeps the text as written and state.Runs(1) the run. A missing or closed box
+    ''' gets nothing.
+    ''' </summary>
+    Friend Sub RenderFormattedText(ByRef box As RichTextBox, ByRef state As FormatState)
+        If box Is Nothing OrElse box.IsDisposed Then Exit Sub
+        Dim text As String = If(state.Text, "")
+        Dim matches As MatchInfo
+        ReplaceReferences(text, 1)
+        ParseMarkup(text, matches, box)
+        Dim run As New TextRun
+        run.Text = text
+        SetRunFont(run, 0, BodyColor, FontStyle.Regular, fontSize:=ConstantTable2.FloatConstant(15))
+        run.Offset = box.TextLength
+        box.SelectionStart = box.TextLength
+        box.SelectionLength = 0
+        box.SelectionFont = run.RunFont
+        box.SelectionColor = run.ForeColor
+        box.AppendText(text)
+        box.ScrollToCaret()
+        state.Text = text
+        state.RunCount = 1
+        ReDim state.Runs(1)
+        state.Runs(1) = run
+    End Sub
+
 End Module

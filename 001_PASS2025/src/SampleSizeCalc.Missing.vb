@@ -98,4 +98,21 @@ Partial Friend Module SampleSizeCalc
         End Property
     End Structure
 
+    ''' <summary>
+    ''' Offset of group index's entries in the panel table: LoadPanelColumn, which reads by offset,
+    ''' records the group as offset - ConstantHashValue(48), so the offset is the group index plus
+    ''' ConstantHashValue(48).
+    ''' </summary>
+    Public Function GetPanelOffset(ByVal index As Integer) As Integer
+        Return index + ConstantTable2.ConstantHashValue(48)
+    End Function
+
+    ''' <summary>
+    ''' Group a scaled value refers to (Detail.Bucket) from the position chosen in its group list,
+    ''' which starts at 0 for group 1.
+    ''' </summary>
+    Public Function GetBucket(ByVal selection As Integer) As Integer
+        Return selection + ConstantTable2.ConstantHashValue(1)
+    End Function
+
 End Module

@@ -247,8 +247,8 @@ Partial Module SimulationHelpers
                 SimData(Grp).MeanT = SimData(Grp).MeanT / NewN
                 SimRUTData(Grp).MeanT = SimRUTData(Grp).MeanT / NewN
             Next Grp
-            SortSimData(Setup.NGroups, SimData)
-            SortSimData(Setup.NGroups, SimRUTData)
+            ComputeSigmaStats(Setup.NGroups, SimData)
+            ComputeSigmaStats(Setup.NGroups, SimRUTData)
             For Test = 0 To Setup.NumTests - 1
                 If Setup.TestActive(Test) <> 0 Then
                     For Grp1 = 1 To Setup.NGroups - 1

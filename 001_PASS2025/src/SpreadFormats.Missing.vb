@@ -62,4 +62,39 @@ Partial Friend Module SpreadFormats
     ''' </summary>
     Public ReadOnly achk As String = ControlChars.Quote
 
+    ''' <summary>
+    ''' The conditional rules of a cell style under the names the colour lookup
+    ''' (SpreadSheetHelpers.FindNamedColor) reads: Entries are the Rules, used from index 1, and
+    ''' EntryCount is the last index (0 for a style without rules).
+    ''' </summary>
+    Partial Public Structure RuleStyle
+        Public ReadOnly Property Entries As ConditionalRule()
+            Get
+                Return Rules
+            End Get
+        End Property
+
+        Public ReadOnly Property EntryCount As Integer
+            Get
+                If Rules Is Nothing Then Return 0
+                Return Math.Max(0, Rules.GetUpperBound(0))
+            End Get
+        End Property
+    End Structure
+
+    ''' <summary>A rule's colour and its name (Text) as the colour lookup reads them.</summary>
+    Partial Public Structure ConditionalRule
+        Public ReadOnly Property EntryColor As Color
+            Get
+                Return RuleColor
+            End Get
+        End Property
+
+        Public ReadOnly Property EntryName As String
+            Get
+                Return Text
+            End Get
+        End Property
+    End Structure
+
 End Module

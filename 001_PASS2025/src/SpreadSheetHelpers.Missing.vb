@@ -65,4 +65,27 @@ Partial Friend Module SpreadSheetHelpers
         style.Precision = decimals
     End Sub
 
+    ''' <summary>
+    ''' True when a cell value meets a conditional rule: a number (numeric text included) compared
+    ''' with Value1 by Operator1; Between and NotBetween take the range Value1 to Value2 (either
+    ''' order, ends included). A value that is not a number meets no rule.
+    ''' </summary>
+    Public Function MatchesEntry(ByVal value As Object, ByVal entry As SpreadFormats.ConditionalRule) As Boolean
+        If value Is Nothing OrElse Not IsNumeric(value) Then Return False
+        Dim v As Double = CDbl(value)
+        Dim low As Double = Math.Min(entry.Value1, entry.Value2)
+        Dim high As Double = Math.Max(entry.Value1, entry.Value2)
+        Select Case entry.Operator1
+            Case FarPoint.Win.Spread.ComparisonOperator.EqualTo : Return v = entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.NotEqualTo : Return v <> entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.GreaterThan : Return v > entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.GreaterThanOrEqualTo : Return v >= entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.LessThan : Return v < entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.LessThanOrEqualTo : Return v <= entry.Value1
+            Case FarPoint.Win.Spread.ComparisonOperator.Between : Return v >= low AndAlso v <= high
+            Case FarPoint.Win.Spread.ComparisonOperator.NotBetween : Return v < low OrElse v > high
+        End Select
+        Return False
+    End Function
+
 End Module

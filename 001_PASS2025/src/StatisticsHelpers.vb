@@ -1261,4 +1261,118 @@ Partial Friend Module StatisticsHelpers
             Ratio = ConstantTable2.ConstantKeyValue(9)
         End If
     End Sub
+
+    ''' <summary>Sample size and alpha of the normality-test trials, set by PrepareTestSettings.</summary>
+    Private TrialSampleSize As Integer
+    Private TrialAlpha As Double
+
+    ''' <summary>
+    ''' Records the sample size and significance level that EvaluateTrialTests uses for the trials
+    ''' that follow.
+    ''' </summary>
+    Public Sub PrepareTestSettings(ByVal sampleSize As Integer, ByVal alpha As Double)
+        TrialSampleSize = sampleSize
+        TrialAlpha = alpha
+    End Sub
+
+    ''' <summary>
+    ''' Runs the normality tests firstTest .. NumTests of GlobalState.States(0) on data(1..n) and
+    ''' sets, per test, computed = 1 when the test could be formed and rejected = 1 when its p-value
+    ''' is below alpha (PrepareTestSettings), both 0 otherwise; the two arrays are allocated here. The
+    ''' tests are 0 Shapiro-Wilk (ComputeSignificanceBounds), 1 Anderson-Darling
+    ''' (ComputeTestStatistics with the sample mean and standard deviation), 2 D'Agostino skewness,
+    ''' 3 Anscombe-Glynn kurtosis, 4 the D'Agostino-Pearson omnibus of the two and 5 Jarque-Bera.
+    ''' Other test numbers are not computed. A test whose NMin/NMax range is set and excludes n is
+    ''' not computed either.
+    ''' </summary>
+    Public Sub EvaluateTrialTests(ByVal firstTest As Integer, ByVal n As Integer, ByRef data() As Double, ByRef computed() As Integer, ByRef rejected() As Integer)
+        Dim numTests As Integer = GlobalState.States(ConstantTable2.ConstantHashValue(0)).NumTests
+        computed = New Integer(numTests) {}
+        rejected = New Integer(numTests) {}
+        If n < 3 Then Exit Sub
+        Dim sorted(n) As Double
+        Dim i As Integer
+        For i = 1 To n
+            sorted(i) = data(i)
+        Next i
+        Array.Sort(sorted, 1, n)
+        Dim mean As Double = 0.0
+        For i = 1 To n
+            mean += sorted(i)
+        Next i
+        mean /= n
+        Dim m2 As Double = 0.0, m3 As Double = 0.0, m4 As Double = 0.0
+        For i = 1 To n
+            Dim d As Double = sorted(i) - mean
+            m2 += d * d : m3 += d * d * d : m4 += d * d * d * d
+        Next i
+        m2 /= n : m3 /= n : m4 /= n
+        Dim sd As Double = Math.Sqrt(m2 * n / (n - 1))
+        Dim skew As Double = 0.0, kurt As Double = 0.0
+        If m2 > 0.0 Then
+            skew = m3 / Math.Pow(m2, 1.5)
+            kurt = m4 / (m2 * m2)
+        End If
+        Dim zSkew As Double = SkewnessZ(n, skew)
+        Dim zKurt As Double = KurtosisZ(n, kurt)
+
+        Dim test As Integer
+        For test = Math.Max(0, firstTest) To numTests
+            Dim pValue As Double = -1.0
+            With GlobalState.States(ConstantTable2.ConstantHashValue(0)).NTest(test)
+                If .NMax > 0 AndAlso (n < .NMin Or n > .NMax) Then Continue For
+            End With
+            Select Case test
+                Case 0
+                    Dim w As Double, z As Double, status As Integer
+                    ComputeSignificanceBounds(n, sorted, w, pValue, z, status)
+                    If status <> ConstantTable2.ConstantHashValue(1) Then pValue = -1.0
+                Case 1
+                    If sd > 0.0 Then
+                        Dim ratio As Double, candidate As Integer
+                        ComputeTestStatistics(n, sorted, mean, sd, ratio, pValue, candidate)
+                    End If
+                Case 2
+                    If n >= 8 And m2 > 0.0 Then pValue = 2.0 * (1.0 - NumericalMethods.NormalCdf(Math.Abs(zSkew)))
+                Case 3
+                    If n >= 20 And m2 > 0.0 Then pValue = 2.0 * (1.0 - NumericalMethods.NormalCdf(Math.Abs(zKurt)))
+                Case 4
+                    If n >= 20 And m2 > 0.0 Then pValue = Math.Exp(-(zSkew * zSkew + zKurt * zKurt) / 2.0)
+                Case 5
+                    If m2 > 0.0 Then pValue = Math.Exp(-(n / 6.0 * (skew * skew + (kurt - 3.0) * (kurt - 3.0) / 4.0)) / 2.0)
+            End Select
+            If pValue >= 0.0 Then
+                computed(test) = 1
+                If pValue < TrialAlpha Then rejected(test) = 1
+            End If
+        Next test
+    End Sub
+
+    ''' <summary>D'Agostino's normal approximation to the sample skewness.</summary>
+    Private Function SkewnessZ(ByVal n As Integer, ByVal skew As Double) As Double
+        Dim y As Double = skew * Math.Sqrt((n + 1.0) * (n + 3.0) / (6.0 * (n - 2.0)))
+        Dim beta2 As Double = 3.0 * (n * n + 27.0 * n - 70.0) * (n + 1.0) * (n + 3.0) / ((n - 2.0) * (n + 5.0) * (n + 7.0) * (n + 9.0))
+        Dim w2 As Double = -1.0 + Math.Sqrt(2.0 * (beta2 - 1.0))
+        If w2 <= 1.0 Then Return 0.0
+        Dim delta As Double = 1.0 / Math.Sqrt(Math.Log(Math.Sqrt(w2)))
+        Dim alpha As Double = Math.Sqrt(2.0 / (w2 - 1.0))
+        Dim ratio As Double = y / alpha
+        Return delta * Math.Log(ratio + Math.Sqrt(ratio * ratio + 1.0))
+    End Function
+
+    ''' <summary>Anscombe-Glynn normal approximation to the sample kurtosis.</summary>
+    Private Function KurtosisZ(ByVal n As Integer, ByVal kurt As Double) As Double
+        Dim expected As Double = 3.0 * (n - 1.0) / (n + 1.0)
+        Dim variance As Double = 24.0 * n * (n - 2.0) * (n - 3.0) / ((n + 1.0) * (n + 1.0) * (n + 3.0) * (n + 5.0))
+        If variance <= 0.0 Then Return 0.0
+        Dim x As Double = (kurt - expected) / Math.Sqrt(variance)
+        Dim root As Double = 6.0 * (n * n - 5.0 * n + 2.0) / ((n + 7.0) * (n + 9.0)) * Math.Sqrt(6.0 * (n + 3.0) * (n + 5.0) / (n * (n - 2.0) * (n - 3.0)))
+        Dim a As Double = 6.0 + 8.0 / root * (2.0 / root + Math.Sqrt(1.0 + 4.0 / (root * root)))
+        Dim denominator As Double = 1.0 + x * Math.Sqrt(2.0 / (a - 4.0))
+        If denominator = 0.0 Then Return 0.0
+        Dim cube As Double = (1.0 - 2.0 / a) / denominator
+        Dim term As Double = Math.Sign(cube) * Math.Pow(Math.Abs(cube), 1.0 / 3.0)
+        Return ((1.0 - 2.0 / (9.0 * a)) - term) / Math.Sqrt(2.0 / (9.0 * a))
+    End Function
+
 End Module

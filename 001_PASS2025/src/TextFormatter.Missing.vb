@@ -70,4 +70,28 @@ Partial Module TextFormatter
         Next
     End Sub
 
+    ''' <summary>
+    ''' Formats a value with at least the decimals of lowPattern and at most those of
+    ''' highPattern: the value is formatted with highPattern and trailing zeros past the
+    ''' lowPattern places are dropped (with the decimal point when none is left). Values that are
+    ''' not numbers are formatted as FormatWithPattern does.
+    ''' </summary>
+    Public Function FormatRangeWithPattern(ByVal value As Object, ByVal lowPattern As String, ByVal highPattern As String) As String
+        Dim text As String = FormatWithPattern(value, highPattern)
+        If value Is Nothing OrElse Not IsNumeric(value) Then Return text
+        Dim separator As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+        Dim point As Integer = text.IndexOf(separator, StringComparison.Ordinal)
+        If point < 0 Then Return text
+        Dim lowPlaces As Integer = 0
+        Dim lowPoint As Integer = If(lowPattern, "").IndexOf("."c)
+        If lowPoint >= 0 Then lowPlaces = lowPattern.Length - lowPoint - 1
+        Dim keep As Integer = point + separator.Length + lowPlaces
+        Dim last As Integer = text.Length
+        While last > keep AndAlso text(last - 1) = "0"c
+            last -= 1
+        End While
+        If last = point + separator.Length Then last = point
+        Return text.Substring(0, last)
+    End Function
+
 End Module

@@ -52,5 +52,10 @@ Module TextScrambler
         Public Flag As Integer
         Public Entries() As TableEntry
         Public Total As Integer
+        ''' <summary>
+        ''' Number of groups the candidate points are dealt into (1 = no grouping): a point's group
+        ''' is its position after Gap taken modulo Period, with 0 standing for Period.
+        ''' </summary>
+        Public Period As Integer
     End Structure
 End Module

@@ -113,4 +113,12 @@ Partial Public Class TickmarksFrm
         TickStruct.Transparency = CInt(TransparencySpinBox.Value)
         LoadDrawingBox()
     End Sub
+    ''' <summary>
+    ''' The fill dialog has stored its result in TheFill: it becomes the tick fill and the preview
+    ''' is redrawn.
+    ''' </summary>
+    Public Sub GhostReset()
+        TickStruct.TickFill = TheFill.Clone
+        LoadDrawingBox()
+    End Sub
 End Class

@@ -90,6 +90,10 @@ Module TrialSimulator
         Dim Indent As Integer
         Dim Opacity As Integer
         Dim Extra As Integer
+        ''' <summary>
+        ''' 1 asks for the short report: the power footer then carries only its first note.
+        ''' </summary>
+        Dim Compact As Integer
     End Structure
     Private Sub SolveSampleSize(ByRef a1 As Double, ByRef a2 As Double, ByRef ES As Double, ByRef NS As Double, ByRef MaxIteration As Double, ByRef N As Double, ByRef Accuracy As Double, ByRef Zeta As Double, ByRef Bound As Double, ByRef ff As PASS_2025.PanelFrm)
         'Purpose: Iteratively re-solve until a solution is found
@@ -519,8 +523,8 @@ Module TrialSimulator
             MnY1Data(I).MeanT = MnY1Data(I).MeanT / CT1
             MnY2Data(I).MeanT = MnY2Data(I).MeanT / CT1
         Next I
-        SimulationHelpers.SummarizeGroups(ss.NGroups, MnY1Data)
-        SimulationHelpers.SummarizeGroups(ss.NGroups, MnY2Data)
+        SimulationHelpers.ComputeSigmaStats(ss.NGroups, MnY1Data)
+        SimulationHelpers.ComputeSigmaStats(ss.NGroups, MnY2Data)
         For IJ = 0 To ss.NumTests - 1
             If ss.TestActive(IJ) <> 0 Then
                 For I = 1 To ss.Con.NumContrasts

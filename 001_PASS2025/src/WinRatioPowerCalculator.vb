@@ -764,4 +764,25 @@ Midpoint:
         ' The midpoint is truncated toward zero, so with negative bounds it rounds up, not down.
         nextValue = Fix((lowerValue + upperValue) / ConstantTable2.ConstantKeyValue(8))
     End Sub
+
+    ''' <summary>
+    ''' Final pass of AllocateProportionally: every entry whose weight is positive but which was
+    ''' rounded to zero takes one unit from the largest entry that can spare one, so each weighted
+    ''' stratum keeps at least one subject. allocation(0) holds the total and is not changed.
+    ''' </summary>
+    Private Sub AdjustAllocation(ByVal count As Integer, ByRef allocation As Double(), ByRef weights As Double())
+        Dim index As Integer, donor As Integer
+        For index = 1 To count
+            If weights(index) > 0.0 AndAlso allocation(index) < 1.0 Then
+                donor = 0
+                For candidate As Integer = 1 To count
+                    If allocation(candidate) > 1.0 AndAlso (donor = 0 OrElse allocation(candidate) > allocation(donor)) Then donor = candidate
+                Next candidate
+                If donor = 0 Then Exit Sub
+                allocation(donor) -= 1.0
+                allocation(index) += 1.0
+            End If
+        Next index
+    End Sub
+
 End Module

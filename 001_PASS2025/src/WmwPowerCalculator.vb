@@ -749,4 +749,35 @@ Partial Friend Module WmwPowerCalculator
         EighthSlot = 8
     End Enum
 
+    ''' <summary>
+    ''' Splits total into count stratum sizes, sizes(1..count), in proportion to the shares
+    ''' proportions(1..count) (percentages or fractions: they are divided by their sum). Each size is
+    ''' rounded down and the units left over go one at a time to the stratum furthest below its exact
+    ''' share, so the sizes add back to total. Shares summing to zero give equal strata.
+    ''' </summary>
+    Private Sub AllocateSampleSizes(ByVal count As Integer, ByVal total As Double, ByRef proportions() As Double, ByRef sizes() As Double)
+        Dim i As Integer
+        Dim shareSum As Double = 0.0
+        Dim exact(count) As Double
+        Dim assigned As Double = 0.0
+        If count < 1 Then Exit Sub
+        If sizes Is Nothing OrElse sizes.GetUpperBound(0) < count Then ReDim Preserve sizes(count)
+        For i = 1 To count
+            shareSum += proportions(i)
+        Next i
+        For i = 1 To count
+            If shareSum > 0.0 Then exact(i) = total * proportions(i) / shareSum Else exact(i) = total / count
+            sizes(i) = Math.Floor(exact(i))
+            assigned += sizes(i)
+        Next i
+        Do While assigned < Math.Round(total)
+            Dim best As Integer = 1
+            For i = 2 To count
+                If exact(i) - sizes(i) > exact(best) - sizes(best) Then best = i
+            Next i
+            sizes(best) += 1.0
+            assigned += 1.0
+        Loop
+    End Sub
+
 End Module
