@@ -106,7 +106,7 @@ Partial Public Class BorderBoxFrm2
             AddHandler button.ButtonClicked, AddressOf OnButtonClicked
             AddHandler button.CustomButtonClicked, AddressOf OnCustomButtonClicked
         End If
-        ChartRenderer.ApplyLinePreset(ConstantTable2.GetValue(0), button, lines)
+        ChartRenderer.ApplyLineGroupsPreset(ConstantTable2.GetValue(0), button, lines)
 
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class BorderBoxFrm2
     ''' </summary>
     Private Sub ResetSplitter(ByVal sender As Object, ByVal e As EventArgs)
 
-        ChartRenderer.SetSplitterDistance(_splitterDistance, MainSplit)
+        WindowHelpers.ApplySplitterDistance(_splitterDistance, MainSplit)
 
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class BorderBoxFrm2
         ' _maxSplitterDistance after a drag.
         If MainSplit.SplitterDistance > _maxSplitterDistance Then MainSplit.SplitterDistance = _maxSplitterDistance
         _splitterDistance = MainSplit.SplitterDistance
-        ChartRenderer.SetSplitterDistance(_splitterDistance, MainSplit)
+        WindowHelpers.ApplySplitterDistance(_splitterDistance, MainSplit)
     End Sub
 
 End Class

@@ -113,7 +113,7 @@ Partial Public Class BorderDTraceFrm2
     ''' Redraws with the last stored splitter position, not the current distance.
     ''' </summary>
     Private Sub MainSplitContainer_LostFocus(sender As Object, e As EventArgs)
-        ChartRenderer.GeneratePlot(SplitterLastPosition, MainSplitContainer)
+        WindowHelpers.ApplySplitterDistance(SplitterLastPosition, MainSplitContainer)
     End Sub
 
     ''' <summary>
@@ -127,7 +127,7 @@ Partial Public Class BorderDTraceFrm2
                 MainSplitContainer.SplitterDistance = SplitterMaxDistance
             End If
             SplitterLastPosition = MainSplitContainer.SplitterDistance
-            ChartRenderer.GeneratePlot(SplitterLastPosition, MainSplitContainer)
+            WindowHelpers.ApplySplitterDistance(SplitterLastPosition, MainSplitContainer)
         End If
     End Sub
 End Class

@@ -88,12 +88,12 @@ Public Class BorderDotFrm2
             AddHandler splitButton.ButtonClicked, AddressOf SplitButton2_ButtonClicked
             AddHandler splitButton.CustomButtonClicked, AddressOf BorderDotFrm_CustomButtonClicked
         End If
-        ChartRenderer.GridLinePattern(0, splitButton, linestruc)
+        ChartRenderer.ApplyLineGroupsPreset(0, splitButton, linestruc)
     End Sub
     '
     Private Sub RepositionLegend(sender As Object, e As EventArgs)
         ' Uses the last recorded splitter position, not the current splitter distance.
-        ChartRenderer.Draw_Legend_Positioning(positionbefore, MainSplit)
+        WindowHelpers.ApplySplitterDistance(positionbefore, MainSplit)
     End Sub
     '
     Private Sub MainSplit_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles MainSplit.SplitterMoved
@@ -104,7 +104,7 @@ Public Class BorderDotFrm2
             End If
             ' Recorded after the clamp, so the legend is placed from the bounded distance.
             positionbefore = MainSplit.SplitterDistance
-            ChartRenderer.Draw_Legend_Positioning(positionbefore, MainSplit)
+            WindowHelpers.ApplySplitterDistance(positionbefore, MainSplit)
         End If
     End Sub
 End Class

@@ -105,7 +105,7 @@ Public Class BorderHistoFrm2
             AddHandler SButton.GetWindowReady,AddressOf GetReadyForSelection
             AddHandler SButton.CustomButtonClicked,AddressOf SplitGhostLoad
         End If
-        ChartRenderer.SetupLineGroup(ConstantTable2.ConstantHashValue(0),SButton,LineStruct)
+        ChartRenderer.ApplyLineGroupsPreset(ConstantTable2.ConstantHashValue(0),SButton,LineStruct)
     End Sub
 
     Private Sub SetupComboBox(ByRef ComboBox As GALVITRO2.ComboBoxNC,ComboBoxText As String,Index As Integer)
@@ -119,7 +119,7 @@ Public Class BorderHistoFrm2
     End Sub
 
     Private Sub SplitContainer_SplitterMoved(sender As Object,e As EventArgs)
-        ChartRenderer.SetPanel(SplitVal,SplitContainer2)
+        WindowHelpers.ApplySplitterDistance(SplitVal,SplitContainer2)
     End Sub
 
     ''' <summary>
@@ -132,7 +132,7 @@ Public Class BorderHistoFrm2
                 SplitContainer2.SplitterDistance = SplitLast
             End If
             SplitVal = SplitContainer2.SplitterDistance
-            ChartRenderer.SetPanel(SplitVal,SplitContainer2)
+            WindowHelpers.ApplySplitterDistance(SplitVal,SplitContainer2)
         End If
     End Sub
 End Class

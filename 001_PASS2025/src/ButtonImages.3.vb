@@ -254,22 +254,22 @@ Partial Module ButtonImages
         YM = y2
         AN = A
         With PR
-            ._degrees = Gr
-            ._mode = SC
+            .Signal1 = Gr
+            .Channel = SC
             ._primaryIndex = x1
             ._secondaryIndex = y1
             ._inputA = x2
-            ._inputB = y2
+            .SelectedDataLogger_Index = y2
             ._rate = A
             PR.ShowDialog()
             ' Results are taken only when _isDirty is False; otherwise the saved inputs are
             ' written back.
             If Not ._isDirty Then
-                SC = ._mode
+                SC = .Channel
                 x1 = ._primaryIndex
                 y1 = ._secondaryIndex
                 x2 = ._inputA
-                y2 = ._inputB
+                y2 = .SelectedDataLogger_Index
                 A = ._rate
             Else
                 x1 = XN

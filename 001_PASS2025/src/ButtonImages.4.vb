@@ -267,47 +267,47 @@ Partial Module ButtonImages
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3147087)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3147087), SpIn.Labels.A)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3147087), SpIn.Labels.HeaderText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3150160)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150160), SpIn.Labels.B)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150160), SpIn.Labels.FooterText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3150147)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150147), SpIn.Labels.G)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150147), SpIn.Labels.GroupValue)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3150660)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150660), SpIn.Labels.M)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3150660), SpIn.Labels.MarkerText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162528)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162528), SpIn.Labels.R)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162528), SpIn.Labels.RangeText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162526)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162526), SpIn.Labels.T)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162526), SpIn.Labels.TitleText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162614)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162614), SpIn.Labels.T1)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162614), SpIn.Labels.TitleLineOne)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162595)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162595), SpIn.Labels.T2)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162595), SpIn.Labels.TitleLineTwo)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162577)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162577), SpIn.Labels.X)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162577), SpIn.Labels.XText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3162671)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162671), SpIn.Labels.Y)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3162671), SpIn.Labels.YText)
 				End If
 
 				If InStr(Line.Text, StringTable.GetString(3191469)) > 0 Then
-					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3191469), SpIn.Labels.Z)
+					Line.Text = TextFormatter.ReplaceAll(Line.Text, StringTable.GetString(3191469), SpIn.Labels.ZText)
 				End If
 
 		End Select

@@ -4916,7 +4916,7 @@ Module ChartModel
     End Structure
 
     <Serializable()> Public Structure PointVectorType
-        Public PT() As PointF
+        Public PT() As Point
     End Structure
 
     <Serializable()> Public Structure RefStructure
@@ -5239,6 +5239,10 @@ Module ChartModel
 
     <Serializable()> Public Structure ScatterPlotInType
         Public SPL As SpInParmsType
+        ''' <summary>The plot's settings text, edited by the scatter window and handed back.</summary>
+        Public InString As String
+        ''' <summary>The points of the plot.</summary>
+        Public XYData() As PlotArrayType
     End Structure
 
     <Serializable()> Public Structure ScatterPlotType

@@ -281,14 +281,14 @@ Partial Module ChartRenderer
                         Case 0
                             DrawLinePolygon(p.PolygonFillType, p.DTFrame.Group(0).Transparency, p.DTFrame, p.NumCalcs, FP, QRange, gr)
                         Case 1
-                            Dim data As New LineGroupsStructure
+                            Dim lineData As New LineGroupsStructure
                             ' A symbol-matched outline replaces the fill of line group 0 with the
                             ' symbol fill. Transparency is still read from p.DTFrame.
-                            data = CType(p.DTFrame.Clone, LineGroupsStructure)
-                            With data.Group(0)
+                            lineData = CType(p.DTFrame.Clone, LineGroupsStructure)
+                            With lineData.Group(0)
                                 .Fill = CType(SelectSymbol(SymbolIndex, Sym).Fill.Clone, FillStructure)
                             End With
-                            DrawLinePolygon(p.PolygonFillType, p.DTFrame.Group(0).Transparency, data, p.NumCalcs, FP, QRange, gr)
+                            DrawLinePolygon(p.PolygonFillType, p.DTFrame.Group(0).Transparency, lineData, p.NumCalcs, FP, QRange, gr)
                     End Select
 
                 End If

@@ -154,7 +154,7 @@ Partial Module ChartRenderer
 
                     ' Runs after NumDecimals is settled so the labels below use the chosen
                     ' precision.
-                    .Format.BuildFormatString()
+                    .Format.ConstructNumberFormatString()
 
                     'Put the Ticks together in the RefStructure
                     For i = 1 To .MajorCount
@@ -369,7 +369,7 @@ Partial Module ChartRenderer
                         End If
                     End If
 
-                    .Format.BuildFormatString()
+                    .Format.ConstructNumberFormatString()
 
                     'Put the Ticks together in the RefStructure
                     For n = 1 To .MajorCount
@@ -498,7 +498,7 @@ Partial Module ChartRenderer
                         End If
                     End If
 
-                    .Format.BuildFormatString()
+                    .Format.ConstructNumberFormatString()
 
                     For i = 1 To n
                         If UnitValue = 0 Then

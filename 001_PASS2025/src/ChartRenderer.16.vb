@@ -327,7 +327,7 @@ Partial Module ChartRenderer
         ' The Graphics is disposed before the bitmap is handed back. The bitmap itself is not
         ' disposed here, because the caller receives it through previewimage.
         Using Grfx As Graphics = Graphics.FromImage(bmp)
-            DrawSymbol2(Symbol, CSng(MeasureHelper.XFix(sbx, ConstantTable2.ConstantHashValue(0))), CSng(MeasureHelper.YFix(sby, ConstantTable2.ConstantHashValue(0))), Grfx)
+            ButtonImages.DrawSymbol(Symbol, CSng(MeasureHelper.XFix(sbx, ConstantTable2.ConstantHashValue(0))), CSng(MeasureHelper.YFix(sby, ConstantTable2.ConstantHashValue(0))), Grfx)
         End Using
         previewimage = bmp
     End Sub

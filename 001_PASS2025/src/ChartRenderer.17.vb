@@ -74,15 +74,15 @@ Partial Module ChartRenderer
             Select Case Value
                 Case 1
                     For I As Integer = 1 To GlobalState.LegendB.Count4
-                        BM_DropDown(0, DDX, DDY, Color.LightGray, Get_LineType(GlobalState.LegendB.Highlights(I)), .B(I).Image)
+                        ButtonImages.DrawStateImage(0, DDX, DDY, Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.LegendB.Highlights(I)), .B(I).Image)
                     Next I
                 Case 2
                     For I As Integer = 1 To GlobalState.LegendB.Count4
-                        BM_DropDown(0, DDX, DDY, Color.LightGray, Get_LineType(GlobalState.LegendB.Fills(I)), .B(I).Image)
+                        ButtonImages.DrawStateImage(0, DDX, DDY, Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.LegendB.Fills(I)), .B(I).Image)
                     Next I
             End Select
             For J As Integer = 1 To GlobalState.LegendB.Version3
-                BM_DropDown(0, DDX, DDY, Color.LightGray, Get_LineType(GlobalState.LegendB.Gradients(J)), .B(J + GlobalState.LegendB.Count4).Image)
+                ButtonImages.DrawStateImage(0, DDX, DDY, Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.LegendB.Gradients(J)), .B(J + GlobalState.LegendB.Count4).Image)
             Next J
         End With
     End Sub

@@ -319,7 +319,7 @@ Partial Friend Module ChartRenderer
                     ' skipped.
                     If If(XMin > PixX, 1, 0) = ConstantTable2.ConstantHashValue(0) And If(PixX > XMax, 1, 0) = ConstantTable2.ConstantHashValue(0) Then
                         If If(YMin > PixY, 1, 0) = ConstantTable2.ConstantHashValue(0) And If(PixY > YMax, 1, 0) = ConstantTable2.ConstantHashValue(0) Then
-                            qtb(Plot.ExtraSymbols.Group(I), PixX, PixY, g)
+                            ButtonImages.DrawSymbol(Plot.ExtraSymbols.Group(I), PixX, PixY, g)
                         End If
                     End If
                 End If

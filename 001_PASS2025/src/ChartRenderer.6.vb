@@ -153,8 +153,8 @@ Partial Module ChartRenderer
             With points(index)
                 scaledX = TransformAxisValue(.XValue, plot.Axis(ConstantTable2.ConstantHashValue(12)).Scale, plot.Axis(ConstantTable2.ConstantHashValue(12)).LogBaseId)
                 scaledY = TransformAxisValue(.YValue, plot.Axis(0).Scale, plot.Axis(0).LogBaseId)
-                If ChartStyler.IsWithinRange(scaledX, plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Maximum) Then
-                    If ChartStyler.IsWithinRange(scaledY, plot.Axis(0).Ref.Minimum, plot.Axis(0).Ref.Maximum) Then
+                If PlotDrawingHelpers.IsBetween(scaledX, plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Minimum, plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Maximum) Then
+                    If PlotDrawingHelpers.IsBetween(scaledY, plot.Axis(0).Ref.Minimum, plot.Axis(0).Ref.Maximum) Then
                         pointCount = pointCount + 1
                         xValues(pointCount) = scaledX
                         yValues(pointCount) = scaledY

@@ -157,7 +157,7 @@ Partial Module ChartRenderer
         Fil.Bounds.Height = Hgt
         Fil.Bounds.Width = Wdth
 
-        DrawFillPreview(1, Hgt, Wdth, Color.LightGray, Fil, dr.Image)
+        ButtonImages.DrawStateImage(1, Hgt, Wdth, Color.LightGray, Fil, dr.Image)
     End Sub
 
     Public Sub ShowFillDialog(ByRef Button As Windows.Forms.Button, ByRef Filli As FillStructure, ByVal Mode As Integer)

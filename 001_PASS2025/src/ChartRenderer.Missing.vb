@@ -26,4 +26,17 @@ Partial Module ChartRenderer
         Return value < Math.Min(rangeMin, rangeMax) OrElse value > Math.Max(rangeMin, rangeMax)
     End Function
 
+    ''' <summary>
+    ''' Shows the current line of a line-groups setting on its split button: a line sample drawn
+    ''' like ApplyFillPreset's fill preview (the button height less a scaled margin, framed in
+    ''' light gray).
+    ''' </summary>
+    Public Sub ApplyLineGroupsPreset(ByVal Mode As Integer, ByRef dr As GALVITRO2.SplitButton, ByRef lines As ChartModel.LineGroupsStructure)
+        Dim Hgt As Integer = dr.Height - MeasureHelper.ScaleValue(14, 0)
+        Dim Wdth As Integer = dr.Width - MeasureHelper.ScaleValue(28, 0)
+        Dim line As Object = Nothing
+        If lines.Group IsNot Nothing AndAlso lines.GroupIndex <= lines.Group.GetUpperBound(0) Then line = lines.Group(lines.GroupIndex)
+        ButtonImages.DrawSegmentImage(Wdth, Hgt, 2, Color.LightGray, Mode, line, dr.Image)
+    End Sub
+
 End Module

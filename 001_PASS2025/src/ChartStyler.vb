@@ -1329,8 +1329,8 @@ Partial Module ChartStyler
                             PlotDataCalculator.AxisTitles(k, SPIN, ChartData)
                     End Select
 
-                    SPIN.Labels.T += .TitleAddText
-                    SPIN.Labels.T2 += .TitleAddText
+                    SPIN.Labels.TitleText += .TitleAddText
+                    SPIN.Labels.TitleLineTwo += .TitleAddText
                     Select Case .PlotSubType
                         Case 0
                             ' NumPlots advances for every scatter plot, interactive or not. In the

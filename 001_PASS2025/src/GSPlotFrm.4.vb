@@ -33,7 +33,7 @@ Partial Public Class GSPlotFrm
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-        PlotSettings.qqv(_plotInput.SPL.PlotSubType, _plotInput.SPL.GSParms)
+        PlotSettings.qqv(_plotInput.SplineParameters.PlotSubType, _plotInput.SplineParameters.GSParms)
 
         ' _isLoading is 1 only while oov runs.
         _isLoading = 1
@@ -69,8 +69,8 @@ Partial Public Class GSPlotFrm
 
             ' The current plot subtype is set before LoadFields, so the file is read for the plot
             ' type now shown.
-            PlotSettings.PlotSubType = _plotInput.SPL.PlotSubType
-            PlotSettings.LoadFields(Support.ahxz(content), _plotInput.SPL.GSParms)
+            PlotSettings.PlotSubType = _plotInput.SplineParameters.PlotSubType
+            PlotSettings.LoadFields(Support.ahxz(content), _plotInput.SplineParameters.GSParms)
 
             _isLoading = 1
             oov()
@@ -165,7 +165,7 @@ Partial Public Class GSPlotFrm
 
                 ' A minimized window skips loading the preview.
                 If Me.WindowState <> FormWindowState.Minimized Then
-                    ChartRenderer.LoadImagePreview(_plotInput.SPL.MetaFileName, PlotPictureBox)
+                    ChartRenderer.LoadImagePreview(_plotInput.SplineParameters.MetaFileName, PlotPictureBox)
                 End If
 
             End If
@@ -185,8 +185,8 @@ Partial Public Class GSPlotFrm
         ' Except on the first load, the metafile is deleted after every run once ajql reports
         ' nonzero for it, even for cancelled or minimized runs.
         If Not _isFirstLoad Then
-            If FileAndDialogHelper.ajql(_plotInput.SPL.MetaFileName) <> 0 Then
-                FileAndDialogHelper.DeleteFileIfExists(_plotInput.SPL.MetaFileName)
+            If FileAndDialogHelper.ajql(_plotInput.SplineParameters.MetaFileName) <> 0 Then
+                FileAndDialogHelper.DeleteFileIfExists(_plotInput.SplineParameters.MetaFileName)
             End If
         End If
 
@@ -198,7 +198,7 @@ Partial Public Class GSPlotFrm
     ''' </summary>
     Private Sub SetAxisTitles()
 
-        Select Case _plotInput.SPL.PlotSubType
+        Select Case _plotInput.SplineParameters.PlotSubType
             Case 3
                 _xAxisTitle = "Save Graphics Frame"
                 _yAxisTitle = "Copy Graphics Frame"

@@ -149,7 +149,7 @@ Partial Public Class MetaDisplay3DFrm
 
             Select Case _formType
                 Case NumericConstants.GetValue(88)
-                    FormRegistry.AppState.ScatterPlot3DForm.ScatterPlot3D.Layout3D = CType(_layout3D.Clone(), ChartStyler.Layout3DStructure)
+                    FormRegistry.AppState.ScatterPlot3DForm.ScatterPlot.Layout3D = CType(_layout3D.Clone(), ChartStyler.Layout3DStructure)
                     FormRegistry.AppState.ScatterPlot3DForm.UpdateMode = 1
                     ' RebuildChart runs with UpdateMode at 1. The layout is applied after the
                     ' rebuild so it lands on the rebuilt chart.

@@ -336,7 +336,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisLeft.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisTop
                     .Bound2 = scatter.Meta.AxisBottom
-                    DrawDotPlotBorder(scatter.BorderDotVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawDotPlot(scatter.BorderDotVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -348,7 +348,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisBottom.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisLeft
                     .Bound2 = scatter.Meta.AxisRight
-                    DrawDotPlotBorder(scatter.BorderDotHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawDotPlot(scatter.BorderDotHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -361,7 +361,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisLeft.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisTop
                     .Bound2 = scatter.Meta.AxisBottom
-                    DrawDensityTraceBorder(scatter.BorderDTraceVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawTracePlot(scatter.BorderDTraceVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -374,7 +374,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisBottom.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisLeft
                     .Bound2 = scatter.Meta.AxisRight
-                    DrawDensityTraceBorder(scatter.BorderDTraceHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawTracePlot(scatter.BorderDTraceHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -387,7 +387,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisLeft.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisTop
                     .Bound2 = scatter.Meta.AxisBottom
-                    DrawHistogramBorder(scatter.BorderHistoVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawHistogram(scatter.BorderHistoVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -400,7 +400,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisBottom.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisLeft
                     .Bound2 = scatter.Meta.AxisRight
-                    DrawHistogramBorder(scatter.BorderHistoHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawHistogram(scatter.BorderHistoHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -413,7 +413,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisLeft.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisTop
                     .Bound2 = scatter.Meta.AxisBottom
-                    DrawBoxPlotBorder(scatter.BorderBoxVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawBoxPlot(scatter.BorderBoxVert, scatter.Meta, yValues, yOrder, yGroups, scatter.Symbols, g)
             End Select
         End With
 
@@ -426,7 +426,7 @@ Partial Module PlotDrawing
                     .XMax = scatter.AxisBottom.Ref.Maximum
                     .Bound1 = scatter.Meta.AxisLeft
                     .Bound2 = scatter.Meta.AxisRight
-                    DrawBoxPlotBorder(scatter.BorderBoxHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
+                    ChartRenderer.DrawBoxPlot(scatter.BorderBoxHort, scatter.Meta, xValues, xOrder, xGroups, scatter.Symbols, g)
             End Select
         End With
     End Sub 'ShowScatterHorzVert

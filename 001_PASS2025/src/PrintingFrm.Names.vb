@@ -20,7 +20,7 @@ Partial Public Class PrintingFrm
         WidthDivide = Math.Max(pageWidth / 15.0 / 100.0, 0.01)
         HeightDivide = Math.Max(pageHeight / 15.0 / 100.0, 0.01)
         IsMaximized = True
-        textControl1.ViewMode = ViewMode.PageView
+        textControl1.ViewMode = TXTextControl.ViewMode.PageView
     End Sub
 
     ''' <summary>The File menu: print, preview, save as PDF or export (also PDF), close.</summary>

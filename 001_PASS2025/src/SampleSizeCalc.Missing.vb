@@ -36,6 +36,7 @@ Partial Friend Module SampleSizeCalc
         Dim GroupCount As Integer
         Dim ResultCount As Integer
         Dim RetainedCount As Integer
+        Dim RetainedGroups() As Integer ' the groups counted in RetainedCount, 1-based
         Dim SkipMode As Integer
         Dim PooledSD As Double
         Dim EffectGrid(,,,,,) As Double
@@ -114,5 +115,14 @@ Partial Friend Module SampleSizeCalc
     Public Function GetBucket(ByVal selection As Integer) As Integer
         Return selection + ConstantTable2.ConstantHashValue(1)
     End Function
+
+    ''' <summary>
+    ''' Records a design group that PanelGridOps keeps (one with at least one factor) as the
+    ''' RetainedCount-th retained group.
+    ''' </summary>
+    Public Sub RecRetained(ByVal grp As Integer, ByRef data As PowerWorkspace)
+        ReDim Preserve data.RetainedGroups(data.RetainedCount)
+        data.RetainedGroups(data.RetainedCount) = grp
+    End Sub
 
 End Module

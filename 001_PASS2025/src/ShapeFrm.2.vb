@@ -24,7 +24,7 @@ Partial Public Class ShapeFrm
         ' AndAlso means CInt only runs on a numeric Tag, so a non-numeric Tag cannot throw here.
         ' Negative tags get no tooltip.
         If NumericHelpers.IsNumericText(selectedButton.Tag) AndAlso CInt(selectedButton.Tag) >= 0 Then
-            ToolTipPainter.SetToolTip(FavChartToolTip, selectedButton, StringTable.GetString(3600377) & selectedButton.Tag)
+            toolTip.SetToolTip(selectedButton, StringTable.GetString(3600377) & selectedButton.Tag)
         End If
 
     End Sub
@@ -32,7 +32,7 @@ Partial Public Class ShapeFrm
     Private Sub ShapeButton_Click(sender As Object, e As EventArgs)
         Dim clickedButton As Button = DirectCast(sender, Button)
 
-        ShapePictureBox.Image = clickedButton.Image
+        pictureBox2.Image = clickedButton.Image
         ' Which fields of SNDX.Shape change depends on the page. Page 3 sets font and text but
         ' keeps Value. Any other page index changes nothing.
         Select Case _pageIndex

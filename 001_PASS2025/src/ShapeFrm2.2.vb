@@ -13,7 +13,7 @@ Partial Public Class ShapeFrm2
         ' AndAlso stops at the numeric check, so a tag that is not numeric never reaches the
         ' Integer conversion.
         If NumericHelpers.IsNumericText(Btn.Tag) <> ConstantTable2.ConstantHashValue(0) AndAlso CType(Btn.Tag, Integer) >= ConstantTable2.ConstantHashValue(0) Then
-            ToolTipPainter.SetToolTip(TipProvider, Btn, StringTable.GetString(1685580) & Btn.Tag)
+            TipProvider.SetToolTip(Btn, StringTable.GetString(1685580) & Btn.Tag)
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class ShapeFrm2
     End Sub
 
     Private Sub ApplyFillToShape()
-        _shapeSymbol.Fill = CType(GlobalState.ShapeResources.FillPresets(ConstantTable2.ConstantHashValue(120)).Clone(), ChartModel.FillStructure)
+        _shapeSymbol.Fill = CType(GlobalState.ShapeResources.Fills(ConstantTable2.ConstantHashValue(120)).Clone(), ChartModel.FillStructure)
         _shapeSymbol.BorderColor = Color.Black
         _shapeSymbol.Shape.Value = ConstantTable2.ConstantHashValue(3444)
         _shapeSymbol.Shape.FontName = ComboBox04.Text

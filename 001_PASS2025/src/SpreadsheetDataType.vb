@@ -4,4 +4,6 @@ Public Enum SpreadsheetDataType
     ''' </summary>
     Output = 0
     Input = 1
+    ''' <summary>The spreadsheet of variables (the shared CurrentSheet that procedures read).</summary>
+    Variables = 2
 End Enum

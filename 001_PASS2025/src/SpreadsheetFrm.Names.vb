@@ -248,4 +248,9 @@ Partial Public Class SpreadsheetFrm
 
 #End Region
 
+    ''' <summary>Stores the whole grid in SheetData, so a save or export reads what the grid shows.</summary>
+    Friend Sub CommitEdits()
+        StoreBlock(0, 0, ActiveSheet.RowCount, ActiveSheet.ColumnCount)
+    End Sub
+
 End Class

@@ -65,7 +65,7 @@ Module StyleApplier
             g.SmoothingMode = SmoothingMode.AntiAlias
             Dim lineColor As Color = Color.FromArgb(PlotDrawingHelpers.TransparencyToAlpha(lineFormat.Transparency), lineFormat.Fill.SolidColor)
             Using pen As New Pen(lineColor, Math.Max(lineWidth, 1) + 1)
-                pen.DashStyle = CType(Math.Abs(lineFormat.Style) Mod 5, DashStyle)
+                pen.DashStyle = CType(Math.Abs(lineFormat.Style.Pattern.PatternChoice) Mod 5, DashStyle)
                 Dim y As Integer = bmp.Height \ 2
                 g.DrawLine(pen, 8, y, bmp.Width - 8, y)
             End Using

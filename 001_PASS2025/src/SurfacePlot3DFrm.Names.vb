@@ -117,4 +117,21 @@ Partial Public Class SurfacePlot3DFrm
         End With
     End Sub
 
+    ''' <summary>
+    ''' The input a caller hands to the window before ShowDialog (settings, their text and the
+    ''' data) and reads back afterwards; a field, so the caller can write its members in place.
+    ''' </summary>
+    Friend PlotInput As ScatterPlot3DConverter.ScatterPlot3DInType
+
+    ''' <summary>True when the window was closed without taking its settings.</summary>
+    Friend Cancelled As Boolean
+
+    ''' <summary>1 while the 3-D settings window has the chart rebuilt (MetaDisplay3DFrm), else 0.</summary>
+    Friend UpdateMode As Integer
+
+    ''' <summary>Builds the plot again from its input and settings into ChartControl.</summary>
+    Friend Sub RebuildChart()
+        ScatterPlot3DConverter.BuildPlot(PlotInput, ScatterPlot, ChartControl)
+    End Sub
+
 End Class

@@ -49,7 +49,7 @@ Public Class SaveColorFrm
         Next
 
         PicB(2, _colorSwatches(1))
-        PreviewBox.BackColor = FormRegistry.AppState.frmPass.BoxA.BackColor
+        PreviewBox.BackColor = FormRegistry.AppState.frmPass.FirstSwatch.BackColor
         PicB(0, PreviewBox)
 
         If Not DoubleClik Then
