@@ -93,4 +93,121 @@ Partial Module ApproximationMath
         Return tail
     End Function
 
+    ''' <summary>
+    ''' Distribution function of the studentized range: the probability that the range of groups
+    ''' independent standard normal values, divided by an independent root-mean-square estimate
+    ''' with df degrees of freedom, is at most q. FindRootSecantBrent inverts it for the critical
+    ''' values of the multiple-comparison procedures. The range part
+    ''' W(w) = groups * integral of phi(z) (Phi(z) - Phi(z - w))^(groups - 1) dz is integrated over
+    ''' the scale s, whose density is that of sqrt(chi-square(df) / df); above 25000 degrees of
+    ''' freedom the scale is taken as 1. Both integrals use Simpson's rule.
+    ''' </summary>
+    Public Function EvaluateProbability(ByVal q As Double, ByVal groups As Double, ByVal df As Double) As Double
+        If q <= 0.0 Or groups < 2.0 Or df < 1.0 Then Return 0.0
+        If df > 25000.0 Then Return StudentizedRangeInfiniteDf(q, groups)
+
+        Const OuterSteps As Integer = 240
+        Dim spread As Double = 12.0 / Math.Sqrt(2.0 * df)
+        Dim lower As Double = Math.Max(0.0, 1.0 - spread)
+        Dim upper As Double = 1.0 + spread + If(df < 10.0, 8.0, 0.0)
+        Dim h As Double = (upper - lower) / OuterSteps
+        Dim halfDf As Double = df / 2.0
+        ' Log of the density constant df^(df/2) / (Gamma(df/2) 2^(df/2 - 1)).
+        Dim logConst As Double = halfDf * Math.Log(df) - LogGammaValue(halfDf) - (halfDf - 1.0) * Math.Log(2.0)
+        Dim total As Double = 0.0
+        Dim i As Integer
+        For i = 0 To OuterSteps
+            Dim s As Double = lower + i * h
+            Dim term As Double = 0.0
+            If s > 0.0 Then
+                Dim logDensity As Double = logConst + (df - 1.0) * Math.Log(s) - halfDf * s * s
+                If logDensity > -700.0 Then term = Math.Exp(logDensity) * StudentizedRangeInfiniteDf(q * s, groups)
+            End If
+            total += SimpsonWeight(i, OuterSteps) * term
+        Next i
+        total = total * h / 3.0
+        If total < 0.0 Then total = 0.0
+        If total > 1.0 Then total = 1.0
+        Return total
+    End Function
+
+    ''' <summary>
+    ''' Exact lower tail P(T &lt;= value) of the Wilcoxon signed-rank statistic T (the sum of the
+    ''' ranks of the positive differences) for count non-zero differences without ties. All
+    ''' 2^count sign patterns are equally likely; their rank sums are counted by the usual
+    ''' recursion over the ranks 1..count. Values below startIndex, the first tabulated rank sum,
+    ''' give 0, and values at or above count (count + 1) / 2 give 1.
+    ''' </summary>
+    Public Function LookupExactProbability(ByVal startIndex As Integer, ByVal count As Integer, ByVal value As Double) As Double
+        If count < 1 Then Return 1.0
+        Dim maxSum As Integer = count * (count + 1) \ 2
+        Dim limit As Double = Math.Floor(value + 0.0000001)
+        If limit < startIndex Then Return 0.0
+        If limit >= maxSum Then Return 1.0
+        Return SignedRankCounts(count, Math.Max(0, startIndex), CInt(limit)) / Math.Pow(2.0, count)
+    End Function
+
+    ''' <summary>
+    ''' Number of the 2^count sign patterns of the ranks 1..count whose positive-rank sum lies
+    ''' between first and last.
+    ''' </summary>
+    Friend Function SignedRankCounts(ByVal count As Integer, ByVal first As Integer, ByVal last As Integer) As Double
+        Dim maxSum As Integer = count * (count + 1) \ 2
+        Dim freq(maxSum) As Double
+        Dim rank As Integer, s As Integer
+        freq(0) = 1.0
+        For rank = 1 To count
+            For s = maxSum To rank Step -1
+                freq(s) += freq(s - rank)
+            Next s
+        Next rank
+        Dim total As Double = 0.0
+        For s = Math.Max(0, first) To Math.Min(maxSum, last)
+            total += freq(s)
+        Next s
+        Return total
+    End Function
+
+    ''' <summary>Range distribution of groups standard normal values (infinite degrees of freedom).</summary>
+    Private Function StudentizedRangeInfiniteDf(ByVal w As Double, ByVal groups As Double) As Double
+        If w <= 0.0 Then Return 0.0
+        Const Steps As Integer = 240
+        Dim lower As Double = -8.5
+        Dim upper As Double = 8.5
+        Dim h As Double = (upper - lower) / Steps
+        Dim total As Double = 0.0
+        Dim i As Integer
+        For i = 0 To Steps
+            Dim z As Double = lower + i * h
+            Dim band As Double = NumericalMethods.NormalCdf(z) - NumericalMethods.NormalCdf(z - w)
+            If band > 0.0 Then
+                total += SimpsonWeight(i, Steps) * Math.Exp(-0.5 * z * z) / 2.5066282746310002 * Math.Pow(band, groups - 1.0)
+            End If
+        Next i
+        total = groups * total * h / 3.0
+        If total > 1.0 Then total = 1.0
+        Return total
+    End Function
+
+    Private Function SimpsonWeight(ByVal index As Integer, ByVal steps As Integer) As Double
+        If index = 0 Or index = steps Then Return 1.0
+        If index Mod 2 = 1 Then Return 4.0
+        Return 2.0
+    End Function
+
+    ''' <summary>log Gamma(x) for x &gt; 0 (Lanczos, g = 7, nine terms).</summary>
+    Friend Function LogGammaValue(ByVal x As Double) As Double
+        Dim coefficients() As Double = {0.99999999999980993, 676.5203681218851, -1259.1392167224028, 771.32342877765313,
+            -176.61502916214059, 12.507343278686905, -0.13857109526572012, 0.0000099843695780195716, 0.00000015056327351493116}
+        If x < 0.5 Then Return Math.Log(Math.PI / Math.Abs(Math.Sin(Math.PI * x))) - LogGammaValue(1.0 - x)
+        x -= 1.0
+        Dim a As Double = coefficients(0)
+        Dim t As Double = x + 7.5
+        Dim i As Integer
+        For i = 1 To 8
+            a += coefficients(i) / (x + i)
+        Next i
+        Return 0.5 * Math.Log(2.0 * Math.PI) + (x + 0.5) * Math.Log(t) - t + Math.Log(a)
+    End Function
+
 End Module

@@ -200,7 +200,7 @@ Partial Module ButtonImages
 			c.InMax = c.InMin + ConstantTable2.ConstantKeyValue(11)
 			c.InMin = c.InMax - 1
 		End If
-		ChartHelpers.BuildRefNumbers(c.InMin, c.InMax, c.NumTicks, c.X)
+		BuildRefNumbers(c.InMin, c.InMax, c.NumTicks, c.X)
 	End Sub
 
 	Public Sub RestoreOriginalText(ByRef Line As ChartModel.TextLineStructure)

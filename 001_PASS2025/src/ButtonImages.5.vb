@@ -57,7 +57,7 @@ Partial Module ButtonImages
         linePoints.X2 = linePoints.BX2
         linePoints.Y1 = linePoints.BY1
         linePoints.Y2 = linePoints.BY2
-        PenGeometry.PreparePen(ConstantTable2.ConstantHashValue(2), lineGroups, linePoints, linePen, symbolGroups)
+        ChartRenderer.BuildArrowLinePen(ConstantTable2.ConstantHashValue(2), lineGroups, linePoints, linePen, symbolGroups)
         g.SmoothingMode = CType(ConstantTable2.ConstantHashValue(7), Drawing2D.SmoothingMode)
         oldClip = g.ClipBounds
         clipLeft = NumericHelpers.MinOfTwoInts(meta.AxisLeft, meta.AxisRight)

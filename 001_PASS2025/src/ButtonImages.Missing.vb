@@ -855,6 +855,18 @@ Partial Module ButtonImages
         Return z + (z ^ 3 + z) / (4 * v) + (5 * z ^ 5 + 16 * z ^ 3 + 3 * z) / (96 * v ^ 2) + (3 * z ^ 7 + 19 * z ^ 5 + 17 * z ^ 3 - 15 * z) / (384 * v ^ 3)
     End Function
 
+    ''' <summary>
+    ''' The reference numbers of an axis range (NormalizeAxisRange): numTicks values evenly spaced
+    ''' from minValue to maxValue, both ends included, in values(1) to values(numTicks). Slot 0 is
+    ''' unused, as everywhere MetaRefNumbersType.X is read.
+    ''' </summary>
+    Public Sub BuildRefNumbers(ByVal minValue As Double, ByVal maxValue As Double, ByVal numTicks As Integer, ByRef values() As Double)
+        ReDim values(Math.Max(numTicks, 0))
+        For i As Integer = 1 To numTicks
+            values(i) = minValue + (i - 1) * (maxValue - minValue) / Math.Max(numTicks - 1, 1)
+        Next
+    End Sub
+
 #End Region
 
 End Module

@@ -386,16 +386,16 @@ Partial Module ButtonImages
             points.X2 = leftX
             points.Y1 = bottomY
             points.Y2 = topY
-            ' One pen is reused for all three lines. Each ApplyLineGroup call must set the pen for
+            ' One pen is reused for all three lines. Each BuildArrowLinePen call must set the pen for
             ' its group before the following DrawLine.
-            PenGeometry.ApplyLineGroup(ConstantTable2.ConstantHashValue(1), lineGroups, points, pen, symbolGroups)
+            ChartRenderer.BuildArrowLinePen(ConstantTable2.ConstantHashValue(1), lineGroups, points, pen, symbolGroups)
             g.DrawLine(pen, leftX, bottomY, leftX, topY)
 
             points.X1 = leftX
             points.X2 = rightX
             points.Y1 = bottomY
             points.Y2 = bottomY
-            PenGeometry.ApplyLineGroup(ConstantTable2.ConstantHashValue(0), lineGroups, points, pen, symbolGroups)
+            ChartRenderer.BuildArrowLinePen(ConstantTable2.ConstantHashValue(0), lineGroups, points, pen, symbolGroups)
             g.DrawLine(pen, leftX, bottomY, rightX, bottomY)
 
             ' The diagonal is pulled in by a scaled offset on every side so its ends stay clear of
@@ -409,7 +409,7 @@ Partial Module ButtonImages
             points.X2 = rightX
             points.Y1 = bottomY
             points.Y2 = topY
-            PenGeometry.ApplyLineGroup(ConstantTable2.ConstantHashValue(2), lineGroups, points, pen, symbolGroups)
+            ChartRenderer.BuildArrowLinePen(ConstantTable2.ConstantHashValue(2), lineGroups, points, pen, symbolGroups)
             g.DrawLine(pen, leftX, bottomY, rightX, topY)
         End Using
 

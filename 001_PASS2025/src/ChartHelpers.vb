@@ -272,11 +272,11 @@ Partial Module ChartHelpers
 							Case 0
 								akgl(cj, a)
 							Case 1
-								akgm(cj, a)
+								ChartRenderer.BuildMajorReferences(0, cj)
 							Case 2
-								akgn(cj, a)
+								ChartRenderer.ComputeMajorUnitReferences(0, cj)
 							Case 3
-								akgr(cj, a)
+								ChartRenderer.ApplyReferenceValues(0, cj)
 						End Select
 
 						' minor divisions
@@ -606,7 +606,7 @@ Partial Module ChartHelpers
 
 				.Y2 = aa
 
-				PenGeometry.akjh(a, h, m, l, j)
+				ChartRenderer.BuildArrowLinePen(a, h, m, l, j)
 
 				' draw the line
 
@@ -699,7 +699,7 @@ Partial Module ChartHelpers
 
                 .Y2 = y
 
-                PenGeometry.akjh(aa, h, k, m, i)
+                ChartRenderer.BuildArrowLinePen(aa, h, k, m, i)
 
                 ' draw the line
                 j.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias

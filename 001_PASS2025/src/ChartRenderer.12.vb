@@ -298,7 +298,7 @@ Partial Module ChartRenderer
 												' Transparency always comes from frame group 0,
 												' whichever group M1 selects.
 												Line1.Transparency = HistoArray.HistoFrame.Group(0).Transparency
-												qzt(Right, Left, Up, Down, A, Line1, G2)
+												DrawLineSegment(Right, Left, Up, Down, A, Line1, G2)
 										End Select
 									End If
 
@@ -565,7 +565,7 @@ Partial Module ChartRenderer
 												Dim Line1 As LineStructure = GetDefaultLineGroupByIndex(M1, HistoArray.HistoFrame)
 												Line1.Fill = DirectCast(SelectSymbol(M1, Symbols).Fill.Clone, FillStructure)
 												Line1.Transparency = HistoArray.HistoFrame.Group(0).Transparency
-												qzt(Right, Left, Up, Down, A, Line1, G2)
+												DrawLineSegment(Right, Left, Up, Down, A, Line1, G2)
 										End Select
 									End If
 

@@ -27,7 +27,7 @@ Partial Module ChartRenderer
                 For TextNum = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxCount2
                     NewText = StringTable.GetString(1505590) & Trim(Str(TextNum))
                     HeaderText = StringTable.GetString(1505540)
-                    FormatLabelEntry(HeaderText, NewText, GlobalState.ShapeResources.Labels2(TextNum))
+                    ApplyFillSetting(HeaderText, NewText, GlobalState.ShapeResources.Labels2(TextNum))
                 Next
         End Select
     End Sub

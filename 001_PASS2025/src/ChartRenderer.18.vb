@@ -115,7 +115,7 @@ Partial Module ChartRenderer
         Arg5 = Value5
         LineItem = GetDefaultLineGroupByIndex(LineIndex, LineGroup)
 
-        qzt(Arg1, Arg2, Arg3, Arg4, Arg5, LineItem, gr)
+        DrawLineSegment(Arg1, Arg2, Arg3, Arg4, Arg5, LineItem, gr)
 
     End Sub
 

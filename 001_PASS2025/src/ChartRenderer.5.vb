@@ -170,7 +170,7 @@ Partial Module ChartRenderer
                     ReDim Preserve nx(iptr), xx(iptr)
             End Select
 
-            FillBoundariesShape(iptr, nx, xx, xmin, xmax, ymin, ymax, m2, np)
+            DrawMetaSeriesRange(iptr, nx, xx, xmin, xmax, ymin, ymax, m2, np)
 
             If np.ItemCount > 0 Then
                 With np.Items(1)

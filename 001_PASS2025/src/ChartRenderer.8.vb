@@ -206,7 +206,7 @@ Partial Module ChartRenderer
     End Sub
 
     Public Sub ShowSymbolEditor(ByRef symbol As SymbolStructure, ByVal Txt As String, ByVal Location As Integer)
-        Dim DRN As PASS_2025.SymbolFrm2
+        Dim DRN As PASS_2025.ShapeFrm
         Dim CurSymb As SymbolStructure
 
         '	Save current Structure in case we need to restore it.

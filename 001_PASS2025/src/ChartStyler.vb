@@ -1627,6 +1627,30 @@ Partial Module ChartStyler
             Return S1
         End Function
 
+        ''<summary>
+        ''  Loads the control variables from the string Serialize wrote, in the same field order.
+        ''  Text with fewer than the eleven fields resets the layout through ApplyLayoutDefaults.
+        ''</summary>
+        Friend Sub ParseFromString(InString As String)
+            Dim S() As String = {""}
+            If DelimitedTextParser.GetArguments(InString, StringTable.GetString(2047710), S) < 11 Then
+                ApplyLayoutDefaults(True)
+                Exit Sub
+            End If
+            ' The parser fills the fields from S(1).
+            Version = CInt(ShapeDataIo.ParseNumericOrDefault(S(1)))
+            Rotation = ShapeDataIo.ParseNumericOrDefault(S(2))
+            Elevation = ShapeDataIo.ParseNumericOrDefault(S(3))
+            ViewerRotation = ShapeDataIo.ParseNumericOrDefault(S(4))
+            Zoom = ShapeDataIo.ParseNumericOrDefault(S(5))
+            PerspectiveAngle = ShapeDataIo.ParseNumericOrDefault(S(6))
+            Autofit = CType(CInt(ShapeDataIo.ParseNumericOrDefault(S(7))), PASS_2025.Enums._YesNo)
+            Height = ShapeDataIo.ParseNumericOrDefault(S(8))
+            Width = ShapeDataIo.ParseNumericOrDefault(S(9))
+            Depth = ShapeDataIo.ParseNumericOrDefault(S(10))
+            DisplayType = CInt(ShapeDataIo.ParseNumericOrDefault(S(11)))
+        End Sub
+
     End Structure
 
     <Serializable()> Public Structure WallStructure

@@ -129,7 +129,7 @@ Partial Public Class GSPlotFrm
             AddHandler X.ButtonClicked, AddressOf LGButton_OnClick
             AddHandler X.CustomButtonClicked, AddressOf LGButton_CustomClick
         End If
-        ChartRenderer.CreateGBLineGrpStructure(0, X, Y)
+        ChartRenderer.ApplyLineGroupsPreset(0, X, Y)
     End Sub
 
     Private Sub BindSymbolButton(ByRef X As SplitButton, ByRef Y As ChartModel.SymbolStructure)

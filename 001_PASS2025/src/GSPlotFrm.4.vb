@@ -70,7 +70,7 @@ Partial Public Class GSPlotFrm
             ' The current plot subtype is set before LoadFields, so the file is read for the plot
             ' type now shown.
             PlotSettings.PlotSubType = _plotInput.SplineParameters.PlotSubType
-            PlotSettings.LoadFields(Support.ahxz(content), _plotInput.SplineParameters.GSParms)
+            PlotSettings.LoadFields(Support.ConvertFileText(content), _plotInput.SplineParameters.GSParms)
 
             _isLoading = 1
             oov()

@@ -38,7 +38,7 @@ Partial Public Class HistogramFrm
         Dim myRTF As String
         ' The whole file is read and decoded before parsing, so ReadHistogram receives the full
         ' settings text.
-        myRTF = Support.DecodeText((sr.ReadToEnd))
+        myRTF = Support.ConvertFileText((sr.ReadToEnd))
         HistogramPlotter.ReadHistogram(myRTF, Histogram)
         ' Redraw only after the loaded settings have replaced the current histogram.
         DoPrintDefinitions()

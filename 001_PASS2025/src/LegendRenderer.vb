@@ -31,7 +31,7 @@ Partial Friend Module LegendRenderer
                         ' it never fits, the loop stops at the lower bound and the last layout
                         ' stays in legend.
                         Do
-                            ComputeLegendRows(columns, legend, tempLayout)
+                            ChartRenderer.LegendInfoSub(columns, legend, tempLayout)
                             If legend.Width <= availableWidth Then Exit Do
                             columns -= ConstantTable2.ConstantHashValue(1)
                         Loop While columns >= ConstantTable2.ConstantHashValue(0)
@@ -41,7 +41,7 @@ Partial Friend Module LegendRenderer
                         ' Rows grow until the height fits or the upper bound is passed, and the
                         ' last attempt is kept either way.
                         Do
-                            ComputeLegendRows(rows, legend, tempLayout)
+                            ChartRenderer.LegendInfoSub(rows, legend, tempLayout)
                             If legend.Height <= availableHeight Then Exit Do
                             rows += ConstantTable2.ConstantHashValue(1)
                         Loop Until rows > ConstantTable2.ConstantHashValue(4)
@@ -70,7 +70,7 @@ Partial Friend Module LegendRenderer
                 ' over it.
                 If .ShowFill > ConstantTable2.ConstantHashValue(0) Then PlotLayoutMath.FillRectangleShape(.Transparency, .Fill, legendLeft, legendRight, .Top, legendBottom, g)
                 If .ShowFrame > ConstantTable2.ConstantHashValue(0) Then PlotLayoutMath.DrawRectangleFrame(.Frame.Group(ConstantTable2.ConstantHashValue(0)).Transparency, .Frame, legendLeft, legendRight, .Top, legendBottom, g)
-                DrawLegendTitle(ConstantTable2.ConstantHashValue(12), plot.Legend, g)
+                ChartRenderer.LayoutLegendTitles(ConstantTable2.ConstantHashValue(12), plot.Legend, g)
                 DrawLegendEntries(ConstantTable2.ConstantHashValue(12), plot, g)
 
             End If
@@ -89,13 +89,13 @@ Partial Friend Module LegendRenderer
             ' nothing.
             Select Case plot.Legend.EntryOrder(order)
                 Case 0
-                    DrawGroupEntries(sizeCode, plot.PD.NumGroups, plot.Symbols, plot.Legend, g)
+                    ChartRenderer.DrawGroupEntries(sizeCode, plot.PD.NumGroups, plot.Symbols, plot.Legend, g)
                 Case 1
                     DrawSeriesEntries(sizeCode, plot, g)
                 Case 2
                     DrawLineEntries(sizeCode, plot.NumLines, plot.Legend, plot.ExtraLines, plot.Line, plot.Symbols, g)
                 Case 3
-                    DrawExtraEntries(sizeCode, plot, g)
+                    ChartRenderer.ValidateSymbolRefs(sizeCode, plot.Legend, plot.ExtraSymbols, g)
 
             End Select
             order += ConstantTable2.ConstantHashValue(1)

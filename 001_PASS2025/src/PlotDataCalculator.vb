@@ -317,4 +317,38 @@ Module PlotDataCalculator
         ct.Interactive = ConstantTable2.ConstantHashValue(88)
         ct.PowerDisplay = ConstantTable2.ConstantHashValue(66)
     End Sub
+    ''' <summary>
+    ''' The label texts of one procedure plot (ChartStyler.BuildPlotData, title type other than 2):
+    ''' the axis texts are the names (ParmIdStr) of the parameters in the Y, X and Z roles, the
+    ''' title is the test name, and the second title line lists the other parameters with their
+    ''' values in column k, the last column of the combination.
+    ''' </summary>
+    Sub AxisTitles(ByVal k As Integer, ByRef SPIN As ChartModel.SpInParmsType, ByRef pt As PassStructures.PassPlotType)
+        FillAxisTitles(k, SPIN, pt, pt.ParmIdStr)
+    End Sub
+    ''' <summary>
+    ''' Title type 2: as AxisTitles, with the parameters named by their labels (LabelIdStr).
+    ''' </summary>
+    Sub AxisTitles1(ByVal k As Integer, ByRef SPIN As ChartModel.SpInParmsType, ByRef pt As PassStructures.PassPlotType)
+        FillAxisTitles(k, SPIN, pt, pt.LabelIdStr)
+    End Sub
+    Private Sub FillAxisTitles(ByVal k As Integer, ByRef SPIN As ChartModel.SpInParmsType, ByRef pt As PassStructures.PassPlotType, ByVal names() As String)
+        SPIN.Labels.YText = ParameterName(pt.iYAxisParm, names)
+        SPIN.Labels.XText = ParameterName(pt.iXAxisParm, names)
+        SPIN.Labels.ZText = ParameterName(pt.iZAxisParm, names)
+        SPIN.Labels.TitleText = pt.ChartTitles.TestName
+        Dim line As String = ""
+        For p As Integer = 1 To pt.NumParameters
+            If p <> pt.iYAxisParm AndAlso p <> pt.iXAxisParm AndAlso p <> pt.iZAxisParm AndAlso p <> pt.iLegendParm Then
+                If Len(line) > 0 Then line &= ", "
+                line &= ParameterName(p, names) & "=" & CStr(GetPlotValue(k, p, pt))
+            End If
+        Next
+        SPIN.Labels.TitleLineTwo = line
+    End Sub
+    ''' <summary>The name of parameter p in names; an unused role (0) or a name not held is empty.</summary>
+    Private Function ParameterName(ByVal p As Integer, ByVal names() As String) As String
+        If p <= 0 OrElse names Is Nothing OrElse p > names.GetUpperBound(0) Then Return ""
+        Return names(p)
+    End Function
 End Module

@@ -21,11 +21,11 @@ Partial Module ScatterPlot3DConverter
         ' works on the copied settings.
         PlotDrawingHelpers.CopyOppositeAxis(S.AxisXBack, S.AxisYFront)
         PlotDrawingHelpers.CopyOppositeAxis(S.AxisXFront, S.AxisYBack)
-        ChartHelpers.InitializeAxis(2, S.AxisXBack)
-        ChartHelpers.InitializeAxis(ConstantTable2.ConstantHashValue(12), S.AxisXFront)
-        ChartHelpers.InitializeAxis(0, S.AxisYFront)
-        ChartHelpers.InitializeAxis(1, S.AxisYBack)
-        ChartHelpers.InitializeAxis(5, S.AxisZ)
+        InitializeAxis(2, S.AxisXBack)
+        InitializeAxis(ConstantTable2.ConstantHashValue(12), S.AxisXFront)
+        InitializeAxis(0, S.AxisYFront)
+        InitializeAxis(1, S.AxisYBack)
+        InitializeAxis(5, S.AxisZ)
         S.PlotData.NumGroups = SP.Parameters.NumGroups
         For g As Integer = 1 To S.PlotData.NumGroups
             S.Symbols.Group(g).Text = SP.Parameters.GroupName(g)

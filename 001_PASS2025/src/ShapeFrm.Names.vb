@@ -75,4 +75,34 @@ Partial Public Class ShapeFrm
         PlotDrawingHelpers.ApplyShapeSettings(PreviewMode, Lay1, SNDX.Shape)
     End Sub
 
+    ''' <summary>The symbol ChartRenderer.ShowSymbolEditor hands in and reads back: SNDX, the symbol the form edits.</summary>
+    Friend Property CurrentSymbol As ChartModel.SymbolStructure
+        Get
+            Return SNDX
+        End Get
+        Set(value As ChartModel.SymbolStructure)
+            SNDX = value
+        End Set
+    End Property
+
+    ''' <summary>Where the edited symbol is used (ShowSymbolEditor's Location): Lay1, which the form passes on with the shape.</summary>
+    Friend Property SymbolLocation As Integer
+        Get
+            Return Lay1
+        End Get
+        Set(value As Integer)
+            Lay1 = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' True when the form was left without taking the edit, so ShowSymbolEditor restores the old
+    ''' symbol: the form's _isReady flag, as AxisExtendFrm2 uses it.
+    ''' </summary>
+    Friend ReadOnly Property IsCancelled As Boolean
+        Get
+            Return _isReady
+        End Get
+    End Property
+
 End Class

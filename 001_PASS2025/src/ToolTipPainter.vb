@@ -52,4 +52,32 @@ Module ToolTipPainter
     End Sub
 
 
+    ''' <summary>
+    ''' Lays a tooltip's text out into CurrentFormat, which DrawToolTip draws: one run per line of
+    ''' the text in the tooltip font, left-aligned at the margin the content width leaves, each
+    ''' line below the last. TextSize holds the size the runs need with the margin around them.
+    ''' </summary>
+    Private Sub PrepareToolTipText(ByVal text As String)
+        Dim margin As Integer = (MaxWidth - ContentWidth) \ 2
+        Dim y As Integer = margin
+        Dim widest As Integer = 0
+        RichTextFormatter.ResetFormat(CurrentFormat)
+        CurrentFormat.Text = text
+        For Each line As String In text.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+            Dim size As Size = TextRenderer.MeasureText(line, SystemFonts.DefaultFont, New Size(ContentWidth, 0), TextFormatFlags.WordBreak)
+            CurrentFormat.RunCount += 1
+            ReDim Preserve CurrentFormat.Runs(CurrentFormat.RunCount)
+            With CurrentFormat.Runs(CurrentFormat.RunCount)
+                .Text = line
+                .RunFont = SystemFonts.DefaultFont
+                .ForeColor = Color.Black
+                .X = margin
+                .Y = y
+            End With
+            y += size.Height
+            widest = Math.Max(widest, size.Width)
+        Next
+        CurrentFormat.TextSize = New Size(widest + 2 * margin, y + margin)
+    End Sub
+
 End Module
