@@ -559,6 +559,7 @@ Module ConstantTable2
             Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 4526 : Return 0 ' decided: ChartStyler.vb:991 ToLinePattern, the pattern of its first case (line type ConstantHashValue(1)) and of Case Else: LinePattern.Solid, number 0 of the library's enum (an enum number, so not distinct)
             Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4563 : Return 506 ' decided: FormBuilder.vb:154 LayoutGridB style number, stored as PlotSubType of each laid-out item; distinct
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows

@@ -18,6 +18,7 @@ Namespace TXTextControl
             Public Headers As New List(Of HeaderFooter)
             Public TextLength As Integer = -1
             Public ParaRecords As New List(Of PrintLayout.ParaRecord)
+            Public Targets As New List(Of DocumentTarget)
         End Class
 
         ' The placeholder as RTF writers emit it: \'a4 (ANSI) or \u164 with its fallback character.
@@ -47,6 +48,14 @@ Namespace TXTextControl
                 For Each r In tc.ParaRecords
                     hdr.Append(r.Position).Append(" ").Append(r.LeftIndent).Append(" ").Append(r.HangingIndent).Append(" ").Append(r.Back.ToArgb()).Append(" ")
                     hdr.Append(String.Join(",", If(r.Tabs, New Integer() {}))).Append(";")
+                Next
+                hdr.Append("}")
+            End If
+            ' The document targets (bookmarks): position, id and name (Base64 of UTF-8), so any name survives.
+            If tc.DocumentTargets.Count > 0 Then
+                hdr.Append("{\*\txtargets ")
+                For Each dt In tc.DocumentTargets.List
+                    hdr.Append(dt.Start).Append(" ").Append(dt.ID).Append(" ").Append(Convert.ToBase64String(Encoding.UTF8.GetBytes(If(dt.TargetName, "")))).Append(";")
                 Next
                 hdr.Append("}")
             End If
@@ -176,7 +185,15 @@ Namespace TXTextControl
                     result.ParaRecords.Add(New PrintLayout.ParaRecord With {.Position = CInt(f(0)), .LeftIndent = CInt(f(1)), .HangingIndent = CInt(f(2)), .Back = Color.FromArgb(CInt(f(3))), .Tabs = tabs})
                 Next
             End If
-            result.Body = Regex.Replace(sb.ToString(), "\{\\\*\\tx(textlength|paras) [^}]*\}", "")
+            Dim tm = Regex.Match(rtf, "\{\\\*\\txtargets ([^}]*)\}")
+            If tm.Success Then
+                For Each item In tm.Groups(1).Value.Split(";"c)
+                    Dim f = item.Trim().Split(" "c)
+                    If f.Length < 3 Then Continue For
+                    result.Targets.Add(New DocumentTarget(Encoding.UTF8.GetString(Convert.FromBase64String(f(2)))) With {.Start = CInt(f(0)), .ID = CInt(f(1))})
+                Next
+            End If
+            result.Body = Regex.Replace(sb.ToString(), "\{\\\*\\tx(textlength|paras|targets) [^}]*\}", "")
             Return result
         End Function
 

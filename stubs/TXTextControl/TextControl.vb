@@ -365,6 +365,7 @@ Namespace TXTextControl
                     _suppress -= 1
                 End Try
                 ParaRecords.AddRange(parsed.ParaRecords)
+                _targets.List.AddRange(parsed.Targets)
                 For Each h In parsed.Headers
                     _headers.List.Add(h)
                 Next

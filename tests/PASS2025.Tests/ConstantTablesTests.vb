@@ -83,10 +83,10 @@ Public Class ConstantTablesTests
     End Sub
 
     <Theory>
-    <InlineData("ConstantTable2", "ConstantHashValue", 3205, "ConstantHashValue(3205)")>
-    <InlineData("NumericConstants", "GetValue", 3205, "NumericConstants.GetValue(3205)")>
-    <InlineData("ConstantTable2", "ConstantKeyValue", 6, "ConstantKeyValue(6)")>
-    <InlineData("ConstantTable2", "atpj", 6, "atpj(6)")>
+    <InlineData("ConstantTable2", "ConstantHashValue", 999999, "ConstantHashValue(999999)")>
+    <InlineData("NumericConstants", "GetValue", 999999, "NumericConstants.GetValue(999999)")>
+    <InlineData("ConstantTable2", "ConstantKeyValue", 999999, "ConstantKeyValue(999999)")>
+    <InlineData("ConstantTable2", "atpj", 999999, "atpj(999999)")>
     Public Sub AnIndexNotHeldStopsTheJobNamingSpellingAndIndex(ByVal typeName As String, ByVal member As String, ByVal index As Integer, ByVal expected As String)
         Dim ex = Assert.Throws(Of TargetInvocationException)(Sub() Value(typeName & "." & member & "(" & index & ")"))
         Assert.IsType(Of KeyNotFoundException)(ex.InnerException)
