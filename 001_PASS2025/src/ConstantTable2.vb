@@ -456,6 +456,7 @@ Module ConstantTable2
             Case 1550 : Return 215 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 5 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1636 : Return 443 ' decided: FormBuilder.vb:545 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 1639 : Return 444 ' decided: FormBuilder.vb:547 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 1690 : Return 1004 ' decided: PASSFrm.2.designer.vb client width: ClientSize and the width of the top-docked PanelFive/PanelOne/SplitterPanel/MainPanel (their y = CHV(30), CHV(203), CHV(204), CHV(335) chain fits the table); also a panel item number in the group-sequential code, below ItemCapacity CHV(4721); distinct
             Case 1790 : Return 196 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 15 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 1850 : Return 219 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 9 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1854 : Return 278 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -548,6 +549,7 @@ Module ConstantTable2
             Case 3233 : Return 493 ' decided: FormBuilder.vb:1007 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 3247 : Return 248 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 9 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 3280 : Return 494 ' decided: FormBuilder.vb:520 FormatCellWithValue value2, stored in the item's DataArray; distinct
+            Case 3316 : Return 720 ' decided: PASSFrm.2.designer.vb client height: ClientSize and the height of PanelThree/PanelFour (Fill); distinct
             Case 3337 : Return 495 ' decided: FormBuilder.vb:488 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
             Case 3339 : Return 496 ' decided: FormBuilder.vb:446 FormatCellWithValue value2, stored in the item's DataArray; distinct
             Case 3361 : Return 497 ' decided: FormBuilder.vb:457 BuildRangeButton value1, stored in the item's DataArray; distinct
@@ -687,9 +689,18 @@ Module ConstantTable2
     Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
         Select Case index
             Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
+            Case 6 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 28
             Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / atpj(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
             Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.3.vb:35 lower clamp
+            Case 21 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb StatusLabel (bold search caption, label height CHV(68)=17)
+            Case 25 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb OrangeActionButton/SecondaryButton (notice bar buttons); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 29
+            Case 33 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb LabelTwentyEight (licence notice text in the header)
             Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.2.vb:100
+            Case 56 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.2.vb/Module13.vb cases 35/40
+            Case 85 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb toolbar and command buttons (Reset, Refresh, Favorites, Recent, ButtonOne/Two, Current, Action, OK), ContentPanel
+            Case 92 : Return 8.25F ' decided: font size: PASSFrm.2.designer.vb LabelFont of FavoritesButton/RecentButton/CurrentButton (the button's small caption)
+            Case 113 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb ProcedureTree and the Help/Previous/Next and Open/Save/Apply buttons
+            Case 114 : Return 12.0F ' decided: font size: PASSFrm.2.designer.vb bold titles (TitleLabel, MessageLabel, LabelTwentySeven, StatusLabel2; label height CHV(41)=21)
         End Select
         Throw NotHeld(caller, index)
     End Function

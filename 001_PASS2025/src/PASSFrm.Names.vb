@@ -127,4 +127,9 @@ Partial Public Class PASSFrm
         StartPageFrm.ShowStartPage()
     End Sub
 
+    ''' <summary>File, Exit PASS: closing the main window ends the program (ShutdownMode.AfterMainFormCloses).</summary>
+    Private Sub CloseMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem.Click
+        Close()
+    End Sub
+
 End Class

@@ -1,31 +1,23 @@
-Imports System.Reflection
 Imports Xunit
+Imports PASS_2025
 
 ''' <summary>
 ''' The numerical modules written for the calculations, checked against independent values: the
 ''' closed formulas of the standard errors, the constrained maximum-likelihood proportions found
-''' by a direct search of the log-likelihood, and published normal-score tables. The modules are
-''' Friend, so they are reached by reflection.
+''' by a direct search of the log-likelihood, published normal-score and normal-probability tables,
+''' and the generic root searches and integrals of NumericalMethods, which dispatch on the objective
+''' code a procedure registers (the test registers its own objectives under codes no procedure uses
+''' and calls the solvers with the arguments the procedures pass).
 ''' </summary>
 Public Class NumericalTrialPowerTests
 
-    Private Shared ReadOnly Program As Assembly = Assembly.Load("PASS2025")
-
-    Private Shared Function Call_(ByVal moduleName As String, ByVal member As String, ByVal args As Object()) As Object
-        Dim t As Type = Program.GetType("PASS_2025." & moduleName, True)
-        Dim m As MethodInfo = t.GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).
-            First(Function(x) x.Name = member AndAlso x.GetParameters().Length = args.Length AndAlso Not x.IsGenericMethodDefinition)
-        Return m.Invoke(Nothing, args)
-    End Function
-
     <Fact>
     Public Sub StandardErrorsFollowTheTextbookFormulas()
-        Dim se As Double = CDbl(Call_("TrialPowerCalculator", "ComputeStandardError", New Object() {0.3, 0.2, 40.0, 60.0, 1.5}))
-        Assert.Equal(Math.Sqrt(0.21 / 40 + 2.25 * 0.16 / 60), se, 12)
-        se = CDbl(Call_("TrialPowerCalculator", "ComputeStandardError", New Object() {0.24, 0.24, 40.0, 60.0, -1.0}))
-        Assert.Equal(0.0871779788708135, se, 12)
-        se = CDbl(Call_("TrialPowerCalculator", "ComputeRelativeStdError", New Object() {0.3, 0.2, 40.0, 60.0}))
-        Assert.Equal(Math.Sqrt(1 / (40 * 0.21) + 1 / (60 * 0.16)), se, 12)
+        ' With a ratio, as PowerCalculations10 passes its margin.
+        Assert.Equal(Math.Sqrt(0.21 / 40 + 2.25 * 0.16 / 60), TrialPowerCalculator.ComputeStandardError(0.3, 0.2, 40.0, 60.0, 1.5), 12)
+        ' With ConstantKeyValue(49), as PowerCalculations13 passes it (pooled proportion 0.24).
+        Assert.Equal(0.0871779788708135, TrialPowerCalculator.ComputeStandardError(0.24, 0.24, 40.0, 60.0, ConstantTable2.ConstantKeyValue(49)), 12)
+        Assert.Equal(Math.Sqrt(1 / (40 * 0.21) + 1 / (60 * 0.16)), TrialPowerCalculator.ComputeRelativeStdError(0.3, 0.2, 40.0, 60.0), 12)
     End Sub
 
     Private Shared Function LogLik(ByVal n1 As Double, ByVal n2 As Double, ByVal p1 As Double, ByVal p2 As Double, ByVal q1 As Double, ByVal q2 As Double) As Double
@@ -40,9 +32,8 @@ Public Class NumericalTrialPowerTests
     <InlineData(2, 50.0, 50.0, 0.6, 0.7, 0.5)>
     <InlineData(2, 40.0, 100.0, 0.25, 0.2, 2.5)>
     Public Sub BoundaryRootsMaximiseTheLikelihoodOnTheNull(ByVal mode As Integer, ByVal n1 As Double, ByVal n2 As Double, ByVal p1 As Double, ByVal p2 As Double, ByVal nullValue As Double)
-        Dim args As Object() = {mode, n1, n2, p1, p2, nullValue, 0.0, 0.0}
-        Call_("TrialPowerCalculator", "SolveBoundaryRoots", args)
-        Dim r1 As Double = CDbl(args(6)), r2 As Double = CDbl(args(7))
+        Dim r1 As Double, r2 As Double
+        TrialPowerCalculator.SolveBoundaryRoots(mode, n1, n2, p1, p2, nullValue, r1, r2)
         ' On the null boundary.
         Select Case mode
             Case 0 : Assert.Equal(nullValue, r1 - r2, 10)
@@ -64,48 +55,119 @@ Public Class NumericalTrialPowerTests
 
     <Fact>
     Public Sub ClusterSizesRoundUpAndApplyTheDesignEffect()
-        Dim args As Object() = {4.2, -1.0, 20.0, -1.0, 0.05, 0.0, 0.0, 0.0, 0.0}
-        Call_("TrialPowerCalculator", "ComputeBoundedRatio", args)
-        Assert.Equal(5.0, CDbl(args(5)))
-        Assert.Equal(20.0, CDbl(args(6)))
-        Assert.Equal(100.0, CDbl(args(7)))
-        Assert.Equal(100 / 1.95, CDbl(args(8)), 10)
+        Dim clusters, clusterSize, totalSize, effectiveSize As Double
+        TrialPowerCalculator.ComputeBoundedRatio(4.2, -1.0, 20.0, -1.0, 0.05, clusters, clusterSize, totalSize, effectiveSize)
+        Assert.Equal(5.0, clusters)
+        Assert.Equal(20.0, clusterSize)
+        Assert.Equal(100.0, totalSize)
+        Assert.Equal(100 / 1.95, effectiveSize, 10)
     End Sub
 
     <Fact>
     Public Sub NormalScoresMatchTheTables()
         Dim scores As Double() = Nothing
-        Dim args As Object() = {5, scores}
-        Call_("ApproximationMath", "ComputeNormalScores", args)
-        scores = CType(args(1), Double())
+        ApproximationMath.ComputeNormalScores(5, scores)
         ' Expected normal order statistics for n = 5: 1.16296, 0.49502, 0.
         Assert.Equal(-1.16296, scores(1), 5)
         Assert.Equal(-0.49502, scores(2), 5)
         Assert.Equal(0.0, scores(3), 10)
         Assert.Equal(1.16296, scores(5), 5)
-        args = New Object() {2, Nothing}
-        Call_("ApproximationMath", "ComputeNormalScores", args)
-        Assert.Equal(1 / Math.Sqrt(Math.PI), CType(args(1), Double())(2), 8)
+        ApproximationMath.ComputeNormalScores(2, scores)
+        Assert.Equal(1 / Math.Sqrt(Math.PI), scores(2), 8)
     End Sub
 
     <Fact>
     Public Sub LogBinomialIsLogOfTheCoefficient()
-        Assert.Equal(Math.Log(120), CDbl(Call_("NumericalMethods", "LogBinomialSum", New Object() {10.0, 3.0})), 10)
-        Assert.Equal(Math.Log(252), CDbl(Call_("NumericalMethods", "LogBinomialSum", New Object() {10.0, 5.0})), 10)
+        Assert.Equal(Math.Log(120), NumericalMethods.LogBinomialSum(10.0, 3.0), 10)
+        Assert.Equal(Math.Log(252), NumericalMethods.LogBinomialSum(10.0, 5.0), 10)
     End Sub
 
     <Fact>
     Public Sub SortIndexAndRanks()
-        Dim t As Type = Program.GetType("PASS_2025.GradientSorter", True)
-        Dim sortIndex As MethodInfo = t.GetMethods(BindingFlags.Public Or BindingFlags.Static).First(Function(x) x.Name = "SortIndex").MakeGenericMethod(GetType(Double))
         Dim keys As Double() = {0, 0.7, 0.2, 0.5, 0.2}
-        Dim args As Object() = {4, keys, Nothing}
-        sortIndex.Invoke(Nothing, args)
-        Assert.Equal(New Integer() {2, 4, 3, 1}, CType(args(2), Integer()).Skip(1).ToArray())
-        Dim ranks As MethodInfo = t.GetMethods(BindingFlags.Public Or BindingFlags.Static).First(Function(x) x.Name = "aqjq").MakeGenericMethod(GetType(Integer))
-        Dim rargs As Object() = {0, 4, args(2), Nothing}
-        ranks.Invoke(Nothing, rargs)
-        Assert.Equal(New Integer() {4, 1, 3, 2}, CType(rargs(3), Integer()).Skip(1).ToArray())
+        Dim order As Integer() = Nothing
+        GradientSorter.SortIndex(Of Double)(4, keys, order)
+        Assert.Equal(New Integer() {2, 4, 3, 1}, order.Skip(1).ToArray())
+        Dim ranks As Integer() = Nothing
+        GradientSorter.aqjq(Of Integer)(0, 4, order, ranks)
+        Assert.Equal(New Integer() {4, 1, 3, 2}, ranks.Skip(1).ToArray())
+    End Sub
+
+    ' Objective codes for the test's own objectives; no procedure registers these.
+    Private Const QuantileCode As Integer = 990001
+    Private Const PowerCode As Integer = 990002
+    Private Const DensityCode As Integer = 990003
+    Private Const UnregisteredCode As Integer = 990099
+    Private Const Z975 As Double = 1.959963984540054
+
+    Shared Sub New()
+        ' Phi(x) - params(1): its root is the params(1) quantile.
+        NumericalMethods.RegisterObjective(QuantileCode, Function(x As Double, ByRef p() As Double, ByRef aux As Integer, owner As Object) NumericalMethods.NormalCdf(x) - p(1))
+        ' Power of a two-sided one-sample z test with effect size params(1) at n, less params(2).
+        NumericalMethods.RegisterObjective(PowerCode, Function(n As Double, ByRef p() As Double, ByRef aux As Integer, owner As Object) NumericalMethods.NormalCdf(p(1) * Math.Sqrt(n) - Z975) - p(2))
+        ' Exponential density with rate params(1), as the survival integrands take slot 1.
+        NumericalMethods.RegisterObjective(DensityCode, Function(t As Double, ByRef p() As Double, ByRef aux As Integer, owner As Object) p(1) * Math.Exp(-p(1) * t))
+    End Sub
+
+    <Theory>
+    <InlineData(1.0, 0.8413447460685429)>
+    <InlineData(-1.959963984540054, 0.025)>
+    <InlineData(2.5, 0.9937903346742239)>
+    <InlineData(3.5, 0.9997673709209645)>
+    <InlineData(-5.0, 0.0000002866515718791939)>
+    Public Sub NormalProbabilitiesMatchTheTables(ByVal x As Double, ByVal expected As Double)
+        Dim p As Double = NumericalMethods.NormalCdf(x)
+        Assert.InRange(p, expected * (1 - 0.000000000001), expected * (1 + 0.000000000001))
+    End Sub
+
+    <Fact>
+    Public Sub RootSearchWidensToTheBracketAndFindsTheQuantile()
+        ' As FitParameterSolver calls akyp: mode ConstantHashValue(0), a start interval that does
+        ' not hold the root.
+        Dim params As Double() = {0.0, 0.975}
+        Dim aux As Integer = 100
+        Dim root As Double = NumericalMethods.akyp(QuantileCode, ConstantTable2.ConstantHashValue(0), 0.0, 1.0, 0.000000000001, params, aux, Nothing)
+        Assert.Equal(Z975, root, 9)
+    End Sub
+
+    <Fact>
+    Public Sub SampleSizeSearchFindsTheSmallestSufficientN()
+        ' As FitParameterSolver calls akyp for a sample size: mode ConstantHashValue(1), from
+        ' ConstantKeyValue(8). Effect 0.5, power 0.8: n = ((1.959964 + 0.841621) / 0.5)^2 = 31.4.
+        Dim params As Double() = {0.0, 0.5, 0.8}
+        Dim aux As Integer = 100
+        Dim n As Double = NumericalMethods.akyp(PowerCode, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.akbh, 0.0, params, aux, Nothing)
+        Assert.Equal(Math.Ceiling(((Z975 + 0.8416212335729143) / 0.5) ^ 2), n)
+    End Sub
+
+    <Fact>
+    Public Sub BrentZeroDoesNotWidenAndMarksAMissingBracket()
+        ' As LimitCalculator calls BrentMinimize: flag ConstantHashValue(0) is the zero finder.
+        Dim params As Double() = {0.0, 0.025}
+        Dim root As Double = NumericalMethods.BrentMinimize(QuantileCode, ConstantTable2.ConstantHashValue(0), -5.0, 0.0, 0.000000000001, params, 500)
+        Assert.Equal(-Z975, root, 9)
+        root = NumericalMethods.BrentMinimize(QuantileCode, ConstantTable2.ConstantHashValue(0), 0.0, 1.0, 0.000000000001, params, 500)
+        Assert.Equal(ConstantTable2.ConstantKeyValue(9), root)
+    End Sub
+
+    <Fact>
+    Public Sub IntegralsOfARegisteredIntegrand()
+        ' As CureModelSolver calls IntegrateDistribution: from ConstantKeyValue(5), parameters in
+        ' slots 1..7.
+        Dim value As Double = CDbl(NumericalMethods.IntegrateDistribution(DensityCode, ConstantTable2.ConstantKeyValue(5), 3.0, 0.7, 0, 0, 0, 0, 0, 0))
+        Assert.Equal(1 - Math.Exp(-2.1), value, 10)
+        ' As ModelFormulas calls ComputeIntegral.
+        Dim params As Double() = {0.0, 0.7}
+        Dim depth As Integer = 0
+        Assert.Equal(Math.Exp(-0.35) - Math.Exp(-2.1), NumericalMethods.ComputeIntegral(DensityCode, 0, 0.5, 3.0, 0.0000000001, params, depth, Nothing), 10)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnregisteredObjectiveStopsTheJobNamingItsCode()
+        Dim params As Double() = {0.0, 0.5}
+        Dim aux As Integer = 0
+        Dim ex = Assert.Throws(Of NotImplementedException)(Function() NumericalMethods.akyp(UnregisteredCode, 0, 0.0, 1.0, 0.000001, params, aux, Nothing))
+        Assert.Contains(UnregisteredCode.ToString(), ex.Message)
     End Sub
 
 End Class
