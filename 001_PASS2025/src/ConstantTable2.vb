@@ -205,10 +205,13 @@ Module ConstantTable2
             Case 119 : Return 49 ' array fill: ColorChooserFrm.3.vb:96 ColorChooserFrm.3.vb:222
             Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
             Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
+            Case 127 : Return 646 ' decided: AxisExtendFrm.Designer.vb:649 arrow head y, below the row CHV(1533)
+            Case 128 : Return 678 ' decided: AxisExtendFrm.Designer.vb:775 arrow head x right of CHV(1539)
             Case 135 : Return 119 ' machine: clsCrsStudyMethods.vb:96
             Case 136 : Return 299 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 137 : Return 120 ' machine: SampleSizeMath.vb:436
             Case 138 : Return 121 ' machine: CrMatchPairSolver.vb:287
+            Case 140 : Return 706 ' decided: BorderBoxFrm.Designer.vb:203,217 ScrollHostPanel/ScrollContentPanel width; must be above the section width CHV(814) plus x=10
             Case 141 : Return 80 ' array fill: ColorChooserFrm.3.vb:139 ColorChooserFrm.3.vb:259
             Case 146 : Return 65 ' array fill: ColorChooserFrm.3.vb:120 ColorChooserFrm.3.vb:242
             Case 147 : Return 40 ' array fill: ColorChooserFrm.3.vb:79 ColorChooserFrm.3.vb:209
@@ -256,6 +259,8 @@ Module ConstantTable2
             Case 219 : Return 414 ' decided: FormBuilder.vb:161 MakeFooter value3, stored in the item's DataArray (+31); distinct
             Case 220 : Return 93 ' AssetBuilder shade-10 list: F12 = 84+9
             Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
+            Case 224 : Return 397 ' certain: MT19937 M, partner offset mt(i+M) in the first regeneration pass (PseudoRandom.vb:69); CHV(887)=227=N-M already held
+            Case 225 : Return 714 ' decided: BorderBoxFrm.Designer.vb:470 RightPanel width
             Case 233 : Return 164 ' machine: PowerStepsA.vb:231 PowerStepsA.vb:316 (+3)
             Case 236 : Return 163 ' machine: CellMetricCalculator.vb:19 CellMetricCalculator.vb:157 (+4)
             Case 238 : Return 165 ' machine: Block15.vb:38 Block15.vb:669 (+6)
@@ -339,17 +344,22 @@ Module ConstantTable2
             Case 525 : Return 149 ' machine: PowerAnalysisHelpers.vb:222 PowerCalculations14.vb:91 (+3)
             Case 526 : Return 168 ' machine: PanelSolver3.vb:307 PowerProp2CalcB.vb:83
             Case 527 : Return 169 ' machine: PanelSolver3.vb:79 PlugIns_Air.vb:74 (+5)
+            Case 529 : Return 697 ' decided: AxisExtendFrm.Designer.vb:1063,1103 DiagramLine44/49.X2; BorderBoxFrm.Designer.vb:684 ExtraOptionsPanel width
             Case 538 : Return 321 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:420); must lie within 0..colcount = CHV(253) and be distinct
             Case 539 : Return 332 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:356); must lie within 0..colcount = CHV(253) and be distinct
             Case 540 : Return 333 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:421); must lie within 0..colcount = CHV(253) and be distinct
             Case 541 : Return 1000 ' decided: iteration cap in ApproximationMath, preset Table7/Table15 size in ResourceBootstrap
             Case 558 : Return 334 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:257); must lie within 0..colcount = CHV(253) and be distinct
+            Case 559 : Return 683 ' decided: AxisExtendFrm.Designer.vb:900.. frame line x/y (DiagramLine72.Y1, 63.X1, 23, 28, 13..15, 03, 02)
+            Case 560 : Return 691 ' decided: AxisExtendFrm.Designer.vb:982 DiagramLine53.X1
+            Case 562 : Return 699 ' decided: AxisExtendFrm.Designer.vb:1137,1200 DiagramLine38.Y2/36.Y1; BorderBoxFrm2.Designer.vb:698 ButtonStripPanel width; a ControlLayoutBuilder2 slot, kept <= CHV(3176)
             Case 563 : Return 335 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:264); must lie within 0..colcount = CHV(253) and be distinct
             Case 571 : Return 336 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:412); must lie within 0..colcount = CHV(253) and be distinct
             Case 572 : Return 337 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:305); must lie within 0..colcount = CHV(253) and be distinct
             Case 575 : Return 360 ' decided: FormBuilder BuildFormFields Case CHV(575) To CHV(575)+2 (FormBuilder.vb:883), variants code-360 = 0..2; 360..362 clear of the other labels
             Case 577 : Return 338 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:258); must lie within 0..colcount = CHV(253) and be distinct
             Case 579 : Return 339 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:411); must lie within 0..colcount = CHV(253) and be distinct
+            Case 580 : Return 607 ' decided: AxisExtendFrm.Designer.vb:414 ExtendXRightSpin.Left
             Case 581 : Return 340 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:256); must lie within 0..colcount = CHV(253) and be distinct
             Case 584 : Return 195 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 14 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 591 : Return 422 ' decided: FormBuilder.vb:908 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
@@ -399,16 +409,20 @@ Module ConstantTable2
             Case 744 : Return 353 ' decided: FormBuilder BuildFormFields Case label (FormBuilder.vb:694); distinct from the labels 174,169,254,255,298 and 360..362
             Case 745 : Return 318 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 4, placed after the fixed colours
             Case 746 : Return 319 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 5, placed after the fixed colours
+            Case 747 : Return 636 ' decided: AxisExtendFrm.Designer.vb:641 arrow head y, above the row CHV(1533)
             Case 748 : Return 324 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 10, placed after the fixed colours
             Case 749 : Return 327 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 13, placed after the fixed colours
             Case 750 : Return 313 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 763 : Return 686 ' decided: AxisExtendFrm.Designer.vb:912.. frame line y (DiagramLine60, 17, 20, 14, 16, 13, 11, 01)
             Case 765 : Return 346 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:419); must lie within 0..colcount = CHV(253) and be distinct
             Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
             Case 768 : Return 104 ' machine: PanelBuilder.vb:501
+            Case 776 : Return 703 ' decided: AxisExtendFrm.Designer.vb:239,551 SettingsPanel/DiagramContainer width inside ContentPanel at x=10
             Case 803 : Return 435 ' decided: FormBuilder.vb:834 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 805 : Return 436 ' decided: FormBuilder.vb:96 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 806 : Return 437 ' decided: FormBuilder.vb:87 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
+            Case 814 : Return 570 ' decided: BorderBoxFrm.Designer.vb:229.. section panel/heading width (MarkerPanel, StylePanel ...) at x=10 inside CHV(140); AxisExtendFrm.Designer.vb:256 label row y, inside CHV(989)
             Case 816 : Return 107 ' machine: ApproximationMath.8.vb:256
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
             Case 821 : Return 87 ' array fill: ColorChooserFrm.3.vb:150 ColorChooserFrm.3.vb:268
@@ -423,7 +437,9 @@ Module ConstantTable2
             Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
             Case 980 : Return 438 ' decided: FormBuilder.vb:205 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 984 : Return 204 ' AssetBuilder F23 shade 8 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 989 : Return 618 ' decided: AxisExtendFrm.Designer.vb:239,551 SettingsPanel/DiagramContainer height inside ContentPanel at y=10; above the label row CHV(814)
             Case 1000 : Return 109 ' machine: ExtraPowerCalc.vb:43 FormLayoutBuilder.vb:1305
+            Case 1008 : Return 985 ' decided: BorderBoxFrm.Designer.vb:159,1161 form/FormBackPanel height; BottomPanel at CHV(3177) plus 45 fits inside
             Case 1009 : Return 147 ' machine: PowerAnalysisHelpers.vb:600 PowerCalculator28.vb:190 (+3)
             Case 1067 : Return 244 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 5 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 1105 : Return 216 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 6 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
@@ -431,9 +447,14 @@ Module ConstantTable2
             Case 1109 : Return 440 ' decided: FormBuilder.vb:834 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 1136 : Return 441 ' decided: FormBuilder.vb:1010 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 1146 : Return 148 ' machine: DetailSolver.vb:167 PowerCalculator19.vb:560 (+5)
+            Case 1157 : Return 622 ' certain: MT19937 second pass ends at N-2 (PseudoRandom.vb:72)
+            Case 1160 : Return 623 ' certain: MT19937 last slot N-1 (PseudoRandom.vb:77,78)
+            Case 1164 : Return 624 ' certain: MT19937 N, block regenerated when the read position reaches it (PseudoRandom.vb:61)
             Case 1184 : Return 233 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
             Case 1218 : Return 380 ' decided: FormBuilder.vb:1039 CreateField width (siblings CreateField(90|116|245, 60|100|120)); a plain field width
+            Case 1245 : Return 694 ' decided: AxisExtendFrm.Designer.vb:983 DiagramLine53.X2
+            Case 1252 : Return 603 ' decided: BorderBoxFrm.Designer.vb:227 MarkerPanel.Top
             Case 1290 : Return 280 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1300 : Return 282 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1302 : Return 283 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -446,12 +467,40 @@ Module ConstantTable2
             Case 1460 : Return 442 ' decided: FormBuilder.vb:1020 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
             Case 1495 : Return 206 ' AssetBuilder F23 shade 10 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1514 : Return 400 ' decided (moved from 200, which is palette slot F23 shade 4 = CHV(158)): iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
+            Case 1515 : Return 735 ' decided: AxisExtendFrm.Designer.vb:183,1539 form/FormBackPanel width; outermost, so the largest width of the form; also a ControlLayoutBuilder2 slot, kept <= CHV(3176)
+            Case 1516 : Return 700 ' decided: AxisExtendFrm.Designer.vb:183,1539 form/FormBackPanel height; FooterPanel (CHV(1548)+45) fits inside
             Case 1517 : Return 271 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 1518 : Return 725 ' decided: AxisExtendFrm.Designer.vb:192,1510 BlueBorderPanel and FooterPanel width, inside the form width at x=5
+            Case 1519 : Return 640 ' decided: AxisExtendFrm.Designer.vb:192 BlueBorderPanel height, ends above FooterPanel.Top CHV(1548)
+            Case 1520 : Return 723 ' decided: AxisExtendFrm.Designer.vb:202,212 ContentPanel/InnerPanel width inside BlueBorderPanel at x=1
+            Case 1521 : Return 638 ' decided: AxisExtendFrm.Designer.vb:202,212 ContentPanel/InnerPanel height inside BlueBorderPanel at y=1
+            Case 1522 : Return 601 ' decided: AxisExtendFrm.Designer.vb:213 InnerPanel.TabIndex; only distinct
+            Case 1523 : Return 602 ' decided: AxisExtendFrm.Designer.vb:240 SettingsPanel.TabIndex; only distinct
+            Case 1524 : Return 604 ' decided: AxisExtendFrm.Designer.vb:256 ExtendXLeftLabel.Left; DiagramLine04.Y1
+            Case 1525 : Return 605 ' decided: AxisExtendFrm.Designer.vb:278 ExtendYTopLabel.Left; DiagramLine03/05..07.Y2
+            Case 1526 : Return 606 ' decided: AxisExtendFrm.Designer.vb:311,333 RightSideLabel/BottomSideLabel.Top (pair shares the row)
             Case 1527 : Return 273 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1528 : Return 214 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 4 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1529 : Return 242 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 3 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (255,242,191) F4
+            Case 1530 : Return 616 ' decided: AxisExtendFrm.Designer.vb:608.. arrow row: DiagramLine76/82 y; heads at CHV(1531) above and CHV(1532) below
+            Case 1531 : Return 611 ' decided: AxisExtendFrm.Designer.vb:617 arrow head y, above the row CHV(1530)
+            Case 1532 : Return 621 ' decided: AxisExtendFrm.Designer.vb:625 arrow head y, below the row CHV(1530)
+            Case 1533 : Return 641 ' decided: AxisExtendFrm.Designer.vb:632.. next arrow row: DiagramLine79/85 y; heads CHV(747) above, CHV(127) below
+            Case 1534 : Return 660 ' decided: AxisExtendFrm.Designer.vb:655.. right end X2 of the right-hand arrows (X1 338/347) and Y1/Y2 of the vertical arrows
+            Case 1535 : Return 663 ' decided: AxisExtendFrm.Designer.vb:750.. vertical arrow x (DiagramLine94..96, 66..68)
+            Case 1536 : Return 658 ' decided: AxisExtendFrm.Designer.vb:751 arrow head x left of CHV(1535)
+            Case 1537 : Return 665 ' decided: AxisExtendFrm.Designer.vb:753 arrow head y of the vertical arrows, beside CHV(1534)
+            Case 1538 : Return 668 ' decided: AxisExtendFrm.Designer.vb:759 arrow head x right of CHV(1535)
+            Case 1539 : Return 673 ' decided: AxisExtendFrm.Designer.vb:774.. second vertical arrow x (DiagramLine97..99, 69..71)
+            Case 1540 : Return 681 ' decided: AxisExtendFrm.Designer.vb:898.. vertical frame line x (DiagramLine72, 63, 65, 01)
+            Case 1541 : Return 689 ' decided: AxisExtendFrm.Designer.vb:913.. frame line (DiagramLine60.Y2, 62, 63, 12, 10, 11, 08, 09, 02)
             Case 1542 : Return 254 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 15 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (0,191,254) F3 sky
             Case 1543 : Return 253 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 14 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour (235,255,253) pastel
+            Case 1544 : Return 702 ' decided: AxisExtendFrm.Designer.vb:1390,1408 DiagramLine12/11.X2
+            Case 1545 : Return 705 ' decided: AxisExtendFrm.Designer.vb:1399.. DiagramLine10/08/09.X2
+            Case 1546 : Return 708 ' decided: AxisExtendFrm.Designer.vb:1436.. DiagramLine03/05..07.Y1; HypothesisSolver Select Case offset, only distinct there
+            Case 1547 : Return 608 ' decided: AxisExtendFrm.Designer.vb:1497 HintLabel location (x = y)
+            Case 1548 : Return 650 ' decided: AxisExtendFrm.Designer.vb:1508 FooterPanel.Top, below BlueBorderPanel (5+CHV(1519)) and within the form height
             Case 1549 : Return 348 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:370); must lie within 0..colcount = CHV(253) and be distinct
             Case 1550 : Return 215 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 5 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1636 : Return 443 ' decided: FormBuilder.vb:545 BuildRangeButton value1, stored in the item's DataArray; distinct
@@ -506,6 +555,7 @@ Module ConstantTable2
             Case 2288 : Return 263 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2290 : Return 264 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2295 : Return 267 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 2319 : Return 710 ' decided: BorderBoxFrm.Designer.vb:181,192 SplitterDistance = BlueBorderPanel width (left pane)
             Case 2352 : Return 349 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:371); must lie within 0..colcount = CHV(253) and be distinct
             Case 2356 : Return 350 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:413); must lie within 0..colcount = CHV(253) and be distinct
             Case 2397 : Return 187 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 6 = 181+shade; 182,183,184 machine-forced at shades 1-3
@@ -521,6 +571,7 @@ Module ConstantTable2
             Case 2576 : Return 478 ' decided: FormBuilder.vb:763 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2579 : Return 269 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2600 : Return 210 ' AssetBuilder F23 shade 14, decided: the slot after the F23 run (211..225 go to F20)
+            Case 2602 : Return 910 ' decided: BorderBoxFrm.Designer.vb:203,217,1107 ScrollHostPanel and NotesPanel height, inside the split height CHV(3172); above the notes box CHV(3176)
             Case 2610 : Return 251 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:371 (+1)
             Case 2618 : Return 479 ' decided: FormBuilder.vb:1056 BuildLabelTextOffset value2, stored in the item's DataArray; distinct
             Case 2619 : Return 480 ' decided: FormBuilder.vb:1052 BuildLabelTextSimple value2, stored in the item's DataArray; distinct
@@ -534,12 +585,21 @@ Module ConstantTable2
             Case 3124 : Return 485 ' decided: FormBuilder.vb:452 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3125 : Return 486 ' decided: FormBuilder.vb:457 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3145 : Return 281 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3171 : Return 940 ' decided: BorderBoxFrm.Designer.vb:159,1161 (and BorderBoxFrm2) form/FormBackPanel width; holds MainSplitContainer CHV(3172) and BottomPanel
+            Case 3172 : Return 920 ' decided: BorderBoxFrm.Designer.vb:180,192,1132 MainSplitContainer size (square), BlueBorderPanel height, BottomPanel width; above NotesPanel height CHV(2602)
             Case 3173 : Return 228 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3174 : Return 65536 ' high: Decimal flags word for one decimal place (scale 1 << 16): BorderBoxFrm.Designer.vb:496..519 increment 0.5, minimum 0.5, value 1.5
             Case 3175 : Return 236 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 3176 : Return 900 ' decided: BorderBoxFrm.Designer.vb:1120 RichTextBox_Notes height inside NotesPanel CHV(2602); ControlLayoutBuilder2.vb:37 formcount = upper bound of ReportForm, above every slot index that block uses
+            Case 3177 : Return 930 ' decided: BorderBoxFrm.Designer.vb:1130 BottomPanel.Top, below the split (CHV(3172)); BottomPanel bottom CHV(3177)+45 < form height CHV(1008)
+            Case 3178 : Return 716 ' decided: BorderBoxFrm.Designer.vb:1138 BottomButtonOne.Left inside BottomPanel; AltHypoCalculations Select Case offset, only distinct there
+            Case 3179 : Return 806 ' decided: BorderBoxFrm.Designer.vb:1149 BottomButtonTwo.Left, right of BottomButtonOne
             Case 3180 : Return 487 ' decided: FormBuilder.vb:532 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 3189 : Return 247 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 8 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour grey 247 between 240 and white (F18 shade 14)
             Case 3197 : Return 229 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 3198 : Return 268 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3199 : Return -2147483648 ' certain: MT19937 UPPER_MASK &H80000000 (PseudoRandom.vb:68,73); Decimal sign flag in designer spin bounds (FillColorFrm.2.vb:430, MetaDisplay3DFrm.Designer.vb:635)
+            Case 3201 : Return 396 ' certain: MT19937 last slot pairs with mt(M-1)=mt(396) (PseudoRandom.vb:78)
             Case 3203 : Return 488 ' decided: FormBuilder.vb:572 LayoutPanelA style number, stored as PlotSubType of each laid-out item; distinct
             Case 3208 : Return 1500 ' decided: first size of Table1Entries; ReDim Preserve to the loaded count follows
             Case 3216 : Return 489 ' decided: FormBuilder.vb:1006 BuildRangeButton value2, stored in the item's DataArray; distinct
@@ -556,6 +616,7 @@ Module ConstantTable2
             Case 3362 : Return 498 ' decided: FormBuilder.vb:458 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 3419 : Return 499 ' decided: FormBuilder.vb:96 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3452 : Return 500 ' decided: FormBuilder.vb:71 FormatCell value2, stored in the item's DataArray (+1); distinct
+            Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3659 : Return 501 ' decided: FormBuilder.vb:102 BuildToolButtonIndex value1, stored in the item's DataArray (+1); distinct
             Case 3960 : Return 370 ' decided: ExpiryStatus.FormatExpiryMessage Case CHV(3960)+0..6 (ExpiryStatus.vb:25-50); 370..376 stay clear of the literal arms 0,1,4,5,8..12, so Order 0 (never set) reaches Case 0
             Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
@@ -565,6 +626,9 @@ Module ConstantTable2
             Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4563 : Return 506 ' decided: FormBuilder.vb:154 LayoutGridB style number, stored as PlotSubType of each laid-out item; distinct
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
+            Case 4715 : Return -227 ' certain: MT19937 second pass partner offset M-N (PseudoRandom.vb:74)
+            Case 4716 : Return -1658038656 ' certain: MT19937 tempering mask b &H9D2C5680 (PseudoRandom.vb:87)
+            Case 4717 : Return -272236544 ' certain: MT19937 tempering mask c &HEFC60000 (PseudoRandom.vb:88)
             Case 4721 : Return 2000 ' decided: GlobalState.ItemCapacity, sizes ReportItems only
             Case 4962 : Return 507 ' decided: FormBuilder.vb:833 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 4963 : Return 508 ' decided: FormBuilder.vb:788 FormatCellRange value2, stored in the item's DataArray; distinct
@@ -644,6 +708,7 @@ Module ConstantTable2
             Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
             Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
+            Case 219 : Return 300.0 ' decided: Exp guard below 709.78 (LimitCalculator.vb:353, PanelSolver.vb:60) keeps Exp finite; SaveSlicesFrm.vb:249 brightness cut near the middle of R+G+B/3 (0..595)
             Case 267 : Return 0.25 ' high: ALG462 B = ATAN(R/SQR)/TWOPI + 0.25
             Case 269 : Return 6.283185307179586 ' certain: twoPi in bivariate normal; density /Sqrt(CKV(269)) in A&S 26.2.17
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
@@ -689,16 +754,22 @@ Module ConstantTable2
     Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
         Select Case index
             Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
+            Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.7.vb:207,223); centring k - xj1/S(3) (ChartRenderer.10.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
             Case 6 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 28
             Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / atpj(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
             Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.3.vb:35 lower clamp
+            Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (Module13.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.5.vb:86, .7.vb:164); RichTextFormatter small-font style 3 is picked by no caller
             Case 21 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb StatusLabel (bold search caption, label height CHV(68)=17)
+            Case 23 : Return 9.0F ' decided: context-menu fonts (SigmaFrm.Designer.vb:605, OptionsFrm.2.designer.vb:1454,1490), bold section labels, SaveSlicesFrm small slice-number font: the 9 pt menu size
             Case 25 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb OrangeActionButton/SecondaryButton (notice bar buttons); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 29
+            Case 29 : Return 4.0F ' decided: next arrow-cap width after S(20)=3 (Module13.vb Case 13, 24); selected-swatch pen ColorChooserFrm.5.vb:44; padding added to a measured text width SpreadsheetNative.vb:226
             Case 33 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb LabelTwentyEight (licence notice text in the header)
             Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.2.vb:100
             Case 56 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.2.vb/Module13.vb cases 35/40
             Case 85 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb toolbar and command buttons (Reset, Refresh, Favorites, Recent, ButtonOne/Two, Current, Action, OK), ContentPanel
             Case 92 : Return 8.25F ' decided: font size: PASSFrm.2.designer.vb LabelFont of FavoritesButton/RecentButton/CurrentButton (the button's small caption)
+            Case 97 : Return 10.0F ' decided: RichTextFormatter.vb:7 title font size (bold), above the normal size S(21)=8 pt
+            Case 106 : Return 9.75F ' decided: OptionsFrm.2.designer.vb:829,837 notes/interval label font; a plain designer size next to S(23)=9
             Case 113 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb ProcedureTree and the Help/Previous/Next and Open/Save/Apply buttons
             Case 114 : Return 12.0F ' decided: font size: PASSFrm.2.designer.vb bold titles (TitleLabel, MessageLabel, LabelTwentySeven, StatusLabel2; label height CHV(41)=21)
         End Select
