@@ -42,6 +42,9 @@ Public Module ProgramStart
         GlobalState.TempPath = System.IO.Path.GetTempPath()
         GlobalState.Options = New ReportModels.OptionSet
         GlobalState.AppSettings = New PanelDataHelper.PanelState
+        ' Colours of the panel rows' captions (FormNavigator.GetLabelStyle's ColorIndex, the rows'
+        ' LblColor): 0, the only index the screens give, is the normal text colour.
+        GlobalState.ColorTable = New Integer() {SystemColors.ControlText.ToArgb()}
 
         ' Procedure catalogue and the arrays indexed by procedure id.
         GlobalState.ProcedureCount = HighestDispatchKey + ConstantTable2.ConstantHashValue(15)

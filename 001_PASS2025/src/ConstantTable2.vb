@@ -354,6 +354,8 @@ Module ConstantTable2
             Case 560 : Return 691 ' decided: AxisExtendFrm.Designer.vb:982 DiagramLine53.X1
             Case 562 : Return 699 ' decided: AxisExtendFrm.Designer.vb:1137,1200 DiagramLine38.Y2/36.Y1; BorderBoxFrm2.Designer.vb:698 ButtonStripPanel width; a ControlLayoutBuilder2 slot, kept <= CHV(3176)
             Case 563 : Return 335 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:264); must lie within 0..colcount = CHV(253) and be distinct
+            Case 568 : Return 7150 ' decided: Tag of the second companion button of a panel row (PanelFrm.3.vb:265, 450); read nowhere, distinct
+            Case 570 : Return 7151 ' decided: Tag of a row's marker picture / fallback tag of a row's control (PanelFrm.3.vb:398, 614); read nowhere, distinct
             Case 571 : Return 336 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:412); must lie within 0..colcount = CHV(253) and be distinct
             Case 572 : Return 337 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:305); must lie within 0..colcount = CHV(253) and be distinct
             Case 575 : Return 360 ' decided: FormBuilder BuildFormFields Case CHV(575) To CHV(575)+2 (FormBuilder.vb:883), variants code-360 = 0..2; 360..362 clear of the other labels
@@ -413,6 +415,7 @@ Module ConstantTable2
             Case 748 : Return 324 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 10, placed after the fixed colours
             Case 749 : Return 327 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 13, placed after the fixed colours
             Case 750 : Return 313 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 752 : Return 7152 ' decided: Tag of a row's small side button (PanelFrm.3.vb:415, 534); read nowhere, distinct
             Case 763 : Return 686 ' decided: AxisExtendFrm.Designer.vb:912.. frame line y (DiagramLine60, 17, 20, 14, 16, 13, 11, 01)
             Case 765 : Return 346 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:419); must lie within 0..colcount = CHV(253) and be distinct
             Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
@@ -518,6 +521,7 @@ Module ConstantTable2
             Case 1958 : Return 275 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1966 : Return 277 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1982 : Return 445 ' decided: FormBuilder.vb:400 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 2032 : Return 7153 ' decided: Tag of the browse button beside a row's text box (PanelFrm.3.vb:79, 244); read nowhere (OnBrowseButtonClick finds the row by Array.IndexOf), distinct
             Case 2038 : Return 226 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2043 : Return 231 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2044 : Return 249 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 10 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
@@ -619,6 +623,7 @@ Module ConstantTable2
             Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3659 : Return 501 ' decided: FormBuilder.vb:102 BuildToolButtonIndex value1, stored in the item's DataArray (+1); distinct
             Case 3960 : Return 370 ' decided: ExpiryStatus.FormatExpiryMessage Case CHV(3960)+0..6 (ExpiryStatus.vb:25-50); 370..376 stay clear of the literal arms 0,1,4,5,8..12, so Order 0 (never set) reaches Case 0
+            Case 4045 : Return 7154 ' decided: Tag of the browse button of a list row (PanelFrm.3.vb:1047, 1404; BuildSheet.vb:397 item number); read nowhere, distinct
             Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
@@ -626,10 +631,12 @@ Module ConstantTable2
             Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4563 : Return 506 ' decided: FormBuilder.vb:154 LayoutGridB style number, stored as PlotSubType of each laid-out item; distinct
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
+            Case 4672 : Return -986896 ' decided: back colour of a disabled row control, Color.FromArgb(CHV(4672)) (PanelFrm.3.vb:60 and 14 more); an opaque ARGB (alpha FF) is needed or the box turns transparent; &HFFF0F0F0 = the Windows Control grey
             Case 4715 : Return -227 ' certain: MT19937 second pass partner offset M-N (PseudoRandom.vb:74)
             Case 4716 : Return -1658038656 ' certain: MT19937 tempering mask b &H9D2C5680 (PseudoRandom.vb:87)
             Case 4717 : Return -272236544 ' certain: MT19937 tempering mask c &HEFC60000 (PseudoRandom.vb:88)
             Case 4721 : Return 2000 ' decided: GlobalState.ItemCapacity, sizes ReportItems only
+            Case 4839 : Return 7155 ' decided: Tag of the button at the right end of a row's box (PanelFrm.3.vb:753); read nowhere, distinct
             Case 4962 : Return 507 ' decided: FormBuilder.vb:833 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 4963 : Return 508 ' decided: FormBuilder.vb:788 FormatCellRange value2, stored in the item's DataArray; distinct
             Case 4964 : Return 509 ' decided: FormBuilder.vb:736 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
@@ -724,6 +731,7 @@ Module ConstantTable2
             Case 652 : Return 1.5707963267948966 ' high: Atan2Safe b=0, a>0
             Case 653 : Return -1.5707963267948966 ' high: Atan2Safe b=0, a<0
             Case 681 : Return 0.0 ' decided: GlobalState.DefaultDoubleValue, read nowhere
+            Case 684 : Return 24.0 ' certain: ProbabilityFunctions2.vb:1109-1110 Node = I Mod 24 + 1, Col = (I+1-Node)/CKV(684)+1 walks the 24x24 node grid (Col 1..24); also the least box height of a panel row (PanelFrm.3.vb:51)
             Case 1180 : Return 0.3989422804014327 ' certain: standard normal density GaussianKernel
             Case 1181 : Return 0.7071067811865475 ' high: Phi(x) = (1+erf(x/sqrt(2)))/2 via ComputeMirroredValue(x*CKV(1181))
             Case 1182 : Return 0.2316419 ' high: A&S 26.2.17 p

@@ -578,6 +578,9 @@ Partial Public Class PanelFrm
         PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
         PanelLayoutHelper.BuildFieldControls(PanelObjects, NumFields, Me)
         ArrangeFields()
+        ' The window is its procedure's container: RunProcedure focuses it after a run and the
+        ' output's notes read its notes box.
+        GlobalState.PanelContainers(ProcIdNum) = Me
         PanelLoaded = True
     End Sub
 

@@ -1,0 +1,129 @@
+Imports System.IO
+Imports PASS_2025
+
+''' <summary>
+''' Issues 15 and 6 and jobs J26/J27: the input screen of a procedure. The screen definition that
+''' PanelFrm.Panel_Init asks first (FormBuilder.BuildFormFields) is driven for procedure
+''' ConstantHashValue(55); its PanelState builder calls and Layout calls give the row records.
+''' The settings-file layer (PanelLayoutHelper.anju writes, anjt reads) takes the rows' values to a
+''' file and back. FormNavigator.OpenPanelForm builds the procedure window with its row controls.
+''' </summary>
+Public Class PanelLayoutTests
+
+    ''' <summary>Runs the screen definition for procedure id as Panel_Init does.</summary>
+    Private Shared Function BuildScreen(ByVal id As Integer, ByRef title As String) As PanelLayoutHelper.PanelState
+        Dim upperBound As Integer, items() As String = Nothing
+        Dim layout As New PanelLayoutHelper.PanelState
+        FormBuilder.BuildFormFields(id, title, upperBound, items, layout)
+        Return layout
+    End Function
+
+    <Fact>
+    Public Sub ScreenModuleLaysOutTheProcedureRows()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim title As String = Nothing
+        Dim layout As PanelLayoutHelper.PanelState = BuildScreen(id, title)
+
+        Assert.Equal(StringTable.GetString(3091044), title)
+        Assert.Equal(ConstantTable2.ConstantHashValue(299), layout.NumItems)
+
+        ' A range box (BuildRangeButton): its kind, range type, caption and help text.
+        Dim range As PassStructures.PanelObjType = layout.Items(ConstantTable2.ConstantHashValue(2))
+        Assert.Equal(PanelLayoutHelper.KindRangeText, range.Type)
+        Assert.Equal(CType(ConstantTable2.ConstantHashValue(120), Enums._RangeType), range.RangeType)
+        Assert.Equal(StringTable.GetString(3082361), range.LblCaption)
+        Assert.Equal(StringTable.GetString(3082434), range.Tag)
+        ' Its two numbers are kept as the record's data.
+        Assert.Equal(ConstantTable2.ConstantHashValue(4458), CInt(range.DataArray(0)))
+
+        ' A button (BuildFullButtonSize), a plain label (FormatPlain) and the table (BuildTable).
+        Dim button As PassStructures.PanelObjType = layout.Items(ConstantTable2.ConstantHashValue(7))
+        Assert.Equal(PanelLayoutHelper.KindButton, button.Type)
+        Assert.Equal(StringTable.GetString(3091101), button.LblCaption)
+        Assert.Equal(0, CInt(button.RangeType))
+        Assert.Equal(PanelLayoutHelper.KindLabel, layout.Items(ConstantTable2.ConstantHashValue(268)).Type)
+        Assert.Equal(PanelLayoutHelper.KindTable, layout.Items(ConstantTable2.ConstantHashValue(109)).Type)
+
+        ' Entries written after the last Layout call stay out of the rows.
+        Assert.Null(layout.Items(ConstantTable2.ConstantHashValue(85)).ControlType)
+    End Sub
+
+    ''' <summary>
+    ''' Issue 6: the settings layer builds no file name or key from StringTable (the header is the
+    ''' fixed "PanelSettings" line and the default file is "\DefaultPSFile" plus the id), so the
+    ''' StringTable text here is a settings value: the help text of a row, stored as the value of
+    ''' another row, is written by anju and read back by anjt unchanged.
+    ''' </summary>
+    <Fact>
+    Public Sub SettingsFileRoundTripKeepsAStringTableValue()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim title As String = Nothing
+        Dim fields() As PassStructures.PanelObjType = BuildScreen(id, title).Items
+        Dim numFields As Integer = fields.GetUpperBound(0)
+        Dim textRow As Integer = ConstantTable2.ConstantHashValue(2)
+        Dim numberRow As Integer = ConstantTable2.ConstantHashValue(12)
+        Dim tableRow As Integer = ConstantTable2.ConstantHashValue(109)
+        Dim stringTableText As String = StringTable.GetString(3082434)
+        fields(textRow).ValueArray = New Object() {stringTableText}
+        fields(numberRow).ValueArray = New Object() {"0.05 0.1", "25"}
+        ' A table value carries tabs, line breaks and a backslash; the file escapes them.
+        fields(tableRow).ValueArray = New Object() {"a" & vbTab & "b" & vbCrLf & "c\d"}
+
+        Dim fileName As String = Path.Combine(Path.GetTempPath(), "PanelLayoutTests_" & Guid.NewGuid().ToString("N"))
+        Try
+            Dim status As Integer = -1
+            PanelLayoutHelper.anju(status, 2, fileName, numFields, fields, id)
+            Assert.Equal(0, status)
+
+            Dim loaded() As PassStructures.PanelObjType = BuildScreen(id, title).Items
+            PanelLayoutHelper.anjt(fileName, numFields, id, loaded)
+            Assert.Equal(stringTableText, CStr(loaded(textRow).ValueArray(0)))
+            Assert.Equal(New Object() {"0.05 0.1", "25"}, loaded(numberRow).ValueArray)
+            Assert.Equal("a" & vbTab & "b" & vbCrLf & "c\d", CStr(loaded(tableRow).ValueArray(0)))
+
+            ' The file of this procedure loads nothing into the rows of another procedure.
+            Dim other() As PassStructures.PanelObjType = BuildScreen(id, title).Items
+            PanelLayoutHelper.anjt(fileName, numFields, ConstantTable2.ConstantHashValue(527), other)
+            Assert.Equal("", CStr(other(textRow).ValueArray(0)))
+        Finally
+            File.Delete(fileName)
+        End Try
+
+        ' A blank file name is refused.
+        Dim refused As Integer = 0
+        PanelLayoutHelper.anju(refused, 2, " ", numFields, fields, id)
+        Assert.Equal(1, refused)
+    End Sub
+
+    ''' <summary>J26/J27: the procedure window is built with one set of controls per row.</summary>
+    <Fact>
+    Public Sub OpenPanelFormBuildsTheRowControls()
+        ProgramStart.Initialize()
+        GlobalState.Settings.SuppressShow = True
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+
+        FormNavigator.OpenPanelForm(id)
+
+        Dim form As PanelFrm = GlobalState.PanelForms(id)
+        Try
+            Assert.NotNull(form)
+            Assert.True(form.PanelLoaded)
+            Assert.Equal(StringTable.GetString(3091044), form.Text)
+            Assert.Equal(ConstantTable2.ConstantHashValue(299), form.NumFields)
+            Assert.Same(form, GlobalState.PanelContainers(id))
+            Assert.Equal(1, GlobalState.ProcedureStates(id).Opened)
+            ' The range row: its caption label and its text box, both on the first page.
+            Dim rangeRow As Integer = ConstantTable2.ConstantHashValue(2)
+            Assert.Equal(StringTable.GetString(3082361), form.Label1(rangeRow).Text)
+            Assert.NotNull(form.Textbox1(rangeRow))
+            Assert.Same(form.LayoutPanel1(0), form.Textbox1(rangeRow).Parent)
+            ' The button row gets a button and no text box.
+            Dim buttonRow As Integer = ConstantTable2.ConstantHashValue(7)
+            Assert.NotNull(form.Button1(buttonRow))
+            Assert.Null(form.Textbox1(buttonRow))
+        Finally
+            If form IsNot Nothing Then form.Dispose()
+        End Try
+    End Sub
+
+End Class
