@@ -89,7 +89,8 @@ Module ConstantTable2
     ''' shade-15 extras, 240..254 F21, 255 white, 256..314 the fixed colours in write order, 315..329
     ''' F5, 330 the top slot (F = family number in BuildTileMap). "machine" values are forced by the
     ''' XOR state machines, "array fill" values by sequential array stores, "decided" values by the use
-    ''' named.
+    ''' named. The screen modules' Select Case bases and Case labels that no procedure is pinned to
+    ''' sit in 8000..9020 (blocks of 20, above every procedure id = dispatch key + CH(15) <= 943).
     ''' </summary>
     Friend Function IntegerEntry(ByVal caller As String, ByVal index As Integer) As Integer
         Select Case index
@@ -134,7 +135,7 @@ Module ConstantTable2
             Case 39 : Return 136 ' machine: CoxRegSolveFor.vb:207 Spread.BuildLogRankCase.vb:19
             Case 40 : Return 134 ' machine: clsCrsStudyMethods.vb:242
             Case 41 : Return 21 ' machine: DetailSolver.vb:54 ExactTrendTest.vb:268 (+6)
-            Case 42 : Return 309 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 42 : Return 310 ' AssetBuilder fixed colour slot (write order after white 255), reordered: colcount and top slot of FormBuilder's CHV(575) branch (FormBuilder.vb:887) must exceed its slot CHV(274) (:1012), which must exceed CHV(299) (CHV(953) branch); AssetBuilder Case CHV(299) To CHV(42) stays ascending
             Case 43 : Return 312 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 44 : Return 99 ' AssetBuilder BuildTileMap shade-2 list: F13 = ramp 98 +1
             Case 45 : Return 91 ' AssetBuilder shade-8 list: F12 cyan 84+7; F12 Case v To CHV(524)
@@ -155,6 +156,7 @@ Module ConstantTable2
             Case 60 : Return 159 ' AssetBuilder shade-6 list: F17 = 154+5
             Case 61 : Return 177 ' machine: ApproximationMath.6.vb:348 ApproximationMath.6.vb:1019 (+21)
             Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.4.vb:555 (+9)
+            Case 63 : Return 8020 ' decided: FormLayoutModule.vb:25 Select Case base, Case 0,5..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
             Case 65 : Return 20 ' machine: ExactTrendTest.vb:268 ExactTrendTest.vb:475 (+7)
             Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.10.vb:126 (+7)
@@ -205,6 +207,7 @@ Module ConstantTable2
             Case 119 : Return 49 ' array fill: ColorChooserFrm.3.vb:96 ColorChooserFrm.3.vb:222
             Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
             Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
+            Case 122 : Return 8120 ' decided: LayoutBuilder3.vb:18 Select Case base, Case 0..7; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 127 : Return 646 ' decided: AxisExtendFrm.Designer.vb:649 arrow head y, below the row CHV(1533)
             Case 128 : Return 678 ' decided: AxisExtendFrm.Designer.vb:775 arrow head x right of CHV(1539)
             Case 135 : Return 119 ' machine: clsCrsStudyMethods.vb:96
@@ -220,11 +223,13 @@ Module ConstantTable2
             Case 152 : Return 323 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 9, placed after the fixed colours
             Case 155 : Return 402 ' decided: FormBuilder.vb:862 BuildLabelSpin value1, stored in the item's DataArray (+1); distinct
             Case 156 : Return 256 ' decided: AssetBuilder F3 grey, shade 1, placed in write order after white 255
+            Case 157 : Return 8420 ' decided: ReportLayoutBuilder.vb:23 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 158 : Return 200 ' AssetBuilder F23 shade 4 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 159 : Return 272 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 160 : Return 270 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 161 : Return 403 ' decided: FormBuilder.vb:862 BuildLabelSpin value2, stored in the item's DataArray; distinct
             Case 164 : Return 88 ' array fill: ColorChooserFrm.3.vb:151 ColorChooserFrm.3.vb:269
+            Case 165 : Return 8000 ' decided: FormDefinitions.vb:24 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 166 : Return 89 ' array fill: ColorChooserFrm.3.vb:19(bound) ColorChooserFrm.3.vb:155(bound)
             Case 169 : Return 245 ' machine: clsCrsStudyMethods.vb:96
             Case 170 : Return 57 ' array fill: ColorChooserFrm.3.vb:108 ColorChooserFrm.3.vb:232
@@ -234,7 +239,7 @@ Module ConstantTable2
             Case 176 : Return 406 ' decided: FormBuilder.vb:453 BuildRangeButton value2, stored in the item's DataArray (+3); distinct
             Case 177 : Return 222 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 12 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (255,191,222)
             Case 178 : Return 407 ' decided: FormBuilder.vb:760 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
-            Case 180 : Return 310 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 180 : Return 307 ' AssetBuilder fixed colour slot (write order after white 255), reordered: FormBuilder.vb:543 writes colinfo(CHV(180)) in the CHV(953) branch whose colcount and top slot is CHV(274) (FormBuilder.vb:517), so CHV(180) < CHV(274); was 310 (id 255 threw IndexOutOfRange)
             Case 181 : Return 408 ' decided: FormBuilder.vb:763 BuildRangeButton value1, stored in the item's DataArray (+2); distinct
             Case 187 : Return 409 ' decided: FormBuilder.vb:152 BuildFullButtonHeight value1, stored in the item's DataArray (+8); distinct
             Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
@@ -280,7 +285,7 @@ Module ConstantTable2
             Case 271 : Return 175 ' machine: AlternateShapeCalculator.vb:285 AlternateShapeCalculator.vb:314 (+23)
             Case 272 : Return 291 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 273 : Return 294 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 274 : Return 307 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 274 : Return 309 ' AssetBuilder fixed colour slot (write order after white 255), reordered: colcount and top slot of FormBuilder's CHV(953) branch (FormBuilder.vb:517) must exceed its slots CHV(180) and CHV(299)=308 (:541,:543), and it is a slot (:1012) of the CHV(575) branch whose colcount is CHV(42) (:887), so CHV(299) < CHV(274) < CHV(42); also ScreenLayout.vb:183 slot CHV(299) under bound CHV(274)
             Case 278 : Return 289 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 279 : Return 69 ' array fill: ColorChooserFrm.3.vb:124 ColorChooserFrm.3.vb:246
             Case 282 : Return 293 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -296,7 +301,7 @@ Module ConstantTable2
             Case 298 : Return 305 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 299 : Return 308 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 300 : Return 297 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 301 : Return 314 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 301 : Return 313 ' AssetBuilder fixed colour slot (write order after white 255), swapped with CHV(750): FormBuilder.vb:625,775 write colinfo(CHV(301)) in the CHV(294) branch whose colcount and top slot is CHV(750) (FormBuilder.vb:606), so CHV(301) < CHV(750); was 314 (id 298 threw IndexOutOfRange); still inside CHV(2226) To CHV(750)
             Case 303 : Return 125 ' AssetBuilder shade-14 list: F14 blue = 112+13, end of F14 range
             Case 304 : Return 295 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 305 : Return 415 ' decided: FormBuilder.vb:115 BuildLabelTextBasic value2, stored in the item's DataArray; distinct
@@ -307,6 +312,7 @@ Module ConstantTable2
             Case 328 : Return 122 ' machine: MenuBuilder.vb:14
             Case 329 : Return 123 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:726
             Case 330 : Return 416 ' decided: FormBuilder.vb:257 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
+            Case 332 : Return 8600 ' decided: ToolbarBuilder.vb:1054 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 335 : Return 126 ' machine: clsCrsStudyMethods.vb:371
             Case 336 : Return 127 ' AssetBuilder shade-2 list: F15 = ramp 126 +1; colours (63,0,127),(0,63,127) in the 128 family
             Case 338 : Return 110 ' machine: ExtraPowerCalc.vb:149 ExtraPowerCalc.vb:517
@@ -318,11 +324,13 @@ Module ConstantTable2
             Case 360 : Return 225 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 15 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour grey 225 (F3 shade 1), (255,225,192)
             Case 364 : Return 238 ' decided: AssetBuilder F18 grey shade 14 (own slot, no range fixes it); the free slot between the extras and 239
             Case 386 : Return 224 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 14 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (224,192,255)
+            Case 392 : Return 8740 ' decided: ToolbarBuilder.2.vb:1214 Case label base, +0,1,3,4,7,8; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 395 : Return 292 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 398 : Return 320 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 6, placed after the fixed colours
             Case 412 : Return 417 ' decided: FormBuilder.vb:990 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 416 : Return 218 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 8 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (192,255,218)
             Case 420 : Return 105 ' machine: ExtraPowerCalc.vb:291
+            Case 451 : Return 8460 ' decided: SheetRowBuilder.vb:16 Select Case base, Case 0..7; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 454 : Return 450 ' decided: FormBuilder.vb:1142 LayoutColumns left edge of the second button column (sibling CHV(264) = 325); also FormLayoutBuilder2 fieldCount
             Case 458 : Return 27 ' machine: ChartSerializer.4.vb:278 ChartSerializer.4.vb:291 (+9)
             Case 463 : Return 418 ' decided: FormBuilder.vb:968 BuildRangeButton value1, stored in the item's DataArray; distinct
@@ -349,6 +357,7 @@ Module ConstantTable2
             Case 539 : Return 332 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:356); must lie within 0..colcount = CHV(253) and be distinct
             Case 540 : Return 333 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:421); must lie within 0..colcount = CHV(253) and be distinct
             Case 541 : Return 1000 ' decided: iteration cap in ApproximationMath, preset Table7/Table15 size in ResourceBootstrap
+            Case 552 : Return 8320 ' decided: ToolbarLayoutBuilder2.vb:49 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 558 : Return 334 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:257); must lie within 0..colcount = CHV(253) and be distinct
             Case 559 : Return 683 ' decided: AxisExtendFrm.Designer.vb:900.. frame line x/y (DiagramLine72.Y1, 63.X1, 23, 28, 13..15, 03, 02)
             Case 560 : Return 691 ' decided: AxisExtendFrm.Designer.vb:982 DiagramLine53.X1
@@ -363,12 +372,14 @@ Module ConstantTable2
             Case 579 : Return 339 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:411); must lie within 0..colcount = CHV(253) and be distinct
             Case 580 : Return 607 ' decided: AxisExtendFrm.Designer.vb:414 ExtendXRightSpin.Left
             Case 581 : Return 340 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:256); must lie within 0..colcount = CHV(253) and be distinct
+            Case 582 : Return 8760 ' decided: DialogLayoutModule.vb:28 Case label base, +0,1,3..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 584 : Return 195 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 14 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 591 : Return 422 ' decided: FormBuilder.vb:908 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 599 : Return 423 ' decided: FormBuilder.vb:910 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 600 : Return 424 ' decided: FormBuilder.vb:967 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 614 : Return 188 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 7 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 615 : Return 189 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 8 = 181+shade; 182,183,184 machine-forced at shades 1-3
+            Case 620 : Return 8140 ' decided: LayoutBuilder6.vb:20 Select Case base, Case 0..5 (group-sequential screens: slots CHV(1637..1760) that the GS handlers read); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 629 : Return 363 ' decided: FormBuilder.vb:785 SetPageLayout page id (CHV(744) branch); page ids are only stored (PanelState.NewPageCore)
             Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
             Case 633 : Return 183 ' machine: ApproximationMath.6.vb:62 ApproximationMath.6.vb:869 (+24)
@@ -385,6 +396,7 @@ Module ConstantTable2
             Case 651 : Return 430 ' decided: FormBuilder.vb:421 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 652 : Return 431 ' decided: FormBuilder.vb:422 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 654 : Return 326 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 12, placed after the fixed colours
+            Case 657 : Return 8240 ' decided: MenuBuilder.vb:58 Select Case base, Case 0..5,7..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 658 : Return 341 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:265); must lie within 0..colcount = CHV(253) and be distinct
             Case 659 : Return 205 ' AssetBuilder F23 shade 9 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 670 : Return 432 ' decided: FormBuilder.vb:258 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
@@ -414,20 +426,25 @@ Module ConstantTable2
             Case 747 : Return 636 ' decided: AxisExtendFrm.Designer.vb:641 arrow head y, above the row CHV(1533)
             Case 748 : Return 324 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 10, placed after the fixed colours
             Case 749 : Return 327 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 13, placed after the fixed colours
-            Case 750 : Return 313 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 750 : Return 314 ' AssetBuilder fixed colour slot (write order after white 255), swapped with CHV(301): colcount and top slot of FormBuilder's CHV(294) branch (FormBuilder.vb:606) must be >= its slots CHV(301), CHV(43)=312, CHV(274); the last write of the fixed block (AssetBuilder.vb:252-253) keeps CHV(43) To CHV(750) ascending
             Case 752 : Return 7152 ' decided: Tag of a row's small side button (PanelFrm.3.vb:415, 534); read nowhere, distinct
+            Case 758 : Return 8280 ' decided: RibbonLayout2.vb:24 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 763 : Return 686 ' decided: AxisExtendFrm.Designer.vb:912.. frame line y (DiagramLine60, 17, 20, 14, 16, 13, 11, 01)
             Case 765 : Return 346 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:419); must lie within 0..colcount = CHV(253) and be distinct
             Case 767 : Return 103 ' machine: PassTrialCalculator.vb:300
             Case 768 : Return 104 ' machine: PanelBuilder.vb:501
+            Case 774 : Return 8220 ' decided: LayoutModule.vb:41 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 776 : Return 703 ' decided: AxisExtendFrm.Designer.vb:239,551 SettingsPanel/DiagramContainer width inside ContentPanel at x=10
+            Case 792 : Return 8260 ' decided: RibbonBuilder.vb:38 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 803 : Return 435 ' decided: FormBuilder.vb:834 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 805 : Return 436 ' decided: FormBuilder.vb:96 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 806 : Return 437 ' decided: FormBuilder.vb:87 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
             Case 814 : Return 570 ' decided: BorderBoxFrm.Designer.vb:229.. section panel/heading width (MarkerPanel, StylePanel ...) at x=10 inside CHV(140); AxisExtendFrm.Designer.vb:256 label row y, inside CHV(989)
+            Case 815 : Return 8720 ' decided: ToolbarBuilder.2.vb:966 Case label range base, +0..1; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 816 : Return 107 ' machine: ApproximationMath.8.vb:256
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
+            Case 818 : Return 8880 ' decided: OptionsPageBuilder.vb:9 Case label base, +0..12; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 821 : Return 87 ' array fill: ColorChooserFrm.3.vb:150 ColorChooserFrm.3.vb:268
             Case 833 : Return 146 ' machine: PowerCalculator23.vb:175 PowerSearchOne2.vb:121 (+2)
             Case 843 : Return 203 ' AssetBuilder F23 shade 7 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22; colour (255,203,0) F3 gold
@@ -440,20 +457,29 @@ Module ConstantTable2
             Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
             Case 980 : Return 438 ' decided: FormBuilder.vb:205 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 984 : Return 204 ' AssetBuilder F23 shade 8 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
+            Case 988 : Return 8540 ' decided: LayoutModule2.vb:1229 Case label (group-sequential screen, 4th of 4); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 989 : Return 618 ' decided: AxisExtendFrm.Designer.vb:239,551 SettingsPanel/DiagramContainer height inside ContentPanel at y=10; above the label row CHV(814)
+            Case 994 : Return 8400 ' decided: ScreenLayoutBuilder.vb:25 Select Case base, Case 0..6,9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1000 : Return 109 ' machine: ExtraPowerCalc.vb:43 FormLayoutBuilder.vb:1305
             Case 1008 : Return 985 ' decided: BorderBoxFrm.Designer.vb:159,1161 form/FormBackPanel height; BottomPanel at CHV(3177) plus 45 fits inside
             Case 1009 : Return 147 ' machine: PowerAnalysisHelpers.vb:600 PowerCalculator28.vb:190 (+3)
             Case 1067 : Return 244 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 5 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 1081 : Return 8360 ' decided: ControlLayoutBuilder3.vb:30 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1105 : Return 216 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 6 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1106 : Return 439 ' decided: FormBuilder.vb:865 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 1109 : Return 440 ' decided: FormBuilder.vb:834 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 1136 : Return 441 ' decided: FormBuilder.vb:1010 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 1146 : Return 148 ' machine: DetailSolver.vb:167 PowerCalculator19.vb:560 (+5)
+            Case 1150 : Return 8440 ' decided: ReportLayoutBuilder2.vb:35 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 1156 : Return 8860 ' decided: PanelBuilder.vb:819 Case label range base, +0..1; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1157 : Return 622 ' certain: MT19937 second pass ends at N-2 (PseudoRandom.vb:72)
             Case 1160 : Return 623 ' certain: MT19937 last slot N-1 (PseudoRandom.vb:77,78)
+            Case 1162 : Return 8160 ' decided: LayoutBuilder7.vb:20 Select Case base, Case 0..4,8; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1164 : Return 624 ' certain: MT19937 N, block regenerated when the read position reaches it (PseudoRandom.vb:61)
+            Case 1167 : Return 8300 ' decided: ToolbarLayoutBuilder.vb:24 Select Case base, Case 0..4; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 1178 : Return 8380 ' decided: CatalogBuilder.vb:23 Select Case base, Case 0..5,9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1184 : Return 233 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
+            Case 1185 : Return 8040 ' decided: FormLayouts.vb:19 Select Case base, Case 0..6,9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
             Case 1218 : Return 380 ' decided: FormBuilder.vb:1039 CreateField width (siblings CreateField(90|116|245, 60|100|120)); a plain field width
             Case 1245 : Return 694 ' decided: AxisExtendFrm.Designer.vb:983 DiagramLine53.X2
@@ -468,6 +494,7 @@ Module ConstantTable2
             Case 1358 : Return 79 ' array fill: ColorChooserFrm.3.vb:138 ColorChooserFrm.3.vb:258
             Case 1370 : Return 217 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 7 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; row-7 list has one of F5/F20 missing, taken as F20
             Case 1460 : Return 442 ' decided: FormBuilder.vb:1020 per-variant number in tofdbuggin, passed on as an item number; only stored, distinct
+            Case 1465 : Return 8640 ' decided: ToolbarBuilder.2.vb:39 Case label shared with CHV(1146); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1495 : Return 206 ' AssetBuilder F23 shade 10 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1514 : Return 400 ' decided (moved from 200, which is palette slot F23 shade 4 = CHV(158)): iteration cap, df, startup rows; preset Table8Count in ResourceBootstrap
             Case 1515 : Return 735 ' decided: AxisExtendFrm.Designer.vb:183,1539 form/FormBackPanel width; outermost, so the largest width of the form; also a ControlLayoutBuilder2 slot, kept <= CHV(3176)
@@ -509,6 +536,7 @@ Module ConstantTable2
             Case 1636 : Return 443 ' decided: FormBuilder.vb:545 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 1639 : Return 444 ' decided: FormBuilder.vb:547 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 1690 : Return 1004 ' decided: PASSFrm.2.designer.vb client width: ClientSize and the width of the top-docked PanelFive/PanelOne/SplitterPanel/MainPanel (their y = CHV(30), CHV(203), CHV(204), CHV(335) chain fits the table); also a panel item number in the group-sequential code, below ItemCapacity CHV(4721); distinct
+            Case 1759 : Return 8820 ' decided: BuildSheet.vb:561 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 1790 : Return 196 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 15 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 1850 : Return 219 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 9 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 1854 : Return 278 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
@@ -521,6 +549,7 @@ Module ConstantTable2
             Case 1958 : Return 275 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1966 : Return 277 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 1982 : Return 445 ' decided: FormBuilder.vb:400 BuildRangeButton value2, stored in the item's DataArray (+1); distinct
+            Case 2021 : Return 8520 ' decided: LayoutModule2.vb:885 Case label (group-sequential screen, 3rd of 4); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 2032 : Return 7153 ' decided: Tag of the browse button beside a row's text box (PanelFrm.3.vb:79, 244); read nowhere (OnBrowseButtonClick finds the row by Array.IndexOf), distinct
             Case 2038 : Return 226 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 2043 : Return 231 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
@@ -561,6 +590,7 @@ Module ConstantTable2
             Case 2295 : Return 267 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2319 : Return 710 ' decided: BorderBoxFrm.Designer.vb:181,192 SplitterDistance = BlueBorderPanel width (left pane)
             Case 2352 : Return 349 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:371); must lie within 0..colcount = CHV(253) and be distinct
+            Case 2354 : Return 8780 ' decided: BuildSheet.vb:18 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 2356 : Return 350 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:413); must lie within 0..colcount = CHV(253) and be distinct
             Case 2397 : Return 187 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 6 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 2399 : Return 197 ' AssetBuilder F23 shade 1 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
@@ -571,24 +601,32 @@ Module ConstantTable2
             Case 2512 : Return 474 ' decided: FormBuilder.vb:943 BuildTypedButtonHeight value2, stored in the item's DataArray; distinct
             Case 2513 : Return 475 ' decided: FormBuilder.vb:803 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2514 : Return 476 ' decided: FormBuilder.vb:816 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2536 : Return 8940 ' decided: LayoutBuilder4.vb:520 base of the second routing table (pairs of codes, offsets 0..13 -> sections 1..7); no procedure is pinned to it, so above every procedure id (dispatch key 0..938 + CH(15)); must be <= CHV(2673)
             Case 2575 : Return 477 ' decided: FormBuilder.vb:760 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2576 : Return 478 ' decided: FormBuilder.vb:763 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2579 : Return 269 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2600 : Return 210 ' AssetBuilder F23 shade 14, decided: the slot after the F23 run (211..225 go to F20)
             Case 2602 : Return 910 ' decided: BorderBoxFrm.Designer.vb:203,217,1107 ScrollHostPanel and NotesPanel height, inside the split height CHV(3172); above the notes box CHV(3176)
             Case 2610 : Return 251 ' machine: SampleSizeMath.vb:712 clsCrsStudyMethods.vb:371 (+1)
-            Case 2618 : Return 479 ' decided: FormBuilder.vb:1056 BuildLabelTextOffset value2, stored in the item's DataArray; distinct
-            Case 2619 : Return 480 ' decided: FormBuilder.vb:1052 BuildLabelTextSimple value2, stored in the item's DataArray; distinct
+            Case 2618 : Return 8900 ' decided: FormBuilder.vb:1056 BuildLabelTextOffset value2, stored in the item's DataArray; also LayoutModule2.vb:520 Case label of a group-sequential screen (slots CHV(2074), CHV(1814), CHV(2076) as read by the GS handlers of keys 726/730); the old 479 was procedure id of key 474 (MIX), so moved above every procedure id; distinct
+            Case 2619 : Return 8920 ' decided: FormBuilder.vb:1052 BuildLabelTextSimple value2, stored in the item's DataArray; also LayoutModule2.vb:20 Case label of a group-sequential screen (slot CHV(2076) as read by the GS handlers of keys 622/623); the old 480 was procedure id of key 475 (MIX), so moved above every procedure id; distinct
+            Case 2671 : Return 8960 ' decided: LayoutBuilder4.vb:539 first of the three section-8 codes (+0..2); no procedure pinned, above every procedure id; must be <= CHV(2673)
+            Case 2673 : Return 8980 ' decided: LayoutBuilder4.vb:44 upper limit of the codes routed by the two offset tables: must be >= the table codes CHV(149)+0..8 = 100..108, CHV(2536)+0..13 and CHV(2671)+0..2, and below the section-9 codes CHV(3430), CHV(4193) (CHV(1516)=700, held for AxisExtendFrm, falls below it, so id 700 is routed by the tables and gets no screen here)
+            Case 2713 : Return 8060 ' decided: FormLayoutBuilder3.vb:17 Select Case base, Case 0,2..7; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 2773 : Return 237 ' machine: SampleSizeMath.vb:39
             Case 2774 : Return 257 ' decided: AssetBuilder F2 grey, shade 1, placed in write order after white 255
+            Case 2775 : Return 8080 ' decided: FormLayoutBuilder4.vb:15 Select Case base, Case 0..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 2821 : Return 261 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 2857 : Return 481 ' decided: FormBuilder.vb:976 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 2947 : Return 482 ' decided: FormBuilder.vb:614 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 2990 : Return 8100 ' decided: FormLayoutBuilder5.vb:21 Select Case base, Case 0..2,4..9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3018 : Return 483 ' decided: FormBuilder.vb:956 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3043 : Return 484 ' decided: FormBuilder.vb:948 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3124 : Return 485 ' decided: FormBuilder.vb:452 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3125 : Return 486 ' decided: FormBuilder.vb:457 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3145 : Return 281 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 3146 : Return 8480 ' decided: OptionMenuBuilder.vb:30 Select Case base, Case 0..4; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 3166 : Return 8340 ' decided: ControlLayoutBuilder.vb:26 Select Case base, Case 0..4,8,9; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3171 : Return 940 ' decided: BorderBoxFrm.Designer.vb:159,1161 (and BorderBoxFrm2) form/FormBackPanel width; holds MainSplitContainer CHV(3172) and BottomPanel
             Case 3172 : Return 920 ' decided: BorderBoxFrm.Designer.vb:180,192,1132 MainSplitContainer size (square), BlueBorderPanel height, BottomPanel width; above NotesPanel height CHV(2602)
             Case 3173 : Return 228 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
@@ -600,6 +638,7 @@ Module ConstantTable2
             Case 3179 : Return 806 ' decided: BorderBoxFrm.Designer.vb:1149 BottomButtonTwo.Left, right of BottomButtonOne
             Case 3180 : Return 487 ' decided: FormBuilder.vb:532 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 3189 : Return 247 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 8 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12; colour grey 247 between 240 and white (F18 shade 14)
+            Case 3194 : Return 8620 ' decided: ToolbarBuilder.2.vb:39 Case label shared with CHV(1146); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3197 : Return 229 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
             Case 3198 : Return 268 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 3199 : Return -2147483648 ' certain: MT19937 UPPER_MASK &H80000000 (PseudoRandom.vb:68,73); Decimal sign flag in designer spin bounds (FillColorFrm.2.vb:430, MetaDisplay3DFrm.Designer.vb:635)
@@ -612,22 +651,34 @@ Module ConstantTable2
             Case 3232 : Return 492 ' decided: FormBuilder.vb:1009 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 3233 : Return 493 ' decided: FormBuilder.vb:1007 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
             Case 3247 : Return 248 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 9 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
+            Case 3253 : Return 8800 ' decided: BuildSheet.vb:255 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 3256 : Return 8180 ' decided: LayoutDefinitions.vb:23 Select Case base, Case 0..5; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 3270 : Return 8660 ' decided: ToolbarBuilder.2.vb:356 Case label shared with CHV(984); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3280 : Return 494 ' decided: FormBuilder.vb:520 FormatCellWithValue value2, stored in the item's DataArray; distinct
+            Case 3305 : Return 8700 ' decided: ToolbarBuilder.2.vb:966 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 3306 : Return 8840 ' decided: PanelBuilder.vb:819 Case label; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3316 : Return 720 ' decided: PASSFrm.2.designer.vb client height: ClientSize and the height of PanelThree/PanelFour (Fill); distinct
+            Case 3319 : Return 8500 ' decided: UnitLabels.vb:21 Select Case base, Case 0..5; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3337 : Return 495 ' decided: FormBuilder.vb:488 LayoutPanel style number, stored as PlotSubType of each laid-out item; distinct
             Case 3339 : Return 496 ' decided: FormBuilder.vb:446 FormatCellWithValue value2, stored in the item's DataArray; distinct
             Case 3361 : Return 497 ' decided: FormBuilder.vb:457 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 3362 : Return 498 ' decided: FormBuilder.vb:458 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 3419 : Return 499 ' decided: FormBuilder.vb:96 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 3430 : Return 9000 ' decided: LayoutBuilder4.vb:548 section-9 code, must be > CHV(2673); no procedure pinned, above every procedure id
             Case 3452 : Return 500 ' decided: FormBuilder.vb:71 FormatCell value2, stored in the item's DataArray (+1); distinct
             Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3659 : Return 501 ' decided: FormBuilder.vb:102 BuildToolButtonIndex value1, stored in the item's DataArray (+1); distinct
+            Case 3851 : Return 8560 ' decided: ToolbarBuilder.vb:38 Case label shared with CHV(678); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 3960 : Return 370 ' decided: ExpiryStatus.FormatExpiryMessage Case CHV(3960)+0..6 (ExpiryStatus.vb:25-50); 370..376 stay clear of the literal arms 0,1,4,5,8..12, so Order 0 (never set) reaches Case 0
+            Case 3977 : Return 8200 ' decided: LayoutFactory.vb:33 Select Case base, Case 0,8..15; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 4045 : Return 7154 ' decided: Tag of the browse button of a list row (PanelFrm.3.vb:1047, 1404; BuildSheet.vb:397 item number); read nowhere, distinct
             Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 4193 : Return 9020 ' decided: LayoutBuilder4.vb:548 section-9 code, must be > CHV(2673); no procedure pinned, above every procedure id
             Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4526 : Return 0 ' decided: ChartStyler.vb:991 ToLinePattern, the pattern of its first case (line type ConstantHashValue(1)) and of Case Else: LinePattern.Solid, number 0 of the library's enum (an enum number, so not distinct)
+            Case 4535 : Return 8680 ' decided: ToolbarBuilder.2.vb:356 Case label shared with CHV(984); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
+            Case 4551 : Return 8580 ' decided: ToolbarBuilder.vb:290 Case label shared with CHV(678)+2; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4563 : Return 506 ' decided: FormBuilder.vb:154 LayoutGridB style number, stored as PlotSubType of each laid-out item; distinct
             Case 4670 : Return 3000 ' decided: first size of Table2Entries; ReDim Preserve to the loaded count follows
