@@ -677,6 +677,7 @@ Module ConstantTable2
             Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4526 : Return 0 ' decided: ChartStyler.vb:991 ToLinePattern, the pattern of its first case (line type ConstantHashValue(1)) and of Case Else: LinePattern.Solid, number 0 of the library's enum (an enum number, so not distinct)
+            Case 4531 : Return 7300 ' decided: ChartStyler.vb:1016-1023 ToPointShape, the first code of the program's symbol-shape enum (Enums._SymbolShapes); its cases use base, base+2, base+4, base+5, so 7300..7305 are kept clear of other values; distinct (above the 71xx tags, below the 8000..9020 screen blocks)
             Case 4535 : Return 8680 ' decided: ToolbarBuilder.2.vb:356 Case label shared with CHV(984); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 4551 : Return 8580 ' decided: ToolbarBuilder.vb:290 Case label shared with CHV(678)+2; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 4556 : Return 505 ' decided: FormBuilder.vb:95 BuildRangeButton value1, stored in the item's DataArray; distinct
@@ -765,10 +766,17 @@ Module ConstantTable2
             Case 49 : Return -1.0 ' high: ALG462 SGN = -1.0; DoubleConstant(49) SignTemp
             Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
             Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
+            Case 137 : Return 7.0 ' high: LogGamma raises x past it before the Stirling series (NumericHelpers.vb:389, the usual x<7 shift); next in the ascending band 1,2,3,4,5,CKV(14),CKV(137) of ComputeMaxWidth (ArgumentPacker.7.vb:288-307)
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
+            Case 185 : Return 30.0 ' decided: ChartStyler.vb:1606 default 3D elevation, the starting value of the 3-D settings window's ElevationSpin (MetaDisplay3DFrm.Designer.vb:733, CHV(107) = 30)
             Case 219 : Return 300.0 ' decided: Exp guard below 709.78 (LimitCalculator.vb:353, PanelSolver.vb:60) keeps Exp finite; SaveSlicesFrm.vb:249 brightness cut near the middle of R+G+B/3 (0..595)
             Case 267 : Return 0.25 ' high: ALG462 B = ATAN(R/SQR)/TWOPI + 0.25
             Case 269 : Return 6.283185307179586 ' certain: twoPi in bivariate normal; density /Sqrt(CKV(269)) in A&S 26.2.17
+            Case 325 : Return 10.0 ' decided: ChartStyler.vb:684 legend mark size, in pixels (ToPoints); also ApproximationMath.6.vb:1034 in a branch its own comment says is never reached
+            Case 326 : Return 72.0 ' high: ChartStyler.vb:1037 ToPoints = a * CKV(326) / CKV(327) tags the result as points; its inputs are pixel sizes (legend 149 x 451, margins 4 added to measured widths: ChartModel.vb:2991-3008, LegendRenderer.vb:245), so points per inch
+            Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
+            Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
+            Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
             Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400
@@ -825,6 +833,7 @@ Module ConstantTable2
             Case 33 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb LabelTwentyEight (licence notice text in the header)
             Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.2.vb:100
             Case 56 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.2.vb/Module13.vb cases 35/40
+            Case 73 : Return 2.5F ' decided: ChartStyler.vb:442 point-series size of a default symbol (PcntSize = S(9)), in percent of the chart; the series' own default size (stubs/Nevron/Chart.vb:196)
             Case 85 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb toolbar and command buttons (Reset, Refresh, Favorites, Recent, ButtonOne/Two, Current, Action, OK), ContentPanel
             Case 92 : Return 8.25F ' decided: font size: PASSFrm.2.designer.vb LabelFont of FavoritesButton/RecentButton/CurrentButton (the button's small caption)
             Case 97 : Return 10.0F ' decided: RichTextFormatter.vb:7 title font size (bold), above the normal size S(21)=8 pt

@@ -167,10 +167,14 @@ Module ExpiryStatus
         ' up to CacheLimit inclusive, so CacheLimit must stay below that size or the loop goes out
         ' of bounds.
         ReDim GlobalState.PowerTable(ConstantTable2.ConstantHashValue(3) - 1)
+        ' NumberFormats(i), the pattern for i decimals ("0", "0.0" ...), is read by TextFormatter.FormatValue
+        ' over the same 0 .. ConstantHashValue(4) range; nothing else fills it.
+        ReDim GlobalState.NumberFormats(ConstantTable2.ConstantHashValue(3) - 1)
         For i As Integer = ConstantTable2.ConstantHashValue(0) To GlobalState.CacheLimit
             ' The ^ operator returns Double, so each entry is a floating-point power of the same
             ' base.
             GlobalState.PowerTable(i) = ConstantTable2.ConstantKeyValue(20) ^ i
+            GlobalState.NumberFormats(i) = TextFormatter.alcc(i, 0)
         Next
 
         ' ajvj, ajvk and ajvl are filled by index only and are not resized here. Each array must

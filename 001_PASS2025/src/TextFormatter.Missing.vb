@@ -32,6 +32,11 @@ Partial Module TextFormatter
         Return Format(CDbl(value), pattern)
     End Function
 
+    ''' <summary>FormatValue given a format pattern in place of decimals (ChiSquareFrm passes NumberFormats(6)).</summary>
+    Public Function FormatValue(ByVal value As Object, ByVal pattern As String) As String
+        Return FormatWithPattern(value, pattern)
+    End Function
+
     ''' <summary>Replaces every find in text by replacement, in place (binary compare).</summary>
     Public Sub alck(ByRef text As String, ByVal find As String, ByVal replacement As String)
         Dim compareMode As Integer = ConstantTable2.ConstantHashValue(0)
