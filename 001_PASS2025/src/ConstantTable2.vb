@@ -644,6 +644,7 @@ Module ConstantTable2
             Case 3199 : Return -2147483648 ' certain: MT19937 UPPER_MASK &H80000000 (PseudoRandom.vb:68,73); Decimal sign flag in designer spin bounds (FillColorFrm.2.vb:430, MetaDisplay3DFrm.Designer.vb:635)
             Case 3201 : Return 396 ' certain: MT19937 last slot pairs with mt(M-1)=mt(396) (PseudoRandom.vb:78)
             Case 3203 : Return 488 ' decided: FormBuilder.vb:572 LayoutPanelA style number, stored as PlotSubType of each laid-out item; distinct
+            Case 3205 : Return 1048576 ' high: MouseButtons.Left (&H100000): the button compared with e.Button in MouseDown handlers (FillColorFrm.3.vb:49,56; GradientFrm.vb:79 starts a drag; GSPlotFrm.7.vb:104) and passed in the synthetic MouseEventArgs that the Enter/Space key handlers send down the same path as a click (GSPlotFrm.7.vb:117, PanelFrm1.vb:130, ScatterPlotFrm1.4.vb:234)
             Case 3208 : Return 1500 ' decided: first size of Table1Entries; ReDim Preserve to the loaded count follows
             Case 3216 : Return 489 ' decided: FormBuilder.vb:1006 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 3217 : Return 490 ' decided: FormBuilder.vb:1004 BuildTypedButtonBasic value3, stored in the item's DataArray; distinct
@@ -675,6 +676,11 @@ Module ConstantTable2
             Case 4115 : Return 502 ' decided: FormBuilder.vb:95 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 4193 : Return 9020 ' decided: LayoutBuilder4.vb:548 section-9 code, must be > CHV(2673); no procedure pinned, above every procedure id
             Case 4404 : Return 503 ' decided: FormBuilder.vb:545 BuildRangeButton value2, stored in the item's DataArray; distinct
+            Case 4452 : Return 131160 ' decided: ShortcutKeys of the first context-menu item (SigmaFrm.Designer.vb:615 grid menu, OptionsFrm.2.designer.vb:1461,1497): Ctrl+X; a Ctrl+letter so ToolStripMenuItem accepts it
+            Case 4453 : Return 131139 ' decided: ShortcutKeys of the second context-menu item (SigmaFrm.Designer.vb:622, OptionsFrm.2.designer.vb:1465,1501): Ctrl+C
+            Case 4454 : Return 131158 ' decided: ShortcutKeys of the third context-menu item, after the separator (SigmaFrm.Designer.vb:634, OptionsFrm.2.designer.vb:1471,1507): Ctrl+V
+            Case 4455 : Return 131140 ' decided: ShortcutKeys of the fourth context-menu item (SigmaFrm.Designer.vb:641, OptionsFrm.2.designer.vb:1475,1511): Ctrl+D
+            Case 4456 : Return 131137 ' decided: ShortcutKeys of the fifth context-menu item (SigmaFrm.Designer.vb:648, OptionsFrm.2.designer.vb:1479,1515): Ctrl+A
             Case 4458 : Return 504 ' decided: FormBuilder.vb:89 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 4526 : Return 0 ' decided: ChartStyler.vb:991 ToLinePattern, the pattern of its first case (line type ConstantHashValue(1)) and of Case Else: LinePattern.Solid, number 0 of the library's enum (an enum number, so not distinct)
             Case 4531 : Return 7300 ' decided: ChartStyler.vb:1016-1023 ToPointShape, the first code of the program's symbol-shape enum (Enums._SymbolShapes); its cases use base, base+2, base+4, base+5, so 7300..7305 are kept clear of other values; distinct (above the 71xx tags, below the 8000..9020 screen blocks)
