@@ -199,16 +199,6 @@ Partial Module ArgumentPacker
         amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7)}, hteIn, tcn, mdn)
     End Sub
 
-    ''' <summary>8 (value, code) pairs give 8 entries and an array length of 9.</summary>
-    Public Sub amqf(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8)}, hteIn, tcn, mdn)
-    End Sub
-
-    ''' <summary>9 (value, code) pairs give 9 entries and an array length of 10.</summary>
-    Public Sub amqg(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9)}, hteIn, tcn, mdn)
-    End Sub
-
     ''' <summary>10 (value, code) pairs give 10 entries and an array length of 11.</summary>
     Public Sub amqh(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
         amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9), amlp(value10, code10)}, hteIn, tcn, mdn)

@@ -33,8 +33,9 @@ Partial Class BorderBoxFrm
 End Class
 
 ''' <summary>
-''' What the plot dialogs' split buttons share: laying out the drop-down window before it opens
-''' and the custom choice (a colour of the user's own) behind the button's extra entry.
+''' What the plot dialogs' split buttons share: laying out the drop-down window before it opens,
+''' the custom choice (a colour of the user's own) behind the button's extra entry and showing a
+''' chosen segment; and the guarded reload of the plot windows' option lists.
 ''' </summary>
 Friend Module PlotDialogSupport
 
@@ -42,6 +43,28 @@ Friend Module PlotDialogSupport
         Dim button As SplitButton = TryCast(sender, SplitButton)
         If button Is Nothing Then Exit Sub
         ButtonImages.SetupSplitButtonLayout(button)
+    End Sub
+
+    ''' <summary>
+    ''' A choice taken from a split button's drop-down window: the button shows the chosen
+    ''' segment.
+    ''' </summary>
+    Friend Sub DrawChosenSegment(ByVal sender As Object)
+        Dim button As SplitButton = TryCast(sender, SplitButton)
+        If button IsNot Nothing Then ButtonImages.DrawSplitButtonSegments(0, button)
+    End Sub
+
+    ''' <summary>
+    ''' Runs one option list's reload. A list whose settings are not set up yet (a missing array
+    ''' or row) stays as it is, so one list cannot stop the others from loading.
+    ''' </summary>
+    Friend Sub ReloadList(ByVal fill As Action)
+        Try
+            fill()
+        Catch ex As NullReferenceException
+        Catch ex As IndexOutOfRangeException
+        Catch ex As ArgumentOutOfRangeException
+        End Try
     End Sub
 
     ''' <summary>

@@ -523,25 +523,19 @@ Partial Module ChartRenderer
     ''' labels after them to the extra lines. Each shown entry is a line sample and the label text.
     ''' </summary>
     Public Sub DrawExtraLineEntries(ByVal mode As Integer, ByVal numLines As Integer, ByRef legend As LegendType, ByVal extraLines() As ExtraLineStructure2, ByVal lines() As ActiveLineStructure, ByRef g As Graphics)
-        Dim sectionFlag As Integer = 0
-        For n As Integer = 1 To legend.NumVLab
-            Dim group As LineGroupsStructure
-            Dim active As Boolean
-            If n <= numLines Then
-                With lines(n)
-                    active = .Active <> 0 AndAlso IsNumeric(.X1) AndAlso IsNumeric(.X2) AndAlso IsNumeric(.Y1) AndAlso IsNumeric(.Y2)
-                    group = .Line
-                End With
-            Else
-                active = extraLines(n - numLines).Active <> 0
-                group = extraLines(n - numLines).Line
-            End If
-            DrawValueLineEntry(mode, n, active, group, sectionFlag, legend, g)
-        Next
+        DrawLineEntries(mode, numLines, legend, lines, Function(k As Integer) extraLines(k).Active <> 0, Function(k As Integer) extraLines(k).Line, g)
     End Sub
 
     ''' <summary>The same for a plot whose extra lines are LineType (the scatter plot).</summary>
     Public Sub DrawExtraLineEntries(ByVal mode As Integer, ByVal numLines As Integer, ByRef legend As LegendType, ByVal extraLines() As LineType, ByVal lines() As ActiveLineStructure, ByRef g As Graphics)
+        DrawLineEntries(mode, numLines, legend, lines, Function(k As Integer) extraLines(k).Active <> 0, Function(k As Integer) extraLines(k).Line, g)
+    End Sub
+
+    ''' <summary>
+    ''' The loop of both DrawExtraLineEntries: extraActive and extraLine read extra line k (1 for
+    ''' the label after numLines) of whichever record type the plot keeps them in.
+    ''' </summary>
+    Private Sub DrawLineEntries(ByVal mode As Integer, ByVal numLines As Integer, ByRef legend As LegendType, ByVal lines() As ActiveLineStructure, ByVal extraActive As Func(Of Integer, Boolean), ByVal extraLine As Func(Of Integer, LineGroupsStructure), ByRef g As Graphics)
         Dim sectionFlag As Integer = 0
         For n As Integer = 1 To legend.NumVLab
             Dim group As LineGroupsStructure
@@ -552,8 +546,8 @@ Partial Module ChartRenderer
                     group = .Line
                 End With
             Else
-                active = extraLines(n - numLines).Active <> 0
-                group = extraLines(n - numLines).Line
+                active = extraActive(n - numLines)
+                group = extraLine(n - numLines)
             End If
             DrawValueLineEntry(mode, n, active, group, sectionFlag, legend, g)
         Next

@@ -44,24 +44,15 @@ Partial Public Class GSPlotFrm
     ''' the handlers the lists raise do not start a redraw for every row.
     ''' </summary>
     Private Sub oov()
-        ReloadList(Sub() FillCommentList(Math.Max(CheckedListBox34.SelectedIndex, 0)))
-        ReloadList(Sub() FillExtraSymbolList(Math.Max(CheckedList47.SelectedIndex, 0) + 1))
-        ReloadList(Sub() FillPaintOrderList(SeriesListBox.SelectedIndex))
-        ReloadList(Sub() FillLegendList(ListBox78.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillCommentList(Math.Max(CheckedListBox34.SelectedIndex, 0)))
+        PlotDialogSupport.ReloadList(Sub() FillExtraSymbolList(Math.Max(CheckedList47.SelectedIndex, 0) + 1))
+        PlotDialogSupport.ReloadList(Sub() FillPaintOrderList(SeriesListBox.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillLegendList(ListBox78.SelectedIndex))
         If _borderLabels IsNot Nothing Then
-            ReloadList(Sub() FillHorizontalBorderList(ListBox18.SelectedIndex))
-            ReloadList(Sub() FillVerticalBorderList(ListBox13.SelectedIndex))
+            PlotDialogSupport.ReloadList(Sub() FillHorizontalBorderList(ListBox18.SelectedIndex))
+            PlotDialogSupport.ReloadList(Sub() FillVerticalBorderList(ListBox13.SelectedIndex))
         End If
         SetAxisTitles()
-    End Sub
-
-    Private Shared Sub ReloadList(ByVal fill As Action)
-        Try
-            fill()
-        Catch ex As NullReferenceException
-        Catch ex As IndexOutOfRangeException
-        Catch ex As ArgumentOutOfRangeException
-        End Try
     End Sub
 
     ''' <summary>
@@ -96,7 +87,7 @@ Partial Public Class GSPlotFrm
 
     ''' <summary>A fill chosen from the fill button's drop-down window.</summary>
     Private Sub FillButton_OnClick(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -108,7 +99,7 @@ Partial Public Class GSPlotFrm
     ''' <summary>A line style chosen from the line button's drop-down window.</summary>
     Private Sub LGButton_OnClick(ByVal sender As Object, ByVal e As EventArgs)
         LineMode = 0
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -123,7 +114,7 @@ Partial Public Class GSPlotFrm
     ''' </summary>
     Private Sub ESButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         SetSymbolGroupFrom(sender)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -139,11 +130,6 @@ Partial Public Class GSPlotFrm
         Dim group As Integer = 0
         DelimitedTextParser.SplitControlName(button.Name, prefix, group)
         If group > 0 Then SymbolGroupIndex = group
-    End Sub
-
-    Private Shared Sub DrawChosenSegment(ByVal sender As Object)
-        Dim button As SplitButton = TryCast(sender, SplitButton)
-        If button IsNot Nothing Then ButtonImages.DrawSplitButtonSegments(0, button)
     End Sub
 
     ''' <summary>

@@ -31,23 +31,13 @@ Partial Public Class HistogramFrm
     ''' selection where the list still has that row, and the plot is redrawn.
     ''' </summary>
     Private Sub DoPrintDefinitions()
-        ReloadList(Sub() LoadComments(Math.Max(SecondChannelList.SelectedIndex, 0)))
-        ReloadList(Sub() FillSeriesList(HistogramListBox34.SelectedIndex))
-        ReloadList(Sub() FillLegendList(ListBox53.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() LoadComments(Math.Max(SecondChannelList.SelectedIndex, 0)))
+        PlotDialogSupport.ReloadList(Sub() FillSeriesList(HistogramListBox34.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillLegendList(ListBox53.SelectedIndex))
         If BorderLabels IsNot Nothing Then
-            ReloadList(Sub() FillBorderList(SeriesListBox.SelectedIndex))
+            PlotDialogSupport.ReloadList(Sub() FillBorderList(SeriesListBox.SelectedIndex))
         End If
         StartBackgroundWork()
-    End Sub
-
-    ''' <summary>A list whose settings are not set up yet stays as it is; the others still load.</summary>
-    Private Shared Sub ReloadList(ByVal fill As Action)
-        Try
-            fill()
-        Catch ex As NullReferenceException
-        Catch ex As IndexOutOfRangeException
-        Catch ex As ArgumentOutOfRangeException
-        End Try
     End Sub
 
     Private Sub SettingChanged()

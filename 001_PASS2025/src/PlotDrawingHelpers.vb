@@ -428,86 +428,53 @@ Module PlotDrawingHelpers
         End Get
     End Property
 
-    Public Sub ApplyBorderBoxPlotSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderBoxPlotType)
+    ''' <summary>
+    ''' The step each Apply*Settings below shares: while apply is set and formId is the scatter
+    ''' plot window's, store writes the copy into that window, which then redraws its picture.
+    ''' </summary>
+    Private Sub ApplyToScatterPlot(ByVal apply As Boolean, ByVal formId As Integer, ByVal store As Action(Of ScatterPlotFrm1))
         If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .BoxPlotBorder = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
+            Dim form As ScatterPlotFrm1 = FormRegistry.AppState.ScatterPlotForm
+            store(form)
+            form.PicBox_Display()
         End If
+    End Sub
+
+    Public Sub ApplyBorderBoxPlotSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderBoxPlotType)
+        ApplyToScatterPlot(apply, formId, Sub(form) form.BoxPlotBorder = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyBorderDotPlotSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderDotPlotType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .DotPlotBorder = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.DotPlotBorder = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyBorderDTraceSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderDTraceType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .DTraceBorder = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.DTraceBorder = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyBorderHistoSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BorderHistoType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .HistogramBorder = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.HistogramBorder = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyBarSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.BarType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .BarType = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.BarType = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyMetaSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.MetaType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .Meta = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.Meta = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyTickmarkSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.TickmarkStructure)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .TickmarkSettings = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.TickmarkSettings = WindowHelpers.DeepCopy(settings))
     End Sub
 
     Public Sub ApplyTextLineSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.TextLineStructure)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .TextLineSettings = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.TextLineSettings = WindowHelpers.DeepCopy(settings))
     End Sub
 
     ''' <summary>The shape of the scatter window's current symbol.</summary>
     Public Sub ApplyShapeSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartRenderer.ShapeStructure2)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .SymbolSettings.Shape = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.SymbolSettings.Shape = WindowHelpers.DeepCopy(settings))
     End Sub
 
     ''' <summary>
@@ -544,12 +511,7 @@ Module PlotDrawingHelpers
     End Sub
 
     Public Sub ApplyLineAddEndsSettings(ByVal apply As Boolean, ByVal formId As Integer, ByVal settings As ChartModel.LineAddEndsType)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .LineAddEndsType = WindowHelpers.DeepCopy(settings)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.LineAddEndsType = WindowHelpers.DeepCopy(settings))
     End Sub
 
     ''' <summary>
@@ -557,12 +519,7 @@ Module PlotDrawingHelpers
     ''' window that opened it.
     ''' </summary>
     Public Sub ApplyFormatValue(ByVal apply As Boolean, ByVal formId As Integer, ByVal argb As Integer)
-        If apply AndAlso formId = ScatterPlotFormId Then
-            With FormRegistry.AppState.ScatterPlotForm
-                .FillSettings.SolidColor = Color.FromArgb(argb)
-                .PicBox_Display()
-            End With
-        End If
+        ApplyToScatterPlot(apply, formId, Sub(form) form.FillSettings.SolidColor = Color.FromArgb(argb))
     End Sub
 
     ''' <summary>The regression-estimation choices of LineEstimationFrm for the scatter window.</summary>

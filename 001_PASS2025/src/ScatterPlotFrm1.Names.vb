@@ -25,22 +25,13 @@ Partial Public Class ScatterPlotFrm1
     ''' redraws the plot. A list whose settings are not set up yet stays as it is.
     ''' </summary>
     Private Sub LoadPlotToDialogBoxes()
-        ReloadList(Sub() FillCommentList(Math.Max(CheckedListBox7.SelectedIndex, 0)))
-        ReloadList(Sub() FillSymbolGroupList(Math.Max(CheckedListBox6.SelectedIndex, 0) + 1))
-        ReloadList(Sub() FillDataListBox(ListBoxNc2.SelectedIndex))
-        ReloadList(Sub() FillLegendListBox(ListBoxNc1.SelectedIndex))
-        ReloadList(Sub() FillHorizontalBorderList(ListBox2.SelectedIndex))
-        ReloadList(Sub() FillVerticalBorderList(ListBox1.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillCommentList(Math.Max(CheckedListBox7.SelectedIndex, 0)))
+        PlotDialogSupport.ReloadList(Sub() FillSymbolGroupList(Math.Max(CheckedListBox6.SelectedIndex, 0) + 1))
+        PlotDialogSupport.ReloadList(Sub() FillDataListBox(ListBoxNc2.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillLegendListBox(ListBoxNc1.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillHorizontalBorderList(ListBox2.SelectedIndex))
+        PlotDialogSupport.ReloadList(Sub() FillVerticalBorderList(ListBox1.SelectedIndex))
         StartRenderWorker()
-    End Sub
-
-    Private Shared Sub ReloadList(ByVal fill As Action)
-        Try
-            fill()
-        Catch ex As NullReferenceException
-        Catch ex As IndexOutOfRangeException
-        Catch ex As ArgumentOutOfRangeException
-        End Try
     End Sub
 
     Private Sub SettingChanged()
@@ -69,7 +60,7 @@ Partial Public Class ScatterPlotFrm1
 
     ''' <summary>A fill chosen from a fill button's drop-down window.</summary>
     Private Sub OnFillButtonClicked(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -79,17 +70,12 @@ Partial Public Class ScatterPlotFrm1
 
     ''' <summary>A symbol chosen from a symbol button's drop-down window.</summary>
     Private Sub OnSymbolButtonClicked(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
     Private Sub OnSymbolCustomButtonClicked(ByVal sender As Object, ByVal e As EventArgs)
         If PlotDialogSupport.PickCustomColor(sender, Me) Then SettingChanged()
-    End Sub
-
-    Private Shared Sub DrawChosenSegment(ByVal sender As Object)
-        Dim button As SplitButton = TryCast(sender, SplitButton)
-        If button IsNot Nothing Then ButtonImages.DrawSplitButtonSegments(0, button)
     End Sub
 
     ''' <summary>

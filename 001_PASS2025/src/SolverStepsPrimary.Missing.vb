@@ -1,12 +1,20 @@
 Partial Module SolverStepsPrimary
 
+    ''' <summary>The module's own BalanceCounts, handed to the shared AllocateUnits.</summary>
+    Friend Delegate Sub CountBalancer(ByVal count As Integer, ByRef values As Double())
+
+    Private Sub AllocateUnits(ByRef groups As Integer, ByRef unitCount As Integer, ByRef proportions As Double(), ByRef allocation As Double())
+        AllocateUnits(groups, unitCount, proportions, allocation, AddressOf BalanceCounts)
+    End Sub
+
     ''' <summary>
     ''' Splits unitCount units over the groups 1 to groups in the shares given by proportions:
     ''' each group gets the whole part of its share, the units left over go one at a time to the
-    ''' largest remainders, and BalanceCounts then moves a unit into any group left empty. Slot 0
-    ''' of allocation and unitCount receive the allocated total.
+    ''' largest remainders, and balance (the calling module's BalanceCounts) then moves a unit into
+    ''' any group left empty. Slot 0 of allocation and unitCount receive the allocated total.
+    ''' SolverStepsAlternate uses it with its own BalanceCounts.
     ''' </summary>
-    Private Sub AllocateUnits(ByRef groups As Integer, ByRef unitCount As Integer, ByRef proportions As Double(), ByRef allocation As Double())
+    Friend Sub AllocateUnits(ByRef groups As Integer, ByRef unitCount As Integer, ByRef proportions As Double(), ByRef allocation As Double(), ByVal balance As CountBalancer)
         Dim shares(groups) As Double
         Dim assigned As Double = 0.0
         For index As Integer = 1 To groups
@@ -21,7 +29,7 @@ Partial Module SolverStepsPrimary
             Next index
             allocation(best) += 1.0
         Next extra
-        BalanceCounts(groups, allocation)
+        balance(groups, allocation)
         allocation(0) = 0.0
         For index As Integer = 1 To groups
             allocation(0) += allocation(index)

@@ -40,7 +40,7 @@ Partial Public Class SurfacePlot3DFrm
 
     ''' <summary>A fill chosen from a fill button's drop-down window (ApplyFillFormat).</summary>
     Private Sub wwj(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -51,7 +51,7 @@ Partial Public Class SurfacePlot3DFrm
 
     ''' <summary>A gradient chosen from a gradient button's drop-down window (ApplyGradientFormat).</summary>
     Private Sub wwm(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
@@ -62,18 +62,13 @@ Partial Public Class SurfacePlot3DFrm
 
     ''' <summary>A symbol chosen from a symbol button's drop-down window (ApplySymbolFormat).</summary>
     Private Sub wwp(ByVal sender As Object, ByVal e As EventArgs)
-        DrawChosenSegment(sender)
+        PlotDialogSupport.DrawChosenSegment(sender)
         SettingChanged()
     End Sub
 
     ''' <summary>The symbol button's own-colour entry.</summary>
     Private Sub wwq(ByVal sender As Object, ByVal e As EventArgs)
         If PlotDialogSupport.PickCustomColor(sender, Me) Then SettingChanged()
-    End Sub
-
-    Private Shared Sub DrawChosenSegment(ByVal sender As Object)
-        Dim button As SplitButton = TryCast(sender, SplitButton)
-        If button IsNot Nothing Then ButtonImages.DrawSplitButtonSegments(0, button)
     End Sub
 
     ''' <summary>
