@@ -820,6 +820,40 @@ Module ConstantTable2
             Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
+            Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
+            Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)
+            Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.3.vb:158,252
+            Case 636 : Return 1.0 / 3.0 ' certain: ColorConverter.vb:30,32 red/blue hue offset +-1/3 of a turn; PassCalculator.vb:499 cubic-root trig angle (1/3)(.. + ArcCos)
+            Case 637 : Return 2.0 / 3.0 ' certain: ColorConverter.vb:55 HueToChannel falling ramp ends at hue 2/3 (hue*3 < 2 test, CKV(51)=3, CKV(8)=2)
+            Case 170 : Return 28.0 ' decided: hue of ColorChooserFrm.3.vb palette row 2 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 370 : Return 57.0 ' decided: hue of ColorChooserFrm.3.vb palette row 3 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 172 : Return 85.0 ' decided: hue of ColorChooserFrm.3.vb palette row 4 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 371 : Return 113.0 ' decided: hue of ColorChooserFrm.3.vb palette row 5 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 372 : Return 142.0 ' decided: hue of ColorChooserFrm.3.vb palette row 6 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 373 : Return 170.0 ' decided: hue of ColorChooserFrm.3.vb palette row 7 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 374 : Return 198.0 ' decided: hue of ColorChooserFrm.3.vb palette row 8 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 375 : Return 227.0 ' decided: hue of ColorChooserFrm.3.vb palette row 9 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 363 : Return 224.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 364 : Return 200.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 365 : Return 176.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 366 : Return 152.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 367 : Return 128.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 368 : Return 96.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 369 : Return 25.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 376 : Return 238.0 ' decided: grey 2 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 377 : Return 221.0 ' decided: grey 3 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 378 : Return 204.0 ' decided: grey 4 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 379 : Return 187.0 ' decided: grey 5 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 173 : Return 170.0 ' decided: grey 6 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 380 : Return 153.0 ' decided: grey 7 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 381 : Return 136.0 ' decided: grey 8 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 382 : Return 119.0 ' decided: grey 9 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 383 : Return 102.0 ' decided: grey 10 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 384 : Return 85.0 ' decided: grey 11 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 385 : Return 68.0 ' decided: grey 12 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 386 : Return 51.0 ' decided: grey 13 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 387 : Return 34.0 ' decided: grey 14 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 388 : Return 17.0 ' decided: grey 15 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
         End Select
         Throw NotHeld(caller, index)
     End Function
