@@ -52,6 +52,7 @@ Public Module ProgramStart
         ReDim GlobalState.Procedures(GlobalState.ProcedureCount)
         ReDim GlobalState.ProcedureStates(GlobalState.ProcedureCount)
         ReDim GlobalState.ProcStates(GlobalState.ProcedureCount)
+        ReDim GlobalState.FormStates(GlobalState.ProcedureCount)
         ReDim GlobalState.PanelForms(GlobalState.ProcedureCount)
         ReDim GlobalState.ProcForms(GlobalState.ProcedureCount)
         ReDim GlobalState.PanelContainers(GlobalState.ProcedureCount)

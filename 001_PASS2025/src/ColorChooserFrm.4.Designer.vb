@@ -86,7 +86,6 @@ Partial Class ColorChooserFrm
     Friend WithEvents SpectrumCursorPart2 As GALVITRO2.PictureBoxNC
     Friend WithEvents SpectrumCursorPart3 As GALVITRO2.PictureBoxNC
     Friend WithEvents SpectrumCursorPart4 As GALVITRO2.PictureBoxNC
-    Friend WithEvents ApplyButton As GALVITRO2.ButtonNC
     Friend WithEvents ResetButtonA As GALVITRO2.ButtonNC
     Friend WithEvents ResetButtonB As GALVITRO2.ButtonNC
     Friend WithEvents MoreColorsButton As GALVITRO2.ButtonNC

@@ -30,7 +30,7 @@ Partial Public Class ColorChooserFrm
     End Sub
 
 
-    Private Sub OnSliderChangedRefresh(sender As Object, e As EventArgs) Handles ApplyButton.Click
+    Private Sub OnSliderChangedRefresh(sender As Object, e As EventArgs) Handles OkButton.Click
         ApplyColor()
     End Sub
 

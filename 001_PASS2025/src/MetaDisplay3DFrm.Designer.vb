@@ -182,7 +182,7 @@ Partial Class MetaDisplay3DFrm
         Me.MainSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
         Me.MainSplitContainer.Location = New System.Drawing.Point(0, 0)
         Me.MainSplitContainer.Name = StringTable.GetString(2248582)
-        Me.MainSplitContainer.Orientation = System.Windows.Forms.Orientation.Vertical
+        Me.MainSplitContainer.Orientation = System.Windows.Forms.Orientation.Horizontal
         '
         'MainSplitContainer.Panel1
         '
