@@ -45,6 +45,10 @@ Public Module ProgramStart
         ' Colours of the panel rows' captions (FormNavigator.GetLabelStyle's ColorIndex, the rows'
         ' LblColor): 0, the only index the screens give, is the normal text colour.
         GlobalState.ColorTable = New Integer() {SystemColors.ControlText.ToArgb()}
+        ' The colour chooser's recent and custom colours: one slot per swatch of its rows
+        ' (ColorChooserFrm.InitRecentColorBoxes sizes them alike); none is in use before a pick.
+        ReDim GlobalState.VM.RecentColorValues(ConstantTable2.ConstantHashValue(41) - 1)
+        ReDim GlobalState.VM.CustomColorValues(ConstantTable2.ConstantHashValue(41) - 1)
 
         ' Procedure catalogue and the arrays indexed by procedure id.
         GlobalState.ProcedureCount = HighestDispatchKey + ConstantTable2.ConstantHashValue(15)

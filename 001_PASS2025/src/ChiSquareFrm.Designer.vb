@@ -173,14 +173,14 @@ Partial Class ChiSquareFrm
         Me.FormBackPanel.Location = New System.Drawing.Point(0, 0)
         Me.FormBackPanel.Name = "FormBackPanel"
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
-        Me.FormBackPanel.Size = New System.Drawing.Size(75, 3182)
+        Me.FormBackPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(75), ConstantTable2.ConstantHashValue(3182))
         Me.FormBackPanel.TabIndex = 0
         '
         'MainSplitter
         '
         Me.MainSplitter.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
-        Me.MainSplitter.Location = New System.Drawing.Point(5, 30)
+        Me.MainSplitter.Location = New System.Drawing.Point(5, ConstantTable2.ConstantHashValue(30))
         Me.MainSplitter.Name = "MainSplitter"
         '
         'MainSplitter.Panel1
@@ -193,8 +193,8 @@ Partial Class ChiSquareFrm
         '
         Me.MainSplitter.Panel2.Controls.Add(Me.NotesBorderPanel)
         Me.MainSplitter.Panel2MinSize = 0
-        Me.MainSplitter.Size = New System.Drawing.Size(133, 3447)
-        Me.MainSplitter.SplitterDistance = 3306
+        Me.MainSplitter.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(133), ConstantTable2.ConstantHashValue(3447))
+        Me.MainSplitter.SplitterDistance = ConstantTable2.ConstantHashValue(3306)
         Me.MainSplitter.SplitterWidth = 5
         Me.MainSplitter.TabIndex = 0
         '
@@ -204,7 +204,7 @@ Partial Class ChiSquareFrm
         Me.LeftBorderPanel.Location = New System.Drawing.Point(0, 0)
         Me.LeftBorderPanel.Name = "LeftBorderPanel"
         Me.LeftBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.LeftBorderPanel.Size = New System.Drawing.Size(3306, 3447)
+        Me.LeftBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3306), ConstantTable2.ConstantHashValue(3447))
         Me.LeftBorderPanel.TabIndex = 2
         '
         'LeftFillPanel
@@ -215,7 +215,7 @@ Partial Class ChiSquareFrm
         Me.LeftFillPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LeftFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.LeftFillPanel.Name = "LeftFillPanel"
-        Me.LeftFillPanel.Size = New System.Drawing.Size(3304, 3445)
+        Me.LeftFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3304), ConstantTable2.ConstantHashValue(3445))
         Me.LeftFillPanel.TabIndex = 1
         '
         'TabHostPanel
@@ -226,7 +226,7 @@ Partial Class ChiSquareFrm
         Me.TabHostPanel.Location = New System.Drawing.Point(0, 0)
         Me.TabHostPanel.Name = "TabHostPanel"
         Me.TabHostPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.TabHostPanel.Size = New System.Drawing.Size(3304, 3445)
+        Me.TabHostPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3304), ConstantTable2.ConstantHashValue(3445))
         Me.TabHostPanel.TabIndex = 0
         '
         'ResultTabs
@@ -238,7 +238,7 @@ Partial Class ChiSquareFrm
         Me.ResultTabs.Margin = New System.Windows.Forms.Padding(5)
         Me.ResultTabs.Name = "ResultTabs"
         Me.ResultTabs.SelectedIndex = 0
-        Me.ResultTabs.Size = New System.Drawing.Size(3430, 2708)
+        Me.ResultTabs.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3430), ConstantTable2.ConstantHashValue(2708))
         Me.ResultTabs.TabIndex = 0
         '
         'SpreadTab
@@ -246,10 +246,10 @@ Partial Class ChiSquareFrm
         Me.SpreadTab.Controls.Add(Me.SpreadTopBorderPanel)
         Me.SpreadTab.Controls.Add(Me.SpreadSpacerPanel)
         Me.SpreadTab.Controls.Add(Me.SpreadSectionBorderPanel)
-        Me.SpreadTab.Location = New System.Drawing.Point(4, 88)
+        Me.SpreadTab.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(88))
         Me.SpreadTab.Name = "SpreadTab"
         Me.SpreadTab.Padding = New System.Windows.Forms.Padding(5)
-        Me.SpreadTab.Size = New System.Drawing.Size(4535, 178)
+        Me.SpreadTab.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(4535), ConstantTable2.ConstantHashValue(178))
         Me.SpreadTab.TabIndex = 0
         Me.SpreadTab.Text = "Data"
         Me.SpreadTab.UseVisualStyleBackColor = True
@@ -260,7 +260,7 @@ Partial Class ChiSquareFrm
         Me.SpreadTopBorderPanel.Location = New System.Drawing.Point(5, 5)
         Me.SpreadTopBorderPanel.Name = "SpreadTopBorderPanel"
         Me.SpreadTopBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.SpreadTopBorderPanel.Size = New System.Drawing.Size(3254, 180)
+        Me.SpreadTopBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3254), ConstantTable2.ConstantHashValue(180))
         Me.SpreadTopBorderPanel.TabIndex = 2
         '
         'SpreadTopFillPanel
@@ -271,7 +271,7 @@ Partial Class ChiSquareFrm
         Me.SpreadTopFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.SpreadTopFillPanel.Name = "SpreadTopFillPanel"
         Me.SpreadTopFillPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.SpreadTopFillPanel.Size = New System.Drawing.Size(2673, 298)
+        Me.SpreadTopFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2673), ConstantTable2.ConstantHashValue(298))
         Me.SpreadTopFillPanel.TabIndex = 0
         '
         'SpreadHeadingPanel
@@ -284,16 +284,16 @@ Partial Class ChiSquareFrm
         Me.SpreadHeadingPanel.Location = New System.Drawing.Point(10, 10)
         Me.SpreadHeadingPanel.Name = "SpreadHeadingPanel"
         Me.SpreadHeadingPanel.Padding = New System.Windows.Forms.Padding(3, 10, 3, 0)
-        Me.SpreadHeadingPanel.Size = New System.Drawing.Size(1252, 290)
+        Me.SpreadHeadingPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1252), ConstantTable2.ConstantHashValue(290))
         Me.SpreadHeadingPanel.TabIndex = 1
         '
         'SpreadBorderPanel
         '
         Me.SpreadBorderPanel.Controls.Add(Me.ObservedSpread)
-        Me.SpreadBorderPanel.Location = New System.Drawing.Point(4, 27)
+        Me.SpreadBorderPanel.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(27))
         Me.SpreadBorderPanel.Name = "SpreadBorderPanel"
         Me.SpreadBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.SpreadBorderPanel.Size = New System.Drawing.Size(4291, 659)
+        Me.SpreadBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(4291), ConstantTable2.ConstantHashValue(659))
         Me.SpreadBorderPanel.TabIndex = 1
         '
         'ObservedSpread
@@ -310,74 +310,74 @@ Partial Class ChiSquareFrm
         Me.ObservedSpread.RowSplitBoxPolicy = FarPoint.Win.Spread.SplitBoxPolicy.AsNeeded
         Me.ObservedSpread.ScrollBarShowMax = False
         Me.ObservedSpread.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.ObservedSheet})
-        Me.ObservedSpread.Size = New System.Drawing.Size(1986, 843)
+        Me.ObservedSpread.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1986), ConstantTable2.ConstantHashValue(843))
         Me.ObservedSpread.TabIndex = 1
         Me.ObservedSpread.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
         '
         'ObservedContextMenu
         '
-        Me.ObservedContextMenu.Font = New System.Drawing.Font("Arial Rounded MT Bold", 23.0!)
-        Me.ObservedContextMenu.ImageScalingSize = New System.Drawing.Size(65, 65)
+        Me.ObservedContextMenu.Font = New System.Drawing.Font("Arial Rounded MT Bold", ConstantTable2.ConstantSingleValue(23))
+        Me.ObservedContextMenu.ImageScalingSize = New System.Drawing.Size(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(65))
         Me.ObservedContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ObservedMenuItem1, Me.ObservedMenuItem2, Me.ObservedMenuSeparator1, Me.ObservedMenuItem3, Me.ObservedMenuItem4, Me.ObservedMenuItem5, Me.ObservedMenuSeparator2, Me.ObservedMenuItem6, Me.ObservedMenuItem7})
         Me.ObservedContextMenu.Name = "ObservedContextMenu"
         Me.ObservedContextMenu.ShowImageMargin = False
-        Me.ObservedContextMenu.Size = New System.Drawing.Size(2397, 218)
+        Me.ObservedContextMenu.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(218))
         '
         'ObservedMenuItem1
         '
         Me.ObservedMenuItem1.Name = "ObservedMenuItem1"
         Me.ObservedMenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.ObservedMenuItem1.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem1.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem1.Text = "&Cut"
         '
         'ObservedMenuItem2
         '
         Me.ObservedMenuItem2.Name = "ObservedMenuItem2"
         Me.ObservedMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.ObservedMenuItem2.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem2.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem2.Text = "Copy"
         '
         'ObservedMenuSeparator1
         '
         Me.ObservedMenuSeparator1.Name = "ObservedMenuSeparator1"
-        Me.ObservedMenuSeparator1.Size = New System.Drawing.Size(633, 6)
+        Me.ObservedMenuSeparator1.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(633), 6)
         '
         'ObservedMenuItem3
         '
         Me.ObservedMenuItem3.Name = "ObservedMenuItem3"
         Me.ObservedMenuItem3.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.ObservedMenuItem3.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem3.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem3.Text = "Paste"
         '
         'ObservedMenuItem4
         '
         Me.ObservedMenuItem4.Name = "ObservedMenuItem4"
         Me.ObservedMenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Insert), System.Windows.Forms.Keys)
-        Me.ObservedMenuItem4.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem4.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem4.Text = "Insert Row"
         '
         'ObservedMenuItem5
         '
         Me.ObservedMenuItem5.Name = "ObservedMenuItem5"
         Me.ObservedMenuItem5.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Delete), System.Windows.Forms.Keys)
-        Me.ObservedMenuItem5.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem5.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem5.Text = "Delete Row"
         '
         'ObservedMenuSeparator2
         '
         Me.ObservedMenuSeparator2.Name = "ObservedMenuSeparator2"
-        Me.ObservedMenuSeparator2.Size = New System.Drawing.Size(633, 6)
+        Me.ObservedMenuSeparator2.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(633), 6)
         '
         'ObservedMenuItem6
         '
         Me.ObservedMenuItem6.Name = "ObservedMenuItem6"
-        Me.ObservedMenuItem6.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem6.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem6.Text = "Clear All Cells"
         '
         'ObservedMenuItem7
         '
         Me.ObservedMenuItem7.Name = "ObservedMenuItem7"
-        Me.ObservedMenuItem7.Size = New System.Drawing.Size(1880, 120)
+        Me.ObservedMenuItem7.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ObservedMenuItem7.Text = "Select All"
         '
         'ObservedSheet
@@ -421,17 +421,17 @@ Partial Class ChiSquareFrm
         '
         Me.SpreadButtonPanel.Controls.Add(Me.RefreshButton)
         Me.SpreadButtonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.SpreadButtonPanel.Location = New System.Drawing.Point(4, 2422)
+        Me.SpreadButtonPanel.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(2422))
         Me.SpreadButtonPanel.Name = "SpreadButtonPanel"
-        Me.SpreadButtonPanel.Size = New System.Drawing.Size(4291, 10)
+        Me.SpreadButtonPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(4291), ConstantTable2.ConstantHashValue(10))
         Me.SpreadButtonPanel.TabIndex = 4
         '
         'RefreshButton
         '
         Me.RefreshButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.RefreshButton.Location = New System.Drawing.Point(734, 2)
+        Me.RefreshButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(734), 2)
         Me.RefreshButton.Name = "RefreshButton"
-        Me.RefreshButton.Size = New System.Drawing.Size(149, 30)
+        Me.RefreshButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(30))
         Me.RefreshButton.TabIndex = 1
         Me.RefreshButton.Tag = "devGetMostRecentDataSRB;devGetMostRecentDataSRB;;devGetMostRecentDataSRB;devGetMo" &
     "stRecentDataSRB;"
@@ -442,36 +442,36 @@ Partial Class ChiSquareFrm
         '
         Me.SpreadFooterPanel.Controls.Add(Me.SpreadFooterLabel)
         Me.SpreadFooterPanel.Dock = System.Windows.Forms.DockStyle.Top
-        Me.SpreadFooterPanel.Location = New System.Drawing.Point(4, 102)
+        Me.SpreadFooterPanel.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(102))
         Me.SpreadFooterPanel.Name = "SpreadFooterPanel"
-        Me.SpreadFooterPanel.Size = New System.Drawing.Size(4291, 64)
+        Me.SpreadFooterPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(4291), ConstantTable2.ConstantHashValue(64))
         Me.SpreadFooterPanel.TabIndex = 3
         '
         'SpreadFooterLabel
         '
         Me.SpreadFooterLabel.AutoSize = True
-        Me.SpreadFooterLabel.Location = New System.Drawing.Point(161, 0)
+        Me.SpreadFooterLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(161), 0)
         Me.SpreadFooterLabel.Name = "SpreadFooterLabel"
-        Me.SpreadFooterLabel.Size = New System.Drawing.Size(1517, 26)
+        Me.SpreadFooterLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1517), ConstantTable2.ConstantHashValue(26))
         Me.SpreadFooterLabel.TabIndex = 0
         Me.SpreadFooterLabel.Text = "-----------------             -----------------    Output Tab    ----------------"
         '
         'SpreadSpacerPanel
         '
         Me.SpreadSpacerPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.SpreadSpacerPanel.Location = New System.Drawing.Point(5, 518)
+        Me.SpreadSpacerPanel.Location = New System.Drawing.Point(5, ConstantTable2.ConstantHashValue(518))
         Me.SpreadSpacerPanel.Name = "SpreadSpacerPanel"
-        Me.SpreadSpacerPanel.Size = New System.Drawing.Size(3254, 5)
+        Me.SpreadSpacerPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3254), 5)
         Me.SpreadSpacerPanel.TabIndex = 4
         '
         'SpreadSectionBorderPanel
         '
         Me.SpreadSectionBorderPanel.Controls.Add(Me.SpreadSectionFillPanel)
         Me.SpreadSectionBorderPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.SpreadSectionBorderPanel.Location = New System.Drawing.Point(5, 745)
+        Me.SpreadSectionBorderPanel.Location = New System.Drawing.Point(5, ConstantTable2.ConstantHashValue(745))
         Me.SpreadSectionBorderPanel.Name = "SpreadSectionBorderPanel"
         Me.SpreadSectionBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.SpreadSectionBorderPanel.Size = New System.Drawing.Size(3254, 728)
+        Me.SpreadSectionBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3254), ConstantTable2.ConstantHashValue(728))
         Me.SpreadSectionBorderPanel.TabIndex = 3
         '
         'SpreadSectionFillPanel
@@ -482,7 +482,7 @@ Partial Class ChiSquareFrm
         Me.SpreadSectionFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.SpreadSectionFillPanel.Name = "SpreadSectionFillPanel"
         Me.SpreadSectionFillPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.SpreadSectionFillPanel.Size = New System.Drawing.Size(2673, 614)
+        Me.SpreadSectionFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2673), ConstantTable2.ConstantHashValue(614))
         Me.SpreadSectionFillPanel.TabIndex = 0
         '
         'InputHeadingPanel
@@ -506,25 +506,25 @@ Partial Class ChiSquareFrm
         Me.InputHeadingPanel.LabelText = "Results"
         Me.InputHeadingPanel.Location = New System.Drawing.Point(10, 10)
         Me.InputHeadingPanel.Name = "InputHeadingPanel"
-        Me.InputHeadingPanel.Size = New System.Drawing.Size(1252, 526)
+        Me.InputHeadingPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1252), ConstantTable2.ConstantHashValue(526))
         Me.InputHeadingPanel.TabIndex = 5
         '
         'RowCountBox
         '
         Me.RowCountBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.RowCountBox.Location = New System.Drawing.Point(164, 248)
+        Me.RowCountBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(164), ConstantTable2.ConstantHashValue(248))
         Me.RowCountBox.Name = "RowCountBox"
         Me.RowCountBox.ReadOnly = True
-        Me.RowCountBox.Size = New System.Drawing.Size(212, 87)
+        Me.RowCountBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.RowCountBox.TabIndex = 5
         Me.RowCountBox.TabStop = False
         '
         'ResetButton
         '
-        Me.ResetButton.Location = New System.Drawing.Point(580, 303)
+        Me.ResetButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(580), ConstantTable2.ConstantHashValue(303))
         Me.ResetButton.Name = "ResetButton"
-        Me.ResetButton.Size = New System.Drawing.Size(5, 66)
-        Me.ResetButton.TabIndex = 26
+        Me.ResetButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(5), ConstantTable2.ConstantHashValue(66))
+        Me.ResetButton.TabIndex = ConstantTable2.ConstantHashValue(26)
         Me.ResetButton.Tag = ""
         Me.ResetButton.Text = "E07 More"
         Me.ResetButton.UseVisualStyleBackColor = True
@@ -532,9 +532,9 @@ Partial Class ChiSquareFrm
         'RowCountLabel
         '
         Me.RowCountLabel.AutoSize = True
-        Me.RowCountLabel.Location = New System.Drawing.Point(65, 21)
+        Me.RowCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(21))
         Me.RowCountLabel.Name = "RowCountLabel"
-        Me.RowCountLabel.Size = New System.Drawing.Size(41, 26)
+        Me.RowCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(41), ConstantTable2.ConstantHashValue(26))
         Me.RowCountLabel.TabIndex = 2
         Me.RowCountLabel.Text = "p -"
         Me.RowCountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -542,9 +542,9 @@ Partial Class ChiSquareFrm
         'ColumnCountLabel
         '
         Me.ColumnCountLabel.AutoSize = True
-        Me.ColumnCountLabel.Location = New System.Drawing.Point(65, 214)
+        Me.ColumnCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(214))
         Me.ColumnCountLabel.Name = "ColumnCountLabel"
-        Me.ColumnCountLabel.Size = New System.Drawing.Size(118, 26)
+        Me.ColumnCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(118), ConstantTable2.ConstantHashValue(26))
         Me.ColumnCountLabel.TabIndex = 4
         Me.ColumnCountLabel.Text = "Count (n) ="
         Me.ColumnCountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -552,9 +552,9 @@ Partial Class ChiSquareFrm
         'TotalLabel
         '
         Me.TotalLabel.AutoSize = True
-        Me.TotalLabel.Location = New System.Drawing.Point(659, 21)
+        Me.TotalLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(21))
         Me.TotalLabel.Name = "TotalLabel"
-        Me.TotalLabel.Size = New System.Drawing.Size(249, 26)
+        Me.TotalLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(249), ConstantTable2.ConstantHashValue(26))
         Me.TotalLabel.TabIndex = 8
         Me.TotalLabel.Text = "Pearson Chi-Square Term ="
         Me.TotalLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -562,39 +562,39 @@ Partial Class ChiSquareFrm
         'TotalBox
         '
         Me.TotalBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TotalBox.Location = New System.Drawing.Point(164, 20)
+        Me.TotalBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(164), ConstantTable2.ConstantHashValue(20))
         Me.TotalBox.Name = "TotalBox"
         Me.TotalBox.ReadOnly = True
-        Me.TotalBox.Size = New System.Drawing.Size(212, 87)
+        Me.TotalBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.TotalBox.TabIndex = 3
         Me.TotalBox.TabStop = False
         '
         'ChiSquareBox
         '
         Me.ChiSquareBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ChiSquareBox.Location = New System.Drawing.Point(43, 20)
+        Me.ChiSquareBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(20))
         Me.ChiSquareBox.Name = "ChiSquareBox"
         Me.ChiSquareBox.ReadOnly = True
-        Me.ChiSquareBox.Size = New System.Drawing.Size(212, 87)
+        Me.ChiSquareBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.ChiSquareBox.TabIndex = 9
         Me.ChiSquareBox.TabStop = False
         '
         'ColumnCountBox
         '
         Me.ColumnCountBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ColumnCountBox.Location = New System.Drawing.Point(164, 47)
+        Me.ColumnCountBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(164), ConstantTable2.ConstantHashValue(47))
         Me.ColumnCountBox.Name = "ColumnCountBox"
         Me.ColumnCountBox.ReadOnly = True
-        Me.ColumnCountBox.Size = New System.Drawing.Size(212, 87)
+        Me.ColumnCountBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.ColumnCountBox.TabIndex = 7
         Me.ColumnCountBox.TabStop = False
         '
         'ChiSquareLabel
         '
         Me.ChiSquareLabel.AutoSize = True
-        Me.ChiSquareLabel.Location = New System.Drawing.Point(1495, 214)
+        Me.ChiSquareLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(214))
         Me.ChiSquareLabel.Name = "ChiSquareLabel"
-        Me.ChiSquareLabel.Size = New System.Drawing.Size(30, 26)
+        Me.ChiSquareLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(26))
         Me.ChiSquareLabel.TabIndex = 10
         Me.ChiSquareLabel.Text = "w ="
         Me.ChiSquareLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -602,39 +602,39 @@ Partial Class ChiSquareFrm
         'PValueBox
         '
         Me.PValueBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PValueBox.Location = New System.Drawing.Point(43, 47)
+        Me.PValueBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(47))
         Me.PValueBox.Name = "PValueBox"
         Me.PValueBox.ReadOnly = True
-        Me.PValueBox.Size = New System.Drawing.Size(212, 87)
-        Me.PValueBox.TabIndex = 48
+        Me.PValueBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
+        Me.PValueBox.TabIndex = ConstantTable2.ConstantHashValue(48)
         Me.PValueBox.TabStop = False
         '
         'PValueLabel
         '
         Me.PValueLabel.AutoSize = True
-        Me.PValueLabel.Location = New System.Drawing.Point(1495, 46)
+        Me.PValueLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(46))
         Me.PValueLabel.Name = "PValueLabel"
-        Me.PValueLabel.Size = New System.Drawing.Size(96, 26)
-        Me.PValueLabel.TabIndex = 31
+        Me.PValueLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(96), ConstantTable2.ConstantHashValue(26))
+        Me.PValueLabel.TabIndex = ConstantTable2.ConstantHashValue(31)
         Me.PValueLabel.Text = "Probability ="
         Me.PValueLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'EffectSizeBox
         '
         Me.EffectSizeBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.EffectSizeBox.Location = New System.Drawing.Point(43, 335)
+        Me.EffectSizeBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(335))
         Me.EffectSizeBox.Name = "EffectSizeBox"
         Me.EffectSizeBox.ReadOnly = True
-        Me.EffectSizeBox.Size = New System.Drawing.Size(212, 87)
-        Me.EffectSizeBox.TabIndex = 67
+        Me.EffectSizeBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
+        Me.EffectSizeBox.TabIndex = ConstantTable2.ConstantHashValue(67)
         Me.EffectSizeBox.TabStop = False
         '
         'EffectSizeLabel
         '
         Me.EffectSizeLabel.AutoSize = True
-        Me.EffectSizeLabel.Location = New System.Drawing.Point(65, 44)
+        Me.EffectSizeLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(44))
         Me.EffectSizeLabel.Name = "EffectSizeLabel"
-        Me.EffectSizeLabel.Size = New System.Drawing.Size(90, 26)
+        Me.EffectSizeLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(90), ConstantTable2.ConstantHashValue(26))
         Me.EffectSizeLabel.TabIndex = 6
         Me.EffectSizeLabel.Text = "Effect Size ="
         Me.EffectSizeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -642,20 +642,20 @@ Partial Class ChiSquareFrm
         'DegreesBox
         '
         Me.DegreesBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.DegreesBox.Location = New System.Drawing.Point(43, 248)
+        Me.DegreesBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(248))
         Me.DegreesBox.Name = "DegreesBox"
         Me.DegreesBox.ReadOnly = True
-        Me.DegreesBox.Size = New System.Drawing.Size(212, 87)
+        Me.DegreesBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.DegreesBox.TabIndex = 11
         Me.DegreesBox.TabStop = False
         '
         'DegreesLabel
         '
         Me.DegreesLabel.AutoSize = True
-        Me.DegreesLabel.Location = New System.Drawing.Point(1495, 81)
+        Me.DegreesLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(81))
         Me.DegreesLabel.Name = "DegreesLabel"
-        Me.DegreesLabel.Size = New System.Drawing.Size(44, 26)
-        Me.DegreesLabel.TabIndex = 18
+        Me.DegreesLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(44), ConstantTable2.ConstantHashValue(26))
+        Me.DegreesLabel.TabIndex = ConstantTable2.ConstantHashValue(18)
         Me.DegreesLabel.Text = "DF ="
         Me.DegreesLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -664,10 +664,10 @@ Partial Class ChiSquareFrm
         Me.InputTab.Controls.Add(Me.InputBorderPanel)
         Me.InputTab.Controls.Add(Me.InputSpacerPanel)
         Me.InputTab.Controls.Add(Me.InputBottomBorderPanel)
-        Me.InputTab.Location = New System.Drawing.Point(4, 88)
+        Me.InputTab.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(88))
         Me.InputTab.Name = "InputTab"
         Me.InputTab.Padding = New System.Windows.Forms.Padding(5)
-        Me.InputTab.Size = New System.Drawing.Size(4535, 178)
+        Me.InputTab.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(4535), ConstantTable2.ConstantHashValue(178))
         Me.InputTab.TabIndex = 1
         Me.InputTab.Text = "Goodness of Fit"
         Me.InputTab.UseVisualStyleBackColor = True
@@ -675,10 +675,10 @@ Partial Class ChiSquareFrm
         'InputBorderPanel
         '
         Me.InputBorderPanel.Controls.Add(Me.InputFillPanel)
-        Me.InputBorderPanel.Location = New System.Drawing.Point(71, 5)
+        Me.InputBorderPanel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(71), 5)
         Me.InputBorderPanel.Name = "InputBorderPanel"
         Me.InputBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.InputBorderPanel.Size = New System.Drawing.Size(2059, 154)
+        Me.InputBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2059), ConstantTable2.ConstantHashValue(154))
         Me.InputBorderPanel.TabIndex = 5
         '
         'InputFillPanel
@@ -689,7 +689,7 @@ Partial Class ChiSquareFrm
         Me.InputFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.InputFillPanel.Name = "InputFillPanel"
         Me.InputFillPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.InputFillPanel.Size = New System.Drawing.Size(265, 997)
+        Me.InputFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(265), ConstantTable2.ConstantHashValue(997))
         Me.InputFillPanel.TabIndex = 0
         '
         'InputSectionHeadingPanel
@@ -711,15 +711,15 @@ Partial Class ChiSquareFrm
         Me.InputSectionHeadingPanel.LabelText = "Results"
         Me.InputSectionHeadingPanel.Location = New System.Drawing.Point(10, 10)
         Me.InputSectionHeadingPanel.Name = "InputSectionHeadingPanel"
-        Me.InputSectionHeadingPanel.Size = New System.Drawing.Size(708, 3211)
+        Me.InputSectionHeadingPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(708), ConstantTable2.ConstantHashValue(3211))
         Me.InputSectionHeadingPanel.TabIndex = 0
         '
         'ClearButton
         '
-        Me.ClearButton.Location = New System.Drawing.Point(499, 1184)
+        Me.ClearButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(1184))
         Me.ClearButton.Name = "ClearButton"
-        Me.ClearButton.Size = New System.Drawing.Size(212, 206)
-        Me.ClearButton.TabIndex = 48
+        Me.ClearButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(206))
+        Me.ClearButton.TabIndex = ConstantTable2.ConstantHashValue(48)
         Me.ClearButton.Tag = ""
         Me.ClearButton.Text = "&Clear"
         Me.ClearButton.UseVisualStyleBackColor = True
@@ -727,19 +727,19 @@ Partial Class ChiSquareFrm
         'SampleCountBox
         '
         Me.SampleCountBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SampleCountBox.Location = New System.Drawing.Point(499, 101)
+        Me.SampleCountBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(101))
         Me.SampleCountBox.Name = "SampleCountBox"
         Me.SampleCountBox.ReadOnly = True
-        Me.SampleCountBox.Size = New System.Drawing.Size(212, 87)
+        Me.SampleCountBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.SampleCountBox.TabIndex = 4
         Me.SampleCountBox.TabStop = False
         '
         'GrandTotalLabel
         '
         Me.GrandTotalLabel.AutoSize = True
-        Me.GrandTotalLabel.Location = New System.Drawing.Point(1, 112)
+        Me.GrandTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(112))
         Me.GrandTotalLabel.Name = "GrandTotalLabel"
-        Me.GrandTotalLabel.Size = New System.Drawing.Size(41, 26)
+        Me.GrandTotalLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(41), ConstantTable2.ConstantHashValue(26))
         Me.GrandTotalLabel.TabIndex = 1
         Me.GrandTotalLabel.Text = "p -"
         Me.GrandTotalLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -747,9 +747,9 @@ Partial Class ChiSquareFrm
         'SampleCountLabel
         '
         Me.SampleCountLabel.AutoSize = True
-        Me.SampleCountLabel.Location = New System.Drawing.Point(1, 90)
+        Me.SampleCountLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(90))
         Me.SampleCountLabel.Name = "SampleCountLabel"
-        Me.SampleCountLabel.Size = New System.Drawing.Size(118, 26)
+        Me.SampleCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(118), ConstantTable2.ConstantHashValue(26))
         Me.SampleCountLabel.TabIndex = 3
         Me.SampleCountLabel.Text = "Count (n) ="
         Me.SampleCountLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -757,9 +757,9 @@ Partial Class ChiSquareFrm
         'ExpectedChiSquareLabel
         '
         Me.ExpectedChiSquareLabel.AutoSize = True
-        Me.ExpectedChiSquareLabel.Location = New System.Drawing.Point(1, 1000)
+        Me.ExpectedChiSquareLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(1000))
         Me.ExpectedChiSquareLabel.Name = "ExpectedChiSquareLabel"
-        Me.ExpectedChiSquareLabel.Size = New System.Drawing.Size(249, 26)
+        Me.ExpectedChiSquareLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(249), ConstantTable2.ConstantHashValue(26))
         Me.ExpectedChiSquareLabel.TabIndex = 5
         Me.ExpectedChiSquareLabel.Text = "Pearson Chi-Square Term ="
         Me.ExpectedChiSquareLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -767,39 +767,39 @@ Partial Class ChiSquareFrm
         'GrandTotalBox
         '
         Me.GrandTotalBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.GrandTotalBox.Location = New System.Drawing.Point(499, 102)
+        Me.GrandTotalBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(102))
         Me.GrandTotalBox.Name = "GrandTotalBox"
         Me.GrandTotalBox.ReadOnly = True
-        Me.GrandTotalBox.Size = New System.Drawing.Size(212, 87)
+        Me.GrandTotalBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.GrandTotalBox.TabIndex = 2
         Me.GrandTotalBox.TabStop = False
         '
         'ExpectedChiSquareBox
         '
         Me.ExpectedChiSquareBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ExpectedChiSquareBox.Location = New System.Drawing.Point(499, 499)
+        Me.ExpectedChiSquareBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(499))
         Me.ExpectedChiSquareBox.Name = "ExpectedChiSquareBox"
         Me.ExpectedChiSquareBox.ReadOnly = True
-        Me.ExpectedChiSquareBox.Size = New System.Drawing.Size(212, 87)
+        Me.ExpectedChiSquareBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.ExpectedChiSquareBox.TabIndex = 6
         Me.ExpectedChiSquareBox.TabStop = False
         '
         'ExpectedPValueBox
         '
         Me.ExpectedPValueBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ExpectedPValueBox.Location = New System.Drawing.Point(499, 261)
+        Me.ExpectedPValueBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(261))
         Me.ExpectedPValueBox.Name = "ExpectedPValueBox"
         Me.ExpectedPValueBox.ReadOnly = True
-        Me.ExpectedPValueBox.Size = New System.Drawing.Size(212, 87)
+        Me.ExpectedPValueBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.ExpectedPValueBox.TabIndex = 10
         Me.ExpectedPValueBox.TabStop = False
         '
         'ExpectedEffectSizeLabel
         '
         Me.ExpectedEffectSizeLabel.AutoSize = True
-        Me.ExpectedEffectSizeLabel.Location = New System.Drawing.Point(1, 523)
+        Me.ExpectedEffectSizeLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(523))
         Me.ExpectedEffectSizeLabel.Name = "ExpectedEffectSizeLabel"
-        Me.ExpectedEffectSizeLabel.Size = New System.Drawing.Size(30, 26)
+        Me.ExpectedEffectSizeLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(26))
         Me.ExpectedEffectSizeLabel.TabIndex = 7
         Me.ExpectedEffectSizeLabel.Text = "w ="
         Me.ExpectedEffectSizeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -807,19 +807,19 @@ Partial Class ChiSquareFrm
         'ExpectedEffectSizeBox
         '
         Me.ExpectedEffectSizeBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ExpectedEffectSizeBox.Location = New System.Drawing.Point(499, 1790)
+        Me.ExpectedEffectSizeBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(1790))
         Me.ExpectedEffectSizeBox.Name = "ExpectedEffectSizeBox"
         Me.ExpectedEffectSizeBox.ReadOnly = True
-        Me.ExpectedEffectSizeBox.Size = New System.Drawing.Size(212, 87)
-        Me.ExpectedEffectSizeBox.TabIndex = 31
+        Me.ExpectedEffectSizeBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
+        Me.ExpectedEffectSizeBox.TabIndex = ConstantTable2.ConstantHashValue(31)
         Me.ExpectedEffectSizeBox.TabStop = False
         '
         'ExpectedPValueLabel
         '
         Me.ExpectedPValueLabel.AutoSize = True
-        Me.ExpectedPValueLabel.Location = New System.Drawing.Point(1, 527)
+        Me.ExpectedPValueLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(527))
         Me.ExpectedPValueLabel.Name = "ExpectedPValueLabel"
-        Me.ExpectedPValueLabel.Size = New System.Drawing.Size(96, 26)
+        Me.ExpectedPValueLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(96), ConstantTable2.ConstantHashValue(26))
         Me.ExpectedPValueLabel.TabIndex = 9
         Me.ExpectedPValueLabel.Text = "Probability ="
         Me.ExpectedPValueLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -827,19 +827,19 @@ Partial Class ChiSquareFrm
         'SampleTotalBox
         '
         Me.SampleTotalBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SampleTotalBox.Location = New System.Drawing.Point(499, 39)
+        Me.SampleTotalBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(39))
         Me.SampleTotalBox.Name = "SampleTotalBox"
         Me.SampleTotalBox.ReadOnly = True
-        Me.SampleTotalBox.Size = New System.Drawing.Size(212, 87)
+        Me.SampleTotalBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(87))
         Me.SampleTotalBox.TabIndex = 8
         Me.SampleTotalBox.TabStop = False
         '
         'SampleTotalLabel
         '
         Me.SampleTotalLabel.AutoSize = True
-        Me.SampleTotalLabel.Location = New System.Drawing.Point(1, 845)
+        Me.SampleTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(845))
         Me.SampleTotalLabel.Name = "SampleTotalLabel"
-        Me.SampleTotalLabel.Size = New System.Drawing.Size(44, 26)
+        Me.SampleTotalLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(44), ConstantTable2.ConstantHashValue(26))
         Me.SampleTotalLabel.TabIndex = 11
         Me.SampleTotalLabel.Text = "DF ="
         Me.SampleTotalLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -847,9 +847,9 @@ Partial Class ChiSquareFrm
         'InputSpacerPanel
         '
         Me.InputSpacerPanel.Dock = System.Windows.Forms.DockStyle.Left
-        Me.InputSpacerPanel.Location = New System.Drawing.Point(264, 5)
+        Me.InputSpacerPanel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(264), 5)
         Me.InputSpacerPanel.Name = "InputSpacerPanel"
-        Me.InputSpacerPanel.Size = New System.Drawing.Size(5, 154)
+        Me.InputSpacerPanel.Size = New System.Drawing.Size(5, ConstantTable2.ConstantHashValue(154))
         Me.InputSpacerPanel.TabIndex = 6
         '
         'InputBottomBorderPanel
@@ -859,7 +859,7 @@ Partial Class ChiSquareFrm
         Me.InputBottomBorderPanel.Location = New System.Drawing.Point(5, 5)
         Me.InputBottomBorderPanel.Name = "InputBottomBorderPanel"
         Me.InputBottomBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.InputBottomBorderPanel.Size = New System.Drawing.Size(398, 154)
+        Me.InputBottomBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(398), ConstantTable2.ConstantHashValue(154))
         Me.InputBottomBorderPanel.TabIndex = 4
         '
         'InputBottomFillPanel
@@ -870,7 +870,7 @@ Partial Class ChiSquareFrm
         Me.InputBottomFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.InputBottomFillPanel.Name = "InputBottomFillPanel"
         Me.InputBottomFillPanel.Padding = New System.Windows.Forms.Padding(10)
-        Me.InputBottomFillPanel.Size = New System.Drawing.Size(745, 997)
+        Me.InputBottomFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(745), ConstantTable2.ConstantHashValue(997))
         Me.InputBottomFillPanel.TabIndex = 0
         '
         'ExpectedHeadingPanel
@@ -881,7 +881,7 @@ Partial Class ChiSquareFrm
         Me.ExpectedHeadingPanel.Location = New System.Drawing.Point(10, 10)
         Me.ExpectedHeadingPanel.Name = "ExpectedHeadingPanel"
         Me.ExpectedHeadingPanel.Padding = New System.Windows.Forms.Padding(3, 10, 3, 0)
-        Me.ExpectedHeadingPanel.Size = New System.Drawing.Size(300, 3211)
+        Me.ExpectedHeadingPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(300), ConstantTable2.ConstantHashValue(3211))
         Me.ExpectedHeadingPanel.TabIndex = 1
         '
         'ExpectedPanel
@@ -890,18 +890,18 @@ Partial Class ChiSquareFrm
         Me.ExpectedPanel.Controls.Add(Me.SpinPanel)
         Me.ExpectedPanel.Controls.Add(Me.ExpectedFooterPanel)
         Me.ExpectedPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ExpectedPanel.Location = New System.Drawing.Point(4, 102)
+        Me.ExpectedPanel.Location = New System.Drawing.Point(4, ConstantTable2.ConstantHashValue(102))
         Me.ExpectedPanel.Name = "ExpectedPanel"
-        Me.ExpectedPanel.Size = New System.Drawing.Size(278, 3212)
+        Me.ExpectedPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(278), ConstantTable2.ConstantHashValue(3212))
         Me.ExpectedPanel.TabIndex = 2
         '
         'ExpectedBorderPanel
         '
         Me.ExpectedBorderPanel.Controls.Add(Me.ExpectedSpread)
-        Me.ExpectedBorderPanel.Location = New System.Drawing.Point(0, 64)
+        Me.ExpectedBorderPanel.Location = New System.Drawing.Point(0, ConstantTable2.ConstantHashValue(64))
         Me.ExpectedBorderPanel.Name = "ExpectedBorderPanel"
         Me.ExpectedBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.ExpectedBorderPanel.Size = New System.Drawing.Size(278, 1539)
+        Me.ExpectedBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(278), ConstantTable2.ConstantHashValue(1539))
         Me.ExpectedBorderPanel.TabIndex = 1
         '
         'ExpectedSpread
@@ -920,74 +920,74 @@ Partial Class ChiSquareFrm
         Me.ExpectedSpread.RowSplitBoxPolicy = FarPoint.Win.Spread.SplitBoxPolicy.Never
         Me.ExpectedSpread.ScrollBarShowMax = False
         Me.ExpectedSpread.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.ExpectedSheet})
-        Me.ExpectedSpread.Size = New System.Drawing.Size(292, 2049)
+        Me.ExpectedSpread.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(2049))
         Me.ExpectedSpread.TabIndex = 1
         Me.ExpectedSpread.VerticalScrollBarPolicy = FarPoint.Win.Spread.ScrollBarPolicy.AsNeeded
         '
         'ExpectedContextMenu
         '
-        Me.ExpectedContextMenu.Font = New System.Drawing.Font("Arial Rounded MT Bold", 23.0!)
-        Me.ExpectedContextMenu.ImageScalingSize = New System.Drawing.Size(65, 65)
+        Me.ExpectedContextMenu.Font = New System.Drawing.Font("Arial Rounded MT Bold", ConstantTable2.ConstantSingleValue(23))
+        Me.ExpectedContextMenu.ImageScalingSize = New System.Drawing.Size(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(65))
         Me.ExpectedContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExpectedMenuItem1, Me.ExpectedMenuItem2, Me.ExpectedMenuSeparator1, Me.ExpectedMenuItem3, Me.ExpectedMenuItem4, Me.ExpectedMenuItem5, Me.ExpectedMenuSeparator2, Me.ExpectedMenuItem6, Me.ExpectedMenuItem7})
         Me.ExpectedContextMenu.Name = "ExpectedContextMenu"
         Me.ExpectedContextMenu.ShowImageMargin = False
-        Me.ExpectedContextMenu.Size = New System.Drawing.Size(2397, 218)
+        Me.ExpectedContextMenu.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(218))
         '
         'ExpectedMenuItem1
         '
         Me.ExpectedMenuItem1.Name = "ExpectedMenuItem1"
         Me.ExpectedMenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.ExpectedMenuItem1.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem1.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem1.Text = "&Cut"
         '
         'ExpectedMenuItem2
         '
         Me.ExpectedMenuItem2.Name = "ExpectedMenuItem2"
         Me.ExpectedMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.ExpectedMenuItem2.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem2.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem2.Text = "Copy"
         '
         'ExpectedMenuSeparator1
         '
         Me.ExpectedMenuSeparator1.Name = "ExpectedMenuSeparator1"
-        Me.ExpectedMenuSeparator1.Size = New System.Drawing.Size(633, 6)
+        Me.ExpectedMenuSeparator1.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(633), 6)
         '
         'ExpectedMenuItem3
         '
         Me.ExpectedMenuItem3.Name = "ExpectedMenuItem3"
         Me.ExpectedMenuItem3.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.ExpectedMenuItem3.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem3.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem3.Text = "Paste"
         '
         'ExpectedMenuItem4
         '
         Me.ExpectedMenuItem4.Name = "ExpectedMenuItem4"
         Me.ExpectedMenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Insert), System.Windows.Forms.Keys)
-        Me.ExpectedMenuItem4.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem4.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem4.Text = "Insert Row"
         '
         'ExpectedMenuItem5
         '
         Me.ExpectedMenuItem5.Name = "ExpectedMenuItem5"
         Me.ExpectedMenuItem5.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Delete), System.Windows.Forms.Keys)
-        Me.ExpectedMenuItem5.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem5.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem5.Text = "Delete Row"
         '
         'ExpectedMenuSeparator2
         '
         Me.ExpectedMenuSeparator2.Name = "ExpectedMenuSeparator2"
-        Me.ExpectedMenuSeparator2.Size = New System.Drawing.Size(633, 6)
+        Me.ExpectedMenuSeparator2.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(633), 6)
         '
         'ExpectedMenuItem6
         '
         Me.ExpectedMenuItem6.Name = "ExpectedMenuItem6"
-        Me.ExpectedMenuItem6.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem6.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem6.Text = "Clear All Cells"
         '
         'ExpectedMenuItem7
         '
         Me.ExpectedMenuItem7.Name = "ExpectedMenuItem7"
-        Me.ExpectedMenuItem7.Size = New System.Drawing.Size(1880, 120)
+        Me.ExpectedMenuItem7.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(120))
         Me.ExpectedMenuItem7.Text = "Select All"
         '
         'ExpectedSheet
@@ -1040,17 +1040,17 @@ Partial Class ChiSquareFrm
         Me.SpinPanel.Controls.Add(Me.RecalculateButton)
         Me.SpinPanel.Controls.Add(Me.SpinLabel)
         Me.SpinPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.SpinPanel.Location = New System.Drawing.Point(0, 2357)
+        Me.SpinPanel.Location = New System.Drawing.Point(0, ConstantTable2.ConstantHashValue(2357))
         Me.SpinPanel.Name = "SpinPanel"
-        Me.SpinPanel.Size = New System.Drawing.Size(278, 1358)
+        Me.SpinPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(278), ConstantTable2.ConstantHashValue(1358))
         Me.SpinPanel.TabIndex = 2
         '
         'SampleSpinBox
         '
-        Me.SampleSpinBox.Location = New System.Drawing.Point(364, 114)
+        Me.SampleSpinBox.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(114))
         Me.SampleSpinBox.Maximum = New Decimal(New Integer() {541, 0, 0, 0})
         Me.SampleSpinBox.Name = "SampleSpinBox"
-        Me.SampleSpinBox.Size = New System.Drawing.Size(5, 87)
+        Me.SampleSpinBox.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(5), ConstantTable2.ConstantHashValue(87))
         Me.SampleSpinBox.TabIndex = 3
         Me.SampleSpinBox.Tag = "devGetMostRecentDataSRB;devGetMostRecentDataSRB;;devGetMostRecentDataSRB;devGetMo" &
     "stRecentDataSRB;"
@@ -1058,9 +1058,9 @@ Partial Class ChiSquareFrm
         'RecalculateButton
         '
         Me.RecalculateButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.RecalculateButton.Location = New System.Drawing.Point(729, 2)
+        Me.RecalculateButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(729), 2)
         Me.RecalculateButton.Name = "RecalculateButton"
-        Me.RecalculateButton.Size = New System.Drawing.Size(149, 30)
+        Me.RecalculateButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(30))
         Me.RecalculateButton.TabIndex = 1
         Me.RecalculateButton.Tag = "devGetMostRecentDataSRB;devGetMostRecentDataSRB;;devGetMostRecentDataSRB;devGetMo" &
     "stRecentDataSRB;"
@@ -1070,9 +1070,9 @@ Partial Class ChiSquareFrm
         'SpinLabel
         '
         Me.SpinLabel.AutoSize = True
-        Me.SpinLabel.Location = New System.Drawing.Point(26, 32)
+        Me.SpinLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(32))
         Me.SpinLabel.Name = "SpinLabel"
-        Me.SpinLabel.Size = New System.Drawing.Size(843, 26)
+        Me.SpinLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(843), ConstantTable2.ConstantHashValue(26))
         Me.SpinLabel.TabIndex = 2
         Me.SpinLabel.Text = "------------------   Data Tab   -----------------             -----------------    Pro" &
     "cedure Tab    ----------------"
@@ -1084,15 +1084,15 @@ Partial Class ChiSquareFrm
         Me.ExpectedFooterPanel.Dock = System.Windows.Forms.DockStyle.Top
         Me.ExpectedFooterPanel.Location = New System.Drawing.Point(0, 0)
         Me.ExpectedFooterPanel.Name = "ExpectedFooterPanel"
-        Me.ExpectedFooterPanel.Size = New System.Drawing.Size(278, 64)
+        Me.ExpectedFooterPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(278), ConstantTable2.ConstantHashValue(64))
         Me.ExpectedFooterPanel.TabIndex = 4
         '
         'ExpectedFooterLabel
         '
         Me.ExpectedFooterLabel.AutoSize = True
-        Me.ExpectedFooterLabel.Location = New System.Drawing.Point(161, 0)
+        Me.ExpectedFooterLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(161), 0)
         Me.ExpectedFooterLabel.Name = "ExpectedFooterLabel"
-        Me.ExpectedFooterLabel.Size = New System.Drawing.Size(292, 26)
+        Me.ExpectedFooterLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(26))
         Me.ExpectedFooterLabel.TabIndex = 0
         Me.ExpectedFooterLabel.Text = "-----------------             -----------------    Output Tab    ----------------"
         '
@@ -1102,7 +1102,7 @@ Partial Class ChiSquareFrm
         Me.NotesBorderPanel.Location = New System.Drawing.Point(0, 0)
         Me.NotesBorderPanel.Name = "NotesBorderPanel"
         Me.NotesBorderPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me.NotesBorderPanel.Size = New System.Drawing.Size(3173, 3447)
+        Me.NotesBorderPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(3173), ConstantTable2.ConstantHashValue(3447))
         Me.NotesBorderPanel.TabIndex = 3
         '
         'NotesFillPanel
@@ -1113,7 +1113,7 @@ Partial Class ChiSquareFrm
         Me.NotesFillPanel.Location = New System.Drawing.Point(1, 1)
         Me.NotesFillPanel.Name = "NotesFillPanel"
         Me.NotesFillPanel.Padding = New System.Windows.Forms.Padding(5)
-        Me.NotesFillPanel.Size = New System.Drawing.Size(2038, 3445)
+        Me.NotesFillPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(2038), ConstantTable2.ConstantHashValue(3445))
         Me.NotesFillPanel.TabIndex = 4
         '
         'RichTextBox_Notes
@@ -1126,7 +1126,7 @@ Partial Class ChiSquareFrm
         Me.RichTextBox_Notes.Name = "RichTextBox_Notes"
         Me.RichTextBox_Notes.ReadOnly = True
         Me.RichTextBox_Notes.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.Vertical
-        Me.RichTextBox_Notes.Size = New System.Drawing.Size(1370, 2669)
+        Me.RichTextBox_Notes.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(1370), ConstantTable2.ConstantHashValue(2669))
         Me.RichTextBox_Notes.TabIndex = 0
         Me.RichTextBox_Notes.TabStop = False
         Me.RichTextBox_Notes.Text = ""
@@ -1136,9 +1136,9 @@ Partial Class ChiSquareFrm
         Me.ButtonPanel.Controls.Add(Me.InfoButton)
         Me.ButtonPanel.Controls.Add(Me.CloseButton)
         Me.ButtonPanel.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.ButtonPanel.Location = New System.Drawing.Point(5, 3301)
+        Me.ButtonPanel.Location = New System.Drawing.Point(5, ConstantTable2.ConstantHashValue(3301))
         Me.ButtonPanel.Name = "ButtonPanel"
-        Me.ButtonPanel.Size = New System.Drawing.Size(133, 108)
+        Me.ButtonPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(133), ConstantTable2.ConstantHashValue(108))
         Me.ButtonPanel.TabIndex = 1
         '
         'InfoButton
@@ -1154,7 +1154,7 @@ Partial Class ChiSquareFrm
         Me.InfoButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
         Me.InfoButton.Location = New System.Drawing.Point(0, 5)
         Me.InfoButton.Name = "InfoButton"
-        Me.InfoButton.Size = New System.Drawing.Size(115, 19)
+        Me.InfoButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(115), ConstantTable2.ConstantHashValue(19))
         Me.InfoButton.TabIndex = 0
         Me.InfoButton.Tag = ""
         Me.InfoButton.Text = "Zoom Out"
@@ -1166,10 +1166,10 @@ Partial Class ChiSquareFrm
         '
         Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.CloseButton.Location = New System.Drawing.Point(988, 5)
+        Me.CloseButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(988), 5)
         Me.CloseButton.Margin = New System.Windows.Forms.Padding(5)
         Me.CloseButton.Name = "CloseButton"
-        Me.CloseButton.Size = New System.Drawing.Size(149, 19)
+        Me.CloseButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(19))
         Me.CloseButton.TabIndex = 2
         Me.CloseButton.Tag = "devGetMostRecentDataSRB;devGetMostRecentDataSRB;;devGetMostRecentDataSRB;devGetMo" &
     "stRecentDataSRB;"
@@ -1183,8 +1183,8 @@ Partial Class ChiSquareFrm
         Me.ButtonBarPanel.Location = New System.Drawing.Point(5, 0)
         Me.ButtonBarPanel.Name = "ButtonBarPanel"
         Me.ButtonBarPanel.Padding = New System.Windows.Forms.Padding(0, 1, 0, 1)
-        Me.ButtonBarPanel.Size = New System.Drawing.Size(133, 30)
-        Me.ButtonBarPanel.TabIndex = 998
+        Me.ButtonBarPanel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(133), ConstantTable2.ConstantHashValue(30))
+        Me.ButtonBarPanel.TabIndex = ConstantTable2.ConstantHashValue(998)
         '
         'HelpButton
         '
@@ -1196,9 +1196,9 @@ Partial Class ChiSquareFrm
         Me.HelpButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.HelpButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.HelpButton.Image = My.Resources.ResourceImage054
-        Me.HelpButton.Location = New System.Drawing.Point(543, 1)
+        Me.HelpButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(543), 1)
         Me.HelpButton.Name = "HelpButton"
-        Me.HelpButton.Size = New System.Drawing.Size(66, 66)
+        Me.HelpButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66))
         Me.HelpButton.TabIndex = 2
         Me.HintToolTip.SetToolTip(Me.HelpButton, "Zoom Out" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10))
         Me.HelpButton.UseVisualStyleBackColor = True
@@ -1208,7 +1208,7 @@ Partial Class ChiSquareFrm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.CancelButton = Me.CloseButton
-        Me.ClientSize = New System.Drawing.Size(75, 3182)
+        Me.ClientSize = New System.Drawing.Size(ConstantTable2.ConstantHashValue(75), ConstantTable2.ConstantHashValue(3182))
         Me.Controls.Add(Me.FormBackPanel)
         MyBase.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

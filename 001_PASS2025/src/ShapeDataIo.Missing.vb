@@ -29,16 +29,20 @@ Partial Module ShapeDataIo
 
     ''' <summary>
     ''' Puts argb at slot 1 of GlobalState.VM.RecentColorValues (slots 1 to pmaxrecentc); the
-    ''' others move down one, and a slot that already held the colour is taken out first.
+    ''' others move down one, and a slot that already held the colour is taken out first. A new
+    ''' colour adds a slot in use until every slot is.
     ''' </summary>
     Sub AddRecentColorArgb(ByVal argb As Integer)
         With GlobalState.VM
-            If .RecentColorValues Is Nothing OrElse .pmaxrecentc < 1 Then Exit Sub
-            Dim last As Integer = Math.Min(.pmaxrecentc, .RecentColorValues.GetUpperBound(0))
-            Dim found As Integer = last
-            For i As Integer = 1 To last
+            If .RecentColorValues Is Nothing Then Exit Sub
+            Dim found As Integer = 0
+            For i As Integer = 1 To .pmaxrecentc
                 If .RecentColorValues(i) = argb Then found = i : Exit For
             Next
+            If found = 0 Then
+                If .pmaxrecentc < .RecentColorValues.GetUpperBound(0) Then .pmaxrecentc += 1
+                found = .pmaxrecentc
+            End If
             For i As Integer = found To 2 Step -1
                 .RecentColorValues(i) = .RecentColorValues(i - 1)
             Next

@@ -4,8 +4,8 @@ Imports PASS_2025
 ''' <summary>
 ''' The colour chooser as ButtonImages.PickColor opens it (ColorSlot6 and MyColor set, then shown):
 ''' its Load builds the swatches and shows MyColor; a click on a basic swatch (a handler
-''' InitBasicColorBoxes attaches) picks its colour and OK accepts it, and closing without
-''' accepting leaves Cancelled True.
+''' InitBasicColorBoxes attaches) picks its colour and OK accepts it; the next chooser shows it
+''' first among the recent colours, and closing without accepting leaves Cancelled True.
 ''' </summary>
 Public Class ColorChooserTests
 
@@ -16,7 +16,9 @@ Public Class ColorChooserTests
 
     <Fact>
     Public Sub BasicSwatchIsAcceptedAndClosingCancels()
+        ProgramStart.Initialize()
         Dim start As Color = Color.FromArgb(200, 120, 40)
+        Dim accepted As Color
         Using frm As New ColorChooserFrm()
             frm.ColorSlot6 = 0
             frm.MyColor = start
@@ -33,11 +35,14 @@ Public Class ColorChooserTests
             Assert.False(frm.Visible)
             Assert.False(frm.Cancelled)
             Assert.Equal(shown.ToArgb(), frm.MyColor.ToArgb())
+            accepted = frm.MyColor
+            ShapeDataIo.AddRecentColor(accepted)
         End Using
         Using frm As New ColorChooserFrm()
             frm.MyColor = start
             frm.Show()
             Application.DoEvents()
+            Assert.Equal(accepted.ToArgb(), frm.RecentColorsPB(1).BackColor.ToArgb())
             frm.Close()
             Assert.True(frm.Cancelled)
             Assert.Equal(start, frm.MyColor)
