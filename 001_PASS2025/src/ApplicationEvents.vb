@@ -55,10 +55,13 @@ Public Module ProgramStart
         ReDim GlobalState.akec(GlobalState.ProcedureCount)
         ReDim GlobalState.Procedures(GlobalState.ProcedureCount)
         ReDim GlobalState.ProcedureStates(GlobalState.ProcedureCount)
-        ReDim GlobalState.ProcStates(GlobalState.ProcedureCount)
-        ReDim GlobalState.FormStates(GlobalState.ProcedureCount)
         ReDim GlobalState.PanelForms(GlobalState.ProcedureCount)
-        ReDim GlobalState.ProcForms(GlobalState.ProcedureCount)
+        ' The windows' closing code names the same open states and procedure windows otherwise.
+        GlobalState.ProcStates = GlobalState.ProcedureStates
+        GlobalState.FormStates = GlobalState.ProcedureStates
+        GlobalState.Form_Info = GlobalState.ProcedureStates
+        GlobalState.ProcedureItems = GlobalState.ProcedureStates
+        GlobalState.ProcForms = GlobalState.PanelForms
         ReDim GlobalState.PanelContainers(GlobalState.ProcedureCount)
         GlobalState.akad = GlobalState.ProcedureCount
 

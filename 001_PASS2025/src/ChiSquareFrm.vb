@@ -44,9 +44,9 @@ Public Class ChiSquareFrm
 
     Private Sub ChiSquareFrm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
-        ' The index 38 must match the form id that InfoButton_Click stores in
-        ' GlobalState.SavedForms.
-        GlobalState.FormStates(38).IsOpen = 0
+        ' ConstantHashValue(38) is the id FormNavigator.OpenPanelForm opens this window under and
+        ' counts open.
+        GlobalState.FormStates(ConstantTable2.ConstantHashValue(38)).IsOpen = 0
         FormReferenceHelper.ReleaseForm()
 
     End Sub

@@ -896,6 +896,7 @@ Partial Class PanelFrm
         Me.ContentSplitter.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentSplitter.Name = "ContentSplitter"
         Me.ContentSplitter.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.ContentSplitter.Size = New System.Drawing.Size(856, 668)
         Me.ContentSplitter.SplitterDistance = 480
         Me.ContentSplitter.TabIndex = 0
         '
@@ -1182,6 +1183,7 @@ Partial Class PanelFrm
         '
         'MainPanel
         '
+        Me.MainPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainPanel.Name = "MainPanel"
         '
         'ToolsMenu
@@ -1383,6 +1385,7 @@ Partial Class PanelFrm
         'InputPanel
         '
         Me.InputPanel.AutoScroll = True
+        Me.InputPanel.Controls.Add(Me.MainPanel)
         Me.InputPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.InputPanel.Name = "InputPanel"
         Me.InputPanel.TabIndex = 1
@@ -1405,6 +1408,7 @@ Partial Class PanelFrm
         Me.MainSplitContainer.Panel2.Controls.Add(Me.ContentSplitter)
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
+        Me.MainSplitContainer.Size = New System.Drawing.Size(1100, 668)
         Me.MainSplitContainer.SplitterDistance = 240
         Me.MainSplitContainer.TabIndex = 2
         '

@@ -515,7 +515,8 @@ Partial Public Class PanelFrm
         AddressOf BuildSheet.BuildSheet2, AddressOf PanelBuilder.BuildPanelItems, AddressOf PanelBuilder2.BuildPanel,
         AddressOf ScreenLayout.BuildControlLayout, AddressOf ScreenLayoutBuilder.BuildFields, AddressOf ReportLayoutBuilder.BuildReportLayout,
         AddressOf ReportLayoutBuilder2.BuildLayout, AddressOf SheetRowBuilder.BuildRows, AddressOf OptionMenuBuilder.PopulateOptionItems,
-        AddressOf OptionsPageBuilder.BuildOptionRows, AddressOf UnitLabels.RunBuildStep}
+        AddressOf OptionsPageBuilder.BuildOptionRows, AddressOf UnitLabels.RunBuildStep, AddressOf FormLayoutBuilder.FillControlLayout,
+        AddressOf FormLayoutBuilder2.BuildFormFields, AddressOf ControlFactory.BuildControls}
 
     ''' <summary>
     ''' Builds the window of procedure ProcIdNum: the screen definition for the id gives the title
@@ -550,10 +551,19 @@ Partial Public Class PanelFrm
         ReDim Textbox1(upper), Combobox1(upper), Checkbox1(upper), RadioButton1(upper), Label1(upper), Label2(upper), Listbox1(upper), Picturebox1(upper)
         ReDim Button1(upper), Button2(upper), ButtonMV1(upper), ButtonMV2(upper), PanelBlue1(upper), HeadingPanel1(upper), HeadingPanel2(upper)
 
-        Dim lastPage As Integer = 0
+        ' A row's Page is the page id its screen gave (a table value such as ConstantHashValue(629),
+        ' or -1), not a position: the ids the rows use are numbered 0, 1, 2 ... in the order they
+        ' first appear in the rows, and each row's Page becomes that number (FocusPanelControl
+        ' reads it so).
+        Dim pageIds As New List(Of Integer)
         For index As Integer = 1 To upper
-            lastPage = Math.Max(lastPage, PanelObjects(index).Page)
+            With PanelObjects(index)
+                If .ControlType Is Nothing Then Continue For
+                If Not pageIds.Contains(.Page) Then pageIds.Add(.Page)
+                .Page = pageIds.IndexOf(.Page)
+            End With
         Next
+        Dim lastPage As Integer = Math.Max(pageIds.Count - 1, 0)
         ReDim LayoutPanel1(lastPage)
         For page As Integer = 0 To lastPage
             LayoutPanel1(page) = New GALVITRO2.PanelNC
@@ -563,6 +573,27 @@ Partial Public Class PanelFrm
             MainPanel.Controls.Add(LayoutPanel1(page))
         Next
         NumTabs = lastPage + 1
+        ' The first page is the active tab. With more than one page, one tab button per page
+        ' (TabButton1 is one-based) in the left pane shows its page: TabButton_MouseDown on a mouse
+        ' press, and on a click, which is what the Navigate menu (anif) performs.
+        ActiveTabIndex = 1
+        If NumTabs > 1 Then
+            ReDim TabButton1(NumTabs)
+            For tab As Integer = 1 To NumTabs
+                TabButton1(tab) = New GALVITRO2.ButtonNC
+                With TabButton1(tab)
+                    .Text = CStr(tab)
+                    .SetBounds(0, (tab - 1) * HeaderPanel.Height, LeftPanel.ClientSize.Width, HeaderPanel.Height)
+                    .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+                    .Font = New Font(.Font, If(tab = ActiveTabIndex, FontStyle.Bold, FontStyle.Regular))
+                    AddHandler .MouseDown, AddressOf TabButton_MouseDown
+                    AddHandler .Click, Sub(sender As Object, e As EventArgs) TabButton_MouseDown(sender, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                    AddHandler .Enter, AddressOf OnTabEnter
+                    AddHandler .Leave, AddressOf OnTabLeave
+                End With
+                LeftPanel.Controls.Add(TabButton1(tab))
+            Next
+        End If
 
         _fillingRows = True
         For index As Integer = 1 To upper

@@ -310,6 +310,11 @@ Partial Module PanelLayoutHelper
             Return AddItem(KindLabel, 0, caption, "", New Integer() {value1, value2, value3, value4})
         End Function
 
+        ''' <summary>Adds one item (Label) with a text at the cursor and returns its encoded record for the screen's item list.</summary>
+        Public Function BuildLabelText(ByVal caption As String, ByVal value1 As Integer, ByVal value2 As Integer, ByVal text As String, Optional ByVal value3 As Integer = 0) As String
+            Return AddItem(KindLabel, 0, caption, text, New Integer() {value1, value2, value3})
+        End Function
+
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
         Public Function BuildLabelTextBasic(ByVal caption As String, Optional ByVal value1 As Integer = 0, Optional ByVal value2 As Integer = 0) As String
             Return AddItem(KindLabel, 0, caption, "", New Integer() {value1, value2})

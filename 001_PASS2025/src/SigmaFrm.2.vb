@@ -27,9 +27,9 @@ Partial Public Class SigmaFrm
     End Sub
 
     Private Sub HandleFormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' 190 is the same key this form uses in NotesID; clearing IsOpen lets the procedure's
-        ' window be opened again.
-        GlobalState.FormStates(190).IsOpen = 0
+        ' ConstantHashValue(190) is the id FormNavigator.OpenPanelForm opens this window under and
+        ' counts open; clearing IsOpen lets the procedure's window be opened again.
+        GlobalState.FormStates(ConstantTable2.ConstantHashValue(190)).IsOpen = 0
         FormReferenceHelper.ComResultsPrepare()
     End Sub
 

@@ -126,4 +126,71 @@ Public Class PanelLayoutTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The screen of procedure ConstantHashValue(575) (FormBuilder) gives its rows the page id
+    ''' ConstantHashValue(242), not a page position. Panel_Init numbers the page ids the rows use
+    ''' from 0, so every row is on the first page, the one shown; one page needs no tab buttons.
+    ''' </summary>
+    <Fact>
+    Public Sub RowsOfAScreenPageIdAreOnTheShownFirstPage()
+        ProgramStart.Initialize()
+        GlobalState.Settings.SuppressShow = True
+        Dim id As Integer = ConstantTable2.ConstantHashValue(575)
+
+        FormNavigator.OpenPanelForm(id)
+
+        Dim form As PanelFrm = GlobalState.PanelForms(id)
+        Dim title As String = Nothing
+        Dim screenRows() As PassStructures.PanelObjType = BuildScreen(id, title).Items
+        Try
+            Assert.True(form.PanelLoaded)
+            Assert.Single(form.LayoutPanel1)
+            Assert.Equal(1, form.NumTabs)
+            Assert.Equal(1, form.ActiveTabIndex)
+            Assert.Null(form.TabButton1)
+            Dim placed As Integer = 0
+            For index As Integer = 1 To form.NumFields
+                If form.PanelObjects(index).ControlType Is Nothing Then Continue For
+                Assert.Equal(ConstantTable2.ConstantHashValue(242), screenRows(index).Page)
+                Assert.Equal(0, form.PanelObjects(index).Page)
+                For Each rowControl As Control In New Control() {form.Textbox1(index), form.Label1(index)}
+                    If rowControl Is Nothing Then Continue For
+                    Assert.Same(form.LayoutPanel1(0), rowControl.Parent)
+                    placed += 1
+                Next
+            Next
+            Assert.True(placed > 0)
+        Finally
+            If form IsNot Nothing Then form.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J55/J26: closing a shown procedure window (its FormClosed code clears ProcStates and
+    ''' ProcForms) frees its place under OpenPanelForm's cap of ConstantHashValue(8) open windows, so
+    ''' the procedure opens again as a new window.
+    ''' </summary>
+    <Fact>
+    Public Sub ClosingAProcedureWindowFreesItsPlaceUnderTheCap()
+        ProgramStart.Initialize()
+        GlobalState.Settings.SuppressShow = False
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Try
+            FormNavigator.OpenPanelForm(id)
+            Dim first As PanelFrm = GlobalState.PanelForms(id)
+            Assert.Equal(1, FormNavigator.SumItemValues())
+
+            first.Close()
+
+            Assert.Equal(0, FormNavigator.SumItemValues())
+            Assert.Null(GlobalState.PanelForms(id))
+            FormNavigator.OpenPanelForm(id)
+            Assert.NotNull(GlobalState.PanelForms(id))
+            Assert.NotSame(first, GlobalState.PanelForms(id))
+        Finally
+            If GlobalState.PanelForms(id) IsNot Nothing Then GlobalState.PanelForms(id).Dispose()
+            GlobalState.Settings.SuppressShow = True
+        End Try
+    End Sub
+
 End Class
