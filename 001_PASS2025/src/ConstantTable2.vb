@@ -137,7 +137,7 @@ Module ConstantTable2
             Case 40 : Return 134 ' machine: clsCrsStudyMethods.vb:242
             Case 41 : Return 21 ' machine: DetailSolver.vb:54 ExactTrendTest.vb:268 (+6)
             Case 42 : Return 310 ' AssetBuilder fixed colour slot (write order after white 255), reordered: colcount and top slot of FormBuilder's CHV(575) branch (FormBuilder.vb:887) must exceed its slot CHV(274) (:1012), which must exceed CHV(299) (CHV(953) branch); AssetBuilder Case CHV(299) To CHV(42) stays ascending
-            Case 43 : Return 312 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 43 : Return 311 ' decided: AssetBuilder fixed colour, shade-6 quad {43,301,518,750} (F2) = slots 311..314, the lowest of Case CHV(43) To CHV(750) (AssetBuilder.vb:398); slot under upperBound CHV(518) (MenuScreens.vb:1297, id 351) and colcount CHV(750) (FormBuilder.vb:616); was 312 (reordered with CHV(301), CHV(518))
             Case 44 : Return 99 ' AssetBuilder BuildTileMap shade-2 list: F13 = ramp 98 +1
             Case 45 : Return 91 ' AssetBuilder shade-8 list: F12 cyan 84+7; F12 Case v To CHV(524)
             Case 46 : Return 98 ' AssetBuilder: ramp start; ramps sit at 14,42,70,98,126,154 (14-slot gaps between cube blocks); F13 = v To 111; colour (98,190,0) F2 chartreuse
@@ -196,7 +196,7 @@ Module ConstantTable2
             Case 103 : Return 58 ' array fill: ColorChooserFrm.3.vb:109 ColorChooserFrm.3.vb:233
             Case 104 : Return 114 ' machine: ButtonSetLoader.5.vb:42 CrMatchPairSolver.vb:301 (+3)
             Case 105 : Return 143 ' machine: AucPowerCalc.vb:85 CoxPowerCalc.vb:47 (+4)
-            Case 106 : Return 300 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 106 : Return 299 ' decided: AssetBuilder fixed colour, shade-8 quad {106,136,307,295} (F3) = slots 299..302, and Case CHV(106) To CHV(295) (AssetBuilder.vb:406) makes it the lowest of the quad; was 300, above FormLayoutBuilder3.vb:434,796 lastIndex = CHV(136) (slot :655,:921); reordered with CHV(136), CHV(307), CHV(295)
             Case 107 : Return 30 ' machine: ApproximationMath.6.vb:600 ApproximationMath.6.vb:665 (+7)
             Case 108 : Return 45 ' array fill: ColorChooserFrm.3.vb:88 ColorChooserFrm.3.vb:216
             Case 109 : Return 46 ' machine: PowerCalculations8.vb:492
@@ -221,7 +221,7 @@ Module ConstantTable2
             Case 128 : Return 678 ' decided: AxisExtendFrm.Designer.vb:775 arrow head x right of CHV(1539)
             Case 133 : Return 1194 ' decided: SigmaFrm.Designer.vb:338,2371,2415 width of MainSplitter (Fill), ContentPanel (Bottom) and Panel11 (Top) inside FormBackPanel CHV(75) with padding 5+5 less the 2-px border
             Case 135 : Return 119 ' machine: clsCrsStudyMethods.vb:96
-            Case 136 : Return 299 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 136 : Return 300 ' decided: AssetBuilder fixed colour, shade-8 quad (F4) inside Case CHV(106) To CHV(295); MenuTexts.vb:195-244 codes CHV(136)+0..10 (+5 the only empty case) are the ten codes OptionDispatcher.vb:249-253 sends there (136,307,295,287,296,298,299,180,274,42 = +0..4,+6..10) and LookupMessage base (ButtonSetLoader.7.vb:94: 136,307,295 = +0,1,2); bound of FormLayoutBuilder3.vb:434,796 above slot CHV(106); was 299
             Case 137 : Return 120 ' machine: SampleSizeMath.vb:436
             Case 138 : Return 121 ' machine: CrMatchPairSolver.vb:287
             Case 139 : Return 355 ' decided: MetaDisplay3DFrm.Designer.vb:667,737,784 x of the three 91-wide step scroll bars in the angle rows, 25 px right of the spin boxes (CHV(1290)=280..330) and clear of the enable boxes at CHV(1533)=641; ControlLayoutBuilder2.vb:402,663 ReportForm slot <= formcount CHV(3176)=900; ControlLayoutBuilder2.vb:383 BuildRangeButton value2, stored; LayoutBuilder4.vb:903,916,933 section-3 Case labels give way: the routing tables send only 102 and 8952/8953 (CHV(2536)+12,13, no procedure pinned) to section 3, and 8952 fits neither the slot bound nor a layout x, so those arms stay unreachable as with CHV(1548)=650; distinct
@@ -254,7 +254,7 @@ Module ConstantTable2
             Case 176 : Return 406 ' decided: FormBuilder.vb:453 BuildRangeButton value2, stored in the item's DataArray (+3); distinct
             Case 177 : Return 222 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 12 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255; colour (255,191,222)
             Case 178 : Return 407 ' decided: FormBuilder.vb:760 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
-            Case 180 : Return 307 ' AssetBuilder fixed colour slot (write order after white 255), reordered: FormBuilder.vb:543 writes colinfo(CHV(180)) in the CHV(953) branch whose colcount and top slot is CHV(274) (FormBuilder.vb:517), so CHV(180) < CHV(274); was 310 (id 255 threw IndexOutOfRange)
+            Case 180 : Return 308 ' decided: AssetBuilder fixed colour, shade-10 quad {299,180,274,42} (F4) = slots 307..310 inside Case CHV(299) To CHV(42); ScreenLayout.vb:329 nds and top slot above slot CHV(299) (id 9), below CHV(274) (FormBuilder.vb:517,543); ChiSquareFrm.Designer.vb:263 SpreadTopBorderPanel height: 5 + 308 = CHV(518) spacer y and 308 - 2 padding = CHV(298) fill height; MenuTexts code +8; was 307 (swapped with CHV(299))
             Case 181 : Return 408 ' decided: FormBuilder.vb:763 BuildRangeButton value1, stored in the item's DataArray (+2); distinct
             Case 187 : Return 409 ' decided: FormBuilder.vb:152 BuildFullButtonHeight value1, stored in the item's DataArray (+8); distinct
             Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
@@ -290,7 +290,7 @@ Module ConstantTable2
             Case 249 : Return 77 ' array fill: ColorChooserFrm.3.vb:136 ColorChooserFrm.3.vb:256
             Case 251 : Return 67 ' array fill: ColorChooserFrm.3.vb:122 ColorChooserFrm.3.vb:244
             Case 252 : Return 83 ' array fill: ColorChooserFrm.3.vb:146 ColorChooserFrm.3.vb:264
-            Case 253 : Return 351 ' decided: FormBuilder CHV(527) branch colcount (FormBuilder.vb:212) and its top slot (FormatDefault, :287), as colcount is the top slot in the other branches; >= every slot of the branch (max 350)
+            Case 253 : Return 677 ' decided: FormBuilder CHV(527) branch colcount (FormBuilder.vb:212) and its top slot (FormatDefault, :287), as colcount is the top slot in the other branches; >= every slot of the branch, the highest CHV(739)=671; other uses BuildRangeButton value1 (stored default); was 351, raised with CHV(739)
             Case 258 : Return 56 ' array fill: ColorChooserFrm.3.vb:103 ColorChooserFrm.3.vb:229
             Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
             Case 262 : Return 167 ' machine: Block15.vb:459 Block15.vb:768 (+6)
@@ -304,24 +304,24 @@ Module ConstantTable2
             Case 278 : Return 289 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 279 : Return 69 ' array fill: ColorChooserFrm.3.vb:124 ColorChooserFrm.3.vb:246
             Case 282 : Return 293 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 287 : Return 304 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 287 : Return 303 ' decided: AssetBuilder fixed colour, shade-12 quad {287,296,297,298} (F2) = slots 303..306, and Case CHV(287) To CHV(298) (AssetBuilder.vb:422) makes it the lowest of the quad; MenuTexts code CHV(136)+3 (OptionDispatcher.vb:250); FormBuilder.vb:441 colcount above that branch's slots; was 304
             Case 290 : Return 286 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 291 : Return 288 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 292 : Return 287 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 293 : Return 290 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 294 : Return 298 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 295 : Return 301 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 296 : Return 306 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 297 : Return 303 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 298 : Return 305 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 299 : Return 308 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 295 : Return 302 ' decided: AssetBuilder fixed colour, shade-8 quad (F2), the highest of Case CHV(106) To CHV(295); PanelBuilder2.vb:1366 _length and top slot above slot CHV(307) (id 120); MenuTexts code and LookupMessage CHV(136)+2; was 301 (reordered with CHV(106), CHV(136), CHV(307))
+            Case 296 : Return 304 ' decided: AssetBuilder fixed colour, shade-12 quad (F4) inside Case CHV(287) To CHV(298); PanelBuilder2.vb:1441,1694,1773 slot under _length = CHV(298) (ids 123, 665); MenuTexts code CHV(136)+4; was 306 (reordered with CHV(287), CHV(297), CHV(298))
+            Case 297 : Return 305 ' decided: AssetBuilder fixed colour, shade-12 quad (F1) inside Case CHV(287) To CHV(298); FormNavigator.vb:54 SurviveFrm procedure id (with SurviveFrm.2.vb:27,59,69): 305 has no RunProcedure case (PanelFrm.4.vb key 300) like the other special windows, and is the one empty MenuTexts case CHV(136)+5 that OptionDispatcher.vb:249 leaves out; was 303
+            Case 298 : Return 306 ' decided: AssetBuilder fixed colour, shade-12 quad (F3), the highest of Case CHV(287) To CHV(298); PanelBuilder2.vb:1437,1690,1769 _length and top slot above slot CHV(296) (ids 123, 665); ChiSquareFrm.Designer.vb:274 fill height = CHV(180) - 2 and = CHV(290) + 20 padding; MenuTexts code +6; was 305
+            Case 299 : Return 307 ' decided: AssetBuilder fixed colour, shade-10 quad (F2), the lowest of Case CHV(299) To CHV(42); slot under ScreenLayout.vb:329 nds = CHV(180) (id 9) and CHV(274) (FormBuilder.vb:517, ScreenLayout.vb:183); colcount/bound of FormBuilder.vb:61 (id 157), PanelBuilder2, ToolbarBuilder.2, ToolbarLayoutBuilder; MenuTexts code +7; was 308 (swapped with CHV(180))
             Case 300 : Return 297 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 301 : Return 313 ' AssetBuilder fixed colour slot (write order after white 255), swapped with CHV(750): FormBuilder.vb:625,775 write colinfo(CHV(301)) in the CHV(294) branch whose colcount and top slot is CHV(750) (FormBuilder.vb:606), so CHV(301) < CHV(750); was 314 (id 298 threw IndexOutOfRange); still inside CHV(2226) To CHV(750)
+            Case 301 : Return 312 ' decided: AssetBuilder fixed colour, shade-6 quad (F4) inside Case CHV(43) To CHV(750); slot under MenuScreens.vb:1277 and ToolbarBuilder.2.vb:358,1216 bound CHV(518) (ids 351, 204) and under CHV(750) (FormBuilder.vb:606,625,775); bound of DialogLayoutModule, OptionsPageBuilder, ScreenLayoutBuilder, UnitLabels, PanelBuilder2.vb:1614; was 313
             Case 303 : Return 125 ' AssetBuilder shade-14 list: F14 blue = 112+13, end of F14 range
             Case 304 : Return 295 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 305 : Return 415 ' decided: FormBuilder.vb:115 BuildLabelTextBasic value2, stored in the item's DataArray; distinct
             Case 306 : Return 240 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 1 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
-            Case 307 : Return 302 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 307 : Return 301 ' decided: AssetBuilder fixed colour, shade-8 quad (F1) inside Case CHV(106) To CHV(295); slot under PanelBuilder2.vb:1366 _length = CHV(295) (id 120); MenuTexts code and LookupMessage CHV(136)+1 (ButtonSetLoader.6.vb:283); GSPlotFrm.5.vb:285 base, PASSFrm label x; was 302
             Case 309 : Return 140 ' machine: PowerAnalysisHelpers.vb:804 PowerCalculations14.vb:201 (+4)
             Case 316 : Return 221 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 11 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 328 : Return 122 ' machine: MenuBuilder.vb:14
@@ -360,7 +360,7 @@ Module ConstantTable2
             Case 503 : Return 246 ' machine: CrMatchPairSolver.vb:301 clsCrsStudyMethods.vb:564 (+1)
             Case 505 : Return 141 ' machine: AucPowerCalc.vb:234 DetailSolver.vb:347 (+3)
             Case 507 : Return 235 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order; colour 235 gives the shade-15 pastels (255,255,235),(235,255,235)
-            Case 518 : Return 311 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
+            Case 518 : Return 313 ' decided: AssetBuilder fixed colour, shade-6 quad (F1) inside Case CHV(43) To CHV(750); upperBound/number of MenuScreens.vb:1277 and ToolbarBuilder.2.vb:358,1216 (ids 351, 204) above their slots CHV(43), CHV(301); ChiSquareFrm.Designer.vb:462 spacer y = 5 + CHV(180) and + 5 = CHV(745) section y; was 311
             Case 519 : Return 329 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 15, placed after the fixed colours
             Case 520 : Return 358 ' decided: range-button slot in about 120 screen Subs; stays under their bounds CHV(454)=450 (RibbonLayout2, ToolbarLayoutBuilder2, FormLayoutBuilder2, LayoutModule, RibbonBuilder, ScreenLayoutBuilder, ReportLayoutBuilder2), CHV(806)=437 (MenuScreens), CHV(448)=586, CHV(69)=718 (MenuBuilder2.vb:329) and the unsettled CHV(773/664/735/143/667/1630/1793); one of the few free residue-4 values below 450 (the bounds CHV(739)=345, CHV(301)=313, CHV(98)=90 are already exceeded by held slots); ColorSwatch62.TabIndex
             Case 521 : Return 322 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 8, placed after the fixed colours
@@ -454,7 +454,7 @@ Module ConstantTable2
             Case 736 : Return 344 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:275); must lie within 0..colcount = CHV(253) and be distinct
             Case 737 : Return 315 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 1, placed after the fixed colours
             Case 738 : Return 568 ' decided: title/footer slot in ControlFactory, ControlLayoutBuilder, FormDefinitions, FormLayoutModule, FormLayouts, LayoutBuilder3, OptionMenuBuilder (bound CHV(448)=586) and OptionsPageBuilder.vb:1326 (CHV(667)), so below 586; FillColorFrm.2.vb:684,792 and FillColorFrm2.vb:770,881 height of the 13-item context menus (AutoSize, recomputed when shown); ColorSwatch112.TabIndex
-            Case 739 : Return 345 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:308); must lie within 0..colcount = CHV(253) and be distinct
+            Case 739 : Return 671 ' decided: dlg_i/fieldCount/lastIndex/NVr/itemCount and top slot of ToolbarBuilder.vb:497 (id 184), FormLayoutBuilder2.vb:709, FormLayoutBuilder3.vb:977, FormLayoutBuilder5.vb:824,920,1041, ControlLayoutBuilder3.vb:104: above their slots CHV(773)=669, CHV(448)=586; slot <= CHV(332)=680 (ScreenLayout id 10), CHV(664)=693, CHV(806), CHV(69)=718, CHV(3176)=900, CHV(253) (FormBuilder.vb:308); was 345
             Case 740 : Return 213 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 3 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 741 : Return 628 ' decided: MenuBuilder2.vb:513,702 entries slot <= count CHV(69)=718; OptionsPageBuilder.vb:1323 rows slot <= CHV(667) (which its own slot CHV(562)=699 already puts above 628); ColorSwatch282.TabIndex
             Case 742 : Return 585 ' decided: entries slot MenuBuilder2.vb:563,704 (below the block's held 673/699 under count CHV(69)) and rows slot OptionsPageBuilder.vb:1329 (CHV(667)); ColorChooserFrm.Designer.vb:1259 TabIndex
@@ -481,7 +481,7 @@ Module ConstantTable2
             Case 801 : Return 803 ' decided: OptionsFrm.2.designer.vb:1439 OkButton.Left (anchored Bottom|Right) in FooterPanel (1021 wide at run time): OK 803..903, then Cancel CHV(4058)=911..1011 and a 10 px margin; MetaDisplay3DFrm.Designer.vb:276,1102 ChartHostPanel/HeaderPanel width (docked in the scroll panel of the CHV(807)=827-wide form, about 827 - 24)
             Case 803 : Return 435 ' decided: FormBuilder.vb:834 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 805 : Return 436 ' decided: FormBuilder.vb:96 BuildRangeButton value1, stored in the item's DataArray; distinct
-            Case 806 : Return 437 ' decided: FormBuilder.vb:87 BuildRangeButton value1, stored in the item's DataArray; distinct
+            Case 806 : Return 707 ' decided: MenuScreens.vb:696,845 upperBound and top slot (ids 346, 347) above their slots CHV(664)=693, CHV(332)=680, CHV(773)=669; slot <= CHV(69)=718 (MenuBuilder2.vb:373,639); ToolbarBuilder.2.vb:455-838 Case labels +0..3 answer 707..710 (handlers, no other screen); BuildRangeButton value1 elsewhere; was 437
             Case 807 : Return 827 ' decided: OptionsFrm.2.designer.vb:218,1527 client/FormBackPanel height: footer 45 + BlueBorderPanel CHV(555)=779 + 5 - 2; the tab pages get about 730 px, room for the seven stacked headings of GeneralTab (about 680 px at run time); MetaDisplay3DFrm.Designer.vb:166,1157 client/FormBackPanel width (holds ChartHostPanel CHV(801)=803 and tab pages CHV(553)=773); ToolbarBuilder.2.vb:636,768,889 BuildRangeButton value1, stored
             Case 810 : Return 116 ' machine: PassSolver.vb:41 clsCrsStudyMethods.vb:525
             Case 812 : Return 357 ' decided: OptionsFrm.2.designer.vb:621 Label372.Location x (anchored Top|Right, width CHV(821)=87, right edge 444, level with Label352 337+103=440 and Label302 347+71=418 before the split button); ColorChooserFrm.Designer.vb:1856,2106 ColorLabel3/ChannelSpin3 TabIndex
