@@ -193,4 +193,32 @@ Public Class PanelLayoutTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' J26/J27: a screen that puts its rows on two pages (procedure ConstantHashValue(109),
+    ''' ControlLayoutBuilder2) gets one tab button per page, and a tab shows its own page.
+    ''' </summary>
+    <Fact>
+    Public Sub TabButtonsSwitchThePagesOfATwoPageScreen()
+        ProgramStart.Initialize()
+        GlobalState.Settings.SuppressShow = False
+        Dim id As Integer = ConstantTable2.ConstantHashValue(109)
+        Try
+            FormNavigator.OpenPanelForm(id)
+            Dim form As PanelFrm = GlobalState.PanelForms(id)
+            Assert.True(form.PanelLoaded)
+            Assert.Equal(2, form.NumTabs)
+            Assert.True(form.LayoutPanel1(0).Visible)
+            Assert.False(form.LayoutPanel1(1).Visible)
+
+            form.TabButton1(2).PerformClick()
+
+            Assert.Equal(2, form.ActiveTabIndex)
+            Assert.False(form.LayoutPanel1(0).Visible)
+            Assert.True(form.LayoutPanel1(1).Visible)
+        Finally
+            If GlobalState.PanelForms(id) IsNot Nothing Then GlobalState.PanelForms(id).Dispose()
+            GlobalState.Settings.SuppressShow = True
+        End Try
+    End Sub
+
 End Class
