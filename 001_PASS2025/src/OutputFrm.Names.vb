@@ -22,6 +22,11 @@ Partial Public Class OutputFrm
         VerticalScrollEvents()
     End Sub
 
+    ''' <summary>The page-tree menu's items get their handler once, when the window loads.</summary>
+    Private Sub OutputFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        WireContextMenuHandlers()
+    End Sub
+
     ''' <summary>
     ''' The page-tree menu. Its items expand or collapse the tree (the texts OnTreeNodeMouseUp gives
     ''' them say which), or select the section of the chosen node, which the copy item then copies.

@@ -52,7 +52,7 @@ Partial Public Class SigmaFrm
         SettingsTabs.Refresh()
     End Sub
 
-    Private Sub HandleCloseClick(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
+    Private Sub HandleCloseClick(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton.Click
         Close()
     End Sub
 
@@ -70,13 +70,13 @@ Partial Public Class SigmaFrm
         End If
     End Sub
 
-    Private Sub HandleHelpLinkClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles BtnHelp.Click
+    Private Sub HandleHelpLinkClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Call Help
         Dim helpFile As String = "PASS_Help.chm"
         WindowMessenger.SendText(helpFile, 0)
     End Sub
 
-    Private Sub TrackIdentifiers(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles BtnNotes.Click
+    Private Sub TrackIdentifiers(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i, n As Integer
         Dim Found As Boolean
         Found = False
