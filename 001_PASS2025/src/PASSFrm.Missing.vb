@@ -124,6 +124,8 @@ Partial Public Class PASSFrm
         AddHandler Menu_Window_Favorites.Click, Sub() FormRegistry.AppState.ItemListForm.ShowItemList()
         AddHandler Menu_Help_About.Click, Sub() Call New AboutFrm().ShowModal()
         AddHandler Menu_Help_Citation.Click, Sub() Call New CitationFrm().ShowCitation()
+        AddHandler Menu_Tools_Update.Click, Sub() Call New CitationFrm().ShowCitation()
+        AddHandler Menu_Window_Output.Click, Sub() MenuBinder.ShowFirstOutput()
         AddHandler Menu_Help_LicenseKey.Click, Sub() Call New RegistrationFrm().ShowActivation()
     End Sub
 

@@ -128,7 +128,7 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>File, Exit PASS: closing the main window ends the program (ShutdownMode.AfterMainFormCloses).</summary>
-    Private Sub CloseMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem.Click
+    Private Sub CloseMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem.Click, CancelButton.Click
         Close()
     End Sub
 

@@ -166,7 +166,7 @@ Partial Public Class PASSFrm
 
     End Sub
 
-    Private Sub OpenHelpTopic(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SecondaryButton.Click
+    Private Sub OpenHelpTopic(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SecondaryButton.Click, OkButton.Click
 
         MenuActions.ShowHelpTopic(NumericConstants.ConstantHashValue(6))
 
