@@ -108,18 +108,18 @@ Partial Public Class PASSFrm
 
     ''' <summary>
     ''' The menu bar's items that open a window the program already has an opener for: the tool
-    ''' windows by the ids FormNavigator.OpenPanelForm opens them under, the help topic and the
-    ''' start page as the tree's context menu opens them, and the about, citation, favourites and
-    ''' licence dialogs.
+    ''' windows by the ids FormNavigator.OpenPanelForm opens them under, the home help topic as the
+    ''' home-help button opens it, the start page as the tree's context menu opens it, and the
+    ''' about, citation, favourites, output and licence windows.
     ''' </summary>
     Private Sub WireMainMenu()
-        AddHandler Menu_Tools_SDEstimator.Click, Sub() OpenTool(NumericConstants.ConstantHashValue(190))
-        AddHandler Menu_Tools_Means2Sm.Click, Sub() OpenTool(NumericConstants.ConstantHashValue(89) + 5)
-        AddHandler Menu_Tools_ChiSquare.Click, Sub() OpenTool(NumericConstants.ConstantHashValue(38))
-        AddHandler Menu_Tools_KappaEst.Click, Sub() OpenTool(NumericConstants.ConstantHashValue(141))
-        AddHandler Menu_Tools_SurvivalConversion.Click, Sub() OpenTool(NumericConstants.ConstantHashValue(297))
-        AddHandler Menu_Tools_Macros_Home.Click, Sub() OpenTool(1)
-        AddHandler Menu_Help_PASSHomeHelp.Click, Sub() MenuActions.ShowHelpTopic(NumericConstants.ConstantHashValue(6))
+        AddHandler Menu_Tools_SDEstimator.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(190))
+        AddHandler Menu_Tools_Means2Sm.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(89) + 5)
+        AddHandler Menu_Tools_ChiSquare.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(38))
+        AddHandler Menu_Tools_KappaEst.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(141))
+        AddHandler Menu_Tools_SurvivalConversion.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(297))
+        AddHandler Menu_Tools_Macros_Home.Click, Sub() FormNavigator.OpenPanelForm(1)
+        AddHandler Menu_Help_PASSHomeHelp.Click, AddressOf OpenHelpTopic
         AddHandler Menu_Window_PASSHome.Click, Sub() GetDocsClick()
         AddHandler Menu_Window_Favorites.Click, Sub() FormRegistry.AppState.ItemListForm.ShowItemList()
         AddHandler Menu_Help_About.Click, Sub() Call New AboutFrm().ShowModal()
@@ -127,10 +127,6 @@ Partial Public Class PASSFrm
         AddHandler Menu_Tools_Update.Click, Sub() Call New CitationFrm().ShowCitation()
         AddHandler Menu_Window_Output.Click, Sub() MenuBinder.ShowFirstOutput()
         AddHandler Menu_Help_LicenseKey.Click, Sub() Call New RegistrationFrm().ShowActivation()
-    End Sub
-
-    Private Sub OpenTool(ByVal procId As Integer)
-        FormNavigator.OpenPanelForm(procId)
     End Sub
 
     ''' <summary>The Find button: the tree shows the procedures that match InputTextBox.</summary>
