@@ -42,6 +42,8 @@ Public Module ProgramStart
         GlobalState.TempPath = System.IO.Path.GetTempPath()
         GlobalState.Options = New ReportModels.OptionSet
         GlobalState.AppSettings = New PanelDataHelper.PanelState
+        ' The macro window's files (MacroFrm.MacroPath): a folder beside the program.
+        GlobalState.AppSettings.MacroFolder = System.IO.Path.Combine(GlobalState.ProgramFolder, "Macros")
         ' Colours of the panel rows' captions (FormNavigator.GetLabelStyle's ColorIndex, the rows'
         ' LblColor): 0, the only index the screens give, is the normal text colour.
         GlobalState.ColorTable = New Integer() {SystemColors.ControlText.ToArgb()}

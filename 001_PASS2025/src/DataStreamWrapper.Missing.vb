@@ -8,4 +8,14 @@ Partial Friend NotInheritable Class DataStreamWrapper
         Return binReader.BaseStream.Position >= binReader.BaseStream.Length
     End Function
 
+    ''' <summary>A new text file fileName for WriteTextLine (InstallValidationFrm's list); Close ends it.</summary>
+    Friend Sub New(ByVal fileName As String)
+        fileStream = New System.IO.FileStream(fileName, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+        textWriter = New System.IO.StreamWriter(fileStream)
+    End Sub
+
+    Friend Sub Close()
+        textWriter.Close()
+    End Sub
+
 End Class

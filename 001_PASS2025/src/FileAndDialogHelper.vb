@@ -9,6 +9,12 @@ Partial Module FileAndDialogHelper
     ''' </summary>
     Public Sub DeleteFileToRecycleBin(ByRef filespec As String)
 
+        ' The recycle bin and the shell's dialogs are Windows' (shell32): elsewhere the file is
+        ' deleted outright.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.IO.File.Delete(filespec)
+            Return
+        End If
         Try
             My.Computer.FileSystem.DeleteFile(filespec, UIOption.AllDialogs, RecycleOption.SendToRecycleBin)
         Catch ex As Exception

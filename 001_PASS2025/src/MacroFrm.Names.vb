@@ -5,8 +5,47 @@
 ''' </summary>
 Partial Public Class MacroFrm
 
+    ''' <summary>
+    ''' The procedure window the macro is recorded from (its Tools > Macros > Home opens this
+    ''' window through OpenFor); Nothing when the window was opened from the main window.
+    ''' </summary>
+    Friend MacroPanel As PanelFrm
+
+    ''' <summary>The macro window for the procedure window panel: Save records its settings.</summary>
+    Friend Shared Sub OpenFor(ByVal panel As PanelFrm)
+        FormRegistry.AppState.MacroFrm.MacroPanel = panel
+        FormNavigator.OpenPanelForm(1)
+    End Sub
+
+    ''' <summary>
+    ''' Plays macro name: the procedure window its settings belong to is opened, the settings are
+    ''' loaded into it (PanelFrm.LoadMacro) and its calculation runs. False when there is no such
+    ''' macro or it holds no procedure's settings.
+    ''' </summary>
+    Friend Shared Function PlayMacro(ByVal name As String) As Boolean
+        Dim file_name As String = MacroPath(Trim(name))
+        If Len(Trim(name)) = 0 OrElse Not FileAndDialogHelper.FileExists(file_name) Then Return False
+        Dim procId As Integer = PanelLayoutHelper.SettingsProcId(file_name)
+        If procId <= 0 OrElse procId > GlobalState.ProcedureCount Then Return False
+        FormNavigator.OpenPanelForm(procId)
+        Dim panel As PanelFrm = GlobalState.PanelForms(procId)
+        If panel Is Nothing Then Return False
+        GlobalState.AppSettings.MacroFileName = Trim(name)
+        GlobalState.AppSettings.aicr = file_name
+        GlobalState.AppSettings.MacroActive = 1
+        panel.LoadMacro()
+        panel.RunProcedure()
+        GlobalState.AppSettings.MacroActive = 0
+        Return True
+    End Function
+
+    ''' <summary>Tools > Macros > Play: plays the current macro, or opens the macro window to pick one.</summary>
+    Friend Shared Sub PlayCurrentMacro()
+        If Not PlayMacro(GlobalState.AppSettings.MacroFileName) Then FormNavigator.OpenPanelForm(1)
+    End Sub
+
     ''' <summary>The file that holds macro name.</summary>
-    Private Function MacroPath(ByVal name As String) As String
+    Private Shared Function MacroPath(ByVal name As String) As String
         Return GlobalState.AppSettings.MacroFolder & StringTable.GetString(3555029) & name & StringTable.GetString(3555031)
     End Function
 
@@ -24,21 +63,25 @@ Partial Public Class MacroFrm
     End Sub
 
     ''' <summary>
-    ''' Lists the macro files of the macro folder by name (without folder and extension), sorted;
-    ''' macro_index keeps the full paths in the same order. The entry of the current name stays
-    ''' selected.
+    ''' Lists the macros by name, sorted: the files named as MacroPath names them (the part
+    ''' between the folder with its separator and the extension); macro_index keeps the full
+    ''' paths in the same order. The entry of the current name stays selected.
     ''' </summary>
     Private Sub load_list()
+        Dim head As String = MacroPath("")
         Dim extension As String = StringTable.GetString(3555031)
-        Dim folder As String = GlobalState.AppSettings.MacroFolder
+        head = head.Substring(0, head.Length - extension.Length)
+        Dim folder As String = System.IO.Path.GetDirectoryName(MacroPath("x"))
         Dim names As New List(Of String)
         Dim paths As New List(Of String)
-        If Not String.IsNullOrEmpty(folder) AndAlso System.IO.Directory.Exists(folder) Then
-            Dim files() As String = System.IO.Directory.GetFiles(folder, "*" & extension)
+        If Not String.IsNullOrEmpty(GlobalState.AppSettings.MacroFolder) AndAlso System.IO.Directory.Exists(folder) Then
+            Dim files() As String = System.IO.Directory.GetFiles(folder)
             Array.Sort(files, StringComparer.OrdinalIgnoreCase)
             For Each path As String In files
-                names.Add(System.IO.Path.GetFileNameWithoutExtension(path))
-                paths.Add(path)
+                If path.Length > head.Length + extension.Length AndAlso path.StartsWith(head, StringComparison.OrdinalIgnoreCase) AndAlso path.EndsWith(extension, StringComparison.OrdinalIgnoreCase) Then
+                    names.Add(path.Substring(head.Length, path.Length - head.Length - extension.Length))
+                    paths.Add(path)
+                End If
             Next
         End If
         macro_index = paths.ToArray()
@@ -75,12 +118,22 @@ Partial Public Class MacroFrm
     End Sub
 
     ''' <summary>
-    ''' Saves the recorded commands (MacroCommands, MacroCommandCount of them) as macro NameTextBox,
-    ''' one command a line, and lists it.
+    ''' Saves macro NameTextBox and lists it: opened from a procedure window, its settings
+    ''' (PanelFrm.MacroSaveSettingsFile); otherwise the recorded commands (MacroCommands,
+    ''' MacroCommandCount of them), one command a line.
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim name As String = Trim(NameTextBox.Text)
         If name = "" Then Return
+        If MacroPanel IsNot Nothing AndAlso Not MacroPanel.IsDisposed Then
+            GlobalState.AppSettings.aicl = System.IO.Path.GetDirectoryName(MacroPath(name))
+            GlobalState.AppSettings.aics = System.IO.Path.GetFileName(MacroPath(name))
+            MacroPanel.MacroSaveSettingsFile()
+            GlobalState.AppSettings.MacroFileName = name
+            load_list()
+            check_name(name)
+            Return
+        End If
         Dim lines As New List(Of String)
         Dim commands() As String = GlobalState.AppSettings.MacroCommands
         If commands IsNot Nothing Then
@@ -89,7 +142,7 @@ Partial Public Class MacroFrm
             Next
         End If
         Try
-            System.IO.Directory.CreateDirectory(GlobalState.AppSettings.MacroFolder)
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(MacroPath(name)))
             System.IO.File.WriteAllLines(MacroPath(name), lines.ToArray())
         Catch ex As Exception
             MessageBoxHelper.ShowMessageWithIcon(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -112,17 +165,16 @@ Partial Public Class MacroFrm
     End Sub
 
     ''' <summary>
-    ''' Runs the current macro: it is made the active macro (MacroActive 1, MacroFileName) and the
-    ''' window closes with OK so the caller plays it.
+    ''' Runs the current macro: the window closes with OK and the macro plays (PlayMacro).
     ''' </summary>
     Private Sub RunButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim name As String = Trim(NameTextBox.Text)
         If name = "" OrElse Not FileAndDialogHelper.FileExists(MacroPath(name)) Then Return
         GlobalState.AppSettings.MacroFileName = name
         close_file_name = name
-        GlobalState.AppSettings.MacroActive = 1
         DialogResult = DialogResult.OK
         Close()
+        PlayMacro(name)
     End Sub
 
     ''' <summary>Clears the name box (its handler clears MacroFileName) and the list selection.</summary>

@@ -58,7 +58,8 @@ Partial Public Class MacroFrm
         GlobalState.AppSettings.MacroActive = 0
         file_name = Trim(GlobalState.AppSettings.MacroFileName)
         If Len(file_name) > 0 Then
-            file_name = GlobalState.AppSettings.MacroFolder & StringTable.GetString(3555075) & file_name & StringTable.GetString(3555077)
+            ' Named as Save names it (the table's two strings for the same separator and extension).
+            file_name = MacroPath(file_name)
             If FileAndDialogHelper.FileExists(file_name) Then
                 FileAndDialogHelper.DeleteFileToRecycleBin(file_name)
                 NameTextBox.Text = ""

@@ -119,6 +119,11 @@ Partial Public Class PASSFrm
         AddHandler Menu_Tools_KappaEst.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(141))
         AddHandler Menu_Tools_SurvivalConversion.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(297))
         AddHandler Menu_Tools_Macros_Home.Click, Sub() FormNavigator.OpenPanelForm(1)
+        AddHandler Menu_Tools_Macros_Play.Click, Sub() MacroFrm.PlayCurrentMacro()
+        AddHandler Menu_Tools_InstallValidationTool.Click, Sub() Call New InstallValidationFrm().Show()
+        AddHandler Menu_Help_InstallValidationTool.Click, Sub() Call New InstallValidationFrm().Show()
+        AddHandler Menu_Tools_ProcValidationTool.Click, Sub() Call New ProcValidationFrm().Show()
+        AddHandler Menu_Help_ProcValidationTool.Click, Sub() Call New ProcValidationFrm().Show()
         AddHandler Menu_Help_PASSHomeHelp.Click, AddressOf OpenHelpTopic
         AddHandler Menu_Window_PASSHome.Click, Sub() GetDocsClick()
         AddHandler Menu_Window_Favorites.Click, Sub() FormRegistry.AppState.ItemListForm.ShowItemList()

@@ -13,6 +13,8 @@ Partial Public Class PanelFrm
 
         'Add any initialization after the InitializeComponent() call
         Me.StartPosition = FormStartPosition.Manual
+        AddHandler Menu_Tools_Macros_Home.Click, Sub() MacroFrm.OpenFor(Me)
+        AddHandler Menu_Tools_Macros_Play.Click, Sub() MacroFrm.PlayCurrentMacro()
     End Sub
 
     Friend WithEvents FirstSeparator2 As System.Windows.Forms.ToolStripSeparator

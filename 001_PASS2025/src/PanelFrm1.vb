@@ -324,11 +324,14 @@ Partial Public Class PanelFrm
         ' Runs only when akeb is 0; otherwise nothing loads and no note is written.
         If GlobalState.akeb = 0 Then
             tfilename = GlobalState.AppSettings.aicr
-            PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
-            notes = RichTextBox_Notes
-            RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & "has not been found.")
-            RichTextBox_Notes = notes
+            If FileAndDialogHelper.FileExists(tfilename) Then
+                PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+                PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            Else
+                notes = RichTextBox_Notes
+                RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & "has not been found.")
+                RichTextBox_Notes = notes
+            End If
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If '' finished automating loading a macro
     End Sub

@@ -114,6 +114,14 @@ Partial Module PanelLayoutHelper
         End Try
     End Function
 
+    ''' <summary>The procedure id a settings file was written for; 0 for a file that is not one.</summary>
+    Friend Function SettingsProcId(ByVal fileName As String) As Integer
+        If Not File.Exists(fileName) Then Return 0
+        Dim head() As String = File.ReadAllLines(fileName, Encoding.UTF8).DefaultIfEmpty("").First().Split(vbTab(0))
+        If head.Length < 4 OrElse head(0) <> SettingsHeader OrElse Not IsNumeric(head(2)) Then Return 0
+        Return CInt(head(2))
+    End Function
+
     ''' <summary>
     ''' Saves a procedure's settings. Mode 1 writes the procedure's default file (fileName, e.g.
     ''' "\DefaultPSFile", plus the procedure id, in SettingsFolder); mode 0 and every other mode

@@ -1,0 +1,75 @@
+Imports System.Reflection
+Imports PASS_2025
+
+''' <summary>
+''' Issue 30: the Tools menu's jobs behind the licence gate as the program starts them: a macro
+''' saved from a procedure window, listed, played and deleted; the installation validation tool's
+''' list of files with their SHA-1 hashes and sizes.
+''' </summary>
+Public Class ToolsMenuJobsTests
+
+    ''' <summary>The start up to the licence gate and the output windows (as ProcedureRunTests).</summary>
+    Private Shared Sub StartBehindTheGate()
+        ProgramStart.Initialize()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramStart.CreateWindows()
+        GlobalState.Settings.SuppressShow = True
+        ProcedureDispatch.ShowNotices = False
+        ProcedureDispatch.LastNotice = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub MacroSavedFromAProcedureWindowIsListedPlayedAndDeleted()
+        StartBehindTheGate()
+        Dim id As Integer = 6
+        FormNavigator.OpenPanelForm(id)
+        Dim panel As PanelFrm = GlobalState.PanelForms(id)
+        Dim row As Integer = 1
+        Try
+            panel.PanelObjects(row).ValueArray = New Object() {"0.123"}
+            MacroFrm.OpenFor(panel)
+            Dim macros As MacroFrm = FormRegistry.AppState.MacroFrm
+            macros.NameTextBox.Text = "issue30 trial"
+            macros.SaveButton.PerformClick()
+            Assert.Contains("issue30 trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+
+            ' Played: the saved value comes back into the window and its Calculate runs.
+            panel.PanelObjects(row).ValueArray = New Object() {"0.9"}
+            macros.Close()
+            Assert.True(MacroFrm.PlayMacro("issue30 trial"))
+            Assert.Equal("0.123", CStr(panel.PanelObjects(row).ValueArray(0)))
+            Assert.Contains("Procedure id: " & id, ProcedureDispatch.LastNotice)
+
+            ' Deleted from the macro window's list.
+            FormNavigator.OpenPanelForm(1)
+            macros = FormRegistry.AppState.MacroFrm
+            macros.PageListBox.SelectedItem = "issue30 trial"
+            macros.InsertButton.PerformClick()
+            Assert.DoesNotContain("issue30 trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+            Assert.False(MacroFrm.PlayMacro("issue30 trial"))
+            macros.Close()
+        Finally
+            panel.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InstallationToolListsFilesWithTheirSha1AndSize()
+        StartBehindTheGate()
+        Dim folder As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "issue30-install")
+        System.IO.Directory.CreateDirectory(folder)
+        System.IO.File.WriteAllText(System.IO.Path.Combine(folder, "abc.txt"), "abc")
+        Using tool As New InstallValidationFrm()
+            tool.PathTextBox.Text = folder
+            Dim ok As Boolean = CBool(GetType(InstallValidationFrm).GetMethod("ValidateIt", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tool, Nothing))
+
+            Assert.True(ok)
+            ' SHA-1("abc") of FIPS 180-1's example, a9993e36...d89d, in Base64; 3 bytes.
+            Dim expected As String = "abc.txt    qZk+NkcGgWq6PiVxeFDCbJzQ2J0=    3"
+            Assert.Equal(New String() {expected}, System.IO.File.ReadAllLines(tool.ListFileName))
+            Assert.Contains(expected, GlobalState.DocumentView.textControl1.Text)
+        End Using
+    End Sub
+
+End Class
