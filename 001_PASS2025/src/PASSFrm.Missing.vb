@@ -120,6 +120,7 @@ Partial Public Class PASSFrm
         AddHandler Menu_Tools_SurvivalConversion.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(297))
         AddHandler Menu_Tools_Macros_Home.Click, Sub() FormNavigator.OpenPanelForm(1)
         AddHandler Menu_Tools_Macros_Play.Click, Sub() MacroFrm.PlayCurrentMacro()
+        AddHandler Menu_Tools_RandomizationLists.Click, Sub() FormNavigator.OpenPanelForm(666 + ConstantTable2.ConstantHashValue(15))
         AddHandler Menu_Tools_InstallValidationTool.Click, Sub() Call New InstallValidationFrm().Show()
         AddHandler Menu_Help_InstallValidationTool.Click, Sub() Call New InstallValidationFrm().Show()
         AddHandler Menu_Tools_ProcValidationTool.Click, Sub() Call New ProcValidationFrm().Show()

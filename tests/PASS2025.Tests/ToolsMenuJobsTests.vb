@@ -4,7 +4,8 @@ Imports PASS_2025
 ''' <summary>
 ''' Issue 30: the Tools menu's jobs behind the licence gate as the program starts them: a macro
 ''' saved from a procedure window, listed, played and deleted; the installation validation tool's
-''' list of files with their SHA-1 hashes and sizes.
+''' list of files with their SHA-1 hashes and sizes; the menu items that open the randomization
+''' procedure window and the installation tool.
 ''' </summary>
 Public Class ToolsMenuJobsTests
 
@@ -69,6 +70,30 @@ Public Class ToolsMenuJobsTests
             Dim expected As String = "abc.txt    qZk+NkcGgWq6PiVxeFDCbJzQ2J0=    3"
             Assert.Equal(New String() {expected}, System.IO.File.ReadAllLines(tool.ListFileName))
             Assert.Contains(expected, GlobalState.DocumentView.textControl1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenuOpensTheRandomizationWindowAndTheInstallationTool()
+        StartBehindTheGate()
+        Dim id As Integer = 666 + ConstantTable2.ConstantHashValue(15)
+        Using main As New PASSFrm()
+            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+
+            main.Menu_Tools_RandomizationLists.PerformClick()
+            main.Menu_Tools_InstallValidationTool.PerformClick()
+
+            Dim panel As PanelFrm = GlobalState.PanelForms(id)
+            Dim tool As InstallValidationFrm = Application.OpenForms.OfType(Of InstallValidationFrm)().FirstOrDefault()
+            Try
+                Assert.NotNull(panel)
+                Assert.Equal(id, panel.ProcIdNum)
+                Assert.Equal(1, GlobalState.ProcedureStates(id).Opened)
+                Assert.NotNull(tool)
+            Finally
+                If panel IsNot Nothing Then panel.Dispose()
+                If tool IsNot Nothing Then tool.Dispose()
+            End Try
         End Using
     End Sub
 
