@@ -53,7 +53,9 @@ Public Module ProgramStart
         ' Procedure catalogue and the arrays indexed by procedure id.
         GlobalState.ProcedureCount = HighestDispatchKey + ConstantTable2.ConstantHashValue(15)
         ReDim GlobalState.akec(GlobalState.ProcedureCount)
-        ReDim GlobalState.Procedures(GlobalState.ProcedureCount)
+        FillCatalogue()
+        ' The navigator, the category window and the favourites read the catalogue as Procedures.
+        GlobalState.Procedures = GlobalState.akec
         ReDim GlobalState.ProcedureStates(GlobalState.ProcedureCount)
         ReDim GlobalState.PanelForms(GlobalState.ProcedureCount)
         ' The windows' closing code names the same open states and procedure windows otherwise.
@@ -69,6 +71,49 @@ Public Module ProgramStart
         GlobalState.ajvz = New LicenseGate.ActivationCheck
         GlobalState.ajvy = New ReportModels.OptionSet
     End Sub
+
+    ''' <summary>
+    ''' The catalogue as the program's screen definitions give it, worked out at the first start
+    ''' and copied at every later one (the definitions do not change while the program runs).
+    ''' </summary>
+    Private Catalogue() As ProcedureEntry
+
+    ''' <summary>
+    ''' Fills GlobalState.akec: every procedure id that a screen definition answers gets the title
+    ''' that definition returns; the other fields stay empty (the start-up data that would give
+    ''' them is not in this build).
+    ''' </summary>
+    Private Sub FillCatalogue()
+        If Catalogue Is Nothing OrElse Catalogue.Length <> GlobalState.akec.Length Then
+            ReDim Catalogue(GlobalState.ProcedureCount)
+            For id As Integer = 1 To GlobalState.ProcedureCount
+                Catalogue(id).Title = ScreenTitle(id)
+            Next
+        End If
+        Array.Copy(Catalogue, GlobalState.akec, Catalogue.Length)
+    End Sub
+
+    ''' <summary>
+    ''' The title of procedure id's screen, asking the screen definitions in turn as
+    ''' PanelFrm.Panel_Init does; Nothing when none answers the id.
+    ''' </summary>
+    Private Function ScreenTitle(ByVal id As Integer) As String
+        For Each definition As PanelFrm.ScreenDefinition In PanelFrm.ScreenDefinitions
+            Dim asked As Integer = id, title As String = Nothing, upperBound As Integer, items() As String = Nothing
+            Try
+                definition(asked, title, upperBound, items, New PanelLayoutHelper.PanelState)
+            Catch ex As KeyNotFoundException
+                ' The screen answered the id and gave its title, then stopped on a number not yet
+                ' held while laying out its rows; its window stops the same way when opened.
+                Return title
+            Catch ex As IndexOutOfRangeException
+                ' Likewise for a screen whose rows overrun its item array.
+                Return title
+            End Try
+            If items IsNot Nothing Then Return title
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' The licence gate of the start: the licence check, the status text, and the activation

@@ -38,10 +38,11 @@ Partial Public Class PASSFrm
                 For Each id As Integer In NamedProcedures()
                     Dim name As String = ProcedureName(id)
                     If pattern = "" OrElse name.IndexOf(pattern, StringComparison.OrdinalIgnoreCase) >= 0 Then
-                        AddTreeNode(id, name, root)
+                        AddProcedureNode(id, name)
                     End If
                 Next
             Case Else
+                If _buttonCategories Is Nothing Then LoadCatalogueCategory()
                 Dim categoryCount As Integer = 0
                 If _buttonCategories IsNot Nothing Then
                     For c As Integer = 0 To _buttonCategories.GetUpperBound(0)
@@ -51,6 +52,7 @@ Partial Public Class PASSFrm
                         For i As Integer = 1 To levels.Length - 1
                             BuildTreeNode(1, levels(i), ProcedureName(levels(i)), root, child)
                         Next
+                        root.Expand()
                         categoryCount += 1
                     Next
                 End If
@@ -69,9 +71,32 @@ Partial Public Class PASSFrm
         Dim root As TreeNode = Nothing
         For Each item As ToolStripItem In menu.Items
             If TypeOf item Is ToolStripMenuItem AndAlso item.Tag IsNot Nothing AndAlso IsNumeric(item.Tag) Then
-                AddTreeNode(CInt(item.Tag), item.Text, root)
+                AddProcedureNode(CInt(item.Tag), item.Text)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A root node for one procedure, tagged "Frame id" as BuildTreeNode tags procedure nodes, so
+    ''' a click on it opens that procedure (FillCategoryWindow).
+    ''' </summary>
+    Private Sub AddProcedureNode(ByVal id As Integer, ByVal name As String)
+        Dim node As TreeNode = Nothing
+        AddTreeNode(id, name, node)
+        node.Tag = "Frame " & id.ToString
+    End Sub
+
+    ''' <summary>
+    ''' The category table while no start-up table gives categories: one category, the whole
+    ''' catalogue in id order, named after the navigator mode that shows it (All procedures).
+    ''' Levels(0) stays unused, as LoadProcTable leaves it.
+    ''' </summary>
+    Private Sub LoadCatalogueCategory()
+        Dim ids As List(Of Integer) = NamedProcedures()
+        ids.Insert(0, 0)
+        ReDim _buttonCategories(0)
+        _buttonCategories(0).LevelLabel = Enums._OutLineTop.AllProcedures.ToString()
+        _buttonCategories(0).Levels = ids.ToArray()
     End Sub
 
     ''' <summary>The name of procedure id: akec(id).atbq, else Procedures(id).Title, else "".</summary>

@@ -16,9 +16,9 @@ Partial Public Class PASSFrm
     Private _buttonSlot As Integer = 3
 
     ''' <summary>
-    ''' Fills the category window for a tree node or a category number. Root nodes carry the
-    ''' category number, child nodes "Frame n"; both give the index into _buttonCategories.
-    ''' Anything that is no valid index leaves the window as it is.
+    ''' Fills the category window for a tree node or a category number. Category nodes carry the
+    ''' category number (the index into _buttonCategories); procedure nodes carry "Frame n" and
+    ''' open procedure n's window. Anything that is no valid index leaves the window as it is.
     ''' </summary>
     Private Sub FillCategoryWindow(ByVal tag As Object)
         If tag Is Nothing Then Return
@@ -26,6 +26,10 @@ Partial Public Class PASSFrm
         Dim space As Integer = text.LastIndexOf(" "c)
         If space >= 0 Then text = text.Substring(space + 1)
         If Not IsNumeric(text) Then Return
+        If space >= 0 Then
+            FormNavigator.OpenPanelForm(CInt(text))
+            Return
+        End If
         Dim index As Integer = CInt(text)
         If _buttonCategories Is Nothing OrElse index < 0 OrElse index > _buttonCategories.GetUpperBound(0) Then Return
         If _buttonCategories(index).Levels Is Nothing Then Return

@@ -494,13 +494,13 @@ Partial Public Class PanelFrm
 #Region "Building the window (Panel_Init)"
 
     ''' <summary>The form of every screen definition: id in, title, last item index, items and layout state out.</summary>
-    Private Delegate Sub ScreenDefinition(ByRef id As Integer, ByRef title As String, ByRef upperBound As Integer, ByRef items() As String, ByRef panel As PanelLayoutHelper.PanelState)
+    Friend Delegate Sub ScreenDefinition(ByRef id As Integer, ByRef title As String, ByRef upperBound As Integer, ByRef items() As String, ByRef panel As PanelLayoutHelper.PanelState)
 
     ''' <summary>
     ''' The screen definition modules. Each answers only the ids of its own Select Case and leaves
     ''' items Nothing for any other id, so they are asked in turn until one fills items.
     ''' </summary>
-    Private Shared ReadOnly ScreenDefinitions() As ScreenDefinition = {
+    Friend Shared ReadOnly ScreenDefinitions() As ScreenDefinition = {
         AddressOf FormBuilder.BuildFormFields, AddressOf FormDefinitions.BuildFormLayout, AddressOf FormLayoutModule.BuildFormControls,
         AddressOf FormLayouts.BuildLayout, AddressOf FormLayoutBuilder3.BuildFormPages, AddressOf FormLayoutBuilder4.BuildFormControls,
         AddressOf FormLayoutBuilder5.BuildFormLayout, AddressOf LayoutBuilder.BuildControlLayout, AddressOf LayoutBuilder3.BuildLayout,
