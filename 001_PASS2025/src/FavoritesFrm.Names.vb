@@ -32,6 +32,41 @@ Partial Public Class FavoritesFrm
         End If
         ProcNum = ids.ToArray()
         If FavoritesList.Items.Count > 0 Then FavoritesList.SelectedIndex = 0
+
+        ' The procedures that can be added: the catalogue, in id order.
+        DetailList.Items.Clear()
+        _catalogueIds.Clear()
+        For id As Integer = 1 To GlobalState.Procedures.GetUpperBound(0)
+            If String.IsNullOrEmpty(GlobalState.Procedures(id).Title) Then Continue For
+            DetailList.Items.Add(GlobalState.Procedures(id).Title)
+            _catalogueIds.Add(id)
+        Next
+    End Sub
+
+    ''' <summary>The procedure id of each DetailList entry.</summary>
+    Private ReadOnly _catalogueIds As New List(Of Integer)
+
+    ''' <summary>Adds the procedure chosen in DetailList to the favourites (once).</summary>
+    Private Sub AddButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrimaryButton.Click
+        Dim index As Integer = DetailList.SelectedIndex
+        If index < 0 Then Exit Sub
+        Dim procId As Integer = _catalogueIds(index)
+        If ProcNum.Contains(procId) Then Exit Sub
+        FavoritesList.Items.Add(DetailList.Items(index))
+        ProcNum = ProcNum.Concat({procId}).ToArray()
+        FavoritesList.SelectedIndex = FavoritesList.Items.Count - 1
+    End Sub
+
+    ''' <summary>
+    ''' The list goes back to GlobalState.FavoriteItems when the window closes: slot 0 unused, then
+    ''' one procedure id per entry, which the main window's Favorites list reads.
+    ''' </summary>
+    Private Sub SaveFavorites(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim items(ProcNum.Length) As String
+        For i As Integer = 0 To ProcNum.Length - 1
+            items(i + 1) = CStr(ProcNum(i))
+        Next
+        GlobalState.FavoriteItems = items
     End Sub
 
 End Class

@@ -14,7 +14,8 @@ Public Class FavoritesFrm
 
         ProcIdx = FavoritesList.SelectedIndex
         If ProcIdx = -1 Then Exit Sub
-        FavoritesList.Items.Remove(FavoritesList.Items(ProcIdx))
+        FavoritesList.Items.RemoveAt(ProcIdx)
+        ProcNum = ProcNum.Where(Function(id, index) index <> ProcIdx).ToArray()
         ' The next item shifts into ProcIdx; if the last was removed, select the new last, or
         ' nothing once empty.
         If FavoritesList.Items.Count > ProcIdx Then
@@ -25,7 +26,7 @@ Public Class FavoritesFrm
     End Sub
 
 
-    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles MoveUpButton.Click
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
         Close()
     End Sub
 

@@ -30,8 +30,10 @@ Partial Public Class PASSFrm
 
         Select Case mode
             Case Enums._OutLineTop.Favorites
+                RefreshProcedureLists(Me, EventArgs.Empty)
                 AddMenuEntries(FavoritesList)
             Case Enums._OutLineTop.Recent
+                RefreshProcedureLists(Me, EventArgs.Empty)
                 AddMenuEntries(RecentList)
             Case Enums._OutLineTop.Search
                 Dim pattern As String = Trim(InputTextBox.Text)

@@ -21,9 +21,9 @@ Partial Public Class PASSFrm
     Friend WithEvents ExtraMenuItemFive As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_View_AppZoom As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Menu_View As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents RecentList As System.Windows.Forms.ContextMenuStrip
-    Public WithEvents FavoritesList As System.Windows.Forms.ContextMenuStrip
-    Public WithEvents CurrentsList As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents RecentList As New System.Windows.Forms.ContextMenuStrip
+    Public WithEvents FavoritesList As New System.Windows.Forms.ContextMenuStrip
+    Public WithEvents CurrentsList As New System.Windows.Forms.ContextMenuStrip
 
     Private Sub RunStartupSequence(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Shown
 

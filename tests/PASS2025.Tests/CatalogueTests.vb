@@ -58,4 +58,83 @@ Public Class CatalogueTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FindListsTheProceduresWhoseNameHoldsTheSearchText()
+        Dim main As PASSFrm = StartMainWindow()
+        Try
+            main.InputTextBox.Text = "3091044"
+            ' The Find button's Click handler.
+            GetType(PASSFrm).GetMethod("RunAfterFocus", Flags).Invoke(main, New Object() {main.HelpButton2, EventArgs.Empty})
+
+            Dim expected As List(Of String) = Enumerable.Range(1, GlobalState.ProcedureCount).
+                Where(Function(i) GlobalState.akec(i).Title = "s3091044").Select(Function(i) "Frame " & i).ToList()
+            Assert.Contains("Frame " & ConstantTable2.ConstantHashValue(55), expected)
+            Assert.Equal(expected, main.ProcedureTree.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList())
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnOpenedProcedureIsUnderRecentAndCurrentAndRecentReopensIt()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim main As PASSFrm = StartMainWindow()
+        GlobalState.Settings.SuppressShow = False
+        Try
+            ClickNode(main, main.ProcedureTree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) CStr(n.Tag) = "Frame " & id))
+            Dim refresh As MethodInfo = GetType(PASSFrm).GetMethod("RefreshProcedureLists", Flags)
+            refresh.Invoke(main, New Object() {main.RecentButton, EventArgs.Empty})
+            Assert.Equal(id, CInt(main.RecentList.Items(0).Tag))
+            Assert.Equal({id}, main.CurrentsList.Items.Cast(Of ToolStripItem)().Select(Function(item) CInt(item.Tag)).ToArray())
+            Assert.Equal("s3091044", main.RecentButton.ButtonTextString.Split(";"c)(0))
+
+            GlobalState.PanelForms(id).Close()
+            refresh.Invoke(main, New Object() {main.RecentButton, EventArgs.Empty})
+            Assert.Null(GlobalState.PanelForms(id))
+            Assert.Equal(0, main.CurrentsList.Items.Count)
+            Assert.Equal(id, CInt(main.RecentList.Items(0).Tag))
+
+            ' The first button of the Recent drop-down.
+            main.RecentButton.SelectedIndex = 0
+            MenuActions.SelectRecentItem(main.RecentButton, EventArgs.Empty)
+            Assert.NotNull(GlobalState.PanelForms(id))
+            Assert.Equal(1, GlobalState.ProcedureStates(id).Opened)
+        Finally
+            GlobalState.Settings.SuppressShow = True
+            If GlobalState.PanelForms(id) IsNot Nothing Then GlobalState.PanelForms(id).Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FavoritesWindowAddsAndRemovesAndTheFavoritesButtonOpens()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim main As PASSFrm = StartMainWindow()
+        Dim editor As New FavoritesFrm()
+        Try
+            GlobalState.FavoriteItems = Nothing
+            editor.Show()
+            Dim first As Integer = editor.DetailList.Items.IndexOf(GlobalState.akec(id).Title)
+            editor.DetailList.SelectedIndex = first + 1
+            editor.PrimaryButton.PerformClick()
+            editor.DetailList.SelectedIndex = first
+            editor.PrimaryButton.PerformClick()
+            ' Remove the first entry: the second stays, with its own id.
+            editor.FavoritesList.SelectedIndex = 0
+            editor.RemoveButton.PerformClick()
+            editor.CloseButton.PerformClick()
+            Assert.Equal({Nothing, CStr(id)}, GlobalState.FavoriteItems)
+
+            GetType(PASSFrm).GetMethod("RefreshProcedureLists", Flags).Invoke(main, New Object() {main.FavoritesButton, EventArgs.Empty})
+            main.FavoritesButton.SelectedIndex = 0
+            MenuActions.SelectFavoriteItem(main.FavoritesButton, EventArgs.Empty)
+            Assert.NotNull(GlobalState.PanelForms(id))
+        Finally
+            GlobalState.FavoriteItems = Nothing
+            editor.Dispose()
+            If GlobalState.PanelForms(id) IsNot Nothing Then GlobalState.PanelForms(id).Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -1,0 +1,55 @@
+''' <summary>
+''' The navigator's drop-down buttons, search box and mode combo, wired when the main window
+''' loads: Recent, Current and Favorites show the lists MenuActions fills and open the picked
+''' procedure through MenuActions' handlers; the search box (which the Find button reads) runs
+''' Find on Enter; the mode combo switches the tree's mode.
+''' </summary>
+Partial Public Class PASSFrm
+
+    Private Sub WireNavigator(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AddHandler RecentButton.GetWindowReady, AddressOf RefreshProcedureLists
+        AddHandler CurrentButton.GetWindowReady, AddressOf RefreshProcedureLists
+        AddHandler FavoritesButton.GetWindowReady, AddressOf RefreshProcedureLists
+        AddHandler RecentButton.ButtonClicked, AddressOf MenuActions.SelectRecentItem
+        AddHandler CurrentButton.ButtonClicked, AddressOf MenuActions.OnCurrentsDropDownChanged
+        AddHandler FavoritesButton.ButtonClicked, AddressOf MenuActions.SelectFavoriteItem
+        AddHandler FavoritesButton.CustomButtonClicked, AddressOf MenuActions.SelectFavoriteItem
+        InputTextBox.Visible = True
+        AddHandler InputTextBox.KeyDown, AddressOf InputTextBox_KeyDown
+        ' The modes the combo lacks, under the names the code gives them.
+        ModeComboBox.Items.Add(Enums._OutLineTop.AllProcedures.ToString())
+        ModeComboBox.Items.Add(Enums._OutLineTop.Search.ToString())
+        AddHandler ModeComboBox.SelectedIndexChanged, AddressOf ModeComboBox_SelectedIndexChanged
+    End Sub
+
+    ''' <summary>Fills RecentList, CurrentsList and FavoritesList (and their buttons) from their records.</summary>
+    Private Sub RefreshProcedureLists(ByVal sender As Object, ByVal e As EventArgs)
+        MenuActions.FillProcedureList(RecentList, RecentButton, GlobalState.Session.Usage.RecentProcedures())
+        MenuActions.FillProcedureList(CurrentsList, CurrentButton, MenuActions.CurrentProcedures())
+        MenuActions.FillProcedureList(FavoritesList, FavoritesButton, MenuActions.FavoriteProcedures())
+    End Sub
+
+    ''' <summary>Enter in the search box runs Find.</summary>
+    Private Sub InputTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            apmy()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The mode combo: "Recent Commands" and "Favorites" (its designer items) and the mode names
+    ''' Load adds fill the tree in that mode.
+    ''' </summary>
+    Private Sub ModeComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim text As String = CStr(ModeComboBox.SelectedItem)
+        Dim mode As Enums._OutLineTop
+        If text = "Recent Commands" Then
+            mode = Enums._OutLineTop.Recent
+        ElseIf Not [Enum].TryParse(text, mode) Then
+            Return
+        End If
+        FillListBoxfromNode(mode)
+    End Sub
+
+End Class
