@@ -20,6 +20,28 @@ Partial Public Class PASSFrm
         ModeComboBox.Items.Add(Enums._OutLineTop.AllProcedures.ToString())
         ModeComboBox.Items.Add(Enums._OutLineTop.Search.ToString())
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf ModeComboBox_SelectedIndexChanged
+        PlaceNavigatorControls()
+    End Sub
+
+    ''' <summary>
+    ''' The designer gives the command bar's separator, Window List, Gallery and Favorites and the
+    ''' header's Find group positions of a far wider layout (literal x up to 4562), which put them
+    ''' outside the window. They keep their designer order and sizes, right-aligned: the command
+    ''' bar from Recent to Favorites ends at the bar's right edge with the search box before it,
+    ''' and the Find label, mode combo and Find button end at the header's right edge. All are
+    ''' anchored right, so they follow the window's width from there.
+    ''' </summary>
+    Private Sub PlaceNavigatorControls()
+        Const Gap As Integer = 2
+        Dim x As Integer = PanelOne.ClientSize.Width - PanelOne.Padding.Right
+        For Each item As Control In New Control() {FavoritesButton, ButtonTwo, ButtonOne, ContentPanel, CurrentButton, RecentButton}
+            x -= item.Width + Gap
+            item.Left = x
+        Next
+        InputTextBox.Left = x - InputTextBox.Width - Gap
+        ' The combo ends before the Find button that the designer puts to its right.
+        ModeComboBox.Width = StatusPanel2.Left - ModeComboBox.Left - Gap
+        FooterPanel2.Left = HeaderPanel.ClientSize.Width - StatusPanel2.Right - HeaderPanel.Padding.Left
     End Sub
 
     ''' <summary>Fills RecentList, CurrentsList and FavoritesList (and their buttons) from their records.</summary>
