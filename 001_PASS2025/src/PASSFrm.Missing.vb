@@ -66,6 +66,8 @@ Partial Public Class PASSFrm
         End Select
 
         ProcedureTree.EndUpdate()
+        ' No node starts selected, so the first click on any node selects it (AfterSelect).
+        ProcedureTree.SelectedNode = Nothing
     End Sub
 
     Private Sub AddMenuEntries(ByVal menu As ContextMenuStrip)

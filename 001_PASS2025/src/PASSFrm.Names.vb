@@ -28,6 +28,8 @@ Partial Public Class PASSFrm
         If Not IsNumeric(text) Then Return
         If space >= 0 Then
             FormNavigator.OpenPanelForm(CInt(text))
+            ' Unselected again, so the next click on the same node opens it again.
+            ProcedureTree.SelectedNode = Nothing
             Return
         End If
         Dim index As Integer = CInt(text)

@@ -20,6 +20,8 @@ Partial Public Class PASSFrm
         ModeComboBox.Items.Add(Enums._OutLineTop.AllProcedures.ToString())
         ModeComboBox.Items.Add(Enums._OutLineTop.Search.ToString())
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf ModeComboBox_SelectedIndexChanged
+        ' The category window's "Recent Commands" button shows what the combo's item of that name shows.
+        AddHandler OpenButton.Click, Sub() FillListBoxfromNode(Enums._OutLineTop.Recent)
         PlaceNavigatorControls()
     End Sub
 

@@ -59,6 +59,27 @@ Public Class CatalogueTests
     End Sub
 
     <Fact>
+    Public Sub TheCategoryNodeListsItsProceduresAsButtonsAndAButtonOpensOne()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim main As PASSFrm = StartMainWindow()
+        Try
+            ClickNode(main, main.ProcedureTree.Nodes(0))
+
+            Dim buttons As List(Of GALVITRO.ButtonOrange) = main.ButtonPanel.Controls.OfType(Of GALVITRO.ButtonOrange)().Where(Function(b) TypeOf b.Tag Is Integer).ToList()
+            Assert.Equal(main.ProcedureTree.Nodes(0).Nodes.Count, buttons.Count)
+            Dim item As GALVITRO.ButtonOrange = buttons.Single(Function(b) CInt(b.Tag) = id)
+            Assert.Equal("s3091044", item.Text)
+
+            GetType(PASSFrm).GetMethod("CategoryButton_Click", Flags).Invoke(main, New Object() {item, EventArgs.Empty})
+
+            Assert.NotNull(GlobalState.PanelForms(id))
+        Finally
+            If GlobalState.PanelForms(id) IsNot Nothing Then GlobalState.PanelForms(id).Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FindListsTheProceduresWhoseNameHoldsTheSearchText()
         Dim main As PASSFrm = StartMainWindow()
         Try
