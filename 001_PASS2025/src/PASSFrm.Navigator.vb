@@ -19,6 +19,8 @@ Partial Public Class PASSFrm
         ' The modes the combo lacks, under the names the code gives them.
         ModeComboBox.Items.Add(Enums._OutLineTop.AllProcedures.ToString())
         ModeComboBox.Items.Add(Enums._OutLineTop.Search.ToString())
+        ' The tree opens in the All procedures mode (PASSFrm_Load), which the combo shows.
+        ModeComboBox.SelectedItem = Enums._OutLineTop.AllProcedures.ToString()
         AddHandler ModeComboBox.SelectedIndexChanged, AddressOf ModeComboBox_SelectedIndexChanged
         ' The category window's "Recent Commands" button shows what the combo's item of that name shows.
         AddHandler OpenButton.Click, Sub() FillListBoxfromNode(Enums._OutLineTop.Recent)

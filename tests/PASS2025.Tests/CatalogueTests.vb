@@ -158,4 +158,22 @@ Public Class CatalogueTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ModeComboShowsTheFavoritesAndRecordsTheMode()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim main As PASSFrm = StartMainWindow()
+        Try
+            GlobalState.FavoriteItems = {Nothing, CStr(id)}
+
+            main.ModeComboBox.SelectedItem = "Favorites"
+
+            Assert.Equal({"Frame " & id}, main.ProcedureTree.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToArray())
+            ' LicenseState.ApplyMode records Favorites as mode CHV(2).
+            Assert.Equal(ConstantTable2.ConstantHashValue(2), GlobalState.ajvz.State.LastMode)
+        Finally
+            GlobalState.FavoriteItems = Nothing
+            main.Dispose()
+        End Try
+    End Sub
+
 End Class
