@@ -25,7 +25,7 @@ Public Class ExampleSettingsFilesFrm
     ' List entry i is read from array slot i + 1. With no selection, SelectedIndex is -1, so slot
     ' 0 is read.
     moutputFilename = maListIdFiles(ItemList.SelectedIndex + 1)
-    ResultPath = GlobalState.ProgramFolder & iSlash & "Settings" & iSlash & moutputFilename & msIdTitle
+    ResultPath = GlobalState.ProgramFolder & iSlash & "Settings" & iSlash & moutputFilename
 
     ' Setting DialogResult lets a ShowDialog caller tell OK from Cancel.
     DialogResult = DialogResult.OK

@@ -44,11 +44,52 @@ Partial Public Class PanelFrm
         LanguageMenuItem.Checked = GlobalState.akfl <> 0
     End Sub
 
-    Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunButton.Click
         RunProcedure()
     End Sub
 
-    Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click
+    ''' <summary>
+    ''' Open: a settings file chosen by the user is loaded into the rows, which show its values.
+    ''' </summary>
+    Private Sub OnOpenSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
+        Using dialog As New OpenFileDialog
+            dialog.InitialDirectory = PanelLayoutHelper.SettingsFolder()
+            If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
+            tfilename = dialog.FileName
+        End Using
+        PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+    End Sub
+
+    ''' <summary>
+    ''' Save (toolbar) and File > Export: the values of the rows, as typed, are written to a
+    ''' settings file chosen by the user; the notes tell whether it was written.
+    ''' </summary>
+    Private Sub OnSaveSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click, ExportMenu.Click
+        Dim saveStatus As Integer
+        Using dialog As New SaveFileDialog
+            dialog.InitialDirectory = PanelLayoutHelper.SettingsFolder()
+            dialog.FileName = PanelLayoutHelper.CleanText(Me.Text)
+            If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
+            tfilename = dialog.FileName
+        End Using
+        anjr()
+        PanelLayoutHelper.anju(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
+        RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename)
+    End Sub
+
+    Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitMenu.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>Help > Load Example: the chosen example settings file is loaded and run.</summary>
+    Private Sub OnLoadExampleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_LoadExample.Click
+        Using chooser As New ExampleSettingsFilesFrm(ProcIdNum)
+            If chooser.ShowDialog(Me) = DialogResult.OK Then SaveAndLoadProcedure(chooser.ResultPath)
+        End Using
+    End Sub
+
+    Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click, Menu_Help_GuideMe_Forward.Click
         anif()
     End Sub
 
@@ -56,7 +97,7 @@ Partial Public Class PanelFrm
         anhj()
     End Sub
 
-    Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click
+    Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click, NewButton.Click
         anhx()
     End Sub
 
@@ -335,8 +376,8 @@ Partial Public Class PanelFrm
 
     Public Sub PanelResetStuff()
         If GlobalState.akeb = 0 Then
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
             PanelLayoutHelper.anka(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If
     End Sub

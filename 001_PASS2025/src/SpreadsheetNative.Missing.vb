@@ -110,9 +110,7 @@ Partial Friend Module SpreadsheetNative
     ''' </summary>
     Public Sub alon(ByVal panel As PASS_2025.PanelFrm, ByVal caption As String)
         If panel Is Nothing Then Return
-        ' The panel's workspace (its anff member) is reached late-bound.
-        Dim panelObject As Object = panel
-        Dim sheetForm As PASS_2025.SpreadsheetFrm = TryCast(panelObject.anff, PASS_2025.SpreadsheetFrm)
+        Dim sheetForm As PASS_2025.SpreadsheetFrm = panel.anff
         If sheetForm Is Nothing OrElse sheetForm.IsDisposed Then Return
         If Len(caption) > 0 Then sheetForm.Text = caption
         If Not sheetForm.Visible Then sheetForm.Show()
