@@ -75,7 +75,7 @@ Partial Public Class PanelFrm
         End Using
         anjr()
         PanelLayoutHelper.anju(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
-        RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename)
+        RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename & vbCrLf)
     End Sub
 
     Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitMenu.Click

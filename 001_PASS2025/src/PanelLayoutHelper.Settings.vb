@@ -227,19 +227,15 @@ Partial Module PanelLayoutHelper
     End Sub
 
     ''' <summary>
-    ''' Resets fields 1 to numFields to their defaults: the first value goes back to the default
-    ''' the screen gave (DataArray(0) of a field that has one, otherwise empty). The table field
-    ''' keeps the spreadsheet's current contents.
+    ''' Resets fields 1 to numFields to the empty value every row starts with (DecodeItem); the
+    ''' DataArray numbers are the row's definition, not a value. The table field keeps the
+    ''' spreadsheet's current contents.
     ''' </summary>
     Public Sub anka(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal sheetForm As SpreadsheetFrm, ByVal procId As Integer)
         If fields Is Nothing Then Return
         For index As Integer = 1 To Math.Min(numFields, fields.GetUpperBound(0))
             If fields(index).Type = KindTable Then Continue For
-            Dim defaultValue As Object = ""
-            If fields(index).DataArray IsNot Nothing AndAlso fields(index).DataArray.Length > 0 AndAlso fields(index).DataArray(0) IsNot Nothing Then
-                defaultValue = fields(index).DataArray(0)
-            End If
-            fields(index).ValueArray = New Object() {defaultValue}
+            fields(index).ValueArray = New Object() {""}
         Next
         SyncSpreadsheetData(fields, numFields, sheetForm, procId)
     End Sub

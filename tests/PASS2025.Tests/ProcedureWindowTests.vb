@@ -1,0 +1,79 @@
+Imports System.IO
+Imports PASS_2025
+
+''' <summary>
+''' Issue 24: the procedure window's toolbar and menus, behind the licence gate as the program
+''' runs them for an unlicensed installation. File > Export writes the typed values to the file
+''' the user names in the save dialog, New puts the rows back to empty, and Open loads the file
+''' named in the open dialog back into the rows.
+''' </summary>
+Public Class ProcedureWindowTests
+
+    ''' <summary>The start up to the licence gate and the output windows, then the procedure window.</summary>
+    Private Shared Function OpenProcedure(ByVal id As Integer) As PanelFrm
+        ProgramStart.Initialize()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramStart.CreateWindows()
+        GlobalState.Settings.SuppressShow = True
+        FormNavigator.OpenPanelForm(id)
+        ProcedureDispatch.ShowNotices = False
+        ProcedureDispatch.LastNotice = Nothing
+        Return GlobalState.PanelForms(id)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog as a user does: the file name is typed into the dialog's name
+    ''' box (the control that has the focus when it opens) and Enter pressed.
+    ''' </summary>
+    Private Shared Function AnswerNextFileDialog(ByVal owner As Form, ByVal fileName As String) As Timer
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog As Form = Form.ActiveForm
+                For Each open As Form In Application.OpenForms
+                    If open.Modal AndAlso open IsNot owner Then dialog = open
+                Next
+                If dialog Is Nothing OrElse Not dialog.Modal OrElse dialog.ActiveControl Is Nothing Then Return
+                timer.Stop()
+                dialog.ActiveControl.Text = fileName
+                dialog.AcceptButton.PerformClick()
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    <Fact>
+    Public Sub SettingsSavedThroughExportComeBackThroughOpen()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim form As PanelFrm = OpenProcedure(id)
+        Dim fileName As String = Path.Combine(Path.GetTempPath(), "ProcedureWindowTests_" & Guid.NewGuid().ToString("N"))
+        Dim answer As Timer = Nothing
+        Try
+            ' A button clicks only when the user can reach it: the window is on screen.
+            form.Show()
+            Dim row As Integer = Array.FindIndex(form.Textbox1, Function(box) box IsNot Nothing AndAlso box.Enabled)
+            Assert.True(row > 0)
+            form.Textbox1(row).Text = "0.05 0.1"
+
+            answer = AnswerNextFileDialog(form, fileName)
+            form.ExportMenu.PerformClick()
+            Assert.True(File.Exists(fileName))
+
+            form.NewButton.PerformClick()
+            Assert.Equal("", form.Textbox1(row).Text)
+            Assert.Equal("", CStr(form.PanelObjects(row).ValueArray(0)))
+
+            answer.Dispose()
+            answer = AnswerNextFileDialog(form, fileName)
+            form.OpenButton.PerformClick()
+            Assert.Equal("0.05 0.1", form.Textbox1(row).Text)
+            Assert.Equal("0.05 0.1", CStr(form.PanelObjects(row).ValueArray(0)))
+        Finally
+            If answer IsNot Nothing Then answer.Dispose()
+            form.Dispose()
+            File.Delete(fileName)
+        End Try
+    End Sub
+
+End Class
