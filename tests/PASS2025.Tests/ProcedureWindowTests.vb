@@ -76,4 +76,32 @@ Public Class ProcedureWindowTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CalculateButtonRunsTheProcedure()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim form As PanelFrm = OpenProcedure(id)
+        Try
+            form.Show()
+            form.RunButton.PerformClick()
+            Assert.NotNull(ProcedureDispatch.LastNotice)
+            Assert.Contains("Procedure id: " & id, ProcedureDispatch.LastNotice)
+            Assert.Equal(0, GlobalState.ProcessingState)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ToolsSpreadsheetOpensTheSpreadsheet()
+        Dim form As PanelFrm = OpenProcedure(ConstantTable2.ConstantHashValue(55))
+        Try
+            form.Menu_Tools_Spreadsheet.PerformClick()
+            Dim sheet As SpreadsheetFrm = FormRegistry.AppState.SpreadsheetForm
+            Assert.True(sheet.Visible)
+            sheet.Close()
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
 End Class
