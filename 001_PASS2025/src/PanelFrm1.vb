@@ -93,6 +93,20 @@ Partial Public Class PanelFrm
         anif()
     End Sub
 
+    ''' <summary>Guide Me > Start shows the first page of rows, Backward the page before the active one.</summary>
+    Private Sub OnGuideStartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_GuideMe_Start.Click
+        ShowGuidePage(1)
+    End Sub
+
+    Private Sub OnGuideBackwardClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_GuideMe_Backward.Click
+        ShowGuidePage(If(ActiveTabIndex > 1, ActiveTabIndex - 1, NumTabs))
+    End Sub
+
+    Private Sub ShowGuidePage(ByVal page As Integer)
+        If TabButton1 Is Nothing OrElse page < 1 OrElse page > TabButton1.GetUpperBound(0) Then Return
+        TabButton_MouseDown(TabButton1(page), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
     Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bilo.Click
         anhj()
     End Sub
