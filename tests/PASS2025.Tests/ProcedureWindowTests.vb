@@ -23,10 +23,10 @@ Public Class ProcedureWindowTests
     End Function
 
     ''' <summary>
-    ''' Answers the next file dialog as a user does: the file name is typed into the dialog's name
-    ''' box (the control that has the focus when it opens) and Enter pressed.
+    ''' Answers the next dialog as a user does: fileName, when given, is typed into the box that has
+    ''' the focus when it opens (a file dialog's name box) and Enter pressed.
     ''' </summary>
-    Private Shared Function AnswerNextFileDialog(ByVal owner As Form, ByVal fileName As String) As Timer
+    Private Shared Function AnswerNextDialog(ByVal owner As Form, ByVal fileName As String) As Timer
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
@@ -36,7 +36,7 @@ Public Class ProcedureWindowTests
                 Next
                 If dialog Is Nothing OrElse Not dialog.Modal OrElse dialog.ActiveControl Is Nothing Then Return
                 timer.Stop()
-                dialog.ActiveControl.Text = fileName
+                If fileName IsNot Nothing Then dialog.ActiveControl.Text = fileName
                 dialog.AcceptButton.PerformClick()
             End Sub
         timer.Start()
@@ -56,7 +56,7 @@ Public Class ProcedureWindowTests
             Assert.True(row > 0)
             form.Textbox1(row).Text = "0.05 0.1"
 
-            answer = AnswerNextFileDialog(form, fileName)
+            answer = AnswerNextDialog(form, fileName)
             form.ExportMenu.PerformClick()
             Assert.True(File.Exists(fileName))
 
@@ -65,7 +65,7 @@ Public Class ProcedureWindowTests
             Assert.Equal("", CStr(form.PanelObjects(row).ValueArray(0)))
 
             answer.Dispose()
-            answer = AnswerNextFileDialog(form, fileName)
+            answer = AnswerNextDialog(form, fileName)
             form.OpenButton.PerformClick()
             Assert.Equal("0.05 0.1", form.Textbox1(row).Text)
             Assert.Equal("0.05 0.1", CStr(form.PanelObjects(row).ValueArray(0)))
@@ -101,6 +101,40 @@ Public Class ProcedureWindowTests
             sheet.Close()
         Finally
             form.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Help > Load Example lists the files of the program's Settings folder that begin with the
+    ''' procedure id; OK loads the chosen one into the rows and runs the procedure.
+    ''' </summary>
+    <Fact>
+    Public Sub LoadExampleLoadsTheChosenFileAndRunsIt()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim form As PanelFrm = OpenProcedure(id)
+        Dim programFolder As String = GlobalState.ProgramFolder
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "ProcedureWindowTests_" & Guid.NewGuid().ToString("N"))
+        Dim answer As Timer = Nothing
+        Try
+            form.Show()
+            Dim row As Integer = Array.FindIndex(form.Textbox1, Function(box) box IsNot Nothing AndAlso box.Enabled)
+            Dim fields() As PassStructures.PanelObjType = CType(form.PanelObjects.Clone(), PassStructures.PanelObjType())
+            fields(row).ValueArray = New Object() {"0.8 0.9"}
+            Dim status As Integer = -1
+            PanelLayoutHelper.anju(status, 2, Path.Combine(folder, "Settings", id & " Example"), form.NumFields, fields, id)
+            Assert.Equal(0, status)
+            GlobalState.ProgramFolder = folder
+
+            answer = AnswerNextDialog(form, Nothing)
+            form.Menu_Help_LoadExample.PerformClick()
+
+            Assert.Equal("0.8 0.9", form.Textbox1(row).Text)
+            Assert.Contains("Procedure id: " & id, ProcedureDispatch.LastNotice)
+        Finally
+            If answer IsNot Nothing Then answer.Dispose()
+            GlobalState.ProgramFolder = programFolder
+            form.Dispose()
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
         End Try
     End Sub
 
