@@ -377,6 +377,8 @@ Partial Module PanelLayoutHelper
         End If
         Dim cell As Integer = 0
         For index As Integer = Math.Max(firstIndex, 0) To upper
+            ' An entry an earlier Layout call of the screen laid out keeps that layout.
+            If panel.Items(index).ControlType IsNot Nothing Then Continue For
             Dim record As PassStructures.PanelObjType = Nothing
             If Not DecodeItem(items(index), index, record) Then Continue For
             record.PlotSubType = style
