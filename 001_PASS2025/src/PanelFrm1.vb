@@ -381,9 +381,11 @@ Partial Public Class PanelFrm
             tfilename = GlobalState.AppSettings.aicr
             PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
             PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
-            notes = RichTextBox_Notes
-            RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & "has not been found.")
-            RichTextBox_Notes = notes
+            If Not System.IO.File.Exists(tfilename) Then
+                notes = RichTextBox_Notes
+                RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & " has not been found.")
+                RichTextBox_Notes = notes
+            End If
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If '' finished automating loading a macro
     End Sub
