@@ -49,7 +49,8 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>
-    ''' Open: a settings file chosen by the user is loaded into the rows, which show its values.
+    ''' Open: a settings file chosen by the user is loaded into the rows, which show its values; a
+    ''' file that is not a settings file of this procedure changes nothing and is noted.
     ''' </summary>
     Private Sub OnOpenSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
         Using dialog As New OpenFileDialog
@@ -57,8 +58,11 @@ Partial Public Class PanelFrm
             If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
             tfilename = dialog.FileName
         End Using
-        PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
-        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        If PanelLayoutHelper.ReadSettings(tfilename, NumFields, ProcIdNum, PanelObjects) Then
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        Else
+            RichTextFormatter.InsertTaggedText(RichTextBox_Notes, "Not a settings file of this procedure: " & tfilename & vbCrLf)
+        End If
     End Sub
 
     ''' <summary>
