@@ -44,19 +44,78 @@ Partial Public Class PanelFrm
         LanguageMenuItem.Checked = GlobalState.akfl <> 0
     End Sub
 
-    Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunButton.Click
         RunProcedure()
     End Sub
 
-    Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click
+    ''' <summary>
+    ''' Open: a settings file chosen by the user is loaded into the rows, which show its values; a
+    ''' file that is not a settings file of this procedure changes nothing and is noted.
+    ''' </summary>
+    Private Sub OnOpenSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
+        Using dialog As New OpenFileDialog
+            dialog.InitialDirectory = PanelLayoutHelper.SettingsFolder()
+            If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
+            tfilename = dialog.FileName
+        End Using
+        If PanelLayoutHelper.ReadSettings(tfilename, NumFields, ProcIdNum, PanelObjects) Then
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        Else
+            RichTextFormatter.InsertTaggedText(RichTextBox_Notes, "Not a settings file of this procedure: " & tfilename & vbCrLf)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Save (toolbar) and File > Export: the values of the rows, as typed, are written to a
+    ''' settings file chosen by the user; the notes tell whether it was written.
+    ''' </summary>
+    Private Sub OnSaveSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click, ExportMenu.Click
+        Dim saveStatus As Integer
+        Using dialog As New SaveFileDialog
+            dialog.InitialDirectory = PanelLayoutHelper.SettingsFolder()
+            dialog.FileName = PanelLayoutHelper.CleanText(Me.Text)
+            If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
+            tfilename = dialog.FileName
+        End Using
+        anjr()
+        PanelLayoutHelper.anju(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
+        RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename & vbCrLf)
+    End Sub
+
+    Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitMenu.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>Help > Load Example: the chosen example settings file is loaded and run.</summary>
+    Private Sub OnLoadExampleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_LoadExample.Click
+        Using chooser As New ExampleSettingsFilesFrm(ProcIdNum)
+            If chooser.ShowDialog(Me) = DialogResult.OK Then SaveAndLoadProcedure(chooser.ResultPath)
+        End Using
+    End Sub
+
+    Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click, Menu_Help_GuideMe_Forward.Click
         anif()
+    End Sub
+
+    ''' <summary>Guide Me > Start shows the first page of rows, Backward the page before the active one.</summary>
+    Private Sub OnGuideStartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_GuideMe_Start.Click
+        ShowGuidePage(1)
+    End Sub
+
+    Private Sub OnGuideBackwardClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_GuideMe_Backward.Click
+        ShowGuidePage(If(ActiveTabIndex > 1, ActiveTabIndex - 1, NumTabs))
+    End Sub
+
+    Private Sub ShowGuidePage(ByVal page As Integer)
+        If TabButton1 Is Nothing OrElse page < 1 OrElse page > TabButton1.GetUpperBound(0) Then Return
+        TabButton_MouseDown(TabButton1(page), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bilo.Click
         anhj()
     End Sub
 
-    Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click
+    Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click, NewButton.Click
         anhx()
     End Sub
 
@@ -324,12 +383,11 @@ Partial Public Class PanelFrm
         ' Runs only when akeb is 0; otherwise nothing loads and no note is written.
         If GlobalState.akeb = 0 Then
             tfilename = GlobalState.AppSettings.aicr
-            If FileAndDialogHelper.FileExists(tfilename) Then
-                PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
-                PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
-            Else
+            PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            If Not System.IO.File.Exists(tfilename) Then
                 notes = RichTextBox_Notes
-                RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & "has not been found.")
+                RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & " has not been found.")
                 RichTextBox_Notes = notes
             End If
             System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -338,8 +396,8 @@ Partial Public Class PanelFrm
 
     Public Sub PanelResetStuff()
         If GlobalState.akeb = 0 Then
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
             PanelLayoutHelper.anka(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
+            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If
     End Sub
