@@ -96,7 +96,31 @@ Friend Class OutputFileHandler
     End Sub
 
     Private Sub OpenRecentFile(ByVal sender As Object, ByVal e As EventArgs)
-        Dim path As String = CStr(CType(sender, ToolStripMenuItem).Tag)
+        LoadFrom(CStr(CType(sender, ToolStripMenuItem).Tag))
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a report file (.rtf or .txt) and opens it in the window in place of the document;
+    ''' cancelling the dialog changes nothing. The file joins the recent-files list.
+    ''' </summary>
+    Public Sub FileOpen()
+        Using dialog As New OpenFileDialog()
+            dialog.Filter = "Rich Text Format (*.rtf)|*.rtf|Text (*.txt)|*.txt"
+            dialog.CheckFileExists = True
+            If Not String.IsNullOrEmpty(FileName) Then dialog.InitialDirectory = Path.GetDirectoryName(FileName)
+            If dialog.ShowDialog(_form) <> DialogResult.OK Then Return
+            LoadFrom(dialog.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>Empties the document; it has no file until it is saved.</summary>
+    Public Sub NewDocument()
+        _form.textControl1.Text = ""
+        _savedText = ""
+        FileName = Nothing
+    End Sub
+
+    Private Sub LoadFrom(ByVal path As String)
         _form.textControl1.Load(path, StreamTypeFor(path))
         _savedText = _form.textControl1.Text
         FileName = path

@@ -27,7 +27,7 @@ Partial Public Class OutputFrm
     Public WithEvents RecentList As ContextMenuStrip
     Public WithEvents FavoritesList As ContextMenuStrip
     Public WithEvents CurrentsList As ContextMenuStrip
-    Friend documentHandler As OutputFileHandler
+    Friend documentHandler As New OutputFileHandler(Me)
 
 #End Region
 

@@ -767,6 +767,7 @@ Partial Class OutputFrm
         '
         Me.PreviousButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.PreviousButton.Name = "PreviousButton"
+        Me.PreviousButton.Text = "<"
         Me.PreviousButton.Size = New System.Drawing.Size(40, 34)
         Me.PreviousButton.TabIndex = 0
         Me.PreviousButton.UseVisualStyleBackColor = False
@@ -782,6 +783,7 @@ Partial Class OutputFrm
         'MainMenuItem
         '
         Me.MainMenuItem.Name = "MainMenuItem"
+        Me.MainMenuItem.Text = "&Recent Files"
         '
         'TopPanel
         '
@@ -791,6 +793,7 @@ Partial Class OutputFrm
         '
         Me.PrintButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.PrintButton.Name = "PrintButton"
+        Me.PrintButton.Text = "Print"
         Me.PrintButton.Size = New System.Drawing.Size(80, 34)
         Me.PrintButton.TabIndex = 0
         Me.PrintButton.UseVisualStyleBackColor = False
@@ -799,6 +802,7 @@ Partial Class OutputFrm
         '
         Me.SaveButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.SaveButton.Name = "SaveButton"
+        Me.SaveButton.Text = "Save"
         Me.SaveButton.Size = New System.Drawing.Size(80, 34)
         Me.SaveButton.TabIndex = 1
         Me.SaveButton.UseVisualStyleBackColor = False
@@ -807,6 +811,7 @@ Partial Class OutputFrm
         '
         Me.CloseButton.Dock = System.Windows.Forms.DockStyle.Right
         Me.CloseButton.Name = "CloseButton"
+        Me.CloseButton.Text = "Close"
         Me.CloseButton.Size = New System.Drawing.Size(80, 34)
         Me.CloseButton.TabIndex = 7
         Me.CloseButton.UseVisualStyleBackColor = False
@@ -815,6 +820,7 @@ Partial Class OutputFrm
         '
         Me.ExportButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.ExportButton.Name = "ExportButton"
+        Me.ExportButton.Text = "Export"
         Me.ExportButton.Size = New System.Drawing.Size(80, 34)
         Me.ExportButton.TabIndex = 2
         Me.ExportButton.UseVisualStyleBackColor = False
@@ -823,6 +829,7 @@ Partial Class OutputFrm
         '
         Me.RefreshButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.RefreshButton.Name = "RefreshButton"
+        Me.RefreshButton.Text = "Refresh"
         Me.RefreshButton.Size = New System.Drawing.Size(80, 34)
         Me.RefreshButton.TabIndex = 3
         Me.RefreshButton.UseVisualStyleBackColor = False
@@ -831,6 +838,7 @@ Partial Class OutputFrm
         '
         Me.ZoomInButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.ZoomInButton.Name = "ZoomInButton"
+        Me.ZoomInButton.Text = "+"
         Me.ZoomInButton.Size = New System.Drawing.Size(34, 34)
         Me.ZoomInButton.TabIndex = 2
         Me.ZoomInButton.UseVisualStyleBackColor = False
@@ -839,6 +847,7 @@ Partial Class OutputFrm
         '
         Me.ZoomOutButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.ZoomOutButton.Name = "ZoomOutButton"
+        Me.ZoomOutButton.Text = "-"
         Me.ZoomOutButton.Size = New System.Drawing.Size(34, 34)
         Me.ZoomOutButton.TabIndex = 0
         Me.ZoomOutButton.UseVisualStyleBackColor = False
@@ -850,6 +859,7 @@ Partial Class OutputFrm
         Me.MainSplitContainer.Panel2.Controls.Add(Me.RulerPanel)
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
+        Me.MainSplitContainer.Size = New System.Drawing.Size(1000, 636)
         Me.MainSplitContainer.SplitterDistance = 220
         Me.MainSplitContainer.TabIndex = 2
         '
@@ -870,6 +880,7 @@ Partial Class OutputFrm
         '
         Me.NextButton.Dock = System.Windows.Forms.DockStyle.Left
         Me.NextButton.Name = "NextButton"
+        Me.NextButton.Text = ">"
         Me.NextButton.Size = New System.Drawing.Size(40, 34)
         Me.NextButton.TabIndex = 1
         Me.NextButton.UseVisualStyleBackColor = False
@@ -1557,6 +1568,7 @@ Partial Class OutputFrm
         '
         Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewItem, Me.OpenItem, Me.SaveItem, Me.FirstSeparator, Me.PrintItem, Me.PrintPreviewItem, Me.SecondSeparator, Me.MainMenuItem, Me.EleventhMenuItem, Me.SeventhSeparator, Me.ExitItem})
         Me.FileMenu.Name = "FileMenu"
+        Me.FileMenu.Text = "&File"
         '
         'Normal
         '
@@ -1577,14 +1589,17 @@ Partial Class OutputFrm
         'NewItem
         '
         Me.NewItem.Name = "NewItem"
+        Me.NewItem.Text = "&New"
         '
         'OpenItem
         '
         Me.OpenItem.Name = "OpenItem"
+        Me.OpenItem.Text = "&Open..."
         '
         'SaveItem
         '
         Me.SaveItem.Name = "SaveItem"
+        Me.SaveItem.Text = "Save &As..."
         '
         'FirstSeparator
         '
@@ -1593,14 +1608,17 @@ Partial Class OutputFrm
         'PrintItem
         '
         Me.PrintItem.Name = "PrintItem"
+        Me.PrintItem.Text = "&Print..."
         '
         'PrintPreviewItem
         '
         Me.PrintPreviewItem.Name = "PrintPreviewItem"
+        Me.PrintPreviewItem.Text = "Print Pre&view"
         '
         'ExitItem
         '
         Me.ExitItem.Name = "ExitItem"
+        Me.ExitItem.Text = "&Close"
         '
         'SecondSeparator
         '

@@ -110,6 +110,91 @@ Partial Public Class OutputFrm
         Next
     End Sub
 
+    ''' <summary>New: the window's document is emptied and has no file until it is saved.</summary>
+    Public Sub FileNew()
+        documentHandler.NewDocument()
+        PageTree.Nodes.Clear()
+        UpdateWindowTitle()
+        OnStateChanged(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Open: a saved report replaces the document; a file that cannot be read is shown in a message box.</summary>
+    Public Sub FileOpen()
+        Try
+            documentHandler.FileOpen()
+            UpdateWindowTitle()
+            FormReferenceHelper.RefreshOpenForms()
+        Catch ex As System.IO.IOException
+            MessageBoxHelper.ShowMessage(ex.Message, Me.Text)
+        Catch ex As UnauthorizedAccessException
+            MessageBoxHelper.ShowMessage(ex.Message, Me.Text)
+        End Try
+        OnStateChanged(Me, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Prev and Next scroll the document by one page, by the page height and gap VerticalScrollEvents
+    ''' reads the page number with, and refresh the page label.
+    ''' </summary>
+    Private Sub ScrollPage(ByVal direction As Integer)
+        Dim pageSide As Integer = If(textControl1.Landscape, textControl1.PageSize.Width, textControl1.PageSize.Height)
+        Dim pitch As Integer = CInt(pageSide * 15 / 20) + 4535
+        Dim location As Point = textControl1.ScrollLocation
+        textControl1.ScrollLocation = New Point(location.X, Math.Max(0, location.Y + direction * pitch))
+        VerticalScrollEvents()
+    End Sub
+
+    ' The File menu and the toolbar run the window's routines of the same name.
+    Private Sub NewItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NewItem.Click
+        FileNew()
+    End Sub
+
+    Private Sub OpenItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenItem.Click
+        FileOpen()
+    End Sub
+
+    Private Sub SaveItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveItem.Click, SaveButton.Click
+        FileSaveAs()
+    End Sub
+
+    Private Sub ExportButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExportButton.Click
+        FileExport()
+    End Sub
+
+    Private Sub PrintItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintItem.Click, PrintButton.Click
+        Print()
+    End Sub
+
+    Private Sub PrintPreviewItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintPreviewItem.Click
+        PrintPreview()
+    End Sub
+
+    Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshButton.Click
+        OnStateChanged(sender, e)
+    End Sub
+
+    Private Sub PreviousButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PreviousButton.Click
+        ScrollPage(-1)
+    End Sub
+
+    Private Sub NextButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NextButton.Click
+        ScrollPage(1)
+    End Sub
+
+    ' A click zooms by ten percent; UpdateZoomControls keeps the zoom within its bounds.
+    Private Sub ZoomInButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ZoomInButton.Click
+        UpdateZoomControls(textControl1.ZoomFactor + 10)
+    End Sub
+
+    Private Sub ZoomOutButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ZoomOutButton.Click
+        UpdateZoomControls(textControl1.ZoomFactor - 10)
+    End Sub
+
+    ' The window is hidden, not closed: the program writes its reports into it again.
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click, ExitItem.Click
+        Hide()
+    End Sub
+
     ' Typing or moving the caret can change the page in view and the dirty state.
     Private Sub textControl1_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles textControl1.KeyUp
         OnStateChanged(sender, e)

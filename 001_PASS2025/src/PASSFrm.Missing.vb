@@ -126,6 +126,7 @@ Partial Public Class PASSFrm
         AddHandler Menu_Help_Citation.Click, Sub() Call New CitationFrm().ShowCitation()
         AddHandler Menu_Tools_Update.Click, Sub() Call New CitationFrm().ShowCitation()
         AddHandler Menu_Window_Output.Click, Sub() MenuBinder.ShowFirstOutput()
+        AddHandler Menu_Window_OutputSpreadsheet.Click, Sub() SpreadsheetNative.ProcessEvents()
         AddHandler Menu_Help_LicenseKey.Click, Sub() Call New RegistrationFrm().ShowActivation()
     End Sub
 
