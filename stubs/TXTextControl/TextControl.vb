@@ -439,6 +439,10 @@ Namespace TXTextControl
         End Sub
 
         Public Sub PrintPreview(ByVal documentName As String)
+            If PrinterSettings.InstalledPrinters.Count = 0 Then
+                ShowPagePreview(documentName)
+                Return
+            End If
             Try
                 Using doc = CreatePrintDocument(documentName)
                     Using dlg As New PrintPreviewDialog()
@@ -452,6 +456,49 @@ Namespace TXTextControl
             Catch ex As InvalidPrinterException
                 MessageBox.Show(FindForm(), ex.Message, documentName)
             End Try
+        End Sub
+
+        ''' <summary>
+        ''' The preview without an installed printer (the print preview dialog prints through one): the
+        ''' pages drawn as they print, at 100 dpi, one under another in a scrolling window.
+        ''' </summary>
+        Private Sub ShowPagePreview(ByVal documentName As String)
+            Dim pageW As Integer = CInt(If(Landscape, PageSize.Height, PageSize.Width) / 14.4)
+            Dim pageH As Integer = CInt(If(Landscape, PageSize.Width, PageSize.Height) / 14.4)
+            Dim pages As List(Of PrintLayout.Page) = GetPages()
+            Using dlg As New Form()
+                dlg.Text = documentName
+                dlg.Size = New Size(pageW + 60, 900)
+                dlg.StartPosition = FormStartPosition.CenterParent
+                dlg.KeyPreview = True
+                AddHandler dlg.KeyDown, Sub(sender, e) If e.KeyCode = Keys.Escape Then dlg.Close()
+                Dim pagePanel As New FlowLayoutPanel()
+                pagePanel.Dock = DockStyle.Fill
+                pagePanel.AutoScroll = True
+                pagePanel.FlowDirection = FlowDirection.TopDown
+                pagePanel.WrapContents = False
+                pagePanel.BackColor = Color.Gray
+                dlg.Controls.Add(pagePanel)
+                For index As Integer = 0 To Math.Max(1, pages.Count) - 1
+                    Dim bmp As New Bitmap(pageW, pageH)
+                    bmp.SetResolution(100, 100)
+                    Using g As Graphics = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        PrintLayout.PrepareGraphics(g)
+                        If index < pages.Count Then PrintLayout.DrawPage(Me, g, pages(index), index + 1)
+                        PrintLayout.DrawHeaders(Me, g, index + 1)
+                    End Using
+                    Dim pageBox As New PictureBox()
+                    pageBox.Size = bmp.Size
+                    pageBox.Image = bmp
+                    pageBox.Margin = New Padding(10)
+                    pagePanel.Controls.Add(pageBox)
+                Next
+                dlg.ShowDialog(FindForm())
+                For Each pageBox As PictureBox In pagePanel.Controls
+                    pageBox.Image.Dispose()
+                Next
+            End Using
         End Sub
 
         Public Sub PrintPreview(ByVal showPrintButton As Boolean)
