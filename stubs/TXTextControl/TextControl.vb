@@ -953,7 +953,8 @@ Namespace TXTextControl
             Return New Rectangle(PixelsToTwips(a.X), PixelsToTwips(a.Y), PixelsToTwips(Math.Max(0, b.X - a.X)), PixelsToTwips(h))
         End Function
 
-        ''' <summary>Scrolls so that the line at document pixel y is at the top.</summary>
+        ''' <summary>Scrolls so that the line at document pixel y is at the top. The RichTextBox scrolls only to its
+        ''' caret: a caret that would lie outside the new view moves to its first line.</summary>
         Private Sub ScrollToDocumentY(ByVal y As Integer)
             Dim n As Integer = Box.TextLength
             If n = 0 Then Return
@@ -964,13 +965,14 @@ Namespace TXTextControl
                 If Box.GetPositionFromCharIndex(m).Y - o.Y < y Then lo = m + 1 Else hi = m
             End While
             Dim os As Integer = Box.SelectionStart, ol As Integer = Box.SelectionLength
+            Dim caretY As Integer = Box.GetPositionFromCharIndex(os).Y - o.Y
             _suppress += 1
             Try
                 Box.Select(n, 0)
                 Box.ScrollToCaret()
                 Box.Select(lo, 0)
                 Box.ScrollToCaret()
-                Box.Select(os, ol)
+                If caretY >= y AndAlso caretY < y + Box.ClientSize.Height Then Box.Select(os, ol)
             Finally
                 _suppress -= 1
             End Try
