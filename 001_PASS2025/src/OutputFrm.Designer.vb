@@ -850,6 +850,7 @@ Partial Class OutputFrm
         Me.MainSplitContainer.Panel2.Controls.Add(Me.RulerPanel)
         Me.MainSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.MainSplitContainer.Name = "MainSplitContainer"
+        Me.MainSplitContainer.Size = New System.Drawing.Size(1000, 636)
         Me.MainSplitContainer.SplitterDistance = 220
         Me.MainSplitContainer.TabIndex = 2
         '

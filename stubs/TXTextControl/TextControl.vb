@@ -439,6 +439,10 @@ Namespace TXTextControl
         End Sub
 
         Public Sub PrintPreview(ByVal documentName As String)
+            If PrinterSettings.InstalledPrinters.Count = 0 Then
+                ShowPagePreview(documentName)
+                Return
+            End If
             Try
                 Using doc = CreatePrintDocument(documentName)
                     Using dlg As New PrintPreviewDialog()
@@ -452,6 +456,49 @@ Namespace TXTextControl
             Catch ex As InvalidPrinterException
                 MessageBox.Show(FindForm(), ex.Message, documentName)
             End Try
+        End Sub
+
+        ''' <summary>
+        ''' The preview without an installed printer (the print preview dialog prints through one): the
+        ''' pages drawn as they print, at 100 dpi, one under another in a scrolling window.
+        ''' </summary>
+        Private Sub ShowPagePreview(ByVal documentName As String)
+            Dim pageW As Integer = CInt(If(Landscape, PageSize.Height, PageSize.Width) / 14.4)
+            Dim pageH As Integer = CInt(If(Landscape, PageSize.Width, PageSize.Height) / 14.4)
+            Dim pages As List(Of PrintLayout.Page) = GetPages()
+            Using dlg As New Form()
+                dlg.Text = documentName
+                dlg.Size = New Size(pageW + 60, 900)
+                dlg.StartPosition = FormStartPosition.CenterParent
+                dlg.KeyPreview = True
+                AddHandler dlg.KeyDown, Sub(sender, e) If e.KeyCode = Keys.Escape Then dlg.Close()
+                Dim pagePanel As New FlowLayoutPanel()
+                pagePanel.Dock = DockStyle.Fill
+                pagePanel.AutoScroll = True
+                pagePanel.FlowDirection = FlowDirection.TopDown
+                pagePanel.WrapContents = False
+                pagePanel.BackColor = Color.Gray
+                dlg.Controls.Add(pagePanel)
+                For index As Integer = 0 To Math.Max(1, pages.Count) - 1
+                    Dim bmp As New Bitmap(pageW, pageH)
+                    bmp.SetResolution(100, 100)
+                    Using g As Graphics = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        PrintLayout.PrepareGraphics(g)
+                        If index < pages.Count Then PrintLayout.DrawPage(Me, g, pages(index), index + 1)
+                        PrintLayout.DrawHeaders(Me, g, index + 1)
+                    End Using
+                    Dim pageBox As New PictureBox()
+                    pageBox.Size = bmp.Size
+                    pageBox.Image = bmp
+                    pageBox.Margin = New Padding(10)
+                    pagePanel.Controls.Add(pageBox)
+                Next
+                dlg.ShowDialog(FindForm())
+                For Each pageBox As PictureBox In pagePanel.Controls
+                    pageBox.Image.Dispose()
+                Next
+            End Using
         End Sub
 
         Public Sub PrintPreview(ByVal showPrintButton As Boolean)
@@ -906,7 +953,8 @@ Namespace TXTextControl
             Return New Rectangle(PixelsToTwips(a.X), PixelsToTwips(a.Y), PixelsToTwips(Math.Max(0, b.X - a.X)), PixelsToTwips(h))
         End Function
 
-        ''' <summary>Scrolls so that the line at document pixel y is at the top.</summary>
+        ''' <summary>Scrolls so that the line at document pixel y is at the top. The RichTextBox scrolls only to its
+        ''' caret: a caret that would lie outside the new view moves to its first line.</summary>
         Private Sub ScrollToDocumentY(ByVal y As Integer)
             Dim n As Integer = Box.TextLength
             If n = 0 Then Return
@@ -917,13 +965,14 @@ Namespace TXTextControl
                 If Box.GetPositionFromCharIndex(m).Y - o.Y < y Then lo = m + 1 Else hi = m
             End While
             Dim os As Integer = Box.SelectionStart, ol As Integer = Box.SelectionLength
+            Dim caretY As Integer = Box.GetPositionFromCharIndex(os).Y - o.Y
             _suppress += 1
             Try
                 Box.Select(n, 0)
                 Box.ScrollToCaret()
                 Box.Select(lo, 0)
                 Box.ScrollToCaret()
-                Box.Select(os, ol)
+                If caretY >= y AndAlso caretY < y + Box.ClientSize.Height Then Box.Select(os, ol)
             Finally
                 _suppress -= 1
             End Try
