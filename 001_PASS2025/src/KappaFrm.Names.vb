@@ -48,6 +48,7 @@ Partial Class KappaFrm
                 total += v
             Next
         Next
+        counts(0, 0) = total
         If Not total > 0.0 Then Exit Sub
 
         Dim p(n, n) As Double
@@ -87,7 +88,7 @@ Partial Class KappaFrm
                 diagSum += p(i, i) * d * d
                 For j As Integer = 1 To n
                     If j <> i Then
-                        Dim o As Double = (p(0, i) + p(j, 0)) * oneMinusK
+                        Dim o As Double = p(0, i) + p(j, 0)
                         offSum += p(i, j) * o * o
                     End If
                 Next

@@ -33,7 +33,7 @@ Public Class KappaFrm
                 For From_Row = 1 To To_Row Step 1
                     ValueDisplayed = GlobalState.Data_Matrix.X(From_Row, From_Column).ToString
                     If (Len(ValueDisplayed)) > 0 Then ' only show numbers that have been filled
-                        SpreadsheetNative.AddTextToCell(Me.DataSheet, From_Row, From_Column, ValueDisplayed)
+                        SpreadsheetNative.AddTextToCell(Me.DataSheet, From_Row - 1, From_Column - 1, ValueDisplayed)
                     End If
                 Next
             Next

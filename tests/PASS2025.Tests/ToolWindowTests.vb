@@ -1,0 +1,48 @@
+Imports PASS_2025
+
+''' <summary>
+''' Issue 29: the Tools-menu windows as FormNavigator.OpenPanelForm opens them behind the licence
+''' gate; typed values are recomputed by the windows' own change handlers. Expected numbers come
+''' from the textbook formulas, worked out independently (python3).
+''' </summary>
+Public Class ToolWindowTests
+
+    Private Shared Sub StartBehindTheGate()
+        ProgramStart.Initialize()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+    End Sub
+
+    <Fact>
+    Public Sub KappaShowsItsFleissCohenEverittStandardError()
+        StartBehindTheGate()
+        FormNavigator.OpenPanelForm(ConstantTable2.ConstantHashValue(141))
+        Dim tool As KappaFrm = FormRegistry.AppState.KappaFrm
+        Try
+            Dim counts(,) As Double = {{20, 5}, {10, 15}}
+            For r As Integer = 0 To 1
+                For c As Integer = 0 To 1
+                    tool.DataSheet.SetValue(r, c, counts(r, c))
+                Next
+            Next
+            ' Independent (python3): po 0.7, pe 0.5, kappa 0.4, SE(kappa = 0) 0.138564,
+            ' SE (Fleiss, Cohen and Everitt 1969) 0.126996; the grand total of the proportions is 1.
+            Assert.Equal(1.0, CDbl(tool.EditSheet.GetValue(2, 2)), 4)
+            Assert.Equal(0.4, CDbl(tool.EditSheet.GetValue(3, 2)), 4)
+            Assert.Equal(0.1386, CDbl(tool.EditSheet.GetValue(3, 3)), 4)
+            Assert.Equal(0.127, CDbl(tool.EditSheet.GetValue(3, 4)), 4)
+        Finally
+            tool.Close()
+        End Try
+        ' Reopened, the window shows the table where it was typed.
+        FormNavigator.OpenPanelForm(ConstantTable2.ConstantHashValue(141))
+        tool = FormRegistry.AppState.KappaFrm
+        Try
+            Assert.Equal("20", CStr(tool.DataSheet.GetValue(0, 0)))
+            Assert.Equal("15", CStr(tool.DataSheet.GetValue(1, 1)))
+        Finally
+            tool.Close()
+        End Try
+    End Sub
+
+End Class
