@@ -500,6 +500,7 @@ Partial Class KappaFrm
         Me.WidthSpinBox.Location = New System.Drawing.Point(8, 60)
         Me.WidthSpinBox.Size = New System.Drawing.Size(80, 22)
         Me.WidthSpinBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.WidthSpinBox.Value = New Decimal(New Integer() {60, 0, 0, 0})
         Me.WidthSpinBox.TabIndex = 4
         Me.WidthSpinBox.Name = "WidthSpinBox"
         '

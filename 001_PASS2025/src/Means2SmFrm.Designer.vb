@@ -520,6 +520,7 @@ Partial Class Means2SmFrm
         Me.FirstSpinBox.Location = New System.Drawing.Point(8, 32)
         Me.FirstSpinBox.Size = New System.Drawing.Size(80, 22)
         Me.FirstSpinBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.FirstSpinBox.Value = New Decimal(New Integer() {4, 0, 0, 0})
         Me.FirstSpinBox.TabIndex = 2
         Me.FirstSpinBox.Name = "FirstSpinBox"
         '
@@ -550,6 +551,7 @@ Partial Class Means2SmFrm
         Me.ColumnWidthSpinBox.Location = New System.Drawing.Point(8, 92)
         Me.ColumnWidthSpinBox.Size = New System.Drawing.Size(80, 22)
         Me.ColumnWidthSpinBox.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
+        Me.ColumnWidthSpinBox.Value = New Decimal(New Integer() {60, 0, 0, 0})
         Me.ColumnWidthSpinBox.TabIndex = 6
         Me.ColumnWidthSpinBox.Name = "ColumnWidthSpinBox"
         '

@@ -668,7 +668,7 @@ Namespace FarPoint.Win.Spread
                 Return _owner.Default.Width
             End Get
             Set(value As Single)
-                _width = Math.Max(0, value)
+                _width = Math.Max(-1, value)
                 _owner.OnColumnChanged(Me)
             End Set
         End Property
