@@ -491,9 +491,9 @@ Partial Class ChiSquareFrm
         Me.InputHeadingPanel.Controls.Add(Me.ResetButton)
         Me.InputHeadingPanel.Controls.Add(Me.RowCountLabel)
         Me.InputHeadingPanel.Controls.Add(Me.ColumnCountLabel)
+        Me.InputHeadingPanel.Controls.Add(Me.ChiSquareBox)
         Me.InputHeadingPanel.Controls.Add(Me.TotalLabel)
         Me.InputHeadingPanel.Controls.Add(Me.TotalBox)
-        Me.InputHeadingPanel.Controls.Add(Me.ChiSquareBox)
         Me.InputHeadingPanel.Controls.Add(Me.ColumnCountBox)
         Me.InputHeadingPanel.Controls.Add(Me.ChiSquareLabel)
         Me.InputHeadingPanel.Controls.Add(Me.PValueBox)
@@ -526,13 +526,13 @@ Partial Class ChiSquareFrm
         Me.ResetButton.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(5), ConstantTable2.ConstantHashValue(66))
         Me.ResetButton.TabIndex = ConstantTable2.ConstantHashValue(26)
         Me.ResetButton.Tag = ""
-        Me.ResetButton.Text = "E07 More"
+        Me.ResetButton.Text = "&Clear"
         Me.ResetButton.UseVisualStyleBackColor = True
         '
         'RowCountLabel
         '
         Me.RowCountLabel.AutoSize = True
-        Me.RowCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(21))
+        Me.RowCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(214))
         Me.RowCountLabel.Name = "RowCountLabel"
         Me.RowCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(41), ConstantTable2.ConstantHashValue(26))
         Me.RowCountLabel.TabIndex = 2
@@ -542,7 +542,7 @@ Partial Class ChiSquareFrm
         'ColumnCountLabel
         '
         Me.ColumnCountLabel.AutoSize = True
-        Me.ColumnCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(214))
+        Me.ColumnCountLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(21))
         Me.ColumnCountLabel.Name = "ColumnCountLabel"
         Me.ColumnCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(118), ConstantTable2.ConstantHashValue(26))
         Me.ColumnCountLabel.TabIndex = 4
@@ -592,7 +592,7 @@ Partial Class ChiSquareFrm
         'ChiSquareLabel
         '
         Me.ChiSquareLabel.AutoSize = True
-        Me.ChiSquareLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(214))
+        Me.ChiSquareLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(81))
         Me.ChiSquareLabel.Name = "ChiSquareLabel"
         Me.ChiSquareLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(26))
         Me.ChiSquareLabel.TabIndex = 10
@@ -652,7 +652,7 @@ Partial Class ChiSquareFrm
         'DegreesLabel
         '
         Me.DegreesLabel.AutoSize = True
-        Me.DegreesLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(81))
+        Me.DegreesLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(1495), ConstantTable2.ConstantHashValue(214))
         Me.DegreesLabel.Name = "DegreesLabel"
         Me.DegreesLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(44), ConstantTable2.ConstantHashValue(26))
         Me.DegreesLabel.TabIndex = ConstantTable2.ConstantHashValue(18)
@@ -698,9 +698,9 @@ Partial Class ChiSquareFrm
         Me.InputSectionHeadingPanel.Controls.Add(Me.SampleCountBox)
         Me.InputSectionHeadingPanel.Controls.Add(Me.GrandTotalLabel)
         Me.InputSectionHeadingPanel.Controls.Add(Me.SampleCountLabel)
+        Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedChiSquareBox)
         Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedChiSquareLabel)
         Me.InputSectionHeadingPanel.Controls.Add(Me.GrandTotalBox)
-        Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedChiSquareBox)
         Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedPValueBox)
         Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedEffectSizeLabel)
         Me.InputSectionHeadingPanel.Controls.Add(Me.ExpectedEffectSizeBox)
@@ -737,7 +737,7 @@ Partial Class ChiSquareFrm
         'GrandTotalLabel
         '
         Me.GrandTotalLabel.AutoSize = True
-        Me.GrandTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(112))
+        Me.GrandTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(90))
         Me.GrandTotalLabel.Name = "GrandTotalLabel"
         Me.GrandTotalLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(41), ConstantTable2.ConstantHashValue(26))
         Me.GrandTotalLabel.TabIndex = 1
@@ -747,7 +747,7 @@ Partial Class ChiSquareFrm
         'SampleCountLabel
         '
         Me.SampleCountLabel.AutoSize = True
-        Me.SampleCountLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(90))
+        Me.SampleCountLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(112))
         Me.SampleCountLabel.Name = "SampleCountLabel"
         Me.SampleCountLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(118), ConstantTable2.ConstantHashValue(26))
         Me.SampleCountLabel.TabIndex = 3
@@ -797,7 +797,7 @@ Partial Class ChiSquareFrm
         'ExpectedEffectSizeLabel
         '
         Me.ExpectedEffectSizeLabel.AutoSize = True
-        Me.ExpectedEffectSizeLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(523))
+        Me.ExpectedEffectSizeLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(845))
         Me.ExpectedEffectSizeLabel.Name = "ExpectedEffectSizeLabel"
         Me.ExpectedEffectSizeLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(26))
         Me.ExpectedEffectSizeLabel.TabIndex = 7
@@ -837,7 +837,7 @@ Partial Class ChiSquareFrm
         'SampleTotalLabel
         '
         Me.SampleTotalLabel.AutoSize = True
-        Me.SampleTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(845))
+        Me.SampleTotalLabel.Location = New System.Drawing.Point(1, ConstantTable2.ConstantHashValue(523))
         Me.SampleTotalLabel.Name = "SampleTotalLabel"
         Me.SampleTotalLabel.Size = New System.Drawing.Size(ConstantTable2.ConstantHashValue(44), ConstantTable2.ConstantHashValue(26))
         Me.SampleTotalLabel.TabIndex = 11
