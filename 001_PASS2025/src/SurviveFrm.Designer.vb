@@ -349,6 +349,7 @@ Partial Class SurviveFrm
         '
         'TabPage_zPowerByN1
         '
+        Me.TabPage_zPowerByN1.Controls.Add(Me.SettingsTabs)
         Me.TabPage_zPowerByN1.Controls.Add(Me.PanelBlueBorder_Outside)
         Me.TabPage_zPowerByN1.Controls.Add(Me.PanelHeadingUnderlineTop_zAllocation)
         Me.TabPage_zPowerByN1.Controls.Add(Me.PanelNC_zAlpha_and_Test)
@@ -357,7 +358,6 @@ Partial Class SurviveFrm
         Me.TabPage_zPowerByN1.Controls.Add(Me.panelBlueBorderSection5)
         Me.TabPage_zPowerByN1.Controls.Add(Me.panelBlueBorderSection6)
         Me.TabPage_zPowerByN1.Controls.Add(Me.headingUnderlineSection6Bottom)
-        Me.TabPage_zPowerByN1.Controls.Add(Me.SettingsTabs)
         Me.TabPage_zPowerByN1.AutoScroll = True
         Me.TabPage_zPowerByN1.BackColor = System.Drawing.Color.White
         Me.TabPage_zPowerByN1.UseVisualStyleBackColor = False
@@ -743,8 +743,7 @@ Partial Class SurviveFrm
         Me.SettingsTabs.Controls.Add(Me.GeneralTab)
         Me.SettingsTabs.Controls.Add(Me.SecondTab)
         Me.SettingsTabs.Controls.Add(Me.Page)
-        Me.SettingsTabs.Location = New System.Drawing.Point(8, 596)
-        Me.SettingsTabs.Size = New System.Drawing.Size(364, 220)
+        Me.SettingsTabs.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SettingsTabs.TabIndex = 8
         Me.SettingsTabs.Name = "SettingsTabs"
         '

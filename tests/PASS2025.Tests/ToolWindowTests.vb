@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
@@ -43,6 +44,34 @@ Public Class ToolWindowTests
         Finally
             tool.Close()
         End Try
+    End Sub
+
+    ''' <summary>The main window as its Load wires the Tools menu (as MainMenuTests does).</summary>
+    Private Shared Function LoadedMainWindow() As PASSFrm
+        StartBehindTheGate()
+        Dim main As New PASSFrm()
+        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub ResponseRateConversionShowsResultsAndClosesFromItsCloseButton()
+        Using main As PASSFrm = LoadedMainWindow()
+            main.Menu_Tools_SurvivalConversion.PerformClick()
+            Dim tool As SurviveFrm = FormRegistry.AppState.SurviveFrm
+            Try
+                ' Hazard rate 0.1 over time 5: the results are formatted with the window's number
+                ' format, a hidden text (a placeholder here), so only their presence is checked.
+                tool.TitleTextBox.Text = "0.1"
+                tool.ValueTextBox.Text = "5"
+                Assert.NotEqual("", tool.LeftInputBox.Text)
+                Assert.NotEqual("", tool.ValueInputBox.Text)
+                tool.ButtonClose.PerformClick()
+                Assert.False(main.Menu_Tools_SurvivalConversion.Checked)
+            Finally
+                tool.Dispose()
+            End Try
+        End Using
     End Sub
 
 End Class
