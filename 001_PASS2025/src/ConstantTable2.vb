@@ -2311,6 +2311,7 @@ Module ConstantTable2
             Case 137 : Return 7.0 ' high: LogGamma raises x past it before the Stirling series (NumericHelpers.vb:389, the usual x<7 shift); next in the ascending band 1,2,3,4,5,CKV(14),CKV(137) of ComputeMaxWidth (ArgumentPacker.7.vb:288-307)
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
             Case 185 : Return 30.0 ' decided: ChartStyler.vb:1606 default 3D elevation, the starting value of the 3-D settings window's ElevationSpin (MetaDisplay3DFrm.Designer.vb:733, CHV(107) = 30)
+            Case 186 : Return 15.0 ' high: Owen's T (AS 76, Young and Minder) TV3 = 15: ApproximationMath.8.vb:370,402-407, the test Log(1 + r^2) - h^2 r^2 / 2 < TV3 and its Newton step; also the bracket step of SearchNoncentralityLimit (ApproximationMath.3.vb:420) below shape 100, beside shape / CKV(14) = shape / 6 from 100 on
             Case 219 : Return 300.0 ' decided: Exp guard below 709.78 (LimitCalculator.vb:353, PanelSolver.vb:60) keeps Exp finite; SaveSlicesFrm.vb:249 brightness cut near the middle of R+G+B/3 (0..595)
             Case 267 : Return 0.25 ' high: ALG462 B = ATAN(R/SQR)/TWOPI + 0.25
             Case 269 : Return 6.283185307179586 ' certain: twoPi in bivariate normal; density /Sqrt(CKV(269)) in A&S 26.2.17

@@ -74,4 +74,27 @@ Public Class ToolWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PlausibleRangeGivesTheChiSquareLimitsOfAStandardDeviation()
+        Using main As PASSFrm = LoadedMainWindow()
+            main.Menu_Tools_SDEstimator.PerformClick()
+            Dim tool As SigmaFrm = FormRegistry.AppState.SigmaFrm
+            Try
+                tool.FourthTextBox.Text = "10"
+                tool.ThirdTextBox.Text = "20"
+                ' Independent (python3, mpmath): 10 * sqrt(19 / q), q the 97.5% and 2.5% points of
+                ' chi-square with 19 df (32.852, 8.907): 7.60490 and 14.60572.
+                Assert.Equal(7.6049, CDbl(tool.SecondTextBox.Text), 3)
+                Assert.Equal(14.6057, CDbl(tool.FirstTextBox.Text), 3)
+                ' A non-numeric entry is marked and gives no range.
+                tool.ThirdTextBox.Text = "n"
+                Assert.Equal(Color.Red, tool.ThirdTextBox.ForeColor)
+                Assert.Equal("", tool.FirstTextBox.Text)
+                tool.ActionButton.PerformClick()
+            Finally
+                tool.Dispose()
+            End Try
+        End Using
+    End Sub
+
 End Class
