@@ -38,12 +38,21 @@ Partial Module FormRegistry
         End Property
 
         ''' <summary>
-        ''' The probability calculator and the odds-ratio tool that FormNavigator.OpenPanelForm
-        ''' shows for their tool ids. Neither window is part of this code, so these slots stay
-        ''' Nothing unless such a window is put into them.
+        ''' The probability calculator that FormNavigator.OpenPanelForm shows for its tool id. The
+        ''' window is not part of this code, so the slot stays Nothing unless such a window is put
+        ''' into it.
         ''' </summary>
         Public Property ProbCalcFrm As Form
-        Public Property OddsRatioFrm As Form
+
+        ''' <summary>The proportions (odds-ratio) tool FormNavigator.OpenPanelForm shows for its tool id.</summary>
+        Public Property OddsRatioFrm As OddsRatioFrm
+            Get
+                Return My.Forms.OddsRatioFrm
+            End Get
+            Set(value As OddsRatioFrm)
+                My.Forms.OddsRatioFrm = value
+            End Set
+        End Property
 
     End Class
 

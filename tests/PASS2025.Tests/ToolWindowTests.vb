@@ -97,4 +97,29 @@ Public Class ToolWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ProportionsTwoSampleConvertsToDifferenceRatioAndOddsRatio()
+        Using main As PASSFrm = LoadedMainWindow()
+            main.Menu_Tools_ORProp.PerformClick()
+            Dim tool As OddsRatioFrm = FormRegistry.AppState.OddsRatioFrm
+            Try
+                Assert.Equal(1, GlobalState.ProcedureStates(ConstantTable2.ConstantHashValue(28)).Opened)
+                tool.P1TextBox.Text = "0.2"
+                tool.P2TextBox.Text = "0.3"
+                ' Independent: 0.3 - 0.2 = 0.1, 0.3 / 0.2 = 1.5, (0.3 / 0.7) / (0.2 / 0.8) = 12 / 7.
+                Assert.Equal(0.1, CDbl(tool.DifferenceBox.Text), 5)
+                Assert.Equal(1.5, CDbl(tool.RatioBox.Text), 5)
+                Assert.Equal(12.0 / 7.0, CDbl(tool.OddsRatioBox.Text), 5)
+                ' A value that is not a proportion is marked and gives no results.
+                tool.P2TextBox.Text = "1.3"
+                Assert.Equal(Color.Red, tool.P2TextBox.ForeColor)
+                Assert.Equal("", tool.OddsRatioBox.Text)
+                tool.CloseButton.PerformClick()
+                Assert.Equal(0, GlobalState.ProcedureStates(ConstantTable2.ConstantHashValue(28)).Opened)
+            Finally
+                tool.Dispose()
+            End Try
+        End Using
+    End Sub
+
 End Class
