@@ -37,12 +37,15 @@ Partial Module FormRegistry
             End Set
         End Property
 
-        ''' <summary>
-        ''' The probability calculator that FormNavigator.OpenPanelForm shows for its tool id. The
-        ''' window is not part of this code, so the slot stays Nothing unless such a window is put
-        ''' into it.
-        ''' </summary>
-        Public Property ProbCalcFrm As Form
+        ''' <summary>The probability calculator FormNavigator.OpenPanelForm shows for its tool id.</summary>
+        Public Property ProbCalcFrm As ProbCalcFrm
+            Get
+                Return My.Forms.ProbCalcFrm
+            End Get
+            Set(value As ProbCalcFrm)
+                My.Forms.ProbCalcFrm = value
+            End Set
+        End Property
 
         ''' <summary>The proportions (odds-ratio) tool FormNavigator.OpenPanelForm shows for its tool id.</summary>
         Public Property OddsRatioFrm As OddsRatioFrm

@@ -127,6 +127,7 @@ Partial Public Class PASSFrm
         AddHandler Menu_Tools_Update.Click, Sub() Call New CitationFrm().ShowCitation()
         AddHandler Menu_Window_Output.Click, Sub() MenuBinder.ShowFirstOutput()
         AddHandler Menu_Help_LicenseKey.Click, Sub() Call New RegistrationFrm().ShowActivation()
+        AddHandler Menu_Tools_ProbCalculator.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(89) + 2)
         AddHandler Menu_Tools_ORProp.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(28))
         ' The menu items of the tool windows by the ids they open under: a window's closing
         ' unchecks its own (SurviveFrm.HandleFormClosed).

@@ -122,4 +122,33 @@ Public Class ToolWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ProbabilityCalculatorGivesNormalAndChiSquareProbabilitiesAndPercentiles()
+        Using main As PASSFrm = LoadedMainWindow()
+            main.Menu_Tools_ProbCalculator.PerformClick()
+            Dim tool As ProbCalcFrm = FormRegistry.AppState.ProbCalcFrm
+            Try
+                ' Independent (python3, mpmath): Phi(1.96) = 0.975002, z(0.95) = 1.644854; chi-square
+                ' with 3 df: P(X <= 7) = 0.928102, 95th percentile 7.814728.
+                tool.RegInBox.Text = "1.96"
+                tool.InvInBox.Text = "0.95"
+                Assert.Equal(0.975002, CDbl(tool.RegOutBoxes(0).Text), 5)
+                Assert.Equal(1.644854, CDbl(tool.InvOutBox.Text), 4)
+                tool.DistributionList.SelectedIndex = 1
+                tool.ParmBoxes(0).Text = "3"
+                tool.RegInBox.Text = "7"
+                Assert.Equal(0.928102, CDbl(tool.RegOutBoxes(0).Text), 5)
+                Assert.Equal(1.0 - 0.928102, CDbl(tool.RegOutBoxes(1).Text), 5)
+                Assert.Equal(7.814728, CDbl(tool.InvOutBox.Text), 4)
+                ' A non-numeric parameter is marked and gives no results.
+                tool.ParmBoxes(0).Text = "df"
+                Assert.Equal(Color.Red, tool.ParmBoxes(0).ForeColor)
+                Assert.Equal("", tool.InvOutBox.Text)
+                tool.CloseButton.PerformClick()
+            Finally
+                tool.Dispose()
+            End Try
+        End Using
+    End Sub
+
 End Class

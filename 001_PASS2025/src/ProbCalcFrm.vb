@@ -1,0 +1,159 @@
+''' <summary>
+''' The probability calculator, the Tools window FormNavigator.OpenPanelForm shows under id
+''' ConstantHashValue(89) + 2. Each distribution is one ProbCalcType record of
+''' GlobalState.ProbabilityCalcTypes: its parameters, the regular function (a value x to the
+''' probabilities below and above it) and the inverse function (a probability to its percentile).
+''' Entries are kept in the record; an entry that is not a number is shown in red and leaves the
+''' results empty.
+''' </summary>
+Public Class ProbCalcFrm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DistributionList As New ComboBox
+    Friend ParmBoxes() As TextBox = {New TextBox, New TextBox}
+    Friend WithEvents RegInBox As New TextBox
+    Friend RegOutBoxes() As TextBox = {New TextBox, New TextBox}
+    Friend WithEvents InvInBox As New TextBox
+    Friend InvOutBox As New TextBox
+    Friend WithEvents CloseButton As New Button
+    Private ReadOnly _labels(6) As Label
+    Private _loading As Boolean
+
+    Public Sub New()
+        Text = "Probability Calculator"
+        FormBorderStyle = FormBorderStyle.FixedDialog
+        StartPosition = FormStartPosition.Manual
+        ClientSize = New Size(320, 300)
+        If GlobalState.ProbabilityCalcTypes Is Nothing Then LoadCalcTypes()
+        DistributionList.DropDownStyle = ComboBoxStyle.DropDownList
+        DistributionList.SetBounds(12, 12, 296, 22)
+        Controls.Add(DistributionList)
+        Dim boxes() As TextBox = {ParmBoxes(0), ParmBoxes(1), RegInBox, RegOutBoxes(0), RegOutBoxes(1), InvInBox, InvOutBox}
+        For i As Integer = 0 To boxes.Length - 1
+            _labels(i) = New Label With {.Location = New Point(12, 48 + 30 * i), .AutoSize = True}
+            Controls.Add(_labels(i))
+            boxes(i).SetBounds(160, 45 + 30 * i, 148, 22)
+            boxes(i).ReadOnly = boxes(i) Is RegOutBoxes(0) OrElse boxes(i) Is RegOutBoxes(1) OrElse boxes(i) Is InvOutBox
+            Controls.Add(boxes(i))
+        Next
+        For Each box As TextBox In ParmBoxes
+            AddHandler box.TextChanged, AddressOf Entry_TextChanged
+        Next
+        CloseButton.Text = "Close"
+        CloseButton.Location = New Point(233, 265)
+        Controls.Add(CloseButton)
+        For Each calcType As ProbCalcType In GlobalState.ProbabilityCalcTypes
+            DistributionList.Items.Add(calcType.DistName)
+        Next
+        DistributionList.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>The distributions the program computes: the normal and the chi-square.</summary>
+    Private Shared Sub LoadCalcTypes()
+        Dim below As String = "Prob(X <= x)", above As String = "Prob(X > x)"
+        Dim normal As New ProbCalcType With {.HelpId = 0, .DistName = "Normal", .NumDistParms = 2,
+            .DistParmLabel = {"Mean", "Standard Deviation"}, .DistParmValue = {"0", "1"}}
+        Dim chiSquare As New ProbCalcType With {.HelpId = 1, .DistName = "Chi-Square", .NumDistParms = 1,
+            .DistParmLabel = {"Degrees of Freedom"}, .DistParmValue = {"1"}}
+        GlobalState.ProbabilityCalcTypes = {normal, chiSquare}
+        For i As Integer = 0 To 1
+            With GlobalState.ProbabilityCalcTypes(i)
+                .NumRegInputs = 1 : .RegInLabel = {"x"} : .RegInValue = {"0"}
+                .NumRegOutputs = 2 : .RegOutLabel = {below, above}
+                .NumInvInputs = 1 : .InvInLabel = {below} : .InvInValue = {"0.95"}
+                .NumInvOutputs = 1 : .InvOutLabel = {"x"}
+            End With
+        Next
+    End Sub
+
+    Private Sub ProbCalcFrm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' The id OpenPanelForm opens this window under counts open no more.
+        GlobalState.ProcedureStates(ConstantTable2.ConstantHashValue(89) + 2).Opened = 0
+    End Sub
+
+    Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>Shows the chosen record's labels and kept entries, then its results.</summary>
+    Private Sub DistributionList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DistributionList.SelectedIndexChanged
+        Dim t As ProbCalcType = GlobalState.ProbabilityCalcTypes(DistributionList.SelectedIndex)
+        _loading = True
+        For i As Integer = 0 To 1
+            Dim used As Boolean = i < t.NumDistParms
+            _labels(i).Visible = used
+            ParmBoxes(i).Visible = used
+            _labels(i).Text = If(used, t.DistParmLabel(i), "")
+            ParmBoxes(i).Text = If(used, t.DistParmValue(i), "")
+        Next
+        _labels(2).Text = t.RegInLabel(0) : RegInBox.Text = t.RegInValue(0)
+        _labels(3).Text = t.RegOutLabel(0) : _labels(4).Text = t.RegOutLabel(1)
+        _labels(5).Text = t.InvInLabel(0) : InvInBox.Text = t.InvInValue(0)
+        _labels(6).Text = t.InvOutLabel(0)
+        _loading = False
+        Calculate()
+    End Sub
+
+    Private Sub Entry_TextChanged(sender As Object, e As EventArgs) Handles RegInBox.TextChanged, InvInBox.TextChanged
+        If _loading Then Exit Sub
+        Dim index As Integer = DistributionList.SelectedIndex
+        With GlobalState.ProbabilityCalcTypes(index)
+            For i As Integer = 0 To .NumDistParms - 1
+                .DistParmValue(i) = ParmBoxes(i).Text
+            Next
+            .RegInValue(0) = RegInBox.Text
+            .InvInValue(0) = InvInBox.Text
+        End With
+        Calculate()
+    End Sub
+
+    ''' <summary>
+    ''' Normal: Prob(X &lt;= x) = Phi((x - mean) / sd), percentile mean + sd * z(p), both through the
+    ''' chi-square with 1 degree of freedom. Chi-square:
+    ''' its distribution function and percentile with the given degrees of freedom.
+    ''' </summary>
+    Private Sub Calculate()
+        RegOutBoxes(0).Text = "" : RegOutBoxes(1).Text = "" : InvOutBox.Text = ""
+        Dim t As ProbCalcType = GlobalState.ProbabilityCalcTypes(DistributionList.SelectedIndex)
+        Dim parm(1) As Double, x, p As Double
+        Dim parmsOk As Boolean = True
+        For i As Integer = 0 To t.NumDistParms - 1
+            parmsOk = ReadValue(ParmBoxes(i), parm(i)) AndAlso parmsOk
+        Next
+        Dim xOk As Boolean = ReadValue(RegInBox, x)
+        Dim pOk As Boolean = ReadValue(InvInBox, p)
+        If Not parmsOk OrElse parm(t.NumDistParms - 1) <= 0.0 Then Exit Sub
+        Dim below As Double, percentile As Double
+        If xOk Then
+            If t.HelpId = 0 Then
+                ' Phi(z) = (1 + P(chi-square(1) <= z^2) * sign z) / 2, as ComputeTailValue's first
+                ' branch, whose cut-off CKV(146) is not held.
+                Dim z As Double = (x - parm(0)) / parm(1)
+                Dim scaled As Double = z * Math.Sqrt(0.5)
+                below = (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
+            Else
+                below = ApproximationMath.ConditionalQuotient(x, parm(0))
+            End If
+            RegOutBoxes(0).Text = Format(below, GlobalState.NumberFormats(6))
+            RegOutBoxes(1).Text = Format(1.0 - below, GlobalState.NumberFormats(6))
+        End If
+        If pOk AndAlso p > 0.0 AndAlso p < 1.0 Then
+            If t.HelpId = 0 Then
+                ' z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).
+                Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
+                percentile = parm(0) + parm(1) * Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
+            Else
+                percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
+            End If
+            InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(6))
+        End If
+    End Sub
+
+    Private Function ReadValue(ByVal box As TextBox, ByRef value As Double) As Boolean
+        Dim ok As Boolean = IsNumeric(box.Text.Trim())
+        box.ForeColor = If(ok OrElse box.Text.Trim().Length = 0, SystemColors.WindowText, Color.Red)
+        If ok Then value = CDbl(box.Text.Trim())
+        Return ok
+    End Function
+
+End Class
