@@ -37,13 +37,25 @@ Partial Module FormRegistry
             End Set
         End Property
 
-        ''' <summary>
-        ''' The probability calculator and the odds-ratio tool that FormNavigator.OpenPanelForm
-        ''' shows for their tool ids. Neither window is part of this code, so these slots stay
-        ''' Nothing unless such a window is put into them.
-        ''' </summary>
-        Public Property ProbCalcFrm As Form
-        Public Property OddsRatioFrm As Form
+        ''' <summary>The probability calculator FormNavigator.OpenPanelForm shows for its tool id.</summary>
+        Public Property ProbCalcFrm As ProbCalcFrm
+            Get
+                Return My.Forms.ProbCalcFrm
+            End Get
+            Set(value As ProbCalcFrm)
+                My.Forms.ProbCalcFrm = value
+            End Set
+        End Property
+
+        ''' <summary>The proportions (odds-ratio) tool FormNavigator.OpenPanelForm shows for its tool id.</summary>
+        Public Property OddsRatioFrm As OddsRatioFrm
+            Get
+                Return My.Forms.OddsRatioFrm
+            End Get
+            Set(value As OddsRatioFrm)
+                My.Forms.OddsRatioFrm = value
+            End Set
+        End Property
 
     End Class
 
