@@ -7,7 +7,13 @@ Module WindowNative
     ' value can be used in all subsequent calls to identify the window.
     ' lpclassname is the window class name and lpCaption is the text that
     ' appears in the header of the window being searched for.
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByRef lpClassName As String, ByRef lpCaption As String) As Integer
+    Private Declare Function FindWindowA Lib "user32" (ByRef lpClassName As String, ByRef lpCaption As String) As Integer
+
+    ' Without user32 (Mono outside Windows) no window can be found: callers take their "not found" branch.
+    Public Function FindWindow(ByRef lpClassName As String, ByRef lpCaption As String) As Integer
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Return 0
+        Return FindWindowA(lpClassName, lpCaption)
+    End Function
 
 
     ' This function can be used to find a child object using a class name
