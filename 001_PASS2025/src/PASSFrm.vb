@@ -114,6 +114,9 @@ Partial Public Class PASSFrm
         WindowHelpers.PositionFormRelativeTo(1, Me, OptionsFrm)
         ' Window settings are reapplied only after PositionFormRelativeTo returns.
         LayoutMetrics.ApplyWindowSettings()
+        OptionsFrm.ShowDialog(Me)
+        ' A new window next time, filled again from the kept settings.
+        OptionsFrm.Dispose()
 
     End Sub
 

@@ -1,0 +1,41 @@
+''' <summary>
+''' The main window's Options button and its exit question: the button the designer declares
+''' (OptionsButton, handled by OpenOptionsDialog) sits with the home-help and close buttons, and
+''' closing the window (File > Exit PASS, the Close PASS button, the close box) asks ExitWindowFrm.
+''' </summary>
+Partial Public Class PASSFrm
+
+    Private Sub CreateOptionsButton(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        OptionsButton = New GALVITRO2.ButtonOrange With {.Name = "Button_HomeOptions", .Text = "Options",
+            .Dock = DockStyle.Right, .FlatStyle = FlatStyle.Flat, .Font = OkButton.Font, .ForeColor = OkButton.ForeColor,
+            .AutoSize = True, .TabStop = False, .BackColor = Color.Transparent}
+        OptionsButton.FlatAppearance.BorderSize = 0
+        BackPanel.Controls.Add(OptionsButton)
+    End Sub
+
+    ''' <summary>
+    ''' ExitWindowFrm's answers: Cancel (0) keeps the program open; No (1) closes the procedure
+    ''' windows without writing their output line and default settings (GlobalState.ClosingState
+    ''' 1, the state their closing code skips the writing in); Yes (2) closes them with the writing.
+    ''' "Don't ask again" (or the option unticked) leaves the question out and closes as Yes.
+    ''' </summary>
+    Private Sub ConfirmExit(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        GlobalState.ClosingState = 0
+        If GlobalState.Settings.ConfirmExit Then
+            Using question As New ExitWindowFrm
+                question.ShowDialog(Me)
+                If question._result = NumericConstants.IntValue(0) Then
+                    e.Cancel = True
+                    Return
+                End If
+                If question.DontAskAgain Then GlobalState.Settings.ConfirmExit = False
+                If question._result = NumericConstants.IntValue(1) Then GlobalState.ClosingState = 1
+            End Using
+        End If
+        If GlobalState.ProcForms Is Nothing Then Return
+        For Each procedure As PanelFrm In GlobalState.ProcForms.Where(Function(f) f IsNot Nothing).ToList()
+            procedure.Close()
+        Next
+    End Sub
+
+End Class
