@@ -2,6 +2,15 @@
 Partial Public Class AboutFrm
 
     Private Sub AboutFrm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        ' The designer gives the buttons no text; each is captioned by its name.
+        ContactButton.Text = "Contact"
+        CheckUpdateButton.Text = "Check for Updates"
+        WebsiteButton.Text = "Website"
+        ChangelogButton.Text = "Changelog"
+        ManualButton.Text = "Manual"
+        UpdateButton.Text = "Update"
+        PurchaseButton.Text = "Purchase"
+        CloseButton.Text = "Close"
         RefreshInfo()
         loaded = True
     End Sub

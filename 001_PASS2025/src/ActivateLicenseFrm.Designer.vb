@@ -30,6 +30,7 @@ Partial Class ActivateLicenseFrm
         Me.ContentPanel = New GALVITRO2.PanelNC()
         Me.StatusLabel = New GALVITRO2.LabelNC()
         Me.ProgressIndicator = New System.Windows.Forms.ProgressBar()
+        Me.CloseButton = New GALVITRO2.ButtonNC()
         Me.CheckTimer = New System.Windows.Forms.Timer(Me.components)
         Me.FormBackPanel.SuspendLayout()
         Me.BlueBorderPanel.SuspendLayout()
@@ -58,6 +59,7 @@ Partial Class ActivateLicenseFrm
         '
         Me.ContentPanel.Controls.Add(Me.StatusLabel)
         Me.ContentPanel.Controls.Add(Me.ProgressIndicator)
+        Me.ContentPanel.Controls.Add(Me.CloseButton)
         Me.ContentPanel.BackColor = System.Drawing.Color.White
         Me.ContentPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentPanel.Location = New System.Drawing.Point(1, 1)
@@ -82,6 +84,15 @@ Partial Class ActivateLicenseFrm
         Me.ProgressIndicator.Size = New System.Drawing.Size(336, 18)
         Me.ProgressIndicator.TabIndex = 1
         '
+        'CloseButton
+        '
+        Me.CloseButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CloseButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CloseButton.Location = New System.Drawing.Point(246, 62)
+        Me.CloseButton.Name = "CloseButton"
+        Me.CloseButton.Size = New System.Drawing.Size(90, 24)
+        Me.CloseButton.Text = "Close"
+        '
         'CheckTimer
         '
         '
@@ -90,6 +101,7 @@ Partial Class ActivateLicenseFrm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(380, 110)
+        Me.CancelButton = Me.CloseButton
         Me.Controls.Add(Me.FormBackPanel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -110,5 +122,6 @@ Partial Class ActivateLicenseFrm
     Friend WithEvents ContentPanel As GALVITRO2.PanelNC
     Friend WithEvents StatusLabel As GALVITRO2.LabelNC
     Friend WithEvents ProgressIndicator As System.Windows.Forms.ProgressBar
+    Friend WithEvents CloseButton As GALVITRO2.ButtonNC
     Friend WithEvents CheckTimer As System.Windows.Forms.Timer
 End Class

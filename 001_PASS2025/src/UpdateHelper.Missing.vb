@@ -1,6 +1,8 @@
 Partial Module UpdateHelper
 
     Private updateCheckStarted As Boolean
+    ' The window the result goes to, read on its own thread: My.Forms gives every thread its own forms.
+    Private reportWindow As Form
 
     ''' <summary>
     ''' Starts the update check of the program start on a background thread, once per session.
@@ -11,6 +13,7 @@ Partial Module UpdateHelper
     Public Sub RunUpdateAsync()
         If updateCheckStarted Then Exit Sub
         updateCheckStarted = True
+        reportWindow = FormRegistry.AppState.MainForm
         Dim worker As New Threading.Thread(AddressOf CheckForUpdate)
         worker.IsBackground = True
         worker.Start()
@@ -35,7 +38,7 @@ Partial Module UpdateHelper
 
     Private Sub ReportOnMainThread()
         Try
-            Dim main As Form = FormRegistry.AppState.MainForm
+            Dim main As Form = reportWindow
             If main Is Nothing OrElse main.IsDisposed OrElse Not main.IsHandleCreated Then Exit Sub
             main.BeginInvoke(New MethodInvoker(Sub() ShowResult(GlobalState.ajvy)))
         Catch
