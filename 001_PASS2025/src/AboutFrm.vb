@@ -21,7 +21,7 @@ Public Class AboutFrm
     End Sub
 
     Private Sub WebsiteButton_Click(sender As Object, e As EventArgs) Handles WebsiteButton.Click
-        Process.Start(StringTable.GetString(3433701))
+        WindowNative.StartProcess(StringTable.GetString(3433701), "")
     End Sub
 
     Private Sub ManualButton_Click(sender As Object, e As EventArgs) Handles ManualButton.Click

@@ -14,6 +14,38 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>
+    ''' The Help and Training Module links that the About window already opens: the manual, contact
+    ''' and purchase topics, the change-log topic (patch notes), the update check, and the web site
+    ''' (a hidden address, handed to the code's opener as it is).
+    ''' </summary>
+    Private Sub WireHelpLinks(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AddHandler Menu_Tools_Run.Click, AddressOf OpenHelpTopic
+        AddHandler Menu_Help_MoreHelp_References.Click, Sub() MenuActions.OpenTopic(NumericConstants.ConstantHashValue(8))
+        AddHandler Menu_Alpha_Settings.Click, Sub() MenuActions.OpenTopic(NumericConstants.ConstantHashValue(8))
+        AddHandler Menu_Help_Support.Click, Sub() MenuActions.OpenTopic(NumericConstants.ConstantHashValue(1))
+        AddHandler Menu_Help_PurchaseInfo.Click, Sub() MenuActions.OpenTopic(NumericConstants.ConstantHashValue(12))
+        AddHandler Menu_Alpha_PurchaseInfo.Click, Sub() MenuActions.OpenTopic(NumericConstants.ConstantHashValue(12))
+        AddHandler Menu_Help_Updates.Click, Sub() FormRegistry.AppState.LicenseService.CheckForUpdates()
+        AddHandler Menu_Tools_Reset.Click, Sub() WindowNative.StartProcess(StringTable.GetString(3433701), "")
+    End Sub
+
+    ''' <summary>
+    ''' View: Ribbon Toolbar shows or hides the ribbon toolbar panel (hidden at start, as its own
+    ''' hide button leaves it), Status Bar the command-line status strip.
+    ''' </summary>
+    Private Sub WireViewItems(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        OpenMenuItem.Checked = MainPanel.Visible
+        NewMenuItem.Checked = BottomStatusStrip.Visible
+        AddHandler OpenMenuItem.Click, Sub() MainPanel.Visible = Not MainPanel.Visible
+        AddHandler OrangeActionButton.Click, Sub() MainPanel.Visible = False
+        AddHandler MainPanel.VisibleChanged, Sub() OpenMenuItem.Checked = MainPanel.Visible
+        AddHandler NewMenuItem.Click, Sub()
+                                          BottomStatusStrip.Visible = Not NewMenuItem.Checked
+                                          NewMenuItem.Checked = Not NewMenuItem.Checked
+                                      End Sub
+    End Sub
+
+    ''' <summary>
     ''' ExitWindowFrm's answers: Cancel (0) keeps the program open; No (1) closes the procedure
     ''' windows without writing their output line and default settings (GlobalState.ClosingState
     ''' 1, the state their closing code skips the writing in); Yes (2) closes them with the writing.
