@@ -111,7 +111,12 @@ Partial Public Class PASSFrm
         ' Pending window messages are processed before the options form is positioned.
         System.Windows.Forms.Application.DoEvents()
 
+        ' Placed here, as MessageBoxHelper places its dialog, not centred again by ShowDialog.
+        OptionsFrm.StartPosition = FormStartPosition.Manual
         WindowHelpers.PositionFormRelativeTo(1, Me, OptionsFrm)
+        ' Centred on a smaller main window it would start above or left of the screen.
+        OptionsFrm.Left = Math.Max(OptionsFrm.Left, 0)
+        OptionsFrm.Top = Math.Max(OptionsFrm.Top, 0)
         ' Window settings are reapplied only after PositionFormRelativeTo returns.
         LayoutMetrics.ApplyWindowSettings()
         OptionsFrm.ShowDialog(Me)
