@@ -109,7 +109,7 @@ Partial Public Class PASSFrm
     ''' <summary>
     ''' The menu bar's items that open a window the program already has an opener for: the tool
     ''' windows by the ids FormNavigator.OpenPanelForm opens them under, the home help topic as the
-    ''' home-help button opens it, the start page as the tree's context menu opens it, and the
+    ''' home-help button opens it, PASS Home (the main window brought forward), and the
     ''' about, citation, favourites, output and licence windows.
     ''' </summary>
     Private Sub WireMainMenu()
@@ -120,7 +120,7 @@ Partial Public Class PASSFrm
         AddHandler Menu_Tools_SurvivalConversion.Click, Sub() FormNavigator.OpenPanelForm(NumericConstants.ConstantHashValue(297))
         AddHandler Menu_Tools_Macros_Home.Click, Sub() FormNavigator.OpenPanelForm(1)
         AddHandler Menu_Help_PASSHomeHelp.Click, AddressOf OpenHelpTopic
-        AddHandler Menu_Window_PASSHome.Click, Sub() GetDocsClick()
+        AddHandler Menu_Window_PASSHome.Click, Sub() MenuActions.RefreshMainForm()
         AddHandler Menu_Window_Favorites.Click, Sub() FormRegistry.AppState.ItemListForm.ShowItemList()
         AddHandler Menu_Help_About.Click, Sub() Call New AboutFrm().ShowModal()
         AddHandler Menu_Help_Citation.Click, Sub() Call New CitationFrm().ShowCitation()
