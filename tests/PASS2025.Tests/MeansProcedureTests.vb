@@ -1,0 +1,31 @@
+Imports PASS_2025
+
+''' <summary>
+''' Issue 31: the one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
+''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFSupportValue
+''' with non-centrality 0) and the power is 1 - NoncentralBetaDensity(critical value, G - 1, N - G,
+''' N f^2). The numbers were worked out without the program (python3 mpmath: the noncentral F
+''' distribution function as the Poisson(lambda/2) mixture of regularized incomplete beta functions,
+''' its critical value by root search), for group means 10, 12, 14, sigma 4 (f^2 = 1/6); the same
+''' chain gives 5.488117768 / 0.218521 at alpha 0.01 and 3.158842719 / 0.793312 for N 60.
+''' </summary>
+Public Class MeansProcedureTests
+
+    <Fact>
+    Public Sub OneWayFTestPowerAgreesWithTheNoncentralF()
+        ' Three groups of 10 (N 30), alpha 0.05.
+        Dim alpha As Double = 0.05, totalN As Double = 30
+        Dim groups As Double = 3
+        Dim df1 As Double = groups - 1
+        Dim df2 As Double = totalN - groups
+        Dim confidence As Double = 1 - alpha
+        Dim lambda As Double = totalN / 6
+
+        Dim fCrit As Double = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, df1, df2, 0.0))
+        Dim result As Double = 1 - ApproximationMath.NoncentralBetaDensity(fCrit, df1, df2, lambda)
+
+        Assert.Equal(3.354130829, fCrit, 6)
+        Assert.Equal(0.457992275183, result, 6)
+    End Sub
+
+End Class
