@@ -45,6 +45,12 @@ Public Module ProgramStart
         ' Colours of the panel rows' captions (FormNavigator.GetLabelStyle's ColorIndex, the rows'
         ' LblColor): 0, the only index the screens give, is the normal text colour.
         GlobalState.ColorTable = New Integer() {SystemColors.ControlText.ToArgb()}
+        ' The shared convergence tolerance of the calculations' series and searches (ApproximationMath
+        ' .5.vb's incomplete and noncentral beta series and bisections, the inverse normal's Newton
+        ' steps ApproximationMath.vb:353,392, PassMath.vb:119). decided: 1E-12; no stored setting
+        ' gives it in this build, and at 0 the incomplete beta series can stall on the smallest
+        ' denormal term and never end (the t quantile EvaluateRegionA(0.975, 18) did).
+        GlobalState.akbq = 0.000000000001
         ' The colour chooser's recent and custom colours: one slot per swatch of its rows
         ' (ColorChooserFrm.InitRecentColorBoxes sizes them alike); none is in use before a pick.
         ReDim GlobalState.VM.RecentColorValues(ConstantTable2.ConstantHashValue(41) - 1)

@@ -2319,6 +2319,7 @@ Module ConstantTable2
             Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
             Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
             Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
+            Case 409 : Return 1.0E-10 ' decided: ApproximationMath.5.vb:179,180 cap on the bisection tolerance of IterateToTolerance (the inverse incomplete beta under EvaluateRegionA's t quantile), so a loose global tolerance still gives a t quantile to 1E-10; also the small positive lower end of the BrentMinimize brackets Interpolation.vb:454 and ProbabilityFunctions2.vb:1312
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
             Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400
@@ -2356,6 +2357,7 @@ Module ConstantTable2
             Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
+            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.2.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
             Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.5.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
             Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
             Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)

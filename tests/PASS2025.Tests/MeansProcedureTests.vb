@@ -28,4 +28,19 @@ Public Class MeansProcedureTests
         Assert.Equal(0.457992275183, result, 6)
     End Sub
 
+    ''' <summary>
+    ''' The t quantile of the t-test routines (ApproximationMath.EvaluateRegionA: the inverse
+    ''' incomplete beta I^-1(2p - 1; 1/2, df/2) turned into t) with the tolerance the start gives:
+    ''' the series under it must end. mpmath: the root of the t distribution function (the
+    ''' chi-mixture integral of the normal) gives t(0.975, 18) = 2.100922040241 and t(0.95, 38) =
+    ''' 1.685954460167.
+    ''' </summary>
+    <Fact>
+    Public Sub TheTQuantileEndsAndAgreesAfterTheStart()
+        ProgramStart.Initialize()
+
+        Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
+        Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
+    End Sub
+
 End Class
