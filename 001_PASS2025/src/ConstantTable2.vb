@@ -2308,6 +2308,7 @@ Module ConstantTable2
             Case 49 : Return -1.0 ' high: ALG462 SGN = -1.0; DoubleConstant(49) SignTemp
             Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
             Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
+            Case 57 : Return 1000.0 ' decided: ApproximationMath.2.vb:223 itrmax of the noncentral t series (AS 243, Lenth 1989: 1000); ApproximationMath.vb:498 df above which the t probability is the normal one; a rung of the ascending ladders ChartHelpers.vb:35,64 (above CKV(10)=100) and PowerCalculations.vb:141, PassMath.vb:12 sample-size threshold
             Case 137 : Return 7.0 ' high: LogGamma raises x past it before the Stirling series (NumericHelpers.vb:389, the usual x<7 shift); next in the ascending band 1,2,3,4,5,CKV(14),CKV(137) of ComputeMaxWidth (ArgumentPacker.7.vb:288-307)
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
             Case 185 : Return 30.0 ' decided: ChartStyler.vb:1606 default 3D elevation, the starting value of the 3-D settings window's ElevationSpin (MetaDisplay3DFrm.Designer.vb:733, CHV(107) = 30)
@@ -2358,6 +2359,9 @@ Module ConstantTable2
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
             Case 1236 : Return 10000000.0 ' decided: ApproximationMath.2.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
+            Case 1237 : Return 37.62 ' from the mathematics: ApproximationMath.2.vb:92 |shift| below which the noncentral t probability is the AS 243 series (its Poisson weight exp(-shift^2/2) underflows beyond sqrt(2 ln 2 * 1021) = 37.62), above it the recursion; ApproximationMath.7.vb:506 size threshold of the small-size corrections (any positive value)
+            Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.2.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
+            Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.2.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))
             Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.5.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
             Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
             Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)

@@ -33,7 +33,7 @@ Public Class MeansProcedureTests
     ''' incomplete beta I^-1(2p - 1; 1/2, df/2) turned into t) with the tolerance the start gives:
     ''' the series under it must end. mpmath: the root of the t distribution function (the
     ''' chi-mixture integral of the normal) gives t(0.975, 18) = 2.100922040241 and t(0.95, 38) =
-    ''' 1.685954460167.
+    ''' 1.685954460167; the t distribution function at 2.100922040241 (18 df) is 0.975.
     ''' </summary>
     <Fact>
     Public Sub TheTQuantileEndsAndAgreesAfterTheStart()
@@ -41,6 +41,8 @@ Public Class MeansProcedureTests
 
         Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
         Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
+        ' Back through the t probability (the power routines' ComputeCharacteristicValue, shift 0).
+        Assert.Equal(0.975, ApproximationMath.ComputeCharacteristicValue(2.100922040241, 18.0, 0.0), 9)
     End Sub
 
 End Class
