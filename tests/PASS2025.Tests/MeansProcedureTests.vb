@@ -33,16 +33,22 @@ Public Class MeansProcedureTests
     ''' incomplete beta I^-1(2p - 1; 1/2, df/2) turned into t) with the tolerance the start gives:
     ''' the series under it must end. mpmath: the root of the t distribution function (the
     ''' chi-mixture integral of the normal) gives t(0.975, 18) = 2.100922040241 and t(0.95, 38) =
-    ''' 1.685954460167; the t distribution function at 2.100922040241 (18 df) is 0.975.
+    ''' 1.685954460167; the t distribution function at 2.100922040241 (18 df) is 0.975; the noncentral t
+    ''' distribution function (the same integral with the normal shifted by the noncentrality) gives
+    ''' the power 0.657318789549 above t(0.975, 18) at noncentrality 2.5.
     ''' </summary>
     <Fact>
-    Public Sub TheTQuantileEndsAndAgreesAfterTheStart()
+    Public Sub TheTTestQuantileAndPowerEndAndAgreeAfterTheStart()
         ProgramStart.Initialize()
 
         Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
         Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
         ' Back through the t probability (the power routines' ComputeCharacteristicValue, shift 0).
         Assert.Equal(0.975, ApproximationMath.ComputeCharacteristicValue(2.100922040241, 18.0, 0.0), 9)
+        ' Two-sample t test, 10 a group (18 df), noncentrality 2.5, alpha 0.025 upper: the power is
+        ' the noncentral t tail above the quantile.
+        Dim tCrit As Double = ApproximationMath.EvaluateRegionA(0.975, 18.0)
+        Assert.Equal(0.657318789549, 1 - ApproximationMath.ComputeCharacteristicValue(tCrit, 18.0, 2.5), 9)
     End Sub
 
 End Class
