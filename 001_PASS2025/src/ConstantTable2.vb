@@ -2308,7 +2308,9 @@ Module ConstantTable2
             Case 49 : Return -1.0 ' high: ALG462 SGN = -1.0; DoubleConstant(49) SignTemp
             Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
             Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
+            Case 57 : Return 1000.0 ' decided: ApproximationMath.2.vb:223 itrmax of the noncentral t series (AS 243, Lenth 1989: 1000); ApproximationMath.vb:498 df above which the t probability is the normal one; a rung of the ascending ladders ChartHelpers.vb:35,64 (above CKV(10)=100) and PowerCalculations.vb:141, PassMath.vb:12 sample-size threshold
             Case 137 : Return 7.0 ' high: LogGamma raises x past it before the Stirling series (NumericHelpers.vb:389, the usual x<7 shift); next in the ascending band 1,2,3,4,5,CKV(14),CKV(137) of ComputeMaxWidth (ArgumentPacker.7.vb:288-307)
+            Case 146 : Return 7.0 ' decided: ApproximationMath.vb:64 |x| below which the normal distribution function is (1 + erf(x/sqrt 2))/2 through the incomplete gamma P(1/2, x^2) (ComputeMirroredValue), above it ReduceArgument's tail approximation; at 7 the lower tail is 1.3E-12, still to about 1E-4 relative through erf; the 7th (last) tab position of the group-sequential report rulers (GroupSequentialReport2.vb:939 and its siblings)
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
             Case 185 : Return 30.0 ' decided: ChartStyler.vb:1606 default 3D elevation, the starting value of the 3-D settings window's ElevationSpin (MetaDisplay3DFrm.Designer.vb:733, CHV(107) = 30)
             Case 186 : Return 15.0 ' high: Owen's T (AS 76, Young and Minder) TV3 = 15: ApproximationMath.8.vb:370,402-407, the test Log(1 + r^2) - h^2 r^2 / 2 < TV3 and its Newton step; also the bracket step of SearchNoncentralityLimit (ApproximationMath.3.vb:420) below shape 100, beside shape / CKV(14) = shape / 6 from 100 on
@@ -2320,6 +2322,7 @@ Module ConstantTable2
             Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
             Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
             Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
+            Case 409 : Return 1.0E-10 ' decided: ApproximationMath.5.vb:179,180 cap on the bisection tolerance of IterateToTolerance (the inverse incomplete beta under EvaluateRegionA's t quantile), so a loose global tolerance still gives a t quantile to 1E-10; also the small positive lower end of the BrentMinimize brackets Interpolation.vb:454 and ProbabilityFunctions2.vb:1312
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
             Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400
@@ -2357,6 +2360,11 @@ Module ConstantTable2
             Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
+            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.2.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
+            Case 1237 : Return 37.62 ' from the mathematics: ApproximationMath.2.vb:92 |shift| below which the noncentral t probability is the AS 243 series (its Poisson weight exp(-shift^2/2) underflows beyond sqrt(2 ln 2 * 1021) = 37.62), above it the recursion; ApproximationMath.7.vb:506 size threshold of the small-size corrections (any positive value)
+            Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.2.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
+            Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.2.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))
+            Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.5.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
             Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
             Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)
             Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.3.vb:158,252
