@@ -42,30 +42,30 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
         Dim spacingError As Integer
         Dim plotRulers() As RulerType
 
-        stageTotal = CInt(panel(1637).ValueArray(0))
+        stageTotal = CInt(panel(ConstantTable2.ConstantHashValue(1637)).ValueArray(0))
         ReDim looks(stageTotal + 1)
         boundLimit = ConstantTable2.ConstantKeyValue(20)
-        sizeFormat = TextFormatter.alcc(panel(1711).ValueArray(0), precision)
-        boundFormat = TextFormatter.alcc(panel(1712).ValueArray(0), precision)
-        infoFormat = TextFormatter.alcc(panel(1709).ValueArray(0), precision)
-        meanFormat = TextFormatter.alcc(panel(1264).ValueArray(0), precision)
-        sampleFormat = TextFormatter.alcc(panel(1713).ValueArray(0), precision)
-        alphaFormat = TextFormatter.alcc(panel(1714).ValueArray(0), precision)
-        powerFormat = TextFormatter.alcc(panel(1715).ValueArray(0), precision)
-        timeFormat = TextFormatter.alcc(panel(1718).ValueArray(0), precision)
-        probabilityFormat = TextFormatter.alcc(panel(1716).ValueArray(0), precision)
-        spendFormat = TextFormatter.alcc(panel(1717).ValueArray(0), precision)
+        sizeFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1711)).ValueArray(0), precision)
+        boundFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1712)).ValueArray(0), precision)
+        infoFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1709)).ValueArray(0), precision)
+        meanFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1264)).ValueArray(0), precision)
+        sampleFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1713)).ValueArray(0), precision)
+        alphaFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1714)).ValueArray(0), precision)
+        powerFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1715)).ValueArray(0), precision)
+        timeFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1718)).ValueArray(0), precision)
+        probabilityFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1716)).ValueArray(0), precision)
+        spendFormat = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1717)).ValueArray(0), precision)
         ' VarEstType is fixed at 1 here, so this sub always reaches ComputeMaxInformation on its
         ' unpooled branch.
         meanSettings.VarEstType = 1
-        meanSettings.CCType = CInt(panel(1630).ValueArray(0))
-        meanSettings.ZeroMethod = CInt(panel(1986).ValueArray(0))
+        meanSettings.CCType = CInt(panel(ConstantTable2.ConstantHashValue(1630)).ValueArray(0))
+        meanSettings.ZeroMethod = CInt(panel(ConstantTable2.ConstantHashValue(1986)).ValueArray(0))
         ' A negative entry is used as its magnitude.
-        meanSettings.ZeroValue = NumericHelpers.AbsoluteNumber(panel(1521).ValueArray(0))
-        boundaryScale = CInt(panel(1652).ValueArray(0))
+        meanSettings.ZeroValue = NumericHelpers.AbsoluteNumber(panel(ConstantTable2.ConstantHashValue(1521)).ValueArray(0))
+        boundaryScale = CInt(panel(ConstantTable2.ConstantHashValue(1652)).ValueArray(0))
         ' Panel choices 0, 1 and 2 become designs 1, 4 and 7 below. Any other choice is kept as
         ' the choice plus one.
-        looks(0).GSDesign = CInt(panel(1645).ValueArray(0) + 1)
+        looks(0).GSDesign = CInt(panel(ConstantTable2.ConstantHashValue(1645)).ValueArray(0) + 1)
         Select Case looks(0).GSDesign
             Case 1
                 looks(0).GSDesign = 1
@@ -75,16 +75,16 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
                 looks(0).GSDesign = 7
         End Select
         ' A count below two falls back to the stored default iteration count.
-        iterationCount = CInt(panel(1695).ValueArray(0))
+        iterationCount = CInt(panel(ConstantTable2.ConstantHashValue(1695)).ValueArray(0))
         If iterationCount < 2 Then
             iterationCount = ConstantTable2.ConstantHashValue(541)
         End If
-        resultChoice = CInt(panel(1699).ValueArray(0))
-        summaryReportFlag = CInt(panel(1703).ValueArray(0))
-        detailReportFlag = CInt(panel(1704).ValueArray(0))
-        boundaryReportFlag = CInt(panel(1705).ValueArray(0))
-        alphaReportFlag = CInt(panel(1706).ValueArray(0))
-        betaReportFlag = CInt(panel(1707).ValueArray(0))
+        resultChoice = CInt(panel(ConstantTable2.ConstantHashValue(1699)).ValueArray(0))
+        summaryReportFlag = CInt(panel(ConstantTable2.ConstantHashValue(1703)).ValueArray(0))
+        detailReportFlag = CInt(panel(ConstantTable2.ConstantHashValue(1704)).ValueArray(0))
+        boundaryReportFlag = CInt(panel(ConstantTable2.ConstantHashValue(1705)).ValueArray(0))
+        alphaReportFlag = CInt(panel(ConstantTable2.ConstantHashValue(1706)).ValueArray(0))
+        betaReportFlag = CInt(panel(ConstantTable2.ConstantHashValue(1707)).ValueArray(0))
         ' Designs fall into three groups of three. The first of each group (1, 4, 7) takes a
         ' one-sided alternative from panel 670 with spendingMode 1. The second (2, 5, 8) is
         ' two-sided with AlternativeHypo 0. The third (3, 6, 9) reads its alternative from panel
@@ -92,7 +92,7 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
         ' alternative on to meanSettings.AltHypoBasic.
         Select Case looks(0).GSDesign
             Case 1
-                looks(0).AlternativeHypo = CInt(panel(670).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(670)).ValueArray(0) + 1)
                 spendingMode = 1
                 meanSettings.AltHypoBasic = looks(0).AlternativeHypo
             Case 2
@@ -100,11 +100,11 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
             Case 3
-                looks(0).AlternativeHypo = CInt(panel(1649).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(1649)).ValueArray(0) + 1)
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
             Case 4
-                looks(0).AlternativeHypo = CInt(panel(670).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(670)).ValueArray(0) + 1)
                 spendingMode = 1
                 meanSettings.AltHypoBasic = looks(0).AlternativeHypo
             Case 5
@@ -112,11 +112,11 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
             Case 6
-                looks(0).AlternativeHypo = CInt(panel(1649).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(1649)).ValueArray(0) + 1)
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
             Case 7
-                looks(0).AlternativeHypo = CInt(panel(670).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(670)).ValueArray(0) + 1)
                 spendingMode = 1
                 meanSettings.AltHypoBasic = looks(0).AlternativeHypo
             Case 8
@@ -124,7 +124,7 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
             Case 9
-                looks(0).AlternativeHypo = CInt(panel(1649).ValueArray(0) + 1)
+                looks(0).AlternativeHypo = CInt(panel(ConstantTable2.ConstantHashValue(1649)).ValueArray(0) + 1)
                 spendingMode = 2
                 meanSettings.AltHypoBasic = 0
         End Select
@@ -165,8 +165,8 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
             Dim sizeValues2(1) As Double
             Dim sizeRest1 As String = ""
             Dim sizeRest2 As String = ""
-            Dim sizeText1 As String = CStr(panel(1987).ValueArray(0))
-            Dim sizeText2 As String = CStr(panel(1988).ValueArray(0))
+            Dim sizeText1 As String = CStr(panel(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
+            Dim sizeText2 As String = CStr(panel(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
             DelimitedTextParser.anvi(sizeText1, StringTable.atpd(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount1, _
 sizeValues1, sizeRest1)
             DelimitedTextParser.anvi(sizeText2, StringTable.atpd(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount2, _
@@ -194,79 +194,79 @@ sizeValues2, sizeRest2)
         ' to 9 pass panel 1681 to the efficacy call where designs 1 to 6 pass panel 1664.
         Select Case looks(0).GSDesign
             Case 1
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
             Case 2
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
             Case 3
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(1668), panel(1669), panel(1670), panel(1671), alpha, panel(1673), panel(0), _
-panel(0), panel(1672), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(ConstantTable2.ConstantHashValue(1668)), panel(ConstantTable2.ConstantHashValue(1669)), panel(ConstantTable2.ConstantHashValue(1670)), panel(ConstantTable2.ConstantHashValue(1671)), alpha, panel(ConstantTable2.ConstantHashValue(1673)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1672)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
 spendingMode, errorMessage)
             Case 4
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
             Case 5
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
             Case 6
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1664), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1664)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(1668), panel(1669), panel(1670), panel(1671), alpha, panel(1673), panel(0), _
-panel(0), panel(1672), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(ConstantTable2.ConstantHashValue(1668)), panel(ConstantTable2.ConstantHashValue(1669)), panel(ConstantTable2.ConstantHashValue(1670)), panel(ConstantTable2.ConstantHashValue(1671)), alpha, panel(ConstantTable2.ConstantHashValue(1673)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1672)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 3, panel(1685), panel(1686), panel(1687), panel(1688), futilityBeta, panel(1690), panel(1691), _
-panel(1692), panel(1689), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityHarmSpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 3, panel(ConstantTable2.ConstantHashValue(1685)), panel(ConstantTable2.ConstantHashValue(1686)), panel(ConstantTable2.ConstantHashValue(1687)), panel(ConstantTable2.ConstantHashValue(1688)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1690)), panel(ConstantTable2.ConstantHashValue(1691)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1689)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityHarmSpending, _
 spendingMode, errorMessage)
             Case 7
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
             Case 8
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
             Case 9
-                futilityBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
-                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(1656), panel(1658), panel(1660), panel(1662), alpha, panel(1666), panel(0), _
-panel(0), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
+                futilityBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
+                BoundaryCalculator.qnz(boundaryScale, 1, 0, panel(ConstantTable2.ConstantHashValue(1656)), panel(ConstantTable2.ConstantHashValue(1658)), panel(ConstantTable2.ConstantHashValue(1660)), panel(ConstantTable2.ConstantHashValue(1662)), alpha, panel(ConstantTable2.ConstantHashValue(1666)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(1668), panel(1669), panel(1670), panel(1671), alpha, panel(1673), panel(0), _
-panel(0), panel(1689), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
+                BoundaryCalculator.qnz(boundaryScale, 1, 1, panel(ConstantTable2.ConstantHashValue(1668)), panel(ConstantTable2.ConstantHashValue(1669)), panel(ConstantTable2.ConstantHashValue(1670)), panel(ConstantTable2.ConstantHashValue(1671)), alpha, panel(ConstantTable2.ConstantHashValue(1673)), panel(0), _
+panel(0), panel(ConstantTable2.ConstantHashValue(1689)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryHarmSpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(1676), panel(1678), panel(1679), panel(1680), futilityBeta, panel(1682), panel(1683), _
-panel(1692), panel(1681), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 2, panel(ConstantTable2.ConstantHashValue(1676)), panel(ConstantTable2.ConstantHashValue(1678)), panel(ConstantTable2.ConstantHashValue(1679)), panel(ConstantTable2.ConstantHashValue(1680)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1682)), panel(ConstantTable2.ConstantHashValue(1683)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1681)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityEfficacySpending, _
 spendingMode, errorMessage)
-                BoundaryCalculator.qnz(boundaryScale, 2, 3, panel(1685), panel(1686), panel(1687), panel(1688), futilityBeta, panel(1690), panel(1691), _
-panel(1692), panel(1689), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityHarmSpending, _
+                BoundaryCalculator.qnz(boundaryScale, 2, 3, panel(ConstantTable2.ConstantHashValue(1685)), panel(ConstantTable2.ConstantHashValue(1686)), panel(ConstantTable2.ConstantHashValue(1687)), panel(ConstantTable2.ConstantHashValue(1688)), futilityBeta, panel(ConstantTable2.ConstantHashValue(1690)), panel(ConstantTable2.ConstantHashValue(1691)), _
+panel(ConstantTable2.ConstantHashValue(1692)), panel(ConstantTable2.ConstantHashValue(1689)), looks(0).AlternativeHypo, looks(0).NumStages, looks(0).BoundaryFutilityHarmSpending, _
 spendingMode, errorMessage)
         End Select
         ' This is checked once, after all qnz calls for the chosen design. Nothing compares as
@@ -276,15 +276,15 @@ spendingMode, errorMessage)
             Exit Sub
         End If
         With looks(0)
-            .BoundaryEfficacySpending.FuncID = CInt(panel(1656).ValueArray(0))
+            .BoundaryEfficacySpending.FuncID = CInt(panel(ConstantTable2.ConstantHashValue(1656)).ValueArray(0))
             .BoundaryEfficacySpending.FuncParm = 0
             ' Only function IDs 0 and 6 carry a parameter, each read from its own panel; all other
             ' IDs keep 0. ID 7 and unlisted IDs get no name.
             Select Case .BoundaryEfficacySpending.FuncID
                 Case 0
-                    .BoundaryEfficacySpending.FuncParm = NumericHelpers.GetNumberNormalized(panel(1658).ValueArray(0))
+                    .BoundaryEfficacySpending.FuncParm = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1658)).ValueArray(0))
                 Case 6
-                    .BoundaryEfficacySpending.FuncParm = NumericHelpers.GetNumberNormalized(panel(1660).ValueArray(0))
+                    .BoundaryEfficacySpending.FuncParm = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1660)).ValueArray(0))
             End Select
             Select Case .BoundaryEfficacySpending.FuncID
                 Case 3
@@ -305,11 +305,11 @@ spendingMode, errorMessage)
                     .BoundaryEfficacySpending.Name = StringTable.atpd(1398966)
                 Case 7
             End Select
-            .InitialK = CInt(NumericHelpers.GetNumberNormalized(panel(1989).ValueArray(0)))
+            .InitialK = CInt(NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1989)).ValueArray(0)))
         End With
         testAlpha = alpha
         ' testBeta comes from the same panel field as futilityBeta above.
-        testBeta = NumericHelpers.GetNumberNormalized(panel(1675).ValueArray(0))
+        testBeta = NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1675)).ValueArray(0))
         With looks(0)
             .TestAlpha = testAlpha
             .TestAlphaHold = testAlpha
@@ -342,7 +342,7 @@ spendingMode, errorMessage)
             ReDim .InfoVal(stageTotal)
             ReDim .InfoPropsAct(stageTotal)
         End With
-        infoSpacing = panel(1639).ValueArray(0)
+        infoSpacing = panel(ConstantTable2.ConstantHashValue(1639)).ValueArray(0)
         ' Equal spacing gives stage/stageTotal; for example, 4 stages give 0.25, 0.5, 0.75 and 1.
         ' The last proportion is set to exactly 1 rather than computed. A single stage skips the
         ' loop and gets 1. Any spacing value other than 0 or 1 leaves every proportion at 0.
@@ -355,7 +355,7 @@ spendingMode, errorMessage)
             spacingError = 0
             ' Custom spacing is parsed from the trimmed text of panel 1641. Each of the three
             ' error codes maps to its own message and stops the run before any boundary is built.
-            BoundaryCalculator.NormalizeValues(stageTotal, Trim(CStr(panel(1641).ValueArray(0))), looks(0).InfoPropsAct, spacingError)
+            BoundaryCalculator.NormalizeValues(stageTotal, Trim(CStr(panel(ConstantTable2.ConstantHashValue(1641)).ValueArray(0))), looks(0).InfoPropsAct, spacingError)
             If spacingError = 1 Then
                 errorMessage = StringTable.atpd(1399067)
                 Exit Sub
@@ -923,7 +923,7 @@ probabilityFormat, alphaFormat, reportValues, header)
             End If
             ' plotSelections is resized and knk runs only when one of the three plot options is
             ' set; otherwise plotSelections keeps whatever the caller passed.
-            If panel(1740).ValueArray(0) <> 0 Or panel(1760).ValueArray(0) <> 0 Or panel(1721).ValueArray(0) <> 0 Then
+            If panel(ConstantTable2.ConstantHashValue(1740)).ValueArray(0) <> 0 Or panel(ConstantTable2.ConstantHashValue(1760)).ValueArray(0) <> 0 Or panel(ConstantTable2.ConstantHashValue(1721)).ValueArray(0) <> 0 Then
                 ReDim plotSelections(stageCount)
                 knk(scenario, design, subjects, looks, _
 boundLimit, panelForm, panel, plotSelections)
