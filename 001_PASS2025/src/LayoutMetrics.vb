@@ -117,4 +117,10 @@ Module LayoutMetrics
         MeasureHelper.SetZoom(GetScale(GlobalState.ZoomIndex))
     End Sub
 
+    ''' <summary>A zoom-list entry chosen from a View > Zoom item becomes the program zoom.</summary>
+    Public Sub ApplyZoomEntry(ByVal zoomListValue As Integer)
+        GlobalState.ZoomIndex = zoomListValue
+        ApplyWindowSettings()
+    End Sub
+
 End Module

@@ -46,6 +46,56 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>
+    ''' Window: Recent Commands shows the navigator's Recent mode (as the category window's Recent
+    ''' Commands button does); "Output saved from command" i brings up the saved output window of
+    ''' GlobalState.OutputForms(i) (a formType-2 report window, whose closing clears its slot), and
+    ''' is enabled only while that slot holds one; the command bar's Window List button does what
+    ''' the menu item of that name does.
+    ''' </summary>
+    Private Sub WireWindowItems(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AddHandler Menu_Window_Recent.Click, Sub() FillListBoxfromNode(Enums._OutLineTop.Recent)
+        AddHandler ButtonOne.Click, Sub() Menu_Window_Output.PerformClick()
+        Dim saved() As ToolStripMenuItem = {Menu_Window_OutputSaved1, Menu_Window_OutputSaved2, Menu_Window_OutputSaved3, Menu_Window_OutputSaved4, Menu_Window_OutputSaved5}
+        For i As Integer = 1 To saved.Length
+            Dim slot As Integer = i
+            AddHandler saved(i - 1).Click, Sub() If SavedOutput(slot) IsNot Nothing Then SavedOutput(slot).ShowOutputFrm()
+        Next
+        AddHandler TopMenuItemSecond.DropDownOpening, Sub()
+                                                          For i As Integer = 1 To saved.Length
+                                                              saved(i - 1).Enabled = SavedOutput(i) IsNot Nothing
+                                                          Next
+                                                      End Sub
+    End Sub
+
+    ''' <summary>The saved output window of slot i (1 to 5), or Nothing when the slot is empty or its window closed.</summary>
+    Private Shared Function SavedOutput(ByVal slot As Integer) As OutputFrm
+        If GlobalState.OutputForms Is Nothing OrElse slot > GlobalState.OutputForms.GetUpperBound(0) Then Return Nothing
+        Dim window As OutputFrm = GlobalState.OutputForms(slot)
+        If window Is Nothing OrElse window.IsDisposed Then Return Nothing
+        Return window
+    End Function
+
+    ''' <summary>
+    ''' View > Zoom: 100 %, 150 % and 200 % are the entries 0, 2 and 4 of the zoom list
+    ''' (LayoutMetrics.GetScale), which become the program zoom as the options' zoom does
+    ''' (GlobalState.ZoomIndex, LayoutMetrics.ApplyWindowSettings): windows laid out afterwards use
+    ''' it. The list has no entry below 100 %, so 50 % and 75 % are left without a routine. The
+    ''' entry in use is ticked when the menu opens.
+    ''' </summary>
+    Private Sub WireZoomItems(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim entries As New Dictionary(Of ToolStripMenuItem, Integer) From {{ExtraMenuItemThree, 0}, {ExtraMenuItemFour, 2}, {ExtraMenuItemFive, 4}}
+        For Each pair As KeyValuePair(Of ToolStripMenuItem, Integer) In entries
+            Dim entry As Integer = pair.Value
+            AddHandler pair.Key.Click, Sub() LayoutMetrics.ApplyZoomEntry(entry)
+        Next
+        AddHandler Menu_View.DropDownOpening, Sub()
+                                                  For Each pair As KeyValuePair(Of ToolStripMenuItem, Integer) In entries
+                                                      pair.Key.Checked = (pair.Value = GlobalState.ZoomIndex)
+                                                  Next
+                                              End Sub
+    End Sub
+
+    ''' <summary>
     ''' ExitWindowFrm's answers: Cancel (0) keeps the program open; No (1) closes the procedure
     ''' windows without writing their output line and default settings (GlobalState.ClosingState
     ''' 1, the state their closing code skips the writing in); Yes (2) closes them with the writing.
