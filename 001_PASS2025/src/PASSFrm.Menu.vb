@@ -46,14 +46,17 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>
-    ''' Window: Recent Commands shows the navigator's Recent mode (as the category window's Recent
-    ''' Commands button does); "Output saved from command" i brings up the saved output window of
+    ''' Window: Recent Commands shows the navigator's Recent mode, chosen in the mode combo; "Output saved from command" i brings up the saved output window of
     ''' GlobalState.OutputForms(i) (a formType-2 report window, whose closing clears its slot), and
     ''' is enabled only while that slot holds one; the command bar's Window List button does what
     ''' the menu item of that name does.
     ''' </summary>
     Private Sub WireWindowItems(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        AddHandler Menu_Window_Recent.Click, Sub() FillListBoxfromNode(Enums._OutLineTop.Recent)
+        AddHandler Menu_Window_Recent.Click, Sub()
+                                                 ' The mode combo's item of that name shows it (its change fills the tree).
+                                                 Dim recent As Integer = ModeComboBox.Items.IndexOf("Recent Commands")
+                                                 If ModeComboBox.SelectedIndex = recent Then FillListBoxfromNode(Enums._OutLineTop.Recent) Else ModeComboBox.SelectedIndex = recent
+                                             End Sub
         AddHandler ButtonOne.Click, Sub() Menu_Window_Output.PerformClick()
         Dim saved() As ToolStripMenuItem = {Menu_Window_OutputSaved1, Menu_Window_OutputSaved2, Menu_Window_OutputSaved3, Menu_Window_OutputSaved4, Menu_Window_OutputSaved5}
         For i As Integer = 1 To saved.Length

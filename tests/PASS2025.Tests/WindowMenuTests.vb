@@ -32,6 +32,7 @@ Public Class WindowMenuTests
             main.Menu_Window_Recent.PerformClick()
             Dim tags As List(Of String) = main.ProcedureTree.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList()
             Assert.Equal("Frame " & id.ToString, tags.First())
+            Assert.Equal("Recent Commands", CStr(main.ModeComboBox.SelectedItem))
         Finally
             If GlobalState.ProcForms(id) IsNot Nothing Then GlobalState.ProcForms(id).Close()
             main.Dispose()
