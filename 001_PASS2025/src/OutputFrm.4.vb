@@ -41,7 +41,7 @@ Partial Public Class OutputFrm
 
         ' Throttles stepping. It acts only while timing is on and more than 65 ms have passed
         ' since LastTime. Each further pass of the loop needs another such gap.
-        If TimeFlag AndAlso ZoomTrackBar.Value < 4186 AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
+        If TimeFlag AndAlso ZoomTrackBar.Value < NumericConstants.GetValue(4186) AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
             NumMilliSecs = StopWatch.ElapsedMilliseconds - LastTime
             If NumMilliSecs > 65 Then
                 LastTime = StopWatch.ElapsedMilliseconds
@@ -50,22 +50,22 @@ Partial Public Class OutputFrm
         End If
 
         While InUse
-            If ZoomTrackBar.Value <= 4269 Then
-                ZoomTrackBar.Value = ZoomTrackBar.Value + 4
+            If ZoomTrackBar.Value <= NumericConstants.GetValue(4269) Then
+                ZoomTrackBar.Value = ZoomTrackBar.Value + NumericConstants.GetValue(4)
             Else
-                ZoomTrackBar.Value = 4186
+                ZoomTrackBar.Value = NumericConstants.GetValue(4186)
             End If
-            ' Converts the trackbar value to a zoom. For example, 400 / 20 = 20, and 1010 gives 10
-            ' + 510 / 51 = 20. CInt rounds to the nearest whole number.
-            If ZoomTrackBar.Value <= 500 Then
-                NewZoom = CInt(ZoomTrackBar.Value / 20)
+            ' Converts the trackbar value to a zoom, the inverse of UpdateZoomControls. For example,
+            ' 400 / 4 = 100, and 520 gives 100 + 120 / 12 = 110. CInt rounds to the nearest whole number.
+            If ZoomTrackBar.Value <= 4 * NumericConstants.GetValue(149) Then
+                NewZoom = CInt(ZoomTrackBar.Value / 4)
             Else
-                NewZoom = CInt(10 + (ZoomTrackBar.Value - 500) / 51)
+                NewZoom = CInt(NumericConstants.GetValue(149) + (ZoomTrackBar.Value - 4 * NumericConstants.GetValue(149)) / 12)
             End If
             Call UpdateZoomControls(NewZoom)
             InUse = False
 
-            If TimeFlag AndAlso ZoomTrackBar.Value < 4186 AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
+            If TimeFlag AndAlso ZoomTrackBar.Value < NumericConstants.GetValue(4186) AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
                 NumMilliSecs = StopWatch.ElapsedMilliseconds - LastTime
                 If NumMilliSecs > 65 Then
                     LastTime = StopWatch.ElapsedMilliseconds
@@ -79,7 +79,7 @@ Partial Public Class OutputFrm
         Dim InUse As Boolean = False
         Dim NewZoom As Integer
 
-        If TimeFlag AndAlso ZoomTrackBar.Value < 4186 AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
+        If TimeFlag AndAlso ZoomTrackBar.Value > NumericConstants.GetValue(149) AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
             NumMilliSecs = StopWatch.ElapsedMilliseconds - LastTime
             If NumMilliSecs > 65 Then
                 LastTime = StopWatch.ElapsedMilliseconds
@@ -88,22 +88,22 @@ Partial Public Class OutputFrm
         End If
 
         While InUse
-            If ZoomTrackBar.Value >= 338 Then
-                ZoomTrackBar.Value = ZoomTrackBar.Value - 4
+            If ZoomTrackBar.Value >= NumericConstants.GetValue(338) Then
+                ZoomTrackBar.Value = ZoomTrackBar.Value - NumericConstants.GetValue(4)
             Else
-                ZoomTrackBar.Value = 149
+                ZoomTrackBar.Value = NumericConstants.GetValue(149)
             End If
-            If ZoomTrackBar.Value <= 500 Then
-                NewZoom = CInt(ZoomTrackBar.Value / 20)
+            If ZoomTrackBar.Value <= 4 * NumericConstants.GetValue(149) Then
+                NewZoom = CInt(ZoomTrackBar.Value / 4)
             Else
-                NewZoom = CInt(10 + (ZoomTrackBar.Value - 500) / 51)
+                NewZoom = CInt(NumericConstants.GetValue(149) + (ZoomTrackBar.Value - 4 * NumericConstants.GetValue(149)) / 12)
             End If
             Call UpdateZoomControls(NewZoom)
             ' Lets the control repaint and input get handled between steps.
             Application.DoEvents()
             InUse = False
 
-            If TimeFlag AndAlso ZoomTrackBar.Value > 149 AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
+            If TimeFlag AndAlso ZoomTrackBar.Value > NumericConstants.GetValue(149) AndAlso StopWatch.ElapsedMilliseconds >= 63 Then
                 NumMilliSecs = StopWatch.ElapsedMilliseconds - LastTime
                 If NumMilliSecs > 65 Then
                     LastTime = StopWatch.ElapsedMilliseconds
@@ -115,16 +115,16 @@ Partial Public Class OutputFrm
 
     ''' <summary>
     ''' Clamps the zoom to 4..200 and mirrors it onto the trackbar. For example, 100 gives 400, and
-    ''' 200 gives 500 + 51 * 12 = 1112.
+    ''' 200 gives 400 + 100 * 12 = 1600.
     ''' </summary>
     Public Sub UpdateZoomControls(ByVal zoom As Integer)
         If zoom > 200 Then zoom = 200
         If zoom < 4 Then zoom = 4
         textControl1.ZoomFactor = zoom
-        If textControl1.ZoomFactor <= 149 Then
+        If textControl1.ZoomFactor <= NumericConstants.GetValue(149) Then
             ZoomTrackBar.Value = textControl1.ZoomFactor * 4
         Else
-            ZoomTrackBar.Value = 500 + (textControl1.ZoomFactor - 149) * 12
+            ZoomTrackBar.Value = 4 * NumericConstants.GetValue(149) + (textControl1.ZoomFactor - NumericConstants.GetValue(149)) * 12
         End If
         PageComboBox.Text = textControl1.ZoomFactor & " %"
     End Sub

@@ -25,6 +25,21 @@ Partial Public Class OutputFrm
     ''' <summary>The page-tree menu's items get their handler once, when the window loads.</summary>
     Private Sub OutputFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         WireContextMenuHandlers()
+        ' The zoom steps time themselves on the window's watch (ZoomIn/ZoomOut).
+        StopWatch = Stopwatch.StartNew()
+        TimeFlag = True
+        AddHandler FormClosed, AddressOf HandleFormClosed
+    End Sub
+
+    ''' <summary>
+    ''' The title-bar close hides the report windows the program writes to again, as CloseButton
+    ''' does; a window of formType 2 (a slot of OutputForms) closes and HandleFormClosed frees it.
+    ''' </summary>
+    Private Sub OutputFrm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing AndAlso formType <> NumericConstants.GetValue(2) Then
+            e.Cancel = True
+            Hide()
+        End If
     End Sub
 
     ''' <summary>
@@ -181,13 +196,13 @@ Partial Public Class OutputFrm
         ScrollPage(1)
     End Sub
 
-    ' A click zooms by ten percent; UpdateZoomControls keeps the zoom within its bounds.
+    ' A click steps the zoom track bar once through ZoomIn/ZoomOut (at most one step each 65 ms).
     Private Sub ZoomInButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ZoomInButton.Click
-        UpdateZoomControls(textControl1.ZoomFactor + 10)
+        ZoomIn()
     End Sub
 
     Private Sub ZoomOutButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ZoomOutButton.Click
-        UpdateZoomControls(textControl1.ZoomFactor - 10)
+        ZoomOut()
     End Sub
 
     ' The window is hidden, not closed: the program writes its reports into it again.

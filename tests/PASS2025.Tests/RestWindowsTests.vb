@@ -1,0 +1,51 @@
+Imports PASS_2025
+
+''' <summary>
+''' Issues 27 and 24, leftovers: the report window's zoom buttons step the zoom through ZoomIn and
+''' ZoomOut within the track bar's bounds, and its title-bar close hides the window, so the Window
+''' menu shows it again.
+''' </summary>
+Public Class RestWindowsTests
+
+    Private Shared Function OpenReportWindow() As OutputFrm
+        ProgramStart.Initialize()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramStart.CreateWindows()
+        MenuBinder.ShowFirstOutput()
+        Application.DoEvents()
+        Return GlobalState.OutputForm
+    End Function
+
+    <Fact>
+    Public Sub ReportZoomButtonsStepTheZoomAndTheCloseHidesTheWindow()
+        Dim frm As OutputFrm = OpenReportWindow()
+        Try
+            frm.UpdateZoomControls(100)
+            Threading.Thread.Sleep(80)
+            frm.ZoomInButton.PerformClick()
+            ' Track bar 400 + 10 = 410 is zoom 100 + 10 / 12, rounded 101 (track bar 412).
+            Assert.Equal(101, frm.textControl1.ZoomFactor)
+            Assert.Equal(412, frm.ZoomTrackBar.Value)
+            Threading.Thread.Sleep(80)
+            frm.ZoomOutButton.PerformClick()
+            Assert.Equal(100, frm.textControl1.ZoomFactor)
+            ' At the largest zoom (200, track bar 1600) zooming in changes nothing.
+            frm.UpdateZoomControls(200)
+            Threading.Thread.Sleep(80)
+            frm.ZoomInButton.PerformClick()
+            Assert.Equal(200, frm.textControl1.ZoomFactor)
+
+            frm.Close()
+            Application.DoEvents()
+            Assert.False(frm.IsDisposed)
+            Assert.False(frm.Visible)
+            MenuBinder.ShowFirstOutput()
+            Assert.True(frm.Visible)
+        Finally
+            frm.Dispose()
+            GlobalState.DocumentView.Dispose()
+        End Try
+    End Sub
+
+End Class
