@@ -390,6 +390,9 @@ Partial Module PanelLayoutHelper
                 record.LeftEdge = record.LeftEdge2 + (cell Mod columns) * (record.Width + panel.ColumnGap)
                 record.CurrentOption = cell \ columns
                 cell += 1
+            ElseIf leftMargin > 0 Then
+                ' One column: the row starts at the layout's margin, as the grid's first column does.
+                record.LeftEdge = record.LeftEdge2
             End If
             panel.Items(index) = record
             If index > panel.NumItems Then panel.NumItems = index

@@ -48,4 +48,35 @@ Public Class RestWindowsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Procedure 298's screen lays a block out through LayoutPanelA with a margin (LeftEdge2): its
+    ''' rows start there, so their labels (BuildPanelRow puts them an indent further left) lie
+    ''' inside the panel.
+    ''' </summary>
+    <Fact>
+    Public Sub LayoutPanelAMarginPlacesTheRowsLabels()
+        ProgramStart.Initialize()
+        LicenseGate.CheckLicense()
+        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        GlobalState.Settings.SuppressShow = True
+        FormNavigator.OpenPanelForm(298)
+        Dim form As PanelFrm = GlobalState.PanelForms(298)
+        Try
+            Dim checkedRows As Integer = 0
+            For index As Integer = 1 To form.NumFields
+                With form.PanelObjects(index)
+                    If .ControlType Is Nothing OrElse .LeftEdge2 <= 0 Then Continue For
+                    Assert.Equal(.LeftEdge2, .LeftEdge)
+                    If form.Label1(index) Is Nothing Then Continue For
+                    Assert.Equal(.LeftEdge2 - ConstantTable2.ConstantHashValue(4), form.Label1(index).Left)
+                    Assert.True(form.Label1(index).Left >= 0)
+                    checkedRows += 1
+                End With
+            Next
+            Assert.True(checkedRows > 0)
+        Finally
+            form.Dispose()
+        End Try
+    End Sub
+
 End Class
