@@ -1767,7 +1767,7 @@ Module ConstantTable2
             Case 4139 : Return 14145 ' decided: ScreenLayout.vb:440 LayoutGridB style (stored as PlotSubType, which only rows of kinds 46..74 read, kinds no builder makes); only stored, distinct (band value)
             Case 4170 : Return 13060 ' decided: stored-only DataArray number: FormatCellWithValue value2 ToolbarBuilder.2.vb:269; distinct
             Case 4176 : Return 12109 ' decided: LayoutBuilder4.vb:1045,1175,1639,1642 BuildTypedButtonHeight value2; ScreenLayout.vb:252,346 BuildTypedButtonHeight value2; ToolbarBuilder.2.vb:1247,1250,1373,1376 BuildTypedButtonHeight value2; stored only (the item's DataArray), no slot, bound or size; distinct
-            Case 4186 : Return 1600 ' decided: OutputFrm.4.vb ZoomIn's upper bound of ZoomTrackBar, UpdateZoomControls' value for its largest zoom 200 (4 * CHV(149) + (200 - CHV(149)) * 12)
+            Case 4186 : Return 1600 ' decided: OutputFrm.4.vb ZoomIn's upper bound of ZoomTrackBar (its Maximum, OutputFrm.Designer.vb), UpdateZoomControls' value for its largest zoom 200 (4 * CHV(149) + (200 - CHV(149)) * 12)
             Case 4189 : Return 798 ' decided: ControlLayoutBuilder2.vb:212,464,720 ReportForm slot, <= formcount CHV(3176)=900 (ReDim ReportForm, ids 46..57); a residue-6 value under 900 that no other index holds
             Case 4193 : Return 9020 ' decided: LayoutBuilder4.vb:548 section-9 code, must be > CHV(2673); no procedure pinned, above every procedure id
             Case 4198 : Return 10147 ' decided: MenuBuilder.vb:346 BuildTypedButtonHeight value2; stored only in the item's DataArray; nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999

@@ -879,7 +879,7 @@ Partial Class OutputFrm
         '
         Me.ZoomTrackBar.AutoSize = False
         Me.ZoomTrackBar.Dock = System.Windows.Forms.DockStyle.Left
-        Me.ZoomTrackBar.Maximum = 10000
+        Me.ZoomTrackBar.Maximum = NumericConstants.GetValue(4186)
         Me.ZoomTrackBar.Minimum = 0
         Me.ZoomTrackBar.Name = "ZoomTrackBar"
         Me.ZoomTrackBar.Size = New System.Drawing.Size(140, 34)

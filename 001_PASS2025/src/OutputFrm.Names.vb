@@ -28,6 +28,7 @@ Partial Public Class OutputFrm
         ' The zoom steps time themselves on the window's watch (ZoomIn/ZoomOut).
         StopWatch = Stopwatch.StartNew()
         TimeFlag = True
+        UpdateZoomControls(textControl1.ZoomFactor)
         AddHandler FormClosed, AddressOf HandleFormClosed
     End Sub
 
