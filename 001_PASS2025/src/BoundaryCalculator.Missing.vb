@@ -262,7 +262,7 @@ Partial Module BoundaryCalculator
     End Sub
 
     ''' <summary>The name PrepareGraphSettings runs the plot under.</summary>
-    Public Sub CalculateGraph(ByVal plotInput As GSPlotInType, ByVal plot As GSPlotType, ByRef worker As BackgroundWorker)
+    Public Sub CalculateGraph(ByRef plotInput As GSPlotInType, ByRef plot As GSPlotType, ByRef worker As BackgroundWorker)
         qnn(plotInput, plot, worker)
     End Sub
 
@@ -273,7 +273,7 @@ Partial Module BoundaryCalculator
     ''' group is one line with a marker at every look. A cancelled worker stops before the file
     ''' is written.
     ''' </summary>
-    Public Sub qnn(ByVal plotInput As GSPlotInType, ByVal plot As GSPlotType, ByRef worker As BackgroundWorker)
+    Public Sub qnn(ByRef plotInput As GSPlotInType, ByRef plot As GSPlotType, ByRef worker As BackgroundWorker)
         Dim fileName As String = plotInput.SplineParameters.MetaFileName
         If String.IsNullOrEmpty(fileName) Then Exit Sub
 

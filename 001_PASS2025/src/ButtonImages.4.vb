@@ -210,7 +210,7 @@ Partial Module ButtonImages
 
 	End Sub
 
-	Public Sub ApplyLabelReplacements(ByRef Line As ChartModel.TextLineStructure, SpIn As ChartModel.SpInParmsType)
+	Public Sub ApplyLabelReplacements(ByRef Line As ChartModel.TextLineStructure, ByRef SpIn As ChartModel.SpInParmsType)
 
 		' The original is saved before any change, so RestoreOriginalText can undo it even when no
 		' replacement applies.

@@ -80,7 +80,7 @@ Partial Module ButtonImages
         linePen.Dispose()
     End Sub
 
-    Public Sub DrawRegressionLine(ByVal group As Integer, ByRef g As Graphics, ByVal stats As ChartModel.GroupAccumulator, ByVal plot As ChartModel.ScatterPlotType)
+    Public Sub DrawRegressionLine(ByVal group As Integer, ByRef g As Graphics, ByVal stats As ChartModel.GroupAccumulator, ByRef plot As ChartModel.ScatterPlotType)
         Dim xMin, xMax, yMin, yMax, y1, y2, x1, x2 As Double
         Dim px1, py1, px2, py2 As Integer
         xMin = plot.AxisTop.Ref.Minimum

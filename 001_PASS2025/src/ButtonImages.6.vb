@@ -5,7 +5,7 @@ Partial Module ButtonImages
 	''' fit or residual line, connecting lines, means, confidence bands, a smoother, or per-point
 	''' bars, lines, ticks and symbols. PlotArray is read from index 1 to ScatterType.PD.N.
 	''' </summary>
-	Public Sub DrawScatterPlot(ByVal PlotType As Integer, ByVal PlotArray() As ChartModel.PlotArrayType, ByVal ScatterType As ChartModel.ScatterPlotType, ByRef oGrDevGr As System.Drawing.Graphics, ByRef backgroundWorker1 As System.ComponentModel.BackgroundWorker)
+	Public Sub DrawScatterPlot(ByVal PlotType As Integer, ByVal PlotArray() As ChartModel.PlotArrayType, ByRef ScatterType As ChartModel.ScatterPlotType, ByRef oGrDevGr As System.Drawing.Graphics, ByRef backgroundWorker1 As System.ComponentModel.BackgroundWorker)
 
 		Dim IMJ(), SortX() As Integer
 		Dim YHAT() As Double

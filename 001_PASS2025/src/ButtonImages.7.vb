@@ -47,7 +47,7 @@ Partial Module ButtonImages
     ''' and Y through the left axis. Each value is first transformed by that axis's scale and log
     ''' base, then mapped by its intercept and slope.
     ''' </summary>
-    Public Sub DrawExtraSymbols(ByVal plot As ChartModel.ScatterPlotType, ByRef g As Graphics)
+    Public Sub DrawExtraSymbols(ByRef plot As ChartModel.ScatterPlotType, ByRef g As Graphics)
         Dim count As Integer
         Dim index As Integer
         count = plot.ExtraSymbols.NumRefs

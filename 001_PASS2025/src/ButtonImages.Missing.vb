@@ -817,7 +817,7 @@ Partial Module ButtonImages
     ''' individual values (s * sqrt(1 + 1/n + (x - xbar)^2 / Sxx)), any other kind for the mean
     ''' (without the 1), drawn with the plot's CLInd or CLMean line in the group's position.
     ''' </summary>
-    Public Sub DrawConfidenceBands(ByVal kind As Integer, ByVal group As Integer, ByVal stats As ChartModel.GroupAccumulator, ByRef g As Graphics, ByVal plot As ChartModel.ScatterPlotType)
+    Public Sub DrawConfidenceBands(ByVal kind As Integer, ByVal group As Integer, ByVal stats As ChartModel.GroupAccumulator, ByRef g As Graphics, ByRef plot As ChartModel.ScatterPlotType)
         Dim n As Double = stats.Count
         If n < 3 Then Exit Sub
         Dim xbar As Double = stats.SumX / n

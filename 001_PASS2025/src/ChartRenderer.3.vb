@@ -292,7 +292,7 @@ Partial Friend Module ChartRenderer
         Axes(ConstantTable2.ConstantHashValue(2)).Ref.Format.VarDataType = Labels.XVarDataType
     End Sub
 
-    Public Sub DrawExtraSymbols(ByVal Plot As BoundaryCalculator.GSPlotType, ByRef g As Graphics)
+    Public Sub DrawExtraSymbols(ByRef Plot As BoundaryCalculator.GSPlotType, ByRef g As Graphics)
         Dim I As Integer
 
         For I = ConstantTable2.ConstantHashValue(1) To Plot.ExtraSymbols.NumRefs Step ConstantTable2.ConstantHashValue(1)

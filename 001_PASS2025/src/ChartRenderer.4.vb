@@ -4,7 +4,7 @@ Partial Friend Module ChartRenderer
     ''' Draws a drop line from each data point to baseLine. Points above the Axis(0) range still
     ''' produce a zero-length segment on baseLine. Points below it draw nothing.
     ''' </summary>
-    Public Sub DrawAxisSegments(count As Integer, xValues() As Double, yValues() As Double, lineStyle As LineStructure, plot As BoundaryCalculator.GSPlotType, ByRef SpecialG As Graphics)
+    Public Sub DrawAxisSegments(count As Integer, xValues() As Double, yValues() As Double, lineStyle As LineStructure, ByRef plot As BoundaryCalculator.GSPlotType, ByRef SpecialG As Graphics)
         Dim e, bwidth, baseLine, lineX, lineY As Integer
         Dim leftEdge, topEdge, rightEdge As Integer
         Dim startPixel, endPixel, refStartPixel, refEndPixel As Integer
@@ -149,7 +149,7 @@ Partial Friend Module ChartRenderer
     ''' A point below the range gets the full span from upperLine - bwidth to lowerLine + bwidth. A
     ''' point above the range draws nothing.
     ''' </summary>
-    Public Sub DrawAxisTicks(count As Integer, xValues() As Double, yValues() As Double, lineStyle As LineStructure, plot As BoundaryCalculator.GSPlotType, ByRef SpecialG As Graphics)
+    Public Sub DrawAxisTicks(count As Integer, xValues() As Double, yValues() As Double, lineStyle As LineStructure, ByRef plot As BoundaryCalculator.GSPlotType, ByRef SpecialG As Graphics)
         Dim e, bwidth, lowerLine, upperLine, lineX, lineY As Integer
         Dim leftEdge, topEdge As Integer
         Dim startPixel, endPixel, refStartPixel, refEndPixel As Integer

@@ -132,7 +132,7 @@ Partial Module ChartRenderer
     ''' Vertical borders use the transformed Y values from axis 0. Horizontal borders use the X
     ''' values from axis ConstantHashValue(12).
     ''' </summary>
-    Public Sub DrawBorderPlots(ByVal plot As BoundaryCalculator.GSPlotType, ByVal points() As PlotArrayType, ByRef g As Graphics)
+    Public Sub DrawBorderPlots(ByRef plot As BoundaryCalculator.GSPlotType, ByVal points() As PlotArrayType, ByRef g As Graphics)
         ' The arrays are 1-based with N + 1 elements, matching points(1 To N).
         Dim xValues As Double() = New Double(plot.PD.N) {}
         Dim yValues As Double() = New Double(plot.PD.N) {}
@@ -311,7 +311,7 @@ Partial Module ChartRenderer
     ''' Draws nothing when ShowLegend is 0. Otherwise the fill goes first, then the frame, then the
     ''' titles and entries, so later layers paint over earlier ones.
     ''' </summary>
-    Public Sub DrawLegend(ByVal plot As BoundaryCalculator.GSPlotType, ByRef g As Graphics)
+    Public Sub DrawLegend(ByRef plot As BoundaryCalculator.GSPlotType, ByRef g As Graphics)
         Dim legendLeft As Integer
         Dim legendRight As Integer
         Dim legendBottom As Integer

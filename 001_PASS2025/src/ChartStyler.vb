@@ -1333,14 +1333,14 @@ Partial Module ChartStyler
                     SPIN.Labels.TitleLineTwo += .TitleAddText
                     Select Case .PlotSubType
                         Case 0
-                            ' NumPlots advances for every scatter plot, interactive or not. In the
-                            ' interactive branch it also indexes the new file name.
+                            ' NumPlots advances for every scatter plot, interactive or not, and
+                            ' indexes the new file name RunPlotWorker draws into.
                             .NumPlots += ConstantTable2.ConstantHashValue(1)
+                            ReDim Preserve ChartData.FileNames(ChartData.NumPlots + ConstantTable2.ConstantHashValue(1) - 1)
+                            .FileNames(.NumPlots) = FileAndDialogHelper.GenerateUniqueFileName(StringTable.GetString(2020065) & CStr(CInt(.ProcIDNum)), StringTable.GetString(2020054))
+                            SPIN.MetaFileName = .FileNames(.NumPlots)
                             If SPIN.EditInteractive <> 0 Then
-                                .FileNames(.NumPlots) = FileAndDialogHelper.GenerateUniqueFileName(StringTable.GetString(2020065) & CStr(CInt(.ProcIDNum)), StringTable.GetString(2020054))
-                                SPIN.MetaFileName = .FileNames(.NumPlots)
                                 SPIN.FormType = ConstantTable2.ConstantHashValue(18)
-                                ReDim Preserve ChartData.FileNames(ChartData.NumPlots + ConstantTable2.ConstantHashValue(1) - 1)
                                 RichTextFormatter.InsertTaggedText(Panel.RichTextBox_Notes, StringTable.GetString(2020037) & CStr(.NumPlots))
                                 ' The dialog gets deep copies, so edits made inside it do not
                                 ' reach the SPIN and PlotData passed to RunPlotWorker below. Only

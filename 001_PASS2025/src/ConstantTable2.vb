@@ -2319,6 +2319,7 @@ Module ConstantTable2
             Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
             Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
             Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
+            Case 344 : Return 41.6 ' decided: ArgumentPacker.vb:431-432 ComputePictureSize's default limit of a report picture's height and width, in its ToLogical units (pixels / 15 twips per pixel): the usable width of a Letter page with 1-inch margins, 6.5 in = 624 px at 96 dpi; a larger picture is scaled down to it
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
             Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400

@@ -313,7 +313,7 @@ Friend Module GroupSeqReportWriters
             Dim parms As New ChartModel.SpInParmsType
             parms.PlotSubType = p + 1
             parms.NumRows = points.Count
-            parms.MetaFileName = IO.Path.Combine(IO.Path.GetTempPath(), "gsplot" & CStr(names.Count + 1) & ".wmf")
+            parms.MetaFileName = IO.Path.Combine(IO.Path.GetTempPath(), "gsplot" & CStr(names.Count + 1) & ".png")
             If setDirections IsNot Nothing Then setDirections(parms, looks)
             Dim data() As ChartModel.PlotArrayType = points.ToArray()
             Dim inString As String = ""

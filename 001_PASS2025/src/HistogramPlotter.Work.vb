@@ -119,7 +119,7 @@ Partial Friend Module HistogramPlotter
     ''' equal bins over the data limits' Y range, one bar series per group, and writes the picture
     ''' to scatterPlot.SPL.MetaFileName. A cancelled worker stops before the file is written.
     ''' </summary>
-    Public Sub HistWork(ByVal scatterPlot As ChartModel.ScatterPlotInType, ByVal histogram As HistogramType, ByRef worker As BackgroundWorker)
+    Public Sub HistWork(ByRef scatterPlot As ChartModel.ScatterPlotInType, ByVal histogram As HistogramType, ByRef worker As BackgroundWorker)
         Dim fileName As String = scatterPlot.SPL.MetaFileName
         If String.IsNullOrEmpty(fileName) Then Exit Sub
         Dim points() As ChartModel.PlotArrayType = PlotDrawingHelpers.CopyPlotPoints()

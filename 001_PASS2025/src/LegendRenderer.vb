@@ -57,7 +57,7 @@ Partial Friend Module LegendRenderer
 
     End Sub
 
-    Public Sub DrawLegend(ByVal plot As ChartModel.ScatterPlotType, ByRef g As Graphics)
+    Public Sub DrawLegend(ByRef plot As ChartModel.ScatterPlotType, ByRef g As Graphics)
         With plot.Legend
             Dim legendRight As Integer
             Dim legendBottom As Integer

@@ -287,7 +287,7 @@ Partial Module PlotDrawing
     ''' Draws every active border plot around the scatter plot. Only Active values 1 and 2 draw. The
     ''' defaults set Active to 0, which skips the plot.
     ''' </summary>
-    Public Sub RenderScatterPlot(scatter As ChartModel.ScatterPlotType, points() As ChartModel.PlotArrayType, ByRef g As Graphics)
+    Public Sub RenderScatterPlot(ByRef scatter As ChartModel.ScatterPlotType, points() As ChartModel.PlotArrayType, ByRef g As Graphics)
         Dim xValues() As Double
         Dim xOrder() As Integer
         Dim yValues() As Double

@@ -343,7 +343,7 @@ Module PlotDrawingHelpers
     ''' is laid out (LayoutPlotAxes), the points, lines and bars drawn (DrawScatterPlot), then the
     ''' border plots (RenderScatterPlot). A cancelled worker stops before the file is written.
     ''' </summary>
-    Public Sub RenderPlot(ByVal plotIn As ChartModel.ScatterPlotInType, ByVal plot As ChartModel.ScatterPlotType, ByRef worker As BackgroundWorker)
+    Public Sub RenderPlot(ByRef plotIn As ChartModel.ScatterPlotInType, ByRef plot As ChartModel.ScatterPlotType, ByRef worker As BackgroundWorker)
         Dim fileName As String = plotIn.SPL.MetaFileName
         If String.IsNullOrEmpty(fileName) Then Exit Sub
         Dim points() As ChartModel.PlotArrayType = CopyPlotPoints()
