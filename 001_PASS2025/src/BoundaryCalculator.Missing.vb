@@ -271,7 +271,11 @@ Partial Module BoundaryCalculator
     ''' information, Y the boundary, Group the boundary line) and writes it to the input's
     ''' MetaFileName, which the window then shows through ChartRenderer.LoadImagePreview. Each
     ''' group is one line with a marker at every look. A cancelled worker stops before the file
-    ''' is written.
+    ''' is written. The plot settings the format dialogs change are honoured: a boundary line
+    ''' takes the colour and width of its line (groups 1 to 4 as BuildBoundaryPlots numbers them:
+    ''' LineEff1, LineFut1, LineEff2, LineFut2), the ticks those of the major tick marks of the
+    ''' left (Axis(0)) and bottom (Axis(2)) axes. A line or tick mark not set up keeps the plain
+    ''' look (palette colour, 2 pixels; black ticks of 4 pixels outside).
     ''' </summary>
     Public Sub qnn(ByRef plotInput As GSPlotInType, ByRef plot As GSPlotType, ByRef worker As BackgroundWorker)
         Dim fileName As String = plotInput.SplineParameters.MetaFileName
@@ -307,6 +311,9 @@ Partial Module BoundaryCalculator
         If worker IsNot Nothing AndAlso worker.CancellationPending Then Exit Sub
 
         Dim palette() As Color = {Color.Blue, Color.Red, Color.Green, Color.DarkOrange, Color.Purple, Color.Teal, Color.Brown, Color.Black}
+        Dim boundaryLines() As ChartModel.LineType = {plot.LineEff1, plot.LineFut1, plot.LineEff2, plot.LineFut2}
+        Dim yTick As ChartModel.TickmarkStructure = AxisTick(plot, 0)
+        Dim xTick As ChartModel.TickmarkStructure = AxisTick(plot, 2)
         Const width As Integer = 640, height As Integer = 480
         Const left As Integer = 60, right As Integer = 20, top As Integer = 30, bottom As Integer = 50
         Dim plotWidth As Single = width - left - right
@@ -322,15 +329,20 @@ Partial Module BoundaryCalculator
                 Using font As New Font(FontFamily.GenericSansSerif, 8.0F)
                     ' Axes with five ticks each.
                     g.DrawRectangle(Pens.Black, left, top, plotWidth, plotHeight)
-                    For t As Integer = 0 To 4
-                        Dim xv As Double = xMin + (xMax - xMin) * t / 4
-                        Dim yv As Double = yMin + (yMax - yMin) * t / 4
-                        Dim xs As Single = toX(xv), ys As Single = toY(yv)
-                        g.DrawLine(Pens.Black, xs, top + plotHeight, xs, top + plotHeight + 4)
-                        g.DrawString(xv.ToString("0.###"), font, Brushes.Black, xs - 12, top + plotHeight + 6)
-                        g.DrawLine(Pens.Black, left - 4, ys, left, ys)
-                        g.DrawString(yv.ToString("0.##"), font, Brushes.Black, 4, ys - 6)
-                    Next t
+                    Dim xa As Integer, xb As Integer, ya As Integer, yb As Integer
+                    TickExtent(xTick, xa, xb)
+                    TickExtent(yTick, ya, yb)
+                    Using xPen As Pen = TickPen(xTick), yPen As Pen = TickPen(yTick)
+                        For t As Integer = 0 To 4
+                            Dim xv As Double = xMin + (xMax - xMin) * t / 4
+                            Dim yv As Double = yMin + (yMax - yMin) * t / 4
+                            Dim xs As Single = toX(xv), ys As Single = toY(yv)
+                            g.DrawLine(xPen, xs, top + plotHeight - xa, xs, top + plotHeight + xb)
+                            g.DrawString(xv.ToString("0.###"), font, Brushes.Black, xs - 12, top + plotHeight + 6)
+                            g.DrawLine(yPen, left - yb, ys, left + ya, ys)
+                            g.DrawString(yv.ToString("0.##"), font, Brushes.Black, 4, ys - 6)
+                        Next t
+                    End Using
                     Using zeroPen As New Pen(Color.Gray)
                         zeroPen.DashStyle = DashStyle.Dash
                         g.DrawLine(zeroPen, left, toY(0), left + plotWidth, toY(0))
@@ -344,7 +356,7 @@ Partial Module BoundaryCalculator
                         For i As Integer = 0 To points.Count - 1
                             screen(i) = New PointF(toX(points(i).X), toY(points(i).Y))
                         Next i
-                        Using pen As New Pen(palette(index Mod palette.Length), 2.0F)
+                        Using pen As Pen = BoundaryPen(boundaryLines, pair.Key, palette(index Mod palette.Length))
                             If screen.Length > 1 Then g.DrawLines(pen, screen)
                             For Each p As PointF In screen
                                 g.FillEllipse(pen.Brush, p.X - 3, p.Y - 3, 6, 6)
@@ -359,6 +371,41 @@ Partial Module BoundaryCalculator
             picture.Save(fileName, Imaging.ImageFormat.Png)
         End Using
     End Sub
+
+    ''' <summary>The major tick marks of plot axis i, or an inactive record when the axes are not set up.</summary>
+    Private Function AxisTick(ByRef plot As GSPlotType, ByVal i As Integer) As ChartModel.TickmarkStructure
+        If plot.Axis Is Nothing OrElse i > plot.Axis.GetUpperBound(0) Then Return New ChartModel.TickmarkStructure
+        Return plot.Axis(i).TickMajor
+    End Function
+
+    ''' <summary>
+    ''' How far a tick mark reaches inside (inner) and outside (outer) the axis line: position 0
+    ''' outside, 1 inside, any other across, as the tick-mark dialog's preview draws it.
+    ''' </summary>
+    Private Sub TickExtent(ByRef tick As ChartModel.TickmarkStructure, ByRef inner As Integer, ByRef outer As Integer)
+        If tick.Active = 0 Then inner = 0 : outer = 4 : Exit Sub
+        Select Case tick.Position
+            Case 0 : inner = 0 : outer = tick.Length
+            Case 1 : inner = tick.Length : outer = 0
+            Case Else : inner = tick.Length \ 2 : outer = tick.Length - tick.Length \ 2
+        End Select
+    End Sub
+
+    Private Function TickPen(ByRef tick As ChartModel.TickmarkStructure) As Pen
+        If tick.Active = 0 Then Return New Pen(Color.Black)
+        Return New Pen(tick.TickFill.SolidColor, Math.Max(1, tick.Width))
+    End Function
+
+    ''' <summary>The pen of boundary group (1 to 4): its line's first group when set up, else the plain pen.</summary>
+    Private Function BoundaryPen(ByVal lines() As ChartModel.LineType, ByVal group As Integer, ByVal plain As Color) As Pen
+        If group >= 1 AndAlso group <= lines.Length Then
+            Dim lg As ChartModel.LineGroupsStructure = lines(group - 1).Line
+            If lg.Active <> 0 AndAlso lg.Group IsNot Nothing AndAlso lg.Group.Length > 0 Then
+                Return New Pen(lg.Group(0).Fill.SolidColor, Math.Max(1, lg.Group(0).Style.Width))
+            End If
+        End If
+        Return New Pen(plain, 2.0F)
+    End Function
 
 #End Region
 
@@ -445,10 +492,20 @@ Partial Module BoundaryCalculator
         ''' <summary>
         ''' The reader of a short (older) settings line, which holds no plot settings of its own:
         ''' the structure keeps the values it has, and the group-sequential parameters take the
-        ''' plot's subtype as their plot type.
+        ''' plot's subtype as their plot type. A structure not set up yet (no axes: a window opened
+        ''' without plot settings) gets the starting values the full read starts from.
         ''' </summary>
         Private Sub GSPlotSubString_R(ByVal subType As Integer, ByRef GSPT As ChartRenderer.SPL_GSType)
             GSPT.GSPlotType = subType
+            If Axis Is Nothing Then
+                ChartRenderer.ResetAxisParams(3, Axis)
+                ReDim GridLine1(1)
+                ReDim GridLine2(1)
+                Legend.InitMargins()
+                Labs.ResetTitles()
+                PD.AllocateArrays()
+                Meta.AllocateArrays()
+            End If
         End Sub
 
     End Structure

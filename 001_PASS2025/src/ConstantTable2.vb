@@ -1506,6 +1506,7 @@ Module ConstantTable2
             Case 3454 : Return 774 ' decided: ControlLayoutBuilder2.vb:186,445,701 ReportForm slot, <= formcount CHV(3176)=900 (ReDim ReportForm, ids 46..57); a residue-6 value under 900 that no other index holds; PanelBuilder2.vb:1429 BuildButtonBasic value1, stored
             Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3460 : Return 13046 ' decided: LayoutPanel style ToolbarBuilder.2.vb:229: style number stored as PlotSubType of each laid-out item (PanelFrm.3.vb:1184,1195 read it only for row kinds 61/74, which PanelState never builds); distinct
+            Case 3492 : Return -2 ' decided: ChartModel.vb:5812,5857,5904 ButtonImages.8.vb:117 the symbol code that stands for the pattern-filled symbol (drawn as shape CHV(161)); only compared with = against symbol codes, so a value no shape code takes (shape codes are 0 and up)
             Case 3507 : Return 16056 ' decided: ControlFactory.vb:135 BuildTypedButtonHeight value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3508 : Return 16057 ' decided: ButtonSetLoader.11.vb:318 BuildButtonBasic value1; ControlFactory.vb:136 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3509 : Return 16058 ' decided: ButtonSetLoader.11.vb:316 BuildButtonBasic value1; ControlFactory.vb:140,321,478,625,768 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)

@@ -146,7 +146,7 @@ Partial Public Class GSPlotFrm
         input = CType(CType(e.Argument(1), BoundaryCalculator.GSPlotInType).Clone(), BoundaryCalculator.GSPlotInType)
 
         _xMax = settings.Axis(1).Ref.Minimum
-        _xMin = settings.Axis(12).Ref.Minimum
+        _xMin = settings.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Minimum
 
         ' qnn receives a local copy of Worker, and whatever that local holds afterwards is written
         ' back to Worker.
@@ -161,7 +161,7 @@ Partial Public Class GSPlotFrm
         ' A cancelled run neither loads the preview nor counts toward _refreshCount.
         If Not e.Cancelled Then
 
-            If Not IsPictureEnabled Then
+            If IsPictureEnabled Then
 
                 ' A minimized window skips loading the preview.
                 If Me.WindowState <> FormWindowState.Minimized Then

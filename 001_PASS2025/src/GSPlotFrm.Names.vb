@@ -56,6 +56,22 @@ Partial Public Class GSPlotFrm
     End Sub
 
     ''' <summary>
+    ''' The window's start: the plot settings are read from the input's settings text (as Open
+    ''' reads an .sps file), the option pages are gathered and the lists filled; from then on
+    ''' (IsPictureEnabled) a change redraws the preview, and the first picture is drawn.
+    ''' </summary>
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        PlotSettings.PlotSubType = _plotInput.SplineParameters.PlotSubType
+        PlotSettings.LoadFields(If(_plotInput.InString, ""), _plotInput.SplineParameters.GSParms)
+        WireUpControls()
+        _isLoading = 1
+        oov()
+        _isLoading = 0
+        IsPictureEnabled = True
+        StartBackgroundUpdate()
+    End Sub
+
+    ''' <summary>
     ''' A value the user changed: the form counts as changed and the preview is redrawn. Changes
     ''' made while the lists load (_isLoading) are the form's own and start nothing.
     ''' </summary>

@@ -47,4 +47,74 @@ Public Class PlotChainTests
         Assert.Equal(parms.MetaFileName, tc.Images.Last().FileName)
     End Sub
 
+    ''' <summary>
+    ''' The group-sequential plot window draws the plot it was opened with, and a line format and a
+    ''' tick-mark format handed back by the format dialogs (the form fields PlotStyleSetters sets,
+    ''' then GhostReset for the chosen element) redraw it in the new colour.
+    ''' </summary>
+    <Fact>
+    Public Sub GSPlotWindowRedrawsWithTheFormatDialogsSettings()
+        StartBehindTheGate()
+        Dim form As GSPlotFrm = FormRegistry.AppState.GSPlotForm
+        Dim data(2) As ChartModel.PlotArrayType
+        Dim bounds() As Double = {3.471, 2.454, 2.004}
+        For s As Integer = 0 To 2
+            data(s).XValue = s + 1 : data(s).YValue = bounds(s) : data(s).Group = 1 : data(s).Row = s + 1
+        Next
+        form._plotInput.XYData = data
+        form._plotInput.SplineParameters.PlotSubType = 1
+        form._plotInput.InString = ""
+        Try
+            form.Show()
+            Dim first As Image = WaitForPicture(form, Nothing)
+            Assert.Equal(0, CountPixels(first, Color.Magenta))
+
+            ' Line format of the efficacy boundary (element 1 + 48): magenta, 4 pixels.
+            ButtonImages.SetLineGroups(0, 0, 0, 0, 0, 4, Color.Magenta, form.LineGroups)
+            form.ResetMode = 0
+            form.SelectedElement = ConstantTable2.ConstantHashValue(1) + 48
+            form.GhostReset()
+            Dim second As Image = WaitForPicture(form, first)
+            Assert.True(CountPixels(second, Color.Magenta) > 100)
+
+            ' Major ticks of the left axis (element 84 + 0): 12 pixels across the axis, red.
+            Dim tick As New ChartModel.TickmarkStructure
+            tick.Active = 1 : tick.Length = 12 : tick.Width = 2 : tick.Position = 2
+            ButtonImages.FillFillDefaults(tick.TickFill, Color.Red)
+            form.TickmarkStyle = tick
+            form.SelectedElement = ConstantTable2.ConstantHashValue(84)
+            form.GhostReset()
+            Dim third As Image = WaitForPicture(form, second)
+            Assert.Equal(0, CountPixels(second, Color.Red))
+            ' The ticks now reach 6 pixels into the plot area (its left edge is at x = 60), where
+            ' the plain ticks (outside only) draw nothing.
+            Assert.True(CountPixels(third, Color.Red, 61, 66) > 0)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    Private Shared Function WaitForPicture(ByVal form As GSPlotFrm, ByVal previous As Image) As Image
+        Dim until As Date = Date.Now.AddSeconds(10)
+        While (form.PlotPictureBox.Image Is Nothing OrElse form.PlotPictureBox.Image Is previous) AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.NotNull(form.PlotPictureBox.Image)
+        Assert.NotSame(previous, form.PlotPictureBox.Image)
+        Return form.PlotPictureBox.Image
+    End Function
+
+    Private Shared Function CountPixels(ByVal picture As Image, ByVal colour As Color, Optional ByVal fromX As Integer = 0, Optional ByVal toX As Integer = Integer.MaxValue) As Integer
+        Dim count As Integer
+        Using bmp As New Bitmap(picture)
+            For y As Integer = 0 To bmp.Height - 1
+                For x As Integer = fromX To Math.Min(toX, bmp.Width - 1)
+                    If bmp.GetPixel(x, y).ToArgb = colour.ToArgb Then count += 1
+                Next
+            Next
+        End Using
+        Return count
+    End Function
+
 End Class
