@@ -45,6 +45,23 @@ Partial Public Class HistogramFrm
         StartBackgroundWork()
     End Sub
 
+    ''' <summary>
+    ''' The window's start: the picture file is named when the caller named none (as the GS plot
+    ''' window's input is prepared), the histogram model is built, the option pages gathered;
+    ''' from then on (IsInitializing) a change redraws the picture, and the first one is drawn. An
+    ''' input without data of its own (GraphicsInitType 1) gets its example data once.
+    ''' </summary>
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        If FileAndDialogHelper.StringLength(ScatterPlot.SPL.MetaFileName) = 0 Then
+            ScatterPlot.SPL.MetaFileName = IO.Path.Combine(IO.Path.GetTempPath(), "histogram_" & Guid.NewGuid().ToString("N") & ".png")
+        End If
+        HistogramPlotter.BuildHistogram(AxisIndex, Histogram)
+        HookButtonEvents()
+        If ScatterPlot.SPL.GraphicsInitType = 1 Then Decimals = 1
+        IsInitializing = True
+        DoPrintDefinitions()
+    End Sub
+
     Private Sub DoValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         SettingChanged()
     End Sub

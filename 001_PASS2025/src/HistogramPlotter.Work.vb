@@ -17,8 +17,8 @@ Partial Friend Module HistogramPlotter
     ''' <summary>
     ''' Puts the histogram model into its starting state for the axis axisIndex: the data list, the
     ''' legend and the two border plots in their default order, one comment line, and as many
-    ''' symbol groups as the data limits have groups (at least one). Titles and symbols that are
-    ''' already set are kept.
+    ''' symbol groups as the data limits have groups (at least one); the comment line starts
+    ''' empty. Titles and symbols that are already set are kept.
     ''' </summary>
     Public Sub BuildHistogram(ByVal axisIndex As Integer, ByRef histogram As HistogramType)
         With histogram
@@ -36,6 +36,7 @@ Partial Friend Module HistogramPlotter
             Next
             If .Labs.Comments Is Nothing Then
                 ReDim .Labs.Comments(1)
+                .Labs.Comments(1).Text = ""
                 .Labs.NumComments = 1
             End If
             Dim groups As Integer = Math.Max(.DataLimits.NumGroups, 1)

@@ -94,6 +94,25 @@ Public Class PlotChainTests
         End Try
     End Sub
 
+    ''' <summary>The histogram window draws its picture when it opens (its example data here).</summary>
+    <Fact>
+    Public Sub HistogramWindowDrawsItsPicture()
+        StartBehindTheGate()
+        Dim form As New HistogramFrm
+        form.ScatterPlot.SPL.GraphicsInitType = 1
+        Try
+            form.Show()
+            Dim until As Date = Date.Now.AddSeconds(10)
+            While form.HistogramPictureBox68.Image Is Nothing AndAlso Date.Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.NotNull(form.HistogramPictureBox68.Image)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
     Private Shared Function WaitForPicture(ByVal form As GSPlotFrm, ByVal previous As Image) As Image
         Dim until As Date = Date.Now.AddSeconds(10)
         While (form.PlotPictureBox.Image Is Nothing OrElse form.PlotPictureBox.Image Is previous) AndAlso Date.Now < until
