@@ -1506,6 +1506,7 @@ Module ConstantTable2
             Case 3454 : Return 774 ' decided: ControlLayoutBuilder2.vb:186,445,701 ReportForm slot, <= formcount CHV(3176)=900 (ReDim ReportForm, ids 46..57); a residue-6 value under 900 that no other index holds; PanelBuilder2.vb:1429 BuildButtonBasic value1, stored
             Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3460 : Return 13046 ' decided: LayoutPanel style ToolbarBuilder.2.vb:229: style number stored as PlotSubType of each laid-out item (PanelFrm.3.vb:1184,1195 read it only for row kinds 61/74, which PanelState never builds); distinct
+            Case 3492 : Return -2 ' decided: ChartModel.vb:5812,5857,5904 ButtonImages.8.vb:117 the symbol code that stands for the pattern-filled symbol (drawn as shape CHV(161)); only compared with = against symbol codes, so a value no shape code takes (shape codes are 0 and up)
             Case 3507 : Return 16056 ' decided: ControlFactory.vb:135 BuildTypedButtonHeight value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3508 : Return 16057 ' decided: ButtonSetLoader.11.vb:318 BuildButtonBasic value1; ControlFactory.vb:136 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3509 : Return 16058 ' decided: ButtonSetLoader.11.vb:316 BuildButtonBasic value1; ControlFactory.vb:140,321,478,625,768 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
@@ -2332,6 +2333,7 @@ Module ConstantTable2
             Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
             Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
             Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
+            Case 344 : Return 41.6 ' decided: ArgumentPacker.vb:431-432 ComputePictureSize's default limit of a report picture's height and width, in its ToLogical units (pixels / 15 twips per pixel): the usable width of a Letter page with 1-inch margins, 6.5 in = 624 px at 96 dpi; a larger picture is scaled down to it
             Case 409 : Return 1.0E-10 ' decided: ApproximationMath.5.vb:179,180 cap on the bisection tolerance of IterateToTolerance (the inverse incomplete beta under EvaluateRegionA's t quantile), so a loose global tolerance still gives a t quantile to 1E-10; also the small positive lower end of the BrentMinimize brackets Interpolation.vb:454 and ProbabilityFunctions2.vb:1312
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)

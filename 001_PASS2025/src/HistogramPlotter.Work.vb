@@ -17,8 +17,8 @@ Partial Friend Module HistogramPlotter
     ''' <summary>
     ''' Puts the histogram model into its starting state for the axis axisIndex: the data list, the
     ''' legend and the two border plots in their default order, one comment line, and as many
-    ''' symbol groups as the data limits have groups (at least one). Titles and symbols that are
-    ''' already set are kept.
+    ''' symbol groups as the data limits have groups (at least one); the comment line starts
+    ''' empty. Titles and symbols that are already set are kept.
     ''' </summary>
     Public Sub BuildHistogram(ByVal axisIndex As Integer, ByRef histogram As HistogramType)
         With histogram
@@ -36,6 +36,7 @@ Partial Friend Module HistogramPlotter
             Next
             If .Labs.Comments Is Nothing Then
                 ReDim .Labs.Comments(1)
+                .Labs.Comments(1).Text = ""
                 .Labs.NumComments = 1
             End If
             Dim groups As Integer = Math.Max(.DataLimits.NumGroups, 1)
@@ -119,7 +120,7 @@ Partial Friend Module HistogramPlotter
     ''' equal bins over the data limits' Y range, one bar series per group, and writes the picture
     ''' to scatterPlot.SPL.MetaFileName. A cancelled worker stops before the file is written.
     ''' </summary>
-    Public Sub HistWork(ByVal scatterPlot As ChartModel.ScatterPlotInType, ByVal histogram As HistogramType, ByRef worker As BackgroundWorker)
+    Public Sub HistWork(ByRef scatterPlot As ChartModel.ScatterPlotInType, ByVal histogram As HistogramType, ByRef worker As BackgroundWorker)
         Dim fileName As String = scatterPlot.SPL.MetaFileName
         If String.IsNullOrEmpty(fileName) Then Exit Sub
         Dim points() As ChartModel.PlotArrayType = PlotDrawingHelpers.CopyPlotPoints()
