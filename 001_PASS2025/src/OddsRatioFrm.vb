@@ -1,8 +1,10 @@
 ''' <summary>
 ''' Proportions - 2 Sample, the Tools window FormNavigator.OpenPanelForm shows under id
 ''' ConstantHashValue(28): two proportions P1 and P2 converted to the difference P2 - P1, the ratio
-''' P2 / P1 and the odds ratio [P2 / (1 - P2)] / [P1 / (1 - P1)]. An entry that is not a proportion
-''' strictly between 0 and 1 is shown in red and leaves the results empty.
+''' P2 / P1, the odds ratio [P2 / (1 - P2)] / [P1 / (1 - P1)] and its log, both from the program's
+''' conversion (PowerCalculator2.ConvertOddsRatio); an odds ratio typed for P1 gives P2 through the
+''' same routine's other direction. An entry that is not a proportion strictly between 0 and 1, or
+''' an odds ratio that is not positive, is shown in red and leaves the results empty.
 ''' </summary>
 Public Class OddsRatioFrm
     Inherits System.Windows.Forms.Form
@@ -11,25 +13,27 @@ Public Class OddsRatioFrm
     Friend WithEvents P2TextBox As New TextBox
     Friend DifferenceBox As New TextBox
     Friend RatioBox As New TextBox
-    Friend OddsRatioBox As New TextBox
+    Friend WithEvents OddsRatioBox As New TextBox
+    Friend LogOddsRatioBox As New TextBox
     Friend WithEvents CloseButton As New Button
+    Private _updating As Boolean
 
     Public Sub New()
         Text = "Proportions - 2 Sample"
         FormBorderStyle = FormBorderStyle.FixedDialog
         StartPosition = FormStartPosition.Manual
-        ClientSize = New Size(300, 190)
-        Dim captions() As String = {"P1", "P2", "P2 - P1", "P2 / P1", "Odds Ratio"}
-        Dim boxes() As TextBox = {P1TextBox, P2TextBox, DifferenceBox, RatioBox, OddsRatioBox}
+        ClientSize = New Size(300, 220)
+        Dim captions() As String = {"P1", "P2", "P2 - P1", "P2 / P1", "Odds Ratio", "Log Odds Ratio"}
+        Dim boxes() As TextBox = {P1TextBox, P2TextBox, DifferenceBox, RatioBox, OddsRatioBox, LogOddsRatioBox}
         For i As Integer = 0 To boxes.Length - 1
             Controls.Add(New Label With {.Text = captions(i), .Location = New Point(12, 15 + 30 * i), .AutoSize = True})
             boxes(i).Location = New Point(120, 12 + 30 * i)
             boxes(i).Width = 160
-            boxes(i).ReadOnly = i >= 2
+            boxes(i).ReadOnly = i >= 2 AndAlso boxes(i) IsNot OddsRatioBox
             Controls.Add(boxes(i))
         Next
         CloseButton.Text = "Close"
-        CloseButton.Location = New Point(205, 158)
+        CloseButton.Location = New Point(205, 188)
         Controls.Add(CloseButton)
     End Sub
 
@@ -43,16 +47,44 @@ Public Class OddsRatioFrm
     End Sub
 
     Private Sub Proportion_TextChanged(sender As Object, e As EventArgs) Handles P1TextBox.TextChanged, P2TextBox.TextChanged
+        If _updating Then Exit Sub
+        ShowResults(False)
+    End Sub
+
+    Private Sub OddsRatio_TextChanged(sender As Object, e As EventArgs) Handles OddsRatioBox.TextChanged
+        If _updating Then Exit Sub
+        ShowResults(True)
+    End Sub
+
+    ''' <summary>
+    ''' From P1 and P2 (fromOddsRatio False) or from P1 and the odds ratio (True, P2 is then
+    ''' written): the difference, the ratio, and the odds ratio and its log from ConvertOddsRatio.
+    ''' </summary>
+    Private Sub ShowResults(ByVal fromOddsRatio As Boolean)
+        _updating = True
         DifferenceBox.Text = ""
         RatioBox.Text = ""
-        OddsRatioBox.Text = ""
-        Dim p1 As Double, p2 As Double
-        Dim ok1 As Boolean = ReadProportion(P1TextBox, p1)
-        Dim ok2 As Boolean = ReadProportion(P2TextBox, p2)
-        If Not (ok1 AndAlso ok2) Then Exit Sub
-        DifferenceBox.Text = Format(p2 - p1, GlobalState.NumberFormats(6))
-        RatioBox.Text = Format(p2 / p1, GlobalState.NumberFormats(6))
-        OddsRatioBox.Text = Format(p2 / (1.0 - p2) / (p1 / (1.0 - p1)), GlobalState.NumberFormats(6))
+        LogOddsRatioBox.Text = ""
+        If fromOddsRatio Then P2TextBox.Text = "" Else OddsRatioBox.Text = ""
+        Dim p1 As Double, p2 As Double, oddsRatio As Double, logOddsRatio As Double
+        Dim ok As Boolean = ReadProportion(P1TextBox, p1)
+        If fromOddsRatio Then
+            Dim text As String = OddsRatioBox.Text.Trim()
+            Dim orOk As Boolean = IsNumeric(text) AndAlso CDbl(text) > 0.0
+            OddsRatioBox.ForeColor = If(orOk OrElse text.Length = 0, SystemColors.WindowText, Color.Red)
+            If orOk Then oddsRatio = CDbl(text)
+            ok = ok AndAlso orOk
+        Else
+            ok = ReadProportion(P2TextBox, p2) AndAlso ok
+        End If
+        If ok Then
+            PowerCalculator2.ConvertOddsRatio(p1, p2, oddsRatio, logOddsRatio, If(fromOddsRatio, 1, 0))
+            If fromOddsRatio Then P2TextBox.Text = Format(p2, GlobalState.NumberFormats(6)) Else OddsRatioBox.Text = Format(oddsRatio, GlobalState.NumberFormats(6))
+            DifferenceBox.Text = Format(p2 - p1, GlobalState.NumberFormats(6))
+            RatioBox.Text = Format(p2 / p1, GlobalState.NumberFormats(6))
+            LogOddsRatioBox.Text = Format(logOddsRatio, GlobalState.NumberFormats(6))
+        End If
+        _updating = False
     End Sub
 
     ''' <summary>True for a proportion strictly between 0 and 1; any other non-empty entry turns red.</summary>

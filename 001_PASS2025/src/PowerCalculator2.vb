@@ -3,7 +3,7 @@ Module PowerCalculator2
     ''' Any nonzero useOddsRatio runs the reverse direction. logOddsRatio is always overwritten, and
     ''' only one of oddsRatio or altP changes.
     ''' </summary>
-    Private Sub ConvertOddsRatio(ByRef baseP As Double, ByRef altP As Double, ByRef oddsRatio As Double, ByRef logOddsRatio As Double, _
+    Friend Sub ConvertOddsRatio(ByRef baseP As Double, ByRef altP As Double, ByRef oddsRatio As Double, ByRef logOddsRatio As Double, _
     ByRef useOddsRatio As Integer)
 
         ' Find the odds ratio from the two proportions,
