@@ -1,0 +1,54 @@
+Imports PASS_2025
+
+''' <summary>
+''' Issue 31: the one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
+''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFSupportValue
+''' with non-centrality 0) and the power is 1 - NoncentralBetaDensity(critical value, G - 1, N - G,
+''' N f^2). The numbers were worked out without the program (python3 mpmath: the noncentral F
+''' distribution function as the Poisson(lambda/2) mixture of regularized incomplete beta functions,
+''' its critical value by root search), for group means 10, 12, 14, sigma 4 (f^2 = 1/6); the same
+''' chain gives 5.488117768 / 0.218521 at alpha 0.01 and 3.158842719 / 0.793312 for N 60.
+''' </summary>
+Public Class MeansProcedureTests
+
+    <Fact>
+    Public Sub OneWayFTestPowerAgreesWithTheNoncentralF()
+        ' Three groups of 10 (N 30), alpha 0.05.
+        Dim alpha As Double = 0.05, totalN As Double = 30
+        Dim groups As Double = 3
+        Dim df1 As Double = groups - 1
+        Dim df2 As Double = totalN - groups
+        Dim confidence As Double = 1 - alpha
+        Dim lambda As Double = totalN / 6
+
+        Dim fCrit As Double = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, df1, df2, 0.0))
+        Dim result As Double = 1 - ApproximationMath.NoncentralBetaDensity(fCrit, df1, df2, lambda)
+
+        Assert.Equal(3.354130829, fCrit, 6)
+        Assert.Equal(0.457992275183, result, 6)
+    End Sub
+
+    ''' <summary>
+    ''' The t quantile of the t-test routines (ApproximationMath.EvaluateRegionA: the inverse
+    ''' incomplete beta I^-1(2p - 1; 1/2, df/2) turned into t) with the tolerance the start gives:
+    ''' the series under it must end. mpmath: the root of the t distribution function (the
+    ''' chi-mixture integral of the normal) gives t(0.975, 18) = 2.100922040241 and t(0.95, 38) =
+    ''' 1.685954460167; the t distribution function at 2.100922040241 (18 df) is 0.975; the noncentral t
+    ''' distribution function (the same integral with the normal shifted by the noncentrality) gives
+    ''' the power 0.657318789549 above t(0.975, 18) at noncentrality 2.5.
+    ''' </summary>
+    <Fact>
+    Public Sub TheTTestQuantileAndPowerEndAndAgreeAfterTheStart()
+        ProgramStart.Initialize()
+
+        Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
+        Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
+        ' Back through the t probability (the power routines' ComputeCharacteristicValue, shift 0).
+        Assert.Equal(0.975, ApproximationMath.ComputeCharacteristicValue(2.100922040241, 18.0, 0.0), 9)
+        ' Two-sample t test, 10 a group (18 df), noncentrality 2.5, alpha 0.025 upper: the power is
+        ' the noncentral t tail above the quantile.
+        Dim tCrit As Double = ApproximationMath.EvaluateRegionA(0.975, 18.0)
+        Assert.Equal(0.657318789549, 1 - ApproximationMath.ComputeCharacteristicValue(tCrit, 18.0, 2.5), 9)
+    End Sub
+
+End Class
