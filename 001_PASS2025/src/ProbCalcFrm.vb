@@ -48,15 +48,24 @@ Public Class ProbCalcFrm
         DistributionList.SelectedIndex = 0
     End Sub
 
-    ''' <summary>The distributions the program computes: the normal and the chi-square.</summary>
+    ''' <summary>
+    ''' The distributions the program computes: the normal, the chi-square, Student's t, the F and
+    ''' the binomial.
+    ''' </summary>
     Private Shared Sub LoadCalcTypes()
         Dim below As String = "Prob(X <= x)", above As String = "Prob(X > x)"
         Dim normal As New ProbCalcType With {.HelpId = 0, .DistName = "Normal", .NumDistParms = 2,
             .DistParmLabel = {"Mean", "Standard Deviation"}, .DistParmValue = {"0", "1"}}
         Dim chiSquare As New ProbCalcType With {.HelpId = 1, .DistName = "Chi-Square", .NumDistParms = 1,
             .DistParmLabel = {"Degrees of Freedom"}, .DistParmValue = {"1"}}
-        GlobalState.ProbabilityCalcTypes = {normal, chiSquare}
-        For i As Integer = 0 To 1
+        Dim studentT As New ProbCalcType With {.HelpId = 2, .DistName = "Student's t", .NumDistParms = 1,
+            .DistParmLabel = {"Degrees of Freedom"}, .DistParmValue = {"10"}}
+        Dim f As New ProbCalcType With {.HelpId = 3, .DistName = "F", .NumDistParms = 2,
+            .DistParmLabel = {"Numerator DF", "Denominator DF"}, .DistParmValue = {"1", "10"}}
+        Dim binomial As New ProbCalcType With {.HelpId = 4, .DistName = "Binomial", .NumDistParms = 2,
+            .DistParmLabel = {"Trials (n)", "Proportion (p)"}, .DistParmValue = {"10", "0.5"}}
+        GlobalState.ProbabilityCalcTypes = {normal, chiSquare, studentT, f, binomial}
+        For i As Integer = 0 To GlobalState.ProbabilityCalcTypes.Length - 1
             With GlobalState.ProbabilityCalcTypes(i)
                 .NumRegInputs = 1 : .RegInLabel = {"x"} : .RegInValue = {"0"}
                 .NumRegOutputs = 2 : .RegOutLabel = {below, above}
@@ -109,8 +118,12 @@ Public Class ProbCalcFrm
 
     ''' <summary>
     ''' Normal: Prob(X &lt;= x) = Phi((x - mean) / sd), percentile mean + sd * z(p), both through the
-    ''' chi-square with 1 degree of freedom. Chi-square:
-    ''' its distribution function and percentile with the given degrees of freedom.
+    ''' chi-square with 1 degree of freedom. Chi-square: its distribution function and percentile
+    ''' with the given degrees of freedom. Student's t: ApproximationMath.ComputeScaledValue and the
+    ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
+    ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
+    ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.Integrate
+    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative.
     ''' </summary>
     Private Sub Calculate()
         RegOutBoxes(0).Text = "" : RegOutBoxes(1).Text = "" : InvOutBox.Text = ""
@@ -123,31 +136,58 @@ Public Class ProbCalcFrm
         Dim xOk As Boolean = ReadValue(RegInBox, x)
         Dim pOk As Boolean = ReadValue(InvInBox, p)
         If Not parmsOk OrElse parm(t.NumDistParms - 1) <= 0.0 Then Exit Sub
+        If t.HelpId = 3 AndAlso parm(0) <= 0.0 Then Exit Sub
+        If t.HelpId = 4 AndAlso (parm(0) < 1.0 OrElse parm(0) <> Int(parm(0)) OrElse parm(1) >= 1.0) Then Exit Sub
         Dim below As Double, percentile As Double
         If xOk Then
-            If t.HelpId = 0 Then
-                ' Phi(z) = (1 + P(chi-square(1) <= z^2) * sign z) / 2, as ComputeTailValue's first
-                ' branch, whose cut-off CKV(146) is not held.
-                Dim z As Double = (x - parm(0)) / parm(1)
-                Dim scaled As Double = z * Math.Sqrt(0.5)
-                below = (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
-            Else
-                below = ApproximationMath.ConditionalQuotient(x, parm(0))
-            End If
+            Select Case t.HelpId
+                Case 0
+                    below = NormalBelow((x - parm(0)) / parm(1))
+                Case 1
+                    below = ApproximationMath.ConditionalQuotient(x, parm(0))
+                Case 2
+                    If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.ComputeScaledValue(x, parm(0))
+                Case 3
+                    below = ApproximationMath.ComputeBetaRatio(x, parm(0), parm(1))
+                Case 4
+                    Dim count As Double = Int(x)
+                    below = Interpolation.Integrate(0, count, parm(0), parm(1))
+            End Select
             RegOutBoxes(0).Text = Format(below, GlobalState.NumberFormats(6))
             RegOutBoxes(1).Text = Format(1.0 - below, GlobalState.NumberFormats(6))
         End If
         If pOk AndAlso p > 0.0 AndAlso p < 1.0 Then
-            If t.HelpId = 0 Then
-                ' z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).
-                Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
-                percentile = parm(0) + parm(1) * Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
-            Else
-                percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
-            End If
+            Select Case t.HelpId
+                Case 0
+                    percentile = parm(0) + parm(1) * NormalPercentile(p)
+                Case 1
+                    percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
+                Case 2
+                    If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.EvaluateRegionA(p, parm(0))
+                Case 3
+                    percentile = ApproximationMath.NoncentralBetaQuantile(p, parm(0), parm(1))
+                Case 4
+                    percentile = Interpolation.SolveCumulative(0, p, parm(0), parm(1))
+            End Select
             InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(6))
         End If
     End Sub
+
+    ''' <summary>
+    ''' Phi(z) = (1 + P(chi-square(1) &lt;= z^2) * sign z) / 2, as ComputeTailValue's first branch
+    ''' (ComputeTailValue itself reaches ReduceArgument from |z| = ConstantKeyValue(146) on, whose
+    ''' coefficients are not held).
+    ''' </summary>
+    Private Shared Function NormalBelow(ByVal z As Double) As Double
+        Dim scaled As Double = z * Math.Sqrt(0.5)
+        Return (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
+    End Function
+
+    ''' <summary>z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).</summary>
+    Private Shared Function NormalPercentile(ByVal p As Double) As Double
+        Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
+        Return Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
+    End Function
 
     Private Function ReadValue(ByVal box As TextBox, ByRef value As Double) As Boolean
         Dim ok As Boolean = IsNumeric(box.Text.Trim())
