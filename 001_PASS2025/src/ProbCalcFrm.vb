@@ -123,7 +123,8 @@ Public Class ProbCalcFrm
     ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
     ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.Integrate
-    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative.
+    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative, shown as
+    ''' a whole count.
     ''' </summary>
     Private Sub Calculate()
         RegOutBoxes(0).Text = "" : RegOutBoxes(1).Text = "" : InvOutBox.Text = ""
@@ -169,7 +170,7 @@ Public Class ProbCalcFrm
                 Case 4
                     percentile = Interpolation.SolveCumulative(0, p, parm(0), parm(1))
             End Select
-            InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(6))
+            InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(If(t.HelpId = 4, 0, 6)))
         End If
     End Sub
 
