@@ -7,34 +7,12 @@
 ''' an odds ratio that is not positive, is shown in red and leaves the results empty.
 ''' </summary>
 Public Class OddsRatioFrm
-    Inherits System.Windows.Forms.Form
 
-    Friend WithEvents P1TextBox As New TextBox
-    Friend WithEvents P2TextBox As New TextBox
-    Friend DifferenceBox As New TextBox
-    Friend RatioBox As New TextBox
-    Friend WithEvents OddsRatioBox As New TextBox
-    Friend LogOddsRatioBox As New TextBox
-    Friend WithEvents CloseButton As New Button
     Private _updating As Boolean
 
     Public Sub New()
-        Text = "Proportions - 2 Sample"
-        FormBorderStyle = FormBorderStyle.FixedDialog
+        InitializeComponent()
         StartPosition = FormStartPosition.Manual
-        ClientSize = New Size(300, 220)
-        Dim captions() As String = {"P1", "P2", "P2 - P1", "P2 / P1", "Odds Ratio", "Log Odds Ratio"}
-        Dim boxes() As TextBox = {P1TextBox, P2TextBox, DifferenceBox, RatioBox, OddsRatioBox, LogOddsRatioBox}
-        For i As Integer = 0 To boxes.Length - 1
-            Controls.Add(New Label With {.Text = captions(i), .Location = New Point(12, 15 + 30 * i), .AutoSize = True})
-            boxes(i).Location = New Point(120, 12 + 30 * i)
-            boxes(i).Width = 160
-            boxes(i).ReadOnly = i >= 2 AndAlso boxes(i) IsNot OddsRatioBox
-            Controls.Add(boxes(i))
-        Next
-        CloseButton.Text = "Close"
-        CloseButton.Location = New Point(205, 188)
-        Controls.Add(CloseButton)
     End Sub
 
     Private Sub OddsRatioFrm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

@@ -7,41 +7,19 @@
 ''' results empty.
 ''' </summary>
 Public Class ProbCalcFrm
-    Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DistributionList As New ComboBox
-    Friend ParmBoxes() As TextBox = {New TextBox, New TextBox}
-    Friend WithEvents RegInBox As New TextBox
-    Friend RegOutBoxes() As TextBox = {New TextBox, New TextBox}
-    Friend WithEvents InvInBox As New TextBox
-    Friend InvOutBox As New TextBox
-    Friend WithEvents CloseButton As New Button
-    Private ReadOnly _labels(6) As Label
+    Friend ParmBoxes() As TextBox
+    Friend RegOutBoxes() As TextBox
+    Private _labels() As Label
     Private _loading As Boolean
 
     Public Sub New()
-        Text = "Probability Calculator"
-        FormBorderStyle = FormBorderStyle.FixedDialog
+        InitializeComponent()
         StartPosition = FormStartPosition.Manual
-        ClientSize = New Size(320, 300)
+        ParmBoxes = {ParmBox1, ParmBox2}
+        RegOutBoxes = {RegOutBox1, RegOutBox2}
+        _labels = {ParmLabel1, ParmLabel2, RegInLabel, RegOutLabel1, RegOutLabel2, InvInLabel, InvOutLabel}
         If GlobalState.ProbabilityCalcTypes Is Nothing Then LoadCalcTypes()
-        DistributionList.DropDownStyle = ComboBoxStyle.DropDownList
-        DistributionList.SetBounds(12, 12, 296, 22)
-        Controls.Add(DistributionList)
-        Dim boxes() As TextBox = {ParmBoxes(0), ParmBoxes(1), RegInBox, RegOutBoxes(0), RegOutBoxes(1), InvInBox, InvOutBox}
-        For i As Integer = 0 To boxes.Length - 1
-            _labels(i) = New Label With {.Location = New Point(12, 48 + 30 * i), .AutoSize = True}
-            Controls.Add(_labels(i))
-            boxes(i).SetBounds(160, 45 + 30 * i, 148, 22)
-            boxes(i).ReadOnly = boxes(i) Is RegOutBoxes(0) OrElse boxes(i) Is RegOutBoxes(1) OrElse boxes(i) Is InvOutBox
-            Controls.Add(boxes(i))
-        Next
-        For Each box As TextBox In ParmBoxes
-            AddHandler box.TextChanged, AddressOf Entry_TextChanged
-        Next
-        CloseButton.Text = "Close"
-        CloseButton.Location = New Point(233, 265)
-        Controls.Add(CloseButton)
         For Each calcType As ProbCalcType In GlobalState.ProbabilityCalcTypes
             DistributionList.Items.Add(calcType.DistName)
         Next
@@ -103,7 +81,7 @@ Public Class ProbCalcFrm
         Calculate()
     End Sub
 
-    Private Sub Entry_TextChanged(sender As Object, e As EventArgs) Handles RegInBox.TextChanged, InvInBox.TextChanged
+    Private Sub Entry_TextChanged(sender As Object, e As EventArgs) Handles ParmBox1.TextChanged, ParmBox2.TextChanged, RegInBox.TextChanged, InvInBox.TextChanged
         If _loading Then Exit Sub
         Dim index As Integer = DistributionList.SelectedIndex
         With GlobalState.ProbabilityCalcTypes(index)
