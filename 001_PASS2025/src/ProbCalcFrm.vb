@@ -7,56 +7,43 @@
 ''' results empty.
 ''' </summary>
 Public Class ProbCalcFrm
-    Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DistributionList As New ComboBox
-    Friend ParmBoxes() As TextBox = {New TextBox, New TextBox}
-    Friend WithEvents RegInBox As New TextBox
-    Friend RegOutBoxes() As TextBox = {New TextBox, New TextBox}
-    Friend WithEvents InvInBox As New TextBox
-    Friend InvOutBox As New TextBox
-    Friend WithEvents CloseButton As New Button
-    Private ReadOnly _labels(6) As Label
+    Friend ParmBoxes() As TextBox
+    Friend RegOutBoxes() As TextBox
+    Private _labels() As Label
     Private _loading As Boolean
 
     Public Sub New()
-        Text = "Probability Calculator"
-        FormBorderStyle = FormBorderStyle.FixedDialog
+        InitializeComponent()
         StartPosition = FormStartPosition.Manual
-        ClientSize = New Size(320, 300)
+        ParmBoxes = {ParmBox1, ParmBox2}
+        RegOutBoxes = {RegOutBox1, RegOutBox2}
+        _labels = {ParmLabel1, ParmLabel2, RegInLabel, RegOutLabel1, RegOutLabel2, InvInLabel, InvOutLabel}
         If GlobalState.ProbabilityCalcTypes Is Nothing Then LoadCalcTypes()
-        DistributionList.DropDownStyle = ComboBoxStyle.DropDownList
-        DistributionList.SetBounds(12, 12, 296, 22)
-        Controls.Add(DistributionList)
-        Dim boxes() As TextBox = {ParmBoxes(0), ParmBoxes(1), RegInBox, RegOutBoxes(0), RegOutBoxes(1), InvInBox, InvOutBox}
-        For i As Integer = 0 To boxes.Length - 1
-            _labels(i) = New Label With {.Location = New Point(12, 48 + 30 * i), .AutoSize = True}
-            Controls.Add(_labels(i))
-            boxes(i).SetBounds(160, 45 + 30 * i, 148, 22)
-            boxes(i).ReadOnly = boxes(i) Is RegOutBoxes(0) OrElse boxes(i) Is RegOutBoxes(1) OrElse boxes(i) Is InvOutBox
-            Controls.Add(boxes(i))
-        Next
-        For Each box As TextBox In ParmBoxes
-            AddHandler box.TextChanged, AddressOf Entry_TextChanged
-        Next
-        CloseButton.Text = "Close"
-        CloseButton.Location = New Point(233, 265)
-        Controls.Add(CloseButton)
         For Each calcType As ProbCalcType In GlobalState.ProbabilityCalcTypes
             DistributionList.Items.Add(calcType.DistName)
         Next
         DistributionList.SelectedIndex = 0
     End Sub
 
-    ''' <summary>The distributions the program computes: the normal and the chi-square.</summary>
+    ''' <summary>
+    ''' The distributions the program computes: the normal, the chi-square, Student's t, the F and
+    ''' the binomial.
+    ''' </summary>
     Private Shared Sub LoadCalcTypes()
         Dim below As String = "Prob(X <= x)", above As String = "Prob(X > x)"
         Dim normal As New ProbCalcType With {.HelpId = 0, .DistName = "Normal", .NumDistParms = 2,
             .DistParmLabel = {"Mean", "Standard Deviation"}, .DistParmValue = {"0", "1"}}
         Dim chiSquare As New ProbCalcType With {.HelpId = 1, .DistName = "Chi-Square", .NumDistParms = 1,
             .DistParmLabel = {"Degrees of Freedom"}, .DistParmValue = {"1"}}
-        GlobalState.ProbabilityCalcTypes = {normal, chiSquare}
-        For i As Integer = 0 To 1
+        Dim studentT As New ProbCalcType With {.HelpId = 2, .DistName = "Student's t", .NumDistParms = 1,
+            .DistParmLabel = {"Degrees of Freedom"}, .DistParmValue = {"10"}}
+        Dim f As New ProbCalcType With {.HelpId = 3, .DistName = "F", .NumDistParms = 2,
+            .DistParmLabel = {"Numerator DF", "Denominator DF"}, .DistParmValue = {"1", "10"}}
+        Dim binomial As New ProbCalcType With {.HelpId = 4, .DistName = "Binomial", .NumDistParms = 2,
+            .DistParmLabel = {"Trials (n)", "Proportion (p)"}, .DistParmValue = {"10", "0.5"}}
+        GlobalState.ProbabilityCalcTypes = {normal, chiSquare, studentT, f, binomial}
+        For i As Integer = 0 To GlobalState.ProbabilityCalcTypes.Length - 1
             With GlobalState.ProbabilityCalcTypes(i)
                 .NumRegInputs = 1 : .RegInLabel = {"x"} : .RegInValue = {"0"}
                 .NumRegOutputs = 2 : .RegOutLabel = {below, above}
@@ -94,7 +81,7 @@ Public Class ProbCalcFrm
         Calculate()
     End Sub
 
-    Private Sub Entry_TextChanged(sender As Object, e As EventArgs) Handles RegInBox.TextChanged, InvInBox.TextChanged
+    Private Sub Entry_TextChanged(sender As Object, e As EventArgs) Handles ParmBox1.TextChanged, ParmBox2.TextChanged, RegInBox.TextChanged, InvInBox.TextChanged
         If _loading Then Exit Sub
         Dim index As Integer = DistributionList.SelectedIndex
         With GlobalState.ProbabilityCalcTypes(index)
@@ -109,8 +96,13 @@ Public Class ProbCalcFrm
 
     ''' <summary>
     ''' Normal: Prob(X &lt;= x) = Phi((x - mean) / sd), percentile mean + sd * z(p), both through the
-    ''' chi-square with 1 degree of freedom. Chi-square:
-    ''' its distribution function and percentile with the given degrees of freedom.
+    ''' chi-square with 1 degree of freedom. Chi-square: its distribution function and percentile
+    ''' with the given degrees of freedom. Student's t: ApproximationMath.ComputeScaledValue and the
+    ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
+    ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
+    ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.Integrate
+    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative, shown as
+    ''' a whole count.
     ''' </summary>
     Private Sub Calculate()
         RegOutBoxes(0).Text = "" : RegOutBoxes(1).Text = "" : InvOutBox.Text = ""
@@ -123,31 +115,58 @@ Public Class ProbCalcFrm
         Dim xOk As Boolean = ReadValue(RegInBox, x)
         Dim pOk As Boolean = ReadValue(InvInBox, p)
         If Not parmsOk OrElse parm(t.NumDistParms - 1) <= 0.0 Then Exit Sub
+        If t.HelpId = 3 AndAlso parm(0) <= 0.0 Then Exit Sub
+        If t.HelpId = 4 AndAlso (parm(0) < 1.0 OrElse parm(0) <> Int(parm(0)) OrElse parm(1) >= 1.0) Then Exit Sub
         Dim below As Double, percentile As Double
         If xOk Then
-            If t.HelpId = 0 Then
-                ' Phi(z) = (1 + P(chi-square(1) <= z^2) * sign z) / 2, as ComputeTailValue's first
-                ' branch, whose cut-off CKV(146) is not held.
-                Dim z As Double = (x - parm(0)) / parm(1)
-                Dim scaled As Double = z * Math.Sqrt(0.5)
-                below = (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
-            Else
-                below = ApproximationMath.ConditionalQuotient(x, parm(0))
-            End If
+            Select Case t.HelpId
+                Case 0
+                    below = NormalBelow((x - parm(0)) / parm(1))
+                Case 1
+                    below = ApproximationMath.ConditionalQuotient(x, parm(0))
+                Case 2
+                    If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.ComputeScaledValue(x, parm(0))
+                Case 3
+                    below = ApproximationMath.ComputeBetaRatio(x, parm(0), parm(1))
+                Case 4
+                    Dim count As Double = Int(x)
+                    below = Interpolation.Integrate(0, count, parm(0), parm(1))
+            End Select
             RegOutBoxes(0).Text = Format(below, GlobalState.NumberFormats(6))
             RegOutBoxes(1).Text = Format(1.0 - below, GlobalState.NumberFormats(6))
         End If
         If pOk AndAlso p > 0.0 AndAlso p < 1.0 Then
-            If t.HelpId = 0 Then
-                ' z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).
-                Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
-                percentile = parm(0) + parm(1) * Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
-            Else
-                percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
-            End If
-            InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(6))
+            Select Case t.HelpId
+                Case 0
+                    percentile = parm(0) + parm(1) * NormalPercentile(p)
+                Case 1
+                    percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
+                Case 2
+                    If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.EvaluateRegionA(p, parm(0))
+                Case 3
+                    percentile = ApproximationMath.NoncentralBetaQuantile(p, parm(0), parm(1))
+                Case 4
+                    percentile = Interpolation.SolveCumulative(0, p, parm(0), parm(1))
+            End Select
+            InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(If(t.HelpId = 4, 0, 6)))
         End If
     End Sub
+
+    ''' <summary>
+    ''' Phi(z) = (1 + P(chi-square(1) &lt;= z^2) * sign z) / 2, as ComputeTailValue's first branch
+    ''' (ComputeTailValue itself reaches ReduceArgument from |z| = ConstantKeyValue(146) on, whose
+    ''' coefficients are not held).
+    ''' </summary>
+    Private Shared Function NormalBelow(ByVal z As Double) As Double
+        Dim scaled As Double = z * Math.Sqrt(0.5)
+        Return (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
+    End Function
+
+    ''' <summary>z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).</summary>
+    Private Shared Function NormalPercentile(ByVal p As Double) As Double
+        Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
+        Return Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
+    End Function
 
     Private Function ReadValue(ByVal box As TextBox, ByRef value As Double) As Boolean
         Dim ok As Boolean = IsNumeric(box.Text.Trim())
