@@ -12,12 +12,12 @@ Public Class CatalogueTests
 
     ''' <summary>The start and the main window's Load (without the Shown start-up sequence).</summary>
     Private Shared Function StartMainWindow() As PASSFrm
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
         ' The default instance, as the application framework starts it and MenuActions reads it.
         Dim main As PASSFrm = FormRegistry.AppState.MainForm
-        GetType(Form).GetMethod("OnLoad", Flags).Invoke(main, New Object() {EventArgs.Empty})
+        ProgramUnderTest.LoadWindow(main)
         Return main
     End Function
 

@@ -9,7 +9,7 @@ Public Class ChiSquareToolTests
 
     <Fact>
     Public Sub ObservedTableShowsItsChiSquare()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         FormNavigator.OpenPanelForm(ConstantTable2.ConstantHashValue(38))
         Dim tool As ChiSquareFrm = FormRegistry.AppState.ChiSquareFrm
         Try

@@ -16,7 +16,7 @@ Public Class ColorChooserTests
 
     <Fact>
     Public Sub BasicSwatchIsAcceptedAndClosingCancels()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         Dim start As Color = Color.FromArgb(200, 120, 40)
         Dim accepted As Color
         Using frm As New ColorChooserFrm()

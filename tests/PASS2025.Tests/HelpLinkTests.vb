@@ -10,9 +10,7 @@ Public Class HelpLinkTests
 
     <Fact>
     Public Sub HelpMenuStartsTheViewerWithTheTopicWhenNoViewerWindowIsFound()
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         Dim shown As New List(Of String)
         ' The failure message is modal: read and close it from its own message loop.
         Dim closer As New Timer With {.Interval = 50}
@@ -26,7 +24,7 @@ Public Class HelpLinkTests
                                 End Sub
         closer.Start()
         Using main As New PASSFrm()
-            GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+            ProgramUnderTest.LoadWindow(main)
             Dim before As Integer = GlobalState.ajvz.stq.Count
 
             main.Menu_Help_PASSHomeHelp.PerformClick()

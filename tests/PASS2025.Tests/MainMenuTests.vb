@@ -9,11 +9,11 @@ Public Class MainMenuTests
 
     <Fact>
     Public Sub ToolsMenuOpensTheChiSquareWindow()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         Dim id As Integer = ConstantTable2.ConstantHashValue(38)
         Using main As New PASSFrm()
             ' Load as the first Show raises it (without the start-up sequence that Shown runs).
-            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+            ProgramUnderTest.LoadWindow(main)
 
             main.Menu_Tools_ChiSquare.PerformClick()
 

@@ -9,13 +9,11 @@ Imports PASS_2025
 Public Class MainWindowMenuTests
 
     Private Shared Function StartMainWindow() As PASSFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
         Dim main As New PASSFrm()
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+        ProgramUnderTest.LoadWindow(main)
         main.CreateControl()
         Dim handle As IntPtr = main.Handle
         Return main

@@ -39,7 +39,7 @@ Public Class MeansProcedureTests
     ''' </summary>
     <Fact>
     Public Sub TheTTestQuantileAndPowerEndAndAgreeAfterTheStart()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
 
         Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
         Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)

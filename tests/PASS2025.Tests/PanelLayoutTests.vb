@@ -98,7 +98,7 @@ Public Class PanelLayoutTests
     ''' <summary>J26/J27: the procedure window is built with one set of controls per row.</summary>
     <Fact>
     Public Sub OpenPanelFormBuildsTheRowControls()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         GlobalState.Settings.SuppressShow = True
         Dim id As Integer = ConstantTable2.ConstantHashValue(55)
 
@@ -133,7 +133,7 @@ Public Class PanelLayoutTests
     ''' </summary>
     <Fact>
     Public Sub RowsOfAScreenPageIdAreOnTheShownFirstPage()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         GlobalState.Settings.SuppressShow = True
         Dim id As Integer = ConstantTable2.ConstantHashValue(575)
 
@@ -172,7 +172,7 @@ Public Class PanelLayoutTests
     ''' </summary>
     <Fact>
     Public Sub ClosingAProcedureWindowFreesItsPlaceUnderTheCap()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         GlobalState.Settings.SuppressShow = False
         Dim id As Integer = ConstantTable2.ConstantHashValue(55)
         Try
@@ -199,7 +199,7 @@ Public Class PanelLayoutTests
     ''' </summary>
     <Fact>
     Public Sub TabButtonsSwitchThePagesOfATwoPageScreen()
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         GlobalState.Settings.SuppressShow = False
         Dim id As Integer = ConstantTable2.ConstantHashValue(109)
         Try

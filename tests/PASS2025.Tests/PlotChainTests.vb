@@ -9,9 +9,7 @@ Imports PASS_2025
 Public Class PlotChainTests
 
     Private Shared Sub StartBehindTheGate()
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
     End Sub

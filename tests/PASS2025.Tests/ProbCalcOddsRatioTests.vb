@@ -11,11 +11,9 @@ Public Class ProbCalcOddsRatioTests
 
     ''' <summary>The main window behind the licence gate, its Load wiring the Tools menu.</summary>
     Private Shared Function LoadedMainWindow() As PASSFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         Dim main As New PASSFrm()
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+        ProgramUnderTest.LoadWindow(main)
         Return main
     End Function
 

@@ -11,9 +11,7 @@ Public Class ProcedureRunTests
 
     ''' <summary>The start up to the licence gate and the output windows, then the procedure window.</summary>
     Private Shared Function OpenProcedure(ByVal id As Integer) As PanelFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
         FormNavigator.OpenPanelForm(id)

@@ -10,9 +10,7 @@ Imports PASS_2025
 Public Class ReportFileTests
 
     Private Shared Function OpenReportWindow() As OutputFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         MenuBinder.ShowFirstOutput()
         Application.DoEvents()

@@ -8,9 +8,7 @@ Imports PASS_2025
 Public Class RestWindowsTests
 
     Private Shared Function OpenReportWindow() As OutputFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         MenuBinder.ShowFirstOutput()
         Application.DoEvents()
@@ -55,9 +53,7 @@ Public Class RestWindowsTests
     ''' </summary>
     <Fact>
     Public Sub LayoutPanelAMarginPlacesTheRowsLabels()
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         GlobalState.Settings.SuppressShow = True
         FormNavigator.OpenPanelForm(298)
         Dim form As PanelFrm = GlobalState.PanelForms(298)

@@ -20,7 +20,7 @@ Public Class SpreadsheetGridTests
     End Sub
 
     Private Shared Function OpenForm() As ChiSquareFrm
-        ProgramStart.Initialize()
+        ProgramUnderTest.StartBehindTheGate()
         Dim frm As New ChiSquareFrm()
         frm.Show()
         Application.DoEvents()

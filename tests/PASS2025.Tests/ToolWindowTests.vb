@@ -9,9 +9,7 @@ Imports PASS_2025
 Public Class ToolWindowTests
 
     Private Shared Sub StartBehindTheGate()
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
     End Sub
 
     <Fact>
@@ -50,7 +48,7 @@ Public Class ToolWindowTests
     Private Shared Function LoadedMainWindow() As PASSFrm
         StartBehindTheGate()
         Dim main As New PASSFrm()
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+        ProgramUnderTest.LoadWindow(main)
         Return main
     End Function
 

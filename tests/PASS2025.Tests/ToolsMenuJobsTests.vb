@@ -11,9 +11,7 @@ Public Class ToolsMenuJobsTests
 
     ''' <summary>The start up to the licence gate and the output windows (as ProcedureRunTests).</summary>
     Private Shared Sub StartBehindTheGate()
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
         ProcedureDispatch.ShowNotices = False
@@ -78,7 +76,7 @@ Public Class ToolsMenuJobsTests
         StartBehindTheGate()
         Dim id As Integer = 666 + ConstantTable2.ConstantHashValue(15)
         Using main As New PASSFrm()
-            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+            ProgramUnderTest.LoadWindow(main)
 
             main.Menu_Tools_RandomizationLists.PerformClick()
             main.Menu_Tools_InstallValidationTool.PerformClick()

@@ -8,13 +8,11 @@ Imports PASS_2025
 Public Class WindowMenuTests
 
     Private Shared Function StartMainWindow() As PASSFrm
-        ProgramStart.Initialize()
-        LicenseGate.CheckLicense()
-        ExpiryStatus.FormatExpiryMessage(GlobalState.ajvy)
+        ProgramUnderTest.StartBehindTheGate()
         ProgramStart.CreateWindows()
         GlobalState.Settings.SuppressShow = True
         Dim main As New PASSFrm()
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {EventArgs.Empty})
+        ProgramUnderTest.LoadWindow(main)
         Return main
     End Function
 
