@@ -195,6 +195,13 @@ Partial Public Class OutputFrm
         Hide()
     End Sub
 
+    ' The close box hides it too, so Window > Window List and the next report find it again.
+    Private Sub OutputFrm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing OrElse formType = NumericConstants.GetValue(2) Then Return
+        e.Cancel = True
+        Hide()
+    End Sub
+
     ' Typing or moving the caret can change the page in view and the dirty state.
     Private Sub textControl1_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles textControl1.KeyUp
         OnStateChanged(sender, e)

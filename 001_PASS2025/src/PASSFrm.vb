@@ -238,6 +238,15 @@ Partial Public Class PASSFrm
 
     End Sub
 
+    ''' <summary>
+    ''' A click on a procedure node that is already selected raises no AfterSelect. Under Mono the
+    ''' tree selects its top node on the first click without ByMouse, so the top procedure of the
+    ''' Search, Favorites and Recent lists opens here.
+    ''' </summary>
+    Private Sub OnTreeNodeClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles ProcedureTree.NodeMouseClick
+        If e.Button = MouseButtons.Left AndAlso e.Node Is ProcedureTree.SelectedNode AndAlso TypeOf e.Node.Tag Is String Then FillCategoryWindow(e.Node.Tag)
+    End Sub
+
     Private Sub BuildTreeNode(ByVal LookupNumber As Integer, ByVal TestNumber As Integer, ByVal ItemText As String, ByRef node As System.Windows.Forms.TreeNode, ByRef node2 As System.Windows.Forms.TreeNode)
 
         Dim tnChildNode As New Windows.Forms.TreeNode
