@@ -28,11 +28,12 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>
-    ''' The designer gives the command bar's separator, Window List, Gallery and Favorites and the
-    ''' header's Find group positions of a far wider layout (literal x up to 4562), which put them
-    ''' outside the window. They keep their designer order and sizes, right-aligned: the command
-    ''' bar from Recent to Favorites ends at the bar's right edge with the search box before it,
-    ''' and the Find label, mode combo and Find button end at the header's right edge. All are
+    ''' The designer gives the command bar's separator, Window List, Gallery and Favorites, the
+    ''' category strip's buttons and the header's Find group positions of a far wider layout
+    ''' (literal x up to 4562), which put them outside the window. They keep their designer order
+    ''' and sizes, right-aligned: the command bar from Recent to Favorites ends at the bar's right
+    ''' edge with the search box before it, the category strip's buttons end at the strip's right
+    ''' edge, and the Find label, mode combo and Find button end at the header's right edge. All are
     ''' anchored right, so they follow the window's width from there.
     ''' </summary>
     Private Sub PlaceNavigatorControls()
@@ -46,6 +47,13 @@ Partial Public Class PASSFrm
         ' The combo ends before the Find button that the designer puts to its right.
         ModeComboBox.Width = StatusPanel2.Left - ModeComboBox.Left - Gap
         FooterPanel2.Left = HeaderPanel.ClientSize.Width - StatusPanel2.Right - HeaderPanel.Padding.Left
+        ' The category strip under the header: Expand, Collapse, Scroll Left and Scroll Right in the
+        ' order the designer adds them, ending at the strip's right edge.
+        x = DetailPanel.ClientSize.Width - DetailPanel.Padding.Right
+        For Each item As Control In New Control() {CloseButton, PrintButton, SettingsButton, ExportButton}
+            x -= item.Width + Gap
+            item.Left = x
+        Next
     End Sub
 
     ''' <summary>Fills RecentList, CurrentsList and FavoritesList (and their buttons) from their records.</summary>

@@ -176,4 +176,18 @@ Public Class CatalogueTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheCommandBarAndCategoryStripButtonsLieInsideTheirStrips()
+        Dim main As PASSFrm = StartMainWindow()
+        Try
+            For Each strip As Control In New Control() {main.PanelOne, main.DetailPanel}
+                For Each item As ButtonBase In strip.Controls.OfType(Of ButtonBase)()
+                    Assert.True(item.Left >= 0 AndAlso item.Right <= strip.ClientSize.Width, item.Name & " " & item.Bounds.ToString())
+                Next
+            Next
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
 End Class
