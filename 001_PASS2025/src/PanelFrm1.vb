@@ -86,6 +86,20 @@ Partial Public Class PanelFrm
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' File > Recent and the toolbar's Recent button show the window's RecentList: the procedures
+    ''' opened this session, newest first, as the main window's Recent lists them; an entry opens
+    ''' its procedure or brings its window forward.
+    ''' </summary>
+    Private Sub OnRecentOpening(ByVal sender As Object, ByVal e As EventArgs) Handles FileMenu.DropDownOpening, RecentButton.GetWindowReady
+        MenuActions.FillProcedureList(RecentList, RecentButton, GlobalState.Session.Usage.RecentProcedures())
+        RecentMenuItem.DropDown = RecentList
+    End Sub
+
+    Private Sub OnRecentButtonClicked(ByVal sender As Object, ByVal e As EventArgs) Handles RecentButton.ButtonClicked
+        RecentList.Items(RecentButton.SelectedIndex).PerformClick()
+    End Sub
+
     ''' <summary>Help > Load Example: the chosen example settings file is loaded and run.</summary>
     Private Sub OnLoadExampleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help_LoadExample.Click
         Using chooser As New ExampleSettingsFilesFrm(ProcIdNum)

@@ -190,4 +190,21 @@ Public Class CatalogueTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TheProcedureWindowsFileRecentListsTheProceduresOpened()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim main As PASSFrm = StartMainWindow()
+        Try
+            ClickNode(main, main.ProcedureTree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) CStr(n.Tag) = "Frame " & id))
+            Dim window As PanelFrm = GlobalState.PanelForms(id)
+            ' The File menu's DropDownOpening handler.
+            GetType(PanelFrm).GetMethod("OnRecentOpening", Flags).Invoke(window, New Object() {window.FileMenu, EventArgs.Empty})
+            Assert.Equal({"s3091044"}, window.RecentMenuItem.DropDownItems.Cast(Of ToolStripItem)().Select(Function(item) item.Text).ToArray())
+            Assert.Equal(id, CInt(window.RecentMenuItem.DropDownItems(0).Tag))
+        Finally
+            If GlobalState.PanelForms(ConstantTable2.ConstantHashValue(55)) IsNot Nothing Then GlobalState.PanelForms(ConstantTable2.ConstantHashValue(55)).Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
 End Class
