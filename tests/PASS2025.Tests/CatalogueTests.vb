@@ -199,7 +199,8 @@ Public Class CatalogueTests
             Dim window As PanelFrm = GlobalState.PanelForms(id)
             ' The File menu's DropDownOpening handler.
             GetType(PanelFrm).GetMethod("OnRecentOpening", Flags).Invoke(window, New Object() {window.FileMenu, EventArgs.Empty})
-            Assert.Equal({"s3091044"}, window.RecentMenuItem.DropDownItems.Cast(Of ToolStripItem)().Select(Function(item) item.Text).ToArray())
+            ' The newest first (other tests of this run may have opened others before).
+            Assert.Equal("s3091044", window.RecentMenuItem.DropDownItems(0).Text)
             Assert.Equal(id, CInt(window.RecentMenuItem.DropDownItems(0).Tag))
         Finally
             If GlobalState.PanelForms(ConstantTable2.ConstantHashValue(55)) IsNot Nothing Then GlobalState.PanelForms(ConstantTable2.ConstantHashValue(55)).Dispose()
