@@ -91,13 +91,23 @@ Partial Public Class PanelFrm
     ''' opened this session, newest first, as the main window's Recent lists them; an entry opens
     ''' its procedure or brings its window forward.
     ''' </summary>
-    Private Sub OnRecentOpening(ByVal sender As Object, ByVal e As EventArgs) Handles FileMenu.DropDownOpening, RecentButton.GetWindowReady
+    Private Sub OnRecentOpening(ByVal sender As Object, ByVal e As EventArgs) Handles FileMenu.DropDownOpening, RecentButton.GetWindowReady, CurrentButton.GetWindowReady, FavoritesButton.GetWindowReady
         MenuActions.FillProcedureList(RecentList, RecentButton, GlobalState.Session.Usage.RecentProcedures())
+        MenuActions.FillProcedureList(CurrentsList, CurrentButton, MenuActions.CurrentProcedures())
+        MenuActions.FillProcedureList(FavoritesList, FavoritesButton, MenuActions.FavoriteProcedures())
         RecentMenuItem.DropDown = RecentList
     End Sub
 
     Private Sub OnRecentButtonClicked(ByVal sender As Object, ByVal e As EventArgs) Handles RecentButton.ButtonClicked
         RecentList.Items(RecentButton.SelectedIndex).PerformClick()
+    End Sub
+
+    Private Sub OnCurrentButtonClicked(ByVal sender As Object, ByVal e As EventArgs) Handles CurrentButton.ButtonClicked
+        CurrentsList.Items(CurrentButton.SelectedIndex).PerformClick()
+    End Sub
+
+    Private Sub OnFavoritesButtonClicked(ByVal sender As Object, ByVal e As EventArgs) Handles FavoritesButton.ButtonClicked
+        FavoritesList.Items(FavoritesButton.SelectedIndex).PerformClick()
     End Sub
 
     ''' <summary>Help > Load Example: the chosen example settings file is loaded and run.</summary>
