@@ -41,15 +41,7 @@ Partial Module BoundaryCalculator
             ' These resets come after the short-line check, so they happen only when the full
             ' field list is read. GridLine1 and GridLine2 hold two entries each, at indices 0 and
             ' 1.
-            Call ChartRenderer.ResetAxisParams(3, Axis)
-            ReDim GridLine1(1)
-            ReDim GridLine2(1)
-
-            Legend.InitMargins()
-            Labs.ResetTitles()
-            PD.AllocateArrays()
-
-            Meta.AllocateArrays()
+            ResetToStartingValues()
             ' Every read advances i first, so the first field read is SList(1) and SList(0) is not
             ' read here.
             i = i + 1

@@ -497,15 +497,21 @@ Partial Module BoundaryCalculator
         ''' </summary>
         Private Sub GSPlotSubString_R(ByVal subType As Integer, ByRef GSPT As ChartRenderer.SPL_GSType)
             GSPT.GSPlotType = subType
-            If Axis Is Nothing Then
-                ChartRenderer.ResetAxisParams(3, Axis)
-                ReDim GridLine1(1)
-                ReDim GridLine2(1)
-                Legend.InitMargins()
-                Labs.ResetTitles()
-                PD.AllocateArrays()
-                Meta.AllocateArrays()
-            End If
+            If Axis Is Nothing Then ResetToStartingValues()
+        End Sub
+
+        ''' <summary>
+        ''' The starting values the full read (LoadFields) begins from: the four axes, two entries
+        ''' each of GridLine1 and GridLine2, the legend's margins, the titles and the data arrays.
+        ''' </summary>
+        Private Sub ResetToStartingValues()
+            ChartRenderer.ResetAxisParams(3, Axis)
+            ReDim GridLine1(1)
+            ReDim GridLine2(1)
+            Legend.InitMargins()
+            Labs.ResetTitles()
+            PD.AllocateArrays()
+            Meta.AllocateArrays()
         End Sub
 
     End Structure
