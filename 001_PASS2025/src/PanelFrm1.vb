@@ -87,11 +87,12 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>
-    ''' File > Recent and the toolbar's Recent button show the window's RecentList: the procedures
-    ''' opened this session, newest first, as the main window's Recent lists them; an entry opens
-    ''' its procedure or brings its window forward.
+    ''' File > Recent and the toolbar's Recent, Current and Favorites buttons show the window's
+    ''' RecentList (the procedures opened this session, newest first), CurrentsList (the open
+    ''' procedure windows) and FavoritesList, filled as the main window fills its own; an entry
+    ''' opens its procedure or brings its window forward.
     ''' </summary>
-    Private Sub OnRecentOpening(ByVal sender As Object, ByVal e As EventArgs) Handles FileMenu.DropDownOpening, RecentButton.GetWindowReady, CurrentButton.GetWindowReady, FavoritesButton.GetWindowReady
+    Private Sub OnProcedureListsOpening(ByVal sender As Object, ByVal e As EventArgs) Handles FileMenu.DropDownOpening, RecentButton.GetWindowReady, CurrentButton.GetWindowReady, FavoritesButton.GetWindowReady
         MenuActions.FillProcedureList(RecentList, RecentButton, GlobalState.Session.Usage.RecentProcedures())
         MenuActions.FillProcedureList(CurrentsList, CurrentButton, MenuActions.CurrentProcedures())
         MenuActions.FillProcedureList(FavoritesList, FavoritesButton, MenuActions.FavoriteProcedures())

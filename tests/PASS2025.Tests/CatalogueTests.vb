@@ -198,7 +198,7 @@ Public Class CatalogueTests
             ClickNode(main, main.ProcedureTree.Nodes(0).Nodes.Cast(Of TreeNode)().Single(Function(n) CStr(n.Tag) = "Frame " & id))
             Dim window As PanelFrm = GlobalState.PanelForms(id)
             ' The File menu's DropDownOpening handler.
-            GetType(PanelFrm).GetMethod("OnRecentOpening", Flags).Invoke(window, New Object() {window.FileMenu, EventArgs.Empty})
+            GetType(PanelFrm).GetMethod("OnProcedureListsOpening", Flags).Invoke(window, New Object() {window.FileMenu, EventArgs.Empty})
             ' The newest first (other tests of this run may have opened others before).
             Assert.Equal("s3091044", window.RecentMenuItem.DropDownItems(0).Text)
             Assert.Equal(id, CInt(window.RecentMenuItem.DropDownItems(0).Tag))
