@@ -82,7 +82,9 @@ Module AdjustmentSteps
         ' assignments below then override what setup placed in those fields.
         detail.R1 = settings.P1H1.Ratio
         settings.P1H1.Value = detail.P1
-        settings.P1H0.Ratio = detail.P0 / detail.P2
+        If detail.P2 > ConstantTable2.ConstantKeyValue(5) Then
+            settings.P1H0.Ratio = detail.P0 / detail.P2
+        End If
         If passSettings.T(passSettings.WhichTest).Active Then
             PowerCalculator13.ComputeExactPower(settings, passSettings, panel)
             detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - passSettings.T(passSettings.WhichTest).BetaTrial
@@ -138,7 +140,7 @@ Module AdjustmentSteps
                 End Select
             Case 2
                 If ratio = ConstantTable2.ConstantKeyValue(9) Or difference = ConstantTable2.ConstantKeyValue(9) Then
-                    ratio = ConstantTable2.ConstantKeyValue(9)
+                    proportion = ConstantTable2.ConstantKeyValue(9)
                     Return
                 End If
                 Select Case kind
