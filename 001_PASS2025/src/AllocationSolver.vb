@@ -85,19 +85,13 @@ Module AllocationSolver
                         CV.N2 = ConstantKeyValue(5)
                         CV.RatioOut = ConstantKeyValue(5)
                     Case ConstantKeyValue(0)
-                        If CV.Ratio >= ConstantKeyValue(0) Then
-                            CV.N1 = ConstantKeyValue(0)
-                            CV.N2 = ConstantKeyValue(5)
-                            CV.RatioOut = ConstantKeyValue(5)
-                        Else
-                            CV.N1 = ConstantKeyValue(5)
-                            CV.N2 = ConstantKeyValue(0)
-                            CV.RatioOut = ConstantKeyValue(9)
-                        End If
+                        CV.N2 = Math.Abs(RoundHalfAway(CV.N1 * CV.Ratio))
+                        If CV.N2 < ConstantKeyValue(0) Then CV.N2 = ConstantKeyValue(0)
+                        CV.RatioOut = CV.N2 / CV.N1
                     Case ConstantKeyValue(8)
-                        CV.N1 = ConstantKeyValue(8)
-                        CV.N2 = ConstantKeyValue(8)
-                        CV.RatioOut = ConstantKeyValue(0)
+                        CV.N2 = Math.Abs(RoundHalfAway(CV.N1 * CV.Ratio))
+                        If CV.N2 < ConstantKeyValue(0) Then CV.N2 = ConstantKeyValue(0)
+                        CV.RatioOut = CV.N2 / CV.N1
                     Case Else
                         ' Math.Abs keeps N2 non-negative for a negative ratio. RatioOut is the
                         ' ratio after rounding: N1 = 7 with Ratio 1.5 gives N2 = 11 and RatioOut ≈
@@ -110,8 +104,8 @@ Module AllocationSolver
                 CV.N = CV.N1 + CV.N2
                 Exit Sub
             Case 3, 14
-                ' N is read unrounded; only N1 is rounded below.
-                CV.N = Header(ConstantHashValue(6), i)
+                ' N is rounded as it is read; N1 is rounded below.
+                CV.N = RoundHalfAway(Header(ConstantHashValue(6), i))
                 CV.PercentIn = Header(ConstantHashValue(24), i)
                 If CV.N = ConstantKeyValue(5) Then
                     CV.N1 = ConstantKeyValue(5)
