@@ -137,7 +137,7 @@ Friend Module AllocationSolverThree
         ' The default remains when the guard fails.
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         ' No M condition applies here, since M plays no part in the degrees of freedom.
-        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(0) Then
             firstDf = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
             secondDf = inputs.askh - ConstantTable2.ConstantKeyValue(0)
             criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
