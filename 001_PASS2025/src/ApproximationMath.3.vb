@@ -31,7 +31,7 @@ Partial Module ApproximationMath
         ncy += 1
         If cdf < x Then
             xlo = dx : xupp = dx + ConstantTable2.ConstantKeyValue(8)
-            While (cdf < x)
+            While (cdf < x) And (ncy <= maxCy)
                 dx = xupp + ConstantTable2.ConstantKeyValue(8)
                 cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
                 ncy += 1
@@ -39,7 +39,7 @@ Partial Module ApproximationMath
             End While
         ElseIf cdf > x Then
             xupp = dx : xlo = dx
-            While (cdf > x)
+            While (cdf > x) And (ncy <= maxCy)
                 dx = xlo - ConstantTable2.ConstantKeyValue(8)
                 cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
                 ncy += 1
