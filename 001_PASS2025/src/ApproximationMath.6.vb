@@ -1130,7 +1130,7 @@ Clamp:
             result = ConstantTable2.ConstantKeyValue(5)
         End If
         If result > ConstantTable2.ConstantKeyValue(0) Then
-            result = ConstantTable2.ConstantKeyValue(5)
+            result = ConstantTable2.ConstantKeyValue(0)
         End If
         Return result
     End Function
