@@ -281,9 +281,9 @@ Partial Module ApproximationMath
                     remaining -= weightForward
                     limit = mode
                     position = ConstantTable2.ConstantHashValue(1)
-                    ' position always holds the key-1 hash constant, so the loop stops after the
-                    ' first pass whenever mode is below it.
-                    If position > limit Then
+                    ' position always holds the key-1 hash constant, so whenever mode is below it
+                    ' the loop stops once the forward error bound or the term cap is reached.
+                    If position > limit AndAlso (errorBound <= tolerance Or term > maxTerms) Then
                         Exit Do
                     End If
                     ' Above mode only the forward walk continues. It stops on the error bound or
