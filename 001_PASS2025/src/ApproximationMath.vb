@@ -47,7 +47,7 @@ Partial Module ApproximationMath
         Dim density, z As Double
         If sd > ConstantTable2.ConstantKeyValue(5) Then
             z = (point - mean) / sd
-            density = ConstantTable2.ConstantKeyValue(1180) * Math.Exp(-z / ConstantTable2.ConstantKeyValue(8) * z)
+            density = ConstantTable2.ConstantKeyValue(1180) * Math.Exp(-z / ConstantTable2.ConstantKeyValue(8) * z) / sd
         End If
         ScaledGaussianKernel = density
     End Function
