@@ -351,7 +351,7 @@ Partial Module ArgumentPacker
 
         i = Offset
 
-        If DelimitedTextParser.GetDelimitedWords(ColumnTitleString, StringTable.GetString(3228736), StringArray) < 1 Then GoTo lownw23
+        If DelimitedTextParser.GetDelimitedWords(ColumnTitleString, StringTable.GetString(3228736), StringArray) < 2 Then GoTo lownw23
 
         ReDim DoubleArray(0)
         ArrayUpperBound = DelimitedTextParser.GetDelimitedWords(StringArray(2), StringTable.GetString(3228738), DoubleArray)
