@@ -93,14 +93,14 @@ AdvanceB:
                 stepB = -13
                 GoTo AdvanceB
             Case -130
-                ' Squaring and taking the root gives the absolute distance times sqrt(N), so the
-                ' sign is lost. For example, a distance of -0.2 with N 25 gives sqrt(0.04 * 25) =
-                ' 1.
-                aucUpperDist = Math.Sqrt(aucUpperDist * aucUpperDist * data.AUC.N)
+                ' Multiplying by sqrt(N) keeps the sign, so a ratio above LogRU gives a negative
+                ' distance. For example, a distance of -0.2 with N 25 gives -0.2 * sqrt(25) =
+                ' -1.
+                aucUpperDist = aucUpperDist * Math.Sqrt(data.AUC.N)
                 stepB = SurvivalSolver.ResolveStatusCode(132)
                 GoTo AdvanceB
             Case -129
-                aucUpperDist = logAucRatio - data.AUC.LogRU
+                aucUpperDist = data.AUC.LogRU - logAucRatio
                 stepB = -15
                 GoTo AdvanceB
             Case -128
@@ -131,7 +131,7 @@ AucLowerTerm:
             ' Same as the upper term, but measured against LogRL. The Cmax blocks below repeat
             ' this with CMax.LogRU and CMax.LogRL.
             aucLowerDist = logAucRatio - data.AUC.LogRL
-            aucLowerDist = Math.Sqrt(aucLowerDist * aucLowerDist * data.AUC.N)
+            aucLowerDist = aucLowerDist * Math.Sqrt(data.AUC.N)
             If If(aucLowerDist = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And data.AUC.Sw > ConstantTable2.ConstantKeyValue(5) Then
                 skipAucLower = 0
             Else
@@ -143,8 +143,8 @@ AucLowerTerm:
         End If
         zCmaxUpper = ConstantTable2.ConstantKeyValue(9)
         If logCmaxRatio <> ConstantTable2.ConstantKeyValue(9) Then
-            cmaxUpperDist = logCmaxRatio - data.CMax.LogRU
-            cmaxUpperDist = Math.Sqrt(cmaxUpperDist * cmaxUpperDist * data.CMax.N)
+            cmaxUpperDist = data.CMax.LogRU - logCmaxRatio
+            cmaxUpperDist = cmaxUpperDist * Math.Sqrt(data.CMax.N)
             If If(cmaxUpperDist = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And data.CMax.Sw > ConstantTable2.ConstantKeyValue(5) Then
                 skipCmaxUpper = 0
             Else
@@ -157,7 +157,7 @@ AucLowerTerm:
         zCmaxLower = ConstantTable2.ConstantKeyValue(9)
         If logCmaxRatio <> ConstantTable2.ConstantKeyValue(9) Then
             cmaxLowerDist = logCmaxRatio - data.CMax.LogRL
-            cmaxLowerDist = Math.Sqrt(cmaxLowerDist * cmaxLowerDist * data.CMax.N)
+            cmaxLowerDist = cmaxLowerDist * Math.Sqrt(data.CMax.N)
             If If(cmaxLowerDist = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And data.CMax.Sw > ConstantTable2.ConstantKeyValue(5) Then
                 skipCmaxLower = 0
             Else
