@@ -23,8 +23,8 @@ Public Class AxisExtendFrm2
         Me.Text = _titleText
         ' Indices map crosswise: ExtendSpinTwo and ExtendCheckTwo take index 0 and the "One"
         ' controls take 1, while the "Four" spin and "Three" check take 3.
-        SetSpinValue(ExtendSpinOne, _settings.iExtend(0))
-        SetSpinValue(ExtendSpinTwo, _settings.iExtend(1))
+        SetSpinValue(ExtendSpinOne, _settings.iExtend(1))
+        SetSpinValue(ExtendSpinTwo, _settings.iExtend(0))
         SetSpinValue(ExtendSpinFour, _settings.iExtend(3))
         SetSpinValue(ExtendSpinThree, _settings.iExtend(2))
         SetCheckValue(ExtendCheckTwo, _settings.iExtendActive(0))
