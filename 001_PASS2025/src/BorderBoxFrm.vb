@@ -77,10 +77,10 @@ Public Class BorderBoxFrm
     End Sub
 
     Private Sub MainSplitContainer_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles MainSplitContainer.SplitterMoved
-        If vIsLoading Then
-            ' Only runs while vIsLoading is set. The distance is capped at splitterMaximum before
-            ' it is stored, so the saved value never exceeds it. Splitter moves made at other
-            ' times are not saved.
+        If Not vIsLoading Then
+            ' Only runs once vIsLoading is cleared. The distance is capped at splitterMaximum before
+            ' it is stored, so the saved value never exceeds it. Splitter moves made while
+            ' loading are not saved.
             If MainSplitContainer.SplitterDistance > splitterMaximum Then
                 MainSplitContainer.SplitterDistance = splitterMaximum
             End If
