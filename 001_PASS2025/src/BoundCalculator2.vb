@@ -209,8 +209,8 @@ L8:
                 zAlpha = ApproximationMath.SolveLowerBound(tailArgument)
                 ' Abs keeps Math.Sqrt defined when the ratio is negative. Both bounds share the
                 ' same zAlpha, taken at KV(0) minus alpha.
-                zUpper = Math.Sqrt(Math.Abs(upperNoncentral / varianceSum)) - zAlpha
-                zLower = Math.Sqrt(Math.Abs(lowerNoncentral / varianceSum)) - zAlpha
+                zUpper = Math.Sign(upperCopy - meanDifference) * Math.Sqrt(Math.Abs(upperNoncentral / varianceSum)) - zAlpha
+                zLower = Math.Sign(meanDifference - lowerCopy) * Math.Sqrt(Math.Abs(lowerNoncentral / varianceSum)) - zAlpha
                 powerState = 2
                 GoTo L8
             Case 182
