@@ -67,6 +67,7 @@ Partial Module BoundaryCalculator
                 If .X2 Is Nothing = False Then MyClone.X2 = CType(.X2.Clone, Double())
                 ' The measurement structures are cloned rather than assigned, so arrays inside
                 ' them are not shared with the source.
+                MyClone.Measurement = DirectCast(.Measurement.Clone(), GSMeasurementType)
                 MyClone.XMeasurement = DirectCast(.XMeasurement.Clone(), GSMeasurementType)
                 MyClone.YMeasurement = DirectCast(.YMeasurement.Clone(), GSMeasurementType)
             End With
