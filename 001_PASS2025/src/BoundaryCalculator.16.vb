@@ -306,6 +306,7 @@ Partial Module BoundaryCalculator
             tempGSC.DFE = DFE
             tempGSC.GrandCount = GrandCount
             tempGSC.GrandMean = GrandMean
+            tempGSC.H1 = H1
             tempGSC.Lambda = Lambda
             tempGSC.Lambdaa = Lambdaa
             tempGSC.LoA_Lower = CType(LoA_Lower.Clone(), GSCIType)
