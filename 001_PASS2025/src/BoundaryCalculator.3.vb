@@ -45,7 +45,7 @@ Partial Module BoundaryCalculator
 
             ' The search also stops when drift has stopped moving, so reaching this exit does not
             ' prove power is within tolerance.
-            If Math.Abs(power - targetPower) <= tolerance OrElse Math.Abs(drift - previousDrift) <= tolerance / ConstantTable2.ConstantKeyValue(20) Then
+            If Math.Abs(power - targetPower) <= tolerance OrElse (lowFound + highFound = 2 AndAlso Math.Abs(drift - previousDrift) <= tolerance / ConstantTable2.ConstantKeyValue(20)) Then
                 Exit Do
             End If
 
