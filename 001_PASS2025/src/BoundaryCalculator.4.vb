@@ -286,9 +286,9 @@ Partial Module BoundaryCalculator
 										Select Case Des(0).AlternativeHypoHold
 											Case 0
 												If (DesSE(0).BFH.ZsEntered(Des(0).NumStages) < 0.0#) Then
-													.EffBndLow(i) = -DesSE(0).BFH.ZsEntered(i)
-												Else
 													.EffBndLow(i) = DesSE(0).BFH.ZsEntered(i)
+												Else
+													.EffBndLow(i) = -DesSE(0).BFH.ZsEntered(i)
 												End If
 											Case 1
 												.EffBndLow(i) = DesSE(0).BFH.ZsEntered(i)
