@@ -38,6 +38,11 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
         nZa = ConstantTable2.ConstantKeyValue(0) - dF
 
         If x = 0 Then
+            ReDim segCum(B)
+            ReDim segLow(B)
+            ReDim segBnd(B)
+            ReDim profA(B)
+            ReDim profB(B)
             For ItrnNo = 1 To B
                 [oN](ItrnNo) = nZ(ItrnNo)
             Next ItrnNo
@@ -87,6 +92,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
         If ORa > ConstantTable2.ConstantKeyValue(5) Then
             Do
                 [iS] = [iS] + Y2
+                ItrnCnt = ItrnCnt + 1
 
                 Dim LOOK As PASS_2025.PanelFrm = gvs
                 Dim rrICHX As RichTextBox = LOOK.RichTextBox_Notes
@@ -106,6 +112,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
         Else
             Do
                 [iS] = [iS] - Y2
+                ItrnCnt = ItrnCnt + 1
 
                 Dim LOOK1 As PASS_2025.PanelFrm = gvs
                 Dim rrICHX1 As RichTextBox = LOOK1.RichTextBox_Notes
