@@ -97,8 +97,8 @@ Partial Friend Module BoundaryCalculator
             For stage = ConstantTable2.ConstantHashValue(1) To numStages Step ConstantTable2.ConstantHashValue(1)
                 If stage <= numFixed Then
                     upperSpentCum(stage) = ConstantTable2.ConstantKeyValue(5)
+                    upperSpentCum(stage) = spendScale * upperSpentCum(stage)
                 End If
-                upperSpentCum(stage) = spendScale * upperSpentCum(stage)
                 If stage = ConstantTable2.ConstantHashValue(1) Then
                     upperSpentInc(stage) = upperSpentCum(ConstantTable2.ConstantHashValue(1))
                 Else
