@@ -65,6 +65,7 @@ Partial Module BoundaryCalculator
             If difference > 0.0# Then
                 Do
                     drift = drift + initialStep
+                    iteration = iteration + 1
                     RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(1415298) + CStr(iteration) + StringTable.atpd(1415610) + CStr(CSng(drift)))
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
@@ -77,6 +78,7 @@ Partial Module BoundaryCalculator
             Else
                 Do
                     drift = drift - initialStep
+                    iteration = iteration + 1
                     RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(1415298) + CStr(iteration) + StringTable.atpd(1415610) + CStr(CSng(drift)))
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
