@@ -247,7 +247,9 @@ Partial Module BoundaryCalculator
             Else
                 CumAlpha(i) = ComputeSpentFraction(SpendType, Alpha, Gamma, InfoTimes(i), SpendParam, SpendTimes(i))
             End If
-            CumAlpha(i) = Alpha * CumAlpha(i)
+            If Skipped <> 1 Or i = 1 Then
+                CumAlpha(i) = Alpha * CumAlpha(i)
+            End If
             If i = 1 Then
                 AlphaIncrements(i) = CumAlpha(1)
             Else
@@ -273,8 +275,8 @@ Partial Module BoundaryCalculator
             For i = 1 To NLooks
                 If i <= NFixed Then
                     CumAlpha(i) = ConstantTable2.ConstantKeyValue(5)
+                    CumAlpha(i) = Alpha * CumAlpha(i)
                 End If
-                CumAlpha(i) = Alpha * CumAlpha(i)
                 If i = 1 Then
                     AlphaIncrements(i) = CumAlpha(1)
                 Else
