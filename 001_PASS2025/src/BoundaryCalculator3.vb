@@ -173,8 +173,8 @@ Module BoundaryCalculator3
 
     code = inputs.arvt
     ' For arvt from ConstantHashValue(1) to ConstantHashValue(1)+ConstantHashValue(1), only
-    ' criticalValue is set and the bounds are left untouched. For any other arvt, only the bounds
-    ' are set.
+    ' criticalValue is set and the bounds are left untouched. For any other arvt, the bounds are
+    ' set and criticalValue takes the upper bound.
     If code >= ConstantTable2.ConstantHashValue(1) AndAlso code <= ConstantTable2.ConstantHashValue(1) + ConstantTable2.ConstantHashValue(1) Then
       criticalValue = quantile * standardError
       Return
@@ -185,6 +185,7 @@ Module BoundaryCalculator3
     ' A negative quantile would flip the pair, so they are reordered to keep lowerBound at or
     ' below upperBound.
     If lowerBound > upperBound Then NumericHelpers.SwapDoubleRefs(lowerBound, upperBound)
+    criticalValue = upperBound
 
   End Sub
 
