@@ -113,7 +113,7 @@ Partial Module ButtonImages
                 DrawStateImage(ConstantTable2.ConstantHashValue(0), imageWidth, imageHeight, System.Drawing.Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.GradientCatalog.SecondaryItems(secondIndex)), .DDWT.B(secondIndex + GlobalState.GradientCatalog.PrimaryCount).Image)
                 secondIndex += ConstantTable2.ConstantHashValue(1)
             End While
-            thirdCount = GlobalState.GradientCatalog.SecondaryCount
+            thirdCount = GlobalState.GradientCatalog.TertiaryCount
             thirdIndex = ConstantTable2.ConstantHashValue(1)
             While thirdIndex <= thirdCount
                 DrawStateImage(ConstantTable2.ConstantHashValue(0), imageWidth, imageHeight, System.Drawing.Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.GradientCatalog.TertiaryItems(thirdIndex)), .DDWT.B(thirdIndex + GlobalState.GradientCatalog.PrimaryCount + GlobalState.GradientCatalog.SecondaryCount).Image)
@@ -146,7 +146,7 @@ Partial Module ButtonImages
                 DrawStateImage(ConstantTable2.ConstantHashValue(0), imageWidth, imageHeight, System.Drawing.Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.GradientCatalog.SecondaryItems(secondIndex)), .DDWT.B(secondIndex + GlobalState.GradientCatalog.PrimaryCount).Image)
                 secondIndex += ConstantTable2.ConstantHashValue(1)
             End While
-            thirdCount = GlobalState.GradientCatalog.SecondaryCount
+            thirdCount = GlobalState.GradientCatalog.TertiaryCount
             thirdIndex = ConstantTable2.ConstantHashValue(1)
             While thirdIndex <= thirdCount
                 DrawStateImage(ConstantTable2.ConstantHashValue(0), imageWidth, imageHeight, System.Drawing.Color.LightGray, ShapeDataIo.ResolveEntry(GlobalState.GradientCatalog.TertiaryItems(thirdIndex)), .DDWT.B(thirdIndex + GlobalState.GradientCatalog.PrimaryCount + GlobalState.GradientCatalog.SecondaryCount).Image)
