@@ -93,6 +93,13 @@ Partial Module ButtonImages
         Dim nCol() As Integer, pos() As Single
 
         With Fill.Gradient
+            If .N = 0 Then
+                CB.Colors(0) = Color.White
+                CB.Positions(0) = 0
+                CB.Colors(1) = Color.White
+                CB.Positions(1) = 1
+                Exit Sub
+            End If
             ReDim pos(.N)
             For i = 1 To .N
                 pos(i) = .Position(i)
