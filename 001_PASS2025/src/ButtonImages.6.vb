@@ -84,7 +84,7 @@ Partial Module ButtonImages
 		If ScatterType.ConnLine.Option1 = 1 And ScatterType.ConnLine.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(3) Then
 			CalLines = True
 		End If
-		If ScatterType.ConnLine.Option1 = ConstantTable2.ConstantHashValue(2) And ScatterType.ConnLine.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(3) Then
+		If (ScatterType.ConnLine.Option1 = ConstantTable2.ConstantHashValue(2) Or ScatterType.ConnLine.Option1 = 0) And ScatterType.ConnLine.Active <> 0 And PlotType = ConstantTable2.ConstantHashValue(3) Then
 			ConnLine = True
 		End If
 
@@ -271,7 +271,8 @@ Partial Module ButtonImages
 						Dim RegIdx As Integer
 						For B = 1 To SumsStruct.NumObservs
 							RegIdx = SortX(B)
-							Grp = PlotArray(RegIdx).Group
+							Grp = System.Math.Abs(PlotArray(RegIdx).Group)
+							If Grp = 0 Then Grp = 1
 							With SumsStruct.S(Grp)
 								.Counter = .Counter + 1
 								If .Counter = .Min.X Then
@@ -332,14 +333,14 @@ Partial Module ButtonImages
 						For ConnPnt = 1 To SumsStruct.NumObservs
 							Select Case ScatterType.ConnLine.Option1
 								Case 0
-									PntIdx = ConnPnt
+									PntIdx = JMG(ConnPnt)
 								Case 1
 									PntIdx = SortX(ConnPnt)
 								Case 2
 									PntIdx = SortY(ConnPnt)
 							End Select
 
-							Grp = PlotArray(PntIdx).Group
+							Grp = System.Math.Abs(PlotArray(PntIdx).Group)
 
 							If Grp = 0 Then
 								Grp = 1
