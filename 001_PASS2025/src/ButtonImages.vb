@@ -200,6 +200,8 @@ Partial Module ButtonImages
 
         g.DrawLine(pen, MeasureHelper.ScaleX(startX, ConstantTable2.ConstantHashValue(0)), lineY, endX - inset, lineY)
         image = bmp
+        g.Dispose()
+        pen.Dispose()
     End Sub
 
     Public Sub PaintSplitButton(ByVal mode As Integer, ByRef button As GALVITRO2.SplitButton)
@@ -272,7 +274,8 @@ Partial Module ButtonImages
         g.DrawLine(pen, CSng(MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(0))), lineY,
             CSng(CType(button, Control).Width - MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(0))), lineY)
         button.Image = bmp
-        ' The pen is released once drawing is done; the bitmap stays with the button.
+        ' The pen and graphics are released once drawing is done; the bitmap stays with the button.
+        g.Dispose()
         pen.Dispose()
     End Sub
 
@@ -292,6 +295,7 @@ Partial Module ButtonImages
         g.DrawLine(pen, MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(0)), MeasureHelper.ScaleY(ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(0)),
             MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(0)), MeasureHelper.ScaleY(ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(0)))
         image = bmp
+        g.Dispose()
         pen.Dispose()
     End Sub
 
@@ -343,6 +347,8 @@ Partial Module ButtonImages
         ' already in pixels and is not scaled again.
         g.DrawLine(pen, MeasureHelper.ScaleX(offset + startX, ConstantTable2.ConstantHashValue(0)), lineY, endX, lineY)
         image = bmp
+        g.Dispose()
+        pen.Dispose()
     End Sub
 
     Public Sub RenderLineChart(ByRef box As PictureBox, ByVal lineGroups As ChartModel.LineGroupsStructure,
