@@ -60,14 +60,14 @@ Module C4AltCalculator
         Else
             cellFlag = 1
         End If
-        ' Both branches continue to the ratio step. A failed cell check only replaces C with
-        ' ConstantKeyValue(9), and power is still computed from the raw cells. Example: cells 8,
+        ' A passing check continues to the ratio step. A failed cell check replaces C with
+        ' ConstantKeyValue(9) and returns before power is computed. Example: cells 8,
         ' 4, 4, 4 give C = 20.
         If cellFlag = 0 Then
             model.C = model.C00 + model.CC01 + model.CC10 + model.CC11
         Else
             model.C = ConstantTable2.ConstantKeyValue(9)
-            GoTo label9
+            Return
         End If
 
 label0:
@@ -208,9 +208,9 @@ label0:
         inputState = inputState Xor ConstantTable2.ConstantHashValue(633)
         Select Case inputState
             Case -178
-                ' When Power differs from ConstantKeyValue(9), Beta is forced to
+                ' When Power equals ConstantKeyValue(9), Beta is forced to
                 ' ConstantKeyValue(9) and control leaves the input steps for Delta.
-                If model.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If model.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo label2
                 End If
                 GoTo label10
