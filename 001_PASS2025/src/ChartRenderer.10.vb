@@ -79,6 +79,8 @@ Partial Module ChartRenderer
                 Case ConstantTable2.ConstantHashValue(1)
                     g.FillClosedCurve(FillBrush, Points)
             End Select
+
+            If FillBrush IsNot Nothing Then FillBrush.Dispose()
         End If
     End Sub
 
