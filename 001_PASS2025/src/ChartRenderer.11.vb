@@ -29,7 +29,7 @@ Partial Module ChartRenderer
             ComputeDensityTrace(p.N, NumGroups, Data, Group, GroupNum, Array, D)
 
             Dim XRange As Double = Abs(p.XMax - p.XMin)
-            If XRange <= 0.05 Then XRange = 0
+            If XRange <= 0.05 Then XRange = 0.05
             ' Each trace holds NumCalcs + 2 points. Index 0 and index InPoints are anchors on the
             ' base line, and indices 1 to NumCalcs hold the curve. For example, NumCalcs 50 gives
             ' points 0 to 51. The density array is read only at indices 1 to NumCalcs.
@@ -188,9 +188,9 @@ Partial Module ChartRenderer
                             Case 1
                                 Select Case p.Position
                                     Case 0
-                                        MaxX = CInt(p.BottomEdge + p.DTFrame.Group(0).Style.Width / 8)
+                                        MaxX = CInt(p.BottomEdge - p.DTFrame.Group(0).Style.Width / 8)
                                     Case 1
-                                        MaxX = CInt(p.TopEdge - p.DTFrame.Group(0).Style.Width / 8)
+                                        MaxX = CInt(p.TopEdge + p.DTFrame.Group(0).Style.Width / 8)
                                 End Select
                         End Select
 
