@@ -369,7 +369,7 @@ Partial Module ChartRenderer
 				Dim Scale As Double = Width / Diff
 
 				Dim Top2 As Integer = CInt(HistoArray.TopEdge + HistoArray.HistoFrame.Group(0).Style.Width / 8)
-				Dim Bottom2 As Integer = CInt(HistoArray.BottomEdge + HistoArray.HistoFrame.Group(0).Style.Width / 8)
+				Dim Bottom2 As Integer = CInt(HistoArray.BottomEdge - HistoArray.HistoFrame.Group(0).Style.Width / 8)
 
 				Dim GroupStart As Integer = 1
 				If HistoArray.NumGroupsActive = 0 Then GroupStart = 0
