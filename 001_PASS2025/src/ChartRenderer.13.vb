@@ -226,9 +226,9 @@ Partial Module ChartRenderer
                             halfSymbol = CInt(symbolSize / ConstantTable2.ConstantKeyValue(8))
                             symbolX = whiskerX - halfSymbol
                             ' The scan runs from the last point backwards and stops at the first
-                            ' point of this group that fails the test; points of other groups are
-                            ' passed over. Which values get drawn therefore depends on the order
-                            ' idat gives to the group's values.
+                            ' point of this group at or below UpperAdjacent; severe values and
+                            ' points of other groups are passed over. Which values get drawn
+                            ' therefore depends on the order idat gives to the group's values.
                             For p As Integer = plot.PointCount To 1 Step -1
                                 ' Outliers are matched by group index, so under GroupType 1 a
                                 ' point is only marked when its groupOf entry is 0.
@@ -242,24 +242,25 @@ Partial Module ChartRenderer
                                         ' line and from the value position.
                                         symbolY = CInt(baseLine - halfSymbol - (data(idat(p)) - plot.XMin) * valueScale)
                                         ChartHelpers.FillSymbolShape(symbolX, symbolY, symbolSize, outlierBrush, g)
-                                    Else
+                                    ElseIf data(idat(p)) <= summaries(grp).UpperAdjacent Then
                                         Exit For
                                     End If
                                 End If
                             Next
                             ' Same early stop as the upper scan, but walking forwards from the
-                            ' first point, so only the leading run of this group's points between
-                            ' LowerSevere and LowerAdjacent is reached.
+                            ' first point, so only the leading run of this group's points below
+                            ' LowerAdjacent is reached.
                             For p As Integer = 1 To plot.PointCount
                                 If groupOf(p) = grp Then
                                     If data(idat(p)) < summaries(grp).LowerAdjacent And data(idat(p)) > summaries(grp).LowerSevere Then
                                         symbolY = CInt(baseLine - halfSymbol - (data(idat(p)) - plot.XMin) * valueScale)
                                         ChartHelpers.FillSymbolShape(symbolX, symbolY, symbolSize, outlierBrush, g)
-                                    Else
+                                    ElseIf data(idat(p)) >= summaries(grp).LowerAdjacent Then
                                         Exit For
                                     End If
                                 End If
                             Next
+                            outlierBrush.Dispose()
                         End If
 
                         If plot.ShowOutliersSev <> 0 Then
@@ -294,6 +295,7 @@ Partial Module ChartRenderer
                                     End If
                                 End If
                             Next
+                            severeBrush.Dispose()
                         End If
                     Next
 
@@ -431,7 +433,7 @@ Partial Module ChartRenderer
                                         ' The value sets the x position here, and hSymbolY keeps
                                         ' every marker on the whisker line.
                                         ChartHelpers.FillSymbolShape(CInt(hBaseLine - hHalfSymbol + (data(idat(p)) - plot.XMin) * hValueScale), hSymbolY, hSymbolSize, hOutlierBrush, g)
-                                    Else
+                                    ElseIf data(idat(p)) <= summaries(hGrp).UpperAdjacent Then
                                         Exit For
                                     End If
                                 End If
@@ -440,11 +442,12 @@ Partial Module ChartRenderer
                                 If groupOf(p) = hGrp Then
                                     If data(idat(p)) < summaries(hGrp).LowerAdjacent And data(idat(p)) > summaries(hGrp).LowerSevere Then
                                         ChartHelpers.FillSymbolShape(CInt(hBaseLine - hHalfSymbol + (data(idat(p)) - plot.XMin) * hValueScale), hSymbolY, hSymbolSize, hOutlierBrush, g)
-                                    Else
+                                    ElseIf data(idat(p)) >= summaries(hGrp).LowerAdjacent Then
                                         Exit For
                                     End If
                                 End If
                             Next
+                            hOutlierBrush.Dispose()
                         End If
 
                         If plot.ShowOutliersSev <> 0 Then
@@ -475,6 +478,7 @@ Partial Module ChartRenderer
                                     End If
                                 End If
                             Next
+                            hSevereBrush.Dispose()
                         End If
                     Next
             End Select
