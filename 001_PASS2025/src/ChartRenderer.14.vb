@@ -500,7 +500,7 @@ Partial Module ChartRenderer
 
                     .Format.ConstructNumberFormatString()
 
-                    For i = 1 To n
+                    For i = 1 To .MajorCount
                         If UnitValue = 0 Then
                             .RefLab(i) = FormatValueText(.RefValue(i), .Format)
                         Else
@@ -518,8 +518,8 @@ Partial Module ChartRenderer
                         End If
                     End If
                     If .MaxPlot = NullValue Then
-                        If .RefValue(n) > .DataMaxNice Then
-                            .Maximum = .RefValue(n)
+                        If .RefValue(.MajorCount) > .DataMaxNice Then
+                            .Maximum = .RefValue(.MajorCount)
                         End If
                     End If
 
