@@ -77,9 +77,11 @@ Partial Module ChartRenderer
             ' The diagonal rises from bottom-left to top-right.
             Grph.DrawLine(Pen1, X1, Y2, X2, Y1)
         End Using
-        ' The bitmap now belongs to the box as its image, so it is not disposed here. Only the pen
-        ' is.
+        ' The bitmap now belongs to the box as its image, so it is not disposed here. The image it
+        ' replaces is disposed, and so is the pen.
+        Dim oldImg As Image = CndlSMPLE.Image
         CndlSMPLE.Image = imgShape
+        If oldImg IsNot Nothing AndAlso oldImg IsNot imgShape Then oldImg.Dispose()
         Pen1.Dispose()
     End Sub
 #End Region
