@@ -28,8 +28,9 @@ Partial Module ChartRenderer
 
         'Draw Bitmap
         GDR.DrawLine(LColor, ConstantTable2.ConstantSingleValue(24), ExtX, Control.Width - ConstantTable2.ConstantHashValue(65), ExtX)
+        GDR.Dispose()
 
-        ' The control keeps the bitmap; only the pen is released here.
+        ' The control keeps the bitmap; the graphics object and the pen are released here.
         Control.Image = iBitmap
         LColor.Dispose()
 
