@@ -30,7 +30,7 @@ Partial Module ChartRenderer
             .Markers(ConstantTable2.ConstantHashValue(2)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3483), ConstantTable2.ConstantHashValue(3462))
             .Markers(ConstantTable2.ConstantHashValue(12)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3471), ConstantTable2.ConstantHashValue(3463))
             .Markers(ConstantTable2.ConstantHashValue(7)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3472), ConstantTable2.ConstantHashValue(3464))
-            .Markers(ConstantTable2.ConstantHashValue(15)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3473), ConstantTable2.ConstantHashValue(3479))
+            .Markers(ConstantTable2.ConstantHashValue(15)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3473), ConstantTable2.ConstantHashValue(3465))
             .Markers(ConstantTable2.ConstantHashValue(8)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3474), ConstantTable2.ConstantHashValue(3466))
             .Markers(ConstantTable2.ConstantHashValue(6)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3484), ConstantTable2.ConstantHashValue(3467))
             .Markers(ConstantTable2.ConstantHashValue(24)).ApplyStyleWithSize(ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(3475), ConstantTable2.ConstantHashValue(3468))
