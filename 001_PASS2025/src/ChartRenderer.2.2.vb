@@ -75,6 +75,14 @@ Partial Module ChartRenderer
                 Next
             End If
 
+            If (GroupingVars IsNot Nothing) Then
+                Last = GroupingVars.GetUpperBound(0)
+                ReDim result.GroupingVars(Last)
+                For First = 0 To Last
+                    result.GroupingVars(First) = DirectCast((GroupingVars(First).Clone), PassStructures.FactorType)
+                Next
+            End If
+
             Return result
         End Function
 #End Region
