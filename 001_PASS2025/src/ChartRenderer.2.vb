@@ -403,6 +403,7 @@ Partial Module ChartRenderer
         PathBrush.InterpolationColors = Gb6
         FillBrush = CType(PathBrush.Clone, Brush)
         PathBrush.Dispose()
+        GradientPath.Dispose()
     End Sub
 
     ''' <summary>
