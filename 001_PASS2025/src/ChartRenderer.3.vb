@@ -490,8 +490,14 @@ Partial Friend Module ChartRenderer
 
         If RectHeight > ConstantTable2.ConstantHashValue(0) And RectWidth > ConstantTable2.ConstantHashValue(0) Then
             CreateBrush(PlotDrawingHelpers.TransparencyToAlpha(Transparency), ConstantTable2.ConstantHashValue(1), Fill, FillBrush)
-            Dim Rect As New Rectangle(RectLeft, RectTop, RectWidth, RectHeight)
-            g.FillRectangle(FillBrush, Rect)
+            Try
+                Dim Rect As New Rectangle(RectLeft, RectTop, RectWidth, RectHeight)
+                g.FillRectangle(FillBrush, Rect)
+            Finally
+                If FillBrush IsNot Nothing Then
+                    FillBrush.Dispose()
+                End If
+            End Try
         End If
 
     End Sub
