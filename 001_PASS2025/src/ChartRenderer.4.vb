@@ -56,8 +56,8 @@ Partial Friend Module ChartRenderer
                 ' both ends.
                 If currentX <= plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Maximum Then
                     If currentX >= plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Minimum Then
-                        If currentY >= plot.Axis(0).Ref.Minimum Then
-                            If currentY <= plot.Axis(0).Ref.Maximum Then
+                        If currentY >= xStart Then
+                            If currentY <= xEnd Then
                                 DrawLineSegment(ConstantTable2.ConstantHashValue(1), lineX, lineY, lineX, baseLine - bwidth, lineStyle, SpecialG)
                             Else
                                 DrawLineSegment(ConstantTable2.ConstantHashValue(1), lineX, baseLine - bwidth, lineX, baseLine - bwidth, lineStyle, SpecialG)
@@ -196,8 +196,8 @@ Partial Friend Module ChartRenderer
 
                 If currentX <= plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Maximum Then
                     If currentX >= plot.Axis(ConstantTable2.ConstantHashValue(12)).Ref.Minimum Then
-                        If currentY <= plot.Axis(0).Ref.Maximum Then
-                            If currentY >= plot.Axis(0).Ref.Minimum Then
+                        If currentY <= xEnd Then
+                            If currentY >= xStart Then
                                 DrawLineSegment(ConstantTable2.ConstantHashValue(1), lineX, lineY, lineX, lowerLine + bwidth, lineStyle, SpecialG)
                             Else
                                 DrawLineSegment(ConstantTable2.ConstantHashValue(1), lineX, upperLine - bwidth, lineX, lowerLine + bwidth, lineStyle, SpecialG)
@@ -303,7 +303,7 @@ Partial Friend Module ChartRenderer
                             Dim value As Double = TransformAxisValue(.Value, yAxis.Scale, yAxis.LogBaseId)
                             rangeMin = xAxis.Ref.Minimum
                             rangeMax = xAxis.Ref.Maximum
-                            If Not IsOutsideRange(value, rangeMin, rangeMax) Then
+                            If Not IsOutsideRange(value, TransformAxisValue(yAxis.Ref.Minimum, yAxis.Scale, yAxis.LogBaseId), TransformAxisValue(yAxis.Ref.Maximum, yAxis.Scale, yAxis.LogBaseId)) Then
                                 Dim lineY As Integer = CInt(value * meta.Slope(meta.YAxisIndex) + meta.Intercept(meta.YAxisIndex))
                                 startX = CInt(rangeMin * meta.Slope(meta.XAxisIndex) + meta.Intercept(meta.XAxisIndex))
                                 endX = CInt(rangeMax * meta.Slope(meta.XAxisIndex) + meta.Intercept(meta.XAxisIndex))
