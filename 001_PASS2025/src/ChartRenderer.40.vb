@@ -88,7 +88,7 @@ Partial Module ChartRenderer
             Me.Range2.XMin = ConstantTable2.ConstantHashValue(3459)
             Me.Range2.XMax = ConstantTable2.ConstantHashValue(3199)
             Me.Range2.YMin = ConstantTable2.ConstantHashValue(3459)
-            Me.Range2.XMax = ConstantTable2.ConstantHashValue(3199)
+            Me.Range2.YMax = ConstantTable2.ConstantHashValue(3199)
         End Sub
     End Structure
 
