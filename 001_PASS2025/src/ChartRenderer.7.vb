@@ -66,7 +66,7 @@ Partial Module ChartRenderer
       T.Title2(0).ApplyLayoutDefaults(2)
 
       T.Title1(1).ApplyPlainStyle(0, "")
-      T.Title2(1).ApplyLayoutDefaults(15)
+      T.Title1(1).ApplyLayoutDefaults(15)
       T.Title2(1).ApplyPlainStyle(0, "")
       T.Title2(1).ApplyLayoutDefaults(15)
 
