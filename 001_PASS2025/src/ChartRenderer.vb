@@ -43,6 +43,7 @@ Partial Module ChartRenderer
             ' LayoutLineWithCaps takes the pen ByRef and replaces it with one built from the
             ' line's brush, width, end caps and dash pattern, so the black pen only holds the slot
             ' until this call returns.
+            LinePen.Dispose()
             LayoutLineWithCaps(ConstantTable2.ConstantHashValue(0), CloneLineForGroup(aGroup), LinePoints, LinePen)
 
             ' The bitmap is smaller than the button by a fixed margin. It is handed to the button,
