@@ -106,9 +106,8 @@ Partial Module ChartSerializer
         index += ConstantTable2.ConstantHashValue(1)
         target.Position = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
         index += ConstantTable2.ConstantHashValue(1)
-        ' Unlike ParseNumericOrDefault, CSng throws InvalidCastException on text that is not a
-        ' number, and it reads the number using the current culture.
-        target.Rotation = CSng(parts(index))
+        ' Read through ParseNumericOrDefault like the other numeric fields, then narrowed to Single.
+        target.Rotation = CSng(ShapeDataIo.ParseNumericOrDefault(parts(index)))
         index += ConstantTable2.ConstantHashValue(1)
         target.Type = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
         index += ConstantTable2.ConstantHashValue(1)
@@ -119,8 +118,8 @@ Partial Module ChartSerializer
         ReDim target.RefLab(target.NumRefs)
         For refIndex As Integer = ConstantTable2.ConstantHashValue(1) To target.NumRefs
             index += ConstantTable2.ConstantHashValue(1)
-            ' As with Rotation, CDbl throws on text that is not a number.
-            target.RefValue(refIndex) = CDbl(parts(index))
+            ' As with Rotation, the value is read through ParseNumericOrDefault.
+            target.RefValue(refIndex) = CDbl(ShapeDataIo.ParseNumericOrDefault(parts(index)))
             index += ConstantTable2.ConstantHashValue(1)
             target.RefLab(refIndex) = parts(index)
         Next
