@@ -66,8 +66,8 @@ Partial Public Class ChiSquareFrm
     End Sub
 
     ''' <summary>
-    ''' Keeps the list grid's menu in step. It runs with the table menu's Opening (see New), so both
-    ''' menus show the same clipboard state.
+    ''' Enables the list grid's menu commands that have something to act on. It runs on the list
+    ''' menu's own Opening (see New).
     ''' </summary>
     Private Sub OnResultMenuOpening(sender As Object, e As System.ComponentModel.CancelEventArgs)
         SetMenuState(ExpectedSheet, ExpectedMenuItem1, ExpectedMenuItem2, ExpectedMenuItem3, ExpectedMenuItem6)

@@ -17,9 +17,9 @@ Public Class ChiSquareFrm
         AddHandler ObservedSpread.EditChange, AddressOf OnObservedEditChanged
         AddHandler ObservedSpread.EditModeOn, AddressOf OnObservedEditModeOn
         AddHandler RefreshButton.Click, AddressOf OnRefreshClick
-        ' Both handlers run on every opening of the observed menu, in the order they are added.
+        ' Each spread's menu is prepared by its own handler on every opening.
         AddHandler ObservedContextMenu.Opening, AddressOf OnSpreadMenuOpening
-        AddHandler ObservedContextMenu.Opening, AddressOf OnResultMenuOpening
+        AddHandler ExpectedContextMenu.Opening, AddressOf OnResultMenuOpening
         AddHandler ObservedMenuItem1.Click, AddressOf OnSpreadMenuClick
         AddHandler ObservedMenuItem2.Click, AddressOf OnSpreadMenuClick
         AddHandler ObservedMenuItem3.Click, AddressOf OnSpreadMenuClick
