@@ -335,9 +335,13 @@ Module PoissonRateSolver
                 ' which the power guard below then rejects.
                 discriminant = coefB ^ ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(50) * coefC * coefA
                 If discriminant >= ConstantTable2.ConstantKeyValue(5) Then
-                    denominator = work.T1 * (-coefB - Sqrt(discriminant))
+                    ' The root is taken as (Sqrt(discriminant) - coefB) / (2 * coefA), which stays finite
+                    ' when Disp is zero (coefC = 0, the Poisson case).
+                    denominator = ConstantTable2.ConstantKeyValue(8) * coefA * work.T1
                     If (If(denominator = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(ratio = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(work.RR0 = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0)) Then
-                        testVariance = ConstantTable2.ConstantKeyValue(8) * coefC / denominator * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (ratio * work.RR0)) + (ConstantTable2.ConstantKeyValue(0) + ratio) * work.Disp / ratio
+                        testVariance = (Sqrt(discriminant) - coefB) / denominator * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (ratio * work.RR0)) + (ConstantTable2.ConstantKeyValue(0) + ratio) * work.Disp / ratio
+                    Else
+                        testVariance = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     testVariance = ConstantTable2.ConstantKeyValue(9)
