@@ -58,7 +58,11 @@ Module CoefficientFitter
         DR = (((Con.M - ConstantTable2.ConstantKeyValue(0)) * Con.Rho + ConstantTable2.ConstantKeyValue(0)) / (Con.M * (ConstantTable2.ConstantKeyValue(0) - Con.Miss)))
         ReDim A(Con.G)
         For I = 1 To Con.G
-            A(I) = ConstantTable2.ConstantKeyValue(0) / (Exp(GrpMns(I)) * Ratio(I))
+            If ObsSel(I) = ConstantTable2.ConstantKeyValue(5) Then
+                A(I) = ConstantTable2.ConstantKeyValue(5)
+            Else
+                A(I) = ConstantTable2.ConstantKeyValue(0) / (Exp(GrpMns(I)) * Ratio(I))
+            End If
         Next I
         SumXsq = ConstantTable2.ConstantKeyValue(5)
         For I = 1 To Con.G
