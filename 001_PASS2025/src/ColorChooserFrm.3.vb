@@ -297,6 +297,7 @@ Partial Class ColorChooserFrm
             ' size is shrunk so those edges land on the bitmap's last column and row instead
             ' of just past it.
             g.DrawRectangle(p, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), BasicColorsPB(ConstantTable2.ConstantHashValue(1)).Width - ConstantTable2.ConstantHashValue(1), BasicColorsPB(ConstantTable2.ConstantHashValue(1)).Height - ConstantTable2.ConstantHashValue(1))
+            p.Dispose()
         End Using
 
         ' Only the row-10 range, from its first index to its last, gets the frame. Row 11
@@ -362,6 +363,7 @@ Partial Class ColorChooserFrm
             ' The frame is drawn at the reduced size for the same reason as in the basic
             ' palette: right and bottom edges land at x + width and y + height.
             g.DrawRectangle(p, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), RecentColorsPB(ConstantTable2.ConstantHashValue(1)).Width - ConstantTable2.ConstantHashValue(1), RecentColorsPB(ConstantTable2.ConstantHashValue(1)).Height - ConstantTable2.ConstantHashValue(1))
+            p.Dispose()
         End Using
         ' GlobalState.VM.pmaxrecentc must not exceed the last slot assigned above. A larger
         ' value reaches an unassigned Nothing slot or goes past the array's upper bound and
@@ -431,6 +433,7 @@ Partial Class ColorChooserFrm
             ' The reduced size keeps the right and bottom frame edges inside the bitmap, as in
             ' the other boxes.
             g.DrawRectangle(p, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), RecentColorsPB(ConstantTable2.ConstantHashValue(1)).Width - ConstantTable2.ConstantHashValue(1), RecentColorsPB(ConstantTable2.ConstantHashValue(1)).Height - ConstantTable2.ConstantHashValue(1))
+            p.Dispose()
         End Using
 
         ' GlobalState.VM.pmaxcustomc must not exceed the last slot assigned above. A larger
