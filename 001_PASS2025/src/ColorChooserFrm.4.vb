@@ -21,6 +21,7 @@ Partial Public Class ColorChooserFrm
                         .DrawLine(p1, i, 156 - j, i, 156 - j + 1)
                     Next
                 Next
+                p1.Dispose()
 
             End With
         End Using
@@ -42,6 +43,7 @@ Partial Public Class ColorChooserFrm
                     p1.Color = ColorConverter.HslToColor(SatVal, LumVal, j)
                     .DrawLine(p1, 1, 156 - j + 1, SecondarySwatch.Width, 156 - j + 1)
                 Next
+                p1.Dispose()
 
             End With
         End Using
@@ -72,6 +74,8 @@ Partial Public Class ColorChooserFrm
                 P(2).Y = 16
                 .FillPolygon(grdbrush, P)
                 .DrawPolygon(p1, P)
+                p1.Dispose()
+                grdbrush.Dispose()
 
             End With
         End Using
@@ -102,6 +106,8 @@ Partial Public Class ColorChooserFrm
                 P(2).Y = 16
                 .FillPolygon(grdbrush, P)
                 .DrawPolygon(p1, P)
+                p1.Dispose()
+                grdbrush.Dispose()
 
             End With
         End Using
@@ -195,6 +201,11 @@ Partial Public Class ColorChooserFrm
             CenterBrush = New SolidBrush(BaseColor)
             ' Inset by 2 on each side, so a 2-pixel white ring stays around the center color.
             G1.FillEllipse(CenterBrush, CInt(ColorSampleBox.Width / 4) + 2, CInt(ColorSampleBox.Width / 4) + 2, CInt(ColorSampleBox.Width / 2) - 4, CInt(ColorSampleBox.Width / 2) - 4)
+            CenterBrush.Dispose()
+            WhiteBrush.Dispose()
+            For i As Integer = 1 To Sections
+                Brushes(i).Dispose()
+            Next
 
         End Using
         ColorSampleBox.Image = Bmp
@@ -223,6 +234,8 @@ Partial Public Class ColorChooserFrm
         With G
             .DrawRectangle(p, 2, 2, BasicColorsPB(1).Width - 4, BasicColorsPB(1).Height - 4)
         End With
+        G.Dispose()
+        p.Dispose()
 
         ' _colorSlot3 records which swatch is marked, with the offsets below telling the groups
         ' apart.
@@ -260,6 +273,8 @@ Partial Public Class ColorChooserFrm
         p = New Pen(Color.Black, 1.5)
 
         G.DrawRectangle(p, 2, 2, PicBox(1).Width - 4, PicBox(1).Height - 4)
+        G.Dispose()
+        p.Dispose()
 
         ' The +30 offset marks the index as a custom swatch in the shared _colorSlot3 value.
         Me._colorSlot3 = Index + 30
@@ -295,6 +310,8 @@ Partial Public Class ColorChooserFrm
         p = New Pen(Color.Black, 1.5)
 
         G.DrawRectangle(p, 2, 2, PicBox(1).Width - 4, PicBox(1).Height - 4)
+        G.Dispose()
+        p.Dispose()
 
         ' The +20 offset marks the index as a recent swatch in the shared _colorSlot3 value.
         Me._colorSlot3 = ColorIndex + 20
