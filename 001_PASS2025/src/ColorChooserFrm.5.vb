@@ -64,6 +64,11 @@ Partial Public Class ColorChooserFrm
 
                 End If
 
+                WhitePen.Dispose()
+                LightGrayPen.Dispose()
+                BlackPen.Dispose()
+                SelectedPen.Dispose()
+
             End Using
 
             BasicColorsPB(index).Image = BasicColorBM
@@ -107,7 +112,12 @@ Partial Public Class ColorChooserFrm
 
                 End If
 
+                BlackPen.Dispose()
+                SelectedPen.Dispose()
+
             End Using
+
+            If BasicColorsPB(index).Image IsNot BasicColorBM Then BasicColorBM.Dispose()
 
         End If
 
@@ -140,6 +150,9 @@ Partial Public Class ColorChooserFrm
 
                 End If
 
+                BlackPen.Dispose()
+                SelectedPen.Dispose()
+
             End Using
 
             PicBox(index).Image = CustomColorBM
@@ -171,6 +184,9 @@ Partial Public Class ColorChooserFrm
                     g.DrawRectangle(SelectedPen, NumericConstants.ConstantHashValue(0), NumericConstants.ConstantHashValue(0), PicBox(NumericConstants.ConstantHashValue(1)).Width - NumericConstants.ConstantHashValue(1), PicBox(NumericConstants.ConstantHashValue(1)).Height - NumericConstants.ConstantHashValue(1))
 
                 End If
+
+                DarkGrayPen.Dispose()
+                SelectedPen.Dispose()
 
             End Using
 
@@ -205,6 +221,9 @@ Partial Public Class ColorChooserFrm
 
                 End If
 
+                BlackPen.Dispose()
+                SelectedPen.Dispose()
+
             End Using
 
             RecentColorsPB(index).Image = RecentColorBM
@@ -235,6 +254,9 @@ Partial Public Class ColorChooserFrm
                     g.DrawRectangle(SelectedPen, NumericConstants.ConstantHashValue(0), NumericConstants.ConstantHashValue(0), RecentColorsPB(NumericConstants.ConstantHashValue(1)).Width - NumericConstants.ConstantHashValue(1), RecentColorsPB(NumericConstants.ConstantHashValue(1)).Height - NumericConstants.ConstantHashValue(1))
 
                 End If
+
+                DarkGrayPen.Dispose()
+                SelectedPen.Dispose()
 
             End Using
 
