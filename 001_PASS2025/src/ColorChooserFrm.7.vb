@@ -142,8 +142,10 @@ Partial Public Class ColorChooserFrm
 
         ' Each framed bitmap below is shared by every box it is assigned to, so drawing on one
         ' changes all of them.
-        Dim g1 = Graphics.FromImage(New Bitmap(BasicColorsPB(NumericConstants.ConstantHashValue(1)).Width, BasicColorsPB(NumericConstants.ConstantHashValue(1)).Height))
-        Dim g2 = Graphics.FromImage(New Bitmap(RecentColorsPB(NumericConstants.ConstantHashValue(1)).Width, BasicColorsPB(NumericConstants.ConstantHashValue(1)).Height))
+        Dim b1 = New Bitmap(BasicColorsPB(NumericConstants.ConstantHashValue(1)).Width, BasicColorsPB(NumericConstants.ConstantHashValue(1)).Height)
+        Dim g1 = Graphics.FromImage(b1)
+        Dim b2 = New Bitmap(RecentColorsPB(NumericConstants.ConstantHashValue(1)).Width, BasicColorsPB(NumericConstants.ConstantHashValue(1)).Height)
+        Dim g2 = Graphics.FromImage(b2)
         Dim g3 = New Bitmap(BasicColorsPB(NumericConstants.ConstantHashValue(1)).Width, BasicColorsPB(NumericConstants.ConstantHashValue(1)).Height)
 
         Dim g3Graphics = Graphics.FromImage(g3)
@@ -232,6 +234,19 @@ Partial Public Class ColorChooserFrm
                 RecentColorsPB(i).Image = g4
             End If
         Next i
+
+        g1.Dispose()
+        g2.Dispose()
+        g3Graphics.Dispose()
+        g5.Dispose()
+        g7.Dispose()
+        g9.Dispose()
+        b1.Dispose()
+        b2.Dispose()
+        p1.Dispose()
+        p2.Dispose()
+        p3.Dispose()
+        p4.Dispose()
 
     End Sub
 
