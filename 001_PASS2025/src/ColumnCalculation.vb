@@ -257,9 +257,13 @@ Module ColumnCalculation
             q1 += weights(g) * deviations(g) * deviations(g)
             q2 += weights(g) * deviations(g)
         Next g
-        ' The last group's weight divides q2 squared. Under Double arithmetic a zero weight for
-        ' group G turns q0 into infinity or NaN instead of raising an error.
-        q0 = q1 + q2 * q2 / weights(detail.G)
+        ' The last group's weight divides q2 squared. A group G truncated to no subjects has
+        ' weight 0, and then q2 is 0 too, so q0 is q1.
+        If weights(detail.G) > ConstantTable2.ConstantKeyValue(5) Then
+            q0 = q1 + q2 * q2 / weights(detail.G)
+        Else
+            q0 = q1
+        End If
 
         ' Compute total treatment effect.
         totalEffect = ConstantTable2.ConstantKeyValue(5)
