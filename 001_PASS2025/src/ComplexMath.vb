@@ -91,7 +91,7 @@ Module ComplexMath
         Dim tolerance As Double = ConstantTable2.ConstantKeyValue(10912)
         tolerance = epsilon * ConstantTable2.ConstantKeyValue(10913)
         Dim maxIter As Integer = ConstantTable2.ConstantHashValue(149)
-        Math.Sqrt(zIm * zIm + zRe * zRe)
+        lastNorm = Math.Sqrt(zIm * zIm + zRe * zRe)
 
         For iter = 1 To maxIter
             pRe = coefRe(degree + 1)
@@ -165,6 +165,7 @@ Module ComplexMath
             zIm = nextIm
             dxNorm = Math.Sqrt(dxRe * dxRe + dxIm * dxIm)
             If iter > ConstantTable2.ConstantHashValue(8) And dxNorm >= lastNorm Then Exit For
+            lastNorm = dxNorm
             ' Only without polishing does a step below epsilon times |z| end the loop. With polish
             ' = 1, iteration goes on until z stops changing or another exit is taken.
             If polish = 0 Then
