@@ -54,6 +54,7 @@ Module ConditionalPowerCalculator
                             .N1 = Math.Ceiling(.K1 * .M1)
                             .N = .N1 + .N2
                         Case _Allocation.FixedN1orN2
+                            .N1 = Math.Ceiling(.K1 * .M1)
                             .N = .N1 + .N2
                         Case _Allocation.FlexibleN1orN2
                             .N1 = Math.Ceiling(.K1 * .M1)
