@@ -290,7 +290,7 @@ Module ControlLimits
                         Control.LCL = ConstantTable2.ConstantKeyValue(9)
                     End If
 
-                    If Control.UCL <> ConstantTable2.ConstantKeyValue(9) Then
+                    If Control.LCL <> ConstantTable2.ConstantKeyValue(9) Then
                         ' This branch measures width from LCL up to VE.
                         Control.WidthTrial = Control.VE - Control.LCL
                     Else
