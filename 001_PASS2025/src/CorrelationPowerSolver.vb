@@ -100,8 +100,8 @@ Module CorrelationPowerSolver
                 End If
             Case 3
                 If PT > ConstantTable2.ConstantKeyValue(5) And PS > ConstantTable2.ConstantKeyValue(5) Then
-                    HA = PT * (ConstantTable2.ConstantKeyValue(0) - PT)
-                    RHA = PS * (ConstantTable2.ConstantKeyValue(0) - PS)
+                    HA = PT / (ConstantTable2.ConstantKeyValue(0) - PT)
+                    RHA = PS / (ConstantTable2.ConstantKeyValue(0) - PS)
                     If RHA > ConstantTable2.ConstantKeyValue(5) Then
                         H1 = HA / RHA
                     Else
