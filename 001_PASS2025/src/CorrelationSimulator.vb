@@ -735,6 +735,7 @@ Module CorrelationSimulator
 
          K1 = 0.0#
          K2 = 0.0#
+         Return
 
       End If
 
@@ -868,9 +869,13 @@ Module CorrelationSimulator
 
          K2 = (Score + 1.0#) / System.Math.Sqrt(S)
 
-      Else
+      ElseIf (Score > 0.0#) Then
 
          K2 = (Score - 1.0#) / System.Math.Sqrt(S)
+
+      Else
+
+         K2 = 0.0#
 
       End If
 
