@@ -106,7 +106,7 @@ Module CoxPowerCalculator
 
         ' The two directions mirror each other, negating the margin term and adding ZAlpha back,
         ' because CalculateCriticalValue takes ZAlpha from a different tail for each. Any other
-        ' AltHypo ignores the margin and uses Scale alone.
+        ' AltHypo uses the absolute distance between the log hazard ratio and LogMargin.
         Select Case LogRankType.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
                 ZArg = (LogMargin - LogHR) * Scale - ControlType.ZAlpha
@@ -115,7 +115,7 @@ Module CoxPowerCalculator
                 ZArg = -(LogMargin - LogHR) * Scale + ControlType.ZAlpha
                 ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
             Case Else
-                ZArg = Scale - ControlType.ZAlpha
+                ZArg = Abs(LogMargin - LogHR) * Scale - ControlType.ZAlpha
                 ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
         End Select
 
