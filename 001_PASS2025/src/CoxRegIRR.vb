@@ -389,10 +389,10 @@ zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
 cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
 GoTo L13
 L12:
-' Alpha is divided by ConstantKeyValue(8) here. The z value uses scale alone, without logHR0 or
-' logHR1.
+' Alpha is divided by ConstantKeyValue(8) here. The z value uses the size of the effect term,
+' ignoring its sign.
 cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
-zValue = scale - cox.ZAlpha
+zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
 cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
 L13:
 ' The lower clamp runs first, so the upper bound wins if the two cross. A NaN PowerTrial passes
