@@ -380,9 +380,9 @@ zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
 cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
 GoTo L13
 L12:
-' The two-sided z value ignores logHR0 and logHR1.
+' The two-sided z value uses the absolute difference of logHR0 and logHR1.
 cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
-zValue = scale - cox.ZAlpha
+zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
 cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
 L13:
 ' The upper clamp runs last and wins if the bounds cross. NaN passes both tests unchanged.
