@@ -151,19 +151,19 @@ Module CorrelationSolver
         ErrorCode = ConstantTable2.ConstantHashValue(0)
         R1 = InData(ConstantTable2.ConstantHashValue(7), Column)
         R2 = InData(ConstantTable2.ConstantHashValue(15), Column)
-        ' Both correlations are clamped between the key-49 and key-0 constants before the
-        ' transform, so the logarithm below sees the clamped values.
+        ' Both correlations are clamped just inside -1 and 1 (key 287 is 1 - 1E-10) before the
+        ' transform, so the logarithm below sees finite values.
         If R1 <= ConstantTable2.ConstantKeyValue(49) Then
-            R1 = ConstantTable2.ConstantKeyValue(49)
+            R1 = -ConstantTable2.ConstantKeyValue(287)
         End If
         If R2 <= ConstantTable2.ConstantKeyValue(49) Then
-            R2 = ConstantTable2.ConstantKeyValue(49)
+            R2 = -ConstantTable2.ConstantKeyValue(287)
         End If
         If R1 >= ConstantTable2.ConstantKeyValue(0) Then
-            R1 = ConstantTable2.ConstantKeyValue(0)
+            R1 = ConstantTable2.ConstantKeyValue(287)
         End If
         If R2 >= ConstantTable2.ConstantKeyValue(0) Then
-            R2 = ConstantTable2.ConstantKeyValue(0)
+            R2 = ConstantTable2.ConstantKeyValue(287)
         End If
         ' Fisher's z transform of each clamped correlation.
         Z1 = ConstantTable2.ConstantKeyValue(11) * Log((ConstantTable2.ConstantKeyValue(0) + R1) / (ConstantTable2.ConstantKeyValue(0) - R1))
