@@ -399,9 +399,7 @@ Module DelimitedTextParser
             End If
         Next
 
-        If Len(digits) > 0 Then
-            number = CInt(digits)
-        Else
+        If Len(digits) = 0 OrElse Not Integer.TryParse(digits, number) Then
             number = 0
         End If
 
@@ -434,7 +432,7 @@ Module DelimitedTextParser
         stop1 = CInt(Len(instring) - delimlength + 1)
         segptr = 1
         For i = 1 To stop1
-            If InStr(parsechar, Mid(instring, i, CInt(delimlength))) Then
+            If i >= start AndAlso InStr(parsechar, Mid(instring, i, CInt(delimlength))) > 0 Then
                 length = i - start
                 If length > 0 Then
                     outstring(segptr) = Mid(instring, start, length)
