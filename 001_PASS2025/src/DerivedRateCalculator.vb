@@ -11,9 +11,9 @@ Module DerivedRateCalculator
     confidence = ConstantTable2.ConstantKeyValue(0) - alpha
     quantile = ApproximationMath.EvaluateRegionA(confidence, degrees)
     Dim effect As Double = scale * NumericHelpers.Log10Safe(ratio)
-    ' This is evaluated left to right: effect squared times sampleSize, divided by
-    ' ConstantKeyValue(8), then multiplied by variance.
-    shift = Math.Sqrt(Math.Abs(effect * effect * sampleSize / ConstantTable2.ConstantKeyValue(8) * variance)) - quantile
+    ' This is effect squared times sampleSize, divided by the product of
+    ' ConstantKeyValue(8) and variance.
+    shift = Math.Sqrt(Math.Abs(effect * effect * sampleSize / (ConstantTable2.ConstantKeyValue(8) * variance))) - quantile
 
     ' With too few degrees of freedom, beta is pinned to ConstantKeyValue(0), so
     ' ComputeScaledValue never sees degrees at or below ConstantKeyValue(5).
