@@ -219,6 +219,8 @@ Module PowerSolver11
             Case 2
                 A.N2 = A.N1 * (ConstantTable2.ConstantKeyValue(10) - Power) / Power
         End Select
+        C.N1 = A.N1
+        C.N2 = A.N2
         DesignVE(C, form)
         A = C
         Exit Sub
@@ -286,7 +288,7 @@ Module PowerSolver11
             DR = C.N2
         Next STARTING_N
 
-        A.N2 = Ceiling(HIGH_2nd_N)
+        C.N2 = Ceiling(HIGH_2nd_N)
         DesignVE(C, form)
         A = C
         Exit Sub
