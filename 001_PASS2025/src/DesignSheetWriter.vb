@@ -430,13 +430,13 @@ Partial Module DesignSheetWriter
                 ' EffLooks carried through unchanged, not the one HarmLooks worked on, so every
                 ' harm result below is taken from HarmLooks explicitly. The forced hypothesis,
                 ' alpha and beta are then put back from the Hold fields, and this design sets
-                ' Sides to ConstantKeyValue(8).
+                ' Sides to ConstantKeyValue(0).
                 For LookIndex = ConstantHashValue(0) To StageCount + ConstantHashValue(1)
                     Looks(LookIndex) = CType(EffLooks(LookIndex).Clone(), BoundaryCalculator.LookType)
                     Looks(LookIndex).AlternativeHypo = Looks(LookIndex).AlternativeHypoHold
                     Looks(LookIndex).TestAlpha = Looks(LookIndex).TestAlphaHold
                     Looks(LookIndex).TestBeta = Looks(LookIndex).TestBetaHold
-                    Looks(LookIndex).Sides = ConstantKeyValue(8)
+                    Looks(LookIndex).Sides = ConstantKeyValue(0)
                 Next
                 For ScenarioIndex = ConstantHashValue(0) To ScenarioLast
                     For Stage = ConstantHashValue(1) To Looks(ScenarioIndex).NumStages
