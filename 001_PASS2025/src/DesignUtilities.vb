@@ -405,7 +405,7 @@ Partial Module DesignUtilities
                     looks(copyIndex).AlternativeHypo = looks(copyIndex).AlternativeHypoHold
                     looks(copyIndex).TestAlpha = looks(copyIndex).TestAlphaHold
                     looks(copyIndex).TestBeta = looks(copyIndex).TestBetaHold
-                    looks(copyIndex).Sides = ConstantKeyValue(8)
+                    looks(copyIndex).Sides = ConstantKeyValue(0)
                 Next copyIndex
                 For lookIndex = 0 To lastLook
                     For stage = 1 To looks(lookIndex).NumStages
