@@ -141,8 +141,9 @@ Module DetailMath
 
 			If Math.Abs(diff) > ConstantTable2.ConstantKeyValue(25) Then
 
-				' A sum0 or sum1 smaller in magnitude than ConstantKeyValue(15) is replaced by
-				' ConstantKeyValue(5). sum1 is later a divisor of score.
+				' A sum0 smaller in magnitude than ConstantKeyValue(15) is replaced by
+				' ConstantKeyValue(5), and such a sum1 by ConstantKeyValue(15), since sum1 is later
+				' a divisor of score.
 				If Math.Abs(sum0) < ConstantTable2.ConstantKeyValue(15) Then
 					sum0 = ConstantTable2.ConstantKeyValue(5)
 				End If
@@ -152,7 +153,7 @@ Module DetailMath
 				shift0 = diff + d0
 
 				If Math.Abs(sum1) < ConstantTable2.ConstantKeyValue(15) Then
-					sum1 = ConstantTable2.ConstantKeyValue(5)
+					sum1 = ConstantTable2.ConstantKeyValue(15)
 				End If
 
 				margin = d0 - d1
@@ -164,9 +165,10 @@ Module DetailMath
 					' negative.
 					score = Math.Sqrt(Math.Abs(size * diff * sum0 * margin * margin)) - z * sum0 * Math.Sqrt(Math.Abs(shift1))
 					score /= sum1 * Math.Sqrt(Math.Abs(shift0))
+					result.ComputedPower = ApproximationMath.ComputeTailValue(score)
+				Else
+					result.ComputedPower = ConstantTable2.ConstantKeyValue(9)
 				End If
-
-				result.ComputedPower = ApproximationMath.ComputeTailValue(score)
 
 			Else
 
