@@ -117,7 +117,7 @@ Module ExpoHazardDiffPowerCalc
             Case ConstantTable2.ConstantHashValue(24)
                 ControlType.h2 = ControlType.h1 * ConstantTable2.ConstantKeyValue(87)
                 ControlType.HR = ControlType.h2 / ControlType.h1
-                ControlType.Diff = ControlType.h1 - ControlType.h2
+                ControlType.Diff = ControlType.h2 - ControlType.h1
         End Select
 
         ' This comes after the SolveFor override so Power follows the Beta actually used.
