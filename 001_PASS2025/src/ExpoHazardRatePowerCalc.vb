@@ -54,11 +54,11 @@ Module ExpoHazardRatePowerCalc
             Case 0
                 ControlType.MarginDelta = Example(ConstantTable2.ConstantHashValue(3), nColumn)
                 ControlType.MarginH2 = ControlType.h1 + ControlType.MarginDelta
-                ControlType.MarginHR = ControlType.MarginDelta / ControlType.h1
+                ControlType.MarginHR = ControlType.MarginH2 / ControlType.h1
             Case ConstantTable2.ConstantHashValue(2)
                 ControlType.MarginDelta = Example(ConstantTable2.ConstantHashValue(3), nColumn)
                 ControlType.MarginH2 = ControlType.h1 + ControlType.MarginDelta
-                ControlType.MarginHR = ControlType.MarginDelta / ControlType.h1
+                ControlType.MarginHR = ControlType.MarginH2 / ControlType.h1
         End Select
 
         Select Case LogRankType.SolveFor
@@ -69,7 +69,7 @@ Module ExpoHazardRatePowerCalc
             Case ConstantTable2.ConstantHashValue(24)
                 ControlType.h2 = ControlType.h1 * ConstantTable2.ConstantKeyValue(87)
                 ControlType.HR = ControlType.h2 / ControlType.h1
-                ControlType.Diff = ControlType.h1 - ControlType.h2
+                ControlType.Diff = ControlType.h2 - ControlType.h1
         End Select
 
         ControlType.Power = ConstantTable2.ConstantKeyValue(0) - ControlType.Beta
