@@ -194,7 +194,7 @@ L10:
             firstFlag = 1
         End If
         If firstFlag = 0 Then
-            If (p2 > ConstantTable2.ConstantKeyValue(5)) And (p1 < ConstantTable2.ConstantKeyValue(0)) Then
+            If (p2 > ConstantTable2.ConstantKeyValue(5)) And (p2 < ConstantTable2.ConstantKeyValue(0)) Then
                 secondFlag = 0
             Else
                 secondFlag = 1
