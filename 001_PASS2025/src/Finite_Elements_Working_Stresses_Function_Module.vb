@@ -130,7 +130,7 @@ Partial Public Class PASSFrm
         Next J
 
         MoreCount = DelimitedTextParser.anuw(ItemText, MoreParts)
-        ReDim Preserve Items.atdd(I + ExtraCount + MoreCount)
+        ReDim Preserve Items.atdd(I + MoreCount)
         For J = 1 To MoreCount
             I = I + 1
             Items.atdd(I) = MoreParts(J)
