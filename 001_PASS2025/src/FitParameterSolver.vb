@@ -119,10 +119,10 @@ Module FitParameterSolver
         deviation1 = ModelFormulas.ComputeVolatilityEstimate(settings.DataType, transformed1, ratio, settings.B, settings.FPR1, settings.FPR2, settings.MaxIters, panel)
         deviation2 = ModelFormulas.ComputeVolatilityEstimate(settings.DataType, transformed2, ratio, settings.B, settings.FPR1, settings.FPR2, settings.MaxIters, panel)
 
-        ' Both deviations must be computed before this check. On this early return, power keeps
-        ' its incoming value.
+        ' Both deviations must be computed before this check. On this early return, power is
+        ' set to ConstantKeyValue(0) and alpha is left as passed in.
         If deviation2 <= ConstantTable2.ConstantKeyValue(5) Or transformed1 = transformed2 Then
-            alpha = ConstantTable2.ConstantKeyValue(0)
+            power = ConstantTable2.ConstantKeyValue(0)
             Return
         End If
 
