@@ -798,6 +798,7 @@ Module FormBuilder
                             ' the range entry next to them as their second text. They share
                             ' ConstantHashValue(173) here, where the ranged branch passes
                             ' ConstantHashValue(338).
+                            db.BeginRow()
                             colinfo(ConstantTable2.ConstantHashValue(306)) = db.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(3206508), StringTable.GetString(3206475), ConstantTable2.ConstantHashValue(173))
                             db.EndRow()
                             colinfo(ConstantTable2.ConstantHashValue(17)) = db.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(356), _RangeType), StringTable.GetString(3206847), StringTable.GetString(3206805), ConstantTable2.ConstantHashValue(192), ConstantTable2.ConstantHashValue(2513))
