@@ -1099,6 +1099,7 @@ Friend Module FormLayoutBuilder5
                 Peca.BeginRow()
                 VarNames(ConstantTable2.ConstantHashValue(109)) = Peca.BuildSpacer()
                 Peca.EndRow()
+                PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), VarNames, Peca)
                 VarNames(ConstantTable2.ConstantHashValue(4)) = Peca.BuildLabelA()
                 VarNames(ConstantTable2.ConstantHashValue(98)) = Peca.BuildLabelC()
                 VarNames(ConstantTable2.ConstantHashValue(448)) = Peca.FormatDefault()
