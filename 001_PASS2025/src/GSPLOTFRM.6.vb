@@ -167,7 +167,7 @@ Partial Public Class GSPlotFrm
         Dim oldTop As Integer
 
         PlotSettings.NumPaintListBoxOrder = 19
-        ReDim CLBx(PlotSettings.NumPaintListBoxOrder)
+        ReDim CLBx(458)
         CLBx(0) = "Background Fills"
         CLBx(15) = "Background Object"
         CLBx(2) = "Background Lines"
@@ -331,10 +331,12 @@ Partial Public Class GSPlotFrm
         ' Tones down the flicker when we set up all the tabs
 
         For Each Twn In MainTabControl.TabPages
-            For Each X In Twn.Controls
+            Dim Xs(Twn.Controls.Count - 1) As Control
+            Twn.Controls.CopyTo(Xs, 0)
+            For Each X In Xs
                 ' the combobox is invisible when it is removed from it.
                 ' Bigfontdlg needs to make all the fonts visible when a new font is selected
-                FooterBorderPanel.Controls.Add(X)
+                If Not X.Contains(FooterBorderPanel) Then FooterBorderPanel.Controls.Add(X)
             Next
         Next Twn
 
