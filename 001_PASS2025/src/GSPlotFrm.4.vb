@@ -65,7 +65,11 @@ Partial Public Class GSPlotFrm
             GlobalState.ajum = FileAndDialogHelper.ajqp(dialog.FileName)
 
             reader = New System.IO.StreamReader(dialog.FileName)
-            content = reader.ReadToEnd()
+            Try
+                content = reader.ReadToEnd()
+            Finally
+                reader.Close()
+            End Try
 
             ' The current plot subtype is set before LoadFields, so the file is read for the plot
             ' type now shown.
@@ -76,8 +80,6 @@ Partial Public Class GSPlotFrm
             oov()
             _isLoading = 0
             StartBackgroundUpdate()
-
-            reader.Close()
 
         End If
 
@@ -159,7 +161,7 @@ Partial Public Class GSPlotFrm
     Private Sub OnPlotWorkCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Worker.RunWorkerCompleted
 
         ' A cancelled run neither loads the preview nor counts toward _refreshCount.
-        If Not e.Cancelled Then
+        If Not e.Cancelled AndAlso e.Error Is Nothing Then
 
             If IsPictureEnabled Then
 
