@@ -645,7 +645,7 @@ Module GeeCalculations
         For timeIdx = ConstantTable2.ConstantHashValue(1) To numTimes
             For level = ConstantTable2.ConstantHashValue(1) To timeColumn.NumValues
                 '
-                If times(timeIdx) <= timeColumn.Values(level) Then
+                If times(timeIdx) <= timeColumn.Values(level) OrElse level = timeColumn.NumValues Then
                     pList(timeIdx) = probColumn.Values(level)
                     marginal(timeIdx) = pList(timeIdx)
                     Exit For
