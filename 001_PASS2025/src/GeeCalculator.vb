@@ -152,18 +152,21 @@ Module GeeCalculator
             sumSq = sumSq + weights(g) * deviations(g) * deviations(g)
             sumDev = sumDev + weights(g) * deviations(g)
         Next g
-        ' deviations(G) is never assigned and stays 0 from the ReDim, so this sums the first G-1
-        ' deviations. Abs keeps Sqrt defined when that sum is negative.
+        ' SigmaM is the weighted standard deviation of all G group means about meanMu.
         For g = 1 To detail.G
-            detail.SigmaM = detail.SigmaM + deviations(g)
+            detail.SigmaM = detail.SigmaM + weights(g) * (detail.Mu(g) - meanMu) * (detail.Mu(g) - meanMu)
         Next g
         If detail.G > 1 Then
-            detail.SigmaM = Math.Sqrt(Math.Abs(detail.SigmaM / detail.G))
+            detail.SigmaM = Math.Sqrt(detail.SigmaM)
         End If
         ' This equals the full weighted sum of squared deviations, with group G's term recovered
         ' from the first G-1. With Mu 10 and 14 and weights 0.6 and 0.4, meanMu is 11.6, sumSq is
         ' 1.536, sumDev is -0.96 and between is 1.536 + 0.9216/0.4 = 3.84.
-        between = sumSq + sumDev * sumDev / weights(detail.G)
+        If weights(detail.G) > 0 Then
+            between = sumSq + sumDev * sumDev / weights(detail.G)
+        Else
+            between = sumSq
+        End If
         sumQ = 0
         For g = 1 To detail.Tm.M
             sumQ = sumQ + detail.Qs.Qi(g)
@@ -605,13 +608,13 @@ Module GeeCalculator
                 pmi(g) = last
             Next g
         Else
-            slope = (last - first) / 1
-            intercept = last - slope * 1
+            slope = 0
+            If times(count) <> times(1) Then slope = (last - first) / (times(count) - times(1))
+            intercept = first - slope * times(1)
             upper = count
             For r = 1 To upper
-                ' Intercept works out to first, so pmi = first + (last - first)·time. It reaches
-                ' first at time 0 and last at time 1. With first 0.1, last 0.3 and time 0.5, pmi
-                ' is 0.2.
+                ' The line reaches first at the first time and last at the last time. With
+                ' first 0.1, last 0.3, times 0 and 1, and time 0.5, pmi is 0.2.
                 pmiModel(r) = intercept + slope * times(r)
                 pmi(r) = pmiModel(r)
             Next r
@@ -644,11 +647,12 @@ Module GeeCalculator
                 pmi(g) = last
             Next g
         Else
-            slope = (last - first) / 1
-            intercept = last - slope * 1
+            slope = 0
+            If times(count) <> times(1) Then slope = (last - first) / (times(count) - times(1))
+            intercept = first - slope * times(1)
             upper = count
             For r = 1 To upper
-                ' Same straight line as QLinearIM: first at time 0, last at time 1.
+                ' Same straight line as QLinearIM: first at the first time, last at the last time.
                 pmiModel(r) = intercept + slope * times(r)
                 pmi(r) = pmiModel(r)
             Next r
