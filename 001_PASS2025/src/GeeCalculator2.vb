@@ -297,7 +297,8 @@ Module GeeCalculator2
 
 			If Not (V2 > 0) Then Exit Sub
 			Txx.NExact = x2 / V2
-			' CInt throws OverflowException when NExact exceeds Integer.MaxValue.
+			' When NExact exceeds Integer.MaxValue, N stays 0 and ActualPower stays 0.
+			If Txx.NExact > Integer.MaxValue Then Exit Sub
 			Txx.N = CInt(Math.Ceiling(Txx.NExact))
 
 			Tmp = Txx.N * Txx.DiffSlope * Txx.DiffSlope
