@@ -216,7 +216,7 @@ Module GeePowerCalculator
         contrastMu = ConstantTable2.ConstantKeyValue(5)
         For g As Integer = 1 To detail.G
             ' Each group's share is taken of the total in Ni(0). An empty total gives every ratio
-            ' ConstantKeyValue(5), which then zeroes that group's variance below.
+            ' ConstantKeyValue(5), which then makes that group's variance unbounded below.
             If detail.Ni(0) > ConstantTable2.ConstantKeyValue(5) Then
                 ratios(g) = detail.Ni(g) / detail.Ni(0)
             Else
@@ -250,11 +250,11 @@ Module GeePowerCalculator
             varNumerator = (ConstantTable2.ConstantKeyValue(0) + expLogit) * (ConstantTable2.ConstantKeyValue(0) + expLogit) * varianceFactor
             varDenominator = ratios(g) * expLogit
             ' A zero share or exp(logit) would make this denominator non-positive. The variance is
-            ' then set to ConstantKeyValue(5).
+            ' then treated as unbounded and set to Double.MaxValue.
             If varDenominator > ConstantTable2.ConstantKeyValue(5) Then
                 variances(g) = varNumerator / varDenominator
             Else
-                variances(g) = ConstantTable2.ConstantKeyValue(5)
+                variances(g) = Double.MaxValue
             End If
         Next g
 
