@@ -895,9 +895,13 @@ Partial Module GroupSeqDesignModule
             ' stage. Index NumStages is overwritten here too.
             look.Sample1Size(stage) = look.Sample1Size(0) * look.InfoPropsAct(stage)
             look.Sample2Size(stage) = look.Sample2Size(0) * look.InfoPropsAct(stage)
-            ' The maximum information depends only on the overall sizes, so it is the same at
-            ' every stage. InfoVal scales it by the stage proportion.
-            look.InfoMaxVal(stage) = InformationFromVariance(look.Mean2Design, look.Sample1Size(0))
+            ' The maximum information depends only on the overall sizes and sigmas, so it is the
+            ' same at every stage. InfoVal scales it by the stage proportion.
+            Dim meanVariance As Double = ConstantKeyValue(5)
+            If look.Sample1Size(0) > ConstantKeyValue(5) AndAlso look.Sample2Size(0) > ConstantKeyValue(5) Then
+                meanVariance = look.Sig1K(0) ^ 2 / look.Sample1Size(0) + look.Sig2K(0) ^ 2 / look.Sample2Size(0)
+            End If
+            look.InfoMaxVal(stage) = If(meanVariance > ConstantKeyValue(5), ConstantKeyValue(0) / meanVariance, ConstantKeyValue(9))
             look.InfoVal(stage) = look.InfoPropsAct(stage) * look.InfoMaxVal(stage)
         Next
         ' Index 0 mirrors the final stage so that callers can read the maximum without knowing
