@@ -946,7 +946,7 @@ Module GroupSeqDesigner2
     ''' <summary>
     ''' Fills the stage sample sizes and information of one look from the totals at index 0. A
     ''' group-1 total of 200 with a stage proportion of 0.25 gives 50 at that stage. InfoMaxVal is
-    ''' the same at every stage because it uses only Mean2Design and the group-1 total. InfoVal
+    ''' the same at every stage because it uses only the design sigmas and the group totals. InfoVal
     ''' scales it by the stage proportion. Sample1Size, Sample2Size and InfoPropsAct must already be
     ''' allocated to NumStages. Any existing InfoVal array is replaced.
     ''' </summary>
@@ -959,7 +959,7 @@ Module GroupSeqDesigner2
         For stageNum = 1 To lastStage
             look.Sample1Size(stageNum) = look.Sample1Size(0) * look.InfoPropsAct(stageNum)
             look.Sample2Size(stageNum) = look.Sample2Size(0) * look.InfoPropsAct(stageNum)
-            look.InfoMaxVal(stageNum) = ComputeInformationValue(look.Mean2Design, look.Sample1Size(0))
+            look.InfoMaxVal(stageNum) = ComputeMeansInformationValue(look.Sig1K(0), look.Sig2K(0), look.Sample1Size(0), look.Sample2Size(0))
             look.InfoVal(stageNum) = look.InfoPropsAct(stageNum) * look.InfoMaxVal(stageNum)
         Next
         ' Index 0 mirrors the last stage. With NumStages 0 the loop is skipped, and index 0 stays
@@ -1047,6 +1047,21 @@ Module GroupSeqDesigner2
             information = ConstantTable2.ConstantKeyValue(9)
         End If
         Return information
+    End Function
+
+    ''' <summary>
+    ''' Returns ConstantKeyValue(0) divided by sigma1^2 / n1 + sigma2^2 / n2, with the same guards
+    ''' and ConstantKeyValue(9) marker as ComputeInformationValue.
+    ''' </summary>
+    Private Function ComputeMeansInformationValue(sigma1 As Double, sigma2 As Double, n1 As Double, n2 As Double) As Double
+        Dim variance As Double = ConstantTable2.ConstantKeyValue(5)
+        If n1 > ConstantTable2.ConstantKeyValue(5) AndAlso n2 > ConstantTable2.ConstantKeyValue(5) Then
+            variance = sigma1 * sigma1 / n1 + sigma2 * sigma2 / n2
+        End If
+        If variance > ConstantTable2.ConstantKeyValue(5) Then
+            Return ConstantTable2.ConstantKeyValue(0) / variance
+        End If
+        Return ConstantTable2.ConstantKeyValue(9)
     End Function
 
     ''' <summary>
