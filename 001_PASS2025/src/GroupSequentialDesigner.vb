@@ -428,7 +428,7 @@ Partial Module GroupSequentialDesigner
                     looks(copyIndex).AlternativeHypo = looks(copyIndex).AlternativeHypoHold
                     looks(copyIndex).TestAlpha = looks(copyIndex).TestAlphaHold
                     looks(copyIndex).TestBeta = looks(copyIndex).TestBetaHold
-                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(8)
+                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(0)
                 Next
                 For lookIndex = 0 To scheduleCount
                     For stage = 1 To looks(lookIndex).NumStages
