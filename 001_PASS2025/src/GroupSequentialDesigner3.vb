@@ -409,7 +409,7 @@ Partial Module GroupSequentialDesigner3
                     looks(copyIndex).AlternativeHypo = looks(copyIndex).AlternativeHypoHold
                     looks(copyIndex).TestAlpha = looks(copyIndex).TestAlphaHold
                     looks(copyIndex).TestBeta = looks(copyIndex).TestBetaHold
-                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(8)
+                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(0)
                 Next
                 For lookIndex = 0 To lastLook
                     With looks(lookIndex)
@@ -958,7 +958,7 @@ Partial Module GroupSequentialDesigner3
         For stage = 1 To lastStage
             look.Sample1Size(stage) = look.Sample1Size(0) * look.InfoPropsAct(stage)
             look.Sample2Size(stage) = look.Sample2Size(0) * look.InfoPropsAct(stage)
-            look.InfoMaxVal(stage) = InverseRatio(look.Mean2Design, look.Sample1Size(0))
+            look.InfoMaxVal(stage) = InverseRatio(look.Sig1K(0) ^ 2 / look.Sample1Size(0) + look.Sig2K(0) ^ 2 / look.Sample2Size(0), ConstantTable2.ConstantKeyValue(0))
             look.InfoVal(stage) = look.InfoPropsAct(stage) * look.InfoMaxVal(stage)
         Next
         ' Index 0 repeats the final stage's maximum.
