@@ -111,7 +111,7 @@ Friend Module HazardCalculations
             Case ConstantTable2.ConstantHashValue(24)
                 ExpoHazRateDiff.h2 = ExpoHazRateDiff.h1 * ConstantTable2.ConstantKeyValue(87)
                 ExpoHazRateDiff.HR = ExpoHazRateDiff.h2 / ExpoHazRateDiff.h1
-                ExpoHazRateDiff.Diff = ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2
+                ExpoHazRateDiff.Diff = ExpoHazRateDiff.h2 - ExpoHazRateDiff.h1
         End Select
 
         ' Power is derived only after the SolveFor override, so it reflects any replaced Beta.
