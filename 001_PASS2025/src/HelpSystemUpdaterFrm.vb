@@ -90,7 +90,7 @@ Public Class HelpSystemUpdaterFrm
 
     Private Sub ThirdButton_Click(sender As Object, e As EventArgs) Handles ThirdButton.Click
         If MessageBoxHelper.ShowMessageWithIcon(My.Resources.msg_help_system_update1 + My.Resources.msg_help_system_update3, _
-                                 My.Resources.msg_is_proceed, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
+                                 My.Resources.msg_is_proceed, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
             UpdateWorkingIndex()
 
         End If
@@ -105,7 +105,7 @@ Public Class HelpSystemUpdaterFrm
     End Sub
 
     Public Sub DisplayIndexSuccess()
-        MessageBoxHelper.ShowMessageWithIcon(msg_caption_index_update_error, msg_error_index_update, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBoxHelper.ShowMessageWithIcon(msg_caption_index_update_success, msg_success_index_update, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
 #End Region
