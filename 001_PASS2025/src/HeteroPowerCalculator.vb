@@ -173,7 +173,7 @@ Module HeteroPowerCalculator
             If ZCompute <> ConstantTable2.ConstantKeyValue(9) Then
                 ' ConstantHashValue(1) is the upper tail and ConstantHashValue(2) the lower tail.
                 ' Any other value is two-sided, with Alpha divided by ConstantKeyValue(8).
-                Select Case II
+                Select Case .AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                         .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.ZAlpha - ZCompute)
