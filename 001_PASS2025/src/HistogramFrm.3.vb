@@ -35,6 +35,7 @@ Partial Public Class HistogramFrm
         GlobalState.NotesDirectory = FileAndDialogHelper.GetFolder(myDialog.FileName)
         Dim sr As StreamReader
         sr = New StreamReader(myDialog.FileName)
+        Try
         Dim myRTF As String
         ' The whole file is read and decoded before parsing, so ReadHistogram receives the full
         ' settings text.
@@ -42,7 +43,9 @@ Partial Public Class HistogramFrm
         HistogramPlotter.ReadHistogram(myRTF, Histogram)
         ' Redraw only after the loaded settings have replaced the current histogram.
         DoPrintDefinitions()
+        Finally
         sr.Close()
+        End Try
 DoneOpen:
         myDialog = Nothing
     End Sub
@@ -93,7 +96,10 @@ DoneOpen:
         Dim picStream As FileStream
         HistogramPictureBox68.SizeMode = GlobalState.PictureSizeMode
         picStream = New FileStream(ScatterPlot.SPL.MetaFileName, FileMode.Open)
-        HistogramPictureBox68.Image = Image.FromStream(picStream)
+        Dim memStream As New MemoryStream()
+        picStream.CopyTo(memStream)
+        memStream.Position = 0
+        HistogramPictureBox68.Image = Image.FromStream(memStream)
         picStream.Close()
         ' Image size plus right and bottom padding, placed at the left and top padding; a 400x300
         ' image with padding 10 on each side gives 410x310 at (10,10).
