@@ -293,7 +293,9 @@ Partial Public Class HistogramFrm
         Dim P As TabPage
         Dim C As Control
         For Each P In MainTabControl.TabPages
-            For Each C In P.Controls
+            Dim Items(P.Controls.Count - 1) As Control
+            P.Controls.CopyTo(Items, 0)
+            For Each C In Items
                 LowerBlueBorderPanel.Controls.Add(C)
             Next C
         Next P
