@@ -36,6 +36,7 @@ Public Class InputBoxFrm
 
         ' Return input to the caller through a 'byref' method argument
         If result = DialogResult.OK Then Input = form.TextBoxN.Text
+        form.Dispose()
 
         ' Return result of dialog
         Return (result = DialogResult.OK)
