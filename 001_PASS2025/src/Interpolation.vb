@@ -350,7 +350,7 @@ Module Interpolation
 				result = Integrate(ConstantTable2.ConstantHashValue(0), x, n, p) - Integrate(ConstantTable2.ConstantHashValue(0), x - ConstantTable2.ConstantHashValue(1), n, p)
 			End If
 		Else
-			result = ConstantTable2.ConstantKeyValue(0)
+			result = ConstantTable2.ConstantKeyValue(5)
 		End If
 		Return result
 	End Function
