@@ -46,7 +46,7 @@ Module K4PowerCalculator
         mmv.RandLevel = vard.RandomLevel
         mmv.Alpha = vv1(K4ParamIndex.Alpha, id)
         mmv.Power = vv1(K4ParamIndex.Power, id)
-        If mmv.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If mmv.Power = ConstantTable2.ConstantKeyValue(9) Then
             mmv.Beta = ConstantTable2.ConstantKeyValue(9)
         Else
             mmv.Beta = ConstantTable2.ConstantKeyValue(0) - mmv.Power
