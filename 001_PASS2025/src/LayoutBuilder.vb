@@ -31,10 +31,10 @@ Module LayoutBuilder
                 FrameCode = StringTable.atpd(1371683)
                 ' ReDim without Preserve discards whatever array the caller passed in. Every slot
                 ' not assigned below stays Nothing. NumberOfControls, the caption and the array
-                ' size are the same 448 in all five branches. The first argument to
+                ' size are the same 750 in all five branches. The first argument to
                 ' SetPageVisibility differs per screen: 158 here, 265 for 3446, 708 for the other
                 ' three.
-                NumberOfControls = 448 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(158, 160, True)
+                NumberOfControls = 750 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(158, 160, True)
                 Dim FrameMngrCodeA, FrameMngrCodeB, FrameMngrCodeC, FrameMngrCodeD, FrameMngrCodeE, FrameMngrCodeF As String
                 FrameMngrCodeA = StringTable.atpd(1373190)
                 FrameMngrCodeD = StringTable.atpd(1373369)
@@ -219,7 +219,7 @@ Module LayoutBuilder
             ' absence of slots 120, 43 and 56.
             Case 3446
                 FrameCode = StringTable.atpd(1371683)
-                NumberOfControls = 448 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(265, 160, True)
+                NumberOfControls = 750 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(265, 160, True)
                 Dim FrameMngrCodeA, FrameMngrCodeB, FrameMngrCodeC, FrameMngrCodeD, FrameMngrCodeE, FrameMngrCodeF As String
                 FrameMngrCodeA = StringTable.atpd(1373190)
                 FrameMngrCodeD = StringTable.atpd(1373369)
@@ -351,7 +351,7 @@ Module LayoutBuilder
                 FrameCode = StringTable.atpd(1371683)
                 ' Screens 3447, 3448 and 3449 all pass 708 here, so they share this visibility
                 ' setting.
-                NumberOfControls = 448 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
+                NumberOfControls = 750 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
                 Dim FrameMngrCodeA, FrameMngrCodeB, FrameMngrCodeC, FrameMngrCodeD, FrameMngrCodeE, FrameMngrCodeF As String
                 FrameMngrCodeA = StringTable.atpd(1373190)
                 FrameMngrCodeD = StringTable.atpd(1373369)
@@ -479,7 +479,7 @@ Module LayoutBuilder
             ' Toggle 658 has a different first caption.
             Case 3448
                 FrameCode = StringTable.atpd(1371683)
-                NumberOfControls = 448 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
+                NumberOfControls = 750 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
                 Dim FrameMngrCodeA, FrameMngrCodeB, FrameMngrCodeC, FrameMngrCodeD, FrameMngrCodeE, FrameMngrCodeF As String
                 FrameMngrCodeA = StringTable.atpd(1373190)
                 FrameMngrCodeD = StringTable.atpd(1373369)
@@ -611,7 +611,7 @@ Module LayoutBuilder
             ' both slot 2 and slot 15, passes 2227 for slot 24, and reuses 3502 for LayoutGridB.
             Case 3449
                 FrameCode = StringTable.atpd(1371683)
-                NumberOfControls = 448 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
+                NumberOfControls = 750 : ReDim ControlArray(NumberOfControls) : Prop.SetPageVisibility(708, 160, True)
                 Dim FrameMngrCodeA, FrameMngrCodeB, FrameMngrCodeC, FrameMngrCodeD, FrameMngrCodeE, FrameMngrCodeF As String
                 FrameMngrCodeA = StringTable.atpd(1373190)
                 FrameMngrCodeD = StringTable.atpd(1373369)
