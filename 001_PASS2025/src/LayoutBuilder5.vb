@@ -15,9 +15,9 @@ Module LayoutBuilder5
                 styleName = "lnPASS"
                 upperBound = 298
                 ' ReDim without Preserve drops whatever array the caller passed in. Because items
-                ' is ByRef, the caller's variable now points at the new one. Valid indices run
-                ' from 0 through upperBound, so 298 gives 299 slots (0..298).
-                ReDim items(upperBound)
+                ' is ByRef, the caller's variable now points at the new one. The array is sized
+                ' to the highest slot written below, 356, while upperBound stays 298.
+                ReDim items(356)
                 ' This layout and 1869, 1525 and 3676 use SetPageVisibility. Layout 2353 calls
                 ' SetPageLayout instead, with an extra 242 argument.
                 panel.SetPageVisibility(364, 160, True)
@@ -49,7 +49,7 @@ Module LayoutBuilder5
                 PanelLayoutHelper.LayoutDefault(0, items, panel)
                 items(11) = panel.BuildLabelA()
                 items(98) = panel.BuildLabelC()
-                ' FormatDefault always goes into the last slot, items(upperBound): 298 here and
+                ' FormatDefault always goes into items(upperBound): 298 here and
                 ' 708 in the message layouts. If upperBound changes, move this index with it.
                 items(298) = panel.FormatDefault()
                 items(27) = panel.BuildLabelB()
@@ -101,9 +101,9 @@ Module LayoutBuilder5
             Case 2353
                 styleName = "lnPASS"
                 upperBound = 708
-                ' 708 as the upper bound gives 709 slots (0..708), and FormatDefault fills
-                ' items(708) further down.
-                ReDim items(upperBound)
+                ' The array is sized to the highest slot written below, 1880, while upperBound
+                ' stays 708, and FormatDefault fills items(708) further down.
+                ReDim items(1880)
                 panel.SetPageLayout(353, 160, 242, True)
                 items(1880) = panel.FormatCellWithValue(1, 5613, panel.GetSetting("VOID", ""), 191)
                 items(7) = panel.FormatPlain("*")
@@ -235,7 +235,7 @@ Module LayoutBuilder5
             Case 1869
                 styleName = "lnPASS"
                 upperBound = 708
-                ReDim items(upperBound)
+                ReDim items(1880)
                 panel.SetPageVisibility(353, 160, True)
                 items(1880) = panel.FormatCellWithValue(1, 5618, panel.GetSetting("VOID", ""), 85)
                 items(7) = panel.FormatPlain("*")
@@ -344,7 +344,7 @@ Module LayoutBuilder5
             Case 1525
                 styleName = "lnPASS"
                 upperBound = 708
-                ReDim items(upperBound)
+                ReDim items(1880)
                 panel.SetPageVisibility(353, 160, True)
                 ' Unlike the first three layouts, the header cell reads a setting whose name comes
                 ' from the string table rather than "VOID", and passes 3996 as its second
@@ -485,7 +485,7 @@ Module LayoutBuilder5
             Case 3676
                 styleName = "lnPASS"
                 upperBound = 708
-                ReDim items(upperBound)
+                ReDim items(1880)
                 panel.SetPageVisibility(353, 160, True)
                 Dim headerSetting As String = panel.GetSetting(StringTable.GetString(3358766), "")
                 items(1880) = panel.FormatCellWithValue(1, 3996, headerSetting, 85)
