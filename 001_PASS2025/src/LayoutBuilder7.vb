@@ -770,9 +770,11 @@ Module LayoutBuilder7
                 ' that follows repeats this button's caption key (atpd(1224918)), and the next
                 ' pair repeats atpd(1196761).
                 items(ConstantHashValue(138)) = panel.BuildRangeButton(ConstantHashValue(356), atpd(1224918), atpd(1170486), ConstantHashValue(1126), ConstantHashValue(311))
+                panel.anqo()
                 items(ConstantHashValue(328)) = panel.BuildFullButtonSize(ConstantHashValue(1), atpd(1225011), atpd(1224918), ConstantHashValue(338))
                 panel.anqn()
                 items(ConstantHashValue(329)) = panel.BuildRangeButton(ConstantHashValue(252), atpd(1196761), atpd(1224960), ConstantHashValue(2964), ConstantHashValue(266))
+                panel.anqo()
                 items(ConstantHashValue(82)) = panel.BuildFullButtonSize(ConstantHashValue(1), atpd(1199991), atpd(1196761), ConstantHashValue(338))
                 panel.anqn()
                 items(ConstantHashValue(303)) = panel.BuildRangeButton(ConstantHashValue(92), atpd(1196826), atpd(1203251), ConstantHashValue(2965), ConstantHashValue(2966))
@@ -947,6 +949,8 @@ Module LayoutBuilder7
                 items(ConstantHashValue(261)) = panel.BuildButtonBasic(ConstantHashValue(7), atpd(1178973), atpd(1178966), ConstantHashValue(2952), ConstantHashValue(223))
                 items(ConstantHashValue(55)) = panel.BuildButtonBasic(ConstantHashValue(7), atpd(1202230), atpd(1215440), ConstantHashValue(2971), ConstantHashValue(223))
                 items(ConstantHashValue(526)) = panel.BuildButtonBasic(ConstantHashValue(7), atpd(1202270), atpd(1218590), ConstantHashValue(2972), ConstantHashValue(223))
+                panel.RestoreBackup(ConstantHashValue(1) <> 0)
+                panel.SetRowHeight(ConstantHashValue(0))
             Case Else
                 ' An unmatched id returns before anything is assigned. The caller's caption,
                 ' upperBound, items and panel keep the values they had on entry. A caller that
