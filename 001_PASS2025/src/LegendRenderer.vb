@@ -228,7 +228,7 @@ Partial Friend Module LegendRenderer
             ' Entry(entryIndex - 1) is read even for the first entry, so the Entry array must also
             ' hold the slot just before the first entry index.
             position += legend.Entry(entryIndex - ConstantTable2.ConstantHashValue(1)).VerticalSpace
-            If column > ConstantTable2.ConstantHashValue(1) Then position += legend.MarginInsideBetweenColumns + legend.Entry(entryIndex - ConstantTable2.ConstantHashValue(1)).VerticalSpace
+            If column > ConstantTable2.ConstantHashValue(1) Then position += legend.MarginInsideBetweenColumns
             legend.Entry(entryIndex).HortSymbol = position
             legend.Entry(entryIndex).SymbolSpace = legend.Entry(entryIndex).WidthSymbol
             legend.Entry(entryIndex).HortText = position + symbolPart
