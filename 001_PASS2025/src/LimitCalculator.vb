@@ -131,7 +131,7 @@ Module LimitCalculator
                     lowerLim = tbl.PDiff - lowDist
                     upperLim = tbl.PDiff + highDist
                     If lowerLim < ConstantTable2.ConstantKeyValue(49) Then
-                        lowerLim = ConstantTable2.ConstantKeyValue(0)
+                        lowerLim = ConstantTable2.ConstantKeyValue(49)
                     End If
                     If upperLim > ConstantTable2.ConstantKeyValue(0) Then
                         upperLim = ConstantTable2.ConstantKeyValue(0)
@@ -391,7 +391,7 @@ Module LimitCalculator
         shifted = root - negX
         Dim variance As Double = (root + shifted - X * X) / tbl.N
 
-        If variance >= ConstantTable2.ConstantKeyValue(5) Then
+        If variance > ConstantTable2.ConstantKeyValue(5) Then
             SE = System.Math.Sqrt(variance)
             Z = (tbl.PDiff - X) / SE
         Else
