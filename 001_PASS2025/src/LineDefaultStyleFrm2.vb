@@ -31,6 +31,7 @@ Public Class LineDefaultStyleFrm2
 
     Public Sub GhostReset()
         _lineGroups.Group(_lineGroups.GroupIndex).Fill = _fillSettings.Clone
+        Me.DefaultFill = _lineGroups.Group(_lineGroups.GroupIndex).Fill.Clone
         ApplyStyle()
     End Sub
 
