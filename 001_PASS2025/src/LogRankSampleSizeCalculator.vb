@@ -296,7 +296,7 @@ Module LogRankSampleSizeCalculator
                 Case 1
                     SavedX.N2 = SavedX.N1 * allocation
                 Case 2
-                    SavedX.N2 = SavedX.N1 * Fix((ConstantTable2.ConstantKeyValue(10) - allocation) / allocation)
+                    SavedX.N2 = SavedX.N1 * (ConstantTable2.ConstantKeyValue(10) - allocation) / allocation
             End Select
             SavedX.N2 = Math.Ceiling(SavedX.N2)
             WinPepSq(SavedX)
