@@ -93,7 +93,7 @@ Module LogRegCiCalculator
         ' Effect must differ from ConstantKeyValue(5) because it is squared in the divisor below.
         If (Variance > ConstantTable2.ConstantKeyValue(5) And Effect <> ConstantTable2.ConstantKeyValue(9) And Effect <> ConstantTable2.ConstantKeyValue(5)) Then
             N = (ZAlpha + ZBeta) * (ZAlpha + ZBeta) * Variance / (Effect * Effect)
-            N = NumericHelpers.RoundToNearestInt(N)
+            N = Math.Ceiling(N)
         End If
     End Sub
 
