@@ -96,10 +96,10 @@ Module LogWriter
 
     Sub ResetBounds(ByRef OldFIter As Double, ByRef OldSS1Iter As Double)
 
-        ' Both bounds start at the same atpk(9) value. The first step in each direction then
+        ' The bounds start at opposite ends of the Double range. The first step in each direction then
         ' replaces whichever bound it reaches.
-        OldFIter = ConstantTable2.atpk(9)
-        OldSS1Iter = ConstantTable2.atpk(9)
+        OldFIter = Double.MaxValue
+        OldSS1Iter = Double.MinValue
 
     End Sub
 
