@@ -14,9 +14,9 @@ Partial Public Class MacroFrm
     End Sub
 
     Private Sub MacroFrm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Only a close with no reported reason restores the macro state; user, system and owner
+        ' Only a user close (close box or Close) restores the macro state; system and owner
         ' closes skip it.
-        If e.CloseReason = CloseReason.None Then
+        If e.CloseReason = CloseReason.UserClosing Then
             GlobalState.AppSettings.MacroActive = 0
             PanelDataHelper.ReservedHook()
             GlobalState.AppSettings.MacroFileName = close_file_name
