@@ -367,7 +367,7 @@ Partial Module MathHelpers
                     point = order(idx)
                     weight = weights(idx)
                     dx = xData(point) - meanX
-                    centeredSquare = dx * dx - meanSquare
+                    centeredSquare = xData(point) * xData(point) - meanSquare
                     dy = yData(point) - meanY
                     sumXX += weight * dx * dx
                     sumXQ += weight * dx * centeredSquare
@@ -382,8 +382,8 @@ Partial Module MathHelpers
                 ' The quadratic solution is used only when the determinant exceeds tolerance;
                 ' otherwise the fit falls back to a line.
                 If determinant > tolerance Then
-                    linear = (sumQQ * sumXY + sumXQ * sumQY) / determinant
-                    quadratic = (sumXQ * sumXY + sumXX * sumQY) / determinant
+                    linear = (sumQQ * sumXY - sumXQ * sumQY) / determinant
+                    quadratic = (sumXX * sumQY - sumXQ * sumXY) / determinant
                     constant = meanY - linear * meanX - quadratic * meanSquare
                     Exit Sub
                 End If
@@ -571,7 +571,7 @@ Partial Module MathHelpers
         Dim windowSize As Integer = span
 
         Do While windowSize > ConstantTable2.ConstantHashValue(2449)
-            windowSize = CInt(Int(span / ConstantTable2.ConstantKeyValue(57)))
+            windowSize = CInt(Int(windowSize / ConstantTable2.ConstantKeyValue(57)))
         Loop
 
         'check minimum subset size requirement
@@ -1214,7 +1214,14 @@ Partial Module MathHelpers
         ' For modes other than ConstantHashValue(2), slopes keep the zeros of the fresh array, so
         ' every segment starts and ends with zero slope.
         PrepareSplineWorkspace(pointCount, xGrouped, yGrouped, slopes, mode, workSize, options, splineStatus)
+        If splineStatus <> ConstantTable2.ConstantHashValue(0) Then
+            status = splineStatus
+            Exit Sub
+        End If
         ProcessSplineIntervals(options, pointCount, xGrouped, yGrouped, slopes, outCount, xOut, yOut, slopesOut, splineStatus)
+        ' A positive count only tells of outputs past an end knot (the last one can pass lastX by
+        ' rounding); they are evaluated all the same, so only a failure is passed on.
+        If splineStatus < ConstantTable2.ConstantHashValue(0) Then status = splineStatus
 
     End Sub
 
