@@ -94,9 +94,9 @@ Module MatrixHelpers
 		For nFin = Contrasts.NumVars To ConstantTable2.ConstantHashValue(1) Step -1
 			iFin = Contrasts.Details(nFin).Nrows
 			jFin = Contrasts.Details(nFin).NCols
+			MatrixOps.ComputeBlockProduct(NRowsBuf, NColsBuf, X31, iFin, jFin, Contrasts.Details(nFin).X, NRows51, NCols51, X51)
 			CopyMatrixBlock(NRows51, NCols51, X51, NRowsBuf, NColsBuf, X31)
 			NColsBuf = NCols51
-			MatrixOps.ComputeBlockProduct(NRowsBuf, NColsBuf, X31, iFin, jFin, Contrasts.Details(nFin).X, NRows51, NCols51, X51)
 			NRowsBuf = NRows51
 		Next nFin
 		' BufferX is sized from the dimensions left by the final product.
