@@ -1260,7 +1260,7 @@ Partial Module MatrixOps
                             h += z(i, k) * z(i, k)
                         Next k
                         f = z(i, l)
-                        sgn = Math.Sign(g)
+                        sgn = Math.Sign(f)
                         If sgn = 0.0 Then sgn = 1.0
                         g = -Math.Sqrt(h) * sgn
                         offDiag(i) = scale * g
