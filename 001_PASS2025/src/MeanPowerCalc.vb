@@ -161,7 +161,7 @@ Module MeanPowerCalc
         means.Alpha = grid(ConstantTable2.ConstantHashValue(12), row)
         means.Power = grid(ConstantTable2.ConstantHashValue(7), row)
 
-        If means.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If means.Power = ConstantTable2.ConstantKeyValue(9) Then
 
             means.Beta = ConstantTable2.ConstantKeyValue(9)
             grid(ConstantTable2.ConstantHashValue(3), row) = ConstantTable2.ConstantKeyValue(9)
