@@ -172,7 +172,7 @@ Module MediationBoundsByDataType
                     ' 0.25 + 0.2 * 0.25 = 0.3.
                     P11 = MedType.FX * MedType.FM + MedType.CorrXM * Math.Sqrt(Math.Abs(MedType.FX * (1.0 - MedType.FX) * MedType.FM * (1.0 - MedType.FM)))
 
-                    If P11 > 0.0 AndAlso P11 < MedType.FX ^ MedType.FM Then
+                    If P11 > 0.0 AndAlso P11 < Math.Min(MedType.FX, MedType.FM) Then
                         Ok = 1
                     End If
 
