@@ -29,7 +29,7 @@ Friend NotInheritable Class MessageBoxHelper
     End Function
 
     Friend Shared Function ShowOwnedMessage(ByRef owner As Form, ByVal text As String, ByVal caption As String, ByVal buttons As MessageBoxButtons, ByVal icon As MessageBoxIcon) As DialogResult
-        Return ShowDialogMessage(Nothing, text, caption, buttons, icon, CType(ConstantTable2.ConstantHashValue(0), MessageBoxDefaultButton))
+        Return ShowDialogMessage(owner, text, caption, buttons, icon, CType(ConstantTable2.ConstantHashValue(0), MessageBoxDefaultButton))
     End Function
 
     Friend Shared Function ShowMessageWithDefault(ByVal text As String, ByVal caption As String, ByVal buttons As MessageBoxButtons, ByVal icon As MessageBoxIcon, ByVal defaultButton As MessageBoxDefaultButton) As DialogResult
