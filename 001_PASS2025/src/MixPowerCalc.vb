@@ -89,7 +89,7 @@ Module MixPowerCalc
         MixMeanK4.RandLevel = MixK4.RandomLevel
         MixMeanK4.Alpha = NumberArray(ConstantTable2.ConstantHashValue(12), Col)
         MixMeanK4.Power = NumberArray(ConstantTable2.ConstantHashValue(7), Col)
-        If MixMeanK4.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If MixMeanK4.Power <> ConstantTable2.ConstantKeyValue(9) Then
             MixMeanK4.Beta = ConstantTable2.ConstantKeyValue(0) - MixMeanK4.Power
         Else
             MixMeanK4.Beta = ConstantTable2.ConstantKeyValue(9)
