@@ -1245,6 +1245,10 @@ Partial Module MixedModelCalc
                     VF.DerivativeMatrix(ConstantTable2.ConstantHashValue(12), 1) = VF.DerivativeMatrix(1, ConstantTable2.ConstantHashValue(12))
                 End If
             Case 2
+                q = VF.Parm(1).Value
+                R2 = VF.Parm(ConstantTable2.ConstantHashValue(2)).Value
+                N = VF.Parm(ConstantTable2.ConstantHashValue(12)).Value
+                T = VF.Parm(ConstantTable2.ConstantHashValue(12)).Power
                 If q <> 0 And R2 <> 0 And N <> 0 Then
                     s = 0
                 Else
