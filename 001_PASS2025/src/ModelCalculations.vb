@@ -793,9 +793,9 @@ Module ModelCalculations
                     delta = ConstantTable2.ConstantKeyValue(0) / (invParam * invParam * varSum)
                     spread = Math.Sqrt(Math.Abs(delta))
                     term = (success2 - n2 * p2Root) / q2
-                    ' spread is already the square root of delta, so this divides by the fourth
-                    ' root of delta. Case 8 divides by spread and by Math.Sqrt(delta) instead.
-                    statistic = term / Math.Sqrt(spread)
+                    ' spread * invParam is 1 / Sqrt(varSum), so this is term * Sqrt(varSum), the
+                    ' score z of the ratio. Case 8 uses the same form.
+                    statistic = term / (spread * invParam)
                     Exit Sub
                 End If
                 statistic = ConstantTable2.ConstantKeyValue(9)
@@ -836,8 +836,8 @@ Module ModelCalculations
                     skew = q2 * (q2 - p2Root) / Math.Pow(n2 * p2Root, ConstantTable2.ConstantKeyValue(8))
                     skew = skew - q1 * (q1 - p1Root) / Math.Pow(n1 * p1Root, ConstantTable2.ConstantKeyValue(8))
                     skew = skew * Math.Pow(varSum, ConstantTable2.ConstantKeyValue(257))
-                    term = (success2 - n2 * p2Root) / spread
-                    statistic = term / Math.Sqrt(delta)
+                    term = (success2 - n2 * p2Root) / q2
+                    statistic = term / (spread * invParam)
                     Exit Sub
                 End If
                 statistic = ConstantTable2.ConstantKeyValue(9)
