@@ -108,7 +108,7 @@ L8:
 L9:
             If upperLimit <= ConstantTable2.ConstantKeyValue(5) Then
                 stats.UpperBound = ConstantTable2.ConstantKeyValue(663)
-            ElseIf lowerLimit >= ConstantTable2.ConstantKeyValue(0) Then
+            ElseIf upperLimit >= ConstantTable2.ConstantKeyValue(0) Then
                 stats.UpperBound = ConstantTable2.ConstantKeyValue(137)
             Else
                 stats.UpperBound = ApproximationMath.SolveLowerBound(upperLimit)
