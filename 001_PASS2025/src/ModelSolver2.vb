@@ -56,6 +56,7 @@ Module ModelSolver2
             ' The count range runs from this stage's reject bound up to the previous stage's
             ' reject bound plus this stage's size.
             Dim lastCount As Integer = CInt(design.Rg(stage - ConstantTable2.ConstantHashValue(1)) + design.Ni(stage) - ConstantTable2.ConstantKeyValue(0))
+            If stage = ConstantTable2.ConstantHashValue(1) Then lastCount = CInt(design.Ni(stage))
             For count As Integer = firstCount To lastCount Step ConstantTable2.ConstantHashValue(1)
                 altSum += StageProbability(stage, count, design.P1, design.Ni, design.Ag, design.Rg)
                 nullSum += StageProbability(stage, count, design.P0, design.Ni, design.Ag, design.Rg)
@@ -188,7 +189,7 @@ Module ModelSolver2
                 ' GlobalState.AlphaTolerance.
                 If Not (actualAlpha - alpha > GlobalState.AlphaTolerance) Then
                     PowerCalculator10.ComputeConfidenceBounds(proportion1, proportion0, sampleSize, bound, criticalValue, lowerLimit, achieved, upperLimit, settings)
-                    If Not (achieved - target > ConstantTable2.ConstantKeyValue(5)) Then
+                    If Not (target - achieved > ConstantTable2.ConstantKeyValue(5)) Then
                         found = ConstantTable2.ConstantHashValue(1)
                     End If
                 End If
