@@ -499,7 +499,6 @@ Module ModelSolver3
                 .yeu(5) = .yeu(5) / .S
                 .ydz(6) = .S * (.yer - .B - ConstantTable2.ConstantKeyValue(0)) + ConstantTable2.ConstantKeyValue(8)
                 .ydy(6) = .ydy(4)
-                .ydz(6) = .ydz(4)
                 .yeu(6) = .yeu(6) / .S
                 .yeu(6) = .yeu(6) / (ConstantTable2.ConstantKeyValue(0) + .yeu(6))
                 ' Slots from startTest through 6 share one formula. A slot whose ydz is not above
