@@ -122,7 +122,7 @@ Module LogisticRegressionCalc
         ' Identical proportions mean no effect, so the rejection rate stays at Alpha and the
         ' normal approximation is skipped.
         If P0 = P1 Then
-            Beta = Alpha
+            Beta = ConstantTable2.ConstantKeyValue(0) - Alpha
         Else
             Dim PMix, ZAlpha, Arg As Double
             If AnalysisIn1.AltHypo = 0 Then
