@@ -136,14 +136,14 @@ Friend Module SheetBoundaryFinder
 
         If Not SpreadSheetHelpers.IsCellEmpty(sheet, row, column) Then
             If Not SpreadSheetHelpers.IsCellEmpty(sheet, row - 1, column) Then
-                For r = row - 12 To 0 Step -1
+                For r = row - 2 To 0 Step -1
                     If SpreadSheetHelpers.IsCellEmpty(sheet, r + 1, column) Then
                         startrow = r + 2
                         Exit For
                     End If
                 Next r
             Else
-                For r = row - 12 To 0 Step -1
+                For r = row - 2 To 0 Step -1
                     If Not SpreadSheetHelpers.IsCellEmpty(sheet, r + 1, column) Then
                         startrow = r + 1
                         Exit For
@@ -173,14 +173,14 @@ Friend Module SheetBoundaryFinder
 
         If Not SpreadSheetHelpers.IsCellEmpty(sheet, row, column) Then
             If Not SpreadSheetHelpers.IsCellEmpty(sheet, row, column - 1) Then
-                For c = column - 12 To 0 Step -1
+                For c = column - 2 To 0 Step -1
                     If SpreadSheetHelpers.IsCellEmpty(sheet, row, c + 1) Then
                         startColumn = c + 2
                         Exit For
                     End If
                 Next c
             Else
-                For c = column - 12 To 0 Step -1
+                For c = column - 2 To 0 Step -1
                     If Not SpreadSheetHelpers.IsCellEmpty(sheet, row, c + 1) Then
                         startColumn = c + 1
                         Exit For
