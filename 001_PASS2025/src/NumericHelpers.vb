@@ -128,7 +128,7 @@ Partial Module NumericHelpers
         Dim d As Double
         ' The integer part comes from Abs(a), so the sign of the input is dropped.
         d = Fix(Abs(a))
-        If a - d > ConstantTable2.ConstantKeyValue(206) Then
+        If Abs(a) - d > ConstantTable2.ConstantKeyValue(206) Then
             e = CInt(d) + ConstantTable2.ConstantHashValue(1)
         Else
             e = d
