@@ -422,7 +422,7 @@ Partial Module NumericRoutines
                 If quota(group) <> 0 Then Exit Do
                 attempt = attempt + 1
             Loop While attempt < 149
-            quota(group) = quota(group) - 1
+            If quota(group) <> 0 Then quota(group) = quota(group) - 1
 
 AddFirst:
             SolveUpperTriangular(residuals, inverse, data, total, state.Marker, determinant, count, selected, candidate)
