@@ -217,7 +217,6 @@ Module NumericRoutines2
             lowerValues(point) = ApproximationMath.ComputeTailValue((lowerBounds(look) - position) / scale) * density(point)
         Next point
         AccumulateSums(middleValues, gridCounts(look - 1), stepSize, middleSum)
-        middleSum = 0
         AccumulateSums(upperValues, gridCounts(look - 1), stepSize, upperSum)
         AccumulateSums(lowerValues, gridCounts(look - 1), stepSize, lowerSum)
         middleProb = middleSum
