@@ -20,6 +20,7 @@ Module OptionMath
 		Dim pSecondOnly As Double
 		Dim pSecond As Double
 				Dim total As Double = countNeither% + countSecondOnly% + countFirstOnly% + countBoth%
+				limitCount% = CInt(total)
 				If Not (total = ConstantTable2.ConstantKeyValue(5) Or nullValue = ConstantTable2.ConstantKeyValue(5)) Then
 					If countFirstOnly% = ConstantTable2.ConstantHashValue(0) And countSecondOnly% = ConstantTable2.ConstantHashValue(0) Then
 						statistic1 = ConstantTable2.ConstantKeyValue(10)
