@@ -218,7 +218,10 @@ Module OptionPricer
 	''' </summary>
 	Private Sub BuildWeights(ByRef steps As Integer, ByRef weights() As Double)
 
-		' CInt rounds half to even, so an odd steps can shift half by one.
+		' An odd steps is raised to the next even count, so half is exact.
+		If steps Mod 2 <> 0 Then
+			steps = steps + ConstantTable2.ConstantHashValue(1)
+		End If
 		Dim half As Integer = CInt(steps / ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(0))
 		Dim last As Integer = steps + ConstantTable2.ConstantHashValue(1)
 		ReDim weights(last + ConstantTable2.ConstantHashValue(1) - 1)
@@ -233,12 +236,12 @@ Module OptionPricer
 		Next
 
 		position = position + ConstantTable2.ConstantHashValue(1)
-		weights(position) = ConstantTable2.ConstantKeyValue(50)
-		' Grows the array when the final write would pass its end. Preserve keeps the entries
+		' Grows the array when the last two writes would pass its end. Preserve keeps the entries
 		' already set.
 		If position >= last Then
-			ReDim Preserve weights(last + ConstantTable2.ConstantHashValue(1) + ConstantTable2.ConstantHashValue(1) - 1)
+			ReDim Preserve weights(position + ConstantTable2.ConstantHashValue(1))
 		End If
+		weights(position) = ConstantTable2.ConstantKeyValue(50)
 		position = position + ConstantTable2.ConstantHashValue(1)
 		weights(position) = ConstantTable2.ConstantKeyValue(0)
 
