@@ -51,8 +51,10 @@ Partial Public Class OutputFrm
             Dim gr As Graphics
             gr = Graphics.FromImage(bm)
             gr.DrawImage(it, 0, 0, wid, hei)
+            gr.Dispose()
             it.Dispose()
             bm.Save(tmpNewImage, System.Drawing.Imaging.ImageFormat.Png)
+            bm.Dispose()
 
             image2.FileName = tmpNewImage
             image2.FilterIndex = 4
