@@ -38,7 +38,7 @@ Module P2PowerCalculator
                     Case PASS_2025.Enums._AltHypo.OneSidedRight
                         P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
                     Case PASS_2025.Enums._AltHypo.OneSidedLeft
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(P2.Alpha)
+                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
                 End Select
 
                 ZLower = Mean - P2.ZCrit * Term2
@@ -90,7 +90,7 @@ Module P2PowerCalculator
                     Case PASS_2025.Enums._AltHypo.OneSidedRight
                         P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
                     Case PASS_2025.Enums._AltHypo.OneSidedLeft
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(P2.Alpha)
+                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
                 End Select
 
                 Dim ZLPT = (Term3 - P2.ZCrit * Quad)
