@@ -2380,7 +2380,7 @@ Partial Class PASSFrm
         'HintToolTip
         '
         Me.HintToolTip.AutomaticDelay = 1514
-        Me.HintToolTip.AutoPopDelay = 29
+        Me.HintToolTip.AutoPopDelay = 15140
         Me.HintToolTip.InitialDelay = 1514
         Me.HintToolTip.ReshowDelay = 1514
         '
