@@ -104,6 +104,8 @@ Partial Public Class PASSFrm
             End If
         End With
 
+        MyGraphic.Dispose()
+
     End Sub
 
     Private Sub OpenOptionsDialog(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptionsButton.Click
