@@ -72,7 +72,7 @@ Module PValueCalculator
                 End If
 
                 If iMissing = 0 Then
-                    If dP1 <> 1 And dP2 <> 1 Then
+                    If dP1 <> 1 And dP2 <> 1 And dP2 <> 0 Then
                         iBoundary = 0
                     Else
                         iBoundary = 1
