@@ -83,7 +83,7 @@ Friend Module PanelBuilder
                 ' The four buttons cast to the same range type ConstantHashValue(458) share the
                 ' caption GetText(3471606) and the first limit ConstantHashValue(330). Only their
                 ' labels and second limits differ.
-                items(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), _RangeType), StringTable.GetText(3471503), StringTable.GetText(3471606), ConstantTable2.ConstantHashValue(274), ConstantTable2.ConstantHashValue(3167))
+                items(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), _RangeType), StringTable.GetText(3471503), StringTable.GetText(3471606), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(3167))
                 items(ConstantTable2.ConstantHashValue(13)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), _RangeType), StringTable.GetText(3471676), StringTable.GetText(3471606), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(3106))
                 items(ConstantTable2.ConstantHashValue(14)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), _RangeType), StringTable.GetText(3471664), StringTable.GetText(3471606), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(3095))
                 items(ConstantTable2.ConstantHashValue(17)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetText(3471668), StringTable.GetText(3471671), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(3090))
