@@ -348,7 +348,7 @@ Friend Module PanelFormulaBuilder
         ' Model1 and Model2 are touched only when the check leaves jj at 0.
         If jj = 0 Then 'if there are no explicit errors then
             E.Model2 = UCase(E.Model2)
-            E.Model1 = TextFormatter.ReplaceWithCompareMode(0, E.Model1, StringTable.GetText(2561150), StringTable.GetText(2561137))
+            E.Model1 = TextFormatter.ReplaceWithCompareMode(0, E.Model2, StringTable.GetText(2561150), StringTable.GetText(2561137))
         End If
     End Sub
 
