@@ -159,9 +159,9 @@ Partial Public Class PanelFrm
     End Sub
     Private Sub HandleMainSplitterMoved(sender As Object, e As Windows.Forms.SplitterEventArgs) Handles ContentSplitter.SplitterMoved
         If Me.IsFormReady Then
-            ' The check is against the plain 1600, but the reset value is 1600 passed through
+            ' The check and the reset value both use 1600 passed through
             ' ScaleLength.
-            If Me.ContentSplitter.SplitterDistance > 1600 Then
+            If Me.ContentSplitter.SplitterDistance > LayoutMetrics.ScaleLength(1600, 0) Then
                 Me.ContentSplitter.SplitterDistance = LayoutMetrics.ScaleLength(1600, 0)
             End If
         End If
