@@ -73,10 +73,12 @@ Partial Public Class PanelFrm
         End Select
 
         ' StopFlag keeps a second run from starting while one is already under way. It is set True
-        ' further down and cleared at the very end of this method. A call that finds it already
-        ' True dispatches no procedure. That call only records ProcessingState, then falls through
-        ' to the final line that clears StopFlag.
+        ' at the start of the block below and cleared when that block ends. A call that finds it
+        ' already True dispatches no procedure. That call only records ProcessingState while a run
+        ' is in progress, then returns without clearing StopFlag.
         If Not StopFlag Then
+            StopFlag = True
+            Try
 
             ' The progress message is shown only when the worksheet has at least one sample. With
             ' a sample count of 0, neither the progress bar nor this DoEvents runs.
@@ -114,8 +116,8 @@ Partial Public Class PanelFrm
 
             ' This is set before the DoEvents that follows. A queued click or other event that
             ' calls this method again while the panel is being prepared then takes the Else branch
-            ' instead of starting a second run. The DoEvents in the progress-bar step above runs
-            ' while StopFlag still holds the value it had on entry.
+            ' instead of starting a second run. StopFlag is also set on entry to this block, so the
+            ' DoEvents in the progress-bar step above is covered too.
             StopFlag = True
 
             Application.DoEvents()
@@ -126,10 +128,11 @@ Partial Public Class PanelFrm
             ' A ProcessingState of 0 means no run is in progress. It is 1 for the whole run and
             ' goes back to 0 only after the panel is enabled again. When it is not 0, no procedure
             ' is dispatched, but the flag and indent resets after this block still run. Nothing in
-            ' this method catches an exception. A handler that throws leaves the method with
-            ' ProcessingState still 1 and StopFlag still True.
+            ' this method catches an exception. A handler that throws still has the panel enabled
+            ' again, ProcessingState set back to 0 and StopFlag cleared as the exception leaves.
             If GlobalState.ProcessingState = 0 Then
                 GlobalState.ProcessingState = 1
+                Try
 
                 ' This DoEvents runs after StopFlag is set, so any call back into this method from
                 ' here takes the Else branch.
@@ -1703,13 +1706,15 @@ Partial Public Class PanelFrm
                     GlobalState.OutputWindow.Notes.Write(1, ProcIdNum)
                 End If
 
+                Finally
                 ' This undoes the SetPanelState(Me, False, True) made before the run. It is placed
                 ' after the note so that the settings reload and the focus happen while the panel
                 ' is still disabled.
                 SetPanelState(Me, True, True)
-                ' ProcessingState goes back to 0 only on a run that finished normally, which lets
-                ' the next call dispatch again.
+                ' ProcessingState goes back to 0 once the run ends, which lets the next call
+                ' dispatch again.
                 GlobalState.ProcessingState = 0
+                End Try
             End If
 
             ' These resets run even when ProcessingState was not 0 and nothing was dispatched.
@@ -1722,13 +1727,19 @@ Partial Public Class PanelFrm
             ' was filled in. It runs on every path through this block, whether or not a procedure
             ' was dispatched.
             ArgumentPacker.ApplyParagraphIndent(ConstantTable2.ConstantHashValue(12), 0)
+            Finally
+                StopFlag = False
+            End Try
         Else
             ' This is reached only when StopFlag was already True on entry. No procedure runs and
             ' the panel is left as it was.
-            GlobalState.ProcessingState = ConstantTable2.ConstantHashValue(2)
+            If GlobalState.ProcessingState <> 0 Then
+                GlobalState.ProcessingState = ConstantTable2.ConstantHashValue(2)
+            End If
+            Return
         End If
 
-        ' StopFlag is cleared on both paths that reach here. The early returns for status codes 2
+        ' StopFlag is cleared on the one path that reaches here. The early returns for status codes 2
         ' and 3 skip this line, so StopFlag keeps whatever value it had on entry.
         StopFlag = False
 

@@ -57,8 +57,8 @@ Public Class ProcedureRunTests
             form.RunProcedure()
 
             Assert.Null(ProcedureDispatch.LastNotice)
-            Assert.Equal(ConstantTable2.ConstantHashValue(2), GlobalState.ProcessingState)
-            Assert.False(form.StopFlag)
+            Assert.Equal(0, GlobalState.ProcessingState)
+            Assert.True(form.StopFlag)
         Finally
             GlobalState.ProcessingState = 0
             form.Dispose()
