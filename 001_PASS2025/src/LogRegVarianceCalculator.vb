@@ -41,7 +41,7 @@ Module LogRegVarianceCalculator
             ' sentinel.
             If (Variance > ConstantTable2.ConstantKeyValue(5) And LogOddsRatio <> ConstantTable2.ConstantKeyValue(9) And LogOddsRatio <> ConstantTable2.ConstantKeyValue(5)) Then
                 N = (ZAlpha + ZBeta) * (ZAlpha + ZBeta) * Variance / (LogOddsRatio * LogOddsRatio)
-                N = NumericHelpers.RoundToNearestInt(N)
+                N = Math.Ceiling(N)
                 ' Rounding can give a result below the floor, so N is clamped back up to
                 ' ConstantKeyValue(0).
                 If N < ConstantTable2.ConstantKeyValue(0) Then
