@@ -50,7 +50,7 @@ Module C4TrialPowerCalculator
         mmv.RandLevel = vard.RandomLevel
         mmv.Alpha = arr(C4TrialParamIndex.Alpha, id)
         mmv.Power = arr(C4TrialParamIndex.Power, id)
-        If mmv.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If mmv.Power = ConstantTable2.ConstantKeyValue(9) Then
             mmv.Beta = ConstantTable2.ConstantKeyValue(9)
         Else
             mmv.Beta = ConstantTable2.ConstantKeyValue(0) - mmv.Power
