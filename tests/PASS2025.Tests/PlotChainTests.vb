@@ -134,4 +134,22 @@ Public Class PlotChainTests
         Return count
     End Function
 
+    ''' <summary>
+    ''' An axis whose explicit major positions all lie outside the user's plot limits falls back
+    ''' to two references at the limits; both must get labels (issue 44, ChartRenderer.14.vb).
+    ''' </summary>
+    <Fact>
+    Public Sub FallbackAxisReferencesAtThePlotLimitsGetLabels()
+        Dim axis As New ChartModel.AxisParmsType
+        With axis.Ref
+            .MinPlot = 1 : .MaxPlot = 5
+            .NMajor = 2 : .XMajor = New Double() {0, 10, 20}
+        End With
+        ChartRenderer.ApplyReferenceValues(0, axis)
+        Assert.Equal(2, axis.Ref.MajorCount)
+        Assert.Equal(New Double() {1, 5}, New Double() {axis.Ref.RefValue(1), axis.Ref.RefValue(2)})
+        Assert.False(String.IsNullOrEmpty(axis.Ref.RefLab(1)))
+        Assert.False(String.IsNullOrEmpty(axis.Ref.RefLab(2)))
+    End Sub
+
 End Class
