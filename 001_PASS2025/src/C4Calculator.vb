@@ -120,12 +120,13 @@ label8:
 
 label9:
         ' C is the plain sum of C00 and the three CC cells only when cellFlag is 0; otherwise it
-        ' is ConstantKeyValue(9). Example: 8 + 4 + 4 + 4 gives C = 20. A failed check changes only
-        ' C, and the power steps still follow.
+        ' is ConstantKeyValue(9) and the power steps are skipped. Example: 8 + 4 + 4 + 4 gives
+        ' C = 20.
         If cellFlag = 0 Then
             model.C = model.C00 + model.CC01 + model.CC10 + model.CC11
         Else
             model.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
         ' sumRatios reads ratio10 and ratio01, so the steps that set them must have run before
         ' this line.
@@ -225,10 +226,10 @@ label0:
                 inputState = -8
                 GoTo label0
             Case -181
-                ' When Power differs from ConstantKeyValue(9), Beta is forced to
+                ' When Power equals ConstantKeyValue(9), Beta is forced to
                 ' ConstantKeyValue(9) and the remaining input steps are skipped on the way to
                 ' Delta.
-                If model.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If model.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo label2
                 End If
                 inputState = -7
