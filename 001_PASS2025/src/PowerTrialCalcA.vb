@@ -99,6 +99,7 @@ SetCluster:
             meanPlan.C = meanPlan.C00 + meanPlan.CC01 + meanPlan.CC10 + meanPlan.CC11
         Else
             meanPlan.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
         ' etaSq grows with Rho2, weighted by M1 times (K1 less ConstantKeyValue(0)), and with
         ' Rho1, weighted by M1 less the same value. It divides the sample term in rhs, so stronger
@@ -173,10 +174,10 @@ HeaderLoop:
                 headerState = 28
                 GoTo HeaderLoop
             Case 177
-                ' If Power differs from ConstantKeyValue(9), Beta is set to ConstantKeyValue(9)
+                ' If Power equals ConstantKeyValue(9), Beta is set to ConstantKeyValue(9)
                 ' and control falls straight into ReadDelta. Any header step not yet run is then
                 ' skipped.
-                If meanplantimecurve.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If meanplantimecurve.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo SetDefaultBeta
                 End If
                 headerState = 31
