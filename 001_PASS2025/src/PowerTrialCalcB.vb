@@ -93,6 +93,7 @@ SetCluster:
             meanPlan.C = meanPlan.C00 + meanPlan.CC01 + meanPlan.CC10 + meanPlan.CC11
         Else
             meanPlan.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
         ' (M1 − k)(M1 + k) equals M1² − k², with k = ConstantKeyValue(0). The result is scaled by
         ' ConstantKeyValue(138) and does not depend on the sign of M1.
@@ -157,9 +158,9 @@ HeaderLoop:
         headerState = headerState Xor ConstantTable2.ConstantHashValue(681)
         Select Case headerState
             Case 181
-                ' A Power other than ConstantKeyValue(9) sets Beta to that value and falls into
+                ' A Power equal to ConstantKeyValue(9) sets Beta to that value and falls into
                 ' ReadDelta, skipping any header steps still pending.
-                If meanplantimecurve.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If meanplantimecurve.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo SetDefaultBeta
                 End If
                 GoTo AfterPowerCheck
