@@ -102,9 +102,9 @@ SetCluster:
             meanPlan.C = meanPlan.C00 + meanPlan.CC01 + meanPlan.CC10 + meanPlan.CC11
         Else
             meanPlan.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
-        ' This needs etaSq from the ratio sequence. If UseFixed cut that sequence short, etaSq is
-        ' 0 and this reduces to ConstantKeyValue(0) − Rho1.
+        ' This needs etaSq from the ratio sequence.
         designEffect = ConstantTable2.ConstantKeyValue(0) - meanPlan.Rho1 + meanPlan.Rho2 * meanPlan.M1 * etaSq
         GoTo BeginPower
 PowerLoop:
@@ -164,9 +164,9 @@ HeaderLoop:
                 meanplantimecurve.RandLevel = plan.RandomLevel
                 GoTo AfterRandLevel
             Case -177
-                ' A Power other than ConstantKeyValue(9) sets Beta to that value and falls into
+                ' A Power equal to ConstantKeyValue(9) sets Beta to that value and falls into
                 ' ReadDelta, skipping pending header steps.
-                If meanplantimecurve.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If meanplantimecurve.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo SetDefaultBeta
                 End If
                 headerState = -4
