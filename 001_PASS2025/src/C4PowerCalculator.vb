@@ -11,7 +11,7 @@ Module C4PowerCalculator
         Dim ratio01 As Double = mmv.CC01 / mmv.C00
         Dim useDefault As Integer
         ' Uses >=, so a cell equal to ConstantKeyValue(5) still counts here, unlike the strict
-        ' test in _6cBM_Size. This only chooses mmv.C, and power is computed either way.
+        ' test in _6cBM_Size. A failing cell sets mmv.C to ConstantKeyValue(9) and skips power.
         If mmv.C00 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC01 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC10 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC11 >= ConstantTable2.ConstantKeyValue(5) Then
             useDefault = 0
         Else
@@ -21,6 +21,7 @@ Module C4PowerCalculator
             mmv.C = mmv.C00 + mmv.CC01 + mmv.CC10 + mmv.CC11
         Else
             mmv.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
         Dim ratioSum As Double = ConstantTable2.ConstantKeyValue(0) + ratio11 + ratio10 + ratio01
         ' The product equals M1 squared minus the square of ConstantKeyValue(0), divided by
