@@ -14,7 +14,7 @@ Module C4TrialPowerCalculator
         ' ConstantKeyValue(138). It does not depend on the cell test below.
         Dim avga As Double = (mmv.M1 - ConstantTable2.ConstantKeyValue(0)) * (mmv.M1 + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(138)
         Dim useDefault As Integer
-        ' Only mmv.C depends on this test, and the power lines run regardless of its result.
+        ' A failing cell sets mmv.C to ConstantKeyValue(9) and skips the power lines.
         If mmv.C00 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC01 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC10 >= ConstantTable2.ConstantKeyValue(5) And mmv.CC11 >= ConstantTable2.ConstantKeyValue(5) Then
             useDefault = 0
         Else
@@ -24,6 +24,7 @@ Module C4TrialPowerCalculator
             mmv.C = mmv.C00 + mmv.CC01 + mmv.CC10 + mmv.CC11
         Else
             mmv.C = ConstantTable2.ConstantKeyValue(9)
+            Return
         End If
         ' Here Rho2 comes from the table, so the Rho2 term takes part in the power result.
         Dim beth As Double = ConstantTable2.ConstantKeyValue(0) - mmv.Rho1 + mmv.Rho2 * mmv.M1 * avga
