@@ -16,6 +16,7 @@ Partial Module ChartRenderer
             pe.X1 = pe.BX1 : pe.X2 = pe.BX2
             pe.Y1 = pe.BY1 : pe.Y2 = pe.BY2
             p = New Pen(Color.Black, ConstantTable2.ConstantSingleValue(0))
+            p.Dispose()
             LayoutLineWithCaps(2, ls, pe, p)
             g1.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             Dim z As Integer, lmt As Integer
