@@ -95,6 +95,7 @@ Partial Friend Module ChartRenderer
             LinePoints.X2 = LX2
             LinePoints.Y1 = LY1
             LinePoints.Y2 = LY2
+            LinePen.Dispose()
             LayoutLineWithCaps(EndsMode, LineParamsIN, LinePoints, LinePen)
             ' Anti-aliasing is switched on for the caller's Graphics and stays on after this
             ' returns.
