@@ -52,6 +52,7 @@ Partial Module ChartRenderer
             ' Each LayoutLineWithCaps call receives the same endpoints and pen as the DrawLine
             ' right after it. Keep each pair in step, because any change it makes to Pen1 shows in
             ' the next line.
+            Pen1.Dispose()
             LayoutLineWithCaps(1, mpt, ps, Pen1)
             ' This is the vertical axis, drawn from bottom (Y2) to top (Y1) along the left margin.
             Grph.DrawLine(Pen1, X1, Y2, X1, Y1)
@@ -59,6 +60,7 @@ Partial Module ChartRenderer
             ps.X2 = X2
             ps.Y1 = Y2
             ps.Y2 = Y2
+            Pen1.Dispose()
             LayoutLineWithCaps(0, mpt, ps, Pen1)
             ' This is the horizontal axis along the bottom margin.
             Grph.DrawLine(Pen1, X1, Y2, X2, Y2)
@@ -73,6 +75,7 @@ Partial Module ChartRenderer
             ps.X2 = X2
             ps.Y1 = Y2
             ps.Y2 = Y1
+            Pen1.Dispose()
             LayoutLineWithCaps(2, mpt, ps, Pen1)
             ' The diagonal rises from bottom-left to top-right.
             Grph.DrawLine(Pen1, X1, Y2, X2, Y1)
