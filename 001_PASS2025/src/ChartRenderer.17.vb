@@ -159,6 +159,7 @@ Partial Module ChartRenderer
             LPts.Y2 = LY2
 
             'Setup Line Pattern for Drawing
+            YY.Dispose()
             LayoutLineWithCaps(View, LineType, LPts, YY)
             gdraw.SmoothingMode = SmoothingMode.AntiAlias
 
