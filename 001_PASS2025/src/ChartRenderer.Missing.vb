@@ -128,6 +128,7 @@ Partial Module ChartRenderer
         points.BY1 = Math.Min(y1, y2) : points.BY2 = Math.Max(y1, y2)
         points.X1 = points.BX1 : points.X2 = points.BX2
         points.Y1 = points.BY1 : points.Y2 = points.BY2
+        framePen.Dispose()
         LayoutLineWithCaps(5, line, points, framePen)
         g.DrawRectangle(framePen, points.BX1, points.BY1, points.BX2 - points.BX1, points.BY2 - points.BY1)
         framePen.Dispose()
@@ -148,6 +149,7 @@ Partial Module ChartRenderer
         box.X1 = box.BX1 : box.X2 = box.BX2
         box.Y1 = box.BY1 : box.Y2 = box.BY2
         Dim outline As Pen = New Pen(Color.Black, 0)
+        outline.Dispose()
         LayoutLineWithCaps(5, line, box, outline)
         g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
         Select Case fillType
