@@ -403,13 +403,13 @@ Partial Module GroupSequentialDesigner5
                 BoundaryCalculator.BuildStageBoundaries(harmLooks, panelForm)
                 ' Replaces every look with its efficacy clone, then restores the user's
                 ' alternative and levels from the Hold fields, because the clones carry the split
-                ' alpha. Sides is forced to the two-sided constant.
+                ' alpha. Sides is set to the one-sided constant.
                 For copyIndex = ConstantTable2.ConstantHashValue(0) To numStages + ConstantTable2.ConstantHashValue(1)
                     looks(copyIndex) = CType(efficacyLooks(copyIndex).Clone(), BoundaryCalculator.LookType)
                     looks(copyIndex).AlternativeHypo = looks(copyIndex).AlternativeHypoHold
                     looks(copyIndex).TestAlpha = looks(copyIndex).TestAlphaHold
                     looks(copyIndex).TestBeta = looks(copyIndex).TestBetaHold
-                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(8)
+                    looks(copyIndex).Sides = ConstantTable2.ConstantKeyValue(0)
                 Next
                 For lookIndex = ConstantTable2.ConstantHashValue(0) To lookCount
                     For stage = ConstantTable2.ConstantHashValue(1) To looks(lookIndex).NumStages
