@@ -625,8 +625,8 @@ Module CorrelationBuilder
             For segment = 1 To timeColumn.NumValues
                 ' Takes the value of the first tabulated time at or after the visit time. Example:
                 ' times 1, 3, 5 with values 0.1, 0.2, 0.3 and a visit at time 2 gives 0.2. A visit
-                ' after the last tabulated time keeps 0, so its qi is 1.
-                If times(index) <= timeColumn.Values(segment) Then
+                ' after the last tabulated time takes the last value.
+                If times(index) <= timeColumn.Values(segment) OrElse segment = timeColumn.NumValues Then
                     values(index) = valueColumn.Values(segment)
                     pm(index) = values(index)
                     Exit For
@@ -663,10 +663,11 @@ Module CorrelationBuilder
                 values(index) = lastValue
             Next index
         Else
-            ' Straight line through firstValue at time 0 and lastValue at time 1, since intercept
-            ' = lastValue - slope = firstValue. Example: first 0.1, last 0.3, t = 0.5 gives 0.2.
-            slope = (lastValue - firstValue) / 1
-            intercept = lastValue - slope * 1
+            ' Straight line through firstValue at the first time and lastValue at the last time.
+            ' Example: first 0.1, last 0.3, times 0 and 1, t = 0.5 gives 0.2.
+            slope = 0
+            If times(count) <> times(1) Then slope = (lastValue - firstValue) / (times(count) - times(1))
+            intercept = firstValue - slope * times(1)
             For index = 1 To count
                 pm(index) = intercept + slope * times(index)
                 values(index) = pm(index)
@@ -703,8 +704,9 @@ Module CorrelationBuilder
                 values(index) = lastValue
             Next index
         Else
-            slope = (lastValue - firstValue) / 1
-            intercept = lastValue - slope * 1
+            slope = 0
+            If times(count) <> times(1) Then slope = (lastValue - firstValue) / (times(count) - times(1))
+            intercept = firstValue - slope * times(1)
             For index = 1 To count
                 pm(index) = intercept + slope * times(index)
                 values(index) = pm(index)
