@@ -622,9 +622,9 @@ Module GeeSolver
 
         For i = 1 To NumTimes
             ' Takes the first entry in table order whose time is at or after Times(i); a time past
-            ' every entry keeps PMi at 0.
+            ' every entry takes the last entry.
             For r = 1 To CTm.NumValues
-                If Times(i) <= CTm.Values(r) Then
+                If Times(i) <= CTm.Values(r) OrElse r = CTm.NumValues Then
                     PMi(i) = CMP.Values(r)
                     PMiTime(i) = PMi(i)
                     Exit For
@@ -671,10 +671,11 @@ Module GeeSolver
                 PMi(i) = Last
             Next i
         Else
-            ' Intercept works out to First, so PMi(t) = First + (Last - First) * t: First at time
-            ' 0 and Last at time 1. First 0.1 and Last 0.3 give 0.2 at t = 0.5.
-            Slope = (Last - First) / 1.0
-            Intercept = Last - Slope * 1.0
+            ' The line runs from First at the first time to Last at the last time. First 0.1 and
+            ' Last 0.3 with times 0 and 1 give 0.2 at t = 0.5.
+            Slope = 0
+            If Times(NumTimes) <> Times(1) Then Slope = (Last - First) / (Times(NumTimes) - Times(1))
+            Intercept = First - Slope * Times(1)
             For i = 1 To NumTimes
                 PMiTime(i) = Intercept + Slope * Times(i)
                 PMi(i) = PMiTime(i)
@@ -720,8 +721,9 @@ Module GeeSolver
                 PMi(i) = Last
             Next i
         Else
-            Slope = (Last - First) / 1.0
-            Intercept = Last - Slope * 1.0
+            Slope = 0
+            If Times(NumTimes) <> Times(1) Then Slope = (Last - First) / (Times(NumTimes) - Times(1))
+            Intercept = First - Slope * Times(1)
             For i = 1 To NumTimes
                 PMiTime(i) = Intercept + Slope * Times(i)
                 PMi(i) = PMiTime(i)
