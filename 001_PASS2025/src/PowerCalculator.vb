@@ -566,9 +566,9 @@ Module PowerCalculator
         For j = 1 To nsz
             For k = 1 To CTm.NumValues
                 ' Takes the proportion at the first CTm point at or after Tm(j). For example, CTm
-                ' 1 and 3 with CMP 0.1 and 0.2 give 0.2 at Tm = 2. Times after the last point keep
-                ' PMi = 0.
-                If Tm(j) <= CTm.Values(k) Then
+                ' 1 and 3 with CMP 0.1 and 0.2 give 0.2 at Tm = 2. Times after the last point take
+                ' the last proportion.
+                If Tm(j) <= CTm.Values(k) OrElse k = CTm.NumValues Then
                     PMi(j) = CMP.Values(k)
                     PMiModel(j) = PMi(j)
                     Exit For
@@ -599,10 +599,11 @@ Module PowerCalculator
                 PMi(j) = Last
             Next j
         Else
-            Slope = (Last - First) / 1.0
-            ' The intercept equals First, so the line passes through First at time 0 and Last at
-            ' time 1. For example, 0.1 and 0.3 give 0.2 at Tm = 0.5.
-            Intercept = Last - Slope * 1.0
+            Slope = 0
+            If Tm(nsz) <> Tm(1) Then Slope = (Last - First) / (Tm(nsz) - Tm(1))
+            ' The line passes through First at the first time and Last at the last time. For
+            ' example, 0.1 and 0.3 with times 0 and 1 give 0.2 at Tm = 0.5.
+            Intercept = First - Slope * Tm(1)
             For j = 1 To nsz
                 PMiModel(j) = Intercept + Slope * Tm(j)
                 PMi(j) = PMiModel(j)
@@ -678,10 +679,10 @@ Module PowerCalculator
                 PMi(j) = Last
             Next j
         Else
-            Slope = (Last - First) / 1.0
-            ' The intercept equals First, so the line passes through First at time 0 and Last at
-            ' time 1.
-            Intercept = Last - Slope * 1.0
+            Slope = 0
+            If Tm(nsz) <> Tm(1) Then Slope = (Last - First) / (Tm(nsz) - Tm(1))
+            ' The line passes through First at the first time and Last at the last time.
+            Intercept = First - Slope * Tm(1)
             For j = 1 To nsz
                 PMiModel(j) = Intercept + Slope * Tm(j)
                 PMi(j) = PMiModel(j)
