@@ -509,9 +509,9 @@ Friend Module GeeSampleSizeHelpers
         qij = New Double(timeCount + ConstantTable2.ConstantHashValue(1) - 1, timeCount + ConstantTable2.ConstantHashValue(1) - 1) {}
         For t As Integer = ConstantTable2.ConstantHashValue(1) To timeCount Step ConstantTable2.ConstantHashValue(1)
             ' A time point takes the value of the first row whose time is at or after it. Time
-            ' points past the last row keep the default 0.0.
+            ' points past the last row take the last row's value.
             For r As Integer = ConstantTable2.ConstantHashValue(1) To timeColumn.NumValues Step ConstantTable2.ConstantHashValue(1)
-                If timeValues(t) <= timeColumn.Values(r) Then
+                If timeValues(t) <= timeColumn.Values(r) OrElse r = timeColumn.NumValues Then
                     pm(t) = valueColumn.Values(r)
                     pmCopy(t) = pm(t)
                     Exit For
