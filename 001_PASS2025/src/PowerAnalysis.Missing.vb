@@ -61,7 +61,7 @@ Partial Module PowerAnalysis
         ReDim pmi(numTimes), qi(numTimes)
         For j As Integer = 1 To numTimes
             For k As Integer = 1 To listTimes.NumValues
-                If times(j) <= listTimes.Values(k) Then
+                If times(j) <= listTimes.Values(k) OrElse k = listTimes.NumValues Then
                     pmi(j) = proportions.Values(k)
                     pmiModel(j) = pmi(j)
                     Exit For
