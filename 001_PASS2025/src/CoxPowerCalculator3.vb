@@ -86,8 +86,8 @@ Module CoxPowerCalculator3
     End Sub
 
     ''' <summary>
-    ''' Fills VW, ZAlpha, PowerTrial and BetaTrial. Here II selects the test side, while in
-    ''' PrepareInputs the same value was a column index.
+    ''' Fills VW, ZAlpha, PowerTrial and BetaTrial. AltHypo selects the test side; II is only the
+    ''' column index PrepareInputs read.
     ''' </summary>
     Private Sub ComputePowerTrial(ByRef Cox_io As PowerTypes.CoxRegType, ByRef II As Integer)
         Dim t1 As Double
@@ -156,7 +156,7 @@ Module CoxPowerCalculator3
                 ' ConstantHashValue(1) takes the upper tail and ConstantHashValue(2) the lower
                 ' tail. Any other value uses both tails, with Alpha divided by
                 ' ConstantKeyValue(8).
-                Select Case II
+                Select Case .AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                         .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.ZAlpha - ZCompute)
