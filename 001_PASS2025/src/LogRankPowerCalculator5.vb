@@ -91,7 +91,7 @@ Module LogRankPowerCalculator5
     End Sub
 
     ''' <summary>
-    ''' II picks the test side here, although PrepareInputs used it as a column index.
+    ''' AltHypo picks the test side here; II is only the column index PrepareInputs used.
     ''' </summary>
     Private Sub ComputePowerTrial(ByRef Cox_i_O As PowerTypes.CoxRegType, ByRef II As Integer)
         Dim t1 As Double
@@ -180,7 +180,7 @@ Module LogRankPowerCalculator5
             If ZCompute <> ConstantTable2.ConstantKeyValue(9) Then
                 ' ConstantHashValue(1) is the upper tail and ConstantHashValue(2) the lower tail.
                 ' Any other value is two-sided, with Alpha divided by ConstantKeyValue(8).
-                Select Case II
+                Select Case .AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                         .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.ZAlpha - ZCompute)
