@@ -240,7 +240,10 @@ Partial Module ChartRenderer
         Dim ShowFlag As Integer
 
         ' show the content of the image in the picture box
-        pic.Image = Image.FromStream(fs)
+        Dim memStream As New IO.MemoryStream()
+        fs.CopyTo(memStream)
+        memStream.Position = 0
+        pic.Image = Image.FromStream(memStream)
 
         ' Finished using the FileStream so close
         fs.Close()
