@@ -105,7 +105,10 @@ Partial Public Class ScatterPlotFrm1
         PlotPictureBox.SizeMode = GlobalState.PicBoxSizeMode
 
         FS = New IO.FileStream(ScatterPlotInType.SPL.MetaFileName, System.IO.FileMode.Open)
-        PlotPictureBox.Image = Image.FromStream(FS)
+        Dim memStream As New IO.MemoryStream()
+        FS.CopyTo(memStream)
+        memStream.Position = 0
+        PlotPictureBox.Image = Image.FromStream(memStream)
         FS.Close()
 
         ' The box covers the image plus the right and bottom padding, and sits at the left and top
