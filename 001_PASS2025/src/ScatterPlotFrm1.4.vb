@@ -217,7 +217,7 @@ Partial Public Class ScatterPlotFrm1
 
     Private Sub WireUpEvents()
         For Each pg As TabPage In OptionsTabs.TabPages
-            For Each Ctrl As Control In pg.Controls
+            For Each Ctrl As Control In pg.Controls.Cast(Of Control).ToArray()
                 PlotBorderPanel.Controls.Add(Ctrl)
             Next
         Next
