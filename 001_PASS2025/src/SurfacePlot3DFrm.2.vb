@@ -192,7 +192,7 @@ Partial Public Class SurfacePlot3DFrm
     Private Sub SetupPanelsAndMouse()
         Dim ctrl As System.Windows.Forms.Control
         For Each page As TabPage In OptionsTabs.TabPages
-            For Each ctrl In page.Controls
+            For Each ctrl In page.Controls.Cast(Of System.Windows.Forms.Control).ToArray()
                 OptionsBorderPanel.Controls.Add(ctrl)
             Next
         Next
