@@ -83,7 +83,7 @@ Module PowerCalculator5
         rates.Alpha = grid(ConstantTable2.ConstantHashValue(15), row)
         rates.Power = grid(ConstantTable2.ConstantHashValue(8), row)
 
-        If rates.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If rates.Power = ConstantTable2.ConstantKeyValue(9) Then
 
             rates.Beta = ConstantTable2.ConstantKeyValue(9)
             grid(ConstantTable2.ConstantHashValue(3), row) = ConstantTable2.ConstantKeyValue(9)
