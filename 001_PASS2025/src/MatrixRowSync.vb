@@ -203,7 +203,7 @@ MarkSeries:
         skipNormal = 1
 CheckNormal:
         If skipNormal = 0 Then
-            ' The normal path takes beta as the tail value at -upperDistance - criticalValue minus
+            ' The normal path takes power as the tail value at -upperDistance - criticalValue minus
             ' the tail value at -lowerDistance + criticalValue, and skips the series steps.
             argument = -lowerDistance + positiveCritical
             GoTo StartNormal
@@ -274,16 +274,16 @@ SumSeries:
             secondValue = alpha
         End If
 StoreResult:
-        beta = secondValue - firstValue
-        ' beta is held between the ConstantKeyValue(5) and ConstantKeyValue(0) entries, so power,
+        power = secondValue - firstValue
+        ' power is held between the ConstantKeyValue(5) and ConstantKeyValue(0) entries, so beta,
         ' its complement, stays within the same range.
-        If beta < ConstantTable2.ConstantKeyValue(5) Then
-            beta = ConstantTable2.ConstantKeyValue(5)
+        If power < ConstantTable2.ConstantKeyValue(5) Then
+            power = ConstantTable2.ConstantKeyValue(5)
         End If
-        If beta > ConstantTable2.ConstantKeyValue(0) Then
-            beta = ConstantTable2.ConstantKeyValue(0)
+        If power > ConstantTable2.ConstantKeyValue(0) Then
+            power = ConstantTable2.ConstantKeyValue(0)
         End If
-        power = ConstantTable2.ConstantKeyValue(0) - beta
+        beta = ConstantTable2.ConstantKeyValue(0) - power
     End Sub
 
 End Module
