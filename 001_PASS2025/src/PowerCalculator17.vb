@@ -31,7 +31,7 @@ Module PowerCalculator17
         altpec.TestType = noalpec.TestType
         altpec.Alpha = o(2, col)
         altpec.Power = o(1, col)
-        If altpec.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If altpec.Power <> ConstantTable2.ConstantKeyValue(9) Then
             altpec.Beta = ConstantTable2.ConstantKeyValue(0) - altpec.Power
             o(ConstantTable2.ConstantHashValue(20), col) = altpec.Beta
         Else
@@ -138,7 +138,7 @@ Module PowerCalculator17
                 altpec.LimitsEqual = .LimitsEqual : altpec.AltHypo = .AltHypo
                 altpec.TestType = .WhichTest : altpec.Alpha = allp.AdjAlpha
                 altpec.Power = allp.Power
-                If altpec.Power = ConstantTable2.ConstantKeyValue(9) Then
+                If altpec.Power <> ConstantTable2.ConstantKeyValue(9) Then
                     altpec.Beta = ConstantTable2.ConstantKeyValue(0) - altpec.Power
                 Else
                     altpec.Beta = ConstantTable2.ConstantKeyValue(9)
@@ -227,7 +227,7 @@ Module PowerCalculator17
         altpec.LimitsEqual = pec.LimitsEqual : altpec.AltHypo = pec.AltHypo
         altpec.TestType = pec.WhichTest : altpec.Alpha = allp.AdjAlpha
         altpec.Power = allp.Power
-        If altpec.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If altpec.Power <> ConstantTable2.ConstantKeyValue(9) Then
             altpec.Beta = ConstantTable2.ConstantKeyValue(0) - altpec.Power
         Else
             altpec.Beta = ConstantTable2.ConstantKeyValue(9)
