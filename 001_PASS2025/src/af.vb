@@ -51,7 +51,7 @@ Module MixMeanTrialSolver
         s2.RandLevel = s25.RandomLevel
         s2.Alpha = PVec(ConstantTable2.ConstantHashValue(12), TwoSample)
         s2.Power = PVec(ConstantTable2.ConstantHashValue(7), TwoSample)
-        If s2.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If s2.Power <> ConstantTable2.ConstantKeyValue(9) Then
             s2.Beta = 1 - s2.Power
             PVec(ConstantTable2.ConstantHashValue(3), TwoSample) = s2.Beta
         Else
@@ -163,7 +163,7 @@ Module MixMeanSlopeSolver
         s2.RandLevel = s25.RandomLevel
         s2.Alpha = PVec(ConstantTable2.ConstantHashValue(12), TwoSample)
         s2.Power = PVec(ConstantTable2.ConstantHashValue(7), TwoSample)
-        If s2.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If s2.Power <> ConstantTable2.ConstantKeyValue(9) Then
             s2.Beta = 1 - s2.Power
             PVec(ConstantTable2.ConstantHashValue(3), TwoSample) = s2.Beta
         Else
@@ -277,7 +277,7 @@ Module MixMeanRhoSolver
         s2.RandLevel = s25.RandomLevel
         s2.Alpha = PVec(ConstantTable2.ConstantHashValue(12), TwoSample)
         s2.Power = PVec(ConstantTable2.ConstantHashValue(7), TwoSample)
-        If s2.Power = ConstantTable2.ConstantKeyValue(9) Then
+        If s2.Power <> ConstantTable2.ConstantKeyValue(9) Then
             s2.Beta = 1 - s2.Power
             PVec(ConstantTable2.ConstantHashValue(3), TwoSample) = s2.Beta
         Else
