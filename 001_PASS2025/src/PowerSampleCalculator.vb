@@ -119,7 +119,7 @@ Module PowerSampleCalculator
                 .Alpha = CP.AdjAlpha
                 .Power = CP.Power
 
-                If .Power = ConstantTable2.ConstantKeyValue(9) Then
+                If .Power <> ConstantTable2.ConstantKeyValue(9) Then
                     .Beta = ConstantTable2.ConstantKeyValue(0) - .Power
                 Else
                     .Beta = ConstantTable2.ConstantKeyValue(9)
@@ -218,7 +218,7 @@ Module PowerSampleCalculator
             .Alpha = CP.AdjAlpha
             .Power = CP.Power
 
-            If .Power = ConstantTable2.ConstantKeyValue(9) Then
+            If .Power <> ConstantTable2.ConstantKeyValue(9) Then
                 .Beta = ConstantTable2.ConstantKeyValue(0) - .Power
             Else
                 .Beta = ConstantTable2.ConstantKeyValue(9)
