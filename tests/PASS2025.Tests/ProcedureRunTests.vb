@@ -65,4 +65,29 @@ Public Class ProcedureRunTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RunProcedureDispatchesAgainAfterARunThatThrew()
+        Dim id As Integer = ConstantTable2.ConstantHashValue(55)
+        Dim form As PanelFrm = OpenProcedure(id)
+        Dim container As Control = GlobalState.PanelContainers(id)
+        Try
+            ' The run fails after the dispatch: focusing the procedure's container throws.
+            GlobalState.PanelContainers(id) = Nothing
+            Assert.Throws(Of NullReferenceException)(Sub() form.RunProcedure())
+            GlobalState.PanelContainers(id) = container
+            ProcedureDispatch.LastNotice = Nothing
+
+            form.RunProcedure()
+
+            Assert.NotNull(ProcedureDispatch.LastNotice)
+            Assert.Equal(0, GlobalState.ProcessingState)
+            Assert.False(form.StopFlag)
+            Assert.True(form.ButtonGreen1.Enabled)
+        Finally
+            GlobalState.PanelContainers(id) = container
+            GlobalState.ProcessingState = 0
+            form.Dispose()
+        End Try
+    End Sub
+
 End Class
