@@ -170,4 +170,31 @@ Public Class NumericalTrialPowerTests
         Assert.Contains(UnregisteredCode.ToString(), ex.Message)
     End Sub
 
+    ''' <summary>
+    ''' Clustered two proportions (P2PowerCalculator.P2Calc) with the left-sided alternative and no
+    ''' effect (Pc = Pt): the spreads under the null and the alternative are equal, so the power is
+    ''' the rejection rate alpha, for the difference (TestType 0) and the ratio (TestType 1).
+    ''' </summary>
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub ClusteredProportionsLeftSidedPowerIsAlphaWithNoEffect(ByVal testType As Integer)
+        Dim p2 As New PowerTypes.P2Type
+        p2.TestType = testType
+        p2.AltHypo = Enums._AltHypo.OneSidedLeft
+        p2.Alpha = 0.05
+        p2.Pc = 0.4
+        p2.Pt = 0.4
+        p2.SD = 0.1
+        p2.K = 10
+        p2.M = 20
+        Dim p2t As New PowerTypes.PassP2Type
+        ReDim p2t.T(0)
+        Dim args As Object() = {p2, p2t, Nothing}
+        GetType(PanelFrm).Assembly.GetType("PASS_2025.P2PowerCalculator").GetMethod("P2Calc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, args)
+        p2 = CType(args(0), PowerTypes.P2Type)
+        Assert.Equal(0.05, p2.PowerTrial, 6)
+        Assert.Equal(0.95, p2.BetaTrial, 6)
+    End Sub
+
 End Class
