@@ -36,7 +36,9 @@ Partial Friend Module BoundaryCalculator
             Else
                 lowerSpentCum(stage) = ComputeSpentFraction(lowerFuncId, spendScale, lowerLevel, infoProps(stage), lowerFuncParm, lowerFuncCustom(stage))
             End If
-            lowerSpentCum(stage) = spendScale * lowerSpentCum(stage)
+            If lowerNumSkipped = ConstantTable2.ConstantHashValue(0) Or isSkipped <> ConstantTable2.ConstantHashValue(1) Then
+                lowerSpentCum(stage) = spendScale * lowerSpentCum(stage)
+            End If
             If stage = ConstantTable2.ConstantHashValue(1) Then
                 ' The first stage has no earlier total, so its increment is its whole cumulative
                 ' amount.
@@ -76,7 +78,9 @@ Partial Friend Module BoundaryCalculator
             Else
                 upperSpentCum(stage) = ComputeSpentFraction(upperFuncId, spendScale, upperLevel, infoProps(stage), upperFuncParm, upperFuncCustom(stage))
             End If
-            upperSpentCum(stage) = spendScale * upperSpentCum(stage)
+            If upperNumSkipped = ConstantTable2.ConstantHashValue(0) Or isSkipped <> ConstantTable2.ConstantHashValue(1) Then
+                upperSpentCum(stage) = spendScale * upperSpentCum(stage)
+            End If
             If stage = ConstantTable2.ConstantHashValue(1) Then
                 upperSpentInc(stage) = upperSpentCum(ConstantTable2.ConstantHashValue(1))
             Else
