@@ -659,7 +659,9 @@ Partial Module BoundaryCalculator
 
             End If
 
-            SpendCum(K) = Tail * SpendCum(K)
+            If StagesSkip <> ConstantTable2.ConstantHashValue(1) Then
+                SpendCum(K) = Tail * SpendCum(K)
+            End If
 
             ' Increments come from unclamped cumulative amounts. A decreasing schedule therefore
             ' yields a negative increment, which the clamp below raises to
