@@ -98,7 +98,7 @@ Module BridgeSolverOne
             Case 8
                 'pct N1
                 Dim w As Double = NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(Temp.N1))
-                z = w * Temp.N2 / ConstantTable2.ConstantKeyValue(10)
+                z = NumericHelpers.RoundHalfAway(w * Temp.N2 / ConstantTable2.ConstantKeyValue(10))
                 If z < ConstantTable2.ConstantKeyValue(0) Then z = ConstantTable2.ConstantKeyValue(0)
                 x = w - z
                 If x < ConstantTable2.ConstantKeyValue(0) Then x = ConstantTable2.ConstantKeyValue(0)
