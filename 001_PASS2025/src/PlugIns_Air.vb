@@ -717,7 +717,7 @@ L14:
     ''' <summary>
     ''' df1 = N1 − ConstantKeyValue(0) and df2 = N2 − ConstantKeyValue(0). Result stays
     ''' ConstantKeyValue(9) unless RU and R1 exceed ConstantKeyValue(5), Alpha differs from
-    ''' ConstantKeyValue(9), and both counts exceed ConstantKeyValue(5).
+    ''' ConstantKeyValue(9), and both counts exceed ConstantKeyValue(0).
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef options As PassStructures.BinaryInputSet)
         Dim df2 As Double
@@ -731,7 +731,7 @@ L14:
         inputs.Result = ConstantTable2.ConstantKeyValue(9)
         If inputs.RU > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
-                If inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) Then
+                If inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(0) Then
                     df1 = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
                     GoTo L1
 L0:
