@@ -89,4 +89,19 @@ Public Class NoncentralFTests
         Assert.Equal(0.0, Density(1.0, 3.0, 10.0, -0.1))
     End Sub
 
+    ''' <summary>
+    ''' Issue 44: ApproximationMath.ComputeTailProbability, the distribution function of the squared
+    ''' multiple correlation, with a small population value (mixture mode 0) must sum the whole
+    ''' negative-binomial mixture of beta integrals, not stop after the first forward term. Expected
+    ''' values: sum over k of Gamma(d/2 + k) / (k! Gamma(d/2)) rho^k (1 - rho)^(d/2) I_x(p/2 + k, (d - p)/2),
+    ''' d = n - 1, summed to k = 400 with mpmath (30 digits).
+    ''' </summary>
+    <Theory>
+    <InlineData(20, 2, 0.1, 0.02, 0.527988735583157)>
+    <InlineData(20, 2, 0.3, 0.02, 0.926906872306880)>
+    <InlineData(30, 3, 0.05, 0.01, 0.255917239283629)>
+    Public Sub SquaredMultipleCorrelationSumsTheWholeMixture(ByVal n As Integer, ByVal p As Integer, ByVal x As Double, ByVal rho As Double, ByVal expected As Double)
+        Assert.Equal(expected, ApproximationMath.ComputeTailProbability(n, p, x, rho, 0.0000000001, 1000), 8)
+    End Sub
+
 End Class
