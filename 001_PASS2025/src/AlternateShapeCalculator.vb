@@ -143,20 +143,6 @@ Module AlternateShapeCalculator
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askh = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                ElseIf firstSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf firstSize = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(0)
                 Else
                     ' In the general case askh = |round(N1 * aski)| and askj = askh / N1 is the
                     ' ratio actually achieved. For example, N1 = 20 and aski = 1.5 give askh = 30,
