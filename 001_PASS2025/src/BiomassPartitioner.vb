@@ -63,20 +63,6 @@ Module BiomassPartitioner
                         G.N1 = ConstantTable2.ConstantKeyValue(5)
                         G.askh = ConstantTable2.ConstantKeyValue(5)
                         G.askj = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        If G.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                            G.N1 = ConstantTable2.ConstantKeyValue(0)
-                            G.askh = ConstantTable2.ConstantKeyValue(5)
-                            G.askj = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            G.N1 = ConstantTable2.ConstantKeyValue(5)
-                            G.askh = ConstantTable2.ConstantKeyValue(0)
-                            G.askj = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        G.N1 = ConstantTable2.ConstantKeyValue(8)
-                        G.askh = ConstantTable2.ConstantKeyValue(8)
-                        G.askj = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         G.askh = System.Math.Abs(NumericHelpers.RoundHalfAway(G.N1 * G.aski))
                         If G.askh < ConstantTable2.ConstantKeyValue(0) Then G.askh = ConstantTable2.ConstantKeyValue(0)
