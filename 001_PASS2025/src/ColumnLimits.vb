@@ -62,22 +62,6 @@ Module ColumnLimits
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askh = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                ElseIf current = ConstantTable2.ConstantKeyValue(0) Then
-                    ' For this N1 value, comparing aski with ConstantKeyValue(0) decides which
-                    ' group gets which fixed size.
-                    If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf current = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(0)
                 Else
                     ' Example: N1 = 20 and aski = 1.5 give temp = 30, askh = 30, askj = 1.5 and N
                     ' = 50. Math.Abs keeps askh non-negative when aski is negative.
