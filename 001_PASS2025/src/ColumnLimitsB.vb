@@ -62,20 +62,6 @@ Module ColumnLimitsB
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askh = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                ElseIf current = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf current = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(0)
                 Else
                     ' Example: N1 = 40 and aski = 0.5 give temp = 20, askh = 20, askj = 0.5 and N
                     ' = 60.
