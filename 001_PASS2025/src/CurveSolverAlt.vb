@@ -36,20 +36,6 @@ Module CurveSolverAlt
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.RatioResult = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        If inputs.SizeRatio >= ConstantTable2.ConstantKeyValue(0) Then
-                            inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                            inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                            inputs.RatioResult = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                            inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                            inputs.RatioResult = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                        inputs.N2 = ConstantTable2.ConstantKeyValue(8)
-                        inputs.RatioResult = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         ' Math.Abs keeps N2 non-negative when the ratio is negative.
                         inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * inputs.SizeRatio))
