@@ -73,20 +73,6 @@ Module NitrogenPartitioner
                         S.N1 = ConstantTable2.ConstantKeyValue(5)
                         S.asis = ConstantTable2.ConstantKeyValue(5)
                         S.asiu = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        If S.asit >= ConstantTable2.ConstantKeyValue(0) Then
-                            S.N1 = ConstantTable2.ConstantKeyValue(0)
-                            S.asis = ConstantTable2.ConstantKeyValue(5)
-                            S.asiu = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            S.N1 = ConstantTable2.ConstantKeyValue(5)
-                            S.asis = ConstantTable2.ConstantKeyValue(0)
-                            S.asiu = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        S.N1 = ConstantTable2.ConstantKeyValue(8)
-                        S.asis = ConstantTable2.ConstantKeyValue(8)
-                        S.asiu = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         ' Example: N1 40 and asit 1.5 give asis 60 and asiu 1.5. asiu is
                         ' recomputed from the rounded asis, so it can differ slightly from asit.
