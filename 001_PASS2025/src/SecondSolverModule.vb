@@ -65,20 +65,6 @@ Module SecondSolverModule
               Temp.N1 = ConstantTable2.ConstantKeyValue(5)
               Temp.N2 = ConstantTable2.ConstantKeyValue(5)
               Temp.Ratio = ConstantTable2.ConstantKeyValue(5)
-            Case ConstantTable2.ConstantKeyValue(0)
-              If Temp.R >= ConstantTable2.ConstantKeyValue(0) Then
-                Temp.N1 = ConstantTable2.ConstantKeyValue(0)
-                Temp.N2 = ConstantTable2.ConstantKeyValue(5)
-                Temp.Ratio = ConstantTable2.ConstantKeyValue(5)
-              Else
-                Temp.N1 = ConstantTable2.ConstantKeyValue(5)
-                Temp.N2 = ConstantTable2.ConstantKeyValue(0)
-                Temp.Ratio = ConstantTable2.ConstantKeyValue(9)
-              End If
-            Case ConstantTable2.ConstantKeyValue(8)
-              Temp.N1 = ConstantTable2.ConstantKeyValue(8)
-              Temp.N2 = ConstantTable2.ConstantKeyValue(8)
-              Temp.Ratio = ConstantTable2.ConstantKeyValue(0)
             Case Else
               ' Abs keeps N2 non-negative for a negative R. Ratio is then recomputed from the
               ' rounded N2.
