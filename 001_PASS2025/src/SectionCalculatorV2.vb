@@ -43,20 +43,6 @@ Module SectionCalculatorV2
                     M4pinfo.N1 = ConstantTable2.ConstantKeyValue(5)
                     M4pinfo.N2 = ConstantTable2.ConstantKeyValue(5)
                     M4pinfo.ActualRatio = ConstantTable2.ConstantKeyValue(5)
-                ElseIf groupOneSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If M4pinfo.Ratio >= ConstantTable2.ConstantKeyValue(0) Then
-                        M4pinfo.N1 = ConstantTable2.ConstantKeyValue(0)
-                        M4pinfo.N2 = ConstantTable2.ConstantKeyValue(5)
-                        M4pinfo.ActualRatio = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        M4pinfo.N1 = ConstantTable2.ConstantKeyValue(5)
-                        M4pinfo.N2 = ConstantTable2.ConstantKeyValue(0)
-                        M4pinfo.ActualRatio = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf groupOneSize = ConstantTable2.ConstantKeyValue(8) Then
-                    M4pinfo.N1 = ConstantTable2.ConstantKeyValue(8)
-                    M4pinfo.N2 = ConstantTable2.ConstantKeyValue(8)
-                    M4pinfo.ActualRatio = ConstantTable2.ConstantKeyValue(0)
                 Else
                     M4pinfo.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(M4pinfo.N1 * M4pinfo.Ratio))
                     If M4pinfo.N2 < ConstantTable2.ConstantKeyValue(0) Then M4pinfo.N2 = ConstantTable2.ConstantKeyValue(0)
