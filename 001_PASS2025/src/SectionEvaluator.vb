@@ -43,20 +43,6 @@ Module SectionEvaluator
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
                         Data.askh = ConstantTable2.ConstantKeyValue(5)
                         Data.askj = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        If Data.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                            Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                            Data.askh = ConstantTable2.ConstantKeyValue(5)
-                            Data.askj = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            Data.N1 = ConstantTable2.ConstantKeyValue(5)
-                            Data.askh = ConstantTable2.ConstantKeyValue(0)
-                            Data.askj = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        Data.N1 = ConstantTable2.ConstantKeyValue(8)
-                        Data.askh = ConstantTable2.ConstantKeyValue(8)
-                        Data.askj = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         ' Example: N1 = 30 and aski = 0.7 give askh = 21 and askj = 0.7. askj is
                         ' recomputed from the rounded askh, so it reports the ratio actually used.
