@@ -47,22 +47,6 @@ Module SectionLoader
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
                         Data.askh = ConstantTable2.ConstantKeyValue(5)
                         Data.askj = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        ' With N1 at the floor, whether aski reaches ConstantKeyValue(0) decides
-                        ' which group keeps a size.
-                        If Data.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                            Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                            Data.askh = ConstantTable2.ConstantKeyValue(5)
-                            Data.askj = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            Data.N1 = ConstantTable2.ConstantKeyValue(5)
-                            Data.askh = ConstantTable2.ConstantKeyValue(0)
-                            Data.askj = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        Data.N1 = ConstantTable2.ConstantKeyValue(8)
-                        Data.askh = ConstantTable2.ConstantKeyValue(8)
-                        Data.askj = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         ' Example: N1 = 30 and aski = 0.7 give askh = 21 and askj = 21 / 30 = 0.7.
                         ' askj is recomputed from the rounded askh, so it reports the ratio
