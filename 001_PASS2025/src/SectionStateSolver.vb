@@ -55,20 +55,6 @@ Module SectionStateSolver
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.RatioResult = ConstantTable2.ConstantKeyValue(5)
-                ElseIf ratioBase = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.SampleRatio >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.RatioResult = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.RatioResult = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf ratioBase = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.N2 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.RatioResult = ConstantTable2.ConstantKeyValue(0)
                 Else
                     ' For example, N1 = 30 and ratio 0.34 give 10.2, so N2 = 10.
                     total = inputs.N1 * inputs.SampleRatio
