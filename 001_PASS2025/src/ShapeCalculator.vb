@@ -171,35 +171,17 @@ Module ShapeCalculator
                     End Select
                 Loop
 
-                ' When N1 equals ConstantKeyValue(0), the sign test on aski decides which of the
-                ' two fixed splits applies.
-                If firstSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf firstSize = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(0)
-                Else
-                    ' In the general case askh = |round(N1 * aski)| and askj is the achieved ratio
-                    ' askh / N1. For example, N1 = 20 and aski = 1.5 give askh = 30, askj = 1.5
-                    ' and N = 50. A product that doesn't round evenly leaves askj different from
-                    ' aski.
-                    temp = inputs.N1 * inputs.aski
-                    ' Math.Abs keeps askh non-negative when aski is negative.
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                    End If
-                    inputs.askj = inputs.askh / inputs.N1
+                ' In the general case askh = |round(N1 * aski)| and askj is the achieved ratio
+                ' askh / N1. For example, N1 = 20 and aski = 1.5 give askh = 30, askj = 1.5
+                ' and N = 50. A product that doesn't round evenly leaves askj different from
+                ' aski.
+                temp = inputs.N1 * inputs.aski
+                ' Math.Abs keeps askh non-negative when aski is negative.
+                inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
+                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
                 End If
+                inputs.askj = inputs.askh / inputs.N1
                 inputs.N = inputs.N1 + inputs.askh
                 Return
 
