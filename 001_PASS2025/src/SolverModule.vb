@@ -67,20 +67,6 @@ Module SolverModule
               Temp.N1 = ConstantTable2.ConstantKeyValue(5)
               Temp.N2 = ConstantTable2.ConstantKeyValue(5)
               Temp.Ratio = ConstantTable2.ConstantKeyValue(5)
-            Case ConstantTable2.ConstantKeyValue(0)
-              If Temp.R >= ConstantTable2.ConstantKeyValue(0) Then
-                Temp.N1 = ConstantTable2.ConstantKeyValue(0)
-                Temp.N2 = ConstantTable2.ConstantKeyValue(5)
-                Temp.Ratio = ConstantTable2.ConstantKeyValue(5)
-              Else
-                Temp.N1 = ConstantTable2.ConstantKeyValue(5)
-                Temp.N2 = ConstantTable2.ConstantKeyValue(0)
-                Temp.Ratio = ConstantTable2.ConstantKeyValue(9)
-              End If
-            Case ConstantTable2.ConstantKeyValue(8)
-              Temp.N1 = ConstantTable2.ConstantKeyValue(8)
-              Temp.N2 = ConstantTable2.ConstantKeyValue(8)
-              Temp.Ratio = ConstantTable2.ConstantKeyValue(0)
             Case Else
               ' Abs turns a negative R into a positive N2.
               Temp.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(Temp.N1 * Temp.R))
