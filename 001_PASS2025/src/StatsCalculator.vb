@@ -60,20 +60,6 @@ Module StatsCalculator
                         results.N1 = ConstantTable2.ConstantKeyValue(5)
                         results.asis = ConstantTable2.ConstantKeyValue(5)
                         results.asiu = ConstantTable2.ConstantKeyValue(5)
-                    Case ConstantTable2.ConstantKeyValue(0)
-                        If results.asit >= ConstantTable2.ConstantKeyValue(0) Then
-                            results.N1 = ConstantTable2.ConstantKeyValue(0)
-                            results.asis = ConstantTable2.ConstantKeyValue(5)
-                            results.asiu = ConstantTable2.ConstantKeyValue(5)
-                        Else
-                            results.N1 = ConstantTable2.ConstantKeyValue(5)
-                            results.asis = ConstantTable2.ConstantKeyValue(0)
-                            results.asiu = ConstantTable2.ConstantKeyValue(9)
-                        End If
-                    Case ConstantTable2.ConstantKeyValue(8)
-                        results.N1 = ConstantTable2.ConstantKeyValue(8)
-                        results.asis = ConstantTable2.ConstantKeyValue(8)
-                        results.asiu = ConstantTable2.ConstantKeyValue(0)
                     Case Else
                         ' asis is N1 scaled by asit and rounded. asiu then holds that rounded size
                         ' relative to N1, so it can differ from asit.
