@@ -51,20 +51,6 @@ Friend Module AllocationSolverThree
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askh = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                ElseIf groupSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(5)
-                    Else
-                        inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askj = ConstantTable2.ConstantKeyValue(9)
-                    End If
-                ElseIf groupSize = ConstantTable2.ConstantKeyValue(8) Then
-                    inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(8)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(0)
                 Else
                     ' The magnitude keeps askh non-negative for a negative ratio. askj is
                     ' recomputed as the ratio achieved after rounding.
