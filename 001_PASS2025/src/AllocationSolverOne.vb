@@ -88,9 +88,9 @@ Friend Module AllocationSolverOne
                 End If
                 inputs.N = inputs.N1 + inputs.askh
 
-            ' N is taken unrounded here, and askl is a share on the ConstantKeyValue(10) scale.
+            ' N is rounded as it is read, and askl is a share on the ConstantKeyValue(10) scale.
             Case 3, 14
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
