@@ -78,7 +78,7 @@ Friend Module AllocationSolverTwo
                 inputs.N = inputs.N1 + inputs.askh
 
             Case 3, 14
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
