@@ -63,8 +63,8 @@ Module AltSectionStateSolver
                 End If
                 inputs.N = inputs.N1 + inputs.N2
             Case 3, 14
-                ' The total is used as entered, without rounding.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                ' The total is rounded as it is read.
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.PercentInput = values(ConstantTable2.ConstantHashValue(24), column)
                 total = inputs.N
                 If total = ConstantTable2.ConstantKeyValue(5) Then
