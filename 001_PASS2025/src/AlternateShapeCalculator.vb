@@ -161,7 +161,7 @@ Module AlternateShapeCalculator
             Case 3, 14
                 ' The table gives the total N here. The first group gets the share askl of it, and
                 ' askh takes what is left.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(12)
                 ' A total equal to ConstantKeyValue(5) sets N1, askh and askk to that value and
@@ -215,7 +215,7 @@ Module AlternateShapeCalculator
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                     Return
                 End If
-                ' N1 = round(N * askl / ConstantKeyValue(10)), where N is the unrounded table
+                ' N1 = round(N * askl / ConstantKeyValue(10)), where N is the rounded table
                 ' value.
                 scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
                 rounded = NumericHelpers.RoundHalfAway(scaled)
