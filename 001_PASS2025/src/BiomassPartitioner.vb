@@ -70,8 +70,8 @@ Module BiomassPartitioner
                 End Select
                 G.N = G.N1 + G.askh
             Case 3, 14
-                ' N is read unrounded, so askh = |N - N1| can keep a fraction of N.
-                G.N = z(ConstantTable2.ConstantHashValue(6), grp)
+                ' N is rounded as it is read; N1 is rounded below.
+                G.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
                 G.askl = z(ConstantTable2.ConstantHashValue(24), grp)
                 Select Case G.N
                     Case ConstantTable2.ConstantKeyValue(5)
