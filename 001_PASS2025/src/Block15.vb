@@ -157,8 +157,8 @@ L3:
         Return
 L4:
         ' Here the row that holds N1 in the other branches holds the total N, and it is stored
-        ' without rounding.
-        DAKm8.N = input(ConstantTable2.ConstantHashValue(6), Option_column)
+        ' rounded.
+        DAKm8.N = NumericHelpers.RoundHalfAway(input(ConstantTable2.ConstantHashValue(6), Option_column))
         GoTo L6
 L5:
         stateTwo = stateTwo Xor ConstantTable2.ConstantHashValue(116)
@@ -663,7 +663,7 @@ L7:
         DAKm8.N = DAKm8.N1 + DAKm8.N2
         Return
 L8:
-        DAKm8.N = input(ConstantTable2.ConstantHashValue(6), Option_column)
+        DAKm8.N = NumericHelpers.RoundHalfAway(input(ConstantTable2.ConstantHashValue(6), Option_column))
         GoTo L10
 L9:
         stateThree = stateThree Xor ConstantTable2.ConstantHashValue(238)
