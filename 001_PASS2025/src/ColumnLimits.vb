@@ -73,9 +73,9 @@ Module ColumnLimits
                 inputs.N = inputs.N1 + inputs.askh
 
             ' Codes 3 and 14 read the total N and a share askl scaled by ConstantKeyValue(10). N
-            ' is used as read, without rounding.
+            ' is rounded as it is read.
             Case 3, 14
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
                 temp = inputs.N
                 If temp = ConstantTable2.ConstantKeyValue(5) Then
