@@ -72,10 +72,10 @@ Module ColumnLimitsB
                 End If
                 inputs.N = inputs.N1 + inputs.askh
 
-            ' Codes 3 and 14 take the total N as read and a share askl scaled by
+            ' Codes 3 and 14 take the total N, rounded as it is read, and a share askl scaled by
             ' ConstantKeyValue(10).
             Case 3, 14
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
                 temp = inputs.N
                 If temp = ConstantTable2.ConstantKeyValue(5) Then
