@@ -202,7 +202,7 @@ L7:
 L8:
         ' Here the table gives the total N, and the two groups are carved out of it using the
         ' share in ashj.
-        sng.N = data(ConstantTable2.ConstantHashValue(6), column)
+        sng.N = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
         GoTo L10
 L9:
         ratioState = ratioState Xor ConstantTable2.ConstantHashValue(262)
