@@ -66,9 +66,8 @@ Module CurveSolver3
             ' In this group, row 6 is the total N and row 24 is the percentage assigned to group
             ' 1.
             Case 3, 14
-                ' N is not rounded here, so the Select Case below compares the raw grid value
-                ' exactly.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), scenario)
+                ' N is rounded as it is read, so the Select Case below compares the rounded value.
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), scenario))
                 inputs.PercentInput = values(ConstantTable2.ConstantHashValue(24), scenario)
                 Select Case inputs.N
                     Case ConstantTable2.ConstantKeyValue(5)
