@@ -58,9 +58,8 @@ Module CurveSolverAlt
                 End If
                 inputs.N = inputs.N1 + inputs.N2
             Case 3, 14
-                ' N is taken unrounded, so the Select Case below compares the raw grid value
-                ' exactly.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), scenario)
+                ' N is rounded as it is read, so the Select Case below compares the rounded value.
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), scenario))
                 inputs.PercentInput = values(ConstantTable2.ConstantHashValue(24), scenario)
                 Select Case inputs.N
                     Case ConstantTable2.ConstantKeyValue(5)
