@@ -89,10 +89,9 @@ Module NitrogenPartitioner
                 S.asis = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), i))
                 If S.asis < ConstantTable2.ConstantKeyValue(0) Then S.asis = ConstantTable2.ConstantKeyValue(0)
                 S.N = S.N1 + S.asis
-            ' The total N is read unrounded and split by asiw. N1 is rounded, but asis = |N - N1|
-            ' keeps any fraction of N.
+            ' The total N is rounded as it is read and split by asiw; N1 is rounded below.
             Case 3, 14
-                S.N = z(ConstantTable2.ConstantHashValue(6), i)
+                S.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), i))
                 S.asiw = z(ConstantTable2.ConstantHashValue(24), i)
                 Select Case S.N
                     Case ConstantTable2.ConstantKeyValue(5)
