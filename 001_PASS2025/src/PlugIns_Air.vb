@@ -189,8 +189,8 @@ L9:
         inputs.N = inputs.N1 + inputs.N2
         Return
 L10:
-        ' The total is stored as read from the grid; unlike the group counts, it is not rounded.
-        inputs.N = grid(ConstantTable2.ConstantHashValue(6), columnIndex)
+        ' The total is rounded as it is read from the grid, like the group counts.
+        inputs.N = NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(6), columnIndex))
         GoTo L12
 L11:
         percentState = percentState Xor ConstantTable2.ConstantHashValue(262)
@@ -640,7 +640,7 @@ L7:
         inputs.N = inputs.N1 + inputs.N2
         Return
 L8:
-        inputs.N = grid(ConstantTable2.ConstantHashValue(6), columnIndex)
+        inputs.N = NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(6), columnIndex))
         GoTo L10
 L9:
         percentState = percentState Xor ConstantTable2.ConstantHashValue(116)
@@ -1107,7 +1107,7 @@ L7:
         inputs.N = inputs.N1 + inputs.N2
         Return
 L8:
-        inputs.N = grid(ConstantTable2.ConstantHashValue(6), columnIndex)
+        inputs.N = NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(6), columnIndex))
         GoTo L10
 L9:
         percentState = percentState Xor ConstantTable2.ConstantHashValue(50)
