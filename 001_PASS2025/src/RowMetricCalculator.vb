@@ -149,7 +149,7 @@ L7:
         inputs.N = inputs.N1 + inputs.N2
         Exit Sub
 L8:
-        inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+        inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
         GoTo L10
 L9:
         percentState = percentState Xor ConstantTable2.ConstantHashValue(49)
