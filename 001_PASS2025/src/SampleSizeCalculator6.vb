@@ -147,9 +147,8 @@ L3:
         inputs.N = inputs.N1 + inputs.askh
         Return
 L4:
-        ' N is taken unrounded here while N1 is rounded, so askh = |N - N1| carries any fraction N
-        ' has.
-        inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+        ' N is rounded as it is read; N1 is rounded below.
+        inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
         GoTo L6
 L5:
         splitState = splitState Xor ConstantTable2.ConstantHashValue(61)
