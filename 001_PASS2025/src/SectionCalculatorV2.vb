@@ -54,7 +54,7 @@ Module SectionCalculatorV2
                 M4pinfo.N = M4pinfo.N1 + M4pinfo.N2
             Case 3, 14
                 'total size and a percent in group one are given
-                M4pinfo.N = InfoArray(ConstantTable2.ConstantHashValue(6), Row)
+                M4pinfo.N = NumericHelpers.RoundHalfAway(InfoArray(ConstantTable2.ConstantHashValue(6), Row))
                 M4pinfo.GroupOnePercent = InfoArray(ConstantTable2.ConstantHashValue(24), Row)
                 totalSize = M4pinfo.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
