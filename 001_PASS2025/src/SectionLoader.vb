@@ -59,10 +59,10 @@ Module SectionLoader
                         Data.askj = Data.askh / Data.N1
                 End Select
                 Data.N = Data.N1 + Data.askh
-            ' Here the total N is given, unrounded, and askl sets N1's share of it on the scale
+            ' Here the total N is given, rounded, and askl sets N1's share of it on the scale
             ' ConstantKeyValue(10).
             Case 3, 14
-                Data.N = NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row)
+                Data.N = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row))
                 Data.askl = NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row)
                 Select Case Data.N
                     Case ConstantTable2.ConstantKeyValue(5)
