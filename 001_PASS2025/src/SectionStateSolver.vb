@@ -69,8 +69,8 @@ Module SectionStateSolver
                 End If
                 inputs.N = inputs.N1 + inputs.N2
             Case 3, 14
-                ' The total is taken as entered, without the rounding applied to N1 and N2.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                ' The total is rounded as it is read, like N1 and N2.
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 inputs.PercentInput = values(ConstantTable2.ConstantHashValue(24), column)
                 total = inputs.N
                 If total = ConstantTable2.ConstantKeyValue(5) Then
