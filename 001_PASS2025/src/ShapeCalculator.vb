@@ -188,7 +188,7 @@ Module ShapeCalculator
             Case 3, 14
                 ' Here the table gives the total N. The first group takes the share askl of it,
                 ' and askh is the remainder.
-                inputs.N = values(ConstantTable2.ConstantHashValue(6), column)
+                inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(2)
                 ' A total equal to ConstantKeyValue(5) sets N1, askh and askk to that value and
