@@ -79,7 +79,7 @@ Module SolverModule
           End Select
           Temp.N = Temp.N1 + Temp.N2
         Case 3, 14
-          Temp.N = ColumnData(ConstantTable2.ConstantHashValue(6), Col)
+          Temp.N = NumericHelpers.RoundHalfAway(ColumnData(ConstantTable2.ConstantHashValue(6), Col))
           Temp.PercentInGroup1 = ColumnData(ConstantTable2.ConstantHashValue(24), Col)
           Select Case Temp.N
             Case ConstantTable2.ConstantKeyValue(5)
