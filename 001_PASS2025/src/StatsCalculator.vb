@@ -78,9 +78,9 @@ Module StatsCalculator
                 If results.asis < ConstantTable2.ConstantKeyValue(0) Then results.asis = ConstantTable2.ConstantKeyValue(0)
                 results.N = results.N1 + results.asis
             Case 3, 14
-                ' N is taken unrounded and only N1 is rounded, so asis can be fractional. N1 +
+                ' N and N1 are both rounded, so asis is whole. N1 +
                 ' asis equals N only when N1 does not exceed N.
-                results.N = data(ConstantTable2.ConstantHashValue(6), column)
+                results.N = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
                 results.asiw = data(ConstantTable2.ConstantHashValue(24), column)
                 Select Case results.N
                     Case ConstantTable2.ConstantKeyValue(5)
