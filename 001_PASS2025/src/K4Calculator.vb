@@ -203,10 +203,10 @@ label0:
                 inputState = 18
                 GoTo label0
             Case 183
-                ' When Power differs from ConstantKeyValue(9), Beta is forced to
+                ' When Power equals ConstantKeyValue(9), Beta is forced to
                 ' ConstantKeyValue(9) and control leaves the input steps for Delta. Any input step
                 ' not yet reached is skipped on that path.
-                If model.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If model.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo label2
                 End If
                 inputState = ConstantTable2.ConstantHashValue(102)
