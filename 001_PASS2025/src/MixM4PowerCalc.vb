@@ -119,9 +119,9 @@ Module MixM4PowerCalc
                     RowCount = ConstantTable2.ConstantHashValue(0)
                     state = -31
                 Case -171
-                    ' A Power different from ConstantKeyValue(9) sets Beta to that value and
+                    ' A Power equal to ConstantKeyValue(9) sets Beta to that value and
                     ' leaves the loop, skipping any remaining first-stage steps.
-                    If Values.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                    If Values.Power = ConstantTable2.ConstantKeyValue(9) Then
                         Values.Beta = ConstantTable2.ConstantKeyValue(9)
                         Exit Do
                     End If
