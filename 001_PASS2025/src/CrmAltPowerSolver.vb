@@ -247,9 +247,9 @@ L7:
         StepA = 25
         GoTo L0
 L8:
-        ' A Power other than the ConstantKeyValue(9) entry leads to L12, which sets Beta and its
+        ' A Power equal to the ConstantKeyValue(9) entry leads to L12, which sets Beta and its
         ' grid cell to that entry; otherwise Beta is derived from Power.
-        If Results.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If Results.Power = ConstantTable2.ConstantKeyValue(9) Then
             GoTo L12
         End If
         StepA = 31
