@@ -260,9 +260,9 @@ L5:
         StepA = 11
         GoTo L0
 L6:
-        ' A Power other than the ConstantKeyValue(9) entry leads to L13, which sets Beta and its
+        ' A Power equal to the ConstantKeyValue(9) entry leads to L13, which sets Beta and its
         ' grid cell to that entry; otherwise Beta is derived from Power.
-        If Results.Power <> ConstantTable2.ConstantKeyValue(9) Then
+        If Results.Power = ConstantTable2.ConstantKeyValue(9) Then
             GoTo L13
         End If
         StepA = 5
