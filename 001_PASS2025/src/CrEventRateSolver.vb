@@ -136,7 +136,7 @@ Step0:
 				state1 = 11
 				GoTo Step0
 			Case 183
-				If calc.Power <> ConstantTable2.ConstantKeyValue(9) Then
+				If calc.Power = ConstantTable2.ConstantKeyValue(9) Then
 					GoTo Step2
 				End If
 				state1 = 9
