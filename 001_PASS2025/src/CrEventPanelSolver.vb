@@ -154,7 +154,7 @@ Step0:
 				state1 = -30
 				GoTo Step0
 			Case -169
-				If calc.Power <> ConstantTable2.ConstantKeyValue(9) Then
+				If calc.Power = ConstantTable2.ConstantKeyValue(9) Then
 					GoTo Step2
 				End If
 				state1 = -25
