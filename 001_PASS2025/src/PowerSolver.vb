@@ -224,10 +224,10 @@ Friend Module PowerSolver
                             ZDB2(ConstantTable2.ConstantHashValue(31), col) = outk.Beta
                             selector = -16
                         Case -165
-                            ' When Power differs from ConstantKeyValue(9), Beta and its grid cell
+                            ' When Power equals ConstantKeyValue(9), Beta and its grid cell
                             ' are both overwritten and the loop ends, skipping any step not yet
                             ' run.
-                            If outk.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                            If outk.Power = ConstantTable2.ConstantKeyValue(9) Then
                                 outk.Beta = ConstantTable2.ConstantKeyValue(9)
                                 ZDB2(ConstantTable2.ConstantHashValue(31), col) = ConstantTable2.ConstantKeyValue(9)
                                 Exit Do
