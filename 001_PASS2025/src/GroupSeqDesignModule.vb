@@ -376,13 +376,13 @@ Partial Module GroupSeqDesignModule
                 BoundaryCalculator.BuildStageBoundaries(harmLooks, panel)
                 ' looks is replaced wholesale by clones of effLooks. Harm results survive only
                 ' through the per-stage copies below. The held hypothesis, alpha and beta undo the
-                ' changes the Copy*Looks helpers made, and Sides is set to the two-sided value.
+                ' changes the Copy*Looks helpers made, and Sides is set to the one-sided value.
                 For copyIndex As Integer = 0 To lookCount + 1
                     looks(copyIndex) = CType(effLooks(copyIndex).Clone(), BoundaryCalculator.LookType)
                     looks(copyIndex).AlternativeHypo = looks(copyIndex).AlternativeHypoHold
                     looks(copyIndex).TestAlpha = looks(copyIndex).TestAlphaHold
                     looks(copyIndex).TestBeta = looks(copyIndex).TestBetaHold
-                    looks(copyIndex).Sides = ConstantKeyValue(8)
+                    looks(copyIndex).Sides = ConstantKeyValue(0)
                 Next
                 For lookNo = 0 To endIndex
                     For stage = 1 To looks(lookNo).NumStages
