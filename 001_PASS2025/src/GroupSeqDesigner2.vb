@@ -436,7 +436,7 @@ Module GroupSeqDesigner2
                     looks(copyIdx).AlternativeHypo = looks(copyIdx).AlternativeHypoHold
                     looks(copyIdx).TestAlpha = looks(copyIdx).TestAlphaHold
                     looks(copyIdx).TestBeta = looks(copyIdx).TestBetaHold
-                    looks(copyIdx).Sides = ConstantTable2.ConstantKeyValue(8)
+                    looks(copyIdx).Sides = ConstantTable2.ConstantKeyValue(0)
                 Next
                 For lookIdx = 0 To lastLook
                     For stage = 1 To looks(lookIdx).NumStages
