@@ -567,9 +567,9 @@ Module GeeCalculator
         For t = 1 To last
             For r = 1 To timePoints.NumValues
                 ' Takes the prob at the first time point at or after the time. With points 1, 3,
-                ' 5, probs 0.05, 0.1, 0.2 and time 4, pmi is 0.2. Times past the last point keep
-                ' pmi 0.
-                If times(t) <= timePoints.Values(r) Then
+                ' 5, probs 0.05, 0.1, 0.2 and time 4, pmi is 0.2. Times past the last point take
+                ' the last prob.
+                If times(t) <= timePoints.Values(r) OrElse r = timePoints.NumValues Then
                     pmi(t) = probs.Values(r)
                     pmiModel(t) = pmi(t)
                     Exit For
