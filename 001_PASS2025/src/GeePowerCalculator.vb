@@ -662,9 +662,9 @@ Module GeePowerCalculator
         ReDim pm(count)
 
         For idx As Integer = 1 To count
-            ' Times beyond the last knot match no segment and keep a pm of zero.
+            ' Times beyond the last knot take the last knot's pm.
             For seg As Integer = 1 To timeColumn.NumValues
-                If times(idx) <= timeColumn.Values(seg) Then
+                If times(idx) <= timeColumn.Values(seg) OrElse seg = timeColumn.NumValues Then
                     pm(idx) = pmColumn.Values(seg)
                     pmList(idx) = pm(idx)
                     Exit For
