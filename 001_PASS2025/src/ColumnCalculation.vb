@@ -915,8 +915,9 @@ Module ColumnCalculation
                 pmi(g) = last
             Next g
         Else
-            slope = (last - first) / ConstantTable2.ConstantKeyValue(0)
-            intercept = last - slope * ConstantTable2.ConstantKeyValue(0)
+            slope = ConstantTable2.ConstantKeyValue(5)
+            If times(count) <> times(ConstantTable2.ConstantHashValue(1)) Then slope = (last - first) / (times(count) - times(ConstantTable2.ConstantHashValue(1)))
+            intercept = first - slope * times(ConstantTable2.ConstantHashValue(1))
 
             ' Compute q_i values.
             For g = ConstantTable2.ConstantHashValue(1) To count
@@ -974,8 +975,9 @@ Module ColumnCalculation
                 pmi(g) = last
             Next g
         Else
-            slope = (last - first) / ConstantTable2.ConstantKeyValue(0)
-            intercept = last - slope * ConstantTable2.ConstantKeyValue(0)
+            slope = ConstantTable2.ConstantKeyValue(5)
+            If times(count) <> times(ConstantTable2.ConstantHashValue(1)) Then slope = (last - first) / (times(count) - times(ConstantTable2.ConstantHashValue(1)))
+            intercept = first - slope * times(ConstantTable2.ConstantHashValue(1))
 
             ' Compute q_i values.
             For g = ConstantTable2.ConstantHashValue(1) To count
