@@ -167,9 +167,9 @@ label0:
         inputState = inputState Xor ConstantTable2.ConstantHashValue(191)
         Select Case inputState
             Case 177
-                ' When Power differs from ConstantKeyValue(9), Beta is forced to
+                ' When Power equals ConstantKeyValue(9), Beta is forced to
                 ' ConstantKeyValue(9) and control leaves the input steps for Delta.
-                If model.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                If model.Power = ConstantTable2.ConstantKeyValue(9) Then
                     GoTo label2
                 End If
                 GoTo label10
