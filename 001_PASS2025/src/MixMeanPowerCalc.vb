@@ -241,10 +241,10 @@ Module MixMeanPowerCalc
                     state = ConstantTable2.ConstantHashValue(120)
                     target = 0
                 Case 5
-                    ' When Power differs from ConstantKeyValue(9), any first-stage step not yet
+                    ' When Power equals ConstantKeyValue(9), any first-stage step not yet
                     ' run is skipped. Beta and its column get ConstantKeyValue(9) instead of the
                     ' complement of Power.
-                    If Values.Power <> ConstantTable2.ConstantKeyValue(9) Then
+                    If Values.Power = ConstantTable2.ConstantKeyValue(9) Then
                         target = 13
                     Else
                         state = 18
