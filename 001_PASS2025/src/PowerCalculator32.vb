@@ -70,8 +70,10 @@ Module PowerCalculator32
             weightedDeviations = weightedDeviations + weights(index) * deviations(index)
         Next index
         ' The last group never enters the deviation loops; it contributes only through this
-        ' divisor, so weights(detail.G) must be nonzero.
-        Dim varianceTerm As Double = weightedSquares + weightedDeviations * weightedDeviations / weights(detail.G)
+        ' divisor. A last group truncated to no subjects has weight 0, and then
+        ' weightedDeviations is 0 too, so the division is skipped.
+        Dim varianceTerm As Double = weightedSquares
+        If weights(detail.G) > ConstantTable2.ConstantKeyValue(5) Then varianceTerm += weightedDeviations * weightedDeviations / weights(detail.G)
 
         effectiveSize = (ConstantTable2.ConstantKeyValue(0) - detail.Miss) * detail.M
         varianceFactor = (detail.M * detail.M * detail.Rho + detail.M * (ConstantTable2.ConstantKeyValue(0) - detail.Rho)) * (ConstantTable2.ConstantKeyValue(0) - detail.Miss)
