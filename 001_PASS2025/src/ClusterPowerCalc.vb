@@ -84,6 +84,7 @@ Module ClusterPowerCalc
 						calc.N = calc.N1 + calc.N2
 					Case 3
 						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
+						calc.N2 = System.Math.Ceiling((calc.K1 * calc.M1 / calc.R))
 						calc.N = calc.N1 + calc.N2
 				End Select
 		End Select
