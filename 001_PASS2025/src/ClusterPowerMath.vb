@@ -53,6 +53,7 @@ Friend Module ClusterPowerMath
                         cr.N = cr.N1 + cr.N2
                     Case 3
                         cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
+                        cr.N2 = Math.Ceiling(cr.K1 * cr.M1 / cr.R)
                         cr.N = cr.N1 + cr.N2
                 End Select
         End Select
