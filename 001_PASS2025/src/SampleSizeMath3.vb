@@ -65,6 +65,7 @@ Module SampleSizeMath3
                         CRM.N = CRM.N1 + CRM.N2
                     Case 3
                         CRM.N1 = Math.Ceiling(CRM.K1 * CRM.M1)
+                        CRM.N2 = Math.Ceiling(CRM.K1 * CRM.M1 / CRM.R)
                         CRM.N = CRM.N1 + CRM.N2
                 End Select
         End Select
