@@ -72,6 +72,7 @@ Module ClusterPowerCalc2
                         C.N = C.N1 + C.N2
                     Case 3
                         C.N1 = Math.Ceiling(C.K1 * C.M1)
+                        C.N2 = Math.Ceiling(C.K1 * C.M1 / C.R)
                         C.N = C.N1 + C.N2
                 End Select
         End Select
@@ -294,6 +295,7 @@ Module ClusterPowerCalcSplit
                         C.N = C.N1 + C.N2
                     Case 3
                         C.N1 = Math.Ceiling(C.K1 * C.M1)
+                        C.N2 = Math.Ceiling(C.K1 * C.M1 / C.R)
                         C.N = C.N1 + C.N2
                 End Select
         End Select
