@@ -64,7 +64,7 @@ Module ClusterDesignCalc
 		Dim clusterGroup As Integer
 
 		' In solve mode 0 the sizes come from LoadParameters. In the other mode N1 and N are
-		' rebuilt from K1, and allocation 2 keeps N1.
+		' rebuilt from K1.
 		Select Case calc.InSolveFor
 			Case 0
 			Case ConstantTable2.ConstantHashValue(1)
@@ -77,6 +77,7 @@ Module ClusterDesignCalc
 						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
 						calc.N = calc.N1 + calc.N2
 					Case 2
+						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
 						calc.N = calc.N1 + calc.N2
 					Case 3
 						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
