@@ -49,6 +49,7 @@ Friend Module ClusterSampleSize
                         cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
                         cr.N = cr.N1 + cr.N2
                     Case 2
+                        cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
                         cr.N = cr.N1 + cr.N2
                     Case 3
                         cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
