@@ -68,7 +68,7 @@ Module ClusterPowerCalc
 		Dim upperProb As Double
 
 		' In solve mode 0 the sizes come from LoadParameters unchanged. In the other mode N1 and N
-		' are rebuilt from the current K1, and allocation 2 keeps N1 as it is.
+		' are rebuilt from the current K1.
 		Select Case calc.InSolveFor
 			Case 0
 			Case ConstantTable2.ConstantHashValue(1)
@@ -81,6 +81,7 @@ Module ClusterPowerCalc
 						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
 						calc.N = calc.N1 + calc.N2
 					Case 2
+						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
 						calc.N = calc.N1 + calc.N2
 					Case 3
 						calc.N1 = System.Math.Ceiling((calc.K1 * calc.M1))
