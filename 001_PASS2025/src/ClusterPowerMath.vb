@@ -32,7 +32,6 @@ Friend Module ClusterPowerMath
     ''' <summary>
     ''' Computes equivalence-test power into PowerTrial and BetaTrial from the current K1, M1 and
     ''' N2. When solving for size (InSolveFor 1), N1 and N are first refreshed from the trial K1.
-    ''' Allocation 2 only re-sums them.
     ''' </summary>
     Private Sub ComputeEquivalencePower(ByRef cr As PowerTypes.CRMeanType)
         Dim clusterFactor1, weight1, n2Size, df, variance1, variance2, upperT, lowerT, lowerValue, upperValue, zLower, zUpper, slope As Double
@@ -50,6 +49,7 @@ Friend Module ClusterPowerMath
                         cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
                         cr.N = cr.N1 + cr.N2
                     Case 2
+                        cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
                         cr.N = cr.N1 + cr.N2
                     Case 3
                         cr.N1 = Math.Ceiling(cr.K1 * cr.M1)
