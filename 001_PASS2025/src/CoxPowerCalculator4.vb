@@ -152,7 +152,7 @@ Module CoxPowerCalculator4
         If SqrtTerm >= ConstantTable2.ConstantKeyValue(5) Then
             HiHaz = CoxReg.HiHaz
             ' HiHaz 1 flips the sign of both the effect term and ZAlpha relative to HiHaz 0. Any
-            ' other value ignores the hazard ratios.
+            ' other value uses the size of the effect term, ignoring its sign.
             Select Case HiHaz
                 Case 0
                     ZBetaTrial = (lnAdjVRatio - lnVRatio) * SqrtTerm - CoxReg.ZAlpha
@@ -161,7 +161,7 @@ Module CoxPowerCalculator4
                     ZBetaTrial = -(lnAdjVRatio - lnVRatio) * SqrtTerm + CoxReg.ZAlpha
                     CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(ZBetaTrial)
                 Case Else
-                    ZBetaTrial = SqrtTerm - CoxReg.ZAlpha
+                    ZBetaTrial = Abs(lnAdjVRatio - lnVRatio) * SqrtTerm - CoxReg.ZAlpha
                     CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(ZBetaTrial)
             End Select
             ' The clamp keeps PowerTrial between the ConstantKeyValue(5) and (0) bounds, and
