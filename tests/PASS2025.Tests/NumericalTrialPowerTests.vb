@@ -197,4 +197,20 @@ Public Class NumericalTrialPowerTests
         Assert.Equal(0.95, p2.BetaTrial, 6)
     End Sub
 
+    <Fact>
+    Public Sub TwoSidedCoxPowerDependsOnTheHazardRatio()
+        ' N 200 split 100/100, both event probabilities 0.5, HR 0.6, two-sided z 1.959964 (AltHypo
+        ' 0): power = Phi(|ln 0.6| * Sqrt(0.5 * 0.5 * 0.5 * 200) - 1.959964) (mpmath: 0.7237988307).
+        Dim cox As New PowerTypes.CoxRegType()
+        cox.N = 200.0 : cox.P1 = 0.5 : cox.Deviation1 = 0.5 : cox.Deviation2 = 0.5
+        cox.HR = 0.6 : cox.ZAlpha = 1.959963984540054
+        Dim logRank As New PowerTypes.PASSLogRankType()
+        logRank.AltHypo = 0
+        Dim args As Object() = {cox, logRank}
+        GetType(CoxPowerCalculator).GetMethod("CalculatePower", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, args)
+        cox = CType(args(0), PowerTypes.CoxRegType)
+        Assert.Equal(0.7237988306842049, cox.PowerTrial, 6)
+        Assert.Equal(1.0 - 0.7237988306842049, cox.BetaTrial, 6)
+    End Sub
+
 End Class
