@@ -51,4 +51,25 @@ Public Class MeansProcedureTests
         Assert.Equal(0.657318789549, 1 - ApproximationMath.ComputeCharacteristicValue(tCrit, 18.0, 2.5), 9)
     End Sub
 
+    ''' <summary>
+    ''' Group-sequential spending with a skipped look (BoundaryCalculator.ComputeCumulativeSpend, the
+    ''' spending step of ComputeBoundaryDeltas): a skipped look carries the cumulative alpha of the
+    ''' look before it, so it spends nothing. Pocock-type spending alpha*ln(1 + (e - 1)t), 0.05 over
+    ''' two sides, looks at 1/3, 2/3, 1, look 2 skipped. mpmath: 0.05*ln(1 + (e - 1)/3) =
+    ''' 0.022641621263; the last look spends 0.05 - 0.022641621263 = 0.027358378737 (an independent
+    ''' recursive integration puts the bounds at 2.2794 and 2.1381 for looks 1 and 3).
+    ''' </summary>
+    <Fact>
+    Public Sub ASkippedLookOfATwoSidedDesignSpendsNoAlpha()
+        Dim cust(3) As Double, spendCum(3) As Double, spendInc(3) As Double
+        Dim info() As Double = {0, 1.0 / 3, 2.0 / 3, 1.0}
+        Dim skipped() As Integer = {0, 2}
+        BoundaryCalculator.ComputeCumulativeSpend(2, 0.0, cust, 3, 1, skipped, 0.05, 2.0, info, spendCum, spendInc, 0.000000000001)
+
+        Assert.Equal(0.022641621263, spendCum(2), 9)
+        Assert.Equal(0.0, spendInc(2), 12)
+        Assert.Equal(0.05, spendCum(3), 12)
+        Assert.Equal(0.027358378737, spendInc(3), 9)
+    End Sub
+
 End Class
