@@ -240,10 +240,7 @@ Partial Module ChartRenderer
         Dim ShowFlag As Integer
 
         ' show the content of the image in the picture box
-        Dim memStream As New IO.MemoryStream()
-        fs.CopyTo(memStream)
-        memStream.Position = 0
-        pic.Image = Image.FromStream(memStream)
+        pic.Image = ImageFromStreamCopy(fs)
 
         ' Finished using the FileStream so close
         fs.Close()
@@ -259,6 +256,17 @@ Partial Module ChartRenderer
         ShowMetaDisplay(FileName)
 
     End Sub
+
+    ''' <summary>
+    ''' An image read from a copy of the stream, so it stays valid after the caller closes the
+    ''' stream (GDI+ reads an image's stream again while it is drawn).
+    ''' </summary>
+    Friend Function ImageFromStreamCopy(ByVal source As Stream) As Image
+        Dim memStream As New MemoryStream()
+        source.CopyTo(memStream)
+        memStream.Position = 0
+        Return Image.FromStream(memStream)
+    End Function
 
     Friend Sub ShowMetaDisplay(ByVal FileName As String)
 

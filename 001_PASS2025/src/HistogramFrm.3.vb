@@ -96,10 +96,7 @@ DoneOpen:
         Dim picStream As FileStream
         HistogramPictureBox68.SizeMode = GlobalState.PictureSizeMode
         picStream = New FileStream(ScatterPlot.SPL.MetaFileName, FileMode.Open)
-        Dim memStream As New MemoryStream()
-        picStream.CopyTo(memStream)
-        memStream.Position = 0
-        HistogramPictureBox68.Image = Image.FromStream(memStream)
+        HistogramPictureBox68.Image = ChartRenderer.ImageFromStreamCopy(picStream)
         picStream.Close()
         ' Image size plus right and bottom padding, placed at the left and top padding; a 400x300
         ' image with padding 10 on each side gives 410x310 at (10,10).

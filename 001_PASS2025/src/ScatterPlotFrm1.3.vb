@@ -105,10 +105,7 @@ Partial Public Class ScatterPlotFrm1
         PlotPictureBox.SizeMode = GlobalState.PicBoxSizeMode
 
         FS = New IO.FileStream(ScatterPlotInType.SPL.MetaFileName, System.IO.FileMode.Open)
-        Dim memStream As New IO.MemoryStream()
-        FS.CopyTo(memStream)
-        memStream.Position = 0
-        PlotPictureBox.Image = Image.FromStream(memStream)
+        PlotPictureBox.Image = ChartRenderer.ImageFromStreamCopy(FS)
         FS.Close()
 
         ' The box covers the image plus the right and bottom padding, and sits at the left and top
