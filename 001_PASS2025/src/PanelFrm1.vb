@@ -367,6 +367,7 @@ Partial Public Class PanelFrm
                     Exit For
                 End If
             Next
+            If col > columnCount Then Exit Sub
         Loop
 
         '' sort the indices
