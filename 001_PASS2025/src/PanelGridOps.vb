@@ -243,7 +243,7 @@ Module PanelGridOps
 
             ' Maps each row group (first three factors) and column cell (last three factors) to
             ' the level of every factor.
-            Dim RV_(1, MultiData.CellCount, MultiData.FactorCount) As Integer
+            Dim RV_(MultiData.GroupCount, MultiData.CellCount, MultiData.FactorCount) As Integer
             grp = 0
             For p0X = MultiData.X(1).ColIndex To MultiData.X(1).ColValue
                 For p1 = MultiData.X(2).ColIndex To MultiData.X(2).ColValue
@@ -492,7 +492,7 @@ Module PanelGridOps
                     Dim Npoly As Double
                     Npoly = PanelObj(ConstantTable2.ConstantHashValue(146)).ValueArray(0)
                     Dim Nend As Double = PanelObj(ConstantTable2.ConstantHashValue(248)).ValueArray(0)
-                    GroupItem.ContrastText = "" & PanelObj(ConstantTable2.ConstantHashValue(146)).ValueArray(0) & "" & PanelObj(ConstantTable2.ConstantHashValue(248)).ValueArray(0)
+                    GroupItem.ContrastText = "" & PanelObj(ConstantTable2.ConstantHashValue(146)).ValueArray(0) & " " & PanelObj(ConstantTable2.ConstantHashValue(248)).ValueArray(0)
                     ' This spaces the values evenly from start to end. For example, start 0 and
                     ' end 3 with 4 levels give 0,1,2,3.
                     Dim Increment As Double = (Nend - Npoly) / (GroupItem.LevelCount - 1)
