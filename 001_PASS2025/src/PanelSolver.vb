@@ -1297,7 +1297,7 @@ Module PanelSolver
                                 ' stepped down while alpha stays above target, and the loop stops
                                 ' when alpha is met or the count drops below ConstantKeyValue(5).
                                 Do
-                                    lowerBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
+                                    lowerBetaTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                                     actualBeta = upperBetaTail - lowerBetaTail
                                     lowerEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(0), failures, alpha / ConstantTable2.ConstantKeyValue(8))
                                     combined = (lowerEstimate + upperEstimate) / ConstantTable2.ConstantKeyValue(8)
