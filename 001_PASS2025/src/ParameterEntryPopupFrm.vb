@@ -105,9 +105,9 @@ Public Class ParameterEntryPopupFrm
     End Sub
 
     Private Sub OptionList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles OptionList.SelectedIndexChanged
-        ' Changes rebuild the multi-value text only while _DoNotProcess is True; while it is False
+        ' Changes rebuild the multi-value text only while _DoNotProcess is False; while it is True
         ' they are ignored.
-        If _DoNotProcess Then
+        If Not _DoNotProcess Then
             Update_Multivalue_ControlText()
         End If
     End Sub
@@ -142,8 +142,8 @@ Public Class ParameterEntryPopupFrm
     End Sub
 
     Private Sub RangeBox_TextChanged(sender As Object, e As EventArgs) Handles MinValueBox.TextChanged, MaxValueBox.TextChanged, StepBox.TextChanged
-        ' Same rule as the list: range edits update the text only while _DoNotProcess is True.
-        If _DoNotProcess Then
+        ' Same rule as the list: range edits update the text only while _DoNotProcess is False.
+        If Not _DoNotProcess Then
             Update_Multivalue_ControlText()
         End If
     End Sub
