@@ -110,15 +110,15 @@ L7:
         GoTo L9
 
 ' Mode 2 treats N1 as a total and derives the first size from N1 times N2, scaled by
-' ConstantKeyValue(10). The second size is the remainder from the unrounded N1, so it may stay
-' fractional. For example, N1 = 20.4 and a first size of 8 give 12.4.
+' ConstantKeyValue(10). The second size is the remainder from the rounded N1. For example,
+' N1 = 20.4 and a first size of 8 give 12.
 L8:
         product = NumericHelpers.RoundHalfAway(source.N1) * source.N2 / ConstantTable2.ConstantKeyValue(10)
         firstValue = Math.Abs(NumericHelpers.RoundHalfAway(product))
         If firstValue < ConstantTable2.ConstantKeyValue(0) Then
             firstValue = ConstantTable2.ConstantKeyValue(0)
         End If
-        secondValue = Math.Abs(source.N1 - firstValue)
+        secondValue = Math.Abs(NumericHelpers.RoundHalfAway(source.N1) - firstValue)
 
 L9:
         source.N1 = firstValue
