@@ -64,9 +64,9 @@ Module Pass2Calculator
                 End If
 
             Case 2
-                ' Here the marker is written to scale, not to value or ratio.
+                ' Here the marker is written to ratio, not to value or scale.
                 If scale = ConstantTable2.ConstantKeyValue(9) Or value = ConstantTable2.ConstantKeyValue(9) Then
-                    scale = ConstantTable2.ConstantKeyValue(9)
+                    ratio = ConstantTable2.ConstantKeyValue(9)
                     Return
                 End If
                 If direction = ConstantTable2.ConstantHashValue(2) Then
