@@ -436,9 +436,9 @@ Module PassCalculator
 				If nGroup1 + nGroup2 < ConstantTable2.ConstantKeyValue(51) Or nGroup1 < ConstantTable2.ConstantKeyValue(0) Or nGroup2 < ConstantTable2.ConstantKeyValue(0) Then
 					almostpowers = ConstantTable2.ConstantKeyValue(9)
 				ElseIf sePooled > ConstantTable2.ConstantKeyValue(5) Then
-					' Unlike ComputeStatistic, any RejRegSign other than 1 adds the correction,
-					' with no branch on the sign of the difference.
-					If RejRegSign = 1 Then
+					' As in ComputeStatistic, RejRegSign 2 adds the correction, and any other
+					' value subtracts it when the difference minus L is not negative.
+					If RejRegSign = 1 OrElse (RejRegSign <> 2 AndAlso p1 - p2 - L >= ConstantTable2.ConstantKeyValue(5)) Then
 						almostpowers = (p1 - p2 - L - correction) / sePooled
 					Else
 						almostpowers = (p1 - p2 - L + correction) / sePooled
@@ -451,7 +451,7 @@ Module PassCalculator
 				If nGroup1 + nGroup2 < ConstantTable2.ConstantKeyValue(51) Or nGroup1 < ConstantTable2.ConstantKeyValue(0) Or nGroup2 < ConstantTable2.ConstantKeyValue(0) Then
 					almostpowers = ConstantTable2.ConstantKeyValue(9)
 				ElseIf seUnpooled > ConstantTable2.ConstantKeyValue(5) Then
-					If RejRegSign = 1 Then
+					If RejRegSign = 1 OrElse (RejRegSign <> 2 AndAlso p1 - p2 - L >= ConstantTable2.ConstantKeyValue(5)) Then
 						almostpowers = (p1 - p2 - L - correction) / seUnpooled
 					Else
 						almostpowers = (p1 - p2 - L + correction) / seUnpooled
