@@ -119,7 +119,6 @@ Module PassEquivalenceModule
 		End Select
 
 		RootN = System.Math.Sqrt(System.Math.Abs(DoledTempV.N))
-		Correction = ConstantTable2.ConstantKeyValue(5)
 		Select Case DoledTempV.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				Arg = (MeanDiff * RootN - t1 * SigmaNull + Correction) / SigmaAlt
