@@ -105,7 +105,12 @@ Module PassEquivalenceSolver
 
       Critical = ApproximationMath.EvaluateRegionA(TempPower, LowerBound)
       ' RMean and Sm take the places of Diff and Sigma in the normal-approximation term.
-      Term = ParameterValue.RMean / ParameterValue.Sm / Math.Sqrt(Math.Abs(UpperBound / PDash)) - Critical
+      ' When Sm is not above entry 5, RMean is multiplied by entry 10 instead of divided by Sm.
+      If (ParameterValue.Sm > ConstantTable2.ConstantKeyValue(5)) Then
+        Term = ParameterValue.RMean / ParameterValue.Sm / Math.Sqrt(Math.Abs(UpperBound / PDash)) - Critical
+      Else
+        Term = ParameterValue.RMean * ConstantTable2.ConstantKeyValue(10) / Math.Sqrt(Math.Abs(UpperBound / PDash)) - Critical
+      End If
       PowerNormal = ApproximationMath.ComputeScaledValue(Term, LowerBound)
 
       ParameterValue.PowerTrial = PowerNormal
