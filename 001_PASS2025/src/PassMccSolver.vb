@@ -302,8 +302,9 @@ Step6:
 Step7:
 			GoTo Step0
 Step8:
-			' A failed information check sets size from the table, and Ceiling still runs on it.
-			size = ConstantTable2.ConstantKeyValue(5)
+			' A failed information check gives the fallback value used by the other solvers.
+			sampleSize = ConstantTable2.ConstantKeyValue(9)
+			Exit Sub
 Step9:
 			' Rounds up so the size is never below the computed need. Example: 37.2 gives 38.
 			sampleSize = Math.Ceiling(size)
