@@ -85,7 +85,7 @@ Module PassOneSolver
 		' UseR survives the calls in between.
 		Dim R2 As Double = PassP2.UseR
 
-		Call BA2BA2P2(Parm, PassP2, TType, P2, P, X)
+		Call BA2BA2P2(Parm, PassP2, TType, P2, X, P)
 		' Resetting BetaTrial first means a beta from an earlier trial of this test is not reused
 		' if the approximate computation leaves it unset.
 		PassP2.T(PassP2.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(5)
