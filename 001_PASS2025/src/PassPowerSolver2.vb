@@ -161,6 +161,7 @@ Module PassPowerSolver2
             Next
             ' The upper end is rounded up, so the reported N always meets the target power.
             PropInfo.N = Ceiling(N1)
+            If tt.CalcApproxPower = 0 Then PopNQ(PropInfo, tt)
             PoissonEq(PropInfo, tt)
         Else
             ' On failure, Alpha and Power are overwritten with the marker as well as N.
