@@ -318,12 +318,12 @@ L11:
         GoTo L13
 L12:
         ' The total is rounded, then the share is applied. Group 2 is whatever remains of the
-        ' unrounded total after group 1, so together the two counts keep that total.
+        ' rounded total after group 1, so together the two counts keep that total.
         groupCount1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(table(ConstantTable2.ConstantHashValue(15), column)) * table(ConstantTable2.ConstantHashValue(8), column) / ConstantTable2.ConstantKeyValue(10)))
         If groupCount1 < ConstantTable2.ConstantKeyValue(0) Then
             groupCount1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        groupCount2 = Math.Abs(table(ConstantTable2.ConstantHashValue(15), column) - groupCount1)
+        groupCount2 = Math.Abs(NumericHelpers.RoundHalfAway(table(ConstantTable2.ConstantHashValue(15), column)) - groupCount1)
         ' The ratio comes straight from the share row, so it is the unrounded group 2 to group 1
         ' share.
         countRatio = (ConstantTable2.ConstantKeyValue(10) - table(ConstantTable2.ConstantHashValue(8), column)) / table(ConstantTable2.ConstantHashValue(8), column)
