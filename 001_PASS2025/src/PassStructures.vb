@@ -1399,6 +1399,7 @@ Module PassStructures
         Public Value8 As Double
     End Structure
 
+    <Serializable()>
     Public Structure WindowBounds
         Public Flag1 As Integer
         Public Flag2 As Integer
