@@ -286,6 +286,7 @@ Module PassTadSolver
         ZBeta = ApproximationMath.SolveLowerBound(Beta)
 
         BestDiff = ConstantTable2.ConstantKeyValue(4)
+        Diff = BestDiff
         OddsRatio = ConstantTable2.ConstantKeyValue(0)
         StepSize = ConstantTable2.ConstantKeyValue(0)
 
@@ -371,6 +372,9 @@ Module PassTadSolver
         ' StatType 0 returns the unsigned difference from the last pass.
         If StatType = 0 Then
             Effect = System.Math.Abs(P1 - P0)
+            Exit Sub
+        End If
+        If System.Math.Abs(BestDiff) < ConstantTable2.ConstantKeyValue(103) Then
             Exit Sub
         End If
         Effect = System.Math.Log(OddsRatio)
