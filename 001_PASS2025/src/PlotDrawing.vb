@@ -319,7 +319,7 @@ Partial Module PlotDrawing
             ReDim xOrder(scatter.PD.N)
             ReDim xGroups(scatter.PD.N)
             For n As Integer = 1 To scatter.PD.N
-                xValues(n) = PlotDrawingHelpers.TransformAxisValue(points(n).X, scatter.AxisTop.Scale, scatter.AxisTop.LogBaseId)
+                xValues(n) = PlotDrawingHelpers.TransformAxisValue(points(n).X, scatter.AxisBottom.Scale, scatter.AxisBottom.LogBaseId)
                 xGroups(n) = points(n).Group
             Next n
             GradientSorter.SortIndexes(scatter.PD.N, xValues, xOrder)
