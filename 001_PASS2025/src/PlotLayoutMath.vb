@@ -74,14 +74,14 @@ Partial Module PlotLayoutMath
       Dim trailingMargin As Integer
       Dim halfFrame As Integer
 
-      ' The inside and outside margins trade places between the two orientations that VertHort
-      ' selects. The side argument only decides whether this box is placed at all.
-      If box.VertHort Then
-         leadingMargin = box.MarginInside
-         trailingMargin = box.MarginOutside
-      Else
+      ' The inside and outside margins trade places between side 0, where position grows toward
+      ' the data, and side 1. The side argument also decides whether this box is placed at all.
+      If side = 0 Then
          leadingMargin = box.MarginOutside
          trailingMargin = box.MarginInside
+      Else
+         leadingMargin = box.MarginInside
+         trailingMargin = box.MarginOutside
       End If
 
       ' An inactive box, or one on the other side, leaves position and box unchanged.
@@ -350,6 +350,7 @@ Partial Module PlotLayoutMath
             Case 1
                canvas.FillClosedCurve(fillBrush, points)
          End Select
+         If fillBrush IsNot Nothing Then fillBrush.Dispose()
       End If
 
    End Sub
@@ -384,6 +385,7 @@ Partial Module PlotLayoutMath
          ButtonImages.CreateFillBrush(PlotDrawingHelpers.TransparencyToAlpha(transparency), 1, fill, fillBrush)
          area = New Rectangle(boxLeft, boxTop, boxWidth, boxHeight)
          canvas.FillRectangle(fillBrush, area)
+         If fillBrush IsNot Nothing Then fillBrush.Dispose()
       End If
 
    End Sub
