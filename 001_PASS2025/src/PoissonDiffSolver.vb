@@ -290,9 +290,9 @@ PoisDiffSqrtTest:
 
 		Select Case LSide.RatioSearchDirection
 			Case Is = 0
-				' The starting ratio is derived from L1, not from LSide.Ratio.
-				CurrentR = LSide.L1 / ConstantTable2.ConstantKeyValue(19)
+				' The starting ratio is derived from LimitR, not from LSide.Ratio.
 				LimitR = ConstantTable2.ConstantKeyValue(2)
+				CurrentR = LimitR / ConstantTable2.ConstantKeyValue(19)
 
 				'Create a copy of LSide to be used in calculating power.
 				TempPowerNData = WindowHelpers.DeepCopy(LSide)
