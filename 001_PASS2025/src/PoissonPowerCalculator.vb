@@ -250,7 +250,8 @@ Module PoissonPowerCalculator
         End If
 
         ' TestType selects the variance under the alternative. 0 reuses Var0, 1 uses RR0 directly,
-        ' and 2 solves a quadratic in A, B and C and takes the root with minus Sqrt(D).
+        ' and 2 solves a quadratic in A, B and C and takes the root (Sqrt(D) - B) / (2 * C), which
+        ' stays finite when Disp is zero (A = 0, the Poisson case).
         Select Case FNcr.TestType
             Case 0
                 VarA = Var0
@@ -268,9 +269,11 @@ Module PoissonPowerCalculator
                 C = FNcr.L1 + N12 * FNcr.L21
                 D = B ^ ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(50) * A * C
                 If D >= ConstantTable2.ConstantKeyValue(5) Then
-                    N11 = FNcr.T1 * (-B - Sqrt(D))
+                    N11 = ConstantTable2.ConstantKeyValue(8) * C * FNcr.T1
                     If N11 <> ConstantTable2.ConstantKeyValue(5) And N12 <> ConstantTable2.ConstantKeyValue(5) And FNcr.RR0 <> ConstantTable2.ConstantKeyValue(5) Then
-                        VarA = ConstantTable2.ConstantKeyValue(8) * A / N11 * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (N12 * FNcr.RR0)) + (ConstantTable2.ConstantKeyValue(0) + N12) * FNcr.Disp / N12
+                        VarA = (Sqrt(D) - B) / N11 * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (N12 * FNcr.RR0)) + (ConstantTable2.ConstantKeyValue(0) + N12) * FNcr.Disp / N12
+                    Else
+                        VarA = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     VarA = ConstantTable2.ConstantKeyValue(9)
