@@ -221,11 +221,14 @@ Module PoissonSolver
                 QuadC = Ans.L1 + Ratio * Ans.L2a
                 Discrim = Math.Pow(QuadB, ConstantTable2.ConstantKeyValue(8)) - ConstantTable2.ConstantKeyValue(50) * QuadA * QuadC
                 If Discrim >= ConstantTable2.ConstantKeyValue(5) Then
-                    ' The root with minus Sqrt(Discrim) is taken.
-                    Denominator = Ans.T1 * (-QuadB - Math.Sqrt(Discrim))
+                    ' The root is taken as (Sqrt(Discrim) - QuadB) / (2 * QuadC), which stays finite when
+                    ' Disp is zero (QuadA = 0, the Poisson case).
+                    Denominator = ConstantTable2.ConstantKeyValue(8) * QuadC * Ans.T1
                     If Denominator <> ConstantTable2.ConstantKeyValue(5) And Ratio <> ConstantTable2.ConstantKeyValue(5) And Ans.RR0 <> ConstantTable2.ConstantKeyValue(5) Then
-                        VarH0 = ConstantTable2.ConstantKeyValue(8) * QuadA / Denominator * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (Ratio * Ans.RR0)) + _
+                        VarH0 = (Math.Sqrt(Discrim) - QuadB) / Denominator * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (Ratio * Ans.RR0)) + _
                                 (ConstantTable2.ConstantKeyValue(0) + Ratio) * Ans.Disp / Ratio
+                    Else
+                        VarH0 = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     VarH0 = ConstantTable2.ConstantKeyValue(9)
