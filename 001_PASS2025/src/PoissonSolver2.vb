@@ -248,10 +248,14 @@ Friend Module PoissonSolver2
                 ' The square root needs a non-negative discriminant. Otherwise the variance is
                 ' marked invalid.
                 If Gleichretobner >= ConstantTable2.ConstantKeyValue(5) Then
-                    d3nob = _f.T1 * (-Denomnob - Math.Sqrt(Gleichretobner))
+                    ' The root is taken as (Sqrt - Denomnob) / (2 * cnob), which stays finite when Disp
+                    ' is zero (Banob = 0, the Poisson case).
+                    d3nob = ConstantTable2.ConstantKeyValue(8) * cnob * _f.T1
 
                     If d3nob <> ConstantTable2.ConstantKeyValue(5) And quotient <> ConstantTable2.ConstantKeyValue(5) And _f.RR0 <> ConstantTable2.ConstantKeyValue(5) Then
-                        varis = ConstantTable2.ConstantKeyValue(8) * Banob / d3nob * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (quotient * _f.RR0)) + (ConstantTable2.ConstantKeyValue(0) + quotient) * _f.Disp / quotient
+                        varis = (Math.Sqrt(Gleichretobner) - Denomnob) / d3nob * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (quotient * _f.RR0)) + (ConstantTable2.ConstantKeyValue(0) + quotient) * _f.Disp / quotient
+                    Else
+                        varis = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     varis = ConstantTable2.ConstantKeyValue(9)
