@@ -237,13 +237,16 @@ Module PoissonSolver3
                 d = work.L1 + RA * work.L2a
                 discriminant = c ^ ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(50) * b * d
                 ' A negative discriminant has no real root, so the variance at that limit is
-                ' marked unusable.
+                ' marked unusable. The root is taken as (Sqrt(discriminant) - c) / (2 * d), which stays
+                ' finite when Disp is zero (b = 0, the Poisson case).
                 If discriminant >= ConstantTable2.ConstantKeyValue(5) Then
-                    CL = work.T1 * (-c - Math.Sqrt(discriminant))
+                    CL = ConstantTable2.ConstantKeyValue(8) * d * work.T1
                     If If(CL = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) And
                        If(RA = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) And
                        If(work.RL = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
-                        DispL = ConstantTable2.ConstantKeyValue(8) * b / CL * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (RA * work.RL)) + (ConstantTable2.ConstantKeyValue(0) + RA) * work.Disp / RA
+                        DispL = (Math.Sqrt(discriminant) - c) / CL * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (RA * work.RL)) + (ConstantTable2.ConstantKeyValue(0) + RA) * work.Disp / RA
+                    Else
+                        DispL = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     DispL = ConstantTable2.ConstantKeyValue(9)
@@ -253,11 +256,13 @@ Module PoissonSolver3
                 d = work.L1 + RA * work.L2a
                 discriminant = c ^ ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(50) * b * d
                 If discriminant >= ConstantTable2.ConstantKeyValue(5) Then
-                    CL = work.T1 * (-c - Math.Sqrt(discriminant))
+                    CL = ConstantTable2.ConstantKeyValue(8) * d * work.T1
                     If If(CL = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) And
                        If(RA = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) And
                        If(work.RU = ConstantTable2.ConstantKeyValue(5), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
-                        DispU = ConstantTable2.ConstantKeyValue(8) * b / CL * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (RA * work.RU)) + (ConstantTable2.ConstantKeyValue(0) + RA) * work.Disp / RA
+                        DispU = (Math.Sqrt(discriminant) - c) / CL * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / (RA * work.RU)) + (ConstantTable2.ConstantKeyValue(0) + RA) * work.Disp / RA
+                    Else
+                        DispU = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Else
                     DispU = ConstantTable2.ConstantKeyValue(9)
