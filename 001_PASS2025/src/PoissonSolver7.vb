@@ -308,9 +308,9 @@ PAS:
             ' For example, L1 = 2 with a column value of 3 gives either L2a = 3 and RRa = 1.5, or
             ' RRa = 3 and L2a = 6.
             Select Case .L2EntryType ' L2 Option
-                Case _L2Type2.RR
-                    .L2a = ArrayCR(ConstantTable2.ConstantHashValue(6), X) : .RRa = .L2a / .L1
                 Case _L2Type2.L2
+                    .L2a = ArrayCR(ConstantTable2.ConstantHashValue(6), X) : .RRa = .L2a / .L1
+                Case _L2Type2.RR
                     .RRa = ArrayCR(ConstantTable2.ConstantHashValue(6), X) : .L2a = .RRa * .L1
             End Select
             .RR0 = ArrayCR(ConstantTable2.ConstantHashValue(24), X)
