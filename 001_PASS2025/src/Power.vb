@@ -195,7 +195,7 @@ Module SampleSizeHelpers
                 PropDn.P(K) = PropDn.PSet(Rw)
                 PropDn.SetLab(K) = SetLab(CntGrp + 1)
                 If PropDn.NGroups(Rw) > 1 Then
-                    PropDn.SetLab(K) = PropDn.SetLab(K) & PCnt.ToString
+                    PropDn.SetLab(K) = PropDn.SetLab(K) & J.ToString
                 End If
                 PropDn.Gcnt(K) = PropDn.NGroups(Rw)
             Next
