@@ -99,7 +99,7 @@ Module PowerCalc
             ReqD.P11 = (ConstantTable2.ConstantKeyValue(0) - ReqD.VE1) * ReqD.P2
             If ReqD.H0 = ConstantTable2.ConstantKeyValue(9) Then
                 ReqD.P10 = ConstantTable2.ConstantKeyValue(9)
-                ReqD.VE1 = ConstantTable2.ConstantKeyValue(9)
+                ReqD.VE0 = ConstantTable2.ConstantKeyValue(9)
                 Exit Sub
             End If
             ReqD.VE0 = ReqD.H0
@@ -226,7 +226,7 @@ Module PowerCalc
         ' The trials run on reqD1, and ReqD is only assigned once the search succeeds.
         reqD1 = CType(WindowHelpers.DeepCopy(ReqD), PowerTypes.VEDetailType)
 
-        JJ = ConstantTable2.ConstantHashValue(1)
+        JJ = ConstantTable2.ConstantHashValue(0)
         ' Growth phase: T is multiplied until the power is reached, at most ConstantHashValue(149)
         ' times or until MaxTL is exceeded. Old2 keeps the last size that fell short.
         For J As Integer = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(149)
@@ -345,7 +345,7 @@ Module PowerCalc
 
         reqD1 = CType(WindowHelpers.DeepCopy(ReqD), PowerTypes.VEDetailType)
 
-        Old = ConstantTable2.ConstantHashValue(1)
+        Old = ConstantTable2.ConstantHashValue(0)
         For J As Integer = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(149)
             ' Only N2 varies here; N1 is fixed for the whole search.
             reqD1.N2 = T
