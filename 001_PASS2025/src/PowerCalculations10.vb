@@ -230,7 +230,7 @@ Module PowerCalculations10
                 cntldetail.NSi(ConstantTable2.ConstantHashValue(0)) += cntldetail.NSi(propcount)
                 cntldetail.SetLab(propcount) = GrpLab(Treat + ConstantTable2.ConstantHashValue(1))
                 'Name the group if more than one.
-                If cntldetail.NGroups(i) > ConstantTable2.ConstantHashValue(1) Then cntldetail.SetLab(propcount) &= GroupIndex.ToString
+                If cntldetail.NGroups(i) > ConstantTable2.ConstantHashValue(1) Then cntldetail.SetLab(propcount) &= Group.ToString
                 cntldetail.Gcnt(propcount) = cntldetail.NGroups(i)
             Next Group
 
