@@ -261,9 +261,9 @@ Module PowerCalculations11
 
 		Select Case control.AltHypo
 			Case 1
-				testAlpha = detail.AdjAlpha
-			Case 2
 				testAlpha = ConstantTable2.ConstantKeyValue(0) - detail.AdjAlpha
+			Case 2
+				testAlpha = detail.AdjAlpha
 			Case 3
 				testAlpha = detail.AdjAlpha / detail.Sides
 		End Select
