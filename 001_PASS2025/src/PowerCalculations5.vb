@@ -1129,9 +1129,9 @@ AlphaReady:
         whichFlag = If((CLng(RInfo.WhichTest) And &HFFFFFFFFL) > (CLng(ConstantTable2.ConstantHashValue(0)) And &HFFFFFFFFL), 1, 0)
         whichFlag = If(CLng(whichFlag) > (CLng(ConstantTable2.ConstantHashValue(0)) And &HFFFFFFFFL), -1, 0)
         ' The exact per-test enumeration runs only when ComputeAllTests Or whichFlag, read
-        ' unsigned, does not exceed ConstantHashValue(0). Otherwise only the interval result
+        ' unsigned, exceeds ConstantHashValue(0). Otherwise only the interval result
         ' stored in slot ConstantHashValue(0) is available.
-        If Not ((CLng(RInfo.ComputeAllTests Or whichFlag) And &HFFFFFFFFL) > (CLng(ConstantTable2.ConstantHashValue(0)) And &HFFFFFFFFL)) Then
+        If (CLng(RInfo.ComputeAllTests Or whichFlag) And &HFFFFFFFFL) > (CLng(ConstantTable2.ConstantHashValue(0)) And &HFFFFFFFFL) Then
             '
             ' Compute the exact power
             '
