@@ -261,7 +261,7 @@ Module PowerCalculations7
 			ElseIf props.HR0 > ConstantTable2.ConstantKeyValue(0) Then
 				vmin = Math.Log(ConstantTable2.ConstantKeyValue(82))
 			Else
-				vmin = -Math.Log(props.HR0)
+				vmin = Math.Log(props.HR0)
 			End If
 		End If
 
@@ -295,7 +295,7 @@ Module PowerCalculations7
 		Else
 			' Two-sided case: alpha is divided before the critical value is looked up.
 			props.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - props.Alpha / ConstantTable2.ConstantKeyValue(8))
-			z = n - props.ZAlpha
+			z = System.Math.Abs(vmin - m) * n - props.ZAlpha
 			props.PowerTrial = ApproximationMath.ComputeTailValue(z)
 		End If
 
@@ -384,7 +384,7 @@ BadVersion:
 				' Store this group name
 				props.SetLab(igroup) = grpnames(setcount + 1)
 				If props.NGroups(isets) > 1 Then
-					props.SetLab(igroup) = props.SetLab(igroup) & ks.ToString()
+					props.SetLab(igroup) = props.SetLab(igroup) & igroups.ToString()
 				End If
 				' Store the group number corresponding to this set
 				props.Gcnt(igroup) = props.NGroups(isets)
