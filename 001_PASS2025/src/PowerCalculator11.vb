@@ -300,13 +300,13 @@ Partial Module PowerCalculator11
                             ' gap divided by the same constant.
                             If sel.SearchLower = ConstantTable2.ConstantHashValue(1) Then
                                 ParentSel.AltHypo = ConstantTable2.ConstantHashValue(2)
-                                If sel.ArrayParts(ConstantTable2.ConstantHashValue(2)).ColFlag = ConstantTable2.ConstantHashValue(1) Then
+                                If sel.ArrayParts(ConstantTable2.ConstantHashValue(1)).ColFlag = ConstantTable2.ConstantHashValue(1) Then
                                     sel.Mort2 = sel.ArrayParts(ConstantTable2.ConstantHashValue(1)).X(ConstantTable2.ConstantHashValue(0)) / ConstantTable2.ConstantKeyValue(8)
                                 Else : sel.Mort2 = sel.Mort1 / ConstantTable2.ConstantKeyValue(8)
                                 End If
                             Else
                                 ParentSel.AltHypo = ConstantTable2.ConstantHashValue(1)
-                                If sel.ArrayParts(ConstantTable2.ConstantHashValue(2)).ColFlag = ConstantTable2.ConstantHashValue(1) Then
+                                If sel.ArrayParts(ConstantTable2.ConstantHashValue(1)).ColFlag = ConstantTable2.ConstantHashValue(1) Then
                                     sel.Mort2 = sel.ArrayParts(ConstantTable2.ConstantHashValue(1)).X(ConstantTable2.ConstantHashValue(0)) + (ConstantTable2.ConstantKeyValue(0) - sel.ArrayParts(ConstantTable2.ConstantHashValue(1)).X(ConstantTable2.ConstantHashValue(0))) / ConstantTable2.ConstantKeyValue(8)
                                 Else : sel.Mort2 = sel.Mort1 + (ConstantTable2.ConstantKeyValue(0) - sel.Mort1) / ConstantTable2.ConstantKeyValue(8)
                                 End If
@@ -376,9 +376,9 @@ Partial Module PowerCalculator11
             Case 4
                 Select Case ParentSel.SolveFor
                     Case ConstantTable2.ConstantHashValue(15)
-                        ' In this form the placeholder goes into the row read later as the
-                        ' allocation input, while N is still read from its own row.
-                        InMat(ConstantTable2.ConstantHashValue(8), sel.StepIndex) = ConstantTable2.ConstantKeyValue(10)
+                        ' As in the other forms, the N row is overwritten here and read back into
+                        ' sel.N further down.
+                        InMat(ConstantTable2.ConstantHashValue(15), sel.StepIndex) = ConstantTable2.ConstantKeyValue(10)
                         sel.Hazard1 = InMat(ConstantTable2.ConstantHashValue(1), sel.StepIndex)
                         sel.HR = InMat(ConstantTable2.ConstantHashValue(2), sel.StepIndex)
                         sel.HR0 = InMat(ConstantTable2.ConstantHashValue(18), sel.StepIndex)
