@@ -236,7 +236,7 @@ Module PowerCalculator15
                 p += 1
                 d2.P(p) = d2.PSet(n)
                 d2.SetLab(p) = s(k + 1)
-                If d2.NGroups(n) > 1 Then d2.SetLab(p) &= i.ToString()
+                If d2.NGroups(n) > 1 Then d2.SetLab(p) &= g1.ToString()
                 d2.Gcnt(p) = d2.NGroups(n)
             Next g1
         Next n
