@@ -248,7 +248,7 @@ Friend Module PowerCalculator18
                 CntlsProp.NSi(ConstantTable2.ConstantHashValue(0)) += CntlsProp.NSi(SetNumber)
                 CntlsProp.SetLab(SetNumber) = SetLabArray(GroupNumber + ConstantTable2.ConstantHashValue(1))
                 If CntlsProp.NGroups(i) > ConstantTable2.ConstantHashValue(1) Then
-                    CntlsProp.SetLab(SetNumber) += WhichTest.ToString
+                    CntlsProp.SetLab(SetNumber) += j.ToString
                 End If
                 CntlsProp.Gcnt(SetNumber) = CntlsProp.NGroups(i)
             Next
