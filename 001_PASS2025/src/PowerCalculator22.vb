@@ -219,7 +219,7 @@ Module PowerCalculator22
                     .NSi(J) = .Mi(J) * .Ki(J)
                     .NSi(0) = .NSi(0) + .NSi(J)
                     .SetLab(J) = Setlabels(JJ + 1)
-                    If .NGroups(K) > 1 Then .SetLab(J) = .SetLab(J) & idx.ToString
+                    If .NGroups(K) > 1 Then .SetLab(J) = .SetLab(J) & L.ToString
                     .Gcnt(J) = .NGroups(K)
                 Next L
             Next K
