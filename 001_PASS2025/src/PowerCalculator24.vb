@@ -181,7 +181,7 @@ Friend Module PowerCalculator24
 				Prd.SDi(groupCount) = Prd.SDset(setIndex) * Prd.SD
 				Prd.SetLab(groupCount) = labels(labelIndex + ConstantTable2.ConstantHashValue(1))
 				If Prd.NGroups(setIndex) > ConstantTable2.ConstantHashValue(1) Then
-					Prd.SetLab(groupCount) = Prd.SetLab(groupCount) & group.ToString()
+					Prd.SetLab(groupCount) = Prd.SetLab(groupCount) & memberIndex.ToString()
 				End If
 				Prd.Gcnt(groupCount) = Prd.NGroups(setIndex)
 			Next
