@@ -272,6 +272,8 @@ Module PowerCalculator26
       upperStat = (upperDelta + shift * varFactor + zHigh * seUpperNull) / seUpperAlt
       lowerStat = (lowerDelta - shift * varFactor + zLow * seLowerNull) / seLowerAlt
       powerValue = ApproximationMath.ComputeTailValue(lowerStat) - ApproximationMath.ComputeTailValue(upperStat)
+      If powerValue < ConstantTable2.ConstantKeyValue(5) Then powerValue = ConstantTable2.ConstantKeyValue(5)
+      If powerValue > ConstantTable2.ConstantKeyValue(0) Then powerValue = ConstantTable2.ConstantKeyValue(0)
     Else
       powerValue = ConstantTable2.ConstantKeyValue(9)
     End If
