@@ -36,13 +36,13 @@ Module PowerCalculator29
                 NewN2 = Math.Abs(NumericHelpers.RoundHalfAway(ND))
             Case 2
                 ' With UseR 2, NewN1 is the rounded N1 times N2, divided by ConstantKeyValue(10).
-                ' NewN2 is what remains of the unrounded N1. Math.Abs keeps both nonnegative.
+                ' NewN2 is what remains of the rounded N1. Math.Abs keeps both nonnegative.
                 Dim ND As Double = NumericHelpers.RoundHalfAway(x.N1) * x.N2 / ConstantTable2.ConstantKeyValue(10)
                 NewN1 = Math.Abs(NumericHelpers.RoundHalfAway(ND))
                 If NewN1 < ConstantTable2.ConstantKeyValue(0) Then
                     NewN1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                NewN2 = Math.Abs(x.N1 - NewN1)
+                NewN2 = Math.Abs(NumericHelpers.RoundHalfAway(x.N1) - NewN1)
         End Select
         x.N1 = NewN1
         x.N2 = NewN2
