@@ -85,6 +85,7 @@ Module PowerCalculator30
         End If
         detail.Phi0 = ConstantTable2.ConstantKeyValue(5)
         detail.Phi1 = ConstantTable2.ConstantKeyValue(5)
+        detail.Sigma = ConstantTable2.ConstantKeyValue(5)
         sumTerms = ConstantTable2.ConstantKeyValue(5)
         sumSquares = ConstantTable2.ConstantKeyValue(5)
         For y = ConstantTable2.ConstantHashValue(1) To detail.G Step ConstantTable2.ConstantHashValue(1)
