@@ -72,6 +72,7 @@ Module PowerCalculator4
             ' qNH is only ever set from an N whose power met the target, so its ceiling reaches
             ' the target too. Power is recomputed so PPA1.PowerTrial belongs to the reported N.
             PPA1.N = Math.Ceiling(qNH)
+            If PP.CalcApproxPower = 0 Then PowerCalculator10.ComputeRejectionThresholds(PPA1, PP)
             PowerCalculator10.ComputeTestPower(PPA1, PP)
             Return
         End If
