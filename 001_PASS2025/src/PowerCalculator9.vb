@@ -432,14 +432,15 @@ Module PowerCalculator9
         AlphaValue = MatAv(ConstantTable2.ConstantHashValue(7), IRS)
         ConfidenceValue = ConstantTable2.ConstantKeyValue(0) - AlphaValue
 
-        ' Int floors, so 12.9 becomes 12. The result is then raised to at least
-        ' ConstantKeyValue(0).
-        BetaValue = Int(MatAv(ConstantTable2.ConstantHashValue(15), IRS))
-        If BetaValue < ConstantTable2.ConstantKeyValue(0) Then
-            BetaValue = ConstantTable2.ConstantKeyValue(0)
+        ' Beta is a probability, so it is read as stored and only raised to at least
+        ' ConstantKeyValue(5).
+        BetaValue = MatAv(ConstantTable2.ConstantHashValue(15), IRS)
+        If BetaValue < ConstantTable2.ConstantKeyValue(5) Then
+            BetaValue = ConstantTable2.ConstantKeyValue(5)
         End If
 
-        ' This applies the same floor and lower bound as beta.
+        ' Int floors, so 12.9 becomes 12. The result is then raised to at least
+        ' ConstantKeyValue(0).
         N1Value = Int(MatAv(ConstantTable2.ConstantHashValue(8), IRS))
         If N1Value < ConstantTable2.ConstantKeyValue(0) Then
             N1Value = ConstantTable2.ConstantKeyValue(0)
