@@ -207,7 +207,7 @@ Module PowerFunctions3
                     .NSi(indnum) = .Mi(indnum) * .Ki(indnum)
                     .NSi(ConstantTable2.ConstantHashValue(0)) += .NSi(indnum)
                     .SetLab(indnum) = SetnumList(setNum + 1)
-                    If .NGroups(setIdx) > 1 Then .SetLab(indnum) += whichset.ToString
+                    If .NGroups(setIdx) > 1 Then .SetLab(indnum) += mnum.ToString
                     .Gcnt(indnum) = .NGroups(setIdx)
                 Next mnum
             Next setIdx
@@ -275,7 +275,7 @@ Module PowerFunctions3
         delta = next_x - last_x
         ' A non-positive gap restarts from next_x with a replacement delta, so a point is never
         ' placed behind last_x.
-        If delta <= ConstantTable2.ConstantKeyValue(0) Then
+        If delta <= ConstantTable2.ConstantKeyValue(5) Then
             last_x = next_x
             delta = ConstantTable2.ConstantKeyValue(5)
         End If
