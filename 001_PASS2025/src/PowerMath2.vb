@@ -122,7 +122,9 @@ Module PowerMath2
             ' R1 takes whatever ratio P2 holds after SetupSinglePower.
             .R1 = P2.P1H1.Ratio
             P2.P1H1.Value = .P1
-            P2.P1H0.Ratio = .P0 / .P2
+            If .P2 > ConstantTable2.ConstantKeyValue(5) Then
+                P2.P1H0.Ratio = .P0 / .P2
+            End If
             If P.T(P.WhichTest).Active <> ConstantTable2.ConstantHashValue(0) Then
                 PowerCalculator13.ComputeExactPower(P2, P, F1)
                 .PowerTrial = ConstantTable2.ConstantKeyValue(0) - P.T(P.WhichTest).BetaTrial
