@@ -429,7 +429,7 @@ Module PowerReportWriter
 
                             ' Scales the null standard error by sqrt(N / (N - 1)) with N = N1 +
                             ' N2. For N = 100 this is about 1.005.
-                            If P2Parms.WhichTest = 6 Then
+                            If iTest = 6 Then
                                 DenomW = DenomW * Sqrt(Abs((N1 + N2) / (N1 + N2 - 1)))
                             End If
 
@@ -678,7 +678,7 @@ Module PowerReportWriter
             Case 2
 
                 If P2 = ConstantTable2.ConstantKeyValue(9) Or P1 = ConstantTable2.ConstantKeyValue(9) Then
-                    P2 = ConstantTable2.ConstantKeyValue(9)
+                    Ratio = ConstantTable2.ConstantKeyValue(9)
                     Exit Sub
                 End If
 
