@@ -69,11 +69,11 @@ Module PowerRoutinesSetOne
                 temp2 = Math.Abs(NumericHelpers.RoundHalfAway(temp * tmpRec.N2))
 
             ' In this mode N1 is the total and N2 is a share scaled by table entry 10. Group two
-            ' gets whatever is left of N1 as entered.
+            ' gets whatever is left of N1 rounded to a whole number.
             Case 2
                 temp = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(tmpRec.N1) * tmpRec.N2 / ConstantTable2.ConstantKeyValue(10)))
                 If temp < ConstantTable2.ConstantKeyValue(0) Then temp = ConstantTable2.ConstantKeyValue(0)
-                temp2 = Math.Abs(tmpRec.N1 - temp)
+                temp2 = Math.Abs(NumericHelpers.RoundHalfAway(tmpRec.N1) - temp)
 
         End Select
         tmpRec.N1 = temp
