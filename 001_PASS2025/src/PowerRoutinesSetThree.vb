@@ -70,7 +70,7 @@ Module PowerRoutinesSetThree
             Case 2
                 temp = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(tmpRec.N1) * tmpRec.N2 / ConstantTable2.ConstantKeyValue(10)))
                 If temp < ConstantTable2.ConstantKeyValue(0) Then temp = ConstantTable2.ConstantKeyValue(0)
-                temp2 = Math.Abs(tmpRec.N1 - temp)
+                temp2 = Math.Abs(NumericHelpers.RoundHalfAway(tmpRec.N1) - temp)
 
         End Select
         tmpRec.N1 = temp
