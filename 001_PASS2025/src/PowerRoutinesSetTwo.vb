@@ -69,11 +69,11 @@ Module PowerRoutinesSetTwo
                 temp2 = Math.Abs(NumericHelpers.RoundHalfAway(temp * tmpRec.N2))
 
             ' N1 is the total here and N2 a share scaled by table entry 10. Group two gets the
-            ' rest of N1 as entered.
+            ' rest of the rounded N1.
             Case 2
                 temp = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(tmpRec.N1) * tmpRec.N2 / ConstantTable2.ConstantKeyValue(10)))
                 If temp < ConstantTable2.ConstantKeyValue(0) Then temp = ConstantTable2.ConstantKeyValue(0)
-                temp2 = Math.Abs(tmpRec.N1 - temp)
+                temp2 = Math.Abs(NumericHelpers.RoundHalfAway(tmpRec.N1) - temp)
 
         End Select
         tmpRec.N1 = temp
