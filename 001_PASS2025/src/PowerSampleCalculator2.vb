@@ -139,7 +139,7 @@ Module PowerSampleCalculator2
             Case 1
                 A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
             Case 2
-                A.ZCrit = ApproximationMath.SolveLowerBound(A.Alpha)
+                A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
         End Select
         diff = A.P2 * A.U2 - A.P1 * A.U1
         ' The null variance gives both groups the second group's rate and mean, while each keeps
