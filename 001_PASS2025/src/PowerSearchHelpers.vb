@@ -116,6 +116,7 @@ Module PowerSearchHelpers
             parms.N = Math.Ceiling(upperN)
             ' Power is recomputed on parms at the rounded-up N, so the reported power belongs to
             ' the reported whole-number N and not to the last fractional trial.
+            If Not (options.CalcApproxPower <> 0) Then PowerCalculator10.ComputeRejectionThresholds(parms, options)
             PowerCalculator10.ComputeTestPower(parms, options)
         Else
             ' No trial reached the target within the iteration limit, so N, Power and Alpha are
