@@ -108,6 +108,9 @@ Module PowerSearchHelpers2
             ' Rounding up the passing end gives a whole N. The power is then recomputed on aq for
             ' that N.
             aq.N = Math.Ceiling(N0)
+            If bq.CalcApproxPower = False Then
+                PowerCalculator10.ComputeRejectionThresholds(aq, bq)
+            End If
 
             PowerCalculator10.ComputeTestPower(aq, bq)
         Else
