@@ -36,7 +36,7 @@ Friend Module PowerSearchThree
                 If N11 < ConstantTable2.ConstantKeyValue(0) Then
                     N11 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ResultN2 = Math.Abs(BAObject.N1 - N11)
+                ResultN2 = Math.Abs(NumericHelpers.RoundHalfAway(BAObject.N1) - N11)
         End Select
 
         BAObject.N1 = N11
