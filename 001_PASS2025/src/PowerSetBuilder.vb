@@ -211,7 +211,7 @@ Module PowerSetBuilder
                 mgp.P(labelNo) = mgp.PSet(setNo)
                 mgp.SetLab(labelNo) = wrkc(set1 + ConstantTable2.ConstantHashValue(1))     ' this sets the labels
                 If mgp.NGroups(setNo) > ConstantTable2.ConstantHashValue(1) Then
-                    mgp.SetLab(labelNo) += j.ToString
+                    mgp.SetLab(labelNo) += harmon.ToString
                 End If
                 mgp.Gcnt(labelNo) = mgp.NGroups(setNo)
             Next
