@@ -20,7 +20,6 @@ Module PowerSolver10
             End If
             Dim SS As Double = Math.Sqrt(.N)
             DF = .N - NUM2
-            .SumOfSquares = 0
             Select Case .SumOfSquares
                 Case 0
                     Xi1 = (.MaxX - .MinX) ^ NUM2 / ConstantTable2.ConstantKeyValue(138)
@@ -41,8 +40,8 @@ Module PowerSolver10
             ' standardized effect before conversion to power.
             Dim HalfAlpha As Double = .Alpha / NUM2
             Dim Critical As Double = Math.Abs(ApproximationMath.EvaluateRegionA(HalfAlpha, DF))
-            PowerSlope = SlopeDiff * SS / SlopeScale / Root2 - Critical
-            PowerIntercept = InterceptDiff * SS / InterceptScale / Root2 - Critical
+            PowerSlope = Math.Abs(SlopeDiff) * SS / SlopeScale / Root2 - Critical
+            PowerIntercept = Math.Abs(InterceptDiff) * SS / InterceptScale / Root2 - Critical
             .PowerTrialB = ApproximationMath.ComputeScaledValue(PowerSlope, DF)
             .PowerTrialA = ApproximationMath.ComputeScaledValue(PowerIntercept, DF)
             ' When Search is 2 the smaller power is kept, so the result holds for both tests at
