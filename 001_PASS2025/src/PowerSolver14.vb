@@ -128,8 +128,8 @@ Module PowerSolver14
                     Return
                 End If
 
-                scaled1 = value1 * (ConstantTable2.ConstantKeyValue(0) - value1)
-                scaled2 = value2 * (ConstantTable2.ConstantKeyValue(0) - value2)
+                scaled1 = value1 / (ConstantTable2.ConstantKeyValue(0) - value1)
+                scaled2 = value2 / (ConstantTable2.ConstantKeyValue(0) - value2)
                 If Not (scaled2 > ConstantTable2.ConstantKeyValue(5)) Then
                     result = ConstantTable2.ConstantKeyValue(9)
                     Return
