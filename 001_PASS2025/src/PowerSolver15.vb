@@ -153,7 +153,7 @@ Module PowerSolver15
                         options.T(k).PowerTrial = ConstantTable2.ConstantKeyValue(9)
                     End If
                 Case Else
-                    If options.WhichTest >= 15 And options.WhichTest <= 17 Then
+                    If options.WhichTest >= 15 And options.WhichTest <= 16 Then
                         options.T(k).Active = 1
                         options.T(k).ActAlpha = 0
                         options.T(k).PowerTrial = 0
@@ -460,7 +460,7 @@ Module PowerSolver15
             Case 2
                 ' A blank reference or value ends mode 2 early without computing a ratio.
                 If reference = ConstantTable2.ConstantKeyValue(9) Or value = ConstantTable2.ConstantKeyValue(9) Then
-                    reference = ConstantTable2.ConstantKeyValue(9)
+                    input = ConstantTable2.ConstantKeyValue(9)
                     Exit Sub
                 End If
                 If kind = 2 Then
