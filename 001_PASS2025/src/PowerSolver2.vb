@@ -103,6 +103,7 @@ label3:
         ' The passing bound is rounded up to a whole N, and power is recomputed on Prop1a at that
         ' N.
         Prop1a.N = Math.Ceiling(Test)
+        If Prop1.CalcApproxPower = False Then PowerCalculator10.ComputeRejectionThresholds(Prop1a, Prop1)
         PowerCalculator10.ComputeTestPower(Prop1a, Prop1)
 
         Exit Sub
