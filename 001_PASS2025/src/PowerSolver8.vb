@@ -93,7 +93,7 @@ Module PowerSolver8
 		' passed in, whatever the calls in between leave behind.
 		Dim R2 As Double = PassP2.UseR
 
-		Call BAP2BA(Parm, PassP2, TType, P2, P, X)
+		Call BAP2BA(Parm, PassP2, TType, P2, X, P)
 		' BetaTrial is reset first, so a beta from an earlier trial of this test is not reused if
 		' the approximate computation does not set it.
 		PassP2.T(PassP2.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(5)
