@@ -109,6 +109,7 @@ Module PowerSolver9
             lParm1.N = Math.Ceiling(MaxN)
             ' Rounding MaxN up keeps the power at or above target, e.g. MaxN = 57.3 gives N = 58.
             ' Power and alpha are then recomputed at that whole N.
+            If Not CBool(Parm1.CalcApproxPower) Then SetCritFor1Prop(lParm1, Parm1)
             CalcAlphaAndPowerFor1Prop(lParm1, Parm1)
 
             Exit Sub
