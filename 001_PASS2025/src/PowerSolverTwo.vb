@@ -41,7 +41,7 @@ Module PowerSolverTwo
                 If (NT < ConstantTable2.ConstantKeyValue(0)) Then
                     NT = ConstantTable2.ConstantKeyValue(0)
                 End If
-                TN = Math.Abs(PT.N1 - NT)
+                TN = Math.Abs(NumericHelpers.RoundHalfAway(PT.N1) - NT)
         End Select
         ' Assigned only after the Select, because case 2 reads PT.N1 in its unrounded form.
         PT.N1 = NT
