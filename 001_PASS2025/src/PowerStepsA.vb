@@ -115,7 +115,7 @@ L7:
 L8:
         ' detail.N1 still holds the unrounded input total at this point, because it is not
         ' overwritten until after this step. The second group gets the remainder.
-        newN2 = Math.Abs(detail.N1 - newN1)
+        newN2 = Math.Abs(NumericHelpers.RoundHalfAway(detail.N1) - newN1)
 L9:
         ' This must come after every branch has finished reading detail.N1.
         detail.N1 = newN1
