@@ -109,7 +109,7 @@ L7:
 L8:
         ' detail.N1 is still the unrounded total here; the assignment below must stay after this
         ' line.
-        newN2 = Math.Abs(detail.N1 - newN1)
+        newN2 = Math.Abs(NumericHelpers.RoundHalfAway(detail.N1) - newN1)
 L9:
         detail.N1 = newN1
         GoTo L11
