@@ -108,8 +108,8 @@ L7:
         newN1 = ConstantTable2.ConstantKeyValue(0)
 L8:
         ' detail.N1 is still the unrounded total here, because it is overwritten only on the next
-        ' step.
-        newN2 = Math.Abs(detail.N1 - newN1)
+        ' step, so it is rounded before the split.
+        newN2 = Math.Abs(NumericHelpers.RoundHalfAway(detail.N1) - newN1)
 L9:
         detail.N1 = newN1
         GoTo L11
