@@ -33,6 +33,9 @@ Partial Friend Module PowerTypes
             ' Array Clone gives a new Double() with the same values, so later edits to the copy's
             ' elements do not reach the original. A Nothing array stays Nothing in the copy.
             If Me.Mean1 IsNot Nothing Then E.Mean1 = CType(Me.Mean1.Clone, Double())
+            If Me.Mean2 IsNot Nothing Then E.Mean2 = CType(Me.Mean2.Clone, Double())
+            If Me.SD IsNot Nothing Then E.SD = CType(Me.SD.Clone, Double())
+            If Me.R IsNot Nothing Then E.R = CType(Me.R.Clone, Double())
             E.N = Me.N
 
             Return CType(E, Object)
@@ -330,6 +333,7 @@ Partial Friend Module PowerTypes
 
             If Me.SetId IsNot Nothing Then M.SetId = CType(Me.SetId.Clone, Double())
             If Me.SDi IsNot Nothing Then M.SDi = CType(Me.SDi.Clone, Double())
+            If Me.HRi IsNot Nothing Then M.HRi = CType(Me.HRi.Clone, Double())
             If Me.ARatio IsNot Nothing Then M.ARatio = CType(Me.ARatio.Clone, Double())
 
             If Me.MultSet IsNot Nothing Then M.MultSet = CType(Me.MultSet.Clone, Double())
