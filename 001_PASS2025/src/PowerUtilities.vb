@@ -245,7 +245,7 @@ Module PowerUtilities
                 gc.P(groupIndex) = gc.PSet(setNo)
                 gc.SetLab(groupIndex) = labels(setIndex + ConstantTable2.ConstantHashValue(1))
                 If gc.NGroups(setNo) > ConstantTable2.ConstantHashValue(1) Then
-                    gc.SetLab(groupIndex) &= n3.ToString()
+                    gc.SetLab(groupIndex) &= member.ToString()
                 End If
                 gc.Gcnt(groupIndex) = gc.NGroups(setNo)
             Next member
