@@ -1095,9 +1095,9 @@ Friend Module PriorDistributionBuilder
                     Dim shape As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantLow = ApproximationMath.SearchNoncentralityLimit(probArg, shape) / scale
+                    quantHigh = scale / ApproximationMath.SearchNoncentralityLimit(probArg, shape)
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = ApproximationMath.SearchNoncentralityLimit(probArg, shape) / scale
+                    quantLow = scale / ApproximationMath.SearchNoncentralityLimit(probArg, shape)
                     ' Same bounds modes and error codes as the gamma case, using the quantile
                     ' values computed just above.
                     boundsMode = CInt(PriorParmsDbl(3))
@@ -1978,6 +1978,7 @@ Friend Module PriorDistributionBuilder
                 ' and the rows after it stay zero. ConstantKeyValue(9) is the same value
                 ' ReadBoundaries stores for an unused entry.
                 If cellValue = ConstantTable2.ConstantKeyValue(9) Then
+                    errorCode = 4
                     errorMessage = StringTable.atpd(533674)
                     Exit Sub
                 End If
