@@ -889,7 +889,7 @@ Module ProbabilityFunctions2
                     Lower = ComputeAbsoluteProbability(Prob, .DFerror)
                 End If
             ElseIf .DFerror > .DFErrorMax Then
-                Upper = ApproximationMath.SolveLowerBound(Alpha)
+                Upper = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Alpha)
                 ' For 0.95 and 3 comparisons this is 1 - 0.025/3, about 0.9917.
                 Lower = ApproximationMath.SolveLowerBound(1.0 - 0.5 * (1.0 - Alpha) / NComp)
             Else
