@@ -113,9 +113,9 @@ Module ProfileSolver
         do5val = CbDmax
         ci = ConstantTable2.ConstantKeyValue(0)
 
-        ' The second guard compares against CbDmax, which never changes. The moving upper bound
-        ' do5val plays no part in it.
-        Do While (Math.Abs(ci) > ConstantTable2.ConstantKeyValue(29) Or ci < ConstantTable2.ConstantKeyValue(5)) And cbdmin < CbDmax
+        ' The second guard compares the lower bound cbdmin against the moving upper bound
+        ' do5val, so the loop ends once the bracket closes.
+        Do While (Math.Abs(ci) > ConstantTable2.ConstantKeyValue(29) Or ci < ConstantTable2.ConstantKeyValue(5)) And cbdmin < do5val
             Cbdav = (cbdmin + do5val) / ConstantTable2.ConstantKeyValue(8)
             RhCa = AlCa * (Rhc15val / Cbdav) ^ ConstantTable2.ConstantKeyValue(8)
             ' Rhcd15 depends on Cbdav, so it is rebuilt on every bisection pass.
