@@ -31,7 +31,11 @@ Module RegistryReader
 
         '// check if registry key opened successfully
         If Not (regKey Is Nothing) Then
-            fld = Trim(CStr(regKey.GetValue(subKey, def)))
+            Try
+                fld = Trim(CStr(regKey.GetValue(subKey, def)))
+            Finally
+                regKey.Close()
+            End Try
         Else
             fld = ""
         End If
