@@ -1340,7 +1340,7 @@ Module ReportLayoutBuilder
         Dim index3 As Integer = baseIndex + ConstantHashValue(2)
         Dim index4 As Integer = baseIndex + ConstantHashValue(12)
         Dim rowText As String = row.ToString()
-        Dim hintText As String = GetString(191490) & index2.ToString() & GetString(191495) & index3.ToString() & GetString(191495) & index4.ToString() & GetString(191495) & lastIndex.ToString() & GetString(191609)
+        Dim hintText As String = GetString(191490) & index2.ToString() & GetString(191495) & index3.ToString() & GetString(191495) & index4.ToString() & GetString(191609)
         Dim caption As String
         ' Rows strictly above ConstantHashValue(7) take the first caption.
         If row > ConstantHashValue(7) Then
