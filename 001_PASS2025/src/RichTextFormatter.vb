@@ -242,7 +242,7 @@ Module RichTextFormatter
                 text = Replace(text, closeTag, "", 1, 1)
             End If
             ' The content is rebuilt so that the next pass no longer sees the tags just taken out.
-            content = box.Text & text
+            content = Replace(Replace(box.Text, StringTable.GetText(2416740), StringTable.GetText(2416731)), StringTable.GetText(2416733), StringTable.GetText(2416731)) & text
             content = Replace(content, StringTable.GetText(2416719), StringTable.GetText(2416706))
         Loop
     End Sub
