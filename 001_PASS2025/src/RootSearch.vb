@@ -49,11 +49,11 @@ InRange:
 
         high = GlobalState.SymHi
 
-        ' The loop runs a fixed number of passes. It leaves early only when both bounds meet and
-        ' one of them already reaches the level.
+        ' The loop runs a fixed number of passes. It leaves early only when both bounds meet or sit
+        ' one apart and one of them already reaches the level.
         For iteration = 1 To ConstantTable2.ConstantHashValue(149)
 
-            If Math.Abs(low - high) <= 0 Then
+            If Math.Abs(low - high) <= 1 Then
 
                 highValue = 1 - Interpolation.Integrate(1, steps, high, 1 - prob)
 
