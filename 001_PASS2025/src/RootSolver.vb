@@ -34,7 +34,7 @@ Module RootSolver
         Case 2
           QE = -ZA - PS2
           ES = ZA - PS2
-          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ES) - ApproximationMath.ComputeTailValue(QE)
+          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ES) + ApproximationMath.ComputeTailValue(QE)
       End Select
     Else
       PS1 = Alpha
