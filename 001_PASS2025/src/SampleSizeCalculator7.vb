@@ -501,7 +501,7 @@ Module SampleSizeCalculator7
 
                 If (CntlDetailProp.NGroups(Im) > ConstantTable2.ConstantHashValue(1)) Then
 
-                    CntlDetailProp.SetLab(ic) = CntlDetailProp.SetLab(ic) & NN.ToString
+                    CntlDetailProp.SetLab(ic) = CntlDetailProp.SetLab(ic) & J.ToString
 
                 End If
 
