@@ -273,7 +273,7 @@ Module SampleSizeCalculator8
                 ' the one-sided cases invert Alpha or its complement directly.
                 Case Else
                     CoxRegLoc.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CoxRegLoc.Alpha / ConstantTable2.ConstantKeyValue(8))
-                    BR = sqp - CoxRegLoc.ZAlpha
+                    BR = Abs(HRTemp - LogHR1) * sqp - CoxRegLoc.ZAlpha
                     CoxRegLoc.PowerTrial = ApproximationMath.ComputeTailValue(BR)
             End Select
 
