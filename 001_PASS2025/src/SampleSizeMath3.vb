@@ -41,8 +41,8 @@ Module SampleSizeMath3
         Dim ClusTorC As Integer
         Dim Dum1, Dum2, Dum3 As Double
         Dim AltDum As Double
-        ' These locals keep the entry values of N1 and N2, so the standard error below uses them,
-        ' not the N1 recomputed just after.
+        ' These locals hold N1 and N2 for the standard error below; they are refreshed after any
+        ' recompute just after.
         Dim N1 As Double = CRM.N1
         Dim N2 As Double = CRM.N2
         Dim NTot As Double
@@ -69,6 +69,8 @@ Module SampleSizeMath3
                         CRM.N = CRM.N1 + CRM.N2
                 End Select
         End Select
+        N1 = CRM.N1
+        N2 = CRM.N2
         ' Cluster inflation factor that grows with cluster size M1 and intracluster correlation
         ' Rho.
         NTot = (CRM.M1 - ConstantTable2.ConstantKeyValue(0)) * CRM.Rho + ConstantTable2.ConstantKeyValue(0)
