@@ -184,7 +184,7 @@ RoundN2:
                     Case 2
                         result.N2 = result.N1 * (ConstantTable2.ConstantKeyValue(10) - n2Factor) / n2Factor
                 End Select
-                result.N2 = NumericHelpers.TruncateToDecimals(result.N2, ConstantTable2.ConstantHashValue(0))
+                result.N2 = Math.Ceiling(result.N2)
                 ' Recomputing on result replaces the target power with the achieved power, Mu1 and
                 ' the no-effect flag for the final design.
                 Call ComputePower(result)
@@ -464,8 +464,8 @@ CheckSize:
         totalN = design.N1 + design.N2
 
         For cat = ConstantTable2.ConstantHashValue(1) To design.NumCats
-            ' Each category probability is pooled, with group 1 weighted by the allocation ratio.
-            weightedProb = sizeRatio * design.P1(cat) + design.P2(cat)
+            ' Each category probability is pooled, with group 2 weighted by the allocation ratio.
+            weightedProb = design.P1(cat) + sizeRatio * design.P2(cat)
             sumSquares = sumSquares + weightedProb ^ ConstantTable2.ConstantKeyValue(51)
         Next cat
         ' The variance term falls as the pooled category mass spreads out over more categories.
