@@ -252,6 +252,7 @@ Public Class SaveSlicesFrm
                 g.DrawString(Numbers, font, Brushes.White, ConstantTable2.ConstantFloatValue(0), ConstantTable2.ConstantFloatValue(0))
             End If
         End Using
+        font.Dispose()
 
     End Sub
 End Class
