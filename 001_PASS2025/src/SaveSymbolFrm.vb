@@ -59,6 +59,7 @@ Public Class SaveSymbolFrm
         For I = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(65)
             GetSymbolPicture(ConstantTable2.ConstantHashValue(0), _symbolSlots(I), GlobalState.PlotSettings.SymbolAnsiSJIS(I))
         Next
+        _selectedSlot = ConstantTable2.ConstantHashValue(1)
         GetSymbolPicture(ConstantTable2.ConstantHashValue(2), _symbolSlots(ConstantTable2.ConstantHashValue(1)), GlobalState.PlotSettings.SymbolAnsiSJIS(ConstantTable2.ConstantHashValue(1)))
 
         ' Runs on Load, so _previewSymbol and _isStandAloneDrawing have to be set before the form
@@ -203,6 +204,7 @@ Public Class SaveSymbolFrm
                                     pbPictureBox.Width - ConstantTable2.ConstantHashValue(1), pbPictureBox.Height - ConstantTable2.ConstantHashValue(1))
             End Using
         End Using
+        pbPictureBox.Invalidate()
     End Sub
 
 #End Region
