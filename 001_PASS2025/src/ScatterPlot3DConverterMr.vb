@@ -142,10 +142,20 @@ Partial Module ScatterPlot3DConverter
         ButtonImages.RestoreOriginalText(S.AxisXFront.Label)
         ButtonImages.RestoreOriginalText(S.AxisYFront.Label)
         ButtonImages.RestoreOriginalText(S.AxisYBack.Label)
+        ButtonImages.RestoreOriginalText(S.AxisZ.Label)
         ButtonImages.RestoreOriginalText(S.Labs.TitleTop1)
         ButtonImages.RestoreOriginalText(S.Labs.TitleTop2)
         ButtonImages.RestoreOriginalText(S.Labs.TitleBottom1)
         ButtonImages.RestoreOriginalText(S.Labs.TitleBottom2)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleLeft1)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleLeft2)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleRight1)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleRight2)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleDepth1)
+        ButtonImages.RestoreOriginalText(S.Labs.TitleDepth2)
+        For j As Integer = 1 To S.Labs.NumComments
+            ButtonImages.RestoreOriginalText(S.Labs.Comments(j))
+        Next
         ButtonImages.RestoreOriginalText(S.Legend.Label)
         ButtonImages.RestoreOriginalText(S.Legend.Label2)
     End Sub
@@ -233,7 +243,7 @@ Partial Module ScatterPlot3DConverter
                         .iX = C
                         .iZ = SubGrp
                         If S.DataLimits.NumPointsPerCurve = 1 Then
-                            .X = (xen - xst) / ConstantTable2.ConstantKeyValue(8)
+                            .X = xst + (xen - xst) / ConstantTable2.ConstantKeyValue(8)
                             rw = CDbl((.X - xst) / (xen - xst))
                         Else
                             ' Points are evenly spaced. For example, xst = 0, xen = 10 and 5
@@ -246,7 +256,7 @@ Partial Module ScatterPlot3DConverter
                         .Y = yst + yen * (Ng - 1) / S.DataLimits.NumGroups + ConstantTable2.ConstantKeyValue(0) / (S.DataLimits.NumSubGroups - SubGrp + 1) * (yst + (yen - yst) * rw ^ pw) / S.DataLimits.NumGroups
                         ' All points of one subgroup share a Z value, evenly spaced from zst to
                         ' zen.
-                        .Z = zst + (SubGrp - 1) * (zen - zst) / (S.DataLimits.NumSubGroups - 1)
+                        .Z = If(S.DataLimits.NumSubGroups = 1, zst, zst + (SubGrp - 1) * (zen - zst) / (S.DataLimits.NumSubGroups - 1))
                     End With
                 Next
                 ' Sized to points + 1 to match the 1-based rows.
