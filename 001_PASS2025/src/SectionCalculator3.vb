@@ -101,7 +101,7 @@ Module SectionCalculator3
         Temp5 = NumericHelpers.RoundHalfAway(C.N1) * C.N2 / ConstantTable2.ConstantKeyValue(10)
         NTemp = Math.Abs(NumericHelpers.RoundHalfAway(Temp5))
         If NTemp < ConstantTable2.ConstantKeyValue(0) Then NTemp = ConstantTable2.ConstantKeyValue(0)
-        Temp = Math.Abs(C.N1 - NTemp)
+        Temp = Math.Abs(NumericHelpers.RoundHalfAway(C.N1) - NTemp)
     End Select
     'Store the sample sizes and clear the previous ones
     C.N1 = NTemp
