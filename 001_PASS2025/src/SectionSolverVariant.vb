@@ -45,7 +45,7 @@ Module SectionSolverVariant
                     Answers(ConstantTable2.ConstantHashValue(24), A.Row) = A.StDev_Y
                 Else
                     ' The routine exits right after, so these values never feed the power step.
-                    A.StDev_Resid = ConstantTable2.ConstantKeyValue(5)
+                    A.StDev_Resid = ConstantTable2.ConstantKeyValue(9)
                     A.StDev_Y = ConstantTable2.ConstantKeyValue(9)
                     Answers(ConstantTable2.ConstantHashValue(25), A.Row) = A.StDev_Resid
                     Answers(ConstantTable2.ConstantHashValue(24), A.Row) = A.StDev_Y
@@ -123,10 +123,10 @@ Module SectionSolverVariant
                         End If
                         Cdf_Low = ApproximationMath.ComputeCharacteristicValue(T_Low, Deg_Free, NonCent)
                         Cdf_High = ApproximationMath.ComputeCharacteristicValue(T_High, Deg_Free, NonCent)
-                        ' Power is the difference of the two returned values, and Beta is its
+                        ' Beta is the difference of the two returned values, and Power is its
                         ' complement.
-                        A.Power_Calc = Cdf_High - Cdf_Low
-                        A.Beta_Calc = ConstantTable2.ConstantKeyValue(0) - A.Power_Calc
+                        A.Beta_Calc = Cdf_High - Cdf_Low
+                        A.Power_Calc = ConstantTable2.ConstantKeyValue(0) - A.Beta_Calc
                 End Select
             Else
                 A.Power_Calc = ConstantTable2.ConstantKeyValue(9)
