@@ -10,9 +10,9 @@ Module Sens1Calculator
     Dim subType As PowerTypes.Sens1SubType
     subType.AltHypo = settings.AltHypo
 
-    ' PopN is ConstantKeyValue(5) here, not the settings.PopN used by InitializeSubType when the
+    ' PopN is settings.PopN here, the same value used by InitializeSubType when the
     ' critical values were found.
-    subType.PopN = ConstantTable2.ConstantKeyValue(5)
+    subType.PopN = settings.PopN
     subType.WhichTest = ConstantTable2.ConstantHashValue(0)
     subType.NumTests = ConstantTable2.ConstantHashValue(0)
     subType.Alpha = params.Alpha
