@@ -43,7 +43,7 @@ Partial Public Class ShapeFrm
                 ' The font list only matters on page 1. Indexes matching no case take the font
                 ' name from ShapeComboBox.
                 Select Case FontListCBox.SelectedIndex
-                    Case 0 To 12, 25
+                    Case 0 To 6, 9 To 12, 25
                         SNDX.Shape.FontName = StringTable.GetString(3600363)
                     Case 7
                         SNDX.Shape.FontName = StringTable.GetString(3600353)
