@@ -76,6 +76,7 @@ Module SigmaPowerCalc
         End If
         detail.Phi0 = ConstantTable2.ConstantKeyValue(5)
         detail.Phi1 = ConstantTable2.ConstantKeyValue(5)
+        detail.Sigma = ConstantTable2.ConstantKeyValue(5)
         varianceSum = ConstantTable2.ConstantKeyValue(5)
         dfDenominator = ConstantTable2.ConstantKeyValue(5)
         lastGroup = detail.G
