@@ -47,8 +47,8 @@ Module OrderPowerCalculator
                     Case 2
                         .N2 = .N1 * (ConstantTable2.ConstantKeyValue(10) - Ratio) / Ratio
                 End Select
-                ' N2 is truncated here and at the final assignment, but rounded up with Ceiling
-                ' during bisection.
+                ' N2 is truncated here, but rounded up with Ceiling during bisection and at the
+                ' final assignment.
                 .N2 = NumericHelpers.TruncateToDecimals(.N2, ConstantTable2.ConstantHashValue(0))
                 CalculateOddsRatioPower(Trial)
                 If .Power >= B.Power Then
@@ -126,7 +126,7 @@ Module OrderPowerCalculator
                     Case 2
                         B.N2 = B.N1 * (ConstantTable2.ConstantKeyValue(10) - Ratio) / Ratio
                 End Select
-                B.N2 = NumericHelpers.TruncateToDecimals(B.N2, ConstantTable2.ConstantHashValue(0))
+                B.N2 = Ceiling(B.N2)
                 CalculateOddsRatioPower(B)
             Else
                 B.N1 = ConstantTable2.ConstantKeyValue(9)
