@@ -332,7 +332,7 @@ Module SimulationMath2
 			' One bound comes from Mean1 and the other from the held lower bound; if that bound
 			' holds the sentinel, Mean1 is mirrored instead. Abs fixes the signs, so EqLower is
 			' never positive and EqUpper never negative in the branch that sets them from Abs.
-			If .Mean1 < ConstantTable2.ConstantKeyValue(5) Then
+			If .Mean1 >= ConstantTable2.ConstantKeyValue(5) Then
 				.EqUpper = .Mean1
 				If .EqLower <> ConstantTable2.ConstantKeyValue(9) Then .EqLower = -System.Math.Abs(.EqLower) Else .EqLower = -System.Math.Abs(.EqUpper)
 			Else
