@@ -46,7 +46,7 @@ Module TrialStateMapper
         A_Arr(ConstantTable2.ConstantHashValue(4), J) = A_P2.P1H1.Ratio
 
         CheckVal = ConstantTable2.ConstantHashValue(2)
-        ParmCode = -1
+        ParmCode = ConstantTable2.ConstantHashValue(1)
         PowerCalculator10.DeriveBoundedValue(CheckVal, ParmCode, A_P2.P1H0.Difference, A_P2.P2, A_P2.P1H0.Value, E)
         ParmCode = ConstantTable2.ConstantHashValue(2)
         CheckVal = ConstantTable2.ConstantHashValue(2)
