@@ -216,7 +216,8 @@ Friend Module SolverHelpers
     End Sub
 
     ''' <summary>
-    ''' Each target is the total scaled by its share over the shares' total slot. Unlike
+    ''' Each target is the total scaled by its share over the shares' total slot, or zero when that
+    ''' slot is zero. Unlike
     ''' DistributeByWeight, result is not reallocated, and only targets and result are written.
     ''' </summary>
     Private Sub DistributeByShare(ByRef count As Integer, ByRef weights() As Double, ByRef shares() As Double, ByRef targets() As Double, ByRef result() As Double)
@@ -225,7 +226,11 @@ Friend Module SolverHelpers
         Dim largest As Double, remainder As Double
 
         For k As Integer = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
-            targets(k) = targets(ConstantTable2.ConstantHashValue(0)) * shares(k) / shares(ConstantTable2.ConstantHashValue(0))
+            If shares(ConstantTable2.ConstantHashValue(0)) <> ConstantTable2.ConstantKeyValue(5) Then
+                targets(k) = targets(ConstantTable2.ConstantHashValue(0)) * shares(k) / shares(ConstantTable2.ConstantHashValue(0))
+            Else
+                targets(k) = ConstantTable2.ConstantKeyValue(5)
+            End If
         Next k
 
         Dim rounded As Double() = New Double(count + ConstantTable2.ConstantHashValue(1) - 1) {}
