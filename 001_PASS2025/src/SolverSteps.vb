@@ -20,6 +20,7 @@ Partial Friend Module SolverSteps
 
     '   Compute Moments
     state.MatrixM(0) = 0
+    state.ValuesU(0) = 0
     For index = 1 To state.CountS
       state.MatrixM(0) = state.MatrixM(0) + state.MatrixM(index)
       state.ValuesU(0) = state.ValuesU(0) + state.ValuesU(index) * state.ValuesU(index) * state.MatrixM(index)
