@@ -164,7 +164,7 @@ Module SolverTrialB
         ' Abs keeps the argument to Sqrt nonnegative.
         If CoxReg.Ks > 0 Then StdErr = Math.Sqrt(Math.Abs(CoxReg.VW / CoxReg.Ks)) Else StdErr = ConstantTable2.ConstantKeyValue(9)
 
-        If (StdErr > 0) And (CoxReg.OR1 <> ConstantTable2.ConstantKeyValue(9)) And (CoxReg.OR0 <> ConstantTable2.ConstantKeyValue(9)) Then
+        If (StdErr > 0) And (CoxReg.RR1 > 0) And (CoxReg.RR0 > 0) Then
             Effect = (LogRatio1 - LogRatio0) / StdErr
         Else
             Effect = ConstantTable2.ConstantKeyValue(9)
