@@ -222,7 +222,7 @@ StartShare:
         shareStep = ConstantTable2.ConstantHashValue(7)
         GoTo AdvanceShare
 NoLogHR1:
-        logHR1 = ConstantTable2.ConstantKeyValue(0)
+        logHR1 = ConstantTable2.ConstantKeyValue(5)
 Covariate:
         ' This is the same weighted mean as in the Cox path. It becomes not a number when K1 + KK2
         ' is zero.
