@@ -115,8 +115,9 @@ Friend Module SpreadSheetHelpers
         Dim width As Single
         Dim text As String = CStr(sheet.RowCount)
         Try
-            Dim measureLabel As New Label
-            width = CInt(measureLabel.CreateGraphics().MeasureString(text, spread.Font).Width + MeasureHelper.ToPixels(4, 0))
+            Using measureLabel As New Label, g As Graphics = measureLabel.CreateGraphics()
+                width = CInt(g.MeasureString(text, spread.Font).Width + MeasureHelper.ToPixels(4, 0))
+            End Using
         Catch ex As Exception
             width = MeasureHelper.ToPixels(ConstantTable2.ConstantHashValue(88) + ConstantTable2.ConstantHashValue(6) * Len(text), 0)
         End Try
@@ -383,10 +384,10 @@ Public Class MyExtendSelectionLeft
             ' Scrolling is skipped when the active column is the last column and the new column is
             ' 0.
             If view.ActiveColumnIndex <> view.ColumnCount - 1 Then
-                spr.ShowColumn(spr.GetActiveColumnViewportIndex, newCol, HorizontalPosition.Right)
+                spr.ShowColumn(spr.GetActiveColumnViewportIndex, newCol, HorizontalPosition.Left)
             Else
                 If newCol <> 0 Then
-                    spr.ShowColumn(spr.GetActiveColumnViewportIndex, newCol, HorizontalPosition.Right)
+                    spr.ShowColumn(spr.GetActiveColumnViewportIndex, newCol, HorizontalPosition.Left)
                 End If
             End If
         End If
