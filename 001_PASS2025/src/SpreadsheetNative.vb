@@ -223,7 +223,9 @@ Partial Friend Module SpreadsheetNative
 
         Try
             ' CInt rounds the measured width to a whole number before it is stored in the Single.
-            width = CInt(sheetForm.CreateGraphics().MeasureString(rowText, sheetForm.SpreadControl.Font).Width + ConstantTable2.ConstantFloatValue(29))
+            Using g As System.Drawing.Graphics = sheetForm.CreateGraphics()
+                width = CInt(g.MeasureString(rowText, sheetForm.SpreadControl.Font).Width + ConstantTable2.ConstantFloatValue(29))
+            End Using
         Catch ex As Exception
             ' If measuring throws, the fallback width grows linearly with the number of digits.
             width = MeasureHelper.ScaleWidth(ConstantTable2.ConstantHashValue(88) + ConstantTable2.ConstantHashValue(6) * Len(rowText), ConstantTable2.ConstantHashValue(0))
