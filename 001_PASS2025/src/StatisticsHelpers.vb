@@ -933,11 +933,11 @@ Partial Friend Module StatisticsHelpers
             OneMinusW = ConstantTable2.ConstantKeyValue(0) + WStat
         End If
         WStat = ConstantTable2.ConstantKeyValue(0) - OneMinusW
-        ' For this size PValue comes from a closed form in sin(sqrt(|W|)) and the function
+        ' For this size PValue comes from a closed form in asin(sqrt(|W|)) and the function
         ' returns. ZValue is not set.
         If N = ConstantTable2.ConstantHashValue(12) Then
             Status = ConstantTable2.ConstantHashValue(0)
-            PValue = ConstantTable2.ConstantKeyValue(1109) * (Math.Sin(Math.Sqrt(Math.Abs(WStat))) - ConstantTable2.ConstantKeyValue(1110))
+            PValue = ConstantTable2.ConstantKeyValue(1109) * (Math.Asin(Math.Sqrt(Math.Abs(WStat))) - ConstantTable2.ConstantKeyValue(1110))
             Exit Sub
         End If
         ' Log is taken only for positive OneMinusW. Otherwise LogW falls back to
