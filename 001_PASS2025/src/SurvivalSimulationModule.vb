@@ -656,7 +656,7 @@ Module SurvivalSimulationModule
                         m3.HazardColVals(J) = (-Math.Log(1 - 0.5) / ColFlag(1).X(J))
                     Next J
                 Else
-                    m3.HazardVal = a(1, L)
+                    m3.HazardVal = (-Math.Log(1 - 0.5) / a(1, L))
                     For J = 1 To UBd
                         m3.HazardColVals(J) = (-Math.Log(1 - 0.5) / a(1, L))
                     Next J
@@ -680,7 +680,7 @@ Module SurvivalSimulationModule
                         m3.HazardColVals(J) = (-Math.Log(1 - ColFlag(1).X(J)))
                     Next J
                 Else
-                    m3.HazardVal = a(1, L)
+                    m3.HazardVal = (-Math.Log(1 - a(1, L)) / HVal)
                     For J = 1 To UBd
                         m3.HazardColVals(J) = (-Math.Log(1 - a(1, L)) / HVal)
                     Next J
