@@ -97,11 +97,13 @@ Partial Public Class SurviveFrm
                 End If
                 ' The hazard ratio is the second group over the first, so rates 0.2 and 0.1 give
                 ' 2. The FirstAmount > lower bound term keeps the divisor off that bound.
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
                 ' The failure ratio is also second over first, so 0.45 and 0.3 give 1.5.
                 ' ThirdAmount is the divisor and is held above the lower bound.
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(ThirdAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(SeventhAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (ThirdAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     FailureRatio = SeventhAmount / ThirdAmount
                 End If
@@ -132,9 +134,11 @@ Partial Public Class SurviveFrm
                         If FifthAmount <> ConstantTable2.ConstantKeyValue(5) Then EighthAmount = -Math.Log(ConstantTable2.ConstantKeyValue(11)) / FifthAmount
                     End If
                 End If
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(ThirdAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(SeventhAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (ThirdAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     FailureRatio = SeventhAmount / ThirdAmount
                 End If
@@ -161,9 +165,11 @@ Partial Public Class SurviveFrm
                         If FifthAmount <> ConstantTable2.ConstantKeyValue(5) Then EighthAmount = -Math.Log(ConstantTable2.ConstantKeyValue(11)) / FifthAmount
                     End If
                 End If
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(ThirdAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(SeventhAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (ThirdAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     FailureRatio = SeventhAmount / ThirdAmount
                 End If
@@ -188,9 +194,11 @@ Partial Public Class SurviveFrm
                         SeventhAmount = ConstantTable2.ConstantKeyValue(0) - SixthAmount
                     End If
                 End If
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(ThirdAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(SeventhAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (ThirdAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     FailureRatio = SeventhAmount / ThirdAmount
                 End If
@@ -206,6 +214,7 @@ Partial Public Class SurviveFrm
                 End If
                 ' HazardRatio is an input in this case and is not recomputed. Only FailureRatio is
                 ' derived at the end.
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 SecondAmount = ConstantTable2.ConstantKeyValue(9)
                 ThirdAmount = ConstantTable2.ConstantKeyValue(9)
                 FourthAmount = ConstantTable2.ConstantKeyValue(9)
@@ -257,6 +266,7 @@ Partial Public Class SurviveFrm
                         SeventhAmount = ConstantTable2.ConstantKeyValue(0) - SixthAmount
                     End If
                 End If
+                FailureRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(ThirdAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(SeventhAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (ThirdAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     FailureRatio = SeventhAmount / ThirdAmount
                 End If
@@ -292,6 +302,7 @@ Partial Public Class SurviveFrm
                         If FifthAmount <> ConstantTable2.ConstantKeyValue(5) Then EighthAmount = -Math.Log(ConstantTable2.ConstantKeyValue(11)) / FifthAmount
                     End If
                 End If
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
@@ -324,6 +335,7 @@ Partial Public Class SurviveFrm
                         If FifthAmount <> ConstantTable2.ConstantKeyValue(5) Then EighthAmount = -Math.Log(ConstantTable2.ConstantKeyValue(11)) / FifthAmount
                     End If
                 End If
+                HazardRatio = ConstantTable2.ConstantKeyValue(9)
                 If (If(FirstAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(FifthAmount = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (FirstAmount > ConstantTable2.ConstantKeyValue(5)) Then
                     HazardRatio = FifthAmount / FirstAmount
                 End If
