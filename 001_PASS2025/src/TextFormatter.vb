@@ -69,7 +69,7 @@ Partial Module TextFormatter
         findLen = Len(find)
         ' start moves past the inserted replacement, so text inside a replacement is never
         ' rescanned and a replacement containing find still ends the loop.
-        Do While pos > ConstantTable2.ConstantHashValue(0) And Not (start > Len(s) - findLen + ConstantTable2.ConstantHashValue(1))
+        Do While findLen > ConstantTable2.ConstantHashValue(0) And pos > ConstantTable2.ConstantHashValue(0) And Not (start > Len(s) - findLen + ConstantTable2.ConstantHashValue(1))
             s = Left(s, pos - ConstantTable2.ConstantHashValue(1)) & replacement & Right(s, Len(s) - pos - findLen + ConstantTable2.ConstantHashValue(1))
             start = pos + replLen
             pos = InStr(start, s, find, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
@@ -113,7 +113,7 @@ Partial Module TextFormatter
         End If
         pos = InStr(text, find, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
         Do While pos > ConstantTable2.ConstantHashValue(0)
-            text = Left(text, pos - ConstantTable2.ConstantHashValue(1)) & Right(text, Len(text) - pos)
+            text = Left(text, pos - ConstantTable2.ConstantHashValue(1)) & Right(text, Len(text) - pos - NumericHelpers.MaxInt(Len(find), ConstantTable2.ConstantHashValue(1)) + ConstantTable2.ConstantHashValue(1))
             pos = InStr(text, find, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
         Loop
     End Sub
