@@ -20,7 +20,9 @@ Partial Public Class TickmarksFrm
         Dim DrawingBox As New Bitmap(TickPreviewBox.Width, TickPreviewBox.Height)
         PlotDrawingHelpers.ApplyTickmarkSettings(FirstTimeHere, theChartIndex, TickStruct)
         ButtonImages.DrawTickmarks(AxisNumber, TickPreviewBox.Width, TickPreviewBox.Height, LineGroups, TickStruct, DrawingBox)
+        Dim OldImage As Image = TickPreviewBox.Image
         TickPreviewBox.Image = DrawingBox
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
 
     Private Sub ApplyTickMarksFormClosing(ByVal sender As Object, ByVal myevent As System.ComponentModel.CancelEventArgs)
