@@ -36,7 +36,9 @@ Partial Public Class TickmarksFrm2
 
         ChartRenderer.DrawTickmarks(_tickmarkIndex, Me.PreviewBox.Width, Me.PreviewBox.Height, _lineGroups, _tickmark, B)
         PlotStyleSetters.ApplyTickmarks(GraphFill, _quality, _tickmark)
+        Dim OldImage As Image = Me.PreviewBox.Image
         Me.PreviewBox.Image = B
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
     Private Sub ButtonNC5_Click(sender As System.Object, e As System.EventArgs)
         Dim B As Integer
