@@ -23,12 +23,16 @@ Module ToolTipPainter
         Dim index As Integer
         ' Width and height are reduced by 1 because DrawRectangle draws one pixel past them.
         ' Without this, the right and bottom edges would fall outside the bounds.
-        e.Graphics.DrawRectangle(New Pen(BorderColor), New Rectangle(bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1))
+        Using borderPen As New Pen(BorderColor)
+            e.Graphics.DrawRectangle(borderPen, New Rectangle(bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1))
+        End Using
         With CurrentFormat
             ' Runs are 1-based and drawn at their stored X and Y positions.
             For index = 1 To .RunCount
                 With .Runs(index)
-                    e.Graphics.DrawString(.Text, .RunFont, New SolidBrush(.ForeColor), .X, .Y)
+                    Using runBrush As New SolidBrush(.ForeColor)
+                        e.Graphics.DrawString(.Text, .RunFont, runBrush, .X, .Y)
+                    End Using
                 End With
             Next
         End With
