@@ -16,9 +16,9 @@ Friend Module ToolbarBuilder2
                 FileName = StringTable.GetString(1111764)
                 nDialogFields = 708
                 ' ReDim without Preserve allocates a fresh array, so every slot starts as Nothing
-                ' and only the indices assigned below carry text. The bounds are inclusive:
-                ' nDialogFields = 708 gives 709 slots, 0 through 708.
-                ReDim DialogFields(0 To nDialogFields)
+                ' and only the indices assigned below carry text. The bounds are inclusive and
+                ' reach the highest index assigned below, 0 through 1880.
+                ReDim DialogFields(0 To 1880)
 
                 DFncs.SetPageVisibility(353, 160, True)
 
@@ -125,7 +125,7 @@ Friend Module ToolbarBuilder2
                 ' Case 2651 keeps the same file name and field count as 2650.
                 FileName = StringTable.GetString(1111764)
                 nDialogFields = 708
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 1880)
 
                 DFncs.SetPageVisibility(353, 160, True)
 
@@ -225,7 +225,7 @@ Friend Module ToolbarBuilder2
             Case 2652
                 FileName = StringTable.GetString(1137730)
                 nDialogFields = 32
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 213)
 
                 DFncs.SetPageVisibility(748, 98, True)
 
@@ -313,7 +313,7 @@ Friend Module ToolbarBuilder2
             Case 2653
                 FileName = StringTable.GetString(1111764)
                 nDialogFields = 158
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 674)
 
                 ' PageHeight feeds both SetPageLayout and the popup at field 8, so the two stay in
                 ' step when the value changes.
@@ -492,7 +492,7 @@ Friend Module ToolbarBuilder2
                 ' Cases 2655 to 2658 share this file name and a field count of 298.
                 FileName = StringTable.GetString(1206300)
                 nDialogFields = 298
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 631)
 
                 DFncs.SetPageVisibility(507, 160, True)
 
@@ -566,7 +566,7 @@ Friend Module ToolbarBuilder2
             Case 2656
                 FileName = StringTable.GetString(1206300)
                 nDialogFields = 298
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 634)
 
                 DFncs.SetPageVisibility(1850, 160, True)
 
@@ -649,7 +649,7 @@ Friend Module ToolbarBuilder2
             Case 2657
                 FileName = StringTable.GetString(1206300)
                 nDialogFields = 298
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 810)
 
                 DFncs.SetPageVisibility(1850, 160, True)
 
@@ -744,7 +744,7 @@ Friend Module ToolbarBuilder2
             Case 2658
                 FileName = StringTable.GetString(1206300)
                 nDialogFields = 298
-                ReDim DialogFields(0 To nDialogFields)
+                ReDim DialogFields(0 To 329)
 
                 DFncs.SetPageVisibility(1850, 160, True)
 
