@@ -32,16 +32,16 @@ Module TrialCalculations
       P2 = PP.P2
       ' N is the cluster ratio K1/K2, e.g. K1 10 and K2 20 give 0.5.
       N = KK1 / KK2
-      ' R weights P1 by 1 and P2 by N, e.g. P1 0.3, P2 0.2, N 0.5 give (0.3 + 0.1) / 1.5, about
-      ' 0.267.
-      R = (P1 + N * P2) / (1 + N)
+      ' R weights P1 by N and P2 by 1, e.g. P1 0.3, P2 0.2, N 0.5 give (0.15 + 0.2) / 1.5, about
+      ' 0.233.
+      R = (N * P1 + P2) / (1 + N)
       ' Design effect 1 + (M1 - 1) * ICC, e.g. M1 20 and ICC 0.05 give 1.95.
       WPrime = 1 + (M1 - 1) * ICC
       ' Abs keeps each Sqrt argument non-negative so it cannot return NaN.
       SumU2 = Abs(P1 - P2) * Sqrt(Abs(M1 * KK2) / WPrime)
       RPrime = Z1mAlphaOver2 * Sqrt(Abs((1 + 1 / N) * R * (1 - R)))
       DeltaPrime = SumU2 - RPrime
-      SPrime = Sqrt(Abs(P1 * (1 - P1) + P2 * (1 - P2) / N))
+      SPrime = Sqrt(Abs(P1 * (1 - P1) / N + P2 * (1 - P2)))
 
       ' SPrime is zero only when both proportions sit at 0 or 1; power is then reported as 0
       ' instead of dividing by zero.
