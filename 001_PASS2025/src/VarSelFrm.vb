@@ -97,6 +97,7 @@ Partial Public Class VarSelFrm
         ' If CodeFlag is not positive, the dialog is never shown and SelectiveVars is left
         ' unchanged.
         If mDiaSD.CodeFlag <= 0 Then
+            mDiaSD.Dispose()
             Exit Sub
         End If
 
@@ -113,6 +114,7 @@ Partial Public Class VarSelFrm
         Dim mDiaSD As New VarSelFrm(SelectiveVars, MultiVarsFlag, DefaultVars, DefaultColor, FormRegistry.AppState.atvw)
         WindowHelpers.PositionFormRelativeTo(1, objPanelFrm, mDiaSD)
         If mDiaSD.CodeFlag <= 0 Then
+            mDiaSD.Dispose()
             Exit Sub
         End If
 
