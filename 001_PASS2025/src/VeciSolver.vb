@@ -32,7 +32,7 @@ Module VeciSolver
 
         ' UseR picks the rounding rule. 0 rounds each size on its own. 1 treats N2 as a multiplier
         ' of rounded N1. 2 takes a share of rounded N1 as the first group and the rest of
-        ' unrounded N1 as the second. Any other value leaves both locals at their default of 0.
+        ' rounded N1 as the second. Any other value leaves both locals at their default of 0.
         Select Case RoundType
             Case 0
                 NewN1 = NumericHelpers.RoundHalfAway(g.N1)
@@ -57,7 +57,7 @@ Module VeciSolver
                 If NewN1 < ConstantTable2.ConstantKeyValue(0) Then
                     NewN1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                NewN2 = Math.Abs(g.N1 - NewN1)
+                NewN2 = Math.Abs(NumericHelpers.RoundHalfAway(g.N1) - NewN1)
         End Select
 
         g.N1 = NewN1
