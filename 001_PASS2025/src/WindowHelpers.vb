@@ -215,7 +215,7 @@ Module WindowHelpers
         If (ListBoxName.Items.Count = NewIndex) Or (NewIndex < 0) Then Exit Function 'Në rast se Index del jashtë range
 
         t = CStr(ListBoxName.Items(offSet))
-        ListBoxName.Items.Remove(t)
+        ListBoxName.Items.RemoveAt(offSet)
         ListBoxName.Items.Insert(NewIndex, t)
         ListBoxName.SelectedIndex = NewIndex
     End Function
@@ -308,7 +308,7 @@ Module WindowHelpers
 
             ' Use font style regular if available, bold if available,
             ' or italic if available.
-            Dim f As Font
+            Dim f As Font = Nothing
             If fam.IsStyleAvailable(FontStyle.Regular) Then
                 f = New Font(fam, spNC.Font.Size, FontStyle.Regular)
             ElseIf fam.IsStyleAvailable(FontStyle.Bold) Then
@@ -318,7 +318,10 @@ Module WindowHelpers
             End If
             ' Only the family name is stored, and DrawFontItem builds the font again from that
             ' name.
-            CType(spNC, ComboBox).Items.Add(f.FontFamily.Name)
+            If f IsNot Nothing Then
+                CType(spNC, ComboBox).Items.Add(f.FontFamily.Name)
+                f.Dispose()
+            End If
         Next I
 
         ' custom draw event
@@ -339,6 +342,7 @@ Module WindowHelpers
 
         ' trick: in Designer set IntegralHeight=false or you have a problem
         ' on every skipped item on the list
+        If e.Index < 0 Then Exit Sub
         Dim b As Brush = Nothing
         ' The Finally block disposes the brush even when DrawString throws.
         Try
@@ -349,7 +353,9 @@ Module WindowHelpers
             st = CType(sender, ComboBox).Items(e.Index).ToString
 
             ' paint text in new font
-            e.Graphics.DrawString(st, New Font(st, CType(sender, ComboBox).Font.Size), b, e.Bounds)
+            Using itemFont As New Font(st, CType(sender, ComboBox).Font.Size)
+                e.Graphics.DrawString(st, itemFont, b, e.Bounds)
+            End Using
 
         Finally
             If b IsNot Nothing Then b.Dispose()
