@@ -133,8 +133,8 @@ ModeTwo:
             isKnown = 1
         End If
         If isKnown = 0 Then
-            ' p2 is ByRef, so the caller's p2 field also becomes the sentinel here.
-            p2 = ConstantTable2.ConstantKeyValue(9)
+            ' ratio is ByRef, so the caller's ratio field becomes the sentinel here.
+            ratio = ConstantTable2.ConstantKeyValue(9)
             Return
         End If
         If kind <> ConstantTable2.ConstantHashValue(2) Then GoTo Done
