@@ -891,7 +891,7 @@ L8:
         Else
             stdErr = ConstantTable2.ConstantKeyValue(9)
         End If
-        If stdErr > ConstantTable2.ConstantKeyValue(5) And If(cox.OR1 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(cox.OR0 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
+        If stdErr > ConstantTable2.ConstantKeyValue(5) And If(cox.RR1 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(cox.RR0 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
             effect = (logRatio1 - logRatio0) / stdErr
         Else
             effect = ConstantTable2.ConstantKeyValue(9)
