@@ -275,9 +275,11 @@ Public Class TextBoxWatermarkNC
     End Sub
 
     Private Sub Watermark_Toggle()
-        ' An empty hint leaves the current UserPaint setting untouched, so whatever state was last
-        ' set stays in force.
-        If _watermarkText = "" Then Exit Sub
+        ' An empty hint turns UserPaint off, so the native text box draws its own text.
+        If _watermarkText = "" Then
+            DisableWaterMark()
+            Exit Sub
+        End If
 
         If (Me.Text.Length <= 0) Then
             ' The hint shows when the box is empty, unless it has focus and WatermarkHideOnFocus
@@ -324,9 +326,11 @@ Public Class TextBoxWatermarkNC
 
         ' The x position is InteriorMarginLeft plus horizontal padding minus one. For example,
         ' margin 4 and padding 0 give x 3. The y position is the vertical padding, 1 by default.
-        e.Graphics.DrawString(_watermarkText, wmFont, _
-        New System.Drawing.SolidBrush(_watermarkColor), New System.Drawing.Point( _
-        InteriorMarginLeft + _watermarkHorizontalPadding - 1, _watermarkVerticalPadding))
+        Using wmBrush As New System.Drawing.SolidBrush(_watermarkColor)
+            e.Graphics.DrawString(_watermarkText, wmFont, _
+            wmBrush, New System.Drawing.Point( _
+            InteriorMarginLeft + _watermarkHorizontalPadding - 1, _watermarkVerticalPadding))
+        End Using
 
         ' The hint is drawn first. The base call then raises Paint, so any Paint handlers draw
         ' over the hint.
