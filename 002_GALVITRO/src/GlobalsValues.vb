@@ -12,8 +12,17 @@ Public Module GlobalsValues
     ''' DPI is read once, when the module is first used, from a throwaway label; later display
     ''' setting changes are not picked up.
     ''' </summary>
-    Dim CurrentDPIx As Single = Lab.CreateGraphics.DpiX
-    Dim CurrentDPIy As Single = Lab.CreateGraphics.DpiY
+    Dim CurrentDPIx As Single = ReadDpi(True)
+    Dim CurrentDPIy As Single = ReadDpi(False)
+
+    Private Function ReadDpi(IsX As Boolean) As Single
+        Dim Dpi As Single
+        Using G As Graphics = Lab.CreateGraphics
+            Dpi = If(IsX, G.DpiX, G.DpiY)
+        End Using
+        If Not IsX Then Lab.Dispose()
+        Return Dpi
+    End Function
 
     ' Scaling: calculate the scale factor to use.
     Const AdjustWidth As Double = 1.03
