@@ -34,6 +34,7 @@ Public Class HeadingUnderlineAlternate
             aPen = New Pen(Color.LightGray)
         End If
         pe.Graphics.DrawLine(aPen, 0, L + 2, Me.Width, L + 2)
+        aPen.Dispose()
         ' Height follows the measured caption on every paint, so the control ends one pixel below
         ' the line.
         Me.Height = L + 3
