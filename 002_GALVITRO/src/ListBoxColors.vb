@@ -130,15 +130,21 @@ Public Class ListBoxColors
 
             Dim selBrush As Color = System.Drawing.SystemColors.Highlight
             ' sender is typed Object, so BackColor is resolved by late binding at run time.
-            e.Graphics.FillRectangle(New SolidBrush(sender.backcolor), r) ' handles greys etc, is the backcolor, sender is this
+            Using backBrush As New SolidBrush(sender.backcolor)
+                e.Graphics.FillRectangle(backBrush, r) ' handles greys etc, is the backcolor, sender is this
+            End Using
 
             Dim lbBrush As SolidBrush
             If (e.State And DrawItemState.Selected) Then
-                e.Graphics.FillRectangle(New SolidBrush(selBrush), e.Bounds)
+                Using selFill As New SolidBrush(selBrush)
+                    e.Graphics.FillRectangle(selFill, e.Bounds)
+                End Using
                 e.DrawFocusRectangle()
                 lbBrush = New SolidBrush(System.Drawing.SystemColors.HighlightText)
             Else
-                e.Graphics.FillRectangle(New SolidBrush(sender.BackColor), e.Bounds)
+                Using rowFill As New SolidBrush(sender.BackColor)
+                    e.Graphics.FillRectangle(rowFill, e.Bounds)
+                End Using
                 lbBrush = New SolidBrush(sender.forecolor)
             End If
 
@@ -152,6 +158,8 @@ Public Class ListBoxColors
             e.Graphics.DrawRectangle(Pens.Black, r)
             ' The name starts a scaled 10 pixels past the swatch width.
             e.Graphics.DrawString(color_name, sender.font, lbBrush, WidthOfColorBar + GlobalsValues.ScaleValueX(10), r.Y - 0)
+            lbBrush.Dispose()
+            brush.Dispose()
 
         Catch ex As Exception
             'something else
