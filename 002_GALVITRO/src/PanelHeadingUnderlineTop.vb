@@ -58,6 +58,7 @@ Public Class PanelHeadingUnderlineTop
     End If
     ' The line uses unscaled pixels, while DisplayRectangle offsets by the scaled height.
     pe.Graphics.DrawLine(pen, 0, Label.Height + 2, Me.Width, Label.Height + 2)
+    pen.Dispose()
 
   End Sub
   ' create a new displayrectangle based on the label height but don't change the winformdesigner
