@@ -92,11 +92,11 @@ Public Class PopupWindowHelper
                         tm.Enabled = False
                     End If
                     If AnimateUpward Then
-                        ' Growing upward keeps the bottom edge at the control's top, so the top
-                        ' edge climbs as the height grows.
+                        ' Growing upward keeps the bottom edge where the computed position puts
+                        ' it, so the top edge climbs as the height grows.
                         m_popup.SetBounds( _
                          PopupLocation.X, _
-                         ParentCtrlLocation.Y - currentheight - m_control.Height, _
+                         PopupLocation.Y + FinalHeight - currentheight, _
                          m_popup.Size.Width, _
                          currentheight)
                     Else
@@ -138,7 +138,7 @@ Public Class PopupWindowHelper
                     ' message then gets through, so the owner finally paints as inactive.
                     ClosePopup()
                     Try
-                        PostMessage(Me.Handle, WM_NCACTIVATE, 0, IntPtr.Zero)
+                        PostMessage(m.HWnd, WM_NCACTIVATE, 0, IntPtr.Zero)
                     Catch ex As DllNotFoundException
                     End Try
                 End If
@@ -155,6 +155,7 @@ Public Class PopupWindowHelper
             m_popup.Close()
             Application.RemoveMessageFilter(filter)
             m_owner.Activate()
+            Me.ReleaseHandle()
             ' The fields are cleared below, so the event gets the form from this local.
             Dim closedPopup As Form = m_popup
             m_popup = Nothing
