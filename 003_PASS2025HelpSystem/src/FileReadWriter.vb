@@ -240,6 +240,7 @@ Class FileReadWriter
         'NOTE: we assume the fixed lengths string (or the the default string length of 1 if Len(Value)=0
         Dim myLen As Integer
         myLen = Len(Value)
+        If myLen = 0 Then myLen = 1
         Value = New String(BinaryReader.ReadChars(myLen))
 
     End Sub
@@ -334,7 +335,7 @@ Class FileReadWriter
             Struct = BinaryFormatter.Deserialize(BinaryFileStream)
         Catch ex As Exception
             FileClose()
-            Err.Raise(Err.Number)
+            Throw
         End Try
     End Sub
     Friend Sub FilePutObject(ByRef Struct As Object)
