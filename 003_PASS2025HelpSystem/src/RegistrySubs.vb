@@ -24,7 +24,9 @@ Module RegistrySubs
         ' A missing key returns "", not Default; Default comes back only when the key exists but
         ' the value does not.
         If RegKey IsNot Nothing Then
-            Return Trim(CStr(RegKey.GetValue(ItemName, [Default])))
+            Using RegKey
+                Return Trim(CStr(RegKey.GetValue(ItemName, [Default])))
+            End Using
         Else
             Return ""
         End If
