@@ -67,8 +67,10 @@ Friend Module Subs
         GloScreenResolution.ProgrammedDPIx = 120 'this sets the dpi used to originate controls and scale the initial drawings of the items in our app
         GloScreenResolution.ProgrammedDPIy = 120
         'Determine what the actual resolution is of this desktop
-        GloScreenResolution.CurrentDPIx = HelpDisplayFrm.CreateGraphics().DpiX
-        GloScreenResolution.CurrentDPIy = HelpDisplayFrm.CreateGraphics().DpiY
+        Using G As Graphics = HelpDisplayFrm.CreateGraphics()
+            GloScreenResolution.CurrentDPIx = G.DpiX
+            GloScreenResolution.CurrentDPIy = G.DpiY
+        End Using
         'Determine the difference between the programmed resolution and the desktop resolution (see comment above)
         GloScreenResolution.DPIxRatio = GloScreenResolution.CurrentDPIx / GloScreenResolution.ProgrammedDPIx
         GloScreenResolution.DPIyRatio = GloScreenResolution.CurrentDPIy / GloScreenResolution.ProgrammedDPIy
@@ -288,12 +290,12 @@ Friend Module Subs
 
         If GloScreenResolution.Zoom <> 1 Then
             For Each C In Container.Controls
+                'If this contains additional controls, recursively call this function
+                If IsContainerControl(C) Then ScaleControlFonts(C)
                 'If its not a Panel - this avoid and error if windows add panels to a form that does not have set containers
                 If Not TypeOf (C) Is Panel Then
                     C.Font = ScaleFontByZoom(C.Font)
                 End If
-                'If this contains additional controls, recursively call this function
-                If IsContainerControl(C) Then ScaleControlFonts(C)
             Next C
         End If
     End Sub
@@ -350,8 +352,8 @@ Friend Module Subs
         Dim i As Integer
         Dim WinRight As Integer
         Dim WinBottom As Integer
-        Dim WinLeft As Integer
-        Dim WinTop As Integer
+        Dim WinLeft As Integer = Integer.MaxValue
+        Dim WinTop As Integer = Integer.MaxValue
         'Get the screens info
         Dim NumberOfScreens As Integer
         Dim iMaxFit As Integer
@@ -413,6 +415,8 @@ Friend Module Subs
                 If ScreenRect(i).Bottom > WinBottom Then WinBottom = ScreenRect(i).Bottom
             End If
         Next i
+        If WinLeft = Integer.MaxValue Then WinLeft = 0
+        If WinTop = Integer.MaxValue Then WinTop = 0
         'If the window is too far right or bottom, move it within the maximum extremities
         If (Left + Width) > WinRight Then Left = WinRight - Width
         If (Top + Height) > WinBottom Then Top = WinBottom - Height
