@@ -182,9 +182,9 @@ Module PowerMath2
                     Size = Value
                 End If
             Case 2
-                ' Here the missing mark goes to Base, not to Value.
+                ' Here the missing mark goes to the output, Value.
                 If Base = ConstantTable2.ConstantKeyValue(9) Or Size = ConstantTable2.ConstantKeyValue(9) Then
-                    Base = ConstantTable2.ConstantKeyValue(9)
+                    Value = ConstantTable2.ConstantKeyValue(9)
                     Return
                 End If
                 If Parm = ConstantTable2.ConstantHashValue(2) Then
