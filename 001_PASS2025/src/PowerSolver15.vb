@@ -276,10 +276,9 @@ Module PowerSolver15
                                         (calc.P2 - root2) / (root2 * (1 - root2))
                                     ccFactor = 0
                             End Select
-                            ' This sits inside the Case Else branch, so it scales seNull for every
-                            ' test index from 5 upward whenever WhichTest is 6. With n1 + n2 = 100
-                            ' the factor is sqrt(100/99), about 1.005.
-                            If options.WhichTest = 6 Then seNull *= Math.Sqrt(Math.Abs((n1 + n2) / (n1 + n2 - 1)))
+                            ' Test 6 scales seNull by sqrt(N / (N - 1)). With n1 + n2 = 100 the
+                            ' factor is sqrt(100/99), about 1.005.
+                            If testIndex = 6 Then seNull *= Math.Sqrt(Math.Abs((n1 + n2) / (n1 + n2 - 1)))
                     End Select
 
                     Select Case CInt(options.AltHypo)
