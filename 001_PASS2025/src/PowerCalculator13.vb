@@ -427,10 +427,9 @@ Module PowerCalculator13
                                     DEE = 0
                             End Select
 
-                            ' Scales G by sqrt(N / (N - 1)) when the selected test is
-                            ' ConstantHashValue(8). With N = 100 the factor is sqrt(100/99), about
-                            ' 1.005.
-                            If P.WhichTest = ConstantTable2.ConstantHashValue(8) Then
+                            ' Scales G by sqrt(N / (N - 1)) for test ConstantHashValue(8). With
+                            ' N = 100 the factor is sqrt(100/99), about 1.005.
+                            If Ia = ConstantTable2.ConstantHashValue(8) Then
                                 G *= Sqrt(Abs((N1 + N2) / (N1 + N2 - 1)))
                             End If
 
@@ -956,7 +955,7 @@ Module PowerCalculator13
                                     DEE = 0
                             End Select
 
-                            If P.WhichTest = ConstantTable2.ConstantHashValue(8) Then
+                            If Ia = ConstantTable2.ConstantHashValue(8) Then
                                 GU *= Sqrt(Abs((N1 + N2) / (N1 + N2 - 1)))
                                 GL *= Sqrt(Abs((N1 + N2) / (N1 + N2 - 1)))
                             End If
