@@ -552,9 +552,9 @@ L0:
 
                         ss.SetLab(imin) = slab(isp + ConstantTable2.ConstantHashValue(1))
 
-                        ' Unlike the multiple-group routine, every member of a multi-group set
-                        ' gets the same suffix, jc, rather than its own position.
-                        If ss.NGroups(ip) > ConstantTable2.ConstantHashValue(1) Then ss.SetLab(imin) &= jc.ToString
+                        ' As in the multiple-group routine, every member of a multi-group set
+                        ' gets its own position as its suffix.
+                        If ss.NGroups(ip) > ConstantTable2.ConstantHashValue(1) Then ss.SetLab(imin) &= ig.ToString
 
                         ss.Gcnt(imin) = ss.NGroups(ip)
 
