@@ -540,9 +540,9 @@ Module PowerCalculations8
                             cd.NSi(ConstantTable2.ConstantHashValue(0)) = cd.NSi(ConstantTable2.ConstantHashValue(0)) + cd.NSi(trialIndex)
                             cd.SetLab(trialIndex) = Txt(N1 + ConstantTable2.ConstantHashValue(1))
                             If cd.NGroups(setIndex) > ConstantTable2.ConstantHashValue(1) Then
-                                ' Here every group of a multi-group set gets psigroup as its
-                                ' suffix, not its position j.
-                                cd.SetLab(trialIndex) = cd.SetLab(trialIndex) & psigroup.ToString
+                                ' Every group of a multi-group set gets its position j as its
+                                ' suffix.
+                                cd.SetLab(trialIndex) = cd.SetLab(trialIndex) & j.ToString
                             End If
                             cd.Gcnt(trialIndex) = cd.NGroups(setIndex)
                             j = j + ConstantTable2.ConstantHashValue(1)
