@@ -1207,6 +1207,9 @@ L7:
             ' Rounding the upper end up keeps the reported N on the side that reached the target.
             ' Power is recomputed on data so its outputs match that N.
             data.N = Math.Ceiling(highN)
+            If props.CalcApproxPower = 0 Then
+                ComputeCriticalValue(fixedCount, data, props)
+            End If
             ComputePower(fixedCount, data, props)
             Exit Sub
         End If
