@@ -156,8 +156,8 @@ Module Calculations
                 ' also checked on its own before dividing.
                 If H1 > ConstantTable2.ConstantKeyValue(5) And H2 > ConstantTable2.ConstantKeyValue(5) Then
                     Dim Num, Den As Double
-                    Num = H1 * (ConstantTable2.ConstantKeyValue(0) - H1)
-                    Den = H2 * (ConstantTable2.ConstantKeyValue(0) - H2)
+                    Num = H1 / (ConstantTable2.ConstantKeyValue(0) - H1)
+                    Den = H2 / (ConstantTable2.ConstantKeyValue(0) - H2)
 
                     If Den > ConstantTable2.ConstantKeyValue(5) Then
                         H = Num / Den
