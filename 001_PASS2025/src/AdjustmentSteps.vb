@@ -36,14 +36,14 @@ Module AdjustmentSteps
                 product = size1 * detail.N2
                 size2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
             Case 2
-                ' In this mode N1 is split. size2 is taken from the unrounded N1, so it keeps any
-                ' fraction N1 had.
+                ' In this mode N1 is split. size2 is taken from the rounded N1, so it is a whole
+                ' size.
                 product = NumericHelpers.RoundHalfAway(detail.N1) * detail.N2 / ConstantTable2.ConstantKeyValue(10)
                 size1 = Math.Abs(NumericHelpers.RoundHalfAway(product))
                 If size1 < ConstantTable2.ConstantKeyValue(0) Then
                     size1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                size2 = Math.Abs(detail.N1 - size1)
+                size2 = Math.Abs(NumericHelpers.RoundHalfAway(detail.N1) - size1)
         End Select
         detail.N1 = size1
         detail.N2 = size2
