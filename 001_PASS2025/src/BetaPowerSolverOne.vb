@@ -43,7 +43,7 @@ Module BetaPowerSolverOne
         results(ConstantTable2.ConstantHashValue(2), detail.J) = detail.N2
         ' UseR picks how N1 and N2 are read. In case 0 both are rounded separately. In case 1, N2
         ' is a multiplier on the rounded N1. In case 2, N1 is a total: the first group gets the
-        ' rounded scaled share, and the second gets what is left of the unrounded N1.
+        ' rounded scaled share, and the second gets what is left of the rounded N1.
         Select Case detail.UseR
             Case 0
                 roundedN1 = NumericHelpers.RoundHalfAway(detail.N1)
@@ -64,7 +64,7 @@ Module BetaPowerSolverOne
                 If roundedN1 < ConstantTable2.ConstantKeyValue(0) Then
                     roundedN1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                roundedN2 = Abs(detail.N1 - roundedN1)
+                roundedN2 = Abs(NumericHelpers.RoundHalfAway(detail.N1) - roundedN1)
         End Select
         detail.N1 = roundedN1
         detail.N2 = roundedN2
