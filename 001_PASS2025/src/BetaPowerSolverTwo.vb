@@ -60,7 +60,7 @@ Module BetaPowerSolverTwo
                 If roundedN1 < ConstantTable2.ConstantKeyValue(0) Then
                     roundedN1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                roundedN2 = Abs(detail.N1 - roundedN1)
+                roundedN2 = Abs(NumericHelpers.RoundHalfAway(detail.N1) - roundedN1)
         End Select
         detail.N1 = roundedN1
         detail.N2 = roundedN2
