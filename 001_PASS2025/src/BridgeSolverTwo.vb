@@ -77,7 +77,7 @@ Module BridgeSolverTwo
                 y = NumericHelpers.RoundHalfAway(Temp.N1) * Temp.N2 / ConstantTable2.ConstantKeyValue(10)
                 z = Math.Abs(NumericHelpers.RoundHalfAway(y))
                 If z < ConstantTable2.ConstantKeyValue(0) Then z = ConstantTable2.ConstantKeyValue(0)
-                x = Math.Abs(Temp.N1 - z)
+                x = Math.Abs(NumericHelpers.RoundHalfAway(Temp.N1) - z)
                 Temp.PctN1 = Temp.N2
             Case 5
                 z = NumericHelpers.RoundHalfAway(Temp.N1)
