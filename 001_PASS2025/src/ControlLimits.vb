@@ -42,11 +42,11 @@ Module ControlLimits
 
             Case 2
                 ' In this mode N2 is a share of N1 scaled by ConstantKeyValue(10). P is that
-                ' share, and L is the rest of the unrounded N1.
+                ' share, and L is the rest of the rounded N1.
                 Scaled = NumericHelpers.RoundHalfAway(MaxControl.N1) * MaxControl.N2 / ConstantTable2.ConstantKeyValue(10)
                 P = System.Math.Abs(NumericHelpers.RoundHalfAway(Scaled))
                 If P < ConstantTable2.ConstantKeyValue(0) Then P = ConstantTable2.ConstantKeyValue(0)
-                L = System.Math.Abs(MaxControl.N1 - P)
+                L = System.Math.Abs(NumericHelpers.RoundHalfAway(MaxControl.N1) - P)
 
         End Select
         MaxControl.N1 = P
