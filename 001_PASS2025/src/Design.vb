@@ -70,7 +70,7 @@ Module PowerSolver11
         A.N2 = VE(ConstantTable2.ConstantHashValue(8), CU)
         ' For UseR values other than 0, 1 or 2, NewN1 and NewN2 keep their Double default of zero,
         ' so both sizes become zero. In case 2, N1 becomes the rounded fraction N2 /
-        ' ConstantKeyValue(10) of the rounded input N1, and N2 is what remains of the input N1.
+        ' ConstantKeyValue(10) of the rounded input N1, and N2 is what remains of the rounded N1.
         Select Case B.UseR
             Case 0
                 NewN1 = NumericHelpers.RoundHalfAway(A.N1)
@@ -83,7 +83,7 @@ Module PowerSolver11
             Case 2
                 NewN1 = Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(A.N1) * A.N2 / ConstantTable2.ConstantKeyValue(10)))
                 If NewN1 < ConstantTable2.ConstantKeyValue(0) Then NewN1 = ConstantTable2.ConstantKeyValue(0)
-                NewN2 = Abs(A.N1 - NewN1)
+                NewN2 = Abs(NumericHelpers.RoundHalfAway(A.N1) - NewN1)
         End Select
         A.N1 = NewN1
         A.N2 = NewN2
