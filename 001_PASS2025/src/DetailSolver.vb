@@ -155,7 +155,7 @@ ClampC:
 SetN:
         ' This reads PASS.N1 before Out overwrites it with C. If the assignment at Out ran first,
         ' N would always be zero.
-        N = Math.Abs(PASS.N1 - C)
+        N = Math.Abs(NumericHelpers.RoundHalfAway(PASS.N1) - C)
 
 Out:
         ' Every sizing path reaches this point, so PASS.N1 holds the rounded first size from here
