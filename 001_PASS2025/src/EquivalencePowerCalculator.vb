@@ -44,11 +44,11 @@ OptionB:
 
 OptionC:
         ' Group one is the rounded total times N2, divided by ConstantKeyValue(10). Group two is
-        ' whatever is left of the unrounded total.
+        ' whatever is left of the rounded total.
         TotalSampleSize = NumericHelpers.RoundHalfAway(PASS.N1) * PASS.N2 / ConstantTable2.ConstantKeyValue(10)
         SampleSize = Abs(NumericHelpers.RoundHalfAway(TotalSampleSize))
         If SampleSize < ConstantTable2.ConstantKeyValue(0) Then SampleSize = ConstantTable2.ConstantKeyValue(0)
-        NewSampleSize = Abs(PASS.N1 - SampleSize)
+        NewSampleSize = Abs(NumericHelpers.RoundHalfAway(PASS.N1) - SampleSize)
         GoTo SkipCode
 
 SkipCode:
