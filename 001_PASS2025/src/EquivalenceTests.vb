@@ -153,9 +153,9 @@ Module EquivalenceTests
                 If TN1 < ConstantTable2.ConstantKeyValue(0) Then
                     TN1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                TN2 = Math.Abs(p1.N1 - TN1)
+                TN2 = Math.Abs(NumericHelpers.RoundHalfAway(p1.N1) - TN1)
         End Select
-        ' Case 2 still needs the unrounded total in p1.N1, so N1 and N2 are assigned only after
+        ' Case 2 still needs the input total in p1.N1, so N1 and N2 are assigned only after
         ' the Select.
         p1.N1 = TN1
         p1.N2 = TN2
