@@ -69,9 +69,9 @@ Module IterationSolver
                 Ntotal = Math.Abs(NumericHelpers.RoundHalfAway(Vartemp))
                 If Ntotal < ConstantTable2.ConstantKeyValue(0) Then Ntotal = ConstantTable2.ConstantKeyValue(0)
                 ' trial.N1 is still the unrounded input here, because it is replaced only after
-                ' the Select. The second size is the remainder after the first share is rounded,
-                ' and is not rounded itself.
-                H = Math.Abs(trial.N1 - Ntotal)
+                ' the Select. The second size is the remainder of the rounded total after the first
+                ' share.
+                H = Math.Abs(NumericHelpers.RoundHalfAway(trial.N1) - Ntotal)
         End Select
 
         trial.N1 = Ntotal
