@@ -59,9 +59,9 @@ Module NormalEstimator
 				Dim TMP As Double = NumericHelpers.RoundHalfAway(Parm.N1) * Parm.N2 / ConstantTable2.ConstantKeyValue(10)
 				M = Math.Abs(NumericHelpers.RoundHalfAway(TMP))
 				If M < ConstantTable2.ConstantKeyValue(0) Then M = ConstantTable2.ConstantKeyValue(0)
-				' D uses the unrounded N1, so it can be fractional. Math.Abs keeps it
+				' D uses the rounded N1, so it is whole. Math.Abs keeps it
 				' non-negative.
-				D = Math.Abs(Parm.N1 - M)
+				D = Math.Abs(NumericHelpers.RoundHalfAway(Parm.N1) - M)
 		End Select
 
 		Parm.N1 = M
