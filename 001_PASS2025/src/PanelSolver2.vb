@@ -127,7 +127,7 @@ Module PanelSolver2
 				aa = NumericHelpers.RoundHalfAway(xvdet.N1) * xvdet.N2 / ConstantTable2.ConstantKeyValue(10)
 				n1Value = System.Math.Abs(NumericHelpers.RoundHalfAway(aa))
 				If n1Value < ConstantTable2.ConstantKeyValue(0) Then n1Value = ConstantTable2.ConstantKeyValue(0)
-				n2Value = System.Math.Abs(xvdet.N1 - n1Value)
+				n2Value = System.Math.Abs(NumericHelpers.RoundHalfAway(xvdet.N1) - n1Value)
 		End Select
 		xvdet.N1 = n1Value
 		xvdet.N2 = n2Value
