@@ -65,8 +65,8 @@ Module PassPowerCalculator2
                 ' ConstantKeyValue(10).
                 N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(Answer.N1) * Answer.N2 / ConstantTable2.ConstantKeyValue(10)))
                 If N1 < ConstantTable2.ConstantKeyValue(0) Then N1 = ConstantTable2.ConstantKeyValue(0)
-                ' N2 is the rest of the unrounded total.
-                N2 = Math.Abs(Answer.N1 - N1)
+                ' N2 is the rest of the rounded total.
+                N2 = Math.Abs(NumericHelpers.RoundHalfAway(Answer.N1) - N1)
         End Select
         Answer.N1 = N1
         Answer.N2 = N2
