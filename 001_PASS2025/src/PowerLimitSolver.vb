@@ -92,7 +92,7 @@ Module PowerLimitSolver
                             V2 = NumericHelpers.RoundHalfAway([Event].N1) * [Event].N2 / ConstantTable2.ConstantKeyValue(10)
                             V5 = Abs(NumericHelpers.RoundHalfAway(V2))
                             If V5 < ConstantTable2.ConstantKeyValue(0) Then V5 = ConstantTable2.ConstantKeyValue(0)
-                            V4 = Abs([Event].N1 - V5)
+                            V4 = Abs(NumericHelpers.RoundHalfAway([Event].N1) - V5)
                             Exit Do
                     End Select
                     State = -28
