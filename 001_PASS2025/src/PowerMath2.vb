@@ -72,9 +72,9 @@ Module PowerMath2
                 If Size1 < ConstantTable2.ConstantKeyValue(0) Then
                     Size1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ' This uses the unrounded N1, so Size2 may be fractional, and Math.Abs keeps it
+                ' This uses the rounded N1, so Size2 is whole, and Math.Abs keeps it
                 ' non-negative when Size1 is larger than N1.
-                Size2 = Math.Abs(VBADet.N1 - Size1)
+                Size2 = Math.Abs(NumericHelpers.RoundHalfAway(VBADet.N1) - Size1)
         End Select
 
         VBADet.N1 = Size1
