@@ -105,7 +105,7 @@ Module PowerSampleCalculator2
                 scaled = NumericHelpers.RoundHalfAway(E2.N1) * E2.N2 / ConstantTable2.ConstantKeyValue(10)
                 newN1 = Math.Abs(NumericHelpers.RoundHalfAway(scaled))
                 If newN1 < ConstantTable2.ConstantKeyValue(0) Then newN1 = ConstantTable2.ConstantKeyValue(0)
-                newN2 = Math.Abs(E2.N1 - newN1)
+                newN2 = Math.Abs(NumericHelpers.RoundHalfAway(E2.N1) - newN1)
         End Select
         E2.N1 = newN1
         E2.N2 = newN2
