@@ -41,7 +41,7 @@ Friend Module PowerSearchOne
                 Total = N11 * BAObject.N2
                 ResultN2 = Math.Abs(NumericHelpers.RoundHalfAway(Total))
             ' Mode 2 takes N11 from the rounded total scaled by N2. The second group is the
-            ' remainder of the unrounded N1, so N1 must not be overwritten before this Select
+            ' remainder of the rounded N1, so N1 must not be overwritten before this Select
             ' ends.
             Case 2
                 Total = NumericHelpers.RoundHalfAway(BAObject.N1) * BAObject.N2 / ConstantTable2.ConstantKeyValue(10)
@@ -49,7 +49,7 @@ Friend Module PowerSearchOne
                 If N11 < ConstantTable2.ConstantKeyValue(0) Then
                     N11 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ResultN2 = Math.Abs(BAObject.N1 - N11)
+                ResultN2 = Math.Abs(NumericHelpers.RoundHalfAway(BAObject.N1) - N11)
         End Select
 
         ' Any UseR other than 0, 1 or 2 leaves both locals at zero, so N1 becomes zero and only N2
