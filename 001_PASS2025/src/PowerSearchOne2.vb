@@ -111,8 +111,8 @@ L7:
         N1Temp = ConstantTable2.DoubleConstant(0)
 L8:
         ' This must run before A.N1 is overwritten below, because the difference is taken against
-        ' the incoming, unrounded N1.
-        SDTemp = System.Math.Abs(A.N1 - N1Temp)
+        ' the incoming N1.
+        SDTemp = System.Math.Abs(NumericHelpers.RoundHalfAway(A.N1) - N1Temp)
 L9:
         ' From here on, A.N1 holds the rounded value, and the Burg write reads this value.
         A.N1 = N1Temp
