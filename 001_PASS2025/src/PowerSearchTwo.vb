@@ -31,7 +31,7 @@ Friend Module PowerSearchTwo
                 End If
                 Total = N11 * BAObject.N2
                 ResultN2 = Math.Abs(NumericHelpers.RoundHalfAway(Total))
-            ' The remainder uses the unrounded N1, which is why N1 is assigned only after the
+            ' The remainder uses the incoming N1, which is why N1 is assigned only after the
             ' Select.
             Case 2
                 Total = NumericHelpers.RoundHalfAway(BAObject.N1) * BAObject.N2 / ConstantTable2.ConstantKeyValue(10)
@@ -39,7 +39,7 @@ Friend Module PowerSearchTwo
                 If N11 < ConstantTable2.ConstantKeyValue(0) Then
                     N11 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ResultN2 = Math.Abs(BAObject.N1 - N11)
+                ResultN2 = Math.Abs(NumericHelpers.RoundHalfAway(BAObject.N1) - N11)
         End Select
 
         BAObject.N1 = N11
