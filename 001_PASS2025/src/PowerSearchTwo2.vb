@@ -100,7 +100,7 @@ L7:
 L8:
         ' This must run before A.N1 is overwritten below, because the difference uses the incoming
         ' N1.
-        SDTemp = System.Math.Abs(A.N1 - N1Temp)
+        SDTemp = System.Math.Abs(NumericHelpers.RoundHalfAway(A.N1) - N1Temp)
 L9:
         A.N1 = N1Temp
         GoTo L11
