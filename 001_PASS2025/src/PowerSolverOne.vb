@@ -46,7 +46,7 @@ Module PowerSolverOne
                 If (NT < ConstantTable2.ConstantKeyValue(0)) Then
                     NT = ConstantTable2.ConstantKeyValue(0)
                 End If
-                TN = Math.Abs(PT.N1 - NT)
+                TN = Math.Abs(NumericHelpers.RoundHalfAway(PT.N1) - NT)
         End Select
         ' These are assigned only after the Select, because case 2 still reads the original PT.N1.
         PT.N1 = NT
