@@ -36,13 +36,13 @@ Module PowerSolverThree
                 TN = Math.Abs(NumericHelpers.RoundHalfAway(NS))
             Case 2
                 ' N2 is a share here, scaled by ConstantKeyValue(10). The group-2 size then comes
-                ' from the unrounded PT.N1.
+                ' from the rounded PT.N1.
                 NS = NumericHelpers.RoundHalfAway(PT.N1) * PT.N2 / ConstantTable2.ConstantKeyValue(10)
                 NT = Math.Abs(NumericHelpers.RoundHalfAway(NS))
                 If (NT < ConstantTable2.ConstantKeyValue(0)) Then
                     NT = ConstantTable2.ConstantKeyValue(0)
                 End If
-                TN = Math.Abs(PT.N1 - NT)
+                TN = Math.Abs(NumericHelpers.RoundHalfAway(PT.N1) - NT)
         End Select
         PT.N1 = NT
         PT.N2 = TN
