@@ -58,13 +58,13 @@ Module ResidualCalculator
 
 			Case 2
 				' The rounded N1 is scaled by N2 and divided by ConstantKeyValue(10). D is then
-				' taken from the unrounded N1, so it may be fractional.
+				' taken from the rounded N1, so it is whole.
 				Dim TMP As Double = NumericHelpers.RoundHalfAway(Parm.N1) * Parm.N2 / ConstantTable2.ConstantKeyValue(10)
 				M = Math.Abs(NumericHelpers.RoundHalfAway(TMP))
 				If M < ConstantTable2.ConstantKeyValue(0) Then
 					M = ConstantTable2.ConstantKeyValue(0)
 				End If
-				D = Math.Abs(Parm.N1 - M)
+				D = Math.Abs(NumericHelpers.RoundHalfAway(Parm.N1) - M)
 		End Select
 
 		Parm.N1 = M
