@@ -109,14 +109,13 @@ L7:
         GoTo L9
 
 L8:
-        ' As in mode 2 of UpdateParameters, the second size is the remainder from the unrounded N1
-        ' and may stay fractional.
+        ' As in mode 2 of UpdateParameters, the second size is the remainder from the rounded N1.
         product = NumericHelpers.RoundHalfAway(source.N1) * source.N2 / ConstantTable2.ConstantKeyValue(10)
         firstValue = Math.Abs(NumericHelpers.RoundHalfAway(product))
         If firstValue < ConstantTable2.ConstantKeyValue(0) Then
             firstValue = ConstantTable2.ConstantKeyValue(0)
         End If
-        secondValue = Math.Abs(source.N1 - firstValue)
+        secondValue = Math.Abs(NumericHelpers.RoundHalfAway(source.N1) - firstValue)
 
 L9:
         source.N1 = firstValue
