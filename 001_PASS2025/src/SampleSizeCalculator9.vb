@@ -110,9 +110,9 @@ Module SampleSizeCalculator9
                                         flowJ = SampleSizeCalculator2.SelectConstant(73)
                                 End Select
                             Loop
-                            ' Group 2 gets the remainder of the unrounded total, so fractions in
-                            ' BAD.N1 carry into newN2 before the final floor.
-                            newN2 = System.Math.Abs(BAD.N1 - newN1)
+                            ' Group 2 gets the remainder of the rounded total, so newN2 is whole
+                            ' before the final floor.
+                            newN2 = System.Math.Abs(NumericHelpers.RoundHalfAway(BAD.N1) - newN1)
                             Exit Do
                     End Select
                     flowI = -23
