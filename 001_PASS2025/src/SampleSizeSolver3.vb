@@ -29,11 +29,11 @@ Module SampleSizeSolver3
                 Dim ND As Double = NewN1 * x.N2
                 NewN2 = Math.Abs(NumericHelpers.RoundHalfAway(ND))
             Case 2
-                ' With UseR 2, NewN2 is the remainder of the unrounded N1 after NewN1 is taken.
+                ' With UseR 2, NewN2 is the remainder of the rounded N1 after NewN1 is taken.
                 Dim ND As Double = NumericHelpers.RoundHalfAway(x.N1) * x.N2 / ConstantTable2.ConstantKeyValue(10)
                 NewN1 = Math.Abs(NumericHelpers.RoundHalfAway(ND))
                 If NewN1 < ConstantTable2.ConstantKeyValue(0) Then NewN1 = ConstantTable2.ConstantKeyValue(0)
-                NewN2 = Math.Abs(x.N1 - NewN1)
+                NewN2 = Math.Abs(NumericHelpers.RoundHalfAway(x.N1) - NewN1)
         End Select
         x.N1 = NewN1
         x.N2 = NewN2
