@@ -60,7 +60,7 @@ Module StringMapper
                 Vartemp = NumericHelpers.RoundHalfAway(trial.N1) * trial.N2 / ConstantTable2.ConstantKeyValue(10)
                 Ntotal = Math.Abs(NumericHelpers.RoundHalfAway(Vartemp))
                 If Ntotal < ConstantTable2.ConstantKeyValue(0) Then Ntotal = ConstantTable2.ConstantKeyValue(0)
-                H = Math.Abs(trial.N1 - Ntotal)
+                H = Math.Abs(NumericHelpers.RoundHalfAway(trial.N1) - Ntotal)
         End Select
 
         trial.N1 = Ntotal
