@@ -35,12 +35,12 @@ Friend Module TrialBoundsOne
                 Dim tempr As Double = nm1 * A.N2
                 nm2 = Math.Abs(NumericHelpers.RoundHalfAway(tempr))
             ' UseR 2 treats N1 as the total and N2 as a share of it. The second group is the
-            ' remainder taken from the unrounded total.
+            ' remainder taken from the rounded total.
             Case 2
                 Dim tempr As Double = NumericHelpers.RoundHalfAway(A.N1) * A.N2 / ConstantTable2.ConstantKeyValue(10)
                 nm1 = Math.Abs(NumericHelpers.RoundHalfAway(tempr))
                 If nm1 < ConstantTable2.ConstantKeyValue(0) Then nm1 = ConstantTable2.ConstantKeyValue(0)
-                nm2 = Math.Abs(A.N1 - nm1)
+                nm2 = Math.Abs(NumericHelpers.RoundHalfAway(A.N1) - nm1)
         End Select
         A.N1 = nm1
         A.N2 = nm2
