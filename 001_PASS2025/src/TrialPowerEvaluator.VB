@@ -124,7 +124,7 @@ b6:
 b7:
         SD = ConstantTable2.ConstantKeyValue(0)
 b8:
-        work = Math.Abs(A2.N1 - SD)
+        work = Math.Abs(NumericHelpers.RoundHalfAway(A2.N1) - SD)
 b9:
         A2.N1 = SD
         GoTo b11
