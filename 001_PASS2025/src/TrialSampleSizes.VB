@@ -120,7 +120,7 @@ cos6:
 cos7:
         SD = ConstantTable2.ConstantKeyValue(0)
 cos8:
-        work = Math.Abs(A2.N1 - SD)
+        work = Math.Abs(NumericHelpers.RoundHalfAway(A2.N1) - SD)
 cos9:
         A2.N1 = SD
         GoTo cos11
