@@ -63,11 +63,11 @@ Module WidthTrialCalculator
                 P = Math.Abs(NumericHelpers.RoundHalfAway(M3))
             Case 2
                 ' Temp1.N1 still holds the original total at this point, so T is taken from it and
-                ' P is the remainder of that same total.
+                ' P is the remainder of that total, rounded.
                 Dim M3 As Double = (NumericHelpers.RoundHalfAway(Temp1.N1) * Temp1.N2) / ConstantTable2.ConstantKeyValue(10)
                 T = Math.Abs(NumericHelpers.RoundHalfAway(M3))
                 If T < ConstantTable2.ConstantKeyValue(0) Then T = ConstantTable2.ConstantKeyValue(0)
-                P = Math.Abs(Temp1.N1 - T)
+                P = Math.Abs(NumericHelpers.RoundHalfAway(Temp1.N1) - T)
         End Select
 
         Temp1.N1 = T
