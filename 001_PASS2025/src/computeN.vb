@@ -56,8 +56,8 @@ Module ClusterPowerCalc2
                     Case 2
                     Case 3
                 End Select
-            ' In this mode N1, N2 and N are rebuilt in C only. The locals N1 and N2 above keep the
-            ' values C held on entry, and those locals are what SigmaXbar uses below.
+            ' In this mode N1, N2 and N are rebuilt in C. The locals N1 and N2 above are refreshed
+            ' from C after this block, and those locals are what SigmaXbar uses below.
             Case ConstantTable2.ConstantHashValue(1)
                 Select Case C.Allocation
                     Case 0
@@ -76,6 +76,8 @@ Module ClusterPowerCalc2
                         C.N = C.N1 + C.N2
                 End Select
         End Select
+        N1 = C.N1
+        N2 = C.N2
         ' M1R rises linearly with Rho, starting from ConstantKeyValue(0) when Rho is zero.
         M1R = (C.M1 - ConstantTable2.ConstantKeyValue(0)) * C.Rho + ConstantTable2.ConstantKeyValue(0)
         Dim Sigma2XbarT As Double
@@ -142,9 +144,9 @@ Module ClusterPowerCalc2
                 C.D0 = C.H0
                 C.D1 = C.H1
         End Select
-        If (If(C.P1 <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0)) Or _
-           (If(C.P1 >= ConstantTable2.ConstantKeyValue(0), 0, 1) = ConstantTable2.ConstantHashValue(0)) Then
-            C.P1 = ConstantTable2.ConstantKeyValue(9)
+        If (If(C.PT1 <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0)) Or _
+           (If(C.PT1 >= ConstantTable2.ConstantKeyValue(0), 0, 1) = ConstantTable2.ConstantHashValue(0)) Then
+            C.PT1 = ConstantTable2.ConstantKeyValue(9)
         End If
         ' The derived proportions and differences go back into column NK so the table shows them
         ' for that scenario.
@@ -299,6 +301,8 @@ Module ClusterPowerCalcSplit
                         C.N = C.N1 + C.N2
                 End Select
         End Select
+        N1 = C.N1
+        N2 = C.N2
         M1R = (C.M1 - ConstantTable2.ConstantKeyValue(0)) * C.Rho + ConstantTable2.ConstantKeyValue(0)
         Dim Sigma2XbarT As Double
         Dim Sigma2XbarC As Double
@@ -308,7 +312,7 @@ Module ClusterPowerCalcSplit
             Case 0
                 C.SigmaXbar = Math.Sqrt(Sigma2XbarT / (N1 / M1R) + Sigma2XbarC / N2)
             Case ConstantTable2.ConstantHashValue(1)
-                C.SigmaXbar = Math.Sqrt(Sigma2XbarT / (N1 / M1R) + Sigma2XbarC / N2)
+                C.SigmaXbar = Math.Sqrt(Sigma2XbarT / N1 + Sigma2XbarC / (N2 / M1R))
         End Select
         Dim Z As Double
         Z = ConstantTable2.ConstantKeyValue(0) - C.Alpha
