@@ -34,7 +34,7 @@ Friend Module TrialBoundsTwo
                 Dim tempr As Double = NumericHelpers.RoundHalfAway(A.N1) * A.N2 / ConstantTable2.ConstantKeyValue(10)
                 nm1 = Math.Abs(NumericHelpers.RoundHalfAway(tempr))
                 If nm1 < ConstantTable2.ConstantKeyValue(0) Then nm1 = ConstantTable2.ConstantKeyValue(0)
-                nm2 = Math.Abs(A.N1 - nm1)
+                nm2 = Math.Abs(NumericHelpers.RoundHalfAway(A.N1) - nm1)
         End Select
         A.N1 = nm1
         A.N2 = nm2
