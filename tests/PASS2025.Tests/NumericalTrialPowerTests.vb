@@ -64,6 +64,21 @@ Public Class NumericalTrialPowerTests
     End Sub
 
     <Fact>
+    Public Sub ClusterTwoProportionPowerWeightsEachArmByItsOwnClusters()
+        ' K1 = 10 and K2 = 20 clusters of 20 (200 and 400 subjects), ICC 0.05, P1 0.3 against P2
+        ' 0.2, two-sided alpha 0.05. Expected (mpmath): Phi((0.1 - 1.96 * sqrt(V0)) / sqrt(V1)),
+        ' V0 = 1.95 * pbar(1 - pbar)(1/200 + 1/400) with pbar = (200 * 0.3 + 400 * 0.2) / 600,
+        ' V1 = 1.95 * (0.21/200 + 0.16/400).
+        Dim pp As New PowerTypes.P2Type
+        pp.K1 = 10 : pp.K2 = 20 : pp.M1 = 20 : pp.ICC = 0.05
+        pp.P1 = 0.3 : pp.P2 = 0.2 : pp.Alpha = 0.05
+        Dim pass As New PowerTypes.PassP2Type
+        ReDim pass.T(0)
+        TrialCalculations.ComputeTrialPower(pp, pass, Nothing)
+        Assert.Equal(0.4981186, pp.PowerTrial, 5)
+    End Sub
+
+    <Fact>
     Public Sub NormalScoresMatchTheTables()
         Dim scores As Double() = Nothing
         ApproximationMath.ComputeNormalScores(5, scores)
