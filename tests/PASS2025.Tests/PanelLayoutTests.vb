@@ -48,6 +48,17 @@ Public Class PanelLayoutTests
         Assert.Null(layout.Items(ConstantTable2.ConstantHashValue(85)).ControlType)
     End Sub
 
+    <Fact>
+    Public Sub ToolbarScreensHoldEveryItemTheyWrite()
+        ' Each of these screens writes items above the count it reports (up to 1880 under 2650).
+        For Each id As Integer In New Integer() {2650, 2651, 2652, 2653, 2655, 2656, 2657, 2658}
+            Dim title As String = Nothing, upperBound As Integer, items() As String = Nothing
+            Dim layout As New PanelLayoutHelper.PanelState
+            ToolbarBuilder2.BuildToolbar(id, title, upperBound, items, layout)
+            Assert.NotNull(items)
+        Next
+    End Sub
+
     ''' <summary>
     ''' Issue 6: the settings layer builds no file name or key from StringTable (the header is the
     ''' fixed "PanelSettings" line and the default file is "\DefaultPSFile" plus the id), so the
