@@ -364,7 +364,7 @@ Module PowerSolver5
                 If n1 < ConstantTable2.ConstantKeyValue(0) Then
                     n1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                n2 = System.Math.Abs(table(ConstantTable2.ConstantHashValue(6), row) - n1)
+                n2 = System.Math.Abs(NumericHelpers.RoundHalfAway(table(ConstantTable2.ConstantHashValue(6), row)) - n1)
                 n1 = Fix(n1 * scaleFactor)
                 n2 = Fix(n2 * scaleFactor)
         End Select
@@ -474,7 +474,7 @@ Module PowerSolver5
                 If n1 < ConstantTable2.ConstantKeyValue(0) Then
                     n1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                n2 = System.Math.Abs(table(ConstantTable2.ConstantHashValue(6), row) - n1)
+                n2 = System.Math.Abs(NumericHelpers.RoundHalfAway(table(ConstantTable2.ConstantHashValue(6), row)) - n1)
                 n1 = Fix(n1 * scaleFactor)
                 n2 = Fix(n2 * scaleFactor)
         End Select
