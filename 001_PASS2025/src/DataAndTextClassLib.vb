@@ -207,8 +207,8 @@ Module CorrelationSolver
                 If N1 < ConstantTable2.ConstantKeyValue(0) Then
                     N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ' N2 is the remainder of the unrounded row-2 total after the rounded N1.
-                N2 = Abs(InData(ConstantTable2.ConstantHashValue(2), Column) - N1)
+                ' N2 is the remainder of the rounded row-2 total after the rounded N1.
+                N2 = Abs(NumericHelpers.RoundHalfAway(InData(ConstantTable2.ConstantHashValue(2), Column)) - N1)
         End Select
         ' This floor applies after every UseR mode.
         If N2 < ConstantTable2.ConstantKeyValue(0) Then
