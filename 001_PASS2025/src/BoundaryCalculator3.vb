@@ -35,7 +35,7 @@ Module BoundaryCalculator3
         product = NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(12), column)) * grid(ConstantTable2.ConstantHashValue(7), column) / ConstantTable2.ConstantKeyValue(10)
         groupSize1 = Math.Abs(NumericHelpers.RoundHalfAway(product))
         If groupSize1 < ConstantTable2.ConstantKeyValue(0) Then groupSize1 = ConstantTable2.ConstantKeyValue(0)
-        groupSize2 = Math.Abs(grid(ConstantTable2.ConstantHashValue(12), column) - groupSize1)
+        groupSize2 = Math.Abs(NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(12), column)) - groupSize1)
     End Select
 
     ' One floor for all allocation modes, so a remainder or ratio that rounds to nothing still
