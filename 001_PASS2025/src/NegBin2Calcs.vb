@@ -272,10 +272,10 @@ Module NegBin2Calcs
 
             Case 0
 
-                ' Direction 0 steps upward from a fraction of L1 toward the limit rratio. Power
+                ' Direction 0 steps upward from a fraction of the limit rratio toward it. Power
                 ' must rise past the target before rratio is reached.
-                rratiobound = ss.L1 / ConstantTable2.ConstantKeyValue(19)
                 rratio = ConstantTable2.ConstantKeyValue(2)
+                rratiobound = rratio / ConstantTable2.ConstantKeyValue(19)
                 NegBin = WindowHelpers.DeepCopy(ss)
 
                 Do
