@@ -166,7 +166,7 @@ Module PowerCalc
                 VL1 = System.Math.Abs(NumericHelpers.RoundHalfAway(VETP1))
                 If VL1 < ConstantTable2.ConstantKeyValue(0) Then VL1 = ConstantTable2.ConstantKeyValue(0)
                 ' Group 2 takes whatever is left of the total after group 1's share.
-                VL2 = System.Math.Abs(ReqD.N1 - VL1)
+                VL2 = System.Math.Abs(NumericHelpers.RoundHalfAway(ReqD.N1) - VL1)
         End Select
         ReqD.N1 = VL1
         ReqD.N2 = VL2
