@@ -68,7 +68,7 @@ Module PanelSolver2
 			xvdet.P11 = (ConstantTable2.ConstantKeyValue(0) - xvdet.VE1) * xvdet.P2
 			If xvdet.H0 = ConstantTable2.ConstantKeyValue(9) Then
 				xvdet.P10 = ConstantTable2.ConstantKeyValue(9)
-				xvdet.VE1 = ConstantTable2.ConstantKeyValue(9)
+				xvdet.VE0 = ConstantTable2.ConstantKeyValue(9)
 				Exit Sub
 			End If
 			xvdet.VE0 = xvdet.H0
