@@ -76,6 +76,7 @@ Module PowerFitting
             Exit Sub
         End If
 
+        Dto.Sigma = 0
         For I = 1 To Dto.G
             Wt(I) = Dto.Ni(I)
             Ut(I) = Wt(I) / NTotal
