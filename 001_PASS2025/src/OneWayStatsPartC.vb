@@ -60,6 +60,7 @@ Friend Module OneWayStatsPartC
             E.ActualPower = 0.0
             Return
         End If
+        E.Sigma = 0.0
         For II = 1 To E.G
             Nj(II) = E.Ni(II)
             Prop(II) = Nj(II) / Tempp
@@ -68,7 +69,6 @@ Friend Module OneWayStatsPartC
             Wt(II) = Prop(II) / Var(II)
             EJ(II) = E.Ei(II)
             MuJ(II) = E.Mu(II)
-            ' E.Sigma is added to rather than reset, so it includes any value already stored.
             E.Sigma += Var(II) * Prop(II)
             SumW += Wt(II)
             SumWMu += Wt(II) * MuJ(II)
