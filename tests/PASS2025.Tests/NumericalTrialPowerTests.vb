@@ -228,4 +228,32 @@ Public Class NumericalTrialPowerTests
         Assert.Equal(1.0 - 0.7237988306842049, cox.BetaTrial, 6)
     End Sub
 
+    <Fact>
+    Public Sub TwoSidedClusteredCoxPowerDependsOnTheHazardRatio()
+        ' N 300 split 120/180, event probabilities 0.4 and 0.6, HR 1.5, alpha 0.05 two-sided (AltHypo
+        ' 3), Rho 0 so the design effect is 1: power = Phi(|ln 1.5| * Sqrt(0.4 * 0.6 * 0.52 * 300) -
+        ' 1.959964) (mpmath: 0.6988184999).
+        Dim cox As New PowerTypes.CoxRegType()
+        cox.N = 300.0 : cox.N1 = 120.0 : cox.N2 = 180.0 : cox.Pev1 = 0.4 : cox.Pev2 = 0.6
+        cox.HR1 = 1.5 : cox.Alpha = 0.05 : cox.AltHypo = 3
+        cox.K1 = 10.0 : cox.KK2 = 15.0 : cox.M1 = 12.0 : cox.MM2 = 12.0 : cox.COV = 0.0 : cox.Rho = 0.0
+        Dim args As Object() = {cox}
+        GetType(PanelFrm).Assembly.GetType("PASS_2025.PowerCalculations7").GetMethod("ComputePower", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, args)
+        cox = CType(args(0), PowerTypes.CoxRegType)
+        Assert.Equal(0.6988184998776136, cox.PowerTrial, 5)
+        Assert.Equal(1.0 - 0.6988184998776136, cox.BetaTrial, 5)
+        ' SampleSizeCalculator8's twin: N 300 split 150/150, both event probabilities 0.5, HR 0.7,
+        ' two-sided alpha 0.05 (AltHypo 0): power = Phi(|ln 0.7| * Sqrt(0.5 * 0.5 * 0.5 * 300) -
+        ' 1.959964) (mpmath: 0.5887050161).
+        cox = New PowerTypes.CoxRegType()
+        cox.AltHypo = 0 : cox.Alpha = 0.05
+        cox.N = 300.0 : cox.N1 = 150.0 : cox.Pev1 = 0.5 : cox.Pev2 = 0.5
+        cox.HR0 = 1.0 : cox.HR1 = 0.7
+        cox.K1 = 15.0 : cox.M1 = 10.0 : cox.KK2 = 15.0 : cox.MM2 = 10.0 : cox.COV = 0.0 : cox.Rho = 0.0
+        args = New Object() {cox}
+        GetType(PanelFrm).Assembly.GetType("PASS_2025.SampleSizeCalculator8").GetMethod("CalculateCoxPower", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, args)
+        cox = CType(args(0), PowerTypes.CoxRegType)
+        Assert.Equal(0.5887050161073794, cox.PowerTrial, 6)
+    End Sub
+
 End Class
