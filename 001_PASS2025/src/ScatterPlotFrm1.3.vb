@@ -40,10 +40,13 @@ Partial Public Class ScatterPlotFrm1
             ' opens there even if parsing fails.
             GlobalState.LibraryDirectory = FileAndDialogHelper.ExtractDirectory(FileOpenDialog.FileName)
             Sr = New System.IO.StreamReader(FileOpenDialog.FileName)
-            FN = Support.ConvertFileText(Sr.ReadToEnd)
-            ChartSerializer.ParseScatterPlot(FN, ScatterPlotType)
-            LoadPlotToDialogBoxes()
-            Sr.Close()
+            Try
+                FN = Support.ConvertFileText(Sr.ReadToEnd)
+                ChartSerializer.ParseScatterPlot(FN, ScatterPlotType)
+                LoadPlotToDialogBoxes()
+            Finally
+                Sr.Close()
+            End Try
         End If
         FileOpenDialog = Nothing
     End Sub
