@@ -123,8 +123,8 @@ Module PanelPowerCalc
 
         totalN = counts(ConstantTable2.ConstantHashValue(0))
         muInType = detail.MuInType
-        ' SigmaM is rebuilt from the means only for this input type. Otherwise the SigmaM already
-        ' in detail is used as given.
+        ' For this input type the SigmaM already in detail is used as given; for the others it is
+        ' rebuilt from the means (as OneWayStatsPartA).
         If muInType <> ConstantTable2.ConstantHashValue(12) Then
             detail.SigmaM = ConstantTable2.ConstantKeyValue(5)
             groupCount = detail.G
