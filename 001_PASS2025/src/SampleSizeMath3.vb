@@ -144,8 +144,8 @@ Module SampleSizeMath3
                 CRM.D0 = CRM.H0
                 CRM.D1 = CRM.H1
         End Select
-        If (If(CRM.P1 <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0)) Or (If(CRM.P1 >= ConstantTable2.ConstantKeyValue(0), 0, 1) = ConstantTable2.ConstantHashValue(0)) Then
-            CRM.P1 = ConstantTable2.ConstantKeyValue(9)
+        If (If(CRM.PT1 <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0)) Or (If(CRM.PT1 >= ConstantTable2.ConstantKeyValue(0), 0, 1) = ConstantTable2.ConstantHashValue(0)) Then
+            CRM.PT1 = ConstantTable2.ConstantKeyValue(9)
         End If
         AC(ConstantTable2.ConstantHashValue(3), i) = CRM.PT0
         AC(ConstantTable2.ConstantHashValue(31), i) = CRM.PT1
