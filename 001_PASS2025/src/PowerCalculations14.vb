@@ -171,7 +171,7 @@ NextB:
                 StepB = -18
                 GoTo NextB
             Case -123
-                ParmCode = -1
+                ParmCode = ConstantTable2.ConstantHashValue(1)
                 Call PowerCalculator10.DeriveBoundedValue(WhichP, ParmCode, PM.P1H0.Difference, PM.P2, PM.P1H0.Value, Flag)
                 StepB = -235
                 GoTo NextB
