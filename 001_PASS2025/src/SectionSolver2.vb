@@ -134,7 +134,7 @@ Module SectionSolver2
                 If n1 < 1.0 Then
                     n1 = 1.0
                 End If
-                n2 = Abs(values(2, column) - n1)
+                n2 = Abs(NumericHelpers.RoundHalfAway(values(2, column)) - n1)
                 ratio = (100.0 - values(3, column)) / values(3, column)
         End Select
 
