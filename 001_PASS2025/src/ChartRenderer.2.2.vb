@@ -22,9 +22,10 @@ Partial Module ChartRenderer
             result.NumXVars = NumXVars
             result.NumGroupingVars = NumGroupingVars
 
-            If (YVars IsNot Nothing) Then result.YVars = DirectCast(YVars.Clone, PassStructures.FactorType())
-            If (XVars IsNot Nothing) Then result.XVars = DirectCast(XVars.Clone, PassStructures.FactorType())
-            If (GroupingVars IsNot Nothing) Then result.GroupingVars = DirectCast(GroupingVars.Clone, PassStructures.FactorType())
+            ' The factor arrays are copied element by element, each FactorType through its own Clone.
+            result.YVars = CloneFactors(YVars)
+            result.XVars = CloneFactors(XVars)
+            result.GroupingVars = CloneFactors(GroupingVars)
             result.NumRowsProcessed = NumRowsProcessed
             result.NumGroupingLevels = NumGroupingLevels
             ' Array.Clone copies only the element references of an Object array, so the level and
@@ -56,34 +57,19 @@ Partial Module ChartRenderer
             If (XPredVals IsNot Nothing) Then result.XPredVals = DirectCast(XPredVals.Clone, Double())
             result.NumXPredVals = NumXPredVals
 
-            ' ReDim replaces the array set from XVars.Clone earlier with a new one of the same
-            ' length, and each FactorType is then filled through its own Clone.
-            If (XVars IsNot Nothing) Then
-                Last = XVars.GetUpperBound(0)
-                ReDim result.XVars(Last)
-                For First = 0 To Last
-                    result.XVars(First) = DirectCast((XVars(First).Clone), PassStructures.FactorType)
-                Next
-            End If
-
-            ' YVars gets the same element-by-element copy, with the same empty-array behaviour.
-            If (YVars IsNot Nothing) Then
-                Last = YVars.GetUpperBound(0)
-                ReDim result.YVars(Last)
-                For First = 0 To Last
-                    result.YVars(First) = DirectCast((YVars(First).Clone), PassStructures.FactorType)
-                Next
-            End If
-
-            If (GroupingVars IsNot Nothing) Then
-                Last = GroupingVars.GetUpperBound(0)
-                ReDim result.GroupingVars(Last)
-                For First = 0 To Last
-                    result.GroupingVars(First) = DirectCast((GroupingVars(First).Clone), PassStructures.FactorType)
-                Next
-            End If
-
             Return result
+        End Function
+        ''' <summary>
+        ''' Copies a factor array element by element, each FactorType through its own Clone, so the
+        ''' copy shares no factor with the source. Nothing stays Nothing; an empty array stays empty.
+        ''' </summary>
+        Private Shared Function CloneFactors(ByVal source() As PassStructures.FactorType) As PassStructures.FactorType()
+            If source Is Nothing Then Return Nothing
+            Dim copy(source.GetUpperBound(0)) As PassStructures.FactorType
+            For index As Integer = 0 To source.GetUpperBound(0)
+                copy(index) = DirectCast(source(index).Clone, PassStructures.FactorType)
+            Next
+            Return copy
         End Function
 #End Region
     End Structure
