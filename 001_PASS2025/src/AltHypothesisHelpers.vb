@@ -63,15 +63,15 @@ Module AltHypothesisHelpers
                 Select Case aqi
                     Case 0
                         If bq.WhichTest = 0 Then
-                            Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2955775), 0, dq, 0)
+                            Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2955775), 0, dq, 0)
                         Else
-                            Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2956287), 0, dq, 0)
+                            Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2956287), 0, dq, 0)
                         End If
                     Case Else
                         If bq.T(0).Active = True Then
-                            Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2954303), 0, dq, 0)
+                            Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2954303), 0, dq, 0)
                         Else
-                            Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2953690), 0, dq, 0)
+                            Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2953690), 0, dq, 0)
                         End If
                 End Select
             Case Else
@@ -79,27 +79,27 @@ Module AltHypothesisHelpers
                     Case True
                         Select Case aqi
                             Case 0
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2953844) & PowerOrNApprox & StringTable.atpd(2972849), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2953844) & PowerOrNApprox & StringTable.GetString(2972849), 0, dq, 0)
                             Case 1
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2972996) & PowerOrNApprox & StringTable.atpd(2973157), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2972996) & PowerOrNApprox & StringTable.GetString(2973157), 0, dq, 0)
                             Case 2
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2973558) & PowerOrNApprox & StringTable.atpd(2973582), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2973558) & PowerOrNApprox & StringTable.GetString(2973582), 0, dq, 0)
                             Case 3
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2973660) & PowerOrNApprox & StringTable.atpd(2971744), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2973660) & PowerOrNApprox & StringTable.GetString(2971744), 0, dq, 0)
                         End Select
                     Case Else
                         Select Case aqi
                             Case 0
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2971717), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2971717), 0, dq, 0)
                                 If bq.SolveFor = 1 Then
-                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2971992), 0, dq, 0)
+                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2971992), 0, dq, 0)
                                 ElseIf bq.SolveFor = 5 Then
-                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2972167), 0, dq, 0)
+                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2972167), 0, dq, 0)
                                 End If
                             Case 1
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2972592), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2972592), 0, dq, 0)
                             Case 2
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2970719), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2970719), 0, dq, 0)
                         End Select
                 End Select
         End Select

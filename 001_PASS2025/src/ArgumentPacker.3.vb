@@ -260,7 +260,7 @@ Partial Module ArgumentPacker
 
         ' The date is converted using the current culture, so the same moment can give different
         ' text on different machines.
-        target = New TXTextControl.DocumentTarget(firstText & StringTable.atpd(3054899) & secondText & StringTable.atpd(3054899) & CType(CurrentDate, String))
+        target = New TXTextControl.DocumentTarget(firstText & StringTable.GetString(3054899) & secondText & StringTable.GetString(3054899) & CType(CurrentDate, String))
 
     End Sub
 
@@ -443,14 +443,14 @@ Partial Module ArgumentPacker
 
     Public Sub AddSubheading1Joined(ByVal firstText As Object, ByVal secondText As Object, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
         ' & on Object operands joins them as strings, and a Nothing part adds nothing.
-        AddSubheading1(firstText & StringTable.atpd(3054918) & secondText, report, wrapIndent)
+        AddSubheading1(firstText & StringTable.GetString(3054918) & secondText, report, wrapIndent)
     End Sub
 
     ''' <summary>
     ''' The same separator goes between all three parts.
     ''' </summary>
     Public Sub AddSubheading1Wrapped(ByVal firstText As Object, ByVal secondText As Object, ByVal thirdText As Object, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
-        AddSubheading1(firstText & StringTable.atpd(3055032) & secondText & StringTable.atpd(3055032) & thirdText, report, wrapIndent)
+        AddSubheading1(firstText & StringTable.GetString(3055032) & secondText & StringTable.GetString(3055032) & thirdText, report, wrapIndent)
     End Sub
 
     Public Sub AddSubheading4Copy(ByVal text As Object, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
@@ -459,12 +459,12 @@ Partial Module ArgumentPacker
     End Sub
 
     Public Sub AddSubheading4Joined(ByVal firstText As Object, ByVal secondText As Object, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
-        AddSubheading4(firstText & StringTable.atpd(3055006) & secondText, report, wrapIndent)
+        AddSubheading4(firstText & StringTable.GetString(3055006) & secondText, report, wrapIndent)
     End Sub
 
     Public Sub AddSubheading4Wrapped(ByVal firstText As Object, ByVal secondText As Object, ByVal thirdText As Object, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
         ' The same separator goes between all three parts.
-        AddSubheading4(firstText & StringTable.atpd(3055097) & secondText & StringTable.atpd(3055097) & thirdText, report, wrapIndent)
+        AddSubheading4(firstText & StringTable.GetString(3055097) & secondText & StringTable.GetString(3055097) & thirdText, report, wrapIndent)
     End Sub
 
     Public Sub AddSubheading1Indexed(ByVal value As Object, ByVal places As Integer, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)

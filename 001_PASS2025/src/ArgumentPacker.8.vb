@@ -323,7 +323,7 @@ Partial Module ArgumentPacker
             If Found > ConstantTable2.ConstantHashValue(0) Then
                 ' The new text is placed in front of the existing text, joined by the separator
                 ' string, so the most recently added text comes first.
-                Texts(Found) = Text & StringTable.atpd(2623193) & Texts(Found)
+                Texts(Found) = Text & StringTable.GetString(2623193) & Texts(Found)
                 Exit Sub
             End If
 

@@ -290,7 +290,7 @@ Partial Module ArgumentPacker
     Public Sub WriteFormattedLine(ByVal a As Boolean, ByVal b As String, ByVal d As Long, ByVal e As PassStructures.HeType, Optional ByVal f As Boolean = True)
         Dim h As String
         ' CInt throws an OverflowException when d is outside the Integer range.
-        h = amlp(b, CInt(d)) + StringTable.atpd(3037406)
+        h = amlp(b, CInt(d)) + StringTable.GetString(3037406)
         amkx(a, ConstantTable2.ConstantHashValue(48), h, e, f)
     End Sub
 
@@ -298,7 +298,7 @@ Partial Module ArgumentPacker
         ' Any exception while writing is discarded, so a failed subheading produces no output and
         ' no error.
         Try
-            AddSubheading1Joined(StringTable.atpd(3062829), If(d, PrefixWithSection(a), a), b, ConstantTable2.ConstantHashValue(12))
+            AddSubheading1Joined(StringTable.GetString(3062829), If(d, PrefixWithSection(a), a), b, ConstantTable2.ConstantHashValue(12))
         Catch e As Exception
         End Try
     End Sub
@@ -307,7 +307,7 @@ Partial Module ArgumentPacker
         Dim b As String
         b = ""
         ' The section prefix is added only when akba matches. Otherwise a is returned unchanged.
-        If GlobalState.akba = ConstantTable2.ConstantHashValue(1) Then b = StringTable.atpd(3062808) & CStr(GlobalState.akaz) & StringTable.atpd(3062800)
+        If GlobalState.akba = ConstantTable2.ConstantHashValue(1) Then b = StringTable.GetString(3062808) & CStr(GlobalState.akaz) & StringTable.GetString(3062800)
         PrefixWithSection = b & a
     End Function
 
@@ -356,7 +356,7 @@ Partial Module ArgumentPacker
     End Sub
 
     Public Sub WriteConcatenatedText(ByVal a As Object, ByVal b As String, ByVal d As Integer, ByRef e As PassStructures.HeType)
-        amlt(a & If(e.FirstSectionTitle <> 0, "", StringTable.atpd(3047424)), b, d, e)
+        amlt(a & If(e.FirstSectionTitle <> 0, "", StringTable.GetString(3047424)), b, d, e)
     End Sub
 
     Public Sub WriteTwoValueRecord(ByVal a As Object, ByVal b As Integer, ByVal d As Object, ByVal e As Integer, ByVal f As PassStructures.HeType)
@@ -469,7 +469,7 @@ Partial Module ArgumentPacker
                 ' The line height is added to aqys before the line is written, so
                 ' CheckSpaceAvailable sees the current vertical position.
                 GlobalState.ViewState.aqys = GlobalState.ViewState.aqys + GlobalState.ViewState.aqyv
-                WriteValueRecord(StringTable.atpd(3048217), ConstantTable2.ConstantHashValue(0), a)
+                WriteValueRecord(StringTable.GetString(3048217), ConstantTable2.ConstantHashValue(0), a)
             End If
         End If
     End Sub

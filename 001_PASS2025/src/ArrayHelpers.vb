@@ -404,52 +404,52 @@ Module ArrayHelpers
             Dim Stype As Int32
             Dim i As Int32
 
-            lines(0) = StringTable.atpd(2409653)
+            lines(0) = StringTable.GetString(2409653)
 
 
             Stype = ProcType
 
             Select Case Stype
                 Case 0, 1, 4, 8, 9
-                    nstr = StringTable.atpd(2416026)
+                    nstr = StringTable.GetString(2416026)
                     dstr = nstr
 
                 Case 2, 3, 7
-                    nstr = StringTable.atpd(2416016)
-                    dstr = StringTable.atpd(2416064)
+                    nstr = StringTable.GetString(2416016)
+                    dstr = StringTable.GetString(2416064)
 
                 Case 5
-                    nstr = StringTable.atpd(2416141)
-                    dstr = StringTable.atpd(2414732)
+                    nstr = StringTable.GetString(2416141)
+                    dstr = StringTable.GetString(2414732)
 
                 Case 6
-                    nstr = StringTable.atpd(2435068)
-                    dstr = StringTable.atpd(2435038)
+                    nstr = StringTable.GetString(2435068)
+                    dstr = StringTable.GetString(2435038)
 
             End Select
 
             Select Case Stype
                 Case 0, 2, 5, 6
-                    lines(1) = StringTable.atpd(2433066)
+                    lines(1) = StringTable.GetString(2433066)
                     If SolvingForN1 = True Then
-                        lines(2) = StringTable.atpd(2433328) & nstr & StringTable.atpd(2433464) & dstr & StringTable.atpd(2433537)
+                        lines(2) = StringTable.GetString(2433328) & nstr & StringTable.GetString(2433464) & dstr & StringTable.GetString(2433537)
 
-                        lines(3) = StringTable.atpd(2433910)
-                        lines(3) += StringTable.atpd(2431159)
+                        lines(3) = StringTable.GetString(2433910)
+                        lines(3) += StringTable.GetString(2431159)
                     Else
-                        lines(2) = StringTable.atpd(2433328) & nstr & StringTable.atpd(2431579) & dstr & StringTable.atpd(2433537)
+                        lines(2) = StringTable.GetString(2433328) & nstr & StringTable.GetString(2431579) & dstr & StringTable.GetString(2433537)
 
-                        lines(3) = StringTable.atpd(2431945)
-                        lines(3) += StringTable.atpd(2431159)
+                        lines(3) = StringTable.GetString(2431945)
+                        lines(3) += StringTable.GetString(2431159)
 
                     End If
-                    lines(3) += StringTable.atpd(2430182)
+                    lines(3) += StringTable.GetString(2430182)
 
-                    lines(4) = StringTable.atpd(2430787)
+                    lines(4) = StringTable.GetString(2430787)
 
                     For i = 1 To lastLine
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430863), NString)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430851), DString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430863), NString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430851), DString)
                     Next
 
 
@@ -458,42 +458,42 @@ Module ArrayHelpers
                     ' With equal rates, ps and pss are the same text with no group suffix;
                     ' otherwise each carries its own group name.
                     If RatesEqual = True Then
-                        ps = StringTable.atpd(2430855)
+                        ps = StringTable.GetString(2430855)
                         pss = ps
-                        lines(1) = StringTable.atpd(2433066)
+                        lines(1) = StringTable.GetString(2433066)
                     Else
-                        ps = StringTable.atpd(2430855) + Grp1String
-                        pss = StringTable.atpd(2430855) + Grp2String
-                        lines(1) = StringTable.atpd(2430964)
+                        ps = StringTable.GetString(2430855) + Grp1String
+                        pss = StringTable.GetString(2430855) + Grp2String
+                        lines(1) = StringTable.GetString(2430964)
 
                     End If
 
                     If SolvingForN1 = True Or SolvingForN2 = True Then
-                        lines(2) = StringTable.atpd(2429151) & nstr & StringTable.atpd(2429212) & dstr & StringTable.atpd(2433537)
+                        lines(2) = StringTable.GetString(2429151) & nstr & StringTable.GetString(2429212) & dstr & StringTable.GetString(2433537)
 
-                        lines(3) = StringTable.atpd(2454952)
-                        lines(3) += StringTable.atpd(2455292)
+                        lines(3) = StringTable.GetString(2454952)
+                        lines(3) += StringTable.GetString(2455292)
                     Else
-                        lines(2) = StringTable.atpd(2429151) & nstr & StringTable.atpd(2455387) & dstr & StringTable.atpd(2433537)
-                        lines(3) = StringTable.atpd(2453535)
-                        lines(3) += StringTable.atpd(2455292)
+                        lines(2) = StringTable.GetString(2429151) & nstr & StringTable.GetString(2455387) & dstr & StringTable.GetString(2433537)
+                        lines(3) = StringTable.GetString(2453535)
+                        lines(3) += StringTable.GetString(2455292)
 
                     End If
-                    lines(3) += StringTable.atpd(2430182)
+                    lines(3) += StringTable.GetString(2430182)
 
-                    lines(4) = StringTable.atpd(2453883)
+                    lines(4) = StringTable.GetString(2453883)
 
                     ' Each Replace works on the output of the one before it. A substituted text
                     ' that contains a later token is replaced again, so keep this order.
                     For i = 1 To lastLine
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448573), NString & Grp1String)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448562), DString & Grp2String)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430863), NString)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448559), NString & Grp2String)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2449026), DString & Grp1String)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430851), DString)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2468785), pss)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2468855), ps)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448573), NString & Grp1String)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448562), DString & Grp2String)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430863), NString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448559), NString & Grp2String)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2449026), DString & Grp1String)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430851), DString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2468785), pss)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2468855), ps)
                     Next
 
                 Case 4, 7
@@ -501,92 +501,92 @@ Module ArrayHelpers
                     ReDim Preserve lines(lastLine)
 
                     If ShowAverageN = True Then
-                        lines(1) = StringTable.atpd(2468816)
+                        lines(1) = StringTable.GetString(2468816)
                     End If
 
-                    lines(2) = StringTable.atpd(2466816)
+                    lines(2) = StringTable.GetString(2466816)
 
-                    lines(3) = StringTable.atpd(2433066)
+                    lines(3) = StringTable.GetString(2433066)
                     If SolvingForN1 = True Then
-                        lines(4) = StringTable.atpd(2467054) & nstr & StringTable.atpd(2433464) & dstr & StringTable.atpd(2433537)
-                        lines(5) = StringTable.atpd(2462746)
-                        lines(5) += StringTable.atpd(2431159)
+                        lines(4) = StringTable.GetString(2467054) & nstr & StringTable.GetString(2433464) & dstr & StringTable.GetString(2433537)
+                        lines(5) = StringTable.GetString(2462746)
+                        lines(5) += StringTable.GetString(2431159)
                     Else
-                        lines(4) = StringTable.atpd(2467054) & nstr & StringTable.atpd(2431579) & dstr & StringTable.atpd(2433537)
-                        lines(5) = StringTable.atpd(2463122)
-                        lines(5) += StringTable.atpd(2431159)
+                        lines(4) = StringTable.GetString(2467054) & nstr & StringTable.GetString(2431579) & dstr & StringTable.GetString(2433537)
+                        lines(5) = StringTable.GetString(2463122)
+                        lines(5) += StringTable.GetString(2431159)
                     End If
-                    lines(5) += StringTable.atpd(2430182)
+                    lines(5) += StringTable.GetString(2430182)
 
-                    lines(6) = StringTable.atpd(2463420)
+                    lines(6) = StringTable.GetString(2463420)
 
                     For i = 1 To lastLine
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430863), NString)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430851), DString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430863), NString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430851), DString)
 
                     Next
 
                 Case 8
 
-                    lines(1) = StringTable.atpd(2433066)
+                    lines(1) = StringTable.GetString(2433066)
 
                     If SolvingForN1 = True Or SolvingForN2 = True Then
-                        lines(2) = StringTable.atpd(2463475) & nstr & StringTable.atpd(2461949) & dstr & StringTable.atpd(2462041)
+                        lines(2) = StringTable.GetString(2463475) & nstr & StringTable.GetString(2461949) & dstr & StringTable.GetString(2462041)
 
-                        lines(3) = StringTable.atpd(2462115)
+                        lines(3) = StringTable.GetString(2462115)
 
-                        lines(3) += StringTable.atpd(2462373)
+                        lines(3) += StringTable.GetString(2462373)
 
                     Else
 
 
-                        lines(2) = StringTable.atpd(2463475) & nstr & StringTable.atpd(2484287) & dstr & StringTable.atpd(2462041)
+                        lines(2) = StringTable.GetString(2463475) & nstr & StringTable.GetString(2484287) & dstr & StringTable.GetString(2462041)
 
-                        lines(3) = StringTable.atpd(2484468)
+                        lines(3) = StringTable.GetString(2484468)
 
-                        lines(3) += StringTable.atpd(2462373)
+                        lines(3) += StringTable.GetString(2462373)
 
                     End If
 
-                    lines(3) += StringTable.atpd(2484626)
+                    lines(3) += StringTable.GetString(2484626)
 
-                    lines(4) = StringTable.atpd(2484757)
+                    lines(4) = StringTable.GetString(2484757)
 
                     ' In this case some tokens take NString and DString in lower case and others
                     ' take them as given.
                     For i = 1 To lastLine
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448573), LCase(NString))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430863), NString)
-                        lines(i) = Replace(lines(i), StringTable.atpd(2468855), StringTable.atpd(2430855))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2449026), LCase(DString))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430851), DString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448573), LCase(NString))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430863), NString)
+                        lines(i) = Replace(lines(i), StringTable.GetString(2468855), StringTable.GetString(2430855))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2449026), LCase(DString))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430851), DString)
 
 
                     Next
 
                 Case 9
 
-                    lines(1) = StringTable.atpd(2433066)
+                    lines(1) = StringTable.GetString(2433066)
 
-                    lines(2) = StringTable.atpd(2429151) & nstr & StringTable.atpd(2455387) & dstr & StringTable.atpd(2433537)
+                    lines(2) = StringTable.GetString(2429151) & nstr & StringTable.GetString(2455387) & dstr & StringTable.GetString(2433537)
 
-                    lines(3) = StringTable.atpd(2453535)
-                    lines(3) += StringTable.atpd(2455292)
-                    lines(3) += StringTable.atpd(2484880)
+                    lines(3) = StringTable.GetString(2453535)
+                    lines(3) += StringTable.GetString(2455292)
+                    lines(3) += StringTable.GetString(2484880)
 
-                    lines(4) = StringTable.atpd(2485002)
+                    lines(4) = StringTable.GetString(2485002)
 
                     ' This case ignores NString, DString and the group names; every token maps to
                     ' fixed table text.
                     For i = 1 To lastLine
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448573), StringTable.atpd(2485123))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2468785), StringTable.atpd(2483372))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430863), StringTable.atpd(2483365))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2430851), StringTable.atpd(2487084))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448562), StringTable.atpd(2480959))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2468855), StringTable.atpd(2499220))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2449026), StringTable.atpd(2499208))
-                        lines(i) = Replace(lines(i), StringTable.atpd(2448559), StringTable.atpd(2499211))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448573), StringTable.GetString(2485123))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2468785), StringTable.GetString(2483372))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430863), StringTable.GetString(2483365))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2430851), StringTable.GetString(2487084))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448562), StringTable.GetString(2480959))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2468855), StringTable.GetString(2499220))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2449026), StringTable.GetString(2499208))
+                        lines(i) = Replace(lines(i), StringTable.GetString(2448559), StringTable.GetString(2499211))
 
                     Next
 
@@ -603,7 +603,7 @@ Module ArrayHelpers
 
             report.PageTitleSettings.Line1a = title
 
-            ArgumentPacker.SetTreeReportTitle(StringTable.atpd(2568339), "", 0, report)
+            ArgumentPacker.SetTreeReportTitle(StringTable.GetString(2568339), "", 0, report)
 
         End Sub
 

@@ -178,7 +178,7 @@ Partial Class AxisExtendFrm
         Me.FormBackPanel.Controls.Add(Me.BlueBorderPanel)
         Me.FormBackPanel.Controls.Add(Me.FooterPanel)
         Me.FormBackPanel.Location = New System.Drawing.Point(NumericConstants.atph(0), NumericConstants.atph(0))
-        Me.FormBackPanel.Name = StringTable.atpd(2295007)
+        Me.FormBackPanel.Name = StringTable.GetString(2295007)
         Me.FormBackPanel.Padding = New System.Windows.Forms.Padding(NumericConstants.atph(15), NumericConstants.atph(15), NumericConstants.atph(15), NumericConstants.atph(0))
         Me.FormBackPanel.Size = New System.Drawing.Size(NumericConstants.atph(1515), NumericConstants.atph(1516))
         Me.FormBackPanel.TabIndex = NumericConstants.atph(1517)
@@ -187,7 +187,7 @@ Partial Class AxisExtendFrm
         '
         Me.BlueBorderPanel.Controls.Add(Me.ContentPanel)
         Me.BlueBorderPanel.Location = New System.Drawing.Point(NumericConstants.atph(15), NumericConstants.atph(15))
-        Me.BlueBorderPanel.Name = StringTable.atpd(2294990)
+        Me.BlueBorderPanel.Name = StringTable.GetString(2294990)
         Me.BlueBorderPanel.Padding = New System.Windows.Forms.Padding(NumericConstants.atph(1))
         Me.BlueBorderPanel.Size = New System.Drawing.Size(NumericConstants.atph(1518), NumericConstants.atph(1519))
         Me.BlueBorderPanel.TabIndex = NumericConstants.atph(2)
@@ -198,7 +198,7 @@ Partial Class AxisExtendFrm
         Me.ContentPanel.Controls.Add(Me.InnerPanel)
         Me.ContentPanel.Dock = CType(NumericConstants.atph(15), System.Windows.Forms.DockStyle)
         Me.ContentPanel.Location = New System.Drawing.Point(NumericConstants.atph(1), NumericConstants.atph(1))
-        Me.ContentPanel.Name = StringTable.atpd(2295055)
+        Me.ContentPanel.Name = StringTable.GetString(2295055)
         Me.ContentPanel.Size = New System.Drawing.Size(NumericConstants.atph(1520), NumericConstants.atph(1521))
         Me.ContentPanel.TabIndex = NumericConstants.atph(1)
         '
@@ -207,7 +207,7 @@ Partial Class AxisExtendFrm
         Me.InnerPanel.Controls.Add(Me.SettingsPanel)
         Me.InnerPanel.Dock = CType(NumericConstants.atph(15), System.Windows.Forms.DockStyle)
         Me.InnerPanel.Location = New System.Drawing.Point(NumericConstants.atph(0), NumericConstants.atph(0))
-        Me.InnerPanel.Name = StringTable.atpd(2295193)
+        Me.InnerPanel.Name = StringTable.GetString(2295193)
         Me.InnerPanel.Padding = New System.Windows.Forms.Padding(NumericConstants.atph(4))
         Me.InnerPanel.Size = New System.Drawing.Size(NumericConstants.atph(1520), NumericConstants.atph(1521))
         Me.InnerPanel.TabIndex = NumericConstants.atph(1522)
@@ -235,7 +235,7 @@ Partial Class AxisExtendFrm
         Me.SettingsPanel.Controls.Add(Me.HintLabel)
         Me.SettingsPanel.Dock = CType(NumericConstants.atph(15), System.Windows.Forms.DockStyle)
         Me.SettingsPanel.Location = New System.Drawing.Point(NumericConstants.atph(4), NumericConstants.atph(4))
-        Me.SettingsPanel.Name = StringTable.atpd(2295321)
+        Me.SettingsPanel.Name = StringTable.GetString(2295321)
         Me.SettingsPanel.Size = New System.Drawing.Size(NumericConstants.atph(776), NumericConstants.atph(989))
         Me.SettingsPanel.TabIndex = NumericConstants.atph(1523)
         '
@@ -244,109 +244,109 @@ Partial Class AxisExtendFrm
         Me.TitleLabel.AutoSize = NumericConstants.atph(1) <> 0
         Me.TitleLabel.Location = New System.Drawing.Point(NumericConstants.atph(191), NumericConstants.atph(678))
         Me.TitleLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.TitleLabel.Name = StringTable.atpd(2295416)
+        Me.TitleLabel.Name = StringTable.GetString(2295416)
         Me.TitleLabel.Size = New System.Drawing.Size(NumericConstants.atph(833), NumericConstants.atph(26))
         Me.TitleLabel.TabIndex = NumericConstants.atph(18)
-        Me.TitleLabel.Text = StringTable.atpd(2295396)
+        Me.TitleLabel.Text = StringTable.GetString(2295396)
         '
         'ExtendXLeftLabel
         '
         Me.ExtendXLeftLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.ExtendXLeftLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.ExtendXLeftLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.ExtendXLeftLabel.Location = New System.Drawing.Point(NumericConstants.atph(1524), NumericConstants.atph(814))
         Me.ExtendXLeftLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendXLeftLabel.Name = StringTable.atpd(2285685)
+        Me.ExtendXLeftLabel.Name = StringTable.GetString(2285685)
         Me.ExtendXLeftLabel.Size = New System.Drawing.Size(NumericConstants.atph(121), NumericConstants.atph(64))
         Me.ExtendXLeftLabel.TabIndex = NumericConstants.atph(48)
-        Me.ExtendXLeftLabel.Text = StringTable.atpd(2285678)
+        Me.ExtendXLeftLabel.Text = StringTable.GetString(2285678)
         '
         'ExtendXRightLabel
         '
         Me.ExtendXRightLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.ExtendXRightLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.ExtendXRightLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.ExtendXRightLabel.Location = New System.Drawing.Point(NumericConstants.atph(65), NumericConstants.atph(814))
         Me.ExtendXRightLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendXRightLabel.Name = StringTable.atpd(2285705)
+        Me.ExtendXRightLabel.Name = StringTable.GetString(2285705)
         Me.ExtendXRightLabel.Size = New System.Drawing.Size(NumericConstants.atph(121), NumericConstants.atph(64))
         Me.ExtendXRightLabel.TabIndex = NumericConstants.atph(31)
-        Me.ExtendXRightLabel.Text = StringTable.atpd(2285678)
+        Me.ExtendXRightLabel.Text = StringTable.GetString(2285678)
         '
         'ExtendYTopLabel
         '
         Me.ExtendYTopLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.ExtendYTopLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.ExtendYTopLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.ExtendYTopLabel.Location = New System.Drawing.Point(NumericConstants.atph(1525), NumericConstants.atph(648))
         Me.ExtendYTopLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendYTopLabel.Name = StringTable.atpd(2286055)
+        Me.ExtendYTopLabel.Name = StringTable.GetString(2286055)
         Me.ExtendYTopLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.ExtendYTopLabel.TabIndex = NumericConstants.atph(3)
-        Me.ExtendYTopLabel.Text = StringTable.atpd(2286019)
+        Me.ExtendYTopLabel.Text = StringTable.GetString(2286019)
         '
         'ExtendYBottomLabel
         '
         Me.ExtendYBottomLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.ExtendYBottomLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.ExtendYBottomLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.ExtendYBottomLabel.Location = New System.Drawing.Point(NumericConstants.atph(41), NumericConstants.atph(648))
         Me.ExtendYBottomLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendYBottomLabel.Name = StringTable.atpd(2292282)
+        Me.ExtendYBottomLabel.Name = StringTable.GetString(2292282)
         Me.ExtendYBottomLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.ExtendYBottomLabel.TabIndex = NumericConstants.atph(4)
-        Me.ExtendYBottomLabel.Text = StringTable.atpd(2286019)
+        Me.ExtendYBottomLabel.Text = StringTable.GetString(2286019)
         '
         'LeftSideLabel
         '
         Me.LeftSideLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.LeftSideLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.LeftSideLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.LeftSideLabel.Location = New System.Drawing.Point(NumericConstants.atph(734), NumericConstants.atph(65))
         Me.LeftSideLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.LeftSideLabel.Name = StringTable.atpd(2292315)
+        Me.LeftSideLabel.Name = StringTable.GetString(2292315)
         Me.LeftSideLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.LeftSideLabel.TabIndex = NumericConstants.atph(25)
-        Me.LeftSideLabel.Text = StringTable.atpd(2292293)
+        Me.LeftSideLabel.Text = StringTable.GetString(2292293)
         '
         'RightSideLabel
         '
         Me.RightSideLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.RightSideLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.RightSideLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.RightSideLabel.Location = New System.Drawing.Point(NumericConstants.atph(734), NumericConstants.atph(1526))
         Me.RightSideLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.RightSideLabel.Name = StringTable.atpd(2283569)
+        Me.RightSideLabel.Name = StringTable.GetString(2283569)
         Me.RightSideLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.RightSideLabel.TabIndex = NumericConstants.atph(24)
-        Me.RightSideLabel.Text = StringTable.atpd(2292293)
+        Me.RightSideLabel.Text = StringTable.GetString(2292293)
         '
         'TopSideLabel
         '
         Me.TopSideLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.TopSideLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.TopSideLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.TopSideLabel.Location = New System.Drawing.Point(NumericConstants.atph(146), NumericConstants.atph(65))
         Me.TopSideLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.TopSideLabel.Name = StringTable.atpd(2283860)
+        Me.TopSideLabel.Name = StringTable.GetString(2283860)
         Me.TopSideLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.TopSideLabel.TabIndex = NumericConstants.atph(6)
-        Me.TopSideLabel.Text = StringTable.atpd(2283853)
+        Me.TopSideLabel.Text = StringTable.GetString(2283853)
         '
         'BottomSideLabel
         '
         Me.BottomSideLabel.AutoSize = NumericConstants.atph(1) <> 0
-        Me.BottomSideLabel.Font = New System.Drawing.Font(StringTable.atpd(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
+        Me.BottomSideLabel.Font = New System.Drawing.Font(StringTable.GetString(2285664), NumericConstants.atpj(6), CType(NumericConstants.atph(1), System.Drawing.FontStyle), CType(NumericConstants.atph(12), System.Drawing.GraphicsUnit), CByte(NumericConstants.atph(0)))
         Me.BottomSideLabel.Location = New System.Drawing.Point(NumericConstants.atph(146), NumericConstants.atph(1526))
         Me.BottomSideLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.BottomSideLabel.Name = StringTable.atpd(2283982)
+        Me.BottomSideLabel.Name = StringTable.GetString(2283982)
         Me.BottomSideLabel.Size = New System.Drawing.Size(NumericConstants.atph(64), NumericConstants.atph(64))
         Me.BottomSideLabel.TabIndex = NumericConstants.atph(8)
-        Me.BottomSideLabel.Text = StringTable.atpd(2283853)
+        Me.BottomSideLabel.Text = StringTable.GetString(2283853)
         '
         'ExtendYBottomCheck
         '
         Me.ExtendYBottomCheck.AutoSize = NumericConstants.atph(1) <> 0
         Me.ExtendYBottomCheck.Location = New System.Drawing.Point(NumericConstants.atph(728), NumericConstants.atph(287))
         Me.ExtendYBottomCheck.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendYBottomCheck.Name = StringTable.atpd(2283247)
+        Me.ExtendYBottomCheck.Name = StringTable.GetString(2283247)
         Me.ExtendYBottomCheck.Size = New System.Drawing.Size(NumericConstants.atph(213), NumericConstants.atph(65))
         Me.ExtendYBottomCheck.TabIndex = NumericConstants.atph(6)
-        Me.ExtendYBottomCheck.Tag = StringTable.atpd(2272779)
-        Me.ExtendYBottomCheck.Text = StringTable.atpd(2283349)
+        Me.ExtendYBottomCheck.Tag = StringTable.GetString(2272779)
+        Me.ExtendYBottomCheck.Text = StringTable.GetString(2283349)
         Me.ExtendYBottomCheck.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'ExtendYTopCheck
@@ -354,11 +354,11 @@ Partial Class AxisExtendFrm
         Me.ExtendYTopCheck.AutoSize = NumericConstants.atph(1) <> 0
         Me.ExtendYTopCheck.Location = New System.Drawing.Point(NumericConstants.atph(728), NumericConstants.atph(1527))
         Me.ExtendYTopCheck.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendYTopCheck.Name = StringTable.atpd(2303019)
+        Me.ExtendYTopCheck.Name = StringTable.GetString(2303019)
         Me.ExtendYTopCheck.Size = New System.Drawing.Size(NumericConstants.atph(213), NumericConstants.atph(65))
         Me.ExtendYTopCheck.TabIndex = NumericConstants.atph(8)
-        Me.ExtendYTopCheck.Tag = StringTable.atpd(2272779)
-        Me.ExtendYTopCheck.Text = StringTable.atpd(2303069)
+        Me.ExtendYTopCheck.Tag = StringTable.GetString(2272779)
+        Me.ExtendYTopCheck.Text = StringTable.GetString(2303069)
         Me.ExtendYTopCheck.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'ExtendXRightCheck
@@ -366,11 +366,11 @@ Partial Class AxisExtendFrm
         Me.ExtendXRightCheck.AutoSize = NumericConstants.atph(1) <> 0
         Me.ExtendXRightCheck.Location = New System.Drawing.Point(NumericConstants.atph(728), NumericConstants.atph(956))
         Me.ExtendXRightCheck.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendXRightCheck.Name = StringTable.atpd(2250720)
+        Me.ExtendXRightCheck.Name = StringTable.GetString(2250720)
         Me.ExtendXRightCheck.Size = New System.Drawing.Size(NumericConstants.atph(110), NumericConstants.atph(65))
         Me.ExtendXRightCheck.TabIndex = NumericConstants.atph(15)
-        Me.ExtendXRightCheck.Tag = StringTable.atpd(2272779)
-        Me.ExtendXRightCheck.Text = StringTable.atpd(2272782)
+        Me.ExtendXRightCheck.Tag = StringTable.GetString(2272779)
+        Me.ExtendXRightCheck.Text = StringTable.GetString(2272782)
         Me.ExtendXRightCheck.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'ExtendXLeftCheck
@@ -378,11 +378,11 @@ Partial Class AxisExtendFrm
         Me.ExtendXLeftCheck.AutoSize = NumericConstants.atph(1) <> 0
         Me.ExtendXLeftCheck.Location = New System.Drawing.Point(NumericConstants.atph(728), NumericConstants.atph(1528))
         Me.ExtendXLeftCheck.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.ExtendXLeftCheck.Name = StringTable.atpd(2271309)
+        Me.ExtendXLeftCheck.Name = StringTable.GetString(2271309)
         Me.ExtendXLeftCheck.Size = New System.Drawing.Size(NumericConstants.atph(213), NumericConstants.atph(65))
         Me.ExtendXLeftCheck.TabIndex = NumericConstants.atph(7)
-        Me.ExtendXLeftCheck.Tag = StringTable.atpd(2272779)
-        Me.ExtendXLeftCheck.Text = StringTable.atpd(2271422)
+        Me.ExtendXLeftCheck.Tag = StringTable.GetString(2272779)
+        Me.ExtendXLeftCheck.Text = StringTable.GetString(2271422)
         Me.ExtendXLeftCheck.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'ExtendYBottomSpin
@@ -392,10 +392,10 @@ Partial Class AxisExtendFrm
         Dim bottomMaxBits(NumericConstants.atph(7) - 1) As Integer
         bottomMaxBits(NumericConstants.atph(0)) = NumericConstants.atph(44)
         Me.ExtendYBottomSpin.Maximum = New Decimal(bottomMaxBits)
-        Me.ExtendYBottomSpin.Name = StringTable.atpd(2271415)
+        Me.ExtendYBottomSpin.Name = StringTable.GetString(2271415)
         Me.ExtendYBottomSpin.Size = New System.Drawing.Size(NumericConstants.atph(108), NumericConstants.atph(87))
         Me.ExtendYBottomSpin.TabIndex = NumericConstants.atph(1)
-        Me.ExtendYBottomSpin.Tag = StringTable.atpd(2271390)
+        Me.ExtendYBottomSpin.Tag = StringTable.GetString(2271390)
         '
         'ExtendYTopSpin
         '
@@ -404,10 +404,10 @@ Partial Class AxisExtendFrm
         Dim topMaxBits(NumericConstants.atph(7) - 1) As Integer
         topMaxBits(NumericConstants.atph(0)) = NumericConstants.atph(44)
         Me.ExtendYTopSpin.Maximum = New Decimal(topMaxBits)
-        Me.ExtendYTopSpin.Name = StringTable.atpd(2270045)
+        Me.ExtendYTopSpin.Name = StringTable.GetString(2270045)
         Me.ExtendYTopSpin.Size = New System.Drawing.Size(NumericConstants.atph(108), NumericConstants.atph(87))
         Me.ExtendYTopSpin.TabIndex = NumericConstants.atph(12)
-        Me.ExtendYTopSpin.Tag = StringTable.atpd(2271390)
+        Me.ExtendYTopSpin.Tag = StringTable.GetString(2271390)
         '
         'ExtendXRightSpin
         '
@@ -416,10 +416,10 @@ Partial Class AxisExtendFrm
         Dim rightMaxBits(NumericConstants.atph(7) - 1) As Integer
         rightMaxBits(NumericConstants.atph(0)) = NumericConstants.atph(44)
         Me.ExtendXRightSpin.Maximum = New Decimal(rightMaxBits)
-        Me.ExtendXRightSpin.Name = StringTable.atpd(2270026)
+        Me.ExtendXRightSpin.Name = StringTable.GetString(2270026)
         Me.ExtendXRightSpin.Size = New System.Drawing.Size(NumericConstants.atph(108), NumericConstants.atph(87))
         Me.ExtendXRightSpin.TabIndex = NumericConstants.atph(2)
-        Me.ExtendXRightSpin.Tag = StringTable.atpd(2271390)
+        Me.ExtendXRightSpin.Tag = StringTable.GetString(2271390)
         '
         'ExtendXLeftSpin
         '
@@ -428,16 +428,16 @@ Partial Class AxisExtendFrm
         Dim leftMaxBits(NumericConstants.atph(7) - 1) As Integer
         leftMaxBits(NumericConstants.atph(0)) = NumericConstants.atph(44)
         Me.ExtendXLeftSpin.Maximum = New Decimal(leftMaxBits)
-        Me.ExtendXLeftSpin.Name = StringTable.atpd(2270137)
+        Me.ExtendXLeftSpin.Name = StringTable.GetString(2270137)
         Me.ExtendXLeftSpin.Size = New System.Drawing.Size(NumericConstants.atph(108), NumericConstants.atph(87))
         Me.ExtendXLeftSpin.TabIndex = NumericConstants.atph(0)
-        Me.ExtendXLeftSpin.Tag = StringTable.atpd(2271390)
+        Me.ExtendXLeftSpin.Tag = StringTable.GetString(2271390)
         '
         'DiagramContainer
         '
         Me.DiagramContainer.Location = New System.Drawing.Point(NumericConstants.atph(0), NumericConstants.atph(0))
         Me.DiagramContainer.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(0))
-        Me.DiagramContainer.Name = StringTable.atpd(2294965)
+        Me.DiagramContainer.Name = StringTable.GetString(2294965)
         Dim diagramShapes(NumericConstants.atph(817) - 1) As Microsoft.VisualBasic.PowerPacks.Shape
         diagramShapes(NumericConstants.atph(0)) = Me.DiagramLine106
         diagramShapes(NumericConstants.atph(1)) = Me.DiagramLine107
@@ -554,7 +554,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine106
         '
-        Me.DiagramLine106.Name = StringTable.atpd(2296613)
+        Me.DiagramLine106.Name = StringTable.GetString(2296613)
         Me.DiagramLine106.X1 = NumericConstants.atph(101)
         Me.DiagramLine106.X2 = NumericConstants.atph(45)
         Me.DiagramLine106.Y1 = NumericConstants.atph(80)
@@ -562,7 +562,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine107
         '
-        Me.DiagramLine107.Name = StringTable.atpd(2296644)
+        Me.DiagramLine107.Name = StringTable.GetString(2296644)
         Me.DiagramLine107.X1 = NumericConstants.atph(101)
         Me.DiagramLine107.X2 = NumericConstants.atph(251)
         Me.DiagramLine107.Y1 = NumericConstants.atph(80)
@@ -570,7 +570,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine108
         '
-        Me.DiagramLine108.Name = StringTable.atpd(2296691)
+        Me.DiagramLine108.Name = StringTable.GetString(2296691)
         Me.DiagramLine108.X1 = NumericConstants.atph(101)
         Me.DiagramLine108.X2 = NumericConstants.atph(251)
         Me.DiagramLine108.Y1 = NumericConstants.atph(80)
@@ -578,7 +578,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine73
         '
-        Me.DiagramLine73.Name = StringTable.atpd(2296535)
+        Me.DiagramLine73.Name = StringTable.GetString(2296535)
         Me.DiagramLine73.X1 = NumericConstants.atph(101)
         Me.DiagramLine73.X2 = NumericConstants.atph(45)
         Me.DiagramLine73.Y1 = NumericConstants.atph(58)
@@ -586,7 +586,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine74
         '
-        Me.DiagramLine74.Name = StringTable.atpd(2296632)
+        Me.DiagramLine74.Name = StringTable.GetString(2296632)
         Me.DiagramLine74.X1 = NumericConstants.atph(101)
         Me.DiagramLine74.X2 = NumericConstants.atph(251)
         Me.DiagramLine74.Y1 = NumericConstants.atph(58)
@@ -594,7 +594,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine75
         '
-        Me.DiagramLine75.Name = StringTable.atpd(2296599)
+        Me.DiagramLine75.Name = StringTable.GetString(2296599)
         Me.DiagramLine75.X1 = NumericConstants.atph(101)
         Me.DiagramLine75.X2 = NumericConstants.atph(251)
         Me.DiagramLine75.Y1 = NumericConstants.atph(58)
@@ -602,7 +602,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine76
         '
-        Me.DiagramLine76.Name = StringTable.atpd(2296757)
+        Me.DiagramLine76.Name = StringTable.GetString(2296757)
         Me.DiagramLine76.X1 = NumericConstants.atph(101)
         Me.DiagramLine76.X2 = NumericConstants.atph(45)
         Me.DiagramLine76.Y1 = NumericConstants.atph(1530)
@@ -610,7 +610,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine77
         '
-        Me.DiagramLine77.Name = StringTable.atpd(2276294)
+        Me.DiagramLine77.Name = StringTable.GetString(2276294)
         Me.DiagramLine77.X1 = NumericConstants.atph(101)
         Me.DiagramLine77.X2 = NumericConstants.atph(251)
         Me.DiagramLine77.Y1 = NumericConstants.atph(1530)
@@ -618,7 +618,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine78
         '
-        Me.DiagramLine78.Name = StringTable.atpd(2274357)
+        Me.DiagramLine78.Name = StringTable.GetString(2274357)
         Me.DiagramLine78.X1 = NumericConstants.atph(101)
         Me.DiagramLine78.X2 = NumericConstants.atph(251)
         Me.DiagramLine78.Y1 = NumericConstants.atph(1530)
@@ -626,7 +626,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine79
         '
-        Me.DiagramLine79.Name = StringTable.atpd(2274324)
+        Me.DiagramLine79.Name = StringTable.GetString(2274324)
         Me.DiagramLine79.X1 = NumericConstants.atph(101)
         Me.DiagramLine79.X2 = NumericConstants.atph(45)
         Me.DiagramLine79.Y1 = NumericConstants.atph(1533)
@@ -634,7 +634,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine80
         '
-        Me.DiagramLine80.Name = StringTable.atpd(2274308)
+        Me.DiagramLine80.Name = StringTable.GetString(2274308)
         Me.DiagramLine80.X1 = NumericConstants.atph(101)
         Me.DiagramLine80.X2 = NumericConstants.atph(251)
         Me.DiagramLine80.Y1 = NumericConstants.atph(1533)
@@ -642,7 +642,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine81
         '
-        Me.DiagramLine81.Name = StringTable.atpd(2274397)
+        Me.DiagramLine81.Name = StringTable.GetString(2274397)
         Me.DiagramLine81.X1 = NumericConstants.atph(101)
         Me.DiagramLine81.X2 = NumericConstants.atph(251)
         Me.DiagramLine81.Y1 = NumericConstants.atph(1533)
@@ -650,7 +650,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine82
         '
-        Me.DiagramLine82.Name = StringTable.atpd(2274493)
+        Me.DiagramLine82.Name = StringTable.GetString(2274493)
         Me.DiagramLine82.X1 = NumericConstants.atph(577)
         Me.DiagramLine82.X2 = NumericConstants.atph(1534)
         Me.DiagramLine82.Y1 = NumericConstants.atph(1530)
@@ -658,7 +658,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine83
         '
-        Me.DiagramLine83.Name = StringTable.atpd(2274466)
+        Me.DiagramLine83.Name = StringTable.GetString(2274466)
         Me.DiagramLine83.X1 = NumericConstants.atph(945)
         Me.DiagramLine83.X2 = NumericConstants.atph(1534)
         Me.DiagramLine83.Y1 = NumericConstants.atph(1531)
@@ -666,7 +666,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine84
         '
-        Me.DiagramLine84.Name = StringTable.atpd(2268929)
+        Me.DiagramLine84.Name = StringTable.GetString(2268929)
         Me.DiagramLine84.X1 = NumericConstants.atph(945)
         Me.DiagramLine84.X2 = NumericConstants.atph(1534)
         Me.DiagramLine84.Y1 = NumericConstants.atph(1532)
@@ -674,7 +674,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine85
         '
-        Me.DiagramLine85.Name = StringTable.atpd(2302740)
+        Me.DiagramLine85.Name = StringTable.GetString(2302740)
         Me.DiagramLine85.X1 = NumericConstants.atph(577)
         Me.DiagramLine85.X2 = NumericConstants.atph(1534)
         Me.DiagramLine85.Y1 = NumericConstants.atph(1533)
@@ -682,7 +682,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine86
         '
-        Me.DiagramLine86.Name = StringTable.atpd(2302790)
+        Me.DiagramLine86.Name = StringTable.GetString(2302790)
         Me.DiagramLine86.X1 = NumericConstants.atph(945)
         Me.DiagramLine86.X2 = NumericConstants.atph(1534)
         Me.DiagramLine86.Y1 = NumericConstants.atph(747)
@@ -690,7 +690,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine87
         '
-        Me.DiagramLine87.Name = StringTable.atpd(2302944)
+        Me.DiagramLine87.Name = StringTable.GetString(2302944)
         Me.DiagramLine87.X1 = NumericConstants.atph(945)
         Me.DiagramLine87.X2 = NumericConstants.atph(1534)
         Me.DiagramLine87.Y1 = NumericConstants.atph(127)
@@ -698,7 +698,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine88
         '
-        Me.DiagramLine88.Name = StringTable.atpd(2309142)
+        Me.DiagramLine88.Name = StringTable.GetString(2309142)
         Me.DiagramLine88.X1 = NumericConstants.atph(577)
         Me.DiagramLine88.X2 = NumericConstants.atph(1534)
         Me.DiagramLine88.Y1 = NumericConstants.atph(80)
@@ -706,7 +706,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine89
         '
-        Me.DiagramLine89.Name = StringTable.atpd(2309191)
+        Me.DiagramLine89.Name = StringTable.GetString(2309191)
         Me.DiagramLine89.X1 = NumericConstants.atph(945)
         Me.DiagramLine89.X2 = NumericConstants.atph(1534)
         Me.DiagramLine89.Y1 = NumericConstants.atph(329)
@@ -714,7 +714,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine90
         '
-        Me.DiagramLine90.Name = StringTable.atpd(2306292)
+        Me.DiagramLine90.Name = StringTable.GetString(2306292)
         Me.DiagramLine90.X1 = NumericConstants.atph(945)
         Me.DiagramLine90.X2 = NumericConstants.atph(1534)
         Me.DiagramLine90.Y1 = NumericConstants.atph(36)
@@ -722,7 +722,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine91
         '
-        Me.DiagramLine91.Name = StringTable.atpd(2296553)
+        Me.DiagramLine91.Name = StringTable.GetString(2296553)
         Me.DiagramLine91.X1 = NumericConstants.atph(577)
         Me.DiagramLine91.X2 = NumericConstants.atph(1534)
         Me.DiagramLine91.Y1 = NumericConstants.atph(58)
@@ -730,7 +730,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine92
         '
-        Me.DiagramLine92.Name = StringTable.atpd(2296537)
+        Me.DiagramLine92.Name = StringTable.GetString(2296537)
         Me.DiagramLine92.X1 = NumericConstants.atph(945)
         Me.DiagramLine92.X2 = NumericConstants.atph(1534)
         Me.DiagramLine92.Y1 = NumericConstants.atph(1146)
@@ -738,7 +738,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine93
         '
-        Me.DiagramLine93.Name = StringTable.atpd(2292443)
+        Me.DiagramLine93.Name = StringTable.GetString(2292443)
         Me.DiagramLine93.X1 = NumericConstants.atph(945)
         Me.DiagramLine93.X2 = NumericConstants.atph(1534)
         Me.DiagramLine93.Y1 = NumericConstants.atph(51)
@@ -746,7 +746,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine94
         '
-        Me.DiagramLine94.Name = StringTable.atpd(2292572)
+        Me.DiagramLine94.Name = StringTable.GetString(2292572)
         Me.DiagramLine94.X1 = NumericConstants.atph(1535)
         Me.DiagramLine94.X2 = NumericConstants.atph(1536)
         Me.DiagramLine94.Y1 = NumericConstants.atph(1534)
@@ -754,7 +754,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine95
         '
-        Me.DiagramLine95.Name = StringTable.atpd(2292552)
+        Me.DiagramLine95.Name = StringTable.GetString(2292552)
         Me.DiagramLine95.X1 = NumericConstants.atph(1535)
         Me.DiagramLine95.X2 = NumericConstants.atph(1538)
         Me.DiagramLine95.Y1 = NumericConstants.atph(1534)
@@ -762,7 +762,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine96
         '
-        Me.DiagramLine96.Name = StringTable.atpd(2291172)
+        Me.DiagramLine96.Name = StringTable.GetString(2291172)
         Me.DiagramLine96.X1 = NumericConstants.atph(1535)
         Me.DiagramLine96.X2 = NumericConstants.atph(1535)
         Me.DiagramLine96.Y1 = NumericConstants.atph(577)
@@ -770,7 +770,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine97
         '
-        Me.DiagramLine97.Name = StringTable.atpd(2291256)
+        Me.DiagramLine97.Name = StringTable.GetString(2291256)
         Me.DiagramLine97.X1 = NumericConstants.atph(1539)
         Me.DiagramLine97.X2 = NumericConstants.atph(128)
         Me.DiagramLine97.Y1 = NumericConstants.atph(1534)
@@ -778,7 +778,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine98
         '
-        Me.DiagramLine98.Name = StringTable.atpd(2291227)
+        Me.DiagramLine98.Name = StringTable.GetString(2291227)
         Me.DiagramLine98.X1 = NumericConstants.atph(1539)
         Me.DiagramLine98.X2 = NumericConstants.atph(805)
         Me.DiagramLine98.Y1 = NumericConstants.atph(1534)
@@ -786,7 +786,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine99
         '
-        Me.DiagramLine99.Name = StringTable.atpd(2291294)
+        Me.DiagramLine99.Name = StringTable.GetString(2291294)
         Me.DiagramLine99.X1 = NumericConstants.atph(1539)
         Me.DiagramLine99.X2 = NumericConstants.atph(1539)
         Me.DiagramLine99.Y1 = NumericConstants.atph(577)
@@ -794,7 +794,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine100
         '
-        Me.DiagramLine100.Name = StringTable.atpd(2291267)
+        Me.DiagramLine100.Name = StringTable.GetString(2291267)
         Me.DiagramLine100.X1 = NumericConstants.atph(81)
         Me.DiagramLine100.X2 = NumericConstants.atph(40)
         Me.DiagramLine100.Y1 = NumericConstants.atph(1534)
@@ -802,7 +802,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine101
         '
-        Me.DiagramLine101.Name = StringTable.atpd(2301064)
+        Me.DiagramLine101.Name = StringTable.GetString(2301064)
         Me.DiagramLine101.X1 = NumericConstants.atph(81)
         Me.DiagramLine101.X2 = NumericConstants.atph(82)
         Me.DiagramLine101.Y1 = NumericConstants.atph(1534)
@@ -810,7 +810,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine102
         '
-        Me.DiagramLine102.Name = StringTable.atpd(2301269)
+        Me.DiagramLine102.Name = StringTable.GetString(2301269)
         Me.DiagramLine102.X1 = NumericConstants.atph(81)
         Me.DiagramLine102.X2 = NumericConstants.atph(81)
         Me.DiagramLine102.Y1 = NumericConstants.atph(577)
@@ -818,7 +818,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine103
         '
-        Me.DiagramLine103.Name = StringTable.atpd(2301332)
+        Me.DiagramLine103.Name = StringTable.GetString(2301332)
         Me.DiagramLine103.X1 = NumericConstants.atph(59)
         Me.DiagramLine103.X2 = NumericConstants.atph(60)
         Me.DiagramLine103.Y1 = NumericConstants.atph(1534)
@@ -826,7 +826,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine104
         '
-        Me.DiagramLine104.Name = StringTable.atpd(2301394)
+        Me.DiagramLine104.Name = StringTable.GetString(2301394)
         Me.DiagramLine104.X1 = NumericConstants.atph(59)
         Me.DiagramLine104.X2 = NumericConstants.atph(525)
         Me.DiagramLine104.Y1 = NumericConstants.atph(1534)
@@ -834,7 +834,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine105
         '
-        Me.DiagramLine105.Name = StringTable.atpd(2301549)
+        Me.DiagramLine105.Name = StringTable.GetString(2301549)
         Me.DiagramLine105.X1 = NumericConstants.atph(59)
         Me.DiagramLine105.X2 = NumericConstants.atph(59)
         Me.DiagramLine105.Y1 = NumericConstants.atph(577)
@@ -842,7 +842,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine66
         '
-        Me.DiagramLine66.Name = StringTable.atpd(2301599)
+        Me.DiagramLine66.Name = StringTable.GetString(2301599)
         Me.DiagramLine66.X1 = NumericConstants.atph(1535)
         Me.DiagramLine66.X2 = NumericConstants.atph(1536)
         Me.DiagramLine66.Y1 = NumericConstants.atph(170)
@@ -850,7 +850,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine67
         '
-        Me.DiagramLine67.Name = StringTable.atpd(2300235)
+        Me.DiagramLine67.Name = StringTable.GetString(2300235)
         Me.DiagramLine67.X1 = NumericConstants.atph(1535)
         Me.DiagramLine67.X2 = NumericConstants.atph(1538)
         Me.DiagramLine67.Y1 = NumericConstants.atph(170)
@@ -858,7 +858,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine68
         '
-        Me.DiagramLine68.Name = StringTable.atpd(2322059)
+        Me.DiagramLine68.Name = StringTable.GetString(2322059)
         Me.DiagramLine68.X1 = NumericConstants.atph(1535)
         Me.DiagramLine68.X2 = NumericConstants.atph(1535)
         Me.DiagramLine68.Y1 = NumericConstants.atph(170)
@@ -866,7 +866,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine69
         '
-        Me.DiagramLine69.Name = StringTable.atpd(2253488)
+        Me.DiagramLine69.Name = StringTable.GetString(2253488)
         Me.DiagramLine69.X1 = NumericConstants.atph(1539)
         Me.DiagramLine69.X2 = NumericConstants.atph(128)
         Me.DiagramLine69.Y1 = NumericConstants.atph(170)
@@ -874,7 +874,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine70
         '
-        Me.DiagramLine70.Name = StringTable.atpd(2253568)
+        Me.DiagramLine70.Name = StringTable.GetString(2253568)
         Me.DiagramLine70.X1 = NumericConstants.atph(1539)
         Me.DiagramLine70.X2 = NumericConstants.atph(805)
         Me.DiagramLine70.Y1 = NumericConstants.atph(170)
@@ -882,7 +882,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine71
         '
-        Me.DiagramLine71.Name = StringTable.atpd(2258851)
+        Me.DiagramLine71.Name = StringTable.GetString(2258851)
         Me.DiagramLine71.X1 = NumericConstants.atph(1539)
         Me.DiagramLine71.X2 = NumericConstants.atph(1539)
         Me.DiagramLine71.Y1 = NumericConstants.atph(170)
@@ -890,11 +890,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine72
         '
-        Me.DiagramLine72.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine72.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine72.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine72.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine72.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine72.Name = StringTable.atpd(2258820)
+        Me.DiagramLine72.Name = StringTable.GetString(2258820)
         Me.DiagramLine72.X1 = NumericConstants.atph(1540)
         Me.DiagramLine72.X2 = NumericConstants.atph(1540)
         Me.DiagramLine72.Y1 = NumericConstants.atph(559)
@@ -902,11 +902,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine60
         '
-        Me.DiagramLine60.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine60.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine60.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine60.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine60.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine60.Name = StringTable.atpd(2257789)
+        Me.DiagramLine60.Name = StringTable.GetString(2257789)
         Me.DiagramLine60.X1 = NumericConstants.atph(118)
         Me.DiagramLine60.X2 = NumericConstants.atph(118)
         Me.DiagramLine60.Y1 = NumericConstants.atph(763)
@@ -914,11 +914,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine61
         '
-        Me.DiagramLine61.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine61.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine61.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine61.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine61.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine61.Name = StringTable.atpd(2245636)
+        Me.DiagramLine61.Name = StringTable.GetString(2245636)
         Me.DiagramLine61.X1 = NumericConstants.atph(118)
         Me.DiagramLine61.X2 = NumericConstants.atph(118)
         Me.DiagramLine61.Y1 = NumericConstants.atph(111)
@@ -926,11 +926,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine62
         '
-        Me.DiagramLine62.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine62.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine62.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine62.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine62.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine62.Name = StringTable.atpd(2294712)
+        Me.DiagramLine62.Name = StringTable.GetString(2294712)
         Me.DiagramLine62.X1 = NumericConstants.atph(111)
         Me.DiagramLine62.X2 = NumericConstants.atph(767)
         Me.DiagramLine62.Y1 = NumericConstants.atph(1541)
@@ -938,11 +938,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine63
         '
-        Me.DiagramLine63.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine63.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine63.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine63.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine63.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine63.Name = StringTable.atpd(2300989)
+        Me.DiagramLine63.Name = StringTable.GetString(2300989)
         Me.DiagramLine63.X1 = NumericConstants.atph(559)
         Me.DiagramLine63.X2 = NumericConstants.atph(1540)
         Me.DiagramLine63.Y1 = NumericConstants.atph(1541)
@@ -950,11 +950,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine64
         '
-        Me.DiagramLine64.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine64.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine64.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine64.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine64.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine64.Name = StringTable.atpd(2301040)
+        Me.DiagramLine64.Name = StringTable.GetString(2301040)
         Me.DiagramLine64.X1 = NumericConstants.atph(111)
         Me.DiagramLine64.X2 = NumericConstants.atph(767)
         Me.DiagramLine64.Y1 = NumericConstants.atph(111)
@@ -962,11 +962,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine65
         '
-        Me.DiagramLine65.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine65.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine65.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine65.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine65.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine65.Name = StringTable.atpd(2301114)
+        Me.DiagramLine65.Name = StringTable.GetString(2301114)
         Me.DiagramLine65.X1 = NumericConstants.atph(1540)
         Me.DiagramLine65.X2 = NumericConstants.atph(1540)
         Me.DiagramLine65.Y1 = NumericConstants.atph(213)
@@ -974,11 +974,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine53
         '
-        Me.DiagramLine53.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine53.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine53.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine53.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine53.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine53.Name = StringTable.atpd(2293984)
+        Me.DiagramLine53.Name = StringTable.GetString(2293984)
         Me.DiagramLine53.X1 = NumericConstants.atph(560)
         Me.DiagramLine53.X2 = NumericConstants.atph(1245)
         Me.DiagramLine53.Y1 = NumericConstants.atph(111)
@@ -986,7 +986,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine54
         '
-        Me.DiagramLine54.Name = StringTable.atpd(2294197)
+        Me.DiagramLine54.Name = StringTable.GetString(2294197)
         Me.DiagramLine54.X1 = NumericConstants.atph(81)
         Me.DiagramLine54.X2 = NumericConstants.atph(40)
         Me.DiagramLine54.Y1 = NumericConstants.atph(170)
@@ -994,7 +994,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine55
         '
-        Me.DiagramLine55.Name = StringTable.atpd(2294177)
+        Me.DiagramLine55.Name = StringTable.GetString(2294177)
         Me.DiagramLine55.X1 = NumericConstants.atph(81)
         Me.DiagramLine55.X2 = NumericConstants.atph(82)
         Me.DiagramLine55.Y1 = NumericConstants.atph(170)
@@ -1002,7 +1002,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine56
         '
-        Me.DiagramLine56.Name = StringTable.atpd(2294167)
+        Me.DiagramLine56.Name = StringTable.GetString(2294167)
         Me.DiagramLine56.X1 = NumericConstants.atph(81)
         Me.DiagramLine56.X2 = NumericConstants.atph(81)
         Me.DiagramLine56.Y1 = NumericConstants.atph(170)
@@ -1010,7 +1010,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine57
         '
-        Me.DiagramLine57.Name = StringTable.atpd(2294334)
+        Me.DiagramLine57.Name = StringTable.GetString(2294334)
         Me.DiagramLine57.X1 = NumericConstants.atph(59)
         Me.DiagramLine57.X2 = NumericConstants.atph(59)
         Me.DiagramLine57.Y1 = NumericConstants.atph(170)
@@ -1018,7 +1018,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine58
         '
-        Me.DiagramLine58.Name = StringTable.atpd(2294308)
+        Me.DiagramLine58.Name = StringTable.GetString(2294308)
         Me.DiagramLine58.X1 = NumericConstants.atph(59)
         Me.DiagramLine58.X2 = NumericConstants.atph(525)
         Me.DiagramLine58.Y1 = NumericConstants.atph(170)
@@ -1026,7 +1026,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine59
         '
-        Me.DiagramLine59.Name = StringTable.atpd(2294396)
+        Me.DiagramLine59.Name = StringTable.GetString(2294396)
         Me.DiagramLine59.X1 = NumericConstants.atph(59)
         Me.DiagramLine59.X2 = NumericConstants.atph(60)
         Me.DiagramLine59.Y1 = NumericConstants.atph(170)
@@ -1034,7 +1034,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine50
         '
-        Me.DiagramLine50.Name = StringTable.atpd(2294435)
+        Me.DiagramLine50.Name = StringTable.GetString(2294435)
         Me.DiagramLine50.X1 = NumericConstants.atph(208)
         Me.DiagramLine50.X2 = NumericConstants.atph(208)
         Me.DiagramLine50.Y1 = NumericConstants.atph(577)
@@ -1042,7 +1042,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine51
         '
-        Me.DiagramLine51.Name = StringTable.atpd(2294517)
+        Me.DiagramLine51.Name = StringTable.GetString(2294517)
         Me.DiagramLine51.X1 = NumericConstants.atph(208)
         Me.DiagramLine51.X2 = NumericConstants.atph(53)
         Me.DiagramLine51.Y1 = NumericConstants.atph(1534)
@@ -1050,7 +1050,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine52
         '
-        Me.DiagramLine52.Name = StringTable.atpd(2244983)
+        Me.DiagramLine52.Name = StringTable.GetString(2244983)
         Me.DiagramLine52.X1 = NumericConstants.atph(208)
         Me.DiagramLine52.X2 = NumericConstants.atph(637)
         Me.DiagramLine52.Y1 = NumericConstants.atph(1534)
@@ -1058,7 +1058,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine44
         '
-        Me.DiagramLine44.Name = StringTable.atpd(2252348)
+        Me.DiagramLine44.Name = StringTable.GetString(2252348)
         Me.DiagramLine44.X1 = NumericConstants.atph(519)
         Me.DiagramLine44.X2 = NumericConstants.atph(529)
         Me.DiagramLine44.Y1 = NumericConstants.atph(1534)
@@ -1066,7 +1066,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine45
         '
-        Me.DiagramLine45.Name = StringTable.atpd(2252532)
+        Me.DiagramLine45.Name = StringTable.GetString(2252532)
         Me.DiagramLine45.X1 = NumericConstants.atph(519)
         Me.DiagramLine45.X2 = NumericConstants.atph(748)
         Me.DiagramLine45.Y1 = NumericConstants.atph(1534)
@@ -1074,7 +1074,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine46
         '
-        Me.DiagramLine46.Name = StringTable.atpd(2252516)
+        Me.DiagramLine46.Name = StringTable.GetString(2252516)
         Me.DiagramLine46.X1 = NumericConstants.atph(519)
         Me.DiagramLine46.X2 = NumericConstants.atph(519)
         Me.DiagramLine46.Y1 = NumericConstants.atph(577)
@@ -1082,7 +1082,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine47
         '
-        Me.DiagramLine47.Name = StringTable.atpd(2252496)
+        Me.DiagramLine47.Name = StringTable.GetString(2252496)
         Me.DiagramLine47.X1 = NumericConstants.atph(519)
         Me.DiagramLine47.X2 = NumericConstants.atph(519)
         Me.DiagramLine47.Y1 = NumericConstants.atph(170)
@@ -1090,7 +1090,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine48
         '
-        Me.DiagramLine48.Name = StringTable.atpd(2252492)
+        Me.DiagramLine48.Name = StringTable.GetString(2252492)
         Me.DiagramLine48.X1 = NumericConstants.atph(519)
         Me.DiagramLine48.X2 = NumericConstants.atph(748)
         Me.DiagramLine48.Y1 = NumericConstants.atph(170)
@@ -1098,7 +1098,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine49
         '
-        Me.DiagramLine49.Name = StringTable.atpd(2252587)
+        Me.DiagramLine49.Name = StringTable.GetString(2252587)
         Me.DiagramLine49.X1 = NumericConstants.atph(519)
         Me.DiagramLine49.X2 = NumericConstants.atph(529)
         Me.DiagramLine49.Y1 = NumericConstants.atph(170)
@@ -1106,7 +1106,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine41
         '
-        Me.DiagramLine41.Name = StringTable.atpd(2252571)
+        Me.DiagramLine41.Name = StringTable.GetString(2252571)
         Me.DiagramLine41.X1 = NumericConstants.atph(208)
         Me.DiagramLine41.X2 = NumericConstants.atph(637)
         Me.DiagramLine41.Y1 = NumericConstants.atph(170)
@@ -1114,7 +1114,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine42
         '
-        Me.DiagramLine42.Name = StringTable.atpd(2291391)
+        Me.DiagramLine42.Name = StringTable.GetString(2291391)
         Me.DiagramLine42.X1 = NumericConstants.atph(208)
         Me.DiagramLine42.X2 = NumericConstants.atph(53)
         Me.DiagramLine42.Y1 = NumericConstants.atph(170)
@@ -1122,7 +1122,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine43
         '
-        Me.DiagramLine43.Name = StringTable.atpd(2291371)
+        Me.DiagramLine43.Name = StringTable.GetString(2291371)
         Me.DiagramLine43.X1 = NumericConstants.atph(208)
         Me.DiagramLine43.X2 = NumericConstants.atph(208)
         Me.DiagramLine43.Y1 = NumericConstants.atph(170)
@@ -1130,7 +1130,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine38
         '
-        Me.DiagramLine38.Name = StringTable.atpd(2291345)
+        Me.DiagramLine38.Name = StringTable.GetString(2291345)
         Me.DiagramLine38.X1 = NumericConstants.atph(101)
         Me.DiagramLine38.X2 = NumericConstants.atph(251)
         Me.DiagramLine38.Y1 = NumericConstants.atph(522)
@@ -1138,7 +1138,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine39
         '
-        Me.DiagramLine39.Name = StringTable.atpd(2291458)
+        Me.DiagramLine39.Name = StringTable.GetString(2291458)
         Me.DiagramLine39.X1 = NumericConstants.atph(101)
         Me.DiagramLine39.X2 = NumericConstants.atph(251)
         Me.DiagramLine39.Y1 = NumericConstants.atph(522)
@@ -1146,7 +1146,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine40
         '
-        Me.DiagramLine40.Name = StringTable.atpd(2291562)
+        Me.DiagramLine40.Name = StringTable.GetString(2291562)
         Me.DiagramLine40.X1 = NumericConstants.atph(101)
         Me.DiagramLine40.X2 = NumericConstants.atph(45)
         Me.DiagramLine40.Y1 = NumericConstants.atph(522)
@@ -1154,7 +1154,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine31
         '
-        Me.DiagramLine31.Name = StringTable.atpd(2291558)
+        Me.DiagramLine31.Name = StringTable.GetString(2291558)
         Me.DiagramLine31.X1 = NumericConstants.atph(101)
         Me.DiagramLine31.X2 = NumericConstants.atph(45)
         Me.DiagramLine31.Y1 = NumericConstants.atph(62)
@@ -1162,7 +1162,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine32
         '
-        Me.DiagramLine32.Name = StringTable.atpd(2289908)
+        Me.DiagramLine32.Name = StringTable.GetString(2289908)
         Me.DiagramLine32.X1 = NumericConstants.atph(101)
         Me.DiagramLine32.X2 = NumericConstants.atph(251)
         Me.DiagramLine32.Y1 = NumericConstants.atph(62)
@@ -1170,7 +1170,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine33
         '
-        Me.DiagramLine33.Name = StringTable.atpd(2289893)
+        Me.DiagramLine33.Name = StringTable.GetString(2289893)
         Me.DiagramLine33.X1 = NumericConstants.atph(101)
         Me.DiagramLine33.X2 = NumericConstants.atph(251)
         Me.DiagramLine33.Y1 = NumericConstants.atph(62)
@@ -1178,7 +1178,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine34
         '
-        Me.DiagramLine34.Name = StringTable.atpd(2303060)
+        Me.DiagramLine34.Name = StringTable.GetString(2303060)
         Me.DiagramLine34.X1 = NumericConstants.atph(577)
         Me.DiagramLine34.X2 = NumericConstants.atph(1534)
         Me.DiagramLine34.Y1 = NumericConstants.atph(522)
@@ -1186,7 +1186,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine35
         '
-        Me.DiagramLine35.Name = StringTable.atpd(2303040)
+        Me.DiagramLine35.Name = StringTable.GetString(2303040)
         Me.DiagramLine35.X1 = NumericConstants.atph(945)
         Me.DiagramLine35.X2 = NumericConstants.atph(1534)
         Me.DiagramLine35.Y1 = NumericConstants.atph(152)
@@ -1194,7 +1194,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine36
         '
-        Me.DiagramLine36.Name = StringTable.atpd(2303237)
+        Me.DiagramLine36.Name = StringTable.GetString(2303237)
         Me.DiagramLine36.X1 = NumericConstants.atph(945)
         Me.DiagramLine36.X2 = NumericConstants.atph(1534)
         Me.DiagramLine36.Y1 = NumericConstants.atph(562)
@@ -1202,7 +1202,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine37
         '
-        Me.DiagramLine37.Name = StringTable.atpd(2303412)
+        Me.DiagramLine37.Name = StringTable.GetString(2303412)
         Me.DiagramLine37.X1 = NumericConstants.atph(945)
         Me.DiagramLine37.X2 = NumericConstants.atph(1534)
         Me.DiagramLine37.Y1 = NumericConstants.atph(633)
@@ -1210,7 +1210,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine29
         '
-        Me.DiagramLine29.Name = StringTable.atpd(2303425)
+        Me.DiagramLine29.Name = StringTable.GetString(2303425)
         Me.DiagramLine29.X1 = NumericConstants.atph(945)
         Me.DiagramLine29.X2 = NumericConstants.atph(1534)
         Me.DiagramLine29.Y1 = NumericConstants.atph(52)
@@ -1218,7 +1218,7 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine30
         '
-        Me.DiagramLine30.Name = StringTable.atpd(2303854)
+        Me.DiagramLine30.Name = StringTable.GetString(2303854)
         Me.DiagramLine30.X1 = NumericConstants.atph(577)
         Me.DiagramLine30.X2 = NumericConstants.atph(1534)
         Me.DiagramLine30.Y1 = NumericConstants.atph(62)
@@ -1228,7 +1228,7 @@ Partial Class AxisExtendFrm
         '
         Me.DiagramLine23.AccessibleDescription = ""
         Me.DiagramLine23.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine23.Name = StringTable.atpd(2303819)
+        Me.DiagramLine23.Name = StringTable.GetString(2303819)
         Me.DiagramLine23.X1 = NumericConstants.atph(768)
         Me.DiagramLine23.X2 = NumericConstants.atph(559)
         Me.DiagramLine23.Y1 = NumericConstants.atph(111)
@@ -1237,7 +1237,7 @@ Partial Class AxisExtendFrm
         'DiagramLine24
         '
         Me.DiagramLine24.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine24.Name = StringTable.atpd(2303935)
+        Me.DiagramLine24.Name = StringTable.GetString(2303935)
         Me.DiagramLine24.X1 = NumericConstants.atph(1542)
         Me.DiagramLine24.X2 = NumericConstants.atph(1542)
         Me.DiagramLine24.Y1 = NumericConstants.atph(20)
@@ -1246,7 +1246,7 @@ Partial Class AxisExtendFrm
         'DiagramLine25
         '
         Me.DiagramLine25.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine25.Name = StringTable.atpd(2269042)
+        Me.DiagramLine25.Name = StringTable.GetString(2269042)
         Me.DiagramLine25.X1 = NumericConstants.atph(519)
         Me.DiagramLine25.X2 = NumericConstants.atph(519)
         Me.DiagramLine25.Y1 = NumericConstants.atph(20)
@@ -1255,7 +1255,7 @@ Partial Class AxisExtendFrm
         'DiagramLine26
         '
         Me.DiagramLine26.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine26.Name = StringTable.atpd(2269025)
+        Me.DiagramLine26.Name = StringTable.GetString(2269025)
         Me.DiagramLine26.X1 = NumericConstants.atph(208)
         Me.DiagramLine26.X2 = NumericConstants.atph(208)
         Me.DiagramLine26.Y1 = NumericConstants.atph(20)
@@ -1264,7 +1264,7 @@ Partial Class AxisExtendFrm
         'DiagramLine27
         '
         Me.DiagramLine27.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine27.Name = StringTable.atpd(2288959)
+        Me.DiagramLine27.Name = StringTable.GetString(2288959)
         Me.DiagramLine27.X1 = NumericConstants.atph(768)
         Me.DiagramLine27.X2 = NumericConstants.atph(768)
         Me.DiagramLine27.Y1 = NumericConstants.atph(20)
@@ -1273,7 +1273,7 @@ Partial Class AxisExtendFrm
         'DiagramLine28
         '
         Me.DiagramLine28.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine28.Name = StringTable.atpd(2288915)
+        Me.DiagramLine28.Name = StringTable.GetString(2288915)
         Me.DiagramLine28.X1 = NumericConstants.atph(559)
         Me.DiagramLine28.X2 = NumericConstants.atph(559)
         Me.DiagramLine28.Y1 = NumericConstants.atph(20)
@@ -1281,9 +1281,9 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine17
         '
-        Me.DiagramLine17.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine17.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine17.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine17.Name = StringTable.atpd(2287372)
+        Me.DiagramLine17.Name = StringTable.GetString(2287372)
         Me.DiagramLine17.X1 = NumericConstants.atph(118)
         Me.DiagramLine17.X2 = NumericConstants.atph(118)
         Me.DiagramLine17.Y1 = NumericConstants.atph(674)
@@ -1292,7 +1292,7 @@ Partial Class AxisExtendFrm
         'DiagramLine18
         '
         Me.DiagramLine18.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine18.Name = StringTable.atpd(2287480)
+        Me.DiagramLine18.Name = StringTable.GetString(2287480)
         Me.DiagramLine18.X1 = NumericConstants.atph(20)
         Me.DiagramLine18.X2 = NumericConstants.atph(118)
         Me.DiagramLine18.Y1 = NumericConstants.atph(767)
@@ -1301,7 +1301,7 @@ Partial Class AxisExtendFrm
         'DiagramLine19
         '
         Me.DiagramLine19.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine19.Name = StringTable.atpd(2301957)
+        Me.DiagramLine19.Name = StringTable.GetString(2301957)
         Me.DiagramLine19.X1 = NumericConstants.atph(20)
         Me.DiagramLine19.X2 = NumericConstants.atph(118)
         Me.DiagramLine19.Y1 = NumericConstants.atph(62)
@@ -1310,7 +1310,7 @@ Partial Class AxisExtendFrm
         'DiagramLine20
         '
         Me.DiagramLine20.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine20.Name = StringTable.atpd(2302058)
+        Me.DiagramLine20.Name = StringTable.GetString(2302058)
         Me.DiagramLine20.X1 = NumericConstants.atph(20)
         Me.DiagramLine20.X2 = NumericConstants.atph(108)
         Me.DiagramLine20.Y1 = NumericConstants.atph(763)
@@ -1319,7 +1319,7 @@ Partial Class AxisExtendFrm
         'DiagramLine21
         '
         Me.DiagramLine21.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine21.Name = StringTable.atpd(2302038)
+        Me.DiagramLine21.Name = StringTable.GetString(2302038)
         Me.DiagramLine21.X1 = NumericConstants.atph(20)
         Me.DiagramLine21.X2 = NumericConstants.atph(118)
         Me.DiagramLine21.Y1 = NumericConstants.atph(1543)
@@ -1328,7 +1328,7 @@ Partial Class AxisExtendFrm
         'DiagramLine22
         '
         Me.DiagramLine22.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine22.Name = StringTable.atpd(2302175)
+        Me.DiagramLine22.Name = StringTable.GetString(2302175)
         Me.DiagramLine22.X1 = NumericConstants.atph(20)
         Me.DiagramLine22.X2 = NumericConstants.atph(108)
         Me.DiagramLine22.Y1 = NumericConstants.atph(522)
@@ -1336,11 +1336,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine14
         '
-        Me.DiagramLine14.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine14.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine14.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine14.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine14.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine14.Name = StringTable.atpd(2302154)
+        Me.DiagramLine14.Name = StringTable.GetString(2302154)
         Me.DiagramLine14.X1 = NumericConstants.atph(768)
         Me.DiagramLine14.X2 = NumericConstants.atph(559)
         Me.DiagramLine14.Y1 = NumericConstants.atph(763)
@@ -1348,11 +1348,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine15
         '
-        Me.DiagramLine15.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine15.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine15.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine15.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine15.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine15.Name = StringTable.atpd(2302651)
+        Me.DiagramLine15.Name = StringTable.GetString(2302651)
         Me.DiagramLine15.X1 = NumericConstants.atph(768)
         Me.DiagramLine15.X2 = NumericConstants.atph(559)
         Me.DiagramLine15.Y1 = NumericConstants.atph(767)
@@ -1360,11 +1360,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine16
         '
-        Me.DiagramLine16.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine16.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine16.BorderColor = System.Drawing.Color.Silver
         Me.DiagramLine16.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine16.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine16.Name = StringTable.atpd(2303881)
+        Me.DiagramLine16.Name = StringTable.GetString(2303881)
         Me.DiagramLine16.X1 = NumericConstants.atph(768)
         Me.DiagramLine16.X2 = NumericConstants.atph(768)
         Me.DiagramLine16.Y1 = NumericConstants.atph(767)
@@ -1372,11 +1372,11 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine13
         '
-        Me.DiagramLine13.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine13.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine13.BorderColor = System.Drawing.Color.LightGray
         Me.DiagramLine13.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
         Me.DiagramLine13.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine13.Name = StringTable.atpd(2303984)
+        Me.DiagramLine13.Name = StringTable.GetString(2303984)
         Me.DiagramLine13.X1 = NumericConstants.atph(559)
         Me.DiagramLine13.X2 = NumericConstants.atph(559)
         Me.DiagramLine13.Y1 = NumericConstants.atph(767)
@@ -1385,7 +1385,7 @@ Partial Class AxisExtendFrm
         'DiagramLine12
         '
         Me.DiagramLine12.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine12.Name = StringTable.atpd(2303973)
+        Me.DiagramLine12.Name = StringTable.GetString(2303973)
         Me.DiagramLine12.X1 = NumericConstants.atph(1541)
         Me.DiagramLine12.X2 = NumericConstants.atph(1544)
         Me.DiagramLine12.Y1 = NumericConstants.atph(522)
@@ -1394,7 +1394,7 @@ Partial Class AxisExtendFrm
         'DiagramLine10
         '
         Me.DiagramLine10.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine10.Name = StringTable.atpd(2303941)
+        Me.DiagramLine10.Name = StringTable.GetString(2303941)
         Me.DiagramLine10.X1 = NumericConstants.atph(1541)
         Me.DiagramLine10.X2 = NumericConstants.atph(1545)
         Me.DiagramLine10.Y1 = NumericConstants.atph(1543)
@@ -1403,7 +1403,7 @@ Partial Class AxisExtendFrm
         'DiagramLine11
         '
         Me.DiagramLine11.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine11.Name = StringTable.atpd(2301996)
+        Me.DiagramLine11.Name = StringTable.GetString(2301996)
         Me.DiagramLine11.X1 = NumericConstants.atph(1541)
         Me.DiagramLine11.X2 = NumericConstants.atph(1544)
         Me.DiagramLine11.Y1 = NumericConstants.atph(763)
@@ -1412,7 +1412,7 @@ Partial Class AxisExtendFrm
         'DiagramLine08
         '
         Me.DiagramLine08.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine08.Name = StringTable.atpd(2301980)
+        Me.DiagramLine08.Name = StringTable.GetString(2301980)
         Me.DiagramLine08.X1 = NumericConstants.atph(1541)
         Me.DiagramLine08.X2 = NumericConstants.atph(1545)
         Me.DiagramLine08.Y1 = NumericConstants.atph(62)
@@ -1421,7 +1421,7 @@ Partial Class AxisExtendFrm
         'DiagramLine09
         '
         Me.DiagramLine09.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine09.Name = StringTable.atpd(2245940)
+        Me.DiagramLine09.Name = StringTable.GetString(2245940)
         Me.DiagramLine09.X1 = NumericConstants.atph(1541)
         Me.DiagramLine09.X2 = NumericConstants.atph(1545)
         Me.DiagramLine09.Y1 = NumericConstants.atph(767)
@@ -1430,7 +1430,7 @@ Partial Class AxisExtendFrm
         'DiagramLine03
         '
         Me.DiagramLine03.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine03.Name = StringTable.atpd(2245920)
+        Me.DiagramLine03.Name = StringTable.GetString(2245920)
         Me.DiagramLine03.X1 = NumericConstants.atph(559)
         Me.DiagramLine03.X2 = NumericConstants.atph(559)
         Me.DiagramLine03.Y1 = NumericConstants.atph(1546)
@@ -1439,7 +1439,7 @@ Partial Class AxisExtendFrm
         'DiagramLine04
         '
         Me.DiagramLine04.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine04.Name = StringTable.atpd(2245916)
+        Me.DiagramLine04.Name = StringTable.GetString(2245916)
         Me.DiagramLine04.X1 = NumericConstants.atph(768)
         Me.DiagramLine04.X2 = NumericConstants.atph(768)
         Me.DiagramLine04.Y1 = NumericConstants.atph(1524)
@@ -1448,7 +1448,7 @@ Partial Class AxisExtendFrm
         'DiagramLine05
         '
         Me.DiagramLine05.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine05.Name = StringTable.atpd(2246019)
+        Me.DiagramLine05.Name = StringTable.GetString(2246019)
         Me.DiagramLine05.X1 = NumericConstants.atph(208)
         Me.DiagramLine05.X2 = NumericConstants.atph(208)
         Me.DiagramLine05.Y1 = NumericConstants.atph(1546)
@@ -1457,7 +1457,7 @@ Partial Class AxisExtendFrm
         'DiagramLine06
         '
         Me.DiagramLine06.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine06.Name = StringTable.atpd(2244754)
+        Me.DiagramLine06.Name = StringTable.GetString(2244754)
         Me.DiagramLine06.X1 = NumericConstants.atph(519)
         Me.DiagramLine06.X2 = NumericConstants.atph(519)
         Me.DiagramLine06.Y1 = NumericConstants.atph(1546)
@@ -1466,7 +1466,7 @@ Partial Class AxisExtendFrm
         'DiagramLine07
         '
         Me.DiagramLine07.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine07.Name = StringTable.atpd(2244750)
+        Me.DiagramLine07.Name = StringTable.GetString(2244750)
         Me.DiagramLine07.X1 = NumericConstants.atph(1542)
         Me.DiagramLine07.X2 = NumericConstants.atph(1542)
         Me.DiagramLine07.Y1 = NumericConstants.atph(1546)
@@ -1474,9 +1474,9 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine01
         '
-        Me.DiagramLine01.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine01.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine01.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine01.Name = StringTable.atpd(2244848)
+        Me.DiagramLine01.Name = StringTable.GetString(2244848)
         Me.DiagramLine01.X1 = NumericConstants.atph(1540)
         Me.DiagramLine01.X2 = NumericConstants.atph(1540)
         Me.DiagramLine01.Y1 = NumericConstants.atph(767)
@@ -1484,9 +1484,9 @@ Partial Class AxisExtendFrm
         '
         'DiagramLine02
         '
-        Me.DiagramLine02.AccessibleDescription = StringTable.atpd(2258834)
+        Me.DiagramLine02.AccessibleDescription = StringTable.GetString(2258834)
         Me.DiagramLine02.BorderWidth = NumericConstants.atph(2)
-        Me.DiagramLine02.Name = StringTable.atpd(2289972)
+        Me.DiagramLine02.Name = StringTable.GetString(2289972)
         Me.DiagramLine02.X1 = NumericConstants.atph(768)
         Me.DiagramLine02.X2 = NumericConstants.atph(559)
         Me.DiagramLine02.Y1 = NumericConstants.atph(1541)
@@ -1496,7 +1496,7 @@ Partial Class AxisExtendFrm
         '
         Me.HintLabel.Location = New System.Drawing.Point(NumericConstants.atph(1547), NumericConstants.atph(1547))
         Me.HintLabel.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.HintLabel.Name = StringTable.atpd(2290014)
+        Me.HintLabel.Name = StringTable.GetString(2290014)
         Me.HintLabel.Size = New System.Drawing.Size(NumericConstants.atph(4), NumericConstants.atph(4))
         Me.HintLabel.TabIndex = NumericConstants.atph(15)
         '
@@ -1506,7 +1506,7 @@ Partial Class AxisExtendFrm
         Me.FooterPanel.Controls.Add(Me.CancelButton)
         Me.FooterPanel.Dock = CType(NumericConstants.atph(2), System.Windows.Forms.DockStyle)
         Me.FooterPanel.Location = New System.Drawing.Point(NumericConstants.atph(15), NumericConstants.atph(1548))
-        Me.FooterPanel.Name = StringTable.atpd(2280936)
+        Me.FooterPanel.Name = StringTable.GetString(2280936)
         Me.FooterPanel.Size = New System.Drawing.Size(NumericConstants.atph(1518), NumericConstants.atph(108))
         Me.FooterPanel.TabIndex = NumericConstants.atph(0)
         '
@@ -1515,10 +1515,10 @@ Partial Class AxisExtendFrm
         Me.OkButton.Anchor = CType(NumericConstants.atph(4), System.Windows.Forms.AnchorStyles)
         Me.OkButton.Location = New System.Drawing.Point(NumericConstants.atph(654), NumericConstants.atph(15))
         Me.OkButton.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.OkButton.Name = StringTable.atpd(2278891)
+        Me.OkButton.Name = StringTable.GetString(2278891)
         Me.OkButton.Size = New System.Drawing.Size(NumericConstants.atph(149), NumericConstants.atph(19))
         Me.OkButton.TabIndex = NumericConstants.atph(24)
-        Me.OkButton.Text = StringTable.atpd(2279002)
+        Me.OkButton.Text = StringTable.GetString(2279002)
         Me.OkButton.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'CancelButton
@@ -1526,10 +1526,10 @@ Partial Class AxisExtendFrm
         Me.CancelButton.Anchor = CType(NumericConstants.atph(4), System.Windows.Forms.AnchorStyles)
         Me.CancelButton.Location = New System.Drawing.Point(NumericConstants.atph(1549), NumericConstants.atph(15))
         Me.CancelButton.Margin = New System.Windows.Forms.Padding(NumericConstants.atph(15))
-        Me.CancelButton.Name = StringTable.atpd(2278992)
+        Me.CancelButton.Name = StringTable.GetString(2278992)
         Me.CancelButton.Size = New System.Drawing.Size(NumericConstants.atph(149), NumericConstants.atph(19))
         Me.CancelButton.TabIndex = NumericConstants.atph(25)
-        Me.CancelButton.Text = StringTable.atpd(2279210)
+        Me.CancelButton.Text = StringTable.GetString(2279210)
         Me.CancelButton.UseVisualStyleBackColor = NumericConstants.atph(1) <> 0
         '
         'AxisExtendFrm
@@ -1541,10 +1541,10 @@ Partial Class AxisExtendFrm
         Me.FormBorderStyle = CType(NumericConstants.atph(12), System.Windows.Forms.FormBorderStyle)
         Me.MaximizeBox = NumericConstants.atph(0) <> 0
         Me.MinimizeBox = NumericConstants.atph(0) <> 0
-        Me.Name = StringTable.atpd(2322159)
+        Me.Name = StringTable.GetString(2322159)
         Me.ShowInTaskbar = NumericConstants.atph(0) <> 0
         Me.StartPosition = CType(NumericConstants.atph(7), System.Windows.Forms.FormStartPosition)
-        Me.Text = StringTable.atpd(2322133)
+        Me.Text = StringTable.GetString(2322133)
         Me.FormBackPanel.ResumeLayout(NumericConstants.atph(0) <> 0)
         Me.BlueBorderPanel.ResumeLayout(NumericConstants.atph(0) <> 0)
         Me.ContentPanel.ResumeLayout(NumericConstants.atph(0) <> 0)

@@ -524,7 +524,7 @@ Partial Module BoundaryCalculator
 
         For Stage As Integer = ConstantTable2.ConstantHashValue(2) To NumStag
 
-            RichTextFormatter.InsertTaggedText(frmPnlTemp.RichTextBox_Notes, StringTable.atpd(1421391) & Stage)
+            RichTextFormatter.InsertTaggedText(frmPnlTemp.RichTextBox_Notes, StringTable.GetString(1421391) & Stage)
 
             ' The grid for the first look is built on the first pass, once that look's bounds are
             ' final. With fewer than ConstantTable2.ConstantHashValue(2) looks this loop never

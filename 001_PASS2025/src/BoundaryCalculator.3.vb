@@ -184,7 +184,7 @@ Partial Module BoundaryCalculator
         lowerProb(1) = ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * times(1) / sqrtIncrements(1))
 
         For stage = 2 To finalStage
-            RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, notePrefix & StringTable.atpd(1422131) & CStr(stage))
+            RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, notePrefix & StringTable.GetString(1422131) & CStr(stage))
             If stage = 2 Then
                 FillInterpolatedGrid(lowerShift(1), upperShift(1), sqrtIncrements(1), density, gridCounts)
             End If

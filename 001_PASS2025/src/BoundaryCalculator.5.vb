@@ -96,7 +96,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
 
                 Dim LOOK As PASS_2025.PanelFrm = gvs
                 Dim rrICHX As RichTextBox = LOOK.RichTextBox_Notes
-                RichTextFormatter.InsertTaggedText(rrICHX, StringTable.atpd(1412439) & ItrnCnt & StringTable.atpd(1412668) & CSng([iS]))
+                RichTextFormatter.InsertTaggedText(rrICHX, StringTable.GetString(1412439) & ItrnCnt & StringTable.GetString(1412668) & CSng([iS]))
                 LOOK.RichTextBox_Notes = rrICHX
 
                 If mI = 0 Then
@@ -116,7 +116,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
 
                 Dim LOOK1 As PASS_2025.PanelFrm = gvs
                 Dim rrICHX1 As RichTextBox = LOOK1.RichTextBox_Notes
-                RichTextFormatter.InsertTaggedText(rrICHX1, StringTable.atpd(1412439) & ItrnCnt & StringTable.atpd(1412668) & CSng([iS]))
+                RichTextFormatter.InsertTaggedText(rrICHX1, StringTable.GetString(1412439) & ItrnCnt & StringTable.GetString(1412668) & CSng([iS]))
                 LOOK1.RichTextBox_Notes = rrICHX1
 
                 If mI = 0 Then
@@ -139,7 +139,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
 
             Dim LOOK2 As PASS_2025.PanelFrm = gvs
             Dim rrICHX2 As RichTextBox = LOOK2.RichTextBox_Notes
-            RichTextFormatter.InsertTaggedText(rrICHX2, StringTable.atpd(1412439) & ItrnCnt & StringTable.atpd(1412668) & CSng([iS]))
+            RichTextFormatter.InsertTaggedText(rrICHX2, StringTable.GetString(1412439) & ItrnCnt & StringTable.GetString(1412668) & CSng([iS]))
             LOOK2.RichTextBox_Notes = rrICHX2
 
             If mI = 0 Then
@@ -291,7 +291,7 @@ ByRef sIF() As Double, ByRef tp As Integer, ByRef cr As Double, ByRef df As PASS
 
             Dim LOOK As PASS_2025.PanelFrm = df
             Dim rrICHX As RichTextBox = LOOK.RichTextBox_Notes
-            RichTextFormatter.InsertTaggedText(rrICHX, ty & StringTable.atpd(1412028) & ad3)
+            RichTextFormatter.InsertTaggedText(rrICHX, ty & StringTable.GetString(1412028) & ad3)
             LOOK.RichTextBox_Notes = rrICHX
 
             ' The grid is seeded once, from look 1's interval.

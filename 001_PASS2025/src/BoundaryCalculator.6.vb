@@ -154,7 +154,7 @@ Partial Module BoundaryCalculator
                 ' The notes text is read, appended to and written back through the panel property
                 ' on every look.
                 notes = .RichTextBox_Notes
-                RichTextFormatter.InsertTaggedText(notes, label & StringTable.atpd(1410746) & look)
+                RichTextFormatter.InsertTaggedText(notes, label & StringTable.GetString(1410746) & look)
                 .RichTextBox_Notes = notes
             End With
             If look = ConstantTable2.ConstantHashValue(2) Then
@@ -389,7 +389,7 @@ Partial Module BoundaryCalculator
         Do While look <= lastLook
             With panel
                 notes = .RichTextBox_Notes
-                RichTextFormatter.InsertTaggedText(notes, label & StringTable.atpd(1416543) & look)
+                RichTextFormatter.InsertTaggedText(notes, label & StringTable.GetString(1416543) & look)
                 .RichTextBox_Notes = notes
             End With
             ' gridBottom for this look is rebuilt from the fixed efficacy bound before the grid is

@@ -66,7 +66,7 @@ Partial Module BoundaryCalculator
                 Do
                     drift = drift + initialStep
                     iteration = iteration + 1
-                    RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(1415298) + CStr(iteration) + StringTable.atpd(1415610) + CStr(CSng(drift)))
+                    RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(1415298) + CStr(iteration) + StringTable.GetString(1415610) + CStr(CSng(drift)))
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     Else
@@ -79,7 +79,7 @@ Partial Module BoundaryCalculator
                 Do
                     drift = drift - initialStep
                     iteration = iteration + 1
-                    RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(1415298) + CStr(iteration) + StringTable.atpd(1415610) + CStr(CSng(drift)))
+                    RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(1415298) + CStr(iteration) + StringTable.GetString(1415610) + CStr(CSng(drift)))
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     Else
@@ -96,7 +96,7 @@ Partial Module BoundaryCalculator
             iteration = 0
             Do
                 iteration = iteration + 1
-                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(1415298) + CStr(iteration) + StringTable.atpd(1415610) + CStr(CSng(drift)))
+                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(1415298) + CStr(iteration) + StringTable.GetString(1415610) + CStr(CSng(drift)))
                 If boundaryMode = 0 Then
                     BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                 Else
@@ -302,7 +302,7 @@ Partial Module BoundaryCalculator
             ReDim Preserve mirrorGrid(mirrorGridSize)
         End If
         For look = 2 To lookCount
-            RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, prefix + StringTable.atpd(1415036) + CStr(look))
+            RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, prefix + StringTable.GetString(1415036) + CStr(look))
             ' The look-1 grid is filled once here. For later looks the grid comes from
             ' UpdateCoefficients at the end of the previous pass.
             If look = 2 Then

@@ -177,19 +177,19 @@ Partial Module BoundaryCalculator
     Private Function SpendingFunctionName(ByVal funcId As Integer, ByVal funcParm As Double) As String
         Select Case funcId
             Case 0
-                Return StringTable.atpd(1072367) & funcParm.ToString() & StringTable.atpd(1065582)
+                Return StringTable.GetString(1072367) & funcParm.ToString() & StringTable.GetString(1065582)
             Case 1
-                Return StringTable.atpd(1071939)
+                Return StringTable.GetString(1071939)
             Case 2
-                Return StringTable.atpd(1072047)
+                Return StringTable.GetString(1072047)
             Case 3
-                Return StringTable.atpd(1067974)
+                Return StringTable.GetString(1067974)
             Case 4
-                Return StringTable.atpd(1066037)
+                Return StringTable.GetString(1066037)
             Case 5
-                Return StringTable.atpd(1066071)
+                Return StringTable.GetString(1066071)
             Case 6
-                Return StringTable.atpd(1065302) & funcParm.ToString() & StringTable.atpd(1065582)
+                Return StringTable.GetString(1065302) & funcParm.ToString() & StringTable.GetString(1065582)
         End Select
         Return ""
     End Function

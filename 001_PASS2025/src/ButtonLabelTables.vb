@@ -47,15 +47,15 @@ Module ButtonLabelTables
 
     Private Sub FillButtons(ByVal table As Integer(,), ByRef slots As String(), ByRef panel As PanelLayoutHelper.PanelState)
         For row As Integer = 0 To table.GetUpperBound(0)
-            slots(ConstantHashValue(table(row, 0))) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.atpd(table(row, 1)), StringTable.atpd(table(row, 2)))
+            slots(ConstantHashValue(table(row, 0))) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(table(row, 1)), StringTable.GetString(table(row, 2)))
         Next
     End Sub
 
     Private Function JoinCaptions(ByVal table As Integer(,)) As String
         Dim text As String = ""
         For row As Integer = 0 To table.GetUpperBound(0)
-            If row > 0 Then text &= StringTable.atpd(2801055)
-            text &= StringTable.atpd(table(row, 1))
+            If row > 0 Then text &= StringTable.GetString(2801055)
+            text &= StringTable.GetString(table(row, 1))
         Next
         Return text
     End Function

@@ -47,20 +47,20 @@ Partial Module ButtonSetLoader
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2599180), col9)
+			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599180), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple("", row2)
-			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2595043), row2)
-			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2595043), row2)
+			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595043), row2)
+			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595043), row2)
 			OBJsys.anqn()
-			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2600901), col7)
+			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2600901), col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2595051), col9)
-			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2594952), col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2595039), row2)
-			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2599034), row2)
-			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2599034), row2)
-			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2599034), row2)
+			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595051), col9)
+			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2594952), col8 - ConstantTable2.ConstantHashValue(12))
+			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595039), row2)
+			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
+			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
+			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
 			OBJsys.anqn()
 		End If
 
@@ -70,25 +70,25 @@ Partial Module ButtonSetLoader
 		' gives a caption with no child-form name.
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(31) - 1) As String
 		ChlidFormNames(ConstantTable2.ConstantHashValue(0)) = ""
-		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2595020)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2595012)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2595091)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2612276)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2633059)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2633043)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2633432)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2630395)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2630346)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2635694)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2635748)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2595020)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2595012)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2595091)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2612276)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2633059)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2633043)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2633432)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2630395)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2630346)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2635694)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2635748)
 
 		Dim frmType As String
 		' frmType switches at ConstantHashValue(12). Every formSeq up to and including that value
 		' gets the first text.
 		If formSeq <= ConstantTable2.ConstantHashValue(12) Then
-			frmType = StringTable.atpd(2635750)
+			frmType = StringTable.GetString(2635750)
 		Else
-			frmType = StringTable.atpd(2623915)
+			frmType = StringTable.GetString(2623915)
 		End If
 
 		Dim var As String
@@ -99,19 +99,19 @@ Partial Module ButtonSetLoader
 			gvar(col15) = OBJsys.BuildLabelWithCount(ChlidFormNames(ConstantTable2.ConstantHashValue(1)), Hrow, ConstantTable2.ConstantHashValue(0))
 			OBJsys.anqo()
 
-			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2635750), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2635750), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
 
-			var = StringTable.atpd(2595020)
+			var = StringTable.GetString(2595020)
 		Else
-			var = StringTable.atpd(2624002) & ChlidFormNames(formSeq)
+			var = StringTable.GetString(2624002) & ChlidFormNames(formSeq)
 
-			Dim msg1 As String = StringTable.atpd(2624123)
+			Dim msg1 As String = StringTable.GetString(2624123)
 			' The tip lists the gvar indices of the range field and the two option buttons, joined
 			' by a separator and passed through anuq. The tip text therefore follows whatever slot
 			' numbers the caller passes in.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.atpd(2623276) & Column10.ToString() & StringTable.atpd(2623276) & Column14.ToString(), "") & StringTable.atpd(2623278)
+			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2623276) & Column10.ToString() & StringTable.GetString(2623276) & Column14.ToString(), "") & StringTable.GetString(2623278)
 
-			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2623269) & var & StringTable.atpd(2623252) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
+			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623252) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
 			OBJsys.anqo()
 		End If
 
@@ -126,12 +126,12 @@ Partial Module ButtonSetLoader
 
 		' The range field sits at col8 with height col5. That is the same row the col8 captions
 		' above are placed against.
-		gvar(GvsColumn) = OBJsys.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.atpd(2623269) & var & StringTable.atpd(2623336), msg, ConstantTable2.ConstantHashValue(3927), txt_col1, "", col5, col8, ConstantTable2.ConstantHashValue(1))
+		gvar(GvsColumn) = OBJsys.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.GetString(2623269) & var & StringTable.GetString(2623336), msg, ConstantTable2.ConstantHashValue(3927), txt_col1, "", col5, col8, ConstantTable2.ConstantHashValue(1))
 
 		' Column10 and Column14 share row4 and height col4, so they are laid out on one row.
-		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2623269) & var & StringTable.atpd(2623327), StringTable.atpd(2635750), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3933), "", col4, row4, child_form)
+		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623327), StringTable.GetString(2635750), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3933), "", col4, row4, child_form)
 
-		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2623269) & var & StringTable.atpd(2623408), StringTable.atpd(2623393), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
+		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623408), StringTable.GetString(2623393), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
 
 		' Both branches above call anqo, so this anqn always has a matching call.
 		OBJsys.anqn()
@@ -180,42 +180,42 @@ Partial Module ButtonSetLoader
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2621720), col9)
+			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621720), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2621720), row2)
-			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623455), row2)
-			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623455), row2)
+			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621720), row2)
+			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623455), row2)
+			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623455), row2)
 			OBJsys.anqn()
-			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2621686), col7)
+			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621686), col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2621636), col9)
-			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623425), col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2621476), row2)
-			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623457), row2)
-			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623457), row2)
-			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2623457), row2)
+			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621636), col9)
+			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623425), col8 - ConstantTable2.ConstantHashValue(12))
+			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621476), row2)
+			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
+			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
+			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
 			OBJsys.anqn()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(31) - 1) As String
 		ChlidFormNames(ConstantTable2.ConstantHashValue(0)) = ""
-		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2621820)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2621798)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2621880)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2621873)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2621868)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2621861)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2621863)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2621854)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2621845)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2621830)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2621925)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2621820)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2621798)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2621880)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2621873)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2621868)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2621861)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2621863)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2621854)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2621845)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2621830)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2621925)
 
 		Dim frmType As String
 		If formSeq <= ConstantTable2.ConstantHashValue(12) Then
-			frmType = StringTable.atpd(2621902)
+			frmType = StringTable.GetString(2621902)
 		Else
-			frmType = StringTable.atpd(2628398)
+			frmType = StringTable.GetString(2628398)
 		End If
 
 		Dim var As String
@@ -224,16 +224,16 @@ Partial Module ButtonSetLoader
 			gvar(col15) = OBJsys.BuildLabelWithCount(ChlidFormNames(ConstantTable2.ConstantHashValue(1)), Hrow, ConstantTable2.ConstantHashValue(0))
 			OBJsys.anqo()
 
-			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2621902), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2621902), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
 
-			var = StringTable.atpd(2621820)
+			var = StringTable.GetString(2621820)
 		Else
-			var = StringTable.atpd(2628361) & ChlidFormNames(formSeq)
+			var = StringTable.GetString(2628361) & ChlidFormNames(formSeq)
 
-			Dim msg1 As String = StringTable.atpd(2628359)
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.atpd(2628419) & Column10.ToString() & StringTable.atpd(2628419) & Column14.ToString(), "") & StringTable.atpd(2648597)
+			Dim msg1 As String = StringTable.GetString(2628359)
+			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2628419) & Column10.ToString() & StringTable.GetString(2628419) & Column14.ToString(), "") & StringTable.GetString(2648597)
 
-			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2648700) & var & StringTable.atpd(2648664) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
+			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648664) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
 			OBJsys.anqo()
 		End If
 
@@ -244,11 +244,11 @@ Partial Module ButtonSetLoader
 			txt_col1 = var_Col1
 		End If
 
-		gvar(GvsColumn) = OBJsys.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.atpd(2648700) & var & StringTable.atpd(2648654), msg, ConstantTable2.ConstantHashValue(3927), txt_col1, "", col5, col8, ConstantTable2.ConstantHashValue(1))
+		gvar(GvsColumn) = OBJsys.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.GetString(2648700) & var & StringTable.GetString(2648654), msg, ConstantTable2.ConstantHashValue(3927), txt_col1, "", col5, col8, ConstantTable2.ConstantHashValue(1))
 
-		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2648700) & var & StringTable.atpd(2648729), StringTable.atpd(2621902), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3929), "", col4, row4, child_form)
+		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648729), StringTable.GetString(2621902), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3929), "", col4, row4, child_form)
 
-		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2648700) & var & StringTable.atpd(2648821), StringTable.atpd(2648774), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
+		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648821), StringTable.GetString(2648774), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
 
 		OBJsys.anqn()
 
@@ -302,88 +302,88 @@ Partial Module ButtonSetLoader
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653249), col9)
+			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653249), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2647479), row2)
+			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647479), row2)
 			OBJsys.anqn()
-			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653394), col7)
+			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653394), col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653416), col9)
-			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2647659), col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653399), row2)
-			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653374), row2)
-			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653374), row2)
-			gvar(ConstantTable2.ConstantHashValue(1850)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2647559), StartDate)
-			gvar(ConstantTable2.ConstantHashValue(2038)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2647559), StartDate)
-			gvar(ConstantTable2.ConstantHashValue(3173)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2647382), row2)
-			gvar(ConstantTable2.ConstantHashValue(3197)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653439), StartDate)
-			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2653266), row3)
+			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653416), col9)
+			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647659), col8 - ConstantTable2.ConstantHashValue(12))
+			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653399), row2)
+			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653374), row2)
+			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653374), row2)
+			gvar(ConstantTable2.ConstantHashValue(1850)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647559), StartDate)
+			gvar(ConstantTable2.ConstantHashValue(2038)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647559), StartDate)
+			gvar(ConstantTable2.ConstantHashValue(3173)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647382), row2)
+			gvar(ConstantTable2.ConstantHashValue(3197)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653439), StartDate)
+			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653266), row3)
 			OBJsys.anqn()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(48) - 1) As String
 		ChlidFormNames(ConstantTable2.ConstantHashValue(0)) = ""
-		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2653491)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2653478)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2641530)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2641509)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2641511)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2638745)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2638749)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2638737)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2638739)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2638734)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2645051)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(31)) = StringTable.atpd(2645090)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2653491)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2653478)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2641530)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2641509)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2641511)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2638745)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2638749)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2638737)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2638739)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2638734)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2645051)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(31)) = StringTable.GetString(2645090)
 
 		Dim frmType As String
 		If formSeq <= ConstantTable2.ConstantHashValue(12) Then
-			frmType = StringTable.atpd(2645149)
+			frmType = StringTable.GetString(2645149)
 		Else
-			frmType = StringTable.atpd(2665492)
+			frmType = StringTable.GetString(2665492)
 		End If
 
 		' When formSeq is 0, the col15 button and its anqo are skipped and grp stays unset. The &
 		' concatenations below then treat grp as empty text.
 		If formSeq <> 0 Then
-			grp = StringTable.atpd(2665564) & ChlidFormNames(formSeq)
+			grp = StringTable.GetString(2665564) & ChlidFormNames(formSeq)
 
-			Dim msg1 As String = StringTable.atpd(2665553)
+			Dim msg1 As String = StringTable.GetString(2665553)
 			' The tip lists seven gvar indices in this order. Reordering the parameters or the
 			' concatenation changes the tip text.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.atpd(2665557) & Column10.ToString() & StringTable.atpd(2665557) & Column14.ToString() & StringTable.atpd(2665557) & Column14_DATES.ToString() & StringTable.atpd(2665557) & col15_DATES.ToString() & StringTable.atpd(2665557) & GvsColumn_DATES.ToString() & StringTable.atpd(2665557) & Column6_DATES.ToString(), "") & StringTable.atpd(2665642)
+			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2665557) & Column10.ToString() & StringTable.GetString(2665557) & Column14.ToString() & StringTable.GetString(2665557) & Column14_DATES.ToString() & StringTable.GetString(2665557) & col15_DATES.ToString() & StringTable.GetString(2665557) & GvsColumn_DATES.ToString() & StringTable.GetString(2665557) & Column6_DATES.ToString(), "") & StringTable.GetString(2665642)
 
 			' The column for this button comes from ConstantHashValue(3935), not from
 			' forms_column, so myColumn does not affect it here.
-			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2665679) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(3935), tipText, col6, Hrow, forms_new)
+			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2665679) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(3935), tipText, col6, Hrow, forms_new)
 			OBJsys.anqo()
 		End If
 
 		' These count labels mirror the caption rows used above: StartDate, row2 twice, then row3
 		' twice.
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
-			gvar(ConstantTable2.ConstantHashValue(218)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2665781), StartDate, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(728)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2665781), row2, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(729)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2665781), row2, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(730)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2665781), row3, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(731)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2664052), row3, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(218)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2665781), StartDate, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(728)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2665781), row2, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(729)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2665781), row2, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(730)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2665781), row3, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(731)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2664052), row3, ConstantTable2.ConstantHashValue(0))
 		End If
 
-		gvar(GvsColumn) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2670442), StringTable.atpd(2670416), ConstantTable2.ConstantHashValue(3927), ConstantTable2.ConstantHashValue(3936), "", col5, col8, ConstantTable2.ConstantHashValue(1))
+		gvar(GvsColumn) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2670442), StringTable.GetString(2670416), ConstantTable2.ConstantHashValue(3927), ConstantTable2.ConstantHashValue(3936), "", col5, col8, ConstantTable2.ConstantHashValue(1))
 
-		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2668675), StringTable.atpd(2645149), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3937), "", col4, dtl_row, child_form)
+		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2668675), StringTable.GetString(2645149), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3937), "", col4, dtl_row, child_form)
 
-		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2667391), StringTable.atpd(2667367), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(3938), "", col4, dtl_row, child_form)
+		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2667391), StringTable.GetString(2667367), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(3938), "", col4, dtl_row, child_form)
 
-		gvar(Column14_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2667349), StringTable.atpd(2667453), ConstantTable2.ConstantHashValue(3939), ConstantTable2.ConstantHashValue(3940), "", col4, StartDate, child_form)
+		gvar(Column14_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2667349), StringTable.GetString(2667453), ConstantTable2.ConstantHashValue(3939), ConstantTable2.ConstantHashValue(3940), "", col4, StartDate, child_form)
 
-		gvar(col15_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2668637), StringTable.atpd(2668609), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(3941), "", col4, row2, child_form)
+		gvar(col15_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2668637), StringTable.GetString(2668609), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(3941), "", col4, row2, child_form)
 
-		gvar(GvsColumn_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2668901), StringTable.atpd(2668986), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(3942), "", col4, StartDate, child_form)
+		gvar(GvsColumn_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2668901), StringTable.GetString(2668986), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(3942), "", col4, StartDate, child_form)
 
 		' Column6_DATES is ConstantHashValue(4) shorter than the other buttons and sits alone on
 		' row3.
-		gvar(Column6_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2665675) & grp & StringTable.atpd(2670508), StringTable.atpd(2645149), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), row3, child_form)
+		gvar(Column6_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2670508), StringTable.GetString(2645149), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), row3, child_form)
 
 		OBJsys.anqn()
 
@@ -430,75 +430,75 @@ Partial Module ButtonSetLoader
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657738), col9)
+			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657738), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			OBJsys.anqn()
-			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657054), col7)
+			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657054), col7)
 			OBJsys.anqo()
-			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657722), col9)
-			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657059), col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657620), col8 - ConstantTable2.ConstantHashValue(12))
-			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657253), row2)
-			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657394), row2)
-			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657394), row2)
-			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.atpd(2657335), StartDate)
+			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657722), col9)
+			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657059), col8 - ConstantTable2.ConstantHashValue(12))
+			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657620), col8 - ConstantTable2.ConstantHashValue(12))
+			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657253), row2)
+			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657394), row2)
+			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657394), row2)
+			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657335), StartDate)
 			OBJsys.anqn()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(48) - 1) As String
 		ChlidFormNames(ConstantTable2.ConstantHashValue(0)) = ""
-		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2657225)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2655662)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2655643)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2656022)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2656171)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2656173)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2656175)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2656165)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2654242)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2661836)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2662081)
-		ChlidFormNames(ConstantTable2.ConstantHashValue(31)) = StringTable.atpd(2662087)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2657225)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2655662)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2655643)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2656022)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2656171)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2656173)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2656175)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2656165)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2654242)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2661836)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2662081)
+		ChlidFormNames(ConstantTable2.ConstantHashValue(31)) = StringTable.GetString(2662087)
 
 		Dim frmType As String
 		If formSeq <= ConstantTable2.ConstantHashValue(12) Then
-			frmType = StringTable.atpd(2662205)
+			frmType = StringTable.GetString(2662205)
 		Else
-			frmType = StringTable.atpd(2662207)
+			frmType = StringTable.GetString(2662207)
 		End If
 
 		' When formSeq is 0, var stays unset and the concatenations below treat it as empty text.
 		If formSeq <> 0 Then
-			var = StringTable.atpd(2662193) & ChlidFormNames(formSeq)
+			var = StringTable.GetString(2662193) & ChlidFormNames(formSeq)
 
-			Dim msg1 As String = StringTable.atpd(2662306)
+			Dim msg1 As String = StringTable.GetString(2662306)
 			' The index order here differs from BuildTertiaryControls: col15_DATES comes second.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.atpd(2662310) & col15_DATES.ToString() & StringTable.atpd(2662310) & Column10.ToString() & StringTable.atpd(2662310) & Column14.ToString() & StringTable.atpd(2662310) & Column14_DATES.ToString(), "") & StringTable.atpd(2662296)
+			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2662310) & col15_DATES.ToString() & StringTable.GetString(2662310) & Column10.ToString() & StringTable.GetString(2662310) & Column14.ToString() & StringTable.GetString(2662310) & Column14_DATES.ToString(), "") & StringTable.GetString(2662296)
 
-			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2660375) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(425), tipText, col6, Hrow, forms_new)
+			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2660375) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(425), tipText, col6, Hrow, forms_new)
 			OBJsys.anqo()
 		End If
 
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
-			gvar(ConstantTable2.ConstantHashValue(728)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2660477), row2, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(729)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2660477), row2, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(730)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2660477), StartDate, ConstantTable2.ConstantHashValue(0))
-			gvar(ConstantTable2.ConstantHashValue(731)) = OBJsys.BuildLabelWithCount(StringTable.atpd(2660694), StartDate, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(728)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2660477), row2, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(729)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2660477), row2, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(730)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2660477), StartDate, ConstantTable2.ConstantHashValue(0))
+			gvar(ConstantTable2.ConstantHashValue(731)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2660694), StartDate, ConstantTable2.ConstantHashValue(0))
 		End If
 
 		' GvsColumn and col15_DATES are both placed at col8 with height col5, so they occupy the
 		' same vertical position.
-		gvar(GvsColumn) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2659625), StringTable.atpd(2659705), ConstantTable2.ConstantHashValue(3086), ConstantTable2.ConstantHashValue(3936), "", col5, col8, ConstantTable2.ConstantHashValue(1))
+		gvar(GvsColumn) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2659625), StringTable.GetString(2659705), ConstantTable2.ConstantHashValue(3086), ConstantTable2.ConstantHashValue(3936), "", col5, col8, ConstantTable2.ConstantHashValue(1))
 
-		gvar(col15_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2682089), StringTable.atpd(2682072), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3944), "", col5, col8, ConstantTable2.ConstantHashValue(1))
+		gvar(col15_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2682089), StringTable.GetString(2682072), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3944), "", col5, col8, ConstantTable2.ConstantHashValue(1))
 
-		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2659736), StringTable.atpd(2662205), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3937), "", col4, row3, child_form)
+		gvar(Column10) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2659736), StringTable.GetString(2662205), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(3937), "", col4, row3, child_form)
 
-		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2659672), StringTable.atpd(2659752), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(3938), "", col4, row3, child_form)
+		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2659672), StringTable.GetString(2659752), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(3938), "", col4, row3, child_form)
 
 		' This button is ConstantHashValue(4) shorter than col4 and is the only control placed on
 		' StartDate.
-		gvar(Column14_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.atpd(2660371) & var & StringTable.atpd(2659756), StringTable.atpd(2662205), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), StartDate, child_form)
+		gvar(Column14_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2659756), StringTable.GetString(2662205), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), StartDate, child_form)
 
 		OBJsys.anqn()
 

@@ -44,24 +44,24 @@ Partial Module ButtonSetLoader
 
                 Case 183
                     ' Each call writes a caption and detail pair. All three calls share the detail
-                    ' text from atpd(1795351) and differ only in caption text and target slots.
-                    ApplyValuePair(entries(ConstantTable2.atph(169)), entries(ConstantTable2.atph(503)), firstHeight, secondHeight, StringTable.atpd(1795362), StringTable.atpd(1795351), panel)
-                    ApplyValuePair(entries(ConstantTable2.atph(3189)), entries(ConstantTable2.atph(3247)), firstHeight, secondHeight, StringTable.atpd(1795455), StringTable.atpd(1795351), panel)
-                    ApplyValuePair(entries(ConstantTable2.atph(2044)), entries(ConstantTable2.atph(353)), firstHeight, secondHeight, StringTable.atpd(1795487), StringTable.atpd(1795351), panel)
+                    ' text from GetString(1795351) and differ only in caption text and target slots.
+                    ApplyValuePair(entries(ConstantTable2.atph(169)), entries(ConstantTable2.atph(503)), firstHeight, secondHeight, StringTable.GetString(1795362), StringTable.GetString(1795351), panel)
+                    ApplyValuePair(entries(ConstantTable2.atph(3189)), entries(ConstantTable2.atph(3247)), firstHeight, secondHeight, StringTable.GetString(1795455), StringTable.GetString(1795351), panel)
+                    ApplyValuePair(entries(ConstantTable2.atph(2044)), entries(ConstantTable2.atph(353)), firstHeight, secondHeight, StringTable.GetString(1795487), StringTable.GetString(1795351), panel)
                     state = 10
 
                 ' These plot captions are read by case 187 when lines A to C are built.
                 Case 184
-                    plotA = StringTable.atpd(1795459)
-                    plotB = StringTable.atpd(1795558)
-                    plotC = StringTable.atpd(1795534)
+                    plotA = StringTable.GetString(1795459)
+                    plotB = StringTable.GetString(1795558)
+                    plotC = StringTable.GetString(1795534)
                     state = 8
 
                 Case 185
                     parts = New String(ConstantTable2.atph(15) - 1) {}
                     parts(ConstantTable2.atph(0)) = firstText
                     parts(ConstantTable2.atph(1)) = labelE
-                    parts(ConstantTable2.atph(2)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(2)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(12)) = labelF
                     parts(ConstantTable2.atph(7)) = emptyText
                     ' Slots of parts that are never assigned stay Nothing and add nothing to the
@@ -70,25 +70,25 @@ Partial Module ButtonSetLoader
                     parts = New String(ConstantTable2.atph(15) - 1) {}
                     parts(ConstantTable2.atph(0)) = leadText
                     parts(ConstantTable2.atph(1)) = headText
-                    parts(ConstantTable2.atph(2)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(2)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(12)) = rowText
                     parts(ConstantTable2.atph(7)) = headText
                     tooltip = String.Concat(parts)
                     ' Unlike the buttons in case 189, the last argument here is a fixed table
                     ' value rather than selector, so this entry is the same for every section.
-                    entries(ConstantTable2.atph(12)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(648), Enums._RangeType), StringTable.atpd(1795696), StringTable.atpd(1793794), ConstantTable2.atph(649), ConstantTable2.atph(3818), "", ConstantTable2.atph(160), ConstantTable2.atph(0), ConstantTable2.atph(0))
+                    entries(ConstantTable2.atph(12)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(648), Enums._RangeType), StringTable.GetString(1795696), StringTable.GetString(1793794), ConstantTable2.atph(649), ConstantTable2.atph(3818), "", ConstantTable2.atph(160), ConstantTable2.atph(0), ConstantTable2.atph(0))
                     state = 120
 
                 Case 186
                     secondHeight = ConstantTable2.atph(843)
-                    ApplyValuePair(entries(ConstantTable2.atph(1884)), entries(ConstantTable2.atph(306)), firstHeight, secondHeight, StringTable.atpd(1795455), StringTable.atpd(1795351), panel)
-                    ApplyValuePair(entries(ConstantTable2.atph(1885)), entries(ConstantTable2.atph(1529)), firstHeight, secondHeight, StringTable.atpd(1795455), StringTable.atpd(1795351), panel)
+                    ApplyValuePair(entries(ConstantTable2.atph(1884)), entries(ConstantTable2.atph(306)), firstHeight, secondHeight, StringTable.GetString(1795455), StringTable.GetString(1795351), panel)
+                    ApplyValuePair(entries(ConstantTable2.atph(1885)), entries(ConstantTable2.atph(1529)), firstHeight, secondHeight, StringTable.GetString(1795455), StringTable.GetString(1795351), panel)
                     state = 118
 
                 ' lineC ends without the separator that closes lineA and lineB.
                 Case 187
-                    lineA = groupA & plotA & StringTable.atpd(1795588)
-                    lineB = groupB & plotB & columnText & StringTable.atpd(1795588)
+                    lineA = groupA & plotA & StringTable.GetString(1795588)
+                    lineB = groupB & plotB & columnText & StringTable.GetString(1795588)
                     lineC = labelG & groupC & plotC & labelD
                     state = 12
 
@@ -110,15 +110,15 @@ Partial Module ButtonSetLoader
                     ' and the last slot gets a different closing string.
                     parts = New String(ConstantTable2.atph(4) - 1) {}
                     parts(ConstantTable2.atph(0)) = optionText
-                    parts(ConstantTable2.atph(1)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(1)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(2)) = outputText
-                    parts(ConstantTable2.atph(12)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(12)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(7)) = referenceText
-                    parts(ConstantTable2.atph(15)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(15)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(8)) = settingText
-                    parts(ConstantTable2.atph(6)) = StringTable.atpd(1795588)
+                    parts(ConstantTable2.atph(6)) = StringTable.GetString(1795588)
                     parts(ConstantTable2.atph(24)) = joinedText
-                    parts(ConstantTable2.atph(25)) = StringTable.atpd(1811423)
+                    parts(ConstantTable2.atph(25)) = StringTable.GetString(1811423)
                     variableText = String.Concat(parts)
                     ' Wraps variableText in the same prefix sequence that case 191 uses for
                     ' combinedText. If one changes, change the other to match.
@@ -128,7 +128,7 @@ Partial Module ButtonSetLoader
                     parts(ConstantTable2.atph(2)) = middleText
                     parts(ConstantTable2.atph(12)) = suffixA
                     parts(ConstantTable2.atph(7)) = suffixB
-                    parts(ConstantTable2.atph(15)) = StringTable.atpd(1818575)
+                    parts(ConstantTable2.atph(15)) = StringTable.GetString(1818575)
                     parts(ConstantTable2.atph(8)) = variableText
                     variableText = String.Concat(parts)
                     state = 14
@@ -136,17 +136,17 @@ Partial Module ButtonSetLoader
                 ' variableText must already hold the text from case 188 before this button is
                 ' built.
                 Case 189
-                    entries(ConstantTable2.atph(10)) = panel.BuildTypedButtonSimple(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1816680), ConstantTable2.atph(0), ConstantTable2.atph(3599), ConstantTable2.atph(3815), variableText, ConstantTable2.atph(1218), ConstantTable2.atph(0), selector)
-                    entries(ConstantTable2.atph(8)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(458), Enums._RangeType), StringTable.atpd(1817069), StringTable.atpd(1817142), ConstantTable2.atph(806), ConstantTable2.atph(3816), "", ConstantTable2.atph(160), ConstantTable2.atph(0), selector)
-                    entries(ConstantTable2.atph(6)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(268), Enums._RangeType), StringTable.atpd(1816091), StringTable.atpd(1816300), ConstantTable2.atph(3803), ConstantTable2.atph(3817), "", ConstantTable2.atph(160), ConstantTable2.atph(0), selector)
+                    entries(ConstantTable2.atph(10)) = panel.BuildTypedButtonSimple(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1816680), ConstantTable2.atph(0), ConstantTable2.atph(3599), ConstantTable2.atph(3815), variableText, ConstantTable2.atph(1218), ConstantTable2.atph(0), selector)
+                    entries(ConstantTable2.atph(8)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(458), Enums._RangeType), StringTable.GetString(1817069), StringTable.GetString(1817142), ConstantTable2.atph(806), ConstantTable2.atph(3816), "", ConstantTable2.atph(160), ConstantTable2.atph(0), selector)
+                    entries(ConstantTable2.atph(6)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(268), Enums._RangeType), StringTable.GetString(1816091), StringTable.GetString(1816300), ConstantTable2.atph(3803), ConstantTable2.atph(3817), "", ConstantTable2.atph(160), ConstantTable2.atph(0), selector)
                     state = 4
 
                 Case 190
-                    entries(ConstantTable2.atph(147)) = panel.FormatPlain(StringTable.atpd(1816344))
+                    entries(ConstantTable2.atph(147)) = panel.FormatPlain(StringTable.GetString(1816344))
                     ' combinedText comes from case 191. firstHeight is set only after this button,
                     ' so ApplyValuePair calls that run later see the new height and earlier ones
                     ' do not.
-                    entries(ConstantTable2.atph(2)) = panel.BuildTypedButtonSimple(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1816680), ConstantTable2.atph(0), ConstantTable2.atph(3813), ConstantTable2.atph(3814), combinedText, ConstantTable2.atph(136), ConstantTable2.atph(0), selector)
+                    entries(ConstantTable2.atph(2)) = panel.BuildTypedButtonSimple(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1816680), ConstantTable2.atph(0), ConstantTable2.atph(3813), ConstantTable2.atph(3814), combinedText, ConstantTable2.atph(136), ConstantTable2.atph(0), selector)
                     firstHeight = ConstantTable2.atph(19)
                     ' This value is still XORed with atph(208) at the top of the loop before
                     ' matching, like the literals in the other cases.
@@ -162,14 +162,14 @@ Partial Module ButtonSetLoader
                     parts(ConstantTable2.atph(7)) = groupC
                     combinedText = String.Concat(parts)
                     ' Uses the same wrapper as the last step of case 188, ending with the
-                    ' atpd(1818575) piece just before the joined text.
+                    ' GetString(1818575) piece just before the joined text.
                     parts = New String(ConstantTable2.atph(6) - 1) {}
                     parts(ConstantTable2.atph(0)) = prefixText
                     parts(ConstantTable2.atph(1)) = labelH
                     parts(ConstantTable2.atph(2)) = middleText
                     parts(ConstantTable2.atph(12)) = suffixA
                     parts(ConstantTable2.atph(7)) = suffixB
-                    parts(ConstantTable2.atph(15)) = StringTable.atpd(1818575)
+                    parts(ConstantTable2.atph(15)) = StringTable.GetString(1818575)
                     parts(ConstantTable2.atph(8)) = combinedText
                     combinedText = String.Concat(parts)
                     ' LayoutColumns runs here, after combinedText is final and before case 190
@@ -206,20 +206,20 @@ Partial Module ButtonSetLoader
                     state = 11
 
                 Case 193
-                    tailText = StringTable.atpd(1816420)
-                    columnText = StringTable.atpd(1806107)
-                    rowText = StringTable.atpd(1806098)
+                    tailText = StringTable.GetString(1816420)
+                    columnText = StringTable.GetString(1806107)
+                    rowText = StringTable.GetString(1806098)
                     state = 123
 
                 Case 194
                     labelI = ""
-                    labelJ = StringTable.atpd(1806089)
-                    labelK = StringTable.atpd(1809286)
+                    labelJ = StringTable.GetString(1806089)
+                    labelK = StringTable.GetString(1809286)
                     state = 115
 
                 Case 195
-                    startC = StringTable.atpd(1807419)
-                    startD = StringTable.atpd(1834460)
+                    startC = StringTable.GetString(1807419)
+                    startD = StringTable.GetString(1834460)
                     ' caption and tooltip are assigned only here. If this state never runs, the
                     ' ByRef arguments keep the caller's values.
                     parts = New String(ConstantTable2.atph(4) - 1) {}
@@ -246,41 +246,41 @@ Partial Module ButtonSetLoader
                     state = 121
 
                 Case 196
-                    labelC = StringTable.atpd(1834502)
-                    labelD = StringTable.atpd(1823933)
+                    labelC = StringTable.GetString(1834502)
+                    labelD = StringTable.GetString(1823933)
                     ' outputText joins startB, the shared labels and tailText. referenceText and
                     ' settingText are built in the inner loop below.
                     labelE = ""
                     state = 117
 
                 Case 197
-                    ApplyValuePair(entries(ConstantTable2.atph(956)), entries(ConstantTable2.atph(1067)), firstHeight, secondHeight, StringTable.atpd(1795455), StringTable.atpd(1795351), panel)
-                    startA = StringTable.atpd(1824003)
-                    startB = StringTable.atpd(1824099)
+                    ApplyValuePair(entries(ConstantTable2.atph(956)), entries(ConstantTable2.atph(1067)), firstHeight, secondHeight, StringTable.GetString(1795455), StringTable.GetString(1795351), panel)
+                    startA = StringTable.GetString(1824003)
+                    startB = StringTable.GetString(1824099)
                     state = 112
 
                 Case 198
                     labelF = ""
-                    labelG = StringTable.atpd(1824073)
-                    labelH = StringTable.atpd(1824704)
+                    labelG = StringTable.GetString(1824073)
+                    labelH = StringTable.GetString(1824704)
                     state = 113
 
                 Case 199
                     firstText = ""
-                    labelA = StringTable.atpd(1822992)
+                    labelA = StringTable.GetString(1822992)
                     labelB = ""
                     state = 119
 
                 Case 200
-                    headText = StringTable.atpd(1823098)
-                    prefixText = StringTable.atpd(1823303)
-                    middleText = StringTable.atpd(1848066)
+                    headText = StringTable.GetString(1823098)
+                    prefixText = StringTable.GetString(1823303)
+                    middleText = StringTable.GetString(1848066)
                     state = 122
 
                 Case 201
                     suffixA = ""
                     suffixB = ""
-                    leadText = StringTable.atpd(1848196)
+                    leadText = StringTable.GetString(1848196)
                     state = 116
 
                 Case 202
@@ -441,44 +441,44 @@ Partial Module ButtonSetLoader
         Select Case selector
 
             Case 0
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3747), ConstantTable2.atph(3819), "", ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3747), ConstantTable2.atph(3819), "", ConstantTable2.atph(218))
 
             ' Cases 1, 2, 4 and 5 differ only in the two numeric constants after atph(0). Cases 24
             ' and 25 repeat cases 1 and 2 and add the atph(94) button.
             Case 1
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3820), ConstantTable2.atph(3821), StringTable.atpd(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3820), ConstantTable2.atph(3821), StringTable.GetString(1837227), ConstantTable2.atph(116))
 
             Case 2
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3822), ConstantTable2.atph(3823), StringTable.atpd(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3822), ConstantTable2.atph(3823), StringTable.GetString(1837227), ConstantTable2.atph(116))
 
             Case 3
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(0), ConstantTable2.atph(2497), ConstantTable2.atph(3824), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(0), ConstantTable2.atph(2497), ConstantTable2.atph(3824), "", ConstantTable2.atph(191))
 
             Case 4
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3825), ConstantTable2.atph(3826), StringTable.atpd(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3825), ConstantTable2.atph(3826), StringTable.GetString(1837227), ConstantTable2.atph(116))
 
             Case 5
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3611), ConstantTable2.atph(3827), StringTable.atpd(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3611), ConstantTable2.atph(3827), StringTable.GetString(1837227), ConstantTable2.atph(116))
 
             ' Writes two buttons through a small dispatch loop. The loop ends only when the step
             ' reaches 177 after the XOR, and unmatched steps restart from atph(7).
             Case 6
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
                 Dim sixthStep As Integer = ConstantTable2.atph(7)
                 Do
                     sixthStep = sixthStep Xor ConstantTable2.atph(191)
                     Select Case sixthStep
                         Case 175
-                            entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(0), ConstantTable2.atph(3829), ConstantTable2.atph(3830), "", ConstantTable2.atph(265))
+                            entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(0), ConstantTable2.atph(3829), ConstantTable2.atph(3830), "", ConstantTable2.atph(265))
                             sixthStep = 5
                         Case 176
-                            entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3718), ConstantTable2.atph(3828), "", ConstantTable2.atph(218))
+                            entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3718), ConstantTable2.atph(3828), "", ConstantTable2.atph(218))
                             sixthStep = 27
                         Case 177
                             Exit Do
@@ -491,16 +491,16 @@ Partial Module ButtonSetLoader
             ' exit label 183. Its button in slot atph(110) matches case 6's, argument for
             ' argument.
             Case 7
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
                 Dim seventhStep As Integer = ConstantTable2.atph(12)
                 Do
                     seventhStep = seventhStep Xor ConstantTable2.atph(681)
                     Select Case seventhStep
                         Case 181
-                            entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3718), ConstantTable2.atph(3831), "", ConstantTable2.atph(218))
+                            entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3718), ConstantTable2.atph(3831), "", ConstantTable2.atph(218))
                             seventhStep = 0
                         Case 182
-                            entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(0), ConstantTable2.atph(3829), ConstantTable2.atph(3830), "", ConstantTable2.atph(265))
+                            entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(0), ConstantTable2.atph(3829), ConstantTable2.atph(3830), "", ConstantTable2.atph(265))
                             seventhStep = 1
                         Case 183
                             Exit Do
@@ -512,112 +512,112 @@ Partial Module ButtonSetLoader
             ' Cases 8, 11 and 13 build the same atph(110) button. Cases 14, 15 and 19 share a
             ' different one.
             Case 8
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
 
             Case 9
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(518), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(518), "", ConstantTable2.atph(265))
 
             Case 10
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3829), ConstantTable2.atph(518), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3829), ConstantTable2.atph(518), "", ConstantTable2.atph(265))
 
             Case 11
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3833), "", ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3833), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
 
             Case 12
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3728), ConstantTable2.atph(3834), "", ConstantTable2.atph(191))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3729), ConstantTable2.atph(3835), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3728), ConstantTable2.atph(3834), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3729), ConstantTable2.atph(3835), "", ConstantTable2.atph(191))
 
             Case 13
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3836), "", ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3836), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(3734), ConstantTable2.atph(3832), "", ConstantTable2.atph(265))
 
             Case 14
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3837), "", ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3837), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
 
             Case 15
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3838), "", ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3838), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
 
             Case 16
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3632), ConstantTable2.atph(3757), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3632), ConstantTable2.atph(3757), "", ConstantTable2.atph(191))
 
             Case 17
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3749), StringTable.atpd(1837373), ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3749), StringTable.GetString(1837373), ConstantTable2.atph(218))
 
             Case 18
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3758), StringTable.atpd(1837373), ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3758), StringTable.GetString(1837373), ConstantTable2.atph(218))
 
             Case 19
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(110)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(2573), ConstantTable2.atph(1249), "", ConstantTable2.atph(265))
 
             Case 20
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(0), ConstantTable2.atph(1012), ConstantTable2.atph(1013), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(0), ConstantTable2.atph(1012), ConstantTable2.atph(1013), "", ConstantTable2.atph(191))
 
             Case 21
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3728), ConstantTable2.atph(3834), "", ConstantTable2.atph(191))
-                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(1), ConstantTable2.atph(1414), ConstantTable2.atph(526), "", ConstantTable2.atph(85))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3728), ConstantTable2.atph(3834), "", ConstantTable2.atph(191))
+                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(1), ConstantTable2.atph(1414), ConstantTable2.atph(526), "", ConstantTable2.atph(85))
 
             Case 22
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3833), "", ConstantTable2.atph(85))
-                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3839), ConstantTable2.atph(3840), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3735), ConstantTable2.atph(3833), "", ConstantTable2.atph(85))
+                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3839), ConstantTable2.atph(3840), "", ConstantTable2.atph(265))
 
             Case 23
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3747), ConstantTable2.atph(3819), "", ConstantTable2.atph(218))
-                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837078), ConstantTable2.atph(2), ConstantTable2.atph(3747), ConstantTable2.atph(3819), "", ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
 
             Case 24
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3820), ConstantTable2.atph(3821), StringTable.atpd(1837227), ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3820), ConstantTable2.atph(3821), StringTable.GetString(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
 
             Case 25
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3822), ConstantTable2.atph(3823), StringTable.atpd(1837227), ConstantTable2.atph(116))
-                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837171), ConstantTable2.atph(0), ConstantTable2.atph(3822), ConstantTable2.atph(3823), StringTable.GetString(1837227), ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
 
             Case 26
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(94)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837354), ConstantTable2.atph(0), ConstantTable2.atph(1364), ConstantTable2.atph(1365), "", ConstantTable2.atph(353))
 
             Case 27
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837182))
-                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3839), ConstantTable2.atph(3840), "", ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837182))
+                entries(ConstantTable2.atph(111)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837221), ConstantTable2.atph(2), ConstantTable2.atph(3839), ConstantTable2.atph(3840), "", ConstantTable2.atph(265))
 
             Case 28
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3837), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3837), "", ConstantTable2.atph(116))
 
             Case 29
-                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3838), "", ConstantTable2.atph(116))
+                entries(ConstantTable2.atph(18)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837292), ConstantTable2.atph(0), ConstantTable2.atph(3716), ConstantTable2.atph(3838), "", ConstantTable2.atph(116))
 
             ' Cases 30 and 31 write to slots atph(644) and atph(203) instead of atph(18) and
             ' atph(4). The slots used by the other sections are left as they were.
             Case 30
-                entries(ConstantTable2.atph(644)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(203)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3749), StringTable.atpd(1835916), ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(644)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(203)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3749), StringTable.GetString(1835916), ConstantTable2.atph(218))
 
             Case 31
-                entries(ConstantTable2.atph(644)) = panel.FormatPlain(StringTable.atpd(1837095))
-                entries(ConstantTable2.atph(203)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.atpd(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3750), StringTable.atpd(1835916), ConstantTable2.atph(218))
+                entries(ConstantTable2.atph(644)) = panel.FormatPlain(StringTable.GetString(1837095))
+                entries(ConstantTable2.atph(203)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.atph(1), Enums._ButtonType), StringTable.GetString(1837257), ConstantTable2.atph(0), ConstantTable2.atph(3555), ConstantTable2.atph(3750), StringTable.GetString(1835916), ConstantTable2.atph(218))
 
             ' Left empty so that this selector writes nothing.
             Case -1
@@ -635,8 +635,8 @@ Partial Module ButtonSetLoader
         Select Case selector
 
             Case 0
-                entries(ConstantTable2.atph(149)) = panel.FormatRaw(StringTable.atpd(1835998))
-                entries(ConstantTable2.atph(76)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(92), Enums._RangeType), StringTable.atpd(1842224), StringTable.atpd(1842176), ConstantTable2.atph(174), ConstantTable2.atph(3841), "", ConstantTable2.atph(160), ConstantTable2.atph(0), ConstantTable2.atph(265))
+                entries(ConstantTable2.atph(149)) = panel.FormatRaw(StringTable.GetString(1835998))
+                entries(ConstantTable2.atph(76)) = panel.BuildRangeButtonText(CType(ConstantTable2.atph(92), Enums._RangeType), StringTable.GetString(1842224), StringTable.GetString(1842176), ConstantTable2.atph(174), ConstantTable2.atph(3841), "", ConstantTable2.atph(160), ConstantTable2.atph(0), ConstantTable2.atph(265))
 
         End Select
 

@@ -91,7 +91,7 @@ L4:
                 Dim labels1 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
                 ' Labels fill the leading slots. The remaining slots are set to "" explicitly, so
                 ' callers see empty strings there, not Nothing.
-                labels1(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2254652)
+                labels1(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2254652)
                 labels1(ConstantTable2.ConstantHashValue(1)) = ""
                 labels1(ConstantTable2.ConstantHashValue(2)) = ""
                 labels1(ConstantTable2.ConstantHashValue(12)) = ""
@@ -109,9 +109,9 @@ L4:
                 ' Offset 3 is sized from entry 48 and writes through entry 31, one slot more than
                 ' offsets 0 and 4.
                 Dim labels2 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-                labels2(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2254625)
+                labels2(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2254625)
                 labels2(ConstantTable2.ConstantHashValue(1)) = ""
-                labels2(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2252904)
+                labels2(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2252904)
                 labels2(ConstantTable2.ConstantHashValue(12)) = ""
                 labels2(ConstantTable2.ConstantHashValue(7)) = ""
                 labels2(ConstantTable2.ConstantHashValue(15)) = ""
@@ -126,8 +126,8 @@ L4:
                 GoTo L119
             Case 4
                 Dim labels3 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-                labels3(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2252888)
-                labels3(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2252982)
+                labels3(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2252888)
+                labels3(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2252982)
                 labels3(ConstantTable2.ConstantHashValue(2)) = ""
                 labels3(ConstantTable2.ConstantHashValue(12)) = ""
                 labels3(ConstantTable2.ConstantHashValue(7)) = ""
@@ -169,8 +169,8 @@ L6:
                 ' Offsets 0 and 1 are sized from entry 3 and write through entry 4. Offsets 2 and
                 ' 3 are sized from entry 31 and write through entry 3, one slot longer.
                 Dim labels4 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-                labels4(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248103)
-                labels4(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248208)
+                labels4(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248103)
+                labels4(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248208)
                 labels4(ConstantTable2.ConstantHashValue(2)) = ""
                 labels4(ConstantTable2.ConstantHashValue(12)) = ""
                 labels4(ConstantTable2.ConstantHashValue(7)) = ""
@@ -184,7 +184,7 @@ L6:
                 GoTo L119
             Case 1
                 Dim labels5 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-                labels5(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248206)
+                labels5(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248206)
                 labels5(ConstantTable2.ConstantHashValue(1)) = ""
                 labels5(ConstantTable2.ConstantHashValue(2)) = ""
                 labels5(ConstantTable2.ConstantHashValue(12)) = ""
@@ -199,7 +199,7 @@ L6:
                 GoTo L119
             Case 2
                 Dim labels6 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-                labels6(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248197)
+                labels6(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248197)
                 labels6(ConstantTable2.ConstantHashValue(1)) = ""
                 labels6(ConstantTable2.ConstantHashValue(2)) = ""
                 labels6(ConstantTable2.ConstantHashValue(12)) = ""
@@ -217,8 +217,8 @@ L6:
                 Dim labels7 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
                 ' Offset 3 keeps the first label of offset 2 and adds, second, the label that
                 ' offset 0 shows first.
-                labels7(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248197)
-                labels7(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248103)
+                labels7(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248197)
+                labels7(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248103)
                 labels7(ConstantTable2.ConstantHashValue(2)) = ""
                 labels7(ConstantTable2.ConstantHashValue(12)) = ""
                 labels7(ConstantTable2.ConstantHashValue(7)) = ""
@@ -345,9 +345,9 @@ L9:
         Select Case key - ConstantTable2.ConstantHashValue(451)
             Case 0
                 Dim labels8 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-                labels8(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2288721)
-                labels8(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289247)
-                labels8(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2289334)
+                labels8(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2288721)
+                labels8(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289247)
+                labels8(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2289334)
                 labels8(ConstantTable2.ConstantHashValue(12)) = ""
                 labels8(ConstantTable2.ConstantHashValue(7)) = ""
                 labels8(ConstantTable2.ConstantHashValue(15)) = ""
@@ -360,9 +360,9 @@ L9:
                 ' Offset 1 differs from offset 0 only in its first label, and it is sized from
                 ' entry 48 instead of 25.
                 Dim labels9 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-                labels9(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289294)
-                labels9(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289247)
-                labels9(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2289334)
+                labels9(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289294)
+                labels9(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289247)
+                labels9(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2289334)
                 labels9(ConstantTable2.ConstantHashValue(12)) = ""
                 labels9(ConstantTable2.ConstantHashValue(7)) = ""
                 labels9(ConstantTable2.ConstantHashValue(15)) = ""
@@ -378,9 +378,9 @@ L9:
             Case 2
                 ' Offset 2 keeps the first label of offset 1 but replaces the second and third.
                 Dim labels10 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-                labels10(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289294)
-                labels10(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250632)
-                labels10(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2289345)
+                labels10(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289294)
+                labels10(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250632)
+                labels10(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2289345)
                 labels10(ConstantTable2.ConstantHashValue(12)) = ""
                 labels10(ConstantTable2.ConstantHashValue(7)) = ""
                 labels10(ConstantTable2.ConstantHashValue(15)) = ""
@@ -395,8 +395,8 @@ L9:
                 GoTo L119
             Case 3
                 Dim labels11 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-                labels11(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289452)
-                labels11(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244708)
+                labels11(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289452)
+                labels11(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244708)
                 labels11(ConstantTable2.ConstantHashValue(2)) = ""
                 labels11(ConstantTable2.ConstantHashValue(12)) = ""
                 labels11(ConstantTable2.ConstantHashValue(7)) = ""
@@ -411,9 +411,9 @@ L9:
                 GoTo L119
             Case 4
                 Dim labels12 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                labels12(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289447)
-                labels12(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289429)
-                labels12(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2289410)
+                labels12(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289447)
+                labels12(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289429)
+                labels12(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2289410)
                 labels12(ConstantTable2.ConstantHashValue(12)) = ""
                 labels12(ConstantTable2.ConstantHashValue(7)) = ""
                 labels12(ConstantTable2.ConstantHashValue(15)) = ""
@@ -425,8 +425,8 @@ L9:
                 GoTo L119
             Case 5
                 Dim labels13 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-                labels13(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289534)
-                labels13(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289517)
+                labels13(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289534)
+                labels13(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289517)
                 labels13(ConstantTable2.ConstantHashValue(2)) = ""
                 labels13(ConstantTable2.ConstantHashValue(12)) = ""
                 labels13(ConstantTable2.ConstantHashValue(7)) = ""
@@ -586,7 +586,7 @@ L9:
 ' Reached only when key equals ConstantHashValue(2), by way of L5.
 L10:
         Dim labels14 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels14(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2254529)
+        labels14(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2254529)
         labels14(ConstantTable2.ConstantHashValue(1)) = ""
         labels14(ConstantTable2.ConstantHashValue(2)) = ""
         labels14(ConstantTable2.ConstantHashValue(12)) = ""
@@ -602,9 +602,9 @@ L10:
 ' Reached for key = ConstantHashValue(136) + 0. Offsets 1 to 15 follow in label order up to L26.
 L11:
         Dim labels15 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels15(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248289)
-        labels15(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2246159)
-        labels15(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2246148)
+        labels15(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248289)
+        labels15(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2246159)
+        labels15(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2246148)
         labels15(ConstantTable2.ConstantHashValue(12)) = ""
         labels15(ConstantTable2.ConstantHashValue(7)) = ""
         labels15(ConstantTable2.ConstantHashValue(15)) = ""
@@ -617,8 +617,8 @@ L11:
         GoTo L119
 L12:
         Dim labels16 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels16(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2248289)
-        labels16(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2246254)
+        labels16(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2248289)
+        labels16(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2246254)
         labels16(ConstantTable2.ConstantHashValue(2)) = ""
         labels16(ConstantTable2.ConstantHashValue(12)) = ""
         labels16(ConstantTable2.ConstantHashValue(7)) = ""
@@ -631,7 +631,7 @@ L12:
         GoTo L119
 L13:
         Dim labels17 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels17(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2246221)
+        labels17(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2246221)
         labels17(ConstantTable2.ConstantHashValue(1)) = ""
         labels17(ConstantTable2.ConstantHashValue(2)) = ""
         labels17(ConstantTable2.ConstantHashValue(12)) = ""
@@ -647,10 +647,10 @@ L13:
 ' entry 25 instead of 48.
 L14:
         Dim labels18 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-        labels18(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2246462)
-        labels18(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2246552)
-        labels18(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2244613)
-        labels18(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2248103)
+        labels18(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2246462)
+        labels18(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2246552)
+        labels18(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2244613)
+        labels18(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2248103)
         labels18(ConstantTable2.ConstantHashValue(7)) = ""
         labels18(ConstantTable2.ConstantHashValue(15)) = ""
         labels18(ConstantTable2.ConstantHashValue(8)) = ""
@@ -665,11 +665,11 @@ L14:
 ' Offset 4. Offset 5 (L16) has the same labels without the second one.
 L15:
         Dim labels19 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-        labels19(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244722)
-        labels19(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244714)
-        labels19(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2244708)
-        labels19(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2246159)
-        labels19(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2246148)
+        labels19(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244722)
+        labels19(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244714)
+        labels19(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2244708)
+        labels19(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2246159)
+        labels19(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2246148)
         labels19(ConstantTable2.ConstantHashValue(15)) = ""
         labels19(ConstantTable2.ConstantHashValue(8)) = ""
         labels19(ConstantTable2.ConstantHashValue(6)) = ""
@@ -682,10 +682,10 @@ L15:
         GoTo L119
 L16:
         Dim labels20 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels20(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244722)
-        labels20(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244708)
-        labels20(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2246159)
-        labels20(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2246148)
+        labels20(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244722)
+        labels20(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244708)
+        labels20(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2246159)
+        labels20(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2246148)
         labels20(ConstantTable2.ConstantHashValue(7)) = ""
         labels20(ConstantTable2.ConstantHashValue(15)) = ""
         labels20(ConstantTable2.ConstantHashValue(8)) = ""
@@ -695,9 +695,9 @@ L16:
         GoTo L119
 L17:
         Dim labels21 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels21(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2246462)
-        labels21(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2246552)
-        labels21(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2244613)
+        labels21(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2246462)
+        labels21(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2246552)
+        labels21(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2244613)
         labels21(ConstantTable2.ConstantHashValue(12)) = ""
         labels21(ConstantTable2.ConstantHashValue(7)) = ""
         labels21(ConstantTable2.ConstantHashValue(15)) = ""
@@ -710,9 +710,9 @@ L17:
 ' same length.
 L18:
         Dim labels22 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels22(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244684)
-        labels22(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244679)
-        labels22(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2244790)
+        labels22(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244684)
+        labels22(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244679)
+        labels22(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2244790)
         labels22(ConstantTable2.ConstantHashValue(12)) = ""
         labels22(ConstantTable2.ConstantHashValue(7)) = ""
         labels22(ConstantTable2.ConstantHashValue(15)) = ""
@@ -725,9 +725,9 @@ L18:
         GoTo L119
 L19:
         Dim labels23 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels23(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244722)
-        labels23(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244773)
-        labels23(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2245210)
+        labels23(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244722)
+        labels23(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244773)
+        labels23(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2245210)
         labels23(ConstantTable2.ConstantHashValue(12)) = ""
         labels23(ConstantTable2.ConstantHashValue(7)) = ""
         labels23(ConstantTable2.ConstantHashValue(15)) = ""
@@ -740,8 +740,8 @@ L19:
         GoTo L119
 L20:
         Dim labels24 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels24(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2246221)
-        labels24(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244773)
+        labels24(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2246221)
+        labels24(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244773)
         labels24(ConstantTable2.ConstantHashValue(2)) = ""
         labels24(ConstantTable2.ConstantHashValue(12)) = ""
         labels24(ConstantTable2.ConstantHashValue(7)) = ""
@@ -754,7 +754,7 @@ L20:
         GoTo L119
 L21:
         Dim labels25 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels25(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2245207)
+        labels25(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2245207)
         labels25(ConstantTable2.ConstantHashValue(1)) = ""
         labels25(ConstantTable2.ConstantHashValue(2)) = ""
         labels25(ConstantTable2.ConstantHashValue(12)) = ""
@@ -769,9 +769,9 @@ L21:
 ' Offset 11. Offset 15 (L26) builds identical labels with the same length.
 L22:
         Dim labels26 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels26(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244722)
-        labels26(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2245314)
-        labels26(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2245556)
+        labels26(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244722)
+        labels26(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2245314)
+        labels26(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2245556)
         labels26(ConstantTable2.ConstantHashValue(12)) = ""
         labels26(ConstantTable2.ConstantHashValue(7)) = ""
         labels26(ConstantTable2.ConstantHashValue(15)) = ""
@@ -785,9 +785,9 @@ L22:
         GoTo L119
 L23:
         Dim labels27 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels27(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2252025)
-        labels27(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2252047)
-        labels27(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2252158)
+        labels27(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2252025)
+        labels27(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2252047)
+        labels27(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2252158)
         labels27(ConstantTable2.ConstantHashValue(12)) = ""
         labels27(ConstantTable2.ConstantHashValue(7)) = ""
         labels27(ConstantTable2.ConstantHashValue(15)) = ""
@@ -801,8 +801,8 @@ L23:
         GoTo L119
 L24:
         Dim labels28 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels28(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244684)
-        labels28(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2244679)
+        labels28(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244684)
+        labels28(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2244679)
         labels28(ConstantTable2.ConstantHashValue(2)) = ""
         labels28(ConstantTable2.ConstantHashValue(12)) = ""
         labels28(ConstantTable2.ConstantHashValue(7)) = ""
@@ -816,9 +816,9 @@ L24:
         GoTo L119
 L25:
         Dim labels29 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels29(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2250608)
-        labels29(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250594)
-        labels29(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2250680)
+        labels29(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2250608)
+        labels29(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250594)
+        labels29(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2250680)
         labels29(ConstantTable2.ConstantHashValue(12)) = ""
         labels29(ConstantTable2.ConstantHashValue(7)) = ""
         labels29(ConstantTable2.ConstantHashValue(15)) = ""
@@ -829,9 +829,9 @@ L25:
         GoTo L119
 L26:
         Dim labels30 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels30(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2244722)
-        labels30(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2245314)
-        labels30(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2245556)
+        labels30(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2244722)
+        labels30(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2245314)
+        labels30(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2245556)
         labels30(ConstantTable2.ConstantHashValue(12)) = ""
         labels30(ConstantTable2.ConstantHashValue(7)) = ""
         labels30(ConstantTable2.ConstantHashValue(15)) = ""
@@ -847,8 +847,8 @@ L26:
 ' 17 to L40 to L42, 19 to 22 to L43 to L46, and 24 to 26 to L47 to L49.
 L27:
         Dim labels31 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels31(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2250648)
-        labels31(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250652)
+        labels31(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2250648)
+        labels31(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250652)
         labels31(ConstantTable2.ConstantHashValue(2)) = ""
         labels31(ConstantTable2.ConstantHashValue(12)) = ""
         labels31(ConstantTable2.ConstantHashValue(7)) = ""
@@ -863,9 +863,9 @@ L27:
         GoTo L119
 L28:
         Dim labels32 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels32(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2250648)
-        labels32(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250632)
-        labels32(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2250625)
+        labels32(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2250648)
+        labels32(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250632)
+        labels32(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2250625)
         labels32(ConstantTable2.ConstantHashValue(12)) = ""
         labels32(ConstantTable2.ConstantHashValue(7)) = ""
         labels32(ConstantTable2.ConstantHashValue(15)) = ""
@@ -876,8 +876,8 @@ L28:
 ' from entry 25 instead of 31.
 L29:
         Dim labels33 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels33(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels33(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272784)
+        labels33(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels33(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272784)
         labels33(ConstantTable2.ConstantHashValue(2)) = ""
         labels33(ConstantTable2.ConstantHashValue(12)) = ""
         labels33(ConstantTable2.ConstantHashValue(7)) = ""
@@ -892,9 +892,9 @@ L29:
         GoTo L119
 L30:
         Dim labels34 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels34(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels34(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272784)
-        labels34(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2250652)
+        labels34(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels34(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272784)
+        labels34(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2250652)
         labels34(ConstantTable2.ConstantHashValue(12)) = ""
         labels34(ConstantTable2.ConstantHashValue(7)) = ""
         labels34(ConstantTable2.ConstantHashValue(15)) = ""
@@ -908,10 +908,10 @@ L30:
         GoTo L119
 L31:
         Dim labels35 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels35(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272769)
-        labels35(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels35(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2272925)
-        labels35(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2272897)
+        labels35(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272769)
+        labels35(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels35(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2272925)
+        labels35(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2272897)
         labels35(ConstantTable2.ConstantHashValue(7)) = ""
         labels35(ConstantTable2.ConstantHashValue(15)) = ""
         labels35(ConstantTable2.ConstantHashValue(8)) = ""
@@ -922,8 +922,8 @@ L31:
         GoTo L119
 L32:
         Dim labels36 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels36(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272963)
-        labels36(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels36(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272963)
+        labels36(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels36(ConstantTable2.ConstantHashValue(2)) = ""
         labels36(ConstantTable2.ConstantHashValue(12)) = ""
         labels36(ConstantTable2.ConstantHashValue(7)) = ""
@@ -936,8 +936,8 @@ L32:
         GoTo L119
 L33:
         Dim labels37 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels37(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2273065)
-        labels37(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels37(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2273065)
+        labels37(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels37(ConstantTable2.ConstantHashValue(2)) = ""
         labels37(ConstantTable2.ConstantHashValue(12)) = ""
         labels37(ConstantTable2.ConstantHashValue(7)) = ""
@@ -950,22 +950,22 @@ L33:
         GoTo L119
 L34:
         Dim labels38 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels38(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2273149)
-        labels38(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels38(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273196)
-        labels38(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2273155)
-        labels38(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2272873)
+        labels38(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2273149)
+        labels38(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels38(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273196)
+        labels38(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2273155)
+        labels38(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2272873)
         labels38(ConstantTable2.ConstantHashValue(15)) = ""
         labels38(ConstantTable2.ConstantHashValue(8)) = ""
         result = labels38
         GoTo L119
 L35:
         Dim labels39 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels39(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2273272)
-        labels39(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels39(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273196)
-        labels39(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2273155)
-        labels39(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2272966)
+        labels39(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2273272)
+        labels39(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels39(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273196)
+        labels39(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2273155)
+        labels39(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2272966)
         labels39(ConstantTable2.ConstantHashValue(15)) = ""
         labels39(ConstantTable2.ConstantHashValue(8)) = ""
         result = labels39
@@ -973,9 +973,9 @@ L35:
 ' Offset 9. Offset 17 (L42) shows the same labels but is sized from entry 25 instead of 6.
 L36:
         Dim labels40 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels40(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2271248)
-        labels40(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2271318)
-        labels40(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2276234)
+        labels40(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2271248)
+        labels40(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2271318)
+        labels40(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2276234)
         labels40(ConstantTable2.ConstantHashValue(12)) = ""
         labels40(ConstantTable2.ConstantHashValue(7)) = ""
         labels40(ConstantTable2.ConstantHashValue(15)) = ""
@@ -984,31 +984,31 @@ L36:
         GoTo L119
 L37:
         Dim labels41 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels41(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274748)
-        labels41(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels41(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273196)
-        labels41(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2273155)
-        labels41(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2272873)
+        labels41(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274748)
+        labels41(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels41(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273196)
+        labels41(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2273155)
+        labels41(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2272873)
         labels41(ConstantTable2.ConstantHashValue(15)) = ""
         labels41(ConstantTable2.ConstantHashValue(8)) = ""
         result = labels41
         GoTo L119
 L38:
         Dim labels42 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels42(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274992)
-        labels42(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels42(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273196)
-        labels42(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2273155)
-        labels42(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2272966)
+        labels42(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274992)
+        labels42(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels42(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273196)
+        labels42(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2273155)
+        labels42(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2272966)
         labels42(ConstantTable2.ConstantHashValue(15)) = ""
         labels42(ConstantTable2.ConstantHashValue(8)) = ""
         result = labels42
         GoTo L119
 L39:
         Dim labels43 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels43(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels43(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
-        labels43(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2250652)
+        labels43(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels43(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
+        labels43(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2250652)
         labels43(ConstantTable2.ConstantHashValue(12)) = ""
         labels43(ConstantTable2.ConstantHashValue(7)) = ""
         labels43(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1022,10 +1022,10 @@ L39:
         GoTo L119
 L40:
         Dim labels44 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels44(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2266592)
-        labels44(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels44(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2266581)
-        labels44(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2266714)
+        labels44(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2266592)
+        labels44(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels44(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2266581)
+        labels44(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2266714)
         labels44(ConstantTable2.ConstantHashValue(7)) = ""
         labels44(ConstantTable2.ConstantHashValue(15)) = ""
         labels44(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1038,8 +1038,8 @@ L40:
         GoTo L119
 L41:
         Dim labels45 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
-        labels45(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2266866)
-        labels45(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels45(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2266866)
+        labels45(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels45(ConstantTable2.ConstantHashValue(2)) = ""
         labels45(ConstantTable2.ConstantHashValue(12)) = ""
         labels45(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1054,9 +1054,9 @@ L41:
         GoTo L119
 L42:
         Dim labels46 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels46(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2271248)
-        labels46(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2271318)
-        labels46(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2276234)
+        labels46(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2271248)
+        labels46(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2271318)
+        labels46(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2276234)
         labels46(ConstantTable2.ConstantHashValue(12)) = ""
         labels46(ConstantTable2.ConstantHashValue(7)) = ""
         labels46(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1067,10 +1067,10 @@ L42:
         GoTo L119
 L43:
         Dim labels47 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels47(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274992)
-        labels47(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels47(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2276234)
-        labels47(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2272966)
+        labels47(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274992)
+        labels47(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels47(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2276234)
+        labels47(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2272966)
         labels47(ConstantTable2.ConstantHashValue(7)) = ""
         labels47(ConstantTable2.ConstantHashValue(15)) = ""
         labels47(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1078,10 +1078,10 @@ L43:
         GoTo L119
 L44:
         Dim labels48 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels48(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274748)
-        labels48(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273131)
-        labels48(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2276234)
-        labels48(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2272873)
+        labels48(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274748)
+        labels48(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273131)
+        labels48(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2276234)
+        labels48(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2272873)
         labels48(ConstantTable2.ConstantHashValue(7)) = ""
         labels48(ConstantTable2.ConstantHashValue(15)) = ""
         labels48(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1089,9 +1089,9 @@ L44:
         GoTo L119
 L45:
         Dim labels49 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels49(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2265234)
-        labels49(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2265365)
-        labels49(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2265881)
+        labels49(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2265234)
+        labels49(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2265365)
+        labels49(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2265881)
         labels49(ConstantTable2.ConstantHashValue(12)) = ""
         labels49(ConstantTable2.ConstantHashValue(7)) = ""
         labels49(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1100,8 +1100,8 @@ L45:
         GoTo L119
 L46:
         Dim labels50 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels50(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels50(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266044)
+        labels50(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels50(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266044)
         labels50(ConstantTable2.ConstantHashValue(2)) = ""
         labels50(ConstantTable2.ConstantHashValue(12)) = ""
         labels50(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1113,10 +1113,10 @@ L46:
         GoTo L119
 L47:
         Dim labels51 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels51(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274748)
-        labels51(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels51(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2272925)
-        labels51(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2266077)
+        labels51(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274748)
+        labels51(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels51(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2272925)
+        labels51(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2266077)
         labels51(ConstantTable2.ConstantHashValue(7)) = ""
         labels51(ConstantTable2.ConstantHashValue(15)) = ""
         labels51(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1129,8 +1129,8 @@ L47:
 ' 24.
 L48:
         Dim labels52 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels52(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274992)
-        labels52(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels52(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274992)
+        labels52(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels52(ConstantTable2.ConstantHashValue(2)) = ""
         labels52(ConstantTable2.ConstantHashValue(12)) = ""
         labels52(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1144,8 +1144,8 @@ L48:
 ' Offset 26. ConstantHashValue(63) offset 12 (L61) builds identical labels with the same length.
 L49:
         Dim labels53 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels53(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels53(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels53(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels53(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels53(ConstantTable2.ConstantHashValue(2)) = ""
         labels53(ConstantTable2.ConstantHashValue(12)) = ""
         labels53(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1160,8 +1160,8 @@ L49:
 ' 35 to L60 to L84, 40 to 47 to L85 to L92, and 100 to 125 to L93 to L118.
 L50:
         Dim labels54 As String() = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-        labels54(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289585)
-        labels54(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289571)
+        labels54(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289585)
+        labels54(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289571)
         labels54(ConstantTable2.ConstantHashValue(2)) = ""
         labels54(ConstantTable2.ConstantHashValue(12)) = ""
         labels54(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1170,8 +1170,8 @@ L50:
         GoTo L119
 L51:
         Dim labels55 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels55(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289554)
-        labels55(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2289548)
+        labels55(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289554)
+        labels55(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2289548)
         labels55(ConstantTable2.ConstantHashValue(2)) = ""
         labels55(ConstantTable2.ConstantHashValue(12)) = ""
         labels55(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1183,9 +1183,9 @@ L51:
 ' Offset 2. Offset 4 (L54) builds identical labels with the same length.
 L52:
         Dim labels56 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels56(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2287669)
-        labels56(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2287663)
-        labels56(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2280795)
+        labels56(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2287669)
+        labels56(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2287663)
+        labels56(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2280795)
         labels56(ConstantTable2.ConstantHashValue(12)) = ""
         labels56(ConstantTable2.ConstantHashValue(7)) = ""
         labels56(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1194,10 +1194,10 @@ L52:
         GoTo L119
 L53:
         Dim labels57 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels57(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2280782)
-        labels57(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2271318)
-        labels57(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273196)
-        labels57(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2273155)
+        labels57(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2280782)
+        labels57(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2271318)
+        labels57(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273196)
+        labels57(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2273155)
         labels57(ConstantTable2.ConstantHashValue(7)) = ""
         labels57(ConstantTable2.ConstantHashValue(15)) = ""
         labels57(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1205,9 +1205,9 @@ L53:
         GoTo L119
 L54:
         Dim labels58 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels58(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2287669)
-        labels58(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2287663)
-        labels58(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2280795)
+        labels58(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2287669)
+        labels58(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2287663)
+        labels58(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2280795)
         labels58(ConstantTable2.ConstantHashValue(12)) = ""
         labels58(ConstantTable2.ConstantHashValue(7)) = ""
         labels58(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1217,10 +1217,10 @@ L54:
 ' Offset 5. Offset 44 (L89) shows the same labels but is sized from entry 24 instead of 6.
 L55:
         Dim labels59 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels59(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2280929)
-        labels59(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels59(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels59(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2279024)
+        labels59(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2280929)
+        labels59(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels59(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels59(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2279024)
         labels59(ConstantTable2.ConstantHashValue(7)) = ""
         labels59(ConstantTable2.ConstantHashValue(15)) = ""
         labels59(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1229,8 +1229,8 @@ L55:
 ' Offset 6. Offset 45 (L90) shows the same labels but is sized from entry 24 instead of 6.
 L56:
         Dim labels60 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels60(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289585)
-        labels60(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels60(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289585)
+        labels60(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels60(ConstantTable2.ConstantHashValue(2)) = ""
         labels60(ConstantTable2.ConstantHashValue(12)) = ""
         labels60(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1241,9 +1241,9 @@ L56:
 ' Offset 7. Offset 46 (L91) shows the same labels but is sized from entry 24 instead of 6.
 L57:
         Dim labels61 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels61(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2280929)
-        labels61(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels61(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2279024)
+        labels61(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2280929)
+        labels61(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels61(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2279024)
         labels61(ConstantTable2.ConstantHashValue(12)) = ""
         labels61(ConstantTable2.ConstantHashValue(7)) = ""
         labels61(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1252,9 +1252,9 @@ L57:
         GoTo L119
 L58:
         Dim labels62 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels62(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289585)
-        labels62(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2283671)
-        labels62(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2305909)
+        labels62(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289585)
+        labels62(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2283671)
+        labels62(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2305909)
         labels62(ConstantTable2.ConstantHashValue(12)) = ""
         labels62(ConstantTable2.ConstantHashValue(7)) = ""
         labels62(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1263,10 +1263,10 @@ L58:
         GoTo L119
 L59:
         Dim labels63 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels63(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274748)
-        labels63(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels63(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2266581)
-        labels63(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2266714)
+        labels63(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274748)
+        labels63(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels63(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2266581)
+        labels63(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2266714)
         labels63(ConstantTable2.ConstantHashValue(7)) = ""
         labels63(ConstantTable2.ConstantHashValue(15)) = ""
         labels63(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1275,8 +1275,8 @@ L59:
         GoTo L119
 L60:
         Dim labels64 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels64(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2274992)
-        labels64(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels64(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2274992)
+        labels64(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels64(ConstantTable2.ConstantHashValue(2)) = ""
         labels64(ConstantTable2.ConstantHashValue(12)) = ""
         labels64(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1287,8 +1287,8 @@ L60:
         GoTo L119
 L61:
         Dim labels65 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels65(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels65(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels65(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels65(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels65(ConstantTable2.ConstantHashValue(2)) = ""
         labels65(ConstantTable2.ConstantHashValue(12)) = ""
         labels65(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1302,9 +1302,9 @@ L61:
 ' Offset 13. Offset 19 (L68) builds identical labels with the same length.
 L62:
         Dim labels66 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels66(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2265234)
-        labels66(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels66(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304076)
+        labels66(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2265234)
+        labels66(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels66(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304076)
         labels66(ConstantTable2.ConstantHashValue(12)) = ""
         labels66(ConstantTable2.ConstantHashValue(7)) = ""
         labels66(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1316,10 +1316,10 @@ L62:
 ' Offset 14. Offset 29 (L78) builds identical labels with the same length.
 L63:
         Dim labels67 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels67(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2265234)
-        labels67(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels67(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels67(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304076)
+        labels67(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2265234)
+        labels67(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels67(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels67(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304076)
         labels67(ConstantTable2.ConstantHashValue(7)) = ""
         labels67(ConstantTable2.ConstantHashValue(15)) = ""
         labels67(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1330,10 +1330,10 @@ L63:
 ' Offset 15. Offsets 43 (L88) and 116 (L109) build identical labels with the same length.
 L64:
         Dim labels68 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels68(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels68(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels68(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels68(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304302)
+        labels68(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels68(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels68(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels68(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304302)
         labels68(ConstantTable2.ConstantHashValue(7)) = ""
         labels68(ConstantTable2.ConstantHashValue(15)) = ""
         labels68(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1344,8 +1344,8 @@ L64:
 ' Offset 16. Offset 117 (L110) builds identical labels with the same length.
 L65:
         Dim labels69 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels69(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304370)
-        labels69(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels69(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304370)
+        labels69(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels69(ConstantTable2.ConstantHashValue(2)) = ""
         labels69(ConstantTable2.ConstantHashValue(12)) = ""
         labels69(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1359,9 +1359,9 @@ L65:
 ' Offset 17. Offsets 47 (L92) and 118 (L111) build identical labels with the same length.
 L66:
         Dim labels70 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels70(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels70(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels70(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304302)
+        labels70(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels70(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels70(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304302)
         labels70(ConstantTable2.ConstantHashValue(12)) = ""
         labels70(ConstantTable2.ConstantHashValue(7)) = ""
         labels70(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1373,8 +1373,8 @@ L66:
 ' Offset 18. Offset 40 (L85) shows the same labels but is sized from entry 25 instead of 4.
 L67:
         Dim labels71 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels71(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels71(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
+        labels71(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels71(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
         labels71(ConstantTable2.ConstantHashValue(2)) = ""
         labels71(ConstantTable2.ConstantHashValue(12)) = ""
         labels71(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1387,9 +1387,9 @@ L67:
         GoTo L119
 L68:
         Dim labels72 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels72(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2265234)
-        labels72(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels72(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304076)
+        labels72(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2265234)
+        labels72(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels72(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304076)
         labels72(ConstantTable2.ConstantHashValue(12)) = ""
         labels72(ConstantTable2.ConstantHashValue(7)) = ""
         labels72(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1400,8 +1400,8 @@ L68:
         GoTo L119
 L69:
         Dim labels73 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels73(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels73(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels73(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels73(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels73(ConstantTable2.ConstantHashValue(2)) = ""
         labels73(ConstantTable2.ConstantHashValue(12)) = ""
         labels73(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1415,9 +1415,9 @@ L69:
 ' Offset 21. Offset 26 (L75) builds identical labels with the same length.
 L70:
         Dim labels74 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels74(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304479)
-        labels74(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels74(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304602)
+        labels74(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304479)
+        labels74(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels74(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304602)
         labels74(ConstantTable2.ConstantHashValue(12)) = ""
         labels74(ConstantTable2.ConstantHashValue(7)) = ""
         labels74(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1429,8 +1429,8 @@ L70:
 ' Offset 22. Offset 25 (L74) builds identical labels with the same length.
 L71:
         Dim labels75 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels75(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels75(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272784)
+        labels75(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels75(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272784)
         labels75(ConstantTable2.ConstantHashValue(2)) = ""
         labels75(ConstantTable2.ConstantHashValue(12)) = ""
         labels75(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1442,10 +1442,10 @@ L71:
         GoTo L119
 L72:
         Dim labels76 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels76(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304479)
-        labels76(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels76(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels76(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304602)
+        labels76(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304479)
+        labels76(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels76(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels76(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304602)
         labels76(ConstantTable2.ConstantHashValue(7)) = ""
         labels76(ConstantTable2.ConstantHashValue(15)) = ""
         labels76(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1455,9 +1455,9 @@ L72:
         GoTo L119
 L73:
         Dim labels77 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels77(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels77(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272784)
-        labels77(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304868)
+        labels77(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels77(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272784)
+        labels77(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304868)
         labels77(ConstantTable2.ConstantHashValue(12)) = ""
         labels77(ConstantTable2.ConstantHashValue(7)) = ""
         labels77(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1468,8 +1468,8 @@ L73:
         GoTo L119
 L74:
         Dim labels78 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels78(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2272794)
-        labels78(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272784)
+        labels78(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2272794)
+        labels78(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272784)
         labels78(ConstantTable2.ConstantHashValue(2)) = ""
         labels78(ConstantTable2.ConstantHashValue(12)) = ""
         labels78(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1481,9 +1481,9 @@ L74:
         GoTo L119
 L75:
         Dim labels79 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels79(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304479)
-        labels79(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels79(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304602)
+        labels79(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304479)
+        labels79(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels79(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304602)
         labels79(ConstantTable2.ConstantHashValue(12)) = ""
         labels79(ConstantTable2.ConstantHashValue(7)) = ""
         labels79(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1494,10 +1494,10 @@ L75:
         GoTo L119
 L76:
         Dim labels80 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels80(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2303003)
-        labels80(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels80(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2266581)
-        labels80(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2266714)
+        labels80(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2303003)
+        labels80(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels80(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2266581)
+        labels80(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2266714)
         labels80(ConstantTable2.ConstantHashValue(7)) = ""
         labels80(ConstantTable2.ConstantHashValue(15)) = ""
         labels80(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1507,8 +1507,8 @@ L76:
         GoTo L119
 L77:
         Dim labels81 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels81(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2303149)
-        labels81(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels81(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2303149)
+        labels81(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels81(ConstantTable2.ConstantHashValue(2)) = ""
         labels81(ConstantTable2.ConstantHashValue(12)) = ""
         labels81(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1521,10 +1521,10 @@ L77:
         GoTo L119
 L78:
         Dim labels82 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels82(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2265234)
-        labels82(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels82(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels82(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304076)
+        labels82(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2265234)
+        labels82(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels82(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels82(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304076)
         labels82(ConstantTable2.ConstantHashValue(7)) = ""
         labels82(ConstantTable2.ConstantHashValue(15)) = ""
         labels82(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1534,8 +1534,8 @@ L78:
         GoTo L119
 L79:
         Dim labels83 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels83(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2303522)
-        labels83(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels83(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2303522)
+        labels83(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels83(ConstantTable2.ConstantHashValue(2)) = ""
         labels83(ConstantTable2.ConstantHashValue(12)) = ""
         labels83(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1548,9 +1548,9 @@ L79:
         GoTo L119
 L80:
         Dim labels84 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels84(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2302065)
-        labels84(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels84(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2302018)
+        labels84(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2302065)
+        labels84(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels84(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2302018)
         labels84(ConstantTable2.ConstantHashValue(12)) = ""
         labels84(ConstantTable2.ConstantHashValue(7)) = ""
         labels84(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1561,10 +1561,10 @@ L80:
         GoTo L119
 L81:
         Dim labels85 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels85(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2302065)
-        labels85(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels85(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels85(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2302018)
+        labels85(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2302065)
+        labels85(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels85(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels85(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2302018)
         labels85(ConstantTable2.ConstantHashValue(7)) = ""
         labels85(ConstantTable2.ConstantHashValue(15)) = ""
         labels85(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1574,10 +1574,10 @@ L81:
         GoTo L119
 L82:
         Dim labels86 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels86(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2302370)
-        labels86(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels86(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2272925)
-        labels86(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2306247)
+        labels86(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2302370)
+        labels86(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels86(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2272925)
+        labels86(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2306247)
         labels86(ConstantTable2.ConstantHashValue(7)) = ""
         labels86(ConstantTable2.ConstantHashValue(15)) = ""
         labels86(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1588,8 +1588,8 @@ L82:
         GoTo L119
 L83:
         Dim labels87 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels87(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2306324)
-        labels87(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels87(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2306324)
+        labels87(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels87(ConstantTable2.ConstantHashValue(2)) = ""
         labels87(ConstantTable2.ConstantHashValue(12)) = ""
         labels87(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1602,8 +1602,8 @@ L83:
         GoTo L119
 L84:
         Dim labels88 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels88(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2303522)
-        labels88(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2306425)
+        labels88(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2303522)
+        labels88(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2306425)
         labels88(ConstantTable2.ConstantHashValue(2)) = ""
         labels88(ConstantTable2.ConstantHashValue(12)) = ""
         labels88(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1616,8 +1616,8 @@ L84:
         GoTo L119
 L85:
         Dim labels89 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels89(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2263109)
-        labels89(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
+        labels89(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2263109)
+        labels89(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
         labels89(ConstantTable2.ConstantHashValue(2)) = ""
         labels89(ConstantTable2.ConstantHashValue(12)) = ""
         labels89(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1629,10 +1629,10 @@ L85:
         GoTo L119
 L86:
         Dim labels90 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels90(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2306479)
-        labels90(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels90(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2266581)
-        labels90(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2266714)
+        labels90(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2306479)
+        labels90(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels90(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2266581)
+        labels90(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2266714)
         labels90(ConstantTable2.ConstantHashValue(7)) = ""
         labels90(ConstantTable2.ConstantHashValue(15)) = ""
         labels90(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1642,8 +1642,8 @@ L86:
         GoTo L119
 L87:
         Dim labels91 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels91(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2307033)
-        labels91(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels91(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2307033)
+        labels91(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels91(ConstantTable2.ConstantHashValue(2)) = ""
         labels91(ConstantTable2.ConstantHashValue(12)) = ""
         labels91(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1656,10 +1656,10 @@ L87:
         GoTo L119
 L88:
         Dim labels92 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels92(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels92(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels92(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels92(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304302)
+        labels92(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels92(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels92(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels92(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304302)
         labels92(ConstantTable2.ConstantHashValue(7)) = ""
         labels92(ConstantTable2.ConstantHashValue(15)) = ""
         labels92(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1669,10 +1669,10 @@ L88:
         GoTo L119
 L89:
         Dim labels93 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels93(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2280929)
-        labels93(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels93(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels93(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2279024)
+        labels93(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2280929)
+        labels93(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels93(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels93(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2279024)
         labels93(ConstantTable2.ConstantHashValue(7)) = ""
         labels93(ConstantTable2.ConstantHashValue(15)) = ""
         labels93(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1681,8 +1681,8 @@ L89:
         GoTo L119
 L90:
         Dim labels94 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels94(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2289585)
-        labels94(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels94(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2289585)
+        labels94(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels94(ConstantTable2.ConstantHashValue(2)) = ""
         labels94(ConstantTable2.ConstantHashValue(12)) = ""
         labels94(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1693,9 +1693,9 @@ L90:
         GoTo L119
 L91:
         Dim labels95 As String() = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-        labels95(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2280929)
-        labels95(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels95(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2279024)
+        labels95(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2280929)
+        labels95(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels95(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2279024)
         labels95(ConstantTable2.ConstantHashValue(12)) = ""
         labels95(ConstantTable2.ConstantHashValue(7)) = ""
         labels95(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1705,9 +1705,9 @@ L91:
         GoTo L119
 L92:
         Dim labels96 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels96(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels96(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels96(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304302)
+        labels96(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels96(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels96(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304302)
         labels96(ConstantTable2.ConstantHashValue(12)) = ""
         labels96(ConstantTable2.ConstantHashValue(7)) = ""
         labels96(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1719,9 +1719,9 @@ L92:
 ' Offset 100. Offsets 106 (L99) and 111 (L104) build identical labels with the same length.
 L93:
         Dim labels97 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels97(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels97(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
-        labels97(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2297430)
+        labels97(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels97(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
+        labels97(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2297430)
         labels97(ConstantTable2.ConstantHashValue(12)) = ""
         labels97(ConstantTable2.ConstantHashValue(7)) = ""
         labels97(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1733,9 +1733,9 @@ L93:
 ' Offset 101. Offset 120 (L113) shows the same labels but is sized from entry 4 instead of 25.
 L94:
         Dim labels98 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels98(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297578)
-        labels98(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2297545)
-        labels98(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2283671)
+        labels98(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297578)
+        labels98(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2297545)
+        labels98(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2283671)
         labels98(ConstantTable2.ConstantHashValue(12)) = ""
         labels98(ConstantTable2.ConstantHashValue(7)) = ""
         labels98(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1746,8 +1746,8 @@ L94:
         GoTo L119
 L95:
         Dim labels99 As String() = New String(ConstantTable2.ConstantHashValue(48) - 1) {}
-        labels99(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2250608)
-        labels99(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250594)
+        labels99(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2250608)
+        labels99(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250594)
         labels99(ConstantTable2.ConstantHashValue(2)) = ""
         labels99(ConstantTable2.ConstantHashValue(12)) = ""
         labels99(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1763,9 +1763,9 @@ L95:
         GoTo L119
 L96:
         Dim labels100 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels100(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels100(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
-        labels100(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2295936)
+        labels100(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels100(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
+        labels100(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2295936)
         labels100(ConstantTable2.ConstantHashValue(12)) = ""
         labels100(ConstantTable2.ConstantHashValue(7)) = ""
         labels100(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1776,9 +1776,9 @@ L96:
         GoTo L119
 L97:
         Dim labels101 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels101(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels101(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels101(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
+        labels101(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels101(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels101(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
         labels101(ConstantTable2.ConstantHashValue(12)) = ""
         labels101(ConstantTable2.ConstantHashValue(7)) = ""
         labels101(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1789,8 +1789,8 @@ L97:
         GoTo L119
 L98:
         Dim labels102 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels102(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels102(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
+        labels102(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels102(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
         labels102(ConstantTable2.ConstantHashValue(2)) = ""
         labels102(ConstantTable2.ConstantHashValue(12)) = ""
         labels102(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1802,9 +1802,9 @@ L98:
         GoTo L119
 L99:
         Dim labels103 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels103(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels103(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
-        labels103(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2297430)
+        labels103(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels103(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
+        labels103(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2297430)
         labels103(ConstantTable2.ConstantHashValue(12)) = ""
         labels103(ConstantTable2.ConstantHashValue(7)) = ""
         labels103(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1815,9 +1815,9 @@ L99:
         GoTo L119
 L100:
         Dim labels104 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels104(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2294446)
-        labels104(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272873)
-        labels104(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2294559)
+        labels104(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2294446)
+        labels104(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272873)
+        labels104(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2294559)
         labels104(ConstantTable2.ConstantHashValue(12)) = ""
         labels104(ConstantTable2.ConstantHashValue(7)) = ""
         labels104(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1828,8 +1828,8 @@ L100:
         GoTo L119
 L101:
         Dim labels105 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels105(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2294644)
-        labels105(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2272966)
+        labels105(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2294644)
+        labels105(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2272966)
         labels105(ConstantTable2.ConstantHashValue(2)) = ""
         labels105(ConstantTable2.ConstantHashValue(12)) = ""
         labels105(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1841,8 +1841,8 @@ L101:
         GoTo L119
 L102:
         Dim labels106 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels106(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels106(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250632)
+        labels106(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels106(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250632)
         labels106(ConstantTable2.ConstantHashValue(2)) = ""
         labels106(ConstantTable2.ConstantHashValue(12)) = ""
         labels106(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1854,9 +1854,9 @@ L102:
         GoTo L119
 L103:
         Dim labels107 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels107(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2250608)
-        labels107(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2250594)
-        labels107(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2244790)
+        labels107(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2250608)
+        labels107(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2250594)
+        labels107(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2244790)
         labels107(ConstantTable2.ConstantHashValue(12)) = ""
         labels107(ConstantTable2.ConstantHashValue(7)) = ""
         labels107(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1867,9 +1867,9 @@ L103:
         GoTo L119
 L104:
         Dim labels108 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels108(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels108(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2266619)
-        labels108(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2297430)
+        labels108(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels108(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2266619)
+        labels108(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2297430)
         labels108(ConstantTable2.ConstantHashValue(12)) = ""
         labels108(ConstantTable2.ConstantHashValue(7)) = ""
         labels108(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1882,8 +1882,8 @@ L104:
 ' entries 25 and 3.
 L105:
         Dim labels109 As String() = New String(ConstantTable2.ConstantHashValue(6) - 1) {}
-        labels109(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels109(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels109(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels109(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels109(ConstantTable2.ConstantHashValue(2)) = ""
         labels109(ConstantTable2.ConstantHashValue(12)) = ""
         labels109(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1893,8 +1893,8 @@ L105:
         GoTo L119
 L106:
         Dim labels110 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels110(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels110(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels110(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels110(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels110(ConstantTable2.ConstantHashValue(2)) = ""
         labels110(ConstantTable2.ConstantHashValue(12)) = ""
         labels110(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1907,10 +1907,10 @@ L106:
 ' Offset 114. Offset 121 (L114) shows the same labels but is sized from entry 4 instead of 25.
 L107:
         Dim labels111 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels111(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels111(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels111(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels111(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2295936)
+        labels111(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels111(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels111(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels111(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2295936)
         labels111(ConstantTable2.ConstantHashValue(7)) = ""
         labels111(ConstantTable2.ConstantHashValue(15)) = ""
         labels111(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1921,9 +1921,9 @@ L107:
 ' Offset 115. Offset 122 (L115) builds identical labels with the same length.
 L108:
         Dim labels112 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels112(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels112(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels112(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2295936)
+        labels112(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels112(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels112(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2295936)
         labels112(ConstantTable2.ConstantHashValue(12)) = ""
         labels112(ConstantTable2.ConstantHashValue(7)) = ""
         labels112(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1934,10 +1934,10 @@ L108:
         GoTo L119
 L109:
         Dim labels113 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels113(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels113(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels113(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels113(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2304302)
+        labels113(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels113(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels113(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels113(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2304302)
         labels113(ConstantTable2.ConstantHashValue(7)) = ""
         labels113(ConstantTable2.ConstantHashValue(15)) = ""
         labels113(ConstantTable2.ConstantHashValue(8)) = ""
@@ -1947,8 +1947,8 @@ L109:
         GoTo L119
 L110:
         Dim labels114 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels114(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304370)
-        labels114(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels114(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304370)
+        labels114(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels114(ConstantTable2.ConstantHashValue(2)) = ""
         labels114(ConstantTable2.ConstantHashValue(12)) = ""
         labels114(ConstantTable2.ConstantHashValue(7)) = ""
@@ -1961,9 +1961,9 @@ L110:
         GoTo L119
 L111:
         Dim labels115 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels115(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2304234)
-        labels115(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels115(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2304302)
+        labels115(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2304234)
+        labels115(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels115(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2304302)
         labels115(ConstantTable2.ConstantHashValue(12)) = ""
         labels115(ConstantTable2.ConstantHashValue(7)) = ""
         labels115(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1974,9 +1974,9 @@ L111:
         GoTo L119
 L112:
         Dim labels116 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels116(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels116(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2300119)
-        labels116(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2295936)
+        labels116(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels116(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2300119)
+        labels116(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2295936)
         labels116(ConstantTable2.ConstantHashValue(12)) = ""
         labels116(ConstantTable2.ConstantHashValue(7)) = ""
         labels116(ConstantTable2.ConstantHashValue(15)) = ""
@@ -1987,9 +1987,9 @@ L112:
         GoTo L119
 L113:
         Dim labels117 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels117(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297578)
-        labels117(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2297545)
-        labels117(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2283671)
+        labels117(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297578)
+        labels117(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2297545)
+        labels117(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2283671)
         labels117(ConstantTable2.ConstantHashValue(12)) = ""
         labels117(ConstantTable2.ConstantHashValue(7)) = ""
         labels117(ConstantTable2.ConstantHashValue(15)) = ""
@@ -2001,10 +2001,10 @@ L113:
         GoTo L119
 L114:
         Dim labels118 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels118(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels118(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2273196)
-        labels118(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2273155)
-        labels118(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2295936)
+        labels118(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels118(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2273196)
+        labels118(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2273155)
+        labels118(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2295936)
         labels118(ConstantTable2.ConstantHashValue(7)) = ""
         labels118(ConstantTable2.ConstantHashValue(15)) = ""
         labels118(ConstantTable2.ConstantHashValue(8)) = ""
@@ -2015,9 +2015,9 @@ L114:
         GoTo L119
 L115:
         Dim labels119 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels119(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels119(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2276234)
-        labels119(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2295936)
+        labels119(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels119(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2276234)
+        labels119(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2295936)
         labels119(ConstantTable2.ConstantHashValue(12)) = ""
         labels119(ConstantTable2.ConstantHashValue(7)) = ""
         labels119(ConstantTable2.ConstantHashValue(15)) = ""
@@ -2028,8 +2028,8 @@ L115:
         GoTo L119
 L116:
         Dim labels120 As String() = New String(ConstantTable2.ConstantHashValue(3) - 1) {}
-        labels120(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels120(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels120(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels120(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels120(ConstantTable2.ConstantHashValue(2)) = ""
         labels120(ConstantTable2.ConstantHashValue(12)) = ""
         labels120(ConstantTable2.ConstantHashValue(7)) = ""
@@ -2043,10 +2043,10 @@ L116:
         GoTo L119
 L117:
         Dim labels121 As String() = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-        labels121(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2296036)
-        labels121(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2300821)
-        labels121(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2272966)
-        labels121(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2295936)
+        labels121(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2296036)
+        labels121(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2300821)
+        labels121(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2272966)
+        labels121(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2295936)
         labels121(ConstantTable2.ConstantHashValue(7)) = ""
         labels121(ConstantTable2.ConstantHashValue(15)) = ""
         labels121(ConstantTable2.ConstantHashValue(8)) = ""
@@ -2060,10 +2060,10 @@ L117:
 ' falling through, so any block placed after it would also run.
 L118:
         Dim labels122 As String() = New String(ConstantTable2.ConstantHashValue(25) - 1) {}
-        labels122(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2297348)
-        labels122(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2248206)
+        labels122(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2297348)
+        labels122(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2248206)
         labels122(ConstantTable2.ConstantHashValue(2)) = ""
-        labels122(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2295936)
+        labels122(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2295936)
         labels122(ConstantTable2.ConstantHashValue(7)) = ""
         labels122(ConstantTable2.ConstantHashValue(15)) = ""
         labels122(ConstantTable2.ConstantHashValue(8)) = ""

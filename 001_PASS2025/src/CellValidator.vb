@@ -20,7 +20,7 @@ Partial Module CellValidator
             modelNumber = CInt(aitz(cellText, form))
         End If
         If modelNumber = 0 Then
-            Err.Description = StringTable.atpd(2485533) & cellText
+            Err.Description = StringTable.GetString(2485533) & cellText
             Err.Raise(ConstantTable2.ConstantHashValue(766))
         End If
         ReadCellInteger = modelNumber

@@ -382,7 +382,7 @@ Partial Module ChartHelpers
 
 								Else
 
-									r = StringTable.atpd(2569235)
+									r = StringTable.GetString(2569235)
 
 								End If
 
@@ -407,7 +407,7 @@ Partial Module ChartHelpers
 									n = e
 								End If
 
-								r = l.ToString & StringTable.atpd(2569227) & c.ToString
+								r = l.ToString & StringTable.GetString(2569227) & c.ToString
 
 							End If
 

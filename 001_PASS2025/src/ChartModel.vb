@@ -437,7 +437,7 @@ Module ChartModel
 
         Friend Sub Parse(ByVal s As String)
             Dim separator As String = GlobalState.ajyp
-            Dim defaults(0) As String : defaults(0) = StringTable.atpd(1349012)
+            Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349012)
             Dim parts() As String = defaults
             Dim index As Integer
 
@@ -472,14 +472,14 @@ Module ChartModel
                 ' text, so a short string never leaves older settings in place.
                 Version = 0
                 Active = 0
-                BarWidth.Parse(StringTable.atpd(1349056))
+                BarWidth.Parse(StringTable.GetString(1349056))
                 BorderColor = 0
                 BorderColor1 = 0
-                Fill.rbu(StringTable.atpd(1349056))
-                Fill1.rbu(StringTable.atpd(1349056))
+                Fill.rbu(StringTable.GetString(1349056))
+                Fill1.rbu(StringTable.GetString(1349056))
                 Position = 0
-                SymbolKind.Parse(StringTable.atpd(1349056))
-                Symbol.ParseSymbol(StringTable.atpd(1349056))
+                SymbolKind.Parse(StringTable.GetString(1349056))
+                Symbol.ParseSymbol(StringTable.GetString(1349056))
             End If
         End Sub
 
@@ -531,7 +531,7 @@ Module ChartModel
 
         Friend Sub Parse(ByVal s As String)
             Dim separator As String = GlobalState.ajyf
-            Dim defaults(0) As String : defaults(0) = StringTable.atpd(1349627)
+            Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349627)
             Dim parts() As String = defaults
             Dim index As Integer
 
@@ -1307,7 +1307,7 @@ Module ChartModel
         ''' reset everything through ApplyDotPlotDefaults.
         ''' </summary>
         Friend Sub ParseDotPlotText(ByVal Sin As String)
-            Dim Bsid() As String = {StringTable.atpd(1351594)}
+            Dim Bsid() As String = {StringTable.GetString(1351594)}
             Dim D As Integer
 
             If DelimitedTextParser.anvm(Sin, GlobalState.ajzk, Bsid) > ConstantTable2.ConstantHashValue(68) Then
@@ -1748,7 +1748,7 @@ Module ChartModel
         ''' load the defaults below.
         ''' </summary>
         Friend Sub ParseLimitsText(ByVal Sin As String)
-            Dim Bsid() As String = {StringTable.atpd(1351657)}
+            Dim Bsid() As String = {StringTable.GetString(1351657)}
             Dim D As Integer
 
             If DelimitedTextParser.anvm(Sin, GlobalState.ajxm, Bsid) > ConstantTable2.ConstantHashValue(24) Then
@@ -1851,7 +1851,7 @@ Module ChartModel
         ''' </summary>
         Friend Sub Parse(ByVal s As String)
             Dim separator As String = GlobalState.ajxt
-            Dim defaults(0) As String : defaults(0) = StringTable.atpd(1348973)
+            Dim defaults(0) As String : defaults(0) = StringTable.GetString(1348973)
             Dim parts() As String = defaults
             Dim index As Integer
 
@@ -1872,7 +1872,7 @@ Module ChartModel
             Else
                 Version = 0
                 Active = 0
-                Tick.LoadFromString(StringTable.atpd(1349055))
+                Tick.LoadFromString(StringTable.GetString(1349055))
             End If
         End Sub
 
@@ -5501,7 +5501,7 @@ Module ChartModel
 
         Friend Sub Parse(ByVal s As String)
             Dim separator As String = GlobalState.ajxg
-            Dim defaults(0) As String : defaults(0) = StringTable.atpd(1349516)
+            Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349516)
             Dim parts() As String = defaults
             Dim index As Integer
 
@@ -5527,15 +5527,15 @@ Module ChartModel
                 Fill.rbu(parts(index))
             Else
                 Version = 0
-                Brush2.Parse(StringTable.atpd(1349625))
-                Pen3.ParseSettings(StringTable.atpd(1349625))
+                Brush2.Parse(StringTable.GetString(1349625))
+                Pen3.ParseSettings(StringTable.GetString(1349625))
                 Fontnum = 0
                 Radius = 0
                 ' The default Text is the same string used to reset the nested brush, pen and
                 ' fill.
-                Text = StringTable.atpd(1349625)
+                Text = StringTable.GetString(1349625)
                 [Type] = 0
-                Fill.rbu(StringTable.atpd(1349625))
+                Fill.rbu(StringTable.GetString(1349625))
             End If
         End Sub
 
@@ -5648,7 +5648,7 @@ Module ChartModel
         End Sub
 
         Friend Sub ParseSymbolGroupsText(ByVal Sin As String)
-            Dim Bsid() As String = {StringTable.atpd(1349865)}
+            Dim Bsid() As String = {StringTable.GetString(1349865)}
             Dim D, K As Integer
             Dim S As Integer
             Dim N As Integer = DelimitedTextParser.anvm(Sin, GlobalState.ajyt, Bsid)
@@ -5679,7 +5679,7 @@ Module ChartModel
                 ReDim Ref(NumRefs)
                 S = NumGroups
                 For D = 0 To S
-                    Group(D).ParseSymbol(StringTable.atpd(1349858))
+                    Group(D).ParseSymbol(StringTable.GetString(1349858))
                 Next D
                 For D = 0 To NumGroups
                     Value(D) = ""
@@ -6329,7 +6329,7 @@ Module ChartModel
                 .Bold = 0
                 .Italics = 0
                 .Underline = 0
-                .FontName = StringTable.atpd(1344440)
+                .FontName = StringTable.GetString(1344440)
                 .Size = 3
             End With
 
@@ -6350,7 +6350,7 @@ Module ChartModel
                 .Bold = 0
                 .Italics = 0
                 .Underline = 0
-                .FontName = StringTable.atpd(1344396)
+                .FontName = StringTable.GetString(1344396)
                 .Size = 4
             End With
 
@@ -6371,7 +6371,7 @@ Module ChartModel
                 .Bold = 1
                 .Italics = 0
                 .Underline = 0
-                .FontName = StringTable.atpd(1344499)
+                .FontName = StringTable.GetString(1344499)
                 .Size = 25
             End With
 
@@ -6392,7 +6392,7 @@ Module ChartModel
                 .Bold = 0
                 .Italics = 0
                 .Underline = 0
-                .FontName = StringTable.atpd(1351587)
+                .FontName = StringTable.GetString(1351587)
                 .Size = 25
             End With
 
@@ -6413,7 +6413,7 @@ Module ChartModel
                 .Bold = 0
                 .Italics = 0
                 .Underline = 0
-                .FontName = StringTable.atpd(1351577)
+                .FontName = StringTable.GetString(1351577)
                 .Size = 24
             End With
 
@@ -6425,7 +6425,7 @@ Module ChartModel
         ''' </summary>
         Friend Sub LoadFromString(ByVal xString As String)
             Dim aPos As Int32
-            Dim stArr() As String = {StringTable.atpd(1351573)}
+            Dim stArr() As String = {StringTable.GetString(1351573)}
             Dim I As Int32 = DelimitedTextParser.anvm(xString, GlobalState.ajyb, stArr)
 
             Call AllocateArrays()
@@ -6437,7 +6437,7 @@ Module ChartModel
                 Version = 0
                 Active = 0
                 Color = 0
-                Font.ParseFontFields(StringTable.atpd(1351567))
+                Font.ParseFontFields(StringTable.GetString(1351567))
                 Text = ""
                 Transparency = 0
                 LayType = 0

@@ -360,54 +360,54 @@ Partial Module ChartRenderer
     Public Function BoolToString(ByVal p As Boolean) As String
         Dim Result As String
         If p Then
-            Result = StringTable.atpd(1520232)
+            Result = StringTable.GetString(1520232)
         Else
-            Result = StringTable.atpd(1520209)
+            Result = StringTable.GetString(1520209)
         End If
         Return Result
     End Function
 
     Public Sub AppendWrapped(ByVal p As Boolean, ByRef Text As String)
         If p Then
-            Text = Text & StringTable.atpd(1520413) & Text & StringTable.atpd(1520400)
+            Text = Text & StringTable.GetString(1520413) & Text & StringTable.GetString(1520400)
         End If
     End Sub
 
     Public Function BuildIndent(ByVal Count As Integer) As String
         ' StrDup uses only the first character of the string. A negative Count throws, and a Count
         ' of 0 returns just the leading fragment.
-        Return StringTable.atpd(1520556) & StrDup(Count, StringTable.atpd(1520558))
+        Return StringTable.GetString(1520556) & StrDup(Count, StringTable.GetString(1520558))
     End Function
 
     Public Sub AppendSeparator(ByVal p As Boolean, ByRef Text As String)
         If p Then
-            Text = Text & StringTable.atpd(1520520)
+            Text = Text & StringTable.GetString(1520520)
             Exit Sub
         End If
         ' Exactly one of the two fragments is always appended.
-        Text = Text & StringTable.atpd(1520628)
+        Text = Text & StringTable.GetString(1520628)
     End Sub
 
     Public Sub AppendConditionalSuffix(ByVal p As Boolean, ByVal AddPrefix As Boolean, ByRef Text As String)
         If AddPrefix Then
-            Text = Text & StringTable.atpd(1520630)
+            Text = Text & StringTable.GetString(1520630)
         End If
         If p Then
-            Text = Text & StringTable.atpd(1520592)
+            Text = Text & StringTable.GetString(1520592)
         Else
-            Text = Text & StringTable.atpd(1520597)
+            Text = Text & StringTable.GetString(1520597)
         End If
     End Sub
 
     Public Sub SetSymbolText(ByRef ShapeText As String, ByRef FontName As String, ByRef Symbol As SymbolStructure)
         Try
             With Symbol
-                .ParseSymbol(MeasureHelper.aiwr(0, ShapeText, FontName, StringTable.atpd(1520591), ConstantTable2.ConstantHashValue(451)))
+                .ParseSymbol(MeasureHelper.aiwr(0, ShapeText, FontName, StringTable.GetString(1520591), ConstantTable2.ConstantHashValue(451)))
             End With
         Catch ex As Exception
             ' Any failure while building the symbol falls back to a fixed default, so Symbol is
             ' always parsed.
-            Symbol.ParseSymbol(StringTable.atpd(1510460))
+            Symbol.ParseSymbol(StringTable.GetString(1510460))
         End Try
     End Sub
 

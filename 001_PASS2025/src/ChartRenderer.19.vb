@@ -8,11 +8,11 @@ Partial Module ChartRenderer
     ''' </summary>
     Public Sub ApplyGradientSafely(ByRef title As String, ByRef prompt As String, ByRef theGradient As GradientStructure)
         Try
-            theGradient.ParseGradient(MeasureHelper.aiwr(ConstantTable2.ConstantHashValue(0), title, prompt, StringTable.atpd(1511021), ConstantTable2.ConstantHashValue(451)))
+            theGradient.ParseGradient(MeasureHelper.aiwr(ConstantTable2.ConstantHashValue(0), title, prompt, StringTable.GetString(1511021), ConstantTable2.ConstantHashValue(451)))
         Catch eee As Exception
             ' This fallback parse sits outside the Try, so an exception here reaches the caller.
             ' The fallback text has to stay valid for ParseGradient.
-            theGradient.ParseGradient(StringTable.atpd(1511048))
+            theGradient.ParseGradient(StringTable.GetString(1511048))
         End Try
     End Sub
     ''' <summary>
@@ -103,7 +103,7 @@ Partial Module ChartRenderer
     ''' </summary>
     Sub RefreshSplitButtonImages(ByRef button As SplitButton)
         ButtonImages.ApplySplitButtonStyle(button)
-        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1507619), StringTable.atpd(1507594), StringTable.atpd(1508162), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1507619), StringTable.GetString(1507594), StringTable.GetString(1508162), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ' The marker count also serves as the offset for the symbol items below.
         Dim LastCategory As Integer = GlobalState.ajtr.Index
         ' Marker i is drawn into item i.
@@ -122,7 +122,7 @@ Partial Module ChartRenderer
     ''' </summary>
     Sub RefreshDropDownButtonImages(ByRef button As DropDownButton)
         ButtonImages.ApplyDropDownButtonStyle(button)
-        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1514682), StringTable.atpd(1513814), StringTable.atpd(1513892), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1514682), StringTable.GetString(1513814), StringTable.GetString(1513892), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         Dim LastCategory As Integer = GlobalState.ajtr.Index
         For i As Integer = ConstantTable2.ConstantHashValue(1) To LastCategory Step ConstantTable2.ConstantHashValue(1)
             RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Markers(i), button.DDWT.B(i).Image)
@@ -140,8 +140,8 @@ Partial Module ChartRenderer
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajst.ajhn Step ConstantTable2.ConstantHashValue(1)
             ' Str puts a leading space before a non-negative number and Trim removes it. For i =
             ' 7, Str gives " 7", so the name is the prefix followed by "7".
-            Dim MyLineName As String = StringTable.atpd(1512595) + Trim(Str(i))
-            MyLineCaption = StringTable.atpd(1512703)
+            Dim MyLineName As String = StringTable.GetString(1512595) + Trim(Str(i))
+            MyLineCaption = StringTable.GetString(1512703)
             ApplyLineSetting(MyLineCaption, MyLineName, GlobalState.ajtp.Lines(i))
         Next
     End Sub
@@ -160,7 +160,7 @@ Partial Module ChartRenderer
             ' The third caption is set only when the flag is the literal 0, not the key 0;
             ' otherwise it is an empty string. The cell size comes from the raw width and height,
             ' before they are replaced by the MeasureHelper results below.
-            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512643), StringTable.atpd(1512745), If(ReSizeInsertionFlag = 0, StringTable.atpd(1512770), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1512643), StringTable.GetString(1512745), If(ReSizeInsertionFlag = 0, StringTable.GetString(1512770), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, so the shadows take items up to LineCount.
@@ -192,7 +192,7 @@ Partial Module ChartRenderer
         Dim ItemHeight As Integer = ConstantTable2.ConstantHashValue(206)
         If ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(0) Or ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(12) Then
             ButtonImages.ApplyDropDownButtonStyle(button)
-            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1512947), StringTable.atpd(1512920), If(ReSizeInsertionFlag = 0, StringTable.atpd(1513051), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+            ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1512947), StringTable.GetString(1512920), If(ReSizeInsertionFlag = 0, StringTable.GetString(1513051), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, up to LineCount.
@@ -220,7 +220,7 @@ Partial Module ChartRenderer
         ' The cell starts out square. Height and width are then passed through different
         ' MeasureHelper calls, so the drawn preview need not stay square.
         Dim ItemHeight As Integer = ItemWidth
-        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513097), StringTable.atpd(1513202), StringTable.atpd(1513162), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1513097), StringTable.GetString(1513202), StringTable.GetString(1513162), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
         ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
@@ -241,7 +241,7 @@ Partial Module ChartRenderer
         Dim ItemWidth As Integer = ConstantTable2.ConstantHashValue(88)
         ButtonImages.ApplyDropDownButtonStyle(button)
         Dim ItemHeight As Integer = ItemWidth
-        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.atpd(1513275), StringTable.atpd(1513269), StringTable.atpd(1513229), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
+        ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1513275), StringTable.GetString(1513269), StringTable.GetString(1513229), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
         ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
@@ -261,10 +261,10 @@ Partial Module ChartRenderer
         Select Case RecordKind
             Case ConstantTable2.ConstantHashValue(1)
                 For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtt.Version3 Step ConstantTable2.ConstantHashValue(1)
-                    Dim MyCaption As String = StringTable.atpd(1513299)
+                    Dim MyCaption As String = StringTable.GetString(1513299)
                     ' Same naming rule as the line names: a fixed prefix followed by the index
                     ' with no leading space. For i = 12 that is the prefix followed by "12".
-                    Dim MyName As String = StringTable.atpd(1513392) + Trim(Str(i))
+                    Dim MyName As String = StringTable.GetString(1513392) + Trim(Str(i))
                     qya(MyCaption, MyName, GlobalState.ajtt.Gradients(i))
                 Next
         End Select

@@ -358,7 +358,7 @@ Partial Friend Module ChartRenderer
 
         ' Num and the value array are overwritten by each parse, and only the first Num values are
         ' read.
-        DelimitedTextParser.anvi(ALine1H.Txt, StringTable.atpd(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, V, Txt)
+        DelimitedTextParser.anvi(ALine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, V, Txt)
         ' A keeps counting across all four lists, so later lists follow on from the earlier ones
         ' instead of overwriting them.
         A = ConstantTable2.ConstantHashValue(0)
@@ -382,7 +382,7 @@ Partial Friend Module ChartRenderer
                 .Value = V(Q)
                 ' Double.ToString uses the current culture, so the label's decimal separator
                 ' follows the user's settings.
-                .Label = StringTable.atpd(1344067) + V(Q).ToString
+                .Label = StringTable.GetString(1344067) + V(Q).ToString
             End With
 
             With AddEnds(A)
@@ -391,7 +391,7 @@ Partial Friend Module ChartRenderer
             End With
         Next Q
 
-        DelimitedTextParser.anvi(BLine1H.Txt, StringTable.atpd(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, DV, Txt)
+        DelimitedTextParser.anvi(BLine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, DV, Txt)
         For I = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then
@@ -405,7 +405,7 @@ Partial Friend Module ChartRenderer
                 .LineDirection = ConstantTable2.ConstantHashValue(12)
                 .Line = CType(BLine1H.Line.Clone(), LineGroupsStructure)
                 .Value = DV(I)
-                .Label = StringTable.atpd(1344067) + DV(I).ToString
+                .Label = StringTable.GetString(1344067) + DV(I).ToString
             End With
 
             With AddEnds(A)
@@ -414,7 +414,7 @@ Partial Friend Module ChartRenderer
             End With
         Next I
 
-        DelimitedTextParser.anvi(ALine1V.Txt, StringTable.atpd(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XA, Txt)
+        DelimitedTextParser.anvi(ALine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XA, Txt)
         For J = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then
@@ -428,7 +428,7 @@ Partial Friend Module ChartRenderer
                 .LineDirection = ConstantTable2.ConstantHashValue(15)
                 .Line = CType(ALine1V.Line.Clone(), LineGroupsStructure)
                 .Value = XA(J)
-                .Label = StringTable.atpd(1344169) + XA(J).ToString
+                .Label = StringTable.GetString(1344169) + XA(J).ToString
             End With
 
             With AddEnds(A)
@@ -437,7 +437,7 @@ Partial Friend Module ChartRenderer
             End With
         Next J
 
-        DelimitedTextParser.anvi(BLine1V.Txt, StringTable.atpd(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XB, Txt)
+        DelimitedTextParser.anvi(BLine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XB, Txt)
         For X = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then
@@ -451,7 +451,7 @@ Partial Friend Module ChartRenderer
                 .LineDirection = ConstantTable2.ConstantHashValue(15)
                 .Line = CType(BLine1V.Line.Clone(), LineGroupsStructure)
                 .Value = XB(X)
-                .Label = StringTable.atpd(1344169) + XB(X).ToString
+                .Label = StringTable.GetString(1344169) + XB(X).ToString
             End With
 
             With AddEnds(A)

@@ -57,7 +57,7 @@ Partial Module ChartRenderer
 
       T.Title1(3).ApplyPlainStyle(0, "")
       T.Title1(3).ApplyLayoutDefaults(2)
-      T.Title2(3).ApplyFooterStyle(0, StringTable.atpd(1402371))
+      T.Title2(3).ApplyFooterStyle(0, StringTable.GetString(1402371))
       T.Title2(3).ApplyLayoutDefaults(ConstantTable2.ConstantHashValue(4))
 
       T.Title1(0).ApplyPlainStyle(0, "")
@@ -72,7 +72,7 @@ Partial Module ChartRenderer
 
       T.NumComments = 1
       ReDim T.Comments(1)
-      T.Comments(1).ApplyNoteStyle(0, StringTable.atpd(1402455))
+      T.Comments(1).ApplyNoteStyle(0, StringTable.GetString(1402455))
       T.Comments(1).ApplyLayoutDefaults(1)
 
    End Sub
@@ -256,7 +256,7 @@ Partial Module ChartRenderer
          ._numberFormat = CType(N.Clone, NumberFormatStructure)
       End With
 
-      RE.Text = StringTable.atpd(1402806) & g
+      RE.Text = StringTable.GetString(1402806) & g
 
       RE.Width = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(63), 0)
       RE.Height = MeasureHelper.aivf(ConstantTable2.ConstantHashValue(1150), 0)

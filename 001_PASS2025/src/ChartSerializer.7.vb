@@ -239,33 +239,33 @@ Partial Friend Module ChartSerializer
             ' The default Version is 1, matching the defaults below, which also fill the depth
             ' titles.
             Pt.Version = 1
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.DataPoint)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleLeft1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleLeft2)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleRight1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleRight2)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleBottom1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleBottom2)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleTop1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleTop2)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleDepth1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.TitleDepth2)
             ' The default holds one comment at index 1, in the same 1-based layout the read path
             ' builds.
             Pt.NumComments = 1
             ReDim Pt.Comments(1)
-            temp = StringTable.atpd(2661670)
+            temp = StringTable.GetString(2661670)
             ReadTextLine(temp, Pt.Comments(1))
             Exit Sub
         End If

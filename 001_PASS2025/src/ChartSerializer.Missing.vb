@@ -16,7 +16,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Sub LoadFill(ByRef text As String, ByRef fill As ChartModel.FillStructure)
         Dim parts() As String = {""}
-        If DelimitedTextParser.SplitFields(text, StringTable.atpd(2607107), parts) < 7 Then
+        If DelimitedTextParser.SplitFields(text, StringTable.GetString(2607107), parts) < 7 Then
             ButtonImages.SetSolidFill(fill, Color.White.ToArgb)
             Exit Sub
         End If

@@ -10,7 +10,7 @@ Partial Module ChartSerializer
         ' Each routine fetches its separator from the string table under its own key. Nested parts
         ' keep whatever separator their own routine uses, so a reader has to follow the nesting
         ' rather than split on one separator.
-        Dim Sep As String = StringTable.atpd(2593714)
+        Dim Sep As String = StringTable.GetString(2593714)
 
         SerializeActiveLine = ActiveLine.Version.ToString() & Sep & ActiveLine.Active.ToString() & Sep & SerializeLineGroups(ActiveLine.Line) & Sep & _
                SerializeLineAddEnds(ActiveLine.LineAddEnds) & Sep & ActiveLine.X1 & Sep & ActiveLine.X2 & Sep & ActiveLine.Y1 & Sep & ActiveLine.Y2
@@ -23,7 +23,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Function SerializeAxisParms(ByRef Axis As ChartModel.AxisParmsType) As String
 
-        Dim Sep As String = StringTable.atpd(2593699)
+        Dim Sep As String = StringTable.GetString(2593699)
 
         ' GridMajor is written before GridMinor and TickMajor before TickMinor. Both pairs use the
         ' same routine, so only their position tells them apart.
@@ -47,7 +47,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Function SerializeBarSymbol(ByRef BarColorX As ChartModel.Bar0Type) As String
 
-        Dim Sep As String = StringTable.atpd(2615524)
+        Dim Sep As String = StringTable.GetString(2615524)
 
         SerializeBarSymbol = BarColorX.Version.ToString() & Sep & BarColorX.Active.ToString() & Sep & SerializeBarWidth(BarColorX.BarWidth) & Sep & _
                BarColorX.BorderColor.ToString() & Sep & BarColorX.BorderColor1.ToString() & Sep & SerializeFill(BarColorX.Fill) & Sep & _
@@ -57,7 +57,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeBar(ByRef Bar As ChartModel.BarType) As String
 
-        Dim Sep As String = StringTable.atpd(2608143)
+        Dim Sep As String = StringTable.GetString(2608143)
 
         SerializeBar = Bar.Version.ToString() & Sep & Bar.Active.ToString() & Sep & Bar.BorderColor.ToString() & Sep & Bar.BorderColorTransparency.ToString() & Sep & _
                Bar.BorderType.ToString() & Sep & Bar.BorderWidth.ToString() & Sep & SerializeFill(Bar.Fill) & Sep & Bar.FillTransparency.ToString() & Sep & _
@@ -67,7 +67,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeBarWidth(ByRef BarWidth As ChartModel.BarWidthType) As String
 
-        Dim Sep As String = StringTable.atpd(2608195)
+        Dim Sep As String = StringTable.GetString(2608195)
 
         SerializeBarWidth = BarWidth.Version.ToString() & Sep & BarWidth.Type.ToString() & Sep & BarWidth.Amount.ToString() & Sep & _
                BarWidth.Amounthold.ToString() & Sep & BarWidth.PercentEmpty.ToString()
@@ -80,7 +80,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Function SerializeBoxPlotBorder(ByRef BorderBoxPlot As ChartModel.BorderBoxPlotType) As String
 
-        Dim Sep As String = StringTable.atpd(2608842)
+        Dim Sep As String = StringTable.GetString(2608842)
 
         SerializeBoxPlotBorder = BorderBoxPlot.Version.ToString() & Sep & BorderBoxPlot.Active.ToString() & Sep & SerializeLineGroups(BorderBoxPlot.Fence) & Sep & SerializeLineAddEnds(BorderBoxPlot.FenceAddEnds) & Sep & _
                BorderBoxPlot.FenceColorSource.ToString() & Sep & SerializeFill(BorderBoxPlot.BoxFill) & Sep & BorderBoxPlot.BoxFillColorSource.ToString() & Sep & BorderBoxPlot.BoxFillTransparency.ToString() & Sep & _
@@ -97,7 +97,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeDotPlotBorder(ByRef BorderDotPlot As ChartModel.BorderDotPlotType) As String
 
-        Dim Sep As String = StringTable.atpd(2608951)
+        Dim Sep As String = StringTable.GetString(2608951)
 
         SerializeDotPlotBorder = BorderDotPlot.Version.ToString() & Sep & BorderDotPlot.Active.ToString() & Sep & BorderDotPlot.DotColorSource.ToString() & Sep & SerializeFill(BorderDotPlot.DotFill) & Sep & BorderDotPlot.DotTransparency.ToString() & Sep & BorderDotPlot.DotSize.ToString() & Sep & BorderDotPlot.DotStyle.ToString() & Sep & SerializeFill(BorderDotPlot.Fill) & Sep & _
         BorderDotPlot.FillTransparency.ToString() & Sep & SerializeLineGroups(BorderDotPlot.Frame) & Sep & SerializeLineAddEnds(BorderDotPlot.FrameAddEnds) & Sep & BorderDotPlot.GroupType.ToString() & Sep & BorderDotPlot.MarginInside.ToString() & Sep & BorderDotPlot.MarginOutside.ToString() & Sep & _
@@ -107,7 +107,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeDTraceBorder(ByRef BorderDTrace As ChartModel.BorderDTraceType) As String
 
-        Dim Sep As String = StringTable.atpd(2608922)
+        Dim Sep As String = StringTable.GetString(2608922)
 
         SerializeDTraceBorder = BorderDTrace.Version.ToString() & Sep & BorderDTrace.Active.ToString() & Sep & SerializeLineGroups(BorderDTrace.DTFrame) & Sep & SerializeLineAddEnds(BorderDTrace.DTFrameAddEnds) & Sep & SerializeFill(BorderDTrace.DTFill) & Sep & BorderDTrace.DTFillTransparency.ToString() & Sep & BorderDTrace.DTraceType.ToString() & Sep & BorderDTrace.Faces.ToString() & Sep & _
         BorderDTrace.FillColorSource.ToString() & Sep & BorderDTrace.LineColorSource.ToString() & Sep & BorderDTrace.MarginInside.ToString() & Sep & BorderDTrace.MarginOutside.ToString() & Sep & BorderDTrace.NumCalcs.ToString() & Sep & _
@@ -119,7 +119,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeHistoBorder(ByRef BorderHisto As ChartModel.BorderHistoType) As String
 
-        Dim Sep As String = StringTable.atpd(2608985)
+        Dim Sep As String = StringTable.GetString(2608985)
 
         ' NumBars is joined without ToString. Visual Basic converts it implicitly, so its text
         ' form depends on its declared type.
@@ -138,7 +138,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Function SerializeBrush(ByRef Brush As ChartModel.BrushType) As String
 
-        Dim Sep As String = StringTable.atpd(2609087)
+        Dim Sep As String = StringTable.GetString(2609087)
 
         SerializeBrush = Brush.Version.ToString() & Sep & Brush.Brush.ToString() & Sep & Brush.Color.ToString() & Sep & Brush.ColorX.ToArgb().ToString() & Sep & Brush.Pattern.ToString()
 
@@ -146,7 +146,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeDataLimits(ByRef DataLimits As ChartModel.DataLimitsType) As String
 
-        Dim Sep As String = StringTable.atpd(2609062)
+        Dim Sep As String = StringTable.GetString(2609062)
 
         SerializeDataLimits = DataLimits.Version.ToString() & Sep & DataLimits.NumGroups.ToString() & Sep & DataLimits.NumPointsPerGroup.ToString() & Sep & _
                DataLimits.XMin.ToString() & Sep & DataLimits.XMax.ToString() & Sep & DataLimits.XIntsOnly.ToString() & Sep & DataLimits.YMin.ToString() & Sep & DataLimits.YMax.ToString() & Sep & DataLimits.YIntsOnly.ToString()
@@ -155,7 +155,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeDataTickmark(ByRef DTick As ChartModel.DataTickmarkStructure) As String
 
-        Dim Sep As String = StringTable.atpd(2607133)
+        Dim Sep As String = StringTable.GetString(2607133)
 
         SerializeDataTickmark = DTick.Version.ToString() & Sep & DTick.Active.ToString() & Sep & FormatTickmarks(DTick.Tick)
 
@@ -163,7 +163,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeFill(ByRef FillColorX As ChartModel.FillStructure) As String
 
-        Dim Sep As String = StringTable.atpd(2607107)
+        Dim Sep As String = StringTable.GetString(2607107)
 
         ' Center.X and Center.Y use ToString with no culture given. On a comma-decimal system 1.5
         ' is written "1,5", so the text must be read back under the same culture. The gradient
@@ -175,7 +175,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeFont(ByRef Font As ChartModel.FontType) As String
 
-        Dim Sep As String = StringTable.atpd(2607231)
+        Dim Sep As String = StringTable.GetString(2607231)
 
         ' FontName is written as it is, with no escaping. A name that contains the separator would
         ' shift every field after it.
@@ -191,7 +191,7 @@ Partial Module ChartSerializer
     Public Function SerializeGradient(ByRef Gradient As ChartModel.GradientStructure) As String
 
         Dim J As Integer
-        Dim Sep As String = StringTable.atpd(2607209)
+        Dim Sep As String = StringTable.GetString(2607209)
 
         SerializeGradient = Gradient.Version.ToString() & Sep & Gradient.N.ToString()
 
@@ -211,7 +211,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeGridParms(ByRef GridParms As ChartModel.GridParmsType) As String
 
-        Dim Sep As String = StringTable.atpd(2607200)
+        Dim Sep As String = StringTable.GetString(2607200)
 
         SerializeGridParms = GridParms.Version.ToString() & Sep & SerializeLineGroups(GridParms.Line) & Sep & SerializeLineAddEnds(GridParms.LineAddEnds) & Sep & GridParms.Color.ToString() & Sep & GridParms.Pattern.ToString() & Sep & GridParms.Active.ToString() & Sep & GridParms.Width.ToString()
 
@@ -225,7 +225,7 @@ Partial Module ChartSerializer
     Public Function SerializeLegend(ByRef Legend As ChartModel.LegendType) As String
 
         Dim J As Integer
-        Dim Sep As String = StringTable.atpd(2607196)
+        Dim Sep As String = StringTable.GetString(2607196)
 
         ' The fourth EntryOrder index comes from ConstantTable2 rather than a literal. The reader
         ' must use the same index.
@@ -335,7 +335,7 @@ Partial Module ChartSerializer
     Public Function SerializeLineGroups(ByRef Line As ChartModel.LineGroupsStructure) As String
 
         Dim J As Integer
-        Dim Sep As String = StringTable.atpd(2607173)
+        Dim Sep As String = StringTable.GetString(2607173)
 
         SerializeLineGroups = Line.Version.ToString() & Sep & Line.Active.ToString() & Sep & Line.NumGroups.ToString() & Sep & Line.DisplayOrientation.ToString()
 
@@ -355,7 +355,7 @@ Partial Module ChartSerializer
     ''' </summary>
     Public Function SerializeLineAddEnds(ByRef LineColor As ChartModel.LineAddEndsType) As String
 
-        Dim Sep As String = StringTable.atpd(2607284)
+        Dim Sep As String = StringTable.GetString(2607284)
 
         SerializeLineAddEnds = LineColor.Version.ToString() & Sep & LineColor.Active.ToString() & Sep & LineColor.AddToStart.ToString() & Sep & LineColor.AddToEnd.ToString()
 
@@ -363,7 +363,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeLine(ByRef LineX As ChartModel.LineType) As String
 
-        Dim Sep As String = StringTable.atpd(2607366)
+        Dim Sep As String = StringTable.GetString(2607366)
 
         ' The pen record is nested in the middle of the record, between NumCalcs and Length. A
         ' reader must parse it fully before it can reach Length.
@@ -374,7 +374,7 @@ Partial Module ChartSerializer
 
     Public Function SerializeLine1(ByRef Line1X As ChartModel.Line1Type) As String
 
-        Dim Sep As String = StringTable.atpd(2607464)
+        Dim Sep As String = StringTable.GetString(2607464)
 
         SerializeLine1 = Line1X.Version.ToString() & Sep & Line1X.Active.ToString() & Sep & SerializeLineGroups(Line1X.Line) & Sep & SerializeLineAddEnds(Line1X.LineAddEnds) & Sep & Line1X.Txt.ToString()
 
@@ -382,7 +382,7 @@ Partial Module ChartSerializer
 
     Public Function SerializePen(ByRef Pen As ChartModel.PenType) As String
 
-        Dim Sep As String = StringTable.atpd(2607536)
+        Dim Sep As String = StringTable.GetString(2607536)
 
         ' Color uses ToString, but ColorX is stored as its signed ARGB integer. The same color can
         ' therefore show up in two forms within one record.
@@ -397,11 +397,11 @@ Partial Module ChartSerializer
     Public Function SerializePlotData(ByRef PlotData As ChartModel.PlotDataType) As String
 
         Dim J As Integer
-        Dim Sep As String = StringTable.atpd(2607533)
+        Dim Sep As String = StringTable.GetString(2607533)
 
         ' The first field is a fixed string from the string table, not PlotData.Version. A reader
         ' that expects a version number first will misread it.
-        SerializePlotData = StringTable.atpd(2607524) & Sep & PlotData.BorderTop.ToString() & Sep & _
+        SerializePlotData = StringTable.GetString(2607524) & Sep & PlotData.BorderTop.ToString() & Sep & _
         PlotData.BorderBottom.ToString() & Sep & PlotData.BorderLeft.ToString() & Sep & _
         PlotData.BorderRight.ToString() & Sep & PlotData.DataHeight.ToString() & Sep & _
         PlotData.DataWidth.ToString() & Sep & PlotData.GraphSizeHeight.ToString() & Sep & _

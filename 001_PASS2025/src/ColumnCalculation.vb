@@ -58,7 +58,7 @@ Module ColumnCalculation
         ' ConstantHashValue(1) ends the read before any array is sized.
         column.NumValues = SpreadsheetNative.aloe(sheet, column.ColNum)
         If (column.NumValues < ConstantTable2.ConstantHashValue(1)) Then
-            column.ErrMsg = StringTable.atpd(2045375)
+            column.ErrMsg = StringTable.GetString(2045375)
             column.ErrFlag = ConstantTable2.ConstantHashValue(1)
             Return
         End If
@@ -80,7 +80,7 @@ Module ColumnCalculation
             ' A cell whose converted value equals ConstantKeyValue(9) is rejected with its own
             ' message, apart from the range check.
             If (column.Values(row) = ConstantTable2.ConstantKeyValue(9)) Then
-                column.ErrMsg = StringTable.atpd(2045429)
+                column.ErrMsg = StringTable.GetString(2045429)
                 column.ErrFlag = ConstantTable2.ConstantHashValue(1)
                 Return
             End If
@@ -98,7 +98,7 @@ Module ColumnCalculation
                 End If
                 If (inRange = 0) Then
                     column.ErrFlag = ConstantTable2.ConstantHashValue(1)
-                    column.ErrMsg = StringTable.atpd(2045377)
+                    column.ErrMsg = StringTable.GetString(2045377)
                     Return
                 End If
             End If
@@ -137,7 +137,7 @@ Module ColumnCalculation
         ' The column's own ErrMsg is replaced by a message that names which of the two columns
         ' failed. The second column is never read if the first one fails.
         If (firstColumn.ErrFlag = ConstantTable2.ConstantHashValue(1)) Then
-            errMsg = StringTable.atpd(2045742)
+            errMsg = StringTable.GetString(2045742)
             errFlag = ConstantTable2.ConstantHashValue(1)
             Return
         End If
@@ -146,7 +146,7 @@ Module ColumnCalculation
         LoadColumnData(secondName, sheet, secondColumn)
         ' Reached only when the first column loaded without error.
         If (secondColumn.ErrFlag = ConstantTable2.ConstantHashValue(1)) Then
-            errMsg = StringTable.atpd(2044351)
+            errMsg = StringTable.GetString(2044351)
             errFlag = ConstantTable2.ConstantHashValue(1)
             Return
         End If
@@ -154,21 +154,21 @@ Module ColumnCalculation
         ' Check that the number of data values is consistent.
         If (secondColumn.NumValues <> firstColumn.NumValues) Then
             errFlag = ConstantTable2.ConstantHashValue(1)
-            errMsg = StringTable.atpd(2044371)
+            errMsg = StringTable.GetString(2044371)
             Return
         End If
 
         ' Check that there are data values.
         If (firstColumn.NumValues = 0) Then
             errFlag = ConstantTable2.ConstantHashValue(1)
-            errMsg = StringTable.atpd(2044532)
+            errMsg = StringTable.GetString(2044532)
             Return
         End If
 
         ' Check that there are data values.
         If (secondColumn.NumValues = 0) Then
             errFlag = ConstantTable2.ConstantHashValue(1)
-            errMsg = StringTable.atpd(2044495)
+            errMsg = StringTable.GetString(2044495)
             Return
         End If
     End Sub

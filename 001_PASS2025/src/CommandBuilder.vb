@@ -13,7 +13,7 @@ Module CommandBuilder
         Dim prefix10, prefix11, prefix12, prefix13, prefix14, prefix15, prefix16, prefix17, prefix18 As String
         ' This separator is appended only to pieces 10 through 18, and pieces 1 to 9 are used as
         ' fetched. So in each long prefix, only the later part carries the separator.
-        Dim separator As String = StringTable.atpd(3098149)
+        Dim separator As String = StringTable.GetString(3098149)
         Dim state As Integer
         Dim innerState As Integer
         ' Each pass XORs state with a fixed value and dispatches on the result. Every case sets
@@ -25,16 +25,16 @@ L0:
         ' starting value and runs the sequence again.
         Select Case state
             Case 175
-                piece6 = StringTable.atpd(3096617)
+                piece6 = StringTable.GetString(3096617)
                 GoTo L4
             Case 176
-                piece18 = StringTable.atpd(3096651) + separator
-                piece17 = StringTable.atpd(3096757) + separator
+                piece18 = StringTable.GetString(3096651) + separator
+                piece17 = StringTable.GetString(3096757) + separator
                 state = 17
                 GoTo L0
             Case 177
-                piece2 = StringTable.atpd(3096725)
-                piece1 = StringTable.atpd(3096915)
+                piece2 = StringTable.GetString(3096725)
+                piece1 = StringTable.GetString(3096915)
                 state = 21
                 GoTo L0
             Case 178
@@ -46,13 +46,13 @@ L0:
                 state = ConstantTable2.ConstantHashValue(87)
                 GoTo L0
             Case 179
-                piece10 = StringTable.atpd(3097022) + separator
-                piece9 = StringTable.atpd(3096985)
+                piece10 = StringTable.GetString(3097022) + separator
+                piece9 = StringTable.GetString(3096985)
                 state = 16
                 GoTo L0
             Case 180
-                piece12 = StringTable.atpd(3096964) + separator
-                piece11 = StringTable.atpd(3097214) + separator
+                piece12 = StringTable.GetString(3096964) + separator
+                piece11 = StringTable.GetString(3097214) + separator
                 state = 28
                 GoTo L0
             Case 181
@@ -82,8 +82,8 @@ L0:
                 state = 19
                 GoTo L0
             Case 185
-                piece4 = StringTable.atpd(3097168)
-                piece3 = StringTable.atpd(3097297)
+                piece4 = StringTable.GetString(3097168)
+                piece3 = StringTable.GetString(3097297)
                 state = 30
                 GoTo L0
             Case 186
@@ -132,37 +132,37 @@ L2:
                 state = 110
                 GoTo L0
             Case 190
-                piece16 = StringTable.atpd(3097404) + separator
-                piece15 = StringTable.atpd(3097375) + separator
+                piece16 = StringTable.GetString(3097404) + separator
+                piece15 = StringTable.GetString(3097375) + separator
                 state = 111
                 GoTo L0
             Case 191
-                piece8 = StringTable.atpd(3097475)
-                piece7 = StringTable.atpd(3097582)
+                piece8 = StringTable.GetString(3097475)
+                piece7 = StringTable.GetString(3097582)
                 state = 0
                 GoTo L0
             Case 192
-                piece14 = StringTable.atpd(3097545) + separator
-                piece13 = StringTable.atpd(3103922) + separator
+                piece14 = StringTable.GetString(3097545) + separator
+                piece13 = StringTable.GetString(3103922) + separator
                 GoTo L5
             Case 193
                 ' This case is the only exit. The string at 3103872 goes between consecutive
                 ' prefixes, and the string at 3104030 closes the line after prefix1.
-                Return prefix18 + StringTable.atpd(3103872) + prefix17 + StringTable.atpd(3103872) +
-                    prefix16 + StringTable.atpd(3103872) + prefix15 + StringTable.atpd(3103872) +
-                    prefix14 + StringTable.atpd(3103872) + prefix13 + StringTable.atpd(3103872) +
-                    prefix12 + StringTable.atpd(3103872) + prefix11 + StringTable.atpd(3103872) +
-                    prefix10 + StringTable.atpd(3103872) + prefix9 + StringTable.atpd(3103872) +
-                    prefix8 + StringTable.atpd(3103872) + prefix7 + StringTable.atpd(3103872) +
-                    prefix6 + StringTable.atpd(3103872) + prefix5 + StringTable.atpd(3103872) +
-                    prefix4 + StringTable.atpd(3103872) + prefix3 + StringTable.atpd(3103872) +
-                    prefix2 + StringTable.atpd(3103872) + prefix1 + StringTable.atpd(3104030)
+                Return prefix18 + StringTable.GetString(3103872) + prefix17 + StringTable.GetString(3103872) +
+                    prefix16 + StringTable.GetString(3103872) + prefix15 + StringTable.GetString(3103872) +
+                    prefix14 + StringTable.GetString(3103872) + prefix13 + StringTable.GetString(3103872) +
+                    prefix12 + StringTable.GetString(3103872) + prefix11 + StringTable.GetString(3103872) +
+                    prefix10 + StringTable.GetString(3103872) + prefix9 + StringTable.GetString(3103872) +
+                    prefix8 + StringTable.GetString(3103872) + prefix7 + StringTable.GetString(3103872) +
+                    prefix6 + StringTable.GetString(3103872) + prefix5 + StringTable.GetString(3103872) +
+                    prefix4 + StringTable.GetString(3103872) + prefix3 + StringTable.GetString(3103872) +
+                    prefix2 + StringTable.GetString(3103872) + prefix1 + StringTable.GetString(3104030)
         End Select
 L3:
         state = ConstantTable2.ConstantHashValue(9)
         GoTo L0
 L4:
-        piece5 = StringTable.atpd(3096596)
+        piece5 = StringTable.GetString(3096596)
         state = 22
         GoTo L0
 L5:
@@ -233,7 +233,7 @@ L0:
                 state = 6
                 GoTo L0
             Case 184
-                caption = StringTable.atpd(3104369) + page.ToString()
+                caption = StringTable.GetString(3104369) + page.ToString()
                 state = 7
                 GoTo L0
             Case 185
@@ -270,33 +270,33 @@ L3:
         ' twice, once at columnLeft or labelLeft and again shifted by extraOffset, matching the
         ' shift used for buttons on later pages.
         If page = ConstantTable2.ConstantHashValue(1) Then
-            controls(ConstantTable2.ConstantHashValue(198)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104371), labelLeft)
+            controls(ConstantTable2.ConstantHashValue(198)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104371), labelLeft)
             GoTo L5
 L4:
             labelState = labelState Xor ConstantTable2.ConstantHashValue(62)
             Select Case labelState
                 Case -182
-                    controls(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104364), columnLeft + extraOffset)
+                    controls(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104364), columnLeft + extraOffset)
                     labelState = -3
                     GoTo L4
                 Case -181
-                    controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104345), columnLeft + extraOffset)
+                    controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104345), columnLeft + extraOffset)
                     labelState = -32
                     GoTo L4
                 Case -180
-                    controls(ConstantTable2.ConstantHashValue(199)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104364), columnLeft)
+                    controls(ConstantTable2.ConstantHashValue(199)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104364), columnLeft)
                     labelState = -1
                     GoTo L4
                 Case -179
-                    controls(ConstantTable2.ConstantHashValue(221)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104480), columnLeft)
+                    controls(ConstantTable2.ConstantHashValue(221)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104480), columnLeft)
                     labelState = -29
                     GoTo L4
                 Case -178
-                    controls(ConstantTable2.ConstantHashValue(203)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104371), labelLeft + extraOffset)
+                    controls(ConstantTable2.ConstantHashValue(203)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104371), labelLeft + extraOffset)
                     labelState = -8
                     GoTo L4
                 Case -177
-                    controls(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104480), columnLeft + extraOffset)
+                    controls(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104480), columnLeft + extraOffset)
                     labelState = -7
                     GoTo L4
                 Case -176
@@ -304,7 +304,7 @@ L4:
                     labelState = -2
                     GoTo L4
                 Case -175
-                    controls(ConstantTable2.ConstantHashValue(249)) = panel.BuildLabelSizedSimple(StringTable.atpd(3104345), columnLeft)
+                    controls(ConstantTable2.ConstantHashValue(249)) = panel.BuildLabelSizedSimple(StringTable.GetString(3104345), columnLeft)
                     labelState = -4
                     GoTo L4
                 Case -174
@@ -325,7 +325,7 @@ L6:
         End If
         ' The main button sits at leftBase + ConstantHashValue(24) + offset with widthMain. The
         ' other three use columnLeft + offset with widthOther, all on topValue.
-        controls(mainIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.atpd(3104543) + caption + StringTable.atpd(3104628) + caption, page.ToString(), ConstantTable2.ConstantHashValue(304), ConstantTable2.ConstantHashValue(5376), "", topValue, leftBase + ConstantTable2.ConstantHashValue(24) + offset, widthMain)
+        controls(mainIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.GetString(3104543) + caption + StringTable.GetString(3104628) + caption, page.ToString(), ConstantTable2.ConstantHashValue(304), ConstantTable2.ConstantHashValue(5376), "", topValue, leftBase + ConstantTable2.ConstantHashValue(24) + offset, widthMain)
         GoTo L8
 L7:
         buildState = buildState Xor ConstantTable2.ConstantHashValue(271)
@@ -347,15 +347,15 @@ L7:
                 buildState = -2
                 GoTo L7
             Case -173
-                controls(firstIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.atpd(3104543) + caption + StringTable.atpd(3104609), StringTable.atpd(3104593), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(5377), "", topValue, columnLeft + offset, widthOther)
+                controls(firstIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.GetString(3104543) + caption + StringTable.GetString(3104609), StringTable.GetString(3104593), ConstantTable2.ConstantHashValue(3928), ConstantTable2.ConstantHashValue(5377), "", topValue, columnLeft + offset, widthOther)
                 buildState = -6
                 GoTo L7
             Case -172
-                controls(secondIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.atpd(3104543) + caption + StringTable.atpd(3104595), StringTable.atpd(3104580), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(5379), "", topValue, columnLeft + offset, widthOther)
+                controls(secondIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.GetString(3104543) + caption + StringTable.GetString(3104595), StringTable.GetString(3104580), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(5379), "", topValue, columnLeft + offset, widthOther)
                 buildState = TrialBoundsThree.GetCaseValue(97)
                 GoTo L7
             Case -171
-                controls(thirdIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.atpd(3104543) + caption + StringTable.atpd(3104582), StringTable.atpd(3104641), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(5378), "", topValue, columnLeft + offset, widthOther)
+                controls(thirdIndex) = panel.BuildButtonSimple(ConstantTable2.ConstantHashValue(7), StringTable.GetString(3104543) + caption + StringTable.GetString(3104582), StringTable.GetString(3104641), ConstantTable2.ConstantHashValue(3932), ConstantTable2.ConstantHashValue(5378), "", topValue, columnLeft + offset, widthOther)
                 buildState = -5
                 GoTo L7
             Case -170

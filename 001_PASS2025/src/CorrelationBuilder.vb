@@ -39,7 +39,7 @@ Module CorrelationBuilder
         column.ColName = frm._sheetData.alpx(column.ColNum)
         column.NumValues = SpreadsheetNative.aloe(frm, column.ColNum)
         If column.NumValues < 1 Then
-            column.ErrMsg = StringTable.atpd(1803949)
+            column.ErrMsg = StringTable.GetString(1803949)
             column.ErrFlag = 1
             Exit Sub
         End If
@@ -53,7 +53,7 @@ Module CorrelationBuilder
             cellValue(1) = SpreadsheetNative.alnu(cell, frm)
             column.Values(row) = CDbl(cellValue(1))
             If column.Values(row) = ConstantTable2.ConstantKeyValue(9) Then
-                column.ErrMsg = StringTable.atpd(1803992)
+                column.ErrMsg = StringTable.GetString(1803992)
                 column.ErrFlag = 1
                 Exit Sub
             End If
@@ -67,7 +67,7 @@ Module CorrelationBuilder
                 End If
                 If inRange = 0 Then
                     column.ErrFlag = 1
-                    column.ErrMsg = StringTable.atpd(1830031)
+                    column.ErrMsg = StringTable.GetString(1830031)
                     Exit Sub
                 End If
             End If
@@ -88,31 +88,31 @@ Module CorrelationBuilder
         secondText = UCase(Trim(CStr(panels(secondIndex).ValueArray(0))))
         LoadColumnData(firstText, frm, firstColumn)
         If firstColumn.ErrFlag = 1 Then
-            errMsg = StringTable.atpd(1831192)
+            errMsg = StringTable.GetString(1831192)
             errFlag = 1
             Exit Sub
         End If
         ' The second column is read only after the first loads without error.
         LoadColumnData(secondText, frm, secondColumn)
         If secondColumn.ErrFlag = 1 Then
-            errMsg = StringTable.atpd(1846130)
+            errMsg = StringTable.GetString(1846130)
             errFlag = 1
             Exit Sub
         End If
         ' Lengths must match because the two columns are paired row by row as value and time.
         If secondColumn.NumValues <> firstColumn.NumValues Then
             errFlag = 1
-            errMsg = StringTable.atpd(1846196)
+            errMsg = StringTable.GetString(1846196)
             Exit Sub
         End If
         If firstColumn.NumValues = 0 Then
             errFlag = 1
-            errMsg = StringTable.atpd(1846245)
+            errMsg = StringTable.GetString(1846245)
             Exit Sub
         End If
         If secondColumn.NumValues = 0 Then
             errFlag = 1
-            errMsg = StringTable.atpd(1837642)
+            errMsg = StringTable.GetString(1837642)
         End If
     End Sub
 

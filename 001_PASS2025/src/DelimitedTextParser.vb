@@ -80,8 +80,8 @@ Module DelimitedTextParser
         ' Padded Nothing entries have length 0 and are skipped by the replace.
         If cleanempty = 1 Then
             For i = 1 To lim1
-                If Len(outstring(i)) > 0 AndAlso InStr(outstring(i), StringTable.atpd(2667026)) > 0 Then
-                    outstring(i) = TextFormatter.ReplaceAll(outstring(i), StringTable.atpd(2667026), StringTable.atpd(2667496))
+                If Len(outstring(i)) > 0 AndAlso InStr(outstring(i), StringTable.GetString(2667026)) > 0 Then
+                    outstring(i) = TextFormatter.ReplaceAll(outstring(i), StringTable.GetString(2667026), StringTable.GetString(2667496))
                 End If
             Next
         End If
@@ -90,13 +90,13 @@ Module DelimitedTextParser
 
     Public Function parse_dodecode(ByVal instring As String, ByRef outstring() As String) As Integer
         ' special parse for removing quotes and unwanted characters in text
-        instring = Replace(instring, SpreadFormats.achk, StringTable.atpd(2657392))
-        instring = Replace(instring, StringTable.atpd(2680325), StringTable.atpd(2657392))
-        instring = Replace(instring, StringTable.atpd(2680526), StringTable.atpd(2657392))
+        instring = Replace(instring, SpreadFormats.achk, StringTable.GetString(2657392))
+        instring = Replace(instring, StringTable.GetString(2680325), StringTable.GetString(2657392))
+        instring = Replace(instring, StringTable.GetString(2680526), StringTable.GetString(2657392))
         ' One Replace pass misses matches formed by its own output, so it repeats until none
         ' remain.
-        Do While InStr(instring, StringTable.atpd(2680512)) > 0
-            instring = Replace(instring, StringTable.atpd(2680512), StringTable.atpd(2657392))
+        Do While InStr(instring, StringTable.GetString(2680512)) > 0
+            instring = Replace(instring, StringTable.GetString(2680512), StringTable.GetString(2657392))
         Loop
         ' instring is ByVal, so the caller's text is unchanged.
         Return parse_removespace(instring, outstring)
@@ -160,13 +160,13 @@ Module DelimitedTextParser
 
         ' Repeating until none remain reduces a run of any length to one separator. A leading
         ' separator still gives an empty first field.
-        Do While InStr(instring, StringTable.atpd(2680637)) > 0
-            instring = TextFormatter.ReplaceWithCompareMode(0, instring, StringTable.atpd(2680637), StringTable.atpd(2680624))
+        Do While InStr(instring, StringTable.GetString(2680637)) > 0
+            instring = TextFormatter.ReplaceWithCompareMode(0, instring, StringTable.GetString(2680637), StringTable.GetString(2680624))
         Loop
         bufsize = Len(instring) + 1
         start = 1
         segptr = 1
-        parsechar = StringTable.atpd(2680624)
+        parsechar = StringTable.GetString(2680624)
         ReDim outstring(bufsize)
         stop1 = Len(instring)
         For i = 1 To stop1
@@ -223,9 +223,9 @@ Module DelimitedTextParser
         Dim sp(1) As String
 
         If op = 0 Then
-            delim = StringTable.atpd(2679545)
+            delim = StringTable.GetString(2679545)
         Else
-            delim = StringTable.atpd(2679531)
+            delim = StringTable.GetString(2679531)
         End If
 
         a = Trim(inline)
@@ -261,8 +261,8 @@ Module DelimitedTextParser
                             delta = 1
 
                         Case 2
-                            TextFormatter.RemoveAll(vvaluex(2), StringTable.atpd(2679525))
-                            If InStr(vvaluex(2), StringTable.atpd(2679508)) = 0 Then
+                            TextFormatter.RemoveAll(vvaluex(2), StringTable.GetString(2679525))
+                            If InStr(vvaluex(2), StringTable.GetString(2679508)) = 0 Then
                                 delta = 1
                                 If IsNumeric(vvaluex(1)) Then
                                     vstart = NumericHelpers.ParseAndNormalize(vvaluex(1))
@@ -282,7 +282,7 @@ Module DelimitedTextParser
                             Else
                                 ' sp(2) always exists here because the step separator was found in
                                 ' this field, so parse returns at least two fields.
-                                parse(vvaluex(2), StringTable.atpd(2679508), sp) ' the end value and the step
+                                parse(vvaluex(2), StringTable.GetString(2679508), sp) ' the end value and the step
                                 If IsNumeric(vvaluex(1)) Then
                                     vstart = NumericHelpers.ParseAndNormalize(vvaluex(1))
                                     If vstart < minv Then vstart = minv
@@ -342,7 +342,7 @@ Module DelimitedTextParser
                                 If nstep <= GlobalState.akcq Then
                                     ReDim Preserve value(nstep)
                                 Else
-                                    LegacyMessageBox.ShowVisualBasicMessage(StringTable.atpd(2686192) & inline, MsgBoxStyle.OkOnly, Nothing)
+                                    LegacyMessageBox.ShowVisualBasicMessage(StringTable.GetString(2686192) & inline, MsgBoxStyle.OkOnly, Nothing)
                                     Error ConstantTable2.ConstantHashValue(4853)
                                 End If
                             End If
@@ -364,7 +364,7 @@ Module DelimitedTextParser
         ' this extracts the single integer from the second field of a pair
         Dim clearstring() As String = Nothing
         Dim i As Integer
-        i = parse(CStr(value), StringTable.atpd(2685931), clearstring)
+        i = parse(CStr(value), StringTable.GetString(2685931), clearstring)
         ' Only exactly two fields count, so one field or three or more give 0.
         If i = 2 Then
             If IsNumeric(clearstring(2)) Then

@@ -118,20 +118,20 @@ Partial Module DesignUtilities
         Select Case looks(0).AlternativeHypo
             Case 0
                 looks(0).Sides = ConstantKeyValue(8)
-                looks(0).AltHypoStr = StringTable.atpd(1084226)
+                looks(0).AltHypoStr = StringTable.GetString(1084226)
             Case 1
                 looks(0).Sides = ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(1089036)
+                looks(0).AltHypoStr = StringTable.GetString(1089036)
             Case 2
                 looks(0).Sides = ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(1089140)
+                looks(0).AltHypoStr = StringTable.GetString(1089140)
         End Select
 
         ' For these three design codes the label chosen above is replaced, whatever the
         ' hypothesis.
         Select Case looks(0).GSDesign
             Case ConstantHashValue(12), ConstantHashValue(8), ConstantHashValue(25)
-                looks(0).AltHypoStr = StringTable.atpd(1089104)
+                looks(0).AltHypoStr = StringTable.GetString(1089104)
         End Select
 
         With looks(0)
@@ -150,8 +150,8 @@ Partial Module DesignUtilities
             mean2Error = ""
             mean1List = CStr(panelValues(ConstantHashValue(1987)).ValueArray(0))
             mean2List = CStr(panelValues(ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(mean1List, StringTable.atpd(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean1Count, mean1Values, mean1Error)
-            DelimitedTextParser.anvi(mean2List, StringTable.atpd(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean2Count, mean2Values, mean2Error)
+            DelimitedTextParser.anvi(mean1List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean1Count, mean1Values, mean1Error)
+            DelimitedTextParser.anvi(mean2List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean2Count, mean2Values, mean2Error)
             .iDelRptId = 1
             .NumDels = 1
             ' ReDim .Del(1) gives indices 0 and 1, and everything below uses only Del(1).
@@ -229,19 +229,19 @@ Partial Module DesignUtilities
         ' IDs 0 and 6 build FuncParm into the name. ID 7 and any unlisted ID leave Name as it was.
         Select Case looks(0).BoundaryEfficacySpending.FuncID
             Case 3
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1087225)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1087225)
             Case 4
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1086364)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1086364)
             Case 5
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1086339)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1086339)
             Case 6
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1086443) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1086407)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1086443) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1086407)
             Case 0
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1109036) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1086407)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1109036) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1086407)
             Case 1
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1109095)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1109095)
             Case 2
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1109070)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1109070)
             Case 7
         End Select
         ' CInt rounds halves to even here as well, so 2.5 gives 2.
@@ -303,15 +303,15 @@ Partial Module DesignUtilities
             ' other code carries on with whatever NormalizeValues wrote to InfoPropsAct.
             BoundaryCalculator.NormalizeValues(numLooks, Trim(CStr(panelValues(ConstantHashValue(1641)).ValueArray(0))), looks(0).InfoPropsAct, normalizeError)
             If normalizeError = 1 Then
-                errorMessage = StringTable.atpd(1109180)
+                errorMessage = StringTable.GetString(1109180)
                 Exit Sub
             End If
             If normalizeError = ConstantHashValue(2) Then
-                errorMessage = StringTable.atpd(1109239)
+                errorMessage = StringTable.GetString(1109239)
                 Exit Sub
             End If
             If normalizeError = ConstantHashValue(12) Then
-                errorMessage = StringTable.atpd(1109397)
+                errorMessage = StringTable.GetString(1109397)
                 Exit Sub
             End If
         End If
@@ -841,7 +841,7 @@ Partial Module DesignUtilities
         ' report writers.
         lookIndex = looks(0).NumStagesFinal
         khk(reportCode, resultCode, solveMode, targetValue, n1, n2, selectedResult, selectedResult2, lookIndex, resultIndex, looks, testAlpha, boundaryOption, zFormat, powerFormat, rulers, panelValues, header)
-        header.PageTitleSettings.Title = StringTable.atpd(1109991)
+        header.PageTitleSettings.Title = StringTable.GetString(1109991)
         lookIndex = 0
 
         If showSummary <> 0 Then
@@ -864,7 +864,7 @@ Partial Module DesignUtilities
             header.PictureSizeFlag = ConstantHashValue(25)
             header.FirstSectionTitle = 1
             ReDim plotNames(ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(sequential.NumPlots1, StringTable.atpd(1108084), ConstantHashValue(2), ConstantHashValue(1358), 1, sequential.WmfName1, sectionCount, plotNames, plotRulers, sections, header)
+            ArgumentPacker.amly(sequential.NumPlots1, StringTable.GetString(1108084), ConstantHashValue(2), ConstantHashValue(1358), 1, sequential.WmfName1, sectionCount, plotNames, plotRulers, sections, header)
         End If
 
         If showDetails <> 0 Then
@@ -1261,47 +1261,47 @@ Partial Module DesignUtilities
                 headerWritten = 1
                 If resultMode = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1261312), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1261312), 0, header)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1252859), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1252859), 0, header)
                     End If
                 Else
                     ' row selects the look whose Delta is printed, and the caller passes 0.
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1252912) & CStr(looks(row).Del(deltaIndex).Delta), 0, header)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1252912) & CStr(looks(row).Del(deltaIndex).Delta), 0, header)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252987), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seed, useSeed, StringTable.atpd(1252241)), ConstantHashValue(2), header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252987), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seed, useSeed, StringTable.GetString(1252241)), ConstantHashValue(2), header, ConstantHashValue(12))
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(outputType, looks(0), header)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252225), 0, looks(0).AltHypoStr, 0, header, ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1253067), 0, looks(0).NoninferiorityMargin, 0, header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252225), 0, looks(0).AltHypoStr, 0, header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1253067), 0, looks(0).NoninferiorityMargin, 0, header, ConstantHashValue(12))
                 If resultMode = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
                         ' The null value shown is mean2 minus the margin for hypothesis 1 and
                         ' mean2 plus the margin otherwise. For example, mean2 = 10 and margin 1
                         ' give 9 or 11.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252306), 0, CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1250606) & CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1250585) & CStr(looks(0).NoninferiorityMargin) & StringTable.atpd(1271027) & CStr(looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252306), 0, CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1250606) & CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1250585) & CStr(looks(0).NoninferiorityMargin) & StringTable.GetString(1271027) & CStr(looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252306), 0, CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1271108) & CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1271231) & CStr(looks(0).NoninferiorityMargin) & StringTable.atpd(1271027) & CStr(looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252306), 0, CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1271108) & CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1271231) & CStr(looks(0).NoninferiorityMargin) & StringTable.GetString(1271027) & CStr(looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1271668), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1271668), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, ConstantHashValue(12))
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1274530), 0, StringTable.atpd(1265091) & CStr(-looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1274530), 0, StringTable.GetString(1265091) & CStr(-looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1274530), 0, StringTable.atpd(1265182) & CStr(looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1274530), 0, StringTable.GetString(1265182) & CStr(looks(0).NoninferiorityMargin), 0, header, ConstantHashValue(12))
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252306), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1271668), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1274530), 0, looks(0).Del(deltaIndex).Delta, 0, header, ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252306), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1271668), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1274530), 0, looks(0).Del(deltaIndex).Delta, 0, header, ConstantHashValue(12))
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1263960), 0, meanData.Sigma1(0), 0, header, ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1267847), 0, meanData.Sigma2(0), 0, header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1263960), 0, meanData.Sigma1(0), 0, header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1267847), 0, meanData.Sigma2(0), 0, header, ConstantHashValue(12))
 
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1267939), 0, StringTable.atpd(1268024), 0, header)
-                        ArgumentPacker.amom(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1267939), 0, StringTable.GetString(1268024), 0, header)
+                        ArgumentPacker.amom(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 2, 3
                         ' This write to looks(0).AlternativeHypo is not undone. It stays in effect
                         ' for the second WriteSummaryReport call and for any code that reads looks
@@ -1309,38 +1309,38 @@ Partial Module DesignUtilities
                         If looks(0).GSDesign = ConstantHashValue(2) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1265671), 0, StringTable.atpd(1265758), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, StringTable.GetString(1265758), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1265813), 0, StringTable.atpd(1287628), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 5, 6
                         ' Same lasting change to looks(0).AlternativeHypo as above.
                         If looks(0).GSDesign = ConstantHashValue(15) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
                         If looks(0).AlternativeHypo = ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1286517), 0, "", 0, "", 0, "", 0, StringTable.atpd(1286549), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1286638), 0, "", 0, "", 0, "", 0, StringTable.atpd(1286813), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.atpd(1265671), 0, "", 0, StringTable.atpd(1281778), 0, "", 0, StringTable.atpd(1281866), 0, "", 0, StringTable.atpd(1281983), 0, header)
-                        ArgumentPacker.amos(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, header)
+                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
+                        ArgumentPacker.amos(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1265813), 0, StringTable.atpd(1287628), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, StringTable.atpd(1268024), 0, StringTable.atpd(1267609), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 8, 9
                         ' Same lasting change to looks(0).AlternativeHypo as above.
                         If looks(0).GSDesign = ConstantHashValue(24) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
                         If looks(0).AlternativeHypo = ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1286517), 0, "", 0, "", 0, "", 0, StringTable.atpd(1286549), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1286638), 0, "", 0, "", 0, "", 0, StringTable.atpd(1286813), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.atpd(1265671), 0, "", 0, StringTable.atpd(1281778), 0, "", 0, StringTable.atpd(1281866), 0, "", 0, StringTable.atpd(1281983), 0, header)
-                        ArgumentPacker.amos(StringTable.atpd(1267995), 0, StringTable.atpd(1267971), 0, StringTable.atpd(1268081), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, StringTable.atpd(1281995), 0, StringTable.atpd(1280105), 0, header)
+                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
+                        ArgumentPacker.amos(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
                 End Select
             End If
 
@@ -1361,17 +1361,17 @@ Partial Module DesignUtilities
             End Select
         Next stage
 
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1286035), 0, header, 0)
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1286035), 0, header, 0)
         ' outputType 1 writes fixed footer lines. Any other value appends the two footer values
         ' passed in.
         If outputType = 1 Then
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1284129), 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1284173), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284129), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284173), 0, header, 0)
         Else
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1284313) & CStr(footerValue1), 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1284397) & CStr(footerValue2), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284313) & CStr(footerValue1), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284397) & CStr(footerValue2), 0, header, 0)
         End If
         ArgumentPacker.amrt(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), atpj(0), atpj(1), atpj(2), 1, atpj(2), atpj(2), atpj(2), atpj(2), atpj(1), atpj(1), atpj(1), atpj(2), atpj(2))
 

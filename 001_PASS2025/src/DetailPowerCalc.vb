@@ -12,22 +12,22 @@ Module DetailPowerCalc
         Dim parts As String() = Nothing
         Dim selector As Integer
         Dim result As String = text
-        If InStr(text, StringTable.atpd(763264), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
+        If InStr(text, StringTable.GetString(763264), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
             Return result
         End If
         lines = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.atpd(763264), lines) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(763264), lines) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         parts = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.atpd(763270), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(763270), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         selector = mode
         ' Mode 0 returns the joined label at once. Every other mode falls through to the first
         ' piece.
         If selector = 0 Then
-            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.atpd(762871) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
+            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.GetString(762871) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
             Return result
         End If
         result = lines(ConstantTable2.ConstantHashValue(1))

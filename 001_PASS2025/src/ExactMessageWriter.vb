@@ -15,37 +15,37 @@ Module ExactMessageWriter
             Case True
                 Select Case aqi
                     Case 0
-                        Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2827376), 0, dq, 0)
+                        Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2827376), 0, dq, 0)
                     Case Else
-                        Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2833529), 0, dq, 0)
+                        Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2833529), 0, dq, 0)
                 End Select
             Case Else
                 Select Case bq.ApproxUsedForExact
                     Case True
                         Select Case aqi
                             Case 0
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2831612) & PowerOrNApprox & StringTable.atpd(2821171), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2831612) & PowerOrNApprox & StringTable.GetString(2821171), 0, dq, 0)
                             Case 1
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2821264) & PowerOrNApprox & StringTable.atpd(2819140), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2821264) & PowerOrNApprox & StringTable.GetString(2819140), 0, dq, 0)
                             Case 2
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2819296) & PowerOrNApprox & StringTable.atpd(2819443), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2819296) & PowerOrNApprox & StringTable.GetString(2819443), 0, dq, 0)
                             Case 3
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2819494) & PowerOrNApprox & StringTable.atpd(2818826), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2819494) & PowerOrNApprox & StringTable.GetString(2818826), 0, dq, 0)
                         End Select
                     Case Else
                         Select Case aqi
                             Case 0
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2818907), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2818907), 0, dq, 0)
                                 ' Section 0 gets an extra note only for SolveFor 1 or 5.
                                 If bq.SolveFor = 1 Then
-                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2818951), 0, dq, 0)
+                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2818951), 0, dq, 0)
                                 ElseIf bq.SolveFor = 5 Then
-                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2823684), 0, dq, 0)
+                                    Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2823684), 0, dq, 0)
                                 End If
                             Case 1
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2824123), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2824123), 0, dq, 0)
                             Case 2
-                                Call ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2824169), 0, dq, 0)
+                                Call ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2824169), 0, dq, 0)
                         End Select
                 End Select
 

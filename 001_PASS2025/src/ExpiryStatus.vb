@@ -24,42 +24,42 @@ Module ExpiryStatus
                 ' literal such as 1 or 9, the later arm is never reached.
                 Case ConstantTable2.ConstantHashValue(3960) + 4
 
-                    .atdo = StringTable.atpd(2503208)
-                    .Separator = StringTable.atpd(2503288)
+                    .atdo = StringTable.GetString(2503208)
+                    .Separator = StringTable.GetString(2503288)
 
                 Case ConstantTable2.ConstantHashValue(3960) + 5
 
-                    .atdo = StringTable.atpd(2492163)
-                    .Separator = StringTable.atpd(2492321)
+                    .atdo = StringTable.GetString(2492163)
+                    .Separator = StringTable.GetString(2492321)
 
                 Case ConstantTable2.ConstantHashValue(3960) + 6
 
-                    .atdo = StringTable.atpd(2490479)
-                    .Separator = StringTable.atpd(2490539)
+                    .atdo = StringTable.GetString(2490479)
+                    .Separator = StringTable.GetString(2490539)
 
                 Case ConstantTable2.ConstantHashValue(3960) + 1, ConstantTable2.ConstantHashValue(3960) + 3
 
-                    .atdo = StringTable.atpd(2490799)
-                    .Separator = StringTable.atpd(2490873)
+                    .atdo = StringTable.GetString(2490799)
+                    .Separator = StringTable.GetString(2490873)
 
                 Case ConstantTable2.ConstantHashValue(3960) + 0
 
-                    .atdo = StringTable.atpd(2497417)
-                    .Separator = StringTable.atpd(2497488)
+                    .atdo = StringTable.GetString(2497417)
+                    .Separator = StringTable.GetString(2497488)
 
                 Case ConstantTable2.ConstantHashValue(3960) + 2
 
-                    .atdo = StringTable.atpd(2495525)
-                    .Separator = StringTable.atpd(2495587)
+                    .atdo = StringTable.GetString(2495525)
+                    .Separator = StringTable.GetString(2495587)
 
                 Case 1
 
                     .atdo = ""
-                    .Separator = StringTable.atpd(2506587)
+                    .Separator = StringTable.GetString(2506587)
 
                 Case 8
 
-                    .atdo = "" : .Separator = StringTable.atpd(2506714)
+                    .atdo = "" : .Separator = StringTable.GetString(2506714)
 
                 Case 9, 12
 
@@ -69,38 +69,38 @@ Module ExpiryStatus
                     ' ConstantKeyValue(230). Scale2 is read as an OA date, and Date.FromOADate
                     ' throws ArgumentException if it is out of range.
                     If (DueDateAsDate.ToOADate > .Scale2 - ConstantTable2.ConstantKeyValue(230)) Then
-                        .atdo = StringTable.atpd(2504679) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                        .atdo = StringTable.GetString(2504679) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
                     Else
                         .atdo = ""
                     End If
 
                     ' The second line shows the date whether or not the notice is active. For 9
                     ' and 12, the first line stays empty until the window opens.
-                    .Separator = StringTable.atpd(2503132) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                    .Separator = StringTable.GetString(2503132) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
 
                 Case 10
 
                     Dim DueDateAsDate As Date = Today
                     If (DueDateAsDate.ToOADate > .Scale2 - ConstantTable2.ConstantKeyValue(230)) Then
-                        .atdo = StringTable.atpd(2491400) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                        .atdo = StringTable.GetString(2491400) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
                     Else
                         ' Unlike 9 and 12, this order still gets a first line before the window
                         ' opens.
-                        .atdo = StringTable.atpd(2491617)
+                        .atdo = StringTable.GetString(2491617)
                     End If
 
-                    .Separator = StringTable.atpd(2492101) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                    .Separator = StringTable.GetString(2492101) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
 
                 Case 11
 
                     Dim DueDateAsDate As Date = Today
                     If (DueDateAsDate.ToOADate > .Scale2 - ConstantTable2.ConstantKeyValue(230)) Then
-                        .atdo = StringTable.atpd(2492405) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                        .atdo = StringTable.GetString(2492405) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
                     Else
-                        .atdo = StringTable.atpd(2490430)
+                        .atdo = StringTable.GetString(2490430)
                     End If
 
-                    .Separator = StringTable.atpd(2490386) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.atpd(2502706)
+                    .Separator = StringTable.GetString(2490386) & Date.FromOADate(.Scale2).ToShortDateString & StringTable.GetString(2502706)
 
                 ' The day count is Scale2 minus Margin plus a fixed offset. For example, 45000 −
                 ' 44990 gives 10 before the offset. CInt rounds halves to even and throws
@@ -109,21 +109,21 @@ Module ExpiryStatus
 
                     'Number of Days
                     .atdy = CInt(.Scale2 - .Margin + ConstantTable2.ConstantKeyValue(0))
-                    .atdo = StringTable.atpd(2490611) & CStr(.atdy) & StringTable.atpd(2490573)
-                    .Separator = StringTable.atpd(2490678) & CStr(.atdy) & StringTable.atpd(2490573)
+                    .atdo = StringTable.GetString(2490611) & CStr(.atdy) & StringTable.GetString(2490573)
+                    .Separator = StringTable.GetString(2490678) & CStr(.atdy) & StringTable.GetString(2490573)
 
                 Case 0
 
                     'Number of Days
                     .atdy = CInt(.Scale2 - .Margin + ConstantTable2.ConstantKeyValue(0))
-                    .atdo = StringTable.atpd(2490728) & CStr(.atdy) & StringTable.atpd(2490573)
-                    .Separator = StringTable.atpd(2490697) & CStr(.atdy) & StringTable.atpd(2490573)
+                    .atdo = StringTable.GetString(2490728) & CStr(.atdy) & StringTable.GetString(2490573)
+                    .Separator = StringTable.GetString(2490697) & CStr(.atdy) & StringTable.GetString(2490573)
 
                 Case Else
 
                     ' Any order not listed above gets this fixed pair, so both lines are always
                     ' set.
-                    .atdo = StringTable.atpd(2495663) : .Separator = StringTable.atpd(2495781)
+                    .atdo = StringTable.GetString(2495663) : .Separator = StringTable.GetString(2495781)
 
             End Select
             'Write Formatted Results
@@ -179,34 +179,34 @@ Module ExpiryStatus
 
         ' ajvj, ajvk and ajvl are filled by index only and are not resized here. Each array must
         ' already be large enough for the highest key used.
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2561230)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2584671) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2585246)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2585230) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2585448)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2585434) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2585290)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2585406) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2579807)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2574738) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2585184)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2585160) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(31)) = StringTable.atpd(2585379)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(48)) = StringTable.atpd(2585357) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(18)) = StringTable.atpd(2579900)
-        GlobalState.ajvj(ConstantTable2.ConstantHashValue(67)) = StringTable.atpd(2575879) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(26)) = StringTable.atpd(2574543)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2561230)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2584671) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2585246)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2585230) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2585448)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2585434) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2585290)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2585406) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2579807)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2574738) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2585184)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2585160) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(31)) = StringTable.GetString(2585379)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(48)) = StringTable.GetString(2585357) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(18)) = StringTable.GetString(2579900)
+        GlobalState.ajvj(ConstantTable2.ConstantHashValue(67)) = StringTable.GetString(2575879) : GlobalState.ajvj(ConstantTable2.ConstantHashValue(26)) = StringTable.GetString(2574543)
 
         ' ajvk receives the same keys and strings as ajvj, entry for entry. Keep the two lists in
         ' step when adding or changing a key.
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2561230) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2584671)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2585246) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2585230)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2585448) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2585434)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2585290) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2585406)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2579807) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2574738)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2585184) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(2585160)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(31)) = StringTable.atpd(2585379) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(48)) = StringTable.atpd(2585357)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(18)) = StringTable.atpd(2579900) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(67)) = StringTable.atpd(2575879)
-        GlobalState.ajvk(ConstantTable2.ConstantHashValue(26)) = StringTable.atpd(2574543) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(2561230)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2561230) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2584671)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2585246) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2585230)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2585448) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2585434)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2585290) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2585406)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2579807) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2574738)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2585184) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(2585160)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(31)) = StringTable.GetString(2585379) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(48)) = StringTable.GetString(2585357)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(18)) = StringTable.GetString(2579900) : GlobalState.ajvk(ConstantTable2.ConstantHashValue(67)) = StringTable.GetString(2575879)
+        GlobalState.ajvk(ConstantTable2.ConstantHashValue(26)) = StringTable.GetString(2574543) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(2561230)
 
         ' ajvl uses a subset of those keys and a different set of strings.
-        GlobalState.ajvl(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(2585005) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(2585200)
-        GlobalState.ajvl(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(2579673) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(2579658)
-        GlobalState.ajvl(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(2578663) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(2578634)
-        GlobalState.ajvl(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(2585343) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(2585316)
-        GlobalState.ajvl(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(2585530) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(2575921)
+        GlobalState.ajvl(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(2585005) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(2585200)
+        GlobalState.ajvl(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(2579673) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(2579658)
+        GlobalState.ajvl(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2578663) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(2578634)
+        GlobalState.ajvl(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(2585343) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(2585316)
+        GlobalState.ajvl(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(2585530) : GlobalState.ajvl(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(2575921)
 
         AssetBuilder.InitPalette() : AssetBuilder.BuildTileMap()
 

@@ -39,7 +39,7 @@ Partial Public Class PASSFrm
 
         ' The returned arrays are 1-based and slot 0 is not used. Every call overwrites the shared
         ' ProcedureNames field.
-        Count = DelimitedTextParser.anuu(sName, StringTable.atpd(3142676), ProcIds)
+        Count = DelimitedTextParser.anuu(sName, StringTable.GetString(3142676), ProcIds)
         ReDim ProcedureNames(Count)
         ReDim PrintOrder(Count)
 
@@ -95,7 +95,7 @@ Partial Public Class PASSFrm
         Dim I, J, Count, ExtraCount, MoreCount As Integer
         Dim Remainder As String
 
-        Count = DelimitedTextParser.anuu(ItemText, StringTable.atpd(3148927), Parts)
+        Count = DelimitedTextParser.anuu(ItemText, StringTable.GetString(3148927), Parts)
         ' Each part adds at most two entries, its own text and a second copy taken after the alck
         ' call, so twice Count is enough.
         ReDim Items.atdd(Count + Count)
@@ -104,9 +104,9 @@ Partial Public Class PASSFrm
             I = I + 1
             Items.atdd(I) = Parts(J)
 
-            If Parts(J).Contains(StringTable.atpd(3148913)) Then
+            If Parts(J).Contains(StringTable.GetString(3148913)) Then
 
-                TextFormatter.alck(Parts(J), StringTable.atpd(3148913), StringTable.atpd(3148915))
+                TextFormatter.alck(Parts(J), StringTable.GetString(3148913), StringTable.GetString(3148915))
                 I = I + 1
                 Items.atdd(I) = Parts(J)
 
@@ -115,13 +115,13 @@ Partial Public Class PASSFrm
         Next J
         ' ItemText is passed ByVal, so these removals change only the local copy. Both lists below
         ' read the stripped text.
-        TextFormatter.alck(ItemText, StringTable.atpd(3148917), "")
-        TextFormatter.alck(ItemText, StringTable.atpd(3149050), "")
+        TextFormatter.alck(ItemText, StringTable.GetString(3148917), "")
+        TextFormatter.alck(ItemText, StringTable.GetString(3149050), "")
 
         Remainder = ItemText
         ' Only Remainder gets this replacement. ItemText keeps the original token for the last
         ' list.
-        TextFormatter.alck(Remainder, StringTable.atpd(3148913), StringTable.atpd(3148915))
+        TextFormatter.alck(Remainder, StringTable.GetString(3148913), StringTable.GetString(3148915))
         ExtraCount = DelimitedTextParser.anuw(Remainder, ExtraParts)
         ReDim Preserve Items.atdd(I + ExtraCount)
         For J = 1 To ExtraCount

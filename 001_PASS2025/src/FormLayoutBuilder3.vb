@@ -17,7 +17,7 @@ Module FormLayoutBuilder3
         Select Case selector - ConstantHashValue(2713)
             Case 0
                 ' Every case sets the same help name.
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 Dim buttonHeight As Integer
                 Dim keyCommand, rangeCommand, groupCommand, secondCommand, groupText As String
                 Dim firstWidth, leftEdge, column1, column2, column3, column4, column5, row, nextRow As Integer
@@ -28,32 +28,32 @@ Module FormLayoutBuilder3
                 buttonHeight = ConstantHashValue(137)
                 ' The third argument is True whenever the table value is nonzero.
                 panel.SetPageVisibility(ConstantHashValue(218), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                keyCommand = panel.anuq(atpd(901776), "")
-                rangeCommand = panel.anuq(atpd(926198), "")
+                keyCommand = panel.anuq(GetString(901776), "")
+                rangeCommand = panel.anuq(GetString(926198), "")
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.anuq(rangeCommand, ""), ConstantHashValue(116))
-                items(ConstantHashValue(279)) = panel.FormatPlain(atpd(926246))
-                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2716))
-                items(ConstantHashValue(251)) = panel.FormatPlain(atpd(926282))
-                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), atpd(926386), atpd(926365), ConstantHashValue(1956), ConstantHashValue(2717))
-                items(ConstantHashValue(273)) = panel.FormatPlain(atpd(949906))
+                items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
+                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2716))
+                items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
+                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), GetString(926386), GetString(926365), ConstantHashValue(1956), ConstantHashValue(2717))
+                items(ConstantHashValue(273)) = panel.FormatPlain(GetString(949906))
                 ' Elements of parts that are never assigned stay Nothing, and String.Concat treats
                 ' them as empty strings.
                 Dim parts As String() = New String(ConstantHashValue(6) - 1) {}
-                parts(ConstantHashValue(0)) = atpd(949890)
+                parts(ConstantHashValue(0)) = GetString(949890)
                 parts(ConstantHashValue(1)) = keyCommand
-                parts(ConstantHashValue(2)) = atpd(950012)
+                parts(ConstantHashValue(2)) = GetString(950012)
                 parts(ConstantHashValue(12)) = keyCommand
-                parts(ConstantHashValue(7)) = atpd(950001)
+                parts(ConstantHashValue(7)) = GetString(950001)
                 parts(ConstantHashValue(15)) = keyCommand
-                parts(ConstantHashValue(8)) = atpd(950006)
+                parts(ConstantHashValue(8)) = GetString(950006)
                 ' keyCommand is inserted three times. A change to how keyCommand is built changes
                 ' all three places in the group command.
                 groupCommand = String.Concat(parts)
-                items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(949980), ConstantHashValue(0), ConstantHashValue(2718), ConstantHashValue(2719), "", buttonHeight)
-                items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(949980), ConstantHashValue(0), ConstantHashValue(2720), ConstantHashValue(2721), groupCommand, buttonHeight)
-                items(ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(941180), atpd(941155), ConstantHashValue(274), ConstantHashValue(2722))
-                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(41), Enums._RangeType), atpd(941137), atpd(966045), ConstantHashValue(274), ConstantHashValue(473))
-                items(ConstantHashValue(287)) = panel.FormatPlain(atpd(966037))
+                items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(949980), ConstantHashValue(0), ConstantHashValue(2718), ConstantHashValue(2719), "", buttonHeight)
+                items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(949980), ConstantHashValue(0), ConstantHashValue(2720), ConstantHashValue(2721), groupCommand, buttonHeight)
+                items(ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(941180), GetString(941155), ConstantHashValue(274), ConstantHashValue(2722))
+                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(41), Enums._RangeType), GetString(941137), GetString(966045), ConstantHashValue(274), ConstantHashValue(473))
+                items(ConstantHashValue(287)) = panel.FormatPlain(GetString(966037))
                 firstWidth = ConstantHashValue(147)
                 leftEdge = ConstantHashValue(0)
                 ' The columns step right from leftEdge. Column 2 sits one step minus a pull-back
@@ -65,21 +65,21 @@ Module FormLayoutBuilder3
                 column3 = column2 + ConstantHashValue(17)
                 column4 = column3 + ConstantHashValue(17)
                 column5 = column4 + ConstantHashValue(17)
-                items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(atpd(966133), leftEdge)
+                items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(GetString(966133), leftEdge)
                 ' anqo and anqn bracket the header labels of each header row. Keep every anqo
                 ' matched by an anqn before the next left-edge label.
                 panel.anqo()
-                items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(atpd(966451), column1)
-                items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(atpd(966445), column2)
-                items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(atpd(966445), column3)
-                items(ConstantHashValue(278)) = panel.BuildLabelSizedSimple(atpd(966445), column4)
+                items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(GetString(966451), column1)
+                items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
+                items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
+                items(ConstantHashValue(278)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
                 panel.anqn()
-                items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(atpd(966526), leftEdge)
+                items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
                 panel.anqo()
-                items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(atpd(966515), column1)
-                items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(atpd(966501), column2)
-                items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(atpd(963672), column3)
-                items(ConstantHashValue(299)) = panel.BuildLabelSizedSimple(atpd(957323), column4)
+                items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
+                items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
+                items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(963672), column3)
+                items(ConstantHashValue(299)) = panel.BuildLabelSizedSimple(GetString(957323), column4)
                 panel.anqn()
                 ' Do ... Loop While tests after the body, so at least one row is built even if the
                 ' bound were below the start.
@@ -90,19 +90,19 @@ Module FormLayoutBuilder3
                 Loop While row <= ConstantHashValue(15)
                 ' The group label sits between the two row runs. Moving it ahead of the first loop
                 ' changes its position relative to the rows.
-                Dim firstCommand As String = panel.anuq(atpd(955545), "")
-                secondCommand = panel.anuq(atpd(955634), "")
+                Dim firstCommand As String = panel.anuq(GetString(955545), "")
+                secondCommand = panel.anuq(GetString(955634), "")
                 groupText = firstCommand & secondCommand
-                items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(atpd(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
+                items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
                 nextRow = ConstantHashValue(8)
                 Do
                     BuildRowSetA(nextRow, items, column1, column2, column3, column4, column5, panel)
                     nextRow = nextRow + ConstantHashValue(1)
                 Loop While nextRow <= ConstantHashValue(67)
                 panel.anqi(ConstantHashValue(303), ConstantHashValue(206))
-                items(ConstantHashValue(304)) = panel.FormatPlain(atpd(955994))
-                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
-                items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(atpd(956398), ConstantHashValue(1), ConstantHashValue(305))
+                items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
+                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
+                items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.anqo()
                 items(ConstantHashValue(16)) = panel.ansk()
@@ -120,32 +120,32 @@ Module FormLayoutBuilder3
                 ' These margins apply to the title cells that follow. The second SetMargins
                 ' further down resets them before the footers.
                 panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
-                items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(107)) = panel.MakeTitle(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(4)) = panel.MakeTitle(atpd(954590), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(120)) = panel.MakeTitle(atpd(968417), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(22)) = panel.MakeTitle(atpd(968622), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(110)) = panel.MakeTitle(atpd(968589), ConstantHashValue(1), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(307)) = panel.FormatPlain(atpd(968676))
-                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968660), atpd(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(107)) = panel.MakeTitle(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(4)) = panel.MakeTitle(GetString(954590), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(120)) = panel.MakeTitle(GetString(968417), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(22)) = panel.MakeTitle(GetString(968622), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(110)) = panel.MakeTitle(GetString(968589), ConstantHashValue(1), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(307)) = panel.FormatPlain(GetString(968676))
+                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968660), GetString(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 ' LayoutPanel takes the titles and the plain entry above. The page settings that
                 ' follow apply to the footer block built after it.
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2723), items, panel, ConstantHashValue(85))
                 panel.anqi(ConstantHashValue(173), ConstantHashValue(85))
                 items(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(338), ConstantHashValue(206))
-                items(ConstantHashValue(41)) = panel.MakeFooter(atpd(995002), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(112)) = panel.MakeFooter(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(113)) = panel.MakeFooter(atpd(994982), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                items(ConstantHashValue(41)) = panel.MakeFooter(GetString(995002), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(112)) = panel.MakeFooter(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(113)) = panel.MakeFooter(GetString(994982), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                 ' The margin change before the buttons separates their spacing from the footers
                 ' above.
                 panel.SetMargins(ConstantHashValue(233), ConstantHashValue(191))
-                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(986311), atpd(986413), ConstantHashValue(2724), ConstantHashValue(223))
-                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(926225), atpd(987509), ConstantHashValue(2493), ConstantHashValue(223))
-                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(987578), atpd(987561), ConstantHashValue(2725), ConstantHashValue(223))
-                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1009993), atpd(1013278), ConstantHashValue(2726), ConstantHashValue(223))
-                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(941137), atpd(1004526), ConstantHashValue(2727), ConstantHashValue(223))
+                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(986311), GetString(986413), ConstantHashValue(2724), ConstantHashValue(223))
+                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(926225), GetString(987509), ConstantHashValue(2493), ConstantHashValue(223))
+                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(987578), GetString(987561), ConstantHashValue(2725), ConstantHashValue(223))
+                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1009993), GetString(1013278), ConstantHashValue(2726), ConstantHashValue(223))
+                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(941137), GetString(1004526), ConstantHashValue(2727), ConstantHashValue(223))
                 Return
 
             ' Case 2 repeats case 0 with other key strings, range types, column steps and label
@@ -155,33 +155,33 @@ Module FormLayoutBuilder3
                 Dim buttonHeight As Integer
                 Dim keyCommand, rangeCommand, groupCommand, secondCommand, groupText As String
                 Dim firstWidth, leftEdge, column1, column2, column3, column4, column5, row, nextRow As Integer
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 lastIndex = ConstantHashValue(264)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 buttonHeight = ConstantHashValue(137)
                 panel.SetPageVisibility(ConstantHashValue(218), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                keyCommand = panel.anuq(atpd(1027844), "")
-                rangeCommand = panel.anuq(atpd(1026146), "")
+                keyCommand = panel.anuq(GetString(1027844), "")
+                rangeCommand = panel.anuq(GetString(1026146), "")
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.anuq(rangeCommand, ""), ConstantHashValue(116))
-                items(ConstantHashValue(279)) = panel.FormatPlain(atpd(926246))
-                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2728))
-                items(ConstantHashValue(251)) = panel.FormatPlain(atpd(926282))
-                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(158), Enums._RangeType), atpd(926386), atpd(1026223), ConstantHashValue(1956), ConstantHashValue(508))
-                items(ConstantHashValue(273)) = panel.FormatPlain(atpd(949906))
+                items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
+                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2728))
+                items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
+                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(158), Enums._RangeType), GetString(926386), GetString(1026223), ConstantHashValue(1956), ConstantHashValue(508))
+                items(ConstantHashValue(273)) = panel.FormatPlain(GetString(949906))
                 Dim parts As String() = New String(ConstantHashValue(6) - 1) {}
-                parts(ConstantHashValue(0)) = atpd(949890)
+                parts(ConstantHashValue(0)) = GetString(949890)
                 parts(ConstantHashValue(1)) = keyCommand
-                parts(ConstantHashValue(2)) = atpd(950012)
+                parts(ConstantHashValue(2)) = GetString(950012)
                 parts(ConstantHashValue(12)) = keyCommand
-                parts(ConstantHashValue(7)) = atpd(950001)
+                parts(ConstantHashValue(7)) = GetString(950001)
                 parts(ConstantHashValue(15)) = keyCommand
-                parts(ConstantHashValue(8)) = atpd(950006)
+                parts(ConstantHashValue(8)) = GetString(950006)
                 groupCommand = String.Concat(parts)
-                items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(949980), ConstantHashValue(0), ConstantHashValue(2718), ConstantHashValue(2719), "", buttonHeight)
-                items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(949980), ConstantHashValue(0), ConstantHashValue(2720), ConstantHashValue(2721), groupCommand, buttonHeight)
-                items(ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(941180), atpd(941155), ConstantHashValue(274), ConstantHashValue(2722))
-                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(41), Enums._RangeType), atpd(941137), atpd(966045), ConstantHashValue(274), ConstantHashValue(473))
-                items(ConstantHashValue(287)) = panel.FormatPlain(atpd(966037))
+                items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(949980), ConstantHashValue(0), ConstantHashValue(2718), ConstantHashValue(2719), "", buttonHeight)
+                items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(949980), ConstantHashValue(0), ConstantHashValue(2720), ConstantHashValue(2721), groupCommand, buttonHeight)
+                items(ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(941180), GetString(941155), ConstantHashValue(274), ConstantHashValue(2722))
+                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(41), Enums._RangeType), GetString(941137), GetString(966045), ConstantHashValue(274), ConstantHashValue(473))
+                items(ConstantHashValue(287)) = panel.FormatPlain(GetString(966037))
                 firstWidth = ConstantHashValue(147)
                 leftEdge = ConstantHashValue(0)
                 column1 = leftEdge + firstWidth + ConstantHashValue(147)
@@ -191,19 +191,19 @@ Module FormLayoutBuilder3
                 column3 = column2 + ConstantHashValue(80)
                 column4 = column3 + ConstantHashValue(80)
                 column5 = column4 + ConstantHashValue(80)
-                items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(atpd(966133), leftEdge)
+                items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(GetString(966133), leftEdge)
                 panel.anqo()
-                items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(atpd(966451), column1)
-                items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(atpd(966445), column2)
-                items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(atpd(966445), column3)
-                items(ConstantHashValue(294)) = panel.BuildLabelSizedSimple(atpd(966445), column4)
+                items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(GetString(966451), column1)
+                items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
+                items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
+                items(ConstantHashValue(294)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
                 panel.anqn()
-                items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(atpd(966526), leftEdge)
+                items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
                 panel.anqo()
-                items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(atpd(966515), column1)
-                items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(atpd(966501), column2)
-                items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(atpd(1026912), column3)
-                items(ConstantHashValue(180)) = panel.BuildLabelSizedSimple(atpd(957323), column4)
+                items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
+                items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
+                items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(1026912), column3)
+                items(ConstantHashValue(180)) = panel.BuildLabelSizedSimple(GetString(957323), column4)
                 panel.anqn()
                 row = ConstantHashValue(1)
                 Do
@@ -212,19 +212,19 @@ Module FormLayoutBuilder3
                     BuildRowSetB(row, items, column1, column2, column3, column4, column5, panel)
                     row = row + ConstantHashValue(1)
                 Loop While row <= ConstantHashValue(15)
-                Dim firstCommand As String = panel.anuq(atpd(955545), "")
-                secondCommand = panel.anuq(atpd(955634), "")
+                Dim firstCommand As String = panel.anuq(GetString(955545), "")
+                secondCommand = panel.anuq(GetString(955634), "")
                 groupText = firstCommand & secondCommand
-                items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(atpd(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
+                items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
                 nextRow = ConstantHashValue(8)
                 Do
                     BuildRowSetB(nextRow, items, column1, column2, column3, column4, column5, panel)
                     nextRow = nextRow + ConstantHashValue(1)
                 Loop While nextRow <= ConstantHashValue(67)
                 panel.anqi(ConstantHashValue(303), ConstantHashValue(206))
-                items(ConstantHashValue(304)) = panel.FormatPlain(atpd(955994))
-                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
-                items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(atpd(956398), ConstantHashValue(1), ConstantHashValue(305))
+                items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
+                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
+                items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.anqo()
                 items(ConstantHashValue(16)) = panel.ansk()
@@ -238,56 +238,56 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(27)) = panel.BuildLabelB()
                 items(ConstantHashValue(136)) = panel.TextHeadingC()
                 panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
-                items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(107)) = panel.MakeTitle(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(4)) = panel.MakeTitle(atpd(954590), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1026964), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(22)) = panel.MakeTitle(atpd(1034232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(110)) = panel.MakeTitle(atpd(968589), ConstantHashValue(1), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(307)) = panel.FormatPlain(atpd(968676))
-                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968660), atpd(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(107)) = panel.MakeTitle(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(4)) = panel.MakeTitle(GetString(954590), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1026964), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(22)) = panel.MakeTitle(GetString(1034232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(110)) = panel.MakeTitle(GetString(968589), ConstantHashValue(1), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(307)) = panel.FormatPlain(GetString(968676))
+                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968660), GetString(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2723), items, panel, ConstantHashValue(85))
                 panel.anqi(ConstantHashValue(173), ConstantHashValue(85))
                 items(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(338), ConstantHashValue(206))
-                items(ConstantHashValue(41)) = panel.MakeFooter(atpd(995002), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(112)) = panel.MakeFooter(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(113)) = panel.MakeFooter(atpd(994982), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                items(ConstantHashValue(41)) = panel.MakeFooter(GetString(995002), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(112)) = panel.MakeFooter(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(113)) = panel.MakeFooter(GetString(994982), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                 panel.SetMargins(ConstantHashValue(233), ConstantHashValue(191))
-                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(986311), atpd(1032863), ConstantHashValue(2729), ConstantHashValue(223))
-                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(926225), atpd(987509), ConstantHashValue(2493), ConstantHashValue(223))
-                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(987578), atpd(987561), ConstantHashValue(2730), ConstantHashValue(223))
-                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1009993), atpd(1013278), ConstantHashValue(2726), ConstantHashValue(223))
-                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(941137), atpd(1004526), ConstantHashValue(2727), ConstantHashValue(223))
+                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(986311), GetString(1032863), ConstantHashValue(2729), ConstantHashValue(223))
+                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(926225), GetString(987509), ConstantHashValue(2493), ConstantHashValue(223))
+                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(987578), GetString(987561), ConstantHashValue(2730), ConstantHashValue(223))
+                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1009993), GetString(1013278), ConstantHashValue(2726), ConstantHashValue(223))
+                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(941137), GetString(1004526), ConstantHashValue(2727), ConstantHashValue(223))
                 Return
 
             ' Case 3 has no per-row table. It sets the page with anqf instead of SetPageVisibility
             ' and splits the page into groups with two SavePage calls.
             Case 3
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 lastIndex = ConstantHashValue(158)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 ' The trailing argument is True whenever the table value is nonzero.
                 panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(atpd(1040112), ""), ConstantHashValue(245))
-                items(ConstantHashValue(279)) = panel.FormatPlain(atpd(926246))
-                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2728))
-                items(ConstantHashValue(251)) = panel.FormatPlain(atpd(926282))
-                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(158), Enums._RangeType), atpd(926386), atpd(1026223), ConstantHashValue(1956), ConstantHashValue(508))
-                items(ConstantHashValue(36)) = panel.FormatPlain(atpd(1040196))
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(GetString(1040112), ""), ConstantHashValue(245))
+                items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
+                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2728))
+                items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
+                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(158), Enums._RangeType), GetString(926386), GetString(1026223), ConstantHashValue(1956), ConstantHashValue(508))
+                items(ConstantHashValue(36)) = panel.FormatPlain(GetString(1040196))
                 items(ConstantHashValue(10)) = panel.BuildToolButtonBasic(CType(ConstantHashValue(8), Enums._ToolButton))
-                items(ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), atpd(1040320), atpd(1038376), ConstantHashValue(178), ConstantHashValue(2733))
-                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), atpd(1038425), atpd(1038403), ConstantHashValue(181), ConstantHashValue(513))
-                items(ConstantHashValue(19)) = panel.FormatRaw(atpd(1038479))
-                items(ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantHashValue(360), Enums._RangeType), atpd(1038673), atpd(1038735), ConstantHashValue(181), ConstantHashValue(514))
-                items(ConstantHashValue(190)) = panel.FormatPlain(atpd(1038852))
+                items(ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), GetString(1040320), GetString(1038376), ConstantHashValue(178), ConstantHashValue(2733))
+                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), GetString(1038425), GetString(1038403), ConstantHashValue(181), ConstantHashValue(513))
+                items(ConstantHashValue(19)) = panel.FormatRaw(GetString(1038479))
+                items(ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantHashValue(360), Enums._RangeType), GetString(1038673), GetString(1038735), ConstantHashValue(181), ConstantHashValue(514))
+                items(ConstantHashValue(190)) = panel.FormatPlain(GetString(1038852))
                 items(ConstantHashValue(191)) = panel.BuildToolButtonBasic(CType(ConstantHashValue(8), Enums._ToolButton))
-                items(ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantHashValue(19), Enums._RangeType), atpd(1039300), atpd(1062182), ConstantHashValue(194), ConstantHashValue(515))
-                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), atpd(1062172), atpd(1062248), ConstantHashValue(187), ConstantHashValue(516))
+                items(ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantHashValue(19), Enums._RangeType), GetString(1039300), GetString(1062182), ConstantHashValue(194), ConstantHashValue(515))
+                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(516))
                 panel.anqi(ConstantHashValue(206), ConstantHashValue(206))
-                items(ConstantHashValue(28)) = panel.FormatPlain(atpd(955994))
-                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
+                items(ConstantHashValue(28)) = panel.FormatPlain(GetString(955994))
+                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.anqo()
                 items(ConstantHashValue(16)) = panel.ansk()
@@ -299,15 +299,15 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(158)) = panel.FormatDefault()
                 items(ConstantHashValue(27)) = panel.BuildLabelB()
                 items(ConstantHashValue(105)) = panel.TextHeadingC()
-                items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(147)) = panel.MakeTitle(atpd(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(98)) = panel.MakeTitle(atpd(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(109)) = panel.MakeTitle(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(110)) = panel.MakeTitle(atpd(1062286), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(213)) = panel.MakeTitle(atpd(1062360), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(215)) = panel.FormatPlain(atpd(968676))
-                items(ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968653), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(147)) = panel.MakeTitle(GetString(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(98)) = panel.MakeTitle(GetString(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(109)) = panel.MakeTitle(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(110)) = panel.MakeTitle(GetString(1062286), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(213)) = panel.MakeTitle(GetString(1062360), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(215)) = panel.FormatPlain(GetString(968676))
+                items(ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968653), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2734), items, panel, ConstantHashValue(85))
                 panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
                 items(ConstantHashValue(64)) = panel.TextHeadingE()
@@ -316,50 +316,50 @@ Module FormLayoutBuilder3
                 ' that follows it.
                 panel.SavePage()
                 panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
-                items(ConstantHashValue(21)) = panel.MakeFooter(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(41)) = panel.MakeFooter(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(111)) = panel.MakeFooter(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(118)) = panel.MakeFooter(atpd(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(45)) = panel.MakeFooter(atpd(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(108)) = panel.MakeFooter(atpd(1062286), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(114)) = panel.MakeFooter(atpd(1062553), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                items(ConstantHashValue(21)) = panel.MakeFooter(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(41)) = panel.MakeFooter(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(111)) = panel.MakeFooter(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(118)) = panel.MakeFooter(GetString(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(45)) = panel.MakeFooter(GetString(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(108)) = panel.MakeFooter(GetString(1062286), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(114)) = panel.MakeFooter(GetString(1062553), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                 panel.SavePage()
                 panel.SetMargins(ConstantHashValue(173), ConstantHashValue(85))
-                items(ConstantHashValue(85)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(986311), atpd(1032863), ConstantHashValue(2729), ConstantHashValue(223))
-                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(926225), atpd(987509), ConstantHashValue(2493), ConstantHashValue(223))
-                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(954435), atpd(987561), ConstantHashValue(2730), ConstantHashValue(223))
-                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062320), atpd(1062826), ConstantHashValue(2735), ConstantHashValue(223))
-                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062318), atpd(1061282), ConstantHashValue(2736), ConstantHashValue(223))
-                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062281), atpd(1061339), ConstantHashValue(1102), ConstantHashValue(223))
-                items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062286), atpd(1061390), ConstantHashValue(874), ConstantHashValue(223))
-                items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062360), atpd(1062553), ConstantHashValue(859), ConstantHashValue(223))
+                items(ConstantHashValue(85)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(986311), GetString(1032863), ConstantHashValue(2729), ConstantHashValue(223))
+                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(926225), GetString(987509), ConstantHashValue(2493), ConstantHashValue(223))
+                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(954435), GetString(987561), ConstantHashValue(2730), ConstantHashValue(223))
+                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062320), GetString(1062826), ConstantHashValue(2735), ConstantHashValue(223))
+                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062318), GetString(1061282), ConstantHashValue(2736), ConstantHashValue(223))
+                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062281), GetString(1061339), ConstantHashValue(1102), ConstantHashValue(223))
+                items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062286), GetString(1061390), ConstantHashValue(874), ConstantHashValue(223))
+                items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062360), GetString(1062553), ConstantHashValue(859), ConstantHashValue(223))
                 Return
 
             ' Case 4 repeats case 3 with a different range type and text in slot 2, its own title
             ' and footer texts and its own LayoutPanel constant. Structural edits belong in both.
             Case 4
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 lastIndex = ConstantHashValue(158)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(atpd(1040112), ""), ConstantHashValue(245))
-                items(ConstantHashValue(279)) = panel.FormatPlain(atpd(926246))
-                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2737))
-                items(ConstantHashValue(251)) = panel.FormatPlain(atpd(926282))
-                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), atpd(926386), atpd(926365), ConstantHashValue(1956), ConstantHashValue(2717))
-                items(ConstantHashValue(36)) = panel.FormatPlain(atpd(1040196))
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(GetString(1040112), ""), ConstantHashValue(245))
+                items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
+                items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2737))
+                items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
+                items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), GetString(926386), GetString(926365), ConstantHashValue(1956), ConstantHashValue(2717))
+                items(ConstantHashValue(36)) = panel.FormatPlain(GetString(1040196))
                 items(ConstantHashValue(10)) = panel.BuildToolButtonBasic(CType(ConstantHashValue(8), Enums._ToolButton))
-                items(ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), atpd(1040320), atpd(1038376), ConstantHashValue(178), ConstantHashValue(2733))
-                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), atpd(1038425), atpd(1038403), ConstantHashValue(181), ConstantHashValue(513))
-                items(ConstantHashValue(19)) = panel.FormatRaw(atpd(1038479))
-                items(ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantHashValue(360), Enums._RangeType), atpd(1038673), atpd(1038735), ConstantHashValue(181), ConstantHashValue(514))
-                items(ConstantHashValue(190)) = panel.FormatPlain(atpd(1038852))
-                items(ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), atpd(1051700), atpd(1051726), ConstantHashValue(194), ConstantHashValue(517))
-                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), atpd(1062172), atpd(1062248), ConstantHashValue(187), ConstantHashValue(516))
+                items(ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), GetString(1040320), GetString(1038376), ConstantHashValue(178), ConstantHashValue(2733))
+                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(177), Enums._RangeType), GetString(1038425), GetString(1038403), ConstantHashValue(181), ConstantHashValue(513))
+                items(ConstantHashValue(19)) = panel.FormatRaw(GetString(1038479))
+                items(ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantHashValue(360), Enums._RangeType), GetString(1038673), GetString(1038735), ConstantHashValue(181), ConstantHashValue(514))
+                items(ConstantHashValue(190)) = panel.FormatPlain(GetString(1038852))
+                items(ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), GetString(1051700), GetString(1051726), ConstantHashValue(194), ConstantHashValue(517))
+                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(516))
                 panel.anqi(ConstantHashValue(206), ConstantHashValue(206))
-                items(ConstantHashValue(28)) = panel.FormatPlain(atpd(955994))
-                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
+                items(ConstantHashValue(28)) = panel.FormatPlain(GetString(955994))
+                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.anqo()
                 items(ConstantHashValue(16)) = panel.ansk()
@@ -371,38 +371,38 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(158)) = panel.FormatDefault()
                 items(ConstantHashValue(27)) = panel.BuildLabelB()
                 items(ConstantHashValue(105)) = panel.TextHeadingC()
-                items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(147)) = panel.MakeTitle(atpd(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(98)) = panel.MakeTitle(atpd(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(109)) = panel.MakeTitle(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(110)) = panel.MakeTitle(atpd(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(213)) = panel.MakeTitle(atpd(1062360), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(215)) = panel.FormatPlain(atpd(968676))
-                items(ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968653), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(147)) = panel.MakeTitle(GetString(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(98)) = panel.MakeTitle(GetString(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(109)) = panel.MakeTitle(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(110)) = panel.MakeTitle(GetString(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(213)) = panel.MakeTitle(GetString(1062360), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(215)) = panel.FormatPlain(GetString(968676))
+                items(ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968653), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2738), items, panel, ConstantHashValue(85))
                 panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
                 items(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
-                items(ConstantHashValue(21)) = panel.MakeFooter(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(41)) = panel.MakeFooter(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(111)) = panel.MakeFooter(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(118)) = panel.MakeFooter(atpd(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(45)) = panel.MakeFooter(atpd(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(108)) = panel.MakeFooter(atpd(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(114)) = panel.MakeFooter(atpd(1062553), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                items(ConstantHashValue(21)) = panel.MakeFooter(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(41)) = panel.MakeFooter(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(111)) = panel.MakeFooter(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(118)) = panel.MakeFooter(GetString(1062320), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(45)) = panel.MakeFooter(GetString(1062318), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(108)) = panel.MakeFooter(GetString(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(114)) = panel.MakeFooter(GetString(1062553), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                 panel.SavePage()
                 panel.SetMargins(ConstantHashValue(173), ConstantHashValue(85))
-                items(ConstantHashValue(85)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(986311), atpd(1056184), ConstantHashValue(1464), ConstantHashValue(223))
-                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(926225), atpd(987509), ConstantHashValue(2493), ConstantHashValue(223))
-                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(954435), atpd(987561), ConstantHashValue(2730), ConstantHashValue(223))
-                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062320), atpd(1062826), ConstantHashValue(2735), ConstantHashValue(223))
-                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062318), atpd(1061282), ConstantHashValue(2736), ConstantHashValue(223))
-                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062281), atpd(1061339), ConstantHashValue(1102), ConstantHashValue(223))
-                items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1052021), atpd(1056745), ConstantHashValue(2739), ConstantHashValue(223))
-                items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062360), atpd(1062553), ConstantHashValue(859), ConstantHashValue(223))
+                items(ConstantHashValue(85)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(986311), GetString(1056184), ConstantHashValue(1464), ConstantHashValue(223))
+                items(ConstantHashValue(56)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(926225), GetString(987509), ConstantHashValue(2493), ConstantHashValue(223))
+                items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(954435), GetString(987561), ConstantHashValue(2730), ConstantHashValue(223))
+                items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062320), GetString(1062826), ConstantHashValue(2735), ConstantHashValue(223))
+                items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062318), GetString(1061282), ConstantHashValue(2736), ConstantHashValue(223))
+                items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062281), GetString(1061339), ConstantHashValue(1102), ConstantHashValue(223))
+                items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1052021), GetString(1056745), ConstantHashValue(2739), ConstantHashValue(223))
+                items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062360), GetString(1062553), ConstantHashValue(859), ConstantHashValue(223))
                 Return
 
             ' Case 5 runs as a chain of numbered steps. At StepA, stateA is XORed with the key and
@@ -420,7 +420,7 @@ Module FormLayoutBuilder3
                 Dim optionText, optionCommand, rowPrefix, keyPrefix As String
                 Dim frameWidth, labelWidth, buttonOffset, rangeOffset, firstRow, nextRow As Integer
                 Dim stateA As Integer
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 ' The jump goes past the step code to ResetA, which sets the starting state. The
                 ' first step to run is the one the table value XORs into.
                 GoTo ResetA
@@ -440,28 +440,28 @@ StepA:
                         stateA = 29
                         GoTo StepA
                     Case 172
-                        items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(966526), cluster.L0)
+                        items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966526), cluster.L0)
                         panel.anqo()
-                        items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(966515), cluster.L1)
-                        items(cluster.iRh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1056715), cluster.L3)
+                        items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966515), cluster.L1)
+                        items(cluster.iRh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1056715), cluster.L3)
                         stateA = 1
                         GoTo StepA
                     Case 173
                         ' This step reads mhHeadList and mhText from step 180 and buttonOffset and
                         ' rangeOffset from step 187, so both of those must run earlier.
-                        mhCommand = panel.anuq(mhHeadList & atpd(1054856) & mhText, "")
-                        items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
+                        mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
+                        items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), atpd(1055683), atpd(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateA = 10
                         GoTo StepA
                     Case 174
-                        items(ConstantHashValue(356)) = panel.FormatRaw(atpd(1053857))
+                        items(ConstantHashValue(356)) = panel.FormatRaw(GetString(1053857))
                         ' rowHeadList and keyCombined come from step 175, and zoomText built here
                         ' is read by step 186.
-                        rowPrefix = atpd(1053844) & rowHeadList
-                        keyPrefix = atpd(1053844) & keyCombined
-                        zoomText = keyCombined & rowHeadList & atpd(1054022) & panel.anuq(rowPrefix & atpd(1054085) & keyPrefix, "")
+                        rowPrefix = GetString(1053844) & rowHeadList
+                        keyPrefix = GetString(1053844) & keyCombined
+                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(rowPrefix & GetString(1054085) & keyPrefix, "")
                         stateA = 8
                         GoTo StepA
                     Case 175
@@ -474,33 +474,33 @@ StepA:
                         frameWidth = ConstantHashValue(1105)
                         ' The trailing argument is True whenever the table value is nonzero.
                         panel.anqf(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
-                        baseText = atpd(1054202)
+                        baseText = GetString(1054202)
                         stateA = 0
                         GoTo StepA
                     Case 176
                         ' chLabelList, chHeadList and chPrefix come from step 184. chCommand built
                         ' here is read by step 183.
-                        chText = atpd(1054216) & chLabelList
-                        chCommand = panel.anuq(chHeadList & atpd(1054856) & chText, "")
+                        chText = GetString(1054216) & chLabelList
+                        chCommand = panel.anuq(chHeadList & GetString(1054856) & chText, "")
                         ' chPrefix is empty in step 184, so this command is made only from the
                         ' head list and the fixed text.
-                        chLabelCommand = panel.anuq(chPrefix & chHeadList & atpd(1054388), "")
-                        items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(atpd(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
+                        chLabelCommand = panel.anuq(chPrefix & chHeadList & GetString(1054388), "")
+                        items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(GetString(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
                         stateA = 5
                         GoTo StepA
                     Case 177
                         ' This step reads phHeadList and phText from step 185 and the offsets from
                         ' step 187.
-                        phCommand = panel.anuq(phHeadList & atpd(1054856) & phText, "")
-                        items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1052855), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2745), phCommand, buttonOffset)
+                        phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
+                        items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1052855), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2745), phCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(92), Enums._RangeType), atpd(1052907), atpd(1051726), ConstantHashValue(194), ConstantHashValue(2746), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(92), Enums._RangeType), GetString(1052907), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2746), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateA = 12
                         GoTo StepA
                     Case 178
-                        optionText = atpd(1052947)
+                        optionText = GetString(1052947)
                         ' baseText comes from step 175. labelWidth set here is read by step 188.
-                        optionCommand = panel.anuq(baseText & atpd(1054085) & optionText, "")
+                        optionCommand = panel.anuq(baseText & GetString(1054085) & optionText, "")
                         items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2740), optionCommand, ConstantHashValue(309))
                         labelWidth = ConstantHashValue(765)
                         stateA = 14
@@ -509,24 +509,24 @@ StepA:
                         ' Header cells sit at each cluster base index plus a fixed offset.
                         ' Together with the second header row at another offset, they must not
                         ' overlap the row slots written by BuildClusterRow.
-                        items(cluster.iKh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053183), cluster.L3)
-                        items(cluster.iPh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053364), cluster.L2)
-                        items(cluster.iMh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053348), cluster.L4)
-                        items(cluster.iCh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053431), cluster.L5)
+                        items(cluster.iKh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053183), cluster.L3)
+                        items(cluster.iPh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053364), cluster.L2)
+                        items(cluster.iMh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053348), cluster.L4)
+                        items(cluster.iCh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053431), cluster.L5)
                         stateA = 13
                         GoTo StepA
                     Case 180
-                        items(ConstantHashValue(198)) = panel.FormatRaw(atpd(1053391))
+                        items(ConstantHashValue(198)) = panel.FormatRaw(GetString(1053391))
                         mhLabelList = BuildNumberList(ConstantHashValue(1), cluster.iMhLb)
                         mhHeadList = BuildNumberList(ConstantHashValue(67), cluster.iMh)
-                        mhText = atpd(1053487) & mhLabelList
+                        mhText = GetString(1053487) & mhLabelList
                         stateA = 31
                         GoTo StepA
                     Case 181
                         panel.anqo()
-                        items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(966451), cluster.L1)
-                        items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1053470), cluster.L3)
-                        items(cluster.iKh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1053560), cluster.L3)
+                        items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966451), cluster.L1)
+                        items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053470), cluster.L3)
+                        items(cluster.iKh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053560), cluster.L3)
                         ' This transition takes its literal from the constant table, so changing
                         ' that entry reroutes the chain.
                         stateA = ConstantHashValue(67)
@@ -534,24 +534,24 @@ StepA:
                     Case 182
                         Dim partList As String() = New String(ConstantHashValue(15) - 1) {}
                         partList(ConstantHashValue(0)) = partA
-                        partList(ConstantHashValue(1)) = atpd(1054085)
+                        partList(ConstantHashValue(1)) = GetString(1054085)
                         partList(ConstantHashValue(2)) = partB
-                        partList(ConstantHashValue(12)) = atpd(1054085)
+                        partList(ConstantHashValue(12)) = GetString(1054085)
                         partList(ConstantHashValue(7)) = partC
                         ' partA, partB and partC come from step 186. Unassigned elements of
                         ' partList add nothing, because String.Concat treats Nothing as empty.
-                        combinedText = keyCombined & rowHeadList & atpd(1054022) & panel.anuq(String.Concat(partList), "")
+                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(String.Concat(partList), "")
                         ' The button height adds C(160) to buttonOffset, which is 0 if step 187
                         ' has not run yet.
-                        items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
-                        items(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(1053603), atpd(966045), ConstantHashValue(274), ConstantHashValue(2742))
-                        items(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(1053574), atpd(1053886), ConstantHashValue(274), ConstantHashValue(2743))
+                        items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
+                        items(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053603), GetString(966045), ConstantHashValue(274), ConstantHashValue(2742))
+                        items(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053574), GetString(1053886), ConstantHashValue(274), ConstantHashValue(2743))
                         stateA = 6
                         GoTo StepA
                     Case 183
-                        items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
+                        items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), atpd(1076423), atpd(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         panel.anqn()
                         stateA = 11
                         GoTo StepA
@@ -563,24 +563,24 @@ StepA:
                         stateA = 2
                         GoTo StepA
                     Case 185
-                        items(ConstantHashValue(251)) = panel.FormatPlain(atpd(1076633))
+                        items(ConstantHashValue(251)) = panel.FormatPlain(GetString(1076633))
                         phLabelList = BuildNumberList(ConstantHashValue(1), cluster.iPhLb)
                         phHeadList = BuildNumberList(ConstantHashValue(67), cluster.iPh)
-                        phText = atpd(1076687) & phLabelList
+                        phText = GetString(1076687) & phLabelList
                         stateA = 3
                         GoTo StepA
                     Case 186
-                        items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053507), ConstantHashValue(0), ConstantHashValue(2686), ConstantHashValue(489), zoomText, buttonOffset + ConstantHashValue(265))
+                        items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2686), ConstantHashValue(489), zoomText, buttonOffset + ConstantHashValue(265))
                         ' These three parts are consumed only by step 182, which must follow this
                         ' step.
-                        partA = atpd(1074564) & rowHeadList & keyHeadList
-                        partB = atpd(1074676) & keyHeadList & keyCombined
-                        partC = atpd(1074652) & rowHeadList & keyLabelList
+                        partA = GetString(1074564) & rowHeadList & keyHeadList
+                        partB = GetString(1074676) & keyHeadList & keyCombined
+                        partC = GetString(1074652) & rowHeadList & keyLabelList
                         stateA = 4
                         GoTo StepA
                     Case 187
-                        items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), atpd(926386), atpd(926365), ConstantHashValue(1956), ConstantHashValue(2717))
-                        items(ConstantHashValue(273)) = panel.FormatPlain(atpd(949906))
+                        items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(173), Enums._RangeType), GetString(926386), GetString(926365), ConstantHashValue(1956), ConstantHashValue(2717))
+                        items(ConstantHashValue(273)) = panel.FormatPlain(GetString(949906))
                         ' buttonOffset and rangeOffset set here feed the buttons of steps 173,
                         ' 177, 182, 183 and 186. rangeOffset also needs frameWidth from step 175.
                         buttonOffset = ConstantHashValue(149)
@@ -589,24 +589,24 @@ StepA:
                         GoTo StepA
                     Case 188
                         ' labelWidth comes from step 178. Without it the width passed is 0.
-                        items(ConstantHashValue(164)) = panel.ants(atpd(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(166)) = panel.ants(atpd(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(279)) = panel.FormatPlain(atpd(1074936))
-                        items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2716))
+                        items(ConstantHashValue(164)) = panel.ants(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(166)) = panel.ants(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(279)) = panel.FormatPlain(GetString(1074936))
+                        items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2716))
                         stateA = 9
                         GoTo StepA
                     Case 189
-                        items(cluster.iPh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1074887), cluster.L2)
-                        items(cluster.iMh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1074971), cluster.L4)
-                        items(cluster.iCh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1074956), cluster.L5)
+                        items(cluster.iPh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074887), cluster.L2)
+                        items(cluster.iMh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074971), cluster.L4)
+                        items(cluster.iCh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074956), cluster.L5)
                         panel.anqn()
                         stateA = 30
                         GoTo StepA
                     Case 190
                         panel.anqn()
-                        items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), atpd(1062172), atpd(1062248), ConstantHashValue(187), ConstantHashValue(2747))
-                        items(ConstantHashValue(272)) = panel.FormatPlain(atpd(1075110))
-                        items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(966133), cluster.L0)
+                        items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(2747))
+                        items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1075110))
+                        items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966133), cluster.L0)
                         stateA = 7
                         GoTo StepA
                     Case 191
@@ -634,20 +634,20 @@ StepA:
                         listParts(ConstantHashValue(12)) = khList
                         listParts(ConstantHashValue(7)) = mhList
                         listParts(ConstantHashValue(15)) = chList
-                        listParts(ConstantHashValue(8)) = atpd(1073192)
+                        listParts(ConstantHashValue(8)) = GetString(1073192)
                         ' listParts elements left Nothing are skipped by String.Concat. The result
                         ' is passed through anuq before it becomes the label command.
                         listCommand = panel.anuq(String.Concat(listParts), "")
-                        items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(atpd(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
+                        items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
                         nextRow = ConstantHashValue(8)
                         Do
                             BuildClusterRow(nextRow, items, cluster, panel)
                             nextRow = nextRow + ConstantHashValue(1)
                         Loop While nextRow <= ConstantHashValue(67)
                         panel.anqi(ConstantHashValue(303), ConstantHashValue(206))
-                        items(ConstantHashValue(304)) = panel.FormatPlain(atpd(955994))
-                        items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
-                        items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(atpd(956398), ConstantHashValue(1), ConstantHashValue(305))
+                        items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
+                        items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
+                        items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                         panel.anqo()
                         items(ConstantHashValue(16)) = panel.ansk()
@@ -662,39 +662,39 @@ StepA:
                         panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
                         ' Titles and layout below belong to the group after this SavePage.
                         panel.SavePage()
-                        items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(20)) = panel.MakeTitle(atpd(1073725), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(644)) = panel.MakeTitle(atpd(1078841), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(4)) = panel.MakeTitle(atpd(1078833), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(9)) = panel.MakeTitle(atpd(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(109)) = panel.MakeTitle(atpd(1078802), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(22)) = panel.MakeTitle(atpd(1078799), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(107)) = panel.MakeTitle(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(110)) = panel.MakeTitle(atpd(1068343), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(395)) = panel.FormatPlain(atpd(968676))
-                        items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968660), atpd(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                        items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(20)) = panel.MakeTitle(GetString(1073725), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(644)) = panel.MakeTitle(GetString(1078841), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(4)) = panel.MakeTitle(GetString(1078833), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(9)) = panel.MakeTitle(GetString(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(109)) = panel.MakeTitle(GetString(1078802), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(22)) = panel.MakeTitle(GetString(1078799), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(107)) = panel.MakeTitle(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(110)) = panel.MakeTitle(GetString(1068343), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(395)) = panel.FormatPlain(GetString(968676))
+                        items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968660), GetString(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                         PanelLayoutHelper.LayoutPanel(ConstantHashValue(2748), items, panel, ConstantHashValue(85))
                         panel.anqi(ConstantHashValue(173), ConstantHashValue(85))
                         items(ConstantHashValue(64)) = panel.TextHeadingE()
                         panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
-                        items(ConstantHashValue(112)) = panel.MakeFooter(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(41)) = panel.MakeFooter(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(10)) = panel.MakeFooter(atpd(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(113)) = panel.MakeFooter(atpd(1067275), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(114)) = panel.MakeFooter(atpd(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(119)) = panel.MakeFooter(atpd(1067630), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                        items(ConstantHashValue(112)) = panel.MakeFooter(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(41)) = panel.MakeFooter(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(10)) = panel.MakeFooter(GetString(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(113)) = panel.MakeFooter(GetString(1067275), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(114)) = panel.MakeFooter(GetString(1052021), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(119)) = panel.MakeFooter(GetString(1067630), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                         panel.SetMargins(ConstantHashValue(206), ConstantHashValue(116))
-                        items(ConstantHashValue(1009)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1066169), atpd(1066269), ConstantHashValue(2724), ConstantHashValue(223))
-                        items(ConstantHashValue(1146)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062232), atpd(1066515), ConstantHashValue(2493), ConstantHashValue(223))
-                        items(ConstantHashValue(525)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(954435), atpd(987561), ConstantHashValue(2725), ConstantHashValue(223))
-                        items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1078810), atpd(1066891), ConstantHashValue(2688), ConstantHashValue(223))
-                        items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1067275), atpd(1065177), ConstantHashValue(2693), ConstantHashValue(223))
-                        items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1065330), atpd(1065400), ConstantHashValue(2694), ConstantHashValue(223))
-                        items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1067630), atpd(1065592), ConstantHashValue(379), ConstantHashValue(223))
-                        items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062320), atpd(1062826), ConstantHashValue(2749), ConstantHashValue(223))
-                        items(ConstantHashValue(51)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1078841), atpd(1065655), ConstantHashValue(2750), ConstantHashValue(223))
+                        items(ConstantHashValue(1009)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1066169), GetString(1066269), ConstantHashValue(2724), ConstantHashValue(223))
+                        items(ConstantHashValue(1146)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062232), GetString(1066515), ConstantHashValue(2493), ConstantHashValue(223))
+                        items(ConstantHashValue(525)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(954435), GetString(987561), ConstantHashValue(2725), ConstantHashValue(223))
+                        items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1078810), GetString(1066891), ConstantHashValue(2688), ConstantHashValue(223))
+                        items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1067275), GetString(1065177), ConstantHashValue(2693), ConstantHashValue(223))
+                        items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1065330), GetString(1065400), ConstantHashValue(2694), ConstantHashValue(223))
+                        items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1067630), GetString(1065592), ConstantHashValue(379), ConstantHashValue(223))
+                        items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062320), GetString(1062826), ConstantHashValue(2749), ConstantHashValue(223))
+                        items(ConstantHashValue(51)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1078841), GetString(1065655), ConstantHashValue(2750), ConstantHashValue(223))
                         Return
                 End Select
 ' The start value is the table entry XORed at StepA. An unmatched value in the chain also lands
@@ -717,7 +717,7 @@ ResetA:
                 Dim optionText, optionCommand, rowPrefix, keyPrefix As String
                 Dim frameWidth, labelWidth, buttonOffset, rangeOffset, firstRow, nextRow As Integer
                 Dim stateB As Integer
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 GoTo ResetB
 StepB:
                 ' This key differs from the one in case 5, so step numbers cannot be copied
@@ -725,48 +725,48 @@ StepB:
                 stateB = stateB Xor ConstantHashValue(636)
                 Select Case stateB
                     Case -176
-                        mhCommand = panel.anuq(mhHeadList & atpd(1054856) & mhText, "")
-                        items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
+                        mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
+                        items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), atpd(1055683), atpd(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         ' The next state comes from ComputeSelectorCode(122). That value must XOR
                         ' with the key into one of the negative steps, or the chain restarts at
                         ' ResetB.
                         stateB = ShapeFrm2.ComputeSelectorCode(122)
                         GoTo StepB
                     Case -175
-                        items(ConstantHashValue(164)) = panel.ants(atpd(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(166)) = panel.ants(atpd(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(279)) = panel.FormatPlain(atpd(1074936))
-                        items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), atpd(926225), atpd(926211), ConstantHashValue(2153), ConstantHashValue(2751))
+                        items(ConstantHashValue(164)) = panel.ants(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(166)) = panel.ants(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(279)) = panel.FormatPlain(GetString(1074936))
+                        items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2751))
                         stateB = -25
                         GoTo StepB
                     Case -174
-                        items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(966133), cluster.L0)
+                        items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966133), cluster.L0)
                         panel.anqo()
-                        items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(966451), cluster.L1)
-                        items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1053470), cluster.L3)
+                        items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966451), cluster.L1)
+                        items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053470), cluster.L3)
                         stateB = -45
                         GoTo StepB
                     Case -173
-                        items(ConstantHashValue(356)) = panel.FormatRaw(atpd(1053857))
-                        rowPrefix = atpd(1053844) & rowHeadList
-                        keyPrefix = atpd(1053844) & keyCombined
-                        zoomText = keyCombined & rowHeadList & atpd(1054022) & panel.anuq(rowPrefix & atpd(1054085) & keyPrefix, "")
+                        items(ConstantHashValue(356)) = panel.FormatRaw(GetString(1053857))
+                        rowPrefix = GetString(1053844) & rowHeadList
+                        keyPrefix = GetString(1053844) & keyCombined
+                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(rowPrefix & GetString(1054085) & keyPrefix, "")
                         stateB = -21
                         GoTo StepB
                     Case -172
-                        optionText = atpd(1052947)
-                        optionCommand = panel.anuq(baseText & atpd(1054085) & optionText, "")
+                        optionText = GetString(1052947)
+                        optionCommand = panel.anuq(baseText & GetString(1054085) & optionText, "")
                         items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2740), optionCommand, ConstantHashValue(309))
                         labelWidth = ConstantHashValue(765)
                         stateB = -31
                         GoTo StepB
                     Case -171
                         panel.anqn()
-                        items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(966526), cluster.L0)
+                        items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966526), cluster.L0)
                         panel.anqo()
-                        items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(966515), cluster.L1)
+                        items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966515), cluster.L1)
                         stateB = -47
                         GoTo StepB
                     Case -170
@@ -777,17 +777,17 @@ StepB:
                         stateB = -22
                         GoTo StepB
                     Case -169
-                        items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(10), Enums._RangeType), atpd(926386), atpd(926365), ConstantHashValue(1956), ConstantHashValue(2752))
-                        items(ConstantHashValue(273)) = panel.FormatPlain(atpd(949906))
+                        items(ConstantHashValue(248)) = panel.BuildRangeButton(CType(ConstantHashValue(10), Enums._RangeType), GetString(926386), GetString(926365), ConstantHashValue(1956), ConstantHashValue(2752))
+                        items(ConstantHashValue(273)) = panel.FormatPlain(GetString(949906))
                         buttonOffset = ConstantHashValue(149)
                         rangeOffset = frameWidth + ConstantHashValue(37)
                         stateB = -29
                         GoTo StepB
                     Case -168
-                        items(ConstantHashValue(251)) = panel.FormatPlain(atpd(1072910))
+                        items(ConstantHashValue(251)) = panel.FormatPlain(GetString(1072910))
                         phLabelList = BuildNumberList(ConstantHashValue(1), cluster.iPhLb)
                         phHeadList = BuildNumberList(ConstantHashValue(67), cluster.iPh)
-                        phText = atpd(1076687) & phLabelList
+                        phText = GetString(1076687) & phLabelList
                         stateB = -17
                         GoTo StepB
                     Case -167
@@ -800,23 +800,23 @@ StepB:
                         stateB = -19
                         GoTo StepB
                     Case -166
-                        chText = atpd(1054216) & chLabelList
-                        chCommand = panel.anuq(chHeadList & atpd(1054856) & chText, "")
-                        chLabelCommand = panel.anuq(chPrefix & chHeadList & atpd(1054388), "")
-                        items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(atpd(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
+                        chText = GetString(1054216) & chLabelList
+                        chCommand = panel.anuq(chHeadList & GetString(1054856) & chText, "")
+                        chLabelCommand = panel.anuq(chPrefix & chHeadList & GetString(1054388), "")
+                        items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(GetString(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
                         stateB = -18
                         GoTo StepB
                     Case -165
-                        items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053507), ConstantHashValue(0), ConstantHashValue(2686), ConstantHashValue(489), zoomText, buttonOffset + ConstantHashValue(265))
-                        partA = atpd(1074564) & rowHeadList & keyHeadList
-                        partB = atpd(1074676) & keyHeadList & keyCombined
-                        partC = atpd(1074652) & rowHeadList & keyLabelList
+                        items(ConstantHashValue(147)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2686), ConstantHashValue(489), zoomText, buttonOffset + ConstantHashValue(265))
+                        partA = GetString(1074564) & rowHeadList & keyHeadList
+                        partB = GetString(1074676) & keyHeadList & keyCombined
+                        partC = GetString(1074652) & rowHeadList & keyLabelList
                         stateB = -46
                         GoTo StepB
                     Case -164
                         panel.anqn()
-                        items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), atpd(1062172), atpd(1062248), ConstantHashValue(187), ConstantHashValue(2747))
-                        items(ConstantHashValue(272)) = panel.FormatPlain(atpd(1075110))
+                        items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(2747))
+                        items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1075110))
                         items(ConstantHashValue(6)) = panel.BuildToolButtonBasic(CType(ConstantHashValue(8), Enums._ToolButton))
                         stateB = -30
                         GoTo StepB
@@ -829,59 +829,59 @@ StepB:
                         ' frameWidth set here is read by step -169 for rangeOffset, and baseText
                         ' is read by step -172.
                         panel.anqf(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
-                        baseText = atpd(1054202)
+                        baseText = GetString(1054202)
                         stateB = -28
                         GoTo StepB
                     Case -162
-                        items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
+                        items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), atpd(1076423), atpd(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         panel.anqn()
                         stateB = -24
                         GoTo StepB
                     Case -161
-                        phCommand = panel.anuq(phHeadList & atpd(1054856) & phText, "")
-                        items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1071731), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2753), phCommand, buttonOffset)
+                        phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
+                        items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1071731), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2753), phCommand, buttonOffset)
                         panel.anqo()
-                        items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(203), Enums._RangeType), atpd(1071803), atpd(1051726), ConstantHashValue(194), ConstantHashValue(2754), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
+                        items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(203), Enums._RangeType), GetString(1071803), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2754), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateB = -20
                         GoTo StepB
                     Case -160
-                        items(ConstantHashValue(198)) = panel.FormatRaw(atpd(1053391))
+                        items(ConstantHashValue(198)) = panel.FormatRaw(GetString(1053391))
                         mhLabelList = BuildNumberList(ConstantHashValue(1), cluster.iMhLb)
                         mhHeadList = BuildNumberList(ConstantHashValue(67), cluster.iMh)
-                        mhText = atpd(1053487) & mhLabelList
+                        mhText = GetString(1053487) & mhLabelList
                         stateB = -32
                         GoTo StepB
                     Case -159
-                        items(cluster.iRh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1056715), cluster.L3)
-                        items(cluster.iKh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053183), cluster.L3)
-                        items(cluster.iPh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1069364), cluster.L2)
-                        items(cluster.iMh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053348), cluster.L4)
+                        items(cluster.iRh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1056715), cluster.L3)
+                        items(cluster.iKh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053183), cluster.L3)
+                        items(cluster.iPh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1069364), cluster.L2)
+                        items(cluster.iMh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053348), cluster.L4)
                         stateB = -44
                         GoTo StepB
                     Case -158
                         Dim partList As String() = New String(ConstantHashValue(15) - 1) {}
                         partList(ConstantHashValue(0)) = partA
-                        partList(ConstantHashValue(1)) = atpd(1054085)
+                        partList(ConstantHashValue(1)) = GetString(1054085)
                         partList(ConstantHashValue(2)) = partB
-                        partList(ConstantHashValue(12)) = atpd(1054085)
+                        partList(ConstantHashValue(12)) = GetString(1054085)
                         partList(ConstantHashValue(7)) = partC
-                        combinedText = keyCombined & rowHeadList & atpd(1054022) & panel.anuq(String.Concat(partList), "")
-                        items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
-                        items(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(1053603), atpd(966045), ConstantHashValue(274), ConstantHashValue(2742))
-                        items(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), atpd(1053574), atpd(1053886), ConstantHashValue(274), ConstantHashValue(2743))
+                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(String.Concat(partList), "")
+                        items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
+                        items(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053603), GetString(966045), ConstantHashValue(274), ConstantHashValue(2742))
+                        items(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053574), GetString(1053886), ConstantHashValue(274), ConstantHashValue(2743))
                         stateB = -48
                         GoTo StepB
                     Case -157
-                        items(cluster.iKh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1053560), cluster.L3)
-                        items(cluster.iPh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1092681), cluster.L2)
-                        items(cluster.iMh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1074971), cluster.L4)
-                        items(cluster.iCh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(atpd(1074956), cluster.L5)
+                        items(cluster.iKh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053560), cluster.L3)
+                        items(cluster.iPh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1092681), cluster.L2)
+                        items(cluster.iMh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074971), cluster.L4)
+                        items(cluster.iCh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074956), cluster.L5)
                         stateB = -27
                         GoTo StepB
                     Case -156
-                        items(cluster.iCh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(atpd(1053431), cluster.L5)
+                        items(cluster.iCh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053431), cluster.L5)
                         panel.anqn()
                         firstRow = ConstantHashValue(1)
                         Do
@@ -902,18 +902,18 @@ StepB:
                         listParts(ConstantHashValue(12)) = khList
                         listParts(ConstantHashValue(7)) = mhList
                         listParts(ConstantHashValue(15)) = chList
-                        listParts(ConstantHashValue(8)) = atpd(1073192)
+                        listParts(ConstantHashValue(8)) = GetString(1073192)
                         listCommand = panel.anuq(String.Concat(listParts), "")
-                        items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(atpd(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
+                        items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
                         nextRow = ConstantHashValue(8)
                         Do
                             BuildClusterRowAlt(nextRow, items, cluster, panel)
                             nextRow = nextRow + ConstantHashValue(1)
                         Loop While nextRow <= ConstantHashValue(67)
                         panel.anqi(ConstantHashValue(303), ConstantHashValue(206))
-                        items(ConstantHashValue(304)) = panel.FormatPlain(atpd(955994))
-                        items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
-                        items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(atpd(956398), ConstantHashValue(1), ConstantHashValue(305))
+                        items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
+                        items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
+                        items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                         panel.anqo()
                         items(ConstantHashValue(16)) = panel.ansk()
@@ -927,39 +927,39 @@ StepB:
                         items(ConstantHashValue(278)) = panel.TextHeadingC()
                         panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
                         panel.SavePage()
-                        items(ConstantHashValue(65)) = panel.MakeTitle(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(20)) = panel.MakeTitle(atpd(1073725), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(644)) = panel.MakeTitle(atpd(1078841), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(4)) = panel.MakeTitle(atpd(1078833), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(9)) = panel.MakeTitle(atpd(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(109)) = panel.MakeTitle(atpd(1078802), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(22)) = panel.MakeTitle(atpd(1078799), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1091788), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(107)) = panel.MakeTitle(atpd(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(110)) = panel.MakeTitle(atpd(1068343), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(395)) = panel.FormatPlain(atpd(968676))
-                        items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968660), atpd(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                        items(ConstantHashValue(65)) = panel.MakeTitle(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(20)) = panel.MakeTitle(GetString(1073725), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(644)) = panel.MakeTitle(GetString(1078841), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(4)) = panel.MakeTitle(GetString(1078833), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(9)) = panel.MakeTitle(GetString(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(109)) = panel.MakeTitle(GetString(1078802), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(22)) = panel.MakeTitle(GetString(1078799), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1091788), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(107)) = panel.MakeTitle(GetString(954438), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(110)) = panel.MakeTitle(GetString(1068343), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(395)) = panel.FormatPlain(GetString(968676))
+                        items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968660), GetString(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                         PanelLayoutHelper.LayoutPanel(ConstantHashValue(2755), items, panel, ConstantHashValue(85))
                         panel.anqi(ConstantHashValue(173), ConstantHashValue(85))
                         items(ConstantHashValue(64)) = panel.TextHeadingE()
                         panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
-                        items(ConstantHashValue(112)) = panel.MakeFooter(atpd(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(41)) = panel.MakeFooter(atpd(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(10)) = panel.MakeFooter(atpd(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(113)) = panel.MakeFooter(atpd(1067275), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(114)) = panel.MakeFooter(atpd(1091788), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(119)) = panel.MakeFooter(atpd(1067630), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                        items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                        items(ConstantHashValue(112)) = panel.MakeFooter(GetString(1062232), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(41)) = panel.MakeFooter(GetString(954435), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(10)) = panel.MakeFooter(GetString(1078810), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(113)) = panel.MakeFooter(GetString(1067275), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(114)) = panel.MakeFooter(GetString(1091788), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(119)) = panel.MakeFooter(GetString(1067630), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                        items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                         panel.SetMargins(ConstantHashValue(206), ConstantHashValue(116))
-                        items(ConstantHashValue(1009)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1066169), atpd(1066269), ConstantHashValue(2724), ConstantHashValue(223))
-                        items(ConstantHashValue(1146)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062232), atpd(1066515), ConstantHashValue(2493), ConstantHashValue(223))
-                        items(ConstantHashValue(525)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(954435), atpd(987561), ConstantHashValue(2725), ConstantHashValue(223))
-                        items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1078810), atpd(1066891), ConstantHashValue(2688), ConstantHashValue(223))
-                        items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1067275), atpd(1065177), ConstantHashValue(2693), ConstantHashValue(223))
-                        items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1091287), atpd(1091333), ConstantHashValue(2756), ConstantHashValue(223))
-                        items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1067630), atpd(1065592), ConstantHashValue(379), ConstantHashValue(223))
-                        items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1062320), atpd(1062826), ConstantHashValue(2749), ConstantHashValue(223))
-                        items(ConstantHashValue(51)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1078841), atpd(1065655), ConstantHashValue(2750), ConstantHashValue(223))
+                        items(ConstantHashValue(1009)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1066169), GetString(1066269), ConstantHashValue(2724), ConstantHashValue(223))
+                        items(ConstantHashValue(1146)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062232), GetString(1066515), ConstantHashValue(2493), ConstantHashValue(223))
+                        items(ConstantHashValue(525)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(954435), GetString(987561), ConstantHashValue(2725), ConstantHashValue(223))
+                        items(ConstantHashValue(58)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1078810), GetString(1066891), ConstantHashValue(2688), ConstantHashValue(223))
+                        items(ConstantHashValue(59)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1067275), GetString(1065177), ConstantHashValue(2693), ConstantHashValue(223))
+                        items(ConstantHashValue(115)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1091287), GetString(1091333), ConstantHashValue(2756), ConstantHashValue(223))
+                        items(ConstantHashValue(54)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1067630), GetString(1065592), ConstantHashValue(379), ConstantHashValue(223))
+                        items(ConstantHashValue(55)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1062320), GetString(1062826), ConstantHashValue(2749), ConstantHashValue(223))
+                        items(ConstantHashValue(51)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1078841), GetString(1065655), ConstantHashValue(2750), ConstantHashValue(223))
                         Return
                 End Select
 ResetB:
@@ -973,38 +973,38 @@ ResetB:
             Case 7
                 Dim metrics As PanelLayoutHelper.LayoutMetrics
                 Dim secondKey, keyText As String
-                helpName = atpd(901699)
+                helpName = GetString(901699)
                 lastIndex = ConstantHashValue(739)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 ' The third argument is True whenever the table value is nonzero.
                 panel.SetPageVisibility(ConstantHashValue(158), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                Dim firstKey As String = atpd(1089773)
-                secondKey = atpd(1089834)
+                Dim firstKey As String = GetString(1089773)
+                secondKey = GetString(1089834)
                 ' keyText joins two fixed keys with the same separator used in cases 5 and 6, and
                 ' anuq turns it into the command of the first cell.
-                keyText = firstKey & atpd(1054856) & secondKey
+                keyText = firstKey & GetString(1054856) & secondKey
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(1910), ConstantHashValue(2757), panel.anuq(keyText, ""), ConstantHashValue(137))
-                items(ConstantHashValue(164)) = panel.ants(atpd(1089887), ConstantHashValue(454), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(166)) = panel.ants(atpd(1089925), ConstantHashValue(454), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(23)) = panel.FormatPlain(atpd(1090105))
-                items(ConstantHashValue(21)) = panel.FormatPlain(atpd(1090139))
-                items(ConstantHashValue(272)) = panel.FormatPlain(atpd(1090290))
-                items(ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantHashValue(3), Enums._RangeType), atpd(1094915), atpd(1095048), ConstantHashValue(174), ConstantHashValue(175))
-                items(ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantHashValue(4), Enums._RangeType), atpd(1095189), atpd(926365), ConstantHashValue(43), ConstantHashValue(1192))
-                items(ConstantHashValue(273)) = panel.FormatPlain(atpd(949906))
-                items(ConstantHashValue(499)) = panel.BuildRangeButton(CType(ConstantHashValue(458), Enums._RangeType), atpd(1095302), atpd(966045), ConstantHashValue(330), ConstantHashValue(641))
-                items(ConstantHashValue(282)) = panel.FormatPlain(atpd(1038852))
-                items(ConstantHashValue(298)) = panel.FormatRaw(atpd(1093971))
-                items(ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), atpd(1094232), ConstantHashValue(0), ConstantHashValue(2477), ConstantHashValue(2758), atpd(1084130), ConstantHashValue(297))
-                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(1194), Enums._RangeType), atpd(1084260), atpd(1084310), ConstantHashValue(2759), ConstantHashValue(2760))
-                items(ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantHashValue(967), Enums._RangeType), atpd(1082517), atpd(1082569), ConstantHashValue(2761), ConstantHashValue(2762))
-                items(ConstantHashValue(299)) = panel.FormatRaw(atpd(1082654))
-                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), atpd(1082058), atpd(1082132), ConstantHashValue(1197), ConstantHashValue(2763))
-                items(ConstantHashValue(180)) = panel.FormatRaw(atpd(1082116))
-                items(ConstantHashValue(16)) = panel.BuildRangeButton(CType(ConstantHashValue(212), Enums._RangeType), atpd(1082203), atpd(1051726), ConstantHashValue(2502), ConstantHashValue(2764))
+                items(ConstantHashValue(164)) = panel.ants(GetString(1089887), ConstantHashValue(454), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(166)) = panel.ants(GetString(1089925), ConstantHashValue(454), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(23)) = panel.FormatPlain(GetString(1090105))
+                items(ConstantHashValue(21)) = panel.FormatPlain(GetString(1090139))
+                items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1090290))
+                items(ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantHashValue(3), Enums._RangeType), GetString(1094915), GetString(1095048), ConstantHashValue(174), ConstantHashValue(175))
+                items(ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantHashValue(4), Enums._RangeType), GetString(1095189), GetString(926365), ConstantHashValue(43), ConstantHashValue(1192))
+                items(ConstantHashValue(273)) = panel.FormatPlain(GetString(949906))
+                items(ConstantHashValue(499)) = panel.BuildRangeButton(CType(ConstantHashValue(458), Enums._RangeType), GetString(1095302), GetString(966045), ConstantHashValue(330), ConstantHashValue(641))
+                items(ConstantHashValue(282)) = panel.FormatPlain(GetString(1038852))
+                items(ConstantHashValue(298)) = panel.FormatRaw(GetString(1093971))
+                items(ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1094232), ConstantHashValue(0), ConstantHashValue(2477), ConstantHashValue(2758), GetString(1084130), ConstantHashValue(297))
+                items(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(1194), Enums._RangeType), GetString(1084260), GetString(1084310), ConstantHashValue(2759), ConstantHashValue(2760))
+                items(ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantHashValue(967), Enums._RangeType), GetString(1082517), GetString(1082569), ConstantHashValue(2761), ConstantHashValue(2762))
+                items(ConstantHashValue(299)) = panel.FormatRaw(GetString(1082654))
+                items(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), GetString(1082058), GetString(1082132), ConstantHashValue(1197), ConstantHashValue(2763))
+                items(ConstantHashValue(180)) = panel.FormatRaw(GetString(1082116))
+                items(ConstantHashValue(16)) = panel.BuildRangeButton(CType(ConstantHashValue(212), Enums._RangeType), GetString(1082203), GetString(1051726), ConstantHashValue(2502), ConstantHashValue(2764))
                 panel.anqi(ConstantHashValue(420), ConstantHashValue(206))
-                items(ConstantHashValue(304)) = panel.FormatPlain(atpd(955994))
-                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(atpd(956083), ConstantHashValue(1), ConstantHashValue(207))
+                items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
+                items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(109))
                 panel.anqo()
                 items(ConstantHashValue(109)) = panel.ansk()
@@ -1018,41 +1018,41 @@ ResetB:
                 items(ConstantHashValue(471)) = panel.FormatDefault()
                 items(ConstantHashValue(27)) = panel.BuildLabelB()
                 items(ConstantHashValue(136)) = panel.TextHeadingC()
-                items(ConstantHashValue(65)) = panel.MakeTitle(atpd(1094915), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(448)) = panel.MakeTitle(atpd(1088576), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(528)) = panel.MakeTitle(atpd(1095189), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(120)) = panel.MakeTitle(atpd(1088650), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(773)) = panel.MakeTitle(atpd(1088929), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(274)) = panel.MakeTitle(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(307)) = panel.FormatPlain(atpd(968676))
-                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), atpd(968660), atpd(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
+                items(ConstantHashValue(65)) = panel.MakeTitle(GetString(1094915), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(448)) = panel.MakeTitle(GetString(1088576), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(528)) = panel.MakeTitle(GetString(1095189), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(120)) = panel.MakeTitle(GetString(1088650), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(773)) = panel.MakeTitle(GetString(1088929), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(274)) = panel.MakeTitle(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(307)) = panel.FormatPlain(GetString(968676))
+                items(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), Enums._ButtonType), GetString(968660), GetString(968653), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutGridB(ConstantHashValue(2476), items, panel, ConstantHashValue(85), ConstantHashValue(1))
                 ' Page visibility is changed only after LayoutGridB. The footer block below is
                 ' built under the new setting.
                 panel.SetPageVisibility(ConstantHashValue(218), ConstantHashValue(85), ConstantHashValue(1) <> 0)
                 items(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(146), ConstantHashValue(206))
-                items(ConstantHashValue(41)) = panel.MakeFooter(atpd(1094915), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(42)) = panel.MakeFooter(atpd(1095189), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(43)) = panel.MakeFooter(atpd(1088650), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(41)) = panel.MakeFooter(GetString(1094915), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(42)) = panel.MakeFooter(GetString(1095189), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(43)) = panel.MakeFooter(GetString(1088650), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
                 ' This footer writes the slot named by lastIndex, so it fills the last element of
                 ' the array.
-                items(ConstantHashValue(739)) = panel.MakeFooter(atpd(1088929), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(301)) = panel.MakeFooter(atpd(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-                items(ConstantHashValue(121)) = panel.FormatPlain(atpd(986250))
+                items(ConstantHashValue(739)) = panel.MakeFooter(GetString(1088929), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(301)) = panel.MakeFooter(GetString(1062281), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
+                items(ConstantHashValue(121)) = panel.FormatPlain(GetString(986250))
                 ' The margins for the bottom buttons are set after the footers, so moving a button
                 ' above this call puts it under the footer margins.
                 panel.SetMargins(ConstantHashValue(137), ConstantHashValue(309))
-                items(ConstantHashValue(85)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1089248), atpd(1089342))
-                items(ConstantHashValue(60)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1089305), atpd(1094915))
-                items(ConstantHashValue(115)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1089467), atpd(1095189))
-                items(ConstantHashValue(194)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1089521), atpd(1089488))
-                items(ConstantHashValue(55)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1087534), atpd(1087572))
-                items(ConstantHashValue(51)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1087842), atpd(1087918))
-                items(ConstantHashValue(58)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1087978), atpd(1088043))
-                items(ConstantHashValue(59)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1088015), atpd(1088092))
-                items(ConstantHashValue(57)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1088176), atpd(1082058))
-                items(ConstantHashValue(56)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1108240), atpd(1062281))
+                items(ConstantHashValue(85)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1089248), GetString(1089342))
+                items(ConstantHashValue(60)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1089305), GetString(1094915))
+                items(ConstantHashValue(115)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1089467), GetString(1095189))
+                items(ConstantHashValue(194)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1089521), GetString(1089488))
+                items(ConstantHashValue(55)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1087534), GetString(1087572))
+                items(ConstantHashValue(51)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1087842), GetString(1087918))
+                items(ConstantHashValue(58)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1087978), GetString(1088043))
+                items(ConstantHashValue(59)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1088015), GetString(1088092))
+                items(ConstantHashValue(57)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1088176), GetString(1082058))
+                items(ConstantHashValue(56)) = panel.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1108240), GetString(1062281))
         End Select
     End Sub
 
@@ -1131,7 +1131,7 @@ RunPath:
                     current = current + ConstantHashValue(1)
                     ' current is advanced before it is written, which is why the run begins one
                     ' step past start.
-                    result = result & current.ToString() & atpd(1112759)
+                    result = result & current.ToString() & GetString(1112759)
                     counter = counter + ConstantHashValue(1)
                 Loop
                 GoTo Done
@@ -1234,15 +1234,15 @@ BuildCommand:
         ' text between fixed separators. String.Concat treats array elements left as Nothing as
         ' empty, so unset elements add nothing.
         parts = New String(ConstantHashValue(25) - 1) {}
-        parts(ConstantHashValue(0)) = atpd(1112720)
+        parts(ConstantHashValue(0)) = GetString(1112720)
         parts(ConstantHashValue(1)) = secondSlot.ToString()
-        parts(ConstantHashValue(2)) = atpd(1112725)
+        parts(ConstantHashValue(2)) = GetString(1112725)
         parts(ConstantHashValue(12)) = thirdSlot.ToString()
-        parts(ConstantHashValue(7)) = atpd(1112725)
+        parts(ConstantHashValue(7)) = GetString(1112725)
         parts(ConstantHashValue(15)) = fourthSlot.ToString()
-        parts(ConstantHashValue(8)) = atpd(1112725)
+        parts(ConstantHashValue(8)) = GetString(1112725)
         parts(ConstantHashValue(6)) = helpRow.ToString()
-        parts(ConstantHashValue(24)) = atpd(1112794)
+        parts(ConstantHashValue(24)) = GetString(1112794)
         commandText = String.Concat(parts)
         pathState = 2
         GoTo NextPath
@@ -1264,16 +1264,16 @@ SetHelpRow:
         pathState = 3
         GoTo NextPath
 SetCaption:
-        captionText = atpd(1112799)
+        captionText = GetString(1112799)
         pathState = 14
         GoTo NextPath
 KeepCaption:
         GoTo AddLabel
 SetLateCaption:
-        captionText = atpd(1112892)
+        captionText = GetString(1112892)
 AddLabel:
         ' The row label is written once per call, before any button, whichever caption was chosen.
-        items(labelSlot) = panel.BuildLabelPlain(atpd(1112725) & rowNumber.ToString())
+        items(labelSlot) = panel.BuildLabelPlain(GetString(1112725) & rowNumber.ToString())
         GoTo FirstBuild
 BuildStep:
         buildState = buildState Xor ConstantHashValue(681)
@@ -1284,17 +1284,17 @@ BuildStep:
             Case -180
                 ' Only the first button carries captionText and commandText. The other buttons get
                 ' fixed texts and an empty command.
-                items(firstSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1112883) & rowText & atpd(1112877), captionText, ConstantHashValue(424), ConstantHashValue(425), commandText, firstWidth, column1, rowHeight)
+                items(firstSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1112883) & rowText & GetString(1112877), captionText, ConstantHashValue(424), ConstantHashValue(425), commandText, firstWidth, column1, rowHeight)
                 buildState = -8
                 GoTo BuildStep
             Case -179
                 ' rowText is Nothing if SetRowText never ran. The & operator treats Nothing as
                 ' empty, so the name would lose its row number without any error.
-                items(fourthSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1112883) & rowText & atpd(1111383), atpd(1111476), ConstantHashValue(428), ConstantHashValue(479), "", width4, column4, rowHeight)
+                items(fourthSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1112883) & rowText & GetString(1111383), GetString(1111476), ConstantHashValue(428), ConstantHashValue(479), "", width4, column4, rowHeight)
                 buildState = -25
                 GoTo BuildStep
             Case -178
-                items(secondSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1112883) & rowText & atpd(1111640), atpd(1111733), ConstantHashValue(2765), ConstantHashValue(487), "", width2, column2, rowHeight)
+                items(secondSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1112883) & rowText & GetString(1111640), GetString(1111733), ConstantHashValue(2765), ConstantHashValue(487), "", width2, column2, rowHeight)
                 buildState = -26
                 GoTo BuildStep
             Case -177
@@ -1304,7 +1304,7 @@ BuildStep:
                 buildState = Support.ValueSource.SeedKey(90)
                 GoTo BuildStep
             Case -176
-                items(thirdSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1112883) & rowText & atpd(1099839), atpd(1099815), ConstantHashValue(433), ConstantHashValue(482), "", width3, column3, rowHeight)
+                items(thirdSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1112883) & rowText & GetString(1099839), GetString(1099815), ConstantHashValue(433), ConstantHashValue(482), "", width3, column3, rowHeight)
                 buildState = -5
                 GoTo BuildStep
             Case -175
@@ -1399,13 +1399,13 @@ BuildCommand:
         ' The command text names the second and third slots and helpRow, so SetHelpRow must run
         ' before this case for the text to carry the real help index instead of 0.
         parts = New String(ConstantHashValue(6) - 1) {}
-        parts(ConstantHashValue(0)) = atpd(1099963)
+        parts(ConstantHashValue(0)) = GetString(1099963)
         parts(ConstantHashValue(1)) = secondSlot.ToString()
-        parts(ConstantHashValue(2)) = atpd(1105640)
+        parts(ConstantHashValue(2)) = GetString(1105640)
         parts(ConstantHashValue(12)) = thirdSlot.ToString()
-        parts(ConstantHashValue(7)) = atpd(1105640)
+        parts(ConstantHashValue(7)) = GetString(1105640)
         parts(ConstantHashValue(15)) = helpRow.ToString()
-        parts(ConstantHashValue(8)) = atpd(1102313)
+        parts(ConstantHashValue(8)) = GetString(1102313)
         commandText = String.Concat(parts)
         pathState = 23
         GoTo NextPath
@@ -1418,7 +1418,7 @@ SetHelpRow:
         pathState = 26
         GoTo NextPath
 SetCaption:
-        captionText = atpd(1102449)
+        captionText = GetString(1102449)
         pathState = 22
         GoTo NextPath
 CheckRow:
@@ -1432,9 +1432,9 @@ CheckRow:
 KeepCaption:
         GoTo AddLabel
 SetLateCaption:
-        captionText = atpd(1102517)
+        captionText = GetString(1102517)
 AddLabel:
-        items(labelSlot) = panel.BuildLabelPlain(atpd(1105640) & rowNumber.ToString())
+        items(labelSlot) = panel.BuildLabelPlain(GetString(1105640) & rowNumber.ToString())
         GoTo FirstBuild
 BuildStep:
         ' Unmatched build states drop to FirstBuild and restart from state 0 XOR the key.
@@ -1445,21 +1445,21 @@ BuildStep:
                 buildState = 1
                 GoTo BuildStep
             Case 171
-                items(firstSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1102579) & rowText & atpd(1102593), captionText, ConstantHashValue(424), ConstantHashValue(425), commandText, firstWidth, column1, rowHeight)
+                items(firstSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1102579) & rowText & GetString(1102593), captionText, ConstantHashValue(424), ConstantHashValue(425), commandText, firstWidth, column1, rowHeight)
                 ' This transition takes its literal from the constant table, so editing that entry
                 ' reroutes the build chain.
                 buildState = ConstantHashValue(6)
                 GoTo BuildStep
             Case 172
-                items(helpRow) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1102579) & rowText & atpd(1125510), atpd(1125593), ConstantHashValue(428), ConstantHashValue(479), "", width4, column4, rowHeight)
+                items(helpRow) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1102579) & rowText & GetString(1125510), GetString(1125593), ConstantHashValue(428), ConstantHashValue(479), "", width4, column4, rowHeight)
                 buildState = 5
                 GoTo BuildStep
             Case 173
-                items(secondSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1102579) & rowText & atpd(1125584), atpd(1125652), ConstantHashValue(2765), ConstantHashValue(487), "", width2, column2, rowHeight)
+                items(secondSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1102579) & rowText & GetString(1125584), GetString(1125652), ConstantHashValue(2765), ConstantHashValue(487), "", width2, column2, rowHeight)
                 buildState = 4
                 GoTo BuildStep
             Case 174
-                items(thirdSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1102579) & rowText & atpd(1122692), atpd(1102449), ConstantHashValue(2766), ConstantHashValue(495), "", width3, column3, rowHeight)
+                items(thirdSlot) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1102579) & rowText & GetString(1122692), GetString(1102449), ConstantHashValue(2766), ConstantHashValue(495), "", width3, column3, rowHeight)
                 buildState = 6
                 GoTo BuildStep
             Case 175
@@ -1570,7 +1570,7 @@ StartSetup:
 ' SetLabelText falls through into SetRowText. Only the path that reaches case 195 gives labelText
 ' the table text; other rows keep whatever the setup chain gave it.
 SetLabelText:
-        labelText = atpd(1122857)
+        labelText = GetString(1122857)
 SetRowText:
         rowText = rowNumber.ToString()
         GoTo StartText
@@ -1578,7 +1578,7 @@ NextText:
         textState = textState Xor ConstantHashValue(52)
         Select Case textState
             Case -180
-                captionText = atpd(1122845)
+                captionText = GetString(1122845)
                 textState = SampleSizeCalculator2.SelectConstant(71)
                 GoTo NextText
             Case -179
@@ -1586,17 +1586,17 @@ NextText:
                 ' mh, ch, between fixed separators. Reordering the parts changes what the command
                 ' refers to.
                 parts = New String(ConstantHashValue(3) - 1) {}
-                parts(ConstantHashValue(0)) = atpd(1122847)
+                parts(ConstantHashValue(0)) = GetString(1122847)
                 parts(ConstantHashValue(1)) = phIndex.ToString()
-                parts(ConstantHashValue(2)) = atpd(1122836)
+                parts(ConstantHashValue(2)) = GetString(1122836)
                 parts(ConstantHashValue(12)) = rhIndex.ToString()
-                parts(ConstantHashValue(7)) = atpd(1122836)
+                parts(ConstantHashValue(7)) = GetString(1122836)
                 parts(ConstantHashValue(15)) = khIndex.ToString()
-                parts(ConstantHashValue(8)) = atpd(1122836)
+                parts(ConstantHashValue(8)) = GetString(1122836)
                 parts(ConstantHashValue(6)) = mhIndex.ToString()
-                parts(ConstantHashValue(24)) = atpd(1122836)
+                parts(ConstantHashValue(24)) = GetString(1122836)
                 parts(ConstantHashValue(25)) = chIndex.ToString()
-                parts(ConstantHashValue(4)) = atpd(1122817)
+                parts(ConstantHashValue(4)) = GetString(1122817)
                 commandText = String.Concat(parts)
                 textState = -29
                 GoTo NextText
@@ -1615,11 +1615,11 @@ StartText:
         textState = SampleSizeCalculator2.SelectConstant(81)
         GoTo NextText
 SetLateCaption:
-        captionText = atpd(1122820)
+        captionText = GetString(1122820)
 AddRowLabel:
         ' The set label is written for every row before any button, so even rows that stop early
         ' at the rowNumber check below get their label.
-        items(setIndex) = panel.BuildLabelPlain(atpd(1122836) & rowNumber.ToString())
+        items(setIndex) = panel.BuildLabelPlain(GetString(1122836) & rowNumber.ToString())
         GoTo StartBuild
 NextBuild:
         buildState = buildState Xor ConstantHashValue(49)
@@ -1633,7 +1633,7 @@ NextBuild:
                 buildState = -28
                 GoTo NextBuild
             Case -178
-                items(snIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1123170), captionText, ConstantHashValue(424), ConstantHashValue(1969), commandText, cluster.W1, cluster.L1, cluster.Indent)
+                items(snIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1123170), captionText, ConstantHashValue(424), ConstantHashValue(1969), commandText, cluster.W1, cluster.L1, cluster.Indent)
                 buildState = -4
                 GoTo NextBuild
             Case -177
@@ -1641,7 +1641,7 @@ NextBuild:
                 buildState = -1
                 GoTo NextBuild
             Case -176
-                items(mhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1123144), atpd(1123240), ConstantHashValue(428), ConstantHashValue(2770), "", cluster.W2, cluster.L4, cluster.Indent)
+                items(mhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1123144), GetString(1123240), ConstantHashValue(428), ConstantHashValue(2770), "", cluster.W2, cluster.L4, cluster.Indent)
                 buildState = -8
                 GoTo NextBuild
             Case -175
@@ -1649,11 +1649,11 @@ NextBuild:
                 buildState = -13
                 GoTo NextBuild
             Case -174
-                items(khIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1123243), atpd(1123208), ConstantHashValue(2156), ConstantHashValue(2769), "", cluster.W2, cluster.L3, cluster.Indent)
+                items(khIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1123243), GetString(1123208), ConstantHashValue(2156), ConstantHashValue(2769), "", cluster.W2, cluster.L3, cluster.Indent)
                 buildState = -5
                 GoTo NextBuild
             Case -173
-                items(chIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1123211), atpd(1129472), ConstantHashValue(2690), ConstantHashValue(2771), "", cluster.W2, cluster.L5, cluster.Indent)
+                items(chIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1123211), GetString(1129472), ConstantHashValue(2690), ConstantHashValue(2771), "", cluster.W2, cluster.L5, cluster.Indent)
                 ' The next state comes from ComputeSelectorCode(122). It must XOR with 49 into a
                 ' listed case, or the chain restarts at StartBuild.
                 buildState = ShapeFrm2.ComputeSelectorCode(122)
@@ -1667,11 +1667,11 @@ NextBuild:
                 buildState = -27
                 GoTo NextBuild
             Case -170
-                items(rhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1129593), atpd(1122845), ConstantHashValue(2766), ConstantHashValue(2768), "", cluster.W2, cluster.L3, cluster.Indent)
+                items(rhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1129593), GetString(1122845), ConstantHashValue(2766), ConstantHashValue(2768), "", cluster.W2, cluster.L3, cluster.Indent)
                 buildState = -7
                 GoTo NextBuild
             Case -169
-                items(phIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1122947) & rowText & atpd(1129556), atpd(1129623), ConstantHashValue(433), ConstantHashValue(2767), "", cluster.W2, cluster.L2, cluster.Indent)
+                items(phIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1122947) & rowText & GetString(1129556), GetString(1129623), ConstantHashValue(433), ConstantHashValue(2767), "", cluster.W2, cluster.L2, cluster.Indent)
                 buildState = -3
                 GoTo NextBuild
             Case -168
@@ -1770,7 +1770,7 @@ StartSetup:
         setupState = ConstantHashValue(1)
         GoTo NextSetup
 SetLabelText:
-        labelText = atpd(1129847)
+        labelText = GetString(1129847)
 SetRowText:
         rowText = rowNumber.ToString()
         GoTo StartText
@@ -1778,22 +1778,22 @@ NextText:
         textState = textState Xor ConstantHashValue(636)
         Select Case textState
             Case 171
-                captionText = atpd(1129977)
+                captionText = GetString(1129977)
                 textState = 30
                 GoTo NextText
             Case 172
                 parts = New String(ConstantHashValue(3) - 1) {}
-                parts(ConstantHashValue(0)) = atpd(1129945)
+                parts(ConstantHashValue(0)) = GetString(1129945)
                 parts(ConstantHashValue(1)) = phIndex.ToString()
-                parts(ConstantHashValue(2)) = atpd(1129937)
+                parts(ConstantHashValue(2)) = GetString(1129937)
                 parts(ConstantHashValue(12)) = rhIndex.ToString()
-                parts(ConstantHashValue(7)) = atpd(1129937)
+                parts(ConstantHashValue(7)) = GetString(1129937)
                 parts(ConstantHashValue(15)) = khIndex.ToString()
-                parts(ConstantHashValue(8)) = atpd(1129937)
+                parts(ConstantHashValue(8)) = GetString(1129937)
                 parts(ConstantHashValue(6)) = mhIndex.ToString()
-                parts(ConstantHashValue(24)) = atpd(1129937)
+                parts(ConstantHashValue(24)) = GetString(1129937)
                 parts(ConstantHashValue(25)) = chIndex.ToString()
-                parts(ConstantHashValue(4)) = atpd(1129992)
+                parts(ConstantHashValue(4)) = GetString(1129992)
                 commandText = String.Concat(parts)
                 textState = 29
                 GoTo NextText
@@ -1812,15 +1812,15 @@ StartText:
         textState = ConstantHashValue(30)
         GoTo NextText
 SetLateCaption:
-        captionText = atpd(1130111)
+        captionText = GetString(1130111)
 AddRowLabel:
-        items(setIndex) = panel.BuildLabelPlain(atpd(1129937) & rowNumber.ToString())
+        items(setIndex) = panel.BuildLabelPlain(GetString(1129937) & rowNumber.ToString())
         GoTo StartBuild
 NextBuild:
         buildState = buildState Xor ConstantHashValue(61)
         Select Case buildState
             Case 173
-                items(phIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1130063), atpd(1130137), ConstantHashValue(2454), ConstantHashValue(2772), "", cluster.W2, cluster.L2, cluster.Indent)
+                items(phIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1130063), GetString(1130137), ConstantHashValue(2454), ConstantHashValue(2772), "", cluster.W2, cluster.L2, cluster.Indent)
                 buildState = ConstantHashValue(12)
                 GoTo NextBuild
             Case 174
@@ -1828,11 +1828,11 @@ NextBuild:
                 buildState = 2
                 GoTo NextBuild
             Case 175
-                items(chIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1130112), atpd(1118608), ConstantHashValue(2690), ConstantHashValue(2771), "", cluster.W2, cluster.L5, cluster.Indent)
+                items(chIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1130112), GetString(1118608), ConstantHashValue(2690), ConstantHashValue(2771), "", cluster.W2, cluster.L5, cluster.Indent)
                 buildState = 0
                 GoTo NextBuild
             Case 176
-                items(khIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1118764), atpd(1118846), ConstantHashValue(2156), ConstantHashValue(2769), "", cluster.W2, cluster.L3, cluster.Indent)
+                items(khIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1118764), GetString(1118846), ConstantHashValue(2156), ConstantHashValue(2769), "", cluster.W2, cluster.L3, cluster.Indent)
                 buildState = 4
                 GoTo NextBuild
             Case 177
@@ -1844,11 +1844,11 @@ NextBuild:
                 buildState = 7
                 GoTo NextBuild
             Case 178
-                items(rhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1118795), atpd(1129977), ConstantHashValue(2766), ConstantHashValue(2768), "", cluster.W2, cluster.L3, cluster.Indent)
+                items(rhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1118795), GetString(1129977), ConstantHashValue(2766), ConstantHashValue(2768), "", cluster.W2, cluster.L3, cluster.Indent)
                 buildState = 1
                 GoTo NextBuild
             Case 179
-                items(snIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1118880), captionText, ConstantHashValue(424), ConstantHashValue(1969), commandText, cluster.W1, cluster.L1, cluster.Indent)
+                items(snIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1118880), captionText, ConstantHashValue(424), ConstantHashValue(1969), commandText, cluster.W1, cluster.L1, cluster.Indent)
                 buildState = 28
                 GoTo NextBuild
             Case 180
@@ -1856,7 +1856,7 @@ NextBuild:
                 buildState = 6
                 GoTo NextBuild
             Case 181
-                items(mhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), atpd(1130092) & rowText & atpd(1118870), atpd(1118966), ConstantHashValue(428), ConstantHashValue(2770), "", cluster.W2, cluster.L4, cluster.Indent)
+                items(mhIndex) = panel.BuildButtonSimple(CType(ConstantHashValue(7), Enums._ButtonType), GetString(1130092) & rowText & GetString(1118870), GetString(1118966), ConstantHashValue(428), ConstantHashValue(2770), "", cluster.W2, cluster.L4, cluster.Indent)
                 buildState = 30
                 GoTo NextBuild
             Case 182

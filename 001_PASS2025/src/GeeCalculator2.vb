@@ -40,7 +40,7 @@ Module GeeCalculator2
 			' Get the number of values ...
 			DATA.NumValues = SpreadsheetNative.aloe(frm, DATA.ColNum)
 			DATA.ErrFlag = 1
-			DATA.ErrMsg = StringTable.atpd(2021290)
+			DATA.ErrMsg = StringTable.GetString(2021290)
 			If DATA.NumValues < 1 Then Exit Sub
 			ReDim DATA.Values(DATA.NumValues)
 			Dim Vr(1) As Object
@@ -51,7 +51,7 @@ Module GeeCalculator2
 					.Row = vv
 					Vr(1) = SpreadsheetNative.alnu(VarInd, frm)
 					DATA.ErrFlag = 1
-					DATA.ErrMsg = StringTable.atpd(2019339)
+					DATA.ErrMsg = StringTable.GetString(2019339)
 					DATA.Values(vv) = CDbl(Vr(1))
 					' A value equal to ConstantKeyValue(9) ends the read as a failure. CalcPower
 					' uses the same key to mark an unavailable power, and TransformProportion
@@ -65,7 +65,7 @@ Module GeeCalculator2
 						' Both ends are accepted: 0 and 1 pass, while 1.0001 fails.
 						If DATA.Values(vv) > 1.0 Or DATA.Values(vv) < 0.0 Then
 							DATA.ErrFlag = 1
-							DATA.ErrMsg = StringTable.atpd(2019414)
+							DATA.ErrMsg = StringTable.GetString(2019414)
 							Exit Sub
 						End If
 					End If
@@ -96,13 +96,13 @@ Module GeeCalculator2
 			Call ReadColumn(CompVar, frm, SigglCM)
 			If SigglCM.ErrFlag = 1 Then
 				' The message from ReadColumn is replaced by one that names which column failed.
-				ErrMsg = StringTable.atpd(2019820)                                          ' Terminate with error message
+				ErrMsg = StringTable.GetString(2019820)                                          ' Terminate with error message
 				EndFlag = 1
 				Exit Sub
 			End If
 			Call ReadColumn(CtrlVar, frm, CtrlCM)
 			If CtrlCM.ErrFlag = 1 Then
-				ErrMsg = StringTable.atpd(2041317)
+				ErrMsg = StringTable.GetString(2041317)
 				EndFlag = 1
 				Exit Sub
 			End If
@@ -111,17 +111,17 @@ Module GeeCalculator2
 			' check that they both have the same number of values
 			If CtrlCM.NumValues <> SigglCM.NumValues Then
 				EndFlag = 1
-				ErrMsg = StringTable.atpd(2040155)
+				ErrMsg = StringTable.GetString(2040155)
 				Exit Sub
 			End If
 			If SigglCM.NumValues = 0 Then
 				EndFlag = 1
-				ErrMsg = StringTable.atpd(2040194)
+				ErrMsg = StringTable.GetString(2040194)
 				Exit Sub
 			End If
 			If CtrlCM.NumValues = 0 Then
 				EndFlag = 1
-				ErrMsg = StringTable.atpd(2040256)
+				ErrMsg = StringTable.GetString(2040256)
 
 				Exit Sub
 			End If

@@ -137,21 +137,21 @@ Partial Module GroupSeqReportModule
         Select Case lookData(0).AlternativeHypo
             Case 0
                 lookData(0).Sides = ConstantTable2.ConstantKeyValue(8)
-                lookData(0).AltHypoStr = StringTable.atpd(1085030)
+                lookData(0).AltHypoStr = StringTable.GetString(1085030)
             Case 1
                 lookData(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                lookData(0).AltHypoStr = StringTable.atpd(1081749)
+                lookData(0).AltHypoStr = StringTable.GetString(1081749)
             Case 2
                 lookData(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                lookData(0).AltHypoStr = StringTable.atpd(1081851)
+                lookData(0).AltHypoStr = StringTable.GetString(1081851)
         End Select
         Select Case lookData(0).GSDesign
             Case ConstantTable2.ConstantHashValue(12)
-                lookData(0).AltHypoStr = StringTable.atpd(1081813)
+                lookData(0).AltHypoStr = StringTable.GetString(1081813)
             Case ConstantTable2.ConstantHashValue(8)
-                lookData(0).AltHypoStr = StringTable.atpd(1081813)
+                lookData(0).AltHypoStr = StringTable.GetString(1081813)
             Case ConstantTable2.ConstantHashValue(25)
-                lookData(0).AltHypoStr = StringTable.atpd(1081813)
+                lookData(0).AltHypoStr = StringTable.GetString(1081813)
         End Select
 
         With lookData(0)
@@ -168,8 +168,8 @@ Partial Module GroupSeqReportModule
             listText2 = ""
             rowText1 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             rowText2 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(rowText1, StringTable.atpd(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, rowValues1, listText1)
-            DelimitedTextParser.anvi(rowText2, StringTable.atpd(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, rowValues2, listText2)
+            DelimitedTextParser.anvi(rowText1, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, rowValues1, listText1)
+            DelimitedTextParser.anvi(rowText2, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, rowValues2, listText2)
             .iDelRptId = 1
             .NumDels = 1
             .Del = New BoundaryCalculator.PowerSpendType(.NumDels) {}
@@ -234,19 +234,19 @@ Partial Module GroupSeqReportModule
         End Select
         Select Case lookData(0).BoundaryEfficacySpending.FuncID
             Case 3
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1081870)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1081870)
             Case 4
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082086)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082086)
             Case 5
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082173)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082173)
             Case 6
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082148) & lookData(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1082120)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082148) & lookData(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1082120)
             Case 0
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082276) & lookData(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1082120)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082276) & lookData(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1082120)
             Case 1
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082244)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082244)
             Case 2
-                lookData(0).BoundaryEfficacySpending.Name = StringTable.atpd(1082347)
+                lookData(0).BoundaryEfficacySpending.Name = StringTable.GetString(1082347)
             Case 7
         End Select
         lookData(0).InitialK = CInt(NumericHelpers.GetNumberNormalized(panelObjects(ConstantTable2.ConstantHashValue(1989)).ValueArray(0)))
@@ -293,15 +293,15 @@ Partial Module GroupSeqReportModule
             errorCode = 0
             BoundaryCalculator.NormalizeValues(numLooks, Trim(CStr(panelObjects(ConstantTable2.ConstantHashValue(1641)).ValueArray(0))), lookData(0).InfoPropsActTime, errorCode)
             If errorCode = 1 Then
-                errorMessage = StringTable.atpd(1088560)
+                errorMessage = StringTable.GetString(1088560)
                 Exit Sub
             End If
             If errorCode = ConstantTable2.ConstantHashValue(2) Then
-                errorMessage = StringTable.atpd(1088622)
+                errorMessage = StringTable.GetString(1088622)
                 Exit Sub
             End If
             If errorCode = ConstantTable2.ConstantHashValue(12) Then
-                errorMessage = StringTable.atpd(1088724)
+                errorMessage = StringTable.GetString(1088724)
                 Exit Sub
             End If
         End If
@@ -780,7 +780,7 @@ Partial Module GroupSeqReportModule
         End If
         look = lookData(0).NumStagesFinal
         kfe(baseValue, infoType, solveType, targetValue, n1, n2, result1, result2, look, outputFlag, lookData, testAlpha, boundaryScale, accrualTime, accrualFlag, accrualPercent, accrualGamma, totalTime, dropout1, dropout2, valueText1, valueText2, rulers, panelObjects, he)
-        he.PageTitleSettings.Title = StringTable.atpd(1088865)
+        he.PageTitleSettings.Title = StringTable.GetString(1088865)
         look = 0
         If showSummary <> 0 Then
             kff(look, outputFlag, numStages, lookTimes, lookData, rulers, infiniteBound, valueText2, valueText3, valueText4, valueText5, valueText6, reportData, he)
@@ -796,7 +796,7 @@ Partial Module GroupSeqReportModule
             he.PictureSizeFlag = ConstantTable2.ConstantHashValue(25)
             he.FirstSectionTitle = 1
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(gsData.NumPlots1, StringTable.atpd(1088933), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), 1, gsData.WmfName1, plotIndex, plotNames, plotRulers, sections, he)
+            ArgumentPacker.amly(gsData.NumPlots1, StringTable.GetString(1088933), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), 1, gsData.WmfName1, plotIndex, plotNames, plotRulers, sections, he)
         End If
         If showDetails <> 0 Then
             kfg(look, outputFlag, numStages, lookTimes, lookData, rulers, infiniteBound, valueText2, valueText3, valueText4, valueText5, valueText6, valueText7, valueText8, reportData, he)
@@ -1262,91 +1262,91 @@ Partial Module GroupSeqReportModule
                 headingDone = 1
                 If caseType = 0 Then
                     If lookData(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1320827), 0, he)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1320827), 0, he)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1317952), 0, he)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1317952), 0, he)
                     End If
                 Else
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1318033) & CStr(lookData(look).Del(delIndex).Delta), 0, he)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1318033) & CStr(lookData(look).Del(delIndex).Delta), 0, he)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1318130), 0, TextFormatter.FormatValue(msg, 0), 0, he, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(randomSeed, useRandom, StringTable.atpd(1318105)), ConstantTable2.ConstantHashValue(2), he, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1318130), 0, TextFormatter.FormatValue(msg, 0), 0, he, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(randomSeed, useRandom, StringTable.GetString(1318105)), ConstantTable2.ConstantHashValue(2), he, ConstantTable2.ConstantHashValue(12))
                 lastStage = numStages
                 For stage = 1 To lastStage
                     overlapTotal = overlapTotal + overlapCounts(stage)
                 Next
                 If overlapTotal > 0 Then
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1318107), 0, StringTable.atpd(1318103), 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1318107), 0, StringTable.GetString(1318103), 0, he, ConstantTable2.ConstantHashValue(12))
                     Dim lastIndex As Integer = numStages
                     For index As Integer = 1 To lastIndex
-                        overlapText = overlapText & StringTable.atpd(1318240) & index.ToString() & StringTable.atpd(1318745) & CStr(overlapCounts(index))
+                        overlapText = overlapText & StringTable.GetString(1318240) & index.ToString() & StringTable.GetString(1318745) & CStr(overlapCounts(index))
                         If index < numStages Then
-                            overlapText &= StringTable.atpd(1318748)
+                            overlapText &= StringTable.GetString(1318748)
                         End If
                     Next
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1316979), 0, overlapText, 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1316979), 0, overlapText, 0, he, ConstantTable2.ConstantHashValue(12))
                 End If
                 BoundaryCalculator.ValidateLookupBindings(lookData(0), he)
                 BoundaryCalculator.ValidateLookupDesign(designChoice, lookData(0), he)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1316955), 0, lookData(0).AltHypoStr, 0, he, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1316931), 0, lookData(0).NoninferiorityMargin, 0, he, ConstantTable2.ConstantHashValue(12))
-                directionText = StringTable.atpd(1316967)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1317025), 0, directionText, 0, he, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1316955), 0, lookData(0).AltHypoStr, 0, he, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1316931), 0, lookData(0).NoninferiorityMargin, 0, he, ConstantTable2.ConstantHashValue(12))
+                directionText = StringTable.GetString(1316967)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1317025), 0, directionText, 0, he, ConstantTable2.ConstantHashValue(12))
                 If caseType = 0 Then
                     If lookData(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1317022), 0, CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.atpd(1317010) & CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.atpd(1317127) & CStr(lookData(0).NoninferiorityMargin) & StringTable.atpd(1317760) & CStr(lookData(0).Del(delIndex).SecondMoment + lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1317022), 0, CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.GetString(1317010) & CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.GetString(1317127) & CStr(lookData(0).NoninferiorityMargin) & StringTable.GetString(1317760) & CStr(lookData(0).Del(delIndex).SecondMoment + lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1317022), 0, CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.atpd(1317828) & CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.atpd(1315940) & CStr(lookData(0).NoninferiorityMargin) & StringTable.atpd(1317760) & CStr(lookData(0).Del(delIndex).SecondMoment - lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1317022), 0, CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.GetString(1317828) & CStr(lookData(0).Del(delIndex).SecondMoment) & StringTable.GetString(1315940) & CStr(lookData(0).NoninferiorityMargin) & StringTable.GetString(1317760) & CStr(lookData(0).Del(delIndex).SecondMoment - lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1336199), 0, lookData(0).Del(delIndex).SecondMoment, 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1336199), 0, lookData(0).Del(delIndex).SecondMoment, 0, he, ConstantTable2.ConstantHashValue(12))
                     If lookData(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1336317), 0, StringTable.atpd(1327751) & CStr(lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1336317), 0, StringTable.GetString(1327751) & CStr(lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1336317), 0, StringTable.atpd(1353155) & CStr(-lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1336317), 0, StringTable.GetString(1353155) & CStr(-lookData(0).NoninferiorityMargin), 0, he, ConstantTable2.ConstantHashValue(12))
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1317022), 0, lookData(0).Del(delIndex).FirstMoment, 0, he, ConstantTable2.ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1336199), 0, lookData(0).Del(delIndex).SecondMoment, 0, he, ConstantTable2.ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1336317), 0, lookData(0).Del(delIndex).Delta, 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1317022), 0, lookData(0).Del(delIndex).FirstMoment, 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1336199), 0, lookData(0).Del(delIndex).SecondMoment, 0, he, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1336317), 0, lookData(0).Del(delIndex).Delta, 0, he, ConstantTable2.ConstantHashValue(12))
                 End If
                 Select Case lookData(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1353308), 0, StringTable.atpd(1343556), 0, he)
-                        ArgumentPacker.amom(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, he)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1353308), 0, StringTable.GetString(1343556), 0, he)
+                        ArgumentPacker.amom(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 2, 3
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(2) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1344094), 0, StringTable.atpd(1347874), 0, he)
-                        ArgumentPacker.amoo(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, he)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, StringTable.GetString(1347874), 0, he)
+                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1372155), 0, StringTable.atpd(1372123), 0, he)
-                        ArgumentPacker.amoo(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, he)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
+                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 5, 6
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(15) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1370520), 0, "", 0, "", 0, "", 0, StringTable.atpd(1370509), 0, he)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1369545), 0, "", 0, "", 0, "", 0, StringTable.atpd(1363945), 0, he)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.atpd(1344094), 0, "", 0, StringTable.atpd(1363935), 0, "", 0, StringTable.atpd(1360726), 0, "", 0, StringTable.atpd(1367496), 0, he)
-                        ArgumentPacker.amos(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, he)
+                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
+                        ArgumentPacker.amos(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1372155), 0, StringTable.atpd(1372123), 0, he)
-                        ArgumentPacker.amoo(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, StringTable.atpd(1343556), 0, StringTable.atpd(1344014), 0, he)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
+                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 8, 9
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(24) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1370520), 0, "", 0, "", 0, "", 0, StringTable.atpd(1370509), 0, he)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1369545), 0, "", 0, "", 0, "", 0, StringTable.atpd(1363945), 0, he)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.atpd(1344094), 0, "", 0, StringTable.atpd(1363935), 0, "", 0, StringTable.atpd(1360726), 0, "", 0, StringTable.atpd(1367496), 0, he)
-                        ArgumentPacker.amos(StringTable.atpd(1343677), 0, StringTable.atpd(1343667), 0, StringTable.atpd(1344038), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, StringTable.atpd(1367668), 0, StringTable.atpd(1367630), 0, he)
+                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
+                        ArgumentPacker.amos(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
                 End Select
             End If
 
@@ -1366,7 +1366,7 @@ Partial Module GroupSeqReportModule
                     ArgumentPacker.amqi(table(grp, 0), 0, table(grp, 1), 0, table(grp, ConstantTable2.ConstantHashValue(2)), 0, table(grp, ConstantTable2.ConstantHashValue(7)), 0, table(grp, ConstantTable2.ConstantHashValue(15)), 0, table(grp, ConstantTable2.ConstantHashValue(8)), 0, table(grp, ConstantTable2.ConstantHashValue(6)), 0, table(grp, ConstantTable2.ConstantHashValue(24)), 0, table(grp, ConstantTable2.ConstantHashValue(25)), 0, table(grp, ConstantTable2.ConstantHashValue(4)), 0, table(grp, ConstantTable2.ConstantHashValue(3)), 0, he, "", 0)
             End Select
         Next
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1367918), 0, he, 0)
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1367918), 0, he, 0)
         ArgumentPacker.amrt(he, 1, -1, "", "", 0, CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), 1, ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
     End Sub
 

@@ -143,23 +143,23 @@ Partial Module GroupSequentialDesigner
         Select Case looks(0).AlternativeHypo
             Case 0
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(8)
-                looks(0).AltHypoStr = StringTable.atpd(1067159)
+                looks(0).AltHypoStr = StringTable.GetString(1067159)
             Case 1
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(1067308)
+                looks(0).AltHypoStr = StringTable.GetString(1067308)
             Case 2
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(1067291)
+                looks(0).AltHypoStr = StringTable.GetString(1067291)
         End Select
         ' Designs 3, 6 and 9 overwrite the text chosen just above with one shared string, whatever
         ' AlternativeHypo is.
         Select Case looks(0).GSDesign
             Case 3
-                looks(0).AltHypoStr = StringTable.atpd(1067279)
+                looks(0).AltHypoStr = StringTable.GetString(1067279)
             Case 6
-                looks(0).AltHypoStr = StringTable.atpd(1067279)
+                looks(0).AltHypoStr = StringTable.GetString(1067279)
             Case 9
-                looks(0).AltHypoStr = StringTable.atpd(1067279)
+                looks(0).AltHypoStr = StringTable.GetString(1067279)
         End Select
 
         With looks(0)
@@ -176,8 +176,8 @@ Partial Module GroupSequentialDesigner
             parseError2 = ""
             deltaText = CStr(panelValues(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             sigmaText = CStr(panelValues(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(deltaText, StringTable.atpd(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount1, parsedValues1, parseError1)
-            DelimitedTextParser.anvi(sigmaText, StringTable.atpd(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount2, parsedValues2, parseError2)
+            DelimitedTextParser.anvi(deltaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount1, parsedValues1, parseError1)
+            DelimitedTextParser.anvi(sigmaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount2, parsedValues2, parseError2)
             ' Only one difference is carried. ReDim .Del(1) creates slots 0 and 1, and everything
             ' downstream reads Del(1), including Del(1).EffectiveBoundUp after the boundaries are
             ' built.
@@ -260,19 +260,19 @@ Partial Module GroupSequentialDesigner
         ' current culture. IDs 7 and above keep whatever Name was already on the record.
         Select Case looks(0).BoundaryEfficacySpending.FuncID
             Case 3
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1067974)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1067974)
             Case 4
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1066037)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1066037)
             Case 5
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1066071)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1066071)
             Case 6
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1065302) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1065582)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1065302) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1065582)
             Case 0
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1072367) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(1065582)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1072367) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(1065582)
             Case 1
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1071939)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1071939)
             Case 2
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(1072047)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(1072047)
             Case 7
         End Select
         looks(0).InitialK = CInt(NumericHelpers.GetNumberNormalized(panelValues(ConstantTable2.ConstantHashValue(1989)).ValueArray(0)))
@@ -335,15 +335,15 @@ Partial Module GroupSequentialDesigner
             ' 0 continues.
             BoundaryCalculator.NormalizeValues(stageCount, Trim(CStr(panelValues(ConstantTable2.ConstantHashValue(1641)).ValueArray(0))), looks(0).InfoPropsActTime, timingStatus)
             If timingStatus = 1 Then
-                errorMessage = StringTable.atpd(1072016)
+                errorMessage = StringTable.GetString(1072016)
                 Return
             End If
             If timingStatus = 2 Then
-                errorMessage = StringTable.atpd(1072087)
+                errorMessage = StringTable.GetString(1072087)
                 Return
             End If
             If timingStatus = 3 Then
-                errorMessage = StringTable.atpd(1070111)
+                errorMessage = StringTable.GetString(1070111)
                 Return
             End If
         End If
@@ -886,7 +886,7 @@ Partial Module GroupSequentialDesigner
         ' reports, which index looks(lookIndex).
         lookIndex = looks(0).NumStagesFinal
         hsw(resultIndex, timeOption, solveFor, targetPower, n1, n2, firstResult, secondResult, lookIndex, resultRow, looks, testAlpha, boundaryMode, accrualTime, hazardMode, medianTime, hazard, totalTime, dropoutHazard1, dropoutHazard2, formatStage, formatInfo, rulers, panelValues, header)
-        header.PageTitleSettings.Title = StringTable.atpd(1070370)
+        header.PageTitleSettings.Title = StringTable.GetString(1070370)
         lookIndex = 0
         If reportSummary <> 0 Then
             hsx(lookIndex, resultRow, stageTotal, lookTimes, looks, rulers, zeroBound, formatInfo, formatBound, formatProb, formatPower, formatCount, reportCells, header)
@@ -907,7 +907,7 @@ Partial Module GroupSequentialDesigner
             header.FirstSectionTitle = 1
             ' plotTitles gets an upper bound of ConstantHashValue(76) - 1.
             ReDim plotTitles(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.atpd(1091791), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
+            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetString(1091791), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
         End If
         If reportDetails <> 0 Then
             hsy(lookIndex, resultRow, stageTotal, lookTimes, looks, rulers, zeroBound, formatInfo, formatBound, formatProb, formatPower, formatCount, formatMean, formatAlpha, reportCells, header)
@@ -1318,67 +1318,67 @@ Partial Module GroupSequentialDesigner
                 headerShown = 1
                 If hypothesisMode = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1235735), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1235735), 0, header)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1235800), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1235800), 0, header)
                     End If
                 Else
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1235965) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1235965) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1235934), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.atpd(1259348)), 2, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1235934), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.GetString(1259348)), 2, header, 3)
                 ' Counts are summed from 1 to stageCount, so element 0 is left out. total starts
                 ' at the Integer default of 0, and this block runs once per call.
                 For countIndex = 1 To stageCount
                     total += overlapCounts(countIndex)
                 Next
                 If total > 0 Then
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1259332), 0, StringTable.atpd(1259443), 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1259332), 0, StringTable.GetString(1259443), 0, header, 3)
                     For stage = 1 To stageCount
                         ' Appending with & to a string that is still Nothing treats it as empty.
-                        stageList = stageList & StringTable.atpd(1259485) & stage.ToString() & StringTable.atpd(1259465) & CStr(overlapCounts(stage))
+                        stageList = stageList & StringTable.GetString(1259485) & stage.ToString() & StringTable.GetString(1259465) & CStr(overlapCounts(stage))
                         If stage < stageCount Then
-                            stageList &= StringTable.atpd(1248359)
+                            stageList &= StringTable.GetString(1248359)
                         End If
                     Next
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248346), 0, stageList, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248346), 0, stageList, 0, header, 3)
                 End If
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(designMode, looks(0), header)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248615), 0, looks(0).AltHypoStr, 0, header, 3)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248483), 0, looks(0).NoninferiorityMargin, 0, header, 3)
-                futilityText = StringTable.atpd(1248322)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248502), 0, futilityText, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248615), 0, looks(0).AltHypoStr, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248483), 0, looks(0).NoninferiorityMargin, 0, header, 3)
+                futilityText = StringTable.GetString(1248322)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248502), 0, futilityText, 0, header, 3)
                 If hypothesisMode = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
                         ' The bound line shows SecondMoment plus the margin for AlternativeHypo 1,
                         ' and SecondMoment minus the margin otherwise. For example, 8 and 1.5 give
                         ' 9.5 or 6.5.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248591), 0,
-                            CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1248697) & CStr(looks(0).Del(deltaIndex).SecondMoment) &
-                            StringTable.atpd(1252610) & CStr(looks(0).NoninferiorityMargin) & StringTable.atpd(1252703) &
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248591), 0,
+                            CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1248697) & CStr(looks(0).Del(deltaIndex).SecondMoment) &
+                            StringTable.GetString(1252610) & CStr(looks(0).NoninferiorityMargin) & StringTable.GetString(1252703) &
                             CStr(looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248591), 0,
-                            CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.atpd(1252687) & CStr(looks(0).Del(deltaIndex).SecondMoment) &
-                            StringTable.atpd(1252795) & CStr(looks(0).NoninferiorityMargin) & StringTable.atpd(1252703) &
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248591), 0,
+                            CStr(looks(0).Del(deltaIndex).SecondMoment) & StringTable.GetString(1252687) & CStr(looks(0).Del(deltaIndex).SecondMoment) &
+                            StringTable.GetString(1252795) & CStr(looks(0).NoninferiorityMargin) & StringTable.GetString(1252703) &
                             CStr(looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252776), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252776), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1249969), 0, StringTable.atpd(1250233) & CStr(looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1249969), 0, StringTable.GetString(1250233) & CStr(looks(0).NoninferiorityMargin), 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1249969), 0, StringTable.atpd(1273832) & CStr(-looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1249969), 0, StringTable.GetString(1273832) & CStr(-looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1248591), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1252776), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1249969), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1248591), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252776), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1249969), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1273826), 0, StringTable.atpd(1273808), 0, header)
-                        ArgumentPacker.amol(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1273826), 0, StringTable.GetString(1273808), 0, header)
+                        ArgumentPacker.amol(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     ' For designs 2, 5 and 8 this sets AlternativeHypo on looks(0) to 2 and leaves
                     ' it there. Because looks is passed by reference, the htg call and the H0
                     ' summary that follow in RunDesign see the changed value.
@@ -1386,36 +1386,36 @@ Partial Module GroupSequentialDesigner
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1272059), 0, StringTable.atpd(1272032), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272059), 0, StringTable.GetString(1272032), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1272011), 0, StringTable.atpd(1272097), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1272156), 0, "", 0, "", 0, "", 0, StringTable.atpd(1272208), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1272294), 0, "", 0, "", 0, "", 0, StringTable.atpd(1272267), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.atpd(1272059), 0, "", 0, StringTable.atpd(1272359), 0, "", 0, StringTable.atpd(1272404), 0, "", 0, StringTable.atpd(1272488), 0, header)
-                        ArgumentPacker.amor(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
+                        ArgumentPacker.amor(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1272011), 0, StringTable.atpd(1272097), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, StringTable.atpd(1273808), 0, StringTable.atpd(1271951), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1272156), 0, "", 0, "", 0, "", 0, StringTable.atpd(1272208), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1272294), 0, "", 0, "", 0, "", 0, StringTable.atpd(1272267), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.atpd(1272059), 0, "", 0, StringTable.atpd(1272359), 0, "", 0, StringTable.atpd(1272404), 0, "", 0, StringTable.atpd(1272488), 0, header)
-                        ArgumentPacker.amor(StringTable.atpd(1271953), 0, StringTable.atpd(1271949), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, StringTable.atpd(1276349), 0, StringTable.atpd(1269490), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
+                        ArgumentPacker.amor(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
                 End Select
             End If
             rowCount += 1
@@ -1436,7 +1436,7 @@ Partial Module GroupSequentialDesigner
                     ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
             End Select
         Next
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1269647), 0, header, 0)
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1269647), 0, header, 0)
         ArgumentPacker.amrt(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), 1, ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
     End Sub
 

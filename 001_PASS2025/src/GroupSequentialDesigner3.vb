@@ -112,23 +112,23 @@ Partial Module GroupSequentialDesigner3
         Select Case looks(0).AlternativeHypo
             Case 0
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(8)
-                looks(0).AltHypoStr = StringTable.atpd(870923)
+                looks(0).AltHypoStr = StringTable.GetString(870923)
             Case 1
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(870998)
+                looks(0).AltHypoStr = StringTable.GetString(870998)
             Case 2
                 looks(0).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(0).AltHypoStr = StringTable.atpd(871085)
+                looks(0).AltHypoStr = StringTable.GetString(871085)
         End Select
         ' This must follow the hypothesis Select, so designs 3, 6 and 9 show this label whatever
         ' hypothesis was chosen.
         Select Case looks(0).GSDesign
             Case 3
-                looks(0).AltHypoStr = StringTable.atpd(871042)
+                looks(0).AltHypoStr = StringTable.GetString(871042)
             Case 6
-                looks(0).AltHypoStr = StringTable.atpd(871042)
+                looks(0).AltHypoStr = StringTable.GetString(871042)
             Case 9
-                looks(0).AltHypoStr = StringTable.atpd(871042)
+                looks(0).AltHypoStr = StringTable.GetString(871042)
         End Select
 
         Dim count1 As Integer, count2 As Integer
@@ -149,8 +149,8 @@ Partial Module GroupSequentialDesigner3
             text2 = ""
             list1 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             list2 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(list1, StringTable.atpd(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, text1)
-            DelimitedTextParser.anvi(list2, StringTable.atpd(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, text2)
+            DelimitedTextParser.anvi(list1, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, text1)
+            DelimitedTextParser.anvi(list2, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, text2)
             .iDelRptId = 1
             .NumDels = 1
             ' Del has NumDels + 1 entries and only index 1 is filled. Every later step reads
@@ -233,21 +233,21 @@ Partial Module GroupSequentialDesigner3
         ' FuncID 7 and unlisted IDs leave Name unchanged.
         Select Case looks(0).BoundaryEfficacySpending.FuncID
             Case 3
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(871249)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(871249)
             Case 4
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(871355)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(871355)
             Case 5
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(871403)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(871403)
             Case 6
                 ' Double.ToString() with no format uses the current culture, so the decimal
                 ' separator in Name follows the Windows settings.
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(869436) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(876536)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(869436) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(876536)
             Case 0
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(876532) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(876536)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(876532) & looks(0).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(876536)
             Case 1
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(876483)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(876483)
             Case 2
-                looks(0).BoundaryEfficacySpending.Name = StringTable.atpd(874618)
+                looks(0).BoundaryEfficacySpending.Name = StringTable.GetString(874618)
             Case 7
         End Select
         looks(0).InitialK = CInt(NumericHelpers.GetNumberNormalized(panelObjects(ConstantTable2.ConstantHashValue(1989)).ValueArray(0)))
@@ -309,15 +309,15 @@ Partial Module GroupSequentialDesigner3
             ' run. Any other value continues with whatever NormalizeValues wrote.
             BoundaryCalculator.NormalizeValues(stageCount, Trim(CStr(panelObjects(ConstantTable2.ConstantHashValue(1641)).ValueArray(0))), looks(0).InfoPropsAct, parseStatus)
             If parseStatus = 1 Then
-                errorMessage = StringTable.atpd(874584)
+                errorMessage = StringTable.GetString(874584)
                 Return
             End If
             If parseStatus = 2 Then
-                errorMessage = StringTable.atpd(874700)
+                errorMessage = StringTable.GetString(874700)
                 Return
             End If
             If parseStatus = 3 Then
-                errorMessage = StringTable.atpd(874834)
+                errorMessage = StringTable.GetString(874834)
                 Return
             End If
         End If
@@ -875,7 +875,7 @@ Partial Module GroupSequentialDesigner3
         ' hva receives NumStagesFinal as lookIndex, and the sections after it go back to look 0.
         lookIndex = looks(0).NumStagesFinal
         hva(reportCount, reportOption, checkEnabled, targetValue, n1, n2, chosenResult, chosenLowResult, lookIndex, reportRow, looks, testAlpha, boundScale, alphaFormat, sampleFormat, rulers, panelObjects, header)
-        header.PageTitleSettings.Title = StringTable.atpd(875168)
+        header.PageTitleSettings.Title = StringTable.GetString(875168)
         lookIndex = 0
         If showBounds <> 0 Then
             hvb(lookIndex, reportRow, numStages, looks, rulers, missingValue, sampleFormat, zFormat, timeFormat, valueFormat, reportObjects, header)
@@ -896,7 +896,7 @@ Partial Module GroupSequentialDesigner3
             header.FirstSectionTitle = 1
             ' plotTitles gets upper bound ConstantHashValue(76) - 1.
             ReDim plotTitles(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.atpd(875146), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
+            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetString(875146), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
         End If
         If showProbabilities <> 0 Then
             hvc(lookIndex, reportRow, numStages, looks, rulers, missingValue, sampleFormat, zFormat, timeFormat, valueFormat, probFormat, powerFormat, reportObjects, header)
@@ -1207,43 +1207,43 @@ Partial Module GroupSequentialDesigner3
                 titleDone = 1
                 If passIndex = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1024187), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1024187), 0, header)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1024226), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1024226), 0, header)
                     End If
                 Else
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1024288) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1024288) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1024261), 0, TextFormatter.FormatValue(maxIterations, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(pValue, showPValue, StringTable.atpd(1031581)), 2, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1024261), 0, TextFormatter.FormatValue(maxIterations, 0), 0, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(pValue, showPValue, StringTable.GetString(1031581)), 2, header, 3)
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(solveFor, looks(0), header)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031600), 0, looks(0).AltHypoStr, 0, header, 3)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031624), 0, looks(0).NoninferiorityMargin, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031600), 0, looks(0).AltHypoStr, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031624), 0, looks(0).NoninferiorityMargin, 0, header, 3)
                 If passIndex = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
                         ' The hypothesis text shows SecondMoment minus the margin for hypothesis 1
                         ' and plus it otherwise. For example, 8 with margin 1.5 gives 6.5 or 9.5.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031761), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1031842) & looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1031809) & looks(0).NoninferiorityMargin & StringTable.atpd(1031922) & (looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031761), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1031842) & looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1031809) & looks(0).NoninferiorityMargin & StringTable.GetString(1031922) & (looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031761), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1031918) & looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1031901) & looks(0).NoninferiorityMargin & StringTable.atpd(1031922) & (looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031761), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1031918) & looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1031901) & looks(0).NoninferiorityMargin & StringTable.GetString(1031922) & (looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1018695), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1018695), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
                     altHypo = looks(0).AlternativeHypo
                     If altHypo = 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1018814), 0, StringTable.atpd(1018806) & CStr(-looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1018814), 0, StringTable.GetString(1018806) & CStr(-looks(0).NoninferiorityMargin), 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1018814), 0, StringTable.atpd(1018798) & CStr(looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1018814), 0, StringTable.GetString(1018798) & CStr(looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031761), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1018695), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1018814), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031761), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1018695), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1018814), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1016894), 0, StringTable.atpd(1016934), 0, header)
-                        ArgumentPacker.amol(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1016894), 0, StringTable.GetString(1016934), 0, header)
+                        ArgumentPacker.amol(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 2, 3
                         ' This write to looks(0).AlternativeHypo persists after the call. The
                         ' summary pass 1 runs first, so for designs 2, 5 and 8 the following pass
@@ -1251,36 +1251,36 @@ Partial Module GroupSequentialDesigner3
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1017085), 0, StringTable.atpd(1017058), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017085), 0, StringTable.GetString(1017058), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1017144), 0, StringTable.atpd(1017089), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1017198), 0, "", 0, "", 0, "", 0, StringTable.atpd(1017273), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1017243), 0, "", 0, "", 0, "", 0, StringTable.atpd(1021915), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.atpd(1017085), 0, "", 0, StringTable.atpd(1020062), 0, "", 0, StringTable.atpd(1020035), 0, "", 0, StringTable.atpd(1020300), 0, header)
-                        ArgumentPacker.amor(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
+                        ArgumentPacker.amor(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.atpd(1017144), 0, StringTable.atpd(1017089), 0, header)
-                        ArgumentPacker.amon(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, StringTable.atpd(1016934), 0, StringTable.atpd(1016961), 0, header)
+                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
+                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1017198), 0, "", 0, "", 0, "", 0, StringTable.atpd(1017273), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.atpd(1017243), 0, "", 0, "", 0, "", 0, StringTable.atpd(1021915), 0, header)
+                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.atpd(1017085), 0, "", 0, StringTable.atpd(1020062), 0, "", 0, StringTable.atpd(1020035), 0, "", 0, StringTable.atpd(1020300), 0, header)
-                        ArgumentPacker.amor(StringTable.atpd(1016969), 0, StringTable.atpd(1016975), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, StringTable.atpd(1020535), 0, StringTable.atpd(1020619), 0, header)
+                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
+                        ArgumentPacker.amor(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
                 End Select
             End If
             rowCount += 1
@@ -1303,14 +1303,14 @@ Partial Module GroupSequentialDesigner3
                     ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, 4), 0, table(row, 5), 0, table(row, 6), 0, table(row, 7), 0, table(row, 8), 0, table(row, 9), 0, table(row, 10), 0, table(row, 11), 0, header, "", 0)
             End Select
         Next
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1043459), 0, header, 0)
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1043459), 0, header, 0)
         ' solveFor 1 gets a fixed note. Any other value gets a note with extra1 appended.
         If solveFor = 1 Then
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1043617), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1043617), 0, header, 0)
         Else
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1043844) & CStr(extra1), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1043844) & CStr(extra1), 0, header, 0)
         End If
         ArgumentPacker.amrt(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), 1, ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
     End Sub

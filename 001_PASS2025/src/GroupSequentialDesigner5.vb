@@ -113,23 +113,23 @@ Partial Module GroupSequentialDesigner5
         Select Case looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo
             Case 0
                 looks(ConstantTable2.ConstantHashValue(0)).Sides = ConstantTable2.ConstantKeyValue(8)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812576)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812576)
             Case 1
                 looks(ConstantTable2.ConstantHashValue(0)).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812551)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812551)
             Case 2
                 looks(ConstantTable2.ConstantHashValue(0)).Sides = ConstantTable2.ConstantKeyValue(0)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812824)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812824)
         End Select
         ' Runs after the text above, so for these three design codes the fixed text replaces
         ' whatever the alternative chose. GSDesign here is the remapped code.
         Select Case looks(ConstantTable2.ConstantHashValue(0)).GSDesign
             Case ConstantTable2.ConstantHashValue(12)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812813)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812813)
             Case ConstantTable2.ConstantHashValue(8)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812813)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812813)
             Case ConstantTable2.ConstantHashValue(25)
-                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.atpd(812813)
+                looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr = StringTable.GetString(812813)
         End Select
 
         With looks(ConstantTable2.ConstantHashValue(0))
@@ -146,8 +146,8 @@ Partial Module GroupSequentialDesigner5
             message2 = ""
             text1 = CStr(panel(ConstantTable2.ConstantHashValue(1987)).ValueArray(ConstantTable2.ConstantHashValue(0)))
             text2 = CStr(panel(ConstantTable2.ConstantHashValue(1988)).ValueArray(ConstantTable2.ConstantHashValue(0)))
-            DelimitedTextParser.anvi(text1, StringTable.atpd(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, message1)
-            DelimitedTextParser.anvi(text2, StringTable.atpd(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, message2)
+            DelimitedTextParser.anvi(text1, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, message1)
+            DelimitedTextParser.anvi(text2, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, message2)
             .iDelRptId = ConstantTable2.ConstantHashValue(1)
             .NumDels = ConstantTable2.ConstantHashValue(1)
             .Del = New BoundaryCalculator.PowerSpendType(.NumDels + ConstantTable2.ConstantHashValue(1) - 1) {}
@@ -229,19 +229,19 @@ Partial Module GroupSequentialDesigner5
         ' machine settings. Case 7 and unlisted IDs leave Name as it was.
         Select Case looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.FuncID
             Case 3
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(809171)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(809171)
             Case 4
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(833722)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(833722)
             Case 5
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(833829)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(833829)
             Case 6
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(834277) & looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(826872)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(834277) & looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(826872)
             Case 0
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(826878) & looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.atpd(826872)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(826878) & looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.FuncParm.ToString() & StringTable.GetString(826872)
             Case 1
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(826932)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(826932)
             Case 2
-                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.atpd(826957)
+                looks(ConstantTable2.ConstantHashValue(0)).BoundaryEfficacySpending.Name = StringTable.GetString(826957)
             Case 7
         End Select
         ' CInt rounds halves to the nearest even integer, so a panel value of 2.5 gives 2 and 3.5
@@ -308,15 +308,15 @@ Partial Module GroupSequentialDesigner5
             ' NormalizeValues left in InfoPropsAct.
             BoundaryCalculator.NormalizeValues(numberOfStages, Trim(CStr(panel(ConstantTable2.ConstantHashValue(1641)).ValueArray(ConstantTable2.ConstantHashValue(0)))), looks(ConstantTable2.ConstantHashValue(0)).InfoPropsAct, normalizeStatus)
             If normalizeStatus = ConstantTable2.ConstantHashValue(1) Then
-                errorMessage = StringTable.atpd(827070)
+                errorMessage = StringTable.GetString(827070)
                 Return
             End If
             If normalizeStatus = ConstantTable2.ConstantHashValue(2) Then
-                errorMessage = StringTable.atpd(827011)
+                errorMessage = StringTable.GetString(827011)
                 Return
             End If
             If normalizeStatus = ConstantTable2.ConstantHashValue(12) Then
-                errorMessage = StringTable.atpd(845405)
+                errorMessage = StringTable.GetString(845405)
                 Return
             End If
         End If
@@ -890,7 +890,7 @@ Partial Module GroupSequentialDesigner5
         jcf(status, calcPoint, searchMode, targetValue, n1, n2, power, achievedAlpha, lookIndex, meanInfo.tType, rowCounter, looks, testAlpha, boundSign, formatMargin, formatPower, rulers, panel, heading)
 
         ' The page title must be set before the first table writer adds its section.
-        heading.PageTitleSettings.Title = StringTable.atpd(845811)
+        heading.PageTitleSettings.Title = StringTable.GetString(845811)
         lookIndex = ConstantTable2.ConstantHashValue(0)
         If showStageTable <> ConstantTable2.ConstantHashValue(0) Then
             jcg(lookIndex, rowCounter, numStages, looks, rulers, boundInfinity, boundSign, formatPower, formatSampleSize, formatAlpha, formatBoundary, rowData, heading)
@@ -911,7 +911,7 @@ Partial Module GroupSequentialDesigner5
             heading.FirstSectionTitle = ConstantTable2.ConstantHashValue(1)
             ' plotNames is reallocated on every run, so names from an earlier run are dropped.
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(design.NumPlots1, StringTable.atpd(836591), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), design.WmfName1, plotIndex, plotNames, plotRulers, sections, heading)
+            ArgumentPacker.amly(design.NumPlots1, StringTable.GetString(836591), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), design.WmfName1, plotIndex, plotNames, plotRulers, sections, heading)
         End If
         ' The optional tables are written in a fixed order and share rowCounter, so reordering
         ' these calls changes the report layout.
@@ -1275,51 +1275,51 @@ Partial Module GroupSequentialDesigner5
                 headerWritten = ConstantTable2.ConstantHashValue(1)
                 If hypothesisMode = 0 Then
                     If looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(1) Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1013150), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1013150), ConstantTable2.ConstantHashValue(0), heading)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1013221), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1013221), ConstantTable2.ConstantHashValue(0), heading)
                     End If
                 Else
                     ' The title takes the delta from looks(lookIndex), while the lines below read
                     ' the template look; the caller passes the template index.
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1000569) & CStr(looks(lookIndex).Del(deltaIndex).Delta), ConstantTable2.ConstantHashValue(0), heading)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1000569) & CStr(looks(lookIndex).Del(deltaIndex).Delta), ConstantTable2.ConstantHashValue(0), heading)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1006553), ConstantTable2.ConstantHashValue(0), TextFormatter.FormatValue(pointCount, ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(runTime, runTimeFlag, StringTable.atpd(1006528)), ConstantTable2.ConstantHashValue(2), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1006553), ConstantTable2.ConstantHashValue(0), TextFormatter.FormatValue(pointCount, ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(runTime, runTimeFlag, StringTable.GetString(1006528)), ConstantTable2.ConstantHashValue(2), heading, ConstantTable2.ConstantHashValue(12))
                 BoundaryCalculator.ValidateLookupBindings(looks(ConstantTable2.ConstantHashValue(0)), heading)
                 BoundaryCalculator.ValidateLookupDesign(outputSide, looks(ConstantTable2.ConstantHashValue(0)), heading)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1004705), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1026548), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1004705), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1026548), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 If hypothesisMode = 0 Then
                     If looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(1) Then
                         ' The null bound is SecondMoment minus the margin for alternative
                         ' ConstantHashValue(1) and plus the margin otherwise. For example, a mean
                         ' of 8 with a margin of 1 gives 7 here and 9 in the Else branch. CStr uses
                         ' the current culture.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1026900), ConstantTable2.ConstantHashValue(0), CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.atpd(1026888) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.atpd(1026973) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin) & StringTable.atpd(1026953) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment - looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1026900), ConstantTable2.ConstantHashValue(0), CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.GetString(1026888) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.GetString(1026973) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin) & StringTable.GetString(1026953) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment - looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1026900), ConstantTable2.ConstantHashValue(0), CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.atpd(1031315) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.atpd(1031610) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin) & StringTable.atpd(1026953) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment + looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1026900), ConstantTable2.ConstantHashValue(0), CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.GetString(1031315) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment) & StringTable.GetString(1031610) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin) & StringTable.GetString(1026953) & CStr(looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment + looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031576), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031576), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                     altHypo = looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo
                     If altHypo = ConstantTable2.ConstantHashValue(1) Then
                         ' The shown difference is the negated margin for alternative
                         ' ConstantHashValue(1) and the margin itself otherwise, matching the
                         ' direction of the bound above.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031837), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1031813) & CStr(-looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031837), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1031813) & CStr(-looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031837), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1031926) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031837), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1031926) & CStr(looks(ConstantTable2.ConstantHashValue(0)).NoninferiorityMargin), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1026900), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).FirstMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031576), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031837), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).Delta, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1026900), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).FirstMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031576), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).SecondMoment, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031837), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).Del(deltaIndex).Delta, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1031897), ConstantTable2.ConstantHashValue(0), meanInfo.Sigma1(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031897), ConstantTable2.ConstantHashValue(0), meanInfo.Sigma1(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 Select Case looks(ConstantTable2.ConstantHashValue(0)).GSDesign - ConstantTable2.ConstantHashValue(1)
                     Case 0
-                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1031976), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amol(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1031976), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amol(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), heading)
                     Case 1, 2
                         ' This changes AlternativeHypo on the shared template look, not on a copy.
                         ' Any later call, including the second summary report written by
@@ -1328,11 +1328,11 @@ Partial Module GroupSequentialDesigner5
                         If looks(ConstantTable2.ConstantHashValue(0)).GSDesign = ConstantTable2.ConstantHashValue(2) Then
                             looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
-                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030325), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030448), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amon(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030325), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030448), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amon(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), heading)
                     Case 3
-                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030494), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030465), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amon(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030494), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030465), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amon(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), heading)
                     Case 4, 5
                         ' Same in-place change to the template look as in the Case 1, 2 branch. It
                         ' persists after this call and steers the amoo heading just below as well
@@ -1341,15 +1341,15 @@ Partial Module GroupSequentialDesigner5
                             looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030530), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030647), ConstantTable2.ConstantHashValue(0), heading)
+                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030530), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030647), ConstantTable2.ConstantHashValue(0), heading)
                         Else
-                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030621), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030691), ConstantTable2.ConstantHashValue(0), heading)
+                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030621), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030691), ConstantTable2.ConstantHashValue(0), heading)
                         End If
-                        ArgumentPacker.amoq("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030325), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030665), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030782), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030755), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amor(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amoq("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030325), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030665), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030782), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030755), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amor(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), heading)
                     Case 6
-                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030494), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030465), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amon(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1032088), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030163), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amol("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030494), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030465), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amon(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1032088), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030163), ConstantTable2.ConstantHashValue(0), heading)
                     Case 7, 8
                         ' Same in-place change to the template look as in the Case 4, 5 branch. It
                         ' affects both this header and every later summary built from looks.
@@ -1357,12 +1357,12 @@ Partial Module GroupSequentialDesigner5
                             looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If looks(ConstantTable2.ConstantHashValue(0)).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030530), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030647), ConstantTable2.ConstantHashValue(0), heading)
+                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030530), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030647), ConstantTable2.ConstantHashValue(0), heading)
                         Else
-                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030621), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030691), ConstantTable2.ConstantHashValue(0), heading)
+                            ArgumentPacker.amoo("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030621), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030691), ConstantTable2.ConstantHashValue(0), heading)
                         End If
-                        ArgumentPacker.amoq("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030325), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030665), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030782), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030755), ConstantTable2.ConstantHashValue(0), heading)
-                        ArgumentPacker.amor(StringTable.atpd(1030201), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030207), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030829), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1030817), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amoq("", ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030325), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030665), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030782), ConstantTable2.ConstantHashValue(0), "", ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030755), ConstantTable2.ConstantHashValue(0), heading)
+                        ArgumentPacker.amor(StringTable.GetString(1030201), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030207), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030829), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1030817), ConstantTable2.ConstantHashValue(0), heading)
                 End Select
             End If
             rowCount += ConstantTable2.ConstantHashValue(1)
@@ -1383,15 +1383,15 @@ Partial Module GroupSequentialDesigner5
                     ArgumentPacker.amqh(resultTable(row, ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(7)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(15)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(8)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(6)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(24)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(25)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(4)), ConstantTable2.ConstantHashValue(0), resultTable(row, ConstantTable2.ConstantHashValue(3)), ConstantTable2.ConstantHashValue(0), heading, "", ConstantTable2.ConstantHashValue(0))
             End Select
         Next
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1029666), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1029666), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
         ' With outputSide ConstantHashValue(1) the footer is fixed text. Otherwise it appends
         ' detailValue through CStr, so its decimal separator follows the current culture.
         If outputSide = ConstantTable2.ConstantHashValue(1) Then
             ArgumentPacker.AddFooter1Indexed("", ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1029770), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1029770), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
         Else
             ArgumentPacker.AddFooter1Indexed("", ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1028317) & CStr(detailValue), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1028317) & CStr(detailValue), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
         End If
         ArgumentPacker.amrt(heading, ConstantTable2.ConstantHashValue(1), -1, "", "", ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
     End Sub

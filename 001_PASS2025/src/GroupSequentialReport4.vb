@@ -137,21 +137,21 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
         Select Case looks(0).AlternativeHypo
             Case 0
                 looks(0).Sides = 2
-                looks(0).AltHypoStr = StringTable.atpd(1403879)
+                looks(0).AltHypoStr = StringTable.GetString(1403879)
             Case 1
                 looks(0).Sides = 1
-                looks(0).AltHypoStr = StringTable.atpd(1401945)
+                looks(0).AltHypoStr = StringTable.GetString(1401945)
             Case 2
                 looks(0).Sides = 1
-                looks(0).AltHypoStr = StringTable.atpd(1402017)
+                looks(0).AltHypoStr = StringTable.GetString(1402017)
         End Select
         Select Case looks(0).GSDesign
             Case 3
-                looks(0).AltHypoStr = StringTable.atpd(1402003)
+                looks(0).AltHypoStr = StringTable.GetString(1402003)
             Case 6
-                looks(0).AltHypoStr = StringTable.atpd(1402003)
+                looks(0).AltHypoStr = StringTable.GetString(1402003)
             Case 9
-                looks(0).AltHypoStr = StringTable.atpd(1402003)
+                looks(0).AltHypoStr = StringTable.GetString(1402003)
         End Select
         With looks(0)
             .Mean1Design = mean1
@@ -167,9 +167,9 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
             Dim sizeRest2 As String = ""
             Dim sizeText1 As String = CStr(panel(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             Dim sizeText2 As String = CStr(panel(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(sizeText1, StringTable.atpd(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount1, _
+            DelimitedTextParser.anvi(sizeText1, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount1, _
 sizeValues1, sizeRest1)
-            DelimitedTextParser.anvi(sizeText2, StringTable.atpd(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount2, _
+            DelimitedTextParser.anvi(sizeText2, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount2, _
 sizeValues2, sizeRest2)
             ' Only one difference scenario is set up. Del is used from index 1, so Del(0) stays
             ' empty and every later read goes to Del(1). Delta is mean1 minus mean2; for example,
@@ -288,21 +288,21 @@ spendingMode, errorMessage)
             End Select
             Select Case .BoundaryEfficacySpending.FuncID
                 Case 3
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1402238)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1402238)
                 Case 4
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1402213)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1402213)
                 Case 5
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1402288)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1402288)
                 Case 6
                     ' FuncParm.ToString uses the current culture, so the decimal separator inside
                     ' the name follows the user's locale.
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1406286) & .BoundaryEfficacySpending.FuncParm.ToString & StringTable.atpd(1406345)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1406286) & .BoundaryEfficacySpending.FuncParm.ToString & StringTable.GetString(1406345)
                 Case 0
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1406343) & .BoundaryEfficacySpending.FuncParm.ToString & StringTable.atpd(1406345)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1406343) & .BoundaryEfficacySpending.FuncParm.ToString & StringTable.GetString(1406345)
                 Case 1
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1406424)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1406424)
                 Case 2
-                    .BoundaryEfficacySpending.Name = StringTable.atpd(1398966)
+                    .BoundaryEfficacySpending.Name = StringTable.GetString(1398966)
                 Case 7
             End Select
             .InitialK = CInt(NumericHelpers.GetNumberNormalized(panel(ConstantTable2.ConstantHashValue(1989)).ValueArray(0)))
@@ -357,15 +357,15 @@ spendingMode, errorMessage)
             ' error codes maps to its own message and stops the run before any boundary is built.
             BoundaryCalculator.NormalizeValues(stageTotal, Trim(CStr(panel(ConstantTable2.ConstantHashValue(1641)).ValueArray(0))), looks(0).InfoPropsAct, spacingError)
             If spacingError = 1 Then
-                errorMessage = StringTable.atpd(1399067)
+                errorMessage = StringTable.GetString(1399067)
                 Exit Sub
             End If
             If spacingError = 2 Then
-                errorMessage = StringTable.atpd(1399172)
+                errorMessage = StringTable.GetString(1399172)
                 Exit Sub
             End If
             If spacingError = 3 Then
-                errorMessage = StringTable.atpd(1399251)
+                errorMessage = StringTable.GetString(1399251)
                 Exit Sub
             End If
         End If
@@ -911,7 +911,7 @@ sampleSize1, sampleSize2, firstResult, secondResult, _
 scenario, startRow, looks, testAlpha, _
 boundaryScale, powerFormat, sampleFormat, rulers, _
 panel, header)
-            header.PageTitleSettings.Title = StringTable.atpd(1399323)
+            header.PageTitleSettings.Title = StringTable.GetString(1399323)
             scenario = 0
             ' The report writers share header and startRow and run in a fixed sequence: summary,
             ' plots, detail, boundaries, alpha spending, beta spending, then the two numeric
@@ -940,7 +940,7 @@ ConstantTable2.ConstantKeyValue(144), ConstantTable2.ConstantKeyValue(132), Cons
                 header.PictureSizeFlag = 9
                 header.FirstSectionTitle = 1
                 plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-                ArgumentPacker.amly(design.NumPlots1, StringTable.atpd(1399409), 2, ConstantTable2.ConstantHashValue(1358), 1, _
+                ArgumentPacker.amly(design.NumPlots1, StringTable.GetString(1399409), 2, ConstantTable2.ConstantHashValue(1358), 1, _
 design.WmfName1, plotCount, plotNames, plotRulers, sections, _
 header)
             End If
@@ -1308,46 +1308,46 @@ tableRows2, rulers, header)
                 headerDone = 1
                 If modeFlag = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1618407), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1618407), 0, header)
                     Else
-                        ArgumentPacker.SetReportTitle(StringTable.atpd(1618558), 0, header)
+                        ArgumentPacker.SetReportTitle(StringTable.GetString(1618558), 0, header)
                     End If
                 Else
-                    ArgumentPacker.SetReportTitle(StringTable.atpd(1618507) & looks(scenarioIndex).Del(deltaIndex).Delta, 0, header)
+                    ArgumentPacker.SetReportTitle(StringTable.GetString(1618507) & looks(scenarioIndex).Del(deltaIndex).Delta, 0, header)
                 End If
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1618597), 0, TextFormatter.FormatValue(iterationCount, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.atpd(1618572)), 2, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1618597), 0, TextFormatter.FormatValue(iterationCount, 0), 0, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.GetString(1618572)), 2, header, 3)
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(resultChoice, looks(0), header)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1613039), 0, looks(0).AltHypoStr, 0, header, 3)
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1618574), 0, looks(0).NoninferiorityMargin, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1613039), 0, looks(0).AltHypoStr, 0, header, 3)
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1618574), 0, looks(0).NoninferiorityMargin, 0, header, 3)
                 If modeFlag = 0 Then
                     If looks(0).AlternativeHypo = 1 Then
                         ' For AlternativeHypo 1 the bound shown is SecondMoment minus the margin;
                         ' otherwise it is SecondMoment plus the margin. With SecondMoment 10 and
                         ' margin 2, the line ends in 8 or 12.
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1613434), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1613573) & looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1613680) & looks(0).NoninferiorityMargin & StringTable.atpd(1613679) & (looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1613434), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1613573) & looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1613680) & looks(0).NoninferiorityMargin & StringTable.GetString(1613679) & (looks(0).Del(deltaIndex).SecondMoment - looks(0).NoninferiorityMargin), 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1613434), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1613719) & looks(0).Del(deltaIndex).SecondMoment & StringTable.atpd(1611970) & looks(0).NoninferiorityMargin & StringTable.atpd(1613679) & (looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1613434), 0, looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1613719) & looks(0).Del(deltaIndex).SecondMoment & StringTable.GetString(1611970) & looks(0).NoninferiorityMargin & StringTable.GetString(1613679) & (looks(0).Del(deltaIndex).SecondMoment + looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1612135), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1612135), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
                     altHypo = looks(0).AlternativeHypo
                     ' The margin line shows the margin negated for AlternativeHypo 1 and unchanged
                     ' otherwise, matching the direction of the bound above.
                     If altHypo <> 1 Then
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1612114), 0, StringTable.atpd(1612732) & looks(0).NoninferiorityMargin, 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1612114), 0, StringTable.GetString(1612732) & looks(0).NoninferiorityMargin, 0, header, 3)
                     Else
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1612114), 0, StringTable.atpd(1612662) & (-looks(0).NoninferiorityMargin), 0, header, 3)
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1612114), 0, StringTable.GetString(1612662) & (-looks(0).NoninferiorityMargin), 0, header, 3)
                     End If
                 Else
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1613434), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1612135), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
-                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1612114), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1613434), 0, looks(0).Del(deltaIndex).FirstMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1612135), 0, looks(0).Del(deltaIndex).SecondMoment, 0, header, 3)
+                    ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1612114), 0, looks(0).Del(deltaIndex).Delta, 0, header, 3)
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1612778), 0, StringTable.atpd(1634515), 0, header)
-                        ArgumentPacker.amom(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1634515), 0, StringTable.atpd(1627157), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1612778), 0, StringTable.GetString(1634515), 0, header)
+                        ArgumentPacker.amom(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             ' This writes into the caller's looks(0). For designs 2, 5 and 8,
@@ -1355,53 +1355,53 @@ tableRows2, rulers, header)
                             ' WriteNumericResults call and everything later see 2 rather than 0.
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1646925), 0, StringTable.atpd(1647166), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1634515), 0, StringTable.atpd(1627157), 0, StringTable.atpd(1634515), _
-0, StringTable.atpd(1627157), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1646925), 0, StringTable.GetString(1647166), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+0, StringTable.GetString(1627157), 0, header)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1647248), 0, StringTable.atpd(1647464), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1634515), 0, StringTable.atpd(1627157), 0, StringTable.atpd(1634515), _
-0, StringTable.atpd(1627157), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+0, StringTable.GetString(1627157), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1653820), 0, "", 0, "", _
-0, "", 0, StringTable.atpd(1653774), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
+0, "", 0, StringTable.GetString(1653774), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1653866), 0, "", 0, "", _
-0, "", 0, StringTable.atpd(1652938), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
+0, "", 0, StringTable.GetString(1652938), 0, header)
                         End If
                         ArgumentPacker.amor("", 0, "", 0, "", 0, _
-StringTable.atpd(1646925), 0, "", 0, _
-StringTable.atpd(1653040), 0, "", 0, _
-StringTable.atpd(1640177), 0, "", 0, _
-StringTable.atpd(1640145), 0, header)
-                        ArgumentPacker.amos(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), _
-0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, header)
+StringTable.GetString(1646925), 0, "", 0, _
+StringTable.GetString(1653040), 0, "", 0, _
+StringTable.GetString(1640177), 0, "", 0, _
+StringTable.GetString(1640145), 0, header)
+                        ArgumentPacker.amos(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
+0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, header)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.atpd(1647248), 0, StringTable.atpd(1647464), 0, header)
-                        ArgumentPacker.amoo(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1634515), 0, StringTable.atpd(1627157), 0, StringTable.atpd(1634515), _
-0, StringTable.atpd(1627157), 0, header)
+                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
+                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+0, StringTable.GetString(1627157), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1653820), 0, "", 0, "", _
-0, "", 0, StringTable.atpd(1653774), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
+0, "", 0, StringTable.GetString(1653774), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.atpd(1653866), 0, "", 0, "", _
-0, "", 0, StringTable.atpd(1652938), 0, header)
+                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
+0, "", 0, StringTable.GetString(1652938), 0, header)
                         End If
                         ArgumentPacker.amor("", 0, "", 0, "", 0, _
-StringTable.atpd(1646925), 0, "", 0, _
-StringTable.atpd(1653040), 0, "", 0, _
-StringTable.atpd(1640177), 0, "", 0, _
-StringTable.atpd(1640145), 0, header)
-                        ArgumentPacker.amos(StringTable.atpd(1634508), 0, StringTable.atpd(1634498), 0, StringTable.atpd(1634565), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), _
-0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, StringTable.atpd(1665659), 0, StringTable.atpd(1665767), 0, header)
+StringTable.GetString(1646925), 0, "", 0, _
+StringTable.GetString(1653040), 0, "", 0, _
+StringTable.GetString(1640177), 0, "", 0, _
+StringTable.GetString(1640145), 0, header)
+                        ArgumentPacker.amos(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
+0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, header)
                 End Select
             End If
             rowIndex += 1
@@ -1423,17 +1423,17 @@ StringTable.atpd(1640145), 0, header)
                     ArgumentPacker.amqi(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, tableRows(row, 8), 0, tableRows(row, 9), 0, tableRows(row, 10), 0, tableRows(row, 11), 0, header, "", 0)
             End Select
         Next row
-        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1665927), 0, header, 0)
+        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1665927), 0, header, 0)
         ' resultChoice 1 gets two fixed footer lines. Any other value prints value3 and value4,
         ' which the caller fills with the summary pair from the matching knh pass.
         If resultChoice = 1 Then
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1664027), 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1664245), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1664027), 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1664245), 0, header, 0)
         Else
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1664507) & value3, 0, header, 0)
-            ArgumentPacker.AddFooter1Indexed(StringTable.atpd(1670327) & value4, 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1664507) & value3, 0, header, 0)
+            ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1670327) & value4, 0, header, 0)
         End If
         ArgumentPacker.amrt(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Zero, ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), 1, ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
     End Sub

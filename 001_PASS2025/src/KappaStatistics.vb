@@ -181,10 +181,10 @@ Friend Module KappaStatistics
         Dim cellValue As Double
         With kt.Term
             .List = kt.Propstr
-            TextFormatter.RemoveAll(.List, StringTable.atpd(1941509))
+            TextFormatter.RemoveAll(.List, StringTable.GetString(1941509))
             If SpreadsheetNative.GetNonEmptyColumnCount(panel.anff) = 0 Then
                 SpreadsheetNative.alon(panel, "")
-                message = StringTable.atpd(1941511)
+                message = StringTable.GetString(1941511)
                 Return 0
             End If
             position = 0
@@ -198,7 +198,7 @@ Friend Module KappaStatistics
             ' it needs at least that many non-empty rows.
             If diffCount > rowCount Then
                 SpreadsheetNative.alon(panel, "")
-                message = StringTable.atpd(1941601)
+                message = StringTable.GetString(1941601)
                 Return 0
             End If
             ' Row and column 0 are not filled here; ComputeKappaVariance keeps its totals there.
@@ -225,7 +225,7 @@ Friend Module KappaStatistics
                 ' names remain.
                 If columnSum = 0.0 Then
                     SpreadsheetNative.alon(panel, "")
-                    message = StringTable.atpd(1941819) & names(variable) & StringTable.atpd(1941903)
+                    message = StringTable.GetString(1941819) & names(variable) & StringTable.GetString(1941903)
                     Return 0
                 End If
             Next variable

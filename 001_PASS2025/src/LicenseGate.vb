@@ -16,7 +16,7 @@ Partial Module LicenseGate
         If GlobalState.ajvy.ateb Then
             Try
                 If GlobalState.ajvz.State.IsActivated Then
-                    ssg(StringTable.atpd(1603272), GlobalState.ajvy)
+                    ssg(StringTable.GetString(1603272), GlobalState.ajvy)
                 End If
                 If GlobalState.ajvz.Status = ConstantTable2.ConstantHashValue(1) Then
                     NativeLicenseInterop.NativeLicenseApi.ReadPicChecked()

@@ -53,7 +53,7 @@ Module LogWriter
         Old1Iter = f
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2503218) & s2 & StringTable.atpd(2493700) & OldSS1Iter & StringTable.atpd(2493937) & OldFIter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2503218) & s2 & StringTable.GetString(2493700) & OldSS1Iter & StringTable.GetString(2493937) & OldFIter)
         End With
 
     End Sub
@@ -89,7 +89,7 @@ Module LogWriter
         LoopParms.Old1 = LoopParms.ParmDbl
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2494073) & LoopParms.iter & StringTable.atpd(2497453) & LoopParms.Lower & StringTable.atpd(2518156) & LoopParms.Upper)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2494073) & LoopParms.iter & StringTable.GetString(2497453) & LoopParms.Lower & StringTable.GetString(2518156) & LoopParms.Upper)
         End With
 
     End Sub
@@ -142,7 +142,7 @@ Module LogWriter
         End If
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2518425) & s2 & StringTable.atpd(2518477) & OldSS1Iter & StringTable.atpd(2517076) & OldFIter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2518425) & s2 & StringTable.GetString(2518477) & OldSS1Iter & StringTable.GetString(2517076) & OldFIter)
         End With
         ' The highlight runs on every call, after the note has been inserted.
         WindowHelpers.HighlightSelectionRed()
@@ -185,7 +185,7 @@ Module LogWriter
         End If
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2516510) & s2 & StringTable.atpd(2516684) & OldSS1Iter & StringTable.atpd(2516677) & OldFIter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2516510) & s2 & StringTable.GetString(2516684) & OldSS1Iter & StringTable.GetString(2516677) & OldFIter)
         End With
         WindowHelpers.HighlightSelectionRed()
 
@@ -223,7 +223,7 @@ Module LogWriter
 
         ' return1 is built here and then cleared after the insert, so the caller always gets an
         ' empty string back.
-        return1 = StringTable.atpd(2516860) & BadPower & StringTable.atpd(2521729) & s2 & StringTable.atpd(2521849) & OldSS1Iter & StringTable.atpd(2507052) & OldFIter
+        return1 = StringTable.GetString(2516860) & BadPower & StringTable.GetString(2521729) & s2 & StringTable.GetString(2521849) & OldSS1Iter & StringTable.GetString(2507052) & OldFIter
         With frmMain
             RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, return1)
         End With
@@ -268,7 +268,7 @@ Module LogWriter
         logCount = logCount + 1
         If logCount > ConstantTable2.atph(149) Then
             With frmMain
-                RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2507213) & s2 & StringTable.atpd(2507326) & OldSS1Iter & StringTable.atpd(2507570) & OldFIter)
+                RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2507213) & s2 & StringTable.GetString(2507326) & OldSS1Iter & StringTable.GetString(2507570) & OldFIter)
             End With
             logCount = 1
         End If
@@ -310,7 +310,7 @@ Module LogWriter
         Old1Iter = f
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2511655) & s2 & StringTable.atpd(2511718) & OldSS1Iter & StringTable.atpd(2534472) & OldFIter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2511655) & s2 & StringTable.GetString(2511718) & OldSS1Iter & StringTable.GetString(2534472) & OldFIter)
         End With
 
     End Sub
@@ -344,7 +344,7 @@ Module LogWriter
         Old1Iter = f
 
         With frmMain
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2538671) & s2 & StringTable.atpd(2538794) & OldSS1Iter & StringTable.atpd(2538779) & OldFIter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538671) & s2 & StringTable.GetString(2538794) & OldSS1Iter & StringTable.GetString(2538779) & OldFIter)
         End With
 
     End Sub
@@ -383,7 +383,7 @@ Module LogWriter
 
         With frmMain
             ' Only the iteration count is logged. The bounds are not included.
-            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2538765) & LogRank.iter)
+            RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538765) & LogRank.iter)
         End With
 
     End Sub
@@ -425,7 +425,7 @@ Module LogWriter
                 Bin.UpperBound = Bin.asnc
 
                 With frmMain
-                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2538913) & Bin.asmt & StringTable.atpd(2538908) & Bin.asmu & StringTable.atpd(2538901) & Bin.asnd)
+                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.asmt & StringTable.GetString(2538908) & Bin.asmu & StringTable.GetString(2538901) & Bin.asnd)
                 End With
         End Select
 

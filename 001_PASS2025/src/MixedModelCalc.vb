@@ -550,13 +550,13 @@ Partial Module MixedModelCalc
                             .DiagType = 1
                             .FormR = 0
                             .Guid1 = J
-                            .Name = StringTable.atpd(2460406) & N & StringTable.atpd(2460391) & I
+                            .Name = StringTable.GetString(2460406) & N & StringTable.GetString(2460391) & I
                             ' The group level is added to the name only when there is more than
                             ' one level.
                             If Tmx.GR(N).NumGrpLevels > 1 Then
-                                .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460391) & K & StringTable.GetString(2460377)
                             Else
-                                .Name = .Name & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460377)
                             End If
                         End With
                     End If
@@ -579,11 +579,11 @@ Partial Module MixedModelCalc
                                 .FormR = 0
                                 .Guid1 = Tmx.GR(N).GuidList(I).Terms2(1).GUid
                                 .Guid2 = Tmx.GR(N).GuidList(I).Terms2(ConstantTable2.ConstantHashValue(2)).GUid
-                                .Name = StringTable.atpd(2460406) & N & StringTable.atpd(2460391) & I
+                                .Name = StringTable.GetString(2460406) & N & StringTable.GetString(2460391) & I
                                 If Tmx.GR(N).NumGrpLevels > 1 Then
-                                    .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
+                                    .Name = .Name & StringTable.GetString(2460391) & K & StringTable.GetString(2460377)
                                 Else
-                                    .Name = .Name & StringTable.atpd(2460377)
+                                    .Name = .Name & StringTable.GetString(2460377)
                                 End If
                             End With 'PList(GroupVar)
                         End If
@@ -609,16 +609,16 @@ Partial Module MixedModelCalc
                             .Hetero = Het
                             .Component = N
                             .CType_Renamed = 1
-                            .Name = StringTable.atpd(2460379) & N & StringTable.atpd(2460391) & I
+                            .Name = StringTable.GetString(2460379) & N & StringTable.GetString(2460391) & I
                             .Pattern = J
                             .DiagType = 1
                             .FormR = 0
                             .grp = K
                             .Parm = I
                             If Tmx.Pool(0).ParmR(N).GroupCount > 1 Then
-                                .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460391) & K & StringTable.GetString(2460377)
                             Else
-                                .Name = .Name & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460377)
                             End If
                         End With
                     Next 'I
@@ -639,11 +639,11 @@ Partial Module MixedModelCalc
                             .FormR = 0
                             .Pattern = J
                             .Hetero = Het
-                            .Name = StringTable.atpd(2460379) & N & StringTable.atpd(2460391) & I
+                            .Name = StringTable.GetString(2460379) & N & StringTable.GetString(2460391) & I
                             If Tmx.Pool(0).ParmR(N).GroupCount > 1 Then
-                                .Name = .Name & StringTable.atpd(2460391) & K & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460391) & K & StringTable.GetString(2460377)
                             Else
-                                .Name = .Name & StringTable.atpd(2460377)
+                                .Name = .Name & StringTable.GetString(2460377)
                             End If
                         End With 'PList(GroupVar)
                     Next
@@ -943,8 +943,8 @@ Partial Module MixedModelCalc
             Exit Function
         End If
 
-        J = DelimitedTextParser.anuu(SList, StringTable.atpd(2460652), NStr)
-        N = DelimitedTextParser.anuu(SList2, StringTable.atpd(2460652), NStr2)
+        J = DelimitedTextParser.anuu(SList, StringTable.GetString(2460652), NStr)
+        N = DelimitedTextParser.anuu(SList2, StringTable.GetString(2460652), NStr2)
         If J = NumRows And N = NumRows Then
             GetString = 0
         Else
@@ -963,7 +963,7 @@ Partial Module MixedModelCalc
 
         SDelimTemp = NStr2(1)
         For I = 2 To NumRows
-            SDelimTemp = SDelimTemp & StringTable.atpd(2460652) & NStr2(I)
+            SDelimTemp = SDelimTemp & StringTable.GetString(2460652) & NStr2(I)
         Next
 
         JoinSelectedNames = SDelimTemp

@@ -557,32 +557,32 @@ Module ModelSolver3
         Dim optionFlag As Integer
         Dim blank As String = ""
 
-        head9 = StringTable.atpd(2508669)
+        head9 = StringTable.GetString(2508669)
         row2Value2 = blank
-        row3Value2 = StringTable.atpd(2539340)
-        row1Value2 = StringTable.atpd(2526352)
-        head5 = StringTable.atpd(2523200)
-        row2Value3 = StringTable.atpd(2526494)
-        row3Value3 = StringTable.atpd(2526487)
-        row1Value3 = StringTable.atpd(2523167)
-        head6 = StringTable.atpd(2539309)
+        row3Value2 = StringTable.GetString(2539340)
+        row1Value2 = StringTable.GetString(2526352)
+        head5 = StringTable.GetString(2523200)
+        row2Value3 = StringTable.GetString(2526494)
+        row3Value3 = StringTable.GetString(2526487)
+        row1Value3 = StringTable.GetString(2523167)
+        head6 = StringTable.GetString(2539309)
         row2Value4 = blank
-        row3Value4 = StringTable.atpd(2526494)
-        row1Value4 = StringTable.atpd(2526487)
-        head7 = StringTable.atpd(2526725)
+        row3Value4 = StringTable.GetString(2526494)
+        row1Value4 = StringTable.GetString(2526487)
+        head7 = StringTable.GetString(2526725)
         row2Value5 = blank
-        row3Value5 = StringTable.atpd(2539340)
-        row1Value5 = StringTable.atpd(2523211)
-        head8 = StringTable.atpd(2539297)
-        head2 = StringTable.atpd(2539276)
-        headLead = StringTable.atpd(2508517)
-        head1 = StringTable.atpd(2508664)
-        row2Label = StringTable.atpd(2512340)
-        row3Label = StringTable.atpd(2534308)
-        row1Label = StringTable.atpd(2526465)
-        head3 = StringTable.atpd(2526664)
-        row1Value1 = StringTable.atpd(2508735)
-        head4 = StringTable.atpd(2512270)
+        row3Value5 = StringTable.GetString(2539340)
+        row1Value5 = StringTable.GetString(2523211)
+        head8 = StringTable.GetString(2539297)
+        head2 = StringTable.GetString(2539276)
+        headLead = StringTable.GetString(2508517)
+        head1 = StringTable.GetString(2508664)
+        row2Label = StringTable.GetString(2512340)
+        row3Label = StringTable.GetString(2534308)
+        row1Label = StringTable.GetString(2526465)
+        head3 = StringTable.GetString(2526664)
+        row1Value1 = StringTable.GetString(2508735)
+        head4 = StringTable.GetString(2512270)
 
         Select Case reportType
             Case 1
@@ -591,13 +591,13 @@ Module ModelSolver3
                     ' ObsCount = 1 selects the title that includes yep. Any other count uses yem
                     ' alone.
                     If .ObsCount = 1 Then
-                        title = StringTable.atpd(2523324) & .yem & StringTable.atpd(2523316) & CStr(.yep) & StringTable.atpd(2523288)
+                        title = StringTable.GetString(2523324) & .yem & StringTable.GetString(2523316) & CStr(.yep) & StringTable.GetString(2523288)
                     Else
-                        title = StringTable.atpd(2523280) & .yem
+                        title = StringTable.GetString(2523280) & .yem
                     End If
                 End With
-                title = StringTable.atpd(2523286) & title
-                ArgumentPacker.SetTreeReportTitle(title, StringTable.atpd(2523722), 0, header)
+                title = StringTable.GetString(2523286) & title
+                ArgumentPacker.SetTreeReportTitle(title, StringTable.GetString(2523722), 0, header)
                 ' The rows are passed in the order row2, row3, row1. Reordering these calls
                 ' changes the sequence header receives.
                 ArgumentPacker.PackEight(blank, blank, row2Label, blank, row2Value2, row2Value3, row2Value4, row2Value5, header)
@@ -608,20 +608,20 @@ Module ModelSolver3
                 ' yco = 0 adds a single entry through amub. Any other value adds two entries
                 ' through SetReportEntries.
                 If optionFlag = 0 Then
-                    ArgumentPacker.amub(StringTable.atpd(2539276), header)
+                    ArgumentPacker.amub(StringTable.GetString(2539276), header)
                 Else
-                    ArgumentPacker.SetReportEntries(New String() {StringTable.atpd(2526664), StringTable.atpd(2512270)}, header)
+                    ArgumentPacker.SetReportEntries(New String() {StringTable.GetString(2526664), StringTable.GetString(2512270)}, header)
                 End If
                 workspace.ydc = 1
             Case 2
                 header.PageTitleSettings.Line1a = workspace.ybl
-                ArgumentPacker.SetReportTitle(StringTable.atpd(2523897), 0, header)
-                ArgumentPacker.PackTen(StringTable.atpd(2508517), head2, head9, StringTable.atpd(2523852), StringTable.atpd(2523962), StringTable.atpd(2523953), StringTable.atpd(2523968), StringTable.atpd(2530326), StringTable.atpd(2530524), StringTable.atpd(2530519), header)
-                ArgumentPacker.AddFooter1Object(StringTable.atpd(2528373), header, 0)
+                ArgumentPacker.SetReportTitle(StringTable.GetString(2523897), 0, header)
+                ArgumentPacker.PackTen(StringTable.GetString(2508517), head2, head9, StringTable.GetString(2523852), StringTable.GetString(2523962), StringTable.GetString(2523953), StringTable.GetString(2523968), StringTable.GetString(2530326), StringTable.GetString(2530524), StringTable.GetString(2530519), header)
+                ArgumentPacker.AddFooter1Object(StringTable.GetString(2528373), header, 0)
                 workspace.ydc = 1
             Case 3
                 header.PageTitleSettings.Line1a = workspace.ybl
-                title = StringTable.atpd(2528449)
+                title = StringTable.GetString(2528449)
                 ' Only reportType 3 clears workspace.yah.
                 workspace.yah = ""
                 ArgumentPacker.SetReportTitle(title, 0, header)
@@ -631,12 +631,12 @@ Module ModelSolver3
                 ArgumentPacker.PackTen(headLead, head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
                 optionFlag = workspace.yco
                 If optionFlag = 0 Then
-                    ArgumentPacker.amub(StringTable.atpd(2539276), header)
+                    ArgumentPacker.amub(StringTable.GetString(2539276), header)
                 Else
-                    ArgumentPacker.SetReportEntries(New String() {StringTable.atpd(2526664), StringTable.atpd(2512270)}, header)
+                    ArgumentPacker.SetReportEntries(New String() {StringTable.GetString(2526664), StringTable.GetString(2512270)}, header)
                 End If
                 workspace.ydc = 1
-                ArgumentPacker.AddFooter1Object(StringTable.atpd(2528373), header, 0)
+                ArgumentPacker.AddFooter1Object(StringTable.GetString(2528373), header, 0)
         End Select
     End Sub
 

@@ -13,24 +13,24 @@ Module PanelCalculator
         Select Case itemIndex
 
             Case 0
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1601755), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1601755), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 1
                 ' The first entry of the panel's ValueArray is placed between two fixed strings in
                 ' the line text.
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1601851) & panel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.atpd(1590595), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1601851) & panel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.GetString(1590595), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 2
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590656), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590656), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 3
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1591072), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1591072), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 4
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1591044), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1591044), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 5
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1603558), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1589344), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1603558), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1589344), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
         End Select
 
@@ -44,13 +44,13 @@ Module PanelCalculator
         Select Case itemIndex
 
             Case 0
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1589751), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1589939), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1589751), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1589939), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 1
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1589751), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1589917) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.atpd(1590000), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1589751), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1589917) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.GetString(1590000), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 2
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1589751), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590002) & secondPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.atpd(1590000), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1589751), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590002) & secondPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.GetString(1590000), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
         End Select
 
@@ -64,31 +64,31 @@ Module PanelCalculator
         Select Case itemIndex
 
             Case 0
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590050), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590050), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 1
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590135), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590135), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 2
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590085), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590085), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 3
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1590148), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1590148), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 4
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1596449) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1596449) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 5
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1596497) & secondPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.atpd(1596654) & thirdPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1596497) & secondPanel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.GetString(1596654) & thirdPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 6
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1596629) & fourthPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1596629) & fourthPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 7
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1596711), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1596711), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 8
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1590069), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1596788) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1590069), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1596788) & firstPanel.ValueArray(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
         End Select
 
@@ -102,58 +102,58 @@ Module PanelCalculator
         Select Case itemIndex
 
             Case 0
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1597233), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1597233), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 1
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1597221), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1597221), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
             Case 2
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1593943), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1593943), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                 Select Case optionIndex
                     Case 0
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 1
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 2
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 End Select
 
             Case 5
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617121), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617121), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                 Select Case optionIndex
                     Case 0
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 1
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 2
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 End Select
 
             Case 6
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617193), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617193), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                 Select Case optionIndex
                     Case 0
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1594251), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 1
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617083), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 2
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1594289), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1594289), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617063), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
                     Case 3
-                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1617240), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617217), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                        ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1617240), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617217), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
                 End Select
 
             Case 7
-                ArgumentPacker.AddSubheading1IndexedPair(StringTable.atpd(1597034), ConstantTable2.ConstantHashValue(0), StringTable.atpd(1617293) & panel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.atpd(1617352), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1597034), ConstantTable2.ConstantHashValue(0), StringTable.GetString(1617293) & panel.ValueArray(ConstantTable2.ConstantHashValue(0)) & StringTable.GetString(1617352), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
 
         End Select
 
@@ -394,7 +394,7 @@ Module PanelCalculator
             Case 6
                 ' RhoMat is not rebuilt here. The supplied matrix is kept, and a size that differs
                 ' from the time count is reported only through ErrFlag and ErrMsg.
-                If rhoData.M <> timeData.M Then rhoData.ErrFlag = ConstantTable2.ConstantHashValue(1) : rhoData.ErrMsg = StringTable.atpd(1617426)
+                If rhoData.M <> timeData.M Then rhoData.ErrFlag = ConstantTable2.ConstantHashValue(1) : rhoData.ErrMsg = StringTable.GetString(1617426)
 
         End Select
 

@@ -102,7 +102,7 @@ Partial Module PanelDataHelper
 		If GlobalState.AppSettings.SuppressOutput = 0 Then
 			PrintHeader = Trim(GlobalState.AppSettings.InputText)
 			If Len(PrintHeader) > 0 Then
-				PrintHeader = GlobalState.AppSettings.HeaderPrefix & StringTable.atpd(2359326) & PrintHeader & StringTable.atpd(2359408)
+				PrintHeader = GlobalState.AppSettings.HeaderPrefix & StringTable.GetString(2359326) & PrintHeader & StringTable.GetString(2359408)
 				' The line is added only when ajql returns nonzero.
 				If FileAndDialogHelper.ajql(PrintHeader) <> 0 Then
 					AddReportLine(PrintHeader)
@@ -151,70 +151,70 @@ Partial Module PanelDataHelper
 		If Not GlobalState.aked.swj Then
 			If GlobalState.AppSettings.SuppressOutput <> 0 Then
 
-				CRHeader = StringTable.atpd(2419317)
+				CRHeader = StringTable.GetString(2419317)
 
 				Select Case LineCode
 					Case ConstantTable2.ConstantHashValue(3457)
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419364) & GlobalState.AppSettings.LastValue
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419364) & GlobalState.AppSettings.LastValue
 					' Negative codes index akec by their absolute value, so LineCode -3 reads
 					' akec(3).
 					Case ConstantTable2.ConstantHashValue(3444) To -1
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419357) & CRHeader & GlobalState.akec(Abs(LineCode)).atbp & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419357) & CRHeader & GlobalState.akec(Abs(LineCode)).atbp & CRHeader
 					Case 1 To ConstantTable2.ConstantHashValue(3280)
 						FileTitle()
 						' The stamp combines the current date and time with LineCode, so repeated
 						' calls give different stamps. The ConstantHashValue(4610) and (4613)
 						' ranges reuse ExportStamp and ExportLabel, so they must follow a call in
 						' this range or they write stale or empty values.
-						ReportText = StringTable.atpd(2419613) & DateString & StringTable.atpd(2419600) & TimeString
-						TextFormatter.alck(ReportText, StringTable.atpd(2419594), StringTable.atpd(2419596))
-						TextFormatter.alck(ReportText, StringTable.atpd(2419709), StringTable.atpd(2419596))
-						TextFormatter.alck(ReportText, StringTable.atpd(2419705), StringTable.atpd(2419596))
-						TextFormatter.alck(ReportText, StringTable.atpd(2419707), StringTable.atpd(2419596))
-						ReportText = ReportText & StringTable.atpd(2419590) & CStr(LineCode)
+						ReportText = StringTable.GetString(2419613) & DateString & StringTable.GetString(2419600) & TimeString
+						TextFormatter.alck(ReportText, StringTable.GetString(2419594), StringTable.GetString(2419596))
+						TextFormatter.alck(ReportText, StringTable.GetString(2419709), StringTable.GetString(2419596))
+						TextFormatter.alck(ReportText, StringTable.GetString(2419705), StringTable.GetString(2419596))
+						TextFormatter.alck(ReportText, StringTable.GetString(2419707), StringTable.GetString(2419596))
+						ReportText = ReportText & StringTable.GetString(2419590) & CStr(LineCode)
 						GlobalState.AppSettings.ExportStamp = ReportText
-						GlobalState.AppSettings.ExportLabel = StringTable.atpd(2419527)
+						GlobalState.AppSettings.ExportLabel = StringTable.GetString(2419527)
 						GlobalState.akac(LineCode).MacroSaveSettingsFile()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419688) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader & StringTable.atpd(2419600) & CRHeader & ReportText & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader & StringTable.GetString(2419600) & CRHeader & ReportText & CRHeader
 						' FileTitle runs again before the second line, which is written at
 						' whatever LineIndex then holds.
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419711) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419711) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader
 					Case ConstantTable2.ConstantHashValue(4607) To ConstantTable2.ConstantHashValue(4608)
 						FileTitle()
 						' The code is shifted by ConstantHashValue(4609) and made positive to
 						' index akec.
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419674) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4609))).atbp & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419674) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4609))).atbp & CRHeader
 					Case ConstantTable2.ConstantHashValue(4610) To ConstantTable2.ConstantHashValue(4611)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & CRHeader
 						ReportText = ReportText & CRHeader & GlobalState.AppSettings.ExportStamp & CRHeader
-						ReportText = ReportText & StringTable.atpd(2419600) & CRHeader & GlobalState.AppSettings.ExportLabel & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419670) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & StringTable.atpd(2419600) & ReportText
+						ReportText = ReportText & StringTable.GetString(2419600) & CRHeader & GlobalState.AppSettings.ExportLabel & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419670) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & StringTable.GetString(2419600) & ReportText
 					Case ConstantTable2.ConstantHashValue(4613) To ConstantTable2.ConstantHashValue(4614)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.AppSettings.ExportStamp & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2419688) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4615))).atbp & CRHeader & StringTable.atpd(2419600) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4615))).atbp & CRHeader & StringTable.GetString(2419600) & ReportText
 					Case ConstantTable2.ConstantHashValue(4616)
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2417715)
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417715)
 					Case ConstantTable2.ConstantHashValue(2110)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.AppSettings.SubTitle & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2417711) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417711) & ReportText
 					Case ConstantTable2.ConstantHashValue(2112)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.AppSettings.ScreenTitle & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2417693) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417693) & ReportText
 					Case ConstantTable2.ConstantHashValue(2117)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.AppSettings.ReportTitle & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2417677) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417677) & ReportText
 					Case ConstantTable2.ConstantHashValue(2119)
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.atpd(2417783)
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417783)
 				End Select
 
 				' Lets pending UI messages run after each line, so other event handlers may run
@@ -248,7 +248,7 @@ Partial Module PanelDataHelper
 				End If
 		End Select
 
-		TextFormatter.RemoveAll(DisplayString, StringTable.atpd(2417983))
+		TextFormatter.RemoveAll(DisplayString, StringTable.GetString(2417983))
 		GetDisplayString = DisplayString
 
 	End Function
@@ -263,7 +263,7 @@ Partial Module PanelDataHelper
 			Case 1
 				NumericValue = Cell.Number
 			Case 2
-				TextFormatter.RemoveAll(Cell.Text, StringTable.atpd(2417984))
+				TextFormatter.RemoveAll(Cell.Text, StringTable.GetString(2417984))
 				If IsNumeric(Cell.Text) Then
 					NumericValue = CDbl(Cell.Text)
 				Else
@@ -316,7 +316,7 @@ Partial Module PanelDataHelper
 						' Display keeps the raw string because it is set before the characters are
 						' removed for Text.
 						RecField.Display = GotLookupString
-						TextFormatter.RemoveAll(GotLookupString, StringTable.atpd(2418067))
+						TextFormatter.RemoveAll(GotLookupString, StringTable.GetString(2418067))
 						RecField.Text = GotLookupString
 					Case 10
 						RecField.Kind = 1
@@ -326,7 +326,7 @@ Partial Module PanelDataHelper
 					Case Else
 						' Unrecognized class codes raise an error whose description names the
 						' field.
-						Err.Description = StringTable.atpd(2418062) & FieldName
+						Err.Description = StringTable.GetString(2418062) & FieldName
 						Err.Raise(ConstantTable2.ConstantHashValue(766))
 						Exit Sub
 				End Select
@@ -351,7 +351,7 @@ Partial Module PanelDataHelper
 						RecField.Text = GotLookupString
 						RecField.Number = GotLookupDouble
 					Case Else
-						Err.Description = StringTable.atpd(2418062) & FieldName
+						Err.Description = StringTable.GetString(2418062) & FieldName
 						Err.Raise(ConstantTable2.ConstantHashValue(766))
 						Exit Sub
 				End Select

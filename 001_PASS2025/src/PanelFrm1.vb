@@ -393,13 +393,13 @@ Partial Public Class PanelFrm
         ' A status of 1 gets one note and returns; any other status gets the other note.
         If saveStatus = 1 Then
             notes = RichTextBox_Notes
-            RichTextFormatter.InsertTaggedText(notes, StringTable.atpd(3126339))
+            RichTextFormatter.InsertTaggedText(notes, StringTable.GetString(3126339))
             RichTextBox_Notes = notes
             Return
         End If
 
         notes = RichTextBox_Notes
-        RichTextFormatter.InsertTaggedText(notes, StringTable.atpd(3126421))
+        RichTextFormatter.InsertTaggedText(notes, StringTable.GetString(3126421))
         RichTextBox_Notes = notes
 
     End Sub

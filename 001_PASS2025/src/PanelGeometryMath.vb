@@ -157,7 +157,7 @@ Module PanelGeometryMath
             ' The loop variable is the ByRef parameter itself. Every trial value is logged to the
             ' notes panel before it is evaluated.
             For position = start To GlobalState.akbh Step stepSize
-                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(3162514) & CStr(CSng(position)))
+                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(3162514) & CStr(CSng(position)))
                 WindowHelpers.HighlightSelectionRed()
                 ' mode 0 keeps count fixed at fraction. Mode 1 makes it proportional to position.
                 ' Mode 2 scales it by (ConstantKeyValue(10) - fraction) / fraction, so fraction
@@ -208,7 +208,7 @@ Module PanelGeometryMath
         stepSize = ConstantTable2.ConstantKeyValue(19)
         Do
             For shape2 = start To GlobalState.akbh Step stepSize
-                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(3162581) & CStr(CSng(shape2)))
+                RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(3162581) & CStr(CSng(shape2)))
                 WindowHelpers.HighlightSelectionRed()
                 SolveCoefficients(value, divisor, shape1, shape2, alpha, sides, power)
                 If power >= ConstantTable2.ConstantKeyValue(5) Then

@@ -14,24 +14,24 @@ Module PanelPowerCalc
         Dim selector As Integer
         Dim result As String = text
         ' InStr gives 0 when the delimiter is absent, so text without it comes straight back.
-        If InStr(text, StringTable.atpd(1507276), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
+        If InStr(text, StringTable.GetString(1507276), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
             Return result
         End If
         lines = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
         ' Any other piece count from the split keeps the original label, so malformed text never
         ' reaches the indexing below.
-        If DelimitedTextParser.anuu(text, StringTable.atpd(1507276), lines) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(1507276), lines) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         parts = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.atpd(1505384), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(1505384), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         ' Mode 0 joins the first two pieces with a separator and appends a piece of the second
         ' split. Any other mode keeps only the first piece.
         selector = mode
         If selector = 0 Then
-            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.atpd(1518941) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
+            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.GetString(1518941) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
         Else
             result = lines(ConstantTable2.ConstantHashValue(1))
         End If

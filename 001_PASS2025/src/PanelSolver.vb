@@ -302,7 +302,7 @@ Module PanelSolver
                             ' every ConstantHashValue(4) sizes, so a long scan shows movement
                             ' without writing on every step.
                             If counter = ConstantTable2.ConstantHashValue(4) Then
-                                RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.atpd(2781879) & CStr(size))
+                                RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
                                 WindowHelpers.HighlightSelectionRed()
                                 counter = ConstantTable2.ConstantHashValue(0)
                             End If
@@ -398,7 +398,7 @@ Module PanelSolver
                                 ' ConstantHashValue(32) sizes instead of every
                                 ' ConstantHashValue(4).
                                 If counter = ConstantTable2.ConstantHashValue(32) Then
-                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.atpd(2781879) & CStr(size))
+                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
                                     WindowHelpers.HighlightSelectionRed()
                                     counter = ConstantTable2.ConstantHashValue(0)
                                 End If
@@ -451,7 +451,7 @@ Module PanelSolver
                             For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
                                 counter = counter + ConstantTable2.ConstantHashValue(1)
                                 If counter = ConstantTable2.ConstantHashValue(32) Then
-                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.atpd(2781879) & CStr(size))
+                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
                                     WindowHelpers.HighlightSelectionRed()
                                     counter = ConstantTable2.ConstantHashValue(0)
                                 End If
@@ -513,7 +513,7 @@ Module PanelSolver
                             For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
                                 counter = counter + ConstantTable2.ConstantHashValue(1)
                                 If counter = ConstantTable2.ConstantHashValue(4) Then
-                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.atpd(2781879) & CStr(size))
+                                    RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
                                     WindowHelpers.HighlightSelectionRed()
                                     counter = ConstantTable2.ConstantHashValue(0)
                                 End If

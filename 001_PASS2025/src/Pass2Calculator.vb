@@ -240,107 +240,107 @@ Module Pass2Calculator
         titles.T9 = ""
         Select Case reportType
             Case 0, 1
-                titles.T1 = StringTable.atpd(911446)
-                titles.T2 = StringTable.atpd(911425)
-                titles.T3 = StringTable.atpd(908730)
-                titles.T4 = StringTable.atpd(908925)
+                titles.T1 = StringTable.GetString(911446)
+                titles.T2 = StringTable.GetString(911425)
+                titles.T3 = StringTable.GetString(908730)
+                titles.T4 = StringTable.GetString(908925)
                 titles.T5 = procedureName
-                titles.T9 = StringTable.atpd(908899) & labels(labelIndex)
+                titles.T9 = StringTable.GetString(908899) & labels(labelIndex)
                 If unitFlag = 0 Then
-                    titles.T7 = StringTable.atpd(948318)
+                    titles.T7 = StringTable.GetString(948318)
                 Else
-                    titles.T7 = StringTable.atpd(908730)
+                    titles.T7 = StringTable.GetString(908730)
                 End If
                 ' The direction is offset by ConstantHashValue(1) before matching. Values with no
                 ' case leave T6 and T8 as they were.
                 Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
                     Case 0
-                        titles.T6 = StringTable.atpd(948304) & titles.T7 & StringTable.atpd(948388) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(948465) & titles.T7 & StringTable.atpd(948388) & titles.T7
+                        titles.T6 = StringTable.GetString(948304) & titles.T7 & StringTable.GetString(948388) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(948465) & titles.T7 & StringTable.GetString(948388) & titles.T7
                     Case 1
-                        titles.T6 = StringTable.atpd(948446) & titles.T7 & StringTable.atpd(948541) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(966564) & titles.T7 & StringTable.atpd(948541) & titles.T7
+                        titles.T6 = StringTable.GetString(948446) & titles.T7 & StringTable.GetString(948541) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(966564) & titles.T7 & StringTable.GetString(948541) & titles.T7
                     Case 2
-                        titles.T6 = StringTable.atpd(948446) & titles.T7 & StringTable.atpd(948541) & titles.T7 & StringTable.atpd(966644) & titles.T7 & StringTable.atpd(948388) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(966564) & titles.T7 & StringTable.atpd(948541) & titles.T7 & StringTable.atpd(966644) & titles.T7 & StringTable.atpd(948388) & titles.T7
+                        titles.T6 = StringTable.GetString(948446) & titles.T7 & StringTable.GetString(948541) & titles.T7 & StringTable.GetString(966644) & titles.T7 & StringTable.GetString(948388) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(966564) & titles.T7 & StringTable.GetString(948541) & titles.T7 & StringTable.GetString(966644) & titles.T7 & StringTable.GetString(948388) & titles.T7
                     ' This direction replaces the unit-dependent T7 and also sets T7U, so unitFlag
                     ' has no effect here.
                     Case 4
-                        titles.T7 = StringTable.atpd(956676)
-                        titles.T7U = StringTable.atpd(956861)
-                        titles.T6 = StringTable.atpd(948446) & titles.T7 & StringTable.atpd(956799) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(956751) & titles.T7U & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(966564) & titles.T7 & StringTable.atpd(956799) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(956751) & titles.T7U
+                        titles.T7 = StringTable.GetString(956676)
+                        titles.T7U = StringTable.GetString(956861)
+                        titles.T6 = StringTable.GetString(948446) & titles.T7 & StringTable.GetString(956799) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(956751) & titles.T7U & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(966564) & titles.T7 & StringTable.GetString(956799) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(956751) & titles.T7U
                     Case 3
-                        titles.T6 = StringTable.atpd(956850) & titles.T7 & StringTable.atpd(956831) & titles.T7 & StringTable.atpd(956921) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(956873) & titles.T7 & StringTable.atpd(956831) & titles.T7
+                        titles.T6 = StringTable.GetString(956850) & titles.T7 & StringTable.GetString(956831) & titles.T7 & StringTable.GetString(956921) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(956873) & titles.T7 & StringTable.GetString(956831) & titles.T7
                 End Select
 
             Case 2
                 ' alternateTitle changes only T1, and only for this report type.
                 If alternateTitle Then
-                    titles.T1 = StringTable.atpd(956980)
+                    titles.T1 = StringTable.GetString(956980)
                 Else
-                    titles.T1 = StringTable.atpd(956969)
+                    titles.T1 = StringTable.GetString(956969)
                 End If
-                titles.T2 = StringTable.atpd(956975)
-                titles.T3 = StringTable.atpd(956967)
-                titles.T4 = StringTable.atpd(956955)
+                titles.T2 = StringTable.GetString(956975)
+                titles.T3 = StringTable.GetString(956967)
+                titles.T4 = StringTable.GetString(956955)
                 titles.T5 = procedureName
-                titles.T9 = StringTable.atpd(908899) & labels(labelIndex)
+                titles.T9 = StringTable.GetString(908899) & labels(labelIndex)
                 If unitFlag = 0 Then
-                    titles.T7 = StringTable.atpd(956959)
+                    titles.T7 = StringTable.GetString(956959)
                 Else
-                    titles.T7 = StringTable.atpd(956945)
+                    titles.T7 = StringTable.GetString(956945)
                 End If
                 Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
                     ' These two directions set only T8; T6 keeps whatever it held before the call.
                     Case 0
-                        titles.T8 = StringTable.atpd(956929)
+                        titles.T8 = StringTable.GetString(956929)
                     Case 1
-                        titles.T8 = StringTable.atpd(956929)
+                        titles.T8 = StringTable.GetString(956929)
                     Case 2
-                        titles.T6 = StringTable.atpd(957080) & titles.T7 & StringTable.atpd(957262) & titles.T7 & StringTable.atpd(957407) & titles.T7 & StringTable.atpd(955879) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(968414) & titles.T7 & StringTable.atpd(957262) & titles.T7 & StringTable.atpd(957407) & titles.T7 & StringTable.atpd(955879) & titles.T7
+                        titles.T6 = StringTable.GetString(957080) & titles.T7 & StringTable.GetString(957262) & titles.T7 & StringTable.GetString(957407) & titles.T7 & StringTable.GetString(955879) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(968414) & titles.T7 & StringTable.GetString(957262) & titles.T7 & StringTable.GetString(957407) & titles.T7 & StringTable.GetString(955879) & titles.T7
                     Case 4
-                        titles.T7 = StringTable.atpd(968505)
-                        titles.T7U = StringTable.atpd(968531)
-                        titles.T6 = StringTable.atpd(957080) & titles.T7 & StringTable.atpd(968510) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(968547) & titles.T7U & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(968414) & titles.T7 & StringTable.atpd(968510) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(968547) & titles.T7U
+                        titles.T7 = StringTable.GetString(968505)
+                        titles.T7U = StringTable.GetString(968531)
+                        titles.T6 = StringTable.GetString(957080) & titles.T7 & StringTable.GetString(968510) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(968547) & titles.T7U & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(968414) & titles.T7 & StringTable.GetString(968510) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(968547) & titles.T7U
                     Case 3
-                        titles.T6 = StringTable.atpd(968515) & titles.T7 & StringTable.atpd(968613) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(968582) & titles.T7 & StringTable.atpd(968613) & titles.T7
+                        titles.T6 = StringTable.GetString(968515) & titles.T7 & StringTable.GetString(968613) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(968582) & titles.T7 & StringTable.GetString(968613) & titles.T7
                 End Select
 
             Case 3
-                titles.T1 = StringTable.atpd(974841)
-                titles.T2 = StringTable.atpd(974844)
-                titles.T3 = StringTable.atpd(974829)
-                titles.T4 = StringTable.atpd(972248)
+                titles.T1 = StringTable.GetString(974841)
+                titles.T2 = StringTable.GetString(974844)
+                titles.T3 = StringTable.GetString(974829)
+                titles.T4 = StringTable.GetString(972248)
                 titles.T5 = procedureName
-                titles.T9 = StringTable.atpd(908899) & labels(labelIndex)
+                titles.T9 = StringTable.GetString(908899) & labels(labelIndex)
                 If unitFlag = 0 Then
-                    titles.T7 = StringTable.atpd(956959)
+                    titles.T7 = StringTable.GetString(956959)
                 Else
-                    titles.T7 = StringTable.atpd(974829)
+                    titles.T7 = StringTable.GetString(974829)
                 End If
                 Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
                     Case 0
-                        titles.T6 = StringTable.atpd(972464) & titles.T7 & StringTable.atpd(972442) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(972515) & titles.T7 & StringTable.atpd(972442) & titles.T7
+                        titles.T6 = StringTable.GetString(972464) & titles.T7 & StringTable.GetString(972442) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(972515) & titles.T7 & StringTable.GetString(972442) & titles.T7
                     Case 1
-                        titles.T6 = StringTable.atpd(972581) & titles.T7 & StringTable.atpd(972630) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(994486) & titles.T7 & StringTable.atpd(972630) & titles.T7
+                        titles.T6 = StringTable.GetString(972581) & titles.T7 & StringTable.GetString(972630) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(994486) & titles.T7 & StringTable.GetString(972630) & titles.T7
                     Case 2
-                        titles.T6 = StringTable.atpd(972581) & titles.T7 & StringTable.atpd(972630) & titles.T7 & StringTable.atpd(994449) & titles.T7 & StringTable.atpd(972442) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(994486) & titles.T7 & StringTable.atpd(972630) & titles.T7 & StringTable.atpd(994449) & titles.T7 & StringTable.atpd(972442) & titles.T7
+                        titles.T6 = StringTable.GetString(972581) & titles.T7 & StringTable.GetString(972630) & titles.T7 & StringTable.GetString(994449) & titles.T7 & StringTable.GetString(972442) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(994486) & titles.T7 & StringTable.GetString(972630) & titles.T7 & StringTable.GetString(994449) & titles.T7 & StringTable.GetString(972442) & titles.T7
                     Case 4
-                        titles.T7 = StringTable.atpd(994733)
-                        titles.T7U = StringTable.atpd(994895)
-                        titles.T6 = StringTable.atpd(972581) & titles.T7 & StringTable.atpd(994986) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(994964) & titles.T7U & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(994486) & titles.T7 & StringTable.atpd(994986) & titles.T7U & StringTable.atpd(956753) & titles.T7 & StringTable.atpd(994964) & titles.T7U
+                        titles.T7 = StringTable.GetString(994733)
+                        titles.T7U = StringTable.GetString(994895)
+                        titles.T6 = StringTable.GetString(972581) & titles.T7 & StringTable.GetString(994986) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(994964) & titles.T7U & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(994486) & titles.T7 & StringTable.GetString(994986) & titles.T7U & StringTable.GetString(956753) & titles.T7 & StringTable.GetString(994964) & titles.T7U
                     Case 3
-                        titles.T6 = StringTable.atpd(995095) & titles.T7 & StringTable.atpd(995245) & titles.T7 & StringTable.atpd(948364) & labels(labelIndex)
-                        titles.T8 = StringTable.atpd(995205) & titles.T7 & StringTable.atpd(995245) & titles.T7
+                        titles.T6 = StringTable.GetString(995095) & titles.T7 & StringTable.GetString(995245) & titles.T7 & StringTable.GetString(948364) & labels(labelIndex)
+                        titles.T8 = StringTable.GetString(995205) & titles.T7 & StringTable.GetString(995245) & titles.T7
                 End Select
         End Select
     End Sub

@@ -68,9 +68,9 @@ Module PassMath
         Dim levelText As String = Trim(CStr(panels(panelIndex).ValueArray(0)))
         ' When the text holds the marker, it is read as a percentage, scaled down, then clamped
         ' into range. The sign is always dropped.
-        If InStr(levelText, StringTable.atpd(2946175)) > 0 Then
+        If InStr(levelText, StringTable.GetString(2946175)) > 0 Then
             isPercent = 1
-            TextFormatter.RemoveAll(levelText, StringTable.atpd(2946175))
+            TextFormatter.RemoveAll(levelText, StringTable.GetString(2946175))
             level = Math.Abs(NumericHelpers.GetNumberNormalized(levelText) / ConstantTable2.ConstantKeyValue(10))
             If level < ConstantTable2.ConstantKeyValue(5) Then level = ConstantTable2.ConstantKeyValue(5)
             If level > ConstantTable2.ConstantKeyValue(0) Then level = ConstantTable2.ConstantKeyValue(0)
@@ -110,7 +110,7 @@ Module PassMath
                 iteration = iteration + 1
                 sampleSize = sampleSize + ConstantTable2.ConstantKeyValue(0)
                 If iteration Mod ConstantTable2.ConstantHashValue(158) = 0 Then
-                    RichTextFormatter.InsertTaggedText(panelForm.RichTextBox_Notes, StringTable.atpd(2946113) & CStr(sampleSize))
+                    RichTextFormatter.InsertTaggedText(panelForm.RichTextBox_Notes, StringTable.GetString(2946113) & CStr(sampleSize))
                     WindowHelpers.HighlightSelectionRed()
                 End If
                 PowerCalculator10.ComputeIntervalBound(targetLow, boundValue, sampleSize, p1, lowerLimit, upperValue, lowerValue, props)

@@ -33,44 +33,44 @@ Module PowerAdvisory
         If TempData.CalcApproxPower = ConstantTable2.ConstantHashValue(1) Then
             Select Case NSim
                 Case Is = 0
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2315099), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2315099), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 Case Else
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2315155), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2315155), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
             End Select
         ElseIf TempData.ApproxUsedForExact = ConstantTable2.ConstantHashValue(1) Then
             Select Case NSim
                 Case Is = 0
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2336393) &
+                        StringTable.GetString(2336393) &
                         CStr(wm) &
-                        StringTable.atpd(2336528),
+                        StringTable.GetString(2336528),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 1
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2327929) &
+                        StringTable.GetString(2327929) &
                         CStr(wm) &
-                        StringTable.atpd(2327039),
+                        StringTable.GetString(2327039),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 2
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2327185) &
+                        StringTable.GetString(2327185) &
                         CStr(wm) &
-                        StringTable.atpd(2327337),
+                        StringTable.GetString(2327337),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 3
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2327301) &
+                        StringTable.GetString(2327301) &
                         CStr(wm) &
-                        StringTable.atpd(2333733),
+                        StringTable.GetString(2333733),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
@@ -81,28 +81,28 @@ Module PowerAdvisory
         Else
             Select Case NSim
                 Case Is = 0
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2333818), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2333818), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                     ' The extra note is added only for NSim 0 and only for these two SolveFor
                     ' values.
                     If TempData.SolveFor = ConstantTable2.ConstantHashValue(1) Then
                         ArgumentPacker.AddFooter1Indexed(
-                            StringTable.atpd(2333914),
+                            StringTable.GetString(2333914),
                             ConstantTable2.ConstantHashValue(0),
                             Report,
                             ConstantTable2.ConstantHashValue(0)
                         )
                     ElseIf TempData.SolveFor = ConstantTable2.ConstantHashValue(15) Then
                         ArgumentPacker.AddFooter1Indexed(
-                            StringTable.atpd(2334101),
+                            StringTable.GetString(2334101),
                             ConstantTable2.ConstantHashValue(0),
                             Report,
                             ConstantTable2.ConstantHashValue(0)
                         )
                     End If
                 Case Is = 1
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2332491), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2332491), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 Case Is = 2
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2332665), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2332665), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 ' NSim other than 0, 1 or 2 adds no note here.
                 Case Else
             End Select

@@ -55,17 +55,17 @@ Module PowerCalculations10
 
         Dim TempLab(ConstantTable2.ConstantHashValue(31) - 1) As String
         TempLab(ConstantTable2.ConstantHashValue(0)) = ""
-        TempLab(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(222331)
-        TempLab(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(222318)
-        TempLab(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(222304)
-        TempLab(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(222383)
-        TempLab(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(228620)
-        TempLab(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(228728)
-        TempLab(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(228730)
-        TempLab(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(228732)
-        TempLab(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(228734)
-        TempLab(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(228720)
-        TempLab(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(228722)
+        TempLab(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(222331)
+        TempLab(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(222318)
+        TempLab(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(222304)
+        TempLab(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(222383)
+        TempLab(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(228620)
+        TempLab(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(228728)
+        TempLab(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(228730)
+        TempLab(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(228732)
+        TempLab(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(228734)
+        TempLab(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(228720)
+        TempLab(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(228722)
 
         Dim GrpLab() As String = TempLab
 
@@ -194,17 +194,17 @@ Module PowerCalculations10
 
         Dim TempLab(ConstantTable2.ConstantHashValue(31) - 1) As String
         TempLab(ConstantTable2.ConstantHashValue(0)) = ""
-        TempLab(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(228898)
-        TempLab(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(228868)
-        TempLab(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(228099)
-        TempLab(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(228101)
-        TempLab(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(228103)
-        TempLab(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(228221)
-        TempLab(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(228223)
-        TempLab(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(228209)
-        TempLab(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(228211)
-        TempLab(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(216700)
-        TempLab(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(216691)
+        TempLab(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(228898)
+        TempLab(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(228868)
+        TempLab(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(228099)
+        TempLab(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(228101)
+        TempLab(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(228103)
+        TempLab(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(228221)
+        TempLab(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(228223)
+        TempLab(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(228209)
+        TempLab(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(228211)
+        TempLab(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(216700)
+        TempLab(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(216691)
 
         Dim GrpLab() As String = TempLab
 

@@ -45,17 +45,17 @@ Module PowerCalculations12
         ' returns.
         Dim GrpName As String() = Grp
         Grp(0) = ""
-        Grp(1) = StringTable.atpd(354939)
-        Grp(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(355006)
-        Grp(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(354998)
-        Grp(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(354954)
-        Grp(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(354956)
-        Grp(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(354946)
-        Grp(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(354948)
-        Grp(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(354950)
-        Grp(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(355057)
-        Grp(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(355075)
-        Grp(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(355184)
+        Grp(1) = StringTable.GetString(354939)
+        Grp(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(355006)
+        Grp(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(354998)
+        Grp(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(354954)
+        Grp(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(354956)
+        Grp(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(354946)
+        Grp(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(354948)
+        Grp(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(354950)
+        Grp(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(355057)
+        Grp(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(355075)
+        Grp(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(355184)
 
         'put out the samplesize , group name, and P vector
         setv = -1
@@ -185,17 +185,17 @@ Module PowerCalculations12
     Private Sub oneMC(ByRef col As Integer, ByRef mcp As PowerTypes.MCcntlPropType, ByRef mcpd As PowerTypes.MCcntlPropDetailType)
         Dim defsiz(ConstantTable2.ConstantHashValue(31) - 1) As String
         defsiz(0) = ""
-        defsiz(1) = StringTable.atpd(353977)
-        defsiz(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(360368)
-        defsiz(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(360364)
-        defsiz(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(360366)
-        defsiz(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(360356)
-        defsiz(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(360358)
-        defsiz(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(358633)
-        defsiz(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(358822)
-        defsiz(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(357607)
-        defsiz(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(357695)
-        defsiz(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(357686)
+        defsiz(1) = StringTable.GetString(353977)
+        defsiz(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(360368)
+        defsiz(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(360364)
+        defsiz(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(360366)
+        defsiz(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(360356)
+        defsiz(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(360358)
+        defsiz(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(358633)
+        defsiz(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(358822)
+        defsiz(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(357607)
+        defsiz(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(357695)
+        defsiz(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(357686)
 
         'put out the samplesize and group name and power vector
         Dim testT As Double

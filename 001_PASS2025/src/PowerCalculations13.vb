@@ -75,17 +75,17 @@ Friend Module PowerCalculations13
         ReDim SetNames(ConstantTable2.ConstantHashValue(31) - 1)
 
         SetNames(0) = ""
-        SetNames(1) = StringTable.atpd(296245)
-        SetNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(295309)
-        SetNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(295477)
-        SetNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(295453)
-        SetNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(295444)
-        SetNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(295576)
-        SetNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(295578)
-        SetNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(295830)
-        SetNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(295815)
-        SetNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(302141)
-        SetNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(302143)
+        SetNames(1) = StringTable.GetString(296245)
+        SetNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(295309)
+        SetNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(295477)
+        SetNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(295453)
+        SetNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(295444)
+        SetNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(295576)
+        SetNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(295578)
+        SetNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(295830)
+        SetNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(295815)
+        SetNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(302141)
+        SetNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(302143)
 
         'For each group (level) set label, group size and mean
         label = 0
@@ -291,17 +291,17 @@ Friend Module PowerCalculations13
         ReDim SetNames(ConstantTable2.ConstantHashValue(31) - 1)
 
         SetNames(0) = ""
-        SetNames(1) = StringTable.atpd(302330)
-        SetNames(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(302296)
-        SetNames(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(302298)
-        SetNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(300275)
-        SetNames(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(300277)
-        SetNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(300279)
-        SetNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(300265)
-        SetNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(300267)
-        SetNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(300297)
-        SetNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(300479)
-        SetNames(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(300460)
+        SetNames(1) = StringTable.GetString(302330)
+        SetNames(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(302296)
+        SetNames(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(302298)
+        SetNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(300275)
+        SetNames(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(300277)
+        SetNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(300279)
+        SetNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(300265)
+        SetNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(300267)
+        SetNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(300297)
+        SetNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(300479)
+        SetNames(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(300460)
 
         Gindex = 0
         ReDim capd.P(capd.NumGroups)

@@ -18,7 +18,7 @@ Module PowerCalculator
         Column.ColName = SCRTemp._sheetData.alpx(Column.ColNum)
         Column.NumValues = SpreadsheetNative.aloe(SCRTemp, Column.ColNum)
         If Column.NumValues < 1 Then
-            Column.ErrMsg = StringTable.atpd(1826959)
+            Column.ErrMsg = StringTable.GetString(1826959)
             Column.ErrFlag = 1
             Exit Sub
         End If
@@ -33,7 +33,7 @@ Module PowerCalculator
             Column.Values(k) = CDbl(VarVal(1))
             ' A cell equal to the ConstantKeyValue(9) marker stops the read with an error.
             If Column.Values(k) = ConstantTable2.ConstantKeyValue(9) Then
-                Column.ErrMsg = StringTable.atpd(1827176)
+                Column.ErrMsg = StringTable.GetString(1827176)
                 Column.ErrFlag = 1
                 Exit Sub
             End If
@@ -58,7 +58,7 @@ Module PowerCalculator
         GetColumnData(ctlcolumn, PopTemp, CtlSet)
         ' The Group column is read and checked first. If it fails, the TRT column is never read.
         If CtlSet.ErrFlag = 1 Then
-            ErrMsg = StringTable.atpd(1827734)
+            ErrMsg = StringTable.GetString(1827734)
             ErrFlag = 1
             Exit Sub
         End If

@@ -43,17 +43,17 @@ Module PowerCalculator15
         Next k
         Dim s As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         s(0) = ""
-        s(1) = StringTable.atpd(3434948)
-        s(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(3435138)
-        s(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(3435140)
-        s(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(3435142)
-        s(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(3435256)
-        s(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(3435258)
-        s(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(3435247)
-        s(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(3435233)
-        s(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(3435235)
-        s(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(3435229)
-        s(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(3435231)
+        s(1) = StringTable.GetString(3434948)
+        s(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(3435138)
+        s(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(3435140)
+        s(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(3435142)
+        s(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(3435256)
+        s(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(3435258)
+        s(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(3435247)
+        s(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(3435233)
+        s(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(3435235)
+        s(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(3435229)
+        s(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(3435231)
         st = s
 
         r = 0
@@ -211,17 +211,17 @@ Module PowerCalculator15
 
         Dim t1 As String() = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         t1(0) = ""
-        t1(1) = StringTable.atpd(3435379)
-        t1(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(3435368)
-        t1(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(3435370)
-        t1(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(3435372)
-        t1(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(3435374)
-        t1(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(3435360)
-        t1(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(3435362)
-        t1(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(3435364)
-        t1(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(3435366)
-        t1(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(3435352)
-        t1(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(3435354)
+        t1(1) = StringTable.GetString(3435379)
+        t1(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(3435368)
+        t1(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(3435370)
+        t1(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(3435372)
+        t1(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(3435374)
+        t1(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(3435360)
+        t1(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(3435362)
+        t1(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(3435364)
+        t1(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(3435366)
+        t1(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(3435352)
+        t1(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(3435354)
         s = t1
 
         p = 0

@@ -157,17 +157,17 @@ L9:
         ' number to Nothing leaves just the number.
         labels = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         labels(ConstantTable2.ConstantHashValue(0)) = ""
-        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(229843)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(230012)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(230116)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(230091)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(230193)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(230195)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(230197)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(230199)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(230185)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(230187)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(230210)
+        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(229843)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(230012)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(230116)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(230091)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(230193)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(230195)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(230197)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(230199)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(230185)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(230187)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(230210)
         setLabels = labels
         GoTo L3
 L0:

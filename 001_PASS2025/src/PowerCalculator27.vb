@@ -41,17 +41,17 @@ Module PowerCalculator27
         Next
         Dim labels(ConstantTable2.ConstantHashValue(31) - 1) As String
         labels(0) = ""
-        labels(1) = StringTable.atpd(353536)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(353911)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(353963)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(353955)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(359824)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(359906)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(359908)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(357513)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(357515)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(357517)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(357519)
+        labels(1) = StringTable.GetString(353536)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(353911)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(353963)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(353955)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(359824)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(359906)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(359908)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(357513)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(357515)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(357517)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(357519)
 
         slot = 0
         ReDim detail.P(detail.NumGroups)
@@ -170,17 +170,17 @@ Module PowerCalculator27
         detail.N = detail.Ni(1) + detail.Ni(groupIndex)
         labels = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         labels(0) = ""
-        labels(1) = StringTable.atpd(357742)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(358087)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(349642)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(348488)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(348639)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(348713)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(348780)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(348782)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(348768)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(348817)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(348819)
+        labels(1) = StringTable.GetString(357742)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(358087)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(349642)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(348488)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(348639)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(348713)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(348780)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(348782)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(348768)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(348817)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(348819)
 
         slot = 0
         ReDim detail.P(detail.NumGroups)

@@ -13,22 +13,22 @@ Module PowerCalculator30
         Dim result As String
 
         result = text
-        If InStr(text, StringTable.atpd(864104), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
+        If InStr(text, StringTable.GetString(864104), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
             Return result
         End If
         ReDim parts(ConstantTable2.ConstantHashValue(1) - 1)
-        If DelimitedTextParser.anuu(text, StringTable.atpd(864104), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(864104), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         ReDim subParts(ConstantTable2.ConstantHashValue(1) - 1)
-        If DelimitedTextParser.anuu(text, StringTable.atpd(864106), subParts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(864106), subParts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
 
         ' Mode 0 joins two first-level parts with a separator and appends a part of the second
         ' split; any other mode keeps only one first-level part.
         If mode = 0 Then
-            result = parts(ConstantTable2.ConstantHashValue(1)) & StringTable.atpd(864088) & parts(ConstantTable2.ConstantHashValue(2)) & subParts(ConstantTable2.ConstantHashValue(1))
+            result = parts(ConstantTable2.ConstantHashValue(1)) & StringTable.GetString(864088) & parts(ConstantTable2.ConstantHashValue(2)) & subParts(ConstantTable2.ConstantHashValue(1))
         Else
             result = parts(ConstantTable2.ConstantHashValue(1))
         End If

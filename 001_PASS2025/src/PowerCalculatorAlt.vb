@@ -167,17 +167,17 @@ L18:
         ' member number alone.
         labels = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         labels(ConstantTable2.ConstantHashValue(0)) = ""
-        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(256920)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(256981)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(256973)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(255036)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(255029)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(254465)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(254467)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(254469)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(254646)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(254632)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(254634)
+        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(256920)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(256981)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(256973)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(255036)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(255029)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(254465)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(254467)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(254469)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(254646)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(254632)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(254634)
         setLabels = labels
         GoTo L3
 L0:

@@ -46,17 +46,17 @@ Module PowerFunctions3
         ' The label list must have an entry at setNum + 1 for every set up to MaxSets.
         Dim SetnumList(ConstantTable2.ConstantHashValue(31) - 1) As String
         SetnumList(ConstantTable2.ConstantHashValue(0)) = ""
-        SetnumList(1) = StringTable.atpd(221009)
-        SetnumList(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(221000)
-        SetnumList(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(221002)
-        SetnumList(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(221004)
-        SetnumList(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(221006)
-        SetnumList(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(217446)
-        SetnumList(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(217418)
-        SetnumList(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(217560)
-        SetnumList(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(217562)
-        SetnumList(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(217564)
-        SetnumList(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(240052)
+        SetnumList(1) = StringTable.GetString(221009)
+        SetnumList(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(221000)
+        SetnumList(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(221002)
+        SetnumList(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(221004)
+        SetnumList(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(221006)
+        SetnumList(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(217446)
+        SetnumList(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(217418)
+        SetnumList(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(217560)
+        SetnumList(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(217562)
+        SetnumList(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(217564)
+        SetnumList(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(240052)
 
         With TestSelect
             indnum = ConstantTable2.ConstantHashValue(0)
@@ -175,17 +175,17 @@ Module PowerFunctions3
         Next gx
         Dim SetnumList(ConstantTable2.ConstantHashValue(31) - 1) As String
         SetnumList(ConstantTable2.ConstantHashValue(0)) = ""
-        SetnumList(1) = StringTable.atpd(240153)
-        SetnumList(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(240142)
-        SetnumList(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(240128)
-        SetnumList(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(240315)
-        SetnumList(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(240474)
-        SetnumList(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(240466)
-        SetnumList(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(240552)
-        SetnumList(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(240554)
-        SetnumList(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(244740)
-        SetnumList(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(244742)
-        SetnumList(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(244972)
+        SetnumList(1) = StringTable.GetString(240153)
+        SetnumList(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(240142)
+        SetnumList(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(240128)
+        SetnumList(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(240315)
+        SetnumList(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(240474)
+        SetnumList(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(240466)
+        SetnumList(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(240552)
+        SetnumList(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(240554)
+        SetnumList(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(244740)
+        SetnumList(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(244742)
+        SetnumList(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(244972)
         With TestSelect
             indnum = ConstantTable2.ConstantHashValue(0)
             ReDim .P(.NumGroups)

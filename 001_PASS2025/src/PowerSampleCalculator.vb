@@ -53,17 +53,17 @@ Module PowerSampleCalculator
 
         Dim GNames(ConstantTable2.ConstantHashValue(31) - 1) As String
         GNames(0) = ""
-        GNames(1) = StringTable.atpd(222493)
-        GNames(2) = StringTable.atpd(222531)
-        GNames(3) = StringTable.atpd(222533)
-        GNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(222639)
-        GNames(5) = StringTable.atpd(221912)
-        GNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(222008)
-        GNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(222015)
-        GNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(221990)
-        GNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(221953)
-        GNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(222165)
-        GNames(11) = StringTable.atpd(225631)
+        GNames(1) = StringTable.GetString(222493)
+        GNames(2) = StringTable.GetString(222531)
+        GNames(3) = StringTable.GetString(222533)
+        GNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(222639)
+        GNames(5) = StringTable.GetString(221912)
+        GNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(222008)
+        GNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(222015)
+        GNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(221990)
+        GNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(221953)
+        GNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(222165)
+        GNames(11) = StringTable.GetString(225631)
 
         Index2 = 0
         ReDim CP.P(CP.NumGroups)
@@ -165,17 +165,17 @@ Module PowerSampleCalculator
 
         Dim GNames(ConstantTable2.ConstantHashValue(31) - 1) As String
         GNames(0) = ""
-        GNames(1) = StringTable.atpd(226030)
-        GNames(2) = StringTable.atpd(226021)
-        GNames(3) = StringTable.atpd(226023)
-        GNames(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(216148)
-        GNames(5) = StringTable.atpd(216689)
-        GNames(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(216760)
-        GNames(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(216762)
-        GNames(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(216764)
-        GNames(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(216766)
-        GNames(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(216752)
-        GNames(11) = StringTable.atpd(216754)
+        GNames(1) = StringTable.GetString(226030)
+        GNames(2) = StringTable.GetString(226021)
+        GNames(3) = StringTable.GetString(226023)
+        GNames(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(216148)
+        GNames(5) = StringTable.GetString(216689)
+        GNames(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(216760)
+        GNames(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(216762)
+        GNames(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(216764)
+        GNames(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(216766)
+        GNames(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(216752)
+        GNames(11) = StringTable.GetString(216754)
 
         Index2 = 0
         ReDim CP.P(CP.NumGroups)

@@ -74,7 +74,7 @@ Module PowerSearchHelpers2
                 TmpPassProp1.N = (Beta + N0) / ConstantTable2.ConstantKeyValue(8)
 
                 ' Each trial N is logged rounded up, after the approximate or exact label.
-                RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, If(bq.CalcApproxPower, StringTable.atpd(2509816), StringTable.atpd(2509729)) & StringTable.atpd(2507931) & Math.Ceiling(TmpPassProp1.N))
+                RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, If(bq.CalcApproxPower, StringTable.GetString(2509816), StringTable.GetString(2509729)) & StringTable.GetString(2507931) & Math.Ceiling(TmpPassProp1.N))
 
                 If bq.CalcApproxPower = False Then
                     PowerCalculator10.ComputeRejectionThresholds(TmpPassProp1, bq)
@@ -171,7 +171,7 @@ Module PowerSearchHelpers2
                                 ' the end that does not. This loop is capped by
                                 ' ConstantHashValue(32), not by the 541 cap of the growth loop.
                                 TmpPassProp1.P1 = (P0 + P1) / ConstantTable2.ConstantKeyValue(8)
-                                RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, StringTable.atpd(2508478) & TmpPassProp1.P1)
+                                RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, StringTable.GetString(2508478) & TmpPassProp1.P1)
                                 PowerCalculator10.ComputeTestPower(TmpPassProp1, bq)   ' power
                                 If TmpPassProp1.PowerTrial >= aq.Power Then
                                     P1 = TmpPassProp1.P1
@@ -220,7 +220,7 @@ Module PowerSearchHelpers2
                     idxn = 1
                     Do
                         TmpPassProp1.P1 = (P0d + Pd) / ConstantTable2.ConstantKeyValue(8)
-                        RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, StringTable.atpd(2508478) & TmpPassProp1.P1)
+                        RichTextFormatter.InsertTaggedText(dq.RichTextBox_Notes, StringTable.GetString(2508478) & TmpPassProp1.P1)
                         PowerCalculator10.ComputeTestPower(TmpPassProp1, bq)
 
                         If TmpPassProp1.PowerTrial >= aq.Power Then
@@ -294,41 +294,41 @@ Module PowerSearchHelpers2
             Case True
                 Select Case aqi
                     Case 0
-                        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2508659), 0, dq, 0)
+                        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2508659), 0, dq, 0)
                     Case Else
-                        ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2508725), 0, dq, 0)
+                        ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2508725), 0, dq, 0)
                 End Select
             Case Else
-                Dim Effect As String = StringTable.atpd(2534150)
+                Dim Effect As String = StringTable.GetString(2534150)
                 ' Uses the same PopN threshold that caps N in SolveForN to choose the wording.
                 If bq.PopN > ConstantTable2.ConstantKeyValue(5) Then
-                    Effect = StringTable.atpd(2534271)
+                    Effect = StringTable.GetString(2534271)
                 End If
 
                 Select Case bq.ApproxUsedForExact
                     Case True
                         Select Case aqi
                             Case 0
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2531632) & Effect & StringTable.atpd(2531795) & bq.MaxNExactPower & StringTable.atpd(2531860), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2531632) & Effect & StringTable.GetString(2531795) & bq.MaxNExactPower & StringTable.GetString(2531860), 0, dq, 0)
                             Case 1
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2532093) & Effect & StringTable.atpd(2531795) & bq.MaxNExactPower & StringTable.atpd(2532034), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2532093) & Effect & StringTable.GetString(2531795) & bq.MaxNExactPower & StringTable.GetString(2532034), 0, dq, 0)
                             Case 2
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2532209) & Effect & StringTable.atpd(2531795) & bq.MaxNExactPower & StringTable.atpd(2532173), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2532209) & Effect & StringTable.GetString(2531795) & bq.MaxNExactPower & StringTable.GetString(2532173), 0, dq, 0)
                             Case 3
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2532249) & Effect & StringTable.atpd(2532345) & bq.MaxNExactPower & StringTable.atpd(2538558), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2532249) & Effect & StringTable.GetString(2532345) & bq.MaxNExactPower & StringTable.GetString(2538558), 0, dq, 0)
                         End Select
                     Case Else
                         Select Case aqi
                             Case 0
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2531632) & Effect & StringTable.atpd(2538515), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2531632) & Effect & StringTable.GetString(2538515), 0, dq, 0)
                                 ' Section 0 gets a second note only when SolveFor = 2.
                                 If bq.SolveFor = 2 Then
-                                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2538602) & Effect & StringTable.atpd(2538661), 0, dq, 0)
+                                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2538602) & Effect & StringTable.GetString(2538661), 0, dq, 0)
                                 End If
                             Case 1
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2532093) & Effect & StringTable.atpd(2538515), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2532093) & Effect & StringTable.GetString(2538515), 0, dq, 0)
                             Case 2
-                                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2532209) & Effect & StringTable.atpd(2538515), 0, dq, 0)
+                                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2532209) & Effect & StringTable.GetString(2538515), 0, dq, 0)
                         End Select
                 End Select
         End Select

@@ -44,7 +44,7 @@ Module PowerSetBuilder
         Next
         ' Index 0 is an empty placeholder, and labels are read at set1 plus ConstantHashValue(1).
         ' Having more sets than label entries raises IndexOutOfRangeException.
-        wrkc = {"", StringTable.atpd(3281129), StringTable.atpd(3281106), StringTable.atpd(3281207), StringTable.atpd(3281165), StringTable.atpd(3281153), StringTable.atpd(3281505), StringTable.atpd(3281511), StringTable.atpd(3281577), StringTable.atpd(3281543), StringTable.atpd(3281709), StringTable.atpd(3281691)}
+        wrkc = {"", StringTable.GetString(3281129), StringTable.GetString(3281106), StringTable.GetString(3281207), StringTable.GetString(3281165), StringTable.GetString(3281153), StringTable.GetString(3281505), StringTable.GetString(3281511), StringTable.GetString(3281577), StringTable.GetString(3281543), StringTable.GetString(3281709), StringTable.GetString(3281691)}
 
         ' j runs across every group of every set in order. If the total of NGroups exceeds
         ' NumGroups, P, SetLab and Gcnt overflow.
@@ -194,7 +194,7 @@ Module PowerSetBuilder
 
         mgp.N = mgp.Ni(ConstantTable2.ConstantHashValue(1)) + mgp.Ni(j)
 
-        wrkc = {"", StringTable.atpd(3304607), StringTable.atpd(3304703), StringTable.atpd(3303792), StringTable.atpd(3303886), StringTable.atpd(3303986), StringTable.atpd(3303980), StringTable.atpd(3304028), StringTable.atpd(3304030), StringTable.atpd(3304092), StringTable.atpd(3309099), StringTable.atpd(3309101)}
+        wrkc = {"", StringTable.GetString(3304607), StringTable.GetString(3304703), StringTable.GetString(3303792), StringTable.GetString(3303886), StringTable.GetString(3303986), StringTable.GetString(3303980), StringTable.GetString(3304028), StringTable.GetString(3304030), StringTable.GetString(3304092), StringTable.GetString(3309099), StringTable.GetString(3309101)}
 
         labelNo = ConstantTable2.ConstantHashValue(0)
         ReDim mgp.P(mgp.NumGroups)

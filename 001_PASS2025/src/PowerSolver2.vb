@@ -71,9 +71,9 @@ label3:
                 .N = (Limit1 + Test) / ConstantTable2.ConstantKeyValue(8)
 
                 If Prop1.CalcApproxPower Then
-                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.atpd(2351998) & StringTable.atpd(2351977) & CStr(Math.Ceiling(.N)))
+                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.GetString(2351998) & StringTable.GetString(2351977) & CStr(Math.Ceiling(.N)))
                 Else
-                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.atpd(2351931) & StringTable.atpd(2351977) & CStr(Math.Ceiling(.N)))
+                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.GetString(2351931) & StringTable.GetString(2351977) & CStr(Math.Ceiling(.N)))
                 End If
 
                 If Prop1.CalcApproxPower = False Then PowerCalculator10.ComputeRejectionThresholds(XXXX, Prop1)
@@ -153,7 +153,7 @@ label6:
                 For K = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
 
                     .P1 = (Alternate + Direct) / ConstantTable2.ConstantKeyValue(8)
-                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.atpd(2352111) & CStr(.P1))
+                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.GetString(2352111) & CStr(.P1))
                     PowerCalculator10.ComputeTestPower(PX, Prop1)
                     Power2 = .PowerTrial
                     ' Alternate always holds the passing P1 and Direct the failing one. Only the
@@ -215,7 +215,7 @@ label6:
                 For K = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
 
                     .P1 = (Direct + Alternate) / ConstantTable2.ConstantKeyValue(8)
-                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.atpd(2352111) & CStr(.P1))
+                    RichTextFormatter.InsertTaggedText(p.RichTextBox_Notes, StringTable.GetString(2352111) & CStr(.P1))
                     PowerCalculator10.ComputeTestPower(PX, Prop1)
                     Power2 = .PowerTrial
                     If Power2 >= Prop1a.Power Then

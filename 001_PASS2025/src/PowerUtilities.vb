@@ -64,17 +64,17 @@ Module PowerUtilities
         ' empty string, so such a set's label is just the appended member number.
         Dim labels(ConstantTable2.ConstantHashValue(31) - 1) As String
         labels(ConstantTable2.ConstantHashValue(0)) = ""
-        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(259897)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(259993)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(259995)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(258081)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(258083)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(258172)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(258174)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(258160)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(258162)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(258164)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(258121)
+        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(259897)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(259993)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(259995)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(258081)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(258083)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(258172)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(258174)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(258160)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(258162)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(258164)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(258121)
 
         groupIndex = ConstantTable2.ConstantHashValue(0)
         ' setIndex starts at -1 and advances once per set before it is used.
@@ -215,17 +215,17 @@ Module PowerUtilities
 
         Dim labels(ConstantTable2.ConstantHashValue(31) - 1) As String
         labels(ConstantTable2.ConstantHashValue(0)) = ""
-        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.atpd(258561)
-        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(258683)
-        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.atpd(258685)
-        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(258687)
-        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.atpd(258673)
-        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(258800)
-        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.atpd(249663)
-        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(249649)
-        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.atpd(249686)
-        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.atpd(249672)
-        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.atpd(247825)
+        labels(ConstantTable2.ConstantHashValue(1)) = StringTable.GetString(258561)
+        labels(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(258683)
+        labels(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(258685)
+        labels(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(258687)
+        labels(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(258673)
+        labels(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(258800)
+        labels(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(249663)
+        labels(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(249649)
+        labels(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(249686)
+        labels(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(249672)
+        labels(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(247825)
 
         setIndex = -1
         maxSets = gc.MaxSets

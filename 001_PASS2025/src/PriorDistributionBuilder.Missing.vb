@@ -136,7 +136,7 @@ Partial Module PriorDistributionBuilder
                 NumericHelpers.TryGetNumber(panelObjects(parts(k - 1)).ValueArray(0), PriorParmsDbl(k), failed)
                 If failed <> 0 Then
                     ErrFlag = 11
-                    ErrMsg = StringTable.atpd(502239) & ParmSymbol & StringTable.atpd(502327)
+                    ErrMsg = StringTable.GetString(502239) & ParmSymbol & StringTable.GetString(502327)
                 End If
             Next
         End Sub

@@ -198,7 +198,7 @@ Friend Module PriorDistributionBuilder
             ReadParmValue(valueAddress2, 0, panelObjects, CustomPowerParmFlag2, CustomPowerParmValue2, ErrFlag, ErrMsg)
             If ErrFlag <> 0 Then Exit Sub
 
-            PriorDistName = StringTable.atpd(477822)
+            PriorDistName = StringTable.GetString(477822)
             ' ReDim without Preserve gives fresh arrays, so names and value lists from an earlier
             ' call are dropped.
             ReDim ColName(NPriorParms)
@@ -275,7 +275,7 @@ Friend Module PriorDistributionBuilder
                 Next
             Else
                 ErrFlag = 3
-                ErrMsg = StringTable.atpd(477825)
+                ErrMsg = StringTable.GetString(477825)
             End If
         End Sub
 
@@ -305,7 +305,7 @@ Friend Module PriorDistributionBuilder
             ReadParmValue(valueAddress3, 0, panelObjects, CustomPowerParmFlag3, CustomPowerParmValue3, ErrFlag, ErrMsg)
             If ErrFlag <> 0 Then Exit Sub
 
-            PriorDistName = StringTable.atpd(476263)
+            PriorDistName = StringTable.GetString(476263)
             ReDim ColName(NPriorParms)
             ColName(0) = CStr(panelObjects(probColumn).ValueArray(0))
             ColName(1) = CStr(panelObjects(column1).ValueArray(0))
@@ -386,7 +386,7 @@ Friend Module PriorDistributionBuilder
                 Next
             Else
                 ErrFlag = 3
-                ErrMsg = StringTable.atpd(476316)
+                ErrMsg = StringTable.GetString(476316)
             End If
         End Sub
 
@@ -422,7 +422,7 @@ Friend Module PriorDistributionBuilder
             ReadParmValue(valueAddress4, 0, panelObjects, CustomPowerParmFlag4, CustomPowerParmValue4, ErrFlag, ErrMsg)
             If ErrFlag <> 0 Then Exit Sub
 
-            PriorDistName = StringTable.atpd(476559)
+            PriorDistName = StringTable.GetString(476559)
             ReDim ColName(NPriorParms)
             ColName(0) = CStr(panelObjects(probColumn).ValueArray(0))
             ColName(1) = CStr(panelObjects(column1).ValueArray(0))
@@ -515,7 +515,7 @@ Friend Module PriorDistributionBuilder
                 Next
             Else
                 ErrFlag = 3
-                ErrMsg = StringTable.atpd(476754)
+                ErrMsg = StringTable.GetString(476754)
             End If
         End Sub
 
@@ -554,7 +554,7 @@ Friend Module PriorDistributionBuilder
             ReadParmValue(valueAddress5, 0, panelObjects, CustomPowerParmFlag5, CustomPowerParmValue5, ErrFlag, ErrMsg)
             If ErrFlag <> 0 Then Exit Sub
 
-            PriorDistName = StringTable.atpd(476124)
+            PriorDistName = StringTable.GetString(476124)
             ReDim ColName(NPriorParms)
             ColName(0) = CStr(panelObjects(probColumn).ValueArray(0))
             ColName(1) = CStr(panelObjects(column1).ValueArray(0))
@@ -662,7 +662,7 @@ Friend Module PriorDistributionBuilder
                 Next
             Else
                 ErrFlag = 3
-                ErrMsg = StringTable.atpd(482742)
+                ErrMsg = StringTable.GetString(482742)
             End If
         End Sub
 
@@ -706,7 +706,7 @@ Friend Module PriorDistributionBuilder
             ReadParmValue(valueAddress6, 0, panelObjects, CustomPowerParmFlag6, CustomPowerParmValue6, ErrFlag, ErrMsg)
             If ErrFlag <> 0 Then Exit Sub
 
-            PriorDistName = StringTable.atpd(479305)
+            PriorDistName = StringTable.GetString(479305)
             ReDim ColName(NPriorParms)
             ColName(0) = CStr(panelObjects(probColumn).ValueArray(0))
             ColName(1) = CStr(panelObjects(column1).ValueArray(0))
@@ -828,7 +828,7 @@ Friend Module PriorDistributionBuilder
                 Next
             Else
                 ErrFlag = 3
-                ErrMsg = StringTable.atpd(479450)
+                ErrMsg = StringTable.GetString(479450)
             End If
         End Sub
 
@@ -842,12 +842,12 @@ Friend Module PriorDistributionBuilder
                 Case 1
                     If parmValue <= 0.0 Then
                         errorFlag = 1
-                        errorMessage = StringTable.atpd(503502) & parmValue.ToString() & StringTable.atpd(503643)
+                        errorMessage = StringTable.GetString(503502) & parmValue.ToString() & StringTable.GetString(503643)
                     End If
                 Case 2
                     If parmValue <= 0.0 Or parmValue >= 1.0 Then
                         errorFlag = 2
-                        errorMessage = StringTable.atpd(503502) & parmValue.ToString() & StringTable.atpd(503738)
+                        errorMessage = StringTable.GetString(503502) & parmValue.ToString() & StringTable.GetString(503738)
                     End If
             End Select
         End Sub
@@ -870,7 +870,7 @@ Friend Module PriorDistributionBuilder
             NumericHelpers.TryGetNumber(panelObjects(valueAddress + 1).ValueArray(0), customValue, failed)
             If failed <> 0 Then
                 errorFlag = 11
-                errorMessage = StringTable.atpd(502239) & ParmSymbol & StringTable.atpd(502327)
+                errorMessage = StringTable.GetString(502239) & ParmSymbol & StringTable.GetString(502327)
                 Exit Sub
             End If
 
@@ -878,12 +878,12 @@ Friend Module PriorDistributionBuilder
                 Case 1
                     If customValue <= 0.0 Then
                         errorFlag = 1
-                        errorMessage = StringTable.atpd(502239) & ParmSymbol & StringTable.atpd(502427)
+                        errorMessage = StringTable.GetString(502239) & ParmSymbol & StringTable.GetString(502427)
                     End If
                 Case 2
                     If customValue <= 0.0 Or customValue >= 1.0 Then
                         errorFlag = 2
-                        errorMessage = StringTable.atpd(502239) & ParmSymbol & StringTable.atpd(502524)
+                        errorMessage = StringTable.GetString(502239) & ParmSymbol & StringTable.GetString(502524)
                     End If
             End Select
         End Sub
@@ -893,7 +893,7 @@ Friend Module PriorDistributionBuilder
             If PriorDistType = 0 Then
                 result = text
             Else
-                result = StringTable.atpd(501129) & text & StringTable.atpd(501236)
+                result = StringTable.GetString(501129) & text & StringTable.GetString(501236)
             End If
             Return result
         End Function
@@ -903,7 +903,7 @@ Friend Module PriorDistributionBuilder
             If PriorDistType = 0 Then
                 result = ""
             Else
-                result = StringTable.atpd(495373)
+                result = StringTable.GetString(495373)
             End If
             Return result
         End Function
@@ -922,15 +922,15 @@ Friend Module PriorDistributionBuilder
             Dim i As Integer
 
             If distType = 0 Then
-                result = StringTable.atpd(495542)
+                result = StringTable.GetString(495542)
             ElseIf distType = 12 Then
                 For i = 1 To NPriorParms
-                    placeholder = StringTable.atpd(495483) & i.ToString()
+                    placeholder = StringTable.GetString(495483) & i.ToString()
                     result = TextFormatter.ReplaceAll(result, placeholder, ColName(i))
                 Next
             Else
                 For i = 1 To NPriorParms
-                    placeholder = StringTable.atpd(495483) & i.ToString()
+                    placeholder = StringTable.GetString(495483) & i.ToString()
                     valueText = PriorParmsDbl(i).ToString()
                     result = TextFormatter.ReplaceAll(result, placeholder, valueText)
                 Next
@@ -957,7 +957,7 @@ Friend Module PriorDistributionBuilder
 
             Select Case PriorDistType
                 Case 0
-                    PriorDistName = ParmSymbol & StringTable.atpd(493645)
+                    PriorDistName = ParmSymbol & StringTable.GetString(493645)
                     ' Point mass: all probability sits on the single value PriorParmsDbl(1). The
                     ' bound check at the end still applies to it.
                     NumPriorVals = 1
@@ -969,7 +969,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 1
                     ' Beta
-                    PriorDistName = StringTable.atpd(494463)
+                    PriorDistName = StringTable.GetString(494463)
                     Dim alpha As Double = PriorParmsDbl(1)
                     Dim beta As Double = PriorParmsDbl(2)
                     Dim lower As Double = PriorParmsDbl(3)
@@ -1022,21 +1022,21 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(494513)
+                            PriorDistName = StringTable.GetString(494513)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(492574)
+                            PriorDistName = StringTable.GetString(492574)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(492732)
+                            PriorDistName = StringTable.GetString(492732)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(492674)
+                            PriorDistName = StringTable.GetString(492674)
                             ' The range checks run in this order, so a range wholly below quantLow
                             ' (7) or wholly above quantHigh (8) is reported before an inverted
                             ' range (9). Exiting leaves the freshly resized arrays at zero.
@@ -1045,21 +1045,21 @@ Friend Module PriorDistributionBuilder
                             ' 7.
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1091,7 +1091,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 3
                     ' Inverse gamma
-                    PriorDistName = StringTable.atpd(493523)
+                    PriorDistName = StringTable.GetString(493523)
                     Dim shape As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     probArg = ConstantTable2.ConstantKeyValue(53)
@@ -1103,38 +1103,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(491550)
+                            PriorDistName = StringTable.GetString(491550)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(491628)
+                            PriorDistName = StringTable.GetString(491628)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(491689)
+                            PriorDistName = StringTable.GetString(491689)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(491767)
+                            PriorDistName = StringTable.GetString(491767)
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1168,7 +1168,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 4
                     ' Logistic
-                    PriorDistName = StringTable.atpd(491946)
+                    PriorDistName = StringTable.GetString(491946)
                     Dim location As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     Dim expTerm As Double
@@ -1182,38 +1182,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(492031)
+                            PriorDistName = StringTable.GetString(492031)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(491989)
+                            PriorDistName = StringTable.GetString(491989)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(499027)
+                            PriorDistName = StringTable.GetString(499027)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(499320)
+                            PriorDistName = StringTable.GetString(499320)
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1251,7 +1251,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 5
                     ' Log-normal
-                    PriorDistName = StringTable.atpd(499657)
+                    PriorDistName = StringTable.GetString(499657)
                     Dim mu As Double = PriorParmsDbl(1)
                     Dim sigma As Double = PriorParmsDbl(2)
                     Dim lower As Double = PriorParmsDbl(3)
@@ -1267,38 +1267,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(497681)
+                            PriorDistName = StringTable.GetString(497681)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(497778)
+                            PriorDistName = StringTable.GetString(497778)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(497735)
+                            PriorDistName = StringTable.GetString(497735)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(497899)
+                            PriorDistName = StringTable.GetString(497899)
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1336,7 +1336,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 6
                     ' Log-t
-                    PriorDistName = StringTable.atpd(497989)
+                    PriorDistName = StringTable.GetString(497989)
                     Dim mu As Double = PriorParmsDbl(1)
                     Dim sigma As Double = PriorParmsDbl(2)
                     Dim degFree As Double = PriorParmsDbl(3)
@@ -1351,38 +1351,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(4))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(498061)
+                            PriorDistName = StringTable.GetString(498061)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(498218)
+                            PriorDistName = StringTable.GetString(498218)
                             lowBound = PriorParmsDbl(5)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(498283)
+                            PriorDistName = StringTable.GetString(498283)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(6)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(498329)
+                            PriorDistName = StringTable.GetString(498329)
                             If PriorParmsDbl(6) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(6) < PriorParmsDbl(5) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(5)
@@ -1423,38 +1423,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(498570)
+                            PriorDistName = StringTable.GetString(498570)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(496643)
+                            PriorDistName = StringTable.GetString(496643)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(496789)
+                            PriorDistName = StringTable.GetString(496789)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(496861)
+                            PriorDistName = StringTable.GetString(496861)
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1483,7 +1483,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 8
                     ' Student's t
-                    PriorDistName = StringTable.atpd(496970)
+                    PriorDistName = StringTable.GetString(496970)
                     Dim location As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     Dim degFree As Double = PriorParmsDbl(3)
@@ -1496,38 +1496,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(4))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(497031)
+                            PriorDistName = StringTable.GetString(497031)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(497157)
+                            PriorDistName = StringTable.GetString(497157)
                             lowBound = PriorParmsDbl(5)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(497317)
+                            PriorDistName = StringTable.GetString(497317)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(6)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(497447)
+                            PriorDistName = StringTable.GetString(497447)
                             If PriorParmsDbl(6) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(6) < PriorParmsDbl(5) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(5)
@@ -1556,7 +1556,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 9
                     ' Triangle
-                    PriorDistName = StringTable.atpd(495952)
+                    PriorDistName = StringTable.GetString(495952)
                     Dim triLow As Double = PriorParmsDbl(1)
                     Dim triMode As Double = PriorParmsDbl(2)
                     Dim triHigh As Double = PriorParmsDbl(3)
@@ -1605,7 +1605,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 10
                     ' Uniform
-                    PriorDistName = StringTable.atpd(496005)
+                    PriorDistName = StringTable.GetString(496005)
                     Dim lower As Double = PriorParmsDbl(1)
                     Dim upper As Double = PriorParmsDbl(2)
                     If upper < lower Then
@@ -1631,7 +1631,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 11
                     ' Weibull
-                    PriorDistName = StringTable.atpd(496210)
+                    PriorDistName = StringTable.GetString(496210)
                     Dim shape As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     probArg = ConstantTable2.ConstantKeyValue(53)
@@ -1641,38 +1641,38 @@ Friend Module PriorDistributionBuilder
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
-                            PriorDistName = StringTable.atpd(496272)
+                            PriorDistName = StringTable.GetString(496272)
                             lowBound = quantLow
                             highBound = quantHigh
                         Case 1
-                            PriorDistName = StringTable.atpd(496361)
+                            PriorDistName = StringTable.GetString(496361)
                             lowBound = PriorParmsDbl(4)
                             If lowBound < quantLow Then lowBound = quantLow
                             highBound = quantHigh
                         Case 2
-                            PriorDistName = StringTable.atpd(496432)
+                            PriorDistName = StringTable.GetString(496432)
                             lowBound = quantLow
                             highBound = PriorParmsDbl(5)
                             If highBound > quantHigh Then highBound = quantHigh
                         Case 3
-                            PriorDistName = StringTable.atpd(496510)
+                            PriorDistName = StringTable.GetString(496510)
                             If PriorParmsDbl(5) < quantLow Then
                                 ErrFlag = 7
-                                ErrMsg = StringTable.atpd(492849) & quantLow.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(492898)
-                                ErrMsg &= StringTable.atpd(492945)
+                                ErrMsg = StringTable.GetString(492849) & quantLow.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(492898)
+                                ErrMsg &= StringTable.GetString(492945)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(4) > quantHigh Then
                                 ErrFlag = 8
-                                ErrMsg = StringTable.atpd(493276) & quantHigh.ToString() & StringTable.atpd(492904)
-                                ErrMsg &= StringTable.atpd(493313)
-                                ErrMsg &= StringTable.atpd(493503)
+                                ErrMsg = StringTable.GetString(493276) & quantHigh.ToString() & StringTable.GetString(492904)
+                                ErrMsg &= StringTable.GetString(493313)
+                                ErrMsg &= StringTable.GetString(493503)
                                 Exit Sub
                             End If
                             If PriorParmsDbl(5) < PriorParmsDbl(4) Then
                                 ErrFlag = 9
-                                ErrMsg = StringTable.atpd(493465)
+                                ErrMsg = StringTable.GetString(493465)
                                 Exit Sub
                             End If
                             lowBound = PriorParmsDbl(4)
@@ -1701,7 +1701,7 @@ Friend Module PriorDistributionBuilder
 
                 Case 12
                     ' Values and probabilities from data columns
-                    PriorDistName = StringTable.atpd(519433)
+                    PriorDistName = StringTable.GetString(519433)
                     ' The points come from data, not the NumPoints grid. ColName(1) and ColName(2)
                     ' must be set before this runs, because they name the value and weight
                     ' columns.
@@ -1749,7 +1749,7 @@ Friend Module PriorDistributionBuilder
                         End If
                     Else
                         ErrFlag = 3
-                        ErrMsg = StringTable.atpd(519572)
+                        ErrMsg = StringTable.GetString(519572)
                         Exit Sub
                     End If
             End Select
@@ -1765,14 +1765,14 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) <= 0.0 Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(519807)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(518277)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(519729)
-                            ErrMsg &= StringTable.atpd(520102)
-                            ErrMsg &= StringTable.atpd(519842)
-                            ErrMsg &= StringTable.atpd(520071)
-                            ErrMsg &= StringTable.atpd(519976)
+                            ErrMsg = StringTable.GetString(519807)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(518277)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(519729)
+                            ErrMsg &= StringTable.GetString(520102)
+                            ErrMsg &= StringTable.GetString(519842)
+                            ErrMsg &= StringTable.GetString(520071)
+                            ErrMsg &= StringTable.GetString(519976)
                             Exit Sub
                         End If
                     Next
@@ -1780,14 +1780,14 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) <= 0.0 Or PriorDistVals(i) >= 1.0 Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(518684)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(517507)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(518890)
-                            ErrMsg &= StringTable.atpd(520102)
-                            ErrMsg &= StringTable.atpd(517672)
-                            ErrMsg &= StringTable.atpd(520071)
-                            ErrMsg &= StringTable.atpd(517801)
+                            ErrMsg = StringTable.GetString(518684)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(517507)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(518890)
+                            ErrMsg &= StringTable.GetString(520102)
+                            ErrMsg &= StringTable.GetString(517672)
+                            ErrMsg &= StringTable.GetString(520071)
+                            ErrMsg &= StringTable.GetString(517801)
                             Exit Sub
                         End If
                     Next
@@ -1795,14 +1795,14 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) < 0.0 Or PriorDistVals(i) >= 1.0 Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(518684)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(517912)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(518890)
-                            ErrMsg &= StringTable.atpd(520102)
-                            ErrMsg &= StringTable.atpd(517672)
-                            ErrMsg &= StringTable.atpd(520071)
-                            ErrMsg &= StringTable.atpd(517801)
+                            ErrMsg = StringTable.GetString(518684)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(517912)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(518890)
+                            ErrMsg &= StringTable.GetString(520102)
+                            ErrMsg &= StringTable.GetString(517672)
+                            ErrMsg &= StringTable.GetString(520071)
+                            ErrMsg &= StringTable.GetString(517801)
                             Exit Sub
                         End If
                     Next
@@ -1810,14 +1810,14 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) <= 0.0 Or PriorDistVals(i) >= ConstantTable2.ConstantKeyValue(10) Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(518684)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(518734)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(518890)
-                            ErrMsg &= StringTable.atpd(520102)
-                            ErrMsg &= StringTable.atpd(519017)
-                            ErrMsg &= StringTable.atpd(519145)
-                            ErrMsg &= StringTable.atpd(517240)
+                            ErrMsg = StringTable.GetString(518684)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(518734)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(518890)
+                            ErrMsg &= StringTable.GetString(520102)
+                            ErrMsg &= StringTable.GetString(519017)
+                            ErrMsg &= StringTable.GetString(519145)
+                            ErrMsg &= StringTable.GetString(517240)
                             Exit Sub
                         End If
                     Next
@@ -1825,14 +1825,14 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) < 0.0 Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(519807)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(518452)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(518554)
-                            ErrMsg &= StringTable.atpd(520102)
-                            ErrMsg &= StringTable.atpd(519842)
-                            ErrMsg &= StringTable.atpd(520071)
-                            ErrMsg &= StringTable.atpd(519976)
+                            ErrMsg = StringTable.GetString(519807)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(518452)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(518554)
+                            ErrMsg &= StringTable.GetString(520102)
+                            ErrMsg &= StringTable.GetString(519842)
+                            ErrMsg &= StringTable.GetString(520071)
+                            ErrMsg &= StringTable.GetString(519976)
                             Exit Sub
                         End If
                     Next
@@ -1840,12 +1840,12 @@ Friend Module PriorDistributionBuilder
                     For i = 1 To NumPriorVals
                         If PriorDistVals(i) < ConstantTable2.ConstantKeyValue(102) Or PriorDistVals(i) >= 1.0 Then
                             ErrFlag = 6
-                            ErrMsg = StringTable.atpd(518684)
-                            ErrMsg &= StringTable.atpd(518233) & ParmSymbol & StringTable.atpd(516295)
-                            ErrMsg &= StringTable.atpd(518176)
-                            ErrMsg &= StringTable.atpd(518890)
-                            ErrMsg &= StringTable.atpd(516460)
-                            ErrMsg &= StringTable.atpd(516521)
+                            ErrMsg = StringTable.GetString(518684)
+                            ErrMsg &= StringTable.GetString(518233) & ParmSymbol & StringTable.GetString(516295)
+                            ErrMsg &= StringTable.GetString(518176)
+                            ErrMsg &= StringTable.GetString(518890)
+                            ErrMsg &= StringTable.GetString(516460)
+                            ErrMsg &= StringTable.GetString(516521)
                             Exit Sub
                         End If
                     Next
@@ -1860,10 +1860,10 @@ Friend Module PriorDistributionBuilder
         ''' For data-column priors, a line for each column's value list follows the name line.
         ''' </summary>
         Public Sub WriteParmTable(ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Joined(ParmSymbol & StringTable.atpd(512614), BuildPriorDistNameFull(), report, 3)
+            ArgumentPacker.AddSubheading4Joined(ParmSymbol & StringTable.GetString(512614), BuildPriorDistNameFull(), report, 3)
             If PriorDistType = 12 Then
                 For i As Integer = 1 To NPriorParms
-                    ArgumentPacker.AddSubheading4Joined(StringTable.atpd(536377) & ColName(i) & StringTable.atpd(512614), PriorParmListofValues(i), report, 3)
+                    ArgumentPacker.AddSubheading4Joined(StringTable.GetString(536377) & ColName(i) & StringTable.GetString(512614), PriorParmListofValues(i), report, 3)
                 Next
             End If
         End Sub
@@ -1873,10 +1873,10 @@ Friend Module PriorDistributionBuilder
         ''' that LoadTwoParmPrior fills.
         ''' </summary>
         Public Sub WriteThreeParmErrors(ByVal symbol0 As String, ByVal symbol1 As String, ByVal symbol2 As String, ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Copy(StringTable.atpd(536362), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.atpd(536329), ColName(1) & StringTable.atpd(536329), PriorParmListofValues(1), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.atpd(536329), ColName(2) & StringTable.atpd(536329), PriorParmListofValues(2), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.atpd(536329), ColName(0) & StringTable.atpd(536329), PriorParmListofValues(0), report, 3)
+            ArgumentPacker.AddSubheading4Copy(StringTable.GetString(536362), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.GetString(536329), ColName(1) & StringTable.GetString(536329), PriorParmListofValues(1), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.GetString(536329), ColName(2) & StringTable.GetString(536329), PriorParmListofValues(2), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.GetString(536329), ColName(0) & StringTable.GetString(536329), PriorParmListofValues(0), report, 3)
         End Sub
 
         ''' <summary>
@@ -1884,11 +1884,11 @@ Friend Module PriorDistributionBuilder
         ''' last.
         ''' </summary>
         Public Sub WriteFourParmErrors(ByVal symbol0 As String, ByVal symbol1 As String, ByVal symbol2 As String, ByVal symbol3 As String, ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Copy(StringTable.atpd(534573), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.atpd(534553), ColName(1) & StringTable.atpd(534553), PriorParmListofValues(1), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.atpd(534553), ColName(2) & StringTable.atpd(534553), PriorParmListofValues(2), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.atpd(534553), ColName(3) & StringTable.atpd(534553), PriorParmListofValues(3), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.atpd(534553), ColName(0) & StringTable.atpd(534553), PriorParmListofValues(0), report, 3)
+            ArgumentPacker.AddSubheading4Copy(StringTable.GetString(534573), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.GetString(534553), ColName(1) & StringTable.GetString(534553), PriorParmListofValues(1), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.GetString(534553), ColName(2) & StringTable.GetString(534553), PriorParmListofValues(2), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.GetString(534553), ColName(3) & StringTable.GetString(534553), PriorParmListofValues(3), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.GetString(534553), ColName(0) & StringTable.GetString(534553), PriorParmListofValues(0), report, 3)
         End Sub
 
         ''' <summary>
@@ -1896,12 +1896,12 @@ Friend Module PriorDistributionBuilder
         ''' last.
         ''' </summary>
         Public Sub WriteFiveParmErrors(ByVal symbol0 As String, ByVal symbol1 As String, ByVal symbol2 As String, ByVal symbol3 As String, ByVal symbol4 As String, ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Copy(StringTable.atpd(534543), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.atpd(534651), ColName(1) & StringTable.atpd(534651), PriorParmListofValues(1), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.atpd(534651), ColName(2) & StringTable.atpd(534651), PriorParmListofValues(2), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.atpd(534651), ColName(3) & StringTable.atpd(534651), PriorParmListofValues(3), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.atpd(534651), ColName(4) & StringTable.atpd(534651), PriorParmListofValues(4), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.atpd(534651), ColName(0) & StringTable.atpd(534651), PriorParmListofValues(0), report, 3)
+            ArgumentPacker.AddSubheading4Copy(StringTable.GetString(534543), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.GetString(534651), ColName(1) & StringTable.GetString(534651), PriorParmListofValues(1), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.GetString(534651), ColName(2) & StringTable.GetString(534651), PriorParmListofValues(2), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.GetString(534651), ColName(3) & StringTable.GetString(534651), PriorParmListofValues(3), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.GetString(534651), ColName(4) & StringTable.GetString(534651), PriorParmListofValues(4), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.GetString(534651), ColName(0) & StringTable.GetString(534651), PriorParmListofValues(0), report, 3)
         End Sub
 
         ''' <summary>
@@ -1909,13 +1909,13 @@ Friend Module PriorDistributionBuilder
         ''' last.
         ''' </summary>
         Public Sub WriteSixParmErrors(ByVal symbol0 As String, ByVal symbol1 As String, ByVal symbol2 As String, ByVal symbol3 As String, ByVal symbol4 As String, ByVal symbol5 As String, ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Copy(StringTable.atpd(534681), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.atpd(534893), ColName(1) & StringTable.atpd(534893), PriorParmListofValues(1), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.atpd(534893), ColName(2) & StringTable.atpd(534893), PriorParmListofValues(2), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.atpd(534893), ColName(3) & StringTable.atpd(534893), PriorParmListofValues(3), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.atpd(534893), ColName(4) & StringTable.atpd(534893), PriorParmListofValues(4), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol5 & StringTable.atpd(534893), ColName(5) & StringTable.atpd(534893), PriorParmListofValues(5), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.atpd(534893), ColName(0) & StringTable.atpd(534893), PriorParmListofValues(0), report, 3)
+            ArgumentPacker.AddSubheading4Copy(StringTable.GetString(534681), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.GetString(534893), ColName(1) & StringTable.GetString(534893), PriorParmListofValues(1), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.GetString(534893), ColName(2) & StringTable.GetString(534893), PriorParmListofValues(2), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.GetString(534893), ColName(3) & StringTable.GetString(534893), PriorParmListofValues(3), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.GetString(534893), ColName(4) & StringTable.GetString(534893), PriorParmListofValues(4), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol5 & StringTable.GetString(534893), ColName(5) & StringTable.GetString(534893), PriorParmListofValues(5), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.GetString(534893), ColName(0) & StringTable.GetString(534893), PriorParmListofValues(0), report, 3)
         End Sub
 
         ''' <summary>
@@ -1923,14 +1923,14 @@ Friend Module PriorDistributionBuilder
         ''' last.
         ''' </summary>
         Public Sub WriteSevenParmErrors(ByVal symbol0 As String, ByVal symbol1 As String, ByVal symbol2 As String, ByVal symbol3 As String, ByVal symbol4 As String, ByVal symbol5 As String, ByVal symbol6 As String, ByRef report As PassStructures.HeType)
-            ArgumentPacker.AddSubheading4Copy(StringTable.atpd(535150), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.atpd(535113), ColName(1) & StringTable.atpd(535113), PriorParmListofValues(1), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.atpd(535113), ColName(2) & StringTable.atpd(535113), PriorParmListofValues(2), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.atpd(535113), ColName(3) & StringTable.atpd(535113), PriorParmListofValues(3), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.atpd(535113), ColName(4) & StringTable.atpd(535113), PriorParmListofValues(4), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol5 & StringTable.atpd(535113), ColName(5) & StringTable.atpd(535113), PriorParmListofValues(5), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol6 & StringTable.atpd(535113), ColName(6) & StringTable.atpd(535113), PriorParmListofValues(6), report, 3)
-            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.atpd(535113), ColName(0) & StringTable.atpd(535113), PriorParmListofValues(0), report, 3)
+            ArgumentPacker.AddSubheading4Copy(StringTable.GetString(535150), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol1 & StringTable.GetString(535113), ColName(1) & StringTable.GetString(535113), PriorParmListofValues(1), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol2 & StringTable.GetString(535113), ColName(2) & StringTable.GetString(535113), PriorParmListofValues(2), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol3 & StringTable.GetString(535113), ColName(3) & StringTable.GetString(535113), PriorParmListofValues(3), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol4 & StringTable.GetString(535113), ColName(4) & StringTable.GetString(535113), PriorParmListofValues(4), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol5 & StringTable.GetString(535113), ColName(5) & StringTable.GetString(535113), PriorParmListofValues(5), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol6 & StringTable.GetString(535113), ColName(6) & StringTable.GetString(535113), PriorParmListofValues(6), report, 3)
+            ArgumentPacker.AddSubheading4Wrapped(symbol0 & StringTable.GetString(535113), ColName(0) & StringTable.GetString(535113), PriorParmListofValues(0), report, 3)
         End Sub
 
         ''' <summary>
@@ -1954,7 +1954,7 @@ Friend Module PriorDistributionBuilder
             PageRangeParser.ParseRanges(lastRow, rangeText, rangeCount, varNumbers, panel.anff)
             If rangeCount < 1 Then
                 errorCode = 1
-                errorMessage = StringTable.atpd(535440)
+                errorMessage = StringTable.GetString(535440)
                 Exit Sub
             End If
 
@@ -1963,7 +1963,7 @@ Friend Module PriorDistributionBuilder
             rowCount = SpreadsheetNative.aloe(panel.anff, cell.VarNo)
             If rowCount < 1 Then
                 errorCode = 2
-                errorMessage = StringTable.atpd(533628)
+                errorMessage = StringTable.GetString(533628)
                 Exit Sub
             End If
 
@@ -1979,13 +1979,13 @@ Friend Module PriorDistributionBuilder
                 ' ReadBoundaries stores for an unused entry.
                 If cellValue = ConstantTable2.ConstantKeyValue(9) Then
                     errorCode = 4
-                    errorMessage = StringTable.atpd(533674)
+                    errorMessage = StringTable.GetString(533674)
                     Exit Sub
                 End If
                 values(row) = cellValue
                 If row < rowCount Then
                     ' The separator goes only between values, so n values give n - 1 separators.
-                    valueList = valueList & cellValue.ToString() & StringTable.atpd(533745)
+                    valueList = valueList & cellValue.ToString() & StringTable.GetString(533745)
                 Else
                     valueList = valueList & cellValue.ToString()
                 End If
@@ -2016,14 +2016,14 @@ Friend Module PriorDistributionBuilder
                     Boundary(3) = ConstantTable2.ConstantKeyValue(9)
                     If failed <> 0 Then
                         ErrFlag = 16
-                        ErrMsg = StringTable.atpd(540041)
+                        ErrMsg = StringTable.GetString(540041)
                     End If
                 Case 2
                     NumericHelpers.TryGetNumber(panelObjects(XBoundaries.PointIndexes(3)).ValueArray(0), Boundary(3), failed)
                     Boundary(2) = ConstantTable2.ConstantKeyValue(9)
                     If failed <> 0 Then
                         ErrFlag = 16
-                        ErrMsg = StringTable.atpd(540133)
+                        ErrMsg = StringTable.GetString(540133)
                     End If
                 ' A parse failure sets ErrFlag 16 but reading goes on. When both entries fail, the
                 ' second message replaces the first.
@@ -2031,12 +2031,12 @@ Friend Module PriorDistributionBuilder
                     NumericHelpers.TryGetNumber(panelObjects(XBoundaries.PointIndexes(2)).ValueArray(0), Boundary(2), failed)
                     If failed <> 0 Then
                         ErrFlag = 16
-                        ErrMsg = StringTable.atpd(540041)
+                        ErrMsg = StringTable.GetString(540041)
                     End If
                     NumericHelpers.TryGetNumber(panelObjects(XBoundaries.PointIndexes(3)).ValueArray(0), Boundary(3), failed)
                     If failed <> 0 Then
                         ErrFlag = 16
-                        ErrMsg = StringTable.atpd(540133)
+                        ErrMsg = StringTable.GetString(540133)
                     End If
             End Select
         End Sub
@@ -2051,19 +2051,19 @@ Friend Module PriorDistributionBuilder
             Select Case PriorType
                 Case 0
                     If CustomPowerParmFlag = 1 Then
-                        display = ParmSymbol & StringTable.atpd(526976) & CustomPowerParmValue.ToString()
+                        display = ParmSymbol & StringTable.GetString(526976) & CustomPowerParmValue.ToString()
                     ElseIf PriorDistType = 0 Then
-                        display = ParmSymbol & StringTable.atpd(526976) & AverageFormatted
+                        display = ParmSymbol & StringTable.GetString(526976) & AverageFormatted
                     Else
-                        display = ParmSymbol & StringTable.atpd(531985) & ParmSymbol & StringTable.atpd(532036) & AverageFormatted
+                        display = ParmSymbol & StringTable.GetString(531985) & ParmSymbol & StringTable.GetString(532036) & AverageFormatted
                     End If
                 Case 1
                     If CustomPowerParmFlag1 = 1 Then
-                        display = ParmSymbol1 & StringTable.atpd(526976) & CustomPowerParmValue1.ToString()
+                        display = ParmSymbol1 & StringTable.GetString(526976) & CustomPowerParmValue1.ToString()
                     ElseIf PriorDistType = 0 Then
-                        display = ParmSymbol1 & StringTable.atpd(526976) & AverageFormatted1
+                        display = ParmSymbol1 & StringTable.GetString(526976) & AverageFormatted1
                     Else
-                        display = ParmSymbol1 & StringTable.atpd(531985) & ParmSymbol1 & StringTable.atpd(532036) & AverageFormatted1
+                        display = ParmSymbol1 & StringTable.GetString(531985) & ParmSymbol1 & StringTable.GetString(532036) & AverageFormatted1
                     End If
             End Select
             Return display
@@ -2078,39 +2078,39 @@ Friend Module PriorDistributionBuilder
             Select Case parmNumber
                 Case 1
                     If CustomPowerParmFlag1 = 1 Then
-                        display = ParmSymbol1 & StringTable.atpd(532178) & CustomPowerParmValue1.ToString()
+                        display = ParmSymbol1 & StringTable.GetString(532178) & CustomPowerParmValue1.ToString()
                     Else
-                        display = ParmSymbol1 & StringTable.atpd(532269) & ParmSymbol1 & StringTable.atpd(529679) & AverageFormatted1
+                        display = ParmSymbol1 & StringTable.GetString(532269) & ParmSymbol1 & StringTable.GetString(529679) & AverageFormatted1
                     End If
                 Case 2
                     If CustomPowerParmFlag2 = 1 Then
-                        display = ParmSymbol2 & StringTable.atpd(532178) & CustomPowerParmValue2.ToString()
+                        display = ParmSymbol2 & StringTable.GetString(532178) & CustomPowerParmValue2.ToString()
                     Else
-                        display = ParmSymbol2 & StringTable.atpd(532269) & ParmSymbol2 & StringTable.atpd(529679) & AverageFormatted2
+                        display = ParmSymbol2 & StringTable.GetString(532269) & ParmSymbol2 & StringTable.GetString(529679) & AverageFormatted2
                     End If
                 Case 3
                     If CustomPowerParmFlag3 = 1 Then
-                        display = ParmSymbol3 & StringTable.atpd(532178) & CustomPowerParmValue3.ToString()
+                        display = ParmSymbol3 & StringTable.GetString(532178) & CustomPowerParmValue3.ToString()
                     Else
-                        display = ParmSymbol3 & StringTable.atpd(532269) & ParmSymbol3 & StringTable.atpd(529679) & AverageFormatted3
+                        display = ParmSymbol3 & StringTable.GetString(532269) & ParmSymbol3 & StringTable.GetString(529679) & AverageFormatted3
                     End If
                 Case 4
                     If CustomPowerParmFlag4 = 1 Then
-                        display = ParmSymbol4 & StringTable.atpd(532178) & CustomPowerParmValue4.ToString()
+                        display = ParmSymbol4 & StringTable.GetString(532178) & CustomPowerParmValue4.ToString()
                     Else
-                        display = ParmSymbol4 & StringTable.atpd(532269) & ParmSymbol4 & StringTable.atpd(529679) & AverageFormatted4
+                        display = ParmSymbol4 & StringTable.GetString(532269) & ParmSymbol4 & StringTable.GetString(529679) & AverageFormatted4
                     End If
                 Case 5
                     If CustomPowerParmFlag5 = 1 Then
-                        display = ParmSymbol5 & StringTable.atpd(532178) & CustomPowerParmValue5.ToString()
+                        display = ParmSymbol5 & StringTable.GetString(532178) & CustomPowerParmValue5.ToString()
                     Else
-                        display = ParmSymbol5 & StringTable.atpd(532269) & ParmSymbol5 & StringTable.atpd(529679) & AverageFormatted5
+                        display = ParmSymbol5 & StringTable.GetString(532269) & ParmSymbol5 & StringTable.GetString(529679) & AverageFormatted5
                     End If
                 Case 6
                     If CustomPowerParmFlag6 = 1 Then
-                        display = ParmSymbol6 & StringTable.atpd(532178) & CustomPowerParmValue6.ToString()
+                        display = ParmSymbol6 & StringTable.GetString(532178) & CustomPowerParmValue6.ToString()
                     Else
-                        display = ParmSymbol6 & StringTable.atpd(532269) & ParmSymbol6 & StringTable.atpd(529679) & AverageFormatted6
+                        display = ParmSymbol6 & StringTable.GetString(532269) & ParmSymbol6 & StringTable.GetString(529679) & AverageFormatted6
                     End If
             End Select
             Return display
@@ -2160,7 +2160,7 @@ Friend Module PriorDistributionBuilder
             XUniform.ColumnsText = XBoundaries.Text & XNone.Text & XBeta.Text & XGamma.Text & XInvGamma.Text & XLogNorm.Text & XLogT.Text & XNormal.Text & XStudentT.Text & XWeibull.Text & XTriangle.Text & XLogistic.Text & XCustom1.Text
             XWeibull.ColumnsText = XMinMax.Text & XNone.Text & XBeta.Text & XGamma.Text & XInvGamma.Text & XLogNorm.Text & XLogT.Text & XNormal.Text & XStudentT.Text & XUniform.Text & XTriangle.Text & XLogistic.Text & XCustom1.Text
             XCustom1.ColumnsText = XBoundaries.Text & XMinMax.Text & XNone.Text & XBeta.Text & XGamma.Text & XInvGamma.Text & XLogNorm.Text & XLogT.Text & XNormal.Text & XStudentT.Text & XUniform.Text & XWeibull.Text & XTriangle.Text & XLogistic.Text
-            separator = StringTable.atpd(542978)
+            separator = StringTable.GetString(542978)
             ' The segments run None, Beta, Gamma, InvGamma, Logistic, LogNorm, LogT, Normal,
             ' StudentT, Triangle, Uniform, Weibull, Custom1. That is the same order as
             ' PriorDistType cases 0 to 12 in ComputePriorProbabilities. A distribution added there
@@ -2170,7 +2170,7 @@ Friend Module PriorDistributionBuilder
         End Sub
 
         ''' <summary>
-        ''' Text gets every point index, each followed by atpd(543547). SecondaryText gets the last
+        ''' Text gets every point index, each followed by GetString(543547). SecondaryText gets the last
         ''' two indexes only when there are at least three points. Example: indexes 11, 12, 13 put
         ''' 12 and 13 in the secondary text. With two points or fewer SecondaryText stays empty, and
         ''' with none (Uniform) Text is empty too.
@@ -2181,12 +2181,12 @@ Friend Module PriorDistributionBuilder
             detail.Text = ""
             detail.SecondaryText = ""
             For i As Integer = 1 To detail.PointCount
-                detail.Text &= detail.PointIndexes(i).ToString() & StringTable.atpd(543547)
+                detail.Text &= detail.PointIndexes(i).ToString() & StringTable.GetString(543547)
             Next
             firstSecondary = detail.PointCount - 1
             If firstSecondary > 1 Then
                 For i As Integer = firstSecondary To detail.PointCount
-                    detail.SecondaryText &= detail.PointIndexes(i).ToString() & StringTable.atpd(543547)
+                    detail.SecondaryText &= detail.PointIndexes(i).ToString() & StringTable.GetString(543547)
                 Next
             End If
         End Sub
@@ -2455,7 +2455,7 @@ Friend Module PriorDistributionBuilder
         ''' </summary>
         Public Sub ReportInvalidState(ByVal index As Integer, ByRef report As PassStructures.HeType)
             If ChartReadyFlag <> 1 Then
-                ArgumentPacker.AddFooter1Indexed(StringTable.atpd(497118) & index.ToString() & StringTable.atpd(497342), 0, report, 0)
+                ArgumentPacker.AddFooter1Indexed(StringTable.GetString(497118) & index.ToString() & StringTable.GetString(497342), 0, report, 0)
             End If
         End Sub
 
@@ -2466,13 +2466,13 @@ Friend Module PriorDistributionBuilder
         Public Sub AppendSummaryReport(ByRef report As PassStructures.HeType)
             Dim part1, part2, part3, part4, part5, part6 As String
             If ChartEnabledFlag = 1 Then
-                Dim intro As String = StringTable.atpd(497328)
-                part1 = StringTable.atpd(496159) & ResultScale.ToString() & StringTable.atpd(496295)
-                part2 = StringTable.atpd(518051)
-                part3 = StringTable.atpd(496100)
-                part4 = StringTable.atpd(497388)
-                part5 = StringTable.atpd(517830)
-                part6 = StringTable.atpd(518001)
+                Dim intro As String = StringTable.GetString(497328)
+                part1 = StringTable.GetString(496159) & ResultScale.ToString() & StringTable.GetString(496295)
+                part2 = StringTable.GetString(518051)
+                part3 = StringTable.GetString(496100)
+                part4 = StringTable.GetString(497388)
+                part5 = StringTable.GetString(517830)
+                part6 = StringTable.GetString(518001)
                 ArgumentPacker.AddFooter4Object(intro & part1 & part2 & part3 & part4 & part5 & part6, report, 0)
             End If
         End Sub

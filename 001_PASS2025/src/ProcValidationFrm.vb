@@ -49,7 +49,7 @@ Partial Public Class ProcValidationFrm
    '************************************************************
 
    Private Sub ExportButton_Click(sender As Object, e As EventArgs) Handles ExportButton.Click
-      Dim message As String = StringTable.atpd(1591569)
+      Dim message As String = StringTable.GetString(1591569)
       WindowMessenger.SendText(message, NumericConstants.atph(0))
    End Sub
 End Class

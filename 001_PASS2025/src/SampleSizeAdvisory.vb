@@ -32,44 +32,44 @@ Module SampleSizeAdvisory
         If TempData.CalcApproxPower = ConstantTable2.ConstantHashValue(1) Then
             Select Case NSim
                 Case Is = 0
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2564098), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2564098), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 Case Else
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2564678), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2564678), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
             End Select
         ElseIf TempData.ApproxUsedForExact = ConstantTable2.ConstantHashValue(1) Then
             Select Case NSim
                 Case Is = 0
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2571580) &
+                        StringTable.GetString(2571580) &
                         CStr(wm) &
-                        StringTable.atpd(2572073),
+                        StringTable.GetString(2572073),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 1
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2570488) &
+                        StringTable.GetString(2570488) &
                         CStr(wm) &
-                        StringTable.atpd(2570521),
+                        StringTable.GetString(2570521),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 2
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2570675) &
+                        StringTable.GetString(2570675) &
                         CStr(wm) &
-                        StringTable.atpd(2556017),
+                        StringTable.GetString(2556017),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
                     )
                 Case Is = 3
                     ArgumentPacker.AddFooter1Indexed(
-                        StringTable.atpd(2555973) &
+                        StringTable.GetString(2555973) &
                         CStr(wm) &
-                        StringTable.atpd(2556214),
+                        StringTable.GetString(2556214),
                         ConstantTable2.ConstantHashValue(0),
                         Report,
                         ConstantTable2.ConstantHashValue(0)
@@ -80,28 +80,28 @@ Module SampleSizeAdvisory
         Else
             Select Case NSim
                 Case Is = 0
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2556167), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2556167), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                     ' The second note is added only for NSim 0 with one of these two SolveFor
                     ' values.
                     If TempData.SolveFor = ConstantTable2.ConstantHashValue(1) Then
                         ArgumentPacker.AddFooter1Indexed(
-                            StringTable.atpd(2581632),
+                            StringTable.GetString(2581632),
                             ConstantTable2.ConstantHashValue(0),
                             Report,
                             ConstantTable2.ConstantHashValue(0)
                         )
                     ElseIf TempData.SolveFor = ConstantTable2.ConstantHashValue(15) Then
                         ArgumentPacker.AddFooter1Indexed(
-                            StringTable.atpd(2580977),
+                            StringTable.GetString(2580977),
                             ConstantTable2.ConstantHashValue(0),
                             Report,
                             ConstantTable2.ConstantHashValue(0)
                         )
                     End If
                 Case Is = 1
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2581293), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2581293), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 Case Is = 2
-                    ArgumentPacker.AddFooter1Indexed(StringTable.atpd(2578840), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
+                    ArgumentPacker.AddFooter1Indexed(StringTable.GetString(2578840), ConstantTable2.ConstantHashValue(0), Report, ConstantTable2.ConstantHashValue(0))
                 ' Other NSim values leave Report unchanged.
                 Case Else
             End Select

@@ -212,7 +212,7 @@ Module SectionSolver3
         inputs.arxq = inputs.arxp
         inputs.arxp = inputs.aryj
 
-        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.atpd(743458) & CStr(inputs.arxn) & StringTable.atpd(744147) & CStr(inputs.aryg) & StringTable.atpd(742716) & CStr(inputs.aryh))
+        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(743458) & CStr(inputs.arxn) & StringTable.GetString(744147) & CStr(inputs.aryg) & StringTable.GetString(742716) & CStr(inputs.aryh))
     End Sub
 
     Private Enum PhaseKind As Integer

@@ -8,20 +8,20 @@ Module SigmaPowerCalc
         Dim parts As String() = Nothing
         Dim selector As Integer
         Dim result As String = text
-        If InStr(text, StringTable.atpd(871353), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
+        If InStr(text, StringTable.GetString(871353), CType(ConstantTable2.ConstantHashValue(0), CompareMethod)) <= ConstantTable2.ConstantHashValue(0) Then
             Return result
         End If
         lines = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.atpd(871353), lines) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(871353), lines) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         parts = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.atpd(871316), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.anuu(text, StringTable.GetString(871316), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         selector = mode
         If selector = 0 Then
-            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.atpd(869420) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
+            result = lines(ConstantTable2.ConstantHashValue(1)) & StringTable.GetString(869420) & lines(ConstantTable2.ConstantHashValue(2)) & parts(ConstantTable2.ConstantHashValue(1))
             Return result
         End If
         result = lines(ConstantTable2.ConstantHashValue(1))

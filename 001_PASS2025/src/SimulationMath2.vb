@@ -373,7 +373,7 @@ Module SimulationMath2
 			
 			' A progress line is written once every fixed number of trials, not on every trial.
 			If TrialCnt Mod ConstantTable2.ConstantHashValue(32) = 0 Then
-				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, StringTable.atpd(2880455) & CStr(TrialCnt) & StringTable.atpd(2873057) & CStr(Psim.Sim(ConstantTable2.ConstantHashValue(1)).SampleCount) & StringTable.atpd(2899485) & CStr(NSize))
+				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, StringTable.GetString(2880455) & CStr(TrialCnt) & StringTable.GetString(2873057) & CStr(Psim.Sim(ConstantTable2.ConstantHashValue(1)).SampleCount) & StringTable.GetString(2899485) & CStr(NSize))
 				WindowHelpers.HighlightSelectionRed()
 			End If
 			
@@ -513,7 +513,7 @@ Module SimulationMath2
 				Pow1.N1 = Inc
 				
 				Cntr = Cntr + ConstantTable2.ConstantHashValue(1)
-				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, CStr(Cntr) & StringTable.atpd(2898748) & CStr(CSng(Inc)))
+				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, CStr(Cntr) & StringTable.GetString(2898748) & CStr(CSng(Inc)))
 				WindowHelpers.HighlightSelectionRed()
 				
 				' Int rounds toward negative infinity, so Abs(Int(-x)) is the ceiling of x for x
@@ -574,7 +574,7 @@ Module SimulationMath2
 				If Pow1.aopd < ConstantTable2.ConstantKeyValue(0) Then Pow1.aopd = ConstantTable2.ConstantKeyValue(0)
 				
 				Cntr = Cntr + ConstantTable2.ConstantHashValue(1)
-				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, CStr(Cntr) & StringTable.atpd(2898829) & CStr(CSng(Inc)))
+				RichTextFormatter.InsertTaggedText(Panel4.RichTextBox_Notes, CStr(Cntr) & StringTable.GetString(2898829) & CStr(CSng(Inc)))
 				WindowHelpers.HighlightSelectionRed()
 				
 				'-----CALCULATE THE PROBABILITY-----

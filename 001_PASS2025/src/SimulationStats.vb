@@ -143,8 +143,8 @@ Module SimulationStats
             ' divisor is zero, so this lookup must be nonzero.
             If simIndex Mod ConstantTable2.ConstantHashValue(32) = 0 Then
                 With panel
-                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2729628) + CStr(simIndex) + _
-                    StringTable.atpd(2729698) + CStr(passT.Sim(1).SampleCount) + StringTable.atpd(2729691) + _
+                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2729628) + CStr(simIndex) + _
+                    StringTable.GetString(2729698) + CStr(passT.Sim(1).SampleCount) + StringTable.GetString(2729691) + _
                     CStr(size))
                 End With
                 WindowHelpers.HighlightSelectionRed()
@@ -464,8 +464,8 @@ Module SimulationStats
             ' Integer Mod.
             If simIndex Mod ConstantTable2.ConstantHashValue(4) = 0 Then
                 With panel
-                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.atpd(2728768) + CStr(simIndex) + _
-                    StringTable.atpd(2733101) + CStr(passT.Sim(1).SampleCount) + StringTable.atpd(2733074) + _
+                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2728768) + CStr(simIndex) + _
+                    StringTable.GetString(2733101) + CStr(passT.Sim(1).SampleCount) + StringTable.GetString(2733074) + _
                     CStr(size))
                 End With
                 WindowHelpers.HighlightSelectionRed()

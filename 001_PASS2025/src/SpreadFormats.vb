@@ -85,7 +85,7 @@ Friend Module SpreadFormats
         End Property
     End Class
     Friend Class NumericTextCellType : Inherits Spread.CellType.TextCellType
-        Friend FormatText As String = StringTable.atpd(2247231)
+        Friend FormatText As String = StringTable.GetString(2247231)
         Public Sub New()
             ' Typed text is capped at 4550 characters, the same limit as the other text cell types
             ' here.

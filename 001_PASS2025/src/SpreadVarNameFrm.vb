@@ -13,7 +13,7 @@ Partial Public Class SpreadVarNameFrm
     End Sub
 
     Private Sub SpreadVarNameFrm_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim messageText As String = StringTable.atpd(2318007)
+        Dim messageText As String = StringTable.GetString(2318007)
         WindowMessenger.SendText(messageText, NumericConstants.atph(0))
     End Sub
 

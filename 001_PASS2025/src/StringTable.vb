@@ -8,9 +8,6 @@ Module StringTable
     Friend Function GetString(ByVal id As Integer) As String
         Return Placeholder(id)
     End Function
-    Friend Function atpd(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
     Friend Function GetText(ByVal id As Integer) As String
         Return Placeholder(id)
     End Function

@@ -19,9 +19,9 @@ Partial Public Class SurfacePlot3DFrm
     Private WithEvents ShapeHolder As ShapeContainer
 
     Private Sub InitializeTexts()
-        _defaultText = StringTable.atpd(3471088)
-        _helpText = StringTable.atpd(3471050)
-        _fileNameText = StringTable.atpd(3471077)
+        _defaultText = StringTable.GetString(3471088)
+        _helpText = StringTable.GetString(3471050)
+        _fileNameText = StringTable.GetString(3471077)
     End Sub
 
     Private Sub HandleSplitResize(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -42,9 +42,9 @@ Partial Public Class SurfacePlot3DFrm
         ' Help text depends on the sub type. Sub types other than 1 and 2 send nothing.
         Select Case ScatterPlot.PlotSubType
             Case 1
-                Call WindowMessenger.SendText(StringTable.atpd(3462046), 0)
+                Call WindowMessenger.SendText(StringTable.GetString(3462046), 0)
             Case 2
-                Call WindowMessenger.SendText(StringTable.atpd(3462039), 0)
+                Call WindowMessenger.SendText(StringTable.GetString(3462039), 0)
         End Select
     End Sub
 
@@ -131,8 +131,8 @@ Partial Public Class SurfacePlot3DFrm
         Dim parts(0), firstText, secondText As String
         ' parts(0) is seeded before parsing, and parsed pieces land from index 1. A value with
         ' fewer than two pieces leaves the missing combo text empty.
-        parts(0) = StringTable.atpd(3489520)
-        Dim count As Integer = DelimitedTextParser.anuu(value, StringTable.atpd(3489522), parts)
+        parts(0) = StringTable.GetString(3489520)
+        Dim count As Integer = DelimitedTextParser.anuu(value, StringTable.GetString(3489522), parts)
         If count >= 1 Then firstText = parts(1) Else firstText = ""
         If count >= 2 Then secondText = parts(2) Else secondText = ""
 
@@ -224,23 +224,23 @@ Partial Public Class SurfacePlot3DFrm
         Select Case subType
             ' Slots 1 and 48 share one text that depends on the plot sub type.
             Case 1
-                _itemNames(1) = StringTable.atpd(3489498)
-                _itemNames(48) = StringTable.atpd(3489498)
+                _itemNames(1) = StringTable.GetString(3489498)
+                _itemNames(48) = StringTable.GetString(3489498)
             Case 2
-                _itemNames(1) = StringTable.atpd(3489640)
-                _itemNames(48) = StringTable.atpd(3489640)
+                _itemNames(1) = StringTable.GetString(3489640)
+                _itemNames(48) = StringTable.GetString(3489640)
         End Select
-        _itemNames(2) = StringTable.atpd(3489587)
-        _itemNames(3) = StringTable.atpd(3489559)
-        _itemNames(25) = StringTable.atpd(3489508)
-        _itemNames(12) = StringTable.atpd(3489596)
-        _itemNames(7) = StringTable.atpd(3489537)
-        _itemNames(15) = StringTable.atpd(3489620)
-        _itemNames(8) = StringTable.atpd(3489668)
-        _itemNames(6) = StringTable.atpd(3489685)
-        _itemNames(24) = StringTable.atpd(3489473)
-        _itemNames(4) = StringTable.atpd(3489720)
-        _itemNames(31) = StringTable.atpd(3489782)
+        _itemNames(2) = StringTable.GetString(3489587)
+        _itemNames(3) = StringTable.GetString(3489559)
+        _itemNames(25) = StringTable.GetString(3489508)
+        _itemNames(12) = StringTable.GetString(3489596)
+        _itemNames(7) = StringTable.GetString(3489537)
+        _itemNames(15) = StringTable.GetString(3489620)
+        _itemNames(8) = StringTable.GetString(3489668)
+        _itemNames(6) = StringTable.GetString(3489685)
+        _itemNames(24) = StringTable.GetString(3489473)
+        _itemNames(4) = StringTable.GetString(3489720)
+        _itemNames(31) = StringTable.GetString(3489782)
         For Each ctrl In PlotPanel.Controls
             If TypeOf ctrl Is System.Windows.Forms.Button Then
                 index = DelimitedTextParser.anvj(ctrl.Name)

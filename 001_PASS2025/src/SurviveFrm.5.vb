@@ -29,8 +29,8 @@ Partial Public Class SurviveFrm
 	''' holds.
 	''' </summary>
 	Private Sub UpdatePrimaryLabels()
-		Dim textA As String = StringTable.atpd(2669151)
-		Dim textB As String = StringTable.atpd(2669241)
+		Dim textA As String = StringTable.GetString(2669151)
+		Dim textB As String = StringTable.GetString(2669241)
 		Dim otherA As String = textA
 		Dim otherB As String = textB
 		Dim mode As Integer = _itemCount
@@ -131,8 +131,8 @@ Partial Public Class SurviveFrm
 	End Sub
 
 	Private Sub UpdateSecondaryLabels()
-		Dim textA As String = StringTable.atpd(2669258)
-		Dim textB As String = StringTable.atpd(2666922)
+		Dim textA As String = StringTable.GetString(2669258)
+		Dim textB As String = StringTable.GetString(2666922)
 		Dim otherA As String = textA
 		Dim otherB As String = textB
 		Dim mode As Integer = _rowCount

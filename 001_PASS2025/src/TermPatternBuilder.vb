@@ -378,7 +378,7 @@ CheckNextTerm:
 							' Each factor of an interaction needs at least two levels, otherwise
 							' the error raised here stops the configuration.
 							If NFAC(Lo) <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.atpd(2576230)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.GetString(2576230)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 							.NumLevels = .NumLevels * NFAC(Lo)
@@ -398,11 +398,11 @@ CheckNextTerm:
 							.Factor(Lo) = SVF(Lo)
 							NFAC(Lo) = Data.Mdl.Term(SVF(Lo)).NumLevels
 							If NFAC(Lo) <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.atpd(2576230)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.GetString(2576230)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 							If Data.Mdl.Term(PairTerm(Lo)).NumLevels <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.atpd(2576359)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.GetString(2576359)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 							.NumLevels = .NumLevels * NFAC(Lo)
@@ -414,7 +414,7 @@ CheckNextTerm:
 						' to 14.
 						For Lo = 1 To NumPairs
 							If Data.Mdl.Term(PairTerm(Lo)).NumLevels <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.atpd(2576359)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.GetString(2576359)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 						Next Lo
@@ -434,7 +434,7 @@ CheckNextTerm:
 							.Factor(Lo) = SVF(Lo)
 							NFAC(Lo) = Data.Mdl.Term(SVF(Lo)).NumLevels
 							If NFAC(Lo) <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.atpd(2576230)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576159) & Data.Mdl.Term(SVF(Lo)).Label & StringTable.GetString(2576230)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 							.NumLevels = .NumLevels * NFAC(Lo)
@@ -443,7 +443,7 @@ CheckNextTerm:
 						' Check for a minimum of two levels for each lower-order term
 						For Lo = 1 To NumPairs
 							If Data.Mdl.Term(PairTerm(Lo)).NumLevels <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.atpd(2576359)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576290) & Data.Mdl.Term(PairTerm(Lo)).Label & StringTable.GetString(2576359)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 						Next Lo
@@ -452,7 +452,7 @@ CheckNextTerm:
 						' is accepted.
 						For Lo = 1 To NumTriples
 							If Data.Mdl.Term(TripleTerm(Lo)).NumLevels <= 1 Then
-								Err.Description = StringTable.atpd(2584585) & .Label & StringTable.atpd(2576290) & Data.Mdl.Term(TripleTerm(Lo)).Label & StringTable.atpd(2576359)
+								Err.Description = StringTable.GetString(2584585) & .Label & StringTable.GetString(2576290) & Data.Mdl.Term(TripleTerm(Lo)).Label & StringTable.GetString(2576359)
 								Err.Raise(ConstantTable2.ConstantHashValue(766))
 							End If
 						Next Lo

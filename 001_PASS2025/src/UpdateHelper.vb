@@ -42,15 +42,15 @@ Partial Module UpdateHelper
                     End Try
                     ' Only a code equal to the range's lower bound gets the first icon; every
                     ' other code in the range gets the second.
-                    MessageBoxHelper.ShowMessageWithIcon(SanitizeMessage(.Message), StringTable.atpd(99107), CType(ConstantTable2.atph(0), MessageBoxButtons), If(.Code = ConstantTable2.atph(2), CType(ConstantTable2.atph(92), MessageBoxIcon), CType(ConstantTable2.atph(26), MessageBoxIcon)))
+                    MessageBoxHelper.ShowMessageWithIcon(SanitizeMessage(.Message), StringTable.GetString(99107), CType(ConstantTable2.atph(0), MessageBoxButtons), If(.Code = ConstantTable2.atph(2), CType(ConstantTable2.atph(92), MessageBoxIcon), CType(ConstantTable2.atph(26), MessageBoxIcon)))
             End Select
         End With
     End Sub
 
     Friend Function SanitizeMessage(ByVal message As String) As String
         ' Count -1 replaces every match, not just the first.
-        message = Replace(message, StringTable.atpd(105819), StringTable.atpd(105823), ConstantTable2.atph(1), -1, CType(ConstantTable2.atph(0), CompareMethod))
-        message = Replace(message, StringTable.atpd(105891), GlobalState.ajvt, ConstantTable2.atph(1), -1, CType(ConstantTable2.atph(0), CompareMethod))
+        message = Replace(message, StringTable.GetString(105819), StringTable.GetString(105823), ConstantTable2.atph(1), -1, CType(ConstantTable2.atph(0), CompareMethod))
+        message = Replace(message, StringTable.GetString(105891), GlobalState.ajvt, ConstantTable2.atph(1), -1, CType(ConstantTable2.atph(0), CompareMethod))
         Return message
     End Function
 #End Region

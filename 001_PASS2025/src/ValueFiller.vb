@@ -54,11 +54,11 @@ L6:
                 valueState = SampleSizeCalculator2.SelectConstant(78)
                 GoTo L0
             Case -180
-                texts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(3004891)
+                texts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(3004891)
                 valueState = -8
                 GoTo L0
             Case -179
-                texts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(3004865)
+                texts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(3004865)
                 valueState = -5
                 GoTo L0
             Case -178

@@ -8,12 +8,12 @@ Module WindowMessenger
         Dim windowHandle As Integer
         Dim className As String
         Dim caption As String
-        Dim command As String = GlobalState.ajtz & StringTable.atpd(2417401)
+        Dim command As String = GlobalState.ajtz & StringTable.GetString(2417401)
         className = Nothing
-        caption = StringTable.atpd(2423871)
+        caption = StringTable.GetString(2423871)
         windowHandle = WindowNative.FindWindow(className, caption)
         If windowHandle <> ConstantTable2.ConstantHashValue(0) Then
-            caption = StringTable.atpd(2423818)
+            caption = StringTable.GetString(2423818)
             Call WindowNative.ActivateWindow(caption, fileName)
             Call WindowNative.SetForegroundWindow(windowHandle)
         Else
@@ -29,11 +29,11 @@ Module WindowMessenger
         Dim text As String
         Select Case kind
             Case 0
-                text = GlobalState.akec(index).atbs & StringTable.atpd(2423883)
+                text = GlobalState.akec(index).atbs & StringTable.GetString(2423883)
             Case 1
-                text = GlobalState.akec(index).atbs & StringTable.atpd(2423991) & Format(GlobalState.akec(index).atbt, StringTable.atpd(2423977))
+                text = GlobalState.akec(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.akec(index).atbt, StringTable.GetString(2423977))
             Case 2
-                text = GlobalState.akec(index).atbs & StringTable.atpd(2423991) & Format(GlobalState.akec(index).atbu, StringTable.atpd(2423977))
+                text = GlobalState.akec(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.akec(index).atbu, StringTable.GetString(2423977))
         End Select
         Call SendText(text, ConstantTable2.ConstantHashValue(0))
     End Sub
@@ -47,15 +47,15 @@ Module WindowMessenger
         Dim found As Integer
 
         className = Nothing
-        caption = StringTable.atpd(2423953)
+        caption = StringTable.GetString(2423953)
         If (WindowNative.FindWindow(className, caption) <> ConstantTable2.ConstantHashValue(0)) Then
             found = 0
         Else
             found = 1
         End If
         If (found = 0) Then
-            caption = StringTable.atpd(2424253)
-            className = StringTable.atpd(2424327)
+            caption = StringTable.GetString(2424253)
+            className = StringTable.GetString(2424327)
             Call WindowNative.ActivateWindow(caption, className)
         End If
     End Sub

@@ -32,7 +32,7 @@ Module WindowNative
         Try
             System.Diagnostics.Process.Start(fileName, arguments)
         Catch e As Exception
-            MessageBoxHelper.ShowMessageWithIcon(StringTable.atpd(2424637) & fileName & StringTable.atpd(2424613), StringTable.atpd(2424588), CType(ConstantTable2.ConstantHashValue(0), MessageBoxButtons), CType(ConstantTable2.ConstantHashValue(26), MessageBoxIcon))
+            MessageBoxHelper.ShowMessageWithIcon(StringTable.GetString(2424637) & fileName & StringTable.GetString(2424613), StringTable.GetString(2424588), CType(ConstantTable2.ConstantHashValue(0), MessageBoxButtons), CType(ConstantTable2.ConstantHashValue(26), MessageBoxIcon))
         End Try
     End Function
 

@@ -459,23 +459,23 @@ ClampMembers:
         ' sets and return from inside their branches.
         Select Case p2Option
             Case 0, 1
-                titles.T1 = StringTable.atpd(911503)
+                titles.T1 = StringTable.GetString(911503)
             Case 2
                 ' isAlternate changes only T1, and only for option 2.
                 If isAlternate Then
-                    titles.T1 = StringTable.atpd(947990)
+                    titles.T1 = StringTable.GetString(947990)
                 Else
-                    titles.T1 = StringTable.atpd(947979)
+                    titles.T1 = StringTable.GetString(947979)
                 End If
-                titles.T2 = StringTable.atpd(947969)
-                titles.T3 = StringTable.atpd(948068)
-                titles.T4 = StringTable.atpd(948056)
+                titles.T2 = StringTable.GetString(947969)
+                titles.T3 = StringTable.GetString(948068)
+                titles.T4 = StringTable.GetString(948056)
                 titles.T5 = label
-                titles.T9 = StringTable.atpd(907680) & units(unitIndex)
+                titles.T9 = StringTable.GetString(907680) & units(unitIndex)
                 If useRatio = 0 Then
-                    titles.T7 = StringTable.atpd(948033)
+                    titles.T7 = StringTable.GetString(948033)
                 Else
-                    titles.T7 = StringTable.atpd(948035)
+                    titles.T7 = StringTable.GetString(948035)
                 End If
                 ' The direction is shifted by ConstantHashValue(1) before matching, so the cases
                 ' count from that base. Directions outside the listed cases return with T6 and T8
@@ -483,10 +483,10 @@ ClampMembers:
                 Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
                     ' These two directions set only T8, so T6 keeps the caller's previous value.
                     Case 0
-                        titles.T8 = StringTable.atpd(948147)
+                        titles.T8 = StringTable.GetString(948147)
                         Return
                     Case 1
-                        titles.T8 = StringTable.atpd(948147)
+                        titles.T8 = StringTable.GetString(948147)
                         Return
                     Case 2
                         ' The array length and the slot indices both come from ConstantHashValue.
@@ -494,66 +494,66 @@ ClampMembers:
                         ' IndexOutOfRangeException. Slots that are never set are Nothing, and
                         ' String.Concat treats them as empty.
                         parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(948099)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(948099)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(948192)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(948192)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(948182)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(948182)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(946270)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(946270)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
                         ' T8 is built from the same pieces as T6 but in a shorter array, which
                         ' drops the units suffix.
                         parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(946244)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(946244)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(948192)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(948192)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(948182)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(948182)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(946270)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(946270)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
                         titles.T8 = String.Concat(parts)
                         Return
                     ' This direction uses a second symbol, T7U, and replaces T7, so the useRatio
                     ' choice above does not apply here.
                     Case 4
-                        titles.T7 = StringTable.atpd(946368)
+                        titles.T7 = StringTable.GetString(946368)
                         GoTo TitleStart
 TitleDispatch:
                         titleState = titleState Xor ConstantTable2.ConstantHashValue(526)
                         Select Case titleState
                             Case -162
                                 parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(948099)
+                                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(948099)
                                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(939807)
+                                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(939807)
                                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                                 parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(939897)
+                                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(939897)
                                 parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
-                                parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                                parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                                 parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                                 titles.T6 = String.Concat(parts)
                                 titleState = -56
                                 GoTo TitleDispatch
                             Case -161
-                                titles.T7U = StringTable.atpd(978505)
+                                titles.T7U = StringTable.GetString(978505)
                                 titleState = -10
                                 GoTo TitleDispatch
                             Case -160
                                 parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(946244)
+                                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(946244)
                                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(939807)
+                                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(939807)
                                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                                 parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(939897)
+                                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(939897)
                                 parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
                                 titles.T8 = String.Concat(parts)
                                 titleState = VarianceMath.ResolveSelector(163)
@@ -566,110 +566,110 @@ TitleStart:
                         GoTo TitleDispatch
                     Case 3
                         parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(975068)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(975068)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(969061)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(969061)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
-                        titles.T8 = StringTable.atpd(969146) & titles.T7 & StringTable.atpd(969061) & titles.T7
+                        titles.T8 = StringTable.GetString(969146) & titles.T7 & StringTable.GetString(969061) & titles.T7
                         Return
                     Case Else
                         Return
                 End Select
             Case 3
-                titles.T1 = StringTable.atpd(969113)
-                titles.T2 = StringTable.atpd(969202)
-                titles.T3 = StringTable.atpd(969171)
-                titles.T4 = StringTable.atpd(969159)
+                titles.T1 = StringTable.GetString(969113)
+                titles.T2 = StringTable.GetString(969202)
+                titles.T3 = StringTable.GetString(969171)
+                titles.T4 = StringTable.GetString(969159)
                 titles.T5 = label
-                titles.T9 = StringTable.atpd(907680) & units(unitIndex)
+                titles.T9 = StringTable.GetString(907680) & units(unitIndex)
                 If useRatio = 0 Then
-                    titles.T7 = StringTable.atpd(948033)
+                    titles.T7 = StringTable.GetString(948033)
                 Else
-                    titles.T7 = StringTable.atpd(969171)
+                    titles.T7 = StringTable.GetString(969171)
                 End If
                 Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
                     Case 0
                         parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969312)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969312)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(969282)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(969282)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
-                        titles.T8 = StringTable.atpd(969385) & titles.T7 & StringTable.atpd(969282) & titles.T7
+                        titles.T8 = StringTable.GetString(969385) & titles.T7 & StringTable.GetString(969282) & titles.T7
                         Return
                     Case 1
                         parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969367)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969367)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(969415)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(969415)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
-                        titles.T8 = StringTable.atpd(969514) & titles.T7 & StringTable.atpd(969415) & titles.T7
+                        titles.T8 = StringTable.GetString(969514) & titles.T7 & StringTable.GetString(969415) & titles.T7
                         Return
                     Case 2
                         parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969367)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969367)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(969415)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(969415)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(969583)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(969583)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(969282)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(969282)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
                         parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969514)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969514)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(969415)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(969415)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(969583)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(969583)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(969282)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(969282)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
                         titles.T8 = String.Concat(parts)
                         Return
                     Case 4
-                        titles.T7 = StringTable.atpd(969652)
-                        titles.T7U = StringTable.atpd(969637)
+                        titles.T7 = StringTable.GetString(969652)
+                        titles.T7U = StringTable.GetString(969637)
                         parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969367)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969367)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(968173)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(968173)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(968153)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(968153)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
                         parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(969514)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(969514)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(968173)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(968173)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(968153)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(968153)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
                         titles.T8 = String.Concat(parts)
                         Return
                     Case 3
                         parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(968224)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(968224)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(968202)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(968202)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
                         ' T8 for this direction is finished after the shared block, at
@@ -684,99 +684,99 @@ TitleStart:
 
         ' This block is reached only by options 0 and 1. useRatio picks the symbol that every
         ' title below embeds.
-        titles.T2 = StringTable.atpd(911609)
-        titles.T3 = StringTable.atpd(911588)
-        titles.T4 = StringTable.atpd(907591)
+        titles.T2 = StringTable.GetString(911609)
+        titles.T3 = StringTable.GetString(911588)
+        titles.T4 = StringTable.GetString(907591)
         titles.T5 = label
-        titles.T9 = StringTable.atpd(907680) & units(unitIndex)
+        titles.T9 = StringTable.GetString(907680) & units(unitIndex)
         If useRatio = 0 Then
-            titles.T7 = StringTable.atpd(907814)
+            titles.T7 = StringTable.GetString(907814)
         Else
-            titles.T7 = StringTable.atpd(911588)
+            titles.T7 = StringTable.GetString(911588)
         End If
         ' The direction cases mirror those of option 3 but use the option 0/1 strings. T6 carries
         ' the units suffix and T8 does not.
         Select Case CInt(direction) - ConstantTable2.ConstantHashValue(1)
             Case 0
                 parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(907800)
+                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(907800)
                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(907783)
+                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(907783)
                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                 parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                 titles.T6 = String.Concat(parts)
-                titles.T8 = StringTable.atpd(923607) & titles.T7 & StringTable.atpd(907783) & titles.T7
+                titles.T8 = StringTable.GetString(923607) & titles.T7 & StringTable.GetString(907783) & titles.T7
                 Return
             Case 1
                 parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(921632)
+                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(921632)
                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(921895)
+                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(921895)
                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(907887)
+                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(907887)
                 parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                 titles.T6 = String.Concat(parts)
-                titles.T8 = StringTable.atpd(922476) & titles.T7 & StringTable.atpd(921895) & titles.T7
+                titles.T8 = StringTable.GetString(922476) & titles.T7 & StringTable.GetString(921895) & titles.T7
                 Return
             Case 2
                 parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(921632)
+                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(921632)
                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(921895)
+                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(921895)
                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(922441)
+                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(922441)
                 parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(907783)
+                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(907783)
                 parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                 parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                 titles.T6 = String.Concat(parts)
                 parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(922476)
+                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(922476)
                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(921895)
+                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(921895)
                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(922441)
+                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(922441)
                 parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(907783)
+                parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(907783)
                 parts(ConstantTable2.ConstantHashValue(6)) = titles.T7
                 titles.T8 = String.Concat(parts)
                 Return
             Case 4
-                titles.T7 = StringTable.atpd(922546)
+                titles.T7 = StringTable.GetString(922546)
                 GoTo CommonStart
 CommonDispatch:
                 commonState = commonState Xor ConstantTable2.ConstantHashValue(50)
                 Select Case commonState
                     Case 163
-                        titles.T7U = StringTable.atpd(922551)
+                        titles.T7U = StringTable.GetString(922551)
                         commonState = 8
                         GoTo CommonDispatch
                     Case 164
                         parts = New String(ConstantTable2.ConstantHashValue(4) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(921632)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(921632)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(945155)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(945155)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(945250)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(945250)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.atpd(907887)
+                        parts(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(907887)
                         parts(ConstantTable2.ConstantHashValue(25)) = units(unitIndex)
                         titles.T6 = String.Concat(parts)
                         commonState = 9
                         GoTo CommonDispatch
                     Case 165
                         parts = New String(ConstantTable2.ConstantHashValue(24) - 1) {}
-                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(922476)
+                        parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(922476)
                         parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(945155)
+                        parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(945155)
                         parts(ConstantTable2.ConstantHashValue(12)) = titles.T7U
-                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(945268)
+                        parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(945268)
                         parts(ConstantTable2.ConstantHashValue(15)) = titles.T7
-                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.atpd(945250)
+                        parts(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(945250)
                         parts(ConstantTable2.ConstantHashValue(6)) = titles.T7U
                         titles.T8 = String.Concat(parts)
                         commonState = 10
@@ -789,21 +789,21 @@ CommonStart:
                 GoTo CommonDispatch
             Case 3
                 parts = New String(ConstantTable2.ConstantHashValue(8) - 1) {}
-                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.atpd(945460)
+                parts(ConstantTable2.ConstantHashValue(0)) = StringTable.GetString(945460)
                 parts(ConstantTable2.ConstantHashValue(1)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.atpd(945425)
+                parts(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(945425)
                 parts(ConstantTable2.ConstantHashValue(12)) = titles.T7
-                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.atpd(947911)
+                parts(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(947911)
                 parts(ConstantTable2.ConstantHashValue(15)) = units(unitIndex)
                 titles.T6 = String.Concat(parts)
-                titles.T8 = StringTable.atpd(948011) & titles.T7 & StringTable.atpd(945425) & titles.T7
+                titles.T8 = StringTable.GetString(948011) & titles.T7 & StringTable.GetString(945425) & titles.T7
                 Return
             Case Else
                 Return
         End Select
 ' Reached only by jumps from the option 3 branch. It completes T8 after T6 has been set there.
 FinishArcsine:
-        titles.T8 = StringTable.atpd(968308) & titles.T7 & StringTable.atpd(968202) & titles.T7
+        titles.T8 = StringTable.GetString(968308) & titles.T7 & StringTable.GetString(968202) & titles.T7
     End Sub
 
     ''' <summary>

@@ -582,27 +582,27 @@ L7:
         ' i_ = 0 selects the first label and any nonzero value selects the second. The label is
         ' spliced between fixed fragments of each template.
         If i_ = 0 Then
-            fgj = StringTable.atpd(1791215)
+            fgj = StringTable.GetString(1791215)
         Else
-            fgj = StringTable.atpd(1791305)
+            fgj = StringTable.GetString(1791305)
         End If
 
         ' Offsets 0 to 4 each have a template. Any other direction leaves fgtj2 as the caller
         ' passed it.
         Select Case CInt(d_) - ConstantTable2.ConstantHashValue(1)
             Case 0
-                fgtj2 = StringTable.atpd(1791407) & fgj & StringTable.atpd(1791929) & fgj
+                fgtj2 = StringTable.GetString(1791407) & fgj & StringTable.GetString(1791929) & fgj
 
             Case 1
-                fgtj2 = StringTable.atpd(1789978) & fgj & StringTable.atpd(1790205) & fgj
+                fgtj2 = StringTable.GetString(1789978) & fgj & StringTable.GetString(1790205) & fgj
 
             Case 2
-                fgtj2 = StringTable.atpd(1789978) & fgj & StringTable.atpd(1790205) & fgj & StringTable.atpd(1790302) & fgj & StringTable.atpd(1791929) & fgj
+                fgtj2 = StringTable.GetString(1789978) & fgj & StringTable.GetString(1790205) & fgj & StringTable.GetString(1790302) & fgj & StringTable.GetString(1791929) & fgj
 
             Case 4
                 ' This direction replaces the label chosen above with its own and pairs it with
                 ' fgj2.
-                fgj = StringTable.atpd(1813489)
+                fgj = StringTable.GetString(1813489)
                 GoTo L5
 L0:
                 intIndxGT = intIndxGT Xor ConstantTable2.ConstantHashValue(50)
@@ -650,12 +650,12 @@ L6:
                     Case -184
                         ' This template also splices fgj2, which stays empty unless the step that
                         ' fills it has already run.
-                        fgtj2 = StringTable.atpd(1789978) & fgj & StringTable.atpd(1813494) & fgj2 & StringTable.atpd(1813477) & fgj & StringTable.atpd(1811506) & fgj2
+                        fgtj2 = StringTable.GetString(1789978) & fgj & StringTable.GetString(1813494) & fgj2 & StringTable.GetString(1813477) & fgj & StringTable.GetString(1811506) & fgj2
                         intIndxGT = -26
                         GoTo L0
 
                     Case -183
-                        fgj2 = StringTable.atpd(1811493)
+                        fgj2 = StringTable.GetString(1811493)
                         intIndxGT = -28
                         GoTo L0
 
@@ -670,7 +670,7 @@ L7:
                 GoTo L0
 
             Case 3
-                fgtj2 = StringTable.atpd(1816656) & fgj & StringTable.atpd(1817430) & fgj
+                fgtj2 = StringTable.GetString(1816656) & fgj & StringTable.GetString(1817430) & fgj
         End Select
 
     End Sub
@@ -681,28 +681,28 @@ L7:
         fgj = ""
 
         If i_ = 0 Then
-            fgj = StringTable.atpd(1816078)
+            fgj = StringTable.GetString(1816078)
         Else
-            fgj = StringTable.atpd(1808760)
+            fgj = StringTable.GetString(1808760)
         End If
 
         ' As in the hypothesis text, an offset outside 0 to 4 leaves fgtj2 unchanged.
         Select Case CInt(d_) - ConstantTable2.ConstantHashValue(1)
             Case 0
-                fgtj2 = StringTable.atpd(1808754) & fgj & StringTable.atpd(1808742) & fgj & StringTable.atpd(1808719)
+                fgtj2 = StringTable.GetString(1808754) & fgj & StringTable.GetString(1808742) & fgj & StringTable.GetString(1808719)
 
             Case 1
-                fgtj2 = StringTable.atpd(1808705) & fgj & StringTable.atpd(1808821) & fgj & StringTable.atpd(1808719)
+                fgtj2 = StringTable.GetString(1808705) & fgj & StringTable.GetString(1808821) & fgj & StringTable.GetString(1808719)
 
             Case 2
-                fgtj2 = StringTable.atpd(1808705) & fgj & StringTable.atpd(1808821) & fgj & StringTable.atpd(1808776) & fgj & StringTable.atpd(1808742) & fgj & StringTable.atpd(1808719)
+                fgtj2 = StringTable.GetString(1808705) & fgj & StringTable.GetString(1808821) & fgj & StringTable.GetString(1808776) & fgj & StringTable.GetString(1808742) & fgj & StringTable.GetString(1808719)
 
             Case 4
                 ' Offset 4 is a fixed text with no label, so i_ has no effect on it.
-                fgtj2 = StringTable.atpd(1808883)
+                fgtj2 = StringTable.GetString(1808883)
 
             Case 3
-                fgtj2 = StringTable.atpd(1808921) & fgj & StringTable.atpd(1808907) & fgj & StringTable.atpd(1808719)
+                fgtj2 = StringTable.GetString(1808921) & fgj & StringTable.GetString(1808907) & fgj & StringTable.GetString(1808719)
         End Select
 
     End Sub

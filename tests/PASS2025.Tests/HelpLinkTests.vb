@@ -30,7 +30,7 @@ Public Class HelpLinkTests
             main.Menu_Help_PASSHomeHelp.PerformClick()
 
             closer.Stop()
-            Dim command As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, StringTable.atpd(2417401))
+            Dim command As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, StringTable.GetString(2417401))
             Assert.Equal(1, shown.Count)
             Assert.Contains(command, shown(0))
             Dim log = GlobalState.ajvz.stq.Entries()

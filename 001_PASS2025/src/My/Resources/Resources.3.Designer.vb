@@ -10,7 +10,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166345() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166345), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166345), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -20,7 +20,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166497() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166497), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166497), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -30,7 +30,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166487() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166487), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166487), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -40,7 +40,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166577() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166577), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166577), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -50,7 +50,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166562() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166562), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166562), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -60,7 +60,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166538() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166538), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166538), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -70,7 +70,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166643() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166643), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166643), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -80,7 +80,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166699() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166699), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166699), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -90,7 +90,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166781() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166781), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166781), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -100,7 +100,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166750() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166750), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166750), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -110,7 +110,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166834() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166834), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166834), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -120,7 +120,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166786() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166786), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166786), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -130,7 +130,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource166872() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(166872), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(166872), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -140,7 +140,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164918() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164918), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164918), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -150,7 +150,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164980() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164980), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164980), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -160,7 +160,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164224() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164224), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164224), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -170,7 +170,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164322() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164322), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164322), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -180,7 +180,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164291() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164291), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164291), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -190,7 +190,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource164373() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(164373), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(164373), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -200,7 +200,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168340() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168340), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168340), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -210,7 +210,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168412() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168412), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168412), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -220,7 +220,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168506() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168506), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168506), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -230,7 +230,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168485() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168485), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168485), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -240,7 +240,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168461() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168461), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168461), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -250,7 +250,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168563() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168563), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168563), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -260,7 +260,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource168541() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(168541), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(168541), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -270,7 +270,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource195747() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(195747), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(195747), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -280,7 +280,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource195726() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(195726), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(195726), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -290,7 +290,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193862() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193862), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193862), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -300,7 +300,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194074() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194074), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194074), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -310,7 +310,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194176() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194176), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194176), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -320,7 +320,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194262() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194262), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194262), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -330,7 +330,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194351() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194351), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194351), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -340,7 +340,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194324() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194324), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194324), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -350,7 +350,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource194404() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(194404), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(194404), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -360,7 +360,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource192977() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(192977), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(192977), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -370,7 +370,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193054() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193054), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193054), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -380,7 +380,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193039() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193039), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193039), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -390,7 +390,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193143() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193143), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193143), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -400,7 +400,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193116() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193116), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193116), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -410,7 +410,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193210() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193210), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193210), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -420,7 +420,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193186() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193186), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193186), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -430,7 +430,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193172() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193172), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193172), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -440,7 +440,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193158() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193158), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193158), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -450,7 +450,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193253() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193253), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193253), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -460,7 +460,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193222() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193222), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193222), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -470,7 +470,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193324() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193324), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193324), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -480,7 +480,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193290() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193290), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193290), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -490,7 +490,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193395() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193395), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193395), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -500,7 +500,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193371() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193371), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193371), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -510,7 +510,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193471() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193471), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193471), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -520,7 +520,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193433() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193433), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193433), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -530,7 +530,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource193499() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(193499), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(193499), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -540,7 +540,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183346() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183346), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183346), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -550,7 +550,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183463() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183463), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183463), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -560,7 +560,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183427() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183427), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183427), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -570,7 +570,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183520() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183520), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183520), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -580,7 +580,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183493() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183493), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183493), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -590,7 +590,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183568() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183568), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183568), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -600,7 +600,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183674() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183674), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183674), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -610,7 +610,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183653() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183653), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183653), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -620,7 +620,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183630() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183630), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183630), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -630,7 +630,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183715() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183715), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183715), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -640,7 +640,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183682() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183682), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183682), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -650,7 +650,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183779() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183779), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183779), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -660,7 +660,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183754() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183754), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183754), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -670,7 +670,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource183848() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(183848), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(183848), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -680,7 +680,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource184070() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(184070), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(184070), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -690,7 +690,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182313() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182313), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182313), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -700,7 +700,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182303() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182303), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182303), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -710,7 +710,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182352() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182352), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182352), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -720,7 +720,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182466() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182466), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182466), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -730,7 +730,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182580() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182580), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182580), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -740,7 +740,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182544() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182544), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182544), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -750,7 +750,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182644() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182644), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182644), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -760,7 +760,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182605() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182605), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182605), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -770,7 +770,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182686() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182686), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182686), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -780,7 +780,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182920() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182920), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182920), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -790,7 +790,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource182996() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(182996), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(182996), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -800,7 +800,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource181217() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(181217), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(181217), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -810,7 +810,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187441() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187441), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187441), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -820,7 +820,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187410() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187410), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187410), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -830,7 +830,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187498() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187498), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187498), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -840,7 +840,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187673() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187673), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187673), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -850,7 +850,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187734() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187734), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187734), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -860,7 +860,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187822() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187822), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187822), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -870,7 +870,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource187876() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(187876), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(187876), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -880,7 +880,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource188148() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(188148), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(188148), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -890,7 +890,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource188240() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(188240), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(188240), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -900,7 +900,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource184745() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(184745), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(184745), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -910,7 +910,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource184723() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(184723), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(184723), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -920,7 +920,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource184829() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(184829), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(184829), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -930,7 +930,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211765() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211765), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211765), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -940,7 +940,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211741() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211741), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211741), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -950,7 +950,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211835() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211835), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211835), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -960,7 +960,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211776() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211776), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211776), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -970,7 +970,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211894() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211894), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211894), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -980,7 +980,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211866() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211866), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211866), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -990,7 +990,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211841() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211841), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211841), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1000,7 +1000,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211950() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211950), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211950), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1010,7 +1010,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource211926() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(211926), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(211926), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1020,7 +1020,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource209971() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(209971), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(209971), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1030,7 +1030,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource209937() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(209937), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(209937), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1040,7 +1040,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource209925() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(209925), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(209925), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1050,7 +1050,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210028() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210028), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210028), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1060,7 +1060,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210003() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210003), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210003), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1070,7 +1070,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210110() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210110), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210110), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1080,7 +1080,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210076() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210076), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210076), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1090,7 +1090,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210170() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210170), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210170), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1100,7 +1100,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210158() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210158), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210158), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1110,7 +1110,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210120() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210120), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210120), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1120,7 +1120,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210239() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210239), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210239), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1130,7 +1130,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210214() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210214), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210214), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1140,7 +1140,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210178() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210178), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210178), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1150,7 +1150,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210287() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210287), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210287), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1160,7 +1160,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210263() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210263), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210263), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1170,7 +1170,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210358() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210358), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210358), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1180,7 +1180,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210331() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210331), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210331), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1190,7 +1190,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210307() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210307), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210307), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1200,7 +1200,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210401() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210401), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210401), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1210,7 +1210,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210453() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210453), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210453), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1220,7 +1220,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210548() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210548), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210548), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1230,7 +1230,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210512() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210512), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210512), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1240,7 +1240,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210609() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210609), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210609), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1250,7 +1250,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210640() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210640), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210640), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1260,7 +1260,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210630() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210630), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210630), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1270,7 +1270,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property BitmapResource210729() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210729), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210729), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

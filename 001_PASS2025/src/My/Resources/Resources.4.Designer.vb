@@ -7,7 +7,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap001() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210718), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210718), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -17,7 +17,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap002() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210810), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210810), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -27,7 +27,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap003() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210786), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210786), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -37,7 +37,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap004() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(210766), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(210766), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -47,7 +47,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap005() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204645), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204645), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -57,7 +57,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap006() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204621), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204621), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -67,7 +67,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap007() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204723), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204723), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -77,7 +77,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap008() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204696), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204696), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -87,7 +87,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap009() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204685), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204685), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -97,7 +97,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap010() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204786), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204786), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -107,7 +107,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap011() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204761), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204761), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -117,7 +117,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap012() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(204750), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(204750), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -127,7 +127,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap013() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202805), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202805), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -137,7 +137,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap014() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202783), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202783), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -147,7 +147,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap015() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202873), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202873), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -157,7 +157,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap016() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202854), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202854), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -167,7 +167,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap017() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202979), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202979), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -177,7 +177,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap018() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(202955), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(202955), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -187,7 +187,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap019() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203061), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203061), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -197,7 +197,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap020() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203037), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203037), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -207,7 +207,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap021() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203015), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203015), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -217,7 +217,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap022() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203119), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203119), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -227,7 +227,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap023() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203175), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203175), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -237,7 +237,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap024() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203151), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203151), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -247,7 +247,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap025() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203254), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203254), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -257,7 +257,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap026() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203224), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203224), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -267,7 +267,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap027() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203210), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203210), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -277,7 +277,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap028() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203326), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203326), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -287,7 +287,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap029() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203301), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203301), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -297,7 +297,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap030() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203287), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203287), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -307,7 +307,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap031() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203385), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203385), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -317,7 +317,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap032() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203371), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203371), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -327,7 +327,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap033() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203357), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203357), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -337,7 +337,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap034() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203333), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203333), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -347,7 +347,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap035() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203447), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203447), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -357,7 +357,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap036() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203421), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203421), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -367,7 +367,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap037() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203396), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203396), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -377,7 +377,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap038() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203464), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203464), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -387,7 +387,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap039() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203578), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203578), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -397,7 +397,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap040() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203564), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203564), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -407,7 +407,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap041() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203550), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203550), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -417,7 +417,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap042() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203520), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203520), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -427,7 +427,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap043() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203634), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203634), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -437,7 +437,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap044() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203620), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203620), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -447,7 +447,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap045() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203606), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203606), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -457,7 +457,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap046() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203704), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203704), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -467,7 +467,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap047() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203690), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203690), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -477,7 +477,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap048() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203676), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203676), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -487,7 +487,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap049() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203662), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203662), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -497,7 +497,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap050() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(203760), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(203760), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -507,7 +507,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap051() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201781), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201781), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -517,7 +517,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap052() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201042), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201042), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -527,7 +527,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap053() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201028), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201028), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -537,7 +537,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap054() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201142), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201142), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -547,7 +547,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap055() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201106), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201106), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -557,7 +557,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap056() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201092), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201092), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -567,7 +567,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap057() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201187), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201187), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -577,7 +577,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap058() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201166), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201166), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -587,7 +587,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap059() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201256), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201256), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -597,7 +597,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap060() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201216), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201216), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -607,7 +607,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap061() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201334), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201334), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -617,7 +617,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap062() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201308), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201308), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -627,7 +627,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap063() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201294), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201294), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -637,7 +637,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap064() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201392), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201392), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -647,7 +647,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap065() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201378), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201378), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -657,7 +657,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap066() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201364), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201364), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -667,7 +667,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap067() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201350), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201350), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -677,7 +677,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap068() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201448), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201448), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -687,7 +687,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap069() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(201434), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(201434), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -697,7 +697,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap070() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(224352), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(224352), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -707,7 +707,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap071() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(224338), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(224338), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -717,7 +717,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap072() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(224324), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(224324), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -727,7 +727,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap073() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(224438), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(224438), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -737,7 +737,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap074() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228724), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228724), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -747,7 +747,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap075() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228688), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228688), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -757,7 +757,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap076() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228674), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228674), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -767,7 +767,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap077() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228798), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228798), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -777,7 +777,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap078() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228775), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228775), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -787,7 +787,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap079() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228859), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228859), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -797,7 +797,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap080() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228844), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228844), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -807,7 +807,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap081() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228821), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228821), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -817,7 +817,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap082() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228804), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228804), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -827,7 +827,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap083() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228915), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228915), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -837,7 +837,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap084() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228903), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228903), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -847,7 +847,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap085() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227536), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227536), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -857,7 +857,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap086() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227643), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227643), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -867,7 +867,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap087() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227627), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227627), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -877,7 +877,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap088() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227586), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227586), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -887,7 +887,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap089() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227685), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227685), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -897,7 +897,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap090() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227658), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227658), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -907,7 +907,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap091() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227764), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227764), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -917,7 +917,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap092() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227741), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227741), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -927,7 +927,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap093() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227835), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227835), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -937,7 +937,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap094() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227811), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227811), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -947,7 +947,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap095() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227782), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227782), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -957,7 +957,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap096() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228207), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228207), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -967,7 +967,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap097() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228181), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228181), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -977,7 +977,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap098() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(228284), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(228284), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -987,7 +987,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap099() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(226476), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(226476), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -997,7 +997,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap100() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227206), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227206), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1007,7 +1007,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap101() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(227267), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(227267), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1017,7 +1017,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap102() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225326), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225326), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1027,7 +1027,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap103() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225302), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225302), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1037,7 +1037,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap104() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225405), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225405), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1047,7 +1047,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap105() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225378), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225378), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1057,7 +1057,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap106() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225352), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225352), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1067,7 +1067,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap107() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225469), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225469), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1077,7 +1077,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap108() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225446), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225446), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1087,7 +1087,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap109() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225421), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225421), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1097,7 +1097,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap110() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225525), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225525), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1107,7 +1107,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap111() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225500), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225500), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1117,7 +1117,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap112() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225476), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225476), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1127,7 +1127,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap113() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225578), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225578), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1137,7 +1137,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap114() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(225553), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(225553), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1147,7 +1147,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap115() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216216), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216216), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1157,7 +1157,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap116() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216314), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216314), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1167,7 +1167,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap117() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216378), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216378), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1177,7 +1177,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap118() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216356), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216356), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1187,7 +1187,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap119() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216333), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216333), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1197,7 +1197,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap120() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216437), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216437), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1207,7 +1207,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap121() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216412), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216412), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1217,7 +1217,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap122() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216391), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216391), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1227,7 +1227,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap123() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216492), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216492), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1237,7 +1237,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap124() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216469), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216469), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1247,7 +1247,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap125() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216571), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216571), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1257,7 +1257,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap126() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216550), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216550), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -1267,7 +1267,7 @@ Namespace My.Resources
         '''</summary>
         Friend ReadOnly Property ResourceBitmap127() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.atpd(216527), _resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(StringTable.GetString(216527), _resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
