@@ -12,7 +12,7 @@ Imports TXTextControl
 Partial Module ArgumentPacker
     ''' <summary>
     ''' Builds a 14-entry ruler, indexes 0 to 13, from the caller's positions and styles. Ruler
-    ''' entry n takes position n + 2 and style n + 2. Entries 12 and 13 are set to atpj(15), which
+    ''' entry n takes position n + 2 and style n + 2. Entries 12 and 13 are set to ConstantSingleValue(15), which
     ''' ApplyRulerTabStops treats as empty, so they repeat the last real stop.
     ''' </summary>
     Public Sub ApplyRulerMarkers(ByRef ruler As PassStructures.RulerType, ByVal numItems As Long, ByVal position1 As Double, ByVal position2 As Double, ByVal position3 As Double, ByVal position4 As Double, ByVal position5 As Double, ByVal position6 As Double, ByVal position7 As Double, ByVal position8 As Double, ByVal position9 As Double, ByVal position10 As Double, ByVal position11 As Double, ByVal position12 As Double, ByVal position13 As Double, ByVal style1 As Integer, ByVal style2 As Integer, ByVal style3 As Integer, ByVal style4 As Integer, ByVal style5 As Integer, ByVal style6 As Integer, ByVal style7 As Integer, ByVal style8 As Integer, ByVal style9 As Integer, ByVal style10 As Integer, ByVal style11 As Integer, ByVal style12 As Integer, ByVal style13 As Integer)
@@ -49,8 +49,8 @@ Partial Module ArgumentPacker
         ruler.TabPositions(9) = CInt(position11 * ConstantTable2.ConstantKeyValue(658))
         ruler.TabPositions(10) = CInt(position12 * ConstantTable2.ConstantKeyValue(658))
         ruler.TabPositions(11) = CInt(position13 * ConstantTable2.ConstantKeyValue(658))
-        ruler.TabPositions(12) = ConstantTable2.atpj(15)
-        ruler.TabPositions(13) = ConstantTable2.atpj(15)
+        ruler.TabPositions(12) = ConstantTable2.ConstantSingleValue(15)
+        ruler.TabPositions(13) = ConstantTable2.ConstantSingleValue(15)
 
         ReDim ruler.Style(CInt(numItems))
         ' Styles are stored one higher than the caller's value. SetAutoReportColumnJustification
@@ -108,7 +108,7 @@ Partial Module ArgumentPacker
         ruler.TabPositions(10) = CInt(position12 * ConstantTable2.ConstantKeyValue(658))
         ruler.TabPositions(11) = CInt(position13 * ConstantTable2.ConstantKeyValue(658))
         ruler.TabPositions(12) = CInt(position14 * ConstantTable2.ConstantKeyValue(658))
-        ruler.TabPositions(13) = ConstantTable2.atpj(15)
+        ruler.TabPositions(13) = ConstantTable2.ConstantSingleValue(15)
 
         ReDim ruler.Style(CInt(numItems))
         ruler.Style(0) = style2 + 1
@@ -129,7 +129,7 @@ Partial Module ArgumentPacker
 
     ''' <summary>
     ''' Same as ApplyRulerMarkers, but all 14 entries come from caller positions and styles. No
-    ''' entry is empty unless its scaled position is at or below atpj(15).
+    ''' entry is empty unless its scaled position is at or below ConstantSingleValue(15).
     ''' </summary>
     Public Sub ApplyRulerMarkersFull(ByRef ruler As PassStructures.RulerType, ByVal numItems As Long, ByVal position1 As Double, ByVal position2 As Double, ByVal position3 As Double, ByVal position4 As Double, ByVal position5 As Double, ByVal position6 As Double, ByVal position7 As Double, ByVal position8 As Double, ByVal position9 As Double, ByVal position10 As Double, ByVal position11 As Double, ByVal position12 As Double, ByVal position13 As Double, ByVal position14 As Double, ByVal position15 As Double, ByVal style1 As Integer, ByVal style2 As Integer, ByVal style3 As Integer, ByVal style4 As Integer, ByVal style5 As Integer, ByVal style6 As Integer, ByVal style7 As Integer, ByVal style8 As Integer, ByVal style9 As Integer, ByVal style10 As Integer, ByVal style11 As Integer, ByVal style12 As Integer, ByVal style13 As Integer, ByVal style14 As Integer, ByVal style15 As Integer)
 
@@ -209,11 +209,11 @@ Partial Module ArgumentPacker
             i1 = 0
             NI = ruler.NumItems
 
-            ' Ruler entries at or below atpj(15) count as empty and take the type and position of
+            ' Ruler entries at or below ConstantSingleValue(15) count as empty and take the type and position of
             ' the last real stop before them. The editor therefore always gets 14 entries with no
             ' gaps. Empty entries before any real stop get position 0 and the zero TabType.
             For n = 0 To NI
-                If ruler.TabPositions(n) > ConstantTable2.atpj(15) Then
+                If ruler.TabPositions(n) > ConstantTable2.ConstantSingleValue(15) Then
 
                     TBT(n) = CType(ruler.Style(n), TXTextControl.TabType)
                     tbt1 = TBT(n)

@@ -54,13 +54,13 @@ Public Class AxisExtendFrm
         If isActive <> 0 Then
             firstLine.BorderColor = Color.Black
             secondLine.BorderColor = Color.Black
-            firstLine.BorderStyle = CType(NumericConstants.atph(0), System.Drawing.Drawing2D.DashStyle)
-            secondLine.BorderStyle = CType(NumericConstants.atph(0), System.Drawing.Drawing2D.DashStyle)
+            firstLine.BorderStyle = CType(NumericConstants.ConstantHashValue(0), System.Drawing.Drawing2D.DashStyle)
+            secondLine.BorderStyle = CType(NumericConstants.ConstantHashValue(0), System.Drawing.Drawing2D.DashStyle)
         Else
             firstLine.BorderColor = Color.Silver
             secondLine.BorderColor = Color.Silver
-            firstLine.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
-            secondLine.BorderStyle = CType(NumericConstants.atph(1), System.Drawing.Drawing2D.DashStyle)
+            firstLine.BorderStyle = CType(NumericConstants.ConstantHashValue(1), System.Drawing.Drawing2D.DashStyle)
+            secondLine.BorderStyle = CType(NumericConstants.ConstantHashValue(1), System.Drawing.Drawing2D.DashStyle)
         End If
     End Sub
 
@@ -78,7 +78,7 @@ Public Class AxisExtendFrm
 
     Private Sub AxisExtendFrm_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
         Dim message As String = ""
-        WindowMessenger.SendText(message, NumericConstants.atph(0))
+        WindowMessenger.SendText(message, NumericConstants.ConstantHashValue(0))
     End Sub
 #End Region
 End Class

@@ -310,8 +310,8 @@ Partial Module ChartHelpers
 
 						' compute the largest label width and height for the labeling
 
-						.LabHeight = ConstantTable2.atpj(15)
-						.LabWidth = ConstantTable2.atpj(15)
+						.LabHeight = ConstantTable2.ConstantSingleValue(15)
+						.LabWidth = ConstantTable2.ConstantSingleValue(15)
 
 						For d = 1 To .MajorCount
 							' Label.Text is used as scratch and keeps the last label measured.
@@ -344,7 +344,7 @@ Partial Module ChartHelpers
 
 				With cj.Ref
 
-					n = ConstantTable2.atpj(15)
+					n = ConstantTable2.ConstantSingleValue(15)
 
 					If cj.Ref.Type = 0 Then
 
@@ -417,8 +417,8 @@ Partial Module ChartHelpers
 
 					End If
 
-					.LabHeight = ConstantTable2.atpj(15)
-					.LabWidth = ConstantTable2.atpj(15)
+					.LabHeight = ConstantTable2.ConstantSingleValue(15)
+					.LabWidth = ConstantTable2.ConstantSingleValue(15)
 
 					If cj.LogFormat = 0 Then
 
@@ -545,7 +545,7 @@ Partial Module ChartHelpers
 
 		'* Create a pen with color black
 		' must dispose of pen before exiting
-		l = New System.Drawing.Pen(System.Drawing.Color.Black, ConstantTable2.atpj(0))
+		l = New System.Drawing.Pen(System.Drawing.Color.Black, ConstantTable2.ConstantSingleValue(0))
 
 		' r, y = start of the line; x, aa = end of the line
 
@@ -585,8 +585,8 @@ Partial Module ChartHelpers
 
 		End If
 
-		' The segment is drawn only if all four coordinates are at or above atpj(15).
-		If r >= ConstantTable2.atpj(15) And x >= ConstantTable2.atpj(15) And y >= ConstantTable2.atpj(15) And aa >= ConstantTable2.atpj(15) Then
+		' The segment is drawn only if all four coordinates are at or above ConstantSingleValue(15).
+		If r >= ConstantTable2.ConstantSingleValue(15) And x >= ConstantTable2.ConstantSingleValue(15) And y >= ConstantTable2.ConstantSingleValue(15) And aa >= ConstantTable2.ConstantSingleValue(15) Then
 
 			With m
 
@@ -639,7 +639,7 @@ Partial Module ChartHelpers
         Dim aa As Integer
 
         '* Create a pen with color black
-        m = New System.Drawing.Pen(System.Drawing.Color.Black, ConstantTable2.atpj(0))
+        m = New System.Drawing.Pen(System.Drawing.Color.Black, ConstantTable2.ConstantSingleValue(0))
 
         n = b
         r = e
@@ -679,7 +679,7 @@ Partial Module ChartHelpers
         End If
 
         ' if both end points of the line are in range then draw the line
-        If n >= ConstantTable2.atpj(15) And r >= ConstantTable2.atpj(15) And x >= ConstantTable2.atpj(15) And y >= ConstantTable2.atpj(15) Then
+        If n >= ConstantTable2.ConstantSingleValue(15) And r >= ConstantTable2.ConstantSingleValue(15) And x >= ConstantTable2.ConstantSingleValue(15) And y >= ConstantTable2.ConstantSingleValue(15) Then
 
             With k
 

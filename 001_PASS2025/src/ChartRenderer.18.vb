@@ -310,21 +310,21 @@ Partial Module ChartRenderer
 
         If Symbol.Shape.Value = ConstantTable2.ConstantHashValue(3444) Then
             If Symbol.Shape.Text.Length > 0 Then
-                Dim FontSize As Decimal = CDec(ConstantTable2.atpj(6) * Symbol.Radius / GlobalState.ajsk)
+                Dim FontSize As Decimal = CDec(ConstantTable2.ConstantSingleValue(6) * Symbol.Radius / GlobalState.ajsk)
                 ' A zero font size here would measure as nothing, so a fixed fallback size is
                 ' used.
                 If FontSize = 0 Then
                     FontSize = CDec(ConstantTable2.ConstantHashValue(25))
                 End If
                 Dim Diameter As Single
-                If Symbol.PcntSize > ConstantTable2.atpj(15) Then
+                If Symbol.PcntSize > ConstantTable2.ConstantSingleValue(15) Then
                     Diameter = CSng(Symbol.Radius * Symbol.PcntSize * ConstantTable2.ConstantKeyValue(282))
                     FontSize = CDec(CSng(FontSize) * Symbol.PcntSize * ConstantTable2.ConstantKeyValue(45))
                 Else
-                    Diameter = Symbol.Radius * ConstantTable2.atpj(3)
+                    Diameter = Symbol.Radius * ConstantTable2.ConstantSingleValue(3)
                 End If
-                If Diameter <= ConstantTable2.atpj(15) Then
-                    Diameter = ConstantTable2.atpj(0)
+                If Diameter <= ConstantTable2.ConstantSingleValue(15) Then
+                    Diameter = ConstantTable2.ConstantSingleValue(0)
                 End If
                 TextLine.AllocateArrays()
                 TextLine.Font.FontName = Symbol.Shape.FontName
@@ -334,10 +334,10 @@ Partial Module ChartRenderer
                 MeasureTextLine(TextLine, TextWidth, TextHeight, gr)
                 SymSize = TextWidth
             Else
-                SymSize = ConstantTable2.atpj(15)
+                SymSize = ConstantTable2.ConstantSingleValue(15)
             End If
         Else
-            SymSize = Symbol.Radius * ConstantTable2.atpj(3)
+            SymSize = Symbol.Radius * ConstantTable2.ConstantSingleValue(3)
         End If
         Return SymSize
     End Function

@@ -17,18 +17,18 @@ Partial Friend Module ChartRenderer
                 ' With no stops, both end slots get white at the given alpha.
                 Case 0
                     Blend.Colors(ConstantTable2.ConstantHashValue(0)) = Color.FromArgb(Alpha, Color.White)
-                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.atpj(15)
-                    Blend.Positions(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.atpj(0)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.ConstantSingleValue(15)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantSingleValue(0)
                     Blend.Colors(ConstantTable2.ConstantHashValue(1)) = Color.FromArgb(Alpha, Color.White)
 
                 ' With a single stop, every slot gets that stop's colour, so the fill comes out as
                 ' one solid colour.
                 Case ConstantTable2.ConstantHashValue(1)
                     Blend.Colors(ConstantTable2.ConstantHashValue(0)) = Color.FromArgb(Alpha, .Color(ConstantTable2.ConstantHashValue(1)))
-                    Blend.Positions(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.atpj(0)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.ConstantSingleValue(0)
                     Blend.Colors(ConstantTable2.ConstantHashValue(2)) = Color.FromArgb(Alpha, .Color(ConstantTable2.ConstantHashValue(1)))
-                    Blend.Positions(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.atpj(2)
-                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.atpj(15)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantSingleValue(2)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.ConstantSingleValue(15)
                     Blend.Colors(ConstantTable2.ConstantHashValue(1)) = Color.FromArgb(Alpha, .Color(ConstantTable2.ConstantHashValue(1)))
 
                 Case Else
@@ -48,8 +48,8 @@ Partial Friend Module ChartRenderer
                     ' keeps the gradient flat beyond the outermost stops, while their positions
                     ' come from the constant table.
                     Blend.Colors(ConstantTable2.ConstantHashValue(0)) = Color.FromArgb(Alpha, .Color(Order(ConstantTable2.ConstantHashValue(1))))
-                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.atpj(15)
-                    Blend.Positions(.PointCount + ConstantTable2.ConstantHashValue(1)) = ConstantTable2.atpj(0)
+                    Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.ConstantSingleValue(15)
+                    Blend.Positions(.PointCount + ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantSingleValue(0)
                     Blend.Colors(.PointCount + ConstantTable2.ConstantHashValue(1)) = Color.FromArgb(Alpha, .Color(Order(.PointCount)))
             End Select
         End With
@@ -77,8 +77,8 @@ Partial Friend Module ChartRenderer
                 Blend.Positions(I) = .Position(Order(I))
             Next I
             Blend.Colors(ConstantTable2.ConstantHashValue(0)) = .Color(Order(ConstantTable2.ConstantHashValue(1)))
-            Blend.Positions(.PointCount + ConstantTable2.ConstantHashValue(1)) = ConstantTable2.atpj(0)
-            Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.atpj(15)
+            Blend.Positions(.PointCount + ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantSingleValue(0)
+            Blend.Positions(ConstantTable2.ConstantHashValue(0)) = ConstantTable2.ConstantSingleValue(15)
             Blend.Colors(.PointCount + ConstantTable2.ConstantHashValue(1)) = .Color(Order(.PointCount))
         End With
 
@@ -108,21 +108,21 @@ Partial Friend Module ChartRenderer
             H = .Bounds.Height * Scale
             ' The origin moves back by a share of the extra size. The expression is the same one
             ' BuildRadialPath uses when CenterFlag is set, so the two outlines line up.
-            X1 = .Bounds.X - .Bounds.Width * (Scale - ConstantTable2.atpj(0)) / ConstantTable2.atpj(3)
-            Y1 = .Bounds.Y - .Bounds.Height * (Scale - ConstantTable2.atpj(0)) / ConstantTable2.atpj(3)
+            X1 = .Bounds.X - .Bounds.Width * (Scale - ConstantTable2.ConstantSingleValue(0)) / ConstantTable2.ConstantSingleValue(3)
+            Y1 = .Bounds.Y - .Bounds.Height * (Scale - ConstantTable2.ConstantSingleValue(0)) / ConstantTable2.ConstantSingleValue(3)
             X2 = X1 + .Bounds.Width * Scale
             Y2 = Y1 + .Bounds.Height * Scale
-            ' Center is a fraction of the box, measured in units of atpj(9), and AbsCenter turns
+            ' Center is a fraction of the box, measured in units of ConstantSingleValue(9), and AbsCenter turns
             ' it into a drawing coordinate.
-            .AbsCenter.X = X1 + (X2 - X1) * .Center.X / ConstantTable2.atpj(9)
-            .AbsCenter.Y = Y1 + (Y2 - Y1) * .Center.Y / ConstantTable2.atpj(9)
+            .AbsCenter.X = X1 + (X2 - X1) * .Center.X / ConstantTable2.ConstantSingleValue(9)
+            .AbsCenter.Y = Y1 + (Y2 - Y1) * .Center.Y / ConstantTable2.ConstantSingleValue(9)
             .X(ConstantTable2.ConstantHashValue(0)) = X1
             .Y(ConstantTable2.ConstantHashValue(0)) = Y1
             .X(ConstantTable2.ConstantHashValue(1)) = X2
             .Y(ConstantTable2.ConstantHashValue(1)) = Y2
             MaxSize = NumericHelpers.MaxFloat(W, H)
             MinSize = NumericHelpers.MinFloat(W, H)
-            Offset = (MaxSize - MinSize) / ConstantTable2.atpj(3)
+            Offset = (MaxSize - MinSize) / ConstantTable2.ConstantSingleValue(3)
 
             ' Both sides of the ellipse are MaxSize, so the path is always a circle. Offset moves
             ' it along the shorter side only.
@@ -150,13 +150,13 @@ Partial Friend Module ChartRenderer
         Dim Radians As Single
         Dim Node As Integer
         Dim Prev As Integer
-        Dim Offset As Single = ConstantTable2.atpj(15)
+        Dim Offset As Single = ConstantTable2.ConstantSingleValue(15)
 
         With Fill
-            RadiusX = Scale * .Bounds.Width / ConstantTable2.atpj(3)
-            RadiusY = Scale * .Bounds.Height / ConstantTable2.atpj(3)
-            ShiftX = (Scale - ConstantTable2.atpj(0)) * .Bounds.Width / ConstantTable2.atpj(3) - .Bounds.X
-            ShiftY = (Scale - ConstantTable2.atpj(0)) * .Bounds.Height / ConstantTable2.atpj(3) - .Bounds.Y
+            RadiusX = Scale * .Bounds.Width / ConstantTable2.ConstantSingleValue(3)
+            RadiusY = Scale * .Bounds.Height / ConstantTable2.ConstantSingleValue(3)
+            ShiftX = (Scale - ConstantTable2.ConstantSingleValue(0)) * .Bounds.Width / ConstantTable2.ConstantSingleValue(3) - .Bounds.X
+            ShiftY = (Scale - ConstantTable2.ConstantSingleValue(0)) * .Bounds.Height / ConstantTable2.ConstantSingleValue(3) - .Bounds.Y
             AngleStep = CSng(ConstantTable2.ConstantKeyValue(231) / .Nodes)
             ' The start is one step back because the loop adds the step before placing each
             ' vertex, so the first vertex lands at .Angle plus any rotation added below.
@@ -169,13 +169,13 @@ Partial Friend Module ChartRenderer
             If .BrushType = ConstantTable2.ConstantHashValue(2) Then
                 Select Case .Nodes - ConstantTable2.ConstantHashValue(12)
                     Case 0
-                        CurrentAngle += ConstantTable2.atpj(27)
+                        CurrentAngle += ConstantTable2.ConstantSingleValue(27)
                     Case 1
-                        CurrentAngle += ConstantTable2.atpj(28)
+                        CurrentAngle += ConstantTable2.ConstantSingleValue(28)
                     Case 2
-                        CurrentAngle += ConstantTable2.atpj(7)
+                        CurrentAngle += ConstantTable2.ConstantSingleValue(7)
                     Case 4
-                        CurrentAngle += ConstantTable2.atpj(65)
+                        CurrentAngle += ConstantTable2.ConstantSingleValue(65)
                 End Select
             End If
 
@@ -213,13 +213,13 @@ Partial Friend Module ChartRenderer
             .Y(.Nodes) = .Y(ConstantTable2.ConstantHashValue(0))
 
             If .CenterFlag = ConstantTable2.ConstantHashValue(1) Then
-                MinX = .Bounds.X - .Bounds.Width * (Scale - ConstantTable2.atpj(0)) / ConstantTable2.atpj(3)
-                MinY = .Bounds.Y - .Bounds.Height * (Scale - ConstantTable2.atpj(0)) / ConstantTable2.atpj(3)
+                MinX = .Bounds.X - .Bounds.Width * (Scale - ConstantTable2.ConstantSingleValue(0)) / ConstantTable2.ConstantSingleValue(3)
+                MinY = .Bounds.Y - .Bounds.Height * (Scale - ConstantTable2.ConstantSingleValue(0)) / ConstantTable2.ConstantSingleValue(3)
                 MaxX = MinX + .Bounds.Width * Scale
                 MaxY = MinY + .Bounds.Height * Scale
             End If
-            .AbsCenter.X = MinX + (MaxX - MinX) * .Center.X / ConstantTable2.atpj(9)
-            .AbsCenter.Y = MinY + (MaxY - MinY) * .Center.Y / ConstantTable2.atpj(9)
+            .AbsCenter.X = MinX + (MaxX - MinX) * .Center.X / ConstantTable2.ConstantSingleValue(9)
+            .AbsCenter.Y = MinY + (MaxY - MinY) * .Center.Y / ConstantTable2.ConstantSingleValue(9)
 
             ' AbsCenter has already been worked out at this point, so the Offset shift applied
             ' below moves the drawn points but not the centre.

@@ -14,9 +14,6 @@ Module ConstantTable2
     Friend Function IntConstant(ByVal index As Integer) As Integer
         Return IntegerEntry("IntConstant", index)
     End Function
-    Friend Function atph(ByVal index As Integer) As Integer
-        Return IntegerEntry("atph", index)
-    End Function
     Friend Function IndexAt(ByVal index As Integer) As Integer
         Return IntegerEntry("IndexAt", index)
     End Function
@@ -49,9 +46,6 @@ Module ConstantTable2
     Friend Function ValueAt(ByVal index As Integer) As Double
         Return DoubleEntry("ValueAt", index)
     End Function
-    Friend Function atpk(ByVal index As Integer) As Double
-        Return DoubleEntry("atpk", index)
-    End Function
 
     ' Single table.
     Friend Function ConstantSingleValue(ByVal index As Integer) As Single
@@ -59,9 +53,6 @@ Module ConstantTable2
     End Function
     Friend Function ConstantFloatValue(ByVal index As Integer) As Single
         Return SingleEntry("ConstantFloatValue", index)
-    End Function
-    Friend Function atpj(ByVal index As Integer) As Single
-        Return SingleEntry("atpj", index)
     End Function
     Friend Function SingleValue(ByVal index As Integer) As Single
         Return SingleEntry("SingleValue", index)
@@ -2421,7 +2412,7 @@ Module ConstantTable2
             Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
             Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.7.vb:207,223); centring k - xj1/S(3) (ChartRenderer.10.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
             Case 6 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 28
-            Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / atpj(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
+            Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / ConstantSingleValue(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
             Case 13 : Return -1.0F ' high: Means2SmFrm.vb:149, KappaFrm.vb:211 column width before Columns.Default.Width takes the width spin value ("change width of all columns"): -1, the spread's "inherit the default width" (Column.Width range -1..9999999)
             Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.3.vb:35 lower clamp
             Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (Module13.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.5.vb:86, .7.vb:164); RichTextFormatter small-font style 3 is picked by no caller

@@ -178,7 +178,7 @@ Partial Module FormRegistry
         Public Sub CheckForUpdates()
             Dim info As UpdateHelper.StatusInfo = GlobalState.UpdateInfo
             info.IsBusy = False
-            info.Code = ConstantTable2.atph(2)
+            info.Code = ConstantTable2.ConstantHashValue(2)
             info.Message = Net.WebExceptionStatus.NameResolutionFailure.ToString()
             GlobalState.UpdateInfo = info
             GlobalState.ajvy.Status = info

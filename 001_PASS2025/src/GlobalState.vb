@@ -6,7 +6,7 @@
 ''' </summary>
 Module GlobalState
 
-    Public DefaultSingleValue As Single = ConstantTable2.atpj(41)
+    Public DefaultSingleValue As Single = ConstantTable2.ConstantSingleValue(41)
     Public DefaultDoubleValue As Double = ConstantTable2.ConstantKeyValue(681)
     Public SymbolSetA As ArrayHelpers.SymbolSet
     Public SymbolSetB As ArrayHelpers.SymbolSet

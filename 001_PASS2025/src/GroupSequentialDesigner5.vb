@@ -1393,7 +1393,7 @@ Partial Module GroupSequentialDesigner5
             ArgumentPacker.AddFooter1Indexed("", ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
             ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1028317) & CStr(detailValue), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(0))
         End If
-        ArgumentPacker.amrt(heading, ConstantTable2.ConstantHashValue(1), -1, "", "", ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.atpj(0), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(2), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(1), ConstantTable2.atpj(2), ConstantTable2.atpj(2))
+        ArgumentPacker.amrt(heading, ConstantTable2.ConstantHashValue(1), -1, "", "", ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.ConstantSingleValue(0), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2))
     End Sub
 
     ''' <summary>

@@ -15,8 +15,8 @@ Module LogWriter
         Dim ncones As Integer, ncones1 As Integer
         ' CInt of a Boolean gives -1 for True and 0 for False, so each flag is -1 or 0 and is
         ' tested with <> 0 below.
-        ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-        ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
         ' LogicType 2 reverses which bound a high trial power moves, so the two direction flags
         ' are exchanged rather than the comparisons rewritten.
         If logic = 2 Then
@@ -34,7 +34,7 @@ Module LogWriter
                 OldSS1Iter = f
             End If
         Else
-            ' Neither flag is set only when the difference equals atpk(5) exactly. That counts as
+            ' Neither flag is set only when the difference equals ConstantKeyValue(5) exactly. That counts as
             ' a hit, so the search stops.
             ss1 = -1
         End If
@@ -61,8 +61,8 @@ Module LogWriter
     Sub WriteMaLoopLog(ByRef PowerTrial As Double, ByRef LoopParms As PowerTypes.MALoopParmsType, ByRef MaxIter As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer, ncones1 As Integer
-        ncones = CInt(PowerTrial - LoopParms.MinPower > ConstantTable2.atpk(5))
-        ncones1 = CInt(PowerTrial - LoopParms.MinPower < ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - LoopParms.MinPower > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(PowerTrial - LoopParms.MinPower < ConstantTable2.ConstantKeyValue(5))
         If LoopParms.LogicType = 2 Then
             NumericHelpers.SwapInts(ncones, ncones1)
         End If
@@ -106,12 +106,12 @@ Module LogWriter
     Sub WriteStepLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef PowerDiff As Double, ByRef logic As Integer, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer, ncones1 As Integer
-        ' A Power equal to atpk(9) skips bound narrowing entirely. PowerDiff is set to the same
+        ' A Power equal to ConstantKeyValue(9) skips bound narrowing entirely. PowerDiff is set to the same
         ' value and the search stops.
-        If Power <> ConstantTable2.atpk(9) Then
-            PowerDiff = ConstantTable2.atpk(0) - Power
-            ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-            ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        If Power <> ConstantTable2.ConstantKeyValue(9) Then
+            PowerDiff = ConstantTable2.ConstantKeyValue(0) - Power
+            ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+            ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
             If logic = 2 Then
                 NumericHelpers.SwapInts(ncones, ncones1)
             End If
@@ -137,7 +137,7 @@ Module LogWriter
             Old2Iter = Old1Iter
             Old1Iter = f
         Else
-            PowerDiff = ConstantTable2.atpk(9)
+            PowerDiff = ConstantTable2.ConstantKeyValue(9)
             ss1 = -1
         End If
 
@@ -152,9 +152,9 @@ Module LogWriter
     Sub WriteSearchLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef PowerDiff As Double, ByRef logic As Integer, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer, ncones1 As Integer
-        If Power <> ConstantTable2.atpk(9) Then
-            ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-            ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        If Power <> ConstantTable2.ConstantKeyValue(9) Then
+            ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+            ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
             If logic = 2 Then
                 NumericHelpers.SwapInts(ncones, ncones1)
             End If
@@ -180,7 +180,7 @@ Module LogWriter
             Old2Iter = Old1Iter
             Old1Iter = f
         Else
-            PowerDiff = ConstantTable2.atpk(9)
+            PowerDiff = ConstantTable2.ConstantKeyValue(9)
             ss1 = -1
         End If
 
@@ -194,8 +194,8 @@ Module LogWriter
     Sub AppendNotesLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef logic As Integer, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm, ByRef return1 As String, ByRef BadPower As Integer)
 
         Dim ncones As Integer, ncones1 As Integer
-        ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-        ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
         If logic = 2 Then
             NumericHelpers.SwapInts(ncones, ncones1)
         End If
@@ -235,8 +235,8 @@ Module LogWriter
     Sub WriteCountedLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef logic As Integer, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer, ncones1 As Integer
-        ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-        ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
         If logic = 2 Then
             NumericHelpers.SwapInts(ncones, ncones1)
         End If
@@ -262,11 +262,11 @@ Module LogWriter
         Old2Iter = Old1Iter
         Old1Iter = f
 
-        ' The counter starts at 0, so the first note appears after atph(149)+1 calls. After that
-        ' it resets to 1 and a note appears every atph(149) calls. For example, with a limit N of
+        ' The counter starts at 0, so the first note appears after ConstantHashValue(149)+1 calls. After that
+        ' it resets to 1 and a note appears every ConstantHashValue(149) calls. For example, with a limit N of
         ' 3, notes appear on calls 4, 7 and 10.
         logCount = logCount + 1
-        If logCount > ConstantTable2.atph(149) Then
+        If logCount > ConstantTable2.ConstantHashValue(149) Then
             With frmMain
                 RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2507213) & s2 & StringTable.GetString(2507326) & OldSS1Iter & StringTable.GetString(2507570) & OldFIter)
             End With
@@ -280,8 +280,8 @@ Module LogWriter
     Sub WriteBoundsLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef logic As Integer, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer, ncones1 As Integer
-        ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
-        ncones1 = CInt(PowerTrial - Power < ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(PowerTrial - Power < ConstantTable2.ConstantKeyValue(5))
         If logic = 2 Then
             NumericHelpers.SwapInts(ncones, ncones1)
         End If
@@ -302,9 +302,9 @@ Module LogWriter
             ss1 = -1
         End If
         If s2 > RLp Then
-            ' Running past RLp stores atph(629) here instead of -1, which keeps an iteration-limit
+            ' Running past RLp stores ConstantHashValue(629) here instead of -1, which keeps an iteration-limit
             ' stop separate from a converged stop.
-            ss1 = ConstantTable2.atph(629)
+            ss1 = ConstantTable2.ConstantHashValue(629)
         End If
         Old2Iter = Old1Iter
         Old1Iter = f
@@ -318,11 +318,11 @@ Module LogWriter
     Sub WriteRangeLog(ByRef PowerTrial As Double, ByRef Power As Double, ByRef OldFIter As Double, ByRef OldSS1Iter As Double, ByRef f As Double, ByRef ss1 As Integer, ByRef Old2Iter As Double, ByRef Old1Iter As Double, ByRef s2 As Integer, ByRef RLp As Double, ByRef frmMain As PanelFrm)
 
         Dim ncones As Integer
-        ncones = CInt(PowerTrial - Power > ConstantTable2.atpk(5))
+        ncones = CInt(PowerTrial - Power > ConstantTable2.ConstantKeyValue(5))
 
         ' No logic argument is taken. A trial power below the threshold lowers OldFIter, which is
         ' the direction the other routines use only when logic is 2.
-        If PowerTrial - Power < ConstantTable2.atpk(5) Then
+        If PowerTrial - Power < ConstantTable2.ConstantKeyValue(5) Then
             If OldFIter > f Then
                 OldFIter = f
             End If
@@ -354,8 +354,8 @@ Module LogWriter
         Dim ncones As Integer, ncones1 As Integer
         ' The operands are reversed compared with WriteMaLoopLog (Power minus PowerTrial), so the
         ' sign of the difference is flipped before LogicType is applied.
-        ncones = CInt(LogRank.Power - LogRank.PowerTrial > ConstantTable2.atpk(5))
-        ncones1 = CInt(LogRank.Power - LogRank.PowerTrial < ConstantTable2.atpk(5))
+        ncones = CInt(LogRank.Power - LogRank.PowerTrial > ConstantTable2.ConstantKeyValue(5))
+        ncones1 = CInt(LogRank.Power - LogRank.PowerTrial < ConstantTable2.ConstantKeyValue(5))
         If LogRank.LogicType = 2 Then
             NumericHelpers.SwapInts(ncones, ncones1)
         End If
@@ -395,8 +395,8 @@ Module LogWriter
             Case 0
                 ' The direction flags are stored in Bin.SkipCount and Bin.SampleCount, overwriting
                 ' them with -1 or 0 each time this runs.
-                Bin.SkipCount = CInt(Bin.Power - Bin.Weight > ConstantTable2.atpk(5))
-                Bin.SampleCount = CInt(Bin.Power - Bin.Weight < ConstantTable2.atpk(5))
+                Bin.SkipCount = CInt(Bin.Power - Bin.Weight > ConstantTable2.ConstantKeyValue(5))
+                Bin.SampleCount = CInt(Bin.Power - Bin.Weight < ConstantTable2.ConstantKeyValue(5))
                 If Bin.BinCount = 2 Then
                     NumericHelpers.SwapInts(Bin.SkipCount, Bin.SampleCount)
                 End If

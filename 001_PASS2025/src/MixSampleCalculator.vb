@@ -46,12 +46,12 @@ Module MixSampleCalculator
         itstwo = 0
         Mix3MeanLevel1.Alpha = one(MixIndex.Alpha, i)
         Mix3MeanLevel1.Power = one(MixIndex.Power, i)
-        If Mix3MeanLevel1.Power = ConstantTable2.atpk(9) Then
-            Mix3MeanLevel1.Beta = ConstantTable2.atpk(9)
-            one(ConstantTable2.atph(31), i) = ConstantTable2.atpk(9)
+        If Mix3MeanLevel1.Power = ConstantTable2.ConstantKeyValue(9) Then
+            Mix3MeanLevel1.Beta = ConstantTable2.ConstantKeyValue(9)
+            one(ConstantTable2.ConstantHashValue(31), i) = ConstantTable2.ConstantKeyValue(9)
         Else
             Mix3MeanLevel1.Beta = 1.0# - Mix3MeanLevel1.Power
-            one(ConstantTable2.atph(31), i) = Mix3MeanLevel1.Beta
+            one(ConstantTable2.ConstantHashValue(31), i) = Mix3MeanLevel1.Beta
         End If
         Mix3MeanLevel1.Delta = one(MixIndex.Delta, i)
         Mix3MeanLevel1.Sigma = one(MixIndex.Sigma, i)
@@ -64,8 +64,8 @@ Module MixSampleCalculator
         two.Active = 1
         two.ActAlpha = 0
         two.PowerTrial = 0
-        NF = ConstantTable2.atpk(9)
-        pow = ConstantTable2.atpk(9)
+        NF = ConstantTable2.ConstantKeyValue(9)
+        pow = ConstantTable2.ConstantKeyValue(9)
     End Sub
 
     ''' <summary>

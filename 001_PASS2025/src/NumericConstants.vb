@@ -3,15 +3,12 @@
 ''' This is a class with Shared members, not a Module: many files call these names unqualified and
 ''' must reach ConstantTable2, and a second Module with the same names would make those calls
 ''' ambiguous. ScaleValue sets heights (Integer); ConstantScaleValue(9) turns a scale into percent
-''' (Single, as atpj(9)).
+''' (Single, as ConstantSingleValue(9)).
 ''' </summary>
 Friend NotInheritable Class NumericConstants
 
     Friend Shared Function ConstantHashValue(ByVal index As Integer) As Integer
         Return ConstantTable2.IntegerEntry("NumericConstants.ConstantHashValue", index)
-    End Function
-    Friend Shared Function atph(ByVal index As Integer) As Integer
-        Return ConstantTable2.IntegerEntry("NumericConstants.atph", index)
     End Function
     Friend Shared Function GetValue(ByVal index As Integer) As Integer
         Return ConstantTable2.IntegerEntry("NumericConstants.GetValue", index)
@@ -30,9 +27,6 @@ Friend NotInheritable Class NumericConstants
     End Function
     Friend Shared Function ConstantFloatValue(ByVal index As Integer) As Single
         Return ConstantTable2.SingleEntry("NumericConstants.ConstantFloatValue", index)
-    End Function
-    Friend Shared Function atpj(ByVal index As Integer) As Single
-        Return ConstantTable2.SingleEntry("NumericConstants.atpj", index)
     End Function
     Friend Shared Function FloatValue(ByVal index As Integer) As Single
         Return ConstantTable2.SingleEntry("NumericConstants.FloatValue", index)

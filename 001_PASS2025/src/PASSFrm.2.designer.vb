@@ -249,7 +249,7 @@ Partial Class PASSFrm
         '
         'ContextMenu
         '
-        Me.ContextMenu.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(6), System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ContextMenu.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(6), System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ContextMenu.ImageScalingSize = New System.Drawing.Size(ConstantTable2.ConstantHashValue(20), ConstantTable2.ConstantHashValue(20))
         Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemOne, Me.Menu_Window_Separator3, Me.MenuItemTwo, Me.ExtraMenuItemTwo})
         Me.ContextMenu.Name = "ContextMenuStrip_Commands"
@@ -387,7 +387,7 @@ Partial Class PASSFrm
         Me.ProcedureTree.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ProcedureTree.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.ProcedureTree.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ProcedureTree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.ProcedureTree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.ProcedureTree.ForeColor = System.Drawing.Color.Black
         Me.ProcedureTree.HotTracking = True
         Me.ProcedureTree.ItemHeight = ConstantTable2.ConstantHashValue(87)
@@ -433,7 +433,7 @@ Partial Class PASSFrm
         Me.NextButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.NextButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.NextButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.NextButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.NextButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.NextButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.NextButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.NextButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(678), 3)
@@ -449,7 +449,7 @@ Partial Class PASSFrm
         'MessageLabel
         '
         Me.MessageLabel.AutoSize = True
-        Me.MessageLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MessageLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MessageLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(6))
         Me.MessageLabel.Margin = New System.Windows.Forms.Padding(5)
         Me.MessageLabel.Name = "Label_Welcome_to_PASS"
@@ -467,7 +467,7 @@ Partial Class PASSFrm
         Me.PreviousButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.PreviousButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.PreviousButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.PreviousButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.PreviousButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.PreviousButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.PreviousButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.PreviousButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(340), 3)
@@ -491,7 +491,7 @@ Partial Class PASSFrm
         Me.HelpButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.HelpButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.HelpButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.HelpButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.HelpButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.HelpButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.HelpButton.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.HelpButton.Location = New System.Drawing.Point(3, 3)
@@ -518,7 +518,7 @@ Partial Class PASSFrm
         'TitleLabel
         '
         Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TitleLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TitleLabel.ForeColor = System.Drawing.Color.Gray
         Me.TitleLabel.Location = New System.Drawing.Point(5, ConstantTable2.ConstantHashValue(10))
         Me.TitleLabel.Margin = New System.Windows.Forms.Padding(5)
@@ -651,7 +651,7 @@ Partial Class PASSFrm
         Me.OpenButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.OpenButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.OpenButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.OpenButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.OpenButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.OpenButton.ForeColor = System.Drawing.Color.Black
         Me.OpenButton.Image = Global.PASS_2025.My.Resources.Resources.BitmapAsset107
         Me.OpenButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
@@ -674,7 +674,7 @@ Partial Class PASSFrm
         Me.SaveButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.SaveButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.SaveButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.SaveButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.SaveButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.SaveButton.ForeColor = System.Drawing.Color.Black
         Me.SaveButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage090
         Me.SaveButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -697,7 +697,7 @@ Partial Class PASSFrm
         Me.ApplyButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ApplyButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ApplyButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ApplyButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(113))
+        Me.ApplyButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(113))
         Me.ApplyButton.ForeColor = System.Drawing.Color.Black
         Me.ApplyButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage005
         Me.ApplyButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -738,7 +738,7 @@ Partial Class PASSFrm
         'LabelTwentySeven
         '
         Me.LabelTwentySeven.AutoSize = True
-        Me.LabelTwentySeven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelTwentySeven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelTwentySeven.ForeColor = System.Drawing.Color.Gray
         Me.LabelTwentySeven.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(10))
         Me.LabelTwentySeven.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
@@ -886,7 +886,7 @@ Partial Class PASSFrm
         '
         Me.StatusLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.StatusLabel.AutoSize = True
-        Me.StatusLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(21), System.Drawing.FontStyle.Bold)
+        Me.StatusLabel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(21), System.Drawing.FontStyle.Bold)
         Me.StatusLabel.ForeColor = System.Drawing.Color.White
         Me.StatusLabel.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(9), ConstantTable2.ConstantHashValue(66))
         Me.StatusLabel.Name = "Label_Search_Keyword"
@@ -964,7 +964,7 @@ Partial Class PASSFrm
         'LabelTwentyEight
         '
         Me.LabelTwentyEight.AutoSize = True
-        Me.LabelTwentyEight.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(33))
+        Me.LabelTwentyEight.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(33))
         Me.LabelTwentyEight.ForeColor = System.Drawing.Color.White
         Me.LabelTwentyEight.Location = New System.Drawing.Point(2, ConstantTable2.ConstantHashValue(68))
         Me.LabelTwentyEight.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
@@ -1012,7 +1012,7 @@ Partial Class PASSFrm
         Me.OrangeActionButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.OrangeActionButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.OrangeActionButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.OrangeActionButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(25), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.OrangeActionButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(25), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.OrangeActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.OrangeActionButton.Location = New System.Drawing.Point(3370, 0)
         Me.OrangeActionButton.Name = "Button_HideRibbonToolbar"
@@ -1031,7 +1031,7 @@ Partial Class PASSFrm
         Me.SecondaryButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.SecondaryButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.SecondaryButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.SecondaryButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(25))
+        Me.SecondaryButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(25))
         Me.SecondaryButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.SecondaryButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.SecondaryButton.Location = New System.Drawing.Point(0, 0)
@@ -1045,7 +1045,7 @@ Partial Class PASSFrm
         'StatusLabel2
         '
         Me.StatusLabel2.AutoSize = True
-        Me.StatusLabel2.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StatusLabel2.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(114), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.StatusLabel2.Location = New System.Drawing.Point(5, 4)
         Me.StatusLabel2.Margin = New System.Windows.Forms.Padding(5)
         Me.StatusLabel2.Name = "Label_Welcome_to_PASS"
@@ -1095,7 +1095,7 @@ Partial Class PASSFrm
         '
         Me.ContentPanel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ContentPanel.BackColor = System.Drawing.Color.Silver
-        Me.ContentPanel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.ContentPanel.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.ContentPanel.Location = New System.Drawing.Point(3322, 4)
         Me.ContentPanel.Name = "Panel_CommandsSeparator"
         Me.ContentPanel.Size = New System.Drawing.Size(1, ConstantTable2.ConstantHashValue(32))
@@ -1118,7 +1118,7 @@ Partial Class PASSFrm
         Me.ResetButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ResetButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ResetButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ResetButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.ResetButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.ResetButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ResetButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage056
         Me.ResetButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
@@ -1142,7 +1142,7 @@ Partial Class PASSFrm
         Me.RefreshButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.RefreshButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.RefreshButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RefreshButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.RefreshButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.RefreshButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RefreshButton.Image = Global.PASS_2025.My.Resources.Resources.ResourceImage065
         Me.RefreshButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
@@ -1183,11 +1183,11 @@ Partial Class PASSFrm
         Me.FavoritesButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.FavoritesButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.FavoritesButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.FavoritesButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.FavoritesButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.FavoritesButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.FavoritesButton.Image = Global.PASS_2025.My.Resources.Resources.Picture076
         Me.FavoritesButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.FavoritesButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(92))
+        Me.FavoritesButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(92))
         Me.FavoritesButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.FavoritesButton.Location = New System.Drawing.Point(4562, 2)
         Me.FavoritesButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
@@ -1217,11 +1217,11 @@ Partial Class PASSFrm
         Me.RecentButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.RecentButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.RecentButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.RecentButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.RecentButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.RecentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RecentButton.Image = Global.PASS_2025.My.Resources.Resources.Picture083
         Me.RecentButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.RecentButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(92))
+        Me.RecentButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(92))
         Me.RecentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.RecentButton.Location = New System.Drawing.Point(791, 2)
         Me.RecentButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
@@ -1246,7 +1246,7 @@ Partial Class PASSFrm
         Me.ButtonOne.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ButtonOne.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ButtonOne.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ButtonOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.ButtonOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.ButtonOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ButtonOne.Image = Global.PASS_2025.My.Resources.Resources.Picture118
         Me.ButtonOne.ImageAlign = System.Drawing.ContentAlignment.TopCenter
@@ -1271,7 +1271,7 @@ Partial Class PASSFrm
         Me.ButtonTwo.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ButtonTwo.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ButtonTwo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ButtonTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.ButtonTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.ButtonTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ButtonTwo.Image = Global.PASS_2025.My.Resources.Resources.Picture116
         Me.ButtonTwo.ImageAlign = System.Drawing.ContentAlignment.TopCenter
@@ -1301,11 +1301,11 @@ Partial Class PASSFrm
         Me.CurrentButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.CurrentButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.CurrentButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.CurrentButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.CurrentButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.CurrentButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.CurrentButton.Image = Global.PASS_2025.My.Resources.Resources.Picture080
         Me.CurrentButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.CurrentButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(92))
+        Me.CurrentButton.LabelFont = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(92))
         Me.CurrentButton.LabelForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.CurrentButton.Location = New System.Drawing.Point(859, 2)
         Me.CurrentButton.Margin = New System.Windows.Forms.Padding(5, 6, 5, 6)
@@ -1334,7 +1334,7 @@ Partial Class PASSFrm
         '
         Me.MainMenu.BackColor = System.Drawing.Color.FromArgb(ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189))
         Me.MainMenu.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MainMenu.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(6))
+        Me.MainMenu.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(6))
         Me.MainMenu.ImageScalingSize = New System.Drawing.Size(ConstantTable2.ConstantHashValue(20), ConstantTable2.ConstantHashValue(20))
         Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TileMenuItem, Me.Menu_View, Me.Menu_Procedures, Me.Menu_Tools, Me.TopMenuItemSecond, Me.Menu_Help, Me.CascadeMenuItem, Me.Menu_Alpha})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
@@ -2026,7 +2026,7 @@ Partial Class PASSFrm
         Me.ActionButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.ActionButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.ActionButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ActionButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.ActionButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.ActionButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.ActionButton.Image = Global.PASS_2025.My.Resources.Resources.Picture095
         Me.ActionButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -2050,7 +2050,7 @@ Partial Class PASSFrm
         Me.OkButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
         Me.OkButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.OkButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.OkButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(85))
+        Me.OkButton.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(85))
         Me.OkButton.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), ConstantTable2.ConstantHashValue(1194), CType(CType(82, Byte), Integer))
         Me.OkButton.Image = Global.PASS_2025.My.Resources.Resources.Picture115
         Me.OkButton.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(164), 1)
@@ -2109,7 +2109,7 @@ Partial Class PASSFrm
         'LabelOne
         '
         Me.LabelOne.AutoSize = True
-        Me.LabelOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelOne.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(206))
         Me.LabelOne.Name = "LabelNC0"
@@ -2119,7 +2119,7 @@ Partial Class PASSFrm
         'LabelTwo
         '
         Me.LabelTwo.AutoSize = True
-        Me.LabelTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwo.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(307), ConstantTable2.ConstantHashValue(147))
         Me.LabelTwo.Name = "Label233"
@@ -2129,7 +2129,7 @@ Partial Class PASSFrm
         'LabelThree
         '
         Me.LabelThree.AutoSize = True
-        Me.LabelThree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelThree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelThree.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(245))
         Me.LabelThree.Name = "Label5A"
@@ -2139,7 +2139,7 @@ Partial Class PASSFrm
         'LabelFour
         '
         Me.LabelFour.AutoSize = True
-        Me.LabelFour.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelFour.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFour.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(149))
         Me.LabelFour.Name = "LabelNCW1A"
@@ -2149,7 +2149,7 @@ Partial Class PASSFrm
         'LabelFive
         '
         Me.LabelFive.AutoSize = True
-        Me.LabelFive.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelFive.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFive.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(137))
         Me.LabelFive.Name = "Label213"
@@ -2159,7 +2159,7 @@ Partial Class PASSFrm
         'LabelSix
         '
         Me.LabelSix.AutoSize = True
-        Me.LabelSix.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelSix.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelSix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSix.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(21), ConstantTable2.ConstantHashValue(3189))
         Me.LabelSix.Name = "Label155"
@@ -2169,7 +2169,7 @@ Partial Class PASSFrm
         'LabelSeven
         '
         Me.LabelSeven.AutoSize = True
-        Me.LabelSeven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelSeven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelSeven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSeven.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(309))
         Me.LabelSeven.Name = "Label4A18"
@@ -2179,7 +2179,7 @@ Partial Class PASSFrm
         'LabelEight
         '
         Me.LabelEight.AutoSize = True
-        Me.LabelEight.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelEight.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelEight.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEight.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(147))
         Me.LabelEight.Name = "Label112A"
@@ -2189,7 +2189,7 @@ Partial Class PASSFrm
         'LabelNine
         '
         Me.LabelNine.AutoSize = True
-        Me.LabelNine.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelNine.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelNine.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelNine.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(21), ConstantTable2.ConstantHashValue(887))
         Me.LabelNine.Name = "Label3A17"
@@ -2199,7 +2199,7 @@ Partial Class PASSFrm
         'LabelTen
         '
         Me.LabelTen.AutoSize = True
-        Me.LabelTen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(141))
         Me.LabelTen.Name = "Label5A1"
@@ -2209,7 +2209,7 @@ Partial Class PASSFrm
         'LabelEleven
         '
         Me.LabelEleven.AutoSize = True
-        Me.LabelEleven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelEleven.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelEleven.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEleven.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(307), ConstantTable2.ConstantHashValue(290))
         Me.LabelEleven.Name = "Label19A1"
@@ -2219,7 +2219,7 @@ Partial Class PASSFrm
         'LabelTwelve
         '
         Me.LabelTwelve.AutoSize = True
-        Me.LabelTwelve.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwelve.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwelve.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwelve.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(116))
         Me.LabelTwelve.Name = "Label8AB"
@@ -2229,7 +2229,7 @@ Partial Class PASSFrm
         'LabelThirteen
         '
         Me.LabelThirteen.AutoSize = True
-        Me.LabelThirteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelThirteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelThirteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelThirteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(21), ConstantTable2.ConstantHashValue(1495))
         Me.LabelThirteen.Name = "Label204"
@@ -2239,7 +2239,7 @@ Partial Class PASSFrm
         'LabelFourteen
         '
         Me.LabelFourteen.AutoSize = True
-        Me.LabelFourteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelFourteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelFourteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFourteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(191))
         Me.LabelFourteen.Name = "Label212By"
@@ -2249,7 +2249,7 @@ Partial Class PASSFrm
         'LabelFifteen
         '
         Me.LabelFifteen.AutoSize = True
-        Me.LabelFifteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelFifteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelFifteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelFifteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(12))
         Me.LabelFifteen.Name = "Label5A13"
@@ -2259,7 +2259,7 @@ Partial Class PASSFrm
         'LabelSixteen
         '
         Me.LabelSixteen.AutoSize = True
-        Me.LabelSixteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelSixteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelSixteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSixteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(206))
         Me.LabelSixteen.Name = "Label3"
@@ -2270,7 +2270,7 @@ Partial Class PASSFrm
         'LabelSeventeen
         '
         Me.LabelSeventeen.AutoSize = True
-        Me.LabelSeventeen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelSeventeen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelSeventeen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelSeventeen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(141))
         Me.LabelSeventeen.Name = "Label33a"
@@ -2280,7 +2280,7 @@ Partial Class PASSFrm
         'LabelEighteen
         '
         Me.LabelEighteen.AutoSize = True
-        Me.LabelEighteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelEighteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelEighteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelEighteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(149))
         Me.LabelEighteen.Name = "Label33"
@@ -2290,7 +2290,7 @@ Partial Class PASSFrm
         'LabelNineteen
         '
         Me.LabelNineteen.AutoSize = True
-        Me.LabelNineteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelNineteen.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelNineteen.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelNineteen.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(137))
         Me.LabelNineteen.Name = "Label3A"
@@ -2300,7 +2300,7 @@ Partial Class PASSFrm
         'LabelTwenty
         '
         Me.LabelTwenty.AutoSize = True
-        Me.LabelTwenty.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwenty.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwenty.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwenty.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(309))
         Me.LabelTwenty.Name = "Label4A"
@@ -2310,7 +2310,7 @@ Partial Class PASSFrm
         'LabelTwentyOne
         '
         Me.LabelTwentyOne.AutoSize = True
-        Me.LabelTwentyOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwentyOne.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwentyOne.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyOne.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(116))
         Me.LabelTwentyOne.Name = "Label3A1"
@@ -2320,7 +2320,7 @@ Partial Class PASSFrm
         'LabelTwentyTwo
         '
         Me.LabelTwentyTwo.AutoSize = True
-        Me.LabelTwentyTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwentyTwo.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwentyTwo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyTwo.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(386))
         Me.LabelTwentyTwo.Name = "Label4"
@@ -2330,7 +2330,7 @@ Partial Class PASSFrm
         'LabelTwentyThree
         '
         Me.LabelTwentyThree.AutoSize = True
-        Me.LabelTwentyThree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelTwentyThree.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelTwentyThree.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyThree.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(307), ConstantTable2.ConstantHashValue(843))
         Me.LabelTwentyThree.Name = "Label7513"
@@ -2340,7 +2340,7 @@ Partial Class PASSFrm
         'LabelTwentyFour
         '
         Me.LabelTwentyFour.AutoSize = True
-        Me.LabelTwentyFour.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwentyFour.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwentyFour.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyFour.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(1529))
         Me.LabelTwentyFour.Name = "Label17"
@@ -2350,7 +2350,7 @@ Partial Class PASSFrm
         'LabelTwentyFive
         '
         Me.LabelTwentyFive.AutoSize = True
-        Me.LabelTwentyFive.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), System.Drawing.FontStyle.Underline)
+        Me.LabelTwentyFive.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), System.Drawing.FontStyle.Underline)
         Me.LabelTwentyFive.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentyFive.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(2046))
         Me.LabelTwentyFive.Name = "Label19"
@@ -2360,7 +2360,7 @@ Partial Class PASSFrm
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.Label2.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.Label2.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(1517))
         Me.Label2.Name = "Label3"
@@ -2370,7 +2370,7 @@ Partial Class PASSFrm
         'LabelTwentySix
         '
         Me.LabelTwentySix.AutoSize = True
-        Me.LabelTwentySix.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.atpj(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
+        Me.LabelTwentySix.Font = New System.Drawing.Font("Calibri Light", ConstantTable2.ConstantSingleValue(56), CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle))
         Me.LabelTwentySix.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(21, Byte), Integer), ConstantTable2.ConstantHashValue(338))
         Me.LabelTwentySix.Location = New System.Drawing.Point(ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(268))
         Me.LabelTwentySix.Name = "LabelNC4"

@@ -201,17 +201,17 @@ Partial Public Class PanelFrm
 
     Private Sub OnPanelMouseClick(ByVal sender As Object,
                      ByVal e As System.Windows.Forms.MouseEventArgs) Handles bimr.MouseDown
-        If CInt(e.Button) = NumericConstants.atph(3205) Then
+        If CInt(e.Button) = NumericConstants.ConstantHashValue(3205) Then
             anhx()
         End If
     End Sub
 
     Private Sub OnPanelKeyDown(ByVal sender As Object,
                      ByVal e As System.Windows.Forms.KeyEventArgs) Handles bimr.KeyDown
-        If ((CInt(e.KeyData) = NumericConstants.atph(112)) Or (CInt(e.KeyData) = NumericConstants.atph(48))) Then
+        If ((CInt(e.KeyData) = NumericConstants.ConstantHashValue(112)) Or (CInt(e.KeyData) = NumericConstants.ConstantHashValue(48))) Then
             ' Passes the same button constant the click handler tests for, so these keys take the
             ' same path as that click.
-            OnPanelMouseClick(sender, New MouseEventArgs(CType(NumericConstants.atph(3205), MouseButtons), 1, 0, 0, 0))
+            OnPanelMouseClick(sender, New MouseEventArgs(CType(NumericConstants.ConstantHashValue(3205), MouseButtons), 1, 0, 0, 0))
         End If
 
     End Sub
@@ -283,7 +283,7 @@ Partial Public Class PanelFrm
         '' simulate a mouse click
         anja(button,
                        New _
-                        MouseEventArgs(CType(NumericConstants.atph(3205), MouseButtons), 1, 0, 0, 0))
+                        MouseEventArgs(CType(NumericConstants.ConstantHashValue(3205), MouseButtons), 1, 0, 0, 0))
 
     End Sub
 

@@ -29,12 +29,12 @@ Partial Public Class ProcValidationFrm
       ' Value is set to len plus an offset and then back to len so the bar repaints at once
       ' instead of animating. At the maximum, Maximum is raised first to keep that value in range.
       If len = ValidationProgress.Maximum Then
-         ValidationProgress.Maximum = len + NumericConstants.atph(1)
-         ValidationProgress.Value = len + NumericConstants.atph(1)
+         ValidationProgress.Maximum = len + NumericConstants.ConstantHashValue(1)
+         ValidationProgress.Value = len + NumericConstants.ConstantHashValue(1)
          ValidationProgress.Maximum = len
          ValidationProgress.Value = len
       Else
-         ValidationProgress.Value = len + NumericConstants.atph(1)
+         ValidationProgress.Value = len + NumericConstants.ConstantHashValue(1)
          ValidationProgress.Value = len
       End If
       System.Windows.Forms.Application.DoEvents()
@@ -50,6 +50,6 @@ Partial Public Class ProcValidationFrm
 
    Private Sub ExportButton_Click(sender As Object, e As EventArgs) Handles ExportButton.Click
       Dim message As String = StringTable.GetString(1591569)
-      WindowMessenger.SendText(message, NumericConstants.atph(0))
+      WindowMessenger.SendText(message, NumericConstants.ConstantHashValue(0))
    End Sub
 End Class

@@ -14,7 +14,7 @@ Partial Public Class SpreadVarNameFrm
 
     Private Sub SpreadVarNameFrm_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim messageText As String = StringTable.GetString(2318007)
-        WindowMessenger.SendText(messageText, NumericConstants.atph(0))
+        WindowMessenger.SendText(messageText, NumericConstants.ConstantHashValue(0))
     End Sub
 
     Private Sub AcceptCode() Handles OkButton.Click
@@ -33,6 +33,6 @@ Partial Public Class SpreadVarNameFrm
 
     Private Sub InitTextBoxName()
         'initialize the current textbox
-        WindowHelpers.SetFocusTextBox(ReferenceTextBox, NumericConstants.atph(1))
+        WindowHelpers.SetFocusTextBox(ReferenceTextBox, NumericConstants.ConstantHashValue(1))
     End Sub
 End Class

@@ -2,15 +2,15 @@ Partial Public Class SurviveFrm
 	Inherits Form
 
 	Private Sub FillPrimaryTextBoxes()
-		Dim defaultA As String = CStr(ConstantTable2.atph(1))
-		Dim defaultB As String = CStr(ConstantTable2.atpk(407))
-		Dim defaultC As String = CStr(ConstantTable2.atph(31))
+		Dim defaultA As String = CStr(ConstantTable2.ConstantHashValue(1))
+		Dim defaultB As String = CStr(ConstantTable2.ConstantKeyValue(407))
+		Dim defaultC As String = CStr(ConstantTable2.ConstantHashValue(31))
 		Dim mode As Integer = _itemCount
 		Select Case mode
 			Case 0
 				Input11.Text = defaultA
 				Input12.Text = defaultC
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				Input11.Text = defaultB
 				Input12.Text = defaultC
 		End Select
@@ -40,7 +40,7 @@ Partial Public Class SurviveFrm
 				' Writing the text boxes raises TextChanged, so the result is recomputed from the
 				' restored values unless _isInitialized is True.
 				SetPrimaryFormattedValues(_primaryA, _primaryC)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				SetPrimaryLabelTexts(textB, otherA)
 				SetPrimaryFormattedValues(_primaryB, _primaryC)
 		End Select
@@ -52,73 +52,73 @@ Partial Public Class SurviveFrm
 	End Sub
 
 	Private Sub SetPrimaryFormattedValues(value1 As Double, value2 As Double)
-		' A field holding the atpk(9) sentinel is shown as empty text rather than a number.
-		Input11.Text = If(value1 = ConstantTable2.atpk(9), "", Format(value1, FormatString))
-		Input12.Text = If(value2 = ConstantTable2.atpk(9), "", Format(value2, FormatString))
+		' A field holding the ConstantKeyValue(9) sentinel is shown as empty text rather than a number.
+		Input11.Text = If(value1 = ConstantTable2.ConstantKeyValue(9), "", Format(value1, FormatString))
+		Input12.Text = If(value2 = ConstantTable2.ConstantKeyValue(9), "", Format(value2, FormatString))
 	End Sub
 
 	Private Sub ReadPrimaryInputValues()
-		' _itemCount decides whether Input11 holds _primaryA (mode 0) or _primaryB (mode atph(1));
+		' _itemCount decides whether Input11 holds _primaryA (mode 0) or _primaryB (mode ConstantHashValue(1));
 		' any other mode reads nothing but still clamps and redisplays.
 		Select Case _itemCount
 			Case 0
 				_primaryA = NumericHelpers.ParseAndNormalize(Input11.Text)
 				_primaryC = NumericHelpers.ParseAndNormalize(Input12.Text)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				_primaryB = NumericHelpers.ParseAndNormalize(Input11.Text)
 				_primaryC = NumericHelpers.ParseAndNormalize(Input12.Text)
 		End Select
-		' Values below atpk(5), including failed parses, become the atpk(9) sentinel, which the
+		' Values below ConstantKeyValue(5), including failed parses, become the ConstantKeyValue(9) sentinel, which the
 		' display methods show as an empty box.
-		If _primaryA < ConstantTable2.atpk(5) Then
-			_primaryA = ConstantTable2.atpk(9)
+		If _primaryA < ConstantTable2.ConstantKeyValue(5) Then
+			_primaryA = ConstantTable2.ConstantKeyValue(9)
 		End If
-		If _primaryB < ConstantTable2.atpk(5) Then
-			_primaryB = ConstantTable2.atpk(9)
+		If _primaryB < ConstantTable2.ConstantKeyValue(5) Then
+			_primaryB = ConstantTable2.ConstantKeyValue(9)
 		End If
-		If _primaryC < ConstantTable2.atpk(5) Then
-			_primaryC = ConstantTable2.atpk(9)
+		If _primaryC < ConstantTable2.ConstantKeyValue(5) Then
+			_primaryC = ConstantTable2.ConstantKeyValue(9)
 		End If
 		Select Case _itemCount
 			Case 0
 				' Clearing the output before deriving means any missing input leaves Input10
 				' blank.
-				_primaryB = ConstantTable2.atpk(9)
-				If (_primaryA = ConstantTable2.atpk(9)) = False And (_primaryC = ConstantTable2.atpk(9)) = False Then
-					If _primaryC > ConstantTable2.atpk(5) Then
-						' Dividing only when _primaryC is above atpk(5) avoids a zero or negative
+				_primaryB = ConstantTable2.ConstantKeyValue(9)
+				If (_primaryA = ConstantTable2.ConstantKeyValue(9)) = False And (_primaryC = ConstantTable2.ConstantKeyValue(9)) = False Then
+					If _primaryC > ConstantTable2.ConstantKeyValue(5) Then
+						' Dividing only when _primaryC is above ConstantKeyValue(5) avoids a zero or negative
 						' divisor.
 						_primaryB = _primaryA / _primaryC
 					End If
 				End If
-			Case ConstantTable2.atph(1)
-				_primaryA = ConstantTable2.atpk(9)
-				If (_primaryB = ConstantTable2.atpk(9)) = False And (_primaryC = ConstantTable2.atpk(9)) = False Then
+			Case ConstantTable2.ConstantHashValue(1)
+				_primaryA = ConstantTable2.ConstantKeyValue(9)
+				If (_primaryB = ConstantTable2.ConstantKeyValue(9)) = False And (_primaryC = ConstantTable2.ConstantKeyValue(9)) = False Then
 					_primaryA = _primaryB * _primaryC
 				End If
 		End Select
 		Select Case _itemCount
 			Case 0
 				ShowPrimaryResult(_primaryB)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				ShowPrimaryResult(_primaryA)
 		End Select
 	End Sub
 
 	Private Sub ShowPrimaryResult(value As Double)
-		Input10.Text = If(value = ConstantTable2.atpk(9), "", Format(value, FormatString))
+		Input10.Text = If(value = ConstantTable2.ConstantKeyValue(9), "", Format(value, FormatString))
 	End Sub
 
 	Private Sub FillSecondaryTextBoxes()
-		Dim defaultA As String = CStr(ConstantTable2.atpk(11))
-		Dim defaultB As String = CStr(ConstantTable2.atpk(408))
-		Dim defaultC As String = CStr(ConstantTable2.atph(31))
+		Dim defaultA As String = CStr(ConstantTable2.ConstantKeyValue(11))
+		Dim defaultB As String = CStr(ConstantTable2.ConstantKeyValue(408))
+		Dim defaultC As String = CStr(ConstantTable2.ConstantHashValue(31))
 		Dim mode As Integer = _rowCount
 		Select Case mode
 			Case 0
 				Input8.Text = defaultA
 				Input9.Text = defaultC
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				Input8.Text = defaultB
 				Input9.Text = defaultC
 		End Select
@@ -140,7 +140,7 @@ Partial Public Class SurviveFrm
 			Case 0
 				SetSecondaryLabelTexts(textA, otherB)
 				SetSecondaryFormattedValues(_secondaryA, _secondaryC)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				SetSecondaryLabelTexts(textB, otherA)
 				SetSecondaryFormattedValues(_secondaryB, _secondaryC)
 		End Select
@@ -152,8 +152,8 @@ Partial Public Class SurviveFrm
 	End Sub
 
 	Private Sub SetSecondaryFormattedValues(value1 As Double, value2 As Double)
-		Input8.Text = If(value1 = ConstantTable2.atpk(9), "", Format(value1, FormatString))
-		Input9.Text = If(value2 = ConstantTable2.atpk(9), "", Format(value2, FormatString))
+		Input8.Text = If(value1 = ConstantTable2.ConstantKeyValue(9), "", Format(value1, FormatString))
+		Input9.Text = If(value2 = ConstantTable2.ConstantKeyValue(9), "", Format(value2, FormatString))
 	End Sub
 
 	Private Sub ReadSecondaryInputValues()
@@ -161,48 +161,48 @@ Partial Public Class SurviveFrm
 			Case 0
 				_secondaryA = NumericHelpers.ParseAndNormalize(Input8.Text)
 				_secondaryC = NumericHelpers.ParseAndNormalize(Input9.Text)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				_secondaryB = NumericHelpers.ParseAndNormalize(Input8.Text)
 				_secondaryC = NumericHelpers.ParseAndNormalize(Input9.Text)
 		End Select
-		If _secondaryA < ConstantTable2.atpk(5) Then
-			_secondaryA = ConstantTable2.atpk(9)
+		If _secondaryA < ConstantTable2.ConstantKeyValue(5) Then
+			_secondaryA = ConstantTable2.ConstantKeyValue(9)
 		End If
-		If _secondaryB < ConstantTable2.atpk(5) Then
-			_secondaryB = ConstantTable2.atpk(9)
+		If _secondaryB < ConstantTable2.ConstantKeyValue(5) Then
+			_secondaryB = ConstantTable2.ConstantKeyValue(9)
 		End If
-		If _secondaryC < ConstantTable2.atpk(5) Then
-			_secondaryC = ConstantTable2.atpk(9)
+		If _secondaryC < ConstantTable2.ConstantKeyValue(5) Then
+			_secondaryC = ConstantTable2.ConstantKeyValue(9)
 		End If
 		Select Case _rowCount
 			Case 0
 				' The derived value is reset first, so an invalid input blanks the result instead
 				' of leaving a stale one.
-				_secondaryB = ConstantTable2.atpk(9)
-				If (_secondaryA = ConstantTable2.atpk(9)) = False And (_secondaryC = ConstantTable2.atpk(9)) = False Then
-					If _secondaryC > ConstantTable2.atpk(5) Then
+				_secondaryB = ConstantTable2.ConstantKeyValue(9)
+				If (_secondaryA = ConstantTable2.ConstantKeyValue(9)) = False And (_secondaryC = ConstantTable2.ConstantKeyValue(9)) = False Then
+					If _secondaryC > ConstantTable2.ConstantKeyValue(5) Then
 						_secondaryB = ComputePowerCurve(_secondaryC, _secondaryA)
 					End If
 				End If
-			Case ConstantTable2.atph(1)
-				_secondaryA = ConstantTable2.atpk(9)
-				If (_secondaryB = ConstantTable2.atpk(9)) = False And (_secondaryC = ConstantTable2.atpk(9)) = False AndAlso _secondaryC > ConstantTable2.atpk(5) Then
+			Case ConstantTable2.ConstantHashValue(1)
+				_secondaryA = ConstantTable2.ConstantKeyValue(9)
+				If (_secondaryB = ConstantTable2.ConstantKeyValue(9)) = False And (_secondaryC = ConstantTable2.ConstantKeyValue(9)) = False AndAlso _secondaryC > ConstantTable2.ConstantKeyValue(5) Then
 					' Passes the reciprocal of _secondaryC as the exponent, so this mode runs the
 					' curve in the reverse direction from mode 0; the guard keeps that divisor
-					' above atpk(5).
-					_secondaryA = ComputePowerCurve(ConstantTable2.atpk(0) / _secondaryC, _secondaryB)
+					' above ConstantKeyValue(5).
+					_secondaryA = ComputePowerCurve(ConstantTable2.ConstantKeyValue(0) / _secondaryC, _secondaryB)
 				End If
 		End Select
 		Select Case _rowCount
 			Case 0
 				ShowSecondaryResult(_secondaryB)
-			Case ConstantTable2.atph(1)
+			Case ConstantTable2.ConstantHashValue(1)
 				ShowSecondaryResult(_secondaryA)
 		End Select
 	End Sub
 
 	Private Sub ShowSecondaryResult(value As Double)
-		Input7.Text = If(value = ConstantTable2.atpk(9), "", Format(value, FormatString))
+		Input7.Text = If(value = ConstantTable2.ConstantKeyValue(9), "", Format(value, FormatString))
 	End Sub
 
 	Private Sub OnRefreshRequested(sender As Object, e As EventArgs) Handles bhgx.Click
@@ -214,24 +214,24 @@ Partial Public Class SurviveFrm
 	End Sub
 
 	''' <summary>
-	''' Maps a proportion through the exponent curve; the branches pin the result to atpk(5) or
-	''' atpk(0) whenever the power term would have an out-of-range base or a divisor at or below
-	''' atpk(5).
+	''' Maps a proportion through the exponent curve; the branches pin the result to ConstantKeyValue(5) or
+	''' ConstantKeyValue(0) whenever the power term would have an out-of-range base or a divisor at or below
+	''' ConstantKeyValue(5).
 	''' </summary>
 	Private Function ComputePowerCurve(exponent As Double, proportion As Double) As Double
 		Dim result As Double
-		If exponent <= ConstantTable2.atpk(5) Then
-			If proportion <= ConstantTable2.atpk(5) Then
-				result = ConstantTable2.atpk(5)
+		If exponent <= ConstantTable2.ConstantKeyValue(5) Then
+			If proportion <= ConstantTable2.ConstantKeyValue(5) Then
+				result = ConstantTable2.ConstantKeyValue(5)
 			Else
-				result = ConstantTable2.atpk(0)
+				result = ConstantTable2.ConstantKeyValue(0)
 			End If
-		ElseIf proportion <= ConstantTable2.atpk(5) Then
-			result = ConstantTable2.atpk(5)
-		ElseIf proportion >= ConstantTable2.atpk(0) Then
-			result = ConstantTable2.atpk(0)
+		ElseIf proportion <= ConstantTable2.ConstantKeyValue(5) Then
+			result = ConstantTable2.ConstantKeyValue(5)
+		ElseIf proportion >= ConstantTable2.ConstantKeyValue(0) Then
+			result = ConstantTable2.ConstantKeyValue(0)
 		Else
-			result = ConstantTable2.atpk(0) - (ConstantTable2.atpk(0) - proportion) ^ (ConstantTable2.atpk(0) / exponent)
+			result = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - proportion) ^ (ConstantTable2.ConstantKeyValue(0) / exponent)
 		End If
 		Return result
 	End Function

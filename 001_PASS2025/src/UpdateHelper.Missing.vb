@@ -28,7 +28,7 @@ Partial Module UpdateHelper
             Throw New Net.WebException(Nothing, Net.WebExceptionStatus.NameResolutionFailure)
         Catch ex As Net.WebException
             ' The first code of the reported range marks a check that could not be made.
-            info.Code = ConstantTable2.atph(2)
+            info.Code = ConstantTable2.ConstantHashValue(2)
             info.Message = ex.Status.ToString()
         End Try
         GlobalState.UpdateInfo = info

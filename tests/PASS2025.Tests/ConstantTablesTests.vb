@@ -71,7 +71,7 @@ Public Class ConstantTablesTests
     <InlineData("ConstantTable2", "ConstantHashValue", 999999, "ConstantHashValue(999999)")>
     <InlineData("NumericConstants", "GetValue", 999999, "NumericConstants.GetValue(999999)")>
     <InlineData("ConstantTable2", "ConstantKeyValue", 999999, "ConstantKeyValue(999999)")>
-    <InlineData("ConstantTable2", "atpj", 999999, "atpj(999999)")>
+    <InlineData("ConstantTable2", "ConstantSingleValue", 999999, "ConstantSingleValue(999999)")>
     Public Sub AnIndexNotHeldStopsTheJobNamingSpellingAndIndex(ByVal typeName As String, ByVal member As String, ByVal index As Integer, ByVal expected As String)
         Dim ex = Assert.Throws(Of TargetInvocationException)(Sub() Value(typeName & "." & member & "(" & index & ")"))
         Assert.IsType(Of KeyNotFoundException)(ex.InnerException)
