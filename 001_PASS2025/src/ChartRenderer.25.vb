@@ -1,2 +1,0 @@
-Partial Module ChartRenderer
-End Module

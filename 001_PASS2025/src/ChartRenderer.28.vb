@@ -1,3 +1,0 @@
-Partial Module ChartRenderer
-
-End Module

@@ -1,4 +1,0 @@
-Partial Module ChartRenderer
-
-
-End Module

@@ -1,5 +1,0 @@
-Option Strict Off
-Option Explicit On
-
-Partial Module ChartRenderer
-End Module

@@ -1,4 +1,0 @@
-Partial Public Class GSPlotFrm
-    Inherits System.Windows.Forms.Form
-
-End Class
