@@ -86,31 +86,31 @@ Module ConstantTable2
     Friend Function IntegerEntry(ByVal caller As String, ByVal index As Integer) As Integer
         Select Case index
             Case 0 : Return 0 ' machine: ButtonSetLoader.12.vb:263 ChartSerializer.4.vb:684 (+25)
-            Case 1 : Return 1 ' machine: ApproximationMath.6.vb:62 BoundCalculator2.vb:177 (+16)
+            Case 1 : Return 1 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 BoundCalculator2.vb:177 (+16)
             Case 2 : Return 2 ' machine: Block15.vb:403 ButtonSetLoader.vb:83 (+23)
             Case 3 : Return 11 ' machine: ButtonSetLoader.vb:407 ChartSerializer.4.vb:555 (+10)
             Case 4 : Return 10 ' machine: CrMatchPairSolver.vb:73 DetailSolver.vb:54 (+7)
             Case 5 : Return 53 ' machine: PowerCalculator23.vb:8
-            Case 6 : Return 7 ' machine: ApproximationMath.6.vb:392 CellMetricCalculator.vb:335 (+17)
-            Case 7 : Return 4 ' machine: AlternateShapeCalculator.vb:59 ApproximationMath.6.vb:254 (+21)
-            Case 8 : Return 6 ' machine: ApproximationMath.6.vb:392 ApproximationMath.6.vb:988 (+15)
+            Case 6 : Return 7 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 CellMetricCalculator.vb:335 (+17)
+            Case 7 : Return 4 ' machine: AlternateShapeCalculator.vb:59 ApproximationMath.ExponentialLifeTest.vb:254 (+21)
+            Case 8 : Return 6 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 ApproximationMath.ExponentialLifeTest.vb:988 (+15)
             Case 9 : Return 31 ' machine: CrEventRateSolver.vb:92 ExtraPowerCalc.vb:43 (+11)
             Case 10 : Return 33 ' array fill: ColorChooserFrm.3.vb:72 ColorChooserFrm.3.vb:202 (+1)
             Case 11 : Return 161 ' machine: CellMetricCalculator.vb:93 PanelSolver3.vb:689 (+7)
             Case 12 : Return 3 ' machine: ButtonSetLoader.5.vb:497 ButtonSetLoader.vb:83 (+16)
             Case 13 : Return 317 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 3, placed after the fixed colours
             Case 14 : Return 117 ' machine: CrMatchPairSolver.vb:151
-            Case 15 : Return 5 ' machine: ApproximationMath.6.vb:600 Block15.vb:768 (+16)
+            Case 15 : Return 5 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 Block15.vb:768 (+16)
             Case 16 : Return 112 ' machine: SampleSizeMath.vb:311
             Case 17 : Return 118 ' machine: CrMatchPairSolver.vb:73 PassSolver.vb:41
-            Case 18 : Return 14 ' machine: ApproximationMath.6.vb:62 Block15.vb:810 (+10)
+            Case 18 : Return 14 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 Block15.vb:810 (+10)
             Case 19 : Return 35 ' array fill: ColorChooserFrm.3.vb:74 ColorChooserFrm.3.vb:204 (+1)
             Case 20 : Return 36 ' array fill: ColorChooserFrm.3.vb:75 ColorChooserFrm.3.vb:205 (+1)
             Case 21 : Return 39 ' array fill: ColorChooserFrm.3.vb:78 ColorChooserFrm.3.vb:208
             Case 22 : Return 37 ' array fill: ColorChooserFrm.3.vb:76 ColorChooserFrm.3.vb:206 (+1)
             Case 23 : Return 38 ' machine: SampleSizeCalculator9.vb:173
             Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.4.vb:555 (+6)
-            Case 25 : Return 9 ' machine: ApproximationMath.6.vb:1088 Block15.vb:837 (+13)
+            Case 25 : Return 9 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:837 (+13)
             Case 26 : Return 16 ' machine: ChartSerializer.10.vb:126 CoxRegSolveFor.vb:300 (+3)
             Case 27 : Return 47 ' array fill: ColorChooserFrm.3.vb:90 ColorChooserFrm.3.vb:218
             Case 28 : Return 144 ' machine: CoxRegIRR.vb:305 CoxRegSolveFor.vb:361 (+3)
@@ -134,11 +134,11 @@ Module ConstantTable2
             Case 46 : Return 98 ' AssetBuilder: ramp start; ramps sit at 14,42,70,98,126,154 (14-slot gaps between cube blocks); F13 = v To 111; colour (98,190,0) F2 chartreuse
             Case 47 : Return 96 ' AssetBuilder shade-13 list: F12 = 84+12
             Case 48 : Return 13 ' machine: AlternateShapeCalculator.vb:59 CurveSolver.vb:322 (+6)
-            Case 49 : Return 171 ' machine: ApproximationMath.8.vb:274 BlandAltmanHelpers.vb:231 (+28)
+            Case 49 : Return 171 ' machine: ApproximationMath.OwensTAndTransforms.vb:274 BlandAltmanHelpers.vb:231 (+28)
             Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.10.vb:126 (+22)
             Case 51 : Return 158 ' AssetBuilder shade-5 list: F17 = 154+4
             Case 52 : Return 173 ' machine: Block15.vb:900 C4AltCalculator.vb:88 (+29)
-            Case 53 : Return 174 ' machine: ApproximationMath.6.vb:600 ArmParameterReader.vb:97 (+22)
+            Case 53 : Return 174 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 ArmParameterReader.vb:97 (+22)
             Case 54 : Return 156 ' AssetBuilder shade-3 list: F17 = 154+2
             Case 55 : Return 157 ' AssetBuilder shade-4 list: F17 = 154+3
             Case 56 : Return 152 ' machine: PowerCalculations8.vb:209 PowerCalculatorAlt.vb:272 (+2)
@@ -146,13 +146,13 @@ Module ConstantTable2
             Case 58 : Return 153 ' machine: PowerCalculations8.vb:347 PowerSearchOne2.vb:92 (+3)
             Case 59 : Return 154 ' machine: DetailSolver.vb:54 PowerAnalysisHelpers.vb:483 (+2)
             Case 60 : Return 159 ' AssetBuilder shade-6 list: F17 = 154+5
-            Case 61 : Return 177 ' machine: ApproximationMath.6.vb:348 ApproximationMath.6.vb:1019 (+21)
+            Case 61 : Return 177 ' machine: ApproximationMath.ExponentialLifeTest.vb:348 ApproximationMath.ExponentialLifeTest.vb:1019 (+21)
             Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.4.vb:555 (+9)
             Case 63 : Return 948 ' decided: FormLayoutModule.vb:25 Select Case base, Case 0,5..9 (a module of the screen list): 948 and 953..957 lie above every procedure id (dispatch key 0..938 + CH(15)), so it answers 'not mine' for every real id; SigmaFrm.Designer.vb:339,349 MainSplitter.SplitterDistance and TopBorderPanel width in the CHV(133)=1194 splitter (notes pane about 240 px); ChartRenderer.7.vb:261 NumberFormatFrm width, ChartRenderer.8.vb:217 ShapeFrm height
             Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
             Case 65 : Return 20 ' machine: ExactTrendTest.vb:268 ExactTrendTest.vb:475 (+7)
             Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.10.vb:126 (+7)
-            Case 67 : Return 15 ' machine: ApproximationMath.6.vb:1088 Block15.vb:370 (+12)
+            Case 67 : Return 15 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:370 (+12)
             Case 68 : Return 17 ' machine: ButtonSetLoader.12.vb:317 CoxRegSolveFor.vb:300 (+4)
             Case 69 : Return 718 ' decided: MenuBuilder2.vb:520,577 count = upper bound of entries in Case 0 and Case 1, so it must reach every slot there (held max CHV(562)=699, CHV(448)=586, h_cca's CHV(735)=717; CHV(657)=8240 and CHV(332)=8600 excepted, held contradictions) and its own slot (:423,:676); ColorChooserFrm.Designer.vb:2172 PreviewBorderPanel y, below the OuterPanel that ends at 683; MetaDisplay3DFrm.Designer.vb:441,482,901,945,989 width of the borderless Zoom/Timer/Azimuth/Scale/SceneScale panels (their contents end at 330); ColorSwatch51.TabIndex (:1475)
             Case 70 : Return 664 ' decided: ColorChooserFrm.Designer.vb:1592 ColorSwatch64.TabIndex, its only use; any value >= 0; distinct
@@ -188,7 +188,7 @@ Module ConstantTable2
             Case 104 : Return 114 ' machine: ButtonSetLoader.5.vb:42 CrMatchPairSolver.vb:301 (+3)
             Case 105 : Return 143 ' machine: AucPowerCalc.vb:85 CoxPowerCalc.vb:47 (+4)
             Case 106 : Return 299 ' decided: AssetBuilder fixed colour, shade-8 quad {106,136,307,295} (F3) = slots 299..302, and Case CHV(106) To CHV(295) (AssetBuilder.vb:406) makes it the lowest of the quad; was 300, above FormLayoutBuilder3.vb:434,796 lastIndex = CHV(136) (slot :655,:921); reordered with CHV(136), CHV(307), CHV(295)
-            Case 107 : Return 30 ' machine: ApproximationMath.6.vb:600 ApproximationMath.6.vb:665 (+7)
+            Case 107 : Return 30 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 ApproximationMath.ExponentialLifeTest.vb:665 (+7)
             Case 108 : Return 45 ' array fill: ColorChooserFrm.3.vb:88 ColorChooserFrm.3.vb:216
             Case 109 : Return 46 ' machine: PowerCalculations8.vb:492
             Case 110 : Return 41 ' array fill: ColorChooserFrm.3.vb:84 ColorChooserFrm.3.vb:212
@@ -253,7 +253,7 @@ Module ConstantTable2
             Case 185 : Return 10010 ' decided: MenuBuilder.vb:663,1081 BuildRangeButton value1; elsewhere BuildRangeButton value1 x70 (70 uses: ButtonSetLoader.2.vb:23 DialogLayoutModule.vb:748 LayoutBuilder3.vb:760 OptionsPageBuilder.vb:311 +3 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 187 : Return 409 ' decided: FormBuilder.vb:152 BuildFullButtonHeight value1, stored in the item's DataArray (+8); distinct
             Case 190 : Return 137 ' machine: CoxRegSolveFor.vb:300 Spread.BuildLogRankCase.vb:295
-            Case 191 : Return 180 ' machine: ApproximationMath.6.vb:392 BoundCalculator2.vb:28 (+19)
+            Case 191 : Return 180 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 BoundCalculator2.vb:28 (+19)
             Case 192 : Return 410 ' decided: FormBuilder.vb:803 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
             Case 194 : Return 241 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:316); must lie within 0..colcount = CHV(253) and be distinct
             Case 198 : Return 74 ' array fill: ColorChooserFrm.3.vb:133 ColorChooserFrm.3.vb:253
@@ -271,7 +271,7 @@ Module ConstantTable2
             Case 214 : Return 68 ' array fill: ColorChooserFrm.3.vb:123 ColorChooserFrm.3.vb:245
             Case 215 : Return 142 ' machine: CoxRegIRR.vb:211 DetailSolver.vb:133 (+3)
             Case 216 : Return 10011 ' decided: MenuBuilder.vb:146,282,393,490,586 (+2) BuildSpacedButtonSimple value1; elsewhere BuildSpacedButtonSimple value1 x99 (99 uses: BuildSheet.vb:129 CatalogBuilder.vb:508 ControlLayoutBuilder3.vb:381 FormDefinitions.vb:163 +17 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
-            Case 218 : Return 170 ' machine: ApproximationMath.6.vb:27 ApproximationMath.6.vb:363 (+17)
+            Case 218 : Return 170 ' machine: ApproximationMath.ExponentialLifeTest.vb:27 ApproximationMath.ExponentialLifeTest.vb:363 (+17)
             Case 219 : Return 414 ' decided: FormBuilder.vb:161 MakeFooter value3, stored in the item's DataArray (+31); distinct
             Case 220 : Return 93 ' AssetBuilder shade-10 list: F12 = 84+9
             Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
@@ -490,10 +490,10 @@ Module ConstantTable2
             Case 630 : Return 378 ' decided: BuildGroupMarker size DialogLayoutModule.vb:322,336,349,601,611,624 (a separator with a size moves the cursor down by it, PanelState.AddItem; that module's base CHV(582)=8760 answers no id) and anup value1 LayoutBuilder7.vb:421,446,614 (stored only); the marker sequence there is CHV(628)=-2, -1/CHV(629)=363, CHV(630), CHV(632)=368, CHV(635): a small gap like CHV(632) is wanted but 0..331 are all held, so a free value of residue 2 mod 8 next to CHV(632) (362 went to CHV(562))
             Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
             Case 632 : Return 368 ' decided: spacer height: MenuBuilder.vb:760,1232 and MenuScreens.vb:132..1208 BuildSpacer, DialogLayoutModule.vb:325,351,604,626 BuildGroupMarker (a separator with a size moves the cursor down by it, PanelState.AddItem); LayoutBuilder7.vb:423,448,616,641 anup value1 (stored); a small gap like its siblings CHV(4)=10, CHV(15)=5 is wanted but 0..331 are all held, so the smallest free value of residue 0 mod 8; the rows after it stay on the scrolling page
-            Case 633 : Return 183 ' machine: ApproximationMath.6.vb:62 ApproximationMath.6.vb:869 (+24)
+            Case 633 : Return 183 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 ApproximationMath.ExponentialLifeTest.vb:869 (+24)
             Case 634 : Return 113 ' machine: ExtraPowerCalc.vb:180
             Case 635 : Return 386 ' decided: BuildGroupMarker size DialogLayoutModule.vb:341,616 (moves the cursor down by it; module base CHV(582)=8760 answers no id) and anup value1 LayoutBuilder7.vb:430,439,623,630 (stored only), in the marker sequence CHV(628)=-2, CHV(629)=363, CHV(630)=378, CHV(632)=368, CHV(635); ChartSerializer.10.vb:98 MainBuffer symbol code (InitializeBuffers has no caller; any code but 2/3/4 draws a circle); next free residue-2 value after CHV(630)
-            Case 636 : Return 176 ' machine: ApproximationMath.6.vb:818 ArmParameterReader.vb:235 (+21)
+            Case 636 : Return 176 ' machine: ApproximationMath.ExponentialLifeTest.vb:818 ArmParameterReader.vb:235 (+21)
             Case 637 : Return 184 ' machine: ButtonSetLoader.12.vb:263 CommandBuilder.vb:99 (+12)
             Case 641 : Return 425 ' decided: FormBuilder.vb:257 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 644 : Return 84 ' array fill: ColorChooserFrm.3.vb:147 ColorChooserFrm.3.vb:265
@@ -515,8 +515,8 @@ Module ConstantTable2
             Case 672 : Return 434 ' decided: FormBuilder.vb:275 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 674 : Return 102 ' AssetBuilder shade-5 list: F13 = 98+4; colour (0,255,102) F3 spring green
             Case 675 : Return 743 ' decided: OptionsFrm.2.designer.vb:255 OptionsTabs width (Dock Fill in BottomPanel CHV(2020)=761 with padding CHV(4)=10; docking makes it 744); DialogLayoutModule.vb:752,968,1124,1280 BuildToolButtonSimple(Reset) value1, stored; distinct
-            Case 678 : Return 181 ' machine: ApproximationMath.6.vb:194 ApproximationMath.6.vb:1088 (+8)
-            Case 681 : Return 182 ' machine: ApproximationMath.6.vb:988 ButtonSetLoader.5.vb:497 (+13)
+            Case 678 : Return 181 ' machine: ApproximationMath.ExponentialLifeTest.vb:194 ApproximationMath.ExponentialLifeTest.vb:1088 (+8)
+            Case 681 : Return 182 ' machine: ApproximationMath.ExponentialLifeTest.vb:988 ButtonSetLoader.5.vb:497 (+13)
             Case 687 : Return 208 ' AssetBuilder F23 shade 12 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 691 : Return 342 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:276); must lie within 0..colcount = CHV(253) and be distinct
             Case 693 : Return 10021 ' decided: MenuBuilder.vb:1326 BuildButtonBasic value1; elsewhere BuildButtonBasic value1 x20 (20 uses: DialogLayoutModule.vb:886 FormLayoutBuilder5.vb:1030 MenuScreens.vb:251 OptionsPageBuilder.vb:670 +2 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
@@ -571,7 +571,7 @@ Module ConstantTable2
             Case 813 : Return 352 ' decided: LayoutBuilder4.vb:472 LayoutColumns column left (siblings CHV(1290)=280, CHV(136)=299, CHV(454)=450); OptionsFrm.2.designer.vb:1040 ShowTooltipsCheck width (AutoSize); ColorChooserFrm.Designer.vb:2092 ChannelSpin2.TabIndex
             Case 814 : Return 570 ' decided: BorderBoxFrm.Designer.vb:229.. section panel/heading width (MarkerPanel, StylePanel ...) at x=10 inside CHV(140); AxisExtendFrm.Designer.vb:256 label row y, inside CHV(989)
             Case 815 : Return 8720 ' decided: ToolbarBuilder.2.vb:966 Case label range base, +0..1; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
-            Case 816 : Return 107 ' machine: ApproximationMath.8.vb:256
+            Case 816 : Return 107 ' machine: ApproximationMath.OwensTAndTransforms.vb:256
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
             Case 818 : Return 8880 ' decided: OptionsPageBuilder.vb:9 Case label base, +0..12; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 819 : Return 14000 ' decided: ControlLayoutBuilder3.vb:303,428,535,655,775,889,1006 OptionsPageBuilder.vb:16 FormatCellRange value2; FormLayouts.vb:1125 BuildRangeButton value2; only stored, distinct (band value)
@@ -786,7 +786,7 @@ Module ConstantTable2
             Case 1386 : Return 11056 ' decided: stored-only DataArray number: BuildButtonSimple value2 CatalogBuilder.vb:841; distinct
             Case 1388 : Return 11057 ' decided: stored-only DataArray number: BuildSpacedButtonSimple value1 CatalogBuilder.vb:842; value1 is DataArray(0), the starting value of a Check row (button type CHV(0)=0, PanelLayoutHelper.Settings.vb:239): any nonzero value starts it ticked (PanelFrm.Names.vb:112), 0 and 1 are held; distinct
             Case 1390 : Return 11058 ' decided: stored-only DataArray number: BuildTypedButtonSimple value3 CatalogBuilder.vb:848; BuildTypedButtonSimple value2 LayoutModule.vb:222; distinct
-            Case 1392 : Return 5000 ' decided: ToolTip.AutoPopDelay in ms (FillColorFrm.2.vb:595, FillColorFrm2.vb:665; set after AutomaticDelay CHV(158)=200, whose own 10x would be 2000), the usual 5 s; itmax of SearchNoncentralityLimit (ApproximationMath.3.vb:418), the shared budget of bracketing and bisection: a replica converges to 1E-12 in at most ~1750 steps for a 0.05..20000, p 1E-10..1-1E-10, and the loop always stops at itmax; BuildButtonSimple/BuildTypedButtonSimple value2 (CatalogBuilder.vb:849, LayoutModule.vb:228), stored in the item's DataArray; distinct
+            Case 1392 : Return 5000 ' decided: ToolTip.AutoPopDelay in ms (FillColorFrm.2.vb:595, FillColorFrm2.vb:665; set after AutomaticDelay CHV(158)=200, whose own 10x would be 2000), the usual 5 s; itmax of SearchNoncentralityLimit (ApproximationMath.NoncentralFAndGamma.vb:418), the shared budget of bracketing and bisection: a replica converges to 1E-12 in at most ~1750 steps for a 0.05..20000, p 1E-10..1-1E-10, and the loop always stops at itmax; BuildButtonSimple/BuildTypedButtonSimple value2 (CatalogBuilder.vb:849, LayoutModule.vb:228), stored in the item's DataArray; distinct
             Case 1394 : Return 11059 ' decided: stored-only DataArray number: BuildSpacedButtonSimple value1 CatalogBuilder.vb:850; BuildTypedButtonSimple value2 LayoutModule.vb:232; value1 is DataArray(0), the starting value of a Check row (button type CHV(0)=0, PanelLayoutHelper.Settings.vb:239): any nonzero value starts it ticked (PanelFrm.Names.vb:112), 0 and 1 are held; distinct
             Case 1396 : Return 11060 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:470; UnitLabels.vb:70,335; distinct
             Case 1401 : Return 10056 ' decided: MenuBuilder.vb:324,427,522,617,718 BuildButtonBasic value1; elsewhere BuildButtonBasic value1 x11 (11 uses: ButtonSetLoader.3.vb:39 CatalogBuilder.vb:543 LayoutModule.vb:309 UnitLabels.vb:185); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
@@ -1963,7 +1963,7 @@ Module ConstantTable2
             Case 4756 : Return 16120 ' decided: ControlLayoutBuilder2.vb:236 LayoutGridC style number (stored as PlotSubType of each laid-out item, which only rows of kinds 46..74 read, kinds no builder makes); only stored, distinct (band value)
             Case 4757 : Return 16121 ' decided: ControlLayoutBuilder2.vb:496,746 fontIndex, the style number LayoutGridC gets (:500,750), stored as PlotSubType of each laid-out item (read only for rows of kinds 46..74, which no builder makes); distinct
             Case 4762 : Return 1159 ' decided: OptionsFrm.2.designer.vb:218,1527 client/FormBackPanel width: 5 + BlueBorderPanel CHV(3182)=894 (not docked; holds the tabs around the 713-wide headings) + ButtonPanel 5 + FooterBorderPanel CHV(353)=250 (both docked Right) + 5; FormLayoutBuilder2.vb:595 BuildRangeButton value1, stored in the item's DataArray
-            Case 4763 : Return 10001 ' decided: ApproximationMath.5.vb:244 maxIterations of the noncentral beta series; OptionsFrm.2.designer.vb:760 SpinBox032.Maximum (>= Value CHV(29)=1001)
+            Case 4763 : Return 10001 ' decided: ApproximationMath.BetaFunctions.vb:244 maxIterations of the noncentral beta series; OptionsFrm.2.designer.vb:760 SpinBox032.Maximum (>= Value CHV(29)=1001)
             Case 4764 : Return 100001 ' decided: OptionsFrm.2.designer.vb:803 RetryCountSpinBox.Maximum (>= Value CHV(3279)=10007, Minimum CHV(149)=100)
             Case 4839 : Return 7155 ' decided: Tag of the button at the right end of a row's box (PanelFrm.3.vb:753); read nowhere, distinct
             Case 4873 : Return 13070 ' decided: stored-only DataArray number: FormatCellRange value2 ToolbarBuilder.vb:52; distinct
@@ -2306,27 +2306,27 @@ Module ConstantTable2
             Case 50 : Return 4.0 ' certain: ALG462 B = 4*GH*GK; LogGamma a=CKV(50) -> log2+log3 (Gamma(4)=6)
             Case 51 : Return 3.0 ' certain: LogGamma a=CKV(51) -> log 2 (Gamma(3)=2); inverse-normal Taylor step (2x^2+1)s/3
             Case 55 : Return 0.05 ' high: the default significance level (ParameterUpdater.vb:55, EquivalenceOutputs.vb:15, AucPowerCalc.vb:437, PowerLimitSolver.vb:50 Alpha <= 0 -> it, ...); grid step of the group-sequential numerical integration (BoundaryCalculator.2.vb:428, BoundaryCalculator.3.vb:91, BoundaryCalculator.6.vb:16, BoundaryCalculator.8.vb:166, BoundaryCalculator.9.vb:13, NumericRoutines2.vb:280,339); box-plot cap at 5 % of the box width ChartRenderer.13.vb:93
-            Case 57 : Return 1000.0 ' decided: ApproximationMath.2.vb:223 itrmax of the noncentral t series (AS 243, Lenth 1989: 1000); ApproximationMath.vb:498 df above which the t probability is the normal one; a rung of the ascending ladders ChartHelpers.vb:35,64 (above CKV(10)=100) and PowerCalculations.vb:141, PassMath.vb:12 sample-size threshold
+            Case 57 : Return 1000.0 ' decided: ApproximationMath.NoncentralT.vb:223 itrmax of the noncentral t series (AS 243, Lenth 1989: 1000); ApproximationMath.vb:498 df above which the t probability is the normal one; a rung of the ascending ladders ChartHelpers.vb:35,64 (above CKV(10)=100) and PowerCalculations.vb:141, PassMath.vb:12 sample-size threshold
             Case 103 : Return 1E-12 ' decided: least spending increment kept by the group-sequential boundary routines (BoundaryCalculator.2.vb:192, BoundaryCalculator.4.vb:193, BoundaryCalculator.7.vb:252 MinSpend/minIncrement: a smaller increment spends nothing and its bound goes to -CKV(27)); a tie/convergence tolerance in BoundaryCalculator.12.vb:550 (event times), PassTadSolver.vb:369 (loop also ends at MaxIter), ModelFormulas.vb:24
             Case 137 : Return 7.0 ' high: LogGamma raises x past it before the Stirling series (NumericHelpers.vb:389, the usual x<7 shift); next in the ascending band 1,2,3,4,5,CKV(14),CKV(137) of ComputeMaxWidth (ArgumentPacker.7.vb:288-307)
             Case 146 : Return 7.0 ' decided: ApproximationMath.vb:64 |x| below which the normal distribution function is (1 + erf(x/sqrt 2))/2 through the incomplete gamma P(1/2, x^2) (ComputeMirroredValue), above it ReduceArgument's tail approximation; at 7 the lower tail is 1.3E-12, still to about 1E-4 relative through erf; the 7th (last) tab position of the group-sequential report rulers (GroupSequentialReport2.vb:939 and its siblings)
             Case 154 : Return 5.0 ' certain: LogGamma a=CKV(154) -> log2+log3+log4 (Gamma(5)=24)
             Case 185 : Return 30.0 ' decided: ChartStyler.vb:1606 default 3D elevation, the starting value of the 3-D settings window's ElevationSpin (MetaDisplay3DFrm.Designer.vb:733, CHV(107) = 30)
-            Case 186 : Return 15.0 ' high: Owen's T (AS 76, Young and Minder) TV3 = 15: ApproximationMath.8.vb:370,402-407, the test Log(1 + r^2) - h^2 r^2 / 2 < TV3 and its Newton step; also the bracket step of SearchNoncentralityLimit (ApproximationMath.3.vb:420) below shape 100, beside shape / CKV(14) = shape / 6 from 100 on
+            Case 186 : Return 15.0 ' high: Owen's T (AS 76, Young and Minder) TV3 = 15: ApproximationMath.OwensTAndTransforms.vb:370,402-407, the test Log(1 + r^2) - h^2 r^2 / 2 < TV3 and its Newton step; also the bracket step of SearchNoncentralityLimit (ApproximationMath.NoncentralFAndGamma.vb:420) below shape 100, beside shape / CKV(14) = shape / 6 from 100 on
             Case 206 : Return 1E-07 ' decided: root tolerance of the group-sequential bound and drift searches (BoundaryCalculator.3.vb:359 RefineRootBracket, BoundaryCalculator.2.vb:192 SearchParm, NumericRoutines2.vb:556), 4 decimals of a z bound need far less; elsewhere a small positive start/guard: ApproximationMath.vb:497 df 0 -> it, Mod_Master_Calculation.vb:302 Lo, ProfileSolver.vb:95, PowerAnalysis3.vb:226, PowerDetailMath.vb:184, the akyp lower limit PanelSolver.vb:959,1031,1355, PanelGeometryMath.vb:262
             Case 219 : Return 300.0 ' decided: Exp guard below 709.78 (LimitCalculator.vb:353, PanelSolver.vb:60) keeps Exp finite; SaveSlicesFrm.vb:249 brightness cut near the middle of R+G+B/3 (0..595)
             Case 266 : Return -0.25 ' certain: MixedModelCalc.vb:1271-1272 FillDerivativeMatrix formula 2, second derivative of Sqrt(q) = -1/4 q^(-3/2), beside the cross term 1/4 of CKV(267)
             Case 267 : Return 0.25 ' high: ALG462 B = ATAN(R/SQR)/TWOPI + 0.25
-            Case 268 : Return -0.5 ' certain: the standard normal density exp(-z*z/2)/Sqrt(2*pi) with 2*pi = CKV(269) (NumericRoutines2.vb:267, BoundaryCalculator.3.vb:309, ApproximationMath.7.vb:560-565 normalConstant*Exp(it*x*x), ApproximationMath.8.vb:399 halfSquare = it*scaledSquare); PowerCalculator10.vb:383 n = -0.5/d in the branch opposite n = CKV(11)/d = 0.5/d
+            Case 268 : Return -0.5 ' certain: the standard normal density exp(-z*z/2)/Sqrt(2*pi) with 2*pi = CKV(269) (NumericRoutines2.vb:267, BoundaryCalculator.3.vb:309, ApproximationMath.CorrelationDistributions.vb:560-565 normalConstant*Exp(it*x*x), ApproximationMath.OwensTAndTransforms.vb:399 halfSquare = it*scaledSquare); PowerCalculator10.vb:383 n = -0.5/d in the branch opposite n = CKV(11)/d = 0.5/d
             Case 269 : Return 6.283185307179586 ' certain: twoPi in bivariate normal; density /Sqrt(CKV(269)) in A&S 26.2.17
             Case 287 : Return 1.0 - 1E-10 ' decided: largest probability kept, 1 - CKV(32): ApproximationMath.vb:422 inverse-normal start (above it the fixed tail value), PropLevel1/2Trials.vb:105, PowerCalculator10.vb:47, PowerCalculator9.vb:233 p >= 1 moved to it
-            Case 325 : Return 10.0 ' decided: ChartStyler.vb:684 legend mark size, in pixels (ToPoints); also ApproximationMath.6.vb:1034 in a branch its own comment says is never reached
+            Case 325 : Return 10.0 ' decided: ChartStyler.vb:684 legend mark size, in pixels (ToPoints); also ApproximationMath.ExponentialLifeTest.vb:1034 in a branch its own comment says is never reached
             Case 326 : Return 72.0 ' high: ChartStyler.vb:1037 ToPoints = a * CKV(326) / CKV(327) tags the result as points; its inputs are pixel sizes (legend 149 x 451, margins 4 added to measured widths: ChartModel.vb:2991-3008, LegendRenderer.vb:245), so points per inch
             Case 327 : Return 96.0 ' high: ChartStyler.vb:1037 ToPoints divisor, pixels per inch of the screen (see CKV(326))
             Case 328 : Return -40.0 ' decided: ChartStyler.vb:1605 default 3D rotation, the starting value of the 3-D settings window's RotationSpin (MetaDisplay3DFrm.Designer.vb:640, -CHV(147) = -40)
             Case 329 : Return 0.0 ' decided: ChartStyler.vb:1609 default PerspectiveAngle, only saved and cloned, read nowhere
             Case 344 : Return 41.6 ' decided: ArgumentPacker.vb:431-432 ComputePictureSize's default limit of a report picture's height and width, in its ToLogical units (pixels / 15 twips per pixel): the usable width of a Letter page with 1-inch margins, 6.5 in = 624 px at 96 dpi; a larger picture is scaled down to it
-            Case 409 : Return 1.0E-10 ' decided: ApproximationMath.5.vb:179,180 cap on the bisection tolerance of IterateToTolerance (the inverse incomplete beta under EvaluateRegionA's t quantile), so a loose global tolerance still gives a t quantile to 1E-10; also the small positive lower end of the BrentMinimize brackets Interpolation.vb:454 and ProbabilityFunctions2.vb:1312
+            Case 409 : Return 1.0E-10 ' decided: ApproximationMath.BetaFunctions.vb:179,180 cap on the bisection tolerance of IterateToTolerance (the inverse incomplete beta under EvaluateRegionA's t quantile), so a loose global tolerance still gives a t quantile to 1E-10; also the small positive lower end of the BrentMinimize brackets Interpolation.vb:454 and ProbabilityFunctions2.vb:1312
             Case 639 : Return 0.0 ' decided: GlobalState.ajte, set in ExpiryStatus.InitializeTables and read nowhere
             Case 643 : Return 0.9189385332046727 ' certain: Stirling series: 0.5*ln(2*pi)
             Case 644 : Return -0.029550653594771242 ' high: Stirling series coefficient B2k/(2k(2k-1)) = -3617/122400
@@ -2364,11 +2364,11 @@ Module ConstantTable2
             Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
-            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.2.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
-            Case 1237 : Return 37.62 ' from the mathematics: ApproximationMath.2.vb:92 |shift| below which the noncentral t probability is the AS 243 series (its Poisson weight exp(-shift^2/2) underflows beyond sqrt(2 ln 2 * 1021) = 37.62), above it the recursion; ApproximationMath.7.vb:506 size threshold of the small-size corrections (any positive value)
-            Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.2.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
-            Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.2.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))
-            Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.5.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
+            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.NoncentralT.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
+            Case 1237 : Return 37.62 ' from the mathematics: ApproximationMath.NoncentralT.vb:92 |shift| below which the noncentral t probability is the AS 243 series (its Poisson weight exp(-shift^2/2) underflows beyond sqrt(2 ln 2 * 1021) = 37.62), above it the recursion; ApproximationMath.CorrelationDistributions.vb:506 size threshold of the small-size corrections (any positive value)
+            Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.NoncentralT.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
+            Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.NoncentralT.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))
+            Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.BetaFunctions.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
             Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
             Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)
             Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.3.vb:158,252

@@ -6,7 +6,7 @@ Partial Public Class ShapeFrm2
         Select Case code
             Case 106 : Return -16 ' machine: BuildSheet.vb:579 (+7)
             Case 110 : Return -20 ' machine: LogRegSolverAlt.vb:323 (+2)
-            Case 116 : Return -27 ' machine: ApproximationMath.6.vb:27 (+16)
+            Case 116 : Return -27 ' machine: ApproximationMath.ExponentialLifeTest.vb:27 (+16)
             Case 117 : Return -29 ' machine: CrEventPanelSolver.vb:71 (+11)
             Case 118 : Return -25 ' machine: AucPowerCalc.vb:444 (+10)
             Case 119 : Return -12 ' machine: Block15.vb:164 (+6)
