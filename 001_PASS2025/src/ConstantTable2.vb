@@ -1497,7 +1497,7 @@ Module ConstantTable2
             Case 3454 : Return 774 ' decided: ControlLayoutBuilder2.vb:186,445,701 ReportForm slot, <= formcount CHV(3176)=900 (ReDim ReportForm, ids 46..57); a residue-6 value under 900 that no other index holds; PanelBuilder2.vb:1429 BuildButtonBasic value1, stored
             Case 3459 : Return 2147483647 ' certain: MT19937 LOWER_MASK &H7FFFFFFF (PseudoRandom.vb:68,73)
             Case 3460 : Return 13046 ' decided: LayoutPanel style ToolbarBuilder.2.vb:229: style number stored as PlotSubType of each laid-out item (PanelFrm.3.vb:1184,1195 read it only for row kinds 61/74, which PanelState never builds); distinct
-            Case 3492 : Return -2 ' decided: ChartModel.vb:5812,5857,5904 ButtonImages.8.vb:117 the symbol code that stands for the pattern-filled symbol (drawn as shape CHV(161)); only compared with = against symbol codes, so a value no shape code takes (shape codes are 0 and up)
+            Case 3492 : Return -2 ' decided: ChartModel.vb:5812,5857,5904 ButtonImages.SymbolTextTickStyles.vb:117 the symbol code that stands for the pattern-filled symbol (drawn as shape CHV(161)); only compared with = against symbol codes, so a value no shape code takes (shape codes are 0 and up)
             Case 3507 : Return 16056 ' decided: ControlFactory.vb:135 BuildTypedButtonHeight value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3508 : Return 16057 ' decided: ButtonSetLoader.11.vb:318 BuildButtonBasic value1; ControlFactory.vb:136 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 3509 : Return 16058 ' decided: ButtonSetLoader.11.vb:316 BuildButtonBasic value1; ControlFactory.vb:140,321,478,625,768 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
@@ -2410,7 +2410,7 @@ Module ConstantTable2
     Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
         Select Case index
             Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
-            Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.7.vb:207,223); centring k - xj1/S(3) (ChartRenderer.10.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
+            Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.GradientsAndSymbolImages.vb:207,223); centring k - xj1/S(3) (ChartRenderer.10.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
             Case 6 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.2.vb/Module13.vb case 28
             Case 9 : Return 100.0F ' ChartRenderer.3.vb:117 centre given in percent / ConstantSingleValue(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
             Case 13 : Return -1.0F ' high: Means2SmFrm.vb:149, KappaFrm.vb:211 column width before Columns.Default.Width takes the width spin value ("change width of all columns"): -1, the spread's "inherit the default width" (Column.Width range -1..9999999)
