@@ -5,7 +5,7 @@ Partial Module TrialBoundsThree
     Friend Function GetCaseValue(ByVal code As Integer) As Integer
         Select Case code
             Case 86 : Return -22 ' machine: AucPowerCalc.vb:444 (+3)
-            Case 87 : Return -4 ' machine: ButtonSetLoader.5.vb:307 (+12)
+            Case 87 : Return -4 ' machine: ButtonSetLoader.LayoutStringsAndSections.vb:307 (+12)
             Case 94 : Return -21 ' machine: PowerCalculatorAlt.vb:185
             Case 97 : Return -3 ' machine: ButtonSetLoader.vb:296 (+19)
             Case 102 : Return -57 ' machine: Block15.vb:669 (+1)

@@ -3,7 +3,7 @@ Option Explicit On
 
 Namespace My.Resources
 
-    ' String resources the report builders (ButtonSetLoader.15.vb) and the help-system updater read.
+    ' String resources the report builders (ButtonSetLoader.MessagesAndGroupSizes.vb) and the help-system updater read.
     ' They live in the same resource file as the images and are looked up by the property name.
 
     Partial Friend Module Resources
