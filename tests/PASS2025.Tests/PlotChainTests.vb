@@ -136,7 +136,7 @@ Public Class PlotChainTests
 
     ''' <summary>
     ''' An axis whose explicit major positions all lie outside the user's plot limits falls back
-    ''' to two references at the limits; both must get labels (issue 44, ChartRenderer.14.vb).
+    ''' to two references at the limits; both must get labels (issue 44, ChartRenderer.AxisReferencesTickmarks.vb).
     ''' </summary>
     <Fact>
     Public Sub FallbackAxisReferencesAtThePlotLimitsGetLabels()
