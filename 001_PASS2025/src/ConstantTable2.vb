@@ -85,10 +85,10 @@ Module ConstantTable2
     ''' </summary>
     Friend Function IntegerEntry(ByVal caller As String, ByVal index As Integer) As Integer
         Select Case index
-            Case 0 : Return 0 ' machine: ButtonSetLoader.PanelFooterButtons.vb:263 ChartSerializer.4.vb:684 (+25)
+            Case 0 : Return 0 ' machine: ButtonSetLoader.PanelFooterButtons.vb:263 ChartSerializer.StyleRecordReaders.vb:684 (+25)
             Case 1 : Return 1 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 BoundCalculator2.vb:177 (+16)
             Case 2 : Return 2 ' machine: Block15.vb:403 ButtonSetLoader.vb:83 (+23)
-            Case 3 : Return 11 ' machine: ButtonSetLoader.vb:407 ChartSerializer.4.vb:555 (+10)
+            Case 3 : Return 11 ' machine: ButtonSetLoader.vb:407 ChartSerializer.StyleRecordReaders.vb:555 (+10)
             Case 4 : Return 10 ' machine: CrMatchPairSolver.vb:73 DetailSolver.vb:54 (+7)
             Case 5 : Return 53 ' machine: PowerCalculator23.vb:8
             Case 6 : Return 7 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 CellMetricCalculator.vb:335 (+17)
@@ -109,9 +109,9 @@ Module ConstantTable2
             Case 21 : Return 39 ' array fill: ColorChooserFrm.3.vb:78 ColorChooserFrm.3.vb:208
             Case 22 : Return 37 ' array fill: ColorChooserFrm.3.vb:76 ColorChooserFrm.3.vb:206 (+1)
             Case 23 : Return 38 ' machine: SampleSizeCalculator9.vb:173
-            Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.4.vb:555 (+6)
+            Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.StyleRecordReaders.vb:555 (+6)
             Case 25 : Return 9 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:837 (+13)
-            Case 26 : Return 16 ' machine: ChartSerializer.10.vb:126 CoxRegSolveFor.vb:300 (+3)
+            Case 26 : Return 16 ' machine: ChartSerializer.BuffersAndSymbolTables.vb:126 CoxRegSolveFor.vb:300 (+3)
             Case 27 : Return 47 ' array fill: ColorChooserFrm.3.vb:90 ColorChooserFrm.3.vb:218
             Case 28 : Return 144 ' machine: CoxRegIRR.vb:305 CoxRegSolveFor.vb:361 (+3)
             Case 29 : Return 1001 ' decided: progress interval of ChartRenderer.StepLinesBoxSummaries.vb:187, PlotDrawing.vb:70, CorrelationSimulator.vb:598 (Mod) and CorrelationClusterer.vb:75 (message count reset), WindowHelpers.vb:28 MemoryStream initial capacity (any positive size); OptionsFrm.2.designer.vb:766 SpinBox032.Value, within Minimum 1 .. Maximum CHV(4763)=10001 and on its Increment-100 grid from 1
@@ -135,7 +135,7 @@ Module ConstantTable2
             Case 47 : Return 96 ' AssetBuilder shade-13 list: F12 = 84+12
             Case 48 : Return 13 ' machine: AlternateShapeCalculator.vb:59 CurveSolver.vb:322 (+6)
             Case 49 : Return 171 ' machine: ApproximationMath.OwensTAndTransforms.vb:274 BlandAltmanHelpers.vb:231 (+28)
-            Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.10.vb:126 (+22)
+            Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.BuffersAndSymbolTables.vb:126 (+22)
             Case 51 : Return 158 ' AssetBuilder shade-5 list: F17 = 154+4
             Case 52 : Return 173 ' machine: Block15.vb:900 C4AltCalculator.vb:88 (+29)
             Case 53 : Return 174 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 ArmParameterReader.vb:97 (+22)
@@ -147,11 +147,11 @@ Module ConstantTable2
             Case 59 : Return 154 ' machine: DetailSolver.vb:54 PowerAnalysisHelpers.vb:483 (+2)
             Case 60 : Return 159 ' AssetBuilder shade-6 list: F17 = 154+5
             Case 61 : Return 177 ' machine: ApproximationMath.ExponentialLifeTest.vb:348 ApproximationMath.ExponentialLifeTest.vb:1019 (+21)
-            Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.4.vb:555 (+9)
+            Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.StyleRecordReaders.vb:555 (+9)
             Case 63 : Return 948 ' decided: FormLayoutModule.vb:25 Select Case base, Case 0,5..9 (a module of the screen list): 948 and 953..957 lie above every procedure id (dispatch key 0..938 + CH(15)), so it answers 'not mine' for every real id; SigmaFrm.Designer.vb:339,349 MainSplitter.SplitterDistance and TopBorderPanel width in the CHV(133)=1194 splitter (notes pane about 240 px); ChartRenderer.EditDialogsAndRemoveAt.vb:261 NumberFormatFrm width, ChartRenderer.DialogsAndLineGroups.vb:217 ShapeFrm height
             Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
             Case 65 : Return 20 ' machine: ExactTrendTest.vb:268 ExactTrendTest.vb:475 (+7)
-            Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.10.vb:126 (+7)
+            Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.BuffersAndSymbolTables.vb:126 (+7)
             Case 67 : Return 15 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:370 (+12)
             Case 68 : Return 17 ' machine: ButtonSetLoader.PanelFooterButtons.vb:317 CoxRegSolveFor.vb:300 (+4)
             Case 69 : Return 718 ' decided: MenuBuilder2.vb:520,577 count = upper bound of entries in Case 0 and Case 1, so it must reach every slot there (held max CHV(562)=699, CHV(448)=586, h_cca's CHV(735)=717; CHV(657)=8240 and CHV(332)=8600 excepted, held contradictions) and its own slot (:423,:676); ColorChooserFrm.Designer.vb:2172 PreviewBorderPanel y, below the OuterPanel that ends at 683; MetaDisplay3DFrm.Designer.vb:441,482,901,945,989 width of the borderless Zoom/Timer/Azimuth/Scale/SceneScale panels (their contents end at 330); ColorSwatch51.TabIndex (:1475)
@@ -408,7 +408,7 @@ Module ConstantTable2
             Case 448 : Return 586 ' decided: lastIndex/upperBound/itemCount/pb/GRP_Cnt/fieldCount/upperIndex/lastCell/num_row/pointer_col/nds/dlg_i of the screen Subs in ControlFactory, ControlLayoutBuilder, DialogLayoutModule, FormDefinitions, FormLayoutBuilder(2), FormLayoutModule, FormLayouts, LayoutBuilder3, OptionMenuBuilder, ReportLayoutBuilder2, ScreenLayout, ToolbarBuilder, which also fill slot CHV(448): above their other slots (CHV(471)=421, CHV(547)=574, CHV(738)=568; CHV(657)=8240 and CHV(562)=699 at FormLayoutBuilder2.vb:1021/ReportLayoutBuilder2.vb:553 excepted, see report); as a slot elsewhere it stays <= CHV(69)=718 and h_cca's CHV(773)/CHV(664)/CHV(735); ColorChooserFrm ColorTabs and SigmaFrm Panel13/SecondPanel heights are Dock Fill; ColorSwatch41.TabIndex
             Case 451 : Return 576 ' decided: StatisticsHelpers.vb:490 the N anchor row between Case CHV(158)=200 and Case CHV(541)=1000, its neighbours' ranges CHV(84)=201 To CHV(1338) and CHV(997) To CHV(3280) end and start next to it; ButtonSetLoader.LabelSetArrays.vb:61,1314 a middle-table id above CHV(3274)=563; also iteration caps, Mod steps, setting-buffer lengths, tooltip delays (FillColorFrm) and heights (TickmarksFrm2, OptionsFrm SecurityHeadingPanel); base of SheetRowBuilder.vb:16 too
             Case 454 : Return 450 ' decided: FormBuilder.vb:1142 LayoutColumns left edge of the second button column (sibling CHV(264) = 325); also FormLayoutBuilder2 fieldCount
-            Case 458 : Return 27 ' machine: ChartSerializer.4.vb:278 ChartSerializer.4.vb:291 (+9)
+            Case 458 : Return 27 ' machine: ChartSerializer.StyleRecordReaders.vb:278 ChartSerializer.StyleRecordReaders.vb:291 (+9)
             Case 461 : Return 16000 ' decided: FormLayoutBuilder.vb:1317,1612 BuildTypedButtonHeight value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 463 : Return 418 ' decided: FormBuilder.vb:968 BuildRangeButton value1, stored in the item's DataArray; distinct
             Case 465 : Return 419 ' decided: FormBuilder.vb:976 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
@@ -485,14 +485,14 @@ Module ConstantTable2
             Case 616 : Return 11047 ' decided: stored-only DataArray number: BuildRangeButton value2 DialogLayoutModule.vb:266,566; MenuBuilder2.vb:74 (+1 more); distinct
             Case 620 : Return 8140 ' decided: LayoutBuilder6.vb:20 Select Case base, Case 0..5 (group-sequential screens: slots CHV(1637..1760) that the GS handlers read); no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 625 : Return 13001 ' decided: stored-only DataArray number: BuildRangeButton value1 DialogLayoutModule.vb:289,290,579,580; ToolbarBuilder.2.vb:482,633,761,886; ToolbarBuilder.vb:207,210; value1 is DataArray(0), the row's starting value (PanelLayoutHelper.Settings.vb:239), the code shows no kind for it; distinct
-            Case 628 : Return -2 ' decided: MathHelpers.vb:1019,1029,1057 FindSplineIntervals failure status: the other exits give 0 or the count of extrapolated points, so a failure code must be negative (no caller reads it; the published piecewise-cubic evaluator it follows uses -5, held by CHV(4465)); ChartRenderer.ButtonGalleries.vb:69-78 ApplyStyleWithSize and ChartSerializer.10.vb:69,344-362 symbol code (any code but 2/3/4 draws a circle, ButtonImages.Missing.vb:762); DialogLayoutModule.vb:310,591 BuildGroupMarker, LayoutBuilder7.vb:411,606,813 anup (stored), ToolbarLayoutBuilder.vb:622 BuildSpacer (moves the cursor by it: a 2 px pull-up); -2 is 6 mod 8
+            Case 628 : Return -2 ' decided: MathHelpers.vb:1019,1029,1057 FindSplineIntervals failure status: the other exits give 0 or the count of extrapolated points, so a failure code must be negative (no caller reads it; the published piecewise-cubic evaluator it follows uses -5, held by CHV(4465)); ChartRenderer.ButtonGalleries.vb:69-78 ApplyStyleWithSize and ChartSerializer.BuffersAndSymbolTables.vb:69,344-362 symbol code (any code but 2/3/4 draws a circle, ButtonImages.Missing.vb:762); DialogLayoutModule.vb:310,591 BuildGroupMarker, LayoutBuilder7.vb:411,606,813 anup (stored), ToolbarLayoutBuilder.vb:622 BuildSpacer (moves the cursor by it: a 2 px pull-up); -2 is 6 mod 8
             Case 629 : Return 363 ' decided: FormBuilder.vb:785 SetPageLayout page id (CHV(744) branch); page ids are only stored (PanelState.NewPageCore)
             Case 630 : Return 378 ' decided: BuildGroupMarker size DialogLayoutModule.vb:322,336,349,601,611,624 (a separator with a size moves the cursor down by it, PanelState.AddItem; that module's base CHV(582)=8760 answers no id) and anup value1 LayoutBuilder7.vb:421,446,614 (stored only); the marker sequence there is CHV(628)=-2, -1/CHV(629)=363, CHV(630), CHV(632)=368, CHV(635): a small gap like CHV(632) is wanted but 0..331 are all held, so a free value of residue 2 mod 8 next to CHV(632) (362 went to CHV(562))
             Case 631 : Return 111 ' machine: FormLayoutBuilder.vb:716
             Case 632 : Return 368 ' decided: spacer height: MenuBuilder.vb:760,1232 and MenuScreens.vb:132..1208 BuildSpacer, DialogLayoutModule.vb:325,351,604,626 BuildGroupMarker (a separator with a size moves the cursor down by it, PanelState.AddItem); LayoutBuilder7.vb:423,448,616,641 anup value1 (stored); a small gap like its siblings CHV(4)=10, CHV(15)=5 is wanted but 0..331 are all held, so the smallest free value of residue 0 mod 8; the rows after it stay on the scrolling page
             Case 633 : Return 183 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 ApproximationMath.ExponentialLifeTest.vb:869 (+24)
             Case 634 : Return 113 ' machine: ExtraPowerCalc.vb:180
-            Case 635 : Return 386 ' decided: BuildGroupMarker size DialogLayoutModule.vb:341,616 (moves the cursor down by it; module base CHV(582)=8760 answers no id) and anup value1 LayoutBuilder7.vb:430,439,623,630 (stored only), in the marker sequence CHV(628)=-2, CHV(629)=363, CHV(630)=378, CHV(632)=368, CHV(635); ChartSerializer.10.vb:98 MainBuffer symbol code (InitializeBuffers has no caller; any code but 2/3/4 draws a circle); next free residue-2 value after CHV(630)
+            Case 635 : Return 386 ' decided: BuildGroupMarker size DialogLayoutModule.vb:341,616 (moves the cursor down by it; module base CHV(582)=8760 answers no id) and anup value1 LayoutBuilder7.vb:430,439,623,630 (stored only), in the marker sequence CHV(628)=-2, CHV(629)=363, CHV(630)=378, CHV(632)=368, CHV(635); ChartSerializer.BuffersAndSymbolTables.vb:98 MainBuffer symbol code (InitializeBuffers has no caller; any code but 2/3/4 draws a circle); next free residue-2 value after CHV(630)
             Case 636 : Return 176 ' machine: ApproximationMath.ExponentialLifeTest.vb:818 ArmParameterReader.vb:235 (+21)
             Case 637 : Return 184 ' machine: ButtonSetLoader.PanelFooterButtons.vb:263 CommandBuilder.vb:99 (+12)
             Case 641 : Return 425 ' decided: FormBuilder.vb:257 BuildRangeButton value2, stored in the item's DataArray; distinct
@@ -1080,7 +1080,7 @@ Module ConstantTable2
             Case 2397 : Return 187 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 6 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 2399 : Return 197 ' AssetBuilder F23 shade 1 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 2400 : Return 19013 ' decided: stored-only number: anup value1 LayoutBuilder7.vb:825,852; no slot, bound, size or Case use: any distinct number (band value)
-            Case 2401 : Return 19014 ' decided: stored-only number: MainBuffer symbol code ChartSerializer.10.vb:84; anup value1 LayoutBuilder7.vb:834,845; InitializeBuffers has no caller and the code is only stored (any code but 2/3/4 draws a circle); no slot, bound, size or Case use: any distinct number (band value)
+            Case 2401 : Return 19014 ' decided: stored-only number: MainBuffer symbol code ChartSerializer.BuffersAndSymbolTables.vb:84; anup value1 LayoutBuilder7.vb:834,845; InitializeBuffers has no caller and the code is only stored (any code but 2/3/4 draws a circle); no slot, bound, size or Case use: any distinct number (band value)
             Case 2402 : Return 207 ' AssetBuilder F23 shade 11 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 2422 : Return 252 ' AssetBuilder F21 (Case CHV(306) To CHV(1542)) shade 13 = 239+shade: 245,246,250,251 are machine values at shades 6,7,11,12
             Case 2447 : Return 11086 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:58; distinct
@@ -1289,7 +1289,7 @@ Module ConstantTable2
             Case 2965 : Return 13031 ' decided: stored-only DataArray number: BuildRangeButton value1 LayoutBuilder7.vb:778; ToolbarBuilder.vb:85,89; value1 is DataArray(0), the row's starting value (PanelLayoutHelper.Settings.vb:239), the code shows no kind for it; distinct
             Case 2966 : Return 19041 ' decided: stored-only DataArray number: BuildRangeButton value2 LayoutBuilder7.vb:778; no slot, bound, size or Case use: any distinct number (band value)
             Case 2967 : Return 19042 ' decided: stored-only DataArray number: BuildTypedButtonHeight value3 LayoutBuilder7.vb:802; no slot, bound, size or Case use: any distinct number (band value)
-            Case 2968 : Return 19043 ' decided: stored-only number: MainBuffer symbol code ChartSerializer.10.vb:57; anup value1 LayoutBuilder7.vb:827,854; InitializeBuffers has no caller and the code is only stored (any code but 2/3/4 draws a circle); no slot, bound, size or Case use: any distinct number (band value)
+            Case 2968 : Return 19043 ' decided: stored-only number: MainBuffer symbol code ChartSerializer.BuffersAndSymbolTables.vb:57; anup value1 LayoutBuilder7.vb:827,854; InitializeBuffers has no caller and the code is only stored (any code but 2/3/4 draws a circle); no slot, bound, size or Case use: any distinct number (band value)
             Case 2973 : Return 10109 ' decided: PanelBuilder.vb:308 LayoutGridB style; the style number is stored only as PlotSubType of each laid-out item; nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 2975 : Return 15073 ' decided: RibbonLayout.vb:75,473,691 BuildButtonSimple value2; stored only in the item's DataArray; no slot, bound, size or Case use: any distinct number, band value
             Case 2977 : Return 15074 ' decided: BuildSheet.vb:192,281 RibbonLayout.vb:53..746 (5) BuildRangeButton value2; stored only in the item's DataArray; no slot, bound, size or Case use: any distinct number, band value
@@ -2374,14 +2374,14 @@ Module ConstantTable2
             Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.3.vb:158,252
             Case 636 : Return 1.0 / 3.0 ' certain: ColorConverter.vb:30,32 red/blue hue offset +-1/3 of a turn; PassCalculator.vb:499 cubic-root trig angle (1/3)(.. + ArcCos)
             Case 637 : Return 2.0 / 3.0 ' certain: ColorConverter.vb:55 HueToChannel falling ramp ends at hue 2/3 (hue*3 < 2 test, CKV(51)=3, CKV(8)=2)
-            Case 170 : Return 28.0 ' decided: hue of ColorChooserFrm.3.vb palette row 2 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 370 : Return 57.0 ' decided: hue of ColorChooserFrm.3.vb palette row 3 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 172 : Return 85.0 ' decided: hue of ColorChooserFrm.3.vb palette row 4 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 371 : Return 113.0 ' decided: hue of ColorChooserFrm.3.vb palette row 5 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 372 : Return 142.0 ' decided: hue of ColorChooserFrm.3.vb palette row 6 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 373 : Return 170.0 ' decided: hue of ColorChooserFrm.3.vb palette row 7 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 374 : Return 198.0 ' decided: hue of ColorChooserFrm.3.vb palette row 8 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
-            Case 375 : Return 227.0 ' decided: hue of ColorChooserFrm.3.vb palette row 9 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.9.vb:249-270 base colours
+            Case 170 : Return 28.0 ' decided: hue of ColorChooserFrm.3.vb palette row 2 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 370 : Return 57.0 ' decided: hue of ColorChooserFrm.3.vb palette row 3 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 172 : Return 85.0 ' decided: hue of ColorChooserFrm.3.vb palette row 4 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 371 : Return 113.0 ' decided: hue of ColorChooserFrm.3.vb palette row 5 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 372 : Return 142.0 ' decided: hue of ColorChooserFrm.3.vb palette row 6 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 373 : Return 170.0 ' decided: hue of ColorChooserFrm.3.vb palette row 7 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 374 : Return 198.0 ' decided: hue of ColorChooserFrm.3.vb palette row 8 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 375 : Return 227.0 ' decided: hue of ColorChooserFrm.3.vb palette row 9 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
             Case 363 : Return 224.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
             Case 364 : Return 200.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
             Case 365 : Return 176.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale

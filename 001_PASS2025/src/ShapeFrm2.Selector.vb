@@ -11,7 +11,7 @@ Partial Public Class ShapeFrm2
             Case 118 : Return -25 ' machine: AucPowerCalc.vb:444 (+10)
             Case 119 : Return -12 ' machine: Block15.vb:164 (+6)
             Case 120 : Return -44 ' machine: PassSolver.vb:473
-            Case 122 : Return -26 ' machine: ChartSerializer.4.vb:702 (+13)
+            Case 122 : Return -26 ' machine: ChartSerializer.StyleRecordReaders.vb:702 (+13)
             Case 123 : Return -48 ' machine: BuildSheet.vb:39
             Case 124 : Return -23 ' machine: BuildSheet.vb:39 (+8)
             Case 125 : Return -46 ' machine: MenuBuilder2.vb:291
