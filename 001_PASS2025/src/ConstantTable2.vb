@@ -95,7 +95,7 @@ Module ConstantTable2
             Case 7 : Return 4 ' machine: AlternateShapeCalculator.vb:59 ApproximationMath.ExponentialLifeTest.vb:254 (+21)
             Case 8 : Return 6 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 ApproximationMath.ExponentialLifeTest.vb:988 (+15)
             Case 9 : Return 31 ' machine: CrEventRateSolver.vb:92 ExtraPowerCalc.vb:43 (+11)
-            Case 10 : Return 33 ' array fill: ColorChooserFrm.3.vb:72 ColorChooserFrm.3.vb:202 (+1)
+            Case 10 : Return 33 ' array fill: ColorChooserFrm.SwatchSetup.vb:72 ColorChooserFrm.SwatchSetup.vb:202 (+1)
             Case 11 : Return 161 ' machine: CellMetricCalculator.vb:93 PanelSolver3.vb:689 (+7)
             Case 12 : Return 3 ' machine: ButtonSetLoader.LayoutStringsAndSections.vb:497 ButtonSetLoader.vb:83 (+16)
             Case 13 : Return 317 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 3, placed after the fixed colours
@@ -104,21 +104,21 @@ Module ConstantTable2
             Case 16 : Return 112 ' machine: SampleSizeMath.vb:311
             Case 17 : Return 118 ' machine: CrMatchPairSolver.vb:73 PassSolver.vb:41
             Case 18 : Return 14 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 Block15.vb:810 (+10)
-            Case 19 : Return 35 ' array fill: ColorChooserFrm.3.vb:74 ColorChooserFrm.3.vb:204 (+1)
-            Case 20 : Return 36 ' array fill: ColorChooserFrm.3.vb:75 ColorChooserFrm.3.vb:205 (+1)
-            Case 21 : Return 39 ' array fill: ColorChooserFrm.3.vb:78 ColorChooserFrm.3.vb:208
-            Case 22 : Return 37 ' array fill: ColorChooserFrm.3.vb:76 ColorChooserFrm.3.vb:206 (+1)
+            Case 19 : Return 35 ' array fill: ColorChooserFrm.SwatchSetup.vb:74 ColorChooserFrm.SwatchSetup.vb:204 (+1)
+            Case 20 : Return 36 ' array fill: ColorChooserFrm.SwatchSetup.vb:75 ColorChooserFrm.SwatchSetup.vb:205 (+1)
+            Case 21 : Return 39 ' array fill: ColorChooserFrm.SwatchSetup.vb:78 ColorChooserFrm.SwatchSetup.vb:208
+            Case 22 : Return 37 ' array fill: ColorChooserFrm.SwatchSetup.vb:76 ColorChooserFrm.SwatchSetup.vb:206 (+1)
             Case 23 : Return 38 ' machine: SampleSizeCalculator9.vb:173
             Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.StyleRecordReaders.vb:555 (+6)
             Case 25 : Return 9 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:837 (+13)
             Case 26 : Return 16 ' machine: ChartSerializer.BuffersAndSymbolTables.vb:126 CoxRegSolveFor.vb:300 (+3)
-            Case 27 : Return 47 ' array fill: ColorChooserFrm.3.vb:90 ColorChooserFrm.3.vb:218
+            Case 27 : Return 47 ' array fill: ColorChooserFrm.SwatchSetup.vb:90 ColorChooserFrm.SwatchSetup.vb:218
             Case 28 : Return 144 ' machine: CoxRegIRR.vb:305 CoxRegSolveFor.vb:361 (+3)
             Case 29 : Return 1001 ' decided: progress interval of ChartRenderer.StepLinesBoxSummaries.vb:187, PlotDrawing.vb:70, CorrelationSimulator.vb:598 (Mod) and CorrelationClusterer.vb:75 (message count reset), WindowHelpers.vb:28 MemoryStream initial capacity (any positive size); OptionsFrm.2.designer.vb:766 SpinBox032.Value, within Minimum 1 .. Maximum CHV(4763)=10001 and on its Increment-100 grid from 1
             Case 30 : Return 28 ' machine: ButtonSetLoader.PanelMessageLabels.vb:156 DetailSolver.vb:133 (+16)
             Case 31 : Return 12 ' machine: Block15.vb:403 CellMetricCalculator.vb:157 (+8)
-            Case 32 : Return 50 ' array fill: ColorChooserFrm.3.vb:97 ColorChooserFrm.3.vb:223
-            Case 33 : Return 51 ' array fill: ColorChooserFrm.3.vb:98 ColorChooserFrm.3.vb:224
+            Case 32 : Return 50 ' array fill: ColorChooserFrm.SwatchSetup.vb:97 ColorChooserFrm.SwatchSetup.vb:223
+            Case 33 : Return 51 ' array fill: ColorChooserFrm.SwatchSetup.vb:98 ColorChooserFrm.SwatchSetup.vb:224
             Case 34 : Return 131 ' machine: CoxRegIRR.vb:22 CoxRegSolveFor.vb:21
             Case 35 : Return 132 ' machine: Spread.BuildLogRankCase.vb:79
             Case 36 : Return 133 ' machine: CoxRegIRR.vb:85 CoxRegIRR.vb:368
@@ -172,35 +172,35 @@ Module ConstantTable2
             Case 86 : Return 23 ' machine: ButtonSetLoader.vb:350 CommandBuilder.vb:99 (+2)
             Case 87 : Return 24 ' machine: CrmPowerSolver.vb:299 ExtraPowerCalc.vb:459 (+10)
             Case 88 : Return 25 ' machine: ButtonSetLoader.PanelMessageLabels.vb:117 ButtonSetLoader.PanelMessageLabels.vb:138 (+6)
-            Case 89 : Return 70 ' array fill: ColorChooserFrm.3.vb:125 ColorChooserFrm.3.vb:247
-            Case 90 : Return 62 ' array fill: ColorChooserFrm.3.vb:113 ColorChooserFrm.3.vb:237
-            Case 91 : Return 63 ' array fill: ColorChooserFrm.3.vb:114 ColorChooserFrm.3.vb:238
-            Case 92 : Return 64 ' array fill: ColorChooserFrm.3.vb:115 ColorChooserFrm.3.vb:239
-            Case 93 : Return 71 ' array fill: ColorChooserFrm.3.vb:126 ColorChooserFrm.3.vb:248
+            Case 89 : Return 70 ' array fill: ColorChooserFrm.SwatchSetup.vb:125 ColorChooserFrm.SwatchSetup.vb:247
+            Case 90 : Return 62 ' array fill: ColorChooserFrm.SwatchSetup.vb:113 ColorChooserFrm.SwatchSetup.vb:237
+            Case 91 : Return 63 ' array fill: ColorChooserFrm.SwatchSetup.vb:114 ColorChooserFrm.SwatchSetup.vb:238
+            Case 92 : Return 64 ' array fill: ColorChooserFrm.SwatchSetup.vb:115 ColorChooserFrm.SwatchSetup.vb:239
+            Case 93 : Return 71 ' array fill: ColorChooserFrm.SwatchSetup.vb:126 ColorChooserFrm.SwatchSetup.vb:248
             Case 94 : Return 52 ' machine: PowerSolver7.vb:77
-            Case 95 : Return 55 ' array fill: ColorChooserFrm.3.vb:102 ColorChooserFrm.3.vb:228
-            Case 96 : Return 72 ' array fill: ColorChooserFrm.3.vb:127 ColorChooserFrm.3.vb:249
-            Case 97 : Return 54 ' array fill: ColorChooserFrm.3.vb:101 ColorChooserFrm.3.vb:227
+            Case 95 : Return 55 ' array fill: ColorChooserFrm.SwatchSetup.vb:102 ColorChooserFrm.SwatchSetup.vb:228
+            Case 96 : Return 72 ' array fill: ColorChooserFrm.SwatchSetup.vb:127 ColorChooserFrm.SwatchSetup.vb:249
+            Case 97 : Return 54 ' array fill: ColorChooserFrm.SwatchSetup.vb:101 ColorChooserFrm.SwatchSetup.vb:227
             Case 98 : Return 90 ' AssetBuilder: swap ajtg(11)=ss(v) must take light cyan 84+6 (QB colour 11); F6 red shade 8 and F12 cyan Case list 84..89,3,11,91..97
-            Case 101 : Return 59 ' array fill: ColorChooserFrm.3.vb:110 ColorChooserFrm.3.vb:234
+            Case 101 : Return 59 ' array fill: ColorChooserFrm.SwatchSetup.vb:110 ColorChooserFrm.SwatchSetup.vb:234
             Case 102 : Return 29 ' machine: ButtonSetLoader.PanelMessageLabels.vb:156 ExactTrendTest.vb:157 (+13)
-            Case 103 : Return 58 ' array fill: ColorChooserFrm.3.vb:109 ColorChooserFrm.3.vb:233
+            Case 103 : Return 58 ' array fill: ColorChooserFrm.SwatchSetup.vb:109 ColorChooserFrm.SwatchSetup.vb:233
             Case 104 : Return 114 ' machine: ButtonSetLoader.LayoutStringsAndSections.vb:42 CrMatchPairSolver.vb:301 (+3)
             Case 105 : Return 143 ' machine: AucPowerCalc.vb:85 CoxPowerCalc.vb:47 (+4)
             Case 106 : Return 299 ' decided: AssetBuilder fixed colour, shade-8 quad {106,136,307,295} (F3) = slots 299..302, and Case CHV(106) To CHV(295) (AssetBuilder.vb:406) makes it the lowest of the quad; was 300, above FormLayoutBuilder3.vb:434,796 lastIndex = CHV(136) (slot :655,:921); reordered with CHV(136), CHV(307), CHV(295)
             Case 107 : Return 30 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 ApproximationMath.ExponentialLifeTest.vb:665 (+7)
-            Case 108 : Return 45 ' array fill: ColorChooserFrm.3.vb:88 ColorChooserFrm.3.vb:216
+            Case 108 : Return 45 ' array fill: ColorChooserFrm.SwatchSetup.vb:88 ColorChooserFrm.SwatchSetup.vb:216
             Case 109 : Return 46 ' machine: PowerCalculations8.vb:492
-            Case 110 : Return 41 ' array fill: ColorChooserFrm.3.vb:84 ColorChooserFrm.3.vb:212
-            Case 111 : Return 43 ' array fill: ColorChooserFrm.3.vb:86 ColorChooserFrm.3.vb:214
-            Case 112 : Return 32 ' array fill: ColorChooserFrm.3.vb:67 ColorChooserFrm.3.vb:199 (+1)
-            Case 113 : Return 34 ' array fill: ColorChooserFrm.3.vb:73 ColorChooserFrm.3.vb:203 (+1)
-            Case 114 : Return 48 ' array fill: ColorChooserFrm.3.vb:91 ColorChooserFrm.3.vb:219
+            Case 110 : Return 41 ' array fill: ColorChooserFrm.SwatchSetup.vb:84 ColorChooserFrm.SwatchSetup.vb:212
+            Case 111 : Return 43 ' array fill: ColorChooserFrm.SwatchSetup.vb:86 ColorChooserFrm.SwatchSetup.vb:214
+            Case 112 : Return 32 ' array fill: ColorChooserFrm.SwatchSetup.vb:67 ColorChooserFrm.SwatchSetup.vb:199 (+1)
+            Case 113 : Return 34 ' array fill: ColorChooserFrm.SwatchSetup.vb:73 ColorChooserFrm.SwatchSetup.vb:203 (+1)
+            Case 114 : Return 48 ' array fill: ColorChooserFrm.SwatchSetup.vb:91 ColorChooserFrm.SwatchSetup.vb:219
             Case 115 : Return 155 ' AssetBuilder shade-2 list: F17 = ramp 154 +1
             Case 116 : Return 160 ' machine: Block15.vb:164 Block15.vb:298 (+10)
             Case 117 : Return 162 ' machine: Block15.vb:837
-            Case 118 : Return 44 ' array fill: ColorChooserFrm.3.vb:87 ColorChooserFrm.3.vb:215
-            Case 119 : Return 49 ' array fill: ColorChooserFrm.3.vb:96 ColorChooserFrm.3.vb:222
+            Case 118 : Return 44 ' array fill: ColorChooserFrm.SwatchSetup.vb:87 ColorChooserFrm.SwatchSetup.vb:215
+            Case 119 : Return 49 ' array fill: ColorChooserFrm.SwatchSetup.vb:96 ColorChooserFrm.SwatchSetup.vb:222
             Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
             Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
             Case 122 : Return 8120 ' decided: LayoutBuilder3.vb:18 Select Case base, Case 0..7; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
@@ -217,13 +217,13 @@ Module ConstantTable2
             Case 138 : Return 121 ' machine: CrMatchPairSolver.vb:287
             Case 139 : Return 355 ' decided: MetaDisplay3DFrm.Designer.vb:667,737,784 x of the three 91-wide step scroll bars in the angle rows, 25 px right of the spin boxes (CHV(1290)=280..330) and clear of the enable boxes at CHV(1533)=641; ControlLayoutBuilder2.vb:402,663 ReportForm slot <= formcount CHV(3176)=900; ControlLayoutBuilder2.vb:383 BuildRangeButton value2, stored; LayoutBuilder4.vb:903,916,933 section-3 Case labels give way: the routing tables send only 102 and 8952/8953 (CHV(2536)+12,13, no procedure pinned) to section 3, and 8952 fits neither the slot bound nor a layout x, so those arms stay unreachable as with CHV(1548)=650; distinct
             Case 140 : Return 706 ' decided: BorderBoxFrm.Designer.vb:203,217 ScrollHostPanel/ScrollContentPanel width; must be above the section width CHV(814) plus x=10
-            Case 141 : Return 80 ' array fill: ColorChooserFrm.3.vb:139 ColorChooserFrm.3.vb:259
+            Case 141 : Return 80 ' array fill: ColorChooserFrm.SwatchSetup.vb:139 ColorChooserFrm.SwatchSetup.vb:259
             Case 142 : Return 18000 ' decided: BuildRangeButtonText value1 PanelBuilder2.vb:1473; BuildRangeButton value1 PanelBuilder2.vb:1797; stored only in the item's DataArray (a range row's value1 is its reset default; no code shows its kind); no slot, bound, size or Case use, so any distinct number: band 18000-18999
             Case 143 : Return 587 ' decided: PanelBuilder.vb:39,211 itemCount (ReDim upper bound) of panels CHV(51)/CHV(60), above their slots (the highest CHV(448)=586) and a slot itself (:138,275); OptionsFrm.2.designer.vb:1216-1333 Left of Button06/142/15/172/232, cells of the TableLayoutPanel LayoutPanel052, which places them itself
             Case 144 : Return 393 ' decided: OptionsFrm.2.designer.vb:957 ColorHeadingPanel.Location y, Dock Top, 5th panel of AppearanceTab (about 427 by the stacked heights; docking sets it; 393 is the nearest free value of residue 3); SigmaFrm.Designer.vb:799 SecondRadioButton width (AutoSize, beside FirstRadioButton 332); ColorChooserFrm.Designer.vb:1870,2071 TabIndex; FormLayoutBuilder5.vb:404,658 BuildButtonBasic value1 (stored)
             Case 145 : Return 399 ' decided: FillColorFrm.2.vb:1113 SelectionPanel / FillColorFrm2.vb:1279 BorderPanel width = the Fill-docked InnerPanel/ContentPanel width CHV(3201)=396 + Padding(1) both sides = 398, nearest residue 3; slot of MenuBuilder2.vb:921, OptionsPageBuilder.vb:1160, PanelBuilder2.vb (8 screens) under bound CHV(667) and RibbonBuilder.vb t() under r = CHV(735)=717; ToolbarBuilder.vb:192 label size; ColorChooserFrm.Designer.vb:1745 TabIndex
-            Case 146 : Return 65 ' array fill: ColorChooserFrm.3.vb:120 ColorChooserFrm.3.vb:242
-            Case 147 : Return 40 ' array fill: ColorChooserFrm.3.vb:79 ColorChooserFrm.3.vb:209
+            Case 146 : Return 65 ' array fill: ColorChooserFrm.SwatchSetup.vb:120 ColorChooserFrm.SwatchSetup.vb:242
+            Case 147 : Return 40 ' array fill: ColorChooserFrm.SwatchSetup.vb:79 ColorChooserFrm.SwatchSetup.vb:209
             Case 148 : Return 220 ' decided: AssetBuilder F20 (Case CHV(708) To CHV(360)) shade 10 at slot 210+shade; F20 lies in 211..225 as its colour uses need values <= 255
             Case 149 : Return 100 ' machine: ExtraPowerCalc.vb:393
             Case 152 : Return 323 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 9, placed after the fixed colours
@@ -236,11 +236,11 @@ Module ConstantTable2
             Case 160 : Return 270 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 161 : Return 403 ' decided: FormBuilder.vb:862 BuildLabelSpin value2, stored in the item's DataArray; distinct
             Case 162 : Return 19000 ' decided: stored-only DataArray number: BuildTypedButtonHeight value3 LayoutBuilder7.vb:768; FormatCellRange value2 ReportLayoutBuilder.vb:39,179; no slot, bound, size or Case use: any distinct number (band value)
-            Case 164 : Return 88 ' array fill: ColorChooserFrm.3.vb:151 ColorChooserFrm.3.vb:269
+            Case 164 : Return 88 ' array fill: ColorChooserFrm.SwatchSetup.vb:151 ColorChooserFrm.SwatchSetup.vb:269
             Case 165 : Return 770 ' decided: FormDefinitions.vb:24 Select Case base (Case 0..9): answers 770..779, which have handlers and no other screen; ControlLayoutBuilder2.vb:127,378,638 slot under its bound 900; value1 of label builders elsewhere (stored only)
-            Case 166 : Return 89 ' array fill: ColorChooserFrm.3.vb:19(bound) ColorChooserFrm.3.vb:155(bound)
+            Case 166 : Return 89 ' array fill: ColorChooserFrm.SwatchSetup.vb:19(bound) ColorChooserFrm.SwatchSetup.vb:155(bound)
             Case 169 : Return 245 ' machine: clsCrsStudyMethods.vb:96
-            Case 170 : Return 57 ' array fill: ColorChooserFrm.3.vb:108 ColorChooserFrm.3.vb:232
+            Case 170 : Return 57 ' array fill: ColorChooserFrm.SwatchSetup.vb:108 ColorChooserFrm.SwatchSetup.vb:232
             Case 173 : Return 115 ' machine: CrMatchPairSolver.vb:448
             Case 174 : Return 404 ' decided: FormBuilder.vb:84 BuildRangeButton value1, stored in the item's DataArray (+6); distinct
             Case 175 : Return 405 ' decided: FormBuilder.vb:526 BuildRangeButton value2, stored in the item's DataArray (+2); distinct
@@ -256,25 +256,25 @@ Module ConstantTable2
             Case 191 : Return 180 ' machine: ApproximationMath.ExponentialLifeTest.vb:392 BoundCalculator2.vb:28 (+19)
             Case 192 : Return 410 ' decided: FormBuilder.vb:803 BuildRangeButton value1, stored in the item's DataArray (+5); distinct
             Case 194 : Return 241 ' decided: FormBuilder CHV(527) branch colinfo slot (FormBuilder.vb:316); must lie within 0..colcount = CHV(253) and be distinct
-            Case 198 : Return 74 ' array fill: ColorChooserFrm.3.vb:133 ColorChooserFrm.3.vb:253
-            Case 199 : Return 75 ' array fill: ColorChooserFrm.3.vb:134 ColorChooserFrm.3.vb:254
-            Case 203 : Return 85 ' array fill: ColorChooserFrm.3.vb:148 ColorChooserFrm.3.vb:266
-            Case 204 : Return 86 ' array fill: ColorChooserFrm.3.vb:149 ColorChooserFrm.3.vb:267
-            Case 206 : Return 60 ' array fill: ColorChooserFrm.3.vb:111 ColorChooserFrm.3.vb:235
+            Case 198 : Return 74 ' array fill: ColorChooserFrm.SwatchSetup.vb:133 ColorChooserFrm.SwatchSetup.vb:253
+            Case 199 : Return 75 ' array fill: ColorChooserFrm.SwatchSetup.vb:134 ColorChooserFrm.SwatchSetup.vb:254
+            Case 203 : Return 85 ' array fill: ColorChooserFrm.SwatchSetup.vb:148 ColorChooserFrm.SwatchSetup.vb:266
+            Case 204 : Return 86 ' array fill: ColorChooserFrm.SwatchSetup.vb:149 ColorChooserFrm.SwatchSetup.vb:267
+            Case 206 : Return 60 ' array fill: ColorChooserFrm.SwatchSetup.vb:111 ColorChooserFrm.SwatchSetup.vb:235
             Case 207 : Return 411 ' decided: FormBuilder.vb:114 BuildLabelTextBasic value2, stored in the item's DataArray (+5); distinct
             Case 208 : Return 179 ' machine: AlternateShapeCalculator.vb:59 ArmParameterReader.vb:27 (+12)
             Case 209 : Return 94 ' AssetBuilder shade-11 list: F12 = 84+10; colour (0,94,190) F2 azure
             Case 210 : Return 412 ' decided: FormBuilder.vb:145 MakeTitle value2, stored in the item's DataArray (+67); distinct
             Case 211 : Return 413 ' decided: FormBuilder.vb:145 MakeTitle value3, stored in the item's DataArray (+35); distinct
             Case 212 : Return 95 ' AssetBuilder shade-12 list: F12 = 84+11; colour (0,95,126) F1 and (95,0,192) F2
-            Case 213 : Return 42 ' array fill: ColorChooserFrm.3.vb:85 ColorChooserFrm.3.vb:213
-            Case 214 : Return 68 ' array fill: ColorChooserFrm.3.vb:123 ColorChooserFrm.3.vb:245
+            Case 213 : Return 42 ' array fill: ColorChooserFrm.SwatchSetup.vb:85 ColorChooserFrm.SwatchSetup.vb:213
+            Case 214 : Return 68 ' array fill: ColorChooserFrm.SwatchSetup.vb:123 ColorChooserFrm.SwatchSetup.vb:245
             Case 215 : Return 142 ' machine: CoxRegIRR.vb:211 DetailSolver.vb:133 (+3)
             Case 216 : Return 10011 ' decided: MenuBuilder.vb:146,282,393,490,586 (+2) BuildSpacedButtonSimple value1; elsewhere BuildSpacedButtonSimple value1 x99 (99 uses: BuildSheet.vb:129 CatalogBuilder.vb:508 ControlLayoutBuilder3.vb:381 FormDefinitions.vb:163 +17 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 218 : Return 170 ' machine: ApproximationMath.ExponentialLifeTest.vb:27 ApproximationMath.ExponentialLifeTest.vb:363 (+17)
             Case 219 : Return 414 ' decided: FormBuilder.vb:161 MakeFooter value3, stored in the item's DataArray (+31); distinct
             Case 220 : Return 93 ' AssetBuilder shade-10 list: F12 = 84+9
-            Case 221 : Return 76 ' array fill: ColorChooserFrm.3.vb:135 ColorChooserFrm.3.vb:255
+            Case 221 : Return 76 ' array fill: ColorChooserFrm.SwatchSetup.vb:135 ColorChooserFrm.SwatchSetup.vb:255
             Case 222 : Return 15001 ' decided: LayoutBuilder7.vb:76,244 BuildRangeButton value2; ReportLayoutBuilder.vb:145,284 BuildButtonBasic value1; stored only in the item's DataArray; value1 is the row's starting value, of no kind the code shows; no slot, bound, size or Case use: any distinct number, band value
             Case 223 : Return 10012 ' decided: MenuBuilder.vb:181,184,185,191,192 (+97) BuildButtonBasic value2; elsewhere BuildButtonBasic value2 x2459, BuildButtonSimple value2 x120 (2579 uses: BuildSheet.vb:80 ButtonSetLoader.ScreenButtons.vb:41 ButtonSetLoader.ButtonSets.vb:33 CatalogBuilder.vb:198 +33 files); stored only in the item's DataArray; nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 224 : Return 397 ' certain: MT19937 M, partner offset mt(i+M) in the first regeneration pass (PseudoRandom.vb:69); CHV(887)=227=N-M already held
@@ -294,13 +294,13 @@ Module ConstantTable2
             Case 243 : Return 19001 ' decided: stored-only DataArray number: BuildRangeButtonText value2 LayoutBuilder7.vb:597; BuildTypedButtonHeight value2 ReportLayoutBuilder.vb:183; no slot, bound, size or Case use: any distinct number (band value)
             Case 245 : Return 185 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 4 = 181+shade; 182,183,184 machine-forced at shades 1-3
             Case 246 : Return 19002 ' decided: stored-only DataArray number: BuildTypedButtonHeight value3 LayoutBuilder7.vb:745; BuildTypedButtonHeight value2 ReportLayoutBuilder.vb:200; no slot, bound, size or Case use: any distinct number (band value)
-            Case 248 : Return 66 ' array fill: ColorChooserFrm.3.vb:121 ColorChooserFrm.3.vb:243
-            Case 249 : Return 77 ' array fill: ColorChooserFrm.3.vb:136 ColorChooserFrm.3.vb:256
-            Case 251 : Return 67 ' array fill: ColorChooserFrm.3.vb:122 ColorChooserFrm.3.vb:244
-            Case 252 : Return 83 ' array fill: ColorChooserFrm.3.vb:146 ColorChooserFrm.3.vb:264
+            Case 248 : Return 66 ' array fill: ColorChooserFrm.SwatchSetup.vb:121 ColorChooserFrm.SwatchSetup.vb:243
+            Case 249 : Return 77 ' array fill: ColorChooserFrm.SwatchSetup.vb:136 ColorChooserFrm.SwatchSetup.vb:256
+            Case 251 : Return 67 ' array fill: ColorChooserFrm.SwatchSetup.vb:122 ColorChooserFrm.SwatchSetup.vb:244
+            Case 252 : Return 83 ' array fill: ColorChooserFrm.SwatchSetup.vb:146 ColorChooserFrm.SwatchSetup.vb:264
             Case 253 : Return 677 ' decided: FormBuilder CHV(527) branch colcount (FormBuilder.vb:212) and its top slot (FormatDefault, :287), as colcount is the top slot in the other branches; >= every slot of the branch, the highest CHV(739)=671; other uses BuildRangeButton value1 (stored default); was 351, raised with CHV(739)
             Case 257 : Return 19003 ' decided: stored-only number: BuildRangeButtonText value2 LayoutBuilder7.vb:391,392; LayoutPanel style ReportLayoutBuilder.vb:260; the layout style is stored as PlotSubType, read only for row kinds 61/74, which PanelState never builds; no slot, bound, size or Case use: any distinct number (band value)
-            Case 258 : Return 56 ' array fill: ColorChooserFrm.3.vb:103 ColorChooserFrm.3.vb:229
+            Case 258 : Return 56 ' array fill: ColorChooserFrm.SwatchSetup.vb:103 ColorChooserFrm.SwatchSetup.vb:229
             Case 259 : Return 12000 ' decided: MenuScreens.vb:1169 BuildButtonBasic value1; PanelBuilder2.vb:1556 BuildRangeButton value2; ReportLayoutBuilder.vb:292 BuildButtonBasic value1; ToolbarBuilder.2.vb:199,294 BuildRangeButton value2; stored only (the item's DataArray, value1 being the row's starting value), no slot, bound or size; distinct
             Case 260 : Return 12001 ' decided: MenuScreens.vb:1170 BuildButtonBasic value1; PanelBuilder2.vb:1544 BuildRangeButton value2; ReportLayoutBuilder.vb:298 BuildButtonBasic value1; stored only (the item's DataArray, value1 being the row's starting value), no slot, bound or size; distinct
             Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
@@ -317,7 +317,7 @@ Module ConstantTable2
             Case 273 : Return 294 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 274 : Return 309 ' AssetBuilder fixed colour slot (write order after white 255), reordered: colcount and top slot of FormBuilder's CHV(953) branch (FormBuilder.vb:517) must exceed its slots CHV(180) and CHV(299)=308 (:541,:543), and it is a slot (:1012) of the CHV(575) branch whose colcount is CHV(42) (:887), so CHV(299) < CHV(274) < CHV(42); also ScreenLayout.vb:183 slot CHV(299) under bound CHV(274)
             Case 278 : Return 289 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
-            Case 279 : Return 69 ' array fill: ColorChooserFrm.3.vb:124 ColorChooserFrm.3.vb:246
+            Case 279 : Return 69 ' array fill: ColorChooserFrm.SwatchSetup.vb:124 ColorChooserFrm.SwatchSetup.vb:246
             Case 280 : Return 11003 ' decided: stored-only DataArray number: BuildRangeButton value1 CatalogBuilder.vb:62,232,237 (+11 more); BuildButtonSimple value2 PASS_2025.Language.vb:35; value1 is DataArray(0), the row's starting value (PanelLayoutHelper.Settings.vb:239), the code shows no kind for it; distinct
             Case 282 : Return 293 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 283 : Return 11004 ' decided: stored-only DataArray number: BuildRangeButton value1 CatalogBuilder.vb:235,479; LayoutFactory.vb:95 (+21 more); value1 is DataArray(0), the row's starting value (PanelLayoutHelper.Settings.vb:239), the code shows no kind for it; distinct
@@ -371,7 +371,7 @@ Module ConstantTable2
             Case 345 : Return 10015 ' decided: MenuBuilder.vb:1072 BuildButtonBasic value1; elsewhere BuildButtonBasic value1 x9 (9 uses: ButtonSetLoader.ButtonSets.vb:37 LayoutBuilder3.vb:851 OptionsPageBuilder.vb:384 ReportLayoutBuilder.vb:707 +1 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 350 : Return 265 ' AssetBuilder fixed colour slot in write order after white 255 (shade ranges 1302 To 290, 290 To 278, 268 To 300 ... cover write-order neighbours)
             Case 353 : Return 250 ' machine: clsCrsStudyMethods.vb:242 clsCrsStudyMethods.vb:371
-            Case 356 : Return 73 ' array fill: ColorChooserFrm.3.vb:132 ColorChooserFrm.3.vb:252
+            Case 356 : Return 73 ' array fill: ColorChooserFrm.SwatchSetup.vb:132 ColorChooserFrm.SwatchSetup.vb:252
             Case 357 : Return 11019 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:374; ReportLayoutBuilder.vb:835; distinct
             Case 358 : Return 11020 ' decided: stored-only DataArray number: BuildRangeButtonIndexed value2 CatalogBuilder.vb:378; ReportLayoutBuilder.vb:838,939 (+5 more); distinct
             Case 359 : Return 11021 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:380; ReportLayoutBuilder.vb:840,941 (+5 more); BuildButtonBasic value1 FormLayoutBuilder5.vb:1146; value1 is DataArray(0), the row's starting value (PanelLayoutHelper.Settings.vb:239), the code shows no kind for it; distinct
@@ -496,10 +496,10 @@ Module ConstantTable2
             Case 636 : Return 176 ' machine: ApproximationMath.ExponentialLifeTest.vb:818 ArmParameterReader.vb:235 (+21)
             Case 637 : Return 184 ' machine: ButtonSetLoader.PanelFooterButtons.vb:263 CommandBuilder.vb:99 (+12)
             Case 641 : Return 425 ' decided: FormBuilder.vb:257 BuildRangeButton value2, stored in the item's DataArray; distinct
-            Case 644 : Return 84 ' array fill: ColorChooserFrm.3.vb:147 ColorChooserFrm.3.vb:265
+            Case 644 : Return 84 ' array fill: ColorChooserFrm.SwatchSetup.vb:147 ColorChooserFrm.SwatchSetup.vb:265
             Case 645 : Return 426 ' decided: FormBuilder.vb:274 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 646 : Return 427 ' decided: FormBuilder.vb:274 BuildRangeButton value2, stored in the item's DataArray; distinct
-            Case 648 : Return 61 ' array fill: ColorChooserFrm.3.vb:112 ColorChooserFrm.3.vb:236
+            Case 648 : Return 61 ' array fill: ColorChooserFrm.SwatchSetup.vb:112 ColorChooserFrm.SwatchSetup.vb:236
             Case 649 : Return 428 ' decided: FormBuilder.vb:276 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 650 : Return 429 ' decided: FormBuilder.vb:276 BuildRangeButton value2, stored in the item's DataArray; distinct
             Case 651 : Return 430 ' decided: FormBuilder.vb:421 BuildRangeButton value2, stored in the item's DataArray; distinct
@@ -575,7 +575,7 @@ Module ConstantTable2
             Case 817 : Return 108 ' machine: PowerProp2CalcB.vb:112
             Case 818 : Return 8880 ' decided: OptionsPageBuilder.vb:9 Case label base, +0..12; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 819 : Return 14000 ' decided: ControlLayoutBuilder3.vb:303,428,535,655,775,889,1006 OptionsPageBuilder.vb:16 FormatCellRange value2; FormLayouts.vb:1125 BuildRangeButton value2; only stored, distinct (band value)
-            Case 821 : Return 87 ' array fill: ColorChooserFrm.3.vb:150 ColorChooserFrm.3.vb:268
+            Case 821 : Return 87 ' array fill: ColorChooserFrm.SwatchSetup.vb:150 ColorChooserFrm.SwatchSetup.vb:268
             Case 829 : Return 10025 ' decided: MenuBuilder.vb:242,359,459,550,647 BuildRangeButtonIndexed value1; elsewhere BuildRangeButtonIndexed value1 x46, BuildRangeButton value1 x16 (62 uses: ButtonSetLoader.vb:331 CatalogBuilder.vb:474 ControlLayoutBuilder3.vb:325 LayoutFactory.vb:88 +4 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 831 : Return 10026 ' decided: MenuBuilder.vb:243,360,460,551,648 BuildRangeButtonIndexed value1; elsewhere BuildRangeButton value1 x8, BuildRangeButtonIndexed value1 x5 (13 uses: ButtonSetLoader.vb:307 ControlLayoutBuilder3.vb:327 OptionsPageBuilder.vb:38 UnitLabels.vb:224); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 833 : Return 146 ' machine: PowerCalculator23.vb:175 PowerSearchOne2.vb:121 (+2)
@@ -610,7 +610,7 @@ Module ConstantTable2
             Case 960 : Return 14002 ' decided: OptionsPageBuilder.vb:1172,1211 BuildToolButton value2; SheetRowBuilder.vb:800 LayoutPanel style (stored as PlotSubType, which only rows of kinds 46..74 read, kinds no builder makes); only stored, distinct (band value)
             Case 962 : Return 848 ' decided: ControlLayoutBuilder2.vb:266,524..528,774..778 ReportForm footer slot (MakeFooter): <= formcount CHV(3176)=900 of its three blocks and distinct from their other slots (footers CHV(1185)=790, CHV(1162)=810); MenuBuilder.vb:561 and ControlLayoutBuilder3.vb:182,1047 BuildRangeButton value1 and OptionsPageBuilder.vb:1178 BuildTypedButtonHeight value3 are stored only; residue 0 mod 8
             Case 963 : Return 209 ' AssetBuilder F23 shade 13 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
-            Case 967 : Return 81 ' array fill: ColorChooserFrm.3.vb:144 ColorChooserFrm.3.vb:262
+            Case 967 : Return 81 ' array fill: ColorChooserFrm.SwatchSetup.vb:144 ColorChooserFrm.SwatchSetup.vb:262
             Case 980 : Return 438 ' decided: FormBuilder.vb:205 BuildRangeButton value1, stored in the item's DataArray (+1); distinct
             Case 984 : Return 204 ' AssetBuilder F23 shade 8 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 988 : Return 1084 ' decided: LayoutModule2.vb:1229 Case label (group-sequential screen, 4th of 4): no procedure is pinned to it, and 1084 lies above every procedure id; SigmaFrm.Designer.vb:2399 ActionButton x (anchored Bottom|Right) in ContentPanel CHV(133)=1194: 1194 - its width CHV(149)=100 - 10
@@ -708,7 +708,7 @@ Module ConstantTable2
             Case 1191 : Return 12012 ' decided: FormDefinitions.vb:211 BuildRangeButton value2; stored only (the item's DataArray), no slot, bound or size; distinct
             Case 1192 : Return 16013 ' decided: FormLayoutBuilder.vb:644,1701, FormLayoutBuilder2.vb:764, FormLayoutBuilder3.vb:993, FormLayoutBuilder5.vb:839, RibbonBuilder.vb:103,395, RibbonLayout2.vb:666, ToolbarLayoutBuilder2.vb:975 BuildRangeButton value2, stored in the item's DataArray; only stored, distinct (band value)
             Case 1193 : Return 10052 ' decided: PanelBuilder.vb:758 BuildRangeButton value2; elsewhere BuildRangeButton value2 x4 (4 uses: PanelBuilder2.vb:1540 ToolbarBuilder.2.vb:183); stored only in the item's DataArray; nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
-            Case 1194 : Return 82 ' array fill: ColorChooserFrm.3.vb:145 ColorChooserFrm.3.vb:263
+            Case 1194 : Return 82 ' array fill: ColorChooserFrm.SwatchSetup.vb:145 ColorChooserFrm.SwatchSetup.vb:263
             Case 1197 : Return 10053 ' decided: PanelBuilder.vb:526 BuildRangeButton value1; elsewhere BuildRangeButton value1 x85 (85 uses: ControlFactory.vb:140 ControlLayoutBuilder.vb:135 FormLayoutBuilder3.vb:1002 FormLayoutBuilder5.vb:848 +4 files); stored only in the item's DataArray (value1 is the row's reset default, DataArray(0); no code shows its kind); nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
             Case 1207 : Return 12013 ' decided: FormDefinitions.vb:213 BuildRangeButton value2; stored only (the item's DataArray), no slot, bound or size; distinct
             Case 1208 : Return 12014 ' decided: FormDefinitions.vb:215 BuildRangeButton value2; stored only (the item's DataArray), no slot, bound or size; distinct
@@ -767,7 +767,7 @@ Module ConstantTable2
             Case 1317 : Return 14028 ' decided: SheetRowBuilder.vb:71,211,311 BuildRangeButton value2; only stored, distinct (band value)
             Case 1323 : Return 14029 ' decided: SheetRowBuilder.vb:306 BuildRangeButtonIndexed value2; only stored, distinct (band value)
             Case 1325 : Return 14030 ' decided: SheetRowBuilder.vb:57 BuildRangeButtonIndexed value2; only stored, distinct (band value)
-            Case 1326 : Return 78 ' array fill: ColorChooserFrm.3.vb:137 ColorChooserFrm.3.vb:257
+            Case 1326 : Return 78 ' array fill: ColorChooserFrm.SwatchSetup.vb:137 ColorChooserFrm.SwatchSetup.vb:257
             Case 1327 : Return 198 ' AssetBuilder F23 shade 2 = slot 196+shade: group 2 (182 To CHV(963), CHV(2600), CHV(1884)) fills .aqzn(1..30) only if F23 follows F22
             Case 1330 : Return 11053 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:476; UnitLabels.vb:76,338; prior block LinkBuffer sizeCode RibbonBuilder.vb:1594,1601,1832,1838 (+2 more); sizeCode is only stored as value2 of the list button (PriorDistributionBuilder.Missing.vb:55); distinct
             Case 1336 : Return 15014 ' decided: BuildSheet.vb:471 FormLayoutBuilder5.vb:723 LayoutBuilder7.vb:1028 BuildButtonSimple value2; RibbonBuilder.vb:1612,1844,2060 BuildButtonWithHeight value1; stored only in the item's DataArray; BuildButtonWithHeight keeps no numbers for a non-check item; no slot, bound, size or Case use: any distinct number, band value
@@ -776,7 +776,7 @@ Module ConstantTable2
             Case 1343 : Return 11055 ' decided: stored-only DataArray number: BuildRangeButton value2 CatalogBuilder.vb:479; LayoutFactory.vb:239,346 (+3 more); prior block LinkBuffer sizeCode RibbonBuilder.vb:853,1043,1231,1414 (+6 more); sizeCode is only stored as value2 of the list button (PriorDistributionBuilder.Missing.vb:55); distinct
             Case 1354 : Return 15015 ' decided: BuildSheet.vb:465 BuildButtonSimple value2; RibbonBuilder.vb:1673,1897,2112 BuildTypedButtonSimple value2; stored only in the item's DataArray; no slot, bound, size or Case use: any distinct number, band value
             Case 1356 : Return 15016 ' decided: BuildSheet.vb:466 LayoutBuilder7.vb:1023 BuildSpacedButtonSimple value1; RibbonBuilder.vb:1677,1901,2116 BuildTypedButtonSimple value2; stored only in the item's DataArray; value1 is the row's starting value, of no kind the code shows; no slot, bound, size or Case use: any distinct number, band value
-            Case 1358 : Return 79 ' array fill: ColorChooserFrm.3.vb:138 ColorChooserFrm.3.vb:258
+            Case 1358 : Return 79 ' array fill: ColorChooserFrm.SwatchSetup.vb:138 ColorChooserFrm.SwatchSetup.vb:258
             Case 1359 : Return 15017 ' decided: BuildSheet.vb:470 LayoutBuilder7.vb:1027 BuildTypedButtonSimple value3; RibbonBuilder.vb:1681,1905,2120 BuildTypedButtonSimple value2; stored only in the item's DataArray; no slot, bound, size or Case use: any distinct number, band value
             Case 1361 : Return 615 ' decided: value1 of BuildSectionText/BuildTextBox/BuildTextItem/BuildSpinner (LayoutDefinitions, LayoutModule, RibbonLayout2, ToolbarLayoutBuilder2) and value2 of BuildFullButtonHeight (RibbonBuilder, RibbonLayout2, ToolbarBuilder, ToolbarLayoutBuilder2), all stored; ColorChooserFrm.Designer.vb:1817 TabIndex; distinct
             Case 1364 : Return 10054 ' decided: MenuBuilder.vb:222,347,447,539 BuildTypedButtonHeight value2; elsewhere BuildTypedButtonHeight value2 x4 (4 uses: ButtonSetLoader.LayoutStringsAndSections.vb:584); stored only in the item's DataArray; nothing reads it back as a size, slot or label, so any distinct number: band 10000-10999
@@ -2369,57 +2369,57 @@ Module ConstantTable2
             Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.NoncentralT.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
             Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.NoncentralT.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))
             Case 1251 : Return -708.3964185322641 ' from the code: ApproximationMath.BetaFunctions.vb:34,138 Exp is taken only above it, lower gives 0 "instead of a denormal from Exp": the log of the smallest normal Double (2.2250738585072014E-308)
-            Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.3.vb:158 palette
+            Case 6 : Return 50.0 ' certain: AllocationSolver.vb:122-136 N=1 all in group 1 when PercentIn >= it, N=2 one each gives Percent1 = it (50 %); also the 7th lightness column of ColorChooserFrm.SwatchSetup.vb:158 palette
             Case 14 : Return 6.0 ' certain: ColorConverter.vb:48,55 HueToChannel HSL segments hue*6 < 1 (rising ramp) and (2/3 - hue)*6 (falling ramp)
-            Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.3.vb:158,252
+            Case 270 : Return 255.0 ' certain: colour channel scale: ColorConverter.vb:18-20,63 HSL arguments and channels divided/multiplied by it, clamp at CHV(953)=255; alpha = 255 - transparency*CKV(271) (ButtonImages.vb:95, ChartRenderer.vb:102); full saturation / white lightness in ColorChooserFrm.SwatchSetup.vb:158,252
             Case 636 : Return 1.0 / 3.0 ' certain: ColorConverter.vb:30,32 red/blue hue offset +-1/3 of a turn; PassCalculator.vb:499 cubic-root trig angle (1/3)(.. + ArcCos)
             Case 637 : Return 2.0 / 3.0 ' certain: ColorConverter.vb:55 HueToChannel falling ramp ends at hue 2/3 (hue*3 < 2 test, CKV(51)=3, CKV(8)=2)
-            Case 170 : Return 28.0 ' decided: hue of ColorChooserFrm.3.vb palette row 2 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 370 : Return 57.0 ' decided: hue of ColorChooserFrm.3.vb palette row 3 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 172 : Return 85.0 ' decided: hue of ColorChooserFrm.3.vb palette row 4 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 371 : Return 113.0 ' decided: hue of ColorChooserFrm.3.vb palette row 5 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 372 : Return 142.0 ' decided: hue of ColorChooserFrm.3.vb palette row 6 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 373 : Return 170.0 ' decided: hue of ColorChooserFrm.3.vb palette row 7 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 374 : Return 198.0 ' decided: hue of ColorChooserFrm.3.vb palette row 8 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 375 : Return 227.0 ' decided: hue of ColorChooserFrm.3.vb palette row 9 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
-            Case 363 : Return 224.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 364 : Return 200.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 365 : Return 176.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 366 : Return 152.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 367 : Return 128.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 368 : Return 96.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 369 : Return 25.0 ' decided: lightness column of the ColorChooserFrm.3.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
-            Case 376 : Return 238.0 ' decided: grey 2 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 377 : Return 221.0 ' decided: grey 3 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 378 : Return 204.0 ' decided: grey 4 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 379 : Return 187.0 ' decided: grey 5 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 173 : Return 170.0 ' decided: grey 6 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 380 : Return 153.0 ' decided: grey 7 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 381 : Return 136.0 ' decided: grey 8 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 382 : Return 119.0 ' decided: grey 9 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 383 : Return 102.0 ' decided: grey 10 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 384 : Return 85.0 ' decided: grey 11 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 385 : Return 68.0 ' decided: grey 12 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 386 : Return 51.0 ' decided: grey 13 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 387 : Return 34.0 ' decided: grey 14 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
-            Case 388 : Return 17.0 ' decided: grey 15 of 16 in ColorChooserFrm.3.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 170 : Return 28.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 2 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 370 : Return 57.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 3 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 172 : Return 85.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 4 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 371 : Return 113.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 5 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 372 : Return 142.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 6 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 373 : Return 170.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 7 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 374 : Return 198.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 8 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 375 : Return 227.0 ' decided: hue of ColorChooserFrm.SwatchSetup.vb palette row 9 (rows 1..9 = hue CKV(5)=0 and these), nine hues evenly spaced round(k*255/9) on the 0..255 scale of CKV(270); also ChartSerializer.TextReadersAndPalette.vb:249-270 base colours
+            Case 363 : Return 224.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 364 : Return 200.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 365 : Return 176.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 366 : Return 152.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 367 : Return 128.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 368 : Return 96.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 369 : Return 25.0 ' decided: lightness column of the ColorChooserFrm.SwatchSetup.vb:158-233 hue rows (columns 363..368, CKV(6)=50, 369), descending from light to dark around the fixed 7th column 50 on the 0..255 scale
+            Case 376 : Return 238.0 ' decided: grey 2 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 377 : Return 221.0 ' decided: grey 3 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 378 : Return 204.0 ' decided: grey 4 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 379 : Return 187.0 ' decided: grey 5 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 173 : Return 170.0 ' decided: grey 6 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 380 : Return 153.0 ' decided: grey 7 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 381 : Return 136.0 ' decided: grey 8 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 382 : Return 119.0 ' decided: grey 9 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 383 : Return 102.0 ' decided: grey 10 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 384 : Return 85.0 ' decided: grey 11 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 385 : Return 68.0 ' decided: grey 12 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 386 : Return 51.0 ' decided: grey 13 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 387 : Return 34.0 ' decided: grey 14 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
+            Case 388 : Return 17.0 ' decided: grey 15 of 16 in ColorChooserFrm.SwatchSetup.vb:252-268 (rows 10-11, saturation 0, lightness from CKV(270)=255 down to CKV(5)=0 in even steps of 17)
         End Select
         Throw NotHeld(caller, index)
     End Function
 
     Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
         Select Case index
-            Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.7.vb:160
+            Case 0 : Return 1.0F ' FillColorFrm.3.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.SelectorsAndHandlers.vb:160
             Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.GradientsAndSymbolImages.vb:207,223); centring k - xj1/S(3) (ChartRenderer.LegendLayoutAndLabels.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
             Case 6 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb case 28
             Case 9 : Return 100.0F ' ChartRenderer.GradientBlendsExtraLines.vb:117 centre given in percent / ConstantSingleValue(9); OptionsFrm.2.designer.vb:1179 SizeType.Percent; OptionsFrm.2.vb:175 scale shown in percent
             Case 13 : Return -1.0F ' high: Means2SmFrm.vb:149, KappaFrm.vb:211 column width before Columns.Default.Width takes the width spin value ("change width of all columns"): -1, the spread's "inherit the default width" (Column.Width range -1..9999999)
             Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.3.vb:35 lower clamp
-            Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (Module13.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.5.vb:86, ColorChooserFrm.7.vb:164); RichTextFormatter small-font style 3 is picked by no caller
+            Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (Module13.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.SwatchFramesAndDragging.vb:86, ColorChooserFrm.SelectorsAndHandlers.vb:164); RichTextFormatter small-font style 3 is picked by no caller
             Case 21 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb StatusLabel (bold search caption, label height CHV(68)=17)
             Case 23 : Return 9.0F ' decided: context-menu fonts (SigmaFrm.Designer.vb:605, OptionsFrm.2.designer.vb:1454,1490), bold section labels, SaveSlicesFrm small slice-number font: the 9 pt menu size
             Case 25 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb OrangeActionButton/SecondaryButton (notice bar buttons); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb case 29
-            Case 29 : Return 4.0F ' decided: next arrow-cap width after S(20)=3 (Module13.vb Case 13, 24); selected-swatch pen ColorChooserFrm.5.vb:44; padding added to a measured text width SpreadsheetNative.vb:226
+            Case 29 : Return 4.0F ' decided: next arrow-cap width after S(20)=3 (Module13.vb Case 13, 24); selected-swatch pen ColorChooserFrm.SwatchFramesAndDragging.vb:44; padding added to a measured text width SpreadsheetNative.vb:226
             Case 33 : Return 9.75F ' decided: font size: PASSFrm.2.designer.vb LabelTwentyEight (licence notice text in the header)
             Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.PenCapsGradientBrushes.vb:100
             Case 56 : Return 9.0F ' decided: font size: PASSFrm.2.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb cases 35/40
