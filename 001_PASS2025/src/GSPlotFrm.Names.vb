@@ -3,7 +3,7 @@ Imports GALVITRO
 ''' <summary>
 ''' The members of the graphics window that its other pieces call but no piece wrote: the
 ''' element and mode fields GhostReset reads, the reload of the option lists (oov) and the
-''' handlers the Bind* helpers of GSPLOTFRM.6.vb attach. Every handler leaves the work to what the
+''' handlers the Bind* helpers of GSPLOTFRM.ListsAndBinders.vb attach. Every handler leaves the work to what the
 ''' form already has: StartBackgroundUpdate redraws the preview, PlotDialogSupport lays out the
 ''' split buttons' drop-down windows and picks the custom colours.
 ''' </summary>
