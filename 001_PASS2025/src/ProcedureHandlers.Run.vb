@@ -1,5 +1,5 @@
 ' Generated file: the Run entry point of each procedure handler that PanelFrm.RunProcedure
-' (PanelFrm.4.vb) dispatches to. This file holds the Partial pieces for handler types that exist elsewhere.
+' (PanelFrm.RunProcedure.vb) dispatches to. This file holds the Partial pieces for handler types that exist elsewhere.
 ' No handler is joined to its calculation yet, so every Run reports through
 ' ProcedureDispatch.ReportNotAvailable that its calculation is not available in this build.
 ' The comment above each piece lists the dispatch keys (ProcIdNum - ConstantHashValue(15)) it serves.
