@@ -3,7 +3,7 @@
 ''' ratio and odds-ratio statistics, the constrained maximum-likelihood proportions under a
 ''' non-zero null (Farrington-Manning / Miettinen-Nurminen) and the cluster-size set-up used by
 ''' the cluster-randomised variants. The pieces that work on the PowerTypes records are in
-''' TrialPowerCalculator.2.vb.
+''' TrialPowerCalculator.TestStatsExactPower.vb.
 ''' </summary>
 Partial Module TrialPowerCalculator
 
