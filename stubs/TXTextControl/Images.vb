@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' Images: kept in the control's own list. Each image stands in the text as one placeholder character
 ' (TextControl.ImageChar); a PictureBox over the RichTextBox shows it on screen, the printer draws it,
 ' and Save writes it into the RTF as a standard \pict group.

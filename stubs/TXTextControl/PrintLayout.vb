@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' Pagination and printing: reads the RichTextBox's RTF into paragraphs of styled runs (a small RTF reader),
 ' lays them out on pages (word wrap, tabs, indents, shading, images) in points, and draws a page and the
 ' header/footer with its page number. TextControl.Pages and Print/PrintPreview use it.

@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' The file format: the RichTextBox's RTF, with each image placeholder replaced by a standard
 ' {\pict\pngblip|jpegblip|emfblip ...} group and the header/footer written as standard
 ' {\header ...}/{\footer ...} groups whose page number is a PAGE field. Word and WordPad read it;

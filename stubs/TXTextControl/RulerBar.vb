@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' RulerBar: a horizontal ruler in inches (eighths, halves and numbered inches), drawn at screen resolution.
 
 Namespace TXTextControl

@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' Selection, ParagraphFormat and the Lines collection of a TextControl, all working on its RichTextBox.
 
 Namespace TXTextControl

@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' TextControl: a report editor built on the machine's RichTextBox. The RichTextBox carries the text and its
 ' character formatting; this class adds what it lacks: images (own list, one placeholder character each,
 ' shown by PictureBoxes over the text), document targets that follow edits, headers with page-number

@@ -1,4 +1,4 @@
-' Small working replacement of the TX Text Control library for this project (PASS 2025, issue 11).
+' Small working replacement of the TX Text Control library for this project (PASS 2025).
 ' Written from the callers' usage: the enums, settings, targets, header/footer and page-number field types.
 
 Namespace TXTextControl

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 25: the procedure catalogue that the start fills from the screen definitions, and the
+''' The procedure catalogue that the start fills from the screen definitions, and the
 ''' main window's navigator that lists it and opens a procedure through the tree's own handler
 ''' (OnTreeNodeAction → FillCategoryWindow → FormNavigator.OpenPanelForm).
 ''' </summary>

@@ -3,7 +3,7 @@ Imports Nevron.Chart.WinForm
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 12: the chart stand-in under ChartStyler's styling calls, as the 3D scatter plot joins
+''' The chart stand-in under ChartStyler's styling calls, as the 3D scatter plot joins
 ''' them (ScatterPlot3DConverter.DrawPlot: walls, light model, one styled point series per group),
 ''' and the legend calls (ApplyLegendLayout, RebuildLegendPanels) on the same chart control.
 ''' </summary>

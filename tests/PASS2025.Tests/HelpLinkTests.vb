@@ -1,7 +1,7 @@
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 26: a help request (Help > PASS Home Help, as the main window's menu wires it) under Mono,
+''' A help request (Help > PASS Home Help, as the main window's menu wires it) under Mono,
 ''' where no user32 exists: WindowMessenger.SendText finds no viewer window, so it starts the viewer
 ''' from the program's folder with the topic (WindowNative.StartProcess). The viewer's file name is a
 ''' hidden text, so the start fails into StartProcess's own message, and the program goes on.

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 28: the main window's exit question (ExitWindowFrm from its FormClosing) and its Options
+''' The main window's exit question (ExitWindowFrm from its FormClosing) and its Options
 ''' window (OptionsButton → OpenOptionsDialog → OptionsFrm, OK keeps the settings), from the start
 ''' behind the licence gate. The modal windows are answered from their own message loop.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 31: the one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
+''' The one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
 ''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFSupportValue
 ''' with non-centrality 0) and the power is 1 - NoncentralBetaDensity(critical value, G - 1, N - G,
 ''' N f^2). The numbers were worked out without the program (python3 mpmath: the noncentral F

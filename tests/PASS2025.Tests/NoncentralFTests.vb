@@ -2,7 +2,7 @@ Imports Xunit
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 13: ApproximationMath.NoncentralFDensity, as the F-test pricing solvers call it, against
+''' ApproximationMath.NoncentralFDensity, as the F-test pricing solvers call it, against
 ''' values worked out here without the program: the central F density in closed form when the
 ''' non-centrality is 0, and for a non-zero non-centrality the Poisson(ncp/2) mixture of scaled
 ''' central F densities, summed term by term. Its integral over x must be 1.
@@ -90,7 +90,7 @@ Public Class NoncentralFTests
     End Sub
 
     ''' <summary>
-    ''' Issue 44: ApproximationMath.ComputeTailProbability, the distribution function of the squared
+    ''' ApproximationMath.ComputeTailProbability, the distribution function of the squared
     ''' multiple correlation, with a small population value (mixture mode 0) must sum the whole
     ''' negative-binomial mixture of beta integrals, not stop after the first forward term. Expected
     ''' values: sum over k of Gamma(d/2 + k) / (k! Gamma(d/2)) rho^k (1 - rho)^(d/2) I_x(p/2 + k, (d - p)/2),

@@ -2,7 +2,7 @@ Imports System.IO
 Imports PASS_2025
 
 ''' <summary>
-''' Issues 15 and 6 and jobs J26/J27: the input screen of a procedure. The screen definition that
+''' The input screen of a procedure. The screen definition that
 ''' PanelFrm.Panel_Init asks first (FormBuilder.BuildFormFields) is driven for procedure
 ''' ConstantHashValue(55); its PanelState builder calls and Layout calls give the row records.
 ''' The settings-file layer (PanelLayoutHelper.anju writes, anjt reads) takes the rows' values to a
@@ -60,7 +60,7 @@ Public Class PanelLayoutTests
     End Sub
 
     ''' <summary>
-    ''' Issue 6: the settings layer builds no file name or key from StringTable (the header is the
+    ''' The settings layer builds no file name or key from StringTable (the header is the
     ''' fixed "PanelSettings" line and the default file is "\DefaultPSFile" plus the id), so the
     ''' StringTable text here is a settings value: the help text of a row, stored as the value of
     ''' another row, is written by anju and read back by anjt unchanged.

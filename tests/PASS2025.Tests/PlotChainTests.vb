@@ -1,7 +1,7 @@
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 41: the plot chain as the procedure modules call it, behind the licence gate. The
+''' The plot chain as the procedure modules call it, behind the licence gate. The
 ''' group-sequential boundary plot: its points as GroupSeqReportWriters.BuildBoundaryPlots hands
 ''' them to BoundaryCalculator.PrepareGraphSettings, the picture file, then the section writer
 ''' ArgumentPacker.amly puts it into the report (OutputFrm.WriteNewEMFImage).
@@ -136,7 +136,7 @@ Public Class PlotChainTests
 
     ''' <summary>
     ''' An axis whose explicit major positions all lie outside the user's plot limits falls back
-    ''' to two references at the limits; both must get labels (issue 44, ChartRenderer.AxisReferencesTickmarks.vb).
+    ''' to two references at the limits; both must get labels (ChartRenderer.AxisReferencesTickmarks.vb).
     ''' </summary>
     <Fact>
     Public Sub FallbackAxisReferencesAtThePlotLimitsGetLabels()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 29, Tools > Proportions - 2 Sample and Tools > Probability Calculator as their Tools items
+''' Tools > Proportions - 2 Sample and Tools > Probability Calculator as their Tools items
 ''' open them (FormNavigator.OpenPanelForm under ConstantHashValue(28) and ConstantHashValue(89) + 2)
 ''' behind the licence gate. Expected numbers are worked out independently (python3 mpmath,
 ''' textbook formulas).

@@ -1,7 +1,7 @@
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 20: Calculate on a procedure window (PanelFrm.RunProcedure) behind the licence gate as
+''' Calculate on a procedure window (PanelFrm.RunProcedure) behind the licence gate as
 ''' the program runs it for an unlicensed installation. The start (ProgramStart.Initialize, the
 ''' licence check and the expiry text, without the activation dialog) leaves status code 1, the
 ''' restricted mode: RunProcedure applies SetRangeDefaults to every row, then dispatches to the

@@ -2,7 +2,7 @@ Imports System.IO
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 24: the procedure window's toolbar and menus, behind the licence gate as the program
+''' The procedure window's toolbar and menus, behind the licence gate as the program
 ''' runs them for an unlicensed installation. File > Export writes the typed values to the file
 ''' the user names in the save dialog, New puts the rows back to empty, and Open loads the file
 ''' named in the open dialog back into the rows.

@@ -2,7 +2,7 @@ Imports System.IO
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 27: the report window's File menu and toolbar, from the program's start behind the licence
+''' The report window's File menu and toolbar, from the program's start behind the licence
 ''' gate (as ProcedureRunTests starts it) to the report window as Window > Output brings it up. The
 ''' file dialogs are answered as a user answers them: the path typed into the dialog's file-name box
 ''' and its Save/Open button pressed (the program runs under Mono, whose file dialogs are forms).

@@ -3,7 +3,7 @@ Imports System.IO
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 11: the document control under the report window (OutputFrm). A report written through
+''' The document control under the report window (OutputFrm). A report written through
 ''' the window's own Write* methods (page-number header, coloured heading, tabbed table rows, an
 ''' image, a bookmark) is saved, loaded into a new TextControl with its text, bookmarks and image,
 ''' and printed page by page into a print preview without a printer.

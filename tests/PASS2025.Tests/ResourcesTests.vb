@@ -3,7 +3,7 @@ Imports Xunit
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 19: the program's resources. ResourceBootstrap.InitializeResources, run through the
+''' The program's resources. ResourceBootstrap.InitializeResources, run through the
 ''' program's own code as ProgramStart.Initialize runs it, must reach its exit (its state machine has
 ''' no other way out) with the six start-up tables loaded: every table array allocated with one slot
 ''' more than its count, and each count the number of lines of that table's embedded resource (the

@@ -1,7 +1,7 @@
 Imports PASS_2025
 
 ''' <summary>
-''' Issues 27 and 24, leftovers: the report window's zoom buttons step the zoom through ZoomIn and
+''' The report window's zoom buttons step the zoom through ZoomIn and
 ''' ZoomOut within the track bar's bounds, and its title-bar close hides the window, so the Window
 ''' menu shows it again.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports FarPoint.Win.Spread
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 10: the grid replacement under the chi-square calculator (ChiSquareFrm). Values typed into
+''' The grid replacement under the chi-square calculator (ChiSquareFrm). Values typed into
 ''' the cells of its sheets reach the sheet, the form's CellChanged handlers recompute the result
 ''' boxes, and the sheet gives the typed values back.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
-''' Issue 3: the start sequence up to the licence gate, run through the program's own code
+''' The start sequence up to the licence gate, run through the program's own code
 ''' (ProgramStart.Initialize, LicenseGate.CheckLicense, ExpiryStatus.FormatExpiryMessage) without
 ''' the activation dialog. The state the gate leaves is that of an unlicensed installation: the
 ''' licence client is not activated, the licence record carries no override, and the status code

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 29: the Tools-menu windows as FormNavigator.OpenPanelForm opens them behind the licence
+''' The Tools-menu windows as FormNavigator.OpenPanelForm opens them behind the licence
 ''' gate; typed values are recomputed by the windows' own change handlers. Expected numbers come
 ''' from the textbook formulas, worked out independently (python3).
 ''' </summary>

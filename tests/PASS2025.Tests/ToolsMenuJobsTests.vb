@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 30: the Tools menu's jobs behind the licence gate as the program starts them: a macro
+''' The Tools menu's jobs behind the licence gate as the program starts them: a macro
 ''' saved from a procedure window, listed, played and deleted; the installation validation tool's
 ''' list of files with their SHA-1 hashes and sizes; the menu items that open the randomization
 ''' procedure window and the installation tool.
@@ -29,24 +29,24 @@ Public Class ToolsMenuJobsTests
             panel.PanelObjects(row).ValueArray = New Object() {"0.123"}
             MacroFrm.OpenFor(panel)
             Dim macros As MacroFrm = FormRegistry.AppState.MacroFrm
-            macros.NameTextBox.Text = "issue30 trial"
+            macros.NameTextBox.Text = "macro trial"
             macros.SaveButton.PerformClick()
-            Assert.Contains("issue30 trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+            Assert.Contains("macro trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
 
             ' Played: the saved value comes back into the window and its Calculate runs.
             panel.PanelObjects(row).ValueArray = New Object() {"0.9"}
             macros.Close()
-            Assert.True(MacroFrm.PlayMacro("issue30 trial"))
+            Assert.True(MacroFrm.PlayMacro("macro trial"))
             Assert.Equal("0.123", CStr(panel.PanelObjects(row).ValueArray(0)))
             Assert.Contains("Procedure id: " & id, ProcedureDispatch.LastNotice)
 
             ' Deleted from the macro window's list.
             FormNavigator.OpenPanelForm(1)
             macros = FormRegistry.AppState.MacroFrm
-            macros.PageListBox.SelectedItem = "issue30 trial"
+            macros.PageListBox.SelectedItem = "macro trial"
             macros.InsertButton.PerformClick()
-            Assert.DoesNotContain("issue30 trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
-            Assert.False(MacroFrm.PlayMacro("issue30 trial"))
+            Assert.DoesNotContain("macro trial", macros.PageListBox.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+            Assert.False(MacroFrm.PlayMacro("macro trial"))
             macros.Close()
         Finally
             panel.Dispose()
@@ -56,7 +56,7 @@ Public Class ToolsMenuJobsTests
     <Fact>
     Public Sub InstallationToolListsFilesWithTheirSha1AndSize()
         StartBehindTheGate()
-        Dim folder As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "issue30-install")
+        Dim folder As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "install-validation")
         System.IO.Directory.CreateDirectory(folder)
         System.IO.File.WriteAllText(System.IO.Path.Combine(folder, "abc.txt"), "abc")
         Using tool As New InstallValidationFrm()

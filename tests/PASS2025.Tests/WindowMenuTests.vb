@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports PASS_2025
 
 ''' <summary>
-''' Issue 28: the main window's Window and View menus as its Load wires them, from the start behind
+''' The main window's Window and View menus as its Load wires them, from the start behind
 ''' the licence gate: Recent Commands, the saved outputs and the program zoom.
 ''' </summary>
 Public Class WindowMenuTests
