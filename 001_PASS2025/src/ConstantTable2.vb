@@ -87,7 +87,7 @@ Module ConstantTable2
         Select Case index
             Case 0 : Return 0 ' machine: ButtonSetLoader.PanelFooterButtons.vb:263 ChartSerializer.StyleRecordReaders.vb:684 (+25)
             Case 1 : Return 1 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 BoundCalculator2.vb:177 (+16)
-            Case 2 : Return 2 ' machine: Block15.vb:403 ButtonSetLoader.vb:83 (+23)
+            Case 2 : Return 2 ' machine: SectionAndStressStateModules.vb:403 ButtonSetLoader.vb:83 (+23)
             Case 3 : Return 11 ' machine: ButtonSetLoader.vb:407 ChartSerializer.StyleRecordReaders.vb:555 (+10)
             Case 4 : Return 10 ' machine: CrMatchPairSolver.vb:73 DetailSolver.vb:54 (+7)
             Case 5 : Return 53 ' machine: PowerCalculator23.vb:8
@@ -100,23 +100,23 @@ Module ConstantTable2
             Case 12 : Return 3 ' machine: ButtonSetLoader.LayoutStringsAndSections.vb:497 ButtonSetLoader.vb:83 (+16)
             Case 13 : Return 317 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 3, placed after the fixed colours
             Case 14 : Return 117 ' machine: CrMatchPairSolver.vb:151
-            Case 15 : Return 5 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 Block15.vb:768 (+16)
+            Case 15 : Return 5 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 SectionAndStressStateModules.vb:768 (+16)
             Case 16 : Return 112 ' machine: SampleSizeMath.vb:311
             Case 17 : Return 118 ' machine: CrMatchPairSolver.vb:73 PassSolver.vb:41
-            Case 18 : Return 14 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 Block15.vb:810 (+10)
+            Case 18 : Return 14 ' machine: ApproximationMath.ExponentialLifeTest.vb:62 SectionAndStressStateModules.vb:810 (+10)
             Case 19 : Return 35 ' array fill: ColorChooserFrm.SwatchSetup.vb:74 ColorChooserFrm.SwatchSetup.vb:204 (+1)
             Case 20 : Return 36 ' array fill: ColorChooserFrm.SwatchSetup.vb:75 ColorChooserFrm.SwatchSetup.vb:205 (+1)
             Case 21 : Return 39 ' array fill: ColorChooserFrm.SwatchSetup.vb:78 ColorChooserFrm.SwatchSetup.vb:208
             Case 22 : Return 37 ' array fill: ColorChooserFrm.SwatchSetup.vb:76 ColorChooserFrm.SwatchSetup.vb:206 (+1)
             Case 23 : Return 38 ' machine: SampleSizeCalculator9.vb:173
-            Case 24 : Return 8 ' machine: Block15.vb:810 ChartSerializer.StyleRecordReaders.vb:555 (+6)
-            Case 25 : Return 9 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:837 (+13)
+            Case 24 : Return 8 ' machine: SectionAndStressStateModules.vb:810 ChartSerializer.StyleRecordReaders.vb:555 (+6)
+            Case 25 : Return 9 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 SectionAndStressStateModules.vb:837 (+13)
             Case 26 : Return 16 ' machine: ChartSerializer.BuffersAndSymbolTables.vb:126 CoxRegSolveFor.vb:300 (+3)
             Case 27 : Return 47 ' array fill: ColorChooserFrm.SwatchSetup.vb:90 ColorChooserFrm.SwatchSetup.vb:218
             Case 28 : Return 144 ' machine: CoxRegIRR.vb:305 CoxRegSolveFor.vb:361 (+3)
             Case 29 : Return 1001 ' decided: progress interval of ChartRenderer.StepLinesBoxSummaries.vb:187, PlotDrawing.vb:70, CorrelationSimulator.vb:598 (Mod) and CorrelationClusterer.vb:75 (message count reset), WindowHelpers.vb:28 MemoryStream initial capacity (any positive size); OptionsFrm.InitializeComponent.designer.vb:766 SpinBox032.Value, within Minimum 1 .. Maximum CHV(4763)=10001 and on its Increment-100 grid from 1
             Case 30 : Return 28 ' machine: ButtonSetLoader.PanelMessageLabels.vb:156 DetailSolver.vb:133 (+16)
-            Case 31 : Return 12 ' machine: Block15.vb:403 CellMetricCalculator.vb:157 (+8)
+            Case 31 : Return 12 ' machine: SectionAndStressStateModules.vb:403 CellMetricCalculator.vb:157 (+8)
             Case 32 : Return 50 ' array fill: ColorChooserFrm.SwatchSetup.vb:97 ColorChooserFrm.SwatchSetup.vb:223
             Case 33 : Return 51 ' array fill: ColorChooserFrm.SwatchSetup.vb:98 ColorChooserFrm.SwatchSetup.vb:224
             Case 34 : Return 131 ' machine: CoxRegIRR.vb:22 CoxRegSolveFor.vb:21
@@ -137,7 +137,7 @@ Module ConstantTable2
             Case 49 : Return 171 ' machine: ApproximationMath.OwensTAndTransforms.vb:274 BlandAltmanHelpers.vb:231 (+28)
             Case 50 : Return 172 ' machine: BlandAltmanHelpers.vb:109 ChartSerializer.BuffersAndSymbolTables.vb:126 (+22)
             Case 51 : Return 158 ' AssetBuilder shade-5 list: F17 = 154+4
-            Case 52 : Return 173 ' machine: Block15.vb:900 C4AltCalculator.vb:88 (+29)
+            Case 52 : Return 173 ' machine: SectionAndStressStateModules.vb:900 C4AltCalculator.vb:88 (+29)
             Case 53 : Return 174 ' machine: ApproximationMath.ExponentialLifeTest.vb:600 ArmParameterReader.vb:97 (+22)
             Case 54 : Return 156 ' AssetBuilder shade-3 list: F17 = 154+2
             Case 55 : Return 157 ' AssetBuilder shade-4 list: F17 = 154+3
@@ -149,10 +149,10 @@ Module ConstantTable2
             Case 61 : Return 177 ' machine: ApproximationMath.ExponentialLifeTest.vb:348 ApproximationMath.ExponentialLifeTest.vb:1019 (+21)
             Case 62 : Return 178 ' machine: BuildSheet.vb:39 ChartSerializer.StyleRecordReaders.vb:555 (+9)
             Case 63 : Return 948 ' decided: FormLayoutModule.vb:25 Select Case base, Case 0,5..9 (a module of the screen list): 948 and 953..957 lie above every procedure id (dispatch key 0..938 + CH(15)), so it answers 'not mine' for every real id; SigmaFrm.Designer.vb:339,349 MainSplitter.SplitterDistance and TopBorderPanel width in the CHV(133)=1194 splitter (notes pane about 240 px); ChartRenderer.EditDialogsAndRemoveAt.vb:261 NumberFormatFrm width, ChartRenderer.DialogsAndLineGroups.vb:217 ShapeFrm height
-            Case 64 : Return 18 ' machine: Block15.vb:298 LogRankPowerCalculator2.vb:260 (+4)
+            Case 64 : Return 18 ' machine: SectionAndStressStateModules.vb:298 LogRankPowerCalculator2.vb:260 (+4)
             Case 65 : Return 20 ' machine: ExactTrendTest.vb:268 ExactTrendTest.vb:475 (+7)
             Case 66 : Return 26 ' machine: AlternateShapeCalculator.vb:285 ChartSerializer.BuffersAndSymbolTables.vb:126 (+7)
-            Case 67 : Return 15 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 Block15.vb:370 (+12)
+            Case 67 : Return 15 ' machine: ApproximationMath.ExponentialLifeTest.vb:1088 SectionAndStressStateModules.vb:370 (+12)
             Case 68 : Return 17 ' machine: ButtonSetLoader.PanelFooterButtons.vb:317 CoxRegSolveFor.vb:300 (+4)
             Case 69 : Return 718 ' decided: MenuBuilder2.vb:520,577 count = upper bound of entries in Case 0 and Case 1, so it must reach every slot there (held max CHV(562)=699, CHV(448)=586, h_cca's CHV(735)=717; CHV(657)=8240 and CHV(332)=8600 excepted, held contradictions) and its own slot (:423,:676); ColorChooserFrm.Designer.vb:2172 PreviewBorderPanel y, below the OuterPanel that ends at 683; MetaDisplay3DFrm.Designer.vb:441,482,901,945,989 width of the borderless Zoom/Timer/Azimuth/Scale/SceneScale panels (their contents end at 330); ColorSwatch51.TabIndex (:1475)
             Case 70 : Return 664 ' decided: ColorChooserFrm.Designer.vb:1592 ColorSwatch64.TabIndex, its only use; any value >= 0; distinct
@@ -197,12 +197,12 @@ Module ConstantTable2
             Case 113 : Return 34 ' array fill: ColorChooserFrm.SwatchSetup.vb:73 ColorChooserFrm.SwatchSetup.vb:203 (+1)
             Case 114 : Return 48 ' array fill: ColorChooserFrm.SwatchSetup.vb:91 ColorChooserFrm.SwatchSetup.vb:219
             Case 115 : Return 155 ' AssetBuilder shade-2 list: F17 = ramp 154 +1
-            Case 116 : Return 160 ' machine: Block15.vb:164 Block15.vb:298 (+10)
-            Case 117 : Return 162 ' machine: Block15.vb:837
+            Case 116 : Return 160 ' machine: SectionAndStressStateModules.vb:164 SectionAndStressStateModules.vb:298 (+10)
+            Case 117 : Return 162 ' machine: SectionAndStressStateModules.vb:837
             Case 118 : Return 44 ' array fill: ColorChooserFrm.SwatchSetup.vb:87 ColorChooserFrm.SwatchSetup.vb:215
             Case 119 : Return 49 ' array fill: ColorChooserFrm.SwatchSetup.vb:96 ColorChooserFrm.SwatchSetup.vb:222
             Case 120 : Return 22 ' machine: ButtonSetLoader.vb:350 CoxPowerCalc.vb:47 (+7)
-            Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 Block15.vb:298 (+3)
+            Case 121 : Return 19 ' machine: AlternateShapeCalculator.vb:285 SectionAndStressStateModules.vb:298 (+3)
             Case 122 : Return 8120 ' decided: LayoutBuilder3.vb:18 Select Case base, Case 0..7; no procedure is pinned to it, so it lies above every procedure id (dispatch key 0..938 + CH(15)) and the screen module answers 'not mine' for every real id; blocks of 20 keep base+offsets apart
             Case 123 : Return 573 ' decided: ColorChooserFrm.Designer.vb:1493 ColorSwatch53.TabIndex; MenuBuilder2.vb:537,646 entries slot (FormatDefault) of Cases 0/1 whose bound is count = CHV(69): kept below the held slots of that block (CHV(1539)=673, CHV(562)=699), so any count covering those covers it
             Case 124 : Return 610 ' decided: MenuBuilder2.vb:466,674 entries slot in Case 0 and Case 1, <= count CHV(69)=718; ColorChooserFrm.Designer.vb:1484 ColorSwatch522.TabIndex
@@ -289,7 +289,7 @@ Module ConstantTable2
             Case 233 : Return 164 ' machine: PowerStepsA.vb:231 PowerStepsA.vb:316 (+3)
             Case 236 : Return 163 ' machine: CellMetricCalculator.vb:19 CellMetricCalculator.vb:157 (+4)
             Case 237 : Return 15009 ' decided: LayoutBuilder7.vb:1022 BuildButtonSimple value2; ReportLayoutBuilder.vb:164,303 BuildButtonBasic value1; stored only in the item's DataArray; value1 is the row's starting value, of no kind the code shows; no slot, bound, size or Case use: any distinct number, band value
-            Case 238 : Return 165 ' machine: Block15.vb:38 Block15.vb:669 (+6)
+            Case 238 : Return 165 ' machine: SectionAndStressStateModules.vb:38 SectionAndStressStateModules.vb:669 (+6)
             Case 242 : Return 364 ' decided: FormBuilder.vb:889 SetPageLayout page id (CHV(575) branch); page ids are only stored (PanelState.NewPageCore)
             Case 243 : Return 19001 ' decided: stored-only DataArray number: BuildRangeButtonText value2 LayoutBuilder7.vb:597; BuildTypedButtonHeight value2 ReportLayoutBuilder.vb:183; no slot, bound, size or Case use: any distinct number (band value)
             Case 245 : Return 185 ' AssetBuilder F22 (Case 182 To CHV(1790)) shade 4 = 181+shade; 182,183,184 machine-forced at shades 1-3
@@ -304,7 +304,7 @@ Module ConstantTable2
             Case 259 : Return 12000 ' decided: MenuScreens.vb:1169 BuildButtonBasic value1; PanelBuilder2.vb:1556 BuildRangeButton value2; ReportLayoutBuilder.vb:292 BuildButtonBasic value1; ToolbarBuilder.ProcedureToolbars.vb:199,294 BuildRangeButton value2; stored only (the item's DataArray, value1 being the row's starting value), no slot, bound or size; distinct
             Case 260 : Return 12001 ' decided: MenuScreens.vb:1170 BuildButtonBasic value1; PanelBuilder2.vb:1544 BuildRangeButton value2; ReportLayoutBuilder.vb:298 BuildButtonBasic value1; stored only (the item's DataArray, value1 being the row's starting value), no slot, bound or size; distinct
             Case 261 : Return 166 ' machine: CurveSolver.vb:322 PanelSolver3.vb:603 (+5)
-            Case 262 : Return 167 ' machine: Block15.vb:459 Block15.vb:768 (+6)
+            Case 262 : Return 167 ' machine: SectionAndStressStateModules.vb:459 SectionAndStressStateModules.vb:768 (+6)
             Case 263 : Return 19004 ' decided: stored-only DataArray number: BuildTypedButtonHeight value3 LayoutBuilder7.vb:766; BuildButtonBasic value1 ReportLayoutBuilder.vb:300; no slot, bound, size or Case use: any distinct number (band value)
             Case 264 : Return 325 ' decided: AssetBuilder F5 = group 3 (Case CHV(737) To CHV(519), .Begin(1..15)) shade 11, placed after the fixed colours
             Case 265 : Return 230 ' AssetBuilder: 15th slot of families F17..F7 in the shade-15 range CHV(2038) To 237 (=CHV(2773), F6), written in descending slot order
@@ -2410,19 +2410,19 @@ Module ConstantTable2
     Friend Function SingleEntry(ByVal caller As String, ByVal index As Integer) As Single
         Select Case index
             Case 0 : Return 1.0F ' FillColorFrm.GradientMarkers.vb:37 upper clamp of a 2-decimal position whose lower clamp is index 15; pen width ColorChooserFrm.SelectorsAndHandlers.vb:160
-            Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.GradientsAndSymbolImages.vb:207,223); centring k - xj1/S(3) (ChartRenderer.LegendLayoutAndLabels.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (Module13.vb Case 11..13, 22..24)
-            Case 6 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb case 28
+            Case 3 : Return 2.0F ' certain: diameter = symbol.Radius * S(3) (ButtonImages.GradientsAndSymbolImages.vb:207,223); centring k - xj1/S(3) (ChartRenderer.LegendLayoutAndLabels.vb:311,326); smallest of the arrow-width series S(3) < S(20) < S(29) (PenDataAndGeometry.vb Case 11..13, 22..24)
+            Case 6 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb MainMenu/ContextMenu (menu text), AxisExtendFrm.Designer.vb labels, BorderBoxFrm(2) button text (AxisExtendFrm2 writes the same index as 6.0!); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/PenDataAndGeometry.vb case 28
             Case 9 : Return 100.0F ' ChartRenderer.GradientBlendsExtraLines.vb:117 centre given in percent / ConstantSingleValue(9); OptionsFrm.InitializeComponent.designer.vb:1179 SizeType.Percent; OptionsFrm.ControlBinding.vb:175 scale shown in percent
             Case 13 : Return -1.0F ' high: Means2SmFrm.vb:149, KappaFrm.vb:211 column width before Columns.Default.Width takes the width spin value ("change width of all columns"): -1, the spread's "inherit the default width" (Column.Width range -1..9999999)
             Case 15 : Return 0.0F ' RichTextFormatter.vb:127 fontSize <> FloatConstant(15) means "no size"; FillColorFrm.GradientMarkers.vb:35 lower clamp
-            Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (Module13.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.SwatchFramesAndDragging.vb:86, ColorChooserFrm.SelectorsAndHandlers.vb:164); RichTextFormatter small-font style 3 is picked by no caller
+            Case 20 : Return 3.0F ' decided: arrow-cap width between S(3)=2 and S(29) (PenDataAndGeometry.vb Case 11..13, 22..24); selected-swatch pen, thicker than the plain 1-pixel pen (ColorChooserFrm.SwatchFramesAndDragging.vb:86, ColorChooserFrm.SelectorsAndHandlers.vb:164); RichTextFormatter small-font style 3 is picked by no caller
             Case 21 : Return 9.75F ' decided: font size: PASSFrm.InitializeComponent.designer.vb StatusLabel (bold search caption, label height CHV(68)=17)
             Case 23 : Return 9.0F ' decided: context-menu fonts (SigmaFrm.Designer.vb:605, OptionsFrm.InitializeComponent.designer.vb:1454,1490), bold section labels, SaveSlicesFrm small slice-number font: the 9 pt menu size
-            Case 25 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb OrangeActionButton/SecondaryButton (notice bar buttons); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb case 29
-            Case 29 : Return 4.0F ' decided: next arrow-cap width after S(20)=3 (Module13.vb Case 13, 24); selected-swatch pen ColorChooserFrm.SwatchFramesAndDragging.vb:44; padding added to a measured text width SpreadsheetNative.vb:226
+            Case 25 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb OrangeActionButton/SecondaryButton (notice bar buttons); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/PenDataAndGeometry.vb case 29
+            Case 29 : Return 4.0F ' decided: next arrow-cap width after S(20)=3 (PenDataAndGeometry.vb Case 13, 24); selected-swatch pen ColorChooserFrm.SwatchFramesAndDragging.vb:44; padding added to a measured text width SpreadsheetNative.vb:226
             Case 33 : Return 9.75F ' decided: font size: PASSFrm.InitializeComponent.designer.vb LabelTwentyEight (licence notice text in the header)
             Case 41 : Return 2.0F ' decided: GlobalState.DefaultSingleValue (read nowhere); pen cap width in ChartRenderer.PenCapsGradientBrushes.vb:100
-            Case 56 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/Module13.vb cases 35/40
+            Case 56 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb LabelOne..LabelTwentySix (underlined link labels, height 16); also a pen-cap length in ChartRenderer.PenCapsGradientBrushes.vb/PenDataAndGeometry.vb cases 35/40
             Case 73 : Return 2.5F ' decided: ChartStyler.vb:442 point-series size of a default symbol (PcntSize = S(9)), in percent of the chart; the series' own default size (stubs/Nevron/Chart.vb:196)
             Case 85 : Return 9.0F ' decided: font size: PASSFrm.InitializeComponent.designer.vb toolbar and command buttons (Reset, Refresh, Favorites, Recent, ButtonOne/Two, Current, Action, OK), ContentPanel
             Case 92 : Return 8.25F ' decided: font size: PASSFrm.InitializeComponent.designer.vb LabelFont of FavoritesButton/RecentButton/CurrentButton (the button's small caption)

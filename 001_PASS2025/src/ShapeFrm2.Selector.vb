@@ -9,7 +9,7 @@ Partial Public Class ShapeFrm2
             Case 116 : Return -27 ' machine: ApproximationMath.ExponentialLifeTest.vb:27 (+16)
             Case 117 : Return -29 ' machine: CrEventPanelSolver.vb:71 (+11)
             Case 118 : Return -25 ' machine: AucPowerCalc.vb:444 (+10)
-            Case 119 : Return -12 ' machine: Block15.vb:164 (+6)
+            Case 119 : Return -12 ' machine: SectionAndStressStateModules.vb:164 (+6)
             Case 120 : Return -44 ' machine: PassSolver.vb:473
             Case 122 : Return -26 ' machine: ChartSerializer.StyleRecordReaders.vb:702 (+13)
             Case 123 : Return -48 ' machine: BuildSheet.vb:39
