@@ -1055,7 +1055,7 @@ Module ChartModel
         ''' </summary>
         Friend Sub ParseDTraceSettings(CUT01 As String)
             Dim S(0) As String
-            S(0) = StringTable.GcStr(1350033)
+            S(0) = StringTable.GetString(1350033)
 
             Dim SCount As Integer
             ' S(0) is filled before the call and is never read back as a field. Values are taken
@@ -1518,7 +1518,7 @@ Module ChartModel
             HistoFillTransparency = 89
             MarginInside = 4
             MarginOutside = 4
-            NumBars = StringTable.GcStr(1351361)
+            NumBars = StringTable.GetString(1351361)
             PlotFrame.SetLineGroups(1, CType(LineDir, PASS_2025.Enums._LineDirection), 2, Color.Black)
             PlotFrameAddEnds.SetActive(0)
             PlotFill.setF(Color.White)
@@ -1539,7 +1539,7 @@ Module ChartModel
         Friend Sub ParseHistoSettings(CUT01 As String)
             Dim S(0) As String
 
-            S(0) = StringTable.GcStr(1351430)
+            S(0) = StringTable.GetString(1351430)
 
             Dim SCount As Integer
             SCount = DelimitedTextParser.ParseString(CUT01, GlobalState.ignoreS2, S)

@@ -47,7 +47,7 @@ Module GeePowerHelpers
         ColData.ColName = Spreadsheet._sheetData.ColumnNames(ColData.ColNum)
         ColData.NumValues = SpreadsheetNative.GetNumDataFromCol(Spreadsheet, ColData.ColNum)
         If ColData.NumValues < 1 Then
-            ColData.ErrMsg = StringTable.PDS(1837991)
+            ColData.ErrMsg = StringTable.GetString(1837991)
             ColData.ErrFlag = 1
             GoTo GetExit_ColData
         End If
@@ -65,7 +65,7 @@ Module GeePowerHelpers
             ' A cell equal to the missing-value sentinel stops the read, and rows after it are not
             ' read.
             If ColData.Values(Row) = ConstantTable2.ConstantKeyValue(9) Then
-                ColData.ErrMsg = StringTable.PDS(1836297)
+                ColData.ErrMsg = StringTable.GetString(1836297)
                 ColData.ErrFlag = 1
                 GoTo GetExit_ColData
             End If
@@ -73,7 +73,7 @@ Module GeePowerHelpers
                 ' With DataRangeFlag 1, every value must lie in 0..1 inclusive.
                 If (ColData.Values(Row) > 1.0# Or ColData.Values(Row) < 0.0#) Then
                     ColData.ErrFlag = 1
-                    ColData.ErrMsg = StringTable.PDS(1836389)
+                    ColData.ErrMsg = StringTable.GetString(1836389)
                     Exit Sub
                 End If
             End If
@@ -94,30 +94,30 @@ GetExit_ColData:
         ' The second column is read only after the first succeeds, so the message tells which
         ' column failed.
         If Col1Data.ErrFlag = 1 Then
-            AnyErrorMsg = StringTable.PDS(1836419)
+            AnyErrorMsg = StringTable.GetString(1836419)
             AnyErrorFlag = 1
             GoTo GetExit_Joined
         End If
         Call Cnst_ColumnOfData(ColEStr, Spreadsheet, Col2Data)
         If Col2Data.ErrFlag = 1 Then
-            AnyErrorMsg = StringTable.PDS(1836489)
+            AnyErrorMsg = StringTable.GetString(1836489)
             AnyErrorFlag = 1
             GoTo GetExit_Joined
         End If
         ' Values are paired by row, so both columns must have the same count.
         If Col2Data.NumValues <> Col1Data.NumValues Then
             AnyErrorFlag = 1
-            AnyErrorMsg = StringTable.PDS(1836578)
+            AnyErrorMsg = StringTable.GetString(1836578)
             GoTo GetExit_Joined
         End If
         If Col1Data.NumValues = 0 Then
             AnyErrorFlag = 1
-            AnyErrorMsg = StringTable.PDS(1836627)
+            AnyErrorMsg = StringTable.GetString(1836627)
             GoTo GetExit_Joined
         End If
         If Col2Data.NumValues = 0 Then
             AnyErrorFlag = 1
-            AnyErrorMsg = StringTable.PDS(1836705)
+            AnyErrorMsg = StringTable.GetString(1836705)
             GoTo GetExit_Joined
         End If
 GetExit_Joined:

@@ -51,17 +51,17 @@ Module GroupPowerHelpers
 
         SSTx = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         SSTx(0) = ""
-        SSTx(1) = StringTable.LoadSSStr(198395)
-        SSTx(ConstantTable2.ConstantHashValue(2)) = StringTable.LoadSSStr(198370)
-        SSTx(ConstantTable2.ConstantHashValue(12)) = StringTable.LoadSSStr(198372)
-        SSTx(ConstantTable2.ConstantHashValue(7)) = StringTable.LoadSSStr(198374)
-        SSTx(ConstantTable2.ConstantHashValue(15)) = StringTable.LoadSSStr(198360)
-        SSTx(ConstantTable2.ConstantHashValue(8)) = StringTable.LoadSSStr(198362)
-        SSTx(ConstantTable2.ConstantHashValue(6)) = StringTable.LoadSSStr(198366)
-        SSTx(ConstantTable2.ConstantHashValue(24)) = StringTable.LoadSSStr(198352)
-        SSTx(ConstantTable2.ConstantHashValue(25)) = StringTable.LoadSSStr(198354)
-        SSTx(ConstantTable2.ConstantHashValue(4)) = StringTable.LoadSSStr(198356)
-        SSTx(ConstantTable2.ConstantHashValue(3)) = StringTable.LoadSSStr(198358)
+        SSTx(1) = StringTable.GetString(198395)
+        SSTx(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(198370)
+        SSTx(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(198372)
+        SSTx(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(198374)
+        SSTx(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(198360)
+        SSTx(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(198362)
+        SSTx(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(198366)
+        SSTx(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(198352)
+        SSTx(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(198354)
+        SSTx(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(198356)
+        SSTx(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(198358)
 
         I = 0
         DP.P = New Double(DP.NumGroups) {}
@@ -164,17 +164,17 @@ Module GroupPowerHelpers
 
         SSTx = New String(ConstantTable2.ConstantHashValue(31) - 1) {}
         SSTx(0) = ""
-        SSTx(1) = StringTable.LoadSSStr(198348)
-        SSTx(ConstantTable2.ConstantHashValue(2)) = StringTable.LoadSSStr(198424)
-        SSTx(ConstantTable2.ConstantHashValue(12)) = StringTable.LoadSSStr(198426)
-        SSTx(ConstantTable2.ConstantHashValue(7)) = StringTable.LoadSSStr(198431)
-        SSTx(ConstantTable2.ConstantHashValue(15)) = StringTable.LoadSSStr(198494)
-        SSTx(ConstantTable2.ConstantHashValue(8)) = StringTable.LoadSSStr(198480)
-        SSTx(ConstantTable2.ConstantHashValue(6)) = StringTable.LoadSSStr(198482)
-        SSTx(ConstantTable2.ConstantHashValue(24)) = StringTable.LoadSSStr(198484)
-        SSTx(ConstantTable2.ConstantHashValue(25)) = StringTable.LoadSSStr(198472)
-        SSTx(ConstantTable2.ConstantHashValue(4)) = StringTable.LoadSSStr(198474)
-        SSTx(ConstantTable2.ConstantHashValue(3)) = StringTable.LoadSSStr(198476)
+        SSTx(1) = StringTable.GetString(198348)
+        SSTx(ConstantTable2.ConstantHashValue(2)) = StringTable.GetString(198424)
+        SSTx(ConstantTable2.ConstantHashValue(12)) = StringTable.GetString(198426)
+        SSTx(ConstantTable2.ConstantHashValue(7)) = StringTable.GetString(198431)
+        SSTx(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(198494)
+        SSTx(ConstantTable2.ConstantHashValue(8)) = StringTable.GetString(198480)
+        SSTx(ConstantTable2.ConstantHashValue(6)) = StringTable.GetString(198482)
+        SSTx(ConstantTable2.ConstantHashValue(24)) = StringTable.GetString(198484)
+        SSTx(ConstantTable2.ConstantHashValue(25)) = StringTable.GetString(198472)
+        SSTx(ConstantTable2.ConstantHashValue(4)) = StringTable.GetString(198474)
+        SSTx(ConstantTable2.ConstantHashValue(3)) = StringTable.GetString(198476)
 
         GidxTx = 0
         DP.P = New Double(DP.NumGroups) {}

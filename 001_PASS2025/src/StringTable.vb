@@ -17,21 +17,6 @@ Module StringTable
     Friend Function LookupText(ByVal id As Integer) As String
         Return Placeholder(id)
     End Function
-    Friend Function LoadSSStr(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
-    Friend Function BuildStr2(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
-    Friend Function DecodeCodes(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
-    Friend Function PDS(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
-    Friend Function GcStr(ByVal id As Integer) As String
-        Return Placeholder(id)
-    End Function
     Friend Function GetInteger(ByVal id As Integer) As Integer
         Return id
     End Function

@@ -12,18 +12,18 @@ Partial Public Class SurviveFrm
         Dim text2, text3, text4, text5, text6, text7, text8, text9, text10, text11, text12 As String
         Dim altText1, altText2, altText3, altText4, altText5, altText6, altText7, altText8, altText11, altText12 As String
         Dim mode As Integer
-        Dim text1 As String = StringTable.DecodeCodes(2670520)
-        text2 = StringTable.DecodeCodes(2668649)
-        text3 = StringTable.DecodeCodes(2668933)
-        text4 = StringTable.DecodeCodes(2668613)
-        text5 = StringTable.DecodeCodes(2668953)
-        text6 = StringTable.DecodeCodes(2668817)
-        text7 = StringTable.DecodeCodes(2668560)
-        text8 = StringTable.DecodeCodes(2668744)
-        text9 = StringTable.DecodeCodes(2668783)
-        text10 = StringTable.DecodeCodes(2668630)
-        text11 = StringTable.DecodeCodes(2669020)
-        text12 = StringTable.DecodeCodes(2668990)
+        Dim text1 As String = StringTable.GetString(2670520)
+        text2 = StringTable.GetString(2668649)
+        text3 = StringTable.GetString(2668933)
+        text4 = StringTable.GetString(2668613)
+        text5 = StringTable.GetString(2668953)
+        text6 = StringTable.GetString(2668817)
+        text7 = StringTable.GetString(2668560)
+        text8 = StringTable.GetString(2668744)
+        text9 = StringTable.GetString(2668783)
+        text10 = StringTable.GetString(2668630)
+        text11 = StringTable.GetString(2669020)
+        text12 = StringTable.GetString(2668990)
         altText1 = text1
         altText2 = text2
         altText3 = text3
