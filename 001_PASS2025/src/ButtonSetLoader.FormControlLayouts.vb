@@ -42,11 +42,11 @@ Partial Module ButtonSetLoader
 				msg = nxthdr
 		End Select
 
-		' Every anqo in this block is followed by an anqn before the next caption group starts.
+		' Every Indent in this block is followed by an anqn before the next caption group starts.
 		' Keep the calls paired when adding labels.
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599180), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple("", row2)
@@ -54,7 +54,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595043), row2)
 			OBJsys.anqn()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2600901), col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595051), col9)
 			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2594952), col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595039), row2)
@@ -97,7 +97,7 @@ Partial Module ButtonSetLoader
 			' When formSeq is ConstantHashValue(1), the col15 slot holds a label, not a button.
 			' The kind of definition stored in that slot depends on formSeq.
 			gvar(col15) = OBJsys.BuildLabelWithCount(ChlidFormNames(ConstantTable2.ConstantHashValue(1)), Hrow, ConstantTable2.ConstantHashValue(0))
-			OBJsys.anqo()
+			OBJsys.Indent()
 
 			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2635750), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
 
@@ -112,7 +112,7 @@ Partial Module ButtonSetLoader
 			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2623276) & Column10.ToString() & StringTable.GetString(2623276) & Column14.ToString(), "") & StringTable.GetString(2623278)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623252) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
-			OBJsys.anqo()
+			OBJsys.Indent()
 		End If
 
 		Dim txt_col1 As Integer
@@ -133,7 +133,7 @@ Partial Module ButtonSetLoader
 
 		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623408), StringTable.GetString(2623393), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
 
-		' Both branches above call anqo, so this anqn always has a matching call.
+		' Both branches above call Indent, so this anqn always has a matching call.
 		OBJsys.anqn()
 
 	End Sub
@@ -179,7 +179,7 @@ Partial Module ButtonSetLoader
 
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621720), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621720), row2)
@@ -187,7 +187,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623455), row2)
 			OBJsys.anqn()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621686), col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621636), col9)
 			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623425), col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621476), row2)
@@ -222,7 +222,7 @@ Partial Module ButtonSetLoader
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 
 			gvar(col15) = OBJsys.BuildLabelWithCount(ChlidFormNames(ConstantTable2.ConstantHashValue(1)), Hrow, ConstantTable2.ConstantHashValue(0))
-			OBJsys.anqo()
+			OBJsys.Indent()
 
 			gvar(ConstantTable2.ConstantHashValue(221)) = OBJsys.BuildLabelWithCount(StringTable.GetString(2621902), Hrow + forms_new, ConstantTable2.ConstantHashValue(0))
 
@@ -234,7 +234,7 @@ Partial Module ButtonSetLoader
 			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2628419) & Column10.ToString() & StringTable.GetString(2628419) & Column14.ToString(), "") & StringTable.GetString(2648597)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648664) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
-			OBJsys.anqo()
+			OBJsys.Indent()
 		End If
 
 		Dim txt_col1 As Integer
@@ -301,13 +301,13 @@ Partial Module ButtonSetLoader
 
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653249), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647479), row2)
 			OBJsys.anqn()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653394), col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653416), col9)
 			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647659), col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(1550)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653399), row2)
@@ -343,7 +343,7 @@ Partial Module ButtonSetLoader
 			frmType = StringTable.GetString(2665492)
 		End If
 
-		' When formSeq is 0, the col15 button and its anqo are skipped and grp stays unset. The &
+		' When formSeq is 0, the col15 button and its Indent are skipped and grp stays unset. The &
 		' concatenations below then treat grp as empty text.
 		If formSeq <> 0 Then
 			grp = StringTable.GetString(2665564) & ChlidFormNames(formSeq)
@@ -356,7 +356,7 @@ Partial Module ButtonSetLoader
 			' The column for this button comes from ConstantHashValue(3935), not from
 			' forms_column, so myColumn does not affect it here.
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2665679) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(3935), tipText, col6, Hrow, forms_new)
-			OBJsys.anqo()
+			OBJsys.Indent()
 		End If
 
 		' These count labels mirror the caption rows used above: StartDate, row2 twice, then row3
@@ -429,12 +429,12 @@ Partial Module ButtonSetLoader
 
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657738), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			OBJsys.anqn()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657054), col7)
-			OBJsys.anqo()
+			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657722), col9)
 			gvar(ConstantTable2.ConstantHashValue(1528)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657059), col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657620), col8 - ConstantTable2.ConstantHashValue(12))
@@ -476,7 +476,7 @@ Partial Module ButtonSetLoader
 			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2662310) & col15_DATES.ToString() & StringTable.GetString(2662310) & Column10.ToString() & StringTable.GetString(2662310) & Column14.ToString() & StringTable.GetString(2662310) & Column14_DATES.ToString(), "") & StringTable.GetString(2662296)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2660375) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(425), tipText, col6, Hrow, forms_new)
-			OBJsys.anqo()
+			OBJsys.Indent()
 		End If
 
 		If formSeq = ConstantTable2.ConstantHashValue(2) Then

@@ -367,7 +367,7 @@ Partial Module ButtonSetLoader
         Dim selectorCode As Integer, branch As Integer, route As Integer
 
         caption = panel.BuildLabelWithHeight(captionText, firstHeight)
-        ' The dispatch codes come from other lookups, so those tables decide which of detail, anqo
+        ' The dispatch codes come from other lookups, so those tables decide which of detail, Indent
         ' and anqn runs, and in what order.
         selectorCode = ShapeFrm2.ComputeSelectorCode(122)
         branch = -4
@@ -389,7 +389,7 @@ Partial Module ButtonSetLoader
                                     branch = Support.ValueSource.ahys(90)
                                     route = 28
                                 Case -179
-                                    panel.anqo()
+                                    panel.Indent()
                                     selectorCode = -25
                                     selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
                                     branch = Support.ValueSource.ahys(90)

@@ -300,7 +300,7 @@ L4:
                     labelState = -7
                     GoTo L4
                 Case -176
-                    panel.anqo()
+                    panel.Indent()
                     labelState = -2
                     GoTo L4
                 Case -175
@@ -331,7 +331,7 @@ L7:
         buildState = buildState Xor ConstantTable2.ConstantHashValue(271)
         Select Case buildState
             Case -176
-                panel.anqo()
+                panel.Indent()
                 buildState = -4
                 GoTo L7
             Case -175

@@ -144,8 +144,8 @@ Module ControlFactory
                 ' The label is given the slot number ConstantHashValue(28), not that slot's
                 ' contents. It is built before that slot is filled two lines down.
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
-                ' In every case ansk is called between anqo and anqn, and its result goes into the
+                panel.Indent()
+                ' In every case ansk is called between Indent and anqn, and its result goes into the
                 ' slot the label above refers to.
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
@@ -323,7 +323,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault runs before the slots from ConstantHashValue(11) onward are
@@ -480,7 +480,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault sees only the slots filled above this line.
@@ -627,7 +627,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault sees only the slots filled above this line.
@@ -770,7 +770,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault sees only the slots filled above this line.

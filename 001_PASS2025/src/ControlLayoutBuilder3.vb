@@ -182,11 +182,11 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(117), _RangeType), StringTable.GetString(98940), StringTable.GetString(99126), ConstantTable2.ConstantHashValue(962), ConstantTable2.ConstantHashValue(1089))
                 items(ConstantTable2.ConstantHashValue(299)) = panel.FormatRaw(StringTable.GetString(104731))
                 ' The title text of this range button is reused as the second text of the
-                ' full-size button built between anqo and anqn just below.
+                ' full-size button built between Indent and anqn just below.
                 items(ConstantTable2.ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(104790), StringTable.GetString(126029), ConstantTable2.ConstantHashValue(125), ConstantTable2.ConstantHashValue(1090))
-                ' A single entry is built between anqo and anqn, so it sees the panel after the
+                ' A single entry is built between Indent and anqn, so it sees the panel after the
                 ' first call and before the second.
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(126137), StringTable.GetString(104790), ConstantTable2.ConstantHashValue(420))
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(191)) = panel.anup(ConstantTable2.ConstantHashValue(15))
@@ -201,9 +201,9 @@ Module ControlLayoutBuilder3
                 ' further on; both use ConstantHashValue(109) here. Every case keeps these two
                 ' equal, so they change together.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' ansk runs between anqo and anqn, the same bracketing every case uses for this
+                ' ansk runs between Indent and anqn, the same bracketing every case uses for this
                 ' slot.
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(109)) = panel.ansk()
                 panel.anqn()
                 metrics.anll = ConstantTable2.ConstantHashValue(338)
@@ -328,13 +328,13 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(360), _RangeType), StringTable.GetString(116167), StringTable.GetString(116462), ConstantTable2.ConstantHashValue(181), ConstantTable2.ConstantHashValue(1096))
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(116440))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                ' anqo is called twice before the single anqn below. The two height labels are
+                ' Indent is called twice before the single anqn below. The two height labels are
                 ' built after both calls.
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 ' The height argument is anph + anpm, read from the panel at call time, after the
-                ' anqo calls above. Both labels take the same sum.
+                ' Indent calls above. Both labels take the same sum.
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -357,7 +357,7 @@ Module ControlLayoutBuilder3
                 ' As in case 2, BuildLabelForIndex and ansk refer to the same slot, here
                 ' ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -448,9 +448,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(80)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(177), _RangeType), StringTable.GetString(115979), StringTable.GetString(115992), ConstantTable2.ConstantHashValue(831), ConstantTable2.ConstantHashValue(832))
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(116440))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -474,7 +474,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label index and the ansk slot below are the same, ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -567,9 +567,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(157429))
                 items(ConstantTable2.ConstantHashValue(38)) = panel.FormatRaw(StringTable.GetString(161883))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -588,7 +588,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -681,9 +681,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(157429))
                 items(ConstantTable2.ConstantHashValue(38)) = panel.FormatRaw(StringTable.GetString(161883))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -712,7 +712,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -802,9 +802,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(157429))
                 items(ConstantTable2.ConstantHashValue(38)) = panel.FormatRaw(StringTable.GetString(161883))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -822,7 +822,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -915,9 +915,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(157429))
                 items(ConstantTable2.ConstantHashValue(38)) = panel.FormatRaw(StringTable.GetString(161883))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -945,7 +945,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
@@ -1031,9 +1031,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(157429))
                 items(ConstantTable2.ConstantHashValue(38)) = panel.FormatRaw(StringTable.GetString(161883))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
                 panel.anqn()
@@ -1055,7 +1055,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()

@@ -66,16 +66,16 @@ Module FormLayoutBuilder3
                 column4 = column3 + ConstantHashValue(17)
                 column5 = column4 + ConstantHashValue(17)
                 items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(GetString(966133), leftEdge)
-                ' anqo and anqn bracket the header labels of each header row. Keep every anqo
+                ' Indent and anqn bracket the header labels of each header row. Keep every Indent
                 ' matched by an anqn before the next left-edge label.
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(GetString(966451), column1)
                 items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
                 items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
                 items(ConstantHashValue(278)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
                 panel.anqn()
                 items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
                 items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
                 items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(963672), column3)
@@ -104,7 +104,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault runs with the items filled so far. The label, heading and default
@@ -192,14 +192,14 @@ Module FormLayoutBuilder3
                 column4 = column3 + ConstantHashValue(80)
                 column5 = column4 + ConstantHashValue(80)
                 items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(GetString(966133), leftEdge)
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(GetString(966451), column1)
                 items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
                 items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
                 items(ConstantHashValue(294)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
                 panel.anqn()
                 items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
                 items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
                 items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(1026912), column3)
@@ -226,7 +226,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), items, panel)
@@ -289,7 +289,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(28)) = panel.FormatPlain(GetString(955994))
                 items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantHashValue(208)) = panel.BuildLabelA()
@@ -361,7 +361,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(28)) = panel.FormatPlain(GetString(955994))
                 items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 items(ConstantHashValue(208)) = panel.BuildLabelA()
@@ -441,7 +441,7 @@ StepA:
                         GoTo StepA
                     Case 172
                         items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966526), cluster.L0)
-                        panel.anqo()
+                        panel.Indent()
                         items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966515), cluster.L1)
                         items(cluster.iRh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1056715), cluster.L3)
                         stateA = 1
@@ -451,7 +451,7 @@ StepA:
                         ' rangeOffset from step 187, so both of those must run earlier.
                         mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
                         items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateA = 10
                         GoTo StepA
@@ -493,7 +493,7 @@ StepA:
                         ' step 187.
                         phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
                         items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1052855), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2745), phCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(92), Enums._RangeType), GetString(1052907), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2746), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateA = 12
                         GoTo StepA
@@ -523,7 +523,7 @@ StepA:
                         stateA = 31
                         GoTo StepA
                     Case 181
-                        panel.anqo()
+                        panel.Indent()
                         items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966451), cluster.L1)
                         items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053470), cluster.L3)
                         items(cluster.iKh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053560), cluster.L3)
@@ -550,7 +550,7 @@ StepA:
                         GoTo StepA
                     Case 183
                         items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         panel.anqn()
                         stateA = 11
@@ -649,7 +649,7 @@ StepA:
                         items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                         items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(16)) = panel.ansk()
                         panel.anqn()
                         items(ConstantHashValue(106)) = panel.BuildLabelA()
@@ -727,7 +727,7 @@ StepB:
                     Case -176
                         mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
                         items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         ' The next state comes from ComputeSelectorCode(122). That value must XOR
                         ' with the key into one of the negative steps, or the chain restarts at
@@ -743,7 +743,7 @@ StepB:
                         GoTo StepB
                     Case -174
                         items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966133), cluster.L0)
-                        panel.anqo()
+                        panel.Indent()
                         items(cluster.iSN + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966451), cluster.L1)
                         items(cluster.iRh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1053470), cluster.L3)
                         stateB = -45
@@ -765,7 +765,7 @@ StepB:
                     Case -171
                         panel.anqn()
                         items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966526), cluster.L0)
-                        panel.anqo()
+                        panel.Indent()
                         items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966515), cluster.L1)
                         stateB = -47
                         GoTo StepB
@@ -834,7 +834,7 @@ StepB:
                         GoTo StepB
                     Case -162
                         items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         panel.anqn()
                         stateB = -24
@@ -842,7 +842,7 @@ StepB:
                     Case -161
                         phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
                         items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1071731), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2753), phCommand, buttonOffset)
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(203), Enums._RangeType), GetString(1071803), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2754), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
                         stateB = -20
                         GoTo StepB
@@ -915,7 +915,7 @@ StepB:
                         items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                         items(ConstantHashValue(105)) = panel.BuildLabelTextBasic(GetString(956398), ConstantHashValue(1), ConstantHashValue(305))
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                        panel.anqo()
+                        panel.Indent()
                         items(ConstantHashValue(16)) = panel.ansk()
                         panel.anqn()
                         items(ConstantHashValue(106)) = panel.BuildLabelA()
@@ -1006,7 +1006,7 @@ ResetB:
                 items(ConstantHashValue(304)) = panel.FormatPlain(GetString(955994))
                 items(ConstantHashValue(3)) = panel.BuildLabelTextBasic(GetString(956083), ConstantHashValue(1), ConstantHashValue(207))
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(109))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantHashValue(109)) = panel.ansk()
                 panel.anqn()
                 ' anll must be set before metrics is passed to LayoutWithStyle, which receives it
@@ -1298,7 +1298,7 @@ BuildStep:
                 buildState = -26
                 GoTo BuildStep
             Case -177
-                panel.anqo()
+                panel.Indent()
                 ' The next state comes from SeedKey(90) rather than a literal. That result must
                 ' XOR into one of these cases or the sequence restarts.
                 buildState = Support.ValueSource.SeedKey(90)
@@ -1308,7 +1308,7 @@ BuildStep:
                 buildState = -5
                 GoTo BuildStep
             Case -175
-                ' The anqn here follows the anqo in case -177. Keep both in the chain when
+                ' The anqn here follows the Indent in case -177. Keep both in the chain when
                 ' reordering so the row ends with the bracket closed.
                 panel.anqn()
                 GoTo FinishBuild
@@ -1441,7 +1441,7 @@ BuildStep:
         buildState = buildState Xor ConstantHashValue(218)
         Select Case buildState
             Case 170
-                panel.anqo()
+                panel.Indent()
                 buildState = 1
                 GoTo BuildStep
             Case 171
@@ -1663,7 +1663,7 @@ NextBuild:
                 buildState = -6
                 GoTo NextBuild
             Case -171
-                panel.anqo()
+                panel.Indent()
                 buildState = -27
                 GoTo NextBuild
             Case -170
@@ -1824,7 +1824,7 @@ NextBuild:
                 buildState = ConstantHashValue(12)
                 GoTo NextBuild
             Case 174
-                panel.anqo()
+                panel.Indent()
                 buildState = 2
                 GoTo NextBuild
             Case 175

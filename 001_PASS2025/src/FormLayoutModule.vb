@@ -136,9 +136,9 @@ Friend Module FormLayoutModule
                 ' The label is made for key CHV(28) before slot CHV(28) is filled by ansk two
                 ' lines down. Every case keeps this order.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                ' ansk is always bracketed by anqo before it and anqn after it. Keep all three
+                ' ansk is always bracketed by Indent before it and anqn after it. Keep all three
                 ' together and in this order when editing.
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' The array is passed as filled so far. None of the assignments after this call
@@ -295,7 +295,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' As in the other cases, everything assigned after this point is not yet in the
@@ -415,7 +415,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -524,7 +524,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' The array passed here holds only what this case assigned above.
@@ -629,7 +629,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -755,7 +755,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)

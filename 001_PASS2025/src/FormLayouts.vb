@@ -136,10 +136,10 @@ Module FormLayouts
                 ' label refers to a slot that holds a different cell or Nothing. Offset 9 uses
                 ' ConstantHashValue(16) in both places, which follows the same rule.
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                ' anqo and anqn are always called as a pair around the cells between them, in
+                ' Indent and anqn are always called as a pair around the cells between them, in
                 ' every page. Keep a cell that must share the bracket inside it, and never keep
                 ' one call without the other.
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault receives cells after every assignment above it, and the
@@ -330,7 +330,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -472,7 +472,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -618,7 +618,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -767,7 +767,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -896,7 +896,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -1019,7 +1019,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
                 panel.anqn()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
@@ -1078,7 +1078,7 @@ Module FormLayouts
 
             ' Offset 9 is a separate page and shares only the outline of the others. Its lastCell
             ' comes from key 299, not 448. It has its own captions and range buttons, no fourParts
-            ' or fiveParts captions, and single cells wrapped in anqo/anqn. LayoutPanel is called
+            ' or fiveParts captions, and single cells wrapped in Indent/anqn. LayoutPanel is called
             ' where the others call LayoutGridB. Its titles, footers and buttons use different
             ' slot keys. Slot keys and margin entries cannot be carried between this block and
             ' offsets 0 to 6.
@@ -1098,9 +1098,9 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1235409), ConstantTable2.ConstantHashValue(451), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(728)) = panel.FormatPlain(StringTable.GetString(1235548))
                 cells(ConstantTable2.ConstantHashValue(729)) = panel.BuildLabelPlain(StringTable.GetString(1235586))
-                ' anqo and anqn bracket just one cell here, the label at slot
+                ' Indent and anqn bracket just one cell here, the label at slot
                 ' ConstantHashValue(730). Label 729 just above is outside the bracket.
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(730)) = panel.BuildLabelWithHeight(StringTable.GetString(1235745), ConstantTable2.ConstantHashValue(360))
                 panel.anqn()
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1234752))
@@ -1114,9 +1114,9 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(88), PASS_2025.Enums._RangeType), StringTable.GetString(1254737), StringTable.GetString(1248199), ConstantTable2.ConstantHashValue(274), ConstantTable2.ConstantHashValue(3125))
                 cells(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.GetString(1193851))
                 ' Slots ConstantHashValue(297) and ConstantHashValue(298) are built from the same
-                ' text key 1272449. Only 298 sits inside anqo/anqn.
+                ' text key 1272449. Only 298 sits inside Indent/anqn.
                 cells(ConstantTable2.ConstantHashValue(297)) = panel.FormatRaw(StringTable.GetString(1272449))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(298)) = panel.FormatRaw(StringTable.GetString(1272449))
                 panel.anqn()
                 ' Slots ConstantHashValue(15) and ConstantHashValue(107) share text key 1272565.
@@ -1136,9 +1136,9 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatRaw(StringTable.GetString(1287785))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1287863), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3133), ConstantTable2.ConstantHashValue(3134), StringTable.GetString(1287972), ConstantTable2.ConstantHashValue(191))
                 cells(ConstantTable2.ConstantHashValue(236)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), PASS_2025.Enums._RangeType), StringTable.GetString(1288087), StringTable.GetString(1208936), ConstantTable2.ConstantHashValue(3126), ConstantTable2.ConstantHashValue(1085))
-                ' Here one anqo/anqn pair brackets two range buttons, at slots
+                ' Here one Indent/anqn pair brackets two range buttons, at slots
                 ' ConstantHashValue(24) and ConstantHashValue(25). Keep both inside the bracket.
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), PASS_2025.Enums._RangeType), StringTable.GetString(1286228), StringTable.GetString(1208936), ConstantTable2.ConstantHashValue(3126), ConstantTable2.ConstantHashValue(3135))
                 cells(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.GetString(1293559), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(2042), ConstantTable2.ConstantHashValue(3136))
                 panel.anqn()
@@ -1149,7 +1149,7 @@ Module FormLayouts
                 ' filled from ansk two lines down. The keys match here as they do on offsets 0 to
                 ' 6 with 28.
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 ' Offset 9 passes ConstantHashValue(0) to LayoutDefault, where offsets 0 to 6 pass

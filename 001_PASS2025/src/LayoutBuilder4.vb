@@ -192,11 +192,11 @@ Friend Module LayoutBuilder4
                                 cells(ConstantHashValue(16)) = panel.BuildLabelTextBasic(StringTable.GetString(3159917), ConstantHashValue(1), ConstantHashValue(305))
                                 ' BuildLabelForIndex is given ConstantHashValue(109), the same
                                 ' index that the stage with label -163 fills from panel.ansk. The
-                                ' two indices must stay equal. anqo here and anqn in that stage
+                                ' two indices must stay equal. Indent here and anqn in that stage
                                 ' surround the pair, just as they do in the straight-line
                                 ' sections.
                                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(109))
-                                panel.anqo()
+                                panel.Indent()
                                 stage = -10
                             Case -168
                                 cells(ConstantHashValue(120)) = panel.MakeTitle(StringTable.GetString(3159894), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(211), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -228,7 +228,7 @@ Friend Module LayoutBuilder4
                             Case -163
                                 ' This fills the index named earlier by
                                 ' BuildLabelForIndex(ConstantHashValue(109)) in the stage with
-                                ' label -169. It is followed by anqn, matching the anqo call in
+                                ' label -169. It is followed by anqn, matching the Indent call in
                                 ' that stage.
                                 cells(ConstantHashValue(109)) = panel.ansk()
                                 panel.anqn()
@@ -368,10 +368,10 @@ Friend Module LayoutBuilder4
                                 stage = -18
                             Case -165
                                 ' BuildLabelForIndex is given ConstantHashValue(28) here, and ansk
-                                ' fills that same index two calls later. anqo and anqn sit between
+                                ' fills that same index two calls later. Indent and anqn sit between
                                 ' and after them in the usual order.
                                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(28))
-                                panel.anqo()
+                                panel.Indent()
                                 cells(ConstantHashValue(28)) = panel.ansk()
                                 panel.anqn()
                                 ' LayoutDefault sees cells as filled by the stages run so far,
@@ -636,13 +636,13 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2947758), ConstantHashValue(5111), ConstantHashValue(343))
                 End Select
                 ' The anqi, label and ansk steps below repeat in every section. BuildLabelForIndex
-                ' is given the same index that ansk fills two calls later, with anqo between them
+                ' is given the same index that ansk fills two calls later, with Indent between them
                 ' and anqn after, and the two indices must stay equal.
                 panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -825,7 +825,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -947,7 +947,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -1070,7 +1070,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -1200,7 +1200,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -1329,7 +1329,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -1475,7 +1475,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
@@ -1555,7 +1555,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 ' LayoutDefault runs in the middle of the build. It sees the entries above,
@@ -1663,7 +1663,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
-                panel.anqo()
+                panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
                 panel.anqn()
                 ' As in section 8, LayoutDefault runs before the labels and titles, and sees only

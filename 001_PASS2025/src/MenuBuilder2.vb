@@ -92,9 +92,9 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(23)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' In every layout, ansk is bracketed by anqo before and anqn after. Move the three
+                ' In every layout, ansk is bracketed by Indent before and anqn after. Move the three
                 ' calls together.
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
                 state.anqn()
                 ' Only Width, RightMargin and RowHeight are assigned before layout goes to
@@ -200,15 +200,15 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(24)) = state.FormatPlain(StringTable.GetString(2657471))
                 entries(ConstantTable2.ConstantHashValue(25)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2657451), StringTable.GetString(2657422), ConstantTable2.ConstantHashValue(3285), ConstantTable2.ConstantHashValue(2632))
                 entries(ConstantTable2.ConstantHashValue(10)) = state.BuildLabelPlain(StringTable.GetString(2680242))
-                ' anqo and anqn bracket the two BuildLabelWithSuffix calls. The range button after
+                ' Indent and anqn bracket the two BuildLabelWithSuffix calls. The range button after
                 ' them is built after anqn.
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(113)) = state.BuildLabelWithSuffix(StringTable.GetString(2680203), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(2107), StringTable.GetString(2680354), ConstantTable2.ConstantHashValue(169))
                 entries(ConstantTable2.ConstantHashValue(19)) = state.BuildLabelWithSuffix(StringTable.GetString(2683734), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(2107), StringTable.GetString(2683828), ConstantTable2.ConstantHashValue(264))
                 state.anqn()
                 entries(ConstantTable2.ConstantHashValue(3)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(339), _RangeType), StringTable.GetString(2683777), StringTable.GetString(2675911), ConstantTable2.ConstantHashValue(3288), ConstantTable2.ConstantHashValue(2109))
-                ' A second anqo/anqn pair wraps a single range button.
-                state.anqo()
+                ' A second Indent/anqn pair wraps a single range button.
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2676023), StringTable.GetString(2675995), ConstantTable2.ConstantHashValue(4749), ConstantTable2.ConstantHashValue(4750))
                 state.anqn()
                 entries(ConstantTable2.ConstantHashValue(18)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1495), _RangeType), StringTable.GetString(2675988), StringTable.GetString(2676076), ConstantTable2.ConstantHashValue(4751), ConstantTable2.ConstantHashValue(2111))
@@ -218,7 +218,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(114)) = state.BuildLabelTextBasic(StringTable.GetString(2703349), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(305))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
                 state.anqn()
                 ' This is the same label and heading group as Case 5. Case 4 builds it without the
@@ -290,17 +290,17 @@ Module MenuBuilder2
                     ' order of the Case blocks in the source.
                     stepCode = stepCode Xor ConstantTable2.ConstantHashValue(191)
                     Select Case stepCode
-                        ' This step alternates anqn and anqo around each builder. The two
+                        ' This step alternates anqn and Indent around each builder. The two
                         ' button-height entries are built after anqn and the range text after
-                        ' anqo.
+                        ' Indent.
                         Case -172
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(218)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2700454), StringTable.GetString(2700433), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
-                            state.anqo()
+                            state.Indent()
                             entries(ConstantTable2.ConstantHashValue(238)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2700966), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(49)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2700930), StringTable.GetString(2701172), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
-                            state.anqo()
+                            state.Indent()
                             ' This literal is XORed at the top of the loop before it selects the
                             ' next step. It is not itself a step label.
                             stepCode = -29
@@ -322,10 +322,10 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(7)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2717191), StringTable.GetString(2717283))
                             entries(ConstantTable2.ConstantHashValue(12)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2717369), StringTable.GetString(2717187), ConstantTable2.ConstantHashValue(1997), ConstantTable2.ConstantHashValue(2654))
                             ' The raw text entry is followed by a plain label and a label whose
-                            ' height comes from a table value inside an anqo/anqn pair.
+                            ' height comes from a table value inside an Indent/anqn pair.
                             entries(ConstantTable2.ConstantHashValue(297)) = state.FormatRaw(StringTable.GetString(2717328))
                             entries(ConstantTable2.ConstantHashValue(298)) = state.BuildLabelPlain(StringTable.GetString(2717404))
-                            state.anqo()
+                            state.Indent()
                             entries(ConstantTable2.ConstantHashValue(520)) = state.BuildLabelWithHeight(StringTable.GetString(2710803), ConstantTable2.ConstantHashValue(328))
                             state.anqn()
                             stepCode = -20
@@ -342,13 +342,13 @@ Module MenuBuilder2
                             stepCode = -44
                         Case -168
                             entries(ConstantTable2.ConstantHashValue(526)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2711372), StringTable.GetString(2709561), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
-                            state.anqo()
+                            state.Indent()
                             ' Like the range text in step -172, the last three arguments are
                             ' identical. Only the type, strings and fourth value differ.
                             entries(ConstantTable2.ConstantHashValue(117)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2709524), StringTable.GetString(2717187), ConstantTable2.ConstantHashValue(1998), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(527)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2709667), StringTable.GetString(2709651), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
-                            state.anqo()
+                            state.Indent()
                             entries(ConstantTable2.ConstantHashValue(233)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2709747), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
                             stepCode = -32
                         Case -167
@@ -400,8 +400,8 @@ Module MenuBuilder2
                             ' Two values come from state at call time: anph plus
                             ' ConstantHashValue(4), and anpm minus the same table value.
                             entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3963), "", ConstantTable2.ConstantHashValue(0), state.anph + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
-                            state.anqo()
-                            ' This builder follows anqo, so it runs under the state that anqo
+                            state.Indent()
+                            ' This builder follows Indent, so it runs under the state that Indent
                             ' leaves, unlike the range text before it.
                             entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2729103), StringTable.GetString(2735120), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(880), "", ConstantTable2.ConstantHashValue(0), state.anph + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
                             stepCode = -36
@@ -424,7 +424,7 @@ Module MenuBuilder2
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                             entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
-                            state.anqo()
+                            state.Indent()
                             ' The height is anph + anpm - ConstantHashValue(12), read at call
                             ' time. It moves with any earlier state change to either member.
                             entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
@@ -464,12 +464,12 @@ Module MenuBuilder2
                             ' With offsetBase set just above, the button's index argument is
                             ' ConstantHashValue(136) + ConstantHashValue(111).
                             entries(ConstantTable2.ConstantHashValue(124)) = state.BuildPlainButtonIndexed(offsetBase + ConstantTable2.ConstantHashValue(111))
-                            state.anqo()
+                            state.Indent()
                             stepCode = -22
                         Case -158
                             entries(ConstantTable2.ConstantHashValue(805)) = state.FormatRaw(StringTable.GetString(2723166))
                             entries(ConstantTable2.ConstantHashValue(471)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2723298), StringTable.GetString(2580544), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(107))
-                            state.anqo()
+                            state.Indent()
                             entries(ConstantTable2.ConstantHashValue(528)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2723443), StringTable.GetString(2723396), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(107))
                             state.anqn()
                             ' anqi follows anqn. The plain text after it is built under both
@@ -528,8 +528,8 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(21)) = state.BuildButtonWithHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762268), StringTable.GetString(2762397), ConstantTable2.ConstantHashValue(1697), ConstantTable2.ConstantHashValue(1698), ConstantTable2.ConstantHashValue(137))
                             stepCode = -23
                         Case -153
-                            state.anqo()
-                            ' This is the same anqo, ansk, anqn bracket as the other layouts.
+                            state.Indent()
+                            ' This is the same Indent, ansk, anqn bracket as the other layouts.
                             entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
@@ -541,7 +541,7 @@ Module MenuBuilder2
                             state.anqn()
                             entries(ConstantTable2.ConstantHashValue(747)) = state.FormatRaw(StringTable.GetString(2762513))
                             entries(ConstantTable2.ConstantHashValue(474)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762569), StringTable.GetString(2762679), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(107))
-                            state.anqo()
+                            state.Indent()
                             entries(ConstantTable2.ConstantHashValue(657)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2760834), StringTable.GetString(2767087), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(107))
                             entries(ConstantTable2.ConstantHashValue(448)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2766375), StringTable.GetString(2766511), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(147))
                             state.anqn()
@@ -557,7 +557,7 @@ Module MenuBuilder2
                             ' BuildIndexedButtonBasic takes no arguments, so its result depends
                             ' only on the state at this point in the chain.
                             entries(ConstantTable2.ConstantHashValue(68)) = state.BuildIndexedButtonBasic()
-                            state.anqo()
+                            state.Indent()
                             stepCode = -43
                         Case -150
                             entries(ConstantTable2.ConstantHashValue(742)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2765576), StringTable.GetString(2765774))
@@ -638,7 +638,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(52)) = state.BuildLabelTextBasic(StringTable.GetString(2730937), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.anph + ConstantTable2.ConstantHashValue(65))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
                 state.anqn()
                 entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
@@ -661,7 +661,7 @@ Module MenuBuilder2
                 state.SavePage()
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildLabelTextBasic(StringTable.GetString(2765531), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3374))
                 entries(ConstantTable2.ConstantHashValue(68)) = state.BuildIndexedButtonBasic()
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(88)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), ConstantTable2.ConstantHashValue(261))
                 state.anqn()
                 state.RestorePage()
@@ -672,12 +672,12 @@ Module MenuBuilder2
                 rowBase = ConstantTable2.ConstantHashValue(136)
                 entries(ConstantTable2.ConstantHashValue(62)) = state.BuildLabelTextOffset(StringTable.GetString(2733112), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3374), rowBase + ConstantTable2.ConstantHashValue(65))
                 entries(ConstantTable2.ConstantHashValue(124)) = state.BuildPlainButtonIndexed(rowBase + ConstantTable2.ConstantHashValue(111))
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(69)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), rowBase + ConstantTable2.ConstantHashValue(525))
                 state.anqn()
                 entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                 entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
-                state.anqo()
+                state.Indent()
                 entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
                 state.anqn()
                 entries(ConstantTable2.ConstantHashValue(86)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772532), StringTable.GetString(2724600))
@@ -726,7 +726,7 @@ Module MenuBuilder2
             blockCode = blockCode Xor ConstantTable2.ConstantHashValue(191)
             Select Case blockCode
                 Case 170
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(420)) = state.BuildLabelPlain(StringTable.GetString(2582144))
                     state.anqn()
                     state.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
@@ -741,7 +741,7 @@ Module MenuBuilder2
                     ' SavePage here is closed by the next RestorePage in run order, which sits in
                     ' another block.
                     entries(ConstantTable2.ConstantHashValue(674)) = state.FormatRaw(StringTable.GetString(2582418))
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(817)) = state.FormatRaw(StringTable.GetString(2580512))
                     state.anqn()
                     blockCode = 12
@@ -825,11 +825,11 @@ Module MenuBuilder2
                     ' If none has, & treats Nothing as empty and only the prefix remains.
                     entries(ConstantTable2.ConstantHashValue(10)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(213), _ButtonType), StringTable.GetString(2587581), StringTable.GetString(2587561) & combined)
                     entries(ConstantTable2.ConstantHashValue(173)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2587530), StringTable.GetString(2587525), ConstantTable2.ConstantHashValue(137))
-                    ' SavePage, then anqo. The raw text after it is built under both calls until
+                    ' SavePage, then Indent. The raw text after it is built under both calls until
                     ' the matching restore in a later block.
                     state.SavePage()
                     entries(ConstantTable2.ConstantHashValue(149)) = state.FormatRaw(StringTable.GetString(2587628))
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(499)) = state.FormatRaw(StringTable.GetString(2585649))
                     blockCode = 8
                 Case 177
@@ -862,12 +862,12 @@ Module MenuBuilder2
                     blockCode = 117
                 Case 180
                     entries(ConstantTable2.ConstantHashValue(816)) = state.FormatRaw(StringTable.GetString(2578739))
-                    ' anqn comes before the first two range buttons and anqo before the third, so
+                    ' anqn comes before the first two range buttons and Indent before the third, so
                     ' they are not built under the same state.
                     state.anqn()
                     entries(ConstantTable2.ConstantHashValue(97)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2578799), StringTable.GetString(2578771), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3720))
                     entries(ConstantTable2.ConstantHashValue(95)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2578760), StringTable.GetString(2578893), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3720))
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(19)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(674), _RangeType), StringTable.GetString(2579004), StringTable.GetString(2578771), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3683))
                     blockCode = 31
                 Case 181
@@ -909,7 +909,7 @@ Module MenuBuilder2
                 Case 184
                     entries(ConstantTable2.ConstantHashValue(32)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(91), _RangeType), StringTable.GetString(2602955), StringTable.GetString(2601023), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(4725))
                     entries(ConstantTable2.ConstantHashValue(33)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(91), _RangeType), StringTable.GetString(2601060), StringTable.GetString(2601023), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(4725))
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(768)) = state.BuildLabelPlain(StringTable.GetString(2601242))
                     state.anqn()
                     ' RestorePage ends this block. Entries in the next block in run order are
@@ -926,7 +926,7 @@ Module MenuBuilder2
                     blockCode = 24
                 Case 186
                     entries(ConstantTable2.ConstantHashValue(767)) = state.FormatRaw(StringTable.GetString(2595082))
-                    state.anqo()
+                    state.Indent()
                     ' This index must also be below count + ConstantHashValue(1) from block 183.
                     entries(ConstantTable2.ConstantHashValue(1000)) = state.FormatRaw(StringTable.GetString(2594436))
                     state.anqn()
@@ -935,7 +935,7 @@ Module MenuBuilder2
                     blockCode = 30
                 Case 187
                     entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                    state.anqo()
+                    state.Indent()
                     entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
                     state.anqn()
                     entries(ConstantTable2.ConstantHashValue(15)) = state.BuildLabelA()
@@ -947,7 +947,7 @@ Module MenuBuilder2
                     entries(ConstantTable2.ConstantHashValue(12)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2593045), StringTable.GetString(2593142), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3993))
                     state.RestorePage()
                     entries(ConstantTable2.ConstantHashValue(76)) = state.FormatRaw(StringTable.GetString(2619304))
-                    state.anqo()
+                    state.Indent()
                     ' The next code here is a table value rather than a literal. It is XORed like
                     ' the others before matching.
                     blockCode = ConstantTable2.ConstantHashValue(0)

@@ -1363,12 +1363,6 @@ Partial Module PanelLayoutHelper
             Left = LeftMarginValue + IndentLevel * IndentStep
         End Sub
 
-        ''' <summary>Moves the items that follow one indent step to the right.</summary>
-        Public Sub anqo()
-            IndentLevel += 1
-            Left = LeftMarginValue + IndentLevel * IndentStep
-        End Sub
-
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
         Public Function ansk() As String
             Return AddItem(KindLabel, 0, "", "", Nothing)
