@@ -42,7 +42,7 @@ Partial Module ButtonSetLoader
 				msg = nxthdr
 		End Select
 
-		' Every Indent in this block is followed by an anqn before the next caption group starts.
+		' Every Indent in this block is followed by an Unindent before the next caption group starts.
 		' Keep the calls paired when adding labels.
 		If formSeq = ConstantTable2.ConstantHashValue(1) Then
 			gvar(ConstantTable2.ConstantHashValue(316)) = OBJsys.BuildLabelSizedSimple("", col7)
@@ -52,7 +52,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple("", row2)
 			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595043), row2)
 			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595043), row2)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2600901), col7)
 			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2595051), col9)
@@ -61,7 +61,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
 			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
 			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2599034), row2)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 		End If
 
 		' The array has ConstantHashValue(31) slots and is indexed by formSeq below, so formSeq
@@ -133,8 +133,8 @@ Partial Module ButtonSetLoader
 
 		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623408), StringTable.GetString(2623393), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
 
-		' Both branches above call Indent, so this anqn always has a matching call.
-		OBJsys.anqn()
+		' Both branches above call Indent, so this Unindent always has a matching call.
+		OBJsys.Unindent()
 
 	End Sub
 
@@ -185,7 +185,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621720), row2)
 			gvar(ConstantTable2.ConstantHashValue(360)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623455), row2)
 			gvar(ConstantTable2.ConstantHashValue(364)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623455), row2)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621686), col7)
 			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2621636), col9)
@@ -194,7 +194,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
 			gvar(ConstantTable2.ConstantHashValue(416)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
 			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2623457), row2)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(31) - 1) As String
@@ -250,7 +250,7 @@ Partial Module ButtonSetLoader
 
 		gvar(Column14) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648821), StringTable.GetString(2648774), ConstantTable2.ConstantHashValue(3930), ConstantTable2.ConstantHashValue(269), "", col4, row4, child_form)
 
-		OBJsys.anqn()
+		OBJsys.Unindent()
 
 	End Sub
 
@@ -305,7 +305,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653249), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
 			gvar(ConstantTable2.ConstantHashValue(386)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647479), row2)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653394), col7)
 			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653416), col9)
@@ -318,7 +318,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(3173)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2647382), row2)
 			gvar(ConstantTable2.ConstantHashValue(3197)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653439), StartDate)
 			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2653266), row3)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(48) - 1) As String
@@ -385,7 +385,7 @@ Partial Module ButtonSetLoader
 		' row3.
 		gvar(Column6_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2665675) & grp & StringTable.GetString(2670508), StringTable.GetString(2645149), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), row3, child_form)
 
-		OBJsys.anqn()
+		OBJsys.Unindent()
 
 	End Sub
 
@@ -432,7 +432,7 @@ Partial Module ButtonSetLoader
 			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(177)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657738), col9)
 			gvar(ConstantTable2.ConstantHashValue(743)) = OBJsys.BuildLabelSizedSimple("", col8 - ConstantTable2.ConstantHashValue(12))
-			OBJsys.anqn()
+			OBJsys.Unindent()
 			gvar(ConstantTable2.ConstantHashValue(77)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657054), col7)
 			OBJsys.Indent()
 			gvar(ConstantTable2.ConstantHashValue(740)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657722), col9)
@@ -442,7 +442,7 @@ Partial Module ButtonSetLoader
 			gvar(ConstantTable2.ConstantHashValue(1105)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657394), row2)
 			gvar(ConstantTable2.ConstantHashValue(1370)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657394), row2)
 			gvar(ConstantTable2.ConstantHashValue(2043)) = OBJsys.BuildLabelSizedSimple(StringTable.GetString(2657335), StartDate)
-			OBJsys.anqn()
+			OBJsys.Unindent()
 		End If
 
 		Dim ChlidFormNames(ConstantTable2.ConstantHashValue(48) - 1) As String
@@ -500,7 +500,7 @@ Partial Module ButtonSetLoader
 		' StartDate.
 		gvar(Column14_DATES) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2659756), StringTable.GetString(2662205), ConstantTable2.ConstantHashValue(3598), ConstantTable2.ConstantHashValue(3943), "", col4 - ConstantTable2.ConstantHashValue(4), StartDate, child_form)
 
-		OBJsys.anqn()
+		OBJsys.Unindent()
 
 	End Sub
 

@@ -368,7 +368,7 @@ Partial Module ButtonSetLoader
 
         caption = panel.BuildLabelWithHeight(captionText, firstHeight)
         ' The dispatch codes come from other lookups, so those tables decide which of detail, Indent
-        ' and anqn runs, and in what order.
+        ' and Unindent runs, and in what order.
         selectorCode = ShapeFrm2.ComputeSelectorCode(122)
         branch = -4
         branch = branch Xor ConstantTable2.ConstantHashValue(61)
@@ -395,7 +395,7 @@ Partial Module ButtonSetLoader
                                     branch = Support.ValueSource.ahys(90)
                                     route = 28
                                 Case -178
-                                    panel.anqn()
+                                    panel.Unindent()
                                     selectorCode = -28
                                     selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
                                     branch = Support.ValueSource.ahys(90)

@@ -86,9 +86,9 @@ Partial Module ButtonSetLoader
         buttons(ConstantTable2.ConstantHashValue(303)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717509), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(816)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(817)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
-        ' This is the only anqn call. It sits after the first group and before the second box, so
+        ' This is the only Unindent call. It sits after the first group and before the second box, so
         ' moving it changes which builds run before and after it.
-        panel.anqn()
+        panel.Unindent()
         buttons(ConstantTable2.ConstantHashValue(105)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
         helpB = panel.anuq(StringTable.GetString(2717465), "")
         buttons(ConstantTable2.ConstantHashValue(524)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpB, linkOffset, 0, 0)

@@ -314,7 +314,7 @@ L5:
             labelState = SampleSizeCalculator2.SelectConstant(71)
             GoTo L4
 L6:
-            panel.anqn()
+            panel.Unindent()
         End If
         ' SavePage and RestorePage run after any labels and before this page's buttons are built.
         If page = ConstantTable2.ConstantHashValue(1) Then
@@ -343,7 +343,7 @@ L7:
                 buildState = -7
                 GoTo L7
             Case -174
-                panel.anqn()
+                panel.Unindent()
                 buildState = -2
                 GoTo L7
             Case -173

@@ -145,10 +145,10 @@ Module ControlFactory
                 ' contents. It is built before that slot is filled two lines down.
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                ' In every case ansk is called between Indent and anqn, and its result goes into the
+                ' In every case ansk is called between Indent and Unindent, and its result goes into the
                 ' slot the label above refers to.
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault receives the array as it stands at this point. The slots assigned
                 ' after this call, from ConstantHashValue(11) onward, are still Nothing when it
                 ' runs.
@@ -325,7 +325,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault runs before the slots from ConstantHashValue(11) onward are
                 ' assigned, so they are Nothing when it runs.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
@@ -482,7 +482,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
                 controls(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -629,7 +629,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
                 controls(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -772,7 +772,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
                 controls(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()

@@ -182,13 +182,13 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(117), _RangeType), StringTable.GetString(98940), StringTable.GetString(99126), ConstantTable2.ConstantHashValue(962), ConstantTable2.ConstantHashValue(1089))
                 items(ConstantTable2.ConstantHashValue(299)) = panel.FormatRaw(StringTable.GetString(104731))
                 ' The title text of this range button is reused as the second text of the
-                ' full-size button built between Indent and anqn just below.
+                ' full-size button built between Indent and Unindent just below.
                 items(ConstantTable2.ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(104790), StringTable.GetString(126029), ConstantTable2.ConstantHashValue(125), ConstantTable2.ConstantHashValue(1090))
-                ' A single entry is built between Indent and anqn, so it sees the panel after the
+                ' A single entry is built between Indent and Unindent, so it sees the panel after the
                 ' first call and before the second.
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(126137), StringTable.GetString(104790), ConstantTable2.ConstantHashValue(420))
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(191)) = panel.anup(ConstantTable2.ConstantHashValue(15))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.BuildLabelPlain(StringTable.GetString(99950))
                 items(ConstantTable2.ConstantHashValue(180)) = panel.FormatRaw(StringTable.GetString(100027))
@@ -201,11 +201,11 @@ Module ControlLayoutBuilder3
                 ' further on; both use ConstantHashValue(109) here. Every case keeps these two
                 ' equal, so they change together.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' ansk runs between Indent and anqn, the same bracketing every case uses for this
+                ' ansk runs between Indent and Unindent, the same bracketing every case uses for this
                 ' slot.
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(109)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 metrics.anll = ConstantTable2.ConstantHashValue(338)
                 ' LayoutWithStyle runs with only the entries written up to this point. The five
                 ' entries after it are written once it has returned.
@@ -328,7 +328,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(113)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(360), _RangeType), StringTable.GetString(116167), StringTable.GetString(116462), ConstantTable2.ConstantHashValue(181), ConstantTable2.ConstantHashValue(1096))
                 items(ConstantTable2.ConstantHashValue(37)) = panel.FormatRaw(StringTable.GetString(116440))
                 items(ConstantTable2.ConstantHashValue(523)) = panel.BuildLabelPlain(StringTable.GetString(116631))
-                ' Indent is called twice before the single anqn below. The two height labels are
+                ' Indent is called twice before the single Unindent below. The two height labels are
                 ' built after both calls.
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(309)) = panel.BuildLabelPlain(StringTable.GetString(116631))
@@ -337,7 +337,7 @@ Module ControlLayoutBuilder3
                 ' Indent calls above. Both labels take the same sum.
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 ' Another pair of slots holding identical range buttons, repeated in every case
                 ' from 3 to 9.
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
@@ -359,7 +359,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -453,7 +453,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -476,7 +476,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -572,7 +572,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -590,7 +590,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -686,7 +686,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -714,7 +714,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -807,7 +807,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -824,7 +824,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -920,7 +920,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -947,7 +947,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()
@@ -1036,7 +1036,7 @@ Module ControlLayoutBuilder3
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(505)) = panel.BuildLabelWithHeight(StringTable.GetString(116703), panel.anph + panel.anpm)
                 items(ConstantTable2.ConstantHashValue(833)) = panel.BuildLabelWithHeight(StringTable.GetString(114835), panel.anph + panel.anpm)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(114936), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
@@ -1057,7 +1057,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
                 items(ConstantTable2.ConstantHashValue(158)) = panel.FormatDefault()

@@ -66,21 +66,21 @@ Module FormLayoutBuilder3
                 column4 = column3 + ConstantHashValue(17)
                 column5 = column4 + ConstantHashValue(17)
                 items(ConstantHashValue(290)) = panel.BuildLabelSizedSimple(GetString(966133), leftEdge)
-                ' Indent and anqn bracket the header labels of each header row. Keep every Indent
-                ' matched by an anqn before the next left-edge label.
+                ' Indent and Unindent bracket the header labels of each header row. Keep every Indent
+                ' matched by an Unindent before the next left-edge label.
                 panel.Indent()
                 items(ConstantHashValue(291)) = panel.BuildLabelSizedSimple(GetString(966451), column1)
                 items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
                 items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
                 items(ConstantHashValue(278)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
                 panel.Indent()
                 items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
                 items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
                 items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(963672), column3)
                 items(ConstantHashValue(299)) = panel.BuildLabelSizedSimple(GetString(957323), column4)
-                panel.anqn()
+                panel.Unindent()
                 ' Do ... Loop While tests after the body, so at least one row is built even if the
                 ' bound were below the start.
                 row = ConstantHashValue(1)
@@ -106,7 +106,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault runs with the items filled so far. The label, heading and default
                 ' entries below are written after it returns.
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), items, panel)
@@ -197,14 +197,14 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(292)) = panel.BuildLabelSizedSimple(GetString(966445), column2)
                 items(ConstantHashValue(293)) = panel.BuildLabelSizedSimple(GetString(966445), column3)
                 items(ConstantHashValue(294)) = panel.BuildLabelSizedSimple(GetString(966445), column4)
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantHashValue(295)) = panel.BuildLabelSizedSimple(GetString(966526), leftEdge)
                 panel.Indent()
                 items(ConstantHashValue(296)) = panel.BuildLabelSizedSimple(GetString(966515), column1)
                 items(ConstantHashValue(297)) = panel.BuildLabelSizedSimple(GetString(966501), column2)
                 items(ConstantHashValue(298)) = panel.BuildLabelSizedSimple(GetString(1026912), column3)
                 items(ConstantHashValue(180)) = panel.BuildLabelSizedSimple(GetString(957323), column4)
-                panel.anqn()
+                panel.Unindent()
                 row = ConstantHashValue(1)
                 Do
                     ' BuildRowSetB writes three command slots per row instead of four, with its
@@ -228,7 +228,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), items, panel)
                 items(ConstantHashValue(106)) = panel.BuildLabelA()
                 items(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -291,7 +291,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantHashValue(209)) = panel.BuildLabelC()
                 ' lastIndex was set from the same constant, so FormatDefault fills the last
@@ -363,7 +363,7 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 items(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 items(ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantHashValue(209)) = panel.BuildLabelC()
                 ' FormatDefault again takes the last slot because lastIndex uses the same
@@ -552,11 +552,11 @@ StepA:
                         items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
-                        panel.anqn()
+                        panel.Unindent()
                         stateA = 11
                         GoTo StepA
                     Case 184
-                        panel.anqn()
+                        panel.Unindent()
                         chLabelList = BuildNumberList(ConstantHashValue(1), cluster.iChLb)
                         chPrefix = ""
                         chHeadList = BuildNumberList(ConstantHashValue(67), cluster.iCh)
@@ -599,18 +599,18 @@ StepA:
                         items(cluster.iPh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074887), cluster.L2)
                         items(cluster.iMh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074971), cluster.L4)
                         items(cluster.iCh + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(1074956), cluster.L5)
-                        panel.anqn()
+                        panel.Unindent()
                         stateA = 30
                         GoTo StepA
                     Case 190
-                        panel.anqn()
+                        panel.Unindent()
                         items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(2747))
                         items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1075110))
                         items(cluster.iSetLb + ConstantHashValue(26)) = panel.BuildLabelSizedSimple(GetString(966133), cluster.L0)
                         stateA = 7
                         GoTo StepA
                     Case 191
-                        panel.anqn()
+                        panel.Unindent()
                         firstRow = ConstantHashValue(1)
                         Do
                             ' Rows run from C(1) to C(15), then the list label, then a second run
@@ -651,7 +651,7 @@ StepA:
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                         panel.Indent()
                         items(ConstantHashValue(16)) = panel.ansk()
-                        panel.anqn()
+                        panel.Unindent()
                         items(ConstantHashValue(106)) = panel.BuildLabelA()
                         items(ConstantHashValue(98)) = panel.BuildLabelC()
                         ' lastIndex was set from the same constant, so FormatDefault fills the
@@ -763,14 +763,14 @@ StepB:
                         stateB = -31
                         GoTo StepB
                     Case -171
-                        panel.anqn()
+                        panel.Unindent()
                         items(cluster.iSetLb + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966526), cluster.L0)
                         panel.Indent()
                         items(cluster.iSN + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(966515), cluster.L1)
                         stateB = -47
                         GoTo StepB
                     Case -170
-                        panel.anqn()
+                        panel.Unindent()
                         chLabelList = BuildNumberList(ConstantHashValue(1), cluster.iChLb)
                         chPrefix = ""
                         chHeadList = BuildNumberList(ConstantHashValue(67), cluster.iCh)
@@ -814,7 +814,7 @@ StepB:
                         stateB = -46
                         GoTo StepB
                     Case -164
-                        panel.anqn()
+                        panel.Unindent()
                         items(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(111), Enums._RangeType), GetString(1062172), GetString(1062248), ConstantHashValue(187), ConstantHashValue(2747))
                         items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1075110))
                         items(ConstantHashValue(6)) = panel.BuildToolButtonBasic(CType(ConstantHashValue(8), Enums._ToolButton))
@@ -836,7 +836,7 @@ StepB:
                         items(ConstantHashValue(21)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053668), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(488), chCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(24)) = panel.BuildRangeButtonText(CType(ConstantHashValue(104), Enums._RangeType), GetString(1076423), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2744), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
-                        panel.anqn()
+                        panel.Unindent()
                         stateB = -24
                         GoTo StepB
                     Case -161
@@ -882,7 +882,7 @@ StepB:
                         GoTo StepB
                     Case -156
                         items(cluster.iCh + ConstantHashValue(68)) = panel.BuildLabelSizedSimple(GetString(1053431), cluster.L5)
-                        panel.anqn()
+                        panel.Unindent()
                         firstRow = ConstantHashValue(1)
                         Do
                             BuildClusterRowAlt(firstRow, items, cluster, panel)
@@ -917,7 +917,7 @@ StepB:
                         items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                         panel.Indent()
                         items(ConstantHashValue(16)) = panel.ansk()
-                        panel.anqn()
+                        panel.Unindent()
                         items(ConstantHashValue(106)) = panel.BuildLabelA()
                         items(ConstantHashValue(98)) = panel.BuildLabelC()
                         ' FormatDefault fills the last element, because lastIndex shares this
@@ -1008,7 +1008,7 @@ ResetB:
                 items(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(109))
                 panel.Indent()
                 items(ConstantHashValue(109)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' anll must be set before metrics is passed to LayoutWithStyle, which receives it
                 ' by value at that moment.
                 metrics.anll = ConstantHashValue(338)
@@ -1308,9 +1308,9 @@ BuildStep:
                 buildState = -5
                 GoTo BuildStep
             Case -175
-                ' The anqn here follows the Indent in case -177. Keep both in the chain when
+                ' The Unindent here follows the Indent in case -177. Keep both in the chain when
                 ' reordering so the row ends with the bracket closed.
-                panel.anqn()
+                panel.Unindent()
                 GoTo FinishBuild
             Case -174
                 Return
@@ -1463,7 +1463,7 @@ BuildStep:
                 buildState = 6
                 GoTo BuildStep
             Case 175
-                panel.anqn()
+                panel.Unindent()
                 GoTo FinishBuild
             Case 176
                 Return
@@ -1685,8 +1685,8 @@ ResumeSetup:
         setupState = 9
         GoTo NextSetup
 Finish:
-        ' Finish runs anqn both at the normal end and on the early exit from the rowNumber check.
-        panel.anqn()
+        ' Finish runs Unindent both at the normal end and on the early exit from the rowNumber check.
+        panel.Unindent()
     End Sub
 
     ''' <summary>
@@ -1878,7 +1878,7 @@ ResumeSetup:
         setupState = 15
         GoTo NextSetup
 Finish:
-        panel.anqn()
+        panel.Unindent()
     End Sub
 
     ''' <summary>

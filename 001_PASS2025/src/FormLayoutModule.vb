@@ -136,11 +136,11 @@ Friend Module FormLayoutModule
                 ' The label is made for key CHV(28) before slot CHV(28) is filled by ansk two
                 ' lines down. Every case keeps this order.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                ' ansk is always bracketed by Indent before it and anqn after it. Keep all three
+                ' ansk is always bracketed by Indent before it and Unindent after it. Keep all three
                 ' together and in this order when editing.
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' The array is passed as filled so far. None of the assignments after this call
                 ' have happened yet when LayoutDefault runs, so moving one of them above this line
                 ' changes what it is handed.
@@ -297,7 +297,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' As in the other cases, everything assigned after this point is not yet in the
                 ' array when LayoutDefault runs.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -417,7 +417,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -526,7 +526,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' The array passed here holds only what this case assigned above.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -631,7 +631,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -757,7 +757,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()

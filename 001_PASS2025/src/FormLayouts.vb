@@ -136,12 +136,12 @@ Module FormLayouts
                 ' label refers to a slot that holds a different cell or Nothing. Offset 9 uses
                 ' ConstantHashValue(16) in both places, which follows the same rule.
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                ' Indent and anqn are always called as a pair around the cells between them, in
+                ' Indent and Unindent are always called as a pair around the cells between them, in
                 ' every page. Keep a cell that must share the bracket inside it, and never keep
                 ' one call without the other.
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault receives cells after every assignment above it, and the
                 ' assignments below it run only after it returns. If LayoutDefault and a later
                 ' line both write the same slot, the later line's value is the one that remains.
@@ -332,7 +332,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -474,7 +474,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -620,7 +620,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -769,7 +769,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -898,7 +898,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1021,7 +1021,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
                 cells(ConstantTable2.ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1078,7 +1078,7 @@ Module FormLayouts
 
             ' Offset 9 is a separate page and shares only the outline of the others. Its lastCell
             ' comes from key 299, not 448. It has its own captions and range buttons, no fourParts
-            ' or fiveParts captions, and single cells wrapped in Indent/anqn. LayoutPanel is called
+            ' or fiveParts captions, and single cells wrapped in Indent/Unindent. LayoutPanel is called
             ' where the others call LayoutGridB. Its titles, footers and buttons use different
             ' slot keys. Slot keys and margin entries cannot be carried between this block and
             ' offsets 0 to 6.
@@ -1098,11 +1098,11 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1235409), ConstantTable2.ConstantHashValue(451), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(728)) = panel.FormatPlain(StringTable.GetString(1235548))
                 cells(ConstantTable2.ConstantHashValue(729)) = panel.BuildLabelPlain(StringTable.GetString(1235586))
-                ' Indent and anqn bracket just one cell here, the label at slot
+                ' Indent and Unindent bracket just one cell here, the label at slot
                 ' ConstantHashValue(730). Label 729 just above is outside the bracket.
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(730)) = panel.BuildLabelWithHeight(StringTable.GetString(1235745), ConstantTable2.ConstantHashValue(360))
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1234752))
                 cells(ConstantTable2.ConstantHashValue(233)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1206324), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3123), ConstantTable2.ConstantHashValue(1101), StringTable.GetString(1232911), ConstantTable2.ConstantHashValue(191))
                 cells(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.GetString(1207256))
@@ -1114,11 +1114,11 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(2)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(88), PASS_2025.Enums._RangeType), StringTable.GetString(1254737), StringTable.GetString(1248199), ConstantTable2.ConstantHashValue(274), ConstantTable2.ConstantHashValue(3125))
                 cells(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.GetString(1193851))
                 ' Slots ConstantHashValue(297) and ConstantHashValue(298) are built from the same
-                ' text key 1272449. Only 298 sits inside Indent/anqn.
+                ' text key 1272449. Only 298 sits inside Indent/Unindent.
                 cells(ConstantTable2.ConstantHashValue(297)) = panel.FormatRaw(StringTable.GetString(1272449))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(298)) = panel.FormatRaw(StringTable.GetString(1272449))
-                panel.anqn()
+                panel.Unindent()
                 ' Slots ConstantHashValue(15) and ConstantHashValue(107) share text key 1272565.
                 ' The typed button at 107 passes ConstantHashValue(1) as its third argument. Every
                 ' other typed button in this method passes ConstantHashValue(0) there.
@@ -1136,12 +1136,12 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatRaw(StringTable.GetString(1287785))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1287863), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3133), ConstantTable2.ConstantHashValue(3134), StringTable.GetString(1287972), ConstantTable2.ConstantHashValue(191))
                 cells(ConstantTable2.ConstantHashValue(236)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), PASS_2025.Enums._RangeType), StringTable.GetString(1288087), StringTable.GetString(1208936), ConstantTable2.ConstantHashValue(3126), ConstantTable2.ConstantHashValue(1085))
-                ' Here one Indent/anqn pair brackets two range buttons, at slots
+                ' Here one Indent/Unindent pair brackets two range buttons, at slots
                 ' ConstantHashValue(24) and ConstantHashValue(25). Keep both inside the bracket.
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), PASS_2025.Enums._RangeType), StringTable.GetString(1286228), StringTable.GetString(1208936), ConstantTable2.ConstantHashValue(3126), ConstantTable2.ConstantHashValue(3135))
                 cells(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.GetString(1293559), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(2042), ConstantTable2.ConstantHashValue(3136))
-                panel.anqn()
+                panel.Unindent()
                 panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
@@ -1151,7 +1151,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' Offset 9 passes ConstantHashValue(0) to LayoutDefault, where offsets 0 to 6 pass
                 ' ConstantHashValue(1).
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(0), cells, panel)

@@ -192,7 +192,7 @@ Friend Module LayoutBuilder4
                                 cells(ConstantHashValue(16)) = panel.BuildLabelTextBasic(StringTable.GetString(3159917), ConstantHashValue(1), ConstantHashValue(305))
                                 ' BuildLabelForIndex is given ConstantHashValue(109), the same
                                 ' index that the stage with label -163 fills from panel.ansk. The
-                                ' two indices must stay equal. Indent here and anqn in that stage
+                                ' two indices must stay equal. Indent here and Unindent in that stage
                                 ' surround the pair, just as they do in the straight-line
                                 ' sections.
                                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(109))
@@ -228,10 +228,10 @@ Friend Module LayoutBuilder4
                             Case -163
                                 ' This fills the index named earlier by
                                 ' BuildLabelForIndex(ConstantHashValue(109)) in the stage with
-                                ' label -169. It is followed by anqn, matching the Indent call in
+                                ' label -169. It is followed by Unindent, matching the Indent call in
                                 ' that stage.
                                 cells(ConstantHashValue(109)) = panel.ansk()
-                                panel.anqn()
+                                panel.Unindent()
                                 ' Width is read only by the LayoutWithStyle call in the stage with
                                 ' label -181. It takes effect only when this stage runs earlier in
                                 ' the chain than that one.
@@ -368,12 +368,12 @@ Friend Module LayoutBuilder4
                                 stage = -18
                             Case -165
                                 ' BuildLabelForIndex is given ConstantHashValue(28) here, and ansk
-                                ' fills that same index two calls later. Indent and anqn sit between
+                                ' fills that same index two calls later. Indent and Unindent sit between
                                 ' and after them in the usual order.
                                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(28))
                                 panel.Indent()
                                 cells(ConstantHashValue(28)) = panel.ansk()
-                                panel.anqn()
+                                panel.Unindent()
                                 ' LayoutDefault sees cells as filled by the stages run so far,
                                 ' including the ansk entry just above.
                                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(1), cells, panel)
@@ -637,14 +637,14 @@ Friend Module LayoutBuilder4
                 End Select
                 ' The anqi, label and ansk steps below repeat in every section. BuildLabelForIndex
                 ' is given the same index that ansk fills two calls later, with Indent between them
-                ' and anqn after, and the two indices must stay equal.
+                ' and Unindent after, and the two indices must stay equal.
                 panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -827,7 +827,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -949,7 +949,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -1072,7 +1072,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -1202,7 +1202,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -1331,7 +1331,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -1477,7 +1477,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
                 cells(ConstantHashValue(233)) = panel.FormatDefault()
@@ -1557,7 +1557,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' LayoutDefault runs in the middle of the build. It sees the entries above,
                 ' including the ansk entry, but none of the labels, titles or buttons that follow.
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), cells, panel)
@@ -1665,7 +1665,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
                 cells(ConstantHashValue(16)) = panel.ansk()
-                panel.anqn()
+                panel.Unindent()
                 ' As in section 8, LayoutDefault runs before the labels and titles, and sees only
                 ' the entries built up to this point.
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), cells, panel)

@@ -92,11 +92,11 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(23)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' In every layout, ansk is bracketed by Indent before and anqn after. Move the three
+                ' In every layout, ansk is bracketed by Indent before and Unindent after. Move the three
                 ' calls together.
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
-                state.anqn()
+                state.Unindent()
                 ' Only Width, RightMargin and RowHeight are assigned before layout goes to
                 ' LayoutWithStyle. Any further field must be set above the call.
                 layout.Width = ConstantTable2.ConstantHashValue(203)
@@ -200,17 +200,17 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(24)) = state.FormatPlain(StringTable.GetString(2657471))
                 entries(ConstantTable2.ConstantHashValue(25)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2657451), StringTable.GetString(2657422), ConstantTable2.ConstantHashValue(3285), ConstantTable2.ConstantHashValue(2632))
                 entries(ConstantTable2.ConstantHashValue(10)) = state.BuildLabelPlain(StringTable.GetString(2680242))
-                ' Indent and anqn bracket the two BuildLabelWithSuffix calls. The range button after
-                ' them is built after anqn.
+                ' Indent and Unindent bracket the two BuildLabelWithSuffix calls. The range button after
+                ' them is built after Unindent.
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(113)) = state.BuildLabelWithSuffix(StringTable.GetString(2680203), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(2107), StringTable.GetString(2680354), ConstantTable2.ConstantHashValue(169))
                 entries(ConstantTable2.ConstantHashValue(19)) = state.BuildLabelWithSuffix(StringTable.GetString(2683734), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(2107), StringTable.GetString(2683828), ConstantTable2.ConstantHashValue(264))
-                state.anqn()
+                state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(3)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(339), _RangeType), StringTable.GetString(2683777), StringTable.GetString(2675911), ConstantTable2.ConstantHashValue(3288), ConstantTable2.ConstantHashValue(2109))
-                ' A second Indent/anqn pair wraps a single range button.
+                ' A second Indent/Unindent pair wraps a single range button.
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2676023), StringTable.GetString(2675995), ConstantTable2.ConstantHashValue(4749), ConstantTable2.ConstantHashValue(4750))
-                state.anqn()
+                state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(18)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1495), _RangeType), StringTable.GetString(2675988), StringTable.GetString(2676076), ConstantTable2.ConstantHashValue(4751), ConstantTable2.ConstantHashValue(2111))
                 ' anqi takes two different table values here, unlike the matching call in Case 5.
                 state.anqi(ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(206))
@@ -220,7 +220,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
-                state.anqn()
+                state.Unindent()
                 ' This is the same label and heading group as Case 5. Case 4 builds it without the
                 ' LayoutWithStyle call that precedes it in Case 5.
                 entries(ConstantTable2.ConstantHashValue(118)) = state.BuildLabelA()
@@ -290,15 +290,15 @@ Module MenuBuilder2
                     ' order of the Case blocks in the source.
                     stepCode = stepCode Xor ConstantTable2.ConstantHashValue(191)
                     Select Case stepCode
-                        ' This step alternates anqn and Indent around each builder. The two
-                        ' button-height entries are built after anqn and the range text after
+                        ' This step alternates Unindent and Indent around each builder. The two
+                        ' button-height entries are built after Unindent and the range text after
                         ' Indent.
                         Case -172
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(218)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2700454), StringTable.GetString(2700433), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(238)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2700966), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(49)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2700930), StringTable.GetString(2701172), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
                             state.Indent()
                             ' This literal is XORed at the top of the loop before it selects the
@@ -322,17 +322,17 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(7)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2717191), StringTable.GetString(2717283))
                             entries(ConstantTable2.ConstantHashValue(12)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2717369), StringTable.GetString(2717187), ConstantTable2.ConstantHashValue(1997), ConstantTable2.ConstantHashValue(2654))
                             ' The raw text entry is followed by a plain label and a label whose
-                            ' height comes from a table value inside an Indent/anqn pair.
+                            ' height comes from a table value inside an Indent/Unindent pair.
                             entries(ConstantTable2.ConstantHashValue(297)) = state.FormatRaw(StringTable.GetString(2717328))
                             entries(ConstantTable2.ConstantHashValue(298)) = state.BuildLabelPlain(StringTable.GetString(2717404))
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(520)) = state.BuildLabelWithHeight(StringTable.GetString(2710803), ConstantTable2.ConstantHashValue(328))
-                            state.anqn()
+                            state.Unindent()
                             stepCode = -20
                         Case -169
                             entries(ConstantTable2.ConstantHashValue(261)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2711034), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
-                            state.anqn()
-                            ' anqi follows anqn in this step. The plain text and the two labels
+                            state.Unindent()
+                            ' anqi follows Unindent in this step. The plain text and the two labels
                             ' after SavePage are built under both calls.
                             state.anqi(ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(160))
                             entries(ConstantTable2.ConstantHashValue(287)) = state.FormatPlain(StringTable.GetString(2711099))
@@ -346,7 +346,7 @@ Module MenuBuilder2
                             ' Like the range text in step -172, the last three arguments are
                             ' identical. Only the type, strings and fourth value differ.
                             entries(ConstantTable2.ConstantHashValue(117)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2709524), StringTable.GetString(2717187), ConstantTable2.ConstantHashValue(1998), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(527)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2709667), StringTable.GetString(2709651), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(147))
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(233)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2709747), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
@@ -421,14 +421,14 @@ Module MenuBuilder2
                             ' This reads offsetBase, which stays 0 unless step -159 has already
                             ' run. Case 1 assigns rowBase before its matching call.
                             entries(ConstantTable2.ConstantHashValue(69)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), offsetBase + ConstantTable2.ConstantHashValue(525))
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                             entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                             state.Indent()
                             ' The height is anph + anpm - ConstantHashValue(12), read at call
                             ' time. It moves with any earlier state change to either member.
                             entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
-                            state.anqn()
+                            state.Unindent()
                             stepCode = -41
                         Case -161
                             ' The margins are set right before six buttons that share type and
@@ -455,7 +455,7 @@ Module MenuBuilder2
                             stepCode = -24
                         Case -159
                             entries(ConstantTable2.ConstantHashValue(88)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), ConstantTable2.ConstantHashValue(261))
-                            state.anqn()
+                            state.Unindent()
                             state.RestorePage()
                             ' offsetBase is set here. It feeds the two offsets below in this step
                             ' and the one in step -162.
@@ -471,8 +471,8 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(471)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2723298), StringTable.GetString(2580544), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(107))
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(528)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2723443), StringTable.GetString(2723396), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(107))
-                            state.anqn()
-                            ' anqi follows anqn. The plain text after it is built under both
+                            state.Unindent()
+                            ' anqi follows Unindent. The plain text after it is built under both
                             ' calls.
                             state.anqi(ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(149))
                             entries(ConstantTable2.ConstantHashValue(268)) = state.FormatPlain(StringTable.GetString(2726503))
@@ -529,22 +529,22 @@ Module MenuBuilder2
                             stepCode = -23
                         Case -153
                             state.Indent()
-                            ' This is the same Indent, ansk, anqn bracket as the other layouts.
+                            ' This is the same Indent, ansk, Unindent bracket as the other layouts.
                             entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
                             entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
                             entries(ConstantTable2.ConstantHashValue(123)) = state.FormatDefault()
                             entries(ConstantTable2.ConstantHashValue(27)) = state.BuildLabelB()
                             stepCode = -17
                         Case -152
-                            state.anqn()
+                            state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(747)) = state.FormatRaw(StringTable.GetString(2762513))
                             entries(ConstantTable2.ConstantHashValue(474)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762569), StringTable.GetString(2762679), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(107))
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(657)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2760834), StringTable.GetString(2767087), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(107))
                             entries(ConstantTable2.ConstantHashValue(448)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2766375), StringTable.GetString(2766511), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(147))
-                            state.anqn()
+                            state.Unindent()
                             stepCode = -42
                         Case -151
                             ' This is the same type, strings and numbers as the closing
@@ -640,7 +640,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
-                state.anqn()
+                state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
                 entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
                 entries(ConstantTable2.ConstantHashValue(123)) = state.FormatDefault()
@@ -663,7 +663,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(68)) = state.BuildIndexedButtonBasic()
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(88)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), ConstantTable2.ConstantHashValue(261))
-                state.anqn()
+                state.Unindent()
                 state.RestorePage()
                 ' rowBase is assigned before both offset calls that use it, so they always see
                 ' ConstantHashValue(136) as the base. For example, the label below gets rowBase +
@@ -674,12 +674,12 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(124)) = state.BuildPlainButtonIndexed(rowBase + ConstantTable2.ConstantHashValue(111))
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(69)) = state.BuildLabelTextOffset(StringTable.GetString(2735532), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1273), rowBase + ConstantTable2.ConstantHashValue(525))
-                state.anqn()
+                state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                 entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
-                state.anqn()
+                state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(86)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772532), StringTable.GetString(2724600))
                 entries(ConstantTable2.ConstantHashValue(87)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772803), StringTable.GetString(2747867))
                 entries(ConstantTable2.ConstantHashValue(64)) = state.TextHeadingE()
@@ -728,7 +728,7 @@ Module MenuBuilder2
                 Case 170
                     state.Indent()
                     entries(ConstantTable2.ConstantHashValue(420)) = state.BuildLabelPlain(StringTable.GetString(2582144))
-                    state.anqn()
+                    state.Unindent()
                     state.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                     entries(ConstantTable2.ConstantHashValue(304)) = state.FormatPlain(StringTable.GetString(2582306))
                     entries(ConstantTable2.ConstantHashValue(3)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
@@ -736,14 +736,14 @@ Module MenuBuilder2
                     ' before it picks the next block.
                     blockCode = 15
                 Case 171
-                    state.anqn()
+                    state.Unindent()
                     state.SavePage()
                     ' SavePage here is closed by the next RestorePage in run order, which sits in
                     ' another block.
                     entries(ConstantTable2.ConstantHashValue(674)) = state.FormatRaw(StringTable.GetString(2582418))
                     state.Indent()
                     entries(ConstantTable2.ConstantHashValue(817)) = state.FormatRaw(StringTable.GetString(2580512))
-                    state.anqn()
+                    state.Unindent()
                     blockCode = 12
                 Case 172
                     ' part3 replaces whatever block 183 stored. part1 and part2 keep their values
@@ -862,9 +862,9 @@ Module MenuBuilder2
                     blockCode = 117
                 Case 180
                     entries(ConstantTable2.ConstantHashValue(816)) = state.FormatRaw(StringTable.GetString(2578739))
-                    ' anqn comes before the first two range buttons and Indent before the third, so
+                    ' Unindent comes before the first two range buttons and Indent before the third, so
                     ' they are not built under the same state.
-                    state.anqn()
+                    state.Unindent()
                     entries(ConstantTable2.ConstantHashValue(97)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2578799), StringTable.GetString(2578771), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3720))
                     entries(ConstantTable2.ConstantHashValue(95)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2578760), StringTable.GetString(2578893), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3720))
                     state.Indent()
@@ -911,7 +911,7 @@ Module MenuBuilder2
                     entries(ConstantTable2.ConstantHashValue(33)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(91), _RangeType), StringTable.GetString(2601060), StringTable.GetString(2601023), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(4725))
                     state.Indent()
                     entries(ConstantTable2.ConstantHashValue(768)) = state.BuildLabelPlain(StringTable.GetString(2601242))
-                    state.anqn()
+                    state.Unindent()
                     ' RestorePage ends this block. Entries in the next block in run order are
                     ' built after it.
                     state.RestorePage()
@@ -929,7 +929,7 @@ Module MenuBuilder2
                     state.Indent()
                     ' This index must also be below count + ConstantHashValue(1) from block 183.
                     entries(ConstantTable2.ConstantHashValue(1000)) = state.FormatRaw(StringTable.GetString(2594436))
-                    state.anqn()
+                    state.Unindent()
                     entries(ConstantTable2.ConstantHashValue(258)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(90), _RangeType), StringTable.GetString(2592891), StringTable.GetString(2601023), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3681))
                     entries(ConstantTable2.ConstantHashValue(170)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(90), _RangeType), StringTable.GetString(2592954), StringTable.GetString(2601023), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3681))
                     blockCode = 30
@@ -937,12 +937,12 @@ Module MenuBuilder2
                     entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
                     state.Indent()
                     entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
-                    state.anqn()
+                    state.Unindent()
                     entries(ConstantTable2.ConstantHashValue(15)) = state.BuildLabelA()
                     entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
                     blockCode = 116
                 Case 188
-                    state.anqn()
+                    state.Unindent()
                     entries(ConstantTable2.ConstantHashValue(2)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2592928), StringTable.GetString(2592898), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3993))
                     entries(ConstantTable2.ConstantHashValue(12)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2593045), StringTable.GetString(2593142), ConstantTable2.ConstantHashValue(332), ConstantTable2.ConstantHashValue(3993))
                     state.RestorePage()

@@ -1357,12 +1357,6 @@ Partial Module PanelLayoutHelper
             Top = y
         End Sub
 
-        ''' <summary>Moves the items that follow one indent step back to the left.</summary>
-        Public Sub anqn()
-            If IndentLevel > 0 Then IndentLevel -= 1
-            Left = LeftMarginValue + IndentLevel * IndentStep
-        End Sub
-
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
         Public Function ansk() As String
             Return AddItem(KindLabel, 0, "", "", Nothing)
