@@ -107,9 +107,9 @@ Partial Module ButtonSetLoader
 
 			Dim msg1 As String = StringTable.GetString(2624123)
 			' The tip lists the gvar indices of the range field and the two option buttons, joined
-			' by a separator and passed through anuq. The tip text therefore follows whatever slot
+			' by a separator and passed through ComposeText. The tip text therefore follows whatever slot
 			' numbers the caller passes in.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2623276) & Column10.ToString() & StringTable.GetString(2623276) & Column14.ToString(), "") & StringTable.GetString(2623278)
+			Dim tipText As String = msg1 & OBJsys.ComposeText(GvsColumn.ToString() & StringTable.GetString(2623276) & Column10.ToString() & StringTable.GetString(2623276) & Column14.ToString(), "") & StringTable.GetString(2623278)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2623269) & var & StringTable.GetString(2623252) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
 			OBJsys.Indent()
@@ -231,7 +231,7 @@ Partial Module ButtonSetLoader
 			var = StringTable.GetString(2628361) & ChlidFormNames(formSeq)
 
 			Dim msg1 As String = StringTable.GetString(2628359)
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2628419) & Column10.ToString() & StringTable.GetString(2628419) & Column14.ToString(), "") & StringTable.GetString(2648597)
+			Dim tipText As String = msg1 & OBJsys.ComposeText(GvsColumn.ToString() & StringTable.GetString(2628419) & Column10.ToString() & StringTable.GetString(2628419) & Column14.ToString(), "") & StringTable.GetString(2648597)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2648700) & var & StringTable.GetString(2648664) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), forms_column, tipText, col6, Hrow, forms_new)
 			OBJsys.Indent()
@@ -351,7 +351,7 @@ Partial Module ButtonSetLoader
 			Dim msg1 As String = StringTable.GetString(2665553)
 			' The tip lists seven gvar indices in this order. Reordering the parameters or the
 			' concatenation changes the tip text.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2665557) & Column10.ToString() & StringTable.GetString(2665557) & Column14.ToString() & StringTable.GetString(2665557) & Column14_DATES.ToString() & StringTable.GetString(2665557) & col15_DATES.ToString() & StringTable.GetString(2665557) & GvsColumn_DATES.ToString() & StringTable.GetString(2665557) & Column6_DATES.ToString(), "") & StringTable.GetString(2665642)
+			Dim tipText As String = msg1 & OBJsys.ComposeText(GvsColumn.ToString() & StringTable.GetString(2665557) & Column10.ToString() & StringTable.GetString(2665557) & Column14.ToString() & StringTable.GetString(2665557) & Column14_DATES.ToString() & StringTable.GetString(2665557) & col15_DATES.ToString() & StringTable.GetString(2665557) & GvsColumn_DATES.ToString() & StringTable.GetString(2665557) & Column6_DATES.ToString(), "") & StringTable.GetString(2665642)
 
 			' The column for this button comes from ConstantHashValue(3935), not from
 			' forms_column, so myColumn does not affect it here.
@@ -473,7 +473,7 @@ Partial Module ButtonSetLoader
 
 			Dim msg1 As String = StringTable.GetString(2662306)
 			' The index order here differs from BuildTertiaryControls: col15_DATES comes second.
-			Dim tipText As String = msg1 & OBJsys.anuq(GvsColumn.ToString() & StringTable.GetString(2662310) & col15_DATES.ToString() & StringTable.GetString(2662310) & Column10.ToString() & StringTable.GetString(2662310) & Column14.ToString() & StringTable.GetString(2662310) & Column14_DATES.ToString(), "") & StringTable.GetString(2662296)
+			Dim tipText As String = msg1 & OBJsys.ComposeText(GvsColumn.ToString() & StringTable.GetString(2662310) & col15_DATES.ToString() & StringTable.GetString(2662310) & Column10.ToString() & StringTable.GetString(2662310) & Column14.ToString() & StringTable.GetString(2662310) & Column14_DATES.ToString(), "") & StringTable.GetString(2662296)
 
 			gvar(col15) = OBJsys.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._ButtonType), StringTable.GetString(2660371) & var & StringTable.GetString(2660375) & ChlidFormNames(formSeq), frmType, ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(425), tipText, col6, Hrow, forms_new)
 			OBJsys.Indent()

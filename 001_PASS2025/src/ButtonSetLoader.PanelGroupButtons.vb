@@ -14,7 +14,7 @@ Partial Module ButtonSetLoader
         toolHeight = ConstantTable2.ConstantHashValue(1232)
         buttons(ConstantTable2.ConstantHashValue(1326)) = panel.FormatRaw(StringTable.GetString(2713592))
         buttons(ConstantTable2.ConstantHashValue(634)) = panel.BuildToolButton(CType(1, _ToolButton), toolHeight, ConstantTable2.ConstantHashValue(2198))
-        ' The nine parts are joined in the order listed and passed through anuq as one help text.
+        ' The nine parts are joined in the order listed and passed through ComposeText as one help text.
         ' Changing the order changes the text shown.
         part1 = StringTable.GetString(2688773)
         part2 = StringTable.GetString(2688773)
@@ -25,7 +25,7 @@ Partial Module ButtonSetLoader
         part7 = StringTable.GetString(2713428)
         part8 = StringTable.GetString(2713490)
         part9 = StringTable.GetString(2713282)
-        helpText = panel.anuq(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8 & part9, "")
+        helpText = panel.ComposeText(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8 & part9, "")
         ' The helpText built above is attached only to this button.
         buttons(ConstantTable2.ConstantHashValue(1358)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), StringTable.GetString(2713411), 0, ConstantTable2.ConstantHashValue(3945), ConstantTable2.ConstantHashValue(3946), helpText, ConstantTable2.ConstantHashValue(353), 0, 0)
         ' Slot 7 is addressed by a literal rather than through ConstantHashValue.
@@ -66,10 +66,10 @@ Partial Module ButtonSetLoader
         part7 = StringTable.GetString(2730425)
         part8 = StringTable.GetString(2730393)
         ' The eight parts are joined in order, and the result goes only to the summary button.
-        summaryHelp = panel.anuq(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8, "")
+        summaryHelp = panel.ComposeText(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8, "")
         buttons(ConstantTable2.ConstantHashValue(45)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), StringTable.GetString(2716784), 0, ConstantTable2.ConstantHashValue(3951), ConstantTable2.ConstantHashValue(1964), summaryHelp, ConstantTable2.ConstantHashValue(297), 0, 0)
         buttons(ConstantTable2.ConstantHashValue(212)) = panel.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(279), _RangeType), StringTable.GetString(2716772), StringTable.GetString(2716737), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1965), "", 0, 0, 0)
-        detailHelp = panel.anuq(StringTable.GetString(2716742), "")
+        detailHelp = panel.ComposeText(StringTable.GetString(2716742), "")
         ' Every link button uses linkCaption and linkOffset. Only the help text differs.
         buttons(ConstantTable2.ConstantHashValue(340)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), detailHelp, linkOffset, 0, 0)
         ' These four rows take the same two ConstantHashValue arguments and rowHeight.
@@ -78,7 +78,7 @@ Partial Module ButtonSetLoader
         buttons(ConstantTable2.ConstantHashValue(138)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2710966), StringTable.GetString(2704244), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(328)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2711532), StringTable.GetString(2711493), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(38)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
-        helpA = panel.anuq(StringTable.GetString(2717126), "")
+        helpA = panel.ComposeText(StringTable.GetString(2717126), "")
         buttons(ConstantTable2.ConstantHashValue(47)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpA, linkOffset, 0, 0)
         spacing = rowHeight
         ' This is the first group of four type-5 rows. They share spacing and ConstantHashValue(1244).
@@ -90,7 +90,7 @@ Partial Module ButtonSetLoader
         ' moving it changes which builds run before and after it.
         panel.Unindent()
         buttons(ConstantTable2.ConstantHashValue(105)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
-        helpB = panel.anuq(StringTable.GetString(2717465), "")
+        helpB = panel.ComposeText(StringTable.GetString(2717465), "")
         buttons(ConstantTable2.ConstantHashValue(524)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpB, linkOffset, 0, 0)
         ' Same captions and help pairs as the first group, but the first and third rows use
         ' ConstantHashValue(1961) and the second and fourth use ConstantHashValue(3957).
@@ -99,13 +99,13 @@ Partial Module ButtonSetLoader
         buttons(ConstantTable2.ConstantHashValue(80)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1961), "", spacing, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(81)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3957), "", spacing, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(767)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
-        helpC = panel.anuq(StringTable.GetString(2706292), "")
+        helpC = panel.ComposeText(StringTable.GetString(2706292), "")
         buttons(ConstantTable2.ConstantHashValue(220)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpC, linkOffset, 0, 0)
         ' These two rows pass 0 where the other type-4 rows pass rowHeight.
         buttons(ConstantTable2.ConstantHashValue(36)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2730450), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(40)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2734770), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(505)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
-        helpD = panel.anuq(StringTable.GetString(2717086), "")
+        helpD = panel.ComposeText(StringTable.GetString(2717086), "")
         buttons(ConstantTable2.ConstantHashValue(209)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpD, linkOffset, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(37)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2717152), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)
         buttons(ConstantTable2.ConstantHashValue(39)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2711596), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)

@@ -49,10 +49,10 @@ Module ControlFactory
                 prefix = StringTable.GetString(1425937)
                 suffix = StringTable.GetString(1426046)
                 ' This first caption is prefix, the separator GetString(1426030) and suffix joined
-                ' together. It is used only by the anuq call on the next line and is overwritten
+                ' together. It is used only by the ComposeText call on the next line and is overwritten
                 ' before the typed button at slot 518.
                 caption = prefix & StringTable.GetString(1426030) & suffix
-                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
@@ -242,7 +242,7 @@ Module ControlFactory
                 prefix = StringTable.GetString(1425937)
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
-                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1516790))
@@ -409,7 +409,7 @@ Module ControlFactory
                 prefix = StringTable.GetString(1425937)
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
-                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
@@ -555,7 +555,7 @@ Module ControlFactory
                 prefix = StringTable.GetString(1425937)
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
-                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
@@ -701,7 +701,7 @@ Module ControlFactory
                 prefix = StringTable.GetString(1425937)
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
-                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))

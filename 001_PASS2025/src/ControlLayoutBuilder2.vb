@@ -50,13 +50,13 @@ Module ControlLayoutBuilder2
                 blk = StringTable.GetString(2776895)
                 csg = StringTable.GetString(2776956)
                 ' StringTable.GetString(2801055) goes between each pair of parts, in the order wx, blk,
-                ' csg. The joined string is passed through RA.anuq before it is stored in slot
+                ' csg. The joined string is passed through RA.ComposeText before it is stored in slot
                 ' ConstantHashValue(1).
                 text = wx & StringTable.GetString(2801055) & blk & StringTable.GetString(2801055) & csg
                 ' text is reused for several unrelated strings in each block. Each value has to be
                 ' built just before the call that consumes it, because the next group overwrites
                 ' it.
-                text = RA.anuq(text, "")
+                text = RA.ComposeText(text, "")
                 ReportForm(ConstantHashValue(1)) = RA.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(4754), text, ConstantHashValue(476))
                 ReportForm(ConstantHashValue(164)) = RA.ants(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 ReportForm(ConstantHashValue(166)) = RA.ants(StringTable.GetString(2799238), ConstantHashValue(155), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
@@ -134,7 +134,7 @@ Module ControlLayoutBuilder2
                 ' values.
                 RA.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(1) <> 0)
                 ReportForm(ConstantHashValue(528)) = RA.FormatPlain(StringTable.GetString(2800248))
-                text = RA.anuq(StringTable.GetString(2839457), "")
+                text = RA.ComposeText(StringTable.GetString(2839457), "")
                 ReportForm(ConstantHashValue(654)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2862170), StringTable.GetString(2862301) & text)
                 ' SavePage opens a bracket that the next RestorePage closes. In every block each
                 ' SavePage is matched by exactly one RestorePage, and the controls between them
@@ -157,16 +157,16 @@ Module ControlLayoutBuilder2
                 RA.Unindent()
                 RA.RestorePage()
                 ReportForm(ConstantHashValue(332)) = RA.FormatRaw(StringTable.GetString(2866076))
-                ' The help text is ButtonLabelTables.BuildHeaderText() passed through RA.anuq and
+                ' The help text is ButtonLabelTables.BuildHeaderText() passed through RA.ComposeText and
                 ' appended to StringTable.GetString(2800314). The button at
                 ' ReportForm(ConstantHashValue(1092)) builds its text the same way from
                 ' BuildFooterText.
-                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800541), "")
+                text = RA.ComposeText(StringTable.GetString(2800541), "")
                 ReportForm(ConstantHashValue(71)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(306))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2800583), "")
+                text = RA.ComposeText(StringTable.GetString(2800583), "")
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ' ReportForm is an array, so the slots FillPrimaryButtons writes land in this same
                 ' array. A later assignment here to the same index replaces what it wrote.
@@ -177,12 +177,12 @@ Module ControlLayoutBuilder2
                 ' FillPrimaryButtons and anqi and before the footer controls.
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
-                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800394), "")
+                text = RA.ComposeText(StringTable.GetString(2800394), "")
                 ReportForm(ConstantHashValue(4292)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(265))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2798827), "")
+                text = RA.ComposeText(StringTable.GetString(2798827), "")
                 ReportForm(ConstantHashValue(3454)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798854), StringTable.GetString(2798945) & text)
                 ' Like FillPrimaryButtons, it writes into this array. Any slot it shares with an
                 ' earlier assignment ends up with its value.
@@ -315,7 +315,7 @@ Module ControlLayoutBuilder2
                 blk = StringTable.GetString(2776895)
                 csg = StringTable.GetString(2776956)
                 text = wx & StringTable.GetString(2801055) & blk & StringTable.GetString(2801055) & csg
-                text = RA.anuq(text, "")
+                text = RA.ComposeText(text, "")
                 ReportForm(ConstantHashValue(1)) = RA.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(4754), text, ConstantHashValue(476))
                 ReportForm(ConstantHashValue(164)) = RA.ants(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 ' The second family takes StringTable entry 2898328 for this slot, where the first
@@ -408,7 +408,7 @@ Module ControlLayoutBuilder2
                 ' ConstantHashValue(0) sits before the flag.
                 RA.anqf(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(0), ConstantHashValue(1) <> 0)
                 ReportForm(ConstantHashValue(528)) = RA.FormatPlain(StringTable.GetString(2800248))
-                text = RA.anuq(StringTable.GetString(2839457), "")
+                text = RA.ComposeText(StringTable.GetString(2839457), "")
                 ReportForm(ConstantHashValue(654)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2862170), StringTable.GetString(2862301) & text)
                 RA.SavePage()
                 ReportForm(ConstantHashValue(739)) = RA.FormatRaw(StringTable.GetString(2862389))
@@ -425,23 +425,23 @@ Module ControlLayoutBuilder2
                 RA.Unindent()
                 RA.RestorePage()
                 ReportForm(ConstantHashValue(332)) = RA.FormatRaw(StringTable.GetString(2866076))
-                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800541), "")
+                text = RA.ComposeText(StringTable.GetString(2800541), "")
                 ReportForm(ConstantHashValue(71)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(306))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2800583), "")
+                text = RA.ComposeText(StringTable.GetString(2800583), "")
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.anqi(ConstantHashValue(309), ConstantHashValue(507))
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
-                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800394), "")
+                text = RA.ComposeText(StringTable.GetString(2800394), "")
                 ReportForm(ConstantHashValue(4292)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(265))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2798827), "")
+                text = RA.ComposeText(StringTable.GetString(2798827), "")
                 ReportForm(ConstantHashValue(3454)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798854), StringTable.GetString(2798945) & text)
                 ButtonLabelTables.FillSecondaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.anqi(ConstantHashValue(353), ConstantHashValue(149))
@@ -585,7 +585,7 @@ Module ControlLayoutBuilder2
                 blk = StringTable.GetString(2776895)
                 csg = StringTable.GetString(2776956)
                 text = wx & StringTable.GetString(2801055) & blk & StringTable.GetString(2801055) & csg
-                text = RA.anuq(text, "")
+                text = RA.ComposeText(text, "")
                 ReportForm(ConstantHashValue(1)) = RA.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(4754), text, ConstantHashValue(476))
                 ReportForm(ConstantHashValue(287)) = RA.FormatPlain(StringTable.GetString(2799325))
                 Select Case index - ConstantHashValue(95)
@@ -664,7 +664,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(11)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2879948), StringTable.GetString(2870341), ConstantHashValue(1743), ConstantHashValue(1548))
                 RA.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(1) <> 0)
                 ReportForm(ConstantHashValue(528)) = RA.FormatPlain(StringTable.GetString(2800248))
-                text = RA.anuq(StringTable.GetString(2839457), "")
+                text = RA.ComposeText(StringTable.GetString(2839457), "")
                 ReportForm(ConstantHashValue(654)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2862170), StringTable.GetString(2862301) & text)
                 RA.SavePage()
                 ReportForm(ConstantHashValue(739)) = RA.FormatRaw(StringTable.GetString(2862389))
@@ -681,23 +681,23 @@ Module ControlLayoutBuilder2
                 RA.Unindent()
                 RA.RestorePage()
                 ReportForm(ConstantHashValue(332)) = RA.FormatRaw(StringTable.GetString(2866076))
-                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(805)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildHeaderText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800541), "")
+                text = RA.ComposeText(StringTable.GetString(2800541), "")
                 ReportForm(ConstantHashValue(71)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(306))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2800583), "")
+                text = RA.ComposeText(StringTable.GetString(2800583), "")
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.anqi(ConstantHashValue(309), ConstantHashValue(507))
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
-                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.anuq(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
+                ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
-                text = RA.anuq(StringTable.GetString(2800394), "")
+                text = RA.ComposeText(StringTable.GetString(2800394), "")
                 ReportForm(ConstantHashValue(4292)) = RA.BuildLabelText(StringTable.GetString(2800558), ConstantHashValue(1), ConstantHashValue(156), text, ConstantHashValue(265))
                 RA.Unindent()
-                text = RA.anuq(StringTable.GetString(2798827), "")
+                text = RA.ComposeText(StringTable.GetString(2798827), "")
                 ReportForm(ConstantHashValue(3454)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798854), StringTable.GetString(2798945) & text)
                 ButtonLabelTables.FillSecondaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.anqi(ConstantHashValue(353), ConstantHashValue(149))

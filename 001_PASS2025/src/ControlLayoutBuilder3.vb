@@ -49,7 +49,7 @@ Module ControlLayoutBuilder3
                 ' Slot ConstantHashValue(1) is filled before the ButtonSetLoader calls below,
                 ' which all receive this same array. Cases 0 and 1 build this entry with identical
                 ' arguments.
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1064), panel.anuq(StringTable.GetString(110326), ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1064), panel.ComposeText(StringTable.GetString(110326), ""), ConstantTable2.ConstantHashValue(116))
                 ' The loader calls run in this fixed order against one shared array and one panel.
                 ' If two of them write the same slot, the later write is what remains.
                 ButtonSetLoader.FillSummaryFields(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -82,7 +82,7 @@ Module ControlLayoutBuilder3
                 ' The second argument is the same table value in every anqf call in this routine.
                 ' Only the first and third vary from screen to screen.
                 panel.anqf(ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1064), panel.anuq(StringTable.GetString(110326), ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1064), panel.ComposeText(StringTable.GetString(110326), ""), ConstantTable2.ConstantHashValue(116))
                 ButtonSetLoader.FillSummaryFields(ConstantTable2.ConstantHashValue(1), items, panel)
                 ButtonSetLoader.FillButtonLabels(ConstantTable2.ConstantHashValue(15), items, panel)
                 ButtonSetLoader.FillRangeLabels(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -116,10 +116,10 @@ Module ControlLayoutBuilder3
                 ' between every pair of pieces in each join in this case: two copies for three
                 ' pieces, three for four, four for five.
                 combined = part6 & StringTable.GetString(110388) & part5 & StringTable.GetString(110388) & part1
-                ' The joined text goes through anuq with an empty second argument, the same way
+                ' The joined text goes through ComposeText with an empty second argument, the same way
                 ' single texts do in the other cases. Strings are immutable, so reloading the part
                 ' variables below does not change this entry.
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1084), panel.anuq(combined, ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1084), panel.ComposeText(combined, ""), ConstantTable2.ConstantHashValue(137))
                 ' The two ants entries differ only in text and third argument. The same
                 ' alternation of third arguments appears in every case that uses ants.
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(126235), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -300,7 +300,7 @@ Module ControlLayoutBuilder3
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 ' In cases 3 to 9, FormatCellRange gets the same first, second and last values.
                 ' Only the third differs: one value in cases 3 to 5, another in cases 6 to 9.
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
@@ -311,10 +311,10 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
                 ' These two typed buttons share a type and title and differ in their two values,
-                ' their anuq text and their last value. The same pair appears in every case from 3
+                ' their ComposeText text and their last value. The same pair appears in every case from 3
                 ' to 9.
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 ' Two slots get the same range button, argument for argument. The pair recurs in
                 ' every case from 3 to 9, sometimes in the other order, so keep both entries in
                 ' step.
@@ -425,7 +425,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(1105), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
@@ -438,8 +438,8 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(115715))
@@ -532,7 +532,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four ants entries below share one value. Cases 5 to 9 read the
                 ' same table entry.
                 textColumn = ConstantTable2.ConstantHashValue(579)
@@ -543,9 +543,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
-                ' noteText holds the anuq result for the typed button below, which is its only
+                ' noteText holds the ComposeText result for the typed button below, which is its only
                 ' use.
-                noteText = panel.anuq(StringTable.GetString(136183), "")
+                noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(157007), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1116), ConstantTable2.ConstantHashValue(1117), "", ConstantTable2.ConstantHashValue(306))
@@ -554,8 +554,8 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(149697), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(160947))
@@ -652,7 +652,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four ants entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
                 items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -660,7 +660,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(191)) = panel.FormatPlain(StringTable.GetString(151180))
-                noteText = panel.anuq(StringTable.GetString(136183), "")
+                noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(150400), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1122), ConstantTable2.ConstantHashValue(1123), "", ConstantTable2.ConstantHashValue(353))
@@ -669,8 +669,8 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(149697), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(160947))
@@ -691,9 +691,9 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
                 items(ConstantTable2.ConstantHashValue(527)) = panel.BuildToolButtonBasic(CType(ConstantTable2.ConstantHashValue(12), _ToolButton))
-                ' detailText holds the anuq result for the typed button below, which is its only
+                ' detailText holds the ComposeText result for the typed button below, which is its only
                 ' use.
-                detailText = panel.anuq(StringTable.GetString(155305), "")
+                detailText = panel.ComposeText(StringTable.GetString(155305), "")
                 items(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(146681), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1107), ConstantTable2.ConstantHashValue(1124), detailText, ConstantTable2.ConstantHashValue(173))
                 items(ConstantTable2.ConstantHashValue(84)) = panel.FormatRaw(StringTable.GetString(155498))
                 items(ConstantTable2.ConstantHashValue(472)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(155494), StringTable.GetString(153603), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(1125))
@@ -772,7 +772,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four ants entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
                 items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -780,7 +780,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
-                noteText = panel.anuq(StringTable.GetString(136183), "")
+                noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(157007), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1132), ConstantTable2.ConstantHashValue(1133), "", ConstantTable2.ConstantHashValue(306))
@@ -789,8 +789,8 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(149697), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(160947))
@@ -886,7 +886,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four ants entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)
                 items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -894,7 +894,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(191)) = panel.FormatPlain(StringTable.GetString(151180))
-                noteText = panel.anuq(StringTable.GetString(136183), "")
+                noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(150400), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1137), ConstantTable2.ConstantHashValue(1138), "", ConstantTable2.ConstantHashValue(353))
@@ -903,8 +903,8 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(149697), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(160947))
@@ -925,7 +925,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(810)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(295), _RangeType), StringTable.GetString(116631), StringTable.GetString(108602), ConstantTable2.ConstantHashValue(178), ConstantTable2.ConstantHashValue(834))
                 items(ConstantTable2.ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(98675))
                 items(ConstantTable2.ConstantHashValue(527)) = panel.BuildToolButtonBasic(CType(ConstantTable2.ConstantHashValue(12), _ToolButton))
-                detailText = panel.anuq(StringTable.GetString(155305), "")
+                detailText = panel.ComposeText(StringTable.GetString(155305), "")
                 items(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(146681), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1107), ConstantTable2.ConstantHashValue(1124), detailText, ConstantTable2.ConstantHashValue(173))
                 items(ConstantTable2.ConstantHashValue(84)) = panel.FormatRaw(StringTable.GetString(155498))
                 ' These four range buttons, together with the typed button values, are the only
@@ -1003,7 +1003,7 @@ Module ControlLayoutBuilder3
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.anuq(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four ants entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)
                 items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -1011,15 +1011,15 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
-                noteText = panel.anuq(StringTable.GetString(136183), "")
+                noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.GetString(124658))
                 items(ConstantTable2.ConstantHashValue(35)) = panel.FormatPlain(StringTable.GetString(124736))
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), _RangeType), StringTable.GetString(109466), StringTable.GetString(100350), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
                 items(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(4), _RangeType), StringTable.GetString(111818), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(176))
                 items(ConstantTable2.ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(98344))
-                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.anuq(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
-                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.anuq(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
+                items(ConstantTable2.ConstantHashValue(2)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(824), ConstantTable2.ConstantHashValue(825), panel.ComposeText(StringTable.GetString(117664), ""), ConstantTable2.ConstantHashValue(160))
+                items(ConstantTable2.ConstantHashValue(15)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117603), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(826), ConstantTable2.ConstantHashValue(827), panel.ComposeText(StringTable.GetString(117735), ""), ConstantTable2.ConstantHashValue(42))
                 items(ConstantTable2.ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(98554), StringTable.GetString(100417), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(828))
                 items(ConstantTable2.ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(160947))

@@ -28,9 +28,9 @@ Module FormLayoutBuilder3
                 buttonHeight = ConstantHashValue(137)
                 ' The third argument is True whenever the table value is nonzero.
                 panel.SetPageVisibility(ConstantHashValue(218), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                keyCommand = panel.anuq(GetString(901776), "")
-                rangeCommand = panel.anuq(GetString(926198), "")
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.anuq(rangeCommand, ""), ConstantHashValue(116))
+                keyCommand = panel.ComposeText(GetString(901776), "")
+                rangeCommand = panel.ComposeText(GetString(926198), "")
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.ComposeText(rangeCommand, ""), ConstantHashValue(116))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2716))
                 items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
@@ -90,8 +90,8 @@ Module FormLayoutBuilder3
                 Loop While row <= ConstantHashValue(15)
                 ' The group label sits between the two row runs. Moving it ahead of the first loop
                 ' changes its position relative to the rows.
-                Dim firstCommand As String = panel.anuq(GetString(955545), "")
-                secondCommand = panel.anuq(GetString(955634), "")
+                Dim firstCommand As String = panel.ComposeText(GetString(955545), "")
+                secondCommand = panel.ComposeText(GetString(955634), "")
                 groupText = firstCommand & secondCommand
                 items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
                 nextRow = ConstantHashValue(8)
@@ -160,9 +160,9 @@ Module FormLayoutBuilder3
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 buttonHeight = ConstantHashValue(137)
                 panel.SetPageVisibility(ConstantHashValue(218), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                keyCommand = panel.anuq(GetString(1027844), "")
-                rangeCommand = panel.anuq(GetString(1026146), "")
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.anuq(rangeCommand, ""), ConstantHashValue(116))
+                keyCommand = panel.ComposeText(GetString(1027844), "")
+                rangeCommand = panel.ComposeText(GetString(1026146), "")
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2715), panel.ComposeText(rangeCommand, ""), ConstantHashValue(116))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2728))
                 items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
@@ -212,8 +212,8 @@ Module FormLayoutBuilder3
                     BuildRowSetB(row, items, column1, column2, column3, column4, column5, panel)
                     row = row + ConstantHashValue(1)
                 Loop While row <= ConstantHashValue(15)
-                Dim firstCommand As String = panel.anuq(GetString(955545), "")
-                secondCommand = panel.anuq(GetString(955634), "")
+                Dim firstCommand As String = panel.ComposeText(GetString(955545), "")
+                secondCommand = panel.ComposeText(GetString(955634), "")
                 groupText = firstCommand & secondCommand
                 items(ConstantHashValue(301)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), groupText)
                 nextRow = ConstantHashValue(8)
@@ -270,7 +270,7 @@ Module FormLayoutBuilder3
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 ' The trailing argument is True whenever the table value is nonzero.
                 panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(GetString(1040112), ""), ConstantHashValue(245))
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.ComposeText(GetString(1040112), ""), ConstantHashValue(245))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2728))
                 items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
@@ -343,7 +343,7 @@ Module FormLayoutBuilder3
                 lastIndex = ConstantHashValue(158)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.anuq(GetString(1040112), ""), ConstantHashValue(245))
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.ComposeText(GetString(1040112), ""), ConstantHashValue(245))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2737))
                 items(ConstantHashValue(251)) = panel.FormatPlain(GetString(926282))
@@ -449,7 +449,7 @@ StepA:
                     Case 173
                         ' This step reads mhHeadList and mhText from step 180 and buttonOffset and
                         ' rangeOffset from step 187, so both of those must run earlier.
-                        mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
+                        mhCommand = panel.ComposeText(mhHeadList & GetString(1054856) & mhText, "")
                         items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
@@ -461,7 +461,7 @@ StepA:
                         ' is read by step 186.
                         rowPrefix = GetString(1053844) & rowHeadList
                         keyPrefix = GetString(1053844) & keyCombined
-                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(rowPrefix & GetString(1054085) & keyPrefix, "")
+                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.ComposeText(rowPrefix & GetString(1054085) & keyPrefix, "")
                         stateA = 8
                         GoTo StepA
                     Case 175
@@ -481,17 +481,17 @@ StepA:
                         ' chLabelList, chHeadList and chPrefix come from step 184. chCommand built
                         ' here is read by step 183.
                         chText = GetString(1054216) & chLabelList
-                        chCommand = panel.anuq(chHeadList & GetString(1054856) & chText, "")
+                        chCommand = panel.ComposeText(chHeadList & GetString(1054856) & chText, "")
                         ' chPrefix is empty in step 184, so this command is made only from the
                         ' head list and the fixed text.
-                        chLabelCommand = panel.anuq(chPrefix & chHeadList & GetString(1054388), "")
+                        chLabelCommand = panel.ComposeText(chPrefix & chHeadList & GetString(1054388), "")
                         items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(GetString(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
                         stateA = 5
                         GoTo StepA
                     Case 177
                         ' This step reads phHeadList and phText from step 185 and the offsets from
                         ' step 187.
-                        phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
+                        phCommand = panel.ComposeText(phHeadList & GetString(1054856) & phText, "")
                         items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1052855), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2745), phCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(92), Enums._RangeType), GetString(1052907), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2746), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
@@ -500,7 +500,7 @@ StepA:
                     Case 178
                         optionText = GetString(1052947)
                         ' baseText comes from step 175. labelWidth set here is read by step 188.
-                        optionCommand = panel.anuq(baseText & GetString(1054085) & optionText, "")
+                        optionCommand = panel.ComposeText(baseText & GetString(1054085) & optionText, "")
                         items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2740), optionCommand, ConstantHashValue(309))
                         labelWidth = ConstantHashValue(765)
                         stateA = 14
@@ -540,7 +540,7 @@ StepA:
                         partList(ConstantHashValue(7)) = partC
                         ' partA, partB and partC come from step 186. Unassigned elements of
                         ' partList add nothing, because String.Concat treats Nothing as empty.
-                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(String.Concat(partList), "")
+                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.ComposeText(String.Concat(partList), "")
                         ' The button height adds C(160) to buttonOffset, which is 0 if step 187
                         ' has not run yet.
                         items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
@@ -636,8 +636,8 @@ StepA:
                         listParts(ConstantHashValue(15)) = chList
                         listParts(ConstantHashValue(8)) = GetString(1073192)
                         ' listParts elements left Nothing are skipped by String.Concat. The result
-                        ' is passed through anuq before it becomes the label command.
-                        listCommand = panel.anuq(String.Concat(listParts), "")
+                        ' is passed through ComposeText before it becomes the label command.
+                        listCommand = panel.ComposeText(String.Concat(listParts), "")
                         items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
                         nextRow = ConstantHashValue(8)
                         Do
@@ -725,7 +725,7 @@ StepB:
                 stateB = stateB Xor ConstantHashValue(636)
                 Select Case stateB
                     Case -176
-                        mhCommand = panel.anuq(mhHeadList & GetString(1054856) & mhText, "")
+                        mhCommand = panel.ComposeText(mhHeadList & GetString(1054856) & mhText, "")
                         items(ConstantHashValue(19)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1055535), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(491), mhCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(25)) = panel.BuildRangeButtonText(CType(ConstantHashValue(41), Enums._RangeType), GetString(1055683), GetString(1053886), ConstantHashValue(274), ConstantHashValue(510), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
@@ -752,12 +752,12 @@ StepB:
                         items(ConstantHashValue(356)) = panel.FormatRaw(GetString(1053857))
                         rowPrefix = GetString(1053844) & rowHeadList
                         keyPrefix = GetString(1053844) & keyCombined
-                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(rowPrefix & GetString(1054085) & keyPrefix, "")
+                        zoomText = keyCombined & rowHeadList & GetString(1054022) & panel.ComposeText(rowPrefix & GetString(1054085) & keyPrefix, "")
                         stateB = -21
                         GoTo StepB
                     Case -172
                         optionText = GetString(1052947)
-                        optionCommand = panel.anuq(baseText & GetString(1054085) & optionText, "")
+                        optionCommand = panel.ComposeText(baseText & GetString(1054085) & optionText, "")
                         items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2714), ConstantHashValue(2740), optionCommand, ConstantHashValue(309))
                         labelWidth = ConstantHashValue(765)
                         stateB = -31
@@ -801,8 +801,8 @@ StepB:
                         GoTo StepB
                     Case -166
                         chText = GetString(1054216) & chLabelList
-                        chCommand = panel.anuq(chHeadList & GetString(1054856) & chText, "")
-                        chLabelCommand = panel.anuq(chPrefix & chHeadList & GetString(1054388), "")
+                        chCommand = panel.ComposeText(chHeadList & GetString(1054856) & chText, "")
+                        chLabelCommand = panel.ComposeText(chPrefix & chHeadList & GetString(1054388), "")
                         items(ConstantHashValue(111)) = panel.BuildLabelTextSimple(GetString(1054516), ConstantHashValue(0), ConstantHashValue(475), chLabelCommand)
                         stateB = -18
                         GoTo StepB
@@ -840,7 +840,7 @@ StepB:
                         stateB = -24
                         GoTo StepB
                     Case -161
-                        phCommand = panel.anuq(phHeadList & GetString(1054856) & phText, "")
+                        phCommand = panel.ComposeText(phHeadList & GetString(1054856) & phText, "")
                         items(ConstantHashValue(23)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1071731), ConstantHashValue(0), ConstantHashValue(1892), ConstantHashValue(2753), phCommand, buttonOffset)
                         panel.Indent()
                         items(ConstantHashValue(7)) = panel.BuildRangeButtonText(CType(ConstantHashValue(203), Enums._RangeType), GetString(1071803), GetString(1051726), ConstantHashValue(194), ConstantHashValue(2754), "", ConstantHashValue(0), rangeOffset, ConstantHashValue(12))
@@ -867,7 +867,7 @@ StepB:
                         partList(ConstantHashValue(2)) = partB
                         partList(ConstantHashValue(12)) = GetString(1054085)
                         partList(ConstantHashValue(7)) = partC
-                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.anuq(String.Concat(partList), "")
+                        combinedText = keyCombined & rowHeadList & GetString(1054022) & panel.ComposeText(String.Concat(partList), "")
                         items(ConstantHashValue(213)) = panel.BuildTypedButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), GetString(1053507), ConstantHashValue(0), ConstantHashValue(2453), ConstantHashValue(2741), combinedText, buttonOffset + ConstantHashValue(160))
                         items(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053603), GetString(966045), ConstantHashValue(274), ConstantHashValue(2742))
                         items(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(11), Enums._RangeType), GetString(1053574), GetString(1053886), ConstantHashValue(274), ConstantHashValue(2743))
@@ -903,7 +903,7 @@ StepB:
                         listParts(ConstantHashValue(7)) = mhList
                         listParts(ConstantHashValue(15)) = chList
                         listParts(ConstantHashValue(8)) = GetString(1073192)
-                        listCommand = panel.anuq(String.Concat(listParts), "")
+                        listCommand = panel.ComposeText(String.Concat(listParts), "")
                         items(ConstantHashValue(631)) = panel.BuildLabelTextSimple(GetString(956025), ConstantHashValue(0), ConstantHashValue(302), listCommand)
                         nextRow = ConstantHashValue(8)
                         Do
@@ -981,9 +981,9 @@ ResetB:
                 Dim firstKey As String = GetString(1089773)
                 secondKey = GetString(1089834)
                 ' keyText joins two fixed keys with the same separator used in cases 5 and 6, and
-                ' anuq turns it into the command of the first cell.
+                ' ComposeText turns it into the command of the first cell.
                 keyText = firstKey & GetString(1054856) & secondKey
-                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(1910), ConstantHashValue(2757), panel.anuq(keyText, ""), ConstantHashValue(137))
+                items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(1910), ConstantHashValue(2757), panel.ComposeText(keyText, ""), ConstantHashValue(137))
                 items(ConstantHashValue(164)) = panel.ants(GetString(1089887), ConstantHashValue(454), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(166)) = panel.ants(GetString(1089925), ConstantHashValue(454), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(23)) = panel.FormatPlain(GetString(1090105))

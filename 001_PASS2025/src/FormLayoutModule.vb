@@ -45,10 +45,10 @@ Friend Module FormLayoutModule
                 head = StringTable.GetString(1089236)
                 tail = StringTable.GetString(1089218)
                 ' Two parts with StringTable entry 1107365 between them. The result only feeds
-                ' anuq for the value cell on the next line. Offsets 0 and 9 use entries 1089236
+                ' ComposeText for the value cell on the next line. Offsets 0 and 9 use entries 1089236
                 ' and 1089218 here; offsets 5 to 8 use 1110866 and 1110856.
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 ' Every case makes the CHV(164) and CHV(166) calls with the same arguments. The
                 ' two calls differ only in their text and in the third argument, CHV(161) against
                 ' CHV(68).
@@ -252,7 +252,7 @@ Friend Module FormLayoutModule
                 tail = StringTable.GetString(1110856)
                 ' Offsets 5 to 8 all use this pair of entries for the value cell.
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))
@@ -376,7 +376,7 @@ Friend Module FormLayoutModule
                 head = StringTable.GetString(1110866)
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))
@@ -487,7 +487,7 @@ Friend Module FormLayoutModule
                 head = StringTable.GetString(1110866)
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 ' There is no CHV(295) heading or CHV(18) button in this panel. The item list goes
@@ -594,7 +594,7 @@ Friend Module FormLayoutModule
                 head = StringTable.GetString(1110866)
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1089473))
@@ -699,7 +699,7 @@ Friend Module FormLayoutModule
                 head = StringTable.GetString(1089236)
                 tail = StringTable.GetString(1089218)
                 joined = head & StringTable.GetString(1107365) & tail
-                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(joined, ""), ConstantTable2.ConstantHashValue(116))
+                items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))

@@ -27,10 +27,10 @@ Module FormLayouts
                 part6 = StringTable.GetString(1156845)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 ' This is the only FormatCellWithValue cell in the page. Its caption goes through
-                ' panel.anuq with an empty second argument, and anuq is evaluated before
-                ' FormatCellWithValue runs. anuq therefore sees the panel as SetPageVisibility
+                ' panel.ComposeText with an empty second argument, and ComposeText is evaluated before
+                ' FormatCellWithValue runs. ComposeText therefore sees the panel as SetPageVisibility
                 ' left it.
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 ' The two ants cells pass the same second, fourth and fifth entries. They differ
                 ' only in text key and in the third entry, 161 here and 68 on the next line. All
                 ' of offsets 0 to 6 build the pair identically.
@@ -259,7 +259,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1130775)
                 part6 = StringTable.GetString(1156845)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1173400))
@@ -405,7 +405,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1130775)
                 part6 = StringTable.GetString(1156845)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1173400))
@@ -552,7 +552,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1224589)
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1169905))
@@ -711,7 +711,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1224589)
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1169905))
@@ -842,7 +842,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1224589)
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
@@ -965,7 +965,7 @@ Module FormLayouts
                 part5 = StringTable.GetString(1224589)
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
-                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.anuq(caption, ""), ConstantTable2.ConstantHashValue(116))
+                cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
                 cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
@@ -1088,10 +1088,10 @@ Module FormLayouts
                 lastCell = ConstantTable2.ConstantHashValue(299)
                 ReDim cells(lastCell + ConstantTable2.ConstantHashValue(1) - 1)
                 panel.SetPageVisibility(ConstantTable2.ConstantHashValue(614), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                ' Here the caption is a single text key passed through anuq. It goes to
+                ' Here the caption is a single text key passed through ComposeText. It goes to
                 ' FormatCellRange, which takes two entries (3121, 3122) before the caption, where
                 ' offsets 0 to 6 use FormatCellWithValue.
-                caption = panel.anuq(StringTable.GetString(1235356), "")
+                caption = panel.ComposeText(StringTable.GetString(1235356), "")
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3121), ConstantTable2.ConstantHashValue(3122), caption, ConstantTable2.ConstantHashValue(85))
                 ' Offset 9's ants cell uses entries 451 and 8. Offsets 0 to 6 use 165 with 161 or
                 ' 68. There is no second ants cell on this page.

@@ -153,10 +153,10 @@ Friend Module LayoutBuilder4
                                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                                 stage = -25
                             Case -174
-                                ' The content passed to FormatCell goes through panel.anuq with an
+                                ' The content passed to FormatCell goes through panel.ComposeText with an
                                 ' empty second argument, the same pattern used for the header text
                                 ' in every section.
-                                cells(ConstantHashValue(1)) = panel.FormatCell(ConstantHashValue(2), ConstantHashValue(3272), panel.anuq(StringTable.GetString(3133646), ""))
+                                cells(ConstantHashValue(1)) = panel.FormatCell(ConstantHashValue(2), ConstantHashValue(3272), panel.ComposeText(StringTable.GetString(3133646), ""))
                                 cells(ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(3133771))
                                 cells(ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(2948232))
                                 stage = -15
@@ -317,7 +317,7 @@ Friend Module LayoutBuilder4
                                 ' The cell text is fixed from part1 to part3 as they stand now.
                                 ' Later stages that reassign those parts, such as the ones with
                                 ' labels -163 and -161, do not change this cell.
-                                cells(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(2), ConstantHashValue(5164), panel.anuq(joined, ""), ConstantHashValue(85))
+                                cells(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(2), ConstantHashValue(5164), panel.ComposeText(joined, ""), ConstantHashValue(85))
                                 cells(ConstantHashValue(39)) = panel.FormatPlain(StringTable.GetString(2921897))
                                 ' Slot ConstantHashValue(15) is filled here with a button, and
                                 ' index ConstantHashValue(15) also appears as a pieces index just
@@ -568,10 +568,10 @@ Friend Module LayoutBuilder4
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
                 ' The header text is leftPart, the separator entry and rightPart run together,
-                ' passed through anuq. The second argument, ConstantHashValue(5104), is where
+                ' passed through ComposeText. The second argument, ConstantHashValue(5104), is where
                 ' section 1 differs from sections 2 and 4 to 7, which pass
                 ' ConstantHashValue(5115).
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5104), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5104), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 ' The two ants entries at indices ConstantHashValue(28) and ConstantHashValue(472)
                 ' appear only in sections 1, 2 and 6. In the other sections those indices are left
                 ' Nothing or filled differently.
@@ -726,7 +726,7 @@ Friend Module LayoutBuilder4
                 End Select
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(28)) = panel.ants(StringTable.GetString(2952385), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(472)) = panel.ants(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
@@ -895,7 +895,7 @@ Friend Module LayoutBuilder4
                 ' Section 3 uses FormatCellRange, with the extra ConstantHashValue(5126) argument,
                 ' in place of FormatCellWithValue. It builds no ants entries, so indices
                 ' ConstantHashValue(28) and ConstantHashValue(472) stay Nothing.
-                cells(ConstantHashValue(44)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(5115), ConstantHashValue(5126), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(5115), ConstantHashValue(5126), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(674)
@@ -994,7 +994,7 @@ Friend Module LayoutBuilder4
                 panel.SetPageVisibility(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(767)
@@ -1130,7 +1130,7 @@ Friend Module LayoutBuilder4
                 panel.SetPageVisibility(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(768)
@@ -1255,7 +1255,7 @@ Friend Module LayoutBuilder4
                 panel.anqf(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(28)) = panel.ants(StringTable.GetString(2921834), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(472)) = panel.ants(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
@@ -1409,7 +1409,7 @@ Friend Module LayoutBuilder4
                 panel.SetPageVisibility(ConstantHashValue(728), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
-                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.anuq(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
+                cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(499)
@@ -1521,7 +1521,7 @@ Friend Module LayoutBuilder4
                 lastIndex = ConstantHashValue(43)
                 ReDim cells(lastIndex + ConstantHashValue(1) - 1)
                 panel.SetPageVisibility(ConstantHashValue(728), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                cells(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(6), ConstantHashValue(298), ConstantHashValue(5168), panel.anuq(StringTable.GetString(3205643), ""), ConstantHashValue(191))
+                cells(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(6), ConstantHashValue(298), ConstantHashValue(5168), panel.ComposeText(StringTable.GetString(3205643), ""), ConstantHashValue(191))
                 cells(ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(2921897))
                 cells(ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(ConstantHashValue(1), _ButtonType), StringTable.GetString(3205791), StringTable.GetString(2921856), ConstantHashValue(191))
                 ' Only the ConstantHashValue(3267) code gets the extra button at index
@@ -1611,7 +1611,7 @@ Friend Module LayoutBuilder4
                 lastIndex = ConstantHashValue(43)
                 ReDim cells(lastIndex + ConstantHashValue(1) - 1)
                 panel.SetPageVisibility(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(1) <> 0)
-                cells(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(15), ConstantHashValue(5169), ConstantHashValue(5170), panel.anuq(StringTable.GetString(3195633), ""), ConstantHashValue(659))
+                cells(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(15), ConstantHashValue(5169), ConstantHashValue(5170), panel.ComposeText(StringTable.GetString(3195633), ""), ConstantHashValue(659))
                 cells(ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(2921897))
                 cells(ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(ConstantHashValue(1), _ButtonType), StringTable.GetString(3195753), StringTable.GetString(2921856), ConstantHashValue(238))
                 ' Only the ConstantHashValue(4193) code adds the button at index

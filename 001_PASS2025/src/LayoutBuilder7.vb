@@ -40,10 +40,10 @@ Module LayoutBuilder7
                 ReDim items(upperBound + ConstantHashValue(1) - 1) : panel.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(1290), ConstantHashValue(1) <> 0)
                 ' Each Case block is its own scope in Visual Basic. That is why titlePart1 to
                 ' titlePart3, title, leftSpan, rightSpan and styleIndex can be declared again in
-                ' every case. The three parts are joined first, and the whole string goes to anuq
+                ' every case. The three parts are joined first, and the whole string goes to ComposeText
                 ' once, with "" as the second argument.
                 Dim titlePart1 As String = GetString(1127477), titlePart2 As String = GetString(1116630), titlePart3 As String = GetString(1116918)
-                Dim title As String = panel.anuq(titlePart1 + titlePart2 + titlePart3, "")
+                Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 ' Cases 1 to 4 put the heading in slot ConstantHashValue(1). Case 8 uses
                 ' FormatCellRange there, with an extra ConstantHashValue(2959) argument.
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
@@ -82,7 +82,7 @@ Module LayoutBuilder7
                 panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
                 ' Only the BuildButtonSimple entry sits between Indent and Unindent. The two label
                 ' entries above are written before Indent.
                 panel.Indent()
@@ -197,7 +197,7 @@ Module LayoutBuilder7
                 ' ConstantHashValue(1290).
                 ReDim items(upperBound + ConstantHashValue(1) - 1) : panel.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1141662), titlePart3 As String = GetString(1139762)
-                Dim title As String = panel.anuq(titlePart1 + titlePart2 + titlePart3, "")
+                Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
                 items(ConstantHashValue(62)) = panel.ants(GetString(1116899), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(208)) = panel.ants(GetString(1116884), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
@@ -247,7 +247,7 @@ Module LayoutBuilder7
                 panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
                 panel.Indent()
                 items(ConstantHashValue(271)) = panel.BuildButtonSimple(ConstantHashValue(7), "", GetString(1112496), ConstantHashValue(2036), ConstantHashValue(2211), "", ConstantHashValue(206), ConstantHashValue(659), ConstantHashValue(1))
                 panel.Unindent()
@@ -337,7 +337,7 @@ Module LayoutBuilder7
                 ' 0 passes first to SetPageVisibility.
                 panel.anqf(ConstantHashValue(353), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
-                Dim title As String = panel.anuq(titlePart1 + titlePart2 + titlePart3, "")
+                Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
                 items(ConstantHashValue(62)) = panel.ants(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(208)) = panel.ants(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
@@ -455,7 +455,7 @@ Module LayoutBuilder7
                 panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
                 panel.Indent()
                 items(ConstantHashValue(271)) = panel.BuildButtonSimple(ConstantHashValue(7), "", GetString(1112496), ConstantHashValue(2036), ConstantHashValue(2211), "", ConstantHashValue(206), ConstantHashValue(659), ConstantHashValue(1))
                 panel.Unindent()
@@ -549,7 +549,7 @@ Module LayoutBuilder7
                 ' ConstantHashValue(316) against ConstantHashValue(353).
                 panel.anqf(ConstantHashValue(316), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
-                Dim title As String = panel.anuq(titlePart1 + titlePart2 + titlePart3, "")
+                Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
                 items(ConstantHashValue(62)) = panel.ants(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(208)) = panel.ants(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
@@ -648,7 +648,7 @@ Module LayoutBuilder7
                 panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
                 panel.Indent()
                 items(ConstantHashValue(271)) = panel.BuildButtonSimple(ConstantHashValue(7), "", GetString(1112496), ConstantHashValue(2036), ConstantHashValue(2211), "", ConstantHashValue(206), ConstantHashValue(659), ConstantHashValue(1))
                 panel.Unindent()
@@ -735,7 +735,7 @@ Module LayoutBuilder7
                 ' second table row.
                 panel.anqf(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1228199), titlePart2 As String = GetString(1228274), titlePart3 As String = GetString(1228244)
-                Dim title As String = panel.anuq(titlePart1 + titlePart2 + titlePart3, "")
+                Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 ' Case 8 alone uses FormatCellRange. It adds ConstantHashValue(2959) between the
                 ' two arguments it shares with FormatCellWithValue.
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(1), ConstantHashValue(2915), ConstantHashValue(2959), title, ConstantHashValue(137))
@@ -758,11 +758,11 @@ Module LayoutBuilder7
                 ' does not follow a change to this variable.
                 Dim buttonHeight As Integer = ConstantHashValue(316)
                 items(ConstantHashValue(116)) = panel.FormatPlain(GetString(1087922))
-                ' Each part goes through anuq on its own before the parts are joined. The titles
-                ' work the other way: their parts are joined first, and anuq sees the whole
+                ' Each part goes through ComposeText on its own before the parts are joined. The titles
+                ' work the other way: their parts are joined first, and ComposeText sees the whole
                 ' string.
-                Dim formatPart1 As String = panel.anuq(GetString(1225460), "")
-                Dim formatPart2 As String = panel.anuq(GetString(1228641), "")
+                Dim formatPart1 As String = panel.ComposeText(GetString(1225460), "")
+                Dim formatPart2 As String = panel.ComposeText(GetString(1228641), "")
                 items(ConstantHashValue(7)) = panel.BuildTypedButtonHeight(ConstantHashValue(1), GetString(1228735), ConstantHashValue(0), ConstantHashValue(2962), ConstantHashValue(263), formatPart1 + formatPart2, buttonHeight)
                 items(ConstantHashValue(113)) = panel.FormatRaw(GetString(1224750))
                 items(ConstantHashValue(137)) = panel.BuildTypedButtonHeight(ConstantHashValue(1), GetString(1224857), ConstantHashValue(0), ConstantHashValue(2963), ConstantHashValue(162), GetString(1224953), buttonHeight)
@@ -863,7 +863,7 @@ Module LayoutBuilder7
                 panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+                items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
                 panel.Indent()
                 items(ConstantHashValue(271)) = panel.BuildButtonSimple(ConstantHashValue(7), "", GetString(1112496), ConstantHashValue(2036), ConstantHashValue(2211), "", ConstantHashValue(206), ConstantHashValue(659), ConstantHashValue(1))
                 panel.Unindent()
@@ -975,7 +975,7 @@ Module LayoutBuilder7
         ' method-level local. Reusing title, leftSpan or styleIndex here would make the Case-block
         ' declarations clash with them. Unlike the numbered cases, the heading comes from a single
         ' GetString string, not three joined parts.
-        Dim guiTitle As String = panel.anuq(GetString(1085289), "")
+        Dim guiTitle As String = panel.ComposeText(GetString(1085289), "")
         ' The heading goes to slot ConstantHashValue(1880), with ConstantHashValue(2893) and
         ' ConstantHashValue(728), not to slot ConstantHashValue(1) as in cases 1 to 8. Slot
         ' ConstantHashValue(1) is taken further down by the title with GetString(1112591). A heading
@@ -998,7 +998,7 @@ Module LayoutBuilder7
         items(ConstantHashValue(173)) = panel.BuildToolButton(ConstantHashValue(1), toolWidth, ConstantHashValue(1936))
         items(ConstantHashValue(810)) = panel.BuildToolButton(ConstantHashValue(1), toolWidth, ConstantHashValue(1936))
         items(ConstantHashValue(23)) = panel.BuildButtonWithHeight(ConstantHashValue(7), GetString(1082468), GetString(1082442), ConstantHashValue(454), ConstantHashValue(1901), ConstantHashValue(149))
-        Dim sizeHint As String = panel.anuq(GetString(1082444), "")
+        Dim sizeHint As String = panel.ComposeText(GetString(1082444), "")
         ' This button and the one in slot ConstantHashValue(258) share caption key GetString(1082611).
         ' They differ in hint, in fourth and fifth arguments, and in the last argument
         ' (ConstantHashValue(316) against ConstantHashValue(353)).
@@ -1012,7 +1012,7 @@ Module LayoutBuilder7
         ' ConstantHashValue(103), ConstantHashValue(114) and ConstantHashValue(251) follow the
         ' same pattern.
         items(ConstantHashValue(111)) = panel.BuildSpacedButtonSimple(ConstantHashValue(0), GetString(1081952), GetString(1081923), ConstantHashValue(1882), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
-        Dim sampleHint As String = panel.anuq(GetString(1087674), "")
+        Dim sampleHint As String = panel.ComposeText(GetString(1087674), "")
         items(ConstantHashValue(258)) = panel.BuildTypedButtonHeight(ConstantHashValue(1), GetString(1082611), ConstantHashValue(0), ConstantHashValue(2896), ConstantHashValue(1970), sampleHint, ConstantHashValue(353))
         items(ConstantHashValue(170)) = panel.BuildButtonSimple(ConstantHashValue(7), GetString(1087642), GetString(1081733), ConstantHashValue(175), ConstantHashValue(1974), "", ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(103)) = panel.BuildSpacedButtonSimple(ConstantHashValue(0), GetString(1087726), GetString(1081923), ConstantHashValue(1972), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1021,13 +1021,13 @@ Module LayoutBuilder7
         items(ConstantHashValue(116)) = panel.FormatPlain(GetString(1087922))
         items(ConstantHashValue(16)) = panel.FormatRaw(GetString(1086498))
         items(ConstantHashValue(27)) = panel.BuildToolButton(ConstantHashValue(1), toolWidth - ConstantHashValue(3), ConstantHashValue(2198))
-        panel.anuq(GetString(1086582), "")
+        panel.ComposeText(GetString(1086582), "")
         items(ConstantHashValue(108)) = panel.BuildTypedButtonSimple(ConstantHashValue(1), GetString(1108826), ConstantHashValue(0), ConstantHashValue(2661), ConstantHashValue(232), GetString(1106722), ConstantHashValue(316), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(109)) = panel.BuildButtonSimple(ConstantHashValue(7), GetString(1106811), GetString(1106799), ConstantHashValue(175), ConstantHashValue(237), "", ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(114)) = panel.BuildSpacedButtonSimple(ConstantHashValue(0), GetString(1113118), GetString(1081923), ConstantHashValue(1356), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(53)) = panel.FormatRaw(GetString(1113200))
         items(ConstantHashValue(214)) = panel.BuildToolButton(ConstantHashValue(1), toolWidth - ConstantHashValue(3), ConstantHashValue(2198))
-        Dim outputHint As String = panel.anuq(GetString(1113455), "")
+        Dim outputHint As String = panel.ComposeText(GetString(1113455), "")
         items(ConstantHashValue(146)) = panel.BuildTypedButtonSimple(ConstantHashValue(1), GetString(1113532), ConstantHashValue(0), ConstantHashValue(2899), ConstantHashValue(1359), outputHint, ConstantHashValue(353), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(248)) = panel.BuildButtonSimple(ConstantHashValue(7), GetString(1113550), GetString(1113653), ConstantHashValue(2900), ConstantHashValue(1336), "", ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(251)) = panel.BuildSpacedButtonSimple(ConstantHashValue(0), GetString(1113689), GetString(1081923), ConstantHashValue(2901), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1041,7 +1041,7 @@ Module LayoutBuilder7
         panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
         items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
         items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
-        items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.anuq(GetString(1112401), ""))
+        items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
         panel.Indent()
         items(ConstantHashValue(271)) = panel.BuildButtonSimple(ConstantHashValue(7), "", GetString(1112496), ConstantHashValue(2036), ConstantHashValue(2211), "", ConstantHashValue(206), ConstantHashValue(659), ConstantHashValue(1))
         panel.Unindent()

@@ -50,7 +50,7 @@ Module MenuBuilder2
                 ' This runs before the first builder, so every entry in this layout is built after
                 ' it. Moving a builder above it changes the state that builder sees.
                 state.SetPageVisibility(ConstantTable2.ConstantHashValue(116), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                entries(ConstantTable2.ConstantHashValue(2)) = state.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(4727), state.anuq(StringTable.GetString(2637755), ""), ConstantTable2.ConstantHashValue(338))
+                entries(ConstantTable2.ConstantHashValue(2)) = state.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(4727), state.ComposeText(StringTable.GetString(2637755), ""), ConstantTable2.ConstantHashValue(338))
                 ' The two entries between SavePage and RestorePage are built in the saved context.
                 ' A builder moved across either call runs under different state.
                 state.SavePage()
@@ -64,7 +64,7 @@ Module MenuBuilder2
                 ' The button type comes from CType on a table integer. CType to an enum does not
                 ' check that the value is a defined member, so an unlisted value reaches
                 ' BuildTypedButton unchanged.
-                entries(ConstantTable2.ConstantHashValue(1)) = state.BuildTypedButton(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2633864), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(4728), ConstantTable2.ConstantHashValue(4729), state.anuq(imageKey, ""), ConstantTable2.ConstantHashValue(339), ConstantTable2.ConstantHashValue(272), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0))
+                entries(ConstantTable2.ConstantHashValue(1)) = state.BuildTypedButton(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2633864), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(4728), ConstantTable2.ConstantHashValue(4729), state.ComposeText(imageKey, ""), ConstantTable2.ConstantHashValue(339), ConstantTable2.ConstantHashValue(272), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0))
                 ' The entries from here to the next SavePage are built after this RestorePage.
                 ' Moving them above it changes the state they start from.
                 state.RestorePage()
@@ -188,7 +188,7 @@ Module MenuBuilder2
                 state.SetPageVisibility(ConstantTable2.ConstantHashValue(708), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
                 ' Case 4 uses FormatCell where Case 5 uses FormatCellWithValue, with different
                 ' table arguments and string.
-                entries(ConstantTable2.ConstantHashValue(2)) = state.FormatCell(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(4747), state.anuq(StringTable.GetString(2667412), ""))
+                entries(ConstantTable2.ConstantHashValue(2)) = state.FormatCell(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(4747), state.ComposeText(StringTable.GetString(2667412), ""))
                 entries(ConstantTable2.ConstantHashValue(64)) = state.FormatPlain(StringTable.GetString(2587503))
                 entries(ConstantTable2.ConstantHashValue(26)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2667397), StringTable.GetString(2667505), ConstantTable2.ConstantHashValue(137))
                 entries(ConstantTable2.ConstantHashValue(22)) = state.FormatPlain(StringTable.GetString(2587463))
@@ -522,7 +522,7 @@ Module MenuBuilder2
                             state.SetPageVisibility(ConstantTable2.ConstantHashValue(60), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
                             ' From here to step -154's end, this is the same opening sequence as
                             ' the start of Case 1.
-                            entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellSimple(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1793), ConstantTable2.ConstantHashValue(4024), state.anuq(StringTable.GetString(2743074), ""))
+                            entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellSimple(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1793), ConstantTable2.ConstantHashValue(4024), state.ComposeText(StringTable.GetString(2743074), ""))
                             entries(ConstantTable2.ConstantHashValue(299)) = state.FormatPlain(StringTable.GetString(2743130))
                             entries(ConstantTable2.ConstantHashValue(236)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762077), StringTable.GetString(2762204), ConstantTable2.ConstantHashValue(137))
                             entries(ConstantTable2.ConstantHashValue(21)) = state.BuildButtonWithHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762268), StringTable.GetString(2762397), ConstantTable2.ConstantHashValue(1697), ConstantTable2.ConstantHashValue(1698), ConstantTable2.ConstantHashValue(137))
@@ -578,7 +578,7 @@ Module MenuBuilder2
                 ' The same count as step -154 in Case 0, so both arrays have the same length.
                 ReDim entries(count + ConstantTable2.ConstantHashValue(1) - 1)
                 state.SetPageVisibility(ConstantTable2.ConstantHashValue(60), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellSimple(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1793), ConstantTable2.ConstantHashValue(4024), state.anuq(StringTable.GetString(2743074), ""))
+                entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellSimple(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1793), ConstantTable2.ConstantHashValue(4024), state.ComposeText(StringTable.GetString(2743074), ""))
                 entries(ConstantTable2.ConstantHashValue(299)) = state.FormatPlain(StringTable.GetString(2743130))
                 entries(ConstantTable2.ConstantHashValue(236)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762077), StringTable.GetString(2762204), ConstantTable2.ConstantHashValue(137))
                 entries(ConstantTable2.ConstantHashValue(21)) = state.BuildButtonWithHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2762268), StringTable.GetString(2762397), ConstantTable2.ConstantHashValue(1697), ConstantTable2.ConstantHashValue(1698), ConstantTable2.ConstantHashValue(137))
@@ -796,9 +796,9 @@ Module MenuBuilder2
                     entries(ConstantTable2.ConstantHashValue(16)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(169), _RangeType), StringTable.GetString(2587021), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(474), ConstantTable2.ConstantHashValue(3709))
                     entries(ConstantTable2.ConstantHashValue(282)) = state.FormatPlain(StringTable.GetString(2587183))
                     entries(ConstantTable2.ConstantHashValue(215)) = state.BuildToolButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ToolButton))
-                    ' combined is replaced by the anuq result. The text in block 176 reads
+                    ' combined is replaced by the ComposeText result. The text in block 176 reads
                     ' whichever value combined holds when that block runs.
-                    combined = state.anuq(StringTable.GetString(2587164), "")
+                    combined = state.ComposeText(StringTable.GetString(2587164), "")
                     blockCode = 4
                 Case 175
                     part4 = StringTable.GetString(2587426)
@@ -813,9 +813,9 @@ Module MenuBuilder2
                     pieces(ConstantTable2.ConstantHashValue(15)) = StringTable.GetString(2580591)
                     pieces(ConstantTable2.ConstantHashValue(8)) = part4
                     combined = String.Concat(pieces)
-                    ' The joined text goes through anuq with an empty second argument before
+                    ' The joined text goes through ComposeText with an empty second argument before
                     ' FormatCellWithValue receives it.
-                    entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(4724), state.anuq(combined, ""), ConstantTable2.ConstantHashValue(265))
+                    entries(ConstantTable2.ConstantHashValue(1)) = state.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(4724), state.ComposeText(combined, ""), ConstantTable2.ConstantHashValue(265))
                     entries(ConstantTable2.ConstantHashValue(287)) = state.FormatPlain(StringTable.GetString(2587503))
                     entries(ConstantTable2.ConstantHashValue(6)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2587492), StringTable.GetString(2587487), ConstantTable2.ConstantHashValue(137))
                     entries(ConstantTable2.ConstantHashValue(268)) = state.FormatPlain(StringTable.GetString(2587463))

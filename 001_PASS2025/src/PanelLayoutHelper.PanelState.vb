@@ -1372,11 +1372,6 @@ Partial Module PanelLayoutHelper
             Return AddItem(KindLabel, 0, "", "", New Integer() {value1})
         End Function
 
-        ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
-        Public Function anuq(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
-        End Function
-
     End Structure
 
 End Module

@@ -34,12 +34,12 @@ Module SheetRowBuilder
                 ' ConstantHashValue(507) in cases 3 to 7. The third argument is a Boolean from
                 ' comparing a constant with 0, and it is the same in every case.
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(350), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                ' f.anuq is evaluated before FormatCellWithValue runs. Cases 0, 3 and 5 use this
+                ' f.ComposeText is evaluated before FormatCellWithValue runs. Cases 0, 3 and 5 use this
                 ' same lookup, cases 1, 4 and 6 share another, and cases 2 and 7 each have their
                 ' own. The second number is shared by cases 3 and 5 (ConstantHashValue(3738)) and
                 ' by cases 4 and 6 (ConstantHashValue(3742)); the other variants each use a
                 ' distinct one.
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3715), f.anuq(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3715), f.ComposeText(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -183,7 +183,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(350), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3725), f.anuq(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3725), f.ComposeText(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -282,7 +282,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(350), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3732), f.anuq(StringTable.GetString(1718446), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3732), f.ComposeText(StringTable.GetString(1718446), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -382,7 +382,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3738), f.anuq(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3738), f.ComposeText(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -479,7 +479,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3742), f.anuq(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3742), f.ComposeText(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -566,7 +566,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3738), f.anuq(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3738), f.ComposeText(StringTable.GetString(1672611), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -656,7 +656,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3742), f.anuq(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3742), f.ComposeText(StringTable.GetString(1677491), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
@@ -740,7 +740,7 @@ Module SheetRowBuilder
                 rbN = ConstantTable2.ConstantHashValue(158)
                 ReDim rbDZ(rbN + ConstantTable2.ConstantHashValue(1) - 1)
                 f.SetPageVisibility(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
-                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3697), f.anuq(StringTable.GetString(1759636), ""), ConstantTable2.ConstantHashValue(160))
+                rbDZ(ConstantTable2.ConstantHashValue(1)) = f.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3697), f.ComposeText(StringTable.GetString(1759636), ""), ConstantTable2.ConstantHashValue(160))
                 rbDZ(ConstantTable2.ConstantHashValue(164)) = f.ants(StringTable.GetString(1673977), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(166)) = f.ants(StringTable.GetString(1673963), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 rbDZ(ConstantTable2.ConstantHashValue(23)) = f.FormatPlain(StringTable.GetString(1673926))
