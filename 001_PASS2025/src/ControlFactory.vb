@@ -138,7 +138,7 @@ Module ControlFactory
                 ' 6 and 2422, and Cases 2 and 4 use 353.
                 controls(ConstantTable2.ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(2610), PASS_2025.Enums._RangeType), StringTable.GetString(1483467), StringTable.GetString(1483415), ConstantTable2.ConstantHashValue(2761), ConstantTable2.ConstantHashValue(1058))
                 controls(ConstantTable2.ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(353), PASS_2025.Enums._RangeType), StringTable.GetString(1489943), StringTable.GetString(1490011), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3509))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label is given the slot number ConstantHashValue(28), not that slot's
@@ -319,7 +319,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(6), PASS_2025.Enums._RangeType), StringTable.GetString(1519019), StringTable.GetString(1516591), ConstantTable2.ConstantHashValue(2761), ConstantTable2.ConstantHashValue(1060))
                 controls(ConstantTable2.ConstantHashValue(654)) = panel.FormatRaw(StringTable.GetString(1516556))
                 controls(ConstantTable2.ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(353), PASS_2025.Enums._RangeType), StringTable.GetString(1489943), StringTable.GetString(1490011), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3509))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -476,7 +476,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(6), PASS_2025.Enums._RangeType), StringTable.GetString(1522990), StringTable.GetString(1522966), ConstantTable2.ConstantHashValue(2761), ConstantTable2.ConstantHashValue(3526))
                 controls(ConstantTable2.ConstantHashValue(654)) = panel.FormatRaw(StringTable.GetString(1516556))
                 controls(ConstantTable2.ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(353), PASS_2025.Enums._RangeType), StringTable.GetString(1489943), StringTable.GetString(1490011), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3509))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -623,7 +623,7 @@ Module ControlFactory
                 ' Slot 15's second string is GetString(1515568) here; every other case passes
                 ' GetString(1490011).
                 controls(ConstantTable2.ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(353), PASS_2025.Enums._RangeType), StringTable.GetString(1489943), StringTable.GetString(1515568), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3509))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -766,7 +766,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(6), PASS_2025.Enums._RangeType), StringTable.GetString(1522990), StringTable.GetString(1522966), ConstantTable2.ConstantHashValue(2761), ConstantTable2.ConstantHashValue(3533))
                 controls(ConstantTable2.ConstantHashValue(654)) = panel.FormatRaw(StringTable.GetString(1516556))
                 controls(ConstantTable2.ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(353), PASS_2025.Enums._RangeType), StringTable.GetString(1489943), StringTable.GetString(1490011), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3509))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 controls(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1490015))
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))

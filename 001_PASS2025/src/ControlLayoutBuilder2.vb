@@ -171,10 +171,10 @@ Module ControlLayoutBuilder2
                 ' ReportForm is an array, so the slots FillPrimaryButtons writes land in this same
                 ' array. A later assignment here to the same index replaces what it wrote.
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(309), ConstantHashValue(507))
+                RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
                 ' RA.anpc is decremented, never reset, in this sub. Calling BuildControls again
                 ' with the same RA applies the decrement a second time. It runs after
-                ' FillPrimaryButtons and anqi and before the footer controls.
+                ' FillPrimaryButtons and MoveTo and before the footer controls.
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
@@ -187,7 +187,7 @@ Module ControlLayoutBuilder2
                 ' Like FillPrimaryButtons, it writes into this array. Any slot it shares with an
                 ' earlier assignment ends up with its value.
                 ButtonLabelTables.FillSecondaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(353), ConstantHashValue(149))
+                RA.MoveTo(ConstantHashValue(353), ConstantHashValue(149))
                 ReportForm(ConstantHashValue(268)) = RA.FormatPlain(StringTable.GetString(2799036))
                 ReportForm(ConstantHashValue(108)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2799001), StringTable.GetString(2798984))
                 ReportForm(ConstantHashValue(3278)) = RA.FormatPlain(StringTable.GetString(2840223))
@@ -197,7 +197,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(1521)) = RA.BuildFullButtonSize(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2838608), StringTable.GetString(2838595), ConstantHashValue(116))
                 ' The first family passes ConstantHashValue(116) as the first argument here; the
                 ' second and third families pass ConstantHashValue(472).
-                RA.anqi(ConstantHashValue(116), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(116), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(304)) = RA.FormatPlain(StringTable.GetString(2839412))
                 ReportForm(ConstantHashValue(3)) = RA.BuildLabelTextSimple(StringTable.GetString(2809902), ConstantHashValue(1), ConstantHashValue(207), StringTable.GetString(2809874))
                 ' RA.anph is read when this line runs, so the offset argument follows whatever
@@ -234,7 +234,7 @@ Module ControlLayoutBuilder2
                 ' pick it per variant through fontIndex. The call also receives ReportForm, so
                 ' what it writes lands in this array.
                 PanelLayoutHelper.LayoutGridC(ConstantHashValue(4756), metrics, ReportForm, RA, ConstantHashValue(85), ConstantHashValue(1))
-                RA.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                RA.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 ReportForm(ConstantHashValue(300)) = RA.FormatPlain(StringTable.GetString(2879616))
                 ReportForm(ConstantHashValue(4289)) = RA.BuildLabelTextBasic(StringTable.GetString(2879735), ConstantHashValue(1), ConstantHashValue(3374))
                 fromtop_L = ConstantHashValue(353)
@@ -259,7 +259,7 @@ Module ControlLayoutBuilder2
                 RA.Unindent()
                 ' The first family passes ConstantHashValue(116) here; the second and third
                 ' families pass ConstantHashValue(173).
-                RA.anqi(ConstantHashValue(116), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(116), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(64)) = RA.TextHeadingE()
                 ReportForm(ConstantHashValue(41)) = RA.MakeFooter(StringTable.GetString(2790958), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
                 ReportForm(ConstantHashValue(1185)) = RA.MakeFooter(StringTable.GetString(2790921), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -433,7 +433,7 @@ Module ControlLayoutBuilder2
                 text = RA.ComposeText(StringTable.GetString(2800583), "")
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(309), ConstantHashValue(507))
+                RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
@@ -444,7 +444,7 @@ Module ControlLayoutBuilder2
                 text = RA.ComposeText(StringTable.GetString(2798827), "")
                 ReportForm(ConstantHashValue(3454)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798854), StringTable.GetString(2798945) & text)
                 ButtonLabelTables.FillSecondaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(353), ConstantHashValue(149))
+                RA.MoveTo(ConstantHashValue(353), ConstantHashValue(149))
                 ReportForm(ConstantHashValue(268)) = RA.FormatPlain(StringTable.GetString(2799036))
                 ReportForm(ConstantHashValue(108)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2799001), StringTable.GetString(2798984))
                 ReportForm(ConstantHashValue(3278)) = RA.FormatPlain(StringTable.GetString(2840223))
@@ -452,7 +452,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(1520)) = RA.FormatPlain(StringTable.GetString(2840412))
                 ReportForm(ConstantHashValue(1986)) = RA.BuildFullButtonSize(CType(ConstantHashValue(213), Enums._ButtonType), StringTable.GetString(2838542), StringTable.GetString(2838649), ConstantHashValue(116))
                 ReportForm(ConstantHashValue(1521)) = RA.BuildFullButtonSize(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2838608), StringTable.GetString(2838595), ConstantHashValue(116))
-                RA.anqi(ConstantHashValue(472), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(472), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(304)) = RA.FormatPlain(StringTable.GetString(2839412))
                 ReportForm(ConstantHashValue(3)) = RA.BuildLabelTextSimple(StringTable.GetString(2809902), ConstantHashValue(1), ConstantHashValue(207), StringTable.GetString(2809874))
                 ReportForm(ConstantHashValue(3266)) = RA.BuildLabelTextOffset(StringTable.GetString(2810350), ConstantHashValue(1), ConstantHashValue(207), RA.anph + ConstantHashValue(65))
@@ -498,7 +498,7 @@ Module ControlLayoutBuilder2
                         fontIndex = ConstantHashValue(2674)
                 End Select
                 PanelLayoutHelper.LayoutGridC(fontIndex, metrics, ReportForm, RA, ConstantHashValue(85), ConstantHashValue(1))
-                RA.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                RA.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 ReportForm(ConstantHashValue(300)) = RA.FormatPlain(StringTable.GetString(2879616))
                 ReportForm(ConstantHashValue(4289)) = RA.BuildLabelTextBasic(StringTable.GetString(2879735), ConstantHashValue(1), ConstantHashValue(3374))
                 fromtop_L = ConstantHashValue(353)
@@ -515,7 +515,7 @@ Module ControlLayoutBuilder2
                 RA.Indent()
                 ReportForm(ConstantHashValue(95)) = RA.BuildLabelTextOffset(StringTable.GetString(2776481), ConstantHashValue(0), ConstantHashValue(1273), fromtop_L + ConstantHashValue(81))
                 RA.Unindent()
-                RA.anqi(ConstantHashValue(173), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(173), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(64)) = RA.TextHeadingE()
                 ReportForm(ConstantHashValue(41)) = RA.MakeFooter(StringTable.GetString(2790958), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
                 ReportForm(ConstantHashValue(1185)) = RA.MakeFooter(StringTable.GetString(2790921), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -689,7 +689,7 @@ Module ControlLayoutBuilder2
                 text = RA.ComposeText(StringTable.GetString(2800583), "")
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(309), ConstantHashValue(507))
+                RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
                 RA.anpc -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
@@ -700,7 +700,7 @@ Module ControlLayoutBuilder2
                 text = RA.ComposeText(StringTable.GetString(2798827), "")
                 ReportForm(ConstantHashValue(3454)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798854), StringTable.GetString(2798945) & text)
                 ButtonLabelTables.FillSecondaryButtons(ConstantHashValue(1), ReportForm, RA)
-                RA.anqi(ConstantHashValue(353), ConstantHashValue(149))
+                RA.MoveTo(ConstantHashValue(353), ConstantHashValue(149))
                 ReportForm(ConstantHashValue(268)) = RA.FormatPlain(StringTable.GetString(2799036))
                 ReportForm(ConstantHashValue(108)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2799001), StringTable.GetString(2798984))
                 ReportForm(ConstantHashValue(3278)) = RA.FormatPlain(StringTable.GetString(2840223))
@@ -708,7 +708,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(1520)) = RA.FormatPlain(StringTable.GetString(2840412))
                 ReportForm(ConstantHashValue(1986)) = RA.BuildFullButtonSize(CType(ConstantHashValue(213), Enums._ButtonType), StringTable.GetString(2838542), StringTable.GetString(2838649), ConstantHashValue(116))
                 ReportForm(ConstantHashValue(1521)) = RA.BuildFullButtonSize(CType(ConstantHashValue(7), Enums._ButtonType), StringTable.GetString(2838608), StringTable.GetString(2838595), ConstantHashValue(116))
-                RA.anqi(ConstantHashValue(472), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(472), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(304)) = RA.FormatPlain(StringTable.GetString(2839412))
                 ReportForm(ConstantHashValue(3)) = RA.BuildLabelTextSimple(StringTable.GetString(2809902), ConstantHashValue(1), ConstantHashValue(207), StringTable.GetString(2809874))
                 ReportForm(ConstantHashValue(3266)) = RA.BuildLabelTextOffset(StringTable.GetString(2810350), ConstantHashValue(1), ConstantHashValue(207), RA.anph + ConstantHashValue(65))
@@ -748,7 +748,7 @@ Module ControlLayoutBuilder2
                         fontIndex = ConstantHashValue(2674)
                 End Select
                 PanelLayoutHelper.LayoutGridC(fontIndex, metrics, ReportForm, RA, ConstantHashValue(85), ConstantHashValue(1))
-                RA.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                RA.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 ReportForm(ConstantHashValue(300)) = RA.FormatPlain(StringTable.GetString(2879616))
                 ReportForm(ConstantHashValue(4289)) = RA.BuildLabelTextBasic(StringTable.GetString(2879735), ConstantHashValue(1), ConstantHashValue(3374))
                 fromtop_L = ConstantHashValue(353)
@@ -765,7 +765,7 @@ Module ControlLayoutBuilder2
                 RA.Indent()
                 ReportForm(ConstantHashValue(95)) = RA.BuildLabelTextOffset(StringTable.GetString(2776481), ConstantHashValue(0), ConstantHashValue(1273), fromtop_L + ConstantHashValue(81))
                 RA.Unindent()
-                RA.anqi(ConstantHashValue(173), ConstantHashValue(206))
+                RA.MoveTo(ConstantHashValue(173), ConstantHashValue(206))
                 ReportForm(ConstantHashValue(64)) = RA.TextHeadingE()
                 ReportForm(ConstantHashValue(41)) = RA.MakeFooter(StringTable.GetString(2790958), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
                 ReportForm(ConstantHashValue(1185)) = RA.MakeFooter(StringTable.GetString(2790921), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))

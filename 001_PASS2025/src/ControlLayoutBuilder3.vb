@@ -194,7 +194,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(180)) = panel.FormatRaw(StringTable.GetString(100027))
                 items(ConstantTable2.ConstantHashValue(173)) = panel.BuildToolButtonBasic(CType(ConstantTable2.ConstantHashValue(8), _ToolButton))
                 items(ConstantTable2.ConstantHashValue(16)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), _RangeType), StringTable.GetString(100156), StringTable.GetString(100120), ConstantTable2.ConstantHashValue(125), ConstantTable2.ConstantHashValue(1091))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The index given to BuildLabelForIndex is the slot that ansk fills two steps
@@ -348,10 +348,10 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), _RangeType), StringTable.GetString(114998), StringTable.GetString(100120), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1098))
                 items(ConstantTable2.ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(115052), StringTable.GetString(100120), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1099))
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), _RangeType), StringTable.GetString(115073), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1100))
-                ' The first argument of anqi here equals the first argument of SetMargins before
+                ' The first argument of MoveTo here equals the first argument of SetMargins before
                 ' the footer rows. The two match in every case from 3 to 9, so change them
                 ' together.
-                panel.anqi(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' As in case 2, BuildLabelForIndex and ansk refer to the same slot, here
@@ -383,7 +383,7 @@ Module ControlLayoutBuilder3
                 ' before any footer row or closing button. Its first argument is a key of its own
                 ' for each case; only cases 6 and 8 share one.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1101), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 ' Footer block: SavePage, then SetMargins, then one footer row per title text, in
                 ' title order.
@@ -469,7 +469,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(114), _RangeType), StringTable.GetString(115073), StringTable.GetString(134272), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(846))
                 ' As in case 3, this first argument equals the one SetMargins gets before the
                 ' footer rows.
-                panel.anqi(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label index and the ansk slot below are the same, ConstantHashValue(16).
@@ -494,7 +494,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' This case's own LayoutPanel key. It runs before the footer rows are written.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1112), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
@@ -583,7 +583,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(115052), StringTable.GetString(100120), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1099))
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), _RangeType), StringTable.GetString(115073), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1100))
                 ' This first argument equals the one SetMargins gets before the footer rows.
-                panel.anqi(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
@@ -610,7 +610,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' This case's own LayoutPanel key, run before the footer rows.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1120), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
@@ -707,7 +707,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(114), _RangeType), StringTable.GetString(115073), StringTable.GetString(134272), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(846))
                 ' Both this and SetMargins before the footer rows use ConstantHashValue(338),
                 ' unlike cases 3, 4, 5 and 7. Keep the two equal.
-                panel.anqi(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
@@ -733,7 +733,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' Cases 6 and 8 pass the same LayoutPanel key.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1129), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
@@ -818,7 +818,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), _RangeType), StringTable.GetString(115052), StringTable.GetString(100120), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1099))
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), _RangeType), StringTable.GetString(115073), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1100))
                 ' This first argument equals the one SetMargins gets before the footer rows.
-                panel.anqi(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -844,7 +844,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' This case's own LayoutPanel key.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1135), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
@@ -941,7 +941,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(114), _RangeType), StringTable.GetString(115073), StringTable.GetString(134272), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(846))
                 ' Same ConstantHashValue(338) as the SetMargins before the footer rows, as in case
                 ' 6.
-                panel.anqi(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -964,7 +964,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' Same LayoutPanel key as case 6.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1129), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
@@ -1050,7 +1050,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), _RangeType), StringTable.GetString(115073), StringTable.GetString(98366), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1100))
                 ' Uses ConstantHashValue(141), which is also the first argument of the SetMargins
                 ' call before the footer rows in this case.
-                panel.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' Label index and ansk slot are both ConstantHashValue(16).
@@ -1076,7 +1076,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(48)) = panel.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(100247), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 ' This case's own LayoutPanel key, run before the footer rows.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(1143), items, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 items(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))

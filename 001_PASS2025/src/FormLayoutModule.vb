@@ -130,7 +130,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(268)) = panel.FormatRaw(StringTable.GetString(1106339))
                 items(ConstantTable2.ConstantHashValue(9)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1326), PASS_2025.Enums._RangeType), StringTable.GetString(1106474), StringTable.GetString(1106663), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3089))
                 ' Every case makes this call with the same arguments, just before the label block.
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label is made for key CHV(28) before slot CHV(28) is filled by ansk two
@@ -291,7 +291,7 @@ Friend Module FormLayoutModule
                 ' every offset except 0.
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1105981), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 items(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1106213), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -411,7 +411,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1107733))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1105981), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 items(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1106213), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -520,7 +520,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1107733))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1105981), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 items(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1106213), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -625,7 +625,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1107733))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1105981), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 items(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1106213), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -751,7 +751,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(268)) = panel.FormatRaw(StringTable.GetString(1106339))
                 ' Same slot as offset 0's CHV(9) button, but with entry 1108627 and CHV(3108).
                 items(ConstantTable2.ConstantHashValue(9)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1326), PASS_2025.Enums._RangeType), StringTable.GetString(1106474), StringTable.GetString(1108627), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3108))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))

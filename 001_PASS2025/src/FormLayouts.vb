@@ -123,12 +123,12 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(268)) = panel.FormatRaw(StringTable.GetString(1165414))
                 ' The range type 1326 cell and its raw heading at ConstantHashValue(268) exist
                 ' only on offsets 0 to 2. Offsets 3 to 6 go straight from slot
-                ' ConstantHashValue(107) to the anqi call.
+                ' ConstantHashValue(107) to the MoveTo call.
                 cells(ConstantTable2.ConstantHashValue(9)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1326), PASS_2025.Enums._RangeType), StringTable.GetString(1173057), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3108))
-                ' anqi gets the same two entries (245, 206) on every page, just before the cell at
+                ' MoveTo gets the same two entries (245, 206) on every page, just before the cell at
                 ' ConstantHashValue(304). Keep it ahead of that cell and of the label pair that
                 ' follows.
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' BuildLabelForIndex is given ConstantHashValue(28), and two lines down slot
@@ -193,7 +193,7 @@ Module FormLayouts
                 ' argument instead.
                 PanelLayoutHelper.LayoutGridB(ConstantTable2.ConstantHashValue(3110), cells, panel, ConstantTable2.ConstantHashValue(85), ConstantTable2.ConstantHashValue(1))
                 ' The second visibility call runs after the grid and passes (218, 85) with the
-                ' usual flag. Offset 9 has no call here and calls anqi with the same two entries
+                ' usual flag. Offset 9 has no call here and calls MoveTo with the same two entries
                 ' at this point instead.
                 panel.SetPageVisibility(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85), ConstantTable2.ConstantHashValue(1) <> 0)
                 ' TextHeadingE takes slot ConstantHashValue(278) on offsets 0 to 6 and slot
@@ -326,7 +326,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(268)) = panel.FormatRaw(StringTable.GetString(1165414))
                 ' On offsets 1 and 2 this cell uses unit key 1206172; offset 0 uses 1173158.
                 cells(ConstantTable2.ConstantHashValue(9)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1326), PASS_2025.Enums._RangeType), StringTable.GetString(1173057), StringTable.GetString(1206172), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3108))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -468,7 +468,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178210), StringTable.GetString(1206200), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
                 cells(ConstantTable2.ConstantHashValue(268)) = panel.FormatRaw(StringTable.GetString(1165414))
                 cells(ConstantTable2.ConstantHashValue(9)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1326), PASS_2025.Enums._RangeType), StringTable.GetString(1173057), StringTable.GetString(1206172), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3108))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -614,7 +614,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1171527))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178135), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 cells(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178210), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -763,7 +763,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1171527))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178135), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 cells(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178210), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -892,7 +892,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1171527))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178135), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 cells(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178210), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -1015,7 +1015,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(300)) = panel.FormatRaw(StringTable.GetString(1171527))
                 cells(ConstantTable2.ConstantHashValue(6)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178135), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(3088))
                 cells(ConstantTable2.ConstantHashValue(107)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), PASS_2025.Enums._RangeType), StringTable.GetString(1178210), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(1197), ConstantTable2.ConstantHashValue(1075))
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -1142,7 +1142,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(24)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), PASS_2025.Enums._RangeType), StringTable.GetString(1286228), StringTable.GetString(1208936), ConstantTable2.ConstantHashValue(3126), ConstantTable2.ConstantHashValue(3135))
                 cells(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(118), PASS_2025.Enums._RangeType), StringTable.GetString(1293559), StringTable.GetString(1173158), ConstantTable2.ConstantHashValue(2042), ConstantTable2.ConstantHashValue(3136))
                 panel.Unindent()
-                panel.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label refers to ConstantHashValue(16), and slot ConstantHashValue(16) is
@@ -1179,10 +1179,10 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(218)) = panel.MakeTitle(StringTable.GetString(1283203), ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(210), ConstantTable2.ConstantHashValue(211), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
                 cells(ConstantTable2.ConstantHashValue(307)) = panel.FormatPlain(StringTable.GetString(1169874))
                 cells(ConstantTable2.ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(12), PASS_2025.Enums._ButtonType), StringTable.GetString(1188076), StringTable.GetString(1188124), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
-                ' LayoutPanel takes the place of LayoutGridB and gets no fifth argument. anqi with
+                ' LayoutPanel takes the place of LayoutGridB and gets no fifth argument. MoveTo with
                 ' (218, 85) then takes the place of the second SetPageVisibility call.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3137), cells, panel, ConstantTable2.ConstantHashValue(85))
-                panel.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                panel.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 cells(ConstantTable2.ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SavePage()
                 panel.SetMargins(ConstantTable2.ConstantHashValue(206), ConstantTable2.ConstantHashValue(206))

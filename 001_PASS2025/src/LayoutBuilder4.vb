@@ -149,7 +149,7 @@ Friend Module LayoutBuilder4
                                 ' already run. Anything filled by a later stage is still Nothing
                                 ' when the call is made.
                                 PanelLayoutHelper.LayoutGridB(ConstantHashValue(5163), cells, panel, ConstantHashValue(85), ConstantHashValue(7))
-                                panel.anqi(ConstantHashValue(218), ConstantHashValue(191))
+                                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(191))
                                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                                 stage = -25
                             Case -174
@@ -161,7 +161,7 @@ Friend Module LayoutBuilder4
                                 cells(ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(2948232))
                                 stage = -15
                             Case -173
-                                panel.anqi(ConstantHashValue(218), ConstantHashValue(206))
+                                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(206))
                                 cells(ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(2946148))
                                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                                 stage = -4
@@ -288,7 +288,7 @@ Friend Module LayoutBuilder4
                                 ' is ConstantHashValue(1), where the offset-7 loop passes
                                 ' ConstantHashValue(7).
                                 PanelLayoutHelper.LayoutGridB(ConstantHashValue(5167), cells, panel, ConstantHashValue(85), ConstantHashValue(1))
-                                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                                 panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
                                 ' SavePage here pairs with one of the RestorePage calls in the
@@ -402,7 +402,7 @@ Friend Module LayoutBuilder4
                             Case -162
                                 cells(ConstantHashValue(81)) = panel.FormatRaw(StringTable.GetString(3162548))
                                 cells(ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantHashValue(109), _RangeType), StringTable.GetString(3162863), StringTable.GetString(3162822), ConstantHashValue(5038), ConstantHashValue(1646))
-                                panel.anqi(ConstantHashValue(37), ConstantHashValue(206))
+                                panel.MoveTo(ConstantHashValue(37), ConstantHashValue(206))
                                 cells(ConstantHashValue(38)) = panel.FormatPlain(StringTable.GetString(2946148))
                                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                                 stage = -24
@@ -635,10 +635,10 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(2948064))
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2947758), ConstantHashValue(5111), ConstantHashValue(343))
                 End Select
-                ' The anqi, label and ansk steps below repeat in every section. BuildLabelForIndex
+                ' The MoveTo, label and ansk steps below repeat in every section. BuildLabelForIndex
                 ' is given the same index that ansk fills two calls later, with Indent between them
                 ' and Unindent after, and the two indices must stay equal.
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -669,9 +669,9 @@ Friend Module LayoutBuilder4
                     Case ConstantHashValue(3266) To ConstantHashValue(3266) + ConstantHashValue(1)
                         PanelLayoutHelper.LayoutPanel(ConstantHashValue(5114), cells, panel, ConstantHashValue(85))
                 End Select
-                ' Sections 1 and 7 pass ConstantHashValue(728) to this anqi call, while the others
+                ' Sections 1 and 7 pass ConstantHashValue(728) to this MoveTo call, while the others
                 ' pass ConstantHashValue(218).
-                panel.anqi(ConstantHashValue(728), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(728), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(95), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(2948685), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -821,7 +821,7 @@ Friend Module LayoutBuilder4
                     Case ConstantHashValue(4290)
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(927))
                 End Select
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -847,7 +847,7 @@ Friend Module LayoutBuilder4
                     Case ConstantHashValue(4289) To ConstantHashValue(4289) + ConstantHashValue(1)
                         PanelLayoutHelper.LayoutPanel(ConstantHashValue(5125), cells, panel, ConstantHashValue(85))
                 End Select
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(95), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(2948685), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -943,7 +943,7 @@ Friend Module LayoutBuilder4
                 End Select
                 cells(ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(2948064))
                 cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(1677))
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -964,7 +964,7 @@ Friend Module LayoutBuilder4
                 ' Unlike sections 1 and 2, section 3 calls LayoutPanel with no condition. Every
                 ' code that reaches section 3 gets the same ConstantHashValue(5129) layout.
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(5129), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(98), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(2948685), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1066,7 +1066,7 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(2485))
                         cells(ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(3032577), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5141))
                 End Select
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1088,7 +1088,7 @@ Friend Module LayoutBuilder4
                 ' Sections 4 and 5 both use the ConstantHashValue(5142) layout. As elsewhere, it
                 ' sees only the entries above it.
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(5142), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(146), ConstantHashValue(206))
                 cells(ConstantHashValue(10)) = panel.MakeFooter(StringTable.GetString(3071082), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1196,7 +1196,7 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5151))
                         cells(ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(3032577), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5141))
                 End Select
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1216,7 +1216,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(105)) = panel.FormatPlain(StringTable.GetString(2934822))
                 cells(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), _ButtonType), StringTable.GetString(2934861), StringTable.GetString(2935039), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(5142), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(146), ConstantHashValue(206))
                 cells(ConstantHashValue(10)) = panel.MakeFooter(StringTable.GetString(3071082), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1325,7 +1325,7 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5157))
                         cells(ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(3032577), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5141))
                 End Select
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1360,7 +1360,7 @@ Friend Module LayoutBuilder4
                     Case ConstantHashValue(2536) To ConstantHashValue(2536) + ConstantHashValue(1)
                         PanelLayoutHelper.LayoutPanel(ConstantHashValue(964), cells, panel, ConstantHashValue(85))
                 End Select
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(95), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(2948685), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1405,7 +1405,7 @@ Friend Module LayoutBuilder4
                 lastIndex = ConstantHashValue(527)
                 ReDim cells(lastIndex + ConstantHashValue(1) - 1)
                 ' Section 7 uses SetPageVisibility with ConstantHashValue(728), and the same first
-                ' argument is later passed to anqi after LayoutPanel.
+                ' argument is later passed to MoveTo after LayoutPanel.
                 panel.SetPageVisibility(ConstantHashValue(728), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
@@ -1471,7 +1471,7 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5161))
                         cells(ConstantHashValue(262)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(3032577), StringTable.GetString(2985640), ConstantHashValue(5111), ConstantHashValue(5141))
                 End Select
-                panel.anqi(ConstantHashValue(338), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1490,7 +1490,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(105)) = panel.FormatPlain(StringTable.GetString(2934822))
                 cells(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), _ButtonType), StringTable.GetString(2934861), StringTable.GetString(2935039), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(5162), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(728), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(728), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(95), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(2948685), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1551,7 +1551,7 @@ Friend Module LayoutBuilder4
                 Else
                     cells(ConstantHashValue(7)) = panel.BuildRangeButton(CType(ConstantHashValue(19), _RangeType), StringTable.GetString(3145387), StringTable.GetString(2947994), ConstantHashValue(180), ConstantHashValue(3372))
                 End If
-                panel.anqi(ConstantHashValue(98), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(98), ConstantHashValue(206))
                 cells(ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1574,7 +1574,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(307)) = panel.FormatPlain(StringTable.GetString(2934822))
                 cells(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), _ButtonType), StringTable.GetString(2934861), StringTable.GetString(2935039), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(750), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(3071082), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
@@ -1659,7 +1659,7 @@ Friend Module LayoutBuilder4
                     cells(ConstantHashValue(118)) = panel.BuildRangeButton(CType(ConstantHashValue(109), _RangeType), StringTable.GetString(3032367), StringTable.GetString(2947387), ConstantHashValue(180), ConstantHashValue(4964))
                     cells(ConstantHashValue(108)) = panel.BuildRangeButton(CType(ConstantHashValue(19), _RangeType), StringTable.GetString(3032441), StringTable.GetString(2947994), ConstantHashValue(180), ConstantHashValue(4965))
                 End If
-                panel.anqi(ConstantHashValue(203), ConstantHashValue(206))
+                panel.MoveTo(ConstantHashValue(203), ConstantHashValue(206))
                 cells(ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
@@ -1683,7 +1683,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(307)) = panel.FormatPlain(StringTable.GetString(2934822))
                 cells(ConstantHashValue(48)) = panel.BuildFullButtonHeight(CType(ConstantHashValue(12), _ButtonType), StringTable.GetString(2934861), StringTable.GetString(2935039), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(5171), cells, panel, ConstantHashValue(85))
-                panel.anqi(ConstantHashValue(218), ConstantHashValue(85))
+                panel.MoveTo(ConstantHashValue(218), ConstantHashValue(85))
                 cells(ConstantHashValue(64)) = panel.TextHeadingE()
                 panel.SetMargins(ConstantHashValue(206), ConstantHashValue(206))
                 cells(ConstantHashValue(41)) = panel.MakeFooter(StringTable.GetString(3071082), ConstantHashValue(15), ConstantHashValue(210), ConstantHashValue(219), ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))

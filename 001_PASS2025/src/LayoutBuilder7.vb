@@ -76,10 +76,10 @@ Module LayoutBuilder7
                 items(ConstantHashValue(22)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114607), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(222))
                 items(ConstantHashValue(15)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114673), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(228))
                 items(ConstantHashValue(6)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114745), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(183))
-                ' The block from this anqi call through the following Unindent is repeated without
+                ' The block from this MoveTo call through the following Unindent is repeated without
                 ' change in every case and in the case 0 block. Any change to it must be made in
                 ' all six copies.
-                panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+                panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
                 items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -142,7 +142,7 @@ Module LayoutBuilder7
                 ' ConstantHashValue(2917)). The last is ConstantHashValue(218) in cases 0, 1 and
                 ' 2, and ConstantHashValue(191) in cases 3, 4 and 8.
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2917), items, panel, ConstantHashValue(218))
-                panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+                panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
                 items(ConstantHashValue(166)) = panel.TextHeadingE()
                 panel.SavePage()
                 ' Both spans become ConstantHashValue(146). Every footer in this case passes
@@ -244,7 +244,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(22)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114607), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(222))
                 items(ConstantHashValue(15)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114673), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(228))
                 items(ConstantHashValue(6)) = panel.BuildRangeButton(ConstantHashValue(109), GetString(1114745), GetString(1113935), ConstantHashValue(2902), ConstantHashValue(183))
-                panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+                panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
                 items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -282,7 +282,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(1009)) = panel.FormatPlain(GetString(1112745))
                 items(ConstantHashValue(236)) = panel.BuildSpacedButtonSimple(ConstantHashValue(12), GetString(1112740), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2927), items, panel, ConstantHashValue(218))
-                panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+                panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
                 items(ConstantHashValue(166)) = panel.TextHeadingE()
                 panel.SavePage()
                 leftSpan = ConstantHashValue(146)
@@ -452,7 +452,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(77)) = panel.BuildLabelWithHeight(GetString(1160237), labelPos4)
                 items(ConstantHashValue(740)) = panel.BuildLabelWithHeight(GetString(1160270), labelPos5)
                 panel.Unindent()
-                panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+                panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
                 items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -491,7 +491,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(1009)) = panel.FormatPlain(GetString(1112745))
                 items(ConstantHashValue(236)) = panel.BuildSpacedButtonSimple(ConstantHashValue(12), GetString(1112740), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2947), items, panel, ConstantHashValue(191))
-                panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+                panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
                 items(ConstantHashValue(166)) = panel.TextHeadingE()
                 panel.SavePage()
                 leftSpan = ConstantHashValue(146)
@@ -645,7 +645,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(77)) = panel.BuildLabelWithHeight(GetString(1160237), labelPos4)
                 items(ConstantHashValue(740)) = panel.BuildLabelWithHeight(GetString(1160270), labelPos5)
                 panel.Unindent()
-                panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+                panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
                 items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -681,7 +681,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(1009)) = panel.FormatPlain(GetString(1112745))
                 items(ConstantHashValue(236)) = panel.BuildSpacedButtonSimple(ConstantHashValue(12), GetString(1112740), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2957), items, panel, ConstantHashValue(191))
-                panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+                panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
                 items(ConstantHashValue(166)) = panel.TextHeadingE()
                 panel.SavePage()
                 leftSpan = ConstantHashValue(146)
@@ -860,7 +860,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(77)) = panel.BuildLabelWithHeight(GetString(1160237), labelPos4)
                 items(ConstantHashValue(740)) = panel.BuildLabelWithHeight(GetString(1160270), labelPos5)
                 panel.Unindent()
-                panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+                panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
                 items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
                 items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
                 items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -903,7 +903,7 @@ Module LayoutBuilder7
                 items(ConstantHashValue(1009)) = panel.FormatPlain(GetString(1112745))
                 items(ConstantHashValue(236)) = panel.BuildSpacedButtonSimple(ConstantHashValue(12), GetString(1112740), "", ConstantHashValue(216), ConstantHashValue(187), ConstantHashValue(0), ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantHashValue(2969), items, panel, ConstantHashValue(191))
-                panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+                panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
                 items(ConstantHashValue(166)) = panel.TextHeadingE()
                 panel.SavePage()
                 leftSpan = ConstantHashValue(203)
@@ -1038,7 +1038,7 @@ Module LayoutBuilder7
         items(ConstantHashValue(45)) = panel.BuildTypedButtonSimple(ConstantHashValue(1), GetString(1112318), ConstantHashValue(0), ConstantHashValue(2904), ConstantHashValue(2905), GetString(1112278), ConstantHashValue(338), ConstantHashValue(0), ConstantHashValue(0))
         items(ConstantHashValue(212)) = panel.BuildRangeButtonText(ConstantHashValue(279), GetString(1112268), GetString(1112368), ConstantHashValue(1257), ConstantHashValue(2906), "", ConstantHashValue(0), ConstantHashValue(0), ConstantHashValue(0))
 
-        panel.anqi(ConstantHashValue(85), ConstantHashValue(1309))
+        panel.MoveTo(ConstantHashValue(85), ConstantHashValue(1309))
         items(ConstantHashValue(245)) = panel.FormatPlain(GetString(1112372))
         items(ConstantHashValue(681)) = panel.BuildLabelTextBasic(GetString(1112332), ConstantHashValue(1), ConstantHashValue(2038))
         items(ConstantHashValue(30)) = panel.BuildLabelTextSimple(GetString(1112434), ConstantHashValue(1), ConstantHashValue(2210), panel.ComposeText(GetString(1112401), ""))
@@ -1084,7 +1084,7 @@ Module LayoutBuilder7
         ' last. The footers and buttons below are still Nothing when it runs.
         PanelLayoutHelper.LayoutPanel(ConstantHashValue(2907), items, panel, ConstantHashValue(218))
 
-        panel.anqi(ConstantHashValue(149), ConstantHashValue(309))
+        panel.MoveTo(ConstantHashValue(149), ConstantHashValue(309))
 
         items(ConstantHashValue(166)) = panel.TextHeadingE()
         panel.SavePage()

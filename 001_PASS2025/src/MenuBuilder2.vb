@@ -86,9 +86,9 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(19)) = state.FormatPlain(StringTable.GetString(2650974))
                 entries(ConstantTable2.ConstantHashValue(67)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(659), _RangeType), StringTable.GetString(2651050), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(4735), ConstantTable2.ConstantHashValue(598))
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(659), _RangeType), StringTable.GetString(2651024), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(4735), ConstantTable2.ConstantHashValue(594))
-                ' anqi receives the same table value for both arguments here. Case 4 passes two
+                ' MoveTo receives the same table value for both arguments here. Case 4 passes two
                 ' different values at the matching point.
-                state.anqi(ConstantTable2.ConstantHashValue(206), ConstantTable2.ConstantHashValue(206))
+                state.MoveTo(ConstantTable2.ConstantHashValue(206), ConstantTable2.ConstantHashValue(206))
                 entries(ConstantTable2.ConstantHashValue(23)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
@@ -212,8 +212,8 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2676023), StringTable.GetString(2675995), ConstantTable2.ConstantHashValue(4749), ConstantTable2.ConstantHashValue(4750))
                 state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(18)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(1495), _RangeType), StringTable.GetString(2675988), StringTable.GetString(2676076), ConstantTable2.ConstantHashValue(4751), ConstantTable2.ConstantHashValue(2111))
-                ' anqi takes two different table values here, unlike the matching call in Case 5.
-                state.anqi(ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(206))
+                ' MoveTo takes two different table values here, unlike the matching call in Case 5.
+                state.MoveTo(ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(206))
                 entries(ConstantTable2.ConstantHashValue(23)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(114)) = state.BuildLabelTextBasic(StringTable.GetString(2703349), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(305))
@@ -250,9 +250,9 @@ Module MenuBuilder2
                 ' This is the same call as in Case 5, with styleB, a different first argument and
                 ' a different last argument.
                 PanelLayoutHelper.LayoutPanelA(ConstantTable2.ConstantHashValue(4752), styleB, entries, state, ConstantTable2.ConstantHashValue(218))
-                ' Case 4 calls anqi here where Case 5 calls SetPageVisibility with the same two
+                ' Case 4 calls MoveTo here where Case 5 calls SetPageVisibility with the same two
                 ' table values.
-                state.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(218))
+                state.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(218))
                 entries(ConstantTable2.ConstantHashValue(90)) = state.TextHeadingE()
                 state.SetMargins(ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(206))
                 entries(ConstantTable2.ConstantHashValue(41)) = state.MakeFooter(StringTable.GetString(2639844), ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(210), ConstantTable2.ConstantHashValue(219), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
@@ -332,9 +332,9 @@ Module MenuBuilder2
                         Case -169
                             entries(ConstantTable2.ConstantHashValue(261)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(1), _RangeType), StringTable.GetString(2711034), StringTable.GetString(2587029), ConstantTable2.ConstantHashValue(2004), ConstantTable2.ConstantHashValue(2660), "", ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(810))
                             state.Unindent()
-                            ' anqi follows Unindent in this step. The plain text and the two labels
+                            ' MoveTo follows Unindent in this step. The plain text and the two labels
                             ' after SavePage are built under both calls.
-                            state.anqi(ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(160))
+                            state.MoveTo(ConstantTable2.ConstantHashValue(659), ConstantTable2.ConstantHashValue(160))
                             entries(ConstantTable2.ConstantHashValue(287)) = state.FormatPlain(StringTable.GetString(2711099))
                             state.SavePage()
                             entries(ConstantTable2.ConstantHashValue(109)) = state.BuildLabelTextBasic(StringTable.GetString(2711089), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(4023))
@@ -364,7 +364,7 @@ Module MenuBuilder2
                             stepCode = -30
                         Case -166
                             entries(ConstantTable2.ConstantHashValue(108)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2730210), StringTable.GetString(2730758))
-                            state.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                            state.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                             entries(ConstantTable2.ConstantHashValue(304)) = state.FormatPlain(StringTable.GetString(2582306))
                             entries(ConstantTable2.ConstantHashValue(3)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                             entries(ConstantTable2.ConstantHashValue(52)) = state.BuildLabelTextBasic(StringTable.GetString(2730937), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(207))
@@ -472,9 +472,9 @@ Module MenuBuilder2
                             state.Indent()
                             entries(ConstantTable2.ConstantHashValue(528)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2723443), StringTable.GetString(2723396), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(107))
                             state.Unindent()
-                            ' anqi follows Unindent. The plain text after it is built under both
+                            ' MoveTo follows Unindent. The plain text after it is built under both
                             ' calls.
-                            state.anqi(ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(149))
+                            state.MoveTo(ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(149))
                             entries(ConstantTable2.ConstantHashValue(268)) = state.FormatPlain(StringTable.GetString(2726503))
                             stepCode = -18
                         Case -157
@@ -550,7 +550,7 @@ Module MenuBuilder2
                             ' This is the same type, strings and numbers as the closing
                             ' button-height entry in Cases 4, 5 and the block section.
                             entries(ConstantTable2.ConstantHashValue(48)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(2585805), StringTable.GetString(2584741), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
-                            state.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(71))
+                            state.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(71))
                             entries(ConstantTable2.ConstantHashValue(300)) = state.FormatPlain(StringTable.GetString(2765361))
                             state.SavePage()
                             entries(ConstantTable2.ConstantHashValue(31)) = state.BuildLabelTextBasic(StringTable.GetString(2765531), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3374))
@@ -626,11 +626,11 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(519)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(213), _ButtonType), StringTable.GetString(2779011), StringTable.GetString(2779083), ConstantTable2.ConstantHashValue(339))
                 entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3710))
                 entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2777178), StringTable.GetString(2778099), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(3711))
-                ' These are the same anqi arguments as step -158 in Case 0.
-                state.anqi(ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(149))
+                ' These are the same MoveTo arguments as step -158 in Case 0.
+                state.MoveTo(ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(149))
                 entries(ConstantTable2.ConstantHashValue(268)) = state.FormatPlain(StringTable.GetString(2726503))
                 entries(ConstantTable2.ConstantHashValue(108)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2730210), StringTable.GetString(2730758))
-                state.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                state.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 entries(ConstantTable2.ConstantHashValue(304)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(3)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The second argument here is ConstantHashValue(1), where the matching call in
@@ -655,8 +655,8 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(65)) = state.MakeTitle(StringTable.GetString(2639844), ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(210), ConstantTable2.ConstantHashValue(211), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
                 entries(ConstantTable2.ConstantHashValue(307)) = state.FormatPlain(StringTable.GetString(2585808))
                 entries(ConstantTable2.ConstantHashValue(48)) = state.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(12), _ButtonType), StringTable.GetString(2585805), StringTable.GetString(2584741), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
-                ' The second anqi argument differs from step -151's.
-                state.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(158))
+                ' The second MoveTo argument differs from step -151's.
+                state.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(158))
                 entries(ConstantTable2.ConstantHashValue(300)) = state.FormatPlain(StringTable.GetString(2765361))
                 state.SavePage()
                 entries(ConstantTable2.ConstantHashValue(31)) = state.BuildLabelTextBasic(StringTable.GetString(2765531), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3374))
@@ -729,7 +729,7 @@ Module MenuBuilder2
                     state.Indent()
                     entries(ConstantTable2.ConstantHashValue(420)) = state.BuildLabelPlain(StringTable.GetString(2582144))
                     state.Unindent()
-                    state.anqi(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
+                    state.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                     entries(ConstantTable2.ConstantHashValue(304)) = state.FormatPlain(StringTable.GetString(2582306))
                     entries(ConstantTable2.ConstantHashValue(3)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                     ' Each code stored at the end of a block is XORed at the top of the loop
@@ -965,7 +965,7 @@ Module MenuBuilder2
                     ' This reads sideStyle as block 181 left it. The last argument is a table
                     ' value distinct from the one passed to LayoutPanelA in the other cases.
                     PanelLayoutHelper.LayoutPanelB(ConstantTable2.ConstantHashValue(4726), sideStyle, entries, state, ConstantTable2.ConstantHashValue(728))
-                    state.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(278))
+                    state.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(278))
                     entries(ConstantTable2.ConstantHashValue(64)) = state.TextHeadingE()
                     ' Both margins come from the same table value here, unlike the matching
                     ' SetMargins calls in the other layouts.

@@ -1351,12 +1351,6 @@ Partial Module PanelLayoutHelper
             NewPageCore(pageWidth, pageHeight, pageId, visible)
         End Sub
 
-        ''' <summary>Moves the cursor to (x, y).</summary>
-        Public Sub anqi(ByVal x As Integer, ByVal y As Integer)
-            Left = x
-            Top = y
-        End Sub
-
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
         Public Function ansk() As String
             Return AddItem(KindLabel, 0, "", "", Nothing)

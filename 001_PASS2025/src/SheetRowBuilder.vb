@@ -75,7 +75,7 @@ Module SheetRowBuilder
                 ' further down. This call sits between row builds on the same f, and any state it
                 ' sets there applies only to the calls after it. Keep each row on the side of this
                 ' call where it is now.
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' This passes ConstantHashValue(16), the same expression as the slot index the
@@ -118,13 +118,13 @@ Module SheetRowBuilder
                 ' 3737, 3741, 3744, 3745, 3746 and 960 in cases 1 to 7.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3720), rbDZ, f, ConstantTable2.ConstantHashValue(85))
                 ' This runs after LayoutPanel and before the heading at ConstantHashValue(64).
-                ' Every variant makes this second anqi call at the same point.
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                ' Every variant makes this second MoveTo call at the same point.
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 ' The heading is written after LayoutPanel has already run, so LayoutPanel does
                 ' not get it from this routine.
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 ' The footers are built between this SavePage and the next one, under margins
-                ' equal to the pair passed to anqi above.
+                ' equal to the pair passed to MoveTo above.
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 ' Footers pass ConstantHashValue(219) where the titles pass
@@ -211,7 +211,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(2)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), Enums._RangeType), StringTable.GetString(1659502), StringTable.GetString(1659461), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1317))
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1682439), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(3708))
                 rbDZ(ConstantTable2.ConstantHashValue(6)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1681571), StringTable.GetString(1682439), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1461))
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -238,7 +238,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3730), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -312,7 +312,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1682439), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(3736))
                 ' Case 2 writes no row at ConstantHashValue(6). Cases 5, 6 and 7 also leave it
                 ' unwritten, while cases 0, 1, 3 and 4 fill it.
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -338,7 +338,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3737), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -411,7 +411,7 @@ Module SheetRowBuilder
                 ' ConstantHashValue(194). Cases 0 and 1 use ConstantHashValue(111) and
                 ' ConstantHashValue(187) here.
                 rbDZ(ConstantTable2.ConstantHashValue(6)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(104), Enums._RangeType), StringTable.GetString(1739021), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(3700))
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -437,7 +437,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3741), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -503,7 +503,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(2)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), Enums._RangeType), StringTable.GetString(1659502), StringTable.GetString(1659461), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1451))
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1487))
                 rbDZ(ConstantTable2.ConstantHashValue(6)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(104), Enums._RangeType), StringTable.GetString(1739021), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(3700))
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -527,7 +527,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3744), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -592,7 +592,7 @@ Module SheetRowBuilder
                 ' uses ConstantHashValue(3747).
                 rbDZ(ConstantTable2.ConstantHashValue(2)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), Enums._RangeType), StringTable.GetString(1659502), StringTable.GetString(1659461), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1239))
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1487))
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -618,7 +618,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3745), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -679,7 +679,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(135)) = f.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(1740763), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(868), ConstantTable2.ConstantHashValue(869), "", ConstantTable2.ConstantHashValue(420))
                 rbDZ(ConstantTable2.ConstantHashValue(2)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), Enums._RangeType), StringTable.GetString(1659502), StringTable.GetString(1659461), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(1239))
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1487))
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -703,7 +703,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(215)) = f.FormatPlain(StringTable.GetString(1682173))
                 rbDZ(ConstantTable2.ConstantHashValue(48)) = f.BuildSpacedButtonSimple(CType(ConstantTable2.ConstantHashValue(12), Enums._ButtonType), StringTable.GetString(1682155), "", ConstantTable2.ConstantHashValue(216), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(141))
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(3746), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
@@ -769,7 +769,7 @@ Module SheetRowBuilder
                 rbDZ(ConstantTable2.ConstantHashValue(2)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(19), Enums._RangeType), StringTable.GetString(1659502), StringTable.GetString(1659461), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(3747))
                 rbDZ(ConstantTable2.ConstantHashValue(8)) = f.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(111), Enums._RangeType), StringTable.GetString(1682482), StringTable.GetString(1738955), ConstantTable2.ConstantHashValue(187), ConstantTable2.ConstantHashValue(1487))
                 ' Case 7 writes no row at ConstantHashValue(6).
-                f.anqi(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
+                f.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 rbDZ(ConstantTable2.ConstantHashValue(28)) = f.FormatPlain(StringTable.GetString(1659447))
                 rbDZ(ConstantTable2.ConstantHashValue(3)) = f.BuildLabelTextBasic(StringTable.GetString(1659402), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 rbDZ(ConstantTable2.ConstantHashValue(30)) = f.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
@@ -798,7 +798,7 @@ Module SheetRowBuilder
                 ' Only this variant passes ConstantHashValue(960) to LayoutPanel. The other cases
                 ' use numbers from 3720 upward.
                 PanelLayoutHelper.LayoutPanel(ConstantTable2.ConstantHashValue(960), rbDZ, f, ConstantTable2.ConstantHashValue(85))
-                f.anqi(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
+                f.MoveTo(ConstantTable2.ConstantHashValue(218), ConstantTable2.ConstantHashValue(85))
                 rbDZ(ConstantTable2.ConstantHashValue(64)) = f.TextHeadingE()
                 f.SavePage()
                 f.SetMargins(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
