@@ -53,8 +53,8 @@ Module ControlFactory
                 ' before the typed button at slot 518.
                 caption = prefix & StringTable.GetString(1426030) & suffix
                 controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
                 controls(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1457394))
                 controls(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1457460))
@@ -243,8 +243,8 @@ Module ControlFactory
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
                 controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1516790))
                 ' This typed button is passed an empty caption, unlike the typed buttons at slots
                 ' 518 and 152, which get joined captions. Only Case 1 fills slot 18 and slot 295
@@ -410,8 +410,8 @@ Module ControlFactory
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
                 controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
                 controls(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1457394))
                 controls(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1457460))
@@ -556,8 +556,8 @@ Module ControlFactory
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
                 controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
                 controls(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1457394))
                 controls(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1457460))
@@ -702,8 +702,8 @@ Module ControlFactory
                 suffix = StringTable.GetString(1426046)
                 caption = prefix & StringTable.GetString(1426030) & suffix
                 controls(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                controls(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                controls(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1426016), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                controls(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1425991), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 controls(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1426093))
                 controls(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1457394))
                 controls(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1457460))

@@ -58,8 +58,8 @@ Module ControlLayoutBuilder2
                 ' it.
                 text = RA.ComposeText(text, "")
                 ReportForm(ConstantHashValue(1)) = RA.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(4754), text, ConstantHashValue(476))
-                ReportForm(ConstantHashValue(164)) = RA.ants(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                ReportForm(ConstantHashValue(166)) = RA.ants(StringTable.GetString(2799238), ConstantHashValue(155), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                ReportForm(ConstantHashValue(164)) = RA.BuildLabelPositioned(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                ReportForm(ConstantHashValue(166)) = RA.BuildLabelPositioned(StringTable.GetString(2799238), ConstantHashValue(155), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 ReportForm(ConstantHashValue(287)) = RA.FormatPlain(StringTable.GetString(2799325))
                 ' CType to an enum does not check that the value is a defined member, so a table
                 ' entry outside Enums._ButtonType reaches the builder unchanged. The same holds
@@ -317,11 +317,11 @@ Module ControlLayoutBuilder2
                 text = wx & StringTable.GetString(2801055) & blk & StringTable.GetString(2801055) & csg
                 text = RA.ComposeText(text, "")
                 ReportForm(ConstantHashValue(1)) = RA.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(4754), text, ConstantHashValue(476))
-                ReportForm(ConstantHashValue(164)) = RA.ants(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                ReportForm(ConstantHashValue(164)) = RA.BuildLabelPositioned(StringTable.GetString(2799277), ConstantHashValue(155), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
                 ' The second family takes StringTable entry 2898328 for this slot, where the first
                 ' family takes 2799238. The third family assigns neither
                 ' ReportForm(ConstantHashValue(164)) nor (166), so those slots stay Nothing there.
-                ReportForm(ConstantHashValue(166)) = RA.ants(StringTable.GetString(2898328), ConstantHashValue(155), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                ReportForm(ConstantHashValue(166)) = RA.BuildLabelPositioned(StringTable.GetString(2898328), ConstantHashValue(155), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 ReportForm(ConstantHashValue(287)) = RA.FormatPlain(StringTable.GetString(2799325))
                 Select Case index - ConstantHashValue(33)
                     Case 0

@@ -120,10 +120,10 @@ Module ControlLayoutBuilder3
                 ' single texts do in the other cases. Strings are immutable, so reloading the part
                 ' variables below does not change this entry.
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1084), panel.ComposeText(combined, ""), ConstantTable2.ConstantHashValue(137))
-                ' The two ants entries differ only in text and third argument. The same
-                ' alternation of third arguments appears in every case that uses ants.
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(126235), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(126210), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                ' The two BuildLabelPositioned entries differ only in text and third argument. The same
+                ' alternation of third arguments appears in every case that uses BuildLabelPositioned.
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(126235), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(126210), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(107)) = panel.FormatPlain(StringTable.GetString(124204))
                 items(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(124596), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1085), ConstantTable2.ConstantHashValue(1086), "", ConstantTable2.ConstantHashValue(728))
                 items(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.GetString(124658))
@@ -301,8 +301,8 @@ Module ControlLayoutBuilder3
                 ' In cases 3 to 9, FormatCellRange gets the same first, second and last values.
                 ' Only the third differs: one value in cases 3 to 5, another in cases 6 to 9.
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 items(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(117502), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(167), ConstantTable2.ConstantHashValue(1095), "", ConstantTable2.ConstantHashValue(306))
                 items(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.GetString(124658))
@@ -426,8 +426,8 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(1105), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(40)) = panel.FormatPlain(StringTable.GetString(117420))
                 ' Here the third argument is ConstantHashValue(2); every other
                 ' BuildTypedButtonHeight call in this routine passes ConstantHashValue(0) in this
@@ -533,15 +533,15 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                ' Read once so the four ants entries below share one value. Cases 5 to 9 read the
+                ' Read once so the four BuildLabelPositioned entries below share one value. Cases 5 to 9 read the
                 ' same table entry.
                 textColumn = ConstantTable2.ConstantHashValue(579)
-                ' Four ants entries here instead of two. Their third arguments alternate in the
+                ' Four BuildLabelPositioned entries here instead of two. Their third arguments alternate in the
                 ' same way as in the cases that have only two.
-                items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(821)) = panel.ants(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelPositioned(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelPositioned(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
                 ' noteText holds the ComposeText result for the typed button below, which is its only
                 ' use.
@@ -653,12 +653,12 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                ' Read once so the four ants entries share one value, as in case 5.
+                ' Read once so the four BuildLabelPositioned entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
-                items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(821)) = panel.ants(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelPositioned(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelPositioned(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(191)) = panel.FormatPlain(StringTable.GetString(151180))
                 noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
@@ -773,12 +773,12 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                ' Read once so the four ants entries share one value, as in case 5.
+                ' Read once so the four BuildLabelPositioned entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
-                items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(821)) = panel.ants(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelPositioned(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelPositioned(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
                 noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
@@ -887,12 +887,12 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                ' Read once so the four ants entries share one value.
+                ' Read once so the four BuildLabelPositioned entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)
-                items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(821)) = panel.ants(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelPositioned(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelPositioned(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(191)) = panel.FormatPlain(StringTable.GetString(151180))
                 noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))
@@ -1004,12 +1004,12 @@ Module ControlLayoutBuilder3
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
                 panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
-                ' Read once so the four ants entries share one value.
+                ' Read once so the four BuildLabelPositioned entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)
-                items(ConstantTable2.ConstantHashValue(204)) = panel.ants(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(821)) = panel.ants(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(204)) = panel.BuildLabelPositioned(StringTable.GetString(150808), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(821)) = panel.BuildLabelPositioned(StringTable.GetString(150916), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(151059), textColumn, ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(151224), textColumn, ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(678)) = panel.FormatPlain(StringTable.GetString(151180))
                 noteText = panel.ComposeText(StringTable.GetString(136183), "")
                 items(ConstantTable2.ConstantHashValue(4)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(156880), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(822), ConstantTable2.ConstantHashValue(823), noteText, ConstantTable2.ConstantHashValue(85))

@@ -589,8 +589,8 @@ StepA:
                         GoTo StepA
                     Case 188
                         ' labelWidth comes from step 178. Without it the width passed is 0.
-                        items(ConstantHashValue(164)) = panel.ants(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(166)) = panel.ants(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(164)) = panel.BuildLabelPositioned(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(166)) = panel.BuildLabelPositioned(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                         items(ConstantHashValue(279)) = panel.FormatPlain(GetString(1074936))
                         items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2716))
                         stateA = 9
@@ -735,8 +735,8 @@ StepB:
                         stateB = ShapeFrm2.ComputeSelectorCode(122)
                         GoTo StepB
                     Case -175
-                        items(ConstantHashValue(164)) = panel.ants(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                        items(ConstantHashValue(166)) = panel.ants(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(164)) = panel.BuildLabelPositioned(GetString(1074698), labelWidth, ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                        items(ConstantHashValue(166)) = panel.BuildLabelPositioned(GetString(1074781), labelWidth, ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                         items(ConstantHashValue(279)) = panel.FormatPlain(GetString(1074936))
                         items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2751))
                         stateB = -25
@@ -984,8 +984,8 @@ ResetB:
                 ' ComposeText turns it into the command of the first cell.
                 keyText = firstKey & GetString(1054856) & secondKey
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(1910), ConstantHashValue(2757), panel.ComposeText(keyText, ""), ConstantHashValue(137))
-                items(ConstantHashValue(164)) = panel.ants(GetString(1089887), ConstantHashValue(454), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(166)) = panel.ants(GetString(1089925), ConstantHashValue(454), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(164)) = panel.BuildLabelPositioned(GetString(1089887), ConstantHashValue(454), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(166)) = panel.BuildLabelPositioned(GetString(1089925), ConstantHashValue(454), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(23)) = panel.FormatPlain(GetString(1090105))
                 items(ConstantHashValue(21)) = panel.FormatPlain(GetString(1090139))
                 items(ConstantHashValue(272)) = panel.FormatPlain(GetString(1090290))

@@ -52,8 +52,8 @@ Friend Module FormLayoutModule
                 ' Every case makes the CHV(164) and CHV(166) calls with the same arguments. The
                 ' two calls differ only in their text and in the third argument, CHV(161) against
                 ' CHV(68).
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 ' Only offsets 0 and 9 assign through CHV(287).
                 items(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1086453))
                 items(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1089473))
@@ -253,8 +253,8 @@ Friend Module FormLayoutModule
                 ' Offsets 5 to 8 all use this pair of entries for the value cell.
                 joined = head & StringTable.GetString(1107365) & tail
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))
                 ' Unlike the list buttons of offsets 0 and 9, this button gets no joined text and
                 ' ends with CHV(306). Its fourth argument is CHV(3100) here, CHV(3106) for offset
@@ -377,8 +377,8 @@ Friend Module FormLayoutModule
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))
                 ' CHV(3106) is the only difference from offset 5's version of this button.
                 items(ConstantTable2.ConstantHashValue(18)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1110917), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3106), ConstantTable2.ConstantHashValue(3101), "", ConstantTable2.ConstantHashValue(306))
@@ -488,10 +488,10 @@ Friend Module FormLayoutModule
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 ' There is no CHV(295) heading or CHV(18) button in this panel. The item list goes
-                ' straight from the ants pair to CHV(296).
+                ' straight from the BuildLabelPositioned pair to CHV(296).
                 items(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1089473))
                 items(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1089479))
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), PASS_2025.Enums._RangeType), StringTable.GetString(1089497), StringTable.GetString(1087514), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
@@ -595,8 +595,8 @@ Friend Module FormLayoutModule
                 tail = StringTable.GetString(1110856)
                 joined = head & StringTable.GetString(1107365) & tail
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1089473))
                 items(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1089479))
                 items(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), PASS_2025.Enums._RangeType), StringTable.GetString(1089497), StringTable.GetString(1087514), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
@@ -700,8 +700,8 @@ Friend Module FormLayoutModule
                 tail = StringTable.GetString(1089218)
                 joined = head & StringTable.GetString(1107365) & tail
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(joined, ""), ConstantTable2.ConstantHashValue(116))
-                items(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                items(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1106714), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1113983), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1110942))
                 ' This is the only CHV(18) button whose fifth argument is CHV(1080). Offsets 5 and
                 ' 6 pass CHV(3101) there.

@@ -31,11 +31,11 @@ Module FormLayouts
                 ' FormatCellWithValue runs. ComposeText therefore sees the panel as SetPageVisibility
                 ' left it.
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                ' The two ants cells pass the same second, fourth and fifth entries. They differ
+                ' The two BuildLabelPositioned cells pass the same second, fourth and fifth entries. They differ
                 ' only in text key and in the third entry, 161 here and 68 on the next line. All
                 ' of offsets 0 to 6 build the pair identically.
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1169905))
                 cells(ConstantTable2.ConstantHashValue(18)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1206324), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3106), ConstantTable2.ConstantHashValue(3101), "", ConstantTable2.ConstantHashValue(306))
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1173400))
@@ -260,8 +260,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1156845)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1173400))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
                 cells(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1205299))
@@ -406,8 +406,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1156845)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(287)) = panel.FormatPlain(StringTable.GetString(1173400))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
                 cells(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1205299))
@@ -553,8 +553,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1169905))
                 ' On offset 3 the typed button at slot ConstantHashValue(18) passes 3111/3112 as
                 ' its fourth and fifth entries; offset 4 passes 3115/3116.
@@ -712,8 +712,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(295)) = panel.FormatPlain(StringTable.GetString(1169905))
                 cells(ConstantTable2.ConstantHashValue(18)) = panel.BuildTypedButtonHeight(CType(ConstantTable2.ConstantHashValue(1), PASS_2025.Enums._ButtonType), StringTable.GetString(1206324), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(3115), ConstantTable2.ConstantHashValue(3116), "", ConstantTable2.ConstantHashValue(306))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
@@ -843,8 +843,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
                 cells(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1205299))
                 cells(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), PASS_2025.Enums._RangeType), StringTable.GetString(1173962), StringTable.GetString(1205369), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
@@ -966,8 +966,8 @@ Module FormLayouts
                 part6 = StringTable.GetString(1224666)
                 caption = part5 & StringTable.GetString(1173270) & part6
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3078), panel.ComposeText(caption, ""), ConstantTable2.ConstantHashValue(116))
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                cells(ConstantTable2.ConstantHashValue(166)) = panel.ants(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1169732), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                cells(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(1169828), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(296)) = panel.FormatPlain(StringTable.GetString(1207256))
                 cells(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.GetString(1205299))
                 cells(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), PASS_2025.Enums._RangeType), StringTable.GetString(1173962), StringTable.GetString(1205369), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
@@ -1093,9 +1093,9 @@ Module FormLayouts
                 ' offsets 0 to 6 use FormatCellWithValue.
                 caption = panel.ComposeText(StringTable.GetString(1235356), "")
                 cells(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(3121), ConstantTable2.ConstantHashValue(3122), caption, ConstantTable2.ConstantHashValue(85))
-                ' Offset 9's ants cell uses entries 451 and 8. Offsets 0 to 6 use 165 with 161 or
-                ' 68. There is no second ants cell on this page.
-                cells(ConstantTable2.ConstantHashValue(164)) = panel.ants(StringTable.GetString(1235409), ConstantTable2.ConstantHashValue(451), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                ' Offset 9's BuildLabelPositioned cell uses entries 451 and 8. Offsets 0 to 6 use 165 with 161 or
+                ' 68. There is no second BuildLabelPositioned cell on this page.
+                cells(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(1235409), ConstantTable2.ConstantHashValue(451), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 cells(ConstantTable2.ConstantHashValue(728)) = panel.FormatPlain(StringTable.GetString(1235548))
                 cells(ConstantTable2.ConstantHashValue(729)) = panel.BuildLabelPlain(StringTable.GetString(1235586))
                 ' Indent and Unindent bracket just one cell here, the label at slot

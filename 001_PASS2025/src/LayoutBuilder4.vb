@@ -572,11 +572,11 @@ Friend Module LayoutBuilder4
                 ' section 1 differs from sections 2 and 4 to 7, which pass
                 ' ConstantHashValue(5115).
                 cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5104), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
-                ' The two ants entries at indices ConstantHashValue(28) and ConstantHashValue(472)
+                ' The two BuildLabelPositioned entries at indices ConstantHashValue(28) and ConstantHashValue(472)
                 ' appear only in sections 1, 2 and 6. In the other sections those indices are left
                 ' Nothing or filled differently.
-                cells(ConstantHashValue(28)) = panel.ants(StringTable.GetString(2921834), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                cells(ConstantHashValue(472)) = panel.ants(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(28)) = panel.BuildLabelPositioned(StringTable.GetString(2921834), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(472)) = panel.BuildLabelPositioned(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 ' Each code handled by section 1 gets its own button at index
                 ' ConstantHashValue(6). A code that matches none of the three arms leaves that
@@ -727,8 +727,8 @@ Friend Module LayoutBuilder4
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
                 cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
-                cells(ConstantHashValue(28)) = panel.ants(StringTable.GetString(2952385), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                cells(ConstantHashValue(472)) = panel.ants(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(28)) = panel.BuildLabelPositioned(StringTable.GetString(2952385), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(472)) = panel.BuildLabelPositioned(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(76)
@@ -893,7 +893,7 @@ Friend Module LayoutBuilder4
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
                 ' Section 3 uses FormatCellRange, with the extra ConstantHashValue(5126) argument,
-                ' in place of FormatCellWithValue. It builds no ants entries, so indices
+                ' in place of FormatCellWithValue. It builds no BuildLabelPositioned entries, so indices
                 ' ConstantHashValue(28) and ConstantHashValue(472) stay Nothing.
                 cells(ConstantHashValue(44)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(5115), ConstantHashValue(5126), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
@@ -1256,8 +1256,8 @@ Friend Module LayoutBuilder4
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
                 cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))
-                cells(ConstantHashValue(28)) = panel.ants(StringTable.GetString(2921834), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                cells(ConstantHashValue(472)) = panel.ants(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(28)) = panel.BuildLabelPositioned(StringTable.GetString(2921834), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                cells(ConstantHashValue(472)) = panel.BuildLabelPositioned(StringTable.GetString(2921830), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 cells(ConstantHashValue(190)) = panel.FormatPlain(StringTable.GetString(2921897))
                 Select Case layoutCode
                     Case ConstantHashValue(420)

@@ -47,12 +47,12 @@ Module LayoutBuilder7
                 ' Cases 1 to 4 put the heading in slot ConstantHashValue(1). Case 8 uses
                 ' FormatCellRange there, with an extra ConstantHashValue(2959) argument.
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
-                ' The two ants entries differ only in text key and third argument
+                ' The two BuildLabelPositioned entries differ only in text key and third argument
                 ' (ConstantHashValue(161) against ConstantHashValue(68)). Cases 3, 4 and 8 pass
                 ' ConstantHashValue(451) as the second argument, where cases 1 and 2 pass
                 ' ConstantHashValue(165).
-                items(ConstantHashValue(62)) = panel.ants(GetString(1116899), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(208)) = panel.ants(GetString(1116884), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(62)) = panel.BuildLabelPositioned(GetString(1116899), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(208)) = panel.BuildLabelPositioned(GetString(1116884), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(523)) = panel.FormatPlain(GetString(1085264))
                 items(ConstantHashValue(238)) = panel.FormatPlain(GetString(1085322))
                 ' This pair of range buttons opens every layout, case 0 included, but the second
@@ -199,8 +199,8 @@ Module LayoutBuilder7
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1141662), titlePart3 As String = GetString(1139762)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
-                items(ConstantHashValue(62)) = panel.ants(GetString(1116899), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(208)) = panel.ants(GetString(1116884), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(62)) = panel.BuildLabelPositioned(GetString(1116899), ConstantHashValue(165), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(208)) = panel.BuildLabelPositioned(GetString(1116884), ConstantHashValue(165), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(523)) = panel.FormatPlain(GetString(1085264))
                 items(ConstantHashValue(238)) = panel.FormatPlain(GetString(1085322))
                 items(ConstantHashValue(9)) = panel.BuildRangeButton(ConstantHashValue(3), GetString(1083422), GetString(1083401), ConstantHashValue(174), ConstantHashValue(175))
@@ -339,8 +339,8 @@ Module LayoutBuilder7
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
-                items(ConstantHashValue(62)) = panel.ants(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(208)) = panel.ants(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(62)) = panel.BuildLabelPositioned(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(208)) = panel.BuildLabelPositioned(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(10)) = panel.FormatPlain(GetString(1178357))
                 items(ConstantHashValue(113)) = panel.BuildTypedButtonSimple(ConstantHashValue(1), GetString(1178304), ConstantHashValue(0), ConstantHashValue(2933), ConstantHashValue(1876), GetString(1178416), ConstantHashValue(1290), ConstantHashValue(0), ConstantHashValue(0))
                 items(ConstantHashValue(25)) = panel.BuildTypedButtonSimple(ConstantHashValue(1), GetString(1178395), ConstantHashValue(0), ConstantHashValue(2934), ConstantHashValue(1868), "", ConstantHashValue(116), ConstantHashValue(0), ConstantHashValue(0))
@@ -551,8 +551,8 @@ Module LayoutBuilder7
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
-                items(ConstantHashValue(62)) = panel.ants(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(208)) = panel.ants(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(62)) = panel.BuildLabelPositioned(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(208)) = panel.BuildLabelPositioned(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(10)) = panel.FormatPlain(GetString(1178357))
                 ' Case 4 does not write slot ConstantHashValue(113) here as case 3 does, so that
                 ' slot reaches the caller as Nothing. Only the ConstantHashValue(25) typed button
@@ -739,8 +739,8 @@ Module LayoutBuilder7
                 ' Case 8 alone uses FormatCellRange. It adds ConstantHashValue(2959) between the
                 ' two arguments it shares with FormatCellWithValue.
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(1), ConstantHashValue(2915), ConstantHashValue(2959), title, ConstantHashValue(137))
-                items(ConstantHashValue(62)) = panel.ants(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
-                items(ConstantHashValue(208)) = panel.ants(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(62)) = panel.BuildLabelPositioned(GetString(1178180), ConstantHashValue(451), ConstantHashValue(161), ConstantHashValue(0), ConstantHashValue(1))
+                items(ConstantHashValue(208)) = panel.BuildLabelPositioned(GetString(1178267), ConstantHashValue(451), ConstantHashValue(68), ConstantHashValue(0), ConstantHashValue(1))
                 items(ConstantHashValue(111)) = panel.FormatPlain(GetString(1199104))
                 items(ConstantHashValue(118)) = panel.BuildTypedButtonHeight(ConstantHashValue(1), GetString(1199292), ConstantHashValue(1), ConstantHashValue(2960), ConstantHashValue(246), GetString(1199350), ConstantHashValue(245))
                 items(ConstantHashValue(108)) = panel.BuildFullButtonSize(ConstantHashValue(7), GetString(1199383), GetString(1199464), ConstantHashValue(338))

@@ -54,12 +54,12 @@ Module MenuBuilder2
                 ' The two entries between SavePage and RestorePage are built in the saved context.
                 ' A builder moved across either call runs under different state.
                 state.SavePage()
-                entries(ConstantTable2.ConstantHashValue(20)) = state.ants(StringTable.GetString(2637768), ConstantTable2.ConstantHashValue(2319), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
-                entries(ConstantTable2.ConstantHashValue(21)) = state.ants(StringTable.GetString(2636388), ConstantTable2.ConstantHashValue(2319), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                entries(ConstantTable2.ConstantHashValue(20)) = state.BuildLabelPositioned(StringTable.GetString(2637768), ConstantTable2.ConstantHashValue(2319), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
+                entries(ConstantTable2.ConstantHashValue(21)) = state.BuildLabelPositioned(StringTable.GetString(2636388), ConstantTable2.ConstantHashValue(2319), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 state.RestorePage()
                 ' This entry sits after the first RestorePage and before the second. Keep it
                 ' between them to preserve the state it is built under now.
-                entries(ConstantTable2.ConstantHashValue(48)) = state.ants(StringTable.GetString(2636472), ConstantTable2.ConstantHashValue(306), ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(316))
+                entries(ConstantTable2.ConstantHashValue(48)) = state.BuildLabelPositioned(StringTable.GetString(2636472), ConstantTable2.ConstantHashValue(306), ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(316))
                 imageKey = StringTable.GetString(2633908)
                 ' The button type comes from CType on a table integer. CType to an enum does not
                 ' check that the value is a defined member, so an unlisted value reaches

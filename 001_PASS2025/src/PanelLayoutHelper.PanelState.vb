@@ -1357,11 +1357,6 @@ Partial Module PanelLayoutHelper
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
-        Public Function ants(ByVal caption As String, Optional ByVal value1 As Integer = 0, Optional ByVal value2 As Integer = 0, Optional ByVal value3 As Integer = 0, Optional ByVal value4 As Integer = 0) As String
-            Return AddItem(KindLabel, 0, caption, "", New Integer() {value1, value2, value3, value4})
-        End Function
-
-        ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
         Public Function anup(ByVal value1 As Integer) As String
             Return AddItem(KindLabel, 0, "", "", New Integer() {value1})
         End Function
