@@ -145,9 +145,9 @@ Module ControlFactory
                 ' contents. It is built before that slot is filled two lines down.
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                ' In every case ansk is called between Indent and Unindent, and its result goes into the
+                ' In every case BuildLabelA is called between Indent and Unindent, and its result goes into the
                 ' slot the label above refers to.
-                controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                controls(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault receives the array as it stands at this point. The slots assigned
                 ' after this call, from ConstantHashValue(11) onward, are still Nothing when it
@@ -324,7 +324,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                controls(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault runs before the slots from ConstantHashValue(11) onward are
                 ' assigned, so they are Nothing when it runs.
@@ -481,7 +481,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                controls(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
@@ -628,7 +628,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                controls(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)
@@ -771,7 +771,7 @@ Module ControlFactory
                 controls(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1477123), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 controls(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                controls(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                controls(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault sees only the slots filled above this line.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), controls, panel)

@@ -197,14 +197,14 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' The index given to BuildLabelForIndex is the slot that ansk fills two steps
+                ' The index given to BuildLabelForIndex is the slot that BuildLabelA fills two steps
                 ' further on; both use ConstantHashValue(109) here. Every case keeps these two
                 ' equal, so they change together.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' ansk runs between Indent and Unindent, the same bracketing every case uses for this
+                ' BuildLabelA runs between Indent and Unindent, the same bracketing every case uses for this
                 ' slot.
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(109)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(109)) = panel.BuildLabelA()
                 panel.Unindent()
                 metrics.anll = ConstantTable2.ConstantHashValue(338)
                 ' LayoutWithStyle runs with only the entries written up to this point. The five
@@ -354,11 +354,11 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' As in case 2, BuildLabelForIndex and ansk refer to the same slot, here
+                ' As in case 2, BuildLabelForIndex and BuildLabelA refer to the same slot, here
                 ' ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -472,10 +472,10 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' The label index and the ansk slot below are the same, ConstantHashValue(16).
+                ' The label index and the BuildLabelA slot below are the same, ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -586,10 +586,10 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' Label index and ansk slot are both ConstantHashValue(16).
+                ' Label index and BuildLabelA slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -710,10 +710,10 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' Label index and ansk slot are both ConstantHashValue(16).
+                ' Label index and BuildLabelA slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -823,7 +823,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -946,7 +946,7 @@ Module ControlLayoutBuilder3
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()
@@ -1053,10 +1053,10 @@ Module ControlLayoutBuilder3
                 panel.MoveTo(ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(28)) = panel.FormatPlain(StringTable.GetString(100125))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(100405), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' Label index and ansk slot are both ConstantHashValue(16).
+                ' Label index and BuildLabelA slot are both ConstantHashValue(16).
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 items(ConstantTable2.ConstantHashValue(208)) = panel.BuildLabelA()
                 items(ConstantTable2.ConstantHashValue(209)) = panel.BuildLabelC()

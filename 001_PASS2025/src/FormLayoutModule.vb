@@ -133,13 +133,13 @@ Friend Module FormLayoutModule
                 panel.MoveTo(ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(206))
                 items(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1112222))
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                ' The label is made for key CHV(28) before slot CHV(28) is filled by ansk two
+                ' The label is made for key CHV(28) before slot CHV(28) is filled by BuildLabelA two
                 ' lines down. Every case keeps this order.
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
-                ' ansk is always bracketed by Indent before it and Unindent after it. Keep all three
+                ' BuildLabelA is always bracketed by Indent before it and Unindent after it. Keep all three
                 ' together and in this order when editing.
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' The array is passed as filled so far. None of the assignments after this call
                 ' have happened yet when LayoutDefault runs, so moving one of them above this line
@@ -296,7 +296,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' As in the other cases, everything assigned after this point is not yet in the
                 ' array when LayoutDefault runs.
@@ -416,7 +416,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -525,7 +525,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' The array passed here holds only what this case assigned above.
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
@@ -630,7 +630,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -756,7 +756,7 @@ Friend Module FormLayoutModule
                 items(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1112290), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 items(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                items(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                items(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), items, panel)
                 items(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()

@@ -132,7 +132,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' BuildLabelForIndex is given ConstantHashValue(28), and two lines down slot
-                ' ConstantHashValue(28) is filled from ansk. The two keys must stay equal, or the
+                ' ConstantHashValue(28) is filled from BuildLabelA. The two keys must stay equal, or the
                 ' label refers to a slot that holds a different cell or Nothing. Offset 9 uses
                 ' ConstantHashValue(16) in both places, which follows the same rule.
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
@@ -140,7 +140,7 @@ Module FormLayouts
                 ' every page. Keep a cell that must share the bracket inside it, and never keep
                 ' one call without the other.
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault receives cells after every assignment above it, and the
                 ' assignments below it run only after it returns. If LayoutDefault and a later
@@ -331,7 +331,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -473,7 +473,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -619,7 +619,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -768,7 +768,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -897,7 +897,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -1020,7 +1020,7 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(28))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(28)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(28)) = panel.BuildLabelA()
                 panel.Unindent()
                 PanelLayoutHelper.LayoutDefault(ConstantTable2.ConstantHashValue(1), cells, panel)
                 cells(ConstantTable2.ConstantHashValue(11)) = panel.BuildLabelA()
@@ -1146,11 +1146,11 @@ Module FormLayouts
                 cells(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.GetString(1173245))
                 cells(ConstantTable2.ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(1173200), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 ' The label refers to ConstantHashValue(16), and slot ConstantHashValue(16) is
-                ' filled from ansk two lines down. The keys match here as they do on offsets 0 to
+                ' filled from BuildLabelA two lines down. The keys match here as they do on offsets 0 to
                 ' 6 with 28.
                 cells(ConstantTable2.ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantTable2.ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantTable2.ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' Offset 9 passes ConstantHashValue(0) to LayoutDefault, where offsets 0 to 6 pass
                 ' ConstantHashValue(1).

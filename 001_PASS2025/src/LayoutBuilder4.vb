@@ -191,7 +191,7 @@ Friend Module LayoutBuilder4
                             Case -169
                                 cells(ConstantHashValue(16)) = panel.BuildLabelTextBasic(StringTable.GetString(3159917), ConstantHashValue(1), ConstantHashValue(305))
                                 ' BuildLabelForIndex is given ConstantHashValue(109), the same
-                                ' index that the stage with label -163 fills from panel.ansk. The
+                                ' index that the stage with label -163 fills from panel.BuildLabelA. The
                                 ' two indices must stay equal. Indent here and Unindent in that stage
                                 ' surround the pair, just as they do in the straight-line
                                 ' sections.
@@ -230,7 +230,7 @@ Friend Module LayoutBuilder4
                                 ' BuildLabelForIndex(ConstantHashValue(109)) in the stage with
                                 ' label -169. It is followed by Unindent, matching the Indent call in
                                 ' that stage.
-                                cells(ConstantHashValue(109)) = panel.ansk()
+                                cells(ConstantHashValue(109)) = panel.BuildLabelA()
                                 panel.Unindent()
                                 ' Width is read only by the LayoutWithStyle call in the stage with
                                 ' label -181. It takes effect only when this stage runs earlier in
@@ -367,15 +367,15 @@ Friend Module LayoutBuilder4
                                 cells(ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantHashValue(458), _RangeType), StringTable.GetString(2986843), StringTable.GetString(3152406), ConstantHashValue(330), ConstantHashValue(671))
                                 stage = -18
                             Case -165
-                                ' BuildLabelForIndex is given ConstantHashValue(28) here, and ansk
+                                ' BuildLabelForIndex is given ConstantHashValue(28) here, and BuildLabelA
                                 ' fills that same index two calls later. Indent and Unindent sit between
                                 ' and after them in the usual order.
                                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(28))
                                 panel.Indent()
-                                cells(ConstantHashValue(28)) = panel.ansk()
+                                cells(ConstantHashValue(28)) = panel.BuildLabelA()
                                 panel.Unindent()
                                 ' LayoutDefault sees cells as filled by the stages run so far,
-                                ' including the ansk entry just above.
+                                ' including the BuildLabelA entry just above.
                                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(1), cells, panel)
                                 ' The next value comes from ShapeFrm2.ComputeSelectorCode(125), so
                                 ' this link of the chain cannot be followed from this file.
@@ -635,15 +635,15 @@ Friend Module LayoutBuilder4
                         cells(ConstantHashValue(39)) = panel.FormatRaw(StringTable.GetString(2948064))
                         cells(ConstantHashValue(15)) = panel.BuildRangeButton(CType(ConstantHashValue(7), _RangeType), StringTable.GetString(2947682), StringTable.GetString(2947758), ConstantHashValue(5111), ConstantHashValue(343))
                 End Select
-                ' The MoveTo, label and ansk steps below repeat in every section. BuildLabelForIndex
-                ' is given the same index that ansk fills two calls later, with Indent between them
+                ' The MoveTo, label and BuildLabelA steps below repeat in every section. BuildLabelForIndex
+                ' is given the same index that BuildLabelA fills two calls later, with Indent between them
                 ' and Unindent after, and the two indices must stay equal.
                 panel.MoveTo(ConstantHashValue(338), ConstantHashValue(206))
                 cells(ConstantHashValue(523)) = panel.FormatPlain(StringTable.GetString(2946148))
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -826,7 +826,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -948,7 +948,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1071,7 +1071,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1201,7 +1201,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1330,7 +1330,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1476,7 +1476,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1556,10 +1556,10 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' LayoutDefault runs in the middle of the build. It sees the entries above,
-                ' including the ansk entry, but none of the labels, titles or buttons that follow.
+                ' including the BuildLabelA entry, but none of the labels, titles or buttons that follow.
                 PanelLayoutHelper.LayoutDefault(ConstantHashValue(0), cells, panel)
                 cells(ConstantHashValue(236)) = panel.BuildLabelA()
                 cells(ConstantHashValue(98)) = panel.BuildLabelC()
@@ -1664,7 +1664,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(3)) = panel.BuildLabelTextBasic(StringTable.GetString(2936585), ConstantHashValue(1), ConstantHashValue(207))
                 cells(ConstantHashValue(30)) = panel.BuildLabelForIndex(ConstantHashValue(16))
                 panel.Indent()
-                cells(ConstantHashValue(16)) = panel.ansk()
+                cells(ConstantHashValue(16)) = panel.BuildLabelA()
                 panel.Unindent()
                 ' As in section 8, LayoutDefault runs before the labels and titles, and sees only
                 ' the entries built up to this point.

@@ -92,10 +92,10 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(23)) = state.FormatPlain(StringTable.GetString(2582306))
                 entries(ConstantTable2.ConstantHashValue(107)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
-                ' In every layout, ansk is bracketed by Indent before and Unindent after. Move the three
+                ' In every layout, BuildLabelA is bracketed by Indent before and Unindent after. Move the three
                 ' calls together.
                 state.Indent()
-                entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
+                entries(ConstantTable2.ConstantHashValue(109)) = state.BuildLabelA()
                 state.Unindent()
                 ' Only Width, RightMargin and RowHeight are assigned before layout goes to
                 ' LayoutWithStyle. Any further field must be set above the call.
@@ -219,7 +219,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(114)) = state.BuildLabelTextBasic(StringTable.GetString(2703349), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(305))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
                 state.Indent()
-                entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
+                entries(ConstantTable2.ConstantHashValue(109)) = state.BuildLabelA()
                 state.Unindent()
                 ' This is the same label and heading group as Case 5. Case 4 builds it without the
                 ' LayoutWithStyle call that precedes it in Case 5.
@@ -529,8 +529,8 @@ Module MenuBuilder2
                             stepCode = -23
                         Case -153
                             state.Indent()
-                            ' This is the same Indent, ansk, Unindent bracket as the other layouts.
-                            entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
+                            ' This is the same Indent, BuildLabelA, Unindent bracket as the other layouts.
+                            entries(ConstantTable2.ConstantHashValue(16)) = state.BuildLabelA()
                             state.Unindent()
                             entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
                             entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
@@ -639,7 +639,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.anph + ConstantTable2.ConstantHashValue(65))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 state.Indent()
-                entries(ConstantTable2.ConstantHashValue(16)) = state.ansk()
+                entries(ConstantTable2.ConstantHashValue(16)) = state.BuildLabelA()
                 state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(208)) = state.BuildLabelA()
                 entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
@@ -936,7 +936,7 @@ Module MenuBuilder2
                 Case 187
                     entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(109))
                     state.Indent()
-                    entries(ConstantTable2.ConstantHashValue(109)) = state.ansk()
+                    entries(ConstantTable2.ConstantHashValue(109)) = state.BuildLabelA()
                     state.Unindent()
                     entries(ConstantTable2.ConstantHashValue(15)) = state.BuildLabelA()
                     entries(ConstantTable2.ConstantHashValue(98)) = state.BuildLabelC()
