@@ -120,10 +120,10 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(7)) = RA.BuildRangeButton(CType(ConstantHashValue(252), Enums._RangeType), StringTable.GetString(2864785), StringTable.GetString(2857072), ConstantHashValue(1746), ConstantHashValue(1520))
                 ReportForm(ConstantHashValue(15)) = RA.BuildRangeButton(CType(ConstantHashValue(252), Enums._RangeType), StringTable.GetString(2879841), StringTable.GetString(2879957), ConstantHashValue(1746), ConstantHashValue(3259))
                 ReportForm(ConstantHashValue(11)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2879948), StringTable.GetString(2870341), ConstantHashValue(1743), ConstantHashValue(4290))
-                ' In the first family anup receives ConstantHashValue(15). The second family
+                ' In the first family BuildLabelForIndex receives ConstantHashValue(15). The second family
                 ' passes ConstantHashValue(4) in variants 0 and 1 and ConstantHashValue(15) in
                 ' variant 2, and the third family always passes ConstantHashValue(4).
-                ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(15))
+                ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(15))
                 ReportForm(ConstantHashValue(165)) = RA.BuildLabelSizedBasic(StringTable.GetString(2870457))
                 ReportForm(ConstantHashValue(1515)) = RA.BuildLabelSizedBasic(StringTable.GetString(2870625))
                 ReportForm(ConstantHashValue(2708)) = RA.BuildLabelSizedBasic(StringTable.GetString(2870811))
@@ -381,7 +381,7 @@ Module ControlLayoutBuilder2
                         ReportForm(ConstantHashValue(1515)) = RA.FormatRaw(StringTable.GetString(2928111))
                         ReportForm(ConstantHashValue(1518)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2928145), StringTable.GetString(2916902), ConstantHashValue(1743), ConstantHashValue(1518))
                         ReportForm(ConstantHashValue(7)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2916887), StringTable.GetString(2870341), ConstantHashValue(1743), ConstantHashValue(139))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(4))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(4))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelPlain(StringTable.GetString(2917162))
                     Case 1
                         ' Variants 1 and 2 fill ReportForm(ConstantHashValue(1518)) through
@@ -389,13 +389,13 @@ Module ControlLayoutBuilder2
                         ReportForm(ConstantHashValue(1518)) = RA.FormatWithCount(StringTable.GetString(2917210), ConstantHashValue(1562))
                         ReportForm(ConstantHashValue(3259)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2917301), StringTable.GetString(2825613), ConstantHashValue(1746), ConstantHashValue(3257))
                         ReportForm(ConstantHashValue(12)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2917252), StringTable.GetString(2788408), ConstantHashValue(1747), ConstantHashValue(3282))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(4))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(4))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelPlain(StringTable.GetString(2923806))
                     Case 2
                         ReportForm(ConstantHashValue(1518)) = RA.FormatWithCount(StringTable.GetString(2923849), ConstantHashValue(1562))
                         ReportForm(ConstantHashValue(3259)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2923845), StringTable.GetString(2825613), ConstantHashValue(1746), ConstantHashValue(155))
                         ReportForm(ConstantHashValue(12)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2923905), StringTable.GetString(2788408), ConstantHashValue(1747), ConstantHashValue(3442))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(15))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(15))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelSizedBasic(StringTable.GetString(2923996))
                         ReportForm(ConstantHashValue(3183)) = RA.BuildLabelPlain(StringTable.GetString(2941543))
                 End Select
@@ -566,7 +566,7 @@ Module ControlLayoutBuilder2
             ' index - ConstantHashValue(95). The differences are: no
             ' ReportForm(ConstantHashValue(164)) or (166); SetPageVisibility where the second
             ' family calls anqf; different range-button strings and arguments per variant;
-            ' ConstantHashValue(4) to anup in every variant; and different LayoutColumns
+            ' ConstantHashValue(4) to BuildLabelForIndex in every variant; and different LayoutColumns
             ' arguments. This block has no Return. It reaches End Select and End Sub, which ends
             ' the sub the same way.
             Case 9, 10, 11
@@ -644,19 +644,19 @@ Module ControlLayoutBuilder2
                         ReportForm(ConstantHashValue(1515)) = RA.FormatWithCount(StringTable.GetString(2928111), ConstantHashValue(1562))
                         ReportForm(ConstantHashValue(1518)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2977657), StringTable.GetString(2977628), ConstantHashValue(1743), ConstantHashValue(2671))
                         ReportForm(ConstantHashValue(7)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2977617), StringTable.GetString(2864609), ConstantHashValue(1743), ConstantHashValue(3267))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(4))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(4))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelPlain(StringTable.GetString(2917162))
                     Case 1
                         ReportForm(ConstantHashValue(1518)) = RA.FormatWithCount(StringTable.GetString(2917210), ConstantHashValue(1562))
                         ReportForm(ConstantHashValue(3259)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2977667), StringTable.GetString(2977747), ConstantHashValue(1746), ConstantHashValue(4055))
                         ReportForm(ConstantHashValue(12)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2977732), StringTable.GetString(2879957), ConstantHashValue(1747), ConstantHashValue(3270))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(4))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(4))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelPlain(StringTable.GetString(2923806))
                     Case 2
                         ReportForm(ConstantHashValue(1518)) = RA.FormatWithCount(StringTable.GetString(2923849), ConstantHashValue(1562))
                         ReportForm(ConstantHashValue(3259)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2975926), StringTable.GetString(2976074), ConstantHashValue(1746), ConstantHashValue(3445))
                         ReportForm(ConstantHashValue(12)) = RA.BuildRangeButton(CType(ConstantHashValue(203), Enums._RangeType), StringTable.GetString(2976226), StringTable.GetString(2976193), ConstantHashValue(1747), ConstantHashValue(3431))
-                        ReportForm(ConstantHashValue(147)) = RA.anup(ConstantHashValue(4))
+                        ReportForm(ConstantHashValue(147)) = RA.BuildLabelForIndex(ConstantHashValue(4))
                         ReportForm(ConstantHashValue(2708)) = RA.BuildLabelSizedBasic(StringTable.GetString(2923996))
                         ReportForm(ConstantHashValue(3183)) = RA.BuildLabelPlain(StringTable.GetString(2941543))
                 End Select

@@ -497,8 +497,8 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(25)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2748257), StringTable.GetString(2748233), ConstantTable2.ConstantHashValue(2003), ConstantTable2.ConstantHashValue(2899))
                             entries(ConstantTable2.ConstantHashValue(273)) = state.FormatPlain(StringTable.GetString(2576234))
                             entries(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(102), _RangeType), StringTable.GetString(2634168), StringTable.GetString(2748343), ConstantTable2.ConstantHashValue(1985), ConstantTable2.ConstantHashValue(4753))
-                            ' The anup result is stored as an entry like the builder results.
-                            entries(ConstantTable2.ConstantHashValue(147)) = state.anup(ConstantTable2.ConstantHashValue(65))
+                            ' The BuildLabelForIndex result is stored as an entry like the builder results.
+                            entries(ConstantTable2.ConstantHashValue(147)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(65))
                             entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2748297), state.anph + ConstantTable2.ConstantHashValue(107))
                             stepCode = -31
                         Case -155
@@ -596,7 +596,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(25)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2748257), StringTable.GetString(2748233), ConstantTable2.ConstantHashValue(2003), ConstantTable2.ConstantHashValue(2899))
                 entries(ConstantTable2.ConstantHashValue(273)) = state.FormatPlain(StringTable.GetString(2576234))
                 entries(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(102), _RangeType), StringTable.GetString(2634168), StringTable.GetString(2748343), ConstantTable2.ConstantHashValue(1985), ConstantTable2.ConstantHashValue(4753))
-                entries(ConstantTable2.ConstantHashValue(147)) = state.anup(ConstantTable2.ConstantHashValue(65))
+                entries(ConstantTable2.ConstantHashValue(147)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(65))
                 entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2755565), state.anph + ConstantTable2.ConstantHashValue(107))
                 ' The second SetPageVisibility in this case. Entries after it are built under the
                 ' new setting.

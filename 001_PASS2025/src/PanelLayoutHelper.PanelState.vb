@@ -1351,11 +1351,6 @@ Partial Module PanelLayoutHelper
             NewPageCore(pageWidth, pageHeight, pageId, visible)
         End Sub
 
-        ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
-        Public Function anup(ByVal value1 As Integer) As String
-            Return AddItem(KindLabel, 0, "", "", New Integer() {value1})
-        End Function
-
     End Structure
 
 End Module
