@@ -391,7 +391,7 @@ Partial Module ButtonSetLoader
 
 	''' <summary>
 	''' This follows the tertiary layout but with fewer date slots. Its vertical origin comes from
-	''' OBJsys.anph rather than a fixed constant.
+	''' OBJsys.CurrentHeight rather than a fixed constant.
 	''' </summary>
 	Private Sub BuildSummaryControls(formSeq As Integer, ByVal myColumn() As Integer, ByVal FormNames() As String, Column10 As Integer, Column14 As Integer, col15 As Integer, GvsColumn As Integer, Column6 As Integer, Column14_DATES As Integer, col15_DATES As Integer, ByRef gvar() As String, ByRef OBJsys As PanelLayoutHelper.PanelState)
 
@@ -414,8 +414,8 @@ Partial Module ButtonSetLoader
 		Dim col4 As Integer = ConstantTable2.ConstantHashValue(137)
 		Dim col5 As Integer = ConstantTable2.ConstantHashValue(137)
 		Dim col6 As Integer = ConstantTable2.ConstantHashValue(206)
-		' Every row below is derived from col7, so the whole block moves with anph.
-		Dim col7 As Integer = OBJsys.anph
+		' Every row below is derived from col7, so the whole block moves with CurrentHeight.
+		Dim col7 As Integer = OBJsys.CurrentHeight
 
 		Dim Hrow As Integer = col7
 		Dim col9 As Integer = Hrow + forms_new - ConstantTable2.ConstantHashValue(7)

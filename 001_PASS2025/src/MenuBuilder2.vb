@@ -368,9 +368,9 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(304)) = state.FormatPlain(StringTable.GetString(2582306))
                             entries(ConstantTable2.ConstantHashValue(3)) = state.BuildLabelTextBasic(StringTable.GetString(2582287), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
                             entries(ConstantTable2.ConstantHashValue(52)) = state.BuildLabelTextBasic(StringTable.GetString(2730937), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(207))
-                            ' The offset is read from state.anph at the moment of the call. It
+                            ' The offset is read from state.CurrentHeight at the moment of the call. It
                             ' depends on every state call made by steps that ran before this one.
-                            entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.anph + ConstantTable2.ConstantHashValue(65))
+                            entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.CurrentHeight + ConstantTable2.ConstantHashValue(65))
                             ' BuildLabelForIndex takes a table index. Case 1 passes the same
                             ' value, while Case 4, Case 5 and the block section pass a different
                             ' one.
@@ -397,13 +397,13 @@ Module MenuBuilder2
                             state.RestoreBackup(ConstantTable2.ConstantHashValue(1) <> 0)
                             entries(ConstantTable2.ConstantHashValue(664)) = state.FormatRaw(StringTable.GetString(2729257))
                             entries(ConstantTable2.ConstantHashValue(519)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(213), _ButtonType), StringTable.GetString(2728731), StringTable.GetString(2728727), ConstantTable2.ConstantHashValue(218))
-                            ' Two values come from state at call time: anph plus
+                            ' Two values come from state at call time: CurrentHeight plus
                             ' ConstantHashValue(4), and anpm minus the same table value.
-                            entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3963), "", ConstantTable2.ConstantHashValue(0), state.anph + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
+                            entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3963), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
                             state.Indent()
                             ' This builder follows Indent, so it runs under the state that Indent
                             ' leaves, unlike the range text before it.
-                            entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2729103), StringTable.GetString(2735120), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(880), "", ConstantTable2.ConstantHashValue(0), state.anph + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
+                            entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2729103), StringTable.GetString(2735120), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(880), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
                             stepCode = -36
                         Case -163
                             entries(ConstantTable2.ConstantHashValue(529)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2735115), StringTable.GetString(2735240), ConstantTable2.ConstantHashValue(137))
@@ -425,9 +425,9 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                             entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                             state.Indent()
-                            ' The height is anph + anpm - ConstantHashValue(12), read at call
+                            ' The height is CurrentHeight + anpm - ConstantHashValue(12), read at call
                             ' time. It moves with any earlier state change to either member.
-                            entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
+                            entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.anpm - ConstantTable2.ConstantHashValue(12))
                             state.Unindent()
                             stepCode = -41
                         Case -161
@@ -499,7 +499,7 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(102), _RangeType), StringTable.GetString(2634168), StringTable.GetString(2748343), ConstantTable2.ConstantHashValue(1985), ConstantTable2.ConstantHashValue(4753))
                             ' The BuildLabelForIndex result is stored as an entry like the builder results.
                             entries(ConstantTable2.ConstantHashValue(147)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(65))
-                            entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2748297), state.anph + ConstantTable2.ConstantHashValue(107))
+                            entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2748297), state.CurrentHeight + ConstantTable2.ConstantHashValue(107))
                             stepCode = -31
                         Case -155
                             state.RestorePage()
@@ -597,7 +597,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(273)) = state.FormatPlain(StringTable.GetString(2576234))
                 entries(ConstantTable2.ConstantHashValue(8)) = state.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(102), _RangeType), StringTable.GetString(2634168), StringTable.GetString(2748343), ConstantTable2.ConstantHashValue(1985), ConstantTable2.ConstantHashValue(4753))
                 entries(ConstantTable2.ConstantHashValue(147)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(65))
-                entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2755565), state.anph + ConstantTable2.ConstantHashValue(107))
+                entries(ConstantTable2.ConstantHashValue(454)) = state.BuildLabelWithHeight(StringTable.GetString(2755565), state.CurrentHeight + ConstantTable2.ConstantHashValue(107))
                 ' The second SetPageVisibility in this case. Entries after it are built under the
                 ' new setting.
                 state.SetPageVisibility(ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(1) <> 0)
@@ -636,7 +636,7 @@ Module MenuBuilder2
                 ' The second argument here is ConstantHashValue(1), where the matching call in
                 ' step -166 passes ConstantHashValue(0).
                 entries(ConstantTable2.ConstantHashValue(52)) = state.BuildLabelTextBasic(StringTable.GetString(2730937), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207))
-                entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.anph + ConstantTable2.ConstantHashValue(65))
+                entries(ConstantTable2.ConstantHashValue(806)) = state.BuildLabelTextOffset(StringTable.GetString(2730894), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(207), state.CurrentHeight + ConstantTable2.ConstantHashValue(65))
                 entries(ConstantTable2.ConstantHashValue(30)) = state.BuildLabelForIndex(ConstantTable2.ConstantHashValue(16))
                 state.Indent()
                 entries(ConstantTable2.ConstantHashValue(16)) = state.BuildLabelA()
@@ -678,7 +678,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                 entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                 state.Indent()
-                entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.anph + state.anpm - ConstantTable2.ConstantHashValue(12))
+                entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.anpm - ConstantTable2.ConstantHashValue(12))
                 state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(86)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772532), StringTable.GetString(2724600))
                 entries(ConstantTable2.ConstantHashValue(87)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772803), StringTable.GetString(2747867))

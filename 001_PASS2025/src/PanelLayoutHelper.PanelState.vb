@@ -1332,13 +1332,6 @@ Partial Module PanelLayoutHelper
             End Set
         End Property
 
-        ''' <summary>The height of one row.</summary>
-        Public ReadOnly Property anph() As Integer
-            Get
-                Return RowHeight
-            End Get
-        End Property
-
         ''' <summary>The gap added below each row.</summary>
         Public ReadOnly Property anpm() As Integer
             Get
