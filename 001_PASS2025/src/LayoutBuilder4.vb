@@ -752,10 +752,10 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(458), _RangeType), StringTable.GetString(2953053), StringTable.GetString(2948888), ConstantHashValue(274), ConstantHashValue(1659))
                 cells(ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantHashValue(107), _RangeType), StringTable.GetString(2953164), StringTable.GetString(2953644), ConstantHashValue(4216), ConstantHashValue(1640))
                 ' The last two arguments come from the panel itself, moved by the same
-                ' ConstantHashValue(4) in opposite directions. With CurrentHeight at 10, anpm at 90 and an
+                ' ConstantHashValue(4) in opposite directions. With CurrentHeight at 10, RowSpacing at 90 and an
                 ' offset of 4, the call would receive 14 and 86. Section 6 builds index
                 ' ConstantHashValue(18) with an identical call.
-                cells(ConstantHashValue(18)) = panel.BuildRangeButtonText(CType(ConstantHashValue(644), _RangeType), StringTable.GetString(2953601), StringTable.GetString(2953859), ConstantHashValue(5117), ConstantHashValue(1655), "", ConstantHashValue(0), panel.CurrentHeight + ConstantHashValue(4), panel.anpm - ConstantHashValue(4))
+                cells(ConstantHashValue(18)) = panel.BuildRangeButtonText(CType(ConstantHashValue(644), _RangeType), StringTable.GetString(2953601), StringTable.GetString(2953859), ConstantHashValue(5117), ConstantHashValue(1655), "", ConstantHashValue(0), panel.CurrentHeight + ConstantHashValue(4), panel.RowSpacing - ConstantHashValue(4))
                 cells(ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantHashValue(9), _RangeType), StringTable.GetString(2977079), StringTable.GetString(2948871), ConstantHashValue(5107), ConstantHashValue(1642))
                 cells(ConstantHashValue(66)) = panel.BuildRangeButton(CType(ConstantHashValue(121), _RangeType), StringTable.GetString(2977191), StringTable.GetString(2974577), ConstantHashValue(4236), ConstantHashValue(5118))
                 cells(ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(2947430))
@@ -1280,7 +1280,7 @@ Friend Module LayoutBuilder4
                 cells(ConstantHashValue(35)) = panel.FormatPlain(StringTable.GetString(2952902))
                 cells(ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantHashValue(458), _RangeType), StringTable.GetString(2953053), StringTable.GetString(2948888), ConstantHashValue(274), ConstantHashValue(1659))
                 cells(ConstantHashValue(4)) = panel.BuildRangeButton(CType(ConstantHashValue(107), _RangeType), StringTable.GetString(2953164), StringTable.GetString(2953644), ConstantHashValue(4216), ConstantHashValue(1640))
-                cells(ConstantHashValue(18)) = panel.BuildRangeButtonText(CType(ConstantHashValue(644), _RangeType), StringTable.GetString(2953601), StringTable.GetString(2953859), ConstantHashValue(5117), ConstantHashValue(1655), "", ConstantHashValue(0), panel.CurrentHeight + ConstantHashValue(4), panel.anpm - ConstantHashValue(4))
+                cells(ConstantHashValue(18)) = panel.BuildRangeButtonText(CType(ConstantHashValue(644), _RangeType), StringTable.GetString(2953601), StringTable.GetString(2953859), ConstantHashValue(5117), ConstantHashValue(1655), "", ConstantHashValue(0), panel.CurrentHeight + ConstantHashValue(4), panel.RowSpacing - ConstantHashValue(4))
                 cells(ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantHashValue(9), _RangeType), StringTable.GetString(2977079), StringTable.GetString(2948871), ConstantHashValue(5107), ConstantHashValue(1642))
                 cells(ConstantHashValue(66)) = panel.BuildRangeButton(CType(ConstantHashValue(121), _RangeType), StringTable.GetString(2977191), StringTable.GetString(2974577), ConstantHashValue(4236), ConstantHashValue(5118))
                 cells(ConstantHashValue(36)) = panel.FormatPlain(StringTable.GetString(2947430))

@@ -398,12 +398,12 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(664)) = state.FormatRaw(StringTable.GetString(2729257))
                             entries(ConstantTable2.ConstantHashValue(519)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(213), _ButtonType), StringTable.GetString(2728731), StringTable.GetString(2728727), ConstantTable2.ConstantHashValue(218))
                             ' Two values come from state at call time: CurrentHeight plus
-                            ' ConstantHashValue(4), and anpm minus the same table value.
-                            entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3963), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
+                            ' ConstantHashValue(4), and RowSpacing minus the same table value.
+                            entries(ConstantTable2.ConstantHashValue(71)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(83), _RangeType), StringTable.GetString(2728806), StringTable.GetString(2728880), ConstantTable2.ConstantHashValue(1993), ConstantTable2.ConstantHashValue(3963), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.RowSpacing - ConstantTable2.ConstantHashValue(4))
                             state.Indent()
                             ' This builder follows Indent, so it runs under the state that Indent
                             ' leaves, unlike the range text before it.
-                            entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2729103), StringTable.GetString(2735120), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(880), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.anpm - ConstantTable2.ConstantHashValue(4))
+                            entries(ConstantTable2.ConstantHashValue(72)) = state.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(92), _RangeType), StringTable.GetString(2729103), StringTable.GetString(2735120), ConstantTable2.ConstantHashValue(1994), ConstantTable2.ConstantHashValue(880), "", ConstantTable2.ConstantHashValue(0), state.CurrentHeight + ConstantTable2.ConstantHashValue(4), state.RowSpacing - ConstantTable2.ConstantHashValue(4))
                             stepCode = -36
                         Case -163
                             entries(ConstantTable2.ConstantHashValue(529)) = state.BuildFullButtonSize(CType(ConstantTable2.ConstantHashValue(7), _ButtonType), StringTable.GetString(2735115), StringTable.GetString(2735240), ConstantTable2.ConstantHashValue(137))
@@ -425,9 +425,9 @@ Module MenuBuilder2
                             entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                             entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                             state.Indent()
-                            ' The height is CurrentHeight + anpm - ConstantHashValue(12), read at call
+                            ' The height is CurrentHeight + RowSpacing - ConstantHashValue(12), read at call
                             ' time. It moves with any earlier state change to either member.
-                            entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.anpm - ConstantTable2.ConstantHashValue(12))
+                            entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.RowSpacing - ConstantTable2.ConstantHashValue(12))
                             state.Unindent()
                             stepCode = -41
                         Case -161
@@ -678,7 +678,7 @@ Module MenuBuilder2
                 entries(ConstantTable2.ConstantHashValue(278)) = state.FormatPlain(StringTable.GetString(2735516))
                 entries(ConstantTable2.ConstantHashValue(67)) = state.BuildLabelPlain(StringTable.GetString(2735594))
                 state.Indent()
-                entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.anpm - ConstantTable2.ConstantHashValue(12))
+                entries(ConstantTable2.ConstantHashValue(458)) = state.BuildLabelWithHeight(StringTable.GetString(2735563), state.CurrentHeight + state.RowSpacing - ConstantTable2.ConstantHashValue(12))
                 state.Unindent()
                 entries(ConstantTable2.ConstantHashValue(86)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772532), StringTable.GetString(2724600))
                 entries(ConstantTable2.ConstantHashValue(87)) = state.BuildFullButtonBasic(CType(ConstantTable2.ConstantHashValue(1), _ButtonType), StringTable.GetString(2772803), StringTable.GetString(2747867))
