@@ -129,7 +129,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(2708)) = RA.BuildLabelSizedBasic(StringTable.GetString(2870811))
                 ReportForm(ConstantHashValue(3183)) = RA.BuildLabelSizedBasic(StringTable.GetString(2871014))
                 ReportForm(ConstantHashValue(3258)) = RA.BuildLabelPlain(StringTable.GetString(2839382))
-                ' The second family makes anqf with an extra ConstantHashValue(0) argument at this
+                ' The second family makes BeginPage with an extra ConstantHashValue(0) argument at this
                 ' point. The first and third families use SetPageVisibility with the same other
                 ' values.
                 RA.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(1) <> 0)
@@ -403,10 +403,10 @@ Module ControlLayoutBuilder2
                 ' In the second and third families this slot ends with ConstantHashValue(1548);
                 ' the first family passes ConstantHashValue(4290).
                 ReportForm(ConstantHashValue(11)) = RA.BuildRangeButton(CType(ConstantHashValue(92), Enums._RangeType), StringTable.GetString(2879948), StringTable.GetString(2870341), ConstantHashValue(1743), ConstantHashValue(1548))
-                ' Only the second family calls anqf here. Its first two arguments and flag match
+                ' Only the second family calls BeginPage here. Its first two arguments and flag match
                 ' the SetPageVisibility call in the other families, and the extra
                 ' ConstantHashValue(0) sits before the flag.
-                RA.anqf(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(0), ConstantHashValue(1) <> 0)
+                RA.BeginPage(ConstantHashValue(507), ConstantHashValue(339), ConstantHashValue(0), ConstantHashValue(1) <> 0)
                 ReportForm(ConstantHashValue(528)) = RA.FormatPlain(StringTable.GetString(2800248))
                 text = RA.ComposeText(StringTable.GetString(2839457), "")
                 ReportForm(ConstantHashValue(654)) = RA.BuildFullButtonBasic(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2862170), StringTable.GetString(2862301) & text)
@@ -565,7 +565,7 @@ Module ControlLayoutBuilder2
             ' Offsets 9, 10 and 11 follow the second family's sequence but select the variant with
             ' index - ConstantHashValue(95). The differences are: no
             ' ReportForm(ConstantHashValue(164)) or (166); SetPageVisibility where the second
-            ' family calls anqf; different range-button strings and arguments per variant;
+            ' family calls BeginPage; different range-button strings and arguments per variant;
             ' ConstantHashValue(4) to BuildLabelForIndex in every variant; and different LayoutColumns
             ' arguments. This block has no Return. It reaches End Select and End Sub, which ends
             ' the sub the same way.

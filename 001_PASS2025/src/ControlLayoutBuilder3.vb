@@ -72,16 +72,16 @@ Module ControlLayoutBuilder3
                 ButtonSetLoader.LoadButtons(ConstantTable2.ConstantHashValue(26), items, panel)
                 ButtonSetLoader.FillButtonSet(ConstantTable2.ConstantHashValue(64), items, panel)
 
-            ' Case 1 repeats case 0 with four differences. It calls anqf instead of
+            ' Case 1 repeats case 0 with four differences. It calls BeginPage instead of
             ' SetPageVisibility, passes another value to FillToolbarLayout and FillButtonSet,
             ' another value to FillSectionEntries and LoadButtons, and another second argument to FillErrorMessages.
             Case 1
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                ' The second argument is the same table value in every anqf call in this routine.
+                ' The second argument is the same table value in every BeginPage call in this routine.
                 ' Only the first and third vary from screen to screen.
-                panel.anqf(ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1064), panel.ComposeText(StringTable.GetString(110326), ""), ConstantTable2.ConstantHashValue(116))
                 ButtonSetLoader.FillSummaryFields(ConstantTable2.ConstantHashValue(1), items, panel)
                 ButtonSetLoader.FillButtonLabels(ConstantTable2.ConstantHashValue(15), items, panel)
@@ -295,9 +295,9 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                ' The first and third anqf arguments vary from case to case; the second is always
+                ' The first and third BeginPage arguments vary from case to case; the second is always
                 ' the same value.
-                panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 ' In cases 3 to 9, FormatCellRange gets the same first, second and last values.
                 ' Only the third differs: one value in cases 3 to 5, another in cases 6 to 9.
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
@@ -424,7 +424,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(1105), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(1105), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 items(ConstantTable2.ConstantHashValue(164)) = panel.BuildLabelPositioned(StringTable.GetString(117188), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(161), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
                 items(ConstantTable2.ConstantHashValue(166)) = panel.BuildLabelPositioned(StringTable.GetString(117319), ConstantTable2.ConstantHashValue(165), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1))
@@ -531,7 +531,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(1094), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four BuildLabelPositioned entries below share one value. Cases 5 to 9 read the
                 ' same table entry.
@@ -651,7 +651,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four BuildLabelPositioned entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
@@ -771,7 +771,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four BuildLabelPositioned entries share one value, as in case 5.
                 textColumn = ConstantTable2.ConstantHashValue(579)
@@ -885,7 +885,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(353)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(364), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four BuildLabelPositioned entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)
@@ -1002,7 +1002,7 @@ Module ControlLayoutBuilder3
                 screenTitle = StringTable.GetString(89267)
                 itemCount = ConstantTable2.ConstantHashValue(158)
                 items = New String(itemCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-                panel.anqf(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(1) <> 0)
                 items(ConstantTable2.ConstantHashValue(1)) = panel.FormatCellRange(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(819), ConstantTable2.ConstantHashValue(820), panel.ComposeText(StringTable.GetString(117121), ""), ConstantTable2.ConstantHashValue(137))
                 ' Read once so the four BuildLabelPositioned entries share one value.
                 textColumn = ConstantTable2.ConstantHashValue(579)

@@ -262,14 +262,14 @@ Module FormLayoutBuilder3
                 items(ConstantHashValue(57)) = panel.BuildButtonBasic(CType(ConstantHashValue(7), Enums._ButtonType), GetString(941137), GetString(1004526), ConstantHashValue(2727), ConstantHashValue(223))
                 Return
 
-            ' Case 3 has no per-row table. It sets the page with anqf instead of SetPageVisibility
+            ' Case 3 has no per-row table. It sets the page with BeginPage instead of SetPageVisibility
             ' and splits the page into groups with two SavePage calls.
             Case 3
                 helpName = GetString(901699)
                 lastIndex = ConstantHashValue(158)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
                 ' The trailing argument is True whenever the table value is nonzero.
-                panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.ComposeText(GetString(1040112), ""), ConstantHashValue(245))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2728))
@@ -342,7 +342,7 @@ Module FormLayoutBuilder3
                 helpName = GetString(901699)
                 lastIndex = ConstantHashValue(158)
                 ReDim items(lastIndex + ConstantHashValue(1) - 1)
-                panel.anqf(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(659), ConstantHashValue(160), ConstantHashValue(0), ConstantHashValue(1) <> 0)
                 items(ConstantHashValue(1)) = panel.FormatCellRange(ConstantHashValue(0), ConstantHashValue(2731), ConstantHashValue(2732), panel.ComposeText(GetString(1040112), ""), ConstantHashValue(245))
                 items(ConstantHashValue(279)) = panel.FormatPlain(GetString(926246))
                 items(ConstantHashValue(214)) = panel.BuildRangeButton(CType(ConstantHashValue(31), Enums._RangeType), GetString(926225), GetString(926211), ConstantHashValue(2153), ConstantHashValue(2737))
@@ -473,7 +473,7 @@ StepA:
                         keyCombined = headList & keyLabelList
                         frameWidth = ConstantHashValue(1105)
                         ' The trailing argument is True whenever the table value is nonzero.
-                        panel.anqf(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
+                        panel.BeginPage(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
                         baseText = GetString(1054202)
                         stateA = 0
                         GoTo StepA
@@ -828,7 +828,7 @@ StepB:
                         frameWidth = ConstantHashValue(1105)
                         ' frameWidth set here is read by step -169 for rangeOffset, and baseText
                         ' is read by step -172.
-                        panel.anqf(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
+                        panel.BeginPage(frameWidth, ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
                         baseText = GetString(1054202)
                         stateB = -28
                         GoTo StepB

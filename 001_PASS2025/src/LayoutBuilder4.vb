@@ -716,13 +716,13 @@ Friend Module LayoutBuilder4
                 lastIndex = ConstantHashValue(238)
                 ReDim cells(lastIndex + ConstantHashValue(1) - 1)
                 ' The ConstantHashValue(76) code calls SetPageVisibility, while the two range
-                ' codes call anqf with the extra ConstantHashValue(161) argument. A code covered
+                ' codes call BeginPage with the extra ConstantHashValue(161) argument. A code covered
                 ' by neither arm makes neither call.
                 Select Case layoutCode
                     Case ConstantHashValue(76)
                         panel.SetPageVisibility(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                     Case ConstantHashValue(4289) To ConstantHashValue(4289) + ConstantHashValue(1)
-                        panel.anqf(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
+                        panel.BeginPage(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(161), ConstantHashValue(1) <> 0)
                 End Select
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
@@ -1250,9 +1250,9 @@ Friend Module LayoutBuilder4
                 caption = StringTable.GetString(2923383)
                 lastIndex = ConstantHashValue(527)
                 ReDim cells(lastIndex + ConstantHashValue(1) - 1)
-                ' Section 6 uses anqf with ConstantHashValue(629) where section 2 passes
+                ' Section 6 uses BeginPage with ConstantHashValue(629) where section 2 passes
                 ' ConstantHashValue(161), and it calls it for every code with no check.
-                panel.anqf(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(507), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
                 leftPart = StringTable.GetString(2923342)
                 rightPart = StringTable.GetString(2923448)
                 cells(ConstantHashValue(44)) = panel.FormatCellWithValue(ConstantHashValue(0), ConstantHashValue(5115), panel.ComposeText(String.Concat(leftPart, StringTable.GetString(2923412), rightPart), ""), ConstantHashValue(158))

@@ -332,10 +332,10 @@ Module LayoutBuilder7
                 ' array unused.
                 upperBound = ConstantHashValue(1528)
                 ReDim items(upperBound + ConstantHashValue(1) - 1)
-                ' Cases 3, 4 and 8 call anqf with four arguments, where cases 0, 1 and 2 call
+                ' Cases 3, 4 and 8 call BeginPage with four arguments, where cases 0, 1 and 2 call
                 ' SetPageVisibility with three. ConstantHashValue(353) here is the same entry case
                 ' 0 passes first to SetPageVisibility.
-                panel.anqf(ConstantHashValue(353), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(353), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
@@ -547,7 +547,7 @@ Module LayoutBuilder7
                 ReDim items(upperBound + ConstantHashValue(1) - 1)
                 ' The only difference from case 3 in this call is the first argument,
                 ' ConstantHashValue(316) against ConstantHashValue(353).
-                panel.anqf(ConstantHashValue(316), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(316), ConstantHashValue(160), ConstantHashValue(242), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1141587), titlePart2 As String = GetString(1176994), titlePart3 As String = GetString(1139762)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 items(ConstantHashValue(1)) = panel.FormatCellWithValue(ConstantHashValue(1), ConstantHashValue(2915), title, ConstantHashValue(137))
@@ -733,7 +733,7 @@ Module LayoutBuilder7
                 ' ConstantHashValue(265) also sets the row height before the right titles and
                 ' footers of this case. ConstantHashValue(629) is also the BuildLabelForIndex argument in the
                 ' second table row.
-                panel.anqf(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
+                panel.BeginPage(ConstantHashValue(265), ConstantHashValue(160), ConstantHashValue(629), ConstantHashValue(1) <> 0)
                 Dim titlePart1 As String = GetString(1228199), titlePart2 As String = GetString(1228274), titlePart3 As String = GetString(1228244)
                 Dim title As String = panel.ComposeText(titlePart1 + titlePart2 + titlePart3, "")
                 ' Case 8 alone uses FormatCellRange. It adds ConstantHashValue(2959) between the

@@ -897,9 +897,9 @@ Module MenuBuilder2
                     ' this section must fit.
                     count = ConstantTable2.ConstantHashValue(667)
                     ReDim entries(count + ConstantTable2.ConstantHashValue(1) - 1)
-                    ' anqf is called only in this layout. It runs right after the array is
+                    ' BeginPage is called only in this layout. It runs right after the array is
                     ' replaced.
-                    state.anqf(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
+                    state.BeginPage(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(1) <> 0)
                     ' Together with part3, these seed the joining blocks. Blocks 178 and 185 later
                     ' overwrite part1 and part2 if they run after this one.
                     part1 = StringTable.GetString(2602876)

@@ -1332,11 +1332,6 @@ Partial Module PanelLayoutHelper
             End Set
         End Property
 
-        ''' <summary>Starts a page: size, number and visibility.</summary>
-        Public Sub anqf(ByVal pageWidth As Integer, ByVal pageHeight As Integer, ByVal pageId As Integer, ByVal visible As Boolean)
-            NewPageCore(pageWidth, pageHeight, pageId, visible)
-        End Sub
-
     End Structure
 
 End Module
