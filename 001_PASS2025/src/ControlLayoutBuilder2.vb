@@ -44,7 +44,7 @@ Module ControlLayoutBuilder2
                 ReDim ReportForm(formcount)
                 ' The flag is computed at run time as ConstantHashValue(1) <> 0. The same table
                 ' entry also serves below as a slot index, a button type, a builder argument and
-                ' the RA.anpc decrement, so changing that entry changes all of those at once.
+                ' the RA.ItemPage decrement, so changing that entry changes all of those at once.
                 RA.SetPageVisibility(ConstantHashValue(584), ConstantHashValue(160), ConstantHashValue(1) <> 0)
                 wx = StringTable.GetString(2776676)
                 blk = StringTable.GetString(2776895)
@@ -172,10 +172,10 @@ Module ControlLayoutBuilder2
                 ' array. A later assignment here to the same index replaces what it wrote.
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
-                ' RA.anpc is decremented, never reset, in this sub. Calling BuildControls again
+                ' RA.ItemPage is decremented, never reset, in this sub. Calling BuildControls again
                 ' with the same RA applies the decrement a second time. It runs after
                 ' FillPrimaryButtons and MoveTo and before the footer controls.
-                RA.anpc -= ConstantHashValue(1)
+                RA.ItemPage -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
@@ -434,7 +434,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
-                RA.anpc -= ConstantHashValue(1)
+                RA.ItemPage -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()
@@ -690,7 +690,7 @@ Module ControlLayoutBuilder2
                 ReportForm(ConstantHashValue(72)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2798691), StringTable.GetString(2798667) & text, ConstantHashValue(218), ConstantHashValue(0), ConstantHashValue(218))
                 ButtonLabelTables.FillPrimaryButtons(ConstantHashValue(1), ReportForm, RA)
                 RA.MoveTo(ConstantHashValue(309), ConstantHashValue(507))
-                RA.anpc -= ConstantHashValue(1)
+                RA.ItemPage -= ConstantHashValue(1)
                 ReportForm(ConstantHashValue(1549)) = RA.FormatPlain(StringTable.GetString(2800248))
                 ReportForm(ConstantHashValue(1092)) = RA.BuildFullButtonHeight(CType(ConstantHashValue(1), Enums._ButtonType), StringTable.GetString(2800201), StringTable.GetString(2800314) & RA.ComposeText(ButtonLabelTables.BuildFooterText(), ""), ConstantHashValue(206), ConstantHashValue(0), ConstantHashValue(173))
                 RA.Indent()

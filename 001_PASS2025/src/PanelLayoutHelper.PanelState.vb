@@ -1323,7 +1323,7 @@ Partial Module PanelLayoutHelper
         End Function
 
         ''' <summary>The page the next item goes on; a screen may step it back.</summary>
-        Public Property anpc() As Integer
+        Public Property ItemPage() As Integer
             Get
                 Return PageIndex
             End Get
