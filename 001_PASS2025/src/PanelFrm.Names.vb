@@ -405,7 +405,7 @@ Partial Public Class PanelFrm
         Dim saveStatus As Integer
         anjr()
         Dim fileName As String = System.IO.Path.Combine(PanelLayoutHelper.SettingsFolder(), PanelLayoutHelper.CleanText(macroName))
-        PanelLayoutHelper.anju(saveStatus, 2, fileName, NumFields, PanelObjects, ProcIdNum)
+        PanelLayoutHelper.SaveSettingsFile(saveStatus, 2, fileName, NumFields, PanelObjects, ProcIdNum)
         If saveStatus = 0 Then
             RichTextFormatter.InsertTaggedText(RichTextBox_Notes, macroName)
         End If

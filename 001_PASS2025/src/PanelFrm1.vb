@@ -78,7 +78,7 @@ Partial Public Class PanelFrm
             tfilename = dialog.FileName
         End Using
         anjr()
-        PanelLayoutHelper.anju(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
+        PanelLayoutHelper.SaveSettingsFile(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
         RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename & vbCrLf)
     End Sub
 
@@ -387,9 +387,9 @@ Partial Public Class PanelFrm
         tfilename = System.IO.Path.Combine(GlobalState.AppSettings.aicl,
                                            Trim(GlobalState.AppSettings.aics))
         ' Mode 2 here and mode 3 in AutoSaveProcSettings are the only difference between the two
-        ' anju calls.
+        ' SaveSettingsFile calls.
         saveMode = 2
-        PanelLayoutHelper.anju(saveStatus, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
+        PanelLayoutHelper.SaveSettingsFile(saveStatus, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
         ' A status of 1 gets one note and returns; any other status gets the other note.
         If saveStatus = 1 Then
             notes = RichTextBox_Notes
@@ -473,7 +473,7 @@ Partial Public Class PanelFrm
                                                    PanelLayoutHelper.CleanText(GlobalState.akec(ProcIdNum).atbq) &
                                                    " " & stamp)
                 saveMode = 3
-                PanelLayoutHelper.anju(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
+                PanelLayoutHelper.SaveSettingsFile(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
 
                 ' A status of 1 gets its own note and returns early; any other value falls through
                 ' to the saved note.

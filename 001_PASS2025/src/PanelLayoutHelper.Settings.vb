@@ -145,7 +145,7 @@ Partial Module PanelLayoutHelper
     ''' Saves the settings to fileName for a macro (mode 2) or an auto-save (mode 3). status comes
     ''' back 0 when the file was written and 1 when it was not.
     ''' </summary>
-    Public Sub anju(ByRef status As Integer, ByVal mode As Integer, ByVal fileName As String, ByVal numFields As Integer, ByRef fields() As PassStructures.PanelObjType, ByVal procId As Integer)
+    Public Sub SaveSettingsFile(ByRef status As Integer, ByVal mode As Integer, ByVal fileName As String, ByVal numFields As Integer, ByRef fields() As PassStructures.PanelObjType, ByVal procId As Integer)
         If String.IsNullOrEmpty(Trim(fileName)) Then
             status = 1
             Return

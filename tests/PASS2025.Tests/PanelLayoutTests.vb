@@ -5,7 +5,7 @@ Imports PASS_2025
 ''' The input screen of a procedure. The screen definition that
 ''' PanelFrm.Panel_Init asks first (FormBuilder.BuildFormFields) is driven for procedure
 ''' ConstantHashValue(55); its PanelState builder calls and Layout calls give the row records.
-''' The settings-file layer (PanelLayoutHelper.anju writes, anjt reads) takes the rows' values to a
+''' The settings-file layer (PanelLayoutHelper.SaveSettingsFile writes, anjt reads) takes the rows' values to a
 ''' file and back. FormNavigator.OpenPanelForm builds the procedure window with its row controls.
 ''' </summary>
 Public Class PanelLayoutTests
@@ -63,7 +63,7 @@ Public Class PanelLayoutTests
     ''' The settings layer builds no file name or key from StringTable (the header is the
     ''' fixed "PanelSettings" line and the default file is "\DefaultPSFile" plus the id), so the
     ''' StringTable text here is a settings value: the help text of a row, stored as the value of
-    ''' another row, is written by anju and read back by anjt unchanged.
+    ''' another row, is written by SaveSettingsFile and read back by anjt unchanged.
     ''' </summary>
     <Fact>
     Public Sub SettingsFileRoundTripKeepsAStringTableValue()
@@ -83,7 +83,7 @@ Public Class PanelLayoutTests
         Dim fileName As String = Path.Combine(Path.GetTempPath(), "PanelLayoutTests_" & Guid.NewGuid().ToString("N"))
         Try
             Dim status As Integer = -1
-            PanelLayoutHelper.anju(status, 2, fileName, numFields, fields, id)
+            PanelLayoutHelper.SaveSettingsFile(status, 2, fileName, numFields, fields, id)
             Assert.Equal(0, status)
 
             Dim loaded() As PassStructures.PanelObjType = BuildScreen(id, title).Items
@@ -102,7 +102,7 @@ Public Class PanelLayoutTests
 
         ' A blank file name is refused.
         Dim refused As Integer = 0
-        PanelLayoutHelper.anju(refused, 2, " ", numFields, fields, id)
+        PanelLayoutHelper.SaveSettingsFile(refused, 2, " ", numFields, fields, id)
         Assert.Equal(1, refused)
     End Sub
 

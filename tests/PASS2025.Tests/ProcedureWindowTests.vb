@@ -119,7 +119,7 @@ Public Class ProcedureWindowTests
             Dim fields() As PassStructures.PanelObjType = CType(form.PanelObjects.Clone(), PassStructures.PanelObjType())
             fields(row).ValueArray = New Object() {"0.8 0.9"}
             Dim status As Integer = -1
-            PanelLayoutHelper.anju(status, 2, Path.Combine(folder, "Settings", id & " Example"), form.NumFields, fields, id)
+            PanelLayoutHelper.SaveSettingsFile(status, 2, Path.Combine(folder, "Settings", id & " Example"), form.NumFields, fields, id)
             Assert.Equal(0, status)
             GlobalState.ProgramFolder = folder
 
