@@ -606,7 +606,7 @@ Partial Public Class PanelFrm
 
         ' The default settings file SaveDefaultProcSettingsFile writes for this procedure.
         tfilename = PanelLayoutHelper.SettingsFolder() & "\DefaultPSFile" & Trim(Str(ProcIdNum))
-        PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+        PanelLayoutHelper.LoadSettingsFile(tfilename, NumFields, ProcIdNum, PanelObjects)
         PanelLayoutHelper.BuildFieldControls(PanelObjects, NumFields, Me)
         ArrangeFields()
         ' The window is its procedure's container: RunProcedure focuses it after a run and the

@@ -409,7 +409,7 @@ Partial Public Class PanelFrm
         ' Runs only when akeb is 0; otherwise nothing loads and no note is written.
         If GlobalState.akeb = 0 Then
             tfilename = GlobalState.AppSettings.aicr
-            PanelLayoutHelper.anjt(tfilename, NumFields, ProcIdNum, PanelObjects)
+            PanelLayoutHelper.LoadSettingsFile(tfilename, NumFields, ProcIdNum, PanelObjects)
             PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
             If Not System.IO.File.Exists(tfilename) Then
                 notes = RichTextBox_Notes
@@ -494,7 +494,7 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>
-    ''' Current settings are saved to the temp file before anjt loads fileName into PanelObjects,
+    ''' Current settings are saved to the temp file before LoadSettingsFile loads fileName into PanelObjects,
     ''' which would otherwise overwrite them.
     ''' </summary>
     Friend Sub SaveAndLoadProcedure(ByVal fileName As String)
@@ -510,7 +510,7 @@ Partial Public Class PanelFrm
         End If
 
         ' Loaded values reach the controls only through ankc, so it must run before RunProcedure.
-        PanelLayoutHelper.anjt(fileName, NumFields, ProcIdNum, PanelObjects)
+        PanelLayoutHelper.LoadSettingsFile(fileName, NumFields, ProcIdNum, PanelObjects)
         PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
         WindowHelpers.HighlightSelectionRed()
         RunProcedure()

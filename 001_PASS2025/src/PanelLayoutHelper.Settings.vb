@@ -154,7 +154,7 @@ Partial Module PanelLayoutHelper
     End Sub
 
     ''' <summary>Loads the settings file fileName into the fields' values.</summary>
-    Public Sub anjt(ByVal fileName As String, ByVal numFields As Integer, ByVal procId As Integer, ByRef fields() As PassStructures.PanelObjType)
+    Public Sub LoadSettingsFile(ByVal fileName As String, ByVal numFields As Integer, ByVal procId As Integer, ByRef fields() As PassStructures.PanelObjType)
         ReadSettings(fileName, numFields, procId, fields)
     End Sub
 

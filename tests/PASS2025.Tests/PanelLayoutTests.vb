@@ -5,7 +5,7 @@ Imports PASS_2025
 ''' The input screen of a procedure. The screen definition that
 ''' PanelFrm.Panel_Init asks first (FormBuilder.BuildFormFields) is driven for procedure
 ''' ConstantHashValue(55); its PanelState builder calls and Layout calls give the row records.
-''' The settings-file layer (PanelLayoutHelper.SaveSettingsFile writes, anjt reads) takes the rows' values to a
+''' The settings-file layer (PanelLayoutHelper.SaveSettingsFile writes, LoadSettingsFile reads) takes the rows' values to a
 ''' file and back. FormNavigator.OpenPanelForm builds the procedure window with its row controls.
 ''' </summary>
 Public Class PanelLayoutTests
@@ -63,7 +63,7 @@ Public Class PanelLayoutTests
     ''' The settings layer builds no file name or key from StringTable (the header is the
     ''' fixed "PanelSettings" line and the default file is "\DefaultPSFile" plus the id), so the
     ''' StringTable text here is a settings value: the help text of a row, stored as the value of
-    ''' another row, is written by SaveSettingsFile and read back by anjt unchanged.
+    ''' another row, is written by SaveSettingsFile and read back by LoadSettingsFile unchanged.
     ''' </summary>
     <Fact>
     Public Sub SettingsFileRoundTripKeepsAStringTableValue()
@@ -87,14 +87,14 @@ Public Class PanelLayoutTests
             Assert.Equal(0, status)
 
             Dim loaded() As PassStructures.PanelObjType = BuildScreen(id, title).Items
-            PanelLayoutHelper.anjt(fileName, numFields, id, loaded)
+            PanelLayoutHelper.LoadSettingsFile(fileName, numFields, id, loaded)
             Assert.Equal(stringTableText, CStr(loaded(textRow).ValueArray(0)))
             Assert.Equal(New Object() {"0.05 0.1", "25"}, loaded(numberRow).ValueArray)
             Assert.Equal("a" & vbTab & "b" & vbCrLf & "c\d", CStr(loaded(tableRow).ValueArray(0)))
 
             ' The file of this procedure loads nothing into the rows of another procedure.
             Dim other() As PassStructures.PanelObjType = BuildScreen(id, title).Items
-            PanelLayoutHelper.anjt(fileName, numFields, ConstantTable2.ConstantHashValue(527), other)
+            PanelLayoutHelper.LoadSettingsFile(fileName, numFields, ConstantTable2.ConstantHashValue(527), other)
             Assert.Equal("", CStr(other(textRow).ValueArray(0)))
         Finally
             File.Delete(fileName)
