@@ -423,7 +423,7 @@ Partial Public Class PanelFrm
 
     ''' <summary>Puts the stored values back into every row control and repaints the window.</summary>
     Private Sub anhj()
-        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
         Me.Refresh()
     End Sub
 

@@ -59,7 +59,7 @@ Partial Public Class PanelFrm
             tfilename = dialog.FileName
         End Using
         If PanelLayoutHelper.ReadSettings(tfilename, NumFields, ProcIdNum, PanelObjects) Then
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
         Else
             RichTextFormatter.InsertTaggedText(RichTextBox_Notes, "Not a settings file of this procedure: " & tfilename & vbCrLf)
         End If
@@ -410,7 +410,7 @@ Partial Public Class PanelFrm
         If GlobalState.akeb = 0 Then
             tfilename = GlobalState.AppSettings.aicr
             PanelLayoutHelper.LoadSettingsFile(tfilename, NumFields, ProcIdNum, PanelObjects)
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
             If Not System.IO.File.Exists(tfilename) Then
                 notes = RichTextBox_Notes
                 RichTextFormatter.InsertTaggedText(notes, "Macro: " & tfilename & " has not been found.")
@@ -423,7 +423,7 @@ Partial Public Class PanelFrm
     Public Sub PanelResetStuff()
         If GlobalState.akeb = 0 Then
             PanelLayoutHelper.anka(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If
     End Sub
@@ -437,11 +437,11 @@ Partial Public Class PanelFrm
         If (fieldIndex < 1) Or (fieldIndex > NumFields) Then Exit Sub
 
         ' aicg is read from 1 and ValueArray written from 0, so aicg(1) lands in ValueArray(0).
-        ' When aice is 0 the loop is skipped but ankc still redraws.
+        ' When aice is 0 the loop is skipped but ShowFieldValues still redraws.
         For valueIndex = 1 To GlobalState.AppSettings.aice
             PanelObjects(fieldIndex).ValueArray(valueIndex - 1) = GlobalState.AppSettings.aicg(valueIndex)
         Next
-        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
     End Sub
 
 
@@ -509,9 +509,9 @@ Partial Public Class PanelFrm
             SaveTempProcSettingsFile()
         End If
 
-        ' Loaded values reach the controls only through ankc, so it must run before RunProcedure.
+        ' Loaded values reach the controls only through ShowFieldValues, so it must run before RunProcedure.
         PanelLayoutHelper.LoadSettingsFile(fileName, NumFields, ProcIdNum, PanelObjects)
-        PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+        PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
         WindowHelpers.HighlightSelectionRed()
         RunProcedure()
         WindowHelpers.HighlightSelectionRed()
@@ -520,7 +520,7 @@ Partial Public Class PanelFrm
         If GlobalState.aked.sws.Contains(ProcIdNum) Then
             SaveNotesToTempFile()
             WindowHelpers.HighlightSelectionRed()
-            PanelLayoutHelper.ankc(PanelObjects, NumFields, Me)
+            PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
             WindowHelpers.HighlightSelectionRed()
         End If
     End Sub

@@ -181,7 +181,7 @@ Partial Module PanelLayoutHelper
     ''' Pushes the first value of fields 1 to numFields into the field controls of form: text boxes
     ''' and lists get the text, check and option boxes are ticked for a non-zero value.
     ''' </summary>
-    Public Sub ankc(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal form As PanelFrm)
+    Public Sub ShowFieldValues(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal form As PanelFrm)
         If fields Is Nothing OrElse form Is Nothing Then Return
         For index As Integer = 1 To Math.Min(numFields, fields.GetUpperBound(0))
             Dim value As String = FirstValue(fields(index))
@@ -197,11 +197,11 @@ Partial Module PanelLayoutHelper
     End Sub
 
     ''' <summary>
-    ''' Sets each field's controls from its record: the values as ankc does, and the enabled state
+    ''' Sets each field's controls from its record: the values as ShowFieldValues does, and the enabled state
     ''' from Disabled. The trial lock of locked fields stays on.
     ''' </summary>
     Public Sub BuildFieldControls(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal form As PanelFrm)
-        ankc(fields, numFields, form)
+        ShowFieldValues(fields, numFields, form)
         If fields Is Nothing OrElse form Is Nothing Then Return
         For index As Integer = 1 To Math.Min(numFields, fields.GetUpperBound(0))
             If fields(index).TrialDisable Then
