@@ -422,7 +422,7 @@ Partial Public Class PanelFrm
 
     Public Sub PanelResetStuff()
         If GlobalState.akeb = 0 Then
-            PanelLayoutHelper.anka(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
+            PanelLayoutHelper.ResetFieldValues(PanelObjects, NumFields, spreadsheetForm, ProcIdNum)
             PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
             System.Windows.Forms.Cursor.Current = Cursors.Default
         End If

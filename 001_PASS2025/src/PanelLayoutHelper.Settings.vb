@@ -239,7 +239,7 @@ Partial Module PanelLayoutHelper
     ''' DataArray numbers are the row's definition, not a value. The table field keeps the
     ''' spreadsheet's current contents.
     ''' </summary>
-    Public Sub anka(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal sheetForm As SpreadsheetFrm, ByVal procId As Integer)
+    Public Sub ResetFieldValues(ByRef fields() As PassStructures.PanelObjType, ByVal numFields As Integer, ByVal sheetForm As SpreadsheetFrm, ByVal procId As Integer)
         If fields Is Nothing Then Return
         For index As Integer = 1 To Math.Min(numFields, fields.GetUpperBound(0))
             If fields(index).Type = KindTable Then Continue For
