@@ -157,7 +157,7 @@ Partial Public Class PanelFrm
 
     Private Sub OnNotesFontBoldClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_Assurance_Proc.Click
         GlobalState.ajvz.stq.stl(9)
-        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).atbz)
+        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).AssuranceProcId)
     End Sub
 
     Private Sub OnNotesFontItalicClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_MultiArm_Proc.Click

@@ -3,7 +3,7 @@
 ''' procedure id. atbp, atbq and atbs are the names used in reports, sorted lists and messages;
 ''' atbw is the text shown by ValueFiller; atbt and atbu are the two numbers that
 ''' WindowMessenger.SendCellText formats; atby is the layout flag ArgumentPacker copies to
-''' GlobalState.akcu; atbz and atca are the ids of the procedures PanelFrm1 opens from this one.
+''' GlobalState.akcu; AssuranceProcId and atca are the ids of the procedures PanelFrm1 opens from this one.
 ''' </summary>
 Friend Structure ProcedureEntry
     Public Title As String
@@ -14,6 +14,6 @@ Friend Structure ProcedureEntry
     Public atbt As Double
     Public atbu As Double
     Public atby As Integer
-    Public atbz As Integer
+    Public AssuranceProcId As Integer
     Public atca As Integer
 End Structure
