@@ -162,7 +162,7 @@ Partial Public Class PanelFrm
 
     Private Sub OnNotesFontItalicClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_MultiArm_Proc.Click
         GlobalState.ajvz.stq.stl(9)
-        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).atca)
+        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).MultiArmProcId)
     End Sub
 
     Private Sub ApplyMenuFonts()

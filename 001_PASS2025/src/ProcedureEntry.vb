@@ -3,7 +3,7 @@
 ''' procedure id. atbp, atbq and atbs are the names used in reports, sorted lists and messages;
 ''' atbw is the text shown by ValueFiller; atbt and atbu are the two numbers that
 ''' WindowMessenger.SendCellText formats; atby is the layout flag ArgumentPacker copies to
-''' GlobalState.akcu; AssuranceProcId and atca are the ids of the procedures PanelFrm1 opens from this one.
+''' GlobalState.akcu; AssuranceProcId and MultiArmProcId are the ids of the procedures PanelFrm1 opens from this one.
 ''' </summary>
 Friend Structure ProcedureEntry
     Public Title As String
@@ -15,5 +15,5 @@ Friend Structure ProcedureEntry
     Public atbu As Double
     Public atby As Integer
     Public AssuranceProcId As Integer
-    Public atca As Integer
+    Public MultiArmProcId As Integer
 End Structure
