@@ -126,7 +126,7 @@ Partial Public Class MacroFrm
         Dim name As String = Trim(NameTextBox.Text)
         If name = "" Then Return
         If MacroPanel IsNot Nothing AndAlso Not MacroPanel.IsDisposed Then
-            GlobalState.AppSettings.aicl = System.IO.Path.GetDirectoryName(MacroPath(name))
+            GlobalState.AppSettings.MacroSaveFolder = System.IO.Path.GetDirectoryName(MacroPath(name))
             GlobalState.AppSettings.aics = System.IO.Path.GetFileName(MacroPath(name))
             MacroPanel.MacroSaveSettingsFile()
             GlobalState.AppSettings.MacroFileName = name

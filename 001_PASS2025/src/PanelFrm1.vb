@@ -384,7 +384,7 @@ Partial Public Class PanelFrm
         Dim saveStatus As Integer
         Dim saveMode As Integer
         Dim notes As RichTextBox
-        tfilename = System.IO.Path.Combine(GlobalState.AppSettings.aicl,
+        tfilename = System.IO.Path.Combine(GlobalState.AppSettings.MacroSaveFolder,
                                            Trim(GlobalState.AppSettings.aics))
         ' Mode 2 here and mode 3 in AutoSaveProcSettings are the only difference between the two
         ' SaveSettingsFile calls.
