@@ -127,7 +127,7 @@ Partial Public Class MacroFrm
         If name = "" Then Return
         If MacroPanel IsNot Nothing AndAlso Not MacroPanel.IsDisposed Then
             GlobalState.AppSettings.MacroSaveFolder = System.IO.Path.GetDirectoryName(MacroPath(name))
-            GlobalState.AppSettings.aics = System.IO.Path.GetFileName(MacroPath(name))
+            GlobalState.AppSettings.MacroSaveName = System.IO.Path.GetFileName(MacroPath(name))
             MacroPanel.MacroSaveSettingsFile()
             GlobalState.AppSettings.MacroFileName = name
             load_list()

@@ -25,7 +25,7 @@ Partial Module PanelDataHelper
 		Dim aicf As Integer         ' panel field the macro option update writes (1 .. NumFields)
 		Dim aicg() As Object        ' the values, 1-based, written to ValueArray(0 ..)
 		Dim MacroSaveFolder As String          ' folder of the macro settings file
-		Dim aics As String          ' name of the macro settings file
+		Dim MacroSaveName As String          ' name of the macro settings file
 		Dim aicr As String          ' settings file LoadMacro reads
 	End Structure
 

@@ -385,7 +385,7 @@ Partial Public Class PanelFrm
         Dim saveMode As Integer
         Dim notes As RichTextBox
         tfilename = System.IO.Path.Combine(GlobalState.AppSettings.MacroSaveFolder,
-                                           Trim(GlobalState.AppSettings.aics))
+                                           Trim(GlobalState.AppSettings.MacroSaveName))
         ' Mode 2 here and mode 3 in AutoSaveProcSettings are the only difference between the two
         ' SaveSettingsFile calls.
         saveMode = 2
