@@ -31,7 +31,7 @@ Partial Public Class MacroFrm
         Dim panel As PanelFrm = GlobalState.PanelForms(procId)
         If panel Is Nothing Then Return False
         GlobalState.AppSettings.MacroFileName = Trim(name)
-        GlobalState.AppSettings.aicr = file_name
+        GlobalState.AppSettings.MacroLoadPath = file_name
         GlobalState.AppSettings.MacroActive = 1
         panel.LoadMacro()
         panel.RunProcedure()

@@ -26,7 +26,7 @@ Partial Module PanelDataHelper
 		Dim aicg() As Object        ' the values, 1-based, written to ValueArray(0 ..)
 		Dim MacroSaveFolder As String          ' folder of the macro settings file
 		Dim MacroSaveName As String          ' name of the macro settings file
-		Dim aicr As String          ' settings file LoadMacro reads
+		Dim MacroLoadPath As String          ' settings file LoadMacro reads
 	End Structure
 
 	''' <summary>

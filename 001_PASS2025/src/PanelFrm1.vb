@@ -408,7 +408,7 @@ Partial Public Class PanelFrm
         Dim notes As RichTextBox
         ' Runs only when akeb is 0; otherwise nothing loads and no note is written.
         If GlobalState.akeb = 0 Then
-            tfilename = GlobalState.AppSettings.aicr
+            tfilename = GlobalState.AppSettings.MacroLoadPath
             PanelLayoutHelper.LoadSettingsFile(tfilename, NumFields, ProcIdNum, PanelObjects)
             PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
             If Not System.IO.File.Exists(tfilename) Then
