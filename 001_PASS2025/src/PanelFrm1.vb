@@ -431,7 +431,7 @@ Partial Public Class PanelFrm
     Public Sub MacroOptionUpdate()
         Dim fieldIndex As Integer
         Dim valueIndex As Integer
-        fieldIndex = GlobalState.AppSettings.aicf
+        fieldIndex = GlobalState.AppSettings.MacroOptionField
 
         ' fieldIndex must lie in 1..NumFields, or nothing is changed.
         If (fieldIndex < 1) Or (fieldIndex > NumFields) Then Exit Sub
