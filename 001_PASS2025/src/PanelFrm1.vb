@@ -437,8 +437,8 @@ Partial Public Class PanelFrm
         If (fieldIndex < 1) Or (fieldIndex > NumFields) Then Exit Sub
 
         ' aicg is read from 1 and ValueArray written from 0, so aicg(1) lands in ValueArray(0).
-        ' When aice is 0 the loop is skipped but ShowFieldValues still redraws.
-        For valueIndex = 1 To GlobalState.AppSettings.aice
+        ' When MacroOptionCount is 0 the loop is skipped but ShowFieldValues still redraws.
+        For valueIndex = 1 To GlobalState.AppSettings.MacroOptionCount
             PanelObjects(fieldIndex).ValueArray(valueIndex - 1) = GlobalState.AppSettings.aicg(valueIndex)
         Next
         PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
