@@ -21,9 +21,9 @@ Partial Module PanelDataHelper
 		Dim aibe As Integer         ' current record index (0 = none); index into aibx
 		Dim aibj As Integer         ' ruler refresh flag (1 forces the update)
 		Dim aibx() As PageInfo      ' records whose values CellValidator reads through .P(2)
-		Dim MacroOptionCount As Integer         ' number of values in aicg for a macro option update
+		Dim MacroOptionCount As Integer         ' number of values in MacroOptionValues for a macro option update
 		Dim MacroOptionField As Integer         ' panel field the macro option update writes (1 .. NumFields)
-		Dim aicg() As Object        ' the values, 1-based, written to ValueArray(0 ..)
+		Dim MacroOptionValues() As Object        ' the values, 1-based, written to ValueArray(0 ..)
 		Dim MacroSaveFolder As String          ' folder of the macro settings file
 		Dim MacroSaveName As String          ' name of the macro settings file
 		Dim MacroLoadPath As String          ' settings file LoadMacro reads

@@ -436,10 +436,10 @@ Partial Public Class PanelFrm
         ' fieldIndex must lie in 1..NumFields, or nothing is changed.
         If (fieldIndex < 1) Or (fieldIndex > NumFields) Then Exit Sub
 
-        ' aicg is read from 1 and ValueArray written from 0, so aicg(1) lands in ValueArray(0).
+        ' MacroOptionValues is read from 1 and ValueArray written from 0, so MacroOptionValues(1) lands in ValueArray(0).
         ' When MacroOptionCount is 0 the loop is skipped but ShowFieldValues still redraws.
         For valueIndex = 1 To GlobalState.AppSettings.MacroOptionCount
-            PanelObjects(fieldIndex).ValueArray(valueIndex - 1) = GlobalState.AppSettings.aicg(valueIndex)
+            PanelObjects(fieldIndex).ValueArray(valueIndex - 1) = GlobalState.AppSettings.MacroOptionValues(valueIndex)
         Next
         PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
     End Sub
