@@ -103,10 +103,10 @@ Partial Public Class PASSFrm
         _buttonCategories(0).Levels = ids.ToArray()
     End Sub
 
-    ''' <summary>The name of procedure id: akec(id).atbq, else Procedures(id).Title, else "".</summary>
+    ''' <summary>The name of procedure id: akec(id).DisplayName, else Procedures(id).Title, else "".</summary>
     Private Function ProcedureName(ByVal id As Integer) As String
         Dim name As String = Nothing
-        If GlobalState.akec IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.akec.GetUpperBound(0) Then name = GlobalState.akec(id).atbq
+        If GlobalState.akec IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.akec.GetUpperBound(0) Then name = GlobalState.akec(id).DisplayName
         If String.IsNullOrEmpty(name) AndAlso GlobalState.Procedures IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.Procedures.GetUpperBound(0) Then name = GlobalState.Procedures(id).Title
         Return If(name, "")
     End Function

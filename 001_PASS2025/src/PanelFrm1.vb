@@ -470,7 +470,7 @@ Partial Public Class PanelFrm
                                     " " &
                                     started.Second
                 tfilename = System.IO.Path.Combine(GlobalState.akfm,
-                                                   PanelLayoutHelper.CleanText(GlobalState.akec(ProcIdNum).atbq) &
+                                                   PanelLayoutHelper.CleanText(GlobalState.akec(ProcIdNum).DisplayName) &
                                                    " " & stamp)
                 saveMode = 3
                 PanelLayoutHelper.SaveSettingsFile(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' One entry of the procedure catalogue (GlobalState.akec, GlobalState.Procedures), indexed by
-''' procedure id. atbp, atbq and atbs are the names used in reports, sorted lists and messages;
+''' procedure id. atbp, DisplayName and atbs are the names used in reports, sorted lists and messages;
 ''' atbw is the text shown by ValueFiller; atbt and atbu are the two numbers that
 ''' WindowMessenger.SendCellText formats; atby is the layout flag ArgumentPacker copies to
 ''' GlobalState.akcu; AssuranceProcId and MultiArmProcId are the ids of the procedures PanelFrm1 opens from this one.
@@ -8,7 +8,7 @@
 Friend Structure ProcedureEntry
     Public Title As String
     Public atbp As String
-    Public atbq As String
+    Public DisplayName As String
     Public atbs As String
     Public atbw As String
     Public atbt As Double

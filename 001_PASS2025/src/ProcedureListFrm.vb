@@ -18,7 +18,7 @@ Public Class ProcedureListFrm
     End Sub
 
     ''' <summary>
-    ''' One line per catalogue entry with a name (akec(i).atbq, else Procedures(i).Title), in id
+    ''' One line per catalogue entry with a name (akec(i).DisplayName, else Procedures(i).Title), in id
     ''' order; entries without a name are left out.
     ''' </summary>
     Public Shared Sub ReloadProcedures()
@@ -40,7 +40,7 @@ Public Class ProcedureListFrm
         ProcedureList.Items.Clear()
         If GlobalState.akec IsNot Nothing Then
             For i As Integer = 0 To GlobalState.akec.GetUpperBound(0)
-                Dim name As String = GlobalState.akec(i).atbq
+                Dim name As String = GlobalState.akec(i).DisplayName
                 If String.IsNullOrEmpty(name) AndAlso GlobalState.Procedures IsNot Nothing AndAlso i <= GlobalState.Procedures.GetUpperBound(0) Then
                     name = GlobalState.Procedures(i).Title
                 End If
