@@ -1,7 +1,7 @@
 Module AssetBuilder
 
     ''' <summary>
-    ''' Fills ajtg by index in three stages: generated ramps first, then a reordering of some
+    ''' Fills PaletteColors by index in three stages: generated ramps first, then a reordering of some
     ''' indices from a snapshot, then fixed colours at set indices. BuildTileMap classifies colours
     ''' purely by these indices, so moving a colour here means changing its Case lists there as
     ''' well.
@@ -35,24 +35,24 @@ Module AssetBuilder
                         ' cGrad advances by only one step. The six blocks stay apart only while
                         ' each gap between offsets is larger than the total advance of cGrad. A
                         ' smaller gap lets a later block overwrite an earlier one.
-                        ajtg(cGrad + ConstantTable2.ConstantHashValue(16)) = RGB(condi, condi, condg)
-                        ajtg(cGrad + ConstantTable2.ConstantHashValue(258)) = RGB(condi, condg, condi)
-                        ajtg(cGrad) = RGB(condg, condi, condi)
-                        ajtg(cGrad + ConstantTable2.ConstantHashValue(30)) = RGB(condg, condg, condi)
-                        ajtg(cGrad + ConstantTable2.ConstantHashValue(309)) = RGB(condg, condi, condg)
-                        ajtg(cGrad + ConstantTable2.ConstantHashValue(644)) = RGB(condi, condg, condg)
+                        PaletteColors(cGrad + ConstantTable2.ConstantHashValue(16)) = RGB(condi, condi, condg)
+                        PaletteColors(cGrad + ConstantTable2.ConstantHashValue(258)) = RGB(condi, condg, condi)
+                        PaletteColors(cGrad) = RGB(condg, condi, condi)
+                        PaletteColors(cGrad + ConstantTable2.ConstantHashValue(30)) = RGB(condg, condg, condi)
+                        PaletteColors(cGrad + ConstantTable2.ConstantHashValue(309)) = RGB(condg, condi, condg)
+                        PaletteColors(cGrad + ConstantTable2.ConstantHashValue(644)) = RGB(condi, condg, condg)
                         cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                         condi = condi + ConstantTable2.ConstantHashValue(112)
                     Loop Until condi > ConstantTable2.ConstantHashValue(953)
                 Else
                     ' The two channels not set from condg take the same table value that starts
                     ' cGrad and condi.
-                    ajtg(cGrad + ConstantTable2.ConstantHashValue(16)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), condg)
-                    ajtg(cGrad + ConstantTable2.ConstantHashValue(258)) = RGB(ConstantTable2.ConstantHashValue(0), condg, ConstantTable2.ConstantHashValue(0))
-                    ajtg(cGrad) = RGB(condg, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
-                    ajtg(cGrad + ConstantTable2.ConstantHashValue(30)) = RGB(condg, condg, ConstantTable2.ConstantHashValue(0))
-                    ajtg(cGrad + ConstantTable2.ConstantHashValue(309)) = RGB(condg, ConstantTable2.ConstantHashValue(0), condg)
-                    ajtg(cGrad + ConstantTable2.ConstantHashValue(644)) = RGB(ConstantTable2.ConstantHashValue(0), condg, condg)
+                    PaletteColors(cGrad + ConstantTable2.ConstantHashValue(16)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), condg)
+                    PaletteColors(cGrad + ConstantTable2.ConstantHashValue(258)) = RGB(ConstantTable2.ConstantHashValue(0), condg, ConstantTable2.ConstantHashValue(0))
+                    PaletteColors(cGrad) = RGB(condg, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
+                    PaletteColors(cGrad + ConstantTable2.ConstantHashValue(30)) = RGB(condg, condg, ConstantTable2.ConstantHashValue(0))
+                    PaletteColors(cGrad + ConstantTable2.ConstantHashValue(309)) = RGB(condg, ConstantTable2.ConstantHashValue(0), condg)
+                    PaletteColors(cGrad + ConstantTable2.ConstantHashValue(644)) = RGB(ConstantTable2.ConstantHashValue(0), condg, condg)
                     cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 End If
                 condg = condg + ConstantTable2.ConstantHashValue(112)
@@ -66,194 +66,194 @@ Module AssetBuilder
                 ' The third channel is derived from condp as (condp + step) * factor - step. Per
                 ' entry it moves by the factor times condp's step. Both it and condp must stay
                 ' within RGB's 0 to 255 channel range.
-                ajtg(cGrad) = RGB(condp, ConstantTable2.ConstantHashValue(0), (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1))
+                PaletteColors(cGrad) = RGB(condp, ConstantTable2.ConstantHashValue(0), (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1))
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             cGrad = ConstantTable2.ConstantHashValue(46) : condp = ConstantTable2.ConstantHashValue(9)
             Do
-                ajtg(cGrad) = RGB(ConstantTable2.ConstantHashValue(0), condp, (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1))
+                PaletteColors(cGrad) = RGB(ConstantTable2.ConstantHashValue(0), condp, (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1))
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             cGrad = ConstantTable2.ConstantHashValue(89) : condp = ConstantTable2.ConstantHashValue(9)
             Do
-                ajtg(cGrad) = RGB(ConstantTable2.ConstantHashValue(0), (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), condp)
+                PaletteColors(cGrad) = RGB(ConstantTable2.ConstantHashValue(0), (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), condp)
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             cGrad = ConstantTable2.ConstantHashValue(213) : condp = ConstantTable2.ConstantHashValue(9)
             Do
-                ajtg(cGrad) = RGB(condp, (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0))
+                PaletteColors(cGrad) = RGB(condp, (condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0))
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             cGrad = ConstantTable2.ConstantHashValue(18) : condp = ConstantTable2.ConstantHashValue(9)
             Do
-                ajtg(cGrad) = RGB((condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), condp, ConstantTable2.ConstantHashValue(0))
+                PaletteColors(cGrad) = RGB((condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), condp, ConstantTable2.ConstantHashValue(0))
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             cGrad = ConstantTable2.ConstantHashValue(59) : condp = ConstantTable2.ConstantHashValue(9)
             Do
-                ajtg(cGrad) = RGB((condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), condp)
+                PaletteColors(cGrad) = RGB((condp + ConstantTable2.ConstantHashValue(1)) * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), condp)
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(26)
             Loop Until condp > ConstantTable2.ConstantHashValue(1884)
             ' All three channels equal condp, so this run holds only greys.
             cGrad = ConstantTable2.ConstantHashValue(526) : condp = ConstantTable2.ConstantHashValue(0)
             Do
-                ajtg(cGrad) = RGB(condp, condp, condp)
+                PaletteColors(cGrad) = RGB(condp, condp, condp)
                 cGrad = cGrad + ConstantTable2.ConstantHashValue(1)
                 condp = condp + ConstantTable2.ConstantHashValue(65)
             Loop Until condp > ConstantTable2.ConstantHashValue(953)
             ' Written after the grey run, so if this index lies inside that run it replaces the
             ' grey stored there.
-            ajtg(ConstantTable2.ConstantHashValue(678)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(678)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
 
             ' Swap
             Dim ss(0 To .aqzh)
-            ' Snapshot of ajtg from the start index through .aqzh, taken before any move. ss is
+            ' Snapshot of PaletteColors from the start index through .aqzh, taken before any move. ss is
             ' sized from .aqzh, so every ss index read below must be at most .aqzh, or the read
             ' throws IndexOutOfRangeException. Declared without a type, ss holds each colour as an
             ' Object.
-            For cGrad = ConstantTable2.ConstantHashValue(0) To .aqzh : ss(cGrad) = ajtg(cGrad) : Next
+            For cGrad = ConstantTable2.ConstantHashValue(0) To .aqzh : ss(cGrad) = PaletteColors(cGrad) : Next
 
-            ' Every read in this block comes from the snapshot ss, not from ajtg. A colour moved
-            ' early is therefore still read at its old place by later moves. Reading ajtg here
+            ' Every read in this block comes from the snapshot ss, not from PaletteColors. A colour moved
+            ' early is therefore still read at its old place by later moves. Reading PaletteColors here
             ' instead would copy colours that were already overwritten.
-            ajtg(ConstantTable2.ConstantHashValue(0)) = ss(ConstantTable2.ConstantHashValue(526))
+            PaletteColors(ConstantTable2.ConstantHashValue(0)) = ss(ConstantTable2.ConstantHashValue(526))
 
-            ajtg(ConstantTable2.ConstantHashValue(1)) = ss(ConstantTable2.ConstantHashValue(104))
-            ajtg(ConstantTable2.ConstantHashValue(2)) = ss(ConstantTable2.ConstantHashValue(103))
-            ajtg(ConstantTable2.ConstantHashValue(12)) = ss(ConstantTable2.ConstantHashValue(204))
-            ajtg(ConstantTable2.ConstantHashValue(7)) = ss(ConstantTable2.ConstantHashValue(2))
-            ajtg(ConstantTable2.ConstantHashValue(15)) = ss(ConstantTable2.ConstantHashValue(215))
+            PaletteColors(ConstantTable2.ConstantHashValue(1)) = ss(ConstantTable2.ConstantHashValue(104))
+            PaletteColors(ConstantTable2.ConstantHashValue(2)) = ss(ConstantTable2.ConstantHashValue(103))
+            PaletteColors(ConstantTable2.ConstantHashValue(12)) = ss(ConstantTable2.ConstantHashValue(204))
+            PaletteColors(ConstantTable2.ConstantHashValue(7)) = ss(ConstantTable2.ConstantHashValue(2))
+            PaletteColors(ConstantTable2.ConstantHashValue(15)) = ss(ConstantTable2.ConstantHashValue(215))
 
-            ajtg(ConstantTable2.ConstantHashValue(8)) = ss(ConstantTable2.ConstantHashValue(107))
-            ajtg(ConstantTable2.ConstantHashValue(6)) = ss(ConstantTable2.ConstantHashValue(62))
-            ajtg(ConstantTable2.ConstantHashValue(24)) = ss(ConstantTable2.ConstantHashValue(53))
-            ajtg(ConstantTable2.ConstantHashValue(25)) = ss(ConstantTable2.ConstantHashValue(17))
-            ajtg(ConstantTable2.ConstantHashValue(4)) = ss(ConstantTable2.ConstantHashValue(90))
+            PaletteColors(ConstantTable2.ConstantHashValue(8)) = ss(ConstantTable2.ConstantHashValue(107))
+            PaletteColors(ConstantTable2.ConstantHashValue(6)) = ss(ConstantTable2.ConstantHashValue(62))
+            PaletteColors(ConstantTable2.ConstantHashValue(24)) = ss(ConstantTable2.ConstantHashValue(53))
+            PaletteColors(ConstantTable2.ConstantHashValue(25)) = ss(ConstantTable2.ConstantHashValue(17))
+            PaletteColors(ConstantTable2.ConstantHashValue(4)) = ss(ConstantTable2.ConstantHashValue(90))
 
-            ajtg(ConstantTable2.ConstantHashValue(3)) = ss(ConstantTable2.ConstantHashValue(98))
-            ajtg(ConstantTable2.ConstantHashValue(31)) = ss(ConstantTable2.ConstantHashValue(8))
-            ajtg(ConstantTable2.ConstantHashValue(48)) = ss(ConstantTable2.ConstantHashValue(833))
-            ajtg(ConstantTable2.ConstantHashValue(18)) = ss(ConstantTable2.ConstantHashValue(113))
-            ajtg(ConstantTable2.ConstantHashValue(67)) = ss(ConstantTable2.ConstantHashValue(678))
+            PaletteColors(ConstantTable2.ConstantHashValue(3)) = ss(ConstantTable2.ConstantHashValue(98))
+            PaletteColors(ConstantTable2.ConstantHashValue(31)) = ss(ConstantTable2.ConstantHashValue(8))
+            PaletteColors(ConstantTable2.ConstantHashValue(48)) = ss(ConstantTable2.ConstantHashValue(833))
+            PaletteColors(ConstantTable2.ConstantHashValue(18)) = ss(ConstantTable2.ConstantHashValue(113))
+            PaletteColors(ConstantTable2.ConstantHashValue(67)) = ss(ConstantTable2.ConstantHashValue(678))
 
-            ajtg(ConstantTable2.ConstantHashValue(107)) = ss(ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(113)) = ss(ConstantTable2.ConstantHashValue(1))
-            ajtg(ConstantTable2.ConstantHashValue(7)) = ss(ConstantTable2.ConstantHashValue(2))
-            ajtg(ConstantTable2.ConstantHashValue(103)) = ss(ConstantTable2.ConstantHashValue(12))
-            ajtg(ConstantTable2.ConstantHashValue(90)) = ss(ConstantTable2.ConstantHashValue(7))
+            PaletteColors(ConstantTable2.ConstantHashValue(107)) = ss(ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(113)) = ss(ConstantTable2.ConstantHashValue(1))
+            PaletteColors(ConstantTable2.ConstantHashValue(7)) = ss(ConstantTable2.ConstantHashValue(2))
+            PaletteColors(ConstantTable2.ConstantHashValue(103)) = ss(ConstantTable2.ConstantHashValue(12))
+            PaletteColors(ConstantTable2.ConstantHashValue(90)) = ss(ConstantTable2.ConstantHashValue(7))
 
-            ajtg(ConstantTable2.ConstantHashValue(204)) = ss(ConstantTable2.ConstantHashValue(15))
-            ajtg(ConstantTable2.ConstantHashValue(31)) = ss(ConstantTable2.ConstantHashValue(8))
-            ajtg(ConstantTable2.ConstantHashValue(98)) = ss(ConstantTable2.ConstantHashValue(6))
-            ajtg(ConstantTable2.ConstantHashValue(104)) = ss(ConstantTable2.ConstantHashValue(24))
-            ajtg(ConstantTable2.ConstantHashValue(17)) = ss(ConstantTable2.ConstantHashValue(25))
+            PaletteColors(ConstantTable2.ConstantHashValue(204)) = ss(ConstantTable2.ConstantHashValue(15))
+            PaletteColors(ConstantTable2.ConstantHashValue(31)) = ss(ConstantTable2.ConstantHashValue(8))
+            PaletteColors(ConstantTable2.ConstantHashValue(98)) = ss(ConstantTable2.ConstantHashValue(6))
+            PaletteColors(ConstantTable2.ConstantHashValue(104)) = ss(ConstantTable2.ConstantHashValue(24))
+            PaletteColors(ConstantTable2.ConstantHashValue(17)) = ss(ConstantTable2.ConstantHashValue(25))
 
-            ajtg(ConstantTable2.ConstantHashValue(215)) = ss(ConstantTable2.ConstantHashValue(4))
-            ajtg(ConstantTable2.ConstantHashValue(833)) = ss(ConstantTable2.ConstantHashValue(3))
-            ajtg(ConstantTable2.ConstantHashValue(526)) = ss(ConstantTable2.ConstantHashValue(31))
-            ajtg(ConstantTable2.ConstantHashValue(53)) = ss(ConstantTable2.ConstantHashValue(48))
-            ajtg(ConstantTable2.ConstantHashValue(62)) = ss(ConstantTable2.ConstantHashValue(18))
+            PaletteColors(ConstantTable2.ConstantHashValue(215)) = ss(ConstantTable2.ConstantHashValue(4))
+            PaletteColors(ConstantTable2.ConstantHashValue(833)) = ss(ConstantTable2.ConstantHashValue(3))
+            PaletteColors(ConstantTable2.ConstantHashValue(526)) = ss(ConstantTable2.ConstantHashValue(31))
+            PaletteColors(ConstantTable2.ConstantHashValue(53)) = ss(ConstantTable2.ConstantHashValue(48))
+            PaletteColors(ConstantTable2.ConstantHashValue(62)) = ss(ConstantTable2.ConstantHashValue(18))
 
-            ajtg(ConstantTable2.ConstantHashValue(678)) = ss(ConstantTable2.ConstantHashValue(67))
+            PaletteColors(ConstantTable2.ConstantHashValue(678)) = ss(ConstantTable2.ConstantHashValue(67))
             ' The fixed colours from here on are written after the reordering, so they override
             ' whatever the moves left at those indices. Placing them above the snapshot would let
             ' the moves copy or overwrite them instead.
-            ajtg(ConstantTable2.ConstantHashValue(2773)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(1884))
-            ajtg(ConstantTable2.ConstantHashValue(3175)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
-            ajtg(ConstantTable2.ConstantHashValue(507)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(1884))
-            ajtg(ConstantTable2.ConstantHashValue(2060)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
+            PaletteColors(ConstantTable2.ConstantHashValue(2773)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(1884))
+            PaletteColors(ConstantTable2.ConstantHashValue(3175)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
+            PaletteColors(ConstantTable2.ConstantHashValue(507)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(1884))
+            PaletteColors(ConstantTable2.ConstantHashValue(2060)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
 
-            ajtg(ConstantTable2.ConstantHashValue(1184)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
-            ajtg(ConstantTable2.ConstantHashValue(2059)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
-            ajtg(ConstantTable2.ConstantHashValue(2043)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1543))
-            ajtg(ConstantTable2.ConstantHashValue(265)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(3197)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(1184)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
+            PaletteColors(ConstantTable2.ConstantHashValue(2059)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507))
+            PaletteColors(ConstantTable2.ConstantHashValue(2043)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1543))
+            PaletteColors(ConstantTable2.ConstantHashValue(265)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(3197)) = RGB(ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
 
-            ajtg(ConstantTable2.ConstantHashValue(3173)) = RGB(ConstantTable2.ConstantHashValue(1543), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(887)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(2038)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(1543))
-            ajtg(ConstantTable2.ConstantHashValue(364)) = RGB(ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189))
-            ajtg(ConstantTable2.ConstantHashValue(953)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(3173)) = RGB(ConstantTable2.ConstantHashValue(1543), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(887)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(2038)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(507), ConstantTable2.ConstantHashValue(1543))
+            PaletteColors(ConstantTable2.ConstantHashValue(364)) = RGB(ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(3189))
+            PaletteColors(ConstantTable2.ConstantHashValue(953)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
 
-            ajtg(ConstantTable2.ConstantHashValue(156)) = RGB(ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(360))
-            ajtg(ConstantTable2.ConstantHashValue(2774)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80))
-            ajtg(ConstantTable2.ConstantHashValue(2226)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(2045)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(476)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(156)) = RGB(ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(360))
+            PaletteColors(ConstantTable2.ConstantHashValue(2774)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80))
+            PaletteColors(ConstantTable2.ConstantHashValue(2226)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(2045)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(476)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
 
-            ajtg(ConstantTable2.ConstantHashValue(2821)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(2046)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80))
-            ajtg(ConstantTable2.ConstantHashValue(2288)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(2290)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(350)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(2821)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(2046)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80))
+            PaletteColors(ConstantTable2.ConstantHashValue(2288)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(2290)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(350)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
 
-            ajtg(ConstantTable2.ConstantHashValue(705)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80))
-            ajtg(ConstantTable2.ConstantHashValue(2295)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(3198)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(2579)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(160)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80))
+            PaletteColors(ConstantTable2.ConstantHashValue(705)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80))
+            PaletteColors(ConstantTable2.ConstantHashValue(2295)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(3198)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(2579)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(160)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80))
 
-            ajtg(ConstantTable2.ConstantHashValue(1517)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(159)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1527)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1946)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1958)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(1517)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(159)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1527)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1946)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1958)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730))
 
-            ajtg(ConstantTable2.ConstantHashValue(1955)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1966)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1854)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1858)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(1290)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1955)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1966)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1854)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1858)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(1290)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0))
 
-            ajtg(ConstantTable2.ConstantHashValue(3145)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(92), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1300)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(92), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1302)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(1304)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(1309)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(3145)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(92), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1300)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(92), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1302)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(1304)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(1309)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
 
-            ajtg(ConstantTable2.ConstantHashValue(290)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(292)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(177))
-            ajtg(ConstantTable2.ConstantHashValue(291)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(137))
-            ajtg(ConstantTable2.ConstantHashValue(278)) = RGB(ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(166))
-            ajtg(ConstantTable2.ConstantHashValue(293)) = RGB(ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(90))
+            PaletteColors(ConstantTable2.ConstantHashValue(290)) = RGB(ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(292)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(177))
+            PaletteColors(ConstantTable2.ConstantHashValue(291)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(137))
+            PaletteColors(ConstantTable2.ConstantHashValue(278)) = RGB(ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(166))
+            PaletteColors(ConstantTable2.ConstantHashValue(293)) = RGB(ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(90))
 
-            ajtg(ConstantTable2.ConstantHashValue(272)) = RGB(ConstantTable2.ConstantHashValue(731), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(395)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(282)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(209), ConstantTable2.ConstantHashValue(728))
-            ajtg(ConstantTable2.ConstantHashValue(273)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(91), ConstantTable2.ConstantHashValue(336))
-            ajtg(ConstantTable2.ConstantHashValue(304)) = RGB(ConstantTable2.ConstantHashValue(386), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(272)) = RGB(ConstantTable2.ConstantHashValue(731), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(395)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(282)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(209), ConstantTable2.ConstantHashValue(728))
+            PaletteColors(ConstantTable2.ConstantHashValue(273)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(91), ConstantTable2.ConstantHashValue(336))
+            PaletteColors(ConstantTable2.ConstantHashValue(304)) = RGB(ConstantTable2.ConstantHashValue(386), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953))
 
-            ajtg(ConstantTable2.ConstantHashValue(268)) = RGB(ConstantTable2.ConstantHashValue(336), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
-            ajtg(ConstantTable2.ConstantHashValue(300)) = RGB(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
-            ajtg(ConstantTable2.ConstantHashValue(294)) = RGB(ConstantTable2.ConstantHashValue(91), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(336))
-            ajtg(ConstantTable2.ConstantHashValue(136)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(416))
-            ajtg(ConstantTable2.ConstantHashValue(106)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(674))
+            PaletteColors(ConstantTable2.ConstantHashValue(268)) = RGB(ConstantTable2.ConstantHashValue(336), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(300)) = RGB(ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(730))
+            PaletteColors(ConstantTable2.ConstantHashValue(294)) = RGB(ConstantTable2.ConstantHashValue(91), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(336))
+            PaletteColors(ConstantTable2.ConstantHashValue(136)) = RGB(ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(416))
+            PaletteColors(ConstantTable2.ConstantHashValue(106)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(674))
 
-            ajtg(ConstantTable2.ConstantHashValue(295)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(221))
-            ajtg(ConstantTable2.ConstantHashValue(307)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(90))
-            ajtg(ConstantTable2.ConstantHashValue(297)) = RGB(ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(76), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(287)) = RGB(ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(56), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(298)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(843), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(295)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(221))
+            PaletteColors(ConstantTable2.ConstantHashValue(307)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(90))
+            PaletteColors(ConstantTable2.ConstantHashValue(297)) = RGB(ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(76), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(287)) = RGB(ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(56), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(298)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(843), ConstantTable2.ConstantHashValue(0))
 
-            ajtg(ConstantTable2.ConstantHashValue(296)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1529), ConstantTable2.ConstantHashValue(729))
-            ajtg(ConstantTable2.ConstantHashValue(274)) = RGB(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(299)) = RGB(ConstantTable2.ConstantHashValue(46), ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(42)) = RGB(ConstantTable2.ConstantHashValue(34), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
-            ajtg(ConstantTable2.ConstantHashValue(180)) = RGB(ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(729))
+            PaletteColors(ConstantTable2.ConstantHashValue(296)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(1529), ConstantTable2.ConstantHashValue(729))
+            PaletteColors(ConstantTable2.ConstantHashValue(274)) = RGB(ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(299)) = RGB(ConstantTable2.ConstantHashValue(46), ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(42)) = RGB(ConstantTable2.ConstantHashValue(34), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(0))
+            PaletteColors(ConstantTable2.ConstantHashValue(180)) = RGB(ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(729))
 
-            ajtg(ConstantTable2.ConstantHashValue(518)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(335))
-            ajtg(ConstantTable2.ConstantHashValue(43)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(105), ConstantTable2.ConstantHashValue(728))
-            ajtg(ConstantTable2.ConstantHashValue(750)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1542))
-            ajtg(ConstantTable2.ConstantHashValue(301)) = RGB(ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(518)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(335))
+            PaletteColors(ConstantTable2.ConstantHashValue(43)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(105), ConstantTable2.ConstantHashValue(728))
+            PaletteColors(ConstantTable2.ConstantHashValue(750)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1542))
+            PaletteColors(ConstantTable2.ConstantHashValue(301)) = RGB(ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(953))
             ' Same table entry as .aqzh, so this sets the highest slot of the table and is the
             ' last write to it.
-            ajtg(ConstantTable2.ConstantHashValue(71)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
+            PaletteColors(ConstantTable2.ConstantHashValue(71)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
 
             ' Array.Clear sets every element of ss to Nothing, dropping the boxed colours before
             ' ss goes out of scope.

@@ -33,7 +33,7 @@ Module GlobalState
     ''' exactly the looked-up count of elements. The same rule applies to every sized array in this
     ''' module.
     ''' </summary>
-    Public ajtg(ConstantTable2.ConstantHashValue(72) - 1) As Integer
+    Public PaletteColors(ConstantTable2.ConstantHashValue(72) - 1) As Integer
     Public ajth As PassStructures.MatrixIndex
     Public Colors As ChartRenderer.ColorList
     Public FillStructures As ChartRenderer.FillStructureList
