@@ -13,9 +13,9 @@ Module AssetBuilder
         Dim condg As Integer
         Dim condi As Integer
 
-        ' ajth is shared with BuildTileMap, which sets .aqzh from the same table entry. Here .aqzh
+        ' TileMap is shared with BuildTileMap, which sets .aqzh from the same table entry. Here .aqzh
         ' bounds the snapshot used by the reordering.
-        With ajth
+        With TileMap
 
             ' Creazione blocco in 3 dimensioni
             .aqzh = ConstantTable2.ConstantHashValue(71)
@@ -273,7 +273,7 @@ Module AssetBuilder
         Dim iw As Integer
         Dim iwb As Integer
 
-        With ajth
+        With TileMap
             .aqzh = ConstantTable2.ConstantHashValue(71)
             .aqzf = ConstantTable2.ConstantHashValue(206)
             .aqzg = ConstantTable2.ConstantHashValue(67)

@@ -34,7 +34,7 @@ Module GlobalState
     ''' module.
     ''' </summary>
     Public PaletteColors(ConstantTable2.ConstantHashValue(72) - 1) As Integer
-    Public ajth As PassStructures.MatrixIndex
+    Public TileMap As PassStructures.MatrixIndex
     Public Colors As ChartRenderer.ColorList
     Public FillStructures As ChartRenderer.FillStructureList
     Public LineStructures As ChartRenderer.LineStructureList
