@@ -62,10 +62,8 @@ Public Module ProgramStart
 
         ' Procedure catalogue and the arrays indexed by procedure id.
         GlobalState.ProcedureCount = HighestDispatchKey + ConstantTable2.ConstantHashValue(15)
-        ReDim GlobalState.akec(GlobalState.ProcedureCount)
+        ReDim GlobalState.Procedures(GlobalState.ProcedureCount)
         FillCatalogue()
-        ' The navigator, the category window and the favourites read the catalogue as Procedures.
-        GlobalState.Procedures = GlobalState.akec
         ReDim GlobalState.ProcedureStates(GlobalState.ProcedureCount)
         ReDim GlobalState.PanelForms(GlobalState.ProcedureCount)
         ' The windows' closing code names the same open states and procedure windows otherwise.
@@ -89,18 +87,18 @@ Public Module ProgramStart
     Private Catalogue() As ProcedureEntry
 
     ''' <summary>
-    ''' Fills GlobalState.akec: every procedure id that a screen definition answers gets the title
+    ''' Fills GlobalState.Procedures: every procedure id that a screen definition answers gets the title
     ''' that definition returns; the other fields stay empty (the start-up data that would give
     ''' them is not in this build).
     ''' </summary>
     Private Sub FillCatalogue()
-        If Catalogue Is Nothing OrElse Catalogue.Length <> GlobalState.akec.Length Then
+        If Catalogue Is Nothing OrElse Catalogue.Length <> GlobalState.Procedures.Length Then
             ReDim Catalogue(GlobalState.ProcedureCount)
             For id As Integer = 1 To GlobalState.ProcedureCount
                 Catalogue(id).Title = ScreenTitle(id)
             Next
         End If
-        Array.Copy(Catalogue, GlobalState.akec, Catalogue.Length)
+        Array.Copy(Catalogue, GlobalState.Procedures, Catalogue.Length)
     End Sub
 
     ''' <summary>

@@ -350,7 +350,7 @@ Partial Module ArgumentPacker
         SetReportEntries(New String() {entry}, info)
     End Sub
 
-    ''' <summary>The ruler state for the default layout (no akec entry chosen).</summary>
+    ''' <summary>The ruler state for the default layout (no Procedures entry chosen).</summary>
     Private Sub amkd()
         UpdateRulerState()
     End Sub

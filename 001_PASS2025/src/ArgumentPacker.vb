@@ -80,15 +80,15 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>
-    ''' a picks an entry of akec. The default of 0 means no entry, so the fallback value is used.
+    ''' a picks an entry of Procedures. The default of 0 means no entry, so the fallback value is used.
     ''' </summary>
     Public Sub UpdateRulerState(Optional ByVal a As Integer = 0)
         If GlobalState.AppSettings.aibe = ConstantTable2.ConstantHashValue(0) Or GlobalState.AppSettings.aibj = ConstantTable2.ConstantHashValue(1) Then
             Select Case GlobalState.akct
                 Case 0
-                    ' The bounds test runs before akec is indexed, so an a above akad never reads
+                    ' The bounds test runs before Procedures is indexed, so an a above akad never reads
                     ' past the list.
-                    If a <> 0 And a <= GlobalState.akad Then GlobalState.akcu = GlobalState.akec(a).atby Else GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
+                    If a <> 0 And a <= GlobalState.akad Then GlobalState.akcu = GlobalState.Procedures(a).atby Else GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
                 Case 1
                     GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
                 Case 2
@@ -103,7 +103,7 @@ Partial Module ArgumentPacker
                     Case 0
                         If a <> 0 And a <= GlobalState.akad Then
                             Dim e As Integer
-                            e = GlobalState.akec(a).atby
+                            e = GlobalState.Procedures(a).atby
                             ' An atby matching neither case leaves akdc at its previous value.
                             Select Case e
                                 Case 0
@@ -208,8 +208,8 @@ Partial Module ArgumentPacker
                 Select Case a
                     Case 0
                         GlobalState.akdf = GlobalState.akan.Font.Size
-                        ' b defaults to 0, so akec(0) decides the size unless an index is given.
-                        If GlobalState.akec(b).atby Then GlobalState.akan.Font.Size = ConstantTable2.ConstantHashValue(6) Else GlobalState.akan.Font.Size = ConstantTable2.ConstantHashValue(25)
+                        ' b defaults to 0, so Procedures(0) decides the size unless an index is given.
+                        If GlobalState.Procedures(b).atby Then GlobalState.akan.Font.Size = ConstantTable2.ConstantHashValue(6) Else GlobalState.akan.Font.Size = ConstantTable2.ConstantHashValue(25)
                         GlobalState.akam = ChartSerializer.FormatTextLine(GlobalState.akan)
                         GlobalState.akcv = GlobalState.akcu
                         GlobalState.akcu = ConstantTable2.ConstantHashValue(0)

@@ -45,7 +45,7 @@ Partial Public Class PASSFrm
 
         For I = 1 To Count
             ' Each parsed id must be numeric, because CInt throws on other text.
-            ProcedureNames(I) = GlobalState.akec(CInt(ProcIds(I))).DisplayName
+            ProcedureNames(I) = GlobalState.Procedures(CInt(ProcIds(I))).DisplayName
         Next I
         ' PrintOrder(I) names the ProcIds slot that takes position I. Without sorting it is the
         ' identity, so the input order is kept.

@@ -9,12 +9,11 @@ Partial Module GlobalState
     ''' <summary>
     ''' Procedure catalogue, indexed by procedure id. Sized at start-up (ProgramStart.Initialize) to ProcedureCount + 1.
     ''' </summary>
-    Public akec() As ProcedureEntry
     Public Procedures() As ProcedureEntry
     Public ProcedureCount As Integer
     Public akad As Integer
     ''' <summary>
-    ''' Per-procedure open state, indexed like akec.
+    ''' Per-procedure open state, indexed like Procedures.
     ''' </summary>
     Public ProcedureStates() As ProcedureState
     Public ProcStates() As ProcedureState
@@ -23,7 +22,7 @@ Partial Module GlobalState
     Public ProcedureItems() As ProcedureState
     Public PANEL_INFO() As ProcedureState
     ''' <summary>
-    ''' Input-screen window of each procedure, indexed like akec; Nothing until FormNavigator.OpenPanelForm creates it.
+    ''' Input-screen window of each procedure, indexed like Procedures; Nothing until FormNavigator.OpenPanelForm creates it.
     ''' </summary>
     Public PanelForms() As PASS_2025.PanelFrm
     Public ProcForms() As PASS_2025.PanelFrm

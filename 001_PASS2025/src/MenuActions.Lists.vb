@@ -17,8 +17,8 @@ Partial Module MenuActions
         list.Items.Clear()
         Dim texts As New List(Of String)
         For Each id As Integer In ids
-            If id <= 0 OrElse id > GlobalState.akec.GetUpperBound(0) OrElse String.IsNullOrEmpty(GlobalState.akec(id).Title) Then Continue For
-            Dim entry As New ToolStripMenuItem(GlobalState.akec(id).Title)
+            If id <= 0 OrElse id > GlobalState.Procedures.GetUpperBound(0) OrElse String.IsNullOrEmpty(GlobalState.Procedures(id).Title) Then Continue For
+            Dim entry As New ToolStripMenuItem(GlobalState.Procedures(id).Title)
             entry.Tag = id
             AddHandler entry.Click, AddressOf ActivateCurrentMenuItem
             list.Items.Add(entry)

@@ -103,18 +103,18 @@ Partial Public Class PASSFrm
         _buttonCategories(0).Levels = ids.ToArray()
     End Sub
 
-    ''' <summary>The name of procedure id: akec(id).DisplayName, else Procedures(id).Title, else "".</summary>
+    ''' <summary>The name of procedure id: Procedures(id).DisplayName, else Procedures(id).Title, else "".</summary>
     Private Function ProcedureName(ByVal id As Integer) As String
         Dim name As String = Nothing
-        If GlobalState.akec IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.akec.GetUpperBound(0) Then name = GlobalState.akec(id).DisplayName
+        If GlobalState.Procedures IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.Procedures.GetUpperBound(0) Then name = GlobalState.Procedures(id).DisplayName
         If String.IsNullOrEmpty(name) AndAlso GlobalState.Procedures IsNot Nothing AndAlso id >= 0 AndAlso id <= GlobalState.Procedures.GetUpperBound(0) Then name = GlobalState.Procedures(id).Title
         Return If(name, "")
     End Function
 
     Private Function NamedProcedures() As List(Of Integer)
         Dim ids As New List(Of Integer)
-        If GlobalState.akec Is Nothing Then Return ids
-        For id As Integer = 0 To GlobalState.akec.GetUpperBound(0)
+        If GlobalState.Procedures Is Nothing Then Return ids
+        For id As Integer = 0 To GlobalState.Procedures.GetUpperBound(0)
             If ProcedureName(id) <> "" Then ids.Add(id)
         Next
         Return ids

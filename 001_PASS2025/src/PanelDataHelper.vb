@@ -157,11 +157,11 @@ Partial Module PanelDataHelper
 					Case ConstantTable2.ConstantHashValue(3457)
 						FileTitle()
 						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419364) & GlobalState.AppSettings.LastValue
-					' Negative codes index akec by their absolute value, so LineCode -3 reads
-					' akec(3).
+					' Negative codes index Procedures by their absolute value, so LineCode -3 reads
+					' Procedures(3).
 					Case ConstantTable2.ConstantHashValue(3444) To -1
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419357) & CRHeader & GlobalState.akec(Abs(LineCode)).atbp & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419357) & CRHeader & GlobalState.Procedures(Abs(LineCode)).atbp & CRHeader
 					Case 1 To ConstantTable2.ConstantHashValue(3280)
 						FileTitle()
 						' The stamp combines the current date and time with LineCode, so repeated
@@ -177,26 +177,26 @@ Partial Module PanelDataHelper
 						GlobalState.AppSettings.ExportStamp = ReportText
 						GlobalState.AppSettings.ExportLabel = StringTable.GetString(2419527)
 						GlobalState.akac(LineCode).MacroSaveSettingsFile()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader & StringTable.GetString(2419600) & CRHeader & ReportText & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.Procedures(LineCode).atbp & CRHeader & StringTable.GetString(2419600) & CRHeader & ReportText & CRHeader
 						' FileTitle runs again before the second line, which is written at
 						' whatever LineIndex then holds.
 						FileTitle()
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419711) & CRHeader & GlobalState.akec(LineCode).atbp & CRHeader
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419711) & CRHeader & GlobalState.Procedures(LineCode).atbp & CRHeader
 					Case ConstantTable2.ConstantHashValue(4607) To ConstantTable2.ConstantHashValue(4608)
 						FileTitle()
 						' The code is shifted by ConstantHashValue(4609) and made positive to
-						' index akec.
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419674) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4609))).atbp & CRHeader
+						' index Procedures.
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419674) & CRHeader & GlobalState.Procedures(Abs(LineCode - ConstantTable2.ConstantHashValue(4609))).atbp & CRHeader
 					Case ConstantTable2.ConstantHashValue(4610) To ConstantTable2.ConstantHashValue(4611)
 						FileTitle()
-						ReportText = CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & CRHeader
+						ReportText = CRHeader & GlobalState.Procedures(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & CRHeader
 						ReportText = ReportText & CRHeader & GlobalState.AppSettings.ExportStamp & CRHeader
 						ReportText = ReportText & StringTable.GetString(2419600) & CRHeader & GlobalState.AppSettings.ExportLabel & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419670) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & StringTable.GetString(2419600) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419670) & CRHeader & GlobalState.Procedures(Abs(LineCode - ConstantTable2.ConstantHashValue(4612))).atbp & StringTable.GetString(2419600) & ReportText
 					Case ConstantTable2.ConstantHashValue(4613) To ConstantTable2.ConstantHashValue(4614)
 						FileTitle()
 						ReportText = CRHeader & GlobalState.AppSettings.ExportStamp & CRHeader
-						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.akec(Abs(LineCode - ConstantTable2.ConstantHashValue(4615))).atbp & CRHeader & StringTable.GetString(2419600) & ReportText
+						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2419688) & CRHeader & GlobalState.Procedures(Abs(LineCode - ConstantTable2.ConstantHashValue(4615))).atbp & CRHeader & StringTable.GetString(2419600) & ReportText
 					Case ConstantTable2.ConstantHashValue(4616)
 						FileTitle()
 						GlobalState.AppSettings.OutputLines(GlobalState.AppSettings.LineIndex) = StringTable.GetString(2417715)

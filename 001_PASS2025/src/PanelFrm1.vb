@@ -157,12 +157,12 @@ Partial Public Class PanelFrm
 
     Private Sub OnNotesFontBoldClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_Assurance_Proc.Click
         GlobalState.ajvz.stq.stl(9)
-        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).AssuranceProcId)
+        FormNavigator.OpenPanelForm(GlobalState.Procedures(ProcIdNum).AssuranceProcId)
     End Sub
 
     Private Sub OnNotesFontItalicClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_MultiArm_Proc.Click
         GlobalState.ajvz.stq.stl(9)
-        FormNavigator.OpenPanelForm(GlobalState.akec(ProcIdNum).MultiArmProcId)
+        FormNavigator.OpenPanelForm(GlobalState.Procedures(ProcIdNum).MultiArmProcId)
     End Sub
 
     Private Sub ApplyMenuFonts()
@@ -470,7 +470,7 @@ Partial Public Class PanelFrm
                                     " " &
                                     started.Second
                 tfilename = System.IO.Path.Combine(GlobalState.akfm,
-                                                   PanelLayoutHelper.CleanText(GlobalState.akec(ProcIdNum).DisplayName) &
+                                                   PanelLayoutHelper.CleanText(GlobalState.Procedures(ProcIdNum).DisplayName) &
                                                    " " & stamp)
                 saveMode = 3
                 PanelLayoutHelper.SaveSettingsFile(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)

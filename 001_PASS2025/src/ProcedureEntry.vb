@@ -1,5 +1,5 @@
 ''' <summary>
-''' One entry of the procedure catalogue (GlobalState.akec, GlobalState.Procedures), indexed by
+''' One entry of the procedure catalogue (GlobalState.Procedures), indexed by
 ''' procedure id. atbp, DisplayName and atbs are the names used in reports, sorted lists and messages;
 ''' atbw is the text shown by ValueFiller; atbt and atbu are the two numbers that
 ''' WindowMessenger.SendCellText formats; atby is the layout flag ArgumentPacker copies to

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' List of the procedures of the catalogue, opened by the main window's reload button
-''' (PASSFrm ReloadButton). ReloadProcedures fills it again from GlobalState.akec and shows it
+''' (PASSFrm ReloadButton). ReloadProcedures fills it again from GlobalState.Procedures and shows it
 ''' beside the main window; a double-click or Enter opens the chosen procedure.
 ''' </summary>
 Public Class ProcedureListFrm
@@ -18,7 +18,7 @@ Public Class ProcedureListFrm
     End Sub
 
     ''' <summary>
-    ''' One line per catalogue entry with a name (akec(i).DisplayName, else Procedures(i).Title), in id
+    ''' One line per catalogue entry with a name (Procedures(i).DisplayName, else Procedures(i).Title), in id
     ''' order; entries without a name are left out.
     ''' </summary>
     Public Shared Sub ReloadProcedures()
@@ -38,9 +38,9 @@ Public Class ProcedureListFrm
     Private Sub FillList()
         ProcedureList.BeginUpdate()
         ProcedureList.Items.Clear()
-        If GlobalState.akec IsNot Nothing Then
-            For i As Integer = 0 To GlobalState.akec.GetUpperBound(0)
-                Dim name As String = GlobalState.akec(i).DisplayName
+        If GlobalState.Procedures IsNot Nothing Then
+            For i As Integer = 0 To GlobalState.Procedures.GetUpperBound(0)
+                Dim name As String = GlobalState.Procedures(i).DisplayName
                 If String.IsNullOrEmpty(name) AndAlso GlobalState.Procedures IsNot Nothing AndAlso i <= GlobalState.Procedures.GetUpperBound(0) Then
                     name = GlobalState.Procedures(i).Title
                 End If

@@ -49,8 +49,8 @@ L5:
 L6:
         Select Case valueState
             Case -181
-                ' itemIndex must be a valid index into GlobalState.akec, or this line throws.
-                texts(ConstantTable2.ConstantHashValue(1)) = GlobalState.akec(itemIndex).atbw
+                ' itemIndex must be a valid index into GlobalState.Procedures, or this line throws.
+                texts(ConstantTable2.ConstantHashValue(1)) = GlobalState.Procedures(itemIndex).atbw
                 valueState = SampleSizeCalculator2.SelectConstant(78)
                 GoTo L0
             Case -180

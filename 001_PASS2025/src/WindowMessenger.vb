@@ -29,11 +29,11 @@ Module WindowMessenger
         Dim text As String
         Select Case kind
             Case 0
-                text = GlobalState.akec(index).atbs & StringTable.GetString(2423883)
+                text = GlobalState.Procedures(index).atbs & StringTable.GetString(2423883)
             Case 1
-                text = GlobalState.akec(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.akec(index).atbt, StringTable.GetString(2423977))
+                text = GlobalState.Procedures(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.Procedures(index).atbt, StringTable.GetString(2423977))
             Case 2
-                text = GlobalState.akec(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.akec(index).atbu, StringTable.GetString(2423977))
+                text = GlobalState.Procedures(index).atbs & StringTable.GetString(2423991) & Format(GlobalState.Procedures(index).atbu, StringTable.GetString(2423977))
         End Select
         Call SendText(text, ConstantTable2.ConstantHashValue(0))
     End Sub

@@ -32,14 +32,13 @@ Public Class CatalogueTests
         Dim id As Integer = ConstantTable2.ConstantHashValue(55)
         Dim main As PASSFrm = StartMainWindow()
         Try
-            Assert.Equal("s3091044", GlobalState.akec(id).Title)
-            Assert.Same(GlobalState.akec, GlobalState.Procedures)
+            Assert.Equal("s3091044", GlobalState.Procedures(id).Title)
             ' No screen definition answers id 1 (the macros window) or the highest id.
-            Assert.Null(GlobalState.akec(1).Title)
-            Assert.Null(GlobalState.akec(GlobalState.ProcedureCount).Title)
+            Assert.Null(GlobalState.Procedures(1).Title)
+            Assert.Null(GlobalState.Procedures(GlobalState.ProcedureCount).Title)
 
             ' All procedures: one category node holding every catalogued procedure.
-            Dim catalogued As Integer = GlobalState.akec.Count(Function(entry) Not String.IsNullOrEmpty(entry.Title))
+            Dim catalogued As Integer = GlobalState.Procedures.Count(Function(entry) Not String.IsNullOrEmpty(entry.Title))
             Assert.Equal(1, main.ProcedureTree.Nodes.Count)
             Dim category As TreeNode = main.ProcedureTree.Nodes(0)
             Assert.Equal(catalogued, category.Nodes.Count)
@@ -88,7 +87,7 @@ Public Class CatalogueTests
             GetType(PASSFrm).GetMethod("RunAfterFocus", Flags).Invoke(main, New Object() {main.HelpButton2, EventArgs.Empty})
 
             Dim expected As List(Of String) = Enumerable.Range(1, GlobalState.ProcedureCount).
-                Where(Function(i) GlobalState.akec(i).Title = "s3091044").Select(Function(i) "Frame " & i).ToList()
+                Where(Function(i) GlobalState.Procedures(i).Title = "s3091044").Select(Function(i) "Frame " & i).ToList()
             Assert.Contains("Frame " & ConstantTable2.ConstantHashValue(55), expected)
             Assert.Equal(expected, main.ProcedureTree.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList())
         Finally
@@ -135,7 +134,7 @@ Public Class CatalogueTests
         Try
             GlobalState.FavoriteItems = Nothing
             editor.Show()
-            Dim first As Integer = editor.DetailList.Items.IndexOf(GlobalState.akec(id).Title)
+            Dim first As Integer = editor.DetailList.Items.IndexOf(GlobalState.Procedures(id).Title)
             editor.DetailList.SelectedIndex = first + 1
             editor.PrimaryButton.PerformClick()
             editor.DetailList.SelectedIndex = first
