@@ -73,7 +73,7 @@ Friend Module ActualPowerCalc
         FormNavigator.ClampToRange(ulsrng.asmy)
         ulsrng.BinCount = ConstantTable2.ConstantHashValue(2)
         ulsrng.asmu = ConstantTable2.ConstantKeyValue(0)
-        ulsrng.asnd = GlobalState.akbh
+        ulsrng.asnd = GlobalState.SampleSizeCeiling
         ulsrng.asmt = ConstantTable2.ConstantHashValue(0)
 
         Dim Range As Double

@@ -164,11 +164,11 @@ Module PoissonRateSolver
             End If
             ' Geometric expansion: upper grows by the ConstantKeyValue(20) factor on each miss,
             ' and lower records the last failing N1. The search gives up once lower passes
-            ' GlobalState.akbh or the attempt cap runs out, and then falls through to the failure
+            ' GlobalState.SampleSizeCeiling or the attempt cap runs out, and then falls through to the failure
             ' values below.
             upper *= ConstantTable2.ConstantKeyValue(20)
             lower = trial.N1
-            If lower > GlobalState.akbh Then Exit For
+            If lower > GlobalState.SampleSizeCeiling Then Exit For
         Next attempt
         If found = ConstantTable2.ConstantHashValue(1) Then
             powerAbove = ConstantTable2.ConstantKeyValue(20)
@@ -249,7 +249,7 @@ Module PoissonRateSolver
             End If
             upper *= ConstantTable2.ConstantKeyValue(20)
             lower = trial.N2
-            If lower > GlobalState.akbh Then Exit For
+            If lower > GlobalState.SampleSizeCeiling Then Exit For
         Next attempt
         If found = ConstantTable2.ConstantHashValue(1) Then
             powerAbove = ConstantTable2.ConstantKeyValue(20)

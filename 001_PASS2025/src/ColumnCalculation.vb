@@ -318,7 +318,7 @@ Module ColumnCalculation
         FormNavigator.ClampToRange(bin.asmy)
         bin.BinCount = ConstantTable2.ConstantHashValue(2)
         bin.asmu = ConstantTable2.ConstantKeyValue(0)
-        bin.asnd = GlobalState.akbh
+        bin.asnd = GlobalState.SampleSizeCeiling
         ' asmt counts passes. It starts at ConstantHashValue(0) and is incremented at the top of
         ' each pass, before anything else runs.
         bin.asmt = ConstantTable2.ConstantHashValue(0)

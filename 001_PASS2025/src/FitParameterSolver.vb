@@ -219,9 +219,9 @@ Module FitParameterSolver
                 parameters(ConstantTable2.ConstantHashValue(31)) = settings.DataType
 
                 If mode = ConstantTable2.ConstantHashValue(1) Then
-                    ' The search runs between ConstantKeyValue(8) and GlobalState.akbh, and power
+                    ' The search runs between ConstantKeyValue(8) and GlobalState.SampleSizeCeiling, and power
                     ' comes back through slot ConstantHashValue(48).
-                    n1 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.akbh, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
+                    n1 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
                     power = parameters(ConstantTable2.ConstantHashValue(48))
                     ' A solved n1 at or below the threshold marks both n1 and ratio with
                     ' ConstantKeyValue(9), so ratio is never divided by it.
@@ -234,7 +234,7 @@ Module FitParameterSolver
                 Else
                     ' Here n1 is the caller's value, so ratio divides by the input n1 and not by a
                     ' solved one.
-                    n2 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.akbh, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
+                    n2 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
                     power = parameters(ConstantTable2.ConstantHashValue(48))
                     If n2 > ConstantTable2.ConstantKeyValue(5) Then
                         ratio = n2 / n1

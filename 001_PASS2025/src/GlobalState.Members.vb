@@ -112,7 +112,7 @@ Partial Module GlobalState
     Public Labels() As String
 
     ' --- limits, tolerances and search bounds of the calculations
-    Public akbh As Double
+    Public SampleSizeCeiling As Double
     Public MaxSampleSize As Double
     Public Tolerance As Double
     Public akbp As Double

@@ -300,7 +300,7 @@ Partial Module NumericalMethods
     ''' <summary>
     ''' Smallest whole n >= start with objective(n) >= 0, for an objective that rises with n.
     ''' step is the first trial end above start; the trial end doubles until the objective is
-    ''' reached, at most up to GlobalState.akbh when that is set, then the gap is halved.
+    ''' reached, at most up to GlobalState.SampleSizeCeiling when that is set, then the gap is halved.
     ''' </summary>
     Private Function SearchWholeNumber(ByVal code As Integer, ByVal start As Double, ByVal stepEnd As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
         Dim low As Double = Math.Ceiling(start)
@@ -308,7 +308,7 @@ Partial Module NumericalMethods
         If value >= 0.0 Then Return low
         Dim ceiling As Double = 1.0E+9
         Try
-            If GlobalState.akbh > low Then ceiling = GlobalState.akbh
+            If GlobalState.SampleSizeCeiling > low Then ceiling = GlobalState.SampleSizeCeiling
         Catch
         End Try
         Dim high As Double = Math.Ceiling(stepEnd)

@@ -156,7 +156,7 @@ Module PanelGeometryMath
         Do
             ' The loop variable is the ByRef parameter itself. Every trial value is logged to the
             ' notes panel before it is evaluated.
-            For position = start To GlobalState.akbh Step stepSize
+            For position = start To GlobalState.SampleSizeCeiling Step stepSize
                 RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(3162514) & CStr(CSng(position)))
                 WindowHelpers.HighlightSelectionRed()
                 ' mode 0 keeps count fixed at fraction. Mode 1 makes it proportional to position.
@@ -207,7 +207,7 @@ Module PanelGeometryMath
         Dim start As Double = ConstantTable2.ConstantKeyValue(0)
         stepSize = ConstantTable2.ConstantKeyValue(19)
         Do
-            For shape2 = start To GlobalState.akbh Step stepSize
+            For shape2 = start To GlobalState.SampleSizeCeiling Step stepSize
                 RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(3162581) & CStr(CSng(shape2)))
                 WindowHelpers.HighlightSelectionRed()
                 SolveCoefficients(value, divisor, shape1, shape2, alpha, sides, power)

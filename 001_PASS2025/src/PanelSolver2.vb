@@ -167,7 +167,7 @@ Module PanelSolver2
 	End Sub
 	''' <summary>
 	''' Finds the smallest N1 reaching p1.Power, with N2 tied to N1 through UseR and P2init. maxn1
-	''' grows geometrically until power is reached or the failing size passes GlobalState.akbh.
+	''' grows geometrically until power is reached or the failing size passes GlobalState.SampleSizeCeiling.
 	''' Bisection then narrows the bracket. With no passing size, N1, Alpha and Power are marked
 	''' missing.
 	''' </summary>
@@ -196,7 +196,7 @@ Module PanelSolver2
 				' minpower holds the last N1 that fell short, not a power. It is the lower end of
 				' the bisection bracket.
 				minpower = atest1.N1
-				If minpower > GlobalState.akbh Then
+				If minpower > GlobalState.SampleSizeCeiling Then
 					Exit For
 				End If
 			End If
@@ -272,7 +272,7 @@ Module PanelSolver2
 			Else
 				maxn2 = maxn2 * ConstantTable2.ConstantKeyValue(8)
 				minpower = atest1.N2
-				If minpower > GlobalState.akbh Then
+				If minpower > GlobalState.SampleSizeCeiling Then
 					Exit For
 				End If
 			End If

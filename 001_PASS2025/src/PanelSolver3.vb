@@ -588,7 +588,7 @@ L10:
 L11:
     End Sub
     ''' <summary>
-    ''' This search moves toward GlobalState.akbh. On each pass it writes candidate into Lower,
+    ''' This search moves toward GlobalState.SampleSizeCeiling. On each pass it writes candidate into Lower,
     ''' calls UpdateGap and logs one row to the panel.
     ''' </summary>
     Private Sub SearchLower(ByRef state As SolverState, ByRef panel As PASS_2025.PanelFrm)
@@ -610,7 +610,7 @@ L0:
                 stepKey = -2
                 GoTo L0
             Case -168
-                target = GlobalState.akbh
+                target = GlobalState.SampleSizeCeiling
                 stepKey = -1
                 GoTo L0
             Case -167

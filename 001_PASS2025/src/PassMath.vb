@@ -97,7 +97,7 @@ Module PassMath
             Dim found As Integer
             Dim startSize As Double
             EquivalencePowerCalculator.ComputeStandardizedStatistic(statistic, p1, p2, targetLow, targetHigh, 1, ConstantTable2.ConstantKeyValue(5))
-            If statistic > GlobalState.akbh Then statistic = GlobalState.akbh
+            If statistic > GlobalState.SampleSizeCeiling Then statistic = GlobalState.SampleSizeCeiling
             startSize = Int(ConstantTable2.ConstantKeyValue(83) * statistic) - ConstantTable2.ConstantKeyValue(0)
             If startSize < ConstantTable2.ConstantKeyValue(0) Then startSize = ConstantTable2.ConstantKeyValue(0)
             Dim endSize As Double = Int(ConstantTable2.ConstantKeyValue(50) * statistic) + ConstantTable2.ConstantKeyValue(0)

@@ -60,9 +60,9 @@ Module Poisson2Solver
             End If
             upper *= ConstantTable2.ConstantKeyValue(20)
             lower = work.N1
-            ' Passing GlobalState.akbh ends the search as not found, the same as running out of
+            ' Passing GlobalState.SampleSizeCeiling ends the search as not found, the same as running out of
             ' iterations.
-            If lower > GlobalState.akbh Then Exit Do
+            If lower > GlobalState.SampleSizeCeiling Then Exit Do
             iteration += ConstantTable2.ConstantHashValue(1)
         Loop While iteration <= ConstantTable2.ConstantHashValue(541)
         If found = ConstantTable2.ConstantHashValue(1) Then
@@ -144,7 +144,7 @@ Module Poisson2Solver
             End If
             upper *= ConstantTable2.ConstantKeyValue(20)
             lower = work.N2
-            If lower > GlobalState.akbh Then Exit Do
+            If lower > GlobalState.SampleSizeCeiling Then Exit Do
             iteration += ConstantTable2.ConstantHashValue(1)
         Loop While iteration <= ConstantTable2.ConstantHashValue(541)
         If found = ConstantTable2.ConstantHashValue(1) Then
@@ -454,7 +454,7 @@ Module Poisson2Solver
 
     ''' <summary>
     ''' Solves for a common follow-up time: T2 is tied to T1 on every trial, and both are written
-    ''' back. Unlike the N searches, the result is not rounded and there is no akbh limit.
+    ''' back. Unlike the N searches, the result is not rounded and there is no SampleSizeCeiling limit.
     ''' </summary>
     Public Sub SearchT1ForPower(ByRef design As PassStructures.Poisson2Structure)
         Dim upperPower, lowerPower As Double

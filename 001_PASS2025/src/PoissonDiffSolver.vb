@@ -54,9 +54,9 @@ Module PoissonDiffSolver
 
 			HighSampleSize *= ConstantTable2.ConstantKeyValue(20)
 			LowSampleSize = TempPowerNData.N1
-			' Growth stops once the failing size passes GlobalState.akbh. FoundSignificance then
+			' Growth stops once the failing size passes GlobalState.SampleSizeCeiling. FoundSignificance then
 			' stays unset and the failure markers are written.
-			If LowSampleSize > GlobalState.akbh Then Exit For
+			If LowSampleSize > GlobalState.SampleSizeCeiling Then Exit For
 		Next Counter
 
 		'>>>Search for maximum power ends.<<<
@@ -163,7 +163,7 @@ Module PoissonDiffSolver
 
 			HighSampleSize *= ConstantTable2.ConstantKeyValue(20)
 			LowSampleSize = TempPowerNData.N2
-			If LowSampleSize > GlobalState.akbh Then Exit For
+			If LowSampleSize > GlobalState.SampleSizeCeiling Then Exit For
 		Next i11
 
 		If FoundSign = ConstantTable2.ConstantHashValue(1) Then
@@ -369,7 +369,7 @@ NewInterval:
 				TempPowerNData = WindowHelpers.DeepCopy(LSide)
 				'Set FoundSignificance to 0.
 				FoundSignificance = ConstantTable2.ConstantHashValue(0)
-				' Only the iteration count limits this expansion, since there is no akbh check.
+				' Only the iteration count limits this expansion, since there is no SampleSizeCeiling check.
 				For i11 As Integer = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
 					TempPowerNData.Ratio = HighR
 					TempPowerNData.L2 = TempPowerNData.Ratio * TempPowerNData.L1

@@ -69,9 +69,9 @@ Module PoissonPowerCalculator
             End If
             PH *= ConstantTable2.ConstantKeyValue(20)
             PL = FNcr.N1
-            ' Growth stops once a short trial exceeds GlobalState.akbh, which leaves UseA at 0 so
+            ' Growth stops once a short trial exceeds GlobalState.SampleSizeCeiling, which leaves UseA at 0 so
             ' the failure branch runs.
-            If PL > GlobalState.akbh Then
+            If PL > GlobalState.SampleSizeCeiling Then
                 Exit For
             End If
         Next j
@@ -167,7 +167,7 @@ Module PoissonPowerCalculator
             End If
             PH *= ConstantTable2.ConstantKeyValue(20)
             PL = FNcr.N2
-            If PL > GlobalState.akbh Then
+            If PL > GlobalState.SampleSizeCeiling Then
                 Exit For
             End If
         Next j

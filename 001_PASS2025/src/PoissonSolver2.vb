@@ -20,7 +20,7 @@ Friend Module PoissonSolver2
         _start = ConstantTable2.ConstantHashValue(0)
 
         ' Growth phase: N1 is multiplied by a fixed factor each pass until power reaches the
-        ' target. The search gives up when N1 exceeds GlobalState.akbh or the pass limit runs out.
+        ' target. The search gives up when N1 exceeds GlobalState.SampleSizeCeiling or the pass limit runs out.
         For zk As Integer = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             'Set new trial N1 and N2, use method chosen in UseR.
             '-----------------------------------------------
@@ -49,7 +49,7 @@ Friend Module PoissonSolver2
             ' _oldn keeps the last N1 that fell short, so it and _N1 bracket the answer. If the
             ' first trial already succeeds, _oldn keeps its starting value as the lower end.
             _oldn = _f.N1
-            If _oldn > GlobalState.akbh Then Exit For
+            If _oldn > GlobalState.SampleSizeCeiling Then Exit For
         Next
 
         If _start = ConstantTable2.ConstantHashValue(1) Then
@@ -143,7 +143,7 @@ Friend Module PoissonSolver2
             End If
             _N2 = _N2 * ConstantTable2.ConstantKeyValue(20)
             _oldn = _f.N2
-            If _oldn > GlobalState.akbh Then Exit For
+            If _oldn > GlobalState.SampleSizeCeiling Then Exit For
         Next
 
         If _start = ConstantTable2.ConstantHashValue(1) Then

@@ -45,7 +45,7 @@ Module PoissonSolver7
             Loop1 = ConstantTable2.ConstantHashValue(0)
             Loop2 = ConstantTable2.ConstantHashValue(1)
             ' Growth phase: N1 is multiplied by a fixed factor until power reaches the target, N1
-            ' passes GlobalState.akbh, or the iteration cap runs out. Disp keeps the last N1 that
+            ' passes GlobalState.SampleSizeCeiling, or the iteration cap runs out. Disp keeps the last N1 that
             ' fell short, which becomes the lower bracket.
             Do
                 .N1 = N1
@@ -66,7 +66,7 @@ Module PoissonSolver7
                 End If
                 N1 = N1 * ConstantTable2.ConstantKeyValue(20)
                 Disp = .N1
-                If Disp > GlobalState.akbh Then Exit Do
+                If Disp > GlobalState.SampleSizeCeiling Then Exit Do
                 Loop2 = Loop2 + ConstantTable2.ConstantHashValue(1)
             Loop While Loop2 <= ConstantTable2.ConstantHashValue(541)
 
@@ -153,7 +153,7 @@ Module PoissonSolver7
                     End If
                     N1 = N1 * ConstantTable2.ConstantKeyValue(20)
                     Disp = .N2
-                    If Disp > GlobalState.akbh Then Exit Do
+                    If Disp > GlobalState.SampleSizeCeiling Then Exit Do
                     Loop2 = Loop2 + ConstantTable2.ConstantHashValue(1)
                 Loop While Loop2 <= ConstantTable2.ConstantHashValue(541)
                 If Loop1 = ConstantTable2.ConstantHashValue(1) Then

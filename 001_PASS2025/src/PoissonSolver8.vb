@@ -17,7 +17,7 @@ Module PoissonSolver8
         done = ConstantTable2.ConstantHashValue(0)
 
         ' Growth phase: N1 is multiplied up until power reaches the target, a trial passes
-        ' GlobalState.akbh, or the iteration cap is hit. N21 ends as the last failing size and
+        ' GlobalState.SampleSizeCeiling, or the iteration cap is hit. N21 ends as the last failing size and
         ' E21 as the first passing one.
         For K = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             poisson9.N1 = E21
@@ -39,7 +39,7 @@ Module PoissonSolver8
 
             E21 = E21 * ConstantTable2.ConstantKeyValue(20)
             N21 = poisson9.N1
-            If N21 > GlobalState.akbh Then Exit For
+            If N21 > GlobalState.SampleSizeCeiling Then Exit For
         Next K
 
         ' If no passing size is found, N1, Alpha and Power get the ConstantKeyValue(9) marker
@@ -113,7 +113,7 @@ Module PoissonSolver8
         done = ConstantTable2.ConstantHashValue(0)
 
         ' s21 tracks the last failing N2 and N21 the first passing one. The search gives up
-        ' once a trial N2 exceeds GlobalState.akbh.
+        ' once a trial N2 exceeds GlobalState.SampleSizeCeiling.
         For K = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             eq2.N2 = N21
             ComputePower(eq2)
@@ -124,7 +124,7 @@ Module PoissonSolver8
             End If
             N21 = N21 * ConstantTable2.ConstantKeyValue(20)
             s21 = eq2.N2
-            If s21 > GlobalState.akbh Then Exit For
+            If s21 > GlobalState.SampleSizeCeiling Then Exit For
         Next K
 
         ' On failure, N2, Alpha and Power get the ConstantKeyValue(9) marker.
@@ -343,7 +343,7 @@ Module PoissonSolver8
                 E4 = Poisson2.VE0 * ConstantTable2.ConstantKeyValue(20)
                 eq2 = WindowHelpers.DeepCopy(Poisson2)
                 done = ConstantTable2.ConstantHashValue(0)
-                ' Unlike the size searches there is no GlobalState.akbh cap, so only the
+                ' Unlike the size searches there is no GlobalState.SampleSizeCeiling cap, so only the
                 ' iteration count ends a failing growth phase. E2 tracks the last failing
                 ' ratio and E4 the first passing one.
                 For m = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)

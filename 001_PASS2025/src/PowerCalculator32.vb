@@ -102,7 +102,7 @@ Module PowerCalculator32
 
             .BinCount = ConstantTable2.ConstantHashValue(2)
             .asmu = ConstantTable2.ConstantKeyValue(0)
-            .asnd = GlobalState.akbh
+            .asnd = GlobalState.SampleSizeCeiling
             .asmt = 0
 
             While True

@@ -54,9 +54,9 @@ Module PowerSearchHelpers2
                 N0 = Math.Min(N0, bq.PopN)
             End If
 
-            ' Once a failing N passes GlobalState.akbh the growth stops and indxp stays 0, so the
+            ' Once a failing N passes GlobalState.SampleSizeCeiling the growth stops and indxp stays 0, so the
             ' no-solution branch runs.
-            If Beta > GlobalState.akbh Then Exit Do
+            If Beta > GlobalState.SampleSizeCeiling Then Exit Do
 
             idxn = idxn + 1
         Loop Until idxn > ConstantTable2.ConstantHashValue(541)

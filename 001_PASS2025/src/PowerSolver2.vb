@@ -51,9 +51,9 @@ label2A:
 
 label3:
 
-                    ' Growth stops once the last failing N passes GlobalState.akbh. Q then stays
+                    ' Growth stops once the last failing N passes GlobalState.SampleSizeCeiling. Q then stays
                     ' unset, and the failure branch is taken.
-                    If Limit1 > GlobalState.akbh Then Exit For
+                    If Limit1 > GlobalState.SampleSizeCeiling Then Exit For
 
                 Next I
             End If

@@ -35,8 +35,8 @@ Module PowerSolver3
                 lowerN = trial.N1
             End If
 
-            ' Gives up once even the failing size exceeds GlobalState.akbh, leaving found unset.
-            If lowerN > GlobalState.akbh Then Exit For
+            ' Gives up once even the failing size exceeds GlobalState.SampleSizeCeiling, leaving found unset.
+            If lowerN > GlobalState.SampleSizeCeiling Then Exit For
         Next
         If found = ConstantTable2.ConstantHashValue(1) Then
             Dim upperPower As Double = ConstantTable2.ConstantKeyValue(20)
@@ -109,7 +109,7 @@ Module PowerSolver3
                 upperN = upperN * ConstantTable2.ConstantKeyValue(20)
                 lowerN = trial.aroc
             End If
-            If lowerN > GlobalState.akbh Then Exit For
+            If lowerN > GlobalState.SampleSizeCeiling Then Exit For
         Next
         If found = ConstantTable2.ConstantHashValue(1) Then
             Dim upperPower As Double = ConstantTable2.ConstantKeyValue(20)

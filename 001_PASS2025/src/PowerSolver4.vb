@@ -316,7 +316,7 @@ Module PowerSolver4
             N1H *= ConstantTable2.ConstantKeyValue(20)
             N1L = TempSol.N1
             ' Stops growing once the lower bound passes the global size limit; IFound stays unset.
-            If N1L > GlobalState.akbh Then Exit For
+            If N1L > GlobalState.SampleSizeCeiling Then Exit For
         Next DoLoop
 
         If IFound = ConstantTable2.ConstantHashValue(1) Then
@@ -438,7 +438,7 @@ Module PowerSolver4
             End If
             N2H *= ConstantTable2.ConstantKeyValue(20)
             N2L = TempSol.N2
-            If N2L > GlobalState.akbh Then Exit For
+            If N2L > GlobalState.SampleSizeCeiling Then Exit For
         Next DoLoop
 
         If IFound = ConstantTable2.ConstantHashValue(1) Then

@@ -544,7 +544,7 @@ Partial Friend Module PowerTypes
             Me.LogicType = 2
             ' Upper is taken from GlobalState at call time. Changing that value later does not
             ' move the bound of a loop that has already been reset.
-            Me.Upper = GlobalState.akbh
+            Me.Upper = GlobalState.SampleSizeCeiling
             ' Old1 and Old2 both start from the same table entry.
             Me.Old1 = ConstantTable2.ConstantKeyValue(9)
             Me.Old2 = ConstantTable2.ConstantKeyValue(9)

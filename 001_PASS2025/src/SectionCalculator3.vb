@@ -167,7 +167,7 @@ Module SectionCalculator3
     Found = ConstantTable2.ConstantHashValue(0)
     Rec = ConstantTable2.ConstantHashValue(1)
     ' Grows B until its power reaches C.Power. The loop stops without a result once a passes
-    ' GlobalState.akbh or the round count runs out.
+    ' GlobalState.SampleSizeCeiling or the round count runs out.
     Do
       Trial.N1 = B
       ' N2 is rebuilt from N1 and p1 on every trial with the same UseR rules used when loading.
@@ -187,7 +187,7 @@ Module SectionCalculator3
       End If
       B *= ConstantTable2.ConstantKeyValue(8)
       a = Trial.N1
-      If a > GlobalState.akbh Then Exit Do
+      If a > GlobalState.SampleSizeCeiling Then Exit Do
       Rec += ConstantTable2.ConstantHashValue(1)
     Loop While Rec <= ConstantTable2.ConstantHashValue(65)
     If Found = ConstantTable2.ConstantHashValue(1) Then
@@ -276,7 +276,7 @@ Module SectionCalculator3
       End If
       B *= ConstantTable2.ConstantKeyValue(8)
       a = Trial.N2
-      If a > GlobalState.akbh Then Exit Do
+      If a > GlobalState.SampleSizeCeiling Then Exit Do
       Rec += ConstantTable2.ConstantHashValue(1)
     Loop While Rec <= ConstantTable2.ConstantHashValue(65)
     If Found = ConstantTable2.ConstantHashValue(1) Then

@@ -35,7 +35,7 @@ Module OrderPowerCalculator
             '       Iterate to find minimum 1st cat N that works
             MatchFound = ConstantTable2.ConstantHashValue(0)
             ' Growth phase: N1 is multiplied by a fixed factor each round until power reaches the
-            ' target. The phase gives up when the last failing N1 exceeds GlobalState.akbh or the
+            ' target. The phase gives up when the last failing N1 exceeds GlobalState.SampleSizeCeiling or the
             ' round limit runs out, leaving MatchFound unset.
             For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
                 .N1 = P1
@@ -61,7 +61,7 @@ Module OrderPowerCalculator
                     P1 *= ConstantTable2.ConstantKeyValue(20)
                     '               Store this N1 value in case we can't find a match
                     MinN = .N1
-                    If MinN > GlobalState.akbh Then Exit For
+                    If MinN > GlobalState.SampleSizeCeiling Then Exit For
                 End If
             Next i
 
@@ -176,7 +176,7 @@ Module OrderPowerCalculator
                     TrialN2 *= ConstantTable2.ConstantKeyValue(20)
                     '               Store this N2 value in case we can't find a match
                     MinN = .N2
-                    If MinN > GlobalState.akbh Then Exit For
+                    If MinN > GlobalState.SampleSizeCeiling Then Exit For
                 End If
             Next i
 

@@ -508,7 +508,7 @@ Module SimulationMath2
 		Do
 			' Each pass scans N1 upward from dlow with the current step. A pass that hits the
 			' stopping condition ends early; otherwise dlow moves to the last N1 recorded in dup.
-			For Inc = dlow To GlobalState.akbh Step XlowO
+			For Inc = dlow To GlobalState.SampleSizeCeiling Step XlowO
 				
 				Pow1.N1 = Inc
 				
@@ -566,7 +566,7 @@ Module SimulationMath2
 		Cntr = ConstantTable2.ConstantHashValue(0)
 		
 		Do
-			For Inc = dlow To GlobalState.akbh Step XlowO
+			For Inc = dlow To GlobalState.SampleSizeCeiling Step XlowO
 				
 				Pow1.N1 = Inc
 				

@@ -290,14 +290,14 @@ Module WidthTrialCalculator
 
     ''' <summary>
     ''' Parses a decimal-places setting. Numeric text is clamped to the range KeyValue(10) through
-    ''' KeyValue(149). Text that is not numeric returns GlobalState.akbh, and that fallback is not
+    ''' KeyValue(149). Text that is not numeric returns GlobalState.SampleSizeCeiling, and that fallback is not
     ''' clamped.
     ''' </summary>
     Private Function VslueOfDec(ByVal VS As Object) As Double
         Dim VS1 As String
 
         VS1 = UCase(Trim(CStr(VS)))
-        Dim DEC As Double = GlobalState.akbh
+        Dim DEC As Double = GlobalState.SampleSizeCeiling
 
         If NumericHelpers.IsNumericText(VS1) Then
 

@@ -165,7 +165,7 @@ Friend Module WilliamsPowerMath
         Dim found As Integer = ConstantTable2.ConstantHashValue(0)
         ' In the expanding phase, low keeps the last N that missed the target and high keeps
         ' growing, so [low, high] brackets the answer once a hit is found. It stops after
-        ' ConstantHashValue(541) tries or once low passes GlobalState.akbh.
+        ' ConstantHashValue(541) tries or once low passes GlobalState.SampleSizeCeiling.
         For n = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             trial.N = high
             SolvePower(trial)
@@ -176,7 +176,7 @@ Friend Module WilliamsPowerMath
             Else
                 high *= ConstantTable2.ConstantKeyValue(20)
                 low = trial.N
-                If low > GlobalState.akbh Then Exit For
+                If low > GlobalState.SampleSizeCeiling Then Exit For
             End If
         Next n
         ' Rule: high only ever holds an N whose power met the target, so the returned N always
@@ -235,7 +235,7 @@ Friend Module WilliamsPowerMath
 
     ''' <summary>
     ''' Works the same way as BisectN, but solves for Delta. Delta is not rounded during bisection,
-    ''' and the expanding phase has no GlobalState.akbh bound, only the ConstantHashValue(541) try
+    ''' and the expanding phase has no GlobalState.SampleSizeCeiling bound, only the ConstantHashValue(541) try
     ''' limit.
     ''' </summary>
     Public Sub BisectDelta(ByRef ws As PassStructures.WilliamsStructure)

@@ -151,7 +151,7 @@ Public Class NumericalTrialPowerTests
         ' ConstantKeyValue(8). Effect 0.5, power 0.8: n = ((1.959964 + 0.841621) / 0.5)^2 = 31.4.
         Dim params As Double() = {0.0, 0.5, 0.8}
         Dim aux As Integer = 100
-        Dim n As Double = NumericalMethods.akyp(PowerCode, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.akbh, 0.0, params, aux, Nothing)
+        Dim n As Double = NumericalMethods.akyp(PowerCode, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, 0.0, params, aux, Nothing)
         Assert.Equal(Math.Ceiling(((Z975 + 0.8416212335729143) / 0.5) ^ 2), n)
     End Sub
 
