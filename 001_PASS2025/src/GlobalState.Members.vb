@@ -115,7 +115,7 @@ Partial Module GlobalState
     Public SampleSizeCeiling As Double
     Public MaxSampleSize As Double
     Public Tolerance As Double
-    Public akbp As Double
+    Public NumericTolerance As Double
     Public Epsilon As Double
     Public akdc As Double
     Public akcd As Double

@@ -141,7 +141,7 @@ Module KappaSolver
         power = ConstantTable2.ConstantKeyValue(9)
     End Sub
     ''' <summary>
-    ''' Steps kappaNull away from kappaAlt until the recorded gap to the target falls below akbp or
+    ''' Steps kappaNull away from kappaAlt until the recorded gap to the target falls below NumericTolerance or
     ''' iterations passes maxIterations. iterations is added to, never reset, so it continues from
     ''' the caller's count.
     ''' </summary>
@@ -182,7 +182,7 @@ Module KappaSolver
                         End If
                     Else
                         ' previous starts at ConstantKeyValue(0) and changes only here, so the
-                        ' stop test on akbp depends on this branch running.
+                        ' stop test on NumericTolerance depends on this branch running.
                         If System.Math.Abs(difference) < previous Then
                             kappaNull = kappaNull - stepSize
                             stepSize = stepSize * ConstantTable2.ConstantKeyValue(47)
@@ -219,7 +219,7 @@ Module KappaSolver
                         End If
                     End If
             End Select
-        Loop Until System.Math.Abs(previous) < GlobalState.akbp Or iterations > maxIterations
+        Loop Until System.Math.Abs(previous) < GlobalState.NumericTolerance Or iterations > maxIterations
 
 
         ' Returns the last kappaNull that produced a usable power, not the pending trial value.

@@ -317,9 +317,9 @@ Partial Module MathHelpers
         Dim centeredSquare As Double, dy As Double, dx As Double, weightedX As Double, weight As Double
         Dim determinant As Double, meanSquare As Double, weightSum As Double, sumXY As Double, sumXQ As Double
         Dim meanY As Double, meanX As Double, sumXX As Double, sumQQ As Double, sumQY As Double
-        Dim tolerance As Double = GlobalState.akbp
+        Dim tolerance As Double = GlobalState.NumericTolerance
 
-        ' The tolerance from GlobalState.akbp is raised to a floor; it gates the weight sum, the
+        ' The tolerance from GlobalState.NumericTolerance is raised to a floor; it gates the weight sum, the
         ' determinant and the x spread below.
         If tolerance < ConstantTable2.ConstantKeyValue(26) Then
             tolerance = ConstantTable2.ConstantKeyValue(26)

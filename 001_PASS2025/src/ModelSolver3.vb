@@ -185,7 +185,7 @@ Module ModelSolver3
                 Next col
             Next row
             ' hypMat below uses contrastInv in the state EliminatePivot leaves it.
-            MatrixOps.EliminatePivot(contrastInv, hypDf, det1, GlobalState.akbp)
+            MatrixOps.EliminatePivot(contrastInv, hypDf, det1, GlobalState.NumericTolerance)
             ReDim hypMat(respDim, respDim)
             For row = 1 To respDim
                 For col = 1 To respDim
@@ -212,7 +212,7 @@ Module ModelSolver3
         End With
 
         cholFlag = 0
-        MatrixOps.FactorizeCholesky(0, errMat, cholMat, respDim, det1, cholFlag, GlobalState.akbp)
+        MatrixOps.FactorizeCholesky(0, errMat, cholMat, respDim, det1, cholFlag, GlobalState.NumericTolerance)
         MatrixOps.MultiplyTransposedLeft(0, respDim, respDim, respDim, errMat, errMat, errSquare)
         MatrixOps.MultiplyTransposedLeft(0, respDim, respDim, respDim, hypMat, errMat, hypErr)
         ReDim eigVals(respDim)
@@ -344,8 +344,8 @@ Module ModelSolver3
             .Buffer2(3) = .Buffer2(1)
             ChartCalculations.EstimateFitParameters(respDim, errMat, .yec, .yee)
             .yed = .yec + .yee / .yer
-            ' When yed is not above akbp, it is rebuilt from yec alone.
-            If .yed <= GlobalState.akbp Then
+            ' When yed is not above NumericTolerance, it is rebuilt from yec alone.
+            If .yed <= GlobalState.NumericTolerance Then
                 .yed = .yec / ConstantTable2.ConstantKeyValue(8)
             End If
             .Buffer(1) = .ydy(1) * .Buffer2(1)
@@ -423,8 +423,8 @@ Module ModelSolver3
                     totalMat(row, col) = hypMat(row, col) + errMat(row, col) * .yer
                 Next col
             Next row
-            MatrixOps.EliminatePivot(errScaledInv, respDim, det2, GlobalState.akbp)
-            MatrixOps.EliminatePivot(totalMat, respDim, det3, GlobalState.akbp)
+            MatrixOps.EliminatePivot(errScaledInv, respDim, det2, GlobalState.NumericTolerance)
+            MatrixOps.EliminatePivot(totalMat, respDim, det3, GlobalState.NumericTolerance)
             MatrixOps.MultiplyMatrices(0, respDim, respDim, respDim, errScaled, totalMat, productMat)
             ' yeu(4) is the determinant ratio det2/det3. A det3 equal to ConstantKeyValue(5)
             ' yields ConstantKeyValue(0) instead of a division.
@@ -478,9 +478,9 @@ Module ModelSolver3
                         scaleFactor = ConstantTable2.ConstantKeyValue(0)
                     Else
                         denomTerm = .ydu + .ydw - ConstantTable2.ConstantKeyValue(154)
-                        If denomTerm > GlobalState.akbp Then
+                        If denomTerm > GlobalState.NumericTolerance Then
                             prodTerm = .ydu * .ydw - ConstantTable2.ConstantKeyValue(50)
-                            If prodTerm > GlobalState.akbp Then
+                            If prodTerm > GlobalState.NumericTolerance Then
                                 scaleFactor = Math.Sqrt(Math.Abs(prodTerm / denomTerm))
                             Else
                                 scaleFactor = ConstantTable2.ConstantKeyValue(0)

@@ -410,9 +410,9 @@ L10:
         state.Iteration = ConstantTable2.ConstantHashValue(0)
         Do
             state.Iteration += ConstantTable2.ConstantHashValue(1)
-            ' Once the bracket is no wider than GlobalState.akbp, low is pulled onto high, so the
+            ' Once the bracket is no wider than GlobalState.NumericTolerance, low is pulled onto high, so the
             ' exit test at the end of the pass sees a zero width.
-            If System.Math.Abs(high - low) <= GlobalState.akbp Then
+            If System.Math.Abs(high - low) <= GlobalState.NumericTolerance Then
                 low = high
             End If
             state.Center = (low + high) / ConstantTable2.ConstantKeyValue(8)
@@ -437,7 +437,7 @@ L11:
                     ' falling below the threshold. When the test passes, the key chain reaches
                     ' repeatFlag = 0 and Continue Do, which jumps to the While test and ends the
                     ' loop. Otherwise repeatFlag = 1 runs another pass.
-                    If Not (((-If(If(System.Math.Abs(low - high) < GlobalState.akbp, 1L, 0L) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL), 1, 0) Or state.Flags) And &HFFFFFFFFL) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL)) Then
+                    If Not (((-If(If(System.Math.Abs(low - high) < GlobalState.NumericTolerance, 1L, 0L) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL), 1, 0) Or state.Flags) And &HFFFFFFFFL) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL)) Then
                         GoTo L13
                     End If
                     loopKey = ConstantTable2.ConstantHashValue(9)
@@ -695,7 +695,7 @@ L5:
                         Case 164
                             ' This is the same exit rule as in SearchCenter, but the close test
                             ' here is exact equality of current and target, not a width below
-                            ' GlobalState.akbp. Either that match or a set bit in Flags ends the
+                            ' GlobalState.NumericTolerance. Either that match or a set bit in Flags ends the
                             ' loop through the repeatFlag = 0 case.
                             If Not (((-If(If(current = target, 1L, 0L) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL), 1, 0) Or state.Flags) And &HFFFFFFFFL) > (ConstantTable2.ConstantHashValue(0) And &HFFFFFFFFL)) Then
                                 GoTo L7
