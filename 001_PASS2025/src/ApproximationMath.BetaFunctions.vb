@@ -60,7 +60,7 @@ Partial Module ApproximationMath
 		Dim term As Double
 		Dim sum As Double
 		Dim finished As Boolean
-		Dim tolerance As Double = GlobalState.akbq / ConstantTable2.ConstantKeyValue(10)
+		Dim tolerance As Double = GlobalState.IterationTolerance / ConstantTable2.ConstantKeyValue(10)
 
 		If x <= ConstantTable2.ConstantKeyValue(5) Then
 			result = ConstantTable2.ConstantKeyValue(5)
@@ -174,7 +174,7 @@ Partial Module ApproximationMath
 		Else
 			Dim iteration As Integer
 			Dim maxIterations As Integer = ConstantTable2.ConstantHashValue(158)
-			tolerance = GlobalState.akbq / ConstantTable2.ConstantKeyValue(10)
+			tolerance = GlobalState.IterationTolerance / ConstantTable2.ConstantKeyValue(10)
 			' A table cap stops a loose global tolerance from ending the search with a coarse x.
 			If tolerance > ConstantTable2.ConstantKeyValue(409) Then
 				tolerance = ConstantTable2.ConstantKeyValue(409)
@@ -239,7 +239,7 @@ Partial Module ApproximationMath
 		Dim logX As Double
 		Dim halfLambda As Double
 		Dim valid As Boolean
-		Dim tolerance As Double = GlobalState.akbq
+		Dim tolerance As Double = GlobalState.IterationTolerance
 
 		maxIterations = ConstantTable2.ConstantHashValue(4763)
 		sum = x
@@ -343,7 +343,7 @@ Partial Module ApproximationMath
 			End If
 			' The loop stops on the residual alone, not on bracket width, and returns the last
 			' midpoint probed.
-			Do While System.Math.Abs(target - value) > GlobalState.akbq And iteration <= maxIterations
+			Do While System.Math.Abs(target - value) > GlobalState.IterationTolerance And iteration <= maxIterations
 				midpoint = (upper + lower) / ConstantTable2.ConstantKeyValue(8)
 				value = AccumulateLogIntegral(midpoint, p, q, lambda)
 				iteration += ConstantTable2.ConstantHashValue(1)

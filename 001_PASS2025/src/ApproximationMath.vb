@@ -350,7 +350,7 @@ L16:
         Dim maxIter As Integer = ConstantTable2.ConstantHashValue(149)
         ' The shared tolerance is capped here, so a loose global setting cannot stop the search
         ' early.
-        tolerance = GlobalState.akbq
+        tolerance = GlobalState.IterationTolerance
         If tolerance > ConstantTable2.ConstantKeyValue(679) Then tolerance = ConstantTable2.ConstantKeyValue(679)
         target = p
         If target >= ConstantTable2.ConstantKeyValue(0) Then
@@ -389,7 +389,7 @@ L16:
         Dim result, delta, correction, stepValue, density, cdf, errorValue, estimate, target, tolerance As Double
         Dim iteration As Integer
         Dim maxIter As Integer = ConstantTable2.ConstantHashValue(149)
-        tolerance = GlobalState.akbq
+        tolerance = GlobalState.IterationTolerance
         target = p
         If target >= ConstantTable2.ConstantKeyValue(0) Then
             result = ConstantTable2.ConstantKeyValue(313)

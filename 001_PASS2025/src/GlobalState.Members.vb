@@ -119,7 +119,7 @@ Partial Module GlobalState
     Public Epsilon As Double
     Public akdc As Double
     Public akcd As Double
-    Public akbq As Double
+    Public IterationTolerance As Double
     Public DefaultValue As Double
     Public akdb As Double
     Public MaxN As Double

@@ -116,7 +116,7 @@ Module PassMath
                 PowerCalculator10.ComputeIntervalBound(targetLow, boundValue, sampleSize, p1, lowerLimit, upperValue, lowerValue, props)
                 ' The upper limit is computed and checked only after the lower bound meets
                 ' targetLow.
-                If Not (boundValue - targetLow > GlobalState.akbq) Then
+                If Not (boundValue - targetLow > GlobalState.IterationTolerance) Then
                     PowerCalculator10.ComputeConfidenceBounds(p1, p2, sampleSize, lowerLimit, upperValue, lowerValue, upperLimit, widthValue, props)
                     If Not (upperLimit - targetHigh > ConstantTable2.ConstantKeyValue(5)) Then
                         found = 1
