@@ -118,7 +118,7 @@ Partial Module GlobalState
     Public NumericTolerance As Double
     Public Epsilon As Double
     Public akdc As Double
-    Public akcd As Double
+    Public SizeScanLimit As Double
     Public IterationTolerance As Double
     Public DefaultValue As Double
     Public akdb As Double

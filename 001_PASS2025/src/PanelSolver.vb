@@ -296,7 +296,7 @@ Module PanelSolver
                         ' which is how a failed search is detected after the loop.
                         sampleSize = ConstantTable2.ConstantKeyValue(9)
                         counter = ConstantTable2.ConstantHashValue(0)
-                        For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                        For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                             counter = counter + ConstantTable2.ConstantHashValue(1)
                             ' Progress text with the current size is written to the notes box
                             ' every ConstantHashValue(4) sizes, so a long scan shows movement
@@ -360,7 +360,7 @@ Module PanelSolver
                                 sampleSize = ConstantTable2.ConstantKeyValue(9)
                                 ' The scan starts at the failure count because a sample cannot
                                 ' hold fewer units than the failures it must produce.
-                                For size = failures To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                                For size = failures To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                                     actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, size, probNull)
                                     ' Beta is only evaluated for sizes whose attained alpha is
                                     ' already under the target, so the size returned meets both
@@ -375,7 +375,7 @@ Module PanelSolver
                                 Next
                             Case ConstantTable2.ConstantHashValue(2)
                                 sampleSize = ConstantTable2.ConstantKeyValue(9)
-                                For size = failures To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                                For size = failures To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                                     actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probNull)
                                     If actualAlpha < alpha Then
                                         actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probAlternative)
@@ -392,7 +392,7 @@ Module PanelSolver
                         Case ConstantTable2.ConstantHashValue(1)
                             sampleSize = ConstantTable2.ConstantKeyValue(9)
                             counter = ConstantTable2.ConstantHashValue(0)
-                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                                 counter = counter + ConstantTable2.ConstantHashValue(1)
                                 ' The with-replacement scans report progress every
                                 ' ConstantHashValue(32) sizes instead of every
@@ -448,7 +448,7 @@ Module PanelSolver
                         Case ConstantTable2.ConstantHashValue(2)
                             sampleSize = ConstantTable2.ConstantKeyValue(9)
                             counter = ConstantTable2.ConstantHashValue(0)
-                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                                 counter = counter + ConstantTable2.ConstantHashValue(1)
                                 If counter = ConstantTable2.ConstantHashValue(32) Then
                                     RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
@@ -510,7 +510,7 @@ Module PanelSolver
                             Next
                         Case Else
                             sampleSize = ConstantTable2.ConstantKeyValue(9)
-                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.akcd Step ConstantTable2.ConstantKeyValue(0)
+                            For size = ConstantTable2.ConstantKeyValue(8) To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
                                 counter = counter + ConstantTable2.ConstantHashValue(1)
                                 If counter = ConstantTable2.ConstantHashValue(4) Then
                                     RichTextFormatter.InsertTaggedText(form.RichTextBox_Notes, StringTable.GetString(2781879) & CStr(size))
@@ -542,7 +542,7 @@ Module PanelSolver
                                 End If
                             Next
                     End Select
-                    ' A sentinel sampleSize means no size up to GlobalState.akcd met both targets,
+                    ' A sentinel sampleSize means no size up to GlobalState.SizeScanLimit met both targets,
                     ' so the attained levels are marked as well.
                     If sampleSize = ConstantTable2.ConstantKeyValue(9) Then
                         actualAlpha = ConstantTable2.ConstantKeyValue(9)
