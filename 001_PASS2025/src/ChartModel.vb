@@ -436,7 +436,7 @@ Module ChartModel
         End Function
 
         Friend Sub Parse(ByVal s As String)
-            Dim separator As String = GlobalState.ajyp
+            Dim separator As String = GlobalState.Bar0Delimiter
             Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349012)
             Dim parts() As String = defaults
             Dim index As Integer
@@ -484,7 +484,7 @@ Module ChartModel
         End Sub
 
         Friend Function Serialize() As String
-            Dim separator As String = GlobalState.ajyp
+            Dim separator As String = GlobalState.Bar0Delimiter
             ' BarWidth, Fill, SymbolKind and Symbol are each embedded as one field. Their
             ' separators must differ from this one for Parse to read them back as single parts.
             Return Version.ToString & separator & Active.ToString & separator & BarWidth.Serialize & separator & BorderColor.ToString & separator & BorderColor1.ToString & separator & Fill.Serialize & separator & Fill1.Serialize & separator & Position.ToString & separator & SymbolKind.Serialize & separator & Symbol.SerializeSymbol

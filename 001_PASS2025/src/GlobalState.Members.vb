@@ -184,7 +184,7 @@ Partial Module GlobalState
     Public glsStdDelim As String
     Public ajzk As String
     Public ajyt As String
-    Public ajyp As String
+    Public Bar0Delimiter As String
     Public ajyf As String
     Public ajxt As String
     Public ajxm As String
