@@ -530,7 +530,7 @@ Module ChartModel
         End Function
 
         Friend Sub Parse(ByVal s As String)
-            Dim separator As String = GlobalState.ajyf
+            Dim separator As String = GlobalState.BarWidthDelimiter
             Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349627)
             Dim parts() As String = defaults
             Dim index As Integer
@@ -560,7 +560,7 @@ Module ChartModel
         End Sub
 
         Friend Function Serialize() As String
-            Dim separator As String = GlobalState.ajyf
+            Dim separator As String = GlobalState.BarWidthDelimiter
             ' This output is read back by Parse through ParseNumericOrDefault, so each number must
             ' stay readable by it.
             Return Version.ToString & separator & [Type].ToString & separator & Amount.ToString & separator & Amounthold.ToString & separator & PercentEmpty.ToString

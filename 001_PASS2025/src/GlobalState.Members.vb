@@ -185,7 +185,7 @@ Partial Module GlobalState
     Public ajzk As String
     Public ajyt As String
     Public Bar0Delimiter As String
-    Public ajyf As String
+    Public BarWidthDelimiter As String
     Public ajxt As String
     Public ajxm As String
     Public ajxg As String
