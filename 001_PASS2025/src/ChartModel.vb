@@ -1310,7 +1310,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1351594)}
             Dim D As Integer
 
-            If DelimitedTextParser.anvm(Sin, GlobalState.ajzk, Bsid) > ConstantTable2.ConstantHashValue(68) Then
+            If DelimitedTextParser.anvm(Sin, GlobalState.BorderDotPlotDelimiter, Bsid) > ConstantTable2.ConstantHashValue(68) Then
                 D = 0
                 D = D + 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
@@ -1365,7 +1365,7 @@ Module ChartModel
         ''' this separator.
         ''' </summary>
         Friend Function FormatDotPlotText() As String
-            Dim S As String = GlobalState.ajzk
+            Dim S As String = GlobalState.BorderDotPlotDelimiter
             Return Version.ToString & S & Active.ToString & S & DotColorSource.ToString & S & DotFill.Serialize & S & DotTransparency.ToString & S & DotSize.ToString & S & DotStyle.ToString & S & Fill.Serialize & S & FillTransparency.ToString & S & Frame.ToSettingString & S & FrameAddEnds.Serialize & S & GroupType.ToString & S & MarginInside.ToString & S & MarginOutside.ToString & S & Position.ToString & S & ShowFill.ToString & S & ShowFrame.ToString & S & Space.ToString & S & VertHort.ToString & S & Width.ToString
 
         End Function

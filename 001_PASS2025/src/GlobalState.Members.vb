@@ -182,7 +182,7 @@ Partial Module GlobalState
     Public Delimiter2 As String
     Public glsTickmarkDelim As String
     Public glsStdDelim As String
-    Public ajzk As String
+    Public BorderDotPlotDelimiter As String
     Public ajyt As String
     Public Bar0Delimiter As String
     Public BarWidthDelimiter As String
