@@ -1751,7 +1751,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1351657)}
             Dim D As Integer
 
-            If DelimitedTextParser.anvm(Sin, GlobalState.ajxm, Bsid) > ConstantTable2.ConstantHashValue(24) Then
+            If DelimitedTextParser.anvm(Sin, GlobalState.DataLimitsDelimiter, Bsid) > ConstantTable2.ConstantHashValue(24) Then
                 D = 0
                 D = D + 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
@@ -1800,7 +1800,7 @@ Module ChartModel
         ''' Custom. It must match ParseLimitsText.
         ''' </summary>
         Friend Function FormatLimitsText() As String
-            Dim S As String = GlobalState.ajxm
+            Dim S As String = GlobalState.DataLimitsDelimiter
             Return Version.ToString & S & NumGroups.ToString & S & NumSubGroups.ToString & S & NumPointsPerGroup.ToString & S & XMin.ToString & S & XMax.ToString & S & XIntsOnly.ToString & S & YMin.ToString & S & YMax.ToString & S & YIntsOnly.ToString & S & Custom.ToString
 
         End Function

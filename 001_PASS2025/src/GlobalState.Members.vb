@@ -187,7 +187,7 @@ Partial Module GlobalState
     Public Bar0Delimiter As String
     Public BarWidthDelimiter As String
     Public ajxt As String
-    Public ajxm As String
+    Public DataLimitsDelimiter As String
     Public ajxg As String
     Public TitlesSeparator As String
     Public SymbolDelimiter As String
