@@ -1850,7 +1850,7 @@ Module ChartModel
         ''' returned from a property or function it would only change a temporary copy.
         ''' </summary>
         Friend Sub Parse(ByVal s As String)
-            Dim separator As String = GlobalState.ajxt
+            Dim separator As String = GlobalState.DataTickmarkDelimiter
             Dim defaults(0) As String : defaults(0) = StringTable.GetString(1348973)
             Dim parts() As String = defaults
             Dim index As Integer
@@ -1877,7 +1877,7 @@ Module ChartModel
         End Sub
 
         Friend Function Serialize() As String
-            Dim separator As String = GlobalState.ajxt
+            Dim separator As String = GlobalState.DataTickmarkDelimiter
             ' Tick's text goes into a single field, so its own separator must differ from this
             ' one, or Parse would split it into extra parts.
             Return Version.ToString & separator & Active.ToString & separator & Tick.ToSerializedString

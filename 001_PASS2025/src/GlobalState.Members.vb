@@ -186,7 +186,7 @@ Partial Module GlobalState
     Public ajyt As String
     Public Bar0Delimiter As String
     Public BarWidthDelimiter As String
-    Public ajxt As String
+    Public DataTickmarkDelimiter As String
     Public DataLimitsDelimiter As String
     Public ajxg As String
     Public TitlesSeparator As String
