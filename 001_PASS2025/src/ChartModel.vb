@@ -5500,7 +5500,7 @@ Module ChartModel
         End Function
 
         Friend Sub Parse(ByVal s As String)
-            Dim separator As String = GlobalState.ajxg
+            Dim separator As String = GlobalState.SymTypeDelimiter
             Dim defaults(0) As String : defaults(0) = StringTable.GetString(1349516)
             Dim parts() As String = defaults
             Dim index As Integer
@@ -5540,7 +5540,7 @@ Module ChartModel
         End Sub
 
         Friend Function Serialize() As String
-            Dim separator As String = GlobalState.ajxg
+            Dim separator As String = GlobalState.SymTypeDelimiter
             ' Text is written without escaping, so it must not contain this separator. Otherwise
             ' Type and Fill would be read from the wrong parts.
             Return Version.ToString & separator & Brush2.Serialize & separator & Pen3.ToSerializedString & separator & Fontnum.ToString & separator & Radius.ToString & separator & Text & separator & [Type].ToString & separator & Fill.Serialize

@@ -188,7 +188,7 @@ Partial Module GlobalState
     Public BarWidthDelimiter As String
     Public DataTickmarkDelimiter As String
     Public DataLimitsDelimiter As String
-    Public ajxg As String
+    Public SymTypeDelimiter As String
     Public TitlesSeparator As String
     Public SymbolDelimiter As String
     Public StringDelimit As String
