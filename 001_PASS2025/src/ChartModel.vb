@@ -5651,7 +5651,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1349865)}
             Dim D, K As Integer
             Dim S As Integer
-            Dim N As Integer = DelimitedTextParser.anvm(Sin, GlobalState.ajyt, Bsid)
+            Dim N As Integer = DelimitedTextParser.anvm(Sin, GlobalState.SymbolGroupsDelimiter, Bsid)
             Dim Fits As Boolean = False
             ' Bsid(2) and Bsid(3) hold the group and reference counts, so both must exist before
             ' they are read.
@@ -5740,7 +5740,7 @@ Module ChartModel
         ''' values, references, then the four trailing settings.
         ''' </summary>
         Friend Function FormatSymbolGroupsText() As String
-            Dim S As String = GlobalState.ajyt
+            Dim S As String = GlobalState.SymbolGroupsDelimiter
             Dim Temp As String = Version.ToString
             Dim D As Integer
             ' NumGroups is recomputed from the Group array, so Group must not be Nothing. Value

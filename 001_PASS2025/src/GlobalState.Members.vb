@@ -183,7 +183,7 @@ Partial Module GlobalState
     Public glsTickmarkDelim As String
     Public glsStdDelim As String
     Public BorderDotPlotDelimiter As String
-    Public ajyt As String
+    Public SymbolGroupsDelimiter As String
     Public Bar0Delimiter As String
     Public BarWidthDelimiter As String
     Public DataTickmarkDelimiter As String
