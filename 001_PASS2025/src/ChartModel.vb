@@ -6426,7 +6426,7 @@ Module ChartModel
         Friend Sub LoadFromString(ByVal xString As String)
             Dim aPos As Int32
             Dim stArr() As String = {StringTable.GetString(1351573)}
-            Dim I As Int32 = DelimitedTextParser.anvm(xString, GlobalState.ajyb, stArr)
+            Dim I As Int32 = DelimitedTextParser.anvm(xString, GlobalState.TextLineDelimiter, stArr)
 
             Call AllocateArrays()
 
@@ -6564,32 +6564,32 @@ Module ChartModel
 
             ' A Nothing location, as left by AllocateArrays, is written as an empty field and
             ' comes back as "".
-            Return Version.ToString & GlobalState.ajyb _
-                      & Active.ToString & GlobalState.ajyb _
-                      & Color.ToString & GlobalState.ajyb _
-                      & Font.Serialize() & GlobalState.ajyb _
-                      & Text & GlobalState.ajyb _
-                      & Transparency & GlobalState.ajyb _
-                      & LayType.ToString & GlobalState.ajyb _
-                      & HortAlign(0).ToString & GlobalState.ajyb _
-                      & LocationH(0) & GlobalState.ajyb _
-                      & LocationV(0) & GlobalState.ajyb _
-                      & MarginAbove(0).ToString & GlobalState.ajyb _
-                      & MarginBelow(0).ToString & GlobalState.ajyb _
-                      & Rotation(0).ToString & GlobalState.ajyb _
-                      & ShiftH(0).ToString & GlobalState.ajyb _
-                      & ShiftV(0).ToString & GlobalState.ajyb _
-                      & VertAlign(0).ToString & GlobalState.ajyb _
-                      & VertPosition(0).ToString & GlobalState.ajyb _
-                      & HortAlign(1).ToString & GlobalState.ajyb _
-                      & LocationH(1) & GlobalState.ajyb _
-                      & LocationV(1) & GlobalState.ajyb _
-                      & MarginAbove(1).ToString & GlobalState.ajyb _
-                      & MarginBelow(1).ToString & GlobalState.ajyb _
-                      & Rotation(1).ToString & GlobalState.ajyb _
-                      & ShiftH(1).ToString & GlobalState.ajyb _
-                      & ShiftV(1).ToString & GlobalState.ajyb _
-                      & VertAlign(1).ToString & GlobalState.ajyb _
+            Return Version.ToString & GlobalState.TextLineDelimiter _
+                      & Active.ToString & GlobalState.TextLineDelimiter _
+                      & Color.ToString & GlobalState.TextLineDelimiter _
+                      & Font.Serialize() & GlobalState.TextLineDelimiter _
+                      & Text & GlobalState.TextLineDelimiter _
+                      & Transparency & GlobalState.TextLineDelimiter _
+                      & LayType.ToString & GlobalState.TextLineDelimiter _
+                      & HortAlign(0).ToString & GlobalState.TextLineDelimiter _
+                      & LocationH(0) & GlobalState.TextLineDelimiter _
+                      & LocationV(0) & GlobalState.TextLineDelimiter _
+                      & MarginAbove(0).ToString & GlobalState.TextLineDelimiter _
+                      & MarginBelow(0).ToString & GlobalState.TextLineDelimiter _
+                      & Rotation(0).ToString & GlobalState.TextLineDelimiter _
+                      & ShiftH(0).ToString & GlobalState.TextLineDelimiter _
+                      & ShiftV(0).ToString & GlobalState.TextLineDelimiter _
+                      & VertAlign(0).ToString & GlobalState.TextLineDelimiter _
+                      & VertPosition(0).ToString & GlobalState.TextLineDelimiter _
+                      & HortAlign(1).ToString & GlobalState.TextLineDelimiter _
+                      & LocationH(1) & GlobalState.TextLineDelimiter _
+                      & LocationV(1) & GlobalState.TextLineDelimiter _
+                      & MarginAbove(1).ToString & GlobalState.TextLineDelimiter _
+                      & MarginBelow(1).ToString & GlobalState.TextLineDelimiter _
+                      & Rotation(1).ToString & GlobalState.TextLineDelimiter _
+                      & ShiftH(1).ToString & GlobalState.TextLineDelimiter _
+                      & ShiftV(1).ToString & GlobalState.TextLineDelimiter _
+                      & VertAlign(1).ToString & GlobalState.TextLineDelimiter _
                       & VertPosition(1).ToString
 
         End Function

@@ -169,7 +169,7 @@ Partial Module GlobalState
     Public BetaTolerance As Double
 
     ' --- separators of the settings and report text
-    Public ajyb As String
+    Public TextLineDelimiter As String
     Public ignoreS2 As String
     Public akam As String
     Public MetaLabel3 As String
