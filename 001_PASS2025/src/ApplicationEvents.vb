@@ -73,7 +73,6 @@ Public Module ProgramStart
         GlobalState.ProcedureItems = GlobalState.ProcedureStates
         GlobalState.ProcForms = GlobalState.PanelForms
         ReDim GlobalState.PanelContainers(GlobalState.ProcedureCount)
-        GlobalState.akad = GlobalState.ProcedureCount
 
         ' Licence client and licence record, before the licence gate reads them.
         GlobalState.ajvz = New LicenseGate.ActivationCheck

@@ -86,9 +86,9 @@ Partial Module ArgumentPacker
         If GlobalState.AppSettings.aibe = ConstantTable2.ConstantHashValue(0) Or GlobalState.AppSettings.aibj = ConstantTable2.ConstantHashValue(1) Then
             Select Case GlobalState.akct
                 Case 0
-                    ' The bounds test runs before Procedures is indexed, so an a above akad never reads
+                    ' The bounds test runs before Procedures is indexed, so an a above ProcedureCount never reads
                     ' past the list.
-                    If a <> 0 And a <= GlobalState.akad Then GlobalState.akcu = GlobalState.Procedures(a).atby Else GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
+                    If a <> 0 And a <= GlobalState.ProcedureCount Then GlobalState.akcu = GlobalState.Procedures(a).atby Else GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
                 Case 1
                     GlobalState.akcu = ConstantTable2.ConstantHashValue(0)
                 Case 2
@@ -101,7 +101,7 @@ Partial Module ArgumentPacker
                 d = GlobalState.akct
                 Select Case d
                     Case 0
-                        If a <> 0 And a <= GlobalState.akad Then
+                        If a <> 0 And a <= GlobalState.ProcedureCount Then
                             Dim e As Integer
                             e = GlobalState.Procedures(a).atby
                             ' An atby matching neither case leaves akdc at its previous value.

@@ -11,7 +11,6 @@ Partial Module GlobalState
     ''' </summary>
     Public Procedures() As ProcedureEntry
     Public ProcedureCount As Integer
-    Public akad As Integer
     ''' <summary>
     ''' Per-procedure open state, indexed like Procedures.
     ''' </summary>
