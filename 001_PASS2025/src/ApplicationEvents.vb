@@ -40,7 +40,7 @@ Public Module ProgramStart
         ' Folders and settings: their defaults where nothing is stored.
         GlobalState.ProgramFolder = My.Application.Info.DirectoryPath
         ' The help viewer is started from the program's folder (the build places it there).
-        GlobalState.ajtz = GlobalState.ProgramFolder & System.IO.Path.DirectorySeparatorChar
+        GlobalState.ProgramFolderWithSeparator = GlobalState.ProgramFolder & System.IO.Path.DirectorySeparatorChar
         GlobalState.TempPath = System.IO.Path.GetTempPath()
         GlobalState.Options = New ReportModels.OptionSet
         GlobalState.AppSettings = New PanelDataHelper.PanelState

@@ -70,7 +70,7 @@ Partial Module GlobalState
     Public ajum As String
     Public ajvw As String
     Public ajvt As String
-    Public ajtz As String
+    Public ProgramFolderWithSeparator As String
     Public OutputWindow As PASS_2025.OutputFrm
     Public WindMenuItems() As ToolStripMenuItem
     Public ClosingState As Integer

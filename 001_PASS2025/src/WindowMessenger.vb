@@ -8,7 +8,7 @@ Module WindowMessenger
         Dim windowHandle As Integer
         Dim className As String
         Dim caption As String
-        Dim command As String = GlobalState.ajtz & StringTable.GetString(2417401)
+        Dim command As String = GlobalState.ProgramFolderWithSeparator & StringTable.GetString(2417401)
         className = Nothing
         caption = StringTable.GetString(2423871)
         windowHandle = WindowNative.FindWindow(className, caption)
