@@ -56,13 +56,13 @@ Partial Public Class GSPlotFrm
 
         dialog.Filter = "SPS File|*.sps"
         dialog.Title = "Read SPS File into Graphics Frame"
-        dialog.InitialDirectory = GlobalState.ajum
+        dialog.InitialDirectory = GlobalState.SpsFileFolder
 
         If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            ' GlobalState.ajum is the starting folder here and is updated from the chosen file, so
+            ' GlobalState.SpsFileFolder is the starting folder here and is updated from the chosen file, so
             ' the next dialog opens there.
-            GlobalState.ajum = FileAndDialogHelper.ajqp(dialog.FileName)
+            GlobalState.SpsFileFolder = FileAndDialogHelper.ajqp(dialog.FileName)
 
             reader = New System.IO.StreamReader(dialog.FileName)
             Try

@@ -67,7 +67,7 @@ Partial Module GlobalState
     Public LibraryDirectory As String
     Public ImagePath As String
     Public akfm As String
-    Public ajum As String
+    Public SpsFileFolder As String
     Public ajvw As String
     Public ajvt As String
     Public ProgramFolderWithSeparator As String
