@@ -68,7 +68,7 @@ Partial Module GlobalState
     Public ImagePath As String
     Public akfm As String
     Public SpsFileFolder As String
-    Public ajvw As String
+    Public RegistryBaseKey As String
     Public ajvt As String
     Public ProgramFolderWithSeparator As String
     Public OutputWindow As PASS_2025.OutputFrm

@@ -16,10 +16,10 @@ Module RegistryReader
 
         Select Case appseq
             Case 0, 2 '// cur_usr
-                hkey = GlobalState.ajvw + StringTable.GetString(2999326) + key + StringTable.GetString(2999326)
+                hkey = GlobalState.RegistryBaseKey + StringTable.GetString(2999326) + key + StringTable.GetString(2999326)
                 regKey = FormRegistry.SystemAccess.Registry.CurrentUser.OpenSubKey(hkey)
             Case 1, 3 '// local_mc
-                hkey = GlobalState.ajvw + StringTable.GetString(2999326) + key + StringTable.GetString(2999326)
+                hkey = GlobalState.RegistryBaseKey + StringTable.GetString(2999326) + key + StringTable.GetString(2999326)
                 regKey = FormRegistry.SystemAccess.Registry.LocalMachine.OpenSubKey(hkey)
             Case 4 '// local_mc
                 hkey = StringTable.GetString(2999305)
