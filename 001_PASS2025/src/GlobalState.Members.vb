@@ -69,7 +69,7 @@ Partial Module GlobalState
     Public akfm As String
     Public SpsFileFolder As String
     Public RegistryBaseKey As String
-    Public ajvt As String
+    Public DefaultCaption As String
     Public ProgramFolderWithSeparator As String
     Public OutputWindow As PASS_2025.OutputFrm
     Public WindMenuItems() As ToolStripMenuItem

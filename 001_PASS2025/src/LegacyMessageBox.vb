@@ -8,7 +8,7 @@ Friend Module LegacyMessageBox
         Try
             ' A Nothing title takes the program's default caption.
             If title Is Nothing Then
-                caption = GlobalState.ajvt
+                caption = GlobalState.DefaultCaption
             Else
                 caption = title.ToString()
             End If

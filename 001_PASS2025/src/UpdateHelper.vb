@@ -50,7 +50,7 @@ Partial Module UpdateHelper
     Friend Function SanitizeMessage(ByVal message As String) As String
         ' Count -1 replaces every match, not just the first.
         message = Replace(message, StringTable.GetString(105819), StringTable.GetString(105823), ConstantTable2.ConstantHashValue(1), -1, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
-        message = Replace(message, StringTable.GetString(105891), GlobalState.ajvt, ConstantTable2.ConstantHashValue(1), -1, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
+        message = Replace(message, StringTable.GetString(105891), GlobalState.DefaultCaption, ConstantTable2.ConstantHashValue(1), -1, CType(ConstantTable2.ConstantHashValue(0), CompareMethod))
         Return message
     End Function
 #End Region
