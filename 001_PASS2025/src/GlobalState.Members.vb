@@ -66,7 +66,7 @@ Partial Module GlobalState
     Public NotesDirectory As String
     Public LibraryDirectory As String
     Public ImagePath As String
-    Public akfm As String
+    Public AutoSaveFolder As String
     Public SpsFileFolder As String
     Public RegistryBaseKey As String
     Public DefaultCaption As String

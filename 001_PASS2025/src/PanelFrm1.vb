@@ -469,7 +469,7 @@ Partial Public Class PanelFrm
                                     started.Minute &
                                     " " &
                                     started.Second
-                tfilename = System.IO.Path.Combine(GlobalState.akfm,
+                tfilename = System.IO.Path.Combine(GlobalState.AutoSaveFolder,
                                                    PanelLayoutHelper.CleanText(GlobalState.Procedures(ProcIdNum).DisplayName) &
                                                    " " & stamp)
                 saveMode = 3
