@@ -263,7 +263,7 @@ Partial Module GlobalState
     Public SymbolBorderFlag As Integer
     Public ColorPalette As ChartRenderer.ColorList
     Public ls_items As Integer
-    Public akfl As Integer
+    Public AutoSaveFlag As Integer
     Public akey As Integer
     Public akeb As Integer
     Public akcv As Integer

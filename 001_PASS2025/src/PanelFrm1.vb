@@ -39,9 +39,9 @@ Partial Public Class PanelFrm
     End Sub
 
     Private Sub UpdateCheckedState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bija.DropDownOpening
-        ' Any nonzero akfl shows checked, while AutoSaveProcSettings saves only when akfl equals
+        ' Any nonzero AutoSaveFlag shows checked, while AutoSaveProcSettings saves only when AutoSaveFlag equals
         ' 1. The check is refreshed each time the menu opens.
-        LanguageMenuItem.Checked = GlobalState.akfl <> 0
+        LanguageMenuItem.Checked = GlobalState.AutoSaveFlag <> 0
     End Sub
 
     Private Sub OnRunProcedureClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunButton.Click
@@ -451,13 +451,13 @@ Partial Public Class PanelFrm
         Dim saveMode As Integer
         Dim stamp As String
         Dim notes As RichTextBox
-        ' Cleared first, so akfo stays 0 whenever aibe is not 0 or akfl is not 1 and nothing is
+        ' Cleared first, so akfo stays 0 whenever aibe is not 0 or AutoSaveFlag is not 1 and nothing is
         ' saved.
         GlobalState.akfo = 0
         If GlobalState.AppSettings.aibe = 0 Then
             anjr()
 
-            If GlobalState.akfl = 1 Then
+            If GlobalState.AutoSaveFlag = 1 Then
                 Dim started As Date = Date.Now
                 ' The fields are joined without zero padding, so a plain text sort of these names
                 ' will not follow time order. Two saves in the same second get the same name.
