@@ -252,7 +252,7 @@ Partial Module GlobalState
     Public TextRenderingMode As System.Drawing.Text.TextRenderingHint
     Public SymbolCatalog As SymbolCatalogTable
     Public DefaultColors As ChartRenderer.ColorList
-    Public akfo As Integer
+    Public AutoSaveStatus As Integer
     Public aked As New ProcedureFilter
     Public akdf As Integer
     Public akct As Integer

@@ -451,9 +451,9 @@ Partial Public Class PanelFrm
         Dim saveMode As Integer
         Dim stamp As String
         Dim notes As RichTextBox
-        ' Cleared first, so akfo stays 0 whenever aibe is not 0 or AutoSaveFlag is not 1 and nothing is
+        ' Cleared first, so AutoSaveStatus stays 0 whenever aibe is not 0 or AutoSaveFlag is not 1 and nothing is
         ' saved.
-        GlobalState.akfo = 0
+        GlobalState.AutoSaveStatus = 0
         If GlobalState.AppSettings.aibe = 0 Then
             anjr()
 
@@ -473,11 +473,11 @@ Partial Public Class PanelFrm
                                                    PanelLayoutHelper.CleanText(GlobalState.Procedures(ProcIdNum).DisplayName) &
                                                    " " & stamp)
                 saveMode = 3
-                PanelLayoutHelper.SaveSettingsFile(GlobalState.akfo, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
+                PanelLayoutHelper.SaveSettingsFile(GlobalState.AutoSaveStatus, saveMode, tfilename, NumFields, PanelObjects, ProcIdNum)
 
                 ' A status of 1 gets its own note and returns early; any other value falls through
                 ' to the saved note.
-                If GlobalState.akfo = 1 Then
+                If GlobalState.AutoSaveStatus = 1 Then
                     notes = RichTextBox_Notes
                     RichTextFormatter.InsertTaggedText(notes,
                               "Procedure has not been re-saved.")
