@@ -59,17 +59,17 @@ Partial Module FormReferenceHelper
     End Sub
 
     ''' <summary>
-    ''' Records a procedure id in the id list GlobalState.akev (count in slot 0, ids from slot 1,
+    ''' Records a procedure id in the id list GlobalState.RegisteredProcIds (count in slot 0, ids from slot 1,
     ''' as PanelFrm.EnsureProcIdListed keeps it) when it is not there yet, and then lays the open
     ''' windows out again. An id already listed changes nothing.
     ''' </summary>
     Public Sub RegisterProcedure(ByVal procIdNum As Integer)
-        For index As Integer = 1 To GlobalState.akev.Length - 1
-            If procIdNum = GlobalState.akev(index) Then Exit Sub
+        For index As Integer = 1 To GlobalState.RegisteredProcIds.Length - 1
+            If procIdNum = GlobalState.RegisteredProcIds(index) Then Exit Sub
         Next
-        ReDim Preserve GlobalState.akev(GlobalState.akev.Length)
-        GlobalState.akev(GlobalState.akev.Length - 1) = procIdNum
-        GlobalState.akev(0) = GlobalState.akev(0) + 1
+        ReDim Preserve GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length)
+        GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length - 1) = procIdNum
+        GlobalState.RegisteredProcIds(0) = GlobalState.RegisteredProcIds(0) + 1
         RefreshOpenForms()
     End Sub
 

@@ -219,7 +219,7 @@ Partial Module GlobalState
     ''' Id lists below keep their count in slot 0 and the ids in slots 1 and up; they grow with ReDim Preserve.
     ''' </summary>
     Public SavedForms As Integer() = {0}
-    Public akev As Integer() = {0}
+    Public RegisteredProcIds As Integer() = {0}
     Public Selected_Forms As Integer() = {0}
     Public OpenFormIds As Integer() = {0}
     Public NotesID As Integer() = {0}

@@ -20,10 +20,10 @@ Partial Public Class PanelFrm
     Friend Sub EnsureProcIdListed()
         Dim index As Integer
         Dim found As Integer = 0
-        ' Slot 0 of akev holds a count, and ids start at slot 1. A ProcIdNum already present is
+        ' Slot 0 of RegisteredProcIds holds a count, and ids start at slot 1. A ProcIdNum already present is
         ' not added twice.
-        For index = 1 To GlobalState.akev.Length - 1
-            If ProcIdNum = GlobalState.akev(index) Then
+        For index = 1 To GlobalState.RegisteredProcIds.Length - 1
+            If ProcIdNum = GlobalState.RegisteredProcIds(index) Then
                 found = 1
                 Exit For
             End If
@@ -31,9 +31,9 @@ Partial Public Class PanelFrm
         If found = 0 Then
             ' Grows the array by one slot, writes the id into the new last slot and bumps the
             ' count in slot 0 to match.
-            ReDim Preserve GlobalState.akev(GlobalState.akev.Length)
-            GlobalState.akev(GlobalState.akev.Length - 1) = ProcIdNum
-            GlobalState.akev(0) = GlobalState.akev(0) + 1
+            ReDim Preserve GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length)
+            GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length - 1) = ProcIdNum
+            GlobalState.RegisteredProcIds(0) = GlobalState.RegisteredProcIds(0) + 1
             FormReferenceHelper.ajqb()
         End If
     End Sub
