@@ -8,7 +8,7 @@ Partial Module ArgumentPacker
     ''' Fills the ruler offsets for the current layout (GlobalState.akcs) and the akcu choice. When
     ''' a is 0 both b and d are set; otherwise only b is set and d keeps whatever the caller passed
     ''' in. An akcs outside the four listed cases leaves both untouched. Every result is scaled by
-    ''' GlobalState.ajww.arai.
+    ''' GlobalState.ReportRuler.arai.
     ''' </summary>
     Public Sub GetRulerOffsets(ByVal a As Integer, ByRef b As Double, ByRef d As Double)
         If a = 0 Then
@@ -17,27 +17,27 @@ Partial Module ArgumentPacker
             Select Case e
                 Case 2
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1115) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(1116) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(1115) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(1116) * GlobalState.ReportRuler.arai
                     Else
-                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(1114) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(1114) * GlobalState.ReportRuler.arai
                     End If
                 Case 1
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1119) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(1120) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(1119) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(1120) * GlobalState.ReportRuler.arai
                     Else
-                        b = ConstantTable2.ConstantKeyValue(1117) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(1118) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(1117) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(1118) * GlobalState.ReportRuler.arai
                     End If
                 Case 0
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1121) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(47) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(1121) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
                     Else
-                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ajww.arai
-                        d = ConstantTable2.ConstantKeyValue(422) * GlobalState.ajww.arai
+                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
+                        d = ConstantTable2.ConstantKeyValue(422) * GlobalState.ReportRuler.arai
                     End If
                 Case 3
                     ' Above this threshold the offsets come from the custom values akdb and akdc
@@ -45,35 +45,35 @@ Partial Module ArgumentPacker
                     ' has to come first for d to be current.
                     If GlobalState.akdb > ConstantTable2.ConstantKeyValue(5) Then
                         If GlobalState.akcu Then
-                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1124) * GlobalState.ajww.arai
-                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1125) * GlobalState.ajww.arai
+                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1124) * GlobalState.ReportRuler.arai
+                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1125) * GlobalState.ReportRuler.arai
                         Else
-                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1122) * GlobalState.ajww.arai
-                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1123) * GlobalState.ajww.arai
+                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1122) * GlobalState.ReportRuler.arai
+                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1123) * GlobalState.ReportRuler.arai
                         End If
                     Else
                         If GlobalState.akcu Then
-                            b = ConstantTable2.ConstantKeyValue(1128) * GlobalState.ajww.arai
-                            d = ConstantTable2.ConstantKeyValue(1129) * GlobalState.ajww.arai
+                            b = ConstantTable2.ConstantKeyValue(1128) * GlobalState.ReportRuler.arai
+                            d = ConstantTable2.ConstantKeyValue(1129) * GlobalState.ReportRuler.arai
                         Else
-                            b = ConstantTable2.ConstantKeyValue(1126) * GlobalState.ajww.arai
-                            d = ConstantTable2.ConstantKeyValue(1127) * GlobalState.ajww.arai
+                            b = ConstantTable2.ConstantKeyValue(1126) * GlobalState.ReportRuler.arai
+                            d = ConstantTable2.ConstantKeyValue(1127) * GlobalState.ReportRuler.arai
                         End If
                     End If
             End Select
         Else
             Select Case GlobalState.akcs
                 Case 2
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(424) * GlobalState.ajww.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ajww.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(424) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.arai
                 Case 1
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1132) * GlobalState.ajww.arai Else b = ConstantTable2.ConstantKeyValue(1131) * GlobalState.ajww.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1132) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1131) * GlobalState.ReportRuler.arai
                 Case 0
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(421) * GlobalState.ajww.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ajww.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(421) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.arai
                 Case 3
                     If GlobalState.akdb > ConstantTable2.ConstantKeyValue(5) Then
-                        If GlobalState.akcu Then b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ajww.arai Else b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ajww.arai
+                        If GlobalState.akcu Then b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.arai Else b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.arai
                     Else
-                        If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ajww.arai Else b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ajww.arai
+                        If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.arai
                     End If
             End Select
         End If

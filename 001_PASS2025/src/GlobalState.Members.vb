@@ -225,7 +225,7 @@ Partial Module GlobalState
     Public NotesID As Integer() = {0}
     Public SelVar As Integer() = {0}
     Public akew As Integer() = {0}
-    Public ajww As RulerScale
+    Public ReportRuler As RulerScale
     Public akcu As Integer
     Public SplitSymbols As SplitSymbolTable
     Public PlotSettings As SymbolSampleSet

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Ruler scale of the report layout (GlobalState.ajww): arai multiplies the ruler offsets.
+''' Ruler scale of the report layout (GlobalState.ReportRuler): arai multiplies the ruler offsets.
 ''' </summary>
 Friend Structure RulerScale
     Public arai As Double
