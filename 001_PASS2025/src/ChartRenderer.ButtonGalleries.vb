@@ -16,11 +16,11 @@ Partial Module ChartRenderer
         End Try
     End Sub
     ''' <summary>
-    ''' Sets the style of each entry in GlobalState.ajtr.Markers. The refresh routines below draw
+    ''' Sets the style of each entry in GlobalState.GallerySymbols.Markers. The refresh routines below draw
     ''' their previews from these entries, so they show these styles only if this runs first.
     ''' </summary>
     Sub InitializeButtonMap()
-        With GlobalState.ajtr
+        With GlobalState.GallerySymbols
             ' Only this first entry uses ApplyStyle without the third argument. Every later row
             ' uses ApplyStyleWithSize.
             .Markers(ConstantTable2.ConstantHashValue(1)).ApplyStyle(ConstantTable2.ConstantHashValue(629), ConstantTable2.ConstantHashValue(3462))
@@ -105,15 +105,15 @@ Partial Module ChartRenderer
         ButtonImages.ApplySplitButtonStyle(button)
         ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1507619), StringTable.GetString(1507594), StringTable.GetString(1508162), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
         ' The marker count also serves as the offset for the symbol items below.
-        Dim LastCategory As Integer = GlobalState.ajtr.Index
+        Dim LastCategory As Integer = GlobalState.GallerySymbols.Index
         ' Marker i is drawn into item i.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To LastCategory Step ConstantTable2.ConstantHashValue(1)
-            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Markers(i), button.DDWT.B(i).Image)
+            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.GallerySymbols.Markers(i), button.DDWT.B(i).Image)
         Next
         ' Symbol i goes to item Index + i, so the symbols follow the marker items. The gallery
         ' must hold items up to Index + Total2.
-        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtr.Total2 Step ConstantTable2.ConstantHashValue(1)
-            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Symbols(i), button.DDWT.B(GlobalState.ajtr.Index + i).Image)
+        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GallerySymbols.Total2 Step ConstantTable2.ConstantHashValue(1)
+            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.GallerySymbols.Symbols(i), button.DDWT.B(GlobalState.GallerySymbols.Index + i).Image)
         Next
     End Sub
     ''' <summary>
@@ -123,12 +123,12 @@ Partial Module ChartRenderer
     Sub RefreshDropDownButtonImages(ByRef button As DropDownButton)
         ButtonImages.ApplyDropDownButtonStyle(button)
         ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1514682), StringTable.GetString(1513814), StringTable.GetString(1513892), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
-        Dim LastCategory As Integer = GlobalState.ajtr.Index
+        Dim LastCategory As Integer = GlobalState.GallerySymbols.Index
         For i As Integer = ConstantTable2.ConstantHashValue(1) To LastCategory Step ConstantTable2.ConstantHashValue(1)
-            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Markers(i), button.DDWT.B(i).Image)
+            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.GallerySymbols.Markers(i), button.DDWT.B(i).Image)
         Next
-        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtr.Total2 Step ConstantTable2.ConstantHashValue(1)
-            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.ajtr.Symbols(i), button.DDWT.B(GlobalState.ajtr.Index + i).Image)
+        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GallerySymbols.Total2 Step ConstantTable2.ConstantHashValue(1)
+            RenderSymbolByKind(ConstantTable2.ConstantHashValue(0), GlobalState.GallerySymbols.Symbols(i), button.DDWT.B(GlobalState.GallerySymbols.Index + i).Image)
         Next
     End Sub
     ''' <summary>

@@ -230,7 +230,7 @@ Partial Module GlobalState
     Public SplitSymbols As SplitSymbolTable
     Public PlotSettings As SymbolSampleSet
     Public LineSettings As LineSampleSet
-    Public ajtr As ChartRenderer.ButtonTable
+    Public GallerySymbols As ChartRenderer.ButtonTable
     Public ajtp As ChartRenderer.LineSet
     Public SegmentLayout As SegmentTable
     Public akan As ChartModel.TextLineStructure
