@@ -132,7 +132,7 @@ Partial Module ChartRenderer
         Next
     End Sub
     ''' <summary>
-    ''' Applies a setting to each entry of GlobalState.ajtp.Lines, up to GlobalState.ajst.ajhn.
+    ''' Applies a setting to each entry of GlobalState.GalleryLines.Lines, up to GlobalState.ajst.ajhn.
     ''' Lines must therefore have at least that many entries.
     ''' </summary>
     Sub LoadShapeNames()
@@ -142,7 +142,7 @@ Partial Module ChartRenderer
             ' 7, Str gives " 7", so the name is the prefix followed by "7".
             Dim MyLineName As String = StringTable.GetString(1512595) + Trim(Str(i))
             MyLineCaption = StringTable.GetString(1512703)
-            ApplyLineSetting(MyLineCaption, MyLineName, GlobalState.ajtp.Lines(i))
+            ApplyLineSetting(MyLineCaption, MyLineName, GlobalState.GalleryLines.Lines(i))
         Next
     End Sub
     ''' <summary>
@@ -164,8 +164,8 @@ Partial Module ChartRenderer
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, so the shadows take items up to LineCount.
-            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.LineCount Step ConstantTable2.ConstantHashValue(1)
-                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
+            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.LineCount Step ConstantTable2.ConstantHashValue(1)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Shadows(i), button.DDWT.B(i).Image)
             Next
         Else
             ' Both branches compute the same sizes. The line previews below are therefore drawn at
@@ -177,8 +177,8 @@ Partial Module ChartRenderer
             ' Line i goes to item LineCount + i, after the shadow items. When the Else branch ran,
             ' no gallery was set up on this call, so these writes go into items from an earlier
             ' rebuild.
-            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.Version2 Step ConstantTable2.ConstantHashValue(1)
-                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
+            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.Version2 Step ConstantTable2.ConstantHashValue(1)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Lines(i), button.DDWT.B(GlobalState.GalleryLines.LineCount + i).Image)
             Next
         End If
     End Sub
@@ -196,8 +196,8 @@ Partial Module ChartRenderer
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
             ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, up to LineCount.
-            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.LineCount Step ConstantTable2.ConstantHashValue(1)
-                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Shadows(i), button.DDWT.B(i).Image)
+            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.LineCount Step ConstantTable2.ConstantHashValue(1)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Shadows(i), button.DDWT.B(i).Image)
             Next
         Else
             ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
@@ -206,8 +206,8 @@ Partial Module ChartRenderer
         If ButtonImages.ModeIncludes(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
             ' Line i goes to item LineCount + i. After the Else branch these items come from an
             ' earlier rebuild.
-            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtp.Version2 Step ConstantTable2.ConstantHashValue(1)
-                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.ajtp.Lines(i), button.DDWT.B(GlobalState.ajtp.LineCount + i).Image)
+            For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.Version2 Step ConstantTable2.ConstantHashValue(1)
+                ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Lines(i), button.DDWT.B(GlobalState.GalleryLines.LineCount + i).Image)
             Next
         End If
     End Sub

@@ -231,7 +231,7 @@ Partial Module GlobalState
     Public PlotSettings As SymbolSampleSet
     Public LineSettings As LineSampleSet
     Public GallerySymbols As ChartRenderer.ButtonTable
-    Public ajtp As ChartRenderer.LineSet
+    Public GalleryLines As ChartRenderer.LineSet
     Public SegmentLayout As SegmentTable
     Public akan As ChartModel.TextLineStructure
     Public VM As ColorMemory
