@@ -254,18 +254,18 @@ Partial Module ChartRenderer
         Next
     End Sub
     ''' <summary>
-    ''' Loads named gradient records into GlobalState.ajtt.Gradients. Only the kind equal to key 1
+    ''' Loads named gradient records into GlobalState.GalleryGradients.Gradients. Only the kind equal to key 1
     ''' has a case; any other RecordKind does nothing.
     ''' </summary>
     Sub LoadShapeRecords(ByVal RecordKind As Integer)
         Select Case RecordKind
             Case ConstantTable2.ConstantHashValue(1)
-                For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ajtt.Version3 Step ConstantTable2.ConstantHashValue(1)
+                For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryGradients.Version3 Step ConstantTable2.ConstantHashValue(1)
                     Dim MyCaption As String = StringTable.GetString(1513299)
                     ' Same naming rule as the line names: a fixed prefix followed by the index
                     ' with no leading space. For i = 12 that is the prefix followed by "12".
                     Dim MyName As String = StringTable.GetString(1513392) + Trim(Str(i))
-                    qya(MyCaption, MyName, GlobalState.ajtt.Gradients(i))
+                    qya(MyCaption, MyName, GlobalState.GalleryGradients.Gradients(i))
                 Next
         End Select
     End Sub

@@ -257,7 +257,7 @@ Partial Module GlobalState
     Public akdf As Integer
     Public akct As Integer
     Public akbc As Integer
-    Public ajtt As ChartRenderer.GradientSet
+    Public GalleryGradients As ChartRenderer.GradientSet
     Public TableSize As Integer
     Public SymbolResources As ChartRenderer.ButtonTable
     Public SymbolBorderFlag As Integer
