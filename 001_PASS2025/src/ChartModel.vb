@@ -5632,9 +5632,9 @@ Module ChartModel
             Dim S As Integer = NumGroups
             For I = 0 To S
                 Value(I) = ""
-                ' GlobalState.ajtu.Symbols needs at least NumGroups + 1 entries. Each one is
+                ' GlobalState.DefaultGroupSymbols.Symbols needs at least NumGroups + 1 entries. Each one is
                 ' cloned so that later edits do not reach the shared symbols.
-                Group(I) = CType(GlobalState.ajtu.Symbols(I).Clone, SymbolStructure)
+                Group(I) = CType(GlobalState.DefaultGroupSymbols.Symbols(I).Clone, SymbolStructure)
             Next I
             If Me.NumRefs > 0 Then
                 S = Me.NumRefs

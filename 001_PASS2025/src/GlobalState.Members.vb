@@ -268,7 +268,7 @@ Partial Module GlobalState
     Public akeb As Integer
     Public akcv As Integer
     Public akbd As Integer
-    Public ajtu As ChartRenderer.ButtonTable
+    Public DefaultGroupSymbols As ChartRenderer.ButtonTable
     Public ajst As LineCountInfo
     Public SymbolButtons As ChartRenderer.ButtonTable
     Public SavedFontSize As Integer
