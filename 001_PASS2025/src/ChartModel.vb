@@ -5622,7 +5622,7 @@ Module ChartModel
                     NumGroups = 1
                 Case ConstantTable2.ConstantHashValue(149)
                     RadiusPctMax = ConstantTable2.ConstantHashValue(309)
-                    NumGroups = GlobalState.ajto
+                    NumGroups = GlobalState.DefaultSymbolGroupCount
             End Select
 
             Me.NumRefs = NumRefs

@@ -291,7 +291,7 @@ Partial Module GlobalState
     Public akbf As Boolean
     Public akba As Integer
     Public akaz As Integer
-    Public ajto As Integer
+    Public DefaultSymbolGroupCount As Integer
     Public ajsw As Integer
     Public ViewingMode As Integer
     Public VariableSigDig As Integer
