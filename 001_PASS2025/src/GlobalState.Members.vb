@@ -269,7 +269,7 @@ Partial Module GlobalState
     Public akcv As Integer
     Public akbd As Integer
     Public DefaultGroupSymbols As ChartRenderer.ButtonTable
-    Public ajst As LineCountInfo
+    Public LineEntryInfo As LineCountInfo
     Public SymbolButtons As ChartRenderer.ButtonTable
     Public SavedFontSize As Integer
     Public ReportLayoutMode As Integer

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Count of the line entries in use (GlobalState.ajst.ajhn).
+''' Count of the line entries in use (GlobalState.LineEntryInfo.ajhn).
 ''' </summary>
 Friend Structure LineCountInfo
     Public ajhn As Integer
