@@ -247,7 +247,7 @@ Partial Module GlobalState
     Public ColorTable() As Integer
     Public gEarlyBinding As Integer
     Public akde As Integer
-    Public akcn As Integer
+    Public VariableListColumns As Integer
     Public ajtn As Integer
     Public TextRenderingMode As System.Drawing.Text.TextRenderingHint
     Public SymbolCatalog As SymbolCatalogTable

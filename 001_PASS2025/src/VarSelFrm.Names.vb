@@ -24,7 +24,7 @@ Partial Public Class VarSelFrm
         End If
         CodeFlag = VariableList.Items.Count
         TextBox_SelVars.Text = If(Len(SelectiveVars) > 0, SelectiveVars, DefaultVars)
-        If GlobalState.akcn >= 1 AndAlso GlobalState.akcn < RB.Length Then RB(GlobalState.akcn).Checked = True
+        If GlobalState.VariableListColumns >= 1 AndAlso GlobalState.VariableListColumns < RB.Length Then RB(GlobalState.VariableListColumns).Checked = True
         LoadFlag = False
         UpdateSelectiveVars()
     End Sub

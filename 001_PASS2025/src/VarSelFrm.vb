@@ -33,14 +33,14 @@ Partial Public Class VarSelFrm
             ' The column count is the sender's position in RB, so RB must be ordered so that each
             ' button's index equals the count it stands for.
             Dim columns As Integer = Array.IndexOf(RB, sender)
-            GlobalState.akcn = columns
+            GlobalState.VariableListColumns = columns
             ' "/" divides as Double and CInt rounds, e.g. a 500-pixel-wide list with 3 columns
             ' gives 500 / 3 = 166.67, so ColumnWidth is 167.
             VariableList.ColumnWidth = CInt(VariableList.ClientSize.Width / columns)
             ' This range check only corrects the stored count; the width above was already set
             ' from the unchecked index.
-            If GlobalState.akcn < 1 Or GlobalState.akcn > 25 Then
-                GlobalState.akcn = 7
+            If GlobalState.VariableListColumns < 1 Or GlobalState.VariableListColumns > 25 Then
+                GlobalState.VariableListColumns = 7
             End If
         End If
     End Sub
