@@ -253,7 +253,7 @@ Partial Module GlobalState
     Public SymbolCatalog As SymbolCatalogTable
     Public DefaultColors As ChartRenderer.ColorList
     Public AutoSaveStatus As Integer
-    Public aked As New ProcedureFilter
+    Public ActiveProcedureFilter As New ProcedureFilter
     Public akdf As Integer
     Public akct As Integer
     Public akbc As Integer

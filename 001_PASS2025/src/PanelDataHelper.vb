@@ -139,7 +139,7 @@ Partial Module PanelDataHelper
 	End Sub
 
 	''' <summary>
-	''' Writes header lines into OutputLines(LineIndex) only when aked.swj is false and output is
+	''' Writes header lines into OutputLines(LineIndex) only when ActiveProcedureFilter.swj is false and output is
 	''' suppressed. Select Case takes the first matching range, and codes matching no case write
 	''' nothing.
 	''' </summary>
@@ -148,7 +148,7 @@ Partial Module PanelDataHelper
 		Dim CRHeader As String
 		Dim ReportText As String
 
-		If Not GlobalState.aked.swj Then
+		If Not GlobalState.ActiveProcedureFilter.swj Then
 			If GlobalState.AppSettings.SuppressOutput <> 0 Then
 
 				CRHeader = StringTable.GetString(2419317)

@@ -500,7 +500,7 @@ Partial Public Class PanelFrm
     Friend Sub SaveAndLoadProcedure(ByVal fileName As String)
         WindowHelpers.HighlightSelectionRed()
 
-        If GlobalState.aked.sws.Contains(ProcIdNum) Then
+        If GlobalState.ActiveProcedureFilter.sws.Contains(ProcIdNum) Then
             If schemeSettings.aqxv > 0 Then
                 anjp("Automatic macro $$$")
                 WindowHelpers.HighlightSelectionRed()
@@ -517,7 +517,7 @@ Partial Public Class PanelFrm
         WindowHelpers.HighlightSelectionRed()
 
         ' Notes are saved only after RunProcedure, so they hold this run's output.
-        If GlobalState.aked.sws.Contains(ProcIdNum) Then
+        If GlobalState.ActiveProcedureFilter.sws.Contains(ProcIdNum) Then
             SaveNotesToTempFile()
             WindowHelpers.HighlightSelectionRed()
             PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Procedure filter (GlobalState.aked): when swj is not set, the ids listed in sws are checked.
+''' Procedure filter (GlobalState.ActiveProcedureFilter): when swj is not set, the ids listed in sws are checked.
 ''' </summary>
 Friend Class ProcedureFilter
     Public swj As Boolean
