@@ -15,7 +15,7 @@ Partial Module ChartRenderer
 
       A.FontSize = ConstantTable2.ConstantHashValue(4)
 
-      A.Radius = GlobalState.ajsk
+      A.Radius = GlobalState.BaseSymbolRadius
 
       A.BorderColorTransparency = 0
       A.FillTransparency = 0

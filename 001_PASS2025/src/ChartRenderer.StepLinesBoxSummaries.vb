@@ -310,7 +310,7 @@ Partial Module ChartRenderer
 
         If Symbol.Shape.Value = ConstantTable2.ConstantHashValue(3444) Then
             If Symbol.Shape.Text.Length > 0 Then
-                Dim FontSize As Decimal = CDec(ConstantTable2.ConstantSingleValue(6) * Symbol.Radius / GlobalState.ajsk)
+                Dim FontSize As Decimal = CDec(ConstantTable2.ConstantSingleValue(6) * Symbol.Radius / GlobalState.BaseSymbolRadius)
                 ' A zero font size here would measure as nothing, so a fixed fallback size is
                 ' used.
                 If FontSize = 0 Then

@@ -137,7 +137,7 @@ Partial Module GlobalState
     Public LimitUpperN2 As Double
     Public akcq As Double
     Public ajux As Double
-    Public ajsk As Double
+    Public BaseSymbolRadius As Double
     Public UpperLimit As Double
     Public UpperBound As Double
     Public SmallValue As Double
