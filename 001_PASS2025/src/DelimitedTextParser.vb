@@ -337,9 +337,9 @@ Module DelimitedTextParser
                             ctr += 1
                             If ctr > nstep Then
                                 nstep = nstep + 149
-                                ' Past GlobalState.akcq values the user is shown the input and a
+                                ' Past GlobalState.MaxRangeValues values the user is shown the input and a
                                 ' run-time error is raised, so no count is returned.
-                                If nstep <= GlobalState.akcq Then
+                                If nstep <= GlobalState.MaxRangeValues Then
                                     ReDim Preserve value(nstep)
                                 Else
                                     LegacyMessageBox.ShowVisualBasicMessage(StringTable.GetString(2686192) & inline, MsgBoxStyle.OkOnly, Nothing)

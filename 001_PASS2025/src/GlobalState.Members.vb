@@ -135,7 +135,7 @@ Partial Module GlobalState
     Public NMaxLimit As Double
     Public MaxSampSize As Double
     Public LimitUpperN2 As Double
-    Public akcq As Double
+    Public MaxRangeValues As Double
     Public ajux As Double
     Public BaseSymbolRadius As Double
     Public UpperLimit As Double
