@@ -307,7 +307,7 @@ Partial Module ArgumentPacker
         Dim b As String
         b = ""
         ' The section prefix is added only when akba matches. Otherwise a is returned unchanged.
-        If GlobalState.akba = ConstantTable2.ConstantHashValue(1) Then b = StringTable.GetString(3062808) & CStr(GlobalState.akaz) & StringTable.GetString(3062800)
+        If GlobalState.akba = ConstantTable2.ConstantHashValue(1) Then b = StringTable.GetString(3062808) & CStr(GlobalState.SectionPrefixNumber) & StringTable.GetString(3062800)
         PrefixWithSection = b & a
     End Function
 

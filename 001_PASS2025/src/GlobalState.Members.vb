@@ -290,7 +290,7 @@ Partial Module GlobalState
     Public akcx As Integer
     Public akbf As Boolean
     Public akba As Integer
-    Public akaz As Integer
+    Public SectionPrefixNumber As Integer
     Public DefaultSymbolGroupCount As Integer
     Public ajsw As Integer
     Public ViewingMode As Integer
