@@ -306,8 +306,8 @@ Partial Module ArgumentPacker
     Public Function PrefixWithSection(ByRef a As String) As String
         Dim b As String
         b = ""
-        ' The section prefix is added only when akba matches. Otherwise a is returned unchanged.
-        If GlobalState.akba = ConstantTable2.ConstantHashValue(1) Then b = StringTable.GetString(3062808) & CStr(GlobalState.SectionPrefixNumber) & StringTable.GetString(3062800)
+        ' The section prefix is added only when SectionPrefixMode matches. Otherwise a is returned unchanged.
+        If GlobalState.SectionPrefixMode = ConstantTable2.ConstantHashValue(1) Then b = StringTable.GetString(3062808) & CStr(GlobalState.SectionPrefixNumber) & StringTable.GetString(3062800)
         PrefixWithSection = b & a
     End Function
 

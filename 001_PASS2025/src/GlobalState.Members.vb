@@ -289,7 +289,7 @@ Partial Module GlobalState
     Public akee As Integer
     Public akcx As Integer
     Public akbf As Boolean
-    Public akba As Integer
+    Public SectionPrefixMode As Integer
     Public SectionPrefixNumber As Integer
     Public DefaultSymbolGroupCount As Integer
     Public ajsw As Integer
