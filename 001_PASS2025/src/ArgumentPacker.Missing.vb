@@ -6,7 +6,7 @@ Partial Module ArgumentPacker
     ''' decimal places (AddSubheading1Indexed passes "places" here): a numeric value is then turned into
     ''' text with that many decimals. Non-numeric values and negative codes are returned unchanged.
     ''' </summary>
-    Public Function amlp(ByVal value As Object, ByVal code As Integer) As Object
+    Public Function FormatWithCode(ByVal value As Object, ByVal code As Integer) As Object
         If code <= 0 OrElse value Is Nothing Then Return value
         If TypeOf value Is String OrElse Not IsNumeric(value) Then Return value
         Return CDbl(value).ToString("F" & CStr(code), Globalization.CultureInfo.CurrentCulture)
@@ -50,7 +50,7 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>
-    ''' Adds one row of column titles: titles(k), already joined to their codes through amlp, go to
+    ''' Adds one row of column titles: titles(k), already joined to their codes through FormatWithCode, go to
     ''' column k of a new title row. The family amoi .. ampc below takes 1 .. 21 (title, code) pairs;
     ''' DispatchCall picks the member by the number of titles.
     ''' </summary>
@@ -79,134 +79,134 @@ Partial Module ArgumentPacker
 
     ''' <summary>Column-title row of 1 (title, code) pair.</summary>
     Public Sub amoi(ByVal title1 As Object, ByVal code1 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1)}, header)
     End Sub
 
     ''' <summary>Column-title row of 2 (title, code) pairs.</summary>
     Public Sub amoj(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2)}, header)
     End Sub
 
     ''' <summary>Column-title row of 3 (title, code) pairs.</summary>
     Public Sub amok(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3)}, header)
     End Sub
 
     ''' <summary>Column-title row of 4 (title, code) pairs.</summary>
     Public Sub amol(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4)}, header)
     End Sub
 
     ''' <summary>Column-title row of 5 (title, code) pairs.</summary>
     Public Sub amom(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5)}, header)
     End Sub
 
     ''' <summary>Column-title row of 6 (title, code) pairs.</summary>
     Public Sub amon(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6)}, header)
     End Sub
 
     ''' <summary>Column-title row of 7 (title, code) pairs.</summary>
     Public Sub amoo(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7)}, header)
     End Sub
 
     ''' <summary>Column-title row of 8 (title, code) pairs.</summary>
     Public Sub amop(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8)}, header)
     End Sub
 
     ''' <summary>Column-title row of 9 (title, code) pairs.</summary>
     Public Sub amoq(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9)}, header)
     End Sub
 
     ''' <summary>Column-title row of 10 (title, code) pairs.</summary>
     Public Sub amor(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10)}, header)
     End Sub
 
     ''' <summary>Column-title row of 11 (title, code) pairs.</summary>
     Public Sub amos(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11)}, header)
     End Sub
 
     ''' <summary>Column-title row of 12 (title, code) pairs.</summary>
     Public Sub amot(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12)}, header)
     End Sub
 
     ''' <summary>Column-title row of 13 (title, code) pairs.</summary>
     Public Sub amou(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13)}, header)
     End Sub
 
     ''' <summary>Column-title row of 14 (title, code) pairs.</summary>
     Public Sub amov(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14)}, header)
     End Sub
 
     ''' <summary>Column-title row of 15 (title, code) pairs.</summary>
     Public Sub amow(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15)}, header)
     End Sub
 
     ''' <summary>Column-title row of 16 (title, code) pairs.</summary>
     Public Sub amox(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16)}, header)
     End Sub
 
     ''' <summary>Column-title row of 17 (title, code) pairs.</summary>
     Public Sub amoy(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16), FormatWithCode(title17, code17)}, header)
     End Sub
 
     ''' <summary>Column-title row of 18 (title, code) pairs.</summary>
     Public Sub amoz(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16), FormatWithCode(title17, code17), FormatWithCode(title18, code18)}, header)
     End Sub
 
     ''' <summary>Column-title row of 19 (title, code) pairs.</summary>
     Public Sub ampa(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16), FormatWithCode(title17, code17), FormatWithCode(title18, code18), FormatWithCode(title19, code19)}, header)
     End Sub
 
     ''' <summary>Column-title row of 20 (title, code) pairs.</summary>
     Public Sub ampb(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByVal title20 As Object, ByVal code20 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19), amlp(title20, code20)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16), FormatWithCode(title17, code17), FormatWithCode(title18, code18), FormatWithCode(title19, code19), FormatWithCode(title20, code20)}, header)
     End Sub
 
     ''' <summary>Column-title row of 21 (title, code) pairs.</summary>
     Public Sub ampc(ByVal title1 As Object, ByVal code1 As Integer, ByVal title2 As Object, ByVal code2 As Integer, ByVal title3 As Object, ByVal code3 As Integer, ByVal title4 As Object, ByVal code4 As Integer, ByVal title5 As Object, ByVal code5 As Integer, ByVal title6 As Object, ByVal code6 As Integer, ByVal title7 As Object, ByVal code7 As Integer, ByVal title8 As Object, ByVal code8 As Integer, ByVal title9 As Object, ByVal code9 As Integer, ByVal title10 As Object, ByVal code10 As Integer, ByVal title11 As Object, ByVal code11 As Integer, ByVal title12 As Object, ByVal code12 As Integer, ByVal title13 As Object, ByVal code13 As Integer, ByVal title14 As Object, ByVal code14 As Integer, ByVal title15 As Object, ByVal code15 As Integer, ByVal title16 As Object, ByVal code16 As Integer, ByVal title17 As Object, ByVal code17 As Integer, ByVal title18 As Object, ByVal code18 As Integer, ByVal title19 As Object, ByVal code19 As Integer, ByVal title20 As Object, ByVal code20 As Integer, ByVal title21 As Object, ByVal code21 As Integer, ByRef header As PassStructures.HeType)
-        AddColumnTitleRow(New Object() {Nothing, amlp(title1, code1), amlp(title2, code2), amlp(title3, code3), amlp(title4, code4), amlp(title5, code5), amlp(title6, code6), amlp(title7, code7), amlp(title8, code8), amlp(title9, code9), amlp(title10, code10), amlp(title11, code11), amlp(title12, code12), amlp(title13, code13), amlp(title14, code14), amlp(title15, code15), amlp(title16, code16), amlp(title17, code17), amlp(title18, code18), amlp(title19, code19), amlp(title20, code20), amlp(title21, code21)}, header)
+        AddColumnTitleRow(New Object() {Nothing, FormatWithCode(title1, code1), FormatWithCode(title2, code2), FormatWithCode(title3, code3), FormatWithCode(title4, code4), FormatWithCode(title5, code5), FormatWithCode(title6, code6), FormatWithCode(title7, code7), FormatWithCode(title8, code8), FormatWithCode(title9, code9), FormatWithCode(title10, code10), FormatWithCode(title11, code11), FormatWithCode(title12, code12), FormatWithCode(title13, code13), FormatWithCode(title14, code14), FormatWithCode(title15, code15), FormatWithCode(title16, code16), FormatWithCode(title17, code17), FormatWithCode(title18, code18), FormatWithCode(title19, code19), FormatWithCode(title20, code20), FormatWithCode(title21, code21)}, header)
     End Sub
 
     ' Data rows of (value, code) pairs, continuing PackConvertedOne .. PackConvertedFour: amqc .. amqi take
     ' 5 .. 11 pairs (the report files' row writers of those widths are pointed here).
     ''' <summary>5 (value, code) pairs give 5 entries and an array length of 6.</summary>
     Public Sub amqc(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5)}, hteIn, tcn, mdn)
+        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>6 (value, code) pairs give 6 entries and an array length of 7.</summary>
     Public Sub amqd(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6)}, hteIn, tcn, mdn)
+        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>7 (value, code) pairs give 7 entries and an array length of 8.</summary>
     Public Sub amqe(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7)}, hteIn, tcn, mdn)
+        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>10 (value, code) pairs give 10 entries and an array length of 11.</summary>
     Public Sub amqh(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9), amlp(value10, code10)}, hteIn, tcn, mdn)
+        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>11 (value, code) pairs give 11 entries and an array length of 12.</summary>
     Public Sub amqi(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByVal value11 As Object, ByVal code11 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, amlp(value1, code1), amlp(value2, code2), amlp(value3, code3), amlp(value4, code4), amlp(value5, code5), amlp(value6, code6), amlp(value7, code7), amlp(value8, code8), amlp(value9, code9), amlp(value10, code10), amlp(value11, code11)}, hteIn, tcn, mdn)
+        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10), FormatWithCode(value11, code11)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>
@@ -376,11 +376,11 @@ Partial Module ArgumentPacker
         If newLine Then GlobalState.ViewState.aqys += 1
     End Sub
 
-    ''' <summary>Joins values(1 ..) with their format codes through amlp into one tab-separated line.</summary>
+    ''' <summary>Joins values(1 ..) with their format codes through FormatWithCode into one tab-separated line.</summary>
     Private Function JoinRecord(ByVal values() As Object, ByVal codes() As Integer) As String
         Dim parts As New List(Of String)
         For k As Integer = 1 To values.GetUpperBound(0)
-            Dim v As Object = amlp(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
+            Dim v As Object = FormatWithCode(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
             parts.Add(If(v Is Nothing, "", CStr(v)))
         Next
         Return String.Join(vbTab, parts)
@@ -395,7 +395,7 @@ Partial Module ArgumentPacker
     Private Sub amle(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
         Dim joined(values.GetUpperBound(0)) As Object
         For k As Integer = 1 To values.GetUpperBound(0)
-            joined(k) = amlp(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
+            joined(k) = FormatWithCode(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
         Next
         amph(joined, header)
     End Sub
@@ -405,9 +405,9 @@ Partial Module ArgumentPacker
         amkx(False, 0, title & vbTab & JoinRecord(values, codes), header)
     End Sub
 
-    ''' <summary>Writes text (a number formatted by code through amlp), then the second text after a tab.</summary>
+    ''' <summary>Writes text (a number formatted by code through FormatWithCode), then the second text after a tab.</summary>
     Private Sub amlt(ByVal text As Object, ByVal secondText As String, ByVal code As Integer, ByRef header As PassStructures.HeType)
-        Dim v As Object = amlp(text, code)
+        Dim v As Object = FormatWithCode(text, code)
         amkx(False, 0, If(v Is Nothing, "", CStr(v)) & If(String.IsNullOrEmpty(secondText), "", vbTab & secondText), header)
     End Sub
 

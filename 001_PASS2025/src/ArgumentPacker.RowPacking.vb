@@ -809,7 +809,7 @@ Partial Module ArgumentPacker
 
 
 	''' <summary>
-	''' amlp combines colID with rwSAMPLE_GROUP into the single entry obj(1), so two arguments yield
+	''' FormatWithCode combines colID with rwSAMPLE_GROUP into the single entry obj(1), so two arguments yield
 	''' one list value. Like PackOne, this overload always passes 0 for mdn.
 	''' </summary>
 	Public Sub PackConvertedOne(ByVal colID As Object, ByVal rwSAMPLE_GROUP As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String="" )
@@ -817,7 +817,7 @@ Partial Module ArgumentPacker
 		' The Nothing placeholder keeps the combined entries one-based, as in the plain overloads.
 		Dim obj() As Object = { _
 				Nothing _
-				, amlp(colID, rwSAMPLE_GROUP) _
+				, FormatWithCode(colID, rwSAMPLE_GROUP) _
 			}
 		amph(obj, hteIn, tcn, 0)
 
@@ -826,15 +826,15 @@ Partial Module ArgumentPacker
 
 	''' <summary>
 	''' Arguments come in pairs, each Object followed by the Integer that goes with it. Each pair
-	''' becomes one entry through amlp. The pairing is by position, so four arguments give an array
-	''' of length 3: Nothing, then two amlp results.
+	''' becomes one entry through FormatWithCode. The pairing is by position, so four arguments give an array
+	''' of length 3: Nothing, then two FormatWithCode results.
 	''' </summary>
 	Public Sub PackConvertedTwo(ByVal colID As Object, ByVal rwSAMPLE_GROUP As Integer, ByVal colANOVA2_MODEL As Object, ByVal rwINTERACTION As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String="" , Optional ByVal mdn As Integer=0 )
 
 		Dim obj() As Object = { _
 				Nothing _
-				, amlp(colID, rwSAMPLE_GROUP) _
-				, amlp(colANOVA2_MODEL, rwINTERACTION) _
+				, FormatWithCode(colID, rwSAMPLE_GROUP) _
+				, FormatWithCode(colANOVA2_MODEL, rwINTERACTION) _
 			}
 		amph(obj, hteIn, tcn, mdn)
 
@@ -848,9 +848,9 @@ Partial Module ArgumentPacker
 
 		Dim obj() As Object = { _
 				Nothing _
-				, amlp(colID, rwSAMPLE_GROUP) _
-				, amlp(colANOVA2_MODEL, rwINTERACTION) _
-				, amlp(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
+				, FormatWithCode(colID, rwSAMPLE_GROUP) _
+				, FormatWithCode(colANOVA2_MODEL, rwINTERACTION) _
+				, FormatWithCode(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
 			}
 		amph(obj, hteIn, tcn, mdn)
 
@@ -864,10 +864,10 @@ Partial Module ArgumentPacker
 
 		Dim obj() As Object = { _
 				Nothing _
-				, amlp(colID, rwSAMPLE_GROUP) _
-				, amlp(colANOVA2_MODEL, rwINTERACTION) _
-				, amlp(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
-				, amlp(colCONTRAST_VALUES, rwMEANS) _
+				, FormatWithCode(colID, rwSAMPLE_GROUP) _
+				, FormatWithCode(colANOVA2_MODEL, rwINTERACTION) _
+				, FormatWithCode(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
+				, FormatWithCode(colCONTRAST_VALUES, rwMEANS) _
 			}
 		amph(obj, hteIn, tcn, mdn)
 

@@ -468,11 +468,11 @@ Partial Module ArgumentPacker
     End Sub
 
     Public Sub AddSubheading1Indexed(ByVal value As Object, ByVal places As Integer, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
-        AddSubheading1Copy(amlp(value, places), report, wrapIndent)
+        AddSubheading1Copy(FormatWithCode(value, places), report, wrapIndent)
     End Sub
 
     Public Sub AddSubheading1IndexedPair(ByVal firstValue As Object, ByVal firstPlaces As Integer, ByVal secondValue As Object, ByVal secondPlaces As Integer, ByRef report As PassStructures.HeType, Optional ByVal wrapIndent As Integer = 3)
-        AddSubheading1Joined(amlp(firstValue, firstPlaces), amlp(secondValue, secondPlaces), report, wrapIndent)
+        AddSubheading1Joined(FormatWithCode(firstValue, firstPlaces), FormatWithCode(secondValue, secondPlaces), report, wrapIndent)
     End Sub
 
 End Module

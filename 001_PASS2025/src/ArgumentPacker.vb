@@ -290,7 +290,7 @@ Partial Module ArgumentPacker
     Public Sub WriteFormattedLine(ByVal a As Boolean, ByVal b As String, ByVal d As Long, ByVal e As PassStructures.HeType, Optional ByVal f As Boolean = True)
         Dim h As String
         ' CInt throws an OverflowException when d is outside the Integer range.
-        h = amlp(b, CInt(d)) + StringTable.GetString(3037406)
+        h = FormatWithCode(b, CInt(d)) + StringTable.GetString(3037406)
         amkx(a, ConstantTable2.ConstantHashValue(48), h, e, f)
     End Sub
 
