@@ -18,7 +18,7 @@ Partial Module ArgumentPacker
     ''' rowLabel is written into column 0, the column the one-based layout leaves free. rowFormat,
     ''' when not 0, is stored as the decimal format of every column of this row that has none yet.
     ''' </summary>
-    Public Sub amph(ByVal values() As Object, ByRef header As PassStructures.HeType, Optional ByVal rowLabel As String = "", Optional ByVal rowFormat As Integer = 0)
+    Public Sub AppendTableRow(ByVal values() As Object, ByRef header As PassStructures.HeType, Optional ByVal rowLabel As String = "", Optional ByVal rowFormat As Integer = 0)
         If values Is Nothing Then Exit Sub
         Dim lastCol As Integer = values.GetUpperBound(0)
         With header.AutoReport
@@ -186,27 +186,27 @@ Partial Module ArgumentPacker
     ' 5 .. 11 pairs (the report files' row writers of those widths are pointed here).
     ''' <summary>5 (value, code) pairs give 5 entries and an array length of 6.</summary>
     Public Sub amqc(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5)}, hteIn, tcn, mdn)
+        AppendTableRow(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>6 (value, code) pairs give 6 entries and an array length of 7.</summary>
     Public Sub amqd(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6)}, hteIn, tcn, mdn)
+        AppendTableRow(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>7 (value, code) pairs give 7 entries and an array length of 8.</summary>
     Public Sub amqe(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7)}, hteIn, tcn, mdn)
+        AppendTableRow(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>10 (value, code) pairs give 10 entries and an array length of 11.</summary>
     Public Sub amqh(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10)}, hteIn, tcn, mdn)
+        AppendTableRow(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>11 (value, code) pairs give 11 entries and an array length of 12.</summary>
     Public Sub amqi(ByVal value1 As Object, ByVal code1 As Integer, ByVal value2 As Object, ByVal code2 As Integer, ByVal value3 As Object, ByVal code3 As Integer, ByVal value4 As Object, ByVal code4 As Integer, ByVal value5 As Object, ByVal code5 As Integer, ByVal value6 As Object, ByVal code6 As Integer, ByVal value7 As Object, ByVal code7 As Integer, ByVal value8 As Object, ByVal code8 As Integer, ByVal value9 As Object, ByVal code9 As Integer, ByVal value10 As Object, ByVal code10 As Integer, ByVal value11 As Object, ByVal code11 As Integer, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String = "", Optional ByVal mdn As Integer = 0)
-        amph(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10), FormatWithCode(value11, code11)}, hteIn, tcn, mdn)
+        AppendTableRow(New Object() {Nothing, FormatWithCode(value1, code1), FormatWithCode(value2, code2), FormatWithCode(value3, code3), FormatWithCode(value4, code4), FormatWithCode(value5, code5), FormatWithCode(value6, code6), FormatWithCode(value7, code7), FormatWithCode(value8, code8), FormatWithCode(value9, code9), FormatWithCode(value10, code10), FormatWithCode(value11, code11)}, hteIn, tcn, mdn)
     End Sub
 
     ''' <summary>
@@ -397,7 +397,7 @@ Partial Module ArgumentPacker
         For k As Integer = 1 To values.GetUpperBound(0)
             joined(k) = FormatWithCode(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
         Next
-        amph(joined, header)
+        AppendTableRow(joined, header)
     End Sub
 
     ''' <summary>Writes a title followed by one record on the same line of the output document.</summary>

@@ -457,8 +457,8 @@ Partial Module ArgumentPacker
 	End Sub
 
 	''' <summary>
-	''' Builds a one-based list holding colID alone and passes it to amph. This overload takes no
-	''' mdn argument, so amph always gets 0 for it, the same as the other overloads' default.
+	''' Builds a one-based list holding colID alone and passes it to AppendTableRow. This overload takes no
+	''' mdn argument, so AppendTableRow always gets 0 for it, the same as the other overloads' default.
 	''' </summary>
 	Public Sub PackOne(ByVal colID As Object, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String="" )
 
@@ -470,14 +470,14 @@ Partial Module ArgumentPacker
 				, colID _
 			}
 		' mdn is always 0 here.
-		amph(obj, hteIn, tcn, 0)
+		AppendTableRow(obj, hteIn, tcn, 0)
 
 	End Sub
 
 
 	''' <summary>
 	''' Two values: obj(1) is colID and obj(2) is colSAMPLE_GROUP, so the array length is 3. tcn and
-	''' mdn are passed to amph unchanged.
+	''' mdn are passed to AppendTableRow unchanged.
 	''' </summary>
 	Public Sub PackTwo(ByVal colID As Object, ByVal colSAMPLE_GROUP As Object, ByRef hteIn As PassStructures.HeType, Optional ByVal tcn As String="" , Optional ByVal mdn As Integer=0 )
 
@@ -486,7 +486,7 @@ Partial Module ArgumentPacker
 				, colID _
 				, colSAMPLE_GROUP _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -503,7 +503,7 @@ Partial Module ArgumentPacker
 				, colSAMPLE_GROUP _
 				, colANOVA2_MODEL _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -520,7 +520,7 @@ Partial Module ArgumentPacker
 				, colANOVA2_MODEL _
 				, colINTERACTION _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -538,7 +538,7 @@ Partial Module ArgumentPacker
 				, colINTERACTION _
 				, colTYPES_OF_SUMS_OF_SQUARES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -557,7 +557,7 @@ Partial Module ArgumentPacker
 				, colTYPES_OF_SUMS_OF_SQUARES _
 				, colCONTRAST_TEST _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -577,7 +577,7 @@ Partial Module ArgumentPacker
 				, colCONTRAST_TEST _
 				, colCONTRAST_VALUES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -598,7 +598,7 @@ Partial Module ArgumentPacker
 				, colCONTRAST_VALUES _
 				, colMEANS _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -620,7 +620,7 @@ Partial Module ArgumentPacker
 				, colMEANS _
 				, colDATA_COLUMN_POINTERS _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -643,7 +643,7 @@ Partial Module ArgumentPacker
 				, colDATA_COLUMN_POINTERS _
 				, colOWNER_SPREADSHEET _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -667,7 +667,7 @@ Partial Module ArgumentPacker
 				, colOWNER_SPREADSHEET _
 				, colCONTRAST_TYPE _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -692,7 +692,7 @@ Partial Module ArgumentPacker
 				, colCONTRAST_TYPE _
 				, colPROBARRAY _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -718,7 +718,7 @@ Partial Module ArgumentPacker
 				, colPROBARRAY _
 				, colVAR_NAMES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -745,7 +745,7 @@ Partial Module ArgumentPacker
 				, colVAR_NAMES _
 				, colVALUE_NAMES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -773,7 +773,7 @@ Partial Module ArgumentPacker
 				, colVALUE_NAMES _
 				, colDEFAULT_VAR_NAMES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -803,7 +803,7 @@ Partial Module ArgumentPacker
 				, colDEFAULT_VAR_NAMES _
 				, colDEFAULT_VALUE_NAMES _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -819,7 +819,7 @@ Partial Module ArgumentPacker
 				Nothing _
 				, FormatWithCode(colID, rwSAMPLE_GROUP) _
 			}
-		amph(obj, hteIn, tcn, 0)
+		AppendTableRow(obj, hteIn, tcn, 0)
 
 	End Sub
 
@@ -836,7 +836,7 @@ Partial Module ArgumentPacker
 				, FormatWithCode(colID, rwSAMPLE_GROUP) _
 				, FormatWithCode(colANOVA2_MODEL, rwINTERACTION) _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -852,7 +852,7 @@ Partial Module ArgumentPacker
 				, FormatWithCode(colANOVA2_MODEL, rwINTERACTION) _
 				, FormatWithCode(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 
@@ -869,7 +869,7 @@ Partial Module ArgumentPacker
 				, FormatWithCode(colTYPES_OF_SUMS_OF_SQUARES, rwCONTRAST_TEST) _
 				, FormatWithCode(colCONTRAST_VALUES, rwMEANS) _
 			}
-		amph(obj, hteIn, tcn, mdn)
+		AppendTableRow(obj, hteIn, tcn, mdn)
 
 	End Sub
 

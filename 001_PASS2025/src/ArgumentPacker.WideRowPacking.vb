@@ -49,9 +49,9 @@ Partial Module ArgumentPacker
         opts(ConstantTable2.ConstantHashValue(121)) = FormatWithCode([let], msg)
 
         opts(ConstantTable2.ConstantHashValue(65)) = FormatWithCode([new], [not])
-        ' nza is ByRef, so whatever amph writes into the result record reaches the caller; nzb and
+        ' nza is ByRef, so whatever AppendTableRow writes into the result record reaches the caller; nzb and
         ' obj are forwarded unchanged, defaulting to "" and 0.
-        amph(opts, nza, nzb, obj)
+        AppendTableRow(opts, nza, nzb, obj)
 
     End Sub
     ''' <summary>
@@ -85,8 +85,8 @@ Partial Module ArgumentPacker
         ref(ConstantTable2.ConstantHashValue(65)) = FormatWithCode([new], [not])
         ref(ConstantTable2.ConstantHashValue(41)) = FormatWithCode(nza, nzb)
 
-        ' obj is ByRef, so the result record that amph fills comes back to the caller.
-        amph(ref, obj, opt, out)
+        ' obj is ByRef, so the result record that AppendTableRow fills comes back to the caller.
+        AppendTableRow(ref, obj, opt, out)
 
     End Sub
 

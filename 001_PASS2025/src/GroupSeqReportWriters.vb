@@ -109,7 +109,7 @@ Friend Module GroupSeqReportWriters
                 GsCell(spentInc, probFormat, NoValue), _
                 GsCell(spentCum, probFormat, NoValue), _
                 GsCell(pctCum, probFormat, NoValue)}
-            ArgumentPacker.amph(row, header)
+            ArgumentPacker.AppendTableRow(row, header)
         Next stage
         ArgumentPacker.AddFooter1Indexed(GsCell(level, probFormat, NoValue), 0, header, 0)
         FlushTable(header)
@@ -197,7 +197,7 @@ Friend Module GroupSeqReportWriters
             For c As Integer = 0 To lastCol
                 row(c) = table(stage, c)
             Next c
-            ArgumentPacker.amph(row, header)
+            ArgumentPacker.AppendTableRow(row, header)
         Next stage
         FlushTable(header)
     End Sub
@@ -213,7 +213,7 @@ Friend Module GroupSeqReportWriters
         Dim row() As Object = {GsCell(targetValue, probFormat, NoValue), GsCell(n1, sizeFormat, NoValue), GsCell(n2, sizeFormat, NoValue), _
             GsCell(n1 + n2, sizeFormat, NoValue), GsCell(result1, probFormat, NoValue), GsCell(result2, probFormat, NoValue), _
             GsCell(level, probFormat, NoValue), stages}
-        ArgumentPacker.amph(row, header)
+        ArgumentPacker.AppendTableRow(row, header)
         FlushTable(header)
     End Sub
 
@@ -262,7 +262,7 @@ Friend Module GroupSeqReportWriters
                         GsCell(spend, probFormat, m), _
                         GsCell(GsValueAt(look.CPwr, stage, m), probFormat, m)}
             End Select
-            ArgumentPacker.amph(row, header)
+            ArgumentPacker.AppendTableRow(row, header)
         Next stage
         If kind >= 2 Then ArgumentPacker.AddFooter1Indexed(GsCell(level, probFormat, m), 0, header, 0)
         FlushTable(header)
