@@ -37,7 +37,7 @@ Partial Module ArgumentPacker
 
 		' i ends up as the number of values handed on, counting varIDVAR. Only the leading run of
 		' given positions counts. Example: DispatchCall(hte, c, 4, 0, 7) leaves varINTERACTION at
-		' -1, so i is 3 and amok receives c(4), c(0) and c(7), each followed by 0.
+		' -1, so i is 3 and AddColumnTitlesThree receives c(4), c(0) and c(7), each followed by 0.
 		Dim i As Integer = 1
 		' Only -1 means "not given", and it matches every optional default. Position 0 is a real
 		' index into the zero-based Content array and is passed on like any other. No other
@@ -102,28 +102,28 @@ Partial Module ArgumentPacker
 		Select Case i
 			Case 1
 				' Every optional position was left at -1, so only the required value is passed.
-				amoi(Content(varIDVAR), 0, hteIn)
+				AddColumnTitlesOne(Content(varIDVAR), 0, hteIn)
 
 			Case 2
-				amoj(Content(varIDVAR), 0, _
+				AddColumnTitlesTwo(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 					hteIn )
 
 			Case 3
-				amok(Content(varIDVAR), 0, _
+				AddColumnTitlesThree(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 					hteIn )
 
 			Case 4
-				amol(Content(varIDVAR), 0, _
+				AddColumnTitlesFour(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
 					hteIn )
 
 			Case 5
-				amom(Content(varIDVAR), 0, _
+				AddColumnTitlesFive(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -131,7 +131,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 6
-				amon(Content(varIDVAR), 0, _
+				AddColumnTitlesSix(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -140,7 +140,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 7
-				amoo(Content(varIDVAR), 0, _
+				AddColumnTitlesSeven(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -150,7 +150,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 8
-				amop(Content(varIDVAR), 0, _
+				AddColumnTitlesEight(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -161,7 +161,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 9
-				amoq(Content(varIDVAR), 0, _
+				AddColumnTitlesNine(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -173,7 +173,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 10
-				amor(Content(varIDVAR), 0, _
+				AddColumnTitlesTen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -186,7 +186,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 11
-				amos(Content(varIDVAR), 0, _
+				AddColumnTitlesEleven(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -200,7 +200,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 12
-				amot(Content(varIDVAR), 0, _
+				AddColumnTitlesTwelve(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -215,7 +215,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 13
-				amou(Content(varIDVAR), 0, _
+				AddColumnTitlesThirteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -231,7 +231,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 14
-				amov(Content(varIDVAR), 0, _
+				AddColumnTitlesFourteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -248,7 +248,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 15
-				amow(Content(varIDVAR), 0, _
+				AddColumnTitlesFifteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -266,7 +266,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 16
-				amox(Content(varIDVAR), 0, _
+				AddColumnTitlesSixteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -285,7 +285,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 17
-				amoy(Content(varIDVAR), 0, _
+				AddColumnTitlesSeventeen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -305,7 +305,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 18
-				amoz(Content(varIDVAR), 0, _
+				AddColumnTitlesEighteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -326,7 +326,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 19
-				ampa(Content(varIDVAR), 0, _
+				AddColumnTitlesNineteen(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -348,7 +348,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 20
-				ampb(Content(varIDVAR), 0, _
+				AddColumnTitlesTwenty(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _
@@ -371,7 +371,7 @@ Partial Module ArgumentPacker
 					hteIn )
 
 			Case 21
-				ampc(Content(varIDVAR), 0, _
+				AddColumnTitlesTwentyOne(Content(varIDVAR), 0, _
 							Content(varSAMPLE_GROUP), 0, _
 							Content(varANOVA2_MODEL), 0, _
 							Content(varINTERACTION), 0, _

@@ -1300,8 +1300,8 @@ Partial Module DesignUtilities
 
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1267939), 0, StringTable.GetString(1268024), 0, header)
-                        ArgumentPacker.amom(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1267939), 0, StringTable.GetString(1268024), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 2, 3
                         ' This write to looks(0).AlternativeHypo is not undone. It stays in effect
                         ' for the second WriteSummaryReport call and for any code that reads looks
@@ -1309,38 +1309,38 @@ Partial Module DesignUtilities
                         If looks(0).GSDesign = ConstantHashValue(2) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, StringTable.GetString(1265758), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, StringTable.GetString(1265758), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 5, 6
                         ' Same lasting change to looks(0).AlternativeHypo as above.
                         If looks(0).GSDesign = ConstantHashValue(15) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
                         If looks(0).AlternativeHypo = ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
-                        ArgumentPacker.amos(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1265813), 0, StringTable.GetString(1287628), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, StringTable.GetString(1268024), 0, StringTable.GetString(1267609), 0, header)
                     Case 8, 9
                         ' Same lasting change to looks(0).AlternativeHypo as above.
                         If looks(0).GSDesign = ConstantHashValue(24) Then
                             looks(0).AlternativeHypo = ConstantHashValue(2)
                         End If
                         If looks(0).AlternativeHypo = ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1286517), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286549), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1286638), 0, "", 0, "", 0, "", 0, StringTable.GetString(1286813), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
-                        ArgumentPacker.amos(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, StringTable.GetString(1265671), 0, "", 0, StringTable.GetString(1281778), 0, "", 0, StringTable.GetString(1281866), 0, "", 0, StringTable.GetString(1281983), 0, header)
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1267995), 0, StringTable.GetString(1267971), 0, StringTable.GetString(1268081), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, StringTable.GetString(1281995), 0, StringTable.GetString(1280105), 0, header)
                 End Select
             End If
 

@@ -1254,17 +1254,17 @@ Partial Module DesignWorkflow
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetText(1125596), 0, meanInfo.Sigma1(0), 0, header, 3)
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125693), 0, StringTable.GetText(1125686), 0, header)
-                        ArgumentPacker.amol(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1125693), 0, StringTable.GetText(1125686), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125639), 0, StringTable.GetText(1125740), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1125639), 0, StringTable.GetText(1125740), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     ' For designs 2, 5 and 8 this sets looks(0).AlternativeHypo to 2 on the shared
                     ' array. The change persists after return, so the later null-table call and
                     ' anything after it see 2 instead of the original 0.
@@ -1273,26 +1273,26 @@ Partial Module DesignWorkflow
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1125713), 0, StringTable.GetText(1125819), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, StringTable.GetText(1125686), 0, StringTable.GetText(1125643), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1125873), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125833), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1125942), 0, "", 0, "", 0, "", 0, StringTable.GetText(1125915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(1125639), 0, "", 0, StringTable.GetText(1125889), 0, "", 0, StringTable.GetText(1126006), 0, "", 0, StringTable.GetText(1125979), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(1125662), 0, StringTable.GetText(1125641), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, StringTable.GetText(1126053), 0, StringTable.GetText(1129483), 0, header)
                 End Select
             End If
 

@@ -1154,8 +1154,8 @@ Partial Module GroupSeqDesignModule
                 End If
                 Select Case looks(0).GSDesign - 1
                     Case 0
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1387735), 0, StringTable.GetText(1387805), 0, header)
-                        ArgumentPacker.amol(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1387735), 0, StringTable.GetText(1387805), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 1, 2
                         ' GSDesign is 1-based, so GSDesign = 2 matches the first branch of this
                         ' case (GSDesign - 1 = 1). Setting AlternativeHypo here changes the
@@ -1163,11 +1163,11 @@ Partial Module GroupSeqDesignModule
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1386257), 0, StringTable.GetText(1384924), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1386257), 0, StringTable.GetText(1384924), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 3
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 4, 5
                         ' Changes looks(0).AlternativeHypo in the caller's array. The heading
                         ' chosen just below depends on it.
@@ -1175,15 +1175,15 @@ Partial Module GroupSeqDesignModule
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
                     Case 6
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(1385125), 0, StringTable.GetText(1385098), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, StringTable.GetText(1387805), 0, StringTable.GetText(1387790), 0, header)
                     Case 7, 8
                         ' Same side effect on looks(0).AlternativeHypo as in the earlier branch.
                         ' The value tested is the 1-based GSDesign.
@@ -1191,12 +1191,12 @@ Partial Module GroupSeqDesignModule
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1392537), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392517), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(1392608), 0, "", 0, "", 0, "", 0, StringTable.GetText(1392597), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(1386257), 0, "", 0, StringTable.GetText(1390645), 0, "", 0, StringTable.GetText(1390714), 0, "", 0, StringTable.GetText(1378741), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(1387798), 0, StringTable.GetText(1387788), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, StringTable.GetText(1377803), 0, StringTable.GetText(1377965), 0, header)
                 End Select
             End If
             ' Incremented before the row is packed, so after the loop rowCount equals lookCount.

@@ -1254,8 +1254,8 @@ Module GroupSeqDesigner2
 
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981431), 0, StringTable.GetText(981382), 0, header)
-                        ArgumentPacker.amol(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(981431), 0, StringTable.GetText(981382), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             ' This write persists in looks(0) after the report. For designs 2, 5
@@ -1264,36 +1264,36 @@ Module GroupSeqDesigner2
                             ' Case Else branches in the title and subheading selects here.
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981471), 0, StringTable.GetText(981560), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(981471), 0, StringTable.GetText(981560), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
-                        ArgumentPacker.amon(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetText(981549), 0, StringTable.GetText(992716), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, StringTable.GetText(981382), 0, StringTable.GetText(981475), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(992904), 0, "", 0, "", 0, "", 0, StringTable.GetText(985944), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetText(985934), 0, "", 0, "", 0, "", 0, StringTable.GetText(986024), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
-                        ArgumentPacker.amor(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetText(981471), 0, "", 0, StringTable.GetText(986014), 0, "", 0, StringTable.GetText(985987), 0, "", 0, StringTable.GetText(986094), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetText(981503), 0, StringTable.GetText(981493), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, StringTable.GetText(986063), 0, StringTable.GetText(986051), 0, header)
                 End Select
             End If
 

@@ -1311,42 +1311,42 @@ Partial Module GroupSeqReportModule
                 End If
                 Select Case lookData(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1353308), 0, StringTable.GetString(1343556), 0, he)
-                        ArgumentPacker.amom(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1353308), 0, StringTable.GetString(1343556), 0, he)
+                        ArgumentPacker.AddColumnTitlesFive(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 2, 3
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(2) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, StringTable.GetString(1347874), 0, he)
-                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, StringTable.GetString(1347874), 0, he)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
-                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 5, 6
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(15) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
-                        ArgumentPacker.amos(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
-                        ArgumentPacker.amoo(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1372155), 0, StringTable.GetString(1372123), 0, he)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, StringTable.GetString(1343556), 0, StringTable.GetString(1344014), 0, he)
                     Case 8, 9
                         If lookData(0).GSDesign = ConstantTable2.ConstantHashValue(24) Then
                             lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2)
                         End If
                         If lookData(0).AlternativeHypo = ConstantTable2.ConstantHashValue(2) Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1370520), 0, "", 0, "", 0, "", 0, StringTable.GetString(1370509), 0, he)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1369545), 0, "", 0, "", 0, "", 0, StringTable.GetString(1363945), 0, he)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
-                        ArgumentPacker.amos(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, StringTable.GetString(1344094), 0, "", 0, StringTable.GetString(1363935), 0, "", 0, StringTable.GetString(1360726), 0, "", 0, StringTable.GetString(1367496), 0, he)
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1343677), 0, StringTable.GetString(1343667), 0, StringTable.GetString(1344038), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, StringTable.GetString(1367668), 0, StringTable.GetString(1367630), 0, he)
                 End Select
             End If
 

@@ -1377,8 +1377,8 @@ Partial Module GroupSequentialDesigner
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1273826), 0, StringTable.GetString(1273808), 0, header)
-                        ArgumentPacker.amol(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1273826), 0, StringTable.GetString(1273808), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     ' For designs 2, 5 and 8 this sets AlternativeHypo on looks(0) to 2 and leaves
                     ' it there. Because looks is passed by reference, the htg call and the H0
                     ' summary that follow in RunDesign see the changed value.
@@ -1386,36 +1386,36 @@ Partial Module GroupSequentialDesigner
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272059), 0, StringTable.GetString(1272032), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1272059), 0, StringTable.GetString(1272032), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
-                        ArgumentPacker.amor(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1272011), 0, StringTable.GetString(1272097), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, StringTable.GetString(1273808), 0, StringTable.GetString(1271951), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1272156), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272208), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1272294), 0, "", 0, "", 0, "", 0, StringTable.GetString(1272267), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
-                        ArgumentPacker.amor(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetString(1272059), 0, "", 0, StringTable.GetString(1272359), 0, "", 0, StringTable.GetString(1272404), 0, "", 0, StringTable.GetString(1272488), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetString(1271953), 0, StringTable.GetString(1271949), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, StringTable.GetString(1276349), 0, StringTable.GetString(1269490), 0, header)
                 End Select
             End If
             rowCount += 1

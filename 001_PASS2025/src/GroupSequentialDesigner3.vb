@@ -1242,8 +1242,8 @@ Partial Module GroupSequentialDesigner3
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1016894), 0, StringTable.GetString(1016934), 0, header)
-                        ArgumentPacker.amol(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1016894), 0, StringTable.GetString(1016934), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 2, 3
                         ' This write to looks(0).AlternativeHypo persists after the call. The
                         ' summary pass 1 runs first, so for designs 2, 5 and 8 the following pass
@@ -1251,36 +1251,36 @@ Partial Module GroupSequentialDesigner3
                         If looks(0).GSDesign = 2 Then
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017085), 0, StringTable.GetString(1017058), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1017085), 0, StringTable.GetString(1017058), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 4
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
-                        ArgumentPacker.amor(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
                     Case 7
-                        ArgumentPacker.amol("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
-                        ArgumentPacker.amon(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
+                        ArgumentPacker.AddColumnTitlesFour("", 0, "", 0, StringTable.GetString(1017144), 0, StringTable.GetString(1017089), 0, header)
+                        ArgumentPacker.AddColumnTitlesSix(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, StringTable.GetString(1016934), 0, StringTable.GetString(1016961), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1017198), 0, "", 0, "", 0, "", 0, StringTable.GetString(1017273), 0, header)
                         Else
-                            ArgumentPacker.amoo("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
+                            ArgumentPacker.AddColumnTitlesSeven("", 0, "", 0, StringTable.GetString(1017243), 0, "", 0, "", 0, "", 0, StringTable.GetString(1021915), 0, header)
                         End If
-                        ArgumentPacker.amoq("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
-                        ArgumentPacker.amor(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
+                        ArgumentPacker.AddColumnTitlesNine("", 0, "", 0, StringTable.GetString(1017085), 0, "", 0, StringTable.GetString(1020062), 0, "", 0, StringTable.GetString(1020035), 0, "", 0, StringTable.GetString(1020300), 0, header)
+                        ArgumentPacker.AddColumnTitlesTen(StringTable.GetString(1016969), 0, StringTable.GetString(1016975), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, StringTable.GetString(1020535), 0, StringTable.GetString(1020619), 0, header)
                 End Select
             End If
             rowCount += 1

@@ -1346,8 +1346,8 @@ tableRows2, rulers, header)
                 End If
                 Select Case looks(0).GSDesign
                     Case 1
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1612778), 0, StringTable.GetString(1634515), 0, header)
-                        ArgumentPacker.amom(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1612778), 0, StringTable.GetString(1634515), 0, header)
+                        ArgumentPacker.AddColumnTitlesFive(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, header)
                     Case 2, 3
                         If looks(0).GSDesign = 2 Then
                             ' This writes into the caller's looks(0). For designs 2, 5 and 8,
@@ -1355,52 +1355,52 @@ tableRows2, rulers, header)
                             ' WriteNumericResults call and everything later see 2 rather than 0.
                             looks(0).AlternativeHypo = 2
                         End If
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1646925), 0, StringTable.GetString(1647166), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1646925), 0, StringTable.GetString(1647166), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
 0, StringTable.GetString(1627157), 0, header)
                     Case 4
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
 0, StringTable.GetString(1627157), 0, header)
                     Case 5, 6
                         If looks(0).GSDesign = 5 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
 0, "", 0, StringTable.GetString(1653774), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
 0, "", 0, StringTable.GetString(1652938), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, _
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, _
 StringTable.GetString(1646925), 0, "", 0, _
 StringTable.GetString(1653040), 0, "", 0, _
 StringTable.GetString(1640177), 0, "", 0, _
 StringTable.GetString(1640145), 0, header)
-                        ArgumentPacker.amos(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, header)
                     Case 7
-                        ArgumentPacker.amom("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
-                        ArgumentPacker.amoo(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
+                        ArgumentPacker.AddColumnTitlesFive("", 0, "", 0, "", 0, StringTable.GetString(1647248), 0, StringTable.GetString(1647464), 0, header)
+                        ArgumentPacker.AddColumnTitlesSeven(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1634515), 0, StringTable.GetString(1627157), 0, StringTable.GetString(1634515), _
 0, StringTable.GetString(1627157), 0, header)
                     Case 8, 9
                         If looks(0).GSDesign = 8 Then
                             looks(0).AlternativeHypo = 2
                         End If
                         If looks(0).AlternativeHypo = 2 Then
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1653820), 0, "", 0, "", _
 0, "", 0, StringTable.GetString(1653774), 0, header)
                         Else
-                            ArgumentPacker.amop("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
+                            ArgumentPacker.AddColumnTitlesEight("", 0, "", 0, "", 0, StringTable.GetString(1653866), 0, "", 0, "", _
 0, "", 0, StringTable.GetString(1652938), 0, header)
                         End If
-                        ArgumentPacker.amor("", 0, "", 0, "", 0, _
+                        ArgumentPacker.AddColumnTitlesTen("", 0, "", 0, "", 0, _
 StringTable.GetString(1646925), 0, "", 0, _
 StringTable.GetString(1653040), 0, "", 0, _
 StringTable.GetString(1640177), 0, "", 0, _
 StringTable.GetString(1640145), 0, header)
-                        ArgumentPacker.amos(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
+                        ArgumentPacker.AddColumnTitlesEleven(StringTable.GetString(1634508), 0, StringTable.GetString(1634498), 0, StringTable.GetString(1634565), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), _
 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, StringTable.GetString(1665659), 0, StringTable.GetString(1665767), 0, header)
                 End Select
             End If
