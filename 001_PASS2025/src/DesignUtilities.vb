@@ -1347,17 +1347,17 @@ Partial Module DesignUtilities
             resultIndex = resultIndex + 1
             Select Case looks(0).GSDesign
                 Case 1
-                    ArgumentPacker.amqc(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedFive(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, header, "", 0)
                 Case 2, 3
-                    ArgumentPacker.amqe(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
                 Case 4
-                    ArgumentPacker.amqe(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
                 Case 5, 6
-                    ArgumentPacker.amqi(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, results(stage, ConstantHashValue(24)), 0, results(stage, ConstantHashValue(25)), 0, results(stage, ConstantHashValue(4)), 0, results(stage, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedEleven(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, results(stage, ConstantHashValue(24)), 0, results(stage, ConstantHashValue(25)), 0, results(stage, ConstantHashValue(4)), 0, results(stage, ConstantHashValue(3)), 0, header, "", 0)
                 Case 7
-                    ArgumentPacker.amqe(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, header, "", 0)
                 Case 8, 9
-                    ArgumentPacker.amqi(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, results(stage, ConstantHashValue(24)), 0, results(stage, ConstantHashValue(25)), 0, results(stage, ConstantHashValue(4)), 0, results(stage, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedEleven(results(stage, 0), 0, results(stage, 1), 0, results(stage, ConstantHashValue(2)), 0, results(stage, ConstantHashValue(7)), 0, results(stage, ConstantHashValue(15)), 0, results(stage, ConstantHashValue(8)), 0, results(stage, ConstantHashValue(6)), 0, results(stage, ConstantHashValue(24)), 0, results(stage, ConstantHashValue(25)), 0, results(stage, ConstantHashValue(4)), 0, results(stage, ConstantHashValue(3)), 0, header, "", 0)
             End Select
         Next stage
 

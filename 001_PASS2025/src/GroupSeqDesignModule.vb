@@ -1207,15 +1207,15 @@ Partial Module GroupSeqDesignModule
                 Case 0
                     ArgumentPacker.PackConvertedFour(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, header, "", 0)
                 Case 1, 2
-                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 3
-                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 4, 5
-                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
                 Case 6
-                    ArgumentPacker.amqd(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSix(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, header, "", 0)
                 Case 7, 8
-                    ArgumentPacker.amqh(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedTen(table(row, 0), 0, table(row, 1), 0, table(row, ConstantHashValue(7)), 0, table(row, ConstantHashValue(15)), 0, table(row, ConstantHashValue(8)), 0, table(row, ConstantHashValue(6)), 0, table(row, ConstantHashValue(24)), 0, table(row, ConstantHashValue(25)), 0, table(row, ConstantHashValue(4)), 0, table(row, ConstantHashValue(3)), 0, header, "", 0)
             End Select
         Next
         ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1378110), 0, header, 0)

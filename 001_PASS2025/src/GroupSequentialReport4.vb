@@ -1410,17 +1410,17 @@ StringTable.GetString(1640145), 0, header)
                     ' Column 3 of tableRows is skipped in every layout. Design 1 uses five
                     ' columns; 2, 3, 4 and 7 use seven; 5, 6, 8 and 9 use eleven. Each layout must
                     ' match the heading rows written above for the same design.
-                    ArgumentPacker.amqc(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedFive(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, header, "", 0)
                 Case 2, 3
-                    ArgumentPacker.amqe(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
                 Case 4
-                    ArgumentPacker.amqe(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
                 Case 5, 6
-                    ArgumentPacker.amqi(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, tableRows(row, 8), 0, tableRows(row, 9), 0, tableRows(row, 10), 0, tableRows(row, 11), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedEleven(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, tableRows(row, 8), 0, tableRows(row, 9), 0, tableRows(row, 10), 0, tableRows(row, 11), 0, header, "", 0)
                 Case 7
-                    ArgumentPacker.amqe(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedSeven(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, header, "", 0)
                 Case 8, 9
-                    ArgumentPacker.amqi(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, tableRows(row, 8), 0, tableRows(row, 9), 0, tableRows(row, 10), 0, tableRows(row, 11), 0, header, "", 0)
+                    ArgumentPacker.PackConvertedEleven(tableRows(row, 0), 0, tableRows(row, 1), 0, tableRows(row, 2), 0, tableRows(row, 4), 0, tableRows(row, 5), 0, tableRows(row, 6), 0, tableRows(row, 7), 0, tableRows(row, 8), 0, tableRows(row, 9), 0, tableRows(row, 10), 0, tableRows(row, 11), 0, header, "", 0)
             End Select
         Next row
         ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1665927), 0, header, 0)
