@@ -216,7 +216,7 @@ Partial Module ArgumentPacker
     ''' plotNames(plotCount) (grown when needed) and adds a section entry of kind sectionKind.
     ''' rulers is kept for the caller's layout and is not changed here.
     ''' </summary>
-    Public Sub amly(ByVal numPlots As Integer, ByVal title As String, ByVal sectionKind As Integer, ByVal sizeMode As Integer, ByVal numAcross As Integer,
+    Public Sub InsertSectionPlots(ByVal numPlots As Integer, ByVal title As String, ByVal sectionKind As Integer, ByVal sizeMode As Integer, ByVal numAcross As Integer,
                     ByVal fileNames() As String, ByRef plotCount As Integer, ByRef plotNames() As String,
                     ByRef rulers() As PassStructures.RulerType, ByRef sections() As PassStructures.SectionListType, ByRef header As PassStructures.HeType)
         If numPlots <= 0 OrElse fileNames Is Nothing Then Exit Sub

@@ -397,7 +397,7 @@ Partial Module ArgumentPacker
             j = ConstantTable2.ConstantHashValue(7)
             k = ConstantTable2.ConstantHashValue(7)
             m = ConstantTable2.ConstantHashValue(1)
-            amly(a.NumPlots, e, j, k, m, a.FileNames, f, h, b, i, d)
+            InsertSectionPlots(a.NumPlots, e, j, k, m, a.FileNames, f, h, b, i, d)
         End If
     End Sub
 

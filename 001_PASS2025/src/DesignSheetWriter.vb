@@ -914,7 +914,7 @@ Partial Module DesignSheetWriter
             ' dropped. Only PlotRuler slots ConstantHashValue(1) and ConstantHashValue(2) are laid
             ' out above.
             PlotFiles = New String(ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(GroupSeq.NumPlots1, StringTable.GetText(1209450), ConstantHashValue(2), ConstantHashValue(1358), ConstantHashValue(1), GroupSeq.WmfName1, PlotFlag, PlotFiles, PlotRuler, Sections, Hes)
+            ArgumentPacker.InsertSectionPlots(GroupSeq.NumPlots1, StringTable.GetText(1209450), ConstantHashValue(2), ConstantHashValue(1358), ConstantHashValue(1), GroupSeq.WmfName1, PlotFlag, PlotFiles, PlotRuler, Sections, Hes)
         End If
 
         If ReportSpending <> ConstantHashValue(0) Then

@@ -864,7 +864,7 @@ Partial Module DesignUtilities
             header.PictureSizeFlag = ConstantHashValue(25)
             header.FirstSectionTitle = 1
             ReDim plotNames(ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(sequential.NumPlots1, StringTable.GetString(1108084), ConstantHashValue(2), ConstantHashValue(1358), 1, sequential.WmfName1, sectionCount, plotNames, plotRulers, sections, header)
+            ArgumentPacker.InsertSectionPlots(sequential.NumPlots1, StringTable.GetString(1108084), ConstantHashValue(2), ConstantHashValue(1358), 1, sequential.WmfName1, sectionCount, plotNames, plotRulers, sections, header)
         End If
 
         If showDetails <> 0 Then

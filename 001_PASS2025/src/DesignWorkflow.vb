@@ -861,7 +861,7 @@ Partial Module DesignWorkflow
             header.FirstSectionTitle = 1
             ' Resizing discards any plot names from an earlier run.
             ReDim plotNames(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(sequential.NumPlots1, StringTable.GetText(890509), 2, ConstantTable2.ConstantHashValue(1358), 1, sequential.WmfName1, plotCount, plotNames, plotRulers, sectionList, header)
+            ArgumentPacker.InsertSectionPlots(sequential.NumPlots1, StringTable.GetText(890509), 2, ConstantTable2.ConstantHashValue(1358), 1, sequential.WmfName1, plotCount, plotNames, plotRulers, sectionList, header)
         End If
 
         If showDetailReport <> 0 Then

@@ -839,7 +839,7 @@ Partial Module GroupSeqDesignModule
             header.PictureSizeFlag = ConstantHashValue(25)
             header.FirstSectionTitle = 1
             ReDim plotTitles(ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetText(1237767), 2, ConstantHashValue(1358), 1, groupSeq.WmfName1, plotSection, plotTitles, plotRulers, sectionList, header)
+            ArgumentPacker.InsertSectionPlots(groupSeq.NumPlots1, StringTable.GetText(1237767), 2, ConstantHashValue(1358), 1, groupSeq.WmfName1, plotSection, plotTitles, plotRulers, sectionList, header)
         End If
         If showBoundaries <> 0 Then
             WriteBoundaryReport(lookNo, finalStage, lookCount, looks, rulers, infinityValue, nFormat, zFormat, powerFormat, meanFormat, sigmaFormat, probFormat, reportItems, header)

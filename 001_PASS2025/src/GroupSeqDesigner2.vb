@@ -894,7 +894,7 @@ Module GroupSeqDesigner2
             header.PictureSizeFlag = 9
             header.FirstSectionTitle = 1
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(design.NumPlots1, StringTable.GetText(792140), 2, ConstantTable2.ConstantHashValue(1358), 1, design.WmfName1, plotCount, plotNames, rulerSet, sections, header)
+            ArgumentPacker.InsertSectionPlots(design.NumPlots1, StringTable.GetText(792140), 2, ConstantTable2.ConstantHashValue(1358), 1, design.WmfName1, plotCount, plotNames, rulerSet, sections, header)
         End If
         If showBoundaryDetail <> 0 Then
             ReportBoundaryDetail(lookIdx, finalLook, numStages, looks, rulers, infiniteBound, boundFormat, probFormat, powerFormat, alphaFormat, zFormat, nominalFormat, reportObjects, header)

@@ -796,7 +796,7 @@ Partial Module GroupSeqReportModule
             he.PictureSizeFlag = ConstantTable2.ConstantHashValue(25)
             he.FirstSectionTitle = 1
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(gsData.NumPlots1, StringTable.GetString(1088933), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), 1, gsData.WmfName1, plotIndex, plotNames, plotRulers, sections, he)
+            ArgumentPacker.InsertSectionPlots(gsData.NumPlots1, StringTable.GetString(1088933), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), 1, gsData.WmfName1, plotIndex, plotNames, plotRulers, sections, he)
         End If
         If showDetails <> 0 Then
             kfg(look, outputFlag, numStages, lookTimes, lookData, rulers, infiniteBound, valueText2, valueText3, valueText4, valueText5, valueText6, valueText7, valueText8, reportData, he)

@@ -907,7 +907,7 @@ Partial Module GroupSequentialDesigner
             header.FirstSectionTitle = 1
             ' plotTitles gets an upper bound of ConstantHashValue(76) - 1.
             ReDim plotTitles(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetString(1091791), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
+            ArgumentPacker.InsertSectionPlots(groupSeq.NumPlots1, StringTable.GetString(1091791), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
         End If
         If reportDetails <> 0 Then
             hsy(lookIndex, resultRow, stageTotal, lookTimes, looks, rulers, zeroBound, formatInfo, formatBound, formatProb, formatPower, formatCount, formatMean, formatAlpha, reportCells, header)

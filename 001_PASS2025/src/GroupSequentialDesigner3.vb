@@ -887,7 +887,7 @@ Partial Module GroupSequentialDesigner3
             hvl(lookIndex, groupSeq, subjects, looks, missingValue, panel, panelObjects, subjectFlags)
         End If
         ' The plot section is added only when groupSeq reports plots. The header flags must be set
-        ' before amly reads them.
+        ' before InsertSectionPlots reads them.
         If groupSeq.NumPlots1 > 0 Then
             Dim plotRulers(2) As PassStructures.RulerType
             ArgumentPacker.SetRulerLayoutExtended(plotRulers(1), 2, ConstantTable2.ConstantKeyValue(11), ConstantTable2.ConstantKeyValue(50), ConstantTable2.ConstantKeyValue(5), ConstantTable2.ConstantKeyValue(5), ConstantTable2.ConstantKeyValue(5), ConstantTable2.ConstantKeyValue(5), ConstantTable2.ConstantKeyValue(5), 0, 0, 0, 0, 0, 0, 0)
@@ -896,7 +896,7 @@ Partial Module GroupSequentialDesigner3
             header.FirstSectionTitle = 1
             ' plotTitles gets upper bound ConstantHashValue(76) - 1.
             ReDim plotTitles(ConstantTable2.ConstantHashValue(76) - 1)
-            ArgumentPacker.amly(groupSeq.NumPlots1, StringTable.GetString(875146), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
+            ArgumentPacker.InsertSectionPlots(groupSeq.NumPlots1, StringTable.GetString(875146), 2, ConstantTable2.ConstantHashValue(1358), 1, groupSeq.WmfName1, plotCount, plotTitles, plotRulers, sections, header)
         End If
         If showProbabilities <> 0 Then
             hvc(lookIndex, reportRow, numStages, looks, rulers, missingValue, sampleFormat, zFormat, timeFormat, valueFormat, probFormat, powerFormat, reportObjects, header)

@@ -911,7 +911,7 @@ Partial Module GroupSequentialDesigner5
             heading.FirstSectionTitle = ConstantTable2.ConstantHashValue(1)
             ' plotNames is reallocated on every run, so names from an earlier run are dropped.
             plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(design.NumPlots1, StringTable.GetString(836591), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), design.WmfName1, plotIndex, plotNames, plotRulers, sections, heading)
+            ArgumentPacker.InsertSectionPlots(design.NumPlots1, StringTable.GetString(836591), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), design.WmfName1, plotIndex, plotNames, plotRulers, sections, heading)
         End If
         ' The optional tables are written in a fixed order and share rowCounter, so reordering
         ' these calls changes the report layout.

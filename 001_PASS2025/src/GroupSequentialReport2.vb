@@ -941,7 +941,7 @@ Partial Module GroupSequentialReport2
             report.FirstSectionTitle = ConstantTable2.ConstantHashValue(1)
             ' plotFiles is reallocated here, which drops any names the caller passed in.
             plotFiles = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-            ArgumentPacker.amly(gsInfo.NumPlots1, StringTable.GetString(1402722), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), gsInfo.WmfName1, plotIndex, plotFiles, plotRulers, sections, report)
+            ArgumentPacker.InsertSectionPlots(gsInfo.NumPlots1, StringTable.GetString(1402722), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(1), gsInfo.WmfName1, plotIndex, plotFiles, plotRulers, sections, report)
         End If
         ' Each section is gated by its own flag read from the panel at the start, and sections are
         ' written in this order.

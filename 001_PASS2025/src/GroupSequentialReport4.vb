@@ -940,7 +940,7 @@ ConstantTable2.ConstantKeyValue(144), ConstantTable2.ConstantKeyValue(132), Cons
                 header.PictureSizeFlag = 9
                 header.FirstSectionTitle = 1
                 plotNames = New String(ConstantTable2.ConstantHashValue(76) - 1) {}
-                ArgumentPacker.amly(design.NumPlots1, StringTable.GetString(1399409), 2, ConstantTable2.ConstantHashValue(1358), 1, _
+                ArgumentPacker.InsertSectionPlots(design.NumPlots1, StringTable.GetString(1399409), 2, ConstantTable2.ConstantHashValue(1358), 1, _
 design.WmfName1, plotCount, plotNames, plotRulers, sections, _
 header)
             End If

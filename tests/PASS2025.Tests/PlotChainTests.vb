@@ -4,7 +4,7 @@ Imports PASS_2025
 ''' The plot chain as the procedure modules call it, behind the licence gate. The
 ''' group-sequential boundary plot: its points as GroupSeqReportWriters.BuildBoundaryPlots hands
 ''' them to BoundaryCalculator.PrepareGraphSettings, the picture file, then the section writer
-''' ArgumentPacker.amly puts it into the report (OutputFrm.WriteNewEMFImage).
+''' ArgumentPacker.InsertSectionPlots puts it into the report (OutputFrm.WriteNewEMFImage).
 ''' </summary>
 Public Class PlotChainTests
 
@@ -38,7 +38,7 @@ Public Class PlotChainTests
         Dim names() As String = Nothing
         Dim rulers(2) As PassStructures.RulerType
         Dim sections() As PassStructures.SectionListType = Nothing
-        ArgumentPacker.amly(1, "", 2, ConstantTable2.ConstantHashValue(1358), 1, fileNames, plotCount, names, rulers, sections, header)
+        ArgumentPacker.InsertSectionPlots(1, "", 2, ConstantTable2.ConstantHashValue(1358), 1, fileNames, plotCount, names, rulers, sections, header)
 
         Assert.Equal(1, plotCount)
         Assert.Equal(before + 1, tc.Images.Count)
