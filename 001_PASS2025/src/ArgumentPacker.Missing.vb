@@ -246,7 +246,7 @@ Partial Module ArgumentPacker
     ''' thirteen option values after them are taken as given and not interpreted here. The table is
     ''' cleared afterwards, so the next report starts empty.
     ''' </summary>
-    Public Sub amrt(ByRef header As PassStructures.HeType, ByVal defaultColumnJustification As Integer, ByVal defaultAutoDecimalFormat As Integer,
+    Public Sub FinishReportTable(ByRef header As PassStructures.HeType, ByVal defaultColumnJustification As Integer, ByVal defaultAutoDecimalFormat As Integer,
                     ByVal treeReportTitle As String, ByVal treeReportTitleAddText As String, ByVal reportTitleType As Integer,
                     ByVal precision As PASS_2025.Enums._Precision,
                     Optional ByVal option1 As Object = Nothing, Optional ByVal option2 As Object = Nothing, Optional ByVal option3 As Object = Nothing,

@@ -1372,7 +1372,7 @@ Partial Module DesignSheetWriter
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1345455) & CStr(ExtraA), ConstantHashValue(0), Hes, ConstantHashValue(0))
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1345409) & CStr(ExtraB), ConstantHashValue(0), Hes, ConstantHashValue(0))
         End If
-        ArgumentPacker.amrt(Hes, ConstantHashValue(1), -1, "", "", ConstantHashValue(0), CType(ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantFlagValue(0), ConstantFlagValue(1), ConstantFlagValue(2), ConstantHashValue(1), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(1), ConstantFlagValue(1), ConstantFlagValue(1), ConstantFlagValue(2), ConstantFlagValue(2))
+        ArgumentPacker.FinishReportTable(Hes, ConstantHashValue(1), -1, "", "", ConstantHashValue(0), CType(ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantFlagValue(0), ConstantFlagValue(1), ConstantFlagValue(2), ConstantHashValue(1), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(2), ConstantFlagValue(1), ConstantFlagValue(1), ConstantFlagValue(1), ConstantFlagValue(2), ConstantFlagValue(2))
     End Sub
 
     ''' <summary>

@@ -46,7 +46,7 @@ Partial Module GroupSeqDesignModule
     End Sub
 
     ''' <summary>
-    ''' The table of the three-state option values the report calls pass to ArgumentPacker.amrt:
+    ''' The table of the three-state option values the report calls pass to ArgumentPacker.FinishReportTable:
     ''' 0 = False, 1 = True, 2 = the default; an index not held throws, as in ConstantTable2.
     ''' </summary>
     Private Function ConstantTriStateValue(ByVal n As Integer) As TriState

@@ -1367,7 +1367,7 @@ Partial Module GroupSeqReportModule
             End Select
         Next
         ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1367918), 0, he, 0)
-        ArgumentPacker.amrt(he, 1, -1, "", "", 0, CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.ConstantSingleValue(0), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), 1, ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2))
+        ArgumentPacker.FinishReportTable(he, 1, -1, "", "", 0, CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.ConstantSingleValue(0), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), 1, ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(1), ConstantTable2.ConstantSingleValue(2), ConstantTable2.ConstantSingleValue(2))
     End Sub
 
     Private Function FormatIfBeyond(ByRef stage As Integer, ByRef limit As Integer, ByRef value As Double, ByRef formatText As String) As String

@@ -1466,7 +1466,7 @@ Partial Module GroupSequentialReport2
             ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1621991) & CStr(lowerAux), ConstantTable2.ConstantHashValue(0), report, ConstantTable2.ConstantHashValue(0))
             ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1621959) & CStr(upperAux), ConstantTable2.ConstantHashValue(0), report, ConstantTable2.ConstantHashValue(0))
         End If
-        ArgumentPacker.amrt(report, ConstantTable2.ConstantHashValue(1), -1, "", "", ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.ConstantSetting(0), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2))
+        ArgumentPacker.FinishReportTable(report, ConstantTable2.ConstantHashValue(1), -1, "", "", ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(0), PASS_2025.Enums._Precision), ConstantTable2.ConstantSetting(0), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(1), ConstantTable2.ConstantSetting(2), ConstantTable2.ConstantSetting(2))
     End Sub
 
     ''' <summary>
