@@ -346,7 +346,7 @@ Partial Module ArgumentPacker
     End Function
 
     ''' <summary>The one-entry form of SetReportEntries.</summary>
-    Public Sub amub(ByVal entry As String, ByRef info As PassStructures.HeType)
+    Public Sub SetReportEntry(ByVal entry As String, ByRef info As PassStructures.HeType)
         SetReportEntries(New String() {entry}, info)
     End Sub
 

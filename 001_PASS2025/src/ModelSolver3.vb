@@ -605,10 +605,10 @@ Module ModelSolver3
                 ArgumentPacker.PackEight(blank, blank, row1Label, row1Value1, row1Value2, row1Value3, row1Value4, row1Value5, header)
                 ArgumentPacker.PackNine(head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
                 optionFlag = workspace.yco
-                ' yco = 0 adds a single entry through amub. Any other value adds two entries
+                ' yco = 0 adds a single entry through SetReportEntry. Any other value adds two entries
                 ' through SetReportEntries.
                 If optionFlag = 0 Then
-                    ArgumentPacker.amub(StringTable.GetString(2539276), header)
+                    ArgumentPacker.SetReportEntry(StringTable.GetString(2539276), header)
                 Else
                     ArgumentPacker.SetReportEntries(New String() {StringTable.GetString(2526664), StringTable.GetString(2512270)}, header)
                 End If
@@ -631,7 +631,7 @@ Module ModelSolver3
                 ArgumentPacker.PackTen(headLead, head1, head2, head3, head4, head5, head6, head7, head8, head9, header)
                 optionFlag = workspace.yco
                 If optionFlag = 0 Then
-                    ArgumentPacker.amub(StringTable.GetString(2539276), header)
+                    ArgumentPacker.SetReportEntry(StringTable.GetString(2539276), header)
                 Else
                     ArgumentPacker.SetReportEntries(New String() {StringTable.GetString(2526664), StringTable.GetString(2512270)}, header)
                 End If
