@@ -365,7 +365,7 @@ Partial Module ArgumentPacker
     ''' the weight; size is the font size in points (0 keeps the current size); with newLine False
     ''' the caret stays on the line. A finished line moves the page position aqys on by one.
     ''' </summary>
-    Private Sub amkx(ByVal bold As Boolean, ByVal size As Integer, ByVal text As String, ByVal header As PassStructures.HeType, Optional ByVal newLine As Boolean = True)
+    Private Sub WriteDocumentLine(ByVal bold As Boolean, ByVal size As Integer, ByVal text As String, ByVal header As PassStructures.HeType, Optional ByVal newLine As Boolean = True)
         If GlobalState.DocumentView Is Nothing Then Exit Sub
         Dim tc As TXTextControl.TextControl = GlobalState.DocumentView.textControl1
         tc.Selection.Start = tc.Text.Length
@@ -388,7 +388,7 @@ Partial Module ArgumentPacker
 
     ''' <summary>Writes one record (values(1 ..) with their format codes) as a line of the output document.</summary>
     Private Sub amld(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
-        amkx(False, 0, JoinRecord(values, codes), header)
+        WriteDocumentLine(False, 0, JoinRecord(values, codes), header)
     End Sub
 
     ''' <summary>Adds one record (values(1 ..) with their format codes) as a row of the report table.</summary>
@@ -402,13 +402,13 @@ Partial Module ArgumentPacker
 
     ''' <summary>Writes a title followed by one record on the same line of the output document.</summary>
     Private Sub amlf(ByVal values() As Object, ByVal title As String, ByVal codes() As Integer, ByRef header As PassStructures.HeType)
-        amkx(False, 0, title & vbTab & JoinRecord(values, codes), header)
+        WriteDocumentLine(False, 0, title & vbTab & JoinRecord(values, codes), header)
     End Sub
 
     ''' <summary>Writes text (a number formatted by code through FormatWithCode), then the second text after a tab.</summary>
     Private Sub amlt(ByVal text As Object, ByVal secondText As String, ByVal code As Integer, ByRef header As PassStructures.HeType)
         Dim v As Object = FormatWithCode(text, code)
-        amkx(False, 0, If(v Is Nothing, "", CStr(v)) & If(String.IsNullOrEmpty(secondText), "", vbTab & secondText), header)
+        WriteDocumentLine(False, 0, If(v Is Nothing, "", CStr(v)) & If(String.IsNullOrEmpty(secondText), "", vbTab & secondText), header)
     End Sub
 
     ''' <summary>Writes a block of text in the given font and colour, then a line break when newLine is True.</summary>

@@ -291,7 +291,7 @@ Partial Module ArgumentPacker
         Dim h As String
         ' CInt throws an OverflowException when d is outside the Integer range.
         h = FormatWithCode(b, CInt(d)) + StringTable.GetString(3037406)
-        amkx(a, ConstantTable2.ConstantHashValue(48), h, e, f)
+        WriteDocumentLine(a, ConstantTable2.ConstantHashValue(48), h, e, f)
     End Sub
 
     Public Sub TryWriteText(ByVal a As String, ByRef b As PassStructures.HeType, Optional ByVal d As Boolean = True)
