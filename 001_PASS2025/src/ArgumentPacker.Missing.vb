@@ -387,12 +387,12 @@ Partial Module ArgumentPacker
     End Function
 
     ''' <summary>Writes one record (values(1 ..) with their format codes) as a line of the output document.</summary>
-    Private Sub amld(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
+    Private Sub WriteRecordLine(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
         WriteDocumentLine(False, 0, JoinRecord(values, codes), header)
     End Sub
 
     ''' <summary>Adds one record (values(1 ..) with their format codes) as a row of the report table.</summary>
-    Private Sub amle(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
+    Private Sub AddRecordRow(ByVal values() As Object, ByVal codes() As Integer, ByVal header As PassStructures.HeType)
         Dim joined(values.GetUpperBound(0)) As Object
         For k As Integer = 1 To values.GetUpperBound(0)
             joined(k) = FormatWithCode(values(k), If(codes IsNot Nothing AndAlso k <= codes.GetUpperBound(0), codes(k), 0))
@@ -401,12 +401,12 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>Writes a title followed by one record on the same line of the output document.</summary>
-    Private Sub amlf(ByVal values() As Object, ByVal title As String, ByVal codes() As Integer, ByRef header As PassStructures.HeType)
+    Private Sub WriteTitledRecord(ByVal values() As Object, ByVal title As String, ByVal codes() As Integer, ByRef header As PassStructures.HeType)
         WriteDocumentLine(False, 0, title & vbTab & JoinRecord(values, codes), header)
     End Sub
 
     ''' <summary>Writes text (a number formatted by code through FormatWithCode), then the second text after a tab.</summary>
-    Private Sub amlt(ByVal text As Object, ByVal secondText As String, ByVal code As Integer, ByRef header As PassStructures.HeType)
+    Private Sub WriteTextWithSuffix(ByVal text As Object, ByVal secondText As String, ByVal code As Integer, ByRef header As PassStructures.HeType)
         Dim v As Object = FormatWithCode(text, code)
         WriteDocumentLine(False, 0, If(v Is Nothing, "", CStr(v)) & If(String.IsNullOrEmpty(secondText), "", vbTab & secondText), header)
     End Sub

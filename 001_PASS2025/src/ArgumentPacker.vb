@@ -321,7 +321,7 @@ Partial Module ArgumentPacker
         Dim d(ConstantTable2.ConstantHashValue(2) - 1) As Object, b(ConstantTable2.ConstantHashValue(2) - 1) As Integer
         d(ConstantTable2.ConstantHashValue(1)) = ""
         b(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantHashValue(0)
-        amld(d, b, a)
+        WriteRecordLine(d, b, a)
     End Sub
 
     Public Sub WriteTextBlock(ByVal a As String, ByVal b As PassStructures.FontFormat, ByVal d As Boolean)
@@ -336,27 +336,27 @@ Partial Module ArgumentPacker
         Dim f(ConstantTable2.ConstantHashValue(2) - 1) As Object, e(ConstantTable2.ConstantHashValue(2) - 1) As Integer
         f(ConstantTable2.ConstantHashValue(1)) = a
         e(ConstantTable2.ConstantHashValue(1)) = b
-        amld(f, e, d)
+        WriteRecordLine(f, e, d)
     End Sub
 
     Public Sub WriteValueEntry(ByVal a As Object, ByVal b As Integer, ByVal d As PassStructures.HeType)
         Dim f(ConstantTable2.ConstantHashValue(2) - 1) As Object, e(ConstantTable2.ConstantHashValue(2) - 1) As Integer
         f(ConstantTable2.ConstantHashValue(1)) = a
         e(ConstantTable2.ConstantHashValue(1)) = b
-        amle(f, e, d)
+        AddRecordRow(f, e, d)
     End Sub
 
     Public Sub WriteTitleValue(ByVal a As Object, ByVal b As String, ByVal d As Integer, ByRef e As PassStructures.HeType)
         Dim h(ConstantTable2.ConstantHashValue(2) - 1) As Object, f(ConstantTable2.ConstantHashValue(2) - 1) As Integer
         h(ConstantTable2.ConstantHashValue(1)) = a
         f(ConstantTable2.ConstantHashValue(1)) = d
-        amlf(h, b, f, e)
+        WriteTitledRecord(h, b, f, e)
         ' WriteConcatenatedText reads this field to decide whether it appends its suffix.
         e.FirstSectionTitle = ConstantTable2.ConstantHashValue(0)
     End Sub
 
     Public Sub WriteConcatenatedText(ByVal a As Object, ByVal b As String, ByVal d As Integer, ByRef e As PassStructures.HeType)
-        amlt(a & If(e.FirstSectionTitle <> 0, "", StringTable.GetString(3047424)), b, d, e)
+        WriteTextWithSuffix(a & If(e.FirstSectionTitle <> 0, "", StringTable.GetString(3047424)), b, d, e)
     End Sub
 
     Public Sub WriteTwoValueRecord(ByVal a As Object, ByVal b As Integer, ByVal d As Object, ByVal e As Integer, ByVal f As PassStructures.HeType)
@@ -365,7 +365,7 @@ Partial Module ArgumentPacker
         i(ConstantTable2.ConstantHashValue(2)) = d
         h(ConstantTable2.ConstantHashValue(1)) = b
         h(ConstantTable2.ConstantHashValue(2)) = e
-        amld(i, h, f)
+        WriteRecordLine(i, h, f)
     End Sub
 
     Public Sub WriteThreeValueRecord(ByVal a As Object, ByVal b As Integer, ByVal d As Object, ByVal e As Integer, ByVal f As Object, ByVal h As Integer, ByVal i As PassStructures.HeType)
@@ -376,7 +376,7 @@ Partial Module ArgumentPacker
         j(ConstantTable2.ConstantHashValue(1)) = b
         j(ConstantTable2.ConstantHashValue(2)) = e
         j(ConstantTable2.ConstantHashValue(12)) = h
-        amld(k, j, i)
+        WriteRecordLine(k, j, i)
     End Sub
 
     Public Sub InsertMetafileImage(ByVal a As String, ByVal b As Integer, ByVal d As Double)
