@@ -412,12 +412,12 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>Writes a block of text in the given font and colour, then a line break when newLine is True.</summary>
-    Private Sub amlj(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
+    Private Sub WriteTextBlockRun(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
         WriteFormattedRun(text, format, newLine)
     End Sub
 
     ''' <summary>Writes a run of text in the given font and colour; newLine ends the line after it.</summary>
-    Private Sub amli(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
+    Private Sub WriteTextRunDirect(ByVal text As String, ByVal format As PassStructures.FontFormat, ByVal newLine As Boolean)
         WriteFormattedRun(text, format, newLine)
     End Sub
 

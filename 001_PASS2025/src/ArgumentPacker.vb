@@ -325,11 +325,11 @@ Partial Module ArgumentPacker
     End Sub
 
     Public Sub WriteTextBlock(ByVal a As String, ByVal b As PassStructures.FontFormat, ByVal d As Boolean)
-        amlj(a, b, d)
+        WriteTextBlockRun(a, b, d)
     End Sub
 
     Public Sub WriteTextRun(ByVal a As String, ByVal b As PassStructures.FontFormat, ByVal d As Boolean)
-        amli(a, b, d)
+        WriteTextRunDirect(a, b, d)
     End Sub
 
     Public Sub WriteValueRecord(ByVal a As Object, ByVal b As Integer, ByVal d As PassStructures.HeType)
