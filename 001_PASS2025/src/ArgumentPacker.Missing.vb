@@ -434,7 +434,7 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>Sets ColumnJustification(columns(k)) to justifications(k) for every k.</summary>
-    Private Sub amms(ByVal columns() As Integer, ByVal justifications() As Integer, ByRef report As PassStructures.HeType)
+    Private Sub SetColumnJustifications(ByVal columns() As Integer, ByVal justifications() As Integer, ByRef report As PassStructures.HeType)
         For k As Integer = 0 To columns.GetUpperBound(0)
             SetJustificationEntry(columns(k), justifications(k), report.AutoReport.ColumnJustification)
         Next

@@ -266,7 +266,7 @@ Partial Module ArgumentPacker
 
     ''' <summary>
     ''' Builds an array the same length as TBA with every entry set to TBn, then passes both to
-    ''' amms. TBA must not be Nothing, because GetUpperBound would throw. An empty TBA gives an
+    ''' SetColumnJustifications. TBA must not be Nothing, because GetUpperBound would throw. An empty TBA gives an
     ''' empty TBD.
     ''' </summary>
     Public Sub FillJustificationArray(ByVal TBA() As Integer, ByVal TBn As Integer, ByRef report As PassStructures.HeType)
@@ -279,12 +279,12 @@ Partial Module ArgumentPacker
             TBD(n) = TBn
         Next
 
-        amms(TBA, TBD, report)
+        SetColumnJustifications(TBA, TBD, report)
 
     End Sub
 
     ''' <summary>
-    ''' Wraps a single column and justification in one-element arrays so they can go through amms.
+    ''' Wraps a single column and justification in one-element arrays so they can go through SetColumnJustifications.
     ''' </summary>
     Public Sub SetJustificationPair(ByVal column As Integer, ByVal justification As Integer, ByRef report As PassStructures.HeType)
 
@@ -294,7 +294,7 @@ Partial Module ArgumentPacker
         Dim TBn(0) As Integer
         TBn(0) = justification
 
-        amms(TBA1, TBn, report)
+        SetColumnJustifications(TBA1, TBn, report)
 
     End Sub
 
