@@ -441,7 +441,7 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>A missing subheading is stored as an empty text.</summary>
-    Private Sub amne(ByRef text As Object)
+    Private Sub BlankIfMissing(ByRef text As Object)
         If text Is Nothing Then text = ""
     End Sub
 

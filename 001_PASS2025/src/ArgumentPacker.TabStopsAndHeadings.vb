@@ -412,7 +412,7 @@ Partial Module ArgumentPacker
         With report.AutoReport
             .NumSubheadings1 += 1
             ArrayHelpers.EnsureObjectArrayCapacity(.NumSubheadings1, .Subheadings1, 5)
-            amne(text)
+            BlankIfMissing(text)
             .Subheadings1(.NumSubheadings1) = text
             ' There is one wrap indent for all level-1 subheadings, and the most recent call's
             ' value applies.
@@ -428,7 +428,7 @@ Partial Module ArgumentPacker
             ' Capacity is ensured before the write.
             .NumSubheadings4 += 1
             ArrayHelpers.EnsureObjectArrayCapacity(.NumSubheadings4, .Subheadings4, 5)
-            amne(text)
+            BlankIfMissing(text)
             .Subheadings4(.NumSubheadings4) = text
             ' There is one wrap indent for all level-4 subheadings, and the most recent call's
             ' value applies.
