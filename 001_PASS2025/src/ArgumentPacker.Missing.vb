@@ -351,12 +351,12 @@ Partial Module ArgumentPacker
     End Sub
 
     ''' <summary>The ruler state for the default layout (no Procedures entry chosen).</summary>
-    Private Sub amkd()
+    Private Sub ApplyDefaultRulerState()
         UpdateRulerState()
     End Sub
 
     ''' <summary>Starts the layout at the top of a page: no line of it used yet.</summary>
-    Private Sub amkc()
+    Private Sub ResetPageLine()
         GlobalState.ViewState.aqys = 0
     End Sub
 

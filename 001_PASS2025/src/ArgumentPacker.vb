@@ -1,7 +1,7 @@
 Partial Module ArgumentPacker
     Public Sub InitializeLayout()
-        amkd()
-        amkc()
+        ApplyDefaultRulerState()
+        ResetPageLine()
     End Sub
 
     ''' <summary>
