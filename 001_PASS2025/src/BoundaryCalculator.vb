@@ -121,7 +121,7 @@ Partial Module BoundaryCalculator
                             Call ButtonImages.DrawSymbol(symbol, xPos, yPos, gr)
                         End If
                         If textLine.Active = 1 Then
-                            formatString = (TextFormatter.alcc(textDecimals + 1, 0))
+                            formatString = (TextFormatter.BuildNumberFormat(textDecimals + 1, 0))
                             textLine.Text = (TextFormatter.FormatWithPattern(yValue, formatString))
                             Call ChartRenderer.DrawTextAligned(xPos, yPos, textLine, textPosition, gr)
                         End If

@@ -37,17 +37,17 @@ Partial Module DesignWorkflow
         infinityValue = ConstantTable2.ConstantKeyValue(20)
         ' These formats use formatWidth as passed in by the caller. formatWidth is reset further
         ' down, so moving that reset above this block would change every format.
-        sampleFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1711)).ValueArray(0), formatWidth)
-        probabilityFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1712)).ValueArray(0), formatWidth)
-        deltaFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(2076)).ValueArray(0), formatWidth)
-        conditionalFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1814)).ValueArray(0), formatWidth)
-        infoFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1264)).ValueArray(0), formatWidth)
-        valueFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1713)).ValueArray(0), formatWidth)
-        meanFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1714)).ValueArray(0), formatWidth)
-        alphaFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1715)).ValueArray(0), formatWidth)
-        powerFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1718)).ValueArray(0), formatWidth)
-        boundFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1716)).ValueArray(0), formatWidth)
-        stageFormat = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1717)).ValueArray(0), formatWidth)
+        sampleFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1711)).ValueArray(0), formatWidth)
+        probabilityFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1712)).ValueArray(0), formatWidth)
+        deltaFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(2076)).ValueArray(0), formatWidth)
+        conditionalFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1814)).ValueArray(0), formatWidth)
+        infoFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1264)).ValueArray(0), formatWidth)
+        valueFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1713)).ValueArray(0), formatWidth)
+        meanFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1714)).ValueArray(0), formatWidth)
+        alphaFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1715)).ValueArray(0), formatWidth)
+        powerFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1718)).ValueArray(0), formatWidth)
+        boundFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1716)).ValueArray(0), formatWidth)
+        stageFormat = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1717)).ValueArray(0), formatWidth)
         meanInfo.tType = 0
         boundaryMode = CInt(panelObjects(ConstantTable2.ConstantHashValue(1652)).ValueArray(0))
         ' The panel value is zero-based, hence the + 1. The Select below maps 1 to 1, 2 to 7 and 3

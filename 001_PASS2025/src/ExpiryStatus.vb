@@ -174,7 +174,7 @@ Module ExpiryStatus
             ' The ^ operator returns Double, so each entry is a floating-point power of the same
             ' base.
             GlobalState.PowerTable(i) = ConstantTable2.ConstantKeyValue(20) ^ i
-            GlobalState.NumberFormats(i) = TextFormatter.alcc(i, 0)
+            GlobalState.NumberFormats(i) = TextFormatter.BuildNumberFormat(i, 0)
         Next
 
         ' ajvj, ajvk and ajvl are filled by index only and are not resized here. Each array must

@@ -60,16 +60,16 @@ Module GroupSeqDesigner2
         ' These formats use decimals as passed in. decimals is reassigned only further down, after
         ' all formats are built, so moving that assignment above this point would change every
         ' format.
-        zFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1711)).ValueArray(0), decimals)
-        probFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1712)).ValueArray(0), decimals)
-        infoFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1709)).ValueArray(0), decimals)
-        meanFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1264)).ValueArray(0), decimals)
-        boundFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1713)).ValueArray(0), decimals)
-        alphaFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1714)).ValueArray(0), decimals)
-        sizeFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1715)).ValueArray(0), decimals)
-        nominalFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1718)).ValueArray(0), decimals)
-        powerFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1716)).ValueArray(0), decimals)
-        betaFormat = TextFormatter.alcc(panels(ConstantTable2.ConstantHashValue(1717)).ValueArray(0), decimals)
+        zFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1711)).ValueArray(0), decimals)
+        probFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1712)).ValueArray(0), decimals)
+        infoFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1709)).ValueArray(0), decimals)
+        meanFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1264)).ValueArray(0), decimals)
+        boundFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1713)).ValueArray(0), decimals)
+        alphaFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1714)).ValueArray(0), decimals)
+        sizeFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1715)).ValueArray(0), decimals)
+        nominalFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1718)).ValueArray(0), decimals)
+        powerFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1716)).ValueArray(0), decimals)
+        betaFormat = TextFormatter.BuildNumberFormat(panels(ConstantTable2.ConstantHashValue(1717)).ValueArray(0), decimals)
         meanSettings.VarEstType = 1
         meanSettings.CCType = CInt(panels(ConstantTable2.ConstantHashValue(1630)).ValueArray(0))
         meanSettings.ZeroMethod = CInt(panels(ConstantTable2.ConstantHashValue(1986)).ValueArray(0))

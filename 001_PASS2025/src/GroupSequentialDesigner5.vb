@@ -29,17 +29,17 @@ Partial Module GroupSequentialDesigner5
         ' All these format strings are built from the formatDigits the caller passed in.
         ' formatDigits is overwritten only later, so moving that assignment above this block would
         ' change every format.
-        formatMean = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1711)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatSampleSize = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1712)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatRatio = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(2076)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatSpent = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1814)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatSigma = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1264)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatPower = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1713)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatBoundary = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1714)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatMargin = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1715)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatDelta = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1718)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatAlpha = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1716)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
-        formatNominal = TextFormatter.alcc(panel(ConstantTable2.ConstantHashValue(1717)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatMean = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1711)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatSampleSize = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1712)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatRatio = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(2076)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatSpent = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1814)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatSigma = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1264)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatPower = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1713)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatBoundary = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1714)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatMargin = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1715)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatDelta = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1718)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatAlpha = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1716)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
+        formatNominal = TextFormatter.BuildNumberFormat(panel(ConstantTable2.ConstantHashValue(1717)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatDigits)
         meanInfo.tType = ConstantTable2.ConstantHashValue(0)
         boundSign = CInt(panel(ConstantTable2.ConstantHashValue(1652)).ValueArray(ConstantTable2.ConstantHashValue(0)))
         ' GSDesign is read from the panel plus an offset, and the Select below remaps panel

@@ -44,16 +44,16 @@ Partial Module GroupSequentialReport2
         missingValue = ConstantTable2.ConstantKeyValue(20)
         ' Each format code is built from its panel item with the formatWidth passed in.
         ' formatWidth is reassigned only further down, so these codes never see that later value.
-        format6 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1711)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format3 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1712)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format9 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(2076)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format8 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1264)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format2 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1713)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format5 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1714)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format1 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1715)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format7 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1718)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format4 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1716)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
-        format10 = TextFormatter.alcc(panelObjects(ConstantTable2.ConstantHashValue(1717)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format6 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1711)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format3 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1712)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format9 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(2076)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format8 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1264)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format2 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1713)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format5 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1714)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format1 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1715)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format7 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1718)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format4 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1716)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
+        format10 = TextFormatter.BuildNumberFormat(panelObjects(ConstantTable2.ConstantHashValue(1717)).ValueArray(ConstantTable2.ConstantHashValue(0)), formatWidth)
         optionFlag = CInt(panelObjects(ConstantTable2.ConstantHashValue(1652)).ValueArray(ConstantTable2.ConstantHashValue(0)))
         ' GSDesign holds the panel index plus ConstantHashValue(1), so every "Select Case GSDesign
         ' - ConstantHashValue(1)" switches on that index. The first three indexes are then

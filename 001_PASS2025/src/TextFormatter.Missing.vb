@@ -6,7 +6,7 @@ Partial Module TextFormatter
     ''' text is already a format pattern and is returned as it is. Places give "0" for none and
     ''' "0.00…" (one 0 a place, at most 15) otherwise. FormatWithPattern applies the result.
     ''' </summary>
-    Public Function alcc(ByVal setting As Object, ByVal fallbackPlaces As Double) As String
+    Public Function BuildNumberFormat(ByVal setting As Object, ByVal fallbackPlaces As Double) As String
         Dim places As Double
         If setting Is Nothing OrElse (TypeOf setting Is String AndAlso CStr(setting).Trim().Length = 0) Then
             places = fallbackPlaces
