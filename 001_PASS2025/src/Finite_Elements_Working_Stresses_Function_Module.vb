@@ -96,7 +96,7 @@ Partial Public Class PASSFrm
         Dim Remainder As String
 
         Count = DelimitedTextParser.anuu(ItemText, StringTable.GetString(3148927), Parts)
-        ' Each part adds at most two entries, its own text and a second copy taken after the alck
+        ' Each part adds at most two entries, its own text and a second copy taken after the ReplaceInPlace
         ' call, so twice Count is enough.
         ReDim Items.atdd(Count + Count)
         I = 0
@@ -106,7 +106,7 @@ Partial Public Class PASSFrm
 
             If Parts(J).Contains(StringTable.GetString(3148913)) Then
 
-                TextFormatter.alck(Parts(J), StringTable.GetString(3148913), StringTable.GetString(3148915))
+                TextFormatter.ReplaceInPlace(Parts(J), StringTable.GetString(3148913), StringTable.GetString(3148915))
                 I = I + 1
                 Items.atdd(I) = Parts(J)
 
@@ -115,13 +115,13 @@ Partial Public Class PASSFrm
         Next J
         ' ItemText is passed ByVal, so these removals change only the local copy. Both lists below
         ' read the stripped text.
-        TextFormatter.alck(ItemText, StringTable.GetString(3148917), "")
-        TextFormatter.alck(ItemText, StringTable.GetString(3149050), "")
+        TextFormatter.ReplaceInPlace(ItemText, StringTable.GetString(3148917), "")
+        TextFormatter.ReplaceInPlace(ItemText, StringTable.GetString(3149050), "")
 
         Remainder = ItemText
         ' Only Remainder gets this replacement. ItemText keeps the original token for the last
         ' list.
-        TextFormatter.alck(Remainder, StringTable.GetString(3148913), StringTable.GetString(3148915))
+        TextFormatter.ReplaceInPlace(Remainder, StringTable.GetString(3148913), StringTable.GetString(3148915))
         ExtraCount = DelimitedTextParser.anuw(Remainder, ExtraParts)
         ReDim Preserve Items.atdd(I + ExtraCount)
         For J = 1 To ExtraCount

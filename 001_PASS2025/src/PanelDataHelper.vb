@@ -169,10 +169,10 @@ Partial Module PanelDataHelper
 						' ranges reuse ExportStamp and ExportLabel, so they must follow a call in
 						' this range or they write stale or empty values.
 						ReportText = StringTable.GetString(2419613) & DateString & StringTable.GetString(2419600) & TimeString
-						TextFormatter.alck(ReportText, StringTable.GetString(2419594), StringTable.GetString(2419596))
-						TextFormatter.alck(ReportText, StringTable.GetString(2419709), StringTable.GetString(2419596))
-						TextFormatter.alck(ReportText, StringTable.GetString(2419705), StringTable.GetString(2419596))
-						TextFormatter.alck(ReportText, StringTable.GetString(2419707), StringTable.GetString(2419596))
+						TextFormatter.ReplaceInPlace(ReportText, StringTable.GetString(2419594), StringTable.GetString(2419596))
+						TextFormatter.ReplaceInPlace(ReportText, StringTable.GetString(2419709), StringTable.GetString(2419596))
+						TextFormatter.ReplaceInPlace(ReportText, StringTable.GetString(2419705), StringTable.GetString(2419596))
+						TextFormatter.ReplaceInPlace(ReportText, StringTable.GetString(2419707), StringTable.GetString(2419596))
 						ReportText = ReportText & StringTable.GetString(2419590) & CStr(LineCode)
 						GlobalState.AppSettings.ExportStamp = ReportText
 						GlobalState.AppSettings.ExportLabel = StringTable.GetString(2419527)

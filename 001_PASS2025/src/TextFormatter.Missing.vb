@@ -38,7 +38,7 @@ Partial Module TextFormatter
     End Function
 
     ''' <summary>Replaces every find in text by replacement, in place (binary compare).</summary>
-    Public Sub alck(ByRef text As String, ByVal find As String, ByVal replacement As String)
+    Public Sub ReplaceInPlace(ByRef text As String, ByVal find As String, ByVal replacement As String)
         Dim compareMode As Integer = ConstantTable2.ConstantHashValue(0)
         text = ReplaceWithCompareMode(compareMode, text, find, replacement)
     End Sub
