@@ -60,9 +60,9 @@ Friend Module ActualPowerCalc
     End Sub
 
     ''' <summary>
-    ''' Each pass picks WaarDelta inside [asmu, asnd], using a step fraction chosen by the width of
+    ''' Each pass picks WaarDelta inside [BracketLow, BracketHigh], using a step fraction chosen by the width of
     ''' the range. It then sets Ki from it, computes power, and logs the bin. This routine changes
-    ''' asmu only when the range falls to the threshold. The loop ends only when asmu equals asnd or
+    ''' BracketLow only when the range falls to the threshold. The loop ends only when BracketLow equals BracketHigh or
     ''' asms is set.
     ''' </summary>
     Private Sub P1GEETADCR3GSearchFollowupTime(ByRef GeetaT1 As SampleSizeCalc.GEETADCR3GConDetailType, ByRef b As PASS_2025.PanelFrm)
@@ -72,8 +72,8 @@ Friend Module ActualPowerCalc
         Dim ulsrng As StatModels.BinInfo
         FormNavigator.ClampToRange(ulsrng.asmy)
         ulsrng.BinCount = ConstantTable2.ConstantHashValue(2)
-        ulsrng.asmu = ConstantTable2.ConstantKeyValue(0)
-        ulsrng.asnd = GlobalState.SampleSizeCeiling
+        ulsrng.BracketLow = ConstantTable2.ConstantKeyValue(0)
+        ulsrng.BracketHigh = GlobalState.SampleSizeCeiling
         ulsrng.asmt = ConstantTable2.ConstantHashValue(0)
 
         Dim Range As Double
@@ -84,31 +84,31 @@ Friend Module ActualPowerCalc
 NextIt:
         ulsrng.asmt += 1
 
-        Range = ulsrng.asnd - ulsrng.asmu
+        Range = ulsrng.BracketHigh - ulsrng.BracketLow
 
-        ' A collapsed or inverted range is pinned to asnd, which also satisfies the exit test
+        ' A collapsed or inverted range is pinned to BracketHigh, which also satisfies the exit test
         ' below.
         If Range <= ConstantTable2.ConstantKeyValue(0) Then
-            ulsrng.asmu = ulsrng.asnd
+            ulsrng.BracketLow = ulsrng.BracketHigh
             Range = ConstantTable2.ConstantKeyValue(5)
         End If
 
 
         If Range > ConstantTable2.ConstantKeyValue(42) Then
 
-            WaarDelta = Fix(ulsrng.asmu + Range * ConstantTable2.ConstantKeyValue(43))
+            WaarDelta = Fix(ulsrng.BracketLow + Range * ConstantTable2.ConstantKeyValue(43))
 
         ElseIf Range > ConstantTable2.ConstantKeyValue(44) Then
 
-            WaarDelta = Fix(ulsrng.asmu + Range * ConstantTable2.ConstantKeyValue(45))
+            WaarDelta = Fix(ulsrng.BracketLow + Range * ConstantTable2.ConstantKeyValue(45))
 
         ElseIf Range > ConstantTable2.ConstantKeyValue(46) Then
 
-            WaarDelta = Fix(ulsrng.asmu + Range * ConstantTable2.ConstantKeyValue(47))
+            WaarDelta = Fix(ulsrng.BracketLow + Range * ConstantTable2.ConstantKeyValue(47))
 
         Else
 
-            WaarDelta = Fix((ulsrng.asmu + ulsrng.asnd) / ConstantTable2.ConstantKeyValue(8))
+            WaarDelta = Fix((ulsrng.BracketLow + ulsrng.BracketHigh) / ConstantTable2.ConstantKeyValue(8))
 
         End If
 
@@ -135,7 +135,7 @@ NextIt:
         ibin = ConstantTable2.ConstantHashValue(0)
         LogWriter.WriteBinLog(ibin, ulsrng, b)
 
-        If (ulsrng.asmu = ulsrng.asnd) Or ulsrng.asms Then 'search finished
+        If (ulsrng.BracketLow = ulsrng.BracketHigh) Or ulsrng.asms Then 'search finished
             Exit Sub
         End If
 

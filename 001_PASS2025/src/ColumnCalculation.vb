@@ -301,8 +301,8 @@ Module ColumnCalculation
         detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesLogLikelihood(logTerm, CDbl(degrees), scale)
     End Sub
     ''' <summary>
-    ''' Logs one bin per pass of the loop. Each pass picks an effect size between bin.asmu and
-    ''' bin.asnd, sizes the groups from the ratios in Ri, computes power and writes the bin to the
+    ''' Logs one bin per pass of the loop. Each pass picks an effect size between bin.BracketLow and
+    ''' bin.BracketHigh, sizes the groups from the ratios in Ri, computes power and writes the bin to the
     ''' panel.
     ''' </summary>
     Private Sub GenerateEffectSizes(ByRef detail As SampleSizeCalc.GEEContDetailType, _
@@ -317,8 +317,8 @@ Module ColumnCalculation
 
         FormNavigator.ClampToRange(bin.asmy)
         bin.BinCount = ConstantTable2.ConstantHashValue(2)
-        bin.asmu = ConstantTable2.ConstantKeyValue(0)
-        bin.asnd = GlobalState.SampleSizeCeiling
+        bin.BracketLow = ConstantTable2.ConstantKeyValue(0)
+        bin.BracketHigh = GlobalState.SampleSizeCeiling
         ' asmt counts passes. It starts at ConstantHashValue(0) and is incremented at the top of
         ' each pass, before anything else runs.
         bin.asmt = ConstantTable2.ConstantHashValue(0)
@@ -331,12 +331,12 @@ Module ColumnCalculation
 
             ' Test for sufficient separation between
             ' the lower and upper effect size.
-            range = bin.asnd - bin.asmu
+            range = bin.BracketHigh - bin.BracketLow
             ' When the range is not above ConstantKeyValue(0), the lower limit collapses onto the
             ' upper one. That makes the exit test at the end of this pass succeed, so this becomes
             ' the last pass.
             If (range <= ConstantTable2.ConstantKeyValue(0)) Then
-                bin.asmu = bin.asnd
+                bin.BracketLow = bin.BracketHigh
                 range = ConstantTable2.ConstantKeyValue(5)
             End If
 
@@ -344,13 +344,13 @@ Module ColumnCalculation
             If (range > ConstantTable2.ConstantKeyValue(42)) Then
                 ' Fix truncates toward zero, so every branch logs a whole-number effect size. The
                 ' fraction applied to the range depends on which threshold the range passes.
-                effectSize = Fix(bin.asmu + range * ConstantTable2.ConstantKeyValue(43))
+                effectSize = Fix(bin.BracketLow + range * ConstantTable2.ConstantKeyValue(43))
             ElseIf (range > ConstantTable2.ConstantKeyValue(44)) Then
-                effectSize = Fix(bin.asmu + range * ConstantTable2.ConstantKeyValue(45))
+                effectSize = Fix(bin.BracketLow + range * ConstantTable2.ConstantKeyValue(45))
             ElseIf (range > ConstantTable2.ConstantKeyValue(46)) Then
-                effectSize = Fix(bin.asmu + range * ConstantTable2.ConstantKeyValue(47))
+                effectSize = Fix(bin.BracketLow + range * ConstantTable2.ConstantKeyValue(47))
             Else
-                effectSize = Fix((bin.asmu + bin.asnd) / ConstantTable2.ConstantKeyValue(8))
+                effectSize = Fix((bin.BracketLow + bin.BracketHigh) / ConstantTable2.ConstantKeyValue(8))
             End If
 
             ' Compute the limiting sample size.
@@ -377,7 +377,7 @@ Module ColumnCalculation
             LogWriter.WriteBinLog(logMode, bin, panel)
             ' This test is the only way out of the loop. It stops once the two limits are equal or
             ' when bin.asms is true.
-            If ((bin.asmu = bin.asnd) Or bin.asms) Then
+            If ((bin.BracketLow = bin.BracketHigh) Or bin.asms) Then
 
                 ' Max and min effect size is equal OR
                 ' no lower effect sizes.

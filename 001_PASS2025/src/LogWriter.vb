@@ -402,12 +402,12 @@ Module LogWriter
                 End If
 
                 If Bin.SkipCount <> 0 Then
-                    If Bin.asnd > Bin.asnc Then
-                        Bin.asnd = Bin.asnc
+                    If Bin.BracketHigh > Bin.asnc Then
+                        Bin.BracketHigh = Bin.asnc
                     End If
                 ElseIf Bin.SampleCount <> 0 Then
-                    If Bin.asmu < Bin.asnc Then
-                        Bin.asmu = Bin.asnc
+                    If Bin.BracketLow < Bin.asnc Then
+                        Bin.BracketLow = Bin.asnc
                     End If
                 Else
                     Bin.asms = -1
@@ -425,7 +425,7 @@ Module LogWriter
                 Bin.UpperBound = Bin.asnc
 
                 With frmMain
-                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.asmt & StringTable.GetString(2538908) & Bin.asmu & StringTable.GetString(2538901) & Bin.asnd)
+                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.asmt & StringTable.GetString(2538908) & Bin.BracketLow & StringTable.GetString(2538901) & Bin.BracketHigh)
                 End With
         End Select
 

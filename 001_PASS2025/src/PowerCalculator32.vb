@@ -101,31 +101,31 @@ Module PowerCalculator32
         With state
 
             .BinCount = ConstantTable2.ConstantHashValue(2)
-            .asmu = ConstantTable2.ConstantKeyValue(0)
-            .asnd = GlobalState.SampleSizeCeiling
+            .BracketLow = ConstantTable2.ConstantKeyValue(0)
+            .BracketHigh = GlobalState.SampleSizeCeiling
             .asmt = 0
 
             While True
                 .asmt += 1
 
-                range = .asnd - .asmu
+                range = .BracketHigh - .BracketLow
                 ' Once the range collapses, the lower bound is snapped to the upper one, so this
                 ' trial is the last one unless .asms intervenes.
                 If range <= ConstantTable2.ConstantKeyValue(0) Then
-                    .asmu = .asnd
+                    .BracketLow = .BracketHigh
                     range = ConstantTable2.ConstantKeyValue(5)
                 End If
 
                 ' Wide ranges probe at a fixed fraction above the lower bound, and only the
                 ' narrowest branch takes the midpoint.
                 If range > ConstantTable2.ConstantKeyValue(42) Then
-                    trialSize = Fix(.asmu + range * ConstantTable2.ConstantKeyValue(43))
+                    trialSize = Fix(.BracketLow + range * ConstantTable2.ConstantKeyValue(43))
                 ElseIf range > ConstantTable2.ConstantKeyValue(44) Then
-                    trialSize = Fix(.asmu + range * ConstantTable2.ConstantKeyValue(45))
+                    trialSize = Fix(.BracketLow + range * ConstantTable2.ConstantKeyValue(45))
                 ElseIf range > ConstantTable2.ConstantKeyValue(46) Then
-                    trialSize = Fix(.asmu + range * ConstantTable2.ConstantKeyValue(47))
+                    trialSize = Fix(.BracketLow + range * ConstantTable2.ConstantKeyValue(47))
                 Else
-                    trialSize = Fix((.asmu + .asnd) / ConstantTable2.ConstantKeyValue(8))
+                    trialSize = Fix((.BracketLow + .BracketHigh) / ConstantTable2.ConstantKeyValue(8))
                 End If
 
                 ' ReDim clears Ki on each trial, so Ki(0) is rebuilt from the truncated group
@@ -146,9 +146,9 @@ Module PowerCalculator32
                 logMode = 0
                 LogWriter.WriteBinLog(logMode, state, panel)
 
-                ' The loop has no trial limit. Here only the collapsed-range branch moves .asmu,
+                ' The loop has no trial limit. Here only the collapsed-range branch moves .BracketLow,
                 ' and the exit relies on the bounds meeting or on .asms.
-                If .asmu = .asnd Or .asms Then
+                If .BracketLow = .BracketHigh Or .asms Then
                     Exit While
                 End If
 
