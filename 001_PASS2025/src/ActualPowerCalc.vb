@@ -130,7 +130,7 @@ NextIt:
         ulsrng.Power = GeetaT1.Power
         ulsrng.Weight = GeetaT1.ActualPower
 
-        ulsrng.asnc = WaarDelta
+        ulsrng.TrialValue = WaarDelta
 
         ibin = ConstantTable2.ConstantHashValue(0)
         LogWriter.WriteBinLog(ibin, ulsrng, b)

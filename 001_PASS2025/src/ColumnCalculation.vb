@@ -372,7 +372,7 @@ Module ColumnCalculation
             ' logged.
             bin.Power = detail.Power
             bin.Weight = detail.ActualPower
-            bin.asnc = effectSize
+            bin.TrialValue = effectSize
             logMode = ConstantTable2.ConstantHashValue(0)
             LogWriter.WriteBinLog(logMode, bin, panel)
             ' This test is the only way out of the loop. It stops once the two limits are equal or

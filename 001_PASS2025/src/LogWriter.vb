@@ -402,27 +402,27 @@ Module LogWriter
                 End If
 
                 If Bin.SkipCount <> 0 Then
-                    If Bin.BracketHigh > Bin.asnc Then
-                        Bin.BracketHigh = Bin.asnc
+                    If Bin.BracketHigh > Bin.TrialValue Then
+                        Bin.BracketHigh = Bin.TrialValue
                     End If
                 ElseIf Bin.SampleCount <> 0 Then
-                    If Bin.BracketLow < Bin.asnc Then
-                        Bin.BracketLow = Bin.asnc
+                    If Bin.BracketLow < Bin.TrialValue Then
+                        Bin.BracketLow = Bin.TrialValue
                     End If
                 Else
                     Bin.asms = -1
                 End If
 
-                If Bin.asna = Bin.asnc Then
+                If Bin.PreviousTrial = Bin.TrialValue Then
                     Bin.asms = -1
                 End If
                 If Bin.asmt > Bin.asmy Then
                     Bin.asms = -1
                 End If
-                ' Bin.UpperBound serves as the one-step-back history here. It moves into asna
-                ' before it takes the current asnc, the same shift order as Old2/Old1 above.
-                Bin.asna = Bin.UpperBound
-                Bin.UpperBound = Bin.asnc
+                ' Bin.UpperBound serves as the one-step-back history here. It moves into PreviousTrial
+                ' before it takes the current TrialValue, the same shift order as Old2/Old1 above.
+                Bin.PreviousTrial = Bin.UpperBound
+                Bin.UpperBound = Bin.TrialValue
 
                 With frmMain
                     RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.asmt & StringTable.GetString(2538908) & Bin.BracketLow & StringTable.GetString(2538901) & Bin.BracketHigh)

@@ -142,7 +142,7 @@ Module PowerCalculator32
 
                 .Power = detail.Power
                 .Weight = detail.ActualPower
-                .asnc = trialSize
+                .TrialValue = trialSize
                 logMode = 0
                 LogWriter.WriteBinLog(logMode, state, panel)
 

@@ -4,15 +4,15 @@ Partial Module StatModels
         ' The search routines keep their bisection state here, each family under its own names: the lower and
         ' upper end of the bracket (Lower/Upper, LowerN/UpperN, Low/High, LowSize/HighSize, BracketLow/BracketHigh ...), the
         ' trial value, the tolerance handed to FormNavigator.ClampToRange (ByRef Double), and the step counter
-        ' and stop flag. asna keeps the trial value of the step before (LogWriter).
+        ' and stop flag. PreviousTrial keeps the trial value of the step before (LogWriter).
         Public Lower As Double
         Public LowerN As Double
         Public Upper As Double
         Public UpperN As Double
         Public BracketLow As Double
         Public BracketHigh As Double
-        Public asnc As Double
-        Public asna As Double
+        Public TrialValue As Double
+        Public PreviousTrial As Double
         Public Low As Double
         Public High As Double
         Public LowN As Double
