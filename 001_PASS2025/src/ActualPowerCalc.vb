@@ -63,18 +63,18 @@ Friend Module ActualPowerCalc
     ''' Each pass picks WaarDelta inside [BracketLow, BracketHigh], using a step fraction chosen by the width of
     ''' the range. It then sets Ki from it, computes power, and logs the bin. This routine changes
     ''' BracketLow only when the range falls to the threshold. The loop ends only when BracketLow equals BracketHigh or
-    ''' asms is set.
+    ''' SearchDone is set.
     ''' </summary>
     Private Sub P1GEETADCR3GSearchFollowupTime(ByRef GeetaT1 As SampleSizeCalc.GEETADCR3GConDetailType, ByRef b As PASS_2025.PanelFrm)
         'searches stepwise for the follow-up time
         'calculates average death frequencies Ki(i)
 
         Dim ulsrng As StatModels.BinInfo
-        FormNavigator.ClampToRange(ulsrng.asmy)
+        FormNavigator.ClampToRange(ulsrng.StepLimit)
         ulsrng.BinCount = ConstantTable2.ConstantHashValue(2)
         ulsrng.BracketLow = ConstantTable2.ConstantKeyValue(0)
         ulsrng.BracketHigh = GlobalState.SampleSizeCeiling
-        ulsrng.asmt = ConstantTable2.ConstantHashValue(0)
+        ulsrng.SearchPass = ConstantTable2.ConstantHashValue(0)
 
         Dim Range As Double
         Dim WaarDelta As Double
@@ -82,7 +82,7 @@ Friend Module ActualPowerCalc
         Dim i As Integer
 
 NextIt:
-        ulsrng.asmt += 1
+        ulsrng.SearchPass += 1
 
         Range = ulsrng.BracketHigh - ulsrng.BracketLow
 
@@ -135,7 +135,7 @@ NextIt:
         ibin = ConstantTable2.ConstantHashValue(0)
         LogWriter.WriteBinLog(ibin, ulsrng, b)
 
-        If (ulsrng.BracketLow = ulsrng.BracketHigh) Or ulsrng.asms Then 'search finished
+        If (ulsrng.BracketLow = ulsrng.BracketHigh) Or ulsrng.SearchDone Then 'search finished
             Exit Sub
         End If
 

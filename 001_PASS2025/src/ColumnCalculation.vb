@@ -315,19 +315,19 @@ Module ColumnCalculation
         Dim group As Integer
         Dim logMode As Integer
 
-        FormNavigator.ClampToRange(bin.asmy)
+        FormNavigator.ClampToRange(bin.StepLimit)
         bin.BinCount = ConstantTable2.ConstantHashValue(2)
         bin.BracketLow = ConstantTable2.ConstantKeyValue(0)
         bin.BracketHigh = GlobalState.SampleSizeCeiling
-        ' asmt counts passes. It starts at ConstantHashValue(0) and is incremented at the top of
+        ' SearchPass counts passes. It starts at ConstantHashValue(0) and is incremented at the top of
         ' each pass, before anything else runs.
-        bin.asmt = ConstantTable2.ConstantHashValue(0)
+        bin.SearchPass = ConstantTable2.ConstantHashValue(0)
 
         Dim effectSize As Double
         Dim more As Integer
 
         Do
-            bin.asmt += ConstantTable2.ConstantHashValue(1)
+            bin.SearchPass += ConstantTable2.ConstantHashValue(1)
 
             ' Test for sufficient separation between
             ' the lower and upper effect size.
@@ -376,8 +376,8 @@ Module ColumnCalculation
             logMode = ConstantTable2.ConstantHashValue(0)
             LogWriter.WriteBinLog(logMode, bin, panel)
             ' This test is the only way out of the loop. It stops once the two limits are equal or
-            ' when bin.asms is true.
-            If ((bin.BracketLow = bin.BracketHigh) Or bin.asms) Then
+            ' when bin.SearchDone is true.
+            If ((bin.BracketLow = bin.BracketHigh) Or bin.SearchDone) Then
 
                 ' Max and min effect size is equal OR
                 ' no lower effect sizes.

@@ -410,14 +410,14 @@ Module LogWriter
                         Bin.BracketLow = Bin.TrialValue
                     End If
                 Else
-                    Bin.asms = -1
+                    Bin.SearchDone = -1
                 End If
 
                 If Bin.PreviousTrial = Bin.TrialValue Then
-                    Bin.asms = -1
+                    Bin.SearchDone = -1
                 End If
-                If Bin.asmt > Bin.asmy Then
-                    Bin.asms = -1
+                If Bin.SearchPass > Bin.StepLimit Then
+                    Bin.SearchDone = -1
                 End If
                 ' Bin.UpperBound serves as the one-step-back history here. It moves into PreviousTrial
                 ' before it takes the current TrialValue, the same shift order as Old2/Old1 above.
@@ -425,7 +425,7 @@ Module LogWriter
                 Bin.UpperBound = Bin.TrialValue
 
                 With frmMain
-                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.asmt & StringTable.GetString(2538908) & Bin.BracketLow & StringTable.GetString(2538901) & Bin.BracketHigh)
+                    RichTextFormatter.InsertTaggedText(.RichTextBox_Notes, StringTable.GetString(2538913) & Bin.SearchPass & StringTable.GetString(2538908) & Bin.BracketLow & StringTable.GetString(2538901) & Bin.BracketHigh)
                 End With
         End Select
 

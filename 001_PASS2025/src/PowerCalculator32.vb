@@ -97,20 +97,20 @@ Module PowerCalculator32
         Dim groupIndex, logMode As Integer
         Dim trialSize As Double
 
-        FormNavigator.ClampToRange(state.asmy)
+        FormNavigator.ClampToRange(state.StepLimit)
         With state
 
             .BinCount = ConstantTable2.ConstantHashValue(2)
             .BracketLow = ConstantTable2.ConstantKeyValue(0)
             .BracketHigh = GlobalState.SampleSizeCeiling
-            .asmt = 0
+            .SearchPass = 0
 
             While True
-                .asmt += 1
+                .SearchPass += 1
 
                 range = .BracketHigh - .BracketLow
                 ' Once the range collapses, the lower bound is snapped to the upper one, so this
-                ' trial is the last one unless .asms intervenes.
+                ' trial is the last one unless .SearchDone intervenes.
                 If range <= ConstantTable2.ConstantKeyValue(0) Then
                     .BracketLow = .BracketHigh
                     range = ConstantTable2.ConstantKeyValue(5)
@@ -147,8 +147,8 @@ Module PowerCalculator32
                 LogWriter.WriteBinLog(logMode, state, panel)
 
                 ' The loop has no trial limit. Here only the collapsed-range branch moves .BracketLow,
-                ' and the exit relies on the bounds meeting or on .asms.
-                If .BracketLow = .BracketHigh Or .asms Then
+                ' and the exit relies on the bounds meeting or on .SearchDone.
+                If .BracketLow = .BracketHigh Or .SearchDone Then
                     Exit While
                 End If
 

@@ -30,7 +30,7 @@ Partial Module StatModels
         Public Limit As Double
         Public Precision As Double
         Public RangeSetting As Double
-        Public asmy As Double
+        Public StepLimit As Double
         Public Target As Double
         Public Specimen As Double
         Public Increment As Double
@@ -41,11 +41,11 @@ Partial Module StatModels
         Public CurrentN As Double
         Public Iteration As Integer
         Public IterationCount As Integer
-        Public asmt As Integer
+        Public SearchPass As Integer
         Public Pass As Integer
         Public TrialNo As Integer
         Public StopFlag As Integer
-        Public asms As Integer
+        Public SearchDone As Integer
         Public Done As Integer
         Public Finished As Integer
         Public StopCode As Integer
