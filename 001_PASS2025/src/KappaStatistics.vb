@@ -2,13 +2,13 @@ Friend Module KappaStatistics
 
     ''' <summary>
     ''' Uses row 0 and column 0 of counts for marginal totals and overwrites whatever they held;
-    ''' categories run from 1 to atbd. Example: counts 20,5 / 10,15 give diagonal 0.7, chance term
+    ''' categories run from 1 to NumCategories. Example: counts 20,5 / 10,15 give diagonal 0.7, chance term
     ''' 0.5*0.6 + 0.5*0.4 = 0.5, Kappa (0.7 - 0.5)/0.5 = 0.4.
     ''' </summary>
     Public Sub ComputeKappaVariance(ByVal counts(,) As Double, ByRef stats As ReportModels.ParamSet)
         Dim offDiagSum As Double, diagSum As Double, kappaComplement As Double
         Dim lastCategory As Integer, category As Integer
-        Dim props(stats.atbd, stats.atbd) As Double
+        Dim props(stats.NumCategories, stats.NumCategories) As Double
         Dim total As Double
         Dim row, col As Integer
         Dim cellValue As Double
@@ -17,13 +17,13 @@ Friend Module KappaStatistics
         Dim diagTerm, offTerm, correction As Double
 
         'Zero the marginal row and column
-        For row = 0 To stats.atbd
+        For row = 0 To stats.NumCategories
             counts(row, 0) = 0.0
             counts(0, row) = 0.0
         Next row
         'Accumulate row, column and grand totals into row and column 0
-        For col = 1 To stats.atbd
-            For row = 1 To stats.atbd
+        For col = 1 To stats.NumCategories
+            For row = 1 To stats.NumCategories
                 ' Negative counts add their magnitude to the totals, but the cells themselves stay
                 ' negative.
                 cellValue = Math.Abs(counts(row, col))
@@ -34,38 +34,38 @@ Friend Module KappaStatistics
         Next col
         'counts(0,0) now contains the sum of all elements of the matrix
         total = counts(0, 0)
-        stats.atbf = 0.0
-        stats.atbe = 0.0
+        stats.ChanceAgreement = 0.0
+        stats.ObservedAgreement = 0.0
         stats.Kappa = 0.0
-        ' With no positive total, Kappa, atbe and atbf are zero but atbg and atbh keep their
+        ' With no positive total, Kappa, ObservedAgreement and ChanceAgreement are zero but KappaStdError and KappaNullStdError keep their
         ' earlier values.
         If Not total > 0.0 Then Exit Sub
-        For col = 0 To stats.atbd
-            For row = 0 To stats.atbd
+        For col = 0 To stats.NumCategories
+            For row = 0 To stats.NumCategories
                 ' Row and column 0 are included, so the marginals become proportions and
                 ' props(0,0) is 1.
                 props(row, col) = counts(row, col) / total
             Next row
         Next col
         'Sum of diagonal proportions
-        For row = 1 To stats.atbd
-            stats.atbe += props(row, row)
+        For row = 1 To stats.NumCategories
+            stats.ObservedAgreement += props(row, row)
         Next row
         'Scalar product of the marginal totals
-        For row = 1 To stats.atbd
-            stats.atbf += props(0, row) * props(row, 0)
+        For row = 1 To stats.NumCategories
+            stats.ChanceAgreement += props(0, row) * props(row, 0)
         Next row
         ' This keeps the denominator positive; otherwise control falls through to zero all
         ' results.
-        If stats.atbf < 1.0 Then
-            denominator = 1.0 - stats.atbf
-            stats.Kappa = (stats.atbe - stats.atbf) / denominator
+        If stats.ChanceAgreement < 1.0 Then
+            denominator = 1.0 - stats.ChanceAgreement
+            stats.Kappa = (stats.ObservedAgreement - stats.ChanceAgreement) / denominator
             offDiagSum = 0.0
             diagSum = 0.0
             kappaComplement = 1.0 - stats.Kappa
-            lastCategory = stats.atbd
+            lastCategory = stats.NumCategories
             For category = 1 To lastCategory
-                For other = 1 To stats.atbd
+                For other = 1 To stats.NumCategories
                     If other = category Then
                         diagTerm = 1.0 - (props(category, 0) + props(0, category)) * kappaComplement
                         diagSum += props(category, category) * diagTerm * diagTerm
@@ -77,21 +77,21 @@ Friend Module KappaStatistics
                     End If
                 Next other
             Next category
-            correction = stats.Kappa - stats.atbf * kappaComplement
+            correction = stats.Kappa - stats.ChanceAgreement * kappaComplement
             correction *= correction
             ' Abs keeps rounding from passing a slightly negative sum to Sqrt. It is built from
             ' proportions only, so no sample size divides it.
-            stats.atbg = Math.Sqrt(Math.Abs(diagSum + offDiagSum - correction)) / denominator
+            stats.KappaStdError = Math.Sqrt(Math.Abs(diagSum + offDiagSum - correction)) / denominator
             If denominator = 0.0 Then
-                stats.atbh = 0.0
+                stats.KappaNullStdError = 0.0
                 Exit Sub
             End If
-            stats.atbh = Math.Sqrt(Math.Abs(stats.atbe * (1.0 - stats.atbe))) / denominator
+            stats.KappaNullStdError = Math.Sqrt(Math.Abs(stats.ObservedAgreement * (1.0 - stats.ObservedAgreement))) / denominator
             Exit Sub
         End If
         stats.Kappa = 0.0
-        stats.atbg = 0.0
-        stats.atbh = 0.0
+        stats.KappaStdError = 0.0
+        stats.KappaNullStdError = 0.0
     End Sub
 
     ''' <summary>

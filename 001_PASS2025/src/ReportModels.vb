@@ -52,11 +52,11 @@ Module ReportModels
 
     Public Structure ParamSet
         Dim Kappa As Double
-        Dim Count As Integer
-        Dim Lower As Double
-        Dim Upper As Double
-        Dim Delta As Double
-        Dim Ratio As Double
+        Dim NumCategories As Integer
+        Dim ObservedAgreement As Double
+        Dim ChanceAgreement As Double
+        Dim KappaStdError As Double
+        Dim KappaNullStdError As Double
     End Structure
 
     Public Structure Matrix2D
