@@ -2,10 +2,10 @@ Partial Module PowerModels
 
     Partial Structure PowerState
         ' The record has sixteen fields: Alpha, K, N1, Power and T2 keep their names in SimulationMath2, and the
-        ' other eleven are reached as aoox .. aoph. From their use: aooy is beta (Power = 1 - aooy) and aoox the
+        ' other eleven are reached as aoox .. UseR. From their use: Beta is beta (Power = 1 - Beta) and aoox the
         ' target it must not fall below, aooz the numerator and aopa the denominator degrees of freedom (aooz is
-        ' copied from aopf), aopb the critical value, aopc the noncentrality, aopd the second group size, aope
-        ' the one-group switch, aopg the group-size ratio and aoph the switch that applies it.
+        ' copied from NumLevels), F the critical value, Effect the noncentrality, N2 the second group size, NumGroups
+        ' the one-group switch, aopg the group-size ratio and UseR the switch that applies it.
         Public Property aoox As Double
             Get
                 Return BetaTrial
@@ -15,7 +15,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aooy As Double
+        Public Property Beta As Double
             Get
                 Return Beta
             End Get
@@ -42,7 +42,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aopb As Double
+        Public Property F As Double
             Get
                 Return F
             End Get
@@ -51,7 +51,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aopc As Double
+        Public Property Effect As Double
             Get
                 Return Effect
             End Get
@@ -60,7 +60,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aopd As Double
+        Public Property N2 As Double
             Get
                 Return N2
             End Get
@@ -69,7 +69,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aope As Integer
+        Public Property NumGroups As Integer
             Get
                 Return NumGroups
             End Get
@@ -78,7 +78,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aopf As Integer
+        Public Property NumLevels As Integer
             Get
                 Return NumLevels
             End Get
@@ -96,7 +96,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aoph As Integer
+        Public Property UseR As Integer
             Get
                 Return UseR
             End Get
