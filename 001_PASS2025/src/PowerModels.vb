@@ -21,13 +21,15 @@ Module PowerModels
 
     ''' <summary>
     ''' All fields are scalars, so a copied PowerState is fully independent of the original.
+    ''' SimulationMath2 keeps in F the critical value, in Effect the noncentrality, in NumGroups
+    ''' the one-group switch and in UseR the switch that applies GroupSizeRatio (Power = 1 - Beta).
     ''' </summary>
     Structure PowerState
         Dim Alpha As Double
         Dim Beta As Double
-        Dim BetaTrial As Double
-        Dim Delta As Double
-        Dim DF As Double
+        Dim BetaFloor As Double
+        Dim DFDen As Double
+        Dim DFNum As Double
         Dim Effect As Double
         Dim F As Double
         Dim K As Double
@@ -36,7 +38,7 @@ Module PowerModels
         Dim NumGroups As Integer
         Dim NumLevels As Integer
         Dim Power As Double
-        Dim PowerTrial As Double
+        Dim GroupSizeRatio As Double
         Dim T2 As Double
         Dim UseR As Integer
     End Structure

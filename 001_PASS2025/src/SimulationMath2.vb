@@ -518,7 +518,7 @@ Module SimulationMath2
 				
 				' Int rounds toward negative infinity, so Abs(Int(-x)) is the ceiling of x for x
 				' of zero or more. For example, x = 12.3 gives Int(-12.3) = -13, so N2 = 13.
-				If Pow1.UseR <> 0 Then Pow1.N2 = System.Math.Abs(Int(-Pow1.N1 * Pow1.aopg))
+				If Pow1.UseR <> 0 Then Pow1.N2 = System.Math.Abs(Int(-Pow1.N1 * Pow1.GroupSizeRatio))
 				If Pow1.N2 < ConstantTable2.ConstantKeyValue(0) Then Pow1.N2 = ConstantTable2.ConstantKeyValue(0)
 				
 				'-----CALCULATE THE PROBABILITY-----
@@ -526,8 +526,8 @@ Module SimulationMath2
 				ComputePowerPoint(Cnt, Pow1)
 				
 				If Pow1.Beta >= ConstantTable2.ConstantKeyValue(5) Then
-					If Pow1.Beta < Pow1.aoox Then
-						Pow1.Beta = Pow1.aoox
+					If Pow1.Beta < Pow1.BetaFloor Then
+						Pow1.Beta = Pow1.BetaFloor
 						Exit For
 					End If
 					dup = Inc
@@ -570,7 +570,7 @@ Module SimulationMath2
 				
 				Pow1.N1 = Inc
 				
-				If Pow1.UseR <> 0 Then Pow1.N2 = System.Math.Abs(Int(-Pow1.N1 * Pow1.aopg))
+				If Pow1.UseR <> 0 Then Pow1.N2 = System.Math.Abs(Int(-Pow1.N1 * Pow1.GroupSizeRatio))
 				If Pow1.N2 < ConstantTable2.ConstantKeyValue(0) Then Pow1.N2 = ConstantTable2.ConstantKeyValue(0)
 				
 				Cntr = Cntr + ConstantTable2.ConstantHashValue(1)
@@ -582,8 +582,8 @@ Module SimulationMath2
 				ComputePowerPoint(Cnt, Pow1)
 				
 				If Pow1.Beta >= ConstantTable2.ConstantKeyValue(5) Then
-					If Pow1.Beta < Pow1.aoox Then
-						Pow1.Beta = Pow1.aoox
+					If Pow1.Beta < Pow1.BetaFloor Then
+						Pow1.Beta = Pow1.BetaFloor
 						Exit For
 					End If
 					dup = Inc
@@ -609,23 +609,23 @@ Module SimulationMath2
 	
 	Public Sub ComputePowerPoint(ByRef Cnt As Integer, ByRef Pow1 As PowerModels.PowerState)
 		
-		Pow1.aooz = Pow1.NumLevels
+		Pow1.DFNum = Pow1.NumLevels
 		Pow1.Effect = Pow1.T2 * Pow1.K * Pow1.K
 		
 		' When NumGroups selects one group, the second degrees of freedom and the noncentrality use N1
 		' alone. Otherwise they use both sizes, with noncentrality scaled by N1*N2/(N1+N2);
 		' for example, 10 and 15 give 150/25 = 6.
 		If Pow1.NumGroups = ConstantTable2.ConstantHashValue(1) Then
-			Pow1.aopa = Pow1.N1 - Pow1.aooz
+			Pow1.DFDen = Pow1.N1 - Pow1.DFNum
 			Pow1.Effect = Pow1.Effect * Pow1.N1
 		Else
-			Pow1.aopa = Pow1.N1 + Pow1.N2 - Pow1.aooz - ConstantTable2.ConstantKeyValue(0)
+			Pow1.DFDen = Pow1.N1 + Pow1.N2 - Pow1.DFNum - ConstantTable2.ConstantKeyValue(0)
 			Pow1.Effect = Pow1.Effect * (Pow1.N1 * Pow1.N2) / (Pow1.N1 + Pow1.N2)
 		End If
 		
 		' Degrees of freedom below the floor end the call with fixed outputs, before any
 		' distribution function is called.
-		If Pow1.aooz < ConstantTable2.ConstantKeyValue(0) Or Pow1.aopa < ConstantTable2.ConstantKeyValue(0) Then
+		If Pow1.DFNum < ConstantTable2.ConstantKeyValue(0) Or Pow1.DFDen < ConstantTable2.ConstantKeyValue(0) Then
 			Pow1.Beta = ConstantTable2.ConstantKeyValue(0)
 			Pow1.Power = ConstantTable2.ConstantKeyValue(5)
 			Exit Sub
@@ -633,8 +633,8 @@ Module SimulationMath2
 		
 		' F is the critical value at one minus Alpha. The value at that point is taken as beta,
 		' and Power is its complement.
-		Pow1.F = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - Pow1.Alpha, Pow1.aooz, Pow1.aopa, ConstantTable2.ConstantKeyValue(5)))
-		Pow1.Beta = ApproximationMath.NoncentralBetaDensity(Pow1.F, Pow1.aooz, Pow1.aopa, Pow1.Effect)
+		Pow1.F = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - Pow1.Alpha, Pow1.DFNum, Pow1.DFDen, ConstantTable2.ConstantKeyValue(5)))
+		Pow1.Beta = ApproximationMath.NoncentralBetaDensity(Pow1.F, Pow1.DFNum, Pow1.DFDen, Pow1.Effect)
 		Pow1.Power = ConstantTable2.ConstantKeyValue(0) - Pow1.Beta
 		
 	End Sub
