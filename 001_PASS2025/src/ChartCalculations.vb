@@ -12,7 +12,7 @@ Module ChartCalculations
 
         ' When aoqa is zero, every entry up to limit is read and entries beyond count also scale
         ' aopn. Otherwise only the first count entries are used.
-        If chart.aovg(elementIndex).D.aoqa = 0 Then
+        If chart.Profiles(elementIndex).D.aoqa = 0 Then
             limit = ConstantTable2.ConstantHashValue(8)
             ReDim levels(limit + ConstantTable2.ConstantHashValue(1) - 1)
             product = ConstantTable2.ConstantKeyValue(0)
@@ -25,7 +25,7 @@ Module ChartCalculations
                 If index <= count AndAlso levels(index) > ConstantTable2.ConstantKeyValue(5) Then product = product * levels(index)
             Next index
 
-            With chart.aovg(elementIndex)
+            With chart.Profiles(elementIndex)
 
                 .D.aopo = ConstantTable2.ConstantKeyValue(0)
                 ' aopn starts as N minus the product of the qualifying levels.
@@ -53,7 +53,7 @@ Module ChartCalculations
                 If levels(index) > ConstantTable2.ConstantKeyValue(5) Then product = product * levels(index)
             Next index
 
-            With chart.aovg(elementIndex)
+            With chart.Profiles(elementIndex)
 
                 .D.aopo = ConstantTable2.ConstantKeyValue(0)
                 .D.aopn = chart.N - product
@@ -266,12 +266,12 @@ Module ChartCalculations
         ' C and P share one length, X has another, and the remaining arrays share a third.
         ReDim chart.C(ConstantTable2.ConstantHashValue(12) - 1)
         ReDim chart.X(ConstantTable2.ConstantHashValue(6) - 1)
-        ReDim chart.aova(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim chart.aouz(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim chart.Texts3(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim chart.Texts2(ConstantTable2.ConstantHashValue(15) - 1)
         ReDim chart.P(ConstantTable2.ConstantHashValue(12) - 1)
-        ReDim chart.aosf(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim chart.aoul(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim chart.aovb(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim chart.Texts1(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim chart.Items(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim chart.Texts4(ConstantTable2.ConstantHashValue(15) - 1)
 
     End Sub
 

@@ -2,11 +2,11 @@ Partial Module PowerModels
 
     Partial Structure ChartData
         ' ChartCalculations reaches the fields by their original names, which run in step with the declaration
-        ' (T2 keeps its own): A is aoqp, and so on to X, aovs. Texts1 is aosf, Setting39 aoto (the number of
+        ' (T2 keeps its own): A is aoqp, and so on to X, aovs. Texts1 is Texts1, Setting39 aoto (the number of
         ' series points), Text13 and Text14 aotv and aotw (start and end text), Values5 aotx (the series),
-        ' Items aoul, Setting58 aoux (the fill mode), Texts2 .. Texts4 aouz .. aovb, Profiles aovg; the
+        ' Items Items, Setting58 aoux (the fill mode), Texts2 .. Texts4 Texts2 .. Texts4, Profiles Profiles; the
         ' optimisation solver calls Profiles Elements. Its other inputs have no field of their own here.
-        Public Property aosf As String()
+        Public Property Texts1 As String()
             Get
                 Return Texts1
             End Get
@@ -51,7 +51,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aoul As Object()
+        Public Property Items As Object()
             Get
                 Return Items
             End Get
@@ -69,7 +69,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aouz As String()
+        Public Property Texts2 As String()
             Get
                 Return Texts2
             End Get
@@ -78,7 +78,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aova As String()
+        Public Property Texts3 As String()
             Get
                 Return Texts3
             End Get
@@ -87,7 +87,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aovb As String()
+        Public Property Texts4 As String()
             Get
                 Return Texts4
             End Get
@@ -96,7 +96,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aovg As ModelElement()
+        Public Property Profiles As ModelElement()
             Get
                 Return Profiles
             End Get
@@ -137,7 +137,7 @@ Partial Module PowerModels
 
     Partial Structure ChartOptions
         ' AllocateOptionArrays sizes these next to C, X and P with the lengths AllocateChartArrays gives
-        ' ChartData's aosf, aoul and aouz .. aovb. The names run in step with the declaration here as they do
+        ' ChartData's Texts1, Items and Texts2 .. Texts4. The names run in step with the declaration here as they do
         ' in ChartData: Texts1 is aoxc, Items aozh, and Texts2 .. Texts4 are aozu .. aozw (T2 keeps its own).
         Public Property aoxc As String()
             Get
