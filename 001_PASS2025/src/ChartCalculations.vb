@@ -19,7 +19,7 @@ Module ChartCalculations
             count = ConstantTable2.ConstantHashValue(12)
 
             For index = ConstantTable2.ConstantHashValue(1) To limit Step ConstantTable2.ConstantHashValue(1)
-                levels(index) = chart.X(index).aoow
+                levels(index) = chart.X(index).NumGroups
                 ' Only levels above the threshold, and only within the first count entries, go
                 ' into the product.
                 If index <= count AndAlso levels(index) > ConstantTable2.ConstantKeyValue(5) Then product = product * levels(index)
@@ -49,7 +49,7 @@ Module ChartCalculations
             product = ConstantTable2.ConstantKeyValue(0)
 
             For index = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
-                levels(index) = chart.X(index).aoow
+                levels(index) = chart.X(index).NumGroups
                 If levels(index) > ConstantTable2.ConstantKeyValue(5) Then product = product * levels(index)
             Next index
 

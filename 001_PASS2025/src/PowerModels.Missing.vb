@@ -123,9 +123,9 @@ Partial Module PowerModels
     End Structure
 
     Partial Structure DataPoint
-        ' ChartCalculations reads each factor's number of levels as aoow (levels - 1 gives its degrees of
+        ' ChartCalculations reads each factor's number of levels as NumGroups (levels - 1 gives its degrees of
         ' freedom, the product of the levels is taken from N): the factor's group count.
-        Public Property aoow As Integer
+        Public Property NumGroups As Integer
             Get
                 Return NumGroups
             End Get
