@@ -280,11 +280,11 @@ Module ChartCalculations
         ' These lengths match the ones in AllocateChartArrays, so chart and option arrays line up
         ' index for index.
         ReDim options.C(ConstantTable2.ConstantHashValue(12) - 1)
-        ReDim options.aozh(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim options.aozu(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim options.aoxc(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim options.aozv(ConstantTable2.ConstantHashValue(15) - 1)
-        ReDim options.aozw(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim options.Items(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim options.Texts2(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim options.Texts1(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim options.Texts3(ConstantTable2.ConstantHashValue(15) - 1)
+        ReDim options.Texts4(ConstantTable2.ConstantHashValue(15) - 1)
         ReDim options.X(ConstantTable2.ConstantHashValue(6) - 1)
         ReDim options.P(ConstantTable2.ConstantHashValue(12) - 1)
 

@@ -138,8 +138,8 @@ Partial Module PowerModels
     Partial Structure ChartOptions
         ' AllocateOptionArrays sizes these next to C, X and P with the lengths AllocateChartArrays gives
         ' ChartData's Texts1, Items and Texts2 .. Texts4. The names run in step with the declaration here as they do
-        ' in ChartData: Texts1 is aoxc, Items aozh, and Texts2 .. Texts4 are aozu .. aozw (T2 keeps its own).
-        Public Property aoxc As String()
+        ' in ChartData: Texts1 is Texts1, Items Items, and Texts2 .. Texts4 are Texts2 .. Texts4 (T2 keeps its own).
+        Public Property Texts1 As String()
             Get
                 Return Texts1
             End Get
@@ -148,7 +148,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aozh As Object()
+        Public Property Items As Object()
             Get
                 Return Items
             End Get
@@ -157,7 +157,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aozu As String()
+        Public Property Texts2 As String()
             Get
                 Return Texts2
             End Get
@@ -166,7 +166,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aozv As String()
+        Public Property Texts3 As String()
             Get
                 Return Texts3
             End Get
@@ -175,7 +175,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aozw As String()
+        Public Property Texts4 As String()
             Get
                 Return Texts4
             End Get
