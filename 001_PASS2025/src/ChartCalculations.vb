@@ -171,27 +171,27 @@ Module ChartCalculations
         Dim intercept, slope As Double
         Dim startText As String
 
-        startText = UCase(Trim(chart.aotv))
+        startText = UCase(Trim(chart.SeriesStartText))
 
         ' ReDim without Preserve clears any values from an earlier call before the series is
         ' refilled.
-        ReDim chart.aotx(chart.aoto + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim chart.SeriesValues(chart.SeriesLength + ConstantTable2.ConstantHashValue(1) - 1)
 
-        endText = UCase(Trim(chart.aotw))
-        mode = chart.aoux
+        endText = UCase(Trim(chart.SeriesEndText))
+        mode = chart.SeriesFillMode
 
         ' Mode 0 repeats one value in every slot. Non-numeric start text falls back to the table
         ' constant.
         If mode = 0 Then
 
             If IsNumeric(startText) Then
-                chart.aotx(ConstantTable2.ConstantHashValue(1)) = NumericHelpers.AbsoluteNumber(startText)
+                chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) = NumericHelpers.AbsoluteNumber(startText)
             Else
-                chart.aotx(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantKeyValue(5)
+                chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantKeyValue(5)
             End If
 
-            For index = ConstantTable2.ConstantHashValue(2) To chart.aoto Step ConstantTable2.ConstantHashValue(1)
-                chart.aotx(index) = chart.aotx(ConstantTable2.ConstantHashValue(1))
+            For index = ConstantTable2.ConstantHashValue(2) To chart.SeriesLength Step ConstantTable2.ConstantHashValue(1)
+                chart.SeriesValues(index) = chart.SeriesValues(ConstantTable2.ConstantHashValue(1))
             Next index
 
             Exit Sub
@@ -200,7 +200,7 @@ Module ChartCalculations
         If mode = ConstantTable2.ConstantHashValue(1) Then
 
             count = ConstantTable2.ConstantHashValue(0)
-            count = chart.aoto
+            count = chart.SeriesLength
             valueIndex = ConstantTable2.ConstantHashValue(0)
 
             parsedCount = DelimitedTextParser.anuy(count, startText, values)
@@ -217,7 +217,7 @@ Module ChartCalculations
                             If valueIndex > parsedCount Then valueIndex = parsedCount
 
                             ' Only magnitudes are stored, so a negative entry becomes positive.
-                            chart.aotx(index) = Abs(values(valueIndex))
+                            chart.SeriesValues(index) = Abs(values(valueIndex))
 
                         End If
                     End If
@@ -230,32 +230,32 @@ Module ChartCalculations
         ' In every other mode the series runs linearly from the start value in the first slot to
         ' the end value in the last slot.
         If IsNumeric(startText) Then
-            chart.aotx(ConstantTable2.ConstantHashValue(1)) = NumericHelpers.AbsoluteNumber(startText)
+            chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) = NumericHelpers.AbsoluteNumber(startText)
         Else
-            chart.aotx(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantKeyValue(5)
+            chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantKeyValue(5)
         End If
 
         If IsNumeric(endText) Then
-            chart.aotx(chart.aoto) = NumericHelpers.AbsoluteNumber(endText)
+            chart.SeriesValues(chart.SeriesLength) = NumericHelpers.AbsoluteNumber(endText)
         Else
-            chart.aotx(chart.aoto) = ConstantTable2.ConstantKeyValue(5)
+            chart.SeriesValues(chart.SeriesLength) = ConstantTable2.ConstantKeyValue(5)
         End If
 
         ' The division is done only when the denominator differs from the comparison constant.
         ' Otherwise slope keeps the raw denominator.
-        slope = ConstantTable2.ConstantKeyValue(0) - chart.aoto
+        slope = ConstantTable2.ConstantKeyValue(0) - chart.SeriesLength
         If slope <> ConstantTable2.ConstantKeyValue(5) Then
-            slope = (chart.aotx(ConstantTable2.ConstantHashValue(1)) - chart.aotx(chart.aoto)) / slope
+            slope = (chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) - chart.SeriesValues(chart.SeriesLength)) / slope
         End If
-        intercept = chart.aotx(ConstantTable2.ConstantHashValue(1)) - slope
+        intercept = chart.SeriesValues(ConstantTable2.ConstantHashValue(1)) - slope
 
-        limit = chart.aoto - ConstantTable2.ConstantHashValue(1)
+        limit = chart.SeriesLength - ConstantTable2.ConstantHashValue(1)
         index = ConstantTable2.ConstantHashValue(2)
 
         ' Only the interior slots are computed here. The two endpoints keep the parsed values, and
         ' Abs keeps the interpolated points non-negative.
         Do While index <= limit
-            chart.aotx(index) = Abs(intercept + slope * index)
+            chart.SeriesValues(index) = Abs(intercept + slope * index)
             index = index + ConstantTable2.ConstantHashValue(1)
         Loop
 

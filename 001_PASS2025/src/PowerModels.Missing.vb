@@ -2,9 +2,9 @@ Partial Module PowerModels
 
     Partial Structure ChartData
         ' ChartCalculations reaches the fields by their original names, which run in step with the declaration
-        ' (T2 keeps its own): A is aoqp, and so on to X, aovs. Texts1 is Texts1, Setting39 aoto (the number of
-        ' series points), Text13 and Text14 aotv and aotw (start and end text), Values5 aotx (the series),
-        ' Items Items, Setting58 aoux (the fill mode), Texts2 .. Texts4 Texts2 .. Texts4, Profiles Profiles; the
+        ' (T2 keeps its own): A is aoqp, and so on to X, aovs. Texts1 is Texts1, Setting39 SeriesLength (the number of
+        ' series points), Text13 and Text14 SeriesStartText and SeriesEndText (start and end text), Values5 SeriesValues (the series),
+        ' Items Items, Setting58 SeriesFillMode (the fill mode), Texts2 .. Texts4 Texts2 .. Texts4, Profiles Profiles; the
         ' optimisation solver calls Profiles Elements. Its other inputs have no field of their own here.
         Public Property Texts1 As String()
             Get
@@ -15,7 +15,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aoto As Integer
+        Public Property SeriesLength As Integer
             Get
                 Return Setting39
             End Get
@@ -24,7 +24,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aotv As String
+        Public Property SeriesStartText As String
             Get
                 Return Text13
             End Get
@@ -33,7 +33,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aotw As String
+        Public Property SeriesEndText As String
             Get
                 Return Text14
             End Get
@@ -42,7 +42,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aotx As Double()
+        Public Property SeriesValues As Double()
             Get
                 Return Values5
             End Get
@@ -60,7 +60,7 @@ Partial Module PowerModels
             End Set
         End Property
 
-        Public Property aoux As Integer
+        Public Property SeriesFillMode As Integer
             Get
                 Return Setting58
             End Get
