@@ -10,9 +10,9 @@ Module ChartCalculations
         Dim limit As Integer
         Dim factor As Double
 
-        ' When aoqa is zero, every entry up to limit is read and entries beyond count also scale
-        ' aopn. Otherwise only the first count entries are used.
-        If chart.Profiles(elementIndex).D.aoqa = 0 Then
+        ' When Status is zero, every entry up to limit is read and entries beyond count also scale
+        ' SampleDf. Otherwise only the first count entries are used.
+        If chart.Profiles(elementIndex).D.Status = 0 Then
             limit = ConstantTable2.ConstantHashValue(8)
             ReDim levels(limit + ConstantTable2.ConstantHashValue(1) - 1)
             product = ConstantTable2.ConstantKeyValue(0)
@@ -27,17 +27,17 @@ Module ChartCalculations
 
             With chart.Profiles(elementIndex)
 
-                .D.aopo = ConstantTable2.ConstantKeyValue(0)
-                ' aopn starts as N minus the product of the qualifying levels.
-                .D.aopn = chart.N - product
+                .D.ContrastDf = ConstantTable2.ConstantKeyValue(0)
+                ' SampleDf starts as N minus the product of the qualifying levels.
+                .D.SampleDf = chart.N - product
 
                 For index = ConstantTable2.ConstantHashValue(1) To limit Step ConstantTable2.ConstantHashValue(1)
                     If .F(index) = ConstantTable2.ConstantHashValue(1) Then
                         factor = levels(index) - ConstantTable2.ConstantKeyValue(0)
-                        .D.aopo = .D.aopo * factor
-                        ' Entries past count scale the residual aopn as well as aopo.
+                        .D.ContrastDf = .D.ContrastDf * factor
+                        ' Entries past count scale the residual SampleDf as well as ContrastDf.
                         If index > count Then
-                            .D.aopn = .D.aopn * factor
+                            .D.SampleDf = .D.SampleDf * factor
                         End If
                     End If
                 Next index
@@ -55,13 +55,13 @@ Module ChartCalculations
 
             With chart.Profiles(elementIndex)
 
-                .D.aopo = ConstantTable2.ConstantKeyValue(0)
-                .D.aopn = chart.N - product
+                .D.ContrastDf = ConstantTable2.ConstantKeyValue(0)
+                .D.SampleDf = chart.N - product
 
                 For index = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
                     If .F(index) = ConstantTable2.ConstantHashValue(1) Then
                         factor = levels(index) - ConstantTable2.ConstantKeyValue(0)
-                        .D.aopo = .D.aopo * factor
+                        .D.ContrastDf = .D.ContrastDf * factor
                     End If
                 Next index
 
@@ -76,14 +76,14 @@ Module ChartCalculations
         ' Every shape array gets the same length, so code indexing one of them can index all of
         ' them. ReDim drops any existing contents.
         ReDim element.Power(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aopt(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aopk(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aoqi(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aoqe(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aopu(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aopm(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aopl(count + ConstantTable2.ConstantHashValue(1) - 1)
-        ReDim element.aops(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.EffectSize(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.Beta(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.InitialStatistic(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.TestStatistic(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.Noncentrality(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.DF2(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.DF1(count + ConstantTable2.ConstantHashValue(1) - 1)
+        ReDim element.CriticalValue(count + ConstantTable2.ConstantHashValue(1) - 1)
 
     End Sub
 
