@@ -197,16 +197,16 @@ Module PowerModels
         Dim Setting38 As Integer
         Dim P() As PassStructures.PassPlotType
         Dim K() As Double
-        Dim Setting39 As Integer
+        Dim SeriesLength As Integer
         Dim Setting40 As Integer
         Dim Settings2() As Integer
         Dim Text12 As String
         Dim Value14 As Double
         Dim Value15 As Double
         Dim S() As Double
-        Dim Text13 As String
-        Dim Text14 As String
-        Dim Values5() As Double
+        Dim SeriesStartText As String
+        Dim SeriesEndText As String
+        Dim SeriesValues() As Double
         Dim Setting41 As Integer
         Dim Setting42 As Integer
         Dim Setting43 As Integer
@@ -232,7 +232,7 @@ Module PowerModels
         Dim Value19 As Double
         Dim Setting56 As Integer
         Dim Setting57 As Integer
-        Dim Setting58 As Integer
+        Dim SeriesFillMode As Integer
         Dim Values6() As Double
         Dim T2 As Double
         Dim Texts2() As String
