@@ -105,21 +105,21 @@ Module WidthTrialCalculator
         With Temp11.P
 
             .ValueV = Temp11.P1 * Temp11.N1
-            .aqua = (ConstantTable2.ConstantKeyValue(0) - Temp11.P1) * Temp11.N1
+            .ValueW = (ConstantTable2.ConstantKeyValue(0) - Temp11.P1) * Temp11.N1
             .ValueO = Temp11.P1
-            .aqub = Temp11.P2 * Temp11.N2
-            .aquc = (ConstantTable2.ConstantKeyValue(0) - Temp11.P2) * Temp11.N2
+            .ValueX = Temp11.P2 * Temp11.N2
+            .ValueY = (ConstantTable2.ConstantKeyValue(0) - Temp11.P2) * Temp11.N2
             .ValueP = Temp11.P2
             .FTest.aszb = .ValueV
-            .FTest.aszc = .aqua
-            .FTest.aszd = .aqub
-            .FTest.asze = .aquc
+            .FTest.aszc = .ValueW
+            .FTest.aszd = .ValueX
+            .FTest.asze = .ValueY
             .N1 = Temp11.N1
             .ValueM = Temp11.N2
-            .M1 = .ValueV + .aqub
-            .M2 = .aqua + .aquc
+            .M1 = .ValueV + .ValueX
+            .M2 = .ValueW + .ValueY
             .N = .N1 + .ValueM
-            .P = (.ValueV + .aqub) / (.N1 + .ValueM)
+            .P = (.ValueV + .ValueX) / (.N1 + .ValueM)
             ' OD comes from the proportions themselves, not from the cell counts, so it does not
             ' depend on N1 or N2.
             Temp11.OD = Temp11.P1 * (ConstantTable2.ConstantKeyValue(0) - Temp11.P2) / (Temp11.P2 * (ConstantTable2.ConstantKeyValue(0) - Temp11.P1))
@@ -130,10 +130,10 @@ Module WidthTrialCalculator
             Select Case Temp11.AltHypo
 
                 Case ConstantTable2.ConstantHashValue(1)
-                    .aquf = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
+                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Temp11.CL)
 
-                    ' Methods 1 and 2 use the critical value in aquf. The other methods read their
+                    ' Methods 1 and 2 use the critical value in ZCritical. The other methods read their
                     ' limits from FTest, which was given aszf. If the Method value is not listed,
                     ' both limits stay at 0 and the width is computed from those zeros.
                     Select Case Temp11.Method
@@ -142,11 +142,11 @@ Module WidthTrialCalculator
                             UpperValue = .FTest.aszz.Upper
                             LowerValue = .FTest.aszz.Lower
                         Case 1
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitL)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitL)
                             UpperValue = .LimitL.Upper
                             LowerValue = .LimitL.Lower
                         Case 2
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitM)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitM)
                             UpperValue = .LimitM.Upper
                             LowerValue = .LimitM.Lower
                         Case 3
@@ -185,7 +185,7 @@ Module WidthTrialCalculator
                 Case ConstantTable2.ConstantHashValue(12)
                     ' Unlike the other two branches, this one gives SolveLowerBound and aszf a
                     ' level derived differently from CL.
-                    .aquf = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Temp11.CL) / ConstantTable2.ConstantKeyValue(8)))
+                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Temp11.CL) / ConstantTable2.ConstantKeyValue(8)))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(0) - Temp11.CL
 
                     Select Case Temp11.Method
@@ -194,11 +194,11 @@ Module WidthTrialCalculator
                             UpperValue = .FTest.aszz.Upper
                             LowerValue = .FTest.aszz.Lower
                         Case 1
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitL)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitL)
                             UpperValue = .LimitL.Upper
                             LowerValue = .LimitL.Lower
                         Case 2
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitM)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitM)
                             UpperValue = .LimitM.Upper
                             LowerValue = .LimitM.Lower
                         Case 3
@@ -235,7 +235,7 @@ Module WidthTrialCalculator
                     End If
 
                 Case Else
-                    .aquf = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
+                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Temp11.CL)
 
                     Select Case Temp11.Method
@@ -244,11 +244,11 @@ Module WidthTrialCalculator
                             UpperValue = .FTest.aszz.Upper
                             LowerValue = .FTest.aszz.Lower
                         Case 1
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitL)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(65), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitL)
                             UpperValue = .LimitL.Upper
                             LowerValue = .LimitL.Lower
                         Case 2
-                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .aqua, .aqub, .aquc, .aquf, .LimitM)
+                            ConfidenceLimitCalc.ComputeIntervalByMethod(ConstantTable2.ConstantHashValue(137), .ValueV, .ValueW, .ValueX, .ValueY, .ZCritical, .LimitM)
                             UpperValue = .LimitM.Upper
                             LowerValue = .LimitM.Lower
                         Case 3
