@@ -1,12 +1,12 @@
 Partial Module DesignModels
 
     Partial Structure MixedModelIndex
-        ' MixedModelCalc and TermTestBuilder use the record as Tmx.MR. assv (also called BaseModel) is the model
-        ' record the fixed and random models are cloned from: the Model field. asto (VarOffset) is the offset of
+        ' MixedModelCalc and TermTestBuilder use the record as Tmx.MR. Model (also called BaseModel) is the model
+        ' record the fixed and random models are cloned from: the Model field. VarOffset (VarOffset) is the offset of
         ' the raw variables in its Vars list, astm their count and asve the response index handed to
         ' ClusterAnalysis.BuildExpressionLabels. The index and band tables are laid out by
         ' TermTestBuilder.InitializeIndexTables.
-        Public Property assv As LinearModelTypes.MdlModelType
+        Public Property Model As LinearModelTypes.MdlModelType
             Get
                 Return Model
             End Get
@@ -24,7 +24,7 @@ Partial Module DesignModels
             End Set
         End Property
 
-        Public Property asto As Integer
+        Public Property VarOffset As Integer
             Get
                 Return VarOffset
             End Get

@@ -395,7 +395,7 @@ Partial Module MixedModelCalc
     End Sub
     ''' <summary>
     ''' Prepares the fixed model MdlF and one model MdlR(N) per random term from the same source
-    ''' assv. It then finds the raw positions of the grouping variables and builds labels, contrast
+    ''' Model. It then finds the raw positions of the grouping variables and builds labels, contrast
     ''' matrices and index tables. It stops at the first FormError and returns with that error in
     ''' Tmx.FormError.
     ''' </summary>
@@ -408,7 +408,7 @@ Partial Module MixedModelCalc
         Dim TNoInt As Integer
 
         With Tmx.MdlF
-            Tmx.MdlF = Tmx.MR.assv.Clone
+            Tmx.MdlF = Tmx.MR.Model.Clone
             .Intercept = Tmx.Fixed.Intercept
             ' NoInt is the complement of Intercept, so Intercept is expected to be 0 or 1.
             .NoInt = 1 - .Intercept
@@ -422,7 +422,7 @@ Partial Module MixedModelCalc
             ReDim Tmx.GR(Tmx.NumRandom)
             GU = 0
             For N = 1 To Tmx.NumRandom
-                Tmx.MdlR(N) = Tmx.MR.assv.Clone
+                Tmx.MdlR(N) = Tmx.MR.Model.Clone
                 Tmx.MdlR(N).Intercept = Tmx.Random(N).Intercept
                 Tmx.MdlR(N).NoInt = 1 - Tmx.MdlR(N).Intercept
                 Tmx.MdlR(N).OutModel = Tmx.Random(N).OutModel
@@ -433,8 +433,8 @@ Partial Module MixedModelCalc
                     ' IRawPos. If no raw variable has the same VarNo, IRawPos and NumLevels are
                     ' left as they were.
                     For I = 1 To Tmx.MR.astm
-                        TVi = I + Tmx.MR.asto
-                        If Tmx.MR.assv.Vars(TVi).Var.VarNo = Tmx.Random(N).GroupVar.Var.Var.VarNo Then
+                        TVi = I + Tmx.MR.VarOffset
+                        If Tmx.MR.Model.Vars(TVi).Var.VarNo = Tmx.Random(N).GroupVar.Var.Var.VarNo Then
                             Tmx.Random(N).GroupVar.IRawPos = I
                             Tmx.Random(N).GroupVar.NumLevels = Tmx.Random(N).GroupVar.Var.NumLevels
                             Tmx.GR(N).NumGrpLevels = Tmx.Random(N).GroupVar.NumLevels
@@ -466,10 +466,10 @@ Partial Module MixedModelCalc
             For K = 1 To Tmx.NumRepeated
                 With Tmx.Repeated(K).GroupVar
                     If .VariableId > 0 Then
-                        .Var = Tmx.MR.assv.Vars(.VariableId).Clone
+                        .Var = Tmx.MR.Model.Vars(.VariableId).Clone
                         For I = 1 To Tmx.MR.astm
-                            TVi = I + Tmx.MR.asto
-                            If Tmx.MR.assv.Vars(TVi).Var.VarNo = .Var.Var.VarNo Then
+                            TVi = I + Tmx.MR.VarOffset
+                            If Tmx.MR.Model.Vars(TVi).Var.VarNo = .Var.Var.VarNo Then
                                 .IRawPos = I
                                 .NumLevels = .Var.NumLevels
                                 Exit For
@@ -481,17 +481,17 @@ Partial Module MixedModelCalc
             ' A local copy is passed ByRef, so nothing the call writes to it reaches the model's
             ' NoInt.
             TNoInt = .NoInt
-            ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.asto, Tmx.MdlF)
+            ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.VarOffset, Tmx.MdlF)
             If Len(Tmx.FormError) > 0 Then Exit Sub
             For N = 1 To Tmx.NumRandom
                 TNoInt = Tmx.MdlR(N).NoInt
-                ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.asto, Tmx.MdlR(N))
+                ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.VarOffset, Tmx.MdlR(N))
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
-            ClusterAnalysis.BuildContrastMatrices(Tmx.MR.asto, Tmx.MR.astm, Tmx.MdlF)
+            ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.astm, Tmx.MdlF)
             If Len(Tmx.FormError) > 0 Then Exit Sub
             For N = 1 To Tmx.NumRandom
-                ClusterAnalysis.BuildContrastMatrices(Tmx.MR.asto, Tmx.MR.astm, Tmx.MdlR(N))
+                ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.astm, Tmx.MdlR(N))
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
             ' These run only after labels and contrast matrices exist for every model.
