@@ -2,19 +2,10 @@ Partial Module DesignModels
 
     Partial Structure MixedModelIndex
         ' MixedModelCalc and TermTestBuilder use the record as Tmx.MR. Model (also called BaseModel) is the model
-        ' record the fixed and random models are cloned from: the Model field. VarOffset (VarOffset) is the offset of
-        ' the raw variables in its Vars list, astm their count and asve the response index handed to
+        ' record the fixed and random models are cloned from. VarOffset is the offset of the raw variables in its
+        ' Vars list, RawVarCount their count and asve the response index handed to
         ' ClusterAnalysis.BuildExpressionLabels. The index and band tables are laid out by
         ' TermTestBuilder.InitializeIndexTables.
-        Public Property Model As LinearModelTypes.MdlModelType
-            Get
-                Return Model
-            End Get
-            Set(value As LinearModelTypes.MdlModelType)
-                Model = value
-            End Set
-        End Property
-
         Public Property BaseModel As LinearModelTypes.MdlModelType
             Get
                 Return Model
@@ -24,17 +15,8 @@ Partial Module DesignModels
             End Set
         End Property
 
-        Public Property VarOffset As Integer
-            Get
-                Return VarOffset
-            End Get
-            Set(value As Integer)
-                VarOffset = value
-            End Set
-        End Property
-
         Public VarOffset As Integer
-        Public astm As Integer
+        Public RawVarCount As Integer
         Public asve As Integer
         Public LastIndex As Integer
         Public UpperIndex As Integer

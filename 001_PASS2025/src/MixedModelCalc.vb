@@ -432,7 +432,7 @@ Partial Module MixedModelCalc
                     ' BuildSubjectData reads each observation's group level from raw position
                     ' IRawPos. If no raw variable has the same VarNo, IRawPos and NumLevels are
                     ' left as they were.
-                    For I = 1 To Tmx.MR.astm
+                    For I = 1 To Tmx.MR.RawVarCount
                         TVi = I + Tmx.MR.VarOffset
                         If Tmx.MR.Model.Vars(TVi).Var.VarNo = Tmx.Random(N).GroupVar.Var.Var.VarNo Then
                             Tmx.Random(N).GroupVar.IRawPos = I
@@ -467,7 +467,7 @@ Partial Module MixedModelCalc
                 With Tmx.Repeated(K).GroupVar
                     If .VariableId > 0 Then
                         .Var = Tmx.MR.Model.Vars(.VariableId).Clone
-                        For I = 1 To Tmx.MR.astm
+                        For I = 1 To Tmx.MR.RawVarCount
                             TVi = I + Tmx.MR.VarOffset
                             If Tmx.MR.Model.Vars(TVi).Var.VarNo = .Var.Var.VarNo Then
                                 .IRawPos = I
@@ -488,10 +488,10 @@ Partial Module MixedModelCalc
                 ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.VarOffset, Tmx.MdlR(N))
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
-            ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.astm, Tmx.MdlF)
+            ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.RawVarCount, Tmx.MdlF)
             If Len(Tmx.FormError) > 0 Then Exit Sub
             For N = 1 To Tmx.NumRandom
-                ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.astm, Tmx.MdlR(N))
+                ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.RawVarCount, Tmx.MdlR(N))
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
             ' These run only after labels and contrast matrices exist for every model.
