@@ -3,7 +3,7 @@ Partial Module DesignModels
     Partial Structure MixedModelIndex
         ' MixedModelCalc and TermTestBuilder use the record as Tmx.MR. Model (also called BaseModel) is the model
         ' record the fixed and random models are cloned from. VarOffset is the offset of the raw variables in its
-        ' Vars list, RawVarCount their count and asve the response index handed to
+        ' Vars list, RawVarCount their count and ResponseVarIndex the response index handed to
         ' ClusterAnalysis.BuildExpressionLabels. The index and band tables are laid out by
         ' TermTestBuilder.InitializeIndexTables.
         Public Property BaseModel As LinearModelTypes.MdlModelType
@@ -17,7 +17,7 @@ Partial Module DesignModels
 
         Public VarOffset As Integer
         Public RawVarCount As Integer
-        Public asve As Integer
+        Public ResponseVarIndex As Integer
         Public LastIndex As Integer
         Public UpperIndex As Integer
         Public CovDim As Integer

@@ -481,11 +481,11 @@ Partial Module MixedModelCalc
             ' A local copy is passed ByRef, so nothing the call writes to it reaches the model's
             ' NoInt.
             TNoInt = .NoInt
-            ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.VarOffset, Tmx.MdlF)
+            ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.ResponseVarIndex, Tmx.MR.VarOffset, Tmx.MdlF)
             If Len(Tmx.FormError) > 0 Then Exit Sub
             For N = 1 To Tmx.NumRandom
                 TNoInt = Tmx.MdlR(N).NoInt
-                ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.asve, Tmx.MR.VarOffset, Tmx.MdlR(N))
+                ClusterAnalysis.BuildExpressionLabels(TNoInt, Tmx.MR.ResponseVarIndex, Tmx.MR.VarOffset, Tmx.MdlR(N))
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
             ClusterAnalysis.BuildContrastMatrices(Tmx.MR.VarOffset, Tmx.MR.RawVarCount, Tmx.MdlF)
