@@ -443,7 +443,7 @@ Module ChartModel
 
             ' Ten fields are read from parts(1) onward. If the count check passes with fewer parts
             ' than that, a read past the end throws.
-            If DelimitedTextParser.anvm(s, separator, parts) > ConstantTable2.ConstantHashValue(24) Then
+            If DelimitedTextParser.parse(s, separator, parts) > ConstantTable2.ConstantHashValue(24) Then
                 index = 0
                 ' The read order must match Serialize: Version, Active, BarWidth, BorderColor,
                 ' BorderColor1, Fill, Fill1, Position, SymbolKind, Symbol.
@@ -536,7 +536,7 @@ Module ChartModel
             Dim index As Integer
 
             ' Five fields are read from parts(1) onward, in the same order Serialize writes them.
-            If DelimitedTextParser.anvm(s, separator, parts) > ConstantTable2.ConstantHashValue(7) Then
+            If DelimitedTextParser.parse(s, separator, parts) > ConstantTable2.ConstantHashValue(7) Then
                 index = 0
                 index += 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
@@ -1310,7 +1310,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1351594)}
             Dim D As Integer
 
-            If DelimitedTextParser.anvm(Sin, GlobalState.BorderDotPlotDelimiter, Bsid) > ConstantTable2.ConstantHashValue(68) Then
+            If DelimitedTextParser.parse(Sin, GlobalState.BorderDotPlotDelimiter, Bsid) > ConstantTable2.ConstantHashValue(68) Then
                 D = 0
                 D = D + 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
@@ -1751,7 +1751,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1351657)}
             Dim D As Integer
 
-            If DelimitedTextParser.anvm(Sin, GlobalState.DataLimitsDelimiter, Bsid) > ConstantTable2.ConstantHashValue(24) Then
+            If DelimitedTextParser.parse(Sin, GlobalState.DataLimitsDelimiter, Bsid) > ConstantTable2.ConstantHashValue(24) Then
                 D = 0
                 D = D + 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
@@ -1857,7 +1857,7 @@ Module ChartModel
 
             ' Fields are read only when the split yields more parts than this threshold. With
             ' fewer parts, every field is reset, so no value from an earlier state survives.
-            If DelimitedTextParser.anvm(s, separator, parts) > ConstantTable2.ConstantHashValue(2) Then
+            If DelimitedTextParser.parse(s, separator, parts) > ConstantTable2.ConstantHashValue(2) Then
                 index = 0
                 ' The index is raised before each read, so the first field comes from parts(1) and
                 ' parts(0) is never read.
@@ -5506,7 +5506,7 @@ Module ChartModel
             Dim index As Integer
 
             ' Eight fields are read from parts(1) onward, in the order Serialize writes them.
-            If DelimitedTextParser.anvm(s, separator, parts) > ConstantTable2.ConstantHashValue(6) Then
+            If DelimitedTextParser.parse(s, separator, parts) > ConstantTable2.ConstantHashValue(6) Then
                 index = 0
                 index += 1
                 Version = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
@@ -5651,7 +5651,7 @@ Module ChartModel
             Dim Bsid() As String = {StringTable.GetString(1349865)}
             Dim D, K As Integer
             Dim S As Integer
-            Dim N As Integer = DelimitedTextParser.anvm(Sin, GlobalState.SymbolGroupsDelimiter, Bsid)
+            Dim N As Integer = DelimitedTextParser.parse(Sin, GlobalState.SymbolGroupsDelimiter, Bsid)
             Dim Fits As Boolean = False
             ' Bsid(2) and Bsid(3) hold the group and reference counts, so both must exist before
             ' they are read.
@@ -6426,7 +6426,7 @@ Module ChartModel
         Friend Sub LoadFromString(ByVal xString As String)
             Dim aPos As Int32
             Dim stArr() As String = {StringTable.GetString(1351573)}
-            Dim I As Int32 = DelimitedTextParser.anvm(xString, GlobalState.TextLineDelimiter, stArr)
+            Dim I As Int32 = DelimitedTextParser.parse(xString, GlobalState.TextLineDelimiter, stArr)
 
             Call AllocateArrays()
 

@@ -15,7 +15,7 @@ Partial Friend Module ChartSerializer
         Dim temp As String
         ' At or below the threshold, nothing from the text is used. Every field gets its default
         ' and the method returns, so a short record is never partly merged.
-        If DelimitedTextParser.anvm(xx, ",", Temps) <= ConstantTable2.ConstantHashValue(4) Then
+        If DelimitedTextParser.parse(xx, ",", Temps) <= ConstantTable2.ConstantHashValue(4) Then
             Pt.Version = 1
             Pt.BorderTop = ConstantTable2.ConstantHashValue(31)
             Pt.BorderBottom = ConstantTable2.ConstantHashValue(31)
@@ -235,7 +235,7 @@ Partial Friend Module ChartSerializer
         Dim j As Integer
         Dim ICurrent As Integer
         Dim temp As String
-        If DelimitedTextParser.anvm(xx, ",", Temps) <= ConstantTable2.ConstantHashValue(4) Then
+        If DelimitedTextParser.parse(xx, ",", Temps) <= ConstantTable2.ConstantHashValue(4) Then
             ' The default Version is 1, matching the defaults below, which also fill the depth
             ' titles.
             Pt.Version = 1
@@ -318,7 +318,7 @@ Partial Friend Module ChartSerializer
         Dim ICurrent As Integer
         ' This reader takes its threshold from a different table entry than the plot and title
         ' readers.
-        If DelimitedTextParser.anvm(xx, ",", temps) <= ConstantTable2.ConstantHashValue(86) Then
+        If DelimitedTextParser.parse(xx, ",", temps) <= ConstantTable2.ConstantHashValue(86) Then
             ' The default Version is 0 here, while the plot and title readers default to 1.
             Pt.Version = 0
             Pt.AxisTop = 0

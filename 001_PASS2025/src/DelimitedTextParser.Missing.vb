@@ -12,11 +12,11 @@ Partial Module DelimitedTextParser
         Return parse(instring, parsechar, outstring)
     End Function
 
-    Public Function anuu(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
+    Public Function parse(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
         Return parse(instring, parsechar, outstring)
     End Function
 
-    Public Function anvm(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
+    Public Function parse(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
         Return parse(instring, parsechar, outstring)
     End Function
 

@@ -39,7 +39,7 @@ Partial Public Class PASSFrm
 
         ' The returned arrays are 1-based and slot 0 is not used. Every call overwrites the shared
         ' ProcedureNames field.
-        Count = DelimitedTextParser.anuu(sName, StringTable.GetString(3142676), ProcIds)
+        Count = DelimitedTextParser.parse(sName, StringTable.GetString(3142676), ProcIds)
         ReDim ProcedureNames(Count)
         ReDim PrintOrder(Count)
 
@@ -95,7 +95,7 @@ Partial Public Class PASSFrm
         Dim I, J, Count, ExtraCount, MoreCount As Integer
         Dim Remainder As String
 
-        Count = DelimitedTextParser.anuu(ItemText, StringTable.GetString(3148927), Parts)
+        Count = DelimitedTextParser.parse(ItemText, StringTable.GetString(3148927), Parts)
         ' Each part adds at most two entries, its own text and a second copy taken after the ReplaceInPlace
         ' call, so twice Count is enough.
         ReDim Items.atdd(Count + Count)

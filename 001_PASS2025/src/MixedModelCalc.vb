@@ -943,8 +943,8 @@ Partial Module MixedModelCalc
             Exit Function
         End If
 
-        J = DelimitedTextParser.anuu(SList, StringTable.GetString(2460652), NStr)
-        N = DelimitedTextParser.anuu(SList2, StringTable.GetString(2460652), NStr2)
+        J = DelimitedTextParser.parse(SList, StringTable.GetString(2460652), NStr)
+        N = DelimitedTextParser.parse(SList2, StringTable.GetString(2460652), NStr2)
         If J = NumRows And N = NumRows Then
             GetString = 0
         Else

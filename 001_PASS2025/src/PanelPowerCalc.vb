@@ -20,11 +20,11 @@ Module PanelPowerCalc
         lines = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
         ' Any other piece count from the split keeps the original label, so malformed text never
         ' reaches the indexing below.
-        If DelimitedTextParser.anuu(text, StringTable.GetString(1507276), lines) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(1507276), lines) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         parts = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.GetString(1505384), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(1505384), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         ' Mode 0 joins the first two pieces with a separator and appends a piece of the second

@@ -17,11 +17,11 @@ Module PowerCalculator30
             Return result
         End If
         ReDim parts(ConstantTable2.ConstantHashValue(1) - 1)
-        If DelimitedTextParser.anuu(text, StringTable.GetString(864104), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(864104), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         ReDim subParts(ConstantTable2.ConstantHashValue(1) - 1)
-        If DelimitedTextParser.anuu(text, StringTable.GetString(864106), subParts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(864106), subParts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
 

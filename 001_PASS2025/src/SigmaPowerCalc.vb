@@ -12,11 +12,11 @@ Module SigmaPowerCalc
             Return result
         End If
         lines = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.GetString(871353), lines) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(871353), lines) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         parts = New String(ConstantTable2.ConstantHashValue(1) - 1) {}
-        If DelimitedTextParser.anuu(text, StringTable.GetString(871316), parts) <> ConstantTable2.ConstantHashValue(2) Then
+        If DelimitedTextParser.parse(text, StringTable.GetString(871316), parts) <> ConstantTable2.ConstantHashValue(2) Then
             Return result
         End If
         selector = mode

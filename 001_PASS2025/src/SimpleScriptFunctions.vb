@@ -496,17 +496,17 @@ Module DetailPowerCalculator
         Dim UnitsArr() As String = Nothing
 
         ' FullName comes back unchanged unless it contains the marker string and both
-        ' DelimitedTextParser.anuu calls return the expected count. Column 0 then joins both name
+        ' DelimitedTextParser.parse calls return the expected count. Column 0 then joins both name
         ' parts with the units part, and other columns get only the first name part.
         If InStr(FullName, StringTable.GetString(1075962)) > ConstantTable2.ConstantHashValue(0) Then
 
             ReDim ColNameArr(0)
 
-            If DelimitedTextParser.anuu(FullName, StringTable.GetString(1075962), ColNameArr) = ConstantTable2.ConstantHashValue(2) Then
+            If DelimitedTextParser.parse(FullName, StringTable.GetString(1075962), ColNameArr) = ConstantTable2.ConstantHashValue(2) Then
 
                 ReDim UnitsArr(0)
 
-                If DelimitedTextParser.anuu(FullName, StringTable.GetString(1074845), UnitsArr) = ConstantTable2.ConstantHashValue(2) Then
+                If DelimitedTextParser.parse(FullName, StringTable.GetString(1074845), UnitsArr) = ConstantTable2.ConstantHashValue(2) Then
 
                     Select Case ColumnNum
 

@@ -132,7 +132,7 @@ Partial Public Class SurfacePlot3DFrm
         ' parts(0) is seeded before parsing, and parsed pieces land from index 1. A value with
         ' fewer than two pieces leaves the missing combo text empty.
         parts(0) = StringTable.GetString(3489520)
-        Dim count As Integer = DelimitedTextParser.anuu(value, StringTable.GetString(3489522), parts)
+        Dim count As Integer = DelimitedTextParser.parse(value, StringTable.GetString(3489522), parts)
         If count >= 1 Then firstText = parts(1) Else firstText = ""
         If count >= 2 Then secondText = parts(2) Else secondText = ""
 
