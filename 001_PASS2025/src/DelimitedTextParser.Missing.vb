@@ -92,7 +92,7 @@ Partial Module DelimitedTextParser
         Return parse_delimstring(instring, parsechar, outstring)
     End Function
 
-    Public Function anuw(ByVal instring As String, ByRef outstring() As String) As Integer
+    Public Function parse_removespace(ByVal instring As String, ByRef outstring() As String) As Integer
         Return parse_removespace(instring, outstring)
     End Function
 

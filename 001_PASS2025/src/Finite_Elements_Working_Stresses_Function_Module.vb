@@ -122,14 +122,14 @@ Partial Public Class PASSFrm
         ' Only Remainder gets this replacement. ItemText keeps the original token for the last
         ' list.
         TextFormatter.ReplaceInPlace(Remainder, StringTable.GetString(3148913), StringTable.GetString(3148915))
-        ExtraCount = DelimitedTextParser.anuw(Remainder, ExtraParts)
+        ExtraCount = DelimitedTextParser.parse_removespace(Remainder, ExtraParts)
         ReDim Preserve Items.atdd(I + ExtraCount)
         For J = 1 To ExtraCount
             I = I + 1
             Items.atdd(I) = ExtraParts(J)
         Next J
 
-        MoreCount = DelimitedTextParser.anuw(ItemText, MoreParts)
+        MoreCount = DelimitedTextParser.parse_removespace(ItemText, MoreParts)
         ReDim Preserve Items.atdd(I + MoreCount)
         For J = 1 To MoreCount
             I = I + 1
