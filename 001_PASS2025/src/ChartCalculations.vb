@@ -203,7 +203,7 @@ Module ChartCalculations
             count = chart.SeriesLength
             valueIndex = ConstantTable2.ConstantHashValue(0)
 
-            parsedCount = DelimitedTextParser.anuy(count, startText, values)
+            parsedCount = DelimitedTextParser.parse_getvaluelist(count, startText, values)
 
             If parsedCount > ConstantTable2.ConstantHashValue(0) Then
                 For index = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)

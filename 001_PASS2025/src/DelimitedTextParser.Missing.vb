@@ -116,7 +116,7 @@ Partial Module DelimitedTextParser
         Return parse(instring, ",", outstring)
     End Function
 
-    Public Function anuy(ByRef op As Integer, ByRef instring As String, ByRef value() As Double) As Integer
+    Public Function parse_getvaluelist(ByRef op As Integer, ByRef instring As String, ByRef value() As Double) As Integer
         Return parse_getvaluelist(op, instring, value)
     End Function
 
