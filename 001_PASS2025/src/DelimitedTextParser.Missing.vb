@@ -146,7 +146,7 @@ Partial Module DelimitedTextParser
         Return GetIndexFromName(name)
     End Function
 
-    Public Function anvj(ByVal name As String) As Integer
+    Public Function GetIndexFromName(ByVal name As String) As Integer
         Return GetIndexFromName(name)
     End Function
 

@@ -243,7 +243,7 @@ Partial Public Class SurfacePlot3DFrm
         _itemNames(31) = StringTable.GetString(3489782)
         For Each ctrl In PlotPanel.Controls
             If TypeOf ctrl Is System.Windows.Forms.Button Then
-                index = DelimitedTextParser.anvj(ctrl.Name)
+                index = DelimitedTextParser.GetIndexFromName(ctrl.Name)
                 If index <= _maxTextIndex Then ctrl.Text = _buttonTexts(index)
             End If
         Next
@@ -252,7 +252,7 @@ Partial Public Class SurfacePlot3DFrm
         For Each page As TabPage In OptionsTabs.TabPages
             For Each item As System.Windows.Forms.Control In page.Controls
                 If TypeOf item Is PanelLabelTop Then
-                    index = DelimitedTextParser.anvj(item.Name)
+                    index = DelimitedTextParser.GetIndexFromName(item.Name)
                     If index <= _maxTextIndex Then CType(item, PanelLabelTop).LabelText = _itemNames(index)
                 End If
             Next
