@@ -358,7 +358,7 @@ Partial Friend Module ChartRenderer
 
         ' Num and the value array are overwritten by each parse, and only the first Num values are
         ' read.
-        DelimitedTextParser.anvi(ALine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, V, Txt)
+        DelimitedTextParser.ParseNumbersInRange(ALine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, V, Txt)
         ' A keeps counting across all four lists, so later lists follow on from the earlier ones
         ' instead of overwriting them.
         A = ConstantTable2.ConstantHashValue(0)
@@ -391,7 +391,7 @@ Partial Friend Module ChartRenderer
             End With
         Next Q
 
-        DelimitedTextParser.anvi(BLine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, DV, Txt)
+        DelimitedTextParser.ParseNumbersInRange(BLine1H.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, DV, Txt)
         For I = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then
@@ -414,7 +414,7 @@ Partial Friend Module ChartRenderer
             End With
         Next I
 
-        DelimitedTextParser.anvi(ALine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XA, Txt)
+        DelimitedTextParser.ParseNumbersInRange(ALine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XA, Txt)
         For J = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then
@@ -437,7 +437,7 @@ Partial Friend Module ChartRenderer
             End With
         Next J
 
-        DelimitedTextParser.anvi(BLine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XB, Txt)
+        DelimitedTextParser.ParseNumbersInRange(BLine1V.Txt, StringTable.GetString(1343670), ConstantTable2.ConstantKeyValue(9), ConstantTable2.ConstantKeyValue(207), Num, XB, Txt)
         For X = ConstantTable2.ConstantHashValue(1) To Num Step ConstantTable2.ConstantHashValue(1)
             A = A + ConstantTable2.ConstantHashValue(1)
             If A > N0 Then

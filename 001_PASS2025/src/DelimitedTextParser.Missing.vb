@@ -12,14 +12,6 @@ Partial Module DelimitedTextParser
         Return parse(instring, parsechar, outstring)
     End Function
 
-    Public Function parse(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
-        Return parse(instring, parsechar, outstring)
-    End Function
-
-    Public Function parse(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
-        Return parse(instring, parsechar, outstring)
-    End Function
-
     Public Function ParseString(ByVal instring As String, ByVal parsechar As String, ByRef outstring() As String) As Integer
         Return parse(instring, parsechar, outstring)
     End Function
@@ -92,10 +84,6 @@ Partial Module DelimitedTextParser
         Return parse_delimstring(instring, parsechar, outstring)
     End Function
 
-    Public Function parse_removespace(ByVal instring As String, ByRef outstring() As String) As Integer
-        Return parse_removespace(instring, outstring)
-    End Function
-
     Public Function SplitWords(ByVal instring As String, ByRef outstring() As String) As Integer
         Return parse_removespace(instring, outstring)
     End Function
@@ -114,10 +102,6 @@ Partial Module DelimitedTextParser
     ''' </summary>
     Public Function SplitList(ByVal instring As String, ByRef outstring() As String) As Integer
         Return parse(instring, ",", outstring)
-    End Function
-
-    Public Function parse_getvaluelist(ByRef op As Integer, ByRef instring As String, ByRef value() As Double) As Integer
-        Return parse_getvaluelist(op, instring, value)
     End Function
 
     Public Function ParseNumbers(ByRef op As Integer, ByRef instring As String, ByRef value() As Double) As Integer
@@ -146,10 +130,6 @@ Partial Module DelimitedTextParser
         Return GetIndexFromName(name)
     End Function
 
-    Public Function GetIndexFromName(ByVal name As String) As Integer
-        Return GetIndexFromName(name)
-    End Function
-
 #End Region
 
 #Region "Number lists with limits"
@@ -160,7 +140,7 @@ Partial Module DelimitedTextParser
     ''' that are not numbers or lie outside the limits are collected in badtext, separated by spaces,
     ''' so the caller can name them. Empty entries are skipped.
     ''' </summary>
-    Public Sub anvi(ByVal instring As String, ByVal parsechar As String, ByVal minv As Double, ByVal maxv As Double, ByRef count As Integer, ByRef value() As Double, ByRef badtext As String)
+    Public Sub ParseNumbersInRange(ByVal instring As String, ByVal parsechar As String, ByVal minv As Double, ByVal maxv As Double, ByRef count As Integer, ByRef value() As Double, ByRef badtext As String)
         Dim fields() As String = Nothing
         Dim n As Integer
         Dim i As Integer
@@ -190,11 +170,11 @@ Partial Module DelimitedTextParser
     End Sub
 
     Public Sub ParseValues(ByVal instring As String, ByVal parsechar As String, ByVal minv As Double, ByVal maxv As Double, ByRef count As Integer, ByRef value() As Double, ByRef badtext As String)
-        anvi(instring, parsechar, minv, maxv, count, value, badtext)
+        ParseNumbersInRange(instring, parsechar, minv, maxv, count, value, badtext)
     End Sub
 
     Public Sub ParseNumberList(ByVal instring As String, ByVal parsechar As String, ByVal minv As Double, ByVal maxv As Double, ByRef count As Integer, ByRef value() As Double, ByRef badtext As String)
-        anvi(instring, parsechar, minv, maxv, count, value, badtext)
+        ParseNumbersInRange(instring, parsechar, minv, maxv, count, value, badtext)
     End Sub
 
     ''' <summary>
@@ -202,7 +182,7 @@ Partial Module DelimitedTextParser
     ''' count holds only the numbers after it.
     ''' </summary>
     Public Sub ParseValuesAfterKeyword(ByVal instring As String, ByVal parsechar As String, ByVal minv As Double, ByVal maxv As Double, ByRef count As Integer, ByRef value() As Double, ByRef badtext As String)
-        anvi(instring, parsechar, minv, maxv, count, value, badtext)
+        ParseNumbersInRange(instring, parsechar, minv, maxv, count, value, badtext)
     End Sub
 
     ''' <summary>

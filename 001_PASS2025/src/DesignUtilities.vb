@@ -150,8 +150,8 @@ Partial Module DesignUtilities
             mean2Error = ""
             mean1List = CStr(panelValues(ConstantHashValue(1987)).ValueArray(0))
             mean2List = CStr(panelValues(ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(mean1List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean1Count, mean1Values, mean1Error)
-            DelimitedTextParser.anvi(mean2List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean2Count, mean2Values, mean2Error)
+            DelimitedTextParser.ParseNumbersInRange(mean1List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean1Count, mean1Values, mean1Error)
+            DelimitedTextParser.ParseNumbersInRange(mean2List, StringTable.GetString(1089168), ConstantKeyValue(140), ConstantKeyValue(141), mean2Count, mean2Values, mean2Error)
             .iDelRptId = 1
             .NumDels = 1
             ' ReDim .Del(1) gives indices 0 and 1, and everything below uses only Del(1).

@@ -168,8 +168,8 @@ Partial Module GroupSeqReportModule
             listText2 = ""
             rowText1 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             rowText2 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(rowText1, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, rowValues1, listText1)
-            DelimitedTextParser.anvi(rowText2, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, rowValues2, listText2)
+            DelimitedTextParser.ParseNumbersInRange(rowText1, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, rowValues1, listText1)
+            DelimitedTextParser.ParseNumbersInRange(rowText2, StringTable.GetString(1081901), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, rowValues2, listText2)
             .iDelRptId = 1
             .NumDels = 1
             .Del = New BoundaryCalculator.PowerSpendType(.NumDels) {}

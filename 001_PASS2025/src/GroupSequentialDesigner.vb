@@ -176,8 +176,8 @@ Partial Module GroupSequentialDesigner
             parseError2 = ""
             deltaText = CStr(panelValues(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             sigmaText = CStr(panelValues(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(deltaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount1, parsedValues1, parseError1)
-            DelimitedTextParser.anvi(sigmaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount2, parsedValues2, parseError2)
+            DelimitedTextParser.ParseNumbersInRange(deltaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount1, parsedValues1, parseError1)
+            DelimitedTextParser.ParseNumbersInRange(sigmaText, StringTable.GetString(1068012), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), parsedCount2, parsedValues2, parseError2)
             ' Only one difference is carried. ReDim .Del(1) creates slots 0 and 1, and everything
             ' downstream reads Del(1), including Del(1).EffectiveBoundUp after the boundaries are
             ' built.

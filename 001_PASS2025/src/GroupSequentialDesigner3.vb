@@ -149,8 +149,8 @@ Partial Module GroupSequentialDesigner3
             text2 = ""
             list1 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             list2 = CStr(panelObjects(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(list1, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, text1)
-            DelimitedTextParser.anvi(list2, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, text2)
+            DelimitedTextParser.ParseNumbersInRange(list1, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, text1)
+            DelimitedTextParser.ParseNumbersInRange(list2, StringTable.GetString(871220), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, text2)
             .iDelRptId = 1
             .NumDels = 1
             ' Del has NumDels + 1 entries and only index 1 is filled. Every later step reads

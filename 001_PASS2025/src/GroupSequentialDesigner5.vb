@@ -146,8 +146,8 @@ Partial Module GroupSequentialDesigner5
             message2 = ""
             text1 = CStr(panel(ConstantTable2.ConstantHashValue(1987)).ValueArray(ConstantTable2.ConstantHashValue(0)))
             text2 = CStr(panel(ConstantTable2.ConstantHashValue(1988)).ValueArray(ConstantTable2.ConstantHashValue(0)))
-            DelimitedTextParser.anvi(text1, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, message1)
-            DelimitedTextParser.anvi(text2, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, message2)
+            DelimitedTextParser.ParseNumbersInRange(text1, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count1, values1, message1)
+            DelimitedTextParser.ParseNumbersInRange(text2, StringTable.GetString(809097), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), count2, values2, message2)
             .iDelRptId = ConstantTable2.ConstantHashValue(1)
             .NumDels = ConstantTable2.ConstantHashValue(1)
             .Del = New BoundaryCalculator.PowerSpendType(.NumDels + ConstantTable2.ConstantHashValue(1) - 1) {}

@@ -167,9 +167,9 @@ ByRef meanSettings As GSMeanType, ByRef rulers() As RulerType, ByRef panelForm A
             Dim sizeRest2 As String = ""
             Dim sizeText1 As String = CStr(panel(ConstantTable2.ConstantHashValue(1987)).ValueArray(0))
             Dim sizeText2 As String = CStr(panel(ConstantTable2.ConstantHashValue(1988)).ValueArray(0))
-            DelimitedTextParser.anvi(sizeText1, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount1, _
+            DelimitedTextParser.ParseNumbersInRange(sizeText1, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount1, _
 sizeValues1, sizeRest1)
-            DelimitedTextParser.anvi(sizeText2, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount2, _
+            DelimitedTextParser.ParseNumbersInRange(sizeText2, StringTable.GetString(1402136), ConstantTable2.ConstantKeyValue(140), ConstantTable2.ConstantKeyValue(141), sizeCount2, _
 sizeValues2, sizeRest2)
             ' Only one difference scenario is set up. Del is used from index 1, so Del(0) stays
             ' empty and every later read goes to Del(1). Delta is mean1 minus mean2; for example,
