@@ -75,7 +75,7 @@ Module ColumnCalculation
         ' row are not read.
         For row = ConstantTable2.ConstantHashValue(1) To column.NumValues
             cell.Row = row
-            cellValue(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.alnu(cell, sheet)
+            cellValue(ConstantTable2.ConstantHashValue(1)) = SpreadsheetNative.ReadWorkspaceCell(cell, sheet)
             column.Values(row) = CDbl(cellValue(ConstantTable2.ConstantHashValue(1)))
             ' A cell whose converted value equals ConstantKeyValue(9) is rejected with its own
             ' message, apart from the range check.

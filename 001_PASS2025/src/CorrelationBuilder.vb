@@ -50,7 +50,7 @@ Module CorrelationBuilder
         count = column.NumValues
         For row = 1 To count
             cell.Row = row
-            cellValue(1) = SpreadsheetNative.alnu(cell, frm)
+            cellValue(1) = SpreadsheetNative.ReadWorkspaceCell(cell, frm)
             column.Values(row) = CDbl(cellValue(1))
             If column.Values(row) = ConstantTable2.ConstantKeyValue(9) Then
                 column.ErrMsg = StringTable.GetString(1803992)

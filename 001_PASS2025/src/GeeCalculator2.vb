@@ -49,7 +49,7 @@ Module GeeCalculator2
 				.VarNo = DATA.ColNum
 				For vv As Integer = 1 To DATA.NumValues
 					.Row = vv
-					Vr(1) = SpreadsheetNative.alnu(VarInd, frm)
+					Vr(1) = SpreadsheetNative.ReadWorkspaceCell(VarInd, frm)
 					DATA.ErrFlag = 1
 					DATA.ErrMsg = StringTable.GetString(2019339)
 					DATA.Values(vv) = CDbl(Vr(1))

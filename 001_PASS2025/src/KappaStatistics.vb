@@ -210,7 +210,7 @@ Friend Module KappaStatistics
                 columnSum = 0.0
                 For dataRow = 1 To diffCount
                     cell.Row = dataRow
-                    cellValue = CDbl(SpreadsheetNative.alnu(cell, panel.anff))
+                    cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.anff))
                     ' Cells equal to this key value count as zero.
                     If cellValue = ConstantTable2.ConstantKeyValue(9) Then
                         cellValue = 0.0

@@ -29,7 +29,7 @@ Module PowerCalculator
         j = Column.NumValues
         For k = 1 To j
             VarNo.Row = k
-            VarVal(1) = SpreadsheetNative.alnu(VarNo, SCRTemp)
+            VarVal(1) = SpreadsheetNative.ReadWorkspaceCell(VarNo, SCRTemp)
             Column.Values(k) = CDbl(VarVal(1))
             ' A cell equal to the ConstantKeyValue(9) marker stops the read with an error.
             If Column.Values(k) = ConstantTable2.ConstantKeyValue(9) Then

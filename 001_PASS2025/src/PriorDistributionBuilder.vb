@@ -1973,7 +1973,7 @@ Friend Module PriorDistributionBuilder
             lastRow = rowCount
             For row = 1 To lastRow
                 cell.Row = row
-                cellValue = CDbl(SpreadsheetNative.alnu(cell, panel.anff))
+                cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.anff))
                 ' A cell equal to ConstantKeyValue(9) stops the read at that row with a message,
                 ' and the rows after it stay zero. ConstantKeyValue(9) is the same value
                 ' ReadBoundaries stores for an unused entry.

@@ -30,7 +30,7 @@ Partial Friend Module SpreadsheetNative
     ''' The value in row cell.Row of column cell.VarNo of the workspace (Nothing when the form is
     ''' missing or the cell lies outside the grid).
     ''' </summary>
-    Public Function alnu(ByVal cell As SpreadFormats.ValueType, ByVal sheetForm As PASS_2025.SpreadsheetFrm) As Object
+    Public Function ReadWorkspaceCell(ByVal cell As SpreadFormats.ValueType, ByVal sheetForm As PASS_2025.SpreadsheetFrm) As Object
         If sheetForm Is Nothing Then Return Nothing
         Dim sheet As SheetView = sheetForm.ActiveSheet
         If sheet Is Nothing Then Return Nothing
@@ -39,19 +39,19 @@ Partial Friend Module SpreadsheetNative
     End Function
 
     Public Function Value_From_R1C1(ByVal cell As SpreadFormats.ValueType, ByVal sheetForm As PASS_2025.SpreadsheetFrm) As Object
-        Return alnu(cell, sheetForm)
+        Return ReadWorkspaceCell(cell, sheetForm)
     End Function
 
     Public Function GetValue(ByVal cell As SpreadFormats.ValueType, ByVal sheetForm As PASS_2025.SpreadsheetFrm) As Object
-        Return alnu(cell, sheetForm)
+        Return ReadWorkspaceCell(cell, sheetForm)
     End Function
 
     ''' <summary>
-    ''' Like alnu, but an empty or non-numeric cell gives ConstantKeyValue(9), the value the caller
+    ''' Like ReadWorkspaceCell, but an empty or non-numeric cell gives ConstantKeyValue(9), the value the caller
     ''' treats as missing.
     ''' </summary>
     Public Function VariableValue3(ByVal cell As SpreadFormats.ValueType, ByVal sheetForm As PASS_2025.SpreadsheetFrm) As Object
-        Dim value As Object = alnu(cell, sheetForm)
+        Dim value As Object = ReadWorkspaceCell(cell, sheetForm)
         If value Is Nothing OrElse Not IsNumeric(value) Then Return ConstantTable2.ConstantKeyValue(9)
         Return CDbl(value)
     End Function
