@@ -56,7 +56,7 @@ Module ColumnCalculation
 
         ' NumValues sets both the ReDim bound and the loop limit below. A count under
         ' ConstantHashValue(1) ends the read before any array is sized.
-        column.NumValues = SpreadsheetNative.aloe(sheet, column.ColNum)
+        column.NumValues = SpreadsheetNative.WorkspaceColumnLength(sheet, column.ColNum)
         If (column.NumValues < ConstantTable2.ConstantHashValue(1)) Then
             column.ErrMsg = StringTable.GetString(2045375)
             column.ErrFlag = ConstantTable2.ConstantHashValue(1)

@@ -37,7 +37,7 @@ Module CorrelationBuilder
         ' failure.
         column.ColNum = columnList(1)
         column.ColName = frm._sheetData.alpx(column.ColNum)
-        column.NumValues = SpreadsheetNative.aloe(frm, column.ColNum)
+        column.NumValues = SpreadsheetNative.WorkspaceColumnLength(frm, column.ColNum)
         If column.NumValues < 1 Then
             column.ErrMsg = StringTable.GetString(1803949)
             column.ErrFlag = 1

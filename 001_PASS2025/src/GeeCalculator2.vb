@@ -38,7 +38,7 @@ Module GeeCalculator2
 			DATA.ColName = frm._sheetData.alpx(DATA.ColNum)
 
 			' Get the number of values ...
-			DATA.NumValues = SpreadsheetNative.aloe(frm, DATA.ColNum)
+			DATA.NumValues = SpreadsheetNative.WorkspaceColumnLength(frm, DATA.ColNum)
 			DATA.ErrFlag = 1
 			DATA.ErrMsg = StringTable.GetString(2021290)
 			If DATA.NumValues < 1 Then Exit Sub

@@ -16,7 +16,7 @@ Module PowerCalculator
         End If
         Column.ColNum = VarNos(1)
         Column.ColName = SCRTemp._sheetData.alpx(Column.ColNum)
-        Column.NumValues = SpreadsheetNative.aloe(SCRTemp, Column.ColNum)
+        Column.NumValues = SpreadsheetNative.WorkspaceColumnLength(SCRTemp, Column.ColNum)
         If Column.NumValues < 1 Then
             Column.ErrMsg = StringTable.GetString(1826959)
             Column.ErrFlag = 1

@@ -1960,7 +1960,7 @@ Friend Module PriorDistributionBuilder
 
             ' Only the first variable named is read, and any further ones are ignored.
             cell.VarNo = varNumbers(1)
-            rowCount = SpreadsheetNative.aloe(panel.anff, cell.VarNo)
+            rowCount = SpreadsheetNative.WorkspaceColumnLength(panel.anff, cell.VarNo)
             If rowCount < 1 Then
                 errorCode = 2
                 errorMessage = StringTable.GetString(533628)

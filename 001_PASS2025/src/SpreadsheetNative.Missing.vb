@@ -64,7 +64,7 @@ Partial Friend Module SpreadsheetNative
     ''' The number of values in column (1-based): the row number of its last non-empty cell, so
     ''' gaps inside the column count as rows (the readers treat them as missing).
     ''' </summary>
-    Public Function aloe(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
+    Public Function WorkspaceColumnLength(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
         If sheetForm Is Nothing Then Return 0
         Dim sheet As SheetView = sheetForm.ActiveSheet
         If sheet Is Nothing OrElse column < 1 OrElse column > sheet.ColumnCount Then Return 0
@@ -76,27 +76,27 @@ Partial Friend Module SpreadsheetNative
     End Function
 
     Public Function GetColumnLength(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
-        Return aloe(sheetForm, column)
+        Return WorkspaceColumnLength(sheetForm, column)
     End Function
 
     Public Function CountColumnValues(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
-        Return aloe(sheetForm, column)
+        Return WorkspaceColumnLength(sheetForm, column)
     End Function
 
     Public Function GetRowCount(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
-        Return aloe(sheetForm, column)
+        Return WorkspaceColumnLength(sheetForm, column)
     End Function
 
     Public Function GetNumDataFromCol(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
-        Return aloe(sheetForm, column)
+        Return WorkspaceColumnLength(sheetForm, column)
     End Function
 
     Public Function GetColumnValueCount(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Integer) As Integer
-        Return aloe(sheetForm, column)
+        Return WorkspaceColumnLength(sheetForm, column)
     End Function
 
     Public Function NumberOfElements(ByVal sheetForm As PASS_2025.SpreadsheetFrm, ByVal column As Double) As Integer
-        Return aloe(sheetForm, CInt(column))
+        Return WorkspaceColumnLength(sheetForm, CInt(column))
     End Function
 
 #End Region
