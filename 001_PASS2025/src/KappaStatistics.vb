@@ -170,7 +170,7 @@ Friend Module KappaStatistics
     End Sub
 
     ''' <summary>
-    ''' Returns the matrix size, or 0 after calling alon with an empty string and setting message.
+    ''' Returns the matrix size, or 0 after calling ShowWorkspace with an empty string and setting message.
     ''' </summary>
     Public Function LoadDataMatrix(ByRef kt As PowerTypes.KappaType, ByRef matrix(,) As Double, ByRef names() As String, ByRef message As String, ByRef panel As PASS_2025.PanelFrm) As Integer
         Dim cell As SpreadFormats.ValueType
@@ -183,7 +183,7 @@ Friend Module KappaStatistics
             .List = kt.Propstr
             TextFormatter.RemoveAll(.List, StringTable.GetString(1941509))
             If SpreadsheetNative.GetNonEmptyColumnCount(panel.anff) = 0 Then
-                SpreadsheetNative.alon(panel, "")
+                SpreadsheetNative.ShowWorkspace(panel, "")
                 message = StringTable.GetString(1941511)
                 Return 0
             End If
@@ -197,7 +197,7 @@ Friend Module KappaStatistics
             ' The matrix is square and reads diffCount rows from each of the diffCount columns, so
             ' it needs at least that many non-empty rows.
             If diffCount > rowCount Then
-                SpreadsheetNative.alon(panel, "")
+                SpreadsheetNative.ShowWorkspace(panel, "")
                 message = StringTable.GetString(1941601)
                 Return 0
             End If
@@ -224,7 +224,7 @@ Friend Module KappaStatistics
                 ' A column summing to zero stops the load; entries already filled in matrix and
                 ' names remain.
                 If columnSum = 0.0 Then
-                    SpreadsheetNative.alon(panel, "")
+                    SpreadsheetNative.ShowWorkspace(panel, "")
                     message = StringTable.GetString(1941819) & names(variable) & StringTable.GetString(1941903)
                     Return 0
                 End If

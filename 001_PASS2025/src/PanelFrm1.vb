@@ -152,7 +152,7 @@ Partial Public Class PanelFrm
 
     Private Sub OnShowCaptionClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tools_Spreadsheet.Click
         Dim frm As PanelFrm = Me
-        SpreadsheetNative.alon(frm, PanelObjects(currentRow).LblCaption)
+        SpreadsheetNative.ShowWorkspace(frm, PanelObjects(currentRow).LblCaption)
     End Sub
 
     Private Sub OnNotesFontBoldClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Window_Assurance_Proc.Click

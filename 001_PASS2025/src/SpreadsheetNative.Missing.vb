@@ -108,7 +108,7 @@ Partial Friend Module SpreadsheetNative
     ''' (the Tools, Spreadsheet menu item passes the procedure's caption; a calculation that finds no
     ''' data passes an empty one so the user can enter it).
     ''' </summary>
-    Public Sub alon(ByVal panel As PASS_2025.PanelFrm, ByVal caption As String)
+    Public Sub ShowWorkspace(ByVal panel As PASS_2025.PanelFrm, ByVal caption As String)
         If panel Is Nothing Then Return
         Dim sheetForm As PASS_2025.SpreadsheetFrm = panel.anff
         If sheetForm Is Nothing OrElse sheetForm.IsDisposed Then Return
