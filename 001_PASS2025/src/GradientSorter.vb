@@ -21,7 +21,7 @@ Module GradientSorter
         SortRange(1, n, values)
     End Sub
 
-    Public Sub aqjn(Of T)(ByVal n As Integer, ByVal values As T())
+    Public Sub SortValues(Of T)(ByVal n As Integer, ByVal values As T())
         SortRange(1, n, values)
     End Sub
 

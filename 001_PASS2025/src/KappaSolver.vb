@@ -1,7 +1,7 @@
 Module KappaSolver
     ''' <summary>
     ''' Returns the kappa deviation term for one kappa and a set of marginal proportions. It
-    ''' overwrites agreement and sumSquares, and it calls aqjn on proportions before reading it.
+    ''' overwrites agreement and sumSquares, and it calls SortValues on proportions before reading it.
     ''' Positions ConstantHashValue(1) through count are read, and the last two indexes count and
     ''' count - 1 must both exist.
     ''' </summary>
@@ -14,7 +14,7 @@ Module KappaSolver
         ReDim copies(count + ConstantTable2.ConstantHashValue(1) - 1)
         agreement = ConstantTable2.ConstantKeyValue(5)
         sumSquares = ConstantTable2.ConstantKeyValue(5)
-        Call GradientSorter.aqjn(count, proportions)
+        Call GradientSorter.SortValues(count, proportions)
         For row = ConstantTable2.ConstantHashValue(1) To count
             copies(row) = proportions(row)
             ' copies holds the same values, so sumSquares ends up as the sum of the squared
@@ -62,7 +62,7 @@ Module KappaSolver
 
     ''' <summary>
     ''' Computes power and beta for testing kappaAlt against kappaNull at sampleSize. The
-    ''' proportions are copied so that aqjn never touches the caller's array.
+    ''' proportions are copied so that SortValues never touches the caller's array.
     ''' </summary>
     Public Sub ComputeKappa(ByRef proportions() As Double, ByRef sampleSize As Double, ByRef count As Integer, ByRef kappaAlt As Double, ByRef kappaNull As Double, ByRef zValue As Double, ByRef extra As Double, ByRef beta As Double, ByRef power As Double,
     ByRef settings As PowerTypes.KappaType)
@@ -75,7 +75,7 @@ Module KappaSolver
         Next
 
         altDeviation = ComputeResidual(kappaAlt, copies, count, agreement, sumSquares)
-        ' This call reuses the array the first call already passed through aqjn. Its agreement and
+        ' This call reuses the array the first call already passed through SortValues. Its agreement and
         ' sumSquares replace those from the first call.
         nullDeviation = ComputeResidual(kappaNull, copies, count, agreement, sumSquares)
         If (nullDeviation > ConstantTable2.ConstantKeyValue(5)) Then

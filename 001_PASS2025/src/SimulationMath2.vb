@@ -148,7 +148,7 @@ Module SimulationMath2
 						For J = ConstantTable2.ConstantHashValue(1) To .N
 							If I = ConstantTable2.ConstantHashValue(1) Then Sorted(J) = YA1(J) Else Sorted(J) = YB1(J)
 						Next 
-						Call GradientSorter.aqjn(.N, Sorted)
+						Call GradientSorter.SortValues(.N, Sorted)
 						
 						.SumT = ConstantTable2.ConstantKeyValue(5)
 						For J = .G + ConstantTable2.ConstantHashValue(1) To JZero
@@ -214,7 +214,7 @@ Module SimulationMath2
 							If I = ConstantTable2.ConstantHashValue(1) Then Sorted(J) = YA1(J) Else Sorted(J) = YB1(J)
 						Next 
 						
-						Call GradientSorter.aqjn(.N, Sorted)
+						Call GradientSorter.SortValues(.N, Sorted)
 						
 						.SumT = ConstantTable2.ConstantKeyValue(5)
 						For J = .G + ConstantTable2.ConstantHashValue(1) To JZero
