@@ -39,7 +39,7 @@ Partial Friend Module ChartRenderer
                     For I = ConstantTable2.ConstantHashValue(1) To .PointCount Step ConstantTable2.ConstantHashValue(1)
                         SortKeys(I) = .Position(I)
                     Next I
-                    GradientSorter.aqjp(.PointCount, SortKeys, Order)
+                    GradientSorter.SortIndex(.PointCount, SortKeys, Order)
                     For I = ConstantTable2.ConstantHashValue(1) To .PointCount Step ConstantTable2.ConstantHashValue(1)
                         Blend.Colors(I) = Color.FromArgb(Alpha, .Color(Order(I)))
                         Blend.Positions(I) = .Position(Order(I))
@@ -71,7 +71,7 @@ Partial Friend Module ChartRenderer
             For I = ConstantTable2.ConstantHashValue(1) To .PointCount Step ConstantTable2.ConstantHashValue(1)
                 SortKeys(I) = .Position(I)
             Next I
-            GradientSorter.aqjp(.PointCount, SortKeys, Order)
+            GradientSorter.SortIndex(.PointCount, SortKeys, Order)
             For I = ConstantTable2.ConstantHashValue(1) To .PointCount Step ConstantTable2.ConstantHashValue(1)
                 Blend.Colors(I) = .Color(Order(I))
                 Blend.Positions(I) = .Position(Order(I))

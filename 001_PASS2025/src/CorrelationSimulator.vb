@@ -713,8 +713,8 @@ Module CorrelationSimulator
 
       '   Create sorted index arrays
 
-      Call GradientSorter.aqjo(DataLength, DataA, XY)
-      Call GradientSorter.aqjo(DataLength, DataB, Ix)
+      Call GradientSorter.SortIndex(DataLength, DataA, XY)
+      Call GradientSorter.SortIndex(DataLength, DataB, Ix)
 
       '   Re-rank sort ranks
 
@@ -892,8 +892,8 @@ Module CorrelationSimulator
       ReDim Iy(DataLength)
       ReDim YRanks(DataLength)
 
-      Call GradientSorter.aqjo(DataLength, X, Ix)
-      Call GradientSorter.aqjo(DataLength, Y, Iy)
+      Call GradientSorter.SortIndex(DataLength, X, Ix)
+      Call GradientSorter.SortIndex(DataLength, Y, Iy)
 
       NumRanks = 0
 

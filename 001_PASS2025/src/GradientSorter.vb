@@ -68,15 +68,15 @@ Module GradientSorter
         IndexRange(1, n, keys, order)
     End Sub
 
-    Public Sub aqjo(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
+    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
         IndexRange(1, n, keys, order)
     End Sub
 
-    Public Sub aqjp(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
+    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
         IndexRange(1, n, keys, order)
     End Sub
 
-    Public Sub aqju(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
+    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
         IndexRange(1, n, keys, order)
     End Sub
 

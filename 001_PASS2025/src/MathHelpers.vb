@@ -158,7 +158,7 @@ Partial Module MathHelpers
     End Sub
 
     ''' <summary>
-    ''' Uses the first Q entries of aqjo's order of distances to params.X, fits with degree
+    ''' Uses the first Q entries of SortIndex's order of distances to params.X, fits with degree
     ''' params.P, then refits params.Trials times with residual-based weights. Too few points or no
     ''' bracketing data gives the ConstantKeyValue(9) sentinel.
     ''' </summary>
@@ -211,7 +211,7 @@ Partial Module MathHelpers
 
                 Else
 
-                    GradientSorter.aqjo(params.N, distances, order)
+                    GradientSorter.SortIndex(params.N, distances, order)
 
                     farthest = distances(order(params.Q))
                     nearest = distances(order(ConstantTable2.ConstantHashValue(1)))
@@ -259,7 +259,7 @@ Partial Module MathHelpers
 
                             Next
 
-                            GradientSorter.aqjo(params.Q, residuals, residualOrder)
+                            GradientSorter.SortIndex(params.Q, residuals, residualOrder)
 
                             ' The scale is the residual at a rank picked from Q, times a factor.
                             ' CInt rounds an exact half to the even rank.
@@ -591,7 +591,7 @@ Partial Module MathHelpers
         sortedY = New Double(count + ConstantTable2.ConstantHashValue(1) - 1) {}
 
         'sort data points into ascending order
-        GradientSorter.aqjo(count, xData, order)
+        GradientSorter.SortIndex(count, xData, order)
 
         For idx = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
             sortedX(idx) = xData(order(idx))
@@ -1125,7 +1125,7 @@ Partial Module MathHelpers
 
         xGrouped = New Double(pointCount + ConstantTable2.ConstantHashValue(1) - 1) {}
         yGrouped = New Double(pointCount + ConstantTable2.ConstantHashValue(1) - 1) {}
-        GradientSorter.aqjo(pointCount, xData, order)
+        GradientSorter.SortIndex(pointCount, xData, order)
         groups = ConstantTable2.ConstantHashValue(1)
         groupSize = ConstantTable2.ConstantKeyValue(5)
 
@@ -1135,7 +1135,7 @@ Partial Module MathHelpers
 
             If idx > ConstantTable2.ConstantHashValue(1) Then
 
-                ' Replicates merge only when exactly equal to the previous abscissa in aqjo's
+                ' Replicates merge only when exactly equal to the previous abscissa in SortIndex's
                 ' order; values that differ by rounding stay separate groups.
                 If xData(sortedIdx) = previousX Then
 

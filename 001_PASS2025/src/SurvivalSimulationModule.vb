@@ -1460,7 +1460,7 @@ Module SurvivalSimulationModule
 
         ' The loop below relies on IT2 listing indices of Y in ascending time order, and it
         ' detects ties only between neighbours.
-        Call GradientSorter.aqju(NG1 + L, Y, IT2)
+        Call GradientSorter.SortIndex(NG1 + L, Y, IT2)
 
         AtRisk1 = NG1
         AtRisk2 = L
