@@ -93,7 +93,7 @@ Partial Module ChartRenderer
 								' Within each bin the groups are drawn in the order Rank1 lists
 								' them. Where bars overlap, a later group's fill covers an earlier
 								' one's.
-								GradientSorter.aqjq(1, HistoArray.NumGroupsActive, Count1, Rank1)
+								GradientSorter.SortIndexRange(1, HistoArray.NumGroupsActive, Count1, Rank1)
 							End If
 
 							For J = GroupStart To HistoArray.NumGroupsActive
@@ -391,7 +391,7 @@ Partial Module ChartRenderer
 								For J = GroupStart To HistoArray.NumGroupsActive
 									Count1(J) = CInt(HistoStats(J, K).Count)
 								Next J
-								GradientSorter.aqjq(1, HistoArray.NumGroupsActive, Count1, Rank1)
+								GradientSorter.SortIndexRange(1, HistoArray.NumGroupsActive, Count1, Rank1)
 							End If
 
 							For J = GroupStart To HistoArray.NumGroupsActive

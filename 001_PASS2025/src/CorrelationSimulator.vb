@@ -720,7 +720,7 @@ Module CorrelationSimulator
 
       TempStorage = 0
 
-      Call GradientSorter.aqjq(TempStorage, DataLength, Ix, Iy)
+      Call GradientSorter.SortIndexRange(TempStorage, DataLength, Ix, Iy)
 
       Call WindowHelpers.HighlightSelectionRed()
 
@@ -897,7 +897,7 @@ Module CorrelationSimulator
 
       NumRanks = 0
 
-      Call GradientSorter.aqjq(NumRanks, DataLength, Iy, YRanks)
+      Call GradientSorter.SortIndexRange(NumRanks, DataLength, Iy, YRanks)
 
       Call WindowHelpers.HighlightSelectionRed()
 

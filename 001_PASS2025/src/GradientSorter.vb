@@ -106,7 +106,7 @@ Module GradientSorter
     ''' order(first..last) lists the positions first..last in ascending key order. Applied to a
     ''' sort index (a permutation) it returns its inverse, i.e. the ranks.
     ''' </summary>
-    Public Sub aqjq(Of T)(ByVal first As Integer, ByVal last As Integer, ByVal keys As T(), ByRef order As Integer())
+    Public Sub SortIndexRange(Of T)(ByVal first As Integer, ByVal last As Integer, ByVal keys As T(), ByRef order As Integer())
         IndexRange(first, last, keys, order)
     End Sub
 

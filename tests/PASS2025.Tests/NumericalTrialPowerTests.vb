@@ -104,7 +104,7 @@ Public Class NumericalTrialPowerTests
         GradientSorter.SortIndex(Of Double)(4, keys, order)
         Assert.Equal(New Integer() {2, 4, 3, 1}, order.Skip(1).ToArray())
         Dim ranks As Integer() = Nothing
-        GradientSorter.aqjq(Of Integer)(0, 4, order, ranks)
+        GradientSorter.SortIndexRange(Of Integer)(0, 4, order, ranks)
         Assert.Equal(New Integer() {4, 1, 3, 2}, ranks.Skip(1).ToArray())
     End Sub
 
