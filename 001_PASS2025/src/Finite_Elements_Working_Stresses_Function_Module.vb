@@ -50,7 +50,7 @@ Partial Public Class PASSFrm
         ' PrintOrder(I) names the ProcIds slot that takes position I. Without sorting it is the
         ' identity, so the input order is kept.
         If CanSort = True Then
-            GradientSorter.aqjs(0, Count, ProcedureNames, PrintOrder)
+            GradientSorter.SortIndexRange(0, Count, ProcedureNames, PrintOrder)
         Else
             For I = 1 To Count
                 PrintOrder(I) = I

@@ -21,10 +21,6 @@ Module GradientSorter
         SortRange(1, n, values)
     End Sub
 
-    Public Sub SortValues(Of T)(ByVal n As Integer, ByVal values As T())
-        SortRange(1, n, values)
-    End Sub
-
     ' ---- index sorts: (n, keys, order) fills order(1..n) ----
 
     Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
@@ -68,18 +64,6 @@ Module GradientSorter
         IndexRange(1, n, keys, order)
     End Sub
 
-    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
-        IndexRange(1, n, keys, order)
-    End Sub
-
-    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
-        IndexRange(1, n, keys, order)
-    End Sub
-
-    Public Sub SortIndex(Of T)(ByVal n As Integer, ByVal keys As T(), ByRef order As Integer())
-        IndexRange(1, n, keys, order)
-    End Sub
-
     ''' <summary>
     ''' Reorders the index list the caller already holds in order(1..n) so that keys(order(k))
     ''' ascends. Started from the identity it gives the same result as SortIndex.
@@ -111,10 +95,6 @@ Module GradientSorter
     End Sub
 
     Public Sub SortIntegers(Of T)(ByVal first As Integer, ByVal last As Integer, ByVal keys As T(), ByRef order As Integer())
-        IndexRange(first, last, keys, order)
-    End Sub
-
-    Public Sub aqjs(Of T)(ByVal first As Integer, ByVal last As Integer, ByVal keys As T(), ByRef order As Integer())
         IndexRange(first, last, keys, order)
     End Sub
 
