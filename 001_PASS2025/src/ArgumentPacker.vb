@@ -462,7 +462,7 @@ Partial Module ArgumentPacker
     ''' returned to the caller.
     ''' </summary>
     Public Sub InsertPictureRecord(ByVal a As PassStructures.HeType, ByVal b As Integer)
-        If FileAndDialogHelper.ajql(a.WmfName) Then
+        If FileAndDialogHelper.GetFileLength(a.WmfName) Then
             ComputePictureSize(a, b)
             InsertMetafileImage(a.WmfName, -1, a.DisplayRatio)
             If a.AfterLF = ConstantTable2.ConstantHashValue(1) Then

@@ -27,7 +27,7 @@ Partial Module FileAndDialogHelper
     End Function
 
     ''' <summary>The name other modules use for GetFileLength.</summary>
-    Public Function ajql(ByVal filespec As String) As Long
+    Public Function GetFileLength(ByVal filespec As String) As Long
         Return GetFileLength(filespec)
     End Function
 

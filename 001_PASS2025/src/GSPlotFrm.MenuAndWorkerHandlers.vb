@@ -184,10 +184,10 @@ Partial Public Class GSPlotFrm
             StartBackgroundUpdate()
         End If
 
-        ' Except on the first load, the metafile is deleted after every run once ajql reports
+        ' Except on the first load, the metafile is deleted after every run once GetFileLength reports
         ' nonzero for it, even for cancelled or minimized runs.
         If Not _isFirstLoad Then
-            If FileAndDialogHelper.ajql(_plotInput.SplineParameters.MetaFileName) <> 0 Then
+            If FileAndDialogHelper.GetFileLength(_plotInput.SplineParameters.MetaFileName) <> 0 Then
                 FileAndDialogHelper.DeleteFileIfExists(_plotInput.SplineParameters.MetaFileName)
             End If
         End If

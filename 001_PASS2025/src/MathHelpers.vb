@@ -13,9 +13,9 @@ Partial Module MathHelpers
         UniqueCounter = UniqueCounter + ConstantTable2.ConstantHashValue(1)
         key = PlotDrawingHelpers.BuildResourcePath(prefix & UniqueCounter.ToString() & StringTable.GetString(2517242))
 
-        ' The counter steps and the path is rebuilt while ajql returns more than
+        ' The counter steps and the path is rebuilt while GetFileLength returns more than
         ' ConstantHashValue(0) for the candidate; the first key for which it does not is returned.
-        Do While FileAndDialogHelper.ajql(key) > ConstantTable2.ConstantHashValue(0)
+        Do While FileAndDialogHelper.GetFileLength(key) > ConstantTable2.ConstantHashValue(0)
             UniqueCounter = UniqueCounter + ConstantTable2.ConstantHashValue(1)
             key = PlotDrawingHelpers.BuildResourcePath(prefix & UniqueCounter.ToString() & StringTable.GetString(2517242))
         Loop

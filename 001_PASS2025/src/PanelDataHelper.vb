@@ -103,8 +103,8 @@ Partial Module PanelDataHelper
 			PrintHeader = Trim(GlobalState.AppSettings.InputText)
 			If Len(PrintHeader) > 0 Then
 				PrintHeader = GlobalState.AppSettings.HeaderPrefix & StringTable.GetString(2359326) & PrintHeader & StringTable.GetString(2359408)
-				' The line is added only when ajql returns nonzero.
-				If FileAndDialogHelper.ajql(PrintHeader) <> 0 Then
+				' The line is added only when GetFileLength returns nonzero.
+				If FileAndDialogHelper.GetFileLength(PrintHeader) <> 0 Then
 					AddReportLine(PrintHeader)
 				End If
 			End If
