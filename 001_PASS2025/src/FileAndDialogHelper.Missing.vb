@@ -26,11 +26,6 @@ Partial Module FileAndDialogHelper
         Return GetFileLength(filespec)
     End Function
 
-    ''' <summary>The name other modules use for GetFileLength.</summary>
-    Public Function GetFileLength(ByVal filespec As String) As Long
-        Return GetFileLength(filespec)
-    End Function
-
     ''' <summary>
     ''' SplitPath's path clean-up: trims the name and makes every separator the system's one, so
     ''' the directory and file parts split the same way on every system. j receives the length of
@@ -53,11 +48,6 @@ Partial Module FileAndDialogHelper
         If String.IsNullOrEmpty(filespec) Then Return ""
         Dim cut As Integer = Math.Max(filespec.LastIndexOf("\"c), filespec.LastIndexOf("/"c))
         Return If(cut < 0, "", filespec.Substring(0, cut))
-    End Function
-
-    ''' <summary>The name other modules use for GetFolder.</summary>
-    Public Function ajqp(ByVal filespec As String) As String
-        Return GetFolder(filespec)
     End Function
 
     ''' <summary>The name other modules use for GetFolder.</summary>

@@ -62,7 +62,7 @@ Partial Public Class GSPlotFrm
 
             ' GlobalState.SpsFileFolder is the starting folder here and is updated from the chosen file, so
             ' the next dialog opens there.
-            GlobalState.SpsFileFolder = FileAndDialogHelper.ajqp(dialog.FileName)
+            GlobalState.SpsFileFolder = FileAndDialogHelper.GetFolder(dialog.FileName)
 
             reader = New System.IO.StreamReader(dialog.FileName)
             Try
