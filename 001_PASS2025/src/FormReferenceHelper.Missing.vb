@@ -20,10 +20,6 @@ Partial Module FormReferenceHelper
         RefreshOpenForms()
     End Sub
 
-    Public Sub ajqb()
-        RefreshOpenForms()
-    End Sub
-
     Public Sub ReleaseForm()
         RefreshOpenForms()
     End Sub

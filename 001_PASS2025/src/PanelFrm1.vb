@@ -34,7 +34,7 @@ Partial Public Class PanelFrm
             ReDim Preserve GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length)
             GlobalState.RegisteredProcIds(GlobalState.RegisteredProcIds.Length - 1) = ProcIdNum
             GlobalState.RegisteredProcIds(0) = GlobalState.RegisteredProcIds(0) + 1
-            FormReferenceHelper.ajqb()
+            FormReferenceHelper.RefreshOpenForms()
         End If
     End Sub
 
