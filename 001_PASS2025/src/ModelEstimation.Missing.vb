@@ -13,7 +13,7 @@ Partial Module ModelEstimation
 	Public Sub ajmv(ByRef a As MixedModelTypes.MxM_Type, ByRef b As PASS_2025.PanelFrm)
 		Dim n As Integer = a.NumPlist
 		If n < 1 Then Exit Sub
-		TermTestBuilder.ajmq(a)
+		TermTestBuilder.PrepareModelFit(a)
 		Dim size As Integer = a.DE.NumInd
 		If size < 4 Then size = Math.Max(4, 10 * n)
 		Dim mutate As Double = If(a.DE.Mutate > 0.0, a.DE.Mutate, 0.8)

@@ -214,7 +214,7 @@ SkipOffDiagonal:
 			a.StartingValues(9) = ConstantTable2.ConstantKeyValue(412)
 		End If
 
-		TermTestBuilder.ajmq(a)
+		TermTestBuilder.PrepareModelFit(a)
 		MixedModelCalc.BuildParameterIndex(a)
 		j = 0
 

@@ -6,7 +6,7 @@ Partial Module TermTestBuilder
     ''' Pool(0) and Pool(1) already hold), a zero step length becomes 1, a missing retry count 1, and
     ''' the best and last likelihoods start at the no-value sentinel.
     ''' </summary>
-    Public Sub ajmq(ByRef Model As MixedModelTypes.MxM_Type)
+    Public Sub PrepareModelFit(ByRef Model As MixedModelTypes.MxM_Type)
         Dim slots As Integer = 2 + Math.Max(0, Model.Nr.MaxFSIters) + Math.Max(0, Model.Nr.MaxNRIters)
         If Model.Pool Is Nothing Then
             ReDim Model.Pool(slots)
