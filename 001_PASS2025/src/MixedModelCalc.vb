@@ -495,7 +495,7 @@ Partial Module MixedModelCalc
                 If Len(Tmx.FormError) > 0 Then Exit Sub
             Next N
             ' These run only after labels and contrast matrices exist for every model.
-            TermTestBuilder.ajmr(Tmx, TForm)
+            TermTestBuilder.BuildFixedTermTests(Tmx, TForm)
             TermTestBuilder.InitializeIndexTables(Tmx, TForm)
             K = Len(Tmx.FormError)
         End With

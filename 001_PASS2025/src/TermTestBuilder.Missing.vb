@@ -25,7 +25,7 @@ Partial Module TermTestBuilder
     ''' Builds the hypothesis matrix of every term of the fixed model (BuildTermTest), once its
     ''' labels and contrast matrices exist. The first error ends the pass and is copied to the model.
     ''' </summary>
-    Public Sub ajmr(ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
+    Public Sub BuildFixedTermTests(ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
         Dim term As Integer
         For term = 1 To Model.MdlF.NumTerms
             BuildTermTest(term, Model.MdlF)
