@@ -609,7 +609,7 @@ Partial Module ButtonImages
 #Region "Other dialogs and plot routines"
 
     ''' <summary>The surface-plot dialog's name for SetupSplitButtonLayout.</summary>
-    Public Sub aqbw(ByRef button As SplitButton)
+    Public Sub SetupSplitButtonLayout(ByRef button As SplitButton)
         SetupSplitButtonLayout(button)
     End Sub
 

@@ -49,7 +49,7 @@ Partial Public Class SurfacePlot3DFrm
     End Sub
 
     Private Sub HandleSplitButtonClick(sender As Object, e As EventArgs)
-        Call ButtonImages.aqbw(CType(sender, SplitButton))
+        Call ButtonImages.SetupSplitButtonLayout(CType(sender, SplitButton))
     End Sub
     Private Sub HandleSplitButtonAltClick(sender As Object, e As EventArgs)
         Call ButtonImages.SetupSplitButtonStates(CType(sender, SplitButton))
