@@ -78,7 +78,7 @@ Public Class BorderDotFrm
             AddHandler splitButton.CustomButtonClicked, AddressOf SplitButton_CustomButtonClicked
             AddHandler splitButton.GetWindowReady, AddressOf SplitButton_GetWindowReady
         End If
-        ButtonImages.aqez(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), splitButton, fill)
+        ButtonImages.SetFillButton(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0), splitButton, fill)
     End Sub
 
     Private Sub BorderDotFrm_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)

@@ -608,16 +608,6 @@ Partial Module ButtonImages
 
 #Region "Other dialogs and plot routines"
 
-    ''' <summary>The surface-plot dialog's name for SetupSplitButtonLayout.</summary>
-    Public Sub SetupSplitButtonLayout(ByRef button As SplitButton)
-        SetupSplitButtonLayout(button)
-    End Sub
-
-    ''' <summary>The dot-plot and surface dialogs' name for SetFillButton.</summary>
-    Public Sub aqez(ByVal mode As Integer, ByVal kind As Integer, ByRef button As SplitButton, ByRef fill As ChartModel.FillStructure)
-        StyleApplier.InitiateFills(mode, kind, button, fill)
-    End Sub
-
     ''' <summary>Shows the fill of layout slot index on button (nothing when the slot is empty).</summary>
     Public Sub ApplyImage(ByVal mode As Integer, ByRef button As SplitButton, ByVal index As Integer)
         Dim fill As ChartModel.FillStructure

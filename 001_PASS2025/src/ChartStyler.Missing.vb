@@ -44,7 +44,7 @@ Partial Module ChartStyler
     End Sub
 
     ''' <summary>
-    ''' The gradient counterpart of ButtonImages.aqez: shows gradient on the split button's face, framed
+    ''' The gradient counterpart of ButtonImages.SetFillButton: shows gradient on the split button's face, framed
     ''' like StyleApplier.SetButtonColor (mode -1 fills the whole face, any other mode leaves a
     ''' one-pixel frame). kind is passed on as the brush extent.
     ''' </summary>

@@ -106,7 +106,7 @@ Partial Public Class SurfacePlot3DFrm
             AddHandler button.CustomButtonClicked, AddressOf wwk
             AddHandler button.GetWindowReady, AddressOf HandleSplitButtonClick
         End If
-        ButtonImages.aqez(1, 0, button, fill)
+        ButtonImages.SetFillButton(1, 0, button, fill)
     End Sub
     Private Sub ApplyGradientFormat(ByRef button As SplitButton, ByRef gradient As ChartModel.GradientStructure)
         If _initializing = True Then
