@@ -69,9 +69,9 @@ Partial Public Class PASSFrm
     End Sub
 
     Private Sub WireButtonClicks()
-        AddHandler MenuItemOne.Click, AddressOf apml
-        AddHandler MenuItemTwo.Click, AddressOf apml
-        AddHandler ExtraMenuItemTwo.Click, AddressOf apml
+        AddHandler MenuItemOne.Click, AddressOf TreeMenuItemClick
+        AddHandler MenuItemTwo.Click, AddressOf TreeMenuItemClick
+        AddHandler ExtraMenuItemTwo.Click, AddressOf TreeMenuItemClick
     End Sub
 
     Private Sub FocusOnClick(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonPanel.Click

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The main window's procedure navigator: the tree filler the mode combo, the Find button and
-''' ShowAllProcs call (FillListBoxfromNode), the context menu of the tree (apml), the search
+''' ShowAllProcs call (FillListBoxfromNode), the context menu of the tree (TreeMenuItemClick), the search
 ''' (apmy) and the Load handler that wires them and fills the tree once.
 ''' </summary>
 Partial Public Class PASSFrm
@@ -124,7 +124,7 @@ Partial Public Class PASSFrm
     ''' The tree's context menu: Clear List empties the tree and the category window, Help opens
     ''' the main window's help topic, Home returns to the start page.
     ''' </summary>
-    Private Sub apml(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TreeMenuItemClick(ByVal sender As Object, ByVal e As EventArgs)
         If sender Is MenuItemOne Then
             ProcedureTree.Nodes.Clear()
             ClearCategoryButtons()
