@@ -142,7 +142,7 @@ Partial Public Class PASSFrm
         ' Moving focus off the button raises its Leave handler first, so its text turns white
         ' unless the cursor is still over it.
         CType(ModeComboBox, Control).Focus()
-        apmy()
+        ShowSearchResults()
     End Sub
 
     Private Sub SetForeColorBlack(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton2.MouseEnter

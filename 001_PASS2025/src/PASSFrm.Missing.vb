@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The main window's procedure navigator: the tree filler the mode combo, the Find button and
 ''' ShowAllProcs call (FillListBoxfromNode), the context menu of the tree (TreeMenuItemClick), the search
-''' (apmy) and the Load handler that wires them and fills the tree once.
+''' (ShowSearchResults) and the Load handler that wires them and fills the tree once.
 ''' </summary>
 Partial Public Class PASSFrm
 
@@ -172,7 +172,7 @@ Partial Public Class PASSFrm
     End Sub
 
     ''' <summary>The Find button: the tree shows the procedures that match InputTextBox.</summary>
-    Private Sub apmy()
+    Private Sub ShowSearchResults()
         FillListBoxfromNode(Enums._OutLineTop.Search)
     End Sub
 

@@ -67,7 +67,7 @@ Partial Public Class PASSFrm
     Private Sub InputTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
-            apmy()
+            ShowSearchResults()
         End If
     End Sub
 
