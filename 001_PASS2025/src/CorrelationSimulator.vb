@@ -518,11 +518,11 @@ Module CorrelationSimulator
 
             FillCount = 1
 
-            XiBar = DistributionSampling.aqiz(FillCount)
+            XiBar = DistributionSampling.DrawStandardNormal(FillCount)
 
             FillCount = 1
 
-            YiBar = DistributionSampling.aqiz(FillCount)
+            YiBar = DistributionSampling.DrawStandardNormal(FillCount)
 
             p(i) = XiBar
 

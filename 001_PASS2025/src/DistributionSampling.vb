@@ -884,7 +884,7 @@ Module DistributionSampling
     ''' every call, so every value is new); the routine sets it to 0 and keeps the pair's second
     ''' value, which a call with Fresh = 0 returns.
     ''' </summary>
-    Public Function aqiz(ByRef Fresh As Integer) As Double
+    Public Function DrawStandardNormal(ByRef Fresh As Integer) As Double
         If Fresh <> 0 Then HaveSpareNormal = False
         Fresh = 0
         Return StandardNormal()
