@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Gamma-distribution routines of the one-sample gamma test in the simulations (SimulationStats,
 ''' SimulationMath.ComputeStatistic test type 2). aipt fits the gamma shape to a sample by maximum
-''' likelihood; aipu gives the critical values the resulting statistic 2 * shape * sum / mean0 is
+''' likelihood; ChiSquareQuantile gives the critical values the resulting statistic 2 * shape * sum / mean0 is
 ''' compared with. Under the null that statistic is chi-square with 2 * n * shape degrees of freedom,
 ''' which the callers pass as scale ((size + size) * shape).
 ''' </summary>
@@ -13,7 +13,7 @@ Module asp
     ''' probability prob below it. shape is the fitted per-observation shape already contained in df.
     ''' A df or prob outside its range returns 0.
     ''' </summary>
-    Public Function aipu(ByVal upperTail As Integer, ByVal prob As Double, ByVal shape As Double, ByVal df As Double) As Double
+    Public Function ChiSquareQuantile(ByVal upperTail As Integer, ByVal prob As Double, ByVal shape As Double, ByVal df As Double) As Double
         If df <= 0.0 Or prob <= 0.0 Or prob >= 1.0 Then Return 0.0
         Dim target As Double = If(upperTail = 1, 1.0 - prob, prob)
         Dim a As Double = df / 2.0
