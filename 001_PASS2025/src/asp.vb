@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Gamma-distribution routines of the one-sample gamma test in the simulations (SimulationStats,
-''' SimulationMath.ComputeStatistic test type 2). aipt fits the gamma shape to a sample by maximum
+''' SimulationMath.ComputeStatistic test type 2). FitGammaShape fits the gamma shape to a sample by maximum
 ''' likelihood; ChiSquareQuantile gives the critical values the resulting statistic 2 * shape * sum / mean0 is
 ''' compared with. Under the null that statistic is chi-square with 2 * n * shape degrees of freedom,
 ''' which the callers pass as scale ((size + size) * shape).
@@ -41,7 +41,7 @@ Module asp
     ''' Choi-Wette approximation, for at most maxIterations steps or until the step falls below
     ''' tolerance. Non-positive values or a constant sample leave shape and scale at 0.
     ''' </summary>
-    Public Sub aipt(ByVal count As Integer, ByVal maxIterations As Integer, ByVal tolerance As Double, ByRef total As Double, ByRef values() As Double, ByRef shape As Double, ByRef scale As Double)
+    Public Sub FitGammaShape(ByVal count As Integer, ByVal maxIterations As Integer, ByVal tolerance As Double, ByRef total As Double, ByRef values() As Double, ByRef shape As Double, ByRef scale As Double)
         Dim logSum As Double = 0.0
         Dim index As Integer
         total = 0.0
