@@ -150,22 +150,22 @@ Friend Module KappaStatistics
                 ' interval, 2*z*SE.
                 Dim level As Double = (detail.CC + 1.0) / 2.0
                 zValue = Math.Abs(ApproximationMath.SolveLowerBound(level))
-                detail.CI.akss = detail.Kappa + zValue * detail.SE
-                detail.CI.aksq = detail.Kappa - zValue * detail.SE
-                detail.WTrial = detail.CI.akss - detail.CI.aksq
+                detail.CI.UpperCL = detail.Kappa + zValue * detail.SE
+                detail.CI.LowerCL = detail.Kappa - zValue * detail.SE
+                detail.WTrial = detail.CI.UpperCL - detail.CI.LowerCL
             Case 1
                 'Upper limit
                 zValue = Math.Abs(ApproximationMath.SolveLowerBound(detail.CC))
-                detail.CI.akss = detail.Kappa + zValue * detail.SE
-                detail.CI.aksq = ConstantTable2.ConstantKeyValue(49)
-                detail.WTrial = detail.CI.akss - detail.Kappa
+                detail.CI.UpperCL = detail.Kappa + zValue * detail.SE
+                detail.CI.LowerCL = ConstantTable2.ConstantKeyValue(49)
+                detail.WTrial = detail.CI.UpperCL - detail.Kappa
             Case 2
                 'Lower limit
                 zValue = Math.Abs(ApproximationMath.SolveLowerBound(detail.CC))
                 ' Kappa cannot exceed 1, so 1 is the fixed upper limit.
-                detail.CI.akss = 1.0
-                detail.CI.aksq = detail.Kappa - zValue * detail.SE
-                detail.WTrial = detail.Kappa - detail.CI.aksq
+                detail.CI.UpperCL = 1.0
+                detail.CI.LowerCL = detail.Kappa - zValue * detail.SE
+                detail.WTrial = detail.Kappa - detail.CI.LowerCL
         End Select
     End Sub
 
