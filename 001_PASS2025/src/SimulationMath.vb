@@ -826,7 +826,7 @@ Module SimulationMath
                 End If
                 statistic = ConstantTable2.ConstantKeyValue(8) * total / ConstantTable2.ConstantKeyValue(62)
             Case 2
-                asp.FitGammaShape(count, ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantKeyValue(45), total, values, factor, extra)
+                GammaTest.FitGammaShape(count, ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantKeyValue(45), total, values, factor, extra)
                 ' Unlike case 1, nullValue is not checked here. Zero gives infinity or NaN.
                 statistic = ConstantTable2.ConstantKeyValue(8) * total / nullValue * factor
         End Select

@@ -306,18 +306,18 @@ Module SimulationStats
                             scale = (size + size) * dfValue
                             Select Case passT.AltHypo
                                 Case 1
-                                    If asp.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat Then _
+                                    If GammaTest.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat Then _
                                         altCount(test) += 1
                                 Case 2
-                                    If asp.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat Then _
+                                    If GammaTest.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat Then _
                                         altCount(test) += 1
                                 Case Else
                                     ' The two-sided case splits alpha between the tails. Alpha
                                     ' 0.05 puts 0.025 in each tail, and the trial counts as a
                                     ' non-rejection only when stat falls strictly between the two
                                     ' bounds.
-                                    Dim lower As Double = asp.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, scale)
-                                    upper = asp.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, scale)
+                                    Dim lower As Double = GammaTest.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, scale)
+                                    upper = GammaTest.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, scale)
                                     If lower < stat And stat < upper _
                                        Then altCount(test) += 1
                             End Select
@@ -325,14 +325,14 @@ Module SimulationStats
                             scale = (size + size) * dfValue
                             Select Case passT.AltHypo
                                 Case 1
-                                    If asp.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
+                                    If GammaTest.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
                                        Then nullCount(test) += 1
                                 Case 2
-                                    If asp.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
+                                    If GammaTest.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
                                        Then nullCount(test) += 1
                                 Case Else
-                                    Dim lower As Double = asp.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, scale)
-                                    upper = asp.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, scale)
+                                    Dim lower As Double = GammaTest.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, scale)
+                                    upper = GammaTest.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, scale)
                                     If lower < stat And stat < upper _
                                        Then nullCount(test) += 1
                             End Select
@@ -617,19 +617,19 @@ Module SimulationStats
                             scale = (size + size) * dfValue
                             Select Case passT.AltHypo
                                 Case 1
-                                    If asp.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
+                                    If GammaTest.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
                                        Then
                                         altCount(test) += 1
                                     End If
                                 Case 2
-                                    If asp.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
+                                    If GammaTest.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
                                        Then
                                         altCount(test) += 1
                                     End If
                                 Case Else
-                                    Dim lower As Double = asp.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, _
+                                    Dim lower As Double = GammaTest.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, _
                                                                    scale)
-                                    upper = asp.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, _
+                                    upper = GammaTest.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, _
                                                      scale)
                                     If lower < stat And stat < upper Then _
                                        altCount(test) += 1
@@ -639,15 +639,15 @@ Module SimulationStats
                             scale = (size + size) * dfValue
                             Select Case passT.AltHypo
                                 Case 1
-                                    If asp.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
+                                    If GammaTest.ChiSquareQuantile(1, sim.Alpha, dfValue, scale) > stat _
                                        Then nullCount(test) += 1
                                 Case 2
-                                    If asp.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
+                                    If GammaTest.ChiSquareQuantile(0, sim.Alpha, dfValue, scale) < stat _
                                        Then nullCount(test) += 1
                                 Case Else
-                                    Dim lower As Double = asp.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, _
+                                    Dim lower As Double = GammaTest.ChiSquareQuantile(0, sim.Alpha / 2, dfValue, _
                                                                    scale)
-                                    upper = asp.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, _
+                                    upper = GammaTest.ChiSquareQuantile(1, sim.Alpha / 2, dfValue, _
                                                      scale)
                                     If lower < stat And stat < upper Then _
                                        nullCount(test) += 1

@@ -5,7 +5,7 @@
 ''' compared with. Under the null that statistic is chi-square with 2 * n * shape degrees of freedom,
 ''' which the callers pass as scale ((size + size) * shape).
 ''' </summary>
-Module asp
+Module GammaTest
 
     ''' <summary>
     ''' Quantile of the gamma distribution with shape df / 2 and scale 2 (chi-square with df degrees
