@@ -471,7 +471,7 @@ Partial Module ApproximationMath
 			methodCode = ConstantTable2.ConstantHashValue(120)
 			Dim mode As Integer = ConstantTable2.ConstantHashValue(0)
 			' value is ByRef, so the caller's argument is overwritten with the result.
-			value = NumericalMethods.akyp(methodCode, mode, outputB, outputA, tolerance, parameters, iterationLimit, owner)
+			value = NumericalMethods.SearchRoot(methodCode, mode, outputB, outputA, tolerance, parameters, iterationLimit, owner)
 			result = value
 		End If
 		EvaluateFormBoundedValue = result

@@ -32,24 +32,24 @@ Module FitParameterSolver
 			Case 1
 				lowerBound = ConstantTable2.ConstantKeyValue(1174)
 				upperBound = auc2 * ConstantTable2.ConstantKeyValue(81)
-				auc1 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
+				auc1 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
 				' Power is read back from slot ConstantHashValue(48) after the solver returns, so
 				' this read must follow the call.
 				power = parameters(ConstantTable2.ConstantHashValue(48))
 			Case 2
 				lowerBound = auc2 * ConstantTable2.ConstantKeyValue(1175)
 				upperBound = ConstantTable2.ConstantKeyValue(96)
-				auc1 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
+				auc1 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
 				power = parameters(ConstantTable2.ConstantHashValue(48))
 			Case 3
 				lowerBound = ConstantTable2.ConstantKeyValue(1174)
 				upperBound = auc1 * ConstantTable2.ConstantKeyValue(81)
-				auc2 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
+				auc2 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
 				power = parameters(ConstantTable2.ConstantHashValue(48))
 			Case 4
 				lowerBound = auc1 * ConstantTable2.ConstantKeyValue(1175)
 				upperBound = ConstantTable2.ConstantKeyValue(96)
-				auc2 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
+				auc2 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(0), lowerBound, upperBound, tolerance, parameters, settings.MaxIters, panel)
 				power = parameters(ConstantTable2.ConstantHashValue(48))
 		End Select
 	End Sub
@@ -221,7 +221,7 @@ Module FitParameterSolver
                 If mode = ConstantTable2.ConstantHashValue(1) Then
                     ' The search runs between ConstantKeyValue(8) and GlobalState.SampleSizeCeiling, and power
                     ' comes back through slot ConstantHashValue(48).
-                    n1 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
+                    n1 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
                     power = parameters(ConstantTable2.ConstantHashValue(48))
                     ' A solved n1 at or below the threshold marks both n1 and ratio with
                     ' ConstantKeyValue(9), so ratio is never divided by it.
@@ -234,7 +234,7 @@ Module FitParameterSolver
                 Else
                     ' Here n1 is the caller's value, so ratio divides by the input n1 and not by a
                     ' solved one.
-                    n2 = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
+                    n2 = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, ConstantTable2.ConstantKeyValue(0), parameters, settings.MaxIters, panel)
                     power = parameters(ConstantTable2.ConstantHashValue(48))
                     If n2 > ConstantTable2.ConstantKeyValue(5) Then
                         ratio = n2 / n1

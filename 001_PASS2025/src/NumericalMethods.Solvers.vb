@@ -81,40 +81,35 @@ Partial Module NumericalMethods
     ''' searched from lower by doubling (upper is the first trial step end) and then by bisection.
     ''' Returns ConstantKeyValue(9) when no root is found.
     ''' </summary>
-    Public Function akyp(ByVal code As Integer, ByVal mode As Integer, ByVal lower As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
+    Public Function SearchRoot(ByVal code As Integer, ByVal mode As Integer, ByVal lower As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
         If mode = 1 Then
             Return SearchWholeNumber(code, lower, upper, params, aux, owner)
         End If
         Return BrentRoot(code, lower, upper, tolerance, params, aux, owner, True)
     End Function
 
-    ''' <summary>Same search as akyp (the name the pass solvers use).</summary>
-    Public Function SearchRoot(ByVal code As Integer, ByVal mode As Integer, ByVal lower As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
-        Return akyp(code, mode, lower, upper, tolerance, params, aux, owner)
-    End Function
-
-    ''' <summary>Same search as akyp, for callers that have bracketed the root themselves.</summary>
+    ''' <summary>Same search as SearchRoot, for callers that have bracketed the root themselves.</summary>
     Public Function FindRoot(ByVal code As Integer, ByVal mode As Integer, ByVal lower As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
-        Return akyp(code, mode, lower, upper, tolerance, params, aux, owner)
+        Return SearchRoot(code, mode, lower, upper, tolerance, params, aux, owner)
     End Function
 
-    ''' <summary>Same search as akyp.</summary>
+    ''' <summary>Same search as SearchRoot.</summary>
     Public Function FindZero(ByVal code As Integer, ByVal mode As Integer, ByVal lower As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
-        Return akyp(code, mode, lower, upper, tolerance, params, aux, owner)
+        Return SearchRoot(code, mode, lower, upper, tolerance, params, aux, owner)
     End Function
 
     ''' <summary>
-    ''' Sample-size search: mode 1 (whole numbers from start) as in akyp; any other mode a real
+    ''' Sample-size search: mode 1 (whole numbers from start) as in SearchRoot; any other mode a real
     ''' root in [start, upper].
     ''' </summary>
     Public Function FindSampleSize(ByVal code As Integer, ByVal mode As Integer, ByVal start As Double, ByVal upper As Double, ByVal tolerance As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object) As Double
-        Return akyp(code, mode, start, upper, tolerance, params, aux, owner)
+        Return SearchRoot(code, mode, start, upper, tolerance, params, aux, owner)
     End Function
 
     ''' <summary>
     ''' Walks the ascending trial points points(1..count) and returns in lower and upper the first
     ''' neighbouring pair over which objective code changes sign. When no pair does, lower and
-    ''' upper are the first and last points (akyp then widens the interval itself).
+    ''' upper are the first and last points (SearchRoot then widens the interval itself).
     ''' </summary>
     Public Sub FindBracketEnds(ByVal code As Integer, ByVal count As Integer, ByRef points() As Double, ByRef lower As Double, ByRef upper As Double, ByRef params() As Double, ByRef aux As Integer, ByVal owner As Object)
         Dim i As Integer

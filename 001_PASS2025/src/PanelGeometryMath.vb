@@ -39,7 +39,7 @@ Module PanelGeometryMath
 
     ''' <summary>
     ''' Modes 1 and 2 solve for result in closed form from the alpha and beta quantiles. Any other
-    ''' mode hands the inputs to NumericalMethods.akyp and returns its root.
+    ''' mode hands the inputs to NumericalMethods.SearchRoot and returns its root.
     ''' </summary>
     Public Sub FillPanelSamples(ByRef value As Double, ByRef result As Double, ByRef shape1 As Double, ByRef shape2 As Double, ByRef alpha As Double, ByRef mode As Integer, ByRef beta As Double, ByRef row As Integer, ByRef flag As Integer, ByRef panel As PASS_2025.PanelFrm)
 
@@ -85,9 +85,9 @@ Module PanelGeometryMath
                 ' flag picks the solver's bounds: a fixed lower bound when zero, otherwise both
                 ' bounds scaled by value.
                 If flag = 0 Then
-                    result = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(64), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(29), value * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
+                    result = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(64), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(29), value * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
                 Else
-                    result = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(64), ConstantTable2.ConstantHashValue(0), value * ConstantTable2.ConstantKeyValue(181), value * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
+                    result = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(64), ConstantTable2.ConstantHashValue(0), value * ConstantTable2.ConstantKeyValue(181), value * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
                 End If
         End Select
     End Sub
@@ -135,9 +135,9 @@ Module PanelGeometryMath
                 samples(ConstantTable2.ConstantHashValue(8)) = mode
                 samples(ConstantTable2.ConstantHashValue(6)) = beta
                 If flag = 0 Then
-                    result = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(121), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(29), value * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
+                    result = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(121), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(29), value * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
                 Else
-                    result = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(121), ConstantTable2.ConstantHashValue(0), value * ConstantTable2.ConstantKeyValue(181), value * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
+                    result = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(121), ConstantTable2.ConstantHashValue(0), value * ConstantTable2.ConstantKeyValue(181), value * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
                 End If
         End Select
     End Sub
@@ -259,7 +259,7 @@ Module PanelGeometryMath
                 samples(ConstantTable2.ConstantHashValue(15)) = result
                 samples(ConstantTable2.ConstantHashValue(8)) = mode
                 samples(ConstantTable2.ConstantHashValue(6)) = alpha
-                result = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
+                result = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), samples, row, panel)
         End Select
     End Sub
 

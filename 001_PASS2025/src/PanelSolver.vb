@@ -841,9 +841,9 @@ Module PanelSolver
             Case Else
                 If replacement = 0 Then
                     If solveFor = ConstantTable2.ConstantHashValue(2) Then
-                        ' The slot indexes here are a layout shared with the akyp call: the same
+                        ' The slot indexes here are a layout shared with the SearchRoot call: the same
                         ' indexes are read back after it returns. The layout depends on the first
-                        ' argument to akyp, so slot numbers from one call type cannot be reused
+                        ' argument to SearchRoot, so slot numbers from one call type cannot be reused
                         ' for another.
                         values = New Double(ConstantTable2.ConstantHashValue(68) - 1) {}
                         values(ConstantTable2.ConstantHashValue(1)) = meanNull
@@ -866,9 +866,9 @@ Module PanelSolver
                         ' lower end and an upper end scaled from meanNull. The second has both
                         ' ends scaled from meanNull.
                         If searchFlag = 0 Then
-                            meanAlternative = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(15), meanNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                            meanAlternative = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(15), meanNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                         Else
-                            meanAlternative = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(0), meanNull * ConstantTable2.ConstantKeyValue(1175), meanNull * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                            meanAlternative = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(0), meanNull * ConstantTable2.ConstantKeyValue(1175), meanNull * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                         End If
                         ' A sentinel return from the search means no mean was found, so both
                         ' attained levels are marked the same way instead of being read from the
@@ -881,7 +881,7 @@ Module PanelSolver
                             actualAlpha = values(ConstantTable2.ConstantHashValue(15))
                         End If
                         ' These outputs are read back whether or not the search succeeded, so the
-                        ' caller gets whatever the array holds after akyp returns.
+                        ' caller gets whatever the array holds after SearchRoot returns.
                         sampleSize = values(ConstantTable2.ConstantHashValue(6))
                         failures = values(ConstantTable2.ConstantHashValue(24))
                         upperFailures = values(ConstantTable2.ConstantHashValue(25))
@@ -954,9 +954,9 @@ Module PanelSolver
                                 ' searchFlag picks between a search interval scaled from probNull
                                 ' and a fixed one that ends at a multiple of probNull.
                                 If searchFlag = 0 Then
-                                    root = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(0), probNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                                    root = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(0), probNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                                 Else
-                                    root = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), probNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                                    root = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), probNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                                 End If
                                 ' The attained beta and the mean are only formed when the search
                                 ' returned a positive probability. Otherwise the sentinel is
@@ -1026,9 +1026,9 @@ Module PanelSolver
                                 ' lambdaNull instead.
                                 lowerStart = sampleSize * testDuration / (meanNull * ConstantTable2.ConstantKeyValue(98))
                                 upperStart = sampleSize * testDuration / ConstantTable2.ConstantKeyValue(206)
-                                probAlternative = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(0), lowerStart, upperStart, ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                                probAlternative = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(0), lowerStart, upperStart, ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                             Else
-                                probAlternative = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), lambdaNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                                probAlternative = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), lambdaNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                             End If
                             If probAlternative > ConstantTable2.ConstantKeyValue(5) Then
                                 lowerValue = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, probAlternative)
@@ -1119,7 +1119,7 @@ Module PanelSolver
             Case Else
                 If replacement = 0 Then
                     ' These slots must match the layout used by SolveStageFive, because the same
-                    ' akyp call type reads them.
+                    ' SearchRoot call type reads them.
                     If solveFor = ConstantTable2.ConstantHashValue(2) Then
                         values(ConstantTable2.ConstantHashValue(1)) = meanNull
                         values(ConstantTable2.ConstantHashValue(2)) = meanAlternative
@@ -1138,9 +1138,9 @@ Module PanelSolver
                         values(ConstantTable2.ConstantHashValue(67)) = useAlternative
                         values(ConstantTable2.ConstantHashValue(26)) = beta
                         If searchFlag = 0 Then
-                            meanNull = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(26), meanAlternative * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                            meanNull = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(26), meanAlternative * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                         Else
-                            meanNull = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(0), meanAlternative * ConstantTable2.ConstantKeyValue(1175), meanAlternative * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+                            meanNull = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(0), meanAlternative * ConstantTable2.ConstantKeyValue(1175), meanAlternative * ConstantTable2.ConstantKeyValue(10), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                         End If
                         ' Unlike SolveStageFive, the outputs are read back without a sentinel
                         ' check on meanNull.
@@ -1326,7 +1326,7 @@ Module PanelSolver
     End Sub
 
     ''' <summary>
-    ''' Solves for alpha through akyp over a fixed interval, using the remaining design values
+    ''' Solves for alpha through SearchRoot over a fixed interval, using the remaining design values
     ''' packed in the shared layout. alpha is overwritten by the return value, and the other outputs
     ''' are read back from the array.
     ''' </summary>
@@ -1352,7 +1352,7 @@ Module PanelSolver
         values(ConstantTable2.ConstantHashValue(26)) = beta
         ' The slot indexes written above must match the ones the ConstantHashValue(31) call type
         ' reads, and the reads below must use the same indexes.
-        alpha = NumericalMethods.akyp(ConstantTable2.ConstantHashValue(31), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
+        alpha = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(31), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
         actualBeta = values(ConstantTable2.ConstantHashValue(8))
         sampleSize = values(ConstantTable2.ConstantHashValue(6))
         failures = values(ConstantTable2.ConstantHashValue(24))

@@ -137,21 +137,21 @@ Public Class NumericalTrialPowerTests
 
     <Fact>
     Public Sub RootSearchWidensToTheBracketAndFindsTheQuantile()
-        ' As FitParameterSolver calls akyp: mode ConstantHashValue(0), a start interval that does
+        ' As FitParameterSolver calls SearchRoot: mode ConstantHashValue(0), a start interval that does
         ' not hold the root.
         Dim params As Double() = {0.0, 0.975}
         Dim aux As Integer = 100
-        Dim root As Double = NumericalMethods.akyp(QuantileCode, ConstantTable2.ConstantHashValue(0), 0.0, 1.0, 0.000000000001, params, aux, Nothing)
+        Dim root As Double = NumericalMethods.SearchRoot(QuantileCode, ConstantTable2.ConstantHashValue(0), 0.0, 1.0, 0.000000000001, params, aux, Nothing)
         Assert.Equal(Z975, root, 9)
     End Sub
 
     <Fact>
     Public Sub SampleSizeSearchFindsTheSmallestSufficientN()
-        ' As FitParameterSolver calls akyp for a sample size: mode ConstantHashValue(1), from
+        ' As FitParameterSolver calls SearchRoot for a sample size: mode ConstantHashValue(1), from
         ' ConstantKeyValue(8). Effect 0.5, power 0.8: n = ((1.959964 + 0.841621) / 0.5)^2 = 31.4.
         Dim params As Double() = {0.0, 0.5, 0.8}
         Dim aux As Integer = 100
-        Dim n As Double = NumericalMethods.akyp(PowerCode, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, 0.0, params, aux, Nothing)
+        Dim n As Double = NumericalMethods.SearchRoot(PowerCode, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(8), GlobalState.SampleSizeCeiling, 0.0, params, aux, Nothing)
         Assert.Equal(Math.Ceiling(((Z975 + 0.8416212335729143) / 0.5) ^ 2), n)
     End Sub
 
@@ -181,7 +181,7 @@ Public Class NumericalTrialPowerTests
     Public Sub AnUnregisteredObjectiveStopsTheJobNamingItsCode()
         Dim params As Double() = {0.0, 0.5}
         Dim aux As Integer = 0
-        Dim ex = Assert.Throws(Of NotImplementedException)(Function() NumericalMethods.akyp(UnregisteredCode, 0, 0.0, 1.0, 0.000001, params, aux, Nothing))
+        Dim ex = Assert.Throws(Of NotImplementedException)(Function() NumericalMethods.SearchRoot(UnregisteredCode, 0, 0.0, 1.0, 0.000001, params, aux, Nothing))
         Assert.Contains(UnregisteredCode.ToString(), ex.Message)
     End Sub
 
