@@ -13,7 +13,7 @@ Partial Module ProbabilityFunctions2
     ''' and Both twice the smaller, capped at 1. The caller resets the record and sets HypoProb and
     ''' AltHypo first.
     ''' </summary>
-    Public Sub aqlx(ByVal kind As Integer, ByVal count As Integer, ByRef values() As Double, ByVal center As Double, ByRef A As PowerTypes.WilcoxonType)
+    Public Sub OneSampleRankTest(ByVal kind As Integer, ByVal count As Integer, ByRef values() As Double, ByVal center As Double, ByRef A As PowerTypes.WilcoxonType)
         Dim diffs As New List(Of Double)
         Dim index As Integer
         Dim lowers As Integer = 0, uppers As Integer = 0, zeros As Integer = 0

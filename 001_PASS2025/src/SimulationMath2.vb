@@ -404,23 +404,23 @@ Module SimulationMath2
 							' The upper-bound test runs only if the lower-bound test rejected, so
 							' a trial counts only when both reject. Each call starts from a reset
 							' state with the same HypoProb; only AltHypo and the bound change.
-							ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(0), NSize, DiffA, S1.EqLower, Wilcox)
+							ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(0), NSize, DiffA, S1.EqLower, Wilcox)
 							If S1.Alpha > Wilcox.ZccProb.Upper Then
 								ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 								Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 								Wilcox.AltHypo = ConstantTable2.ConstantHashValue(2)
-								ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(0), NSize, DiffA, S1.EqUpper, Wilcox)
+								ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(0), NSize, DiffA, S1.EqUpper, Wilcox)
 								If S1.Alpha > Wilcox.ZccProb.Lower Then Cntr(I) = Cntr(I) + ConstantTable2.ConstantHashValue(1)
 							End If
 							ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 							Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 							Wilcox.AltHypo = ConstantTable2.ConstantHashValue(1)
-							ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(0), NSize, DiffB, S1.EqLower, Wilcox)
+							ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(0), NSize, DiffB, S1.EqLower, Wilcox)
 							If S1.Alpha > Wilcox.ZccProb.Upper Then
 								ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 								Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 								Wilcox.AltHypo = ConstantTable2.ConstantHashValue(2)
-								ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(0), NSize, DiffB, S1.EqUpper, Wilcox)
+								ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(0), NSize, DiffB, S1.EqUpper, Wilcox)
 								If S1.Alpha > Wilcox.ZccProb.Lower Then Accum(I) = Accum(I) + ConstantTable2.ConstantHashValue(1)
 							End If
 							
@@ -428,23 +428,23 @@ Module SimulationMath2
 							ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 							Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 							Wilcox.AltHypo = ConstantTable2.ConstantHashValue(1)
-							ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(1), NSize, DiffA, S1.EqLower, Wilcox)
+							ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(1), NSize, DiffA, S1.EqLower, Wilcox)
 							If S1.Alpha > Wilcox.BinomProb.Lower Then
 								ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 								Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 								Wilcox.AltHypo = ConstantTable2.ConstantHashValue(2)
-								ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(1), NSize, DiffA, S1.EqUpper, Wilcox)
+								ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(1), NSize, DiffA, S1.EqUpper, Wilcox)
 								If S1.Alpha > Wilcox.BinomProb.Upper Then Cntr(I) = Cntr(I) + ConstantTable2.ConstantHashValue(1)
 							End If
 							ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 							Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 							Wilcox.AltHypo = ConstantTable2.ConstantHashValue(1)
-							ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(1), NSize, DiffB, S1.EqLower, Wilcox)
+							ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(1), NSize, DiffB, S1.EqLower, Wilcox)
 							If S1.Alpha > Wilcox.BinomProb.Lower Then
 								ProbabilityFunctions2.ResetWilcoxonState(Wilcox)
 								Wilcox.HypoProb = ConstantTable2.ConstantKeyValue(11)
 								Wilcox.AltHypo = ConstantTable2.ConstantHashValue(2)
-								ProbabilityFunctions2.aqlx(ConstantTable2.ConstantHashValue(1), NSize, DiffB, S1.EqUpper, Wilcox)
+								ProbabilityFunctions2.OneSampleRankTest(ConstantTable2.ConstantHashValue(1), NSize, DiffB, S1.EqUpper, Wilcox)
 								If S1.Alpha > Wilcox.BinomProb.Upper Then Accum(I) = Accum(I) + ConstantTable2.ConstantHashValue(1)
 							End If
 							

@@ -192,10 +192,10 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(0, size, diff1, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(0, size, diff1, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
-                                    ' The p-value from aqlx is compared with alpha. A value above
+                                    ' The p-value from OneSampleRankTest is compared with alpha. A value above
                                     ' alpha counts as a non-rejection.
                                     If sim.Alpha < wilcoxon.ZccProb.Upper _
                                        Then altCount(test) += 1
@@ -209,7 +209,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(0, size, diff0, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(0, size, diff0, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.ZccProb.Upper _
@@ -225,7 +225,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(1, size, diff1, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(1, size, diff1, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     ' For the BinomProb branch, AltHypo 1 reads Lower and AltHypo
@@ -243,7 +243,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(1, size, diff0, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(1, size, diff0, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.BinomProb.Lower _
@@ -508,7 +508,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(0, size, samples1, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(0, size, samples1, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.ZccProb.Upper _
@@ -524,7 +524,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(0, size, samples0, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(0, size, samples0, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.ZccProb.Upper _
@@ -540,7 +540,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(1, size, samples1, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(1, size, samples1, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.BinomProb.Lower _
@@ -556,7 +556,7 @@ Module SimulationStats
                             ProbabilityFunctions2.ResetWilcoxonState(wilcoxon)
                             wilcoxon.HypoProb = ConstantTable2.ConstantKeyValue(11)
                             wilcoxon.AltHypo = passT.AltHypo
-                            ProbabilityFunctions2.aqlx(1, size, samples0, mean, wilcoxon)
+                            ProbabilityFunctions2.OneSampleRankTest(1, size, samples0, mean, wilcoxon)
                             Select Case passT.AltHypo
                                 Case 1
                                     If sim.Alpha < wilcoxon.BinomProb.Lower _
