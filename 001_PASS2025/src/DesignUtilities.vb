@@ -1270,7 +1270,7 @@ Partial Module DesignUtilities
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1252912) & CStr(looks(row).Del(deltaIndex).Delta), 0, header)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252987), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seed, useSeed, StringTable.GetString(1252241)), ConstantHashValue(2), header, ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(seed, useSeed, StringTable.GetString(1252241)), ConstantHashValue(2), header, ConstantHashValue(12))
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(outputType, looks(0), header)
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1252225), 0, looks(0).AltHypoStr, 0, header, ConstantHashValue(12))

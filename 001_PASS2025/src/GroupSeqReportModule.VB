@@ -1270,7 +1270,7 @@ Partial Module GroupSeqReportModule
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1318033) & CStr(lookData(look).Del(delIndex).Delta), 0, he)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1318130), 0, TextFormatter.FormatValue(msg, 0), 0, he, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(randomSeed, useRandom, StringTable.GetString(1318105)), ConstantTable2.ConstantHashValue(2), he, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(randomSeed, useRandom, StringTable.GetString(1318105)), ConstantTable2.ConstantHashValue(2), he, ConstantTable2.ConstantHashValue(12))
                 lastStage = numStages
                 For stage = 1 To lastStage
                     overlapTotal = overlapTotal + overlapCounts(stage)

@@ -1326,7 +1326,7 @@ Partial Module GroupSequentialDesigner
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1235965) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1235934), 0, TextFormatter.FormatValue(simulationCount, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.GetString(1259348)), 2, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(seedValue, useSeed, StringTable.GetString(1259348)), 2, header, 3)
                 ' Counts are summed from 1 to stageCount, so element 0 is left out. total starts
                 ' at the Integer default of 0, and this block runs once per call.
                 For countIndex = 1 To stageCount

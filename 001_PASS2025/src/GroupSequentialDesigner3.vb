@@ -1215,7 +1215,7 @@ Partial Module GroupSequentialDesigner3
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1024288) & CStr(looks(lookIndex).Del(deltaIndex).Delta), 0, header)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1024261), 0, TextFormatter.FormatValue(maxIterations, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(pValue, showPValue, StringTable.GetString(1031581)), 2, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(pValue, showPValue, StringTable.GetString(1031581)), 2, header, 3)
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(solveFor, looks(0), header)
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1031600), 0, looks(0).AltHypoStr, 0, header, 3)

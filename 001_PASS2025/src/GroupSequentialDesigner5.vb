@@ -1285,7 +1285,7 @@ Partial Module GroupSequentialDesigner5
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1000569) & CStr(looks(lookIndex).Del(deltaIndex).Delta), ConstantTable2.ConstantHashValue(0), heading)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1006553), ConstantTable2.ConstantHashValue(0), TextFormatter.FormatValue(pointCount, ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(runTime, runTimeFlag, StringTable.GetString(1006528)), ConstantTable2.ConstantHashValue(2), heading, ConstantTable2.ConstantHashValue(12))
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(runTime, runTimeFlag, StringTable.GetString(1006528)), ConstantTable2.ConstantHashValue(2), heading, ConstantTable2.ConstantHashValue(12))
                 BoundaryCalculator.ValidateLookupBindings(looks(ConstantTable2.ConstantHashValue(0)), heading)
                 BoundaryCalculator.ValidateLookupDesign(outputSide, looks(ConstantTable2.ConstantHashValue(0)), heading)
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1004705), ConstantTable2.ConstantHashValue(0), looks(ConstantTable2.ConstantHashValue(0)).AltHypoStr, ConstantTable2.ConstantHashValue(0), heading, ConstantTable2.ConstantHashValue(12))

@@ -1316,7 +1316,7 @@ tableRows2, rulers, header)
                     ArgumentPacker.SetReportTitle(StringTable.GetString(1618507) & looks(scenarioIndex).Del(deltaIndex).Delta, 0, header)
                 End If
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1618597), 0, TextFormatter.FormatValue(iterationCount, 0), 0, header, 3)
-                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.ajfq(seedValue, useSeed, StringTable.GetString(1618572)), 2, header, 3)
+                ArgumentPacker.AddSubheading1Indexed(PseudoRandom.FormatValueLine(seedValue, useSeed, StringTable.GetString(1618572)), 2, header, 3)
                 BoundaryCalculator.ValidateLookupBindings(looks(0), header)
                 BoundaryCalculator.ValidateLookupDesign(resultChoice, looks(0), header)
                 ArgumentPacker.AddSubheading1IndexedPair(StringTable.GetString(1613039), 0, looks(0).AltHypoStr, 0, header, 3)

@@ -19,7 +19,7 @@ Partial Module PseudoRandom
     ''' decimals, otherwise to six significant digits). flag says whether the value was entered by
     ''' the user (a seed) or a setting was on; the line is the same either way.
     ''' </summary>
-    Public Function ajfq(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
+    Public Function FormatValueLine(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
         Dim text As String
         If value = Math.Floor(value) AndAlso Math.Abs(value) < 1.0E+15 Then
             text = value.ToString("0", Globalization.CultureInfo.CurrentCulture)
@@ -29,24 +29,24 @@ Partial Module PseudoRandom
         Return label & text
     End Function
 
-    ''' <summary>Report line for the random-number seed (see ajfq).</summary>
+    ''' <summary>Report line for the random-number seed (see FormatValueLine).</summary>
     Public Function DescribeSeed(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
-        Return ajfq(value, flag, label)
+        Return FormatValueLine(value, flag, label)
     End Function
 
-    ''' <summary>Report line for the random-number seed (see ajfq).</summary>
+    ''' <summary>Report line for the random-number seed (see FormatValueLine).</summary>
     Public Function SeedText(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
-        Return ajfq(value, flag, label)
+        Return FormatValueLine(value, flag, label)
     End Function
 
-    ''' <summary>Report line for the random-number seed (see ajfq).</summary>
+    ''' <summary>Report line for the random-number seed (see FormatValueLine).</summary>
     Public Function FormatSeedText(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
-        Return ajfq(value, flag, label)
+        Return FormatValueLine(value, flag, label)
     End Function
 
-    ''' <summary>Report line for the geometry scale (see ajfq); flag is the metric-units setting.</summary>
+    ''' <summary>Report line for the geometry scale (see FormatValueLine); flag is the metric-units setting.</summary>
     Public Function FormatUnits(ByVal value As Double, ByVal flag As Boolean, ByVal label As String) As String
-        Return ajfq(value, flag, label)
+        Return FormatValueLine(value, flag, label)
     End Function
 
 End Module
