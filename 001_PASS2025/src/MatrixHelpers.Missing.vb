@@ -31,7 +31,7 @@ Partial Module MatrixHelpers
 	''' than 1) is StartingValues(try) times the pooled variance of the responses, every correlation or
 	''' covariance parameter 0. The likelihood of these values is left in Pool(j) (FindLike).
 	''' </summary>
-	Sub ajne(ByRef j As Integer, ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
+	Sub SetStartingValues(ByRef j As Integer, ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
 		Dim total As Double = 0.0, squares As Double = 0.0, count As Integer = 0
 		Dim s As Integer, i As Integer
 		For s = 1 To Model.NumSubjects

@@ -224,7 +224,7 @@ SkipOffDiagonal:
 			c = 0
 			SearchSteps.ajkt(c, j, a, b)
 			'set kernels and estimate starting values using EM algorithm
-			MatrixHelpers.ajne(j, a, b)
+			MatrixHelpers.SetStartingValues(j, a, b)
 			MixedModelCalc.BuildGroupMatrices(j, a)
 			'after stage 1, find starting value in the permutation sequence.
 			c = 2
@@ -243,7 +243,7 @@ SkipOffDiagonal:
 			'determine starting values using EM algorithm
 			n = 1
 			For a.StartingValueTry = 1 To a.StartingValueN
-				MatrixHelpers.ajne(j, a, b)
+				MatrixHelpers.SetStartingValues(j, a, b)
 				' Strict comparison keeps the earliest try among equal likelihoods.
 				If md < a.Pool(0).Likelihood Then
 					n = a.StartingValueTry
@@ -254,7 +254,7 @@ SkipOffDiagonal:
 			' not the last one.
 			If n < a.StartingValueN Then
 				a.StartingValueTry = n
-				MatrixHelpers.ajne(j, a, b)
+				MatrixHelpers.SetStartingValues(j, a, b)
 			End If
 			'after stage 1, find starting value in the permutation sequence
 			MixedModelCalc.BuildGroupMatrices(j, a)
