@@ -65,7 +65,7 @@ Partial Module MatrixHelpers
 	''' evaluated again at the unchanged parameters at the end. Mode 1 also copies the derivatives
 	''' to Model.Hy; mode 2 (values read from a file) reports unusable values in FormError.
 	''' </summary>
-	Sub ajnf(ByRef j As Integer, ByRef mode As Integer, ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
+	Sub ComputeLikelihoodDerivatives(ByRef j As Integer, ByRef mode As Integer, ByRef Model As MixedModelTypes.MxM_Type, ByRef Panel As PASS_2025.PanelFrm)
 		Dim n As Integer = Model.NumPlist
 		Dim center(n) As Double, trial(n) As Double, steps(n) As Double
 		Dim i As Integer, k As Integer
@@ -138,7 +138,7 @@ Partial Module MatrixHelpers
 	''' <summary>
 	''' Keeps the parameters of pool ThisPtr in range after a Newton-Raphson step: variances (DiagType
 	''' other than 1) at least 1E-8, correlations strictly inside -1 .. 1. The derivatives are then
-	''' refreshed for the next step (ajnf with the same action).
+	''' refreshed for the next step (ComputeLikelihoodDerivatives with the same action).
 	''' </summary>
 	Sub CheckRangeNR(ByRef ThisPtr As Integer, ByRef Action As Integer, ByRef MxModel As MixedModelTypes.MxM_Type, ByRef Pnl As PASS_2025.PanelFrm)
 		Dim i As Integer
@@ -152,7 +152,7 @@ Partial Module MatrixHelpers
 				End If
 			End With
 		Next i
-		ajnf(ThisPtr, Action, MxModel, Pnl)
+		ComputeLikelihoodDerivatives(ThisPtr, Action, MxModel, Pnl)
 	End Sub
 
 	''' <summary>Gauss-Jordan inverse of a(1..n, 1..n), or Nothing when it is singular.</summary>

@@ -228,7 +228,7 @@ SkipOffDiagonal:
 			MixedModelCalc.BuildGroupMatrices(j, a)
 			'after stage 1, find starting value in the permutation sequence.
 			c = 2
-			MatrixHelpers.ajnf(j, c, a, b)
+			MatrixHelpers.ComputeLikelihoodDerivatives(j, c, a, b)
 			' A form error from the file-based start ends the fit before any iterations run.
 			If Len(a.FormError) > 0 Then
 				Exit Sub
@@ -259,13 +259,13 @@ SkipOffDiagonal:
 			'after stage 1, find starting value in the permutation sequence
 			MixedModelCalc.BuildGroupMatrices(j, a)
 			xy = 0
-			MatrixHelpers.ajnf(j, xy, a, b)
+			MatrixHelpers.ComputeLikelihoodDerivatives(j, xy, a, b)
 			xy = 0
 			SearchSteps.RunLikelihoodSearch(j, xy, a, b)
 			MixedModelCalc.BuildGroupMatrices(j, a)
 			a.Hy = CType(a.Pool(j).HyData.Clone, MixedModelTypes.MxM_SData2Type)
 			xy = 1
-			MatrixHelpers.ajnf(j, xy, a, b)
+			MatrixHelpers.ComputeLikelihoodDerivatives(j, xy, a, b)
 
 		End If
 

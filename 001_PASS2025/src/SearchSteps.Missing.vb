@@ -37,7 +37,7 @@ Partial Module SearchSteps
 
     ''' <summary>
     ''' Readies pool ThisPtr for a Newton-Raphson step: the step length and retry count get their
-    ''' defaults when unset, and the pool's derivatives are computed when it has none yet (ajnf with
+    ''' defaults when unset, and the pool's derivatives are computed when it has none yet (ComputeLikelihoodDerivatives with
     ''' mode).
     ''' </summary>
     Public Sub PrepareSearch(ByVal mode As Integer, ByRef ThisPtr As Integer, ByRef MxModel As MixedModelTypes.MxM_Type, ByRef Pnl As PanelFrm)
@@ -45,7 +45,7 @@ Partial Module SearchSteps
         If MxModel.NumGReTries < 1 Then MxModel.NumGReTries = 1
         With MxModel.Pool(ThisPtr).HyData
             If .Gradient Is Nothing OrElse .Vc Is Nothing OrElse .Gradient.GetUpperBound(0) < MxModel.NumPlist Then
-                MatrixHelpers.ajnf(ThisPtr, mode, MxModel, Pnl)
+                MatrixHelpers.ComputeLikelihoodDerivatives(ThisPtr, mode, MxModel, Pnl)
             End If
         End With
     End Sub
