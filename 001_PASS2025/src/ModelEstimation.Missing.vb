@@ -8,7 +8,7 @@ Partial Module ModelEstimation
 	''' trial when its likelihood (FindLike on pool 0) is not lower. The search stops after MaxIters
 	''' generations, or after MinIters once the spread of the likelihoods falls below MinObj. The best
 	''' candidate is evaluated again into Pool(0), copied to PoolBest, and its estimates are finished
-	''' as in RunModelFit (ajkt stage 2). DE.iter receives the generations run.
+	''' as in RunModelFit (RunEstimationStage stage 2). DE.iter receives the generations run.
 	''' </summary>
 	Public Sub ajmv(ByRef a As MixedModelTypes.MxM_Type, ByRef b As PASS_2025.PanelFrm)
 		Dim n As Integer = a.NumPlist
@@ -82,7 +82,7 @@ Partial Module ModelEstimation
 		a.Nr.BestInd = 0
 		a.PoolBest = CType(a.Pool(0).Clone, MixedModelTypes.MxM_PoolType)
 		Dim stage As Integer = 2
-		SearchSteps.ajkt(stage, zero, a, b)
+		SearchSteps.RunEstimationStage(stage, zero, a, b)
 	End Sub
 
 	''' <summary>Likelihood of one candidate on pool 0; an unusable candidate scores minus infinity.</summary>

@@ -222,7 +222,7 @@ SkipOffDiagonal:
 			'starting values read from file
 			a.InFlag = 1
 			c = 0
-			SearchSteps.ajkt(c, j, a, b)
+			SearchSteps.RunEstimationStage(c, j, a, b)
 			'set kernels and estimate starting values using EM algorithm
 			MatrixHelpers.SetStartingValues(j, a, b)
 			MixedModelCalc.BuildGroupMatrices(j, a)
@@ -336,12 +336,12 @@ SkipOffDiagonal:
 		If a.InFlag = 0 Then
 			c = 1
 			xy = 0
-			SearchSteps.ajkt(c, xy, a, b)
+			SearchSteps.RunEstimationStage(c, xy, a, b)
 		End If
 
 		c = 2
 		xy = 0
-		SearchSteps.ajkt(c, xy, a, b)
+		SearchSteps.RunEstimationStage(c, xy, a, b)
 
 	End Sub
 

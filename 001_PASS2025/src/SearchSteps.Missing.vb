@@ -8,7 +8,7 @@ Partial Module SearchSteps
     ''' quadratic form to MSE. Each stage leaves X'V^-1 X, its inverse and the fixed effects in the
     ''' pool (FindLike).
     ''' </summary>
-    Public Sub ajkt(ByRef Stage As Integer, ByRef ThisPtr As Integer, ByRef MxModel As MixedModelTypes.MxM_Type, ByRef Pnl As PanelFrm)
+    Public Sub RunEstimationStage(ByRef Stage As Integer, ByRef ThisPtr As Integer, ByRef MxModel As MixedModelTypes.MxM_Type, ByRef Pnl As PanelFrm)
         Dim i As Integer
         Dim values(MxModel.NumPlist) As Double
         For i = 1 To MxModel.NumPlist
