@@ -173,9 +173,9 @@ Module KappaSolver
                 Case 0
                     If difference < ConstantTable2.ConstantKeyValue(5) Then
                         kappaNull = kappaNull + stepSize
-                        ' A step that reaches the aiyl bound is undone and retried with a rescaled
+                        ' A step that reaches the SumOfTwo bound is undone and retried with a rescaled
                         ' step, so kappaNull stays on the near side of the bound.
-                        If NumericHelpers.aiyl(kappaNull, ConstantTable2.ConstantKeyValue(49)) >= ConstantTable2.ConstantKeyValue(5) Then
+                        If NumericHelpers.SumOfTwo(kappaNull, ConstantTable2.ConstantKeyValue(49)) >= ConstantTable2.ConstantKeyValue(5) Then
                             kappaNull = kappaNull - stepSize
                             stepSize = stepSize * ConstantTable2.ConstantKeyValue(47)
                             kappaNull = kappaNull + stepSize
@@ -199,7 +199,7 @@ Module KappaSolver
                 Case ConstantTable2.ConstantHashValue(1)
                     If difference < ConstantTable2.ConstantKeyValue(5) Then
                         kappaNull = kappaNull - stepSize
-                        If NumericHelpers.aiyl(kappaNull, ConstantTable2.ConstantKeyValue(0)) <= ConstantTable2.ConstantKeyValue(5) Then
+                        If NumericHelpers.SumOfTwo(kappaNull, ConstantTable2.ConstantKeyValue(0)) <= ConstantTable2.ConstantKeyValue(5) Then
                             kappaNull = kappaNull + stepSize
                             stepSize = stepSize * ConstantTable2.ConstantKeyValue(47)
                             kappaNull = kappaNull - stepSize
