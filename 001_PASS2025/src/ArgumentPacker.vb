@@ -8,7 +8,7 @@ Partial Module ArgumentPacker
     ''' Fills the ruler offsets for the current layout (GlobalState.akcs) and the akcu choice. When
     ''' a is 0 both b and d are set; otherwise only b is set and d keeps whatever the caller passed
     ''' in. An akcs outside the four listed cases leaves both untouched. Every result is scaled by
-    ''' GlobalState.ReportRuler.arai.
+    ''' GlobalState.ReportRuler.OffsetScale.
     ''' </summary>
     Public Sub GetRulerOffsets(ByVal a As Integer, ByRef b As Double, ByRef d As Double)
         If a = 0 Then
@@ -17,27 +17,27 @@ Partial Module ArgumentPacker
             Select Case e
                 Case 2
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1115) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(1116) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(1115) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(1116) * GlobalState.ReportRuler.OffsetScale
                     Else
-                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(1114) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(1114) * GlobalState.ReportRuler.OffsetScale
                     End If
                 Case 1
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1119) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(1120) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(1119) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(1120) * GlobalState.ReportRuler.OffsetScale
                     Else
-                        b = ConstantTable2.ConstantKeyValue(1117) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(1118) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(1117) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(1118) * GlobalState.ReportRuler.OffsetScale
                     End If
                 Case 0
                     If GlobalState.akcu Then
-                        b = ConstantTable2.ConstantKeyValue(1121) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(1121) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.OffsetScale
                     Else
-                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.arai
-                        d = ConstantTable2.ConstantKeyValue(422) * GlobalState.ReportRuler.arai
+                        b = ConstantTable2.ConstantKeyValue(47) * GlobalState.ReportRuler.OffsetScale
+                        d = ConstantTable2.ConstantKeyValue(422) * GlobalState.ReportRuler.OffsetScale
                     End If
                 Case 3
                     ' Above this threshold the offsets come from the custom values akdb and akdc
@@ -45,35 +45,35 @@ Partial Module ArgumentPacker
                     ' has to come first for d to be current.
                     If GlobalState.akdb > ConstantTable2.ConstantKeyValue(5) Then
                         If GlobalState.akcu Then
-                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1124) * GlobalState.ReportRuler.arai
-                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1125) * GlobalState.ReportRuler.arai
+                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1124) * GlobalState.ReportRuler.OffsetScale
+                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1125) * GlobalState.ReportRuler.OffsetScale
                         Else
-                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1122) * GlobalState.ReportRuler.arai
-                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1123) * GlobalState.ReportRuler.arai
+                            b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1122) * GlobalState.ReportRuler.OffsetScale
+                            d = GlobalState.akdc / ConstantTable2.ConstantKeyValue(10) * ConstantTable2.ConstantKeyValue(1123) * GlobalState.ReportRuler.OffsetScale
                         End If
                     Else
                         If GlobalState.akcu Then
-                            b = ConstantTable2.ConstantKeyValue(1128) * GlobalState.ReportRuler.arai
-                            d = ConstantTable2.ConstantKeyValue(1129) * GlobalState.ReportRuler.arai
+                            b = ConstantTable2.ConstantKeyValue(1128) * GlobalState.ReportRuler.OffsetScale
+                            d = ConstantTable2.ConstantKeyValue(1129) * GlobalState.ReportRuler.OffsetScale
                         Else
-                            b = ConstantTable2.ConstantKeyValue(1126) * GlobalState.ReportRuler.arai
-                            d = ConstantTable2.ConstantKeyValue(1127) * GlobalState.ReportRuler.arai
+                            b = ConstantTable2.ConstantKeyValue(1126) * GlobalState.ReportRuler.OffsetScale
+                            d = ConstantTable2.ConstantKeyValue(1127) * GlobalState.ReportRuler.OffsetScale
                         End If
                     End If
             End Select
         Else
             Select Case GlobalState.akcs
                 Case 2
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(424) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(424) * GlobalState.ReportRuler.OffsetScale Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.OffsetScale
                 Case 1
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1132) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1131) * GlobalState.ReportRuler.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1132) * GlobalState.ReportRuler.OffsetScale Else b = ConstantTable2.ConstantKeyValue(1131) * GlobalState.ReportRuler.OffsetScale
                 Case 0
-                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(421) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.arai
+                    If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(421) * GlobalState.ReportRuler.OffsetScale Else b = ConstantTable2.ConstantKeyValue(1130) * GlobalState.ReportRuler.OffsetScale
                 Case 3
                     If GlobalState.akdb > ConstantTable2.ConstantKeyValue(5) Then
-                        If GlobalState.akcu Then b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.arai Else b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.arai
+                        If GlobalState.akcu Then b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.OffsetScale Else b = GlobalState.akdb / ConstantTable2.ConstantKeyValue(10) * GlobalState.ReportRuler.OffsetScale
                     Else
-                        If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.arai Else b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.arai
+                        If GlobalState.akcu Then b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.OffsetScale Else b = ConstantTable2.ConstantKeyValue(1133) * GlobalState.ReportRuler.OffsetScale
                     End If
             End Select
         End If

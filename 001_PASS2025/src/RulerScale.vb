@@ -1,6 +1,6 @@
 ''' <summary>
-''' Ruler scale of the report layout (GlobalState.ReportRuler): arai multiplies the ruler offsets.
+''' Ruler scale of the report layout (GlobalState.ReportRuler): OffsetScale multiplies the ruler offsets.
 ''' </summary>
 Friend Structure RulerScale
-    Public arai As Double
+    Public OffsetScale As Double
 End Structure
