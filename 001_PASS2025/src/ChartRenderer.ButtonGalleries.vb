@@ -132,12 +132,12 @@ Partial Module ChartRenderer
         Next
     End Sub
     ''' <summary>
-    ''' Applies a setting to each entry of GlobalState.GalleryLines.Lines, up to GlobalState.LineEntryInfo.ajhn.
+    ''' Applies a setting to each entry of GlobalState.GalleryLines.Lines, up to GlobalState.LineEntryInfo.LinesInUse.
     ''' Lines must therefore have at least that many entries.
     ''' </summary>
     Sub LoadShapeNames()
         Dim MyLineCaption As String = Nothing
-        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.LineEntryInfo.ajhn Step ConstantTable2.ConstantHashValue(1)
+        For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.LineEntryInfo.LinesInUse Step ConstantTable2.ConstantHashValue(1)
             ' Str puts a leading space before a non-negative number and Trim removes it. For i =
             ' 7, Str gives " 7", so the name is the prefix followed by "7".
             Dim MyLineName As String = StringTable.GetString(1512595) + Trim(Str(i))

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Count of the line entries in use (GlobalState.LineEntryInfo.ajhn).
+''' Count of the line entries in use (GlobalState.LineEntryInfo.LinesInUse).
 ''' </summary>
 Friend Structure LineCountInfo
-    Public ajhn As Integer
+    Public LinesInUse As Integer
 End Structure
