@@ -10,7 +10,7 @@ Partial Module ChartHelpers
 
 	''' <summary>
 	''' Automatic major references (MajorType 0) of a linear axis: every multiple of increment
-	''' (MathHelpers.akhs of the range) from Minimum to Maximum. The labels get the automatic
+	''' (MathHelpers.MajorTickIncrement of the range) from Minimum to Maximum. The labels get the automatic
 	''' decimals of the values unless the format fixes them.
 	''' </summary>
 	Sub akgl(ByRef cj As ChartModel.AxisParmsType, ByVal increment As Double)

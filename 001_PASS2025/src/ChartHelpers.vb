@@ -266,7 +266,7 @@ Partial Module ChartHelpers
 
 						' program autofills the data in this case
 
-						a = MathHelpers.akhs(.Maximum - .Minimum, .DecimalsIn, -1)
+						a = MathHelpers.MajorTickIncrement(.Maximum - .Minimum, .DecimalsIn, -1)
 
 						Select Case cj.Ref.MajorType
 							Case 0

@@ -1382,7 +1382,7 @@ Partial Module MathHelpers
     ''' to that many decimals (never to zero); a negative mode lets a rounded increment stay below
     ''' the nice value, otherwise it is raised to the next multiple of 10^-decimals.
     ''' </summary>
-    Public Function akhs(ByVal range As Double, ByVal decimals As Integer, ByVal mode As Integer) As Double
+    Public Function MajorTickIncrement(ByVal range As Double, ByVal decimals As Integer, ByVal mode As Integer) As Double
         range = Math.Abs(range)
         If range = 0.0 Then Return 1.0
         Dim increment As Double = NiceNumberCeiling(NiceNumberCeiling(range, ConstantTable2.ConstantHashValue(0)) / 10.0, ConstantTable2.ConstantHashValue(1))
