@@ -13,7 +13,7 @@ Partial Module ChartHelpers
 	''' (MathHelpers.MajorTickIncrement of the range) from Minimum to Maximum. The labels get the automatic
 	''' decimals of the values unless the format fixes them.
 	''' </summary>
-	Sub akgl(ByRef cj As ChartModel.AxisParmsType, ByVal increment As Double)
+	Sub BuildAutoMajorReferences(ByRef cj As ChartModel.AxisParmsType, ByVal increment As Double)
 		Dim unit As Double = Math.Abs(increment)
 		If unit = 0 Then unit = 1
 		With cj.Ref

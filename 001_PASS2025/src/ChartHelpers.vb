@@ -270,7 +270,7 @@ Partial Module ChartHelpers
 
 						Select Case cj.Ref.MajorType
 							Case 0
-								akgl(cj, a)
+								BuildAutoMajorReferences(cj, a)
 							Case 1
 								ChartRenderer.BuildMajorReferences(0, cj)
 							Case 2
