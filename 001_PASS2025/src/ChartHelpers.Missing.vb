@@ -43,7 +43,7 @@ Partial Module ChartHelpers
 	''' Minor divisions of a linear axis: each gap between two major references is split into
 	''' MinorCount parts, and the inner split points are kept in MinorValue(1 To NumMinorValues).
 	''' </summary>
-	Sub akgp(ByRef cj As ChartModel.AxisParmsType)
+	Sub BuildLinearMinorDivisions(ByRef cj As ChartModel.AxisParmsType)
 		Dim values As New List(Of Double)
 		With cj.Ref
 			If .MinorCount > 1 AndAlso .MajorCount > 1 Then

@@ -331,7 +331,7 @@ Partial Module ChartHelpers
 
 					Select Case .MinorType
 						Case 0, 1
-							akgp(cj)
+							BuildLinearMinorDivisions(cj)
 						Case 3
 							BuildMinorTicks(cj)
 					End Select
