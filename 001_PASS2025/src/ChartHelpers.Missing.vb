@@ -67,7 +67,7 @@ Partial Module ChartHelpers
 	''' are powers of the base LogBaseId + 2) the logarithms of 2 to base - 1 times the power, as
 	''' long as they stay below Maximum.
 	''' </summary>
-	Sub akgo(ByRef cj As ChartModel.AxisParmsType)
+	Sub BuildLogMinorDivisions(ByRef cj As ChartModel.AxisParmsType)
 		Dim values As New List(Of Double)
 		Dim logBase As Double = cj.LogBaseId + 2
 		With cj.Ref

@@ -451,7 +451,7 @@ Partial Module ChartHelpers
 					End If
 
 					' recompute the minor division sub
-					akgo(cj)
+					BuildLogMinorDivisions(cj)
 
 				End With
 
