@@ -7,7 +7,7 @@ Partial Module MixedModelCalc
     ''' continuous variables (Type 4) by their position in Model.Vars (matched on VarNo). A parse
     ''' error of Source, or a term variable missing from Model.Vars, is left in Model.FormError.
     ''' </summary>
-    Public Sub ajly(ByRef index As Integer, ByRef Model As LinearModelTypes.MdlModelType, ByRef Source As MixedModelTypes.MxM_MDLType)
+    Public Sub BuildModelTerms(ByRef index As Integer, ByRef Model As LinearModelTypes.MdlModelType, ByRef Source As MixedModelTypes.MxM_MDLType)
         Dim t As Integer, v As Integer, k As Integer
         Model.FormError = Source.FormError
         If Len(Model.FormError) > 0 Then Exit Sub

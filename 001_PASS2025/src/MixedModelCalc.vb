@@ -414,7 +414,7 @@ Partial Module MixedModelCalc
             .NoInt = 1 - .Intercept
             .OutModel = Tmx.Fixed.OutModel
             TVi = 0
-            ajly(TVi, Tmx.MdlF, Tmx.Random(0))
+            BuildModelTerms(TVi, Tmx.MdlF, Tmx.Random(0))
             If Len(.FormError) > 0 Then
                 Tmx.FormError = .FormError
                 Exit Sub
@@ -442,7 +442,7 @@ Partial Module MixedModelCalc
                         End If
                     Next I
                 End If
-                ajly(N, Tmx.MdlR(N), Tmx.Random(N))
+                BuildModelTerms(N, Tmx.MdlR(N), Tmx.Random(N))
                 If Len(Tmx.MdlR(N).FormError) > 0 Then
                     Tmx.FormError = Tmx.MdlR(N).FormError
                     Exit Sub
