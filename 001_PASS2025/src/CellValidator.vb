@@ -1,6 +1,6 @@
 Partial Module CellValidator
     ''' <summary>
-    ''' Numeric cell text is converted directly, and other text is resolved through aitz. CInt
+    ''' Numeric cell text is converted directly, and other text is resolved through FindColumnNumber. CInt
     ''' rounds fractions half to even. A result of 0 raises an error whose description includes the
     ''' cell text.
     ''' </summary>
@@ -17,7 +17,7 @@ Partial Module CellValidator
         If kind = 0 Then
             modelNumber = CInt(cellText)
         Else
-            modelNumber = CInt(aitz(cellText, form))
+            modelNumber = CInt(FindColumnNumber(cellText, form))
         End If
         If modelNumber = 0 Then
             Err.Description = StringTable.GetString(2485533) & cellText
