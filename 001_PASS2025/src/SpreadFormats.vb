@@ -73,7 +73,7 @@ Friend Module SpreadFormats
         Public Sub New(Optional formatText As String = "General")
             ' Builds the cell style from the format text. The style holds back colour, precision
             ' and conditional rules.
-            SpreadSheetHelpers.almx(formatText, CellStyle)
+            SpreadSheetHelpers.BuildFormatStyle(formatText, CellStyle)
             ' Reads DefaultNumberFormat at construction, so assigning a new object to that field
             ' later does not affect cells already created.
             NumberFormat = DefaultNumberFormat

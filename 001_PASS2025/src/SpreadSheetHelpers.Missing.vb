@@ -43,7 +43,7 @@ Partial Friend Module SpreadSheetHelpers
     ''' asks for ("0.000" gives 3; a format without a decimal point gives 0, "General" -1), default
     ''' colours and no conditional rules.
     ''' </summary>
-    Public Sub almx(ByVal formatText As String, ByRef style As SpreadFormats.RuleStyle)
+    Public Sub BuildFormatStyle(ByVal formatText As String, ByRef style As SpreadFormats.RuleStyle)
         style.FormatText = formatText
         style.BackColor = Color.Empty
         style.ForeColor = Color.Empty
