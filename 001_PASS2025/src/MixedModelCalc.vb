@@ -1160,7 +1160,7 @@ Partial Module MixedModelCalc
         ST = DateAndTime.Timer
         K = TMxM.SolutionType
         If K = 0 OrElse K = ConstantTable2.ConstantHashValue(7) Then
-            ModelEstimation.ajmv(TMxM, TForm)
+            ModelEstimation.FitByDifferentialEvolution(TMxM, TForm)
         Else
             ModelEstimation.RunModelFit(TMxM, TForm)
         End If

@@ -10,7 +10,7 @@ Partial Module ModelEstimation
 	''' candidate is evaluated again into Pool(0), copied to PoolBest, and its estimates are finished
 	''' as in RunModelFit (RunEstimationStage stage 2). DE.iter receives the generations run.
 	''' </summary>
-	Public Sub ajmv(ByRef a As MixedModelTypes.MxM_Type, ByRef b As PASS_2025.PanelFrm)
+	Public Sub FitByDifferentialEvolution(ByRef a As MixedModelTypes.MxM_Type, ByRef b As PASS_2025.PanelFrm)
 		Dim n As Integer = a.NumPlist
 		If n < 1 Then Exit Sub
 		TermTestBuilder.PrepareModelFit(a)
