@@ -11,7 +11,7 @@ Partial Module ArrayHelpers
         ''' empty (NCount 0). With equal rates, group two takes group one's percent. A percent that
         ''' is not a number is stored as 0, which AdjustForDropout treats as no dropout.
         ''' </summary>
-        Private Sub ajjd(ByVal procTypeValue As Int32, ByVal showReport As Object, ByVal ratesEqualFlag As Int32, ByVal percentValue1 As Object, ByVal showAverageFlag As Int32, ByVal groupSetCount As Int32, ByVal solveN1Flag As Int32, ByVal solveN2Flag As Int32, ByVal startCount As Int32, ByVal nCapacity As Int32, ByVal percentValue2 As Double, ByVal items() As Double, ByVal nLabel As String, ByVal dLabel As String, ByVal group1Label As String, ByVal group2Label As String, ByVal showDefs As Boolean, ByVal prefix As String)
+        Private Sub InitializeFields(ByVal procTypeValue As Int32, ByVal showReport As Object, ByVal ratesEqualFlag As Int32, ByVal percentValue1 As Object, ByVal showAverageFlag As Int32, ByVal groupSetCount As Int32, ByVal solveN1Flag As Int32, ByVal solveN2Flag As Int32, ByVal startCount As Int32, ByVal nCapacity As Int32, ByVal percentValue2 As Double, ByVal items() As Double, ByVal nLabel As String, ByVal dLabel As String, ByVal group1Label As String, ByVal group2Label As String, ByVal showDefs As Boolean, ByVal prefix As String)
 
             ProcType = procTypeValue
             ShowDropoutReport = IsSet(showReport)

@@ -188,7 +188,7 @@ Module ArrayHelpers
 
         Friend Sub Configure(ByVal procTypeValue As Int32, ByVal value1 As Object, ByVal value2 As Object, ByVal setting1 As Int32, ByVal setting2 As Int32, ByVal setting3 As Int32, ByVal percent As Double, ByVal items() As Double, Optional ByVal nLabel As String = "Ni", Optional ByVal dLabel As String = "Di", Optional ByVal showDefs As Boolean = True, Optional ByVal prefix As String = "")
 
-            ajjd(procTypeValue, value1, 0, value2, 0, 0, setting1, setting2, 0, setting3, percent, items, nLabel, dLabel, "", "", showDefs, prefix)
+            InitializeFields(procTypeValue, value1, 0, value2, 0, 0, setting1, setting2, 0, setting3, percent, items, nLabel, dLabel, "", "", showDefs, prefix)
 
         End Sub
 
