@@ -90,7 +90,7 @@ Module DelimitedTextParser
 
     Public Function parse_dodecode(ByVal instring As String, ByRef outstring() As String) As Integer
         ' special parse for removing quotes and unwanted characters in text
-        instring = Replace(instring, SpreadFormats.achk, StringTable.GetString(2657392))
+        instring = Replace(instring, SpreadFormats.QuoteMark, StringTable.GetString(2657392))
         instring = Replace(instring, StringTable.GetString(2680325), StringTable.GetString(2657392))
         instring = Replace(instring, StringTable.GetString(2680526), StringTable.GetString(2657392))
         ' One Replace pass misses matches formed by its own output, so it repeats until none

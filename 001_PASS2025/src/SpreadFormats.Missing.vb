@@ -60,7 +60,7 @@ Partial Friend Module SpreadFormats
     ''' The quote character that DelimitedTextParser.parse_dodecode strips from cell text
     ''' ("removing quotes", as its comment says).
     ''' </summary>
-    Public ReadOnly achk As String = ControlChars.Quote
+    Public ReadOnly QuoteMark As String = ControlChars.Quote
 
     ''' <summary>
     ''' The conditional rules of a cell style under the names the colour lookup
