@@ -386,19 +386,19 @@ Partial Module ButtonSetLoader
                                     detail = panel.BuildLabelWithHeight(detailText, secondHeight)
                                     selectorCode = -27
                                     selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
-                                    branch = Support.ValueSource.ahys(90)
+                                    branch = Support.ValueSource.SeedKey(90)
                                     route = 28
                                 Case -179
                                     panel.Indent()
                                     selectorCode = -25
                                     selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
-                                    branch = Support.ValueSource.ahys(90)
+                                    branch = Support.ValueSource.SeedKey(90)
                                     route = 28
                                 Case -178
                                     panel.Unindent()
                                     selectorCode = -28
                                     selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
-                                    branch = Support.ValueSource.ahys(90)
+                                    branch = Support.ValueSource.SeedKey(90)
                                     route = 28
                                 Case -177
                                     Exit Sub
@@ -414,13 +414,13 @@ Partial Module ButtonSetLoader
                             route = ConstantTable2.ConstantHashValue(66)
                         Case -179
                             selectorCode = selectorCode Xor ConstantTable2.ConstantHashValue(49)
-                            branch = Support.ValueSource.ahys(90)
+                            branch = Support.ValueSource.SeedKey(90)
                             route = 28
                         Case Else
                             route = 27
                     End Select
                 Case 171
-                    branch = Support.ValueSource.ahys(90)
+                    branch = Support.ValueSource.SeedKey(90)
                     route = 28
                 Case 172
                     branch = branch Xor ConstantTable2.ConstantHashValue(61)

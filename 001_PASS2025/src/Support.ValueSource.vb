@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Support did not exist in the code; only the ValueSource table that callers reach as
-''' Support.ValueSource.SeedKey (and SeedAt, PickValue, ahys, which read the same table) is here.
+''' Support.ValueSource.SeedKey (and SeedAt, PickValue, which read the same table) is here.
 ''' </summary>
 Partial Module Support
     Friend NotInheritable Class ValueSource
@@ -25,9 +25,6 @@ Partial Module Support
             Return SeedKey(code)
         End Function
         Friend Shared Function PickValue(ByVal code As Integer) As Integer
-            Return SeedKey(code)
-        End Function
-        Friend Shared Function ahys(ByVal code As Integer) As Integer
             Return SeedKey(code)
         End Function
     End Class
