@@ -52,7 +52,7 @@ Module ColumnCalculation
         ' Only the element at index ConstantHashValue(1) is used as the column number. Any further
         ' parsed entries are ignored.
         column.ColNum = columns(ConstantTable2.ConstantHashValue(1))
-        column.ColName = sheet._sheetData.alpx(column.ColNum)
+        column.ColName = sheet._sheetData.ColumnNames(column.ColNum)
 
         ' NumValues sets both the ReDim bound and the loop limit below. A count under
         ' ConstantHashValue(1) ends the read before any array is sized.

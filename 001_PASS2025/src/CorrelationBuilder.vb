@@ -36,7 +36,7 @@ Module CorrelationBuilder
         ' ColNum and ColName are set before the empty-column check, so they stay set on that
         ' failure.
         column.ColNum = columnList(1)
-        column.ColName = frm._sheetData.alpx(column.ColNum)
+        column.ColName = frm._sheetData.ColumnNames(column.ColNum)
         column.NumValues = SpreadsheetNative.WorkspaceColumnLength(frm, column.ColNum)
         If column.NumValues < 1 Then
             column.ErrMsg = StringTable.GetString(1803949)

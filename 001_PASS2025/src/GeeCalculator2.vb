@@ -35,7 +35,7 @@ Module GeeCalculator2
 			If Found < 1 Then Exit Sub
 			' Only the first column matched by VarName is used.
 			DATA.ColNum = Col(1)
-			DATA.ColName = frm._sheetData.alpx(DATA.ColNum)
+			DATA.ColName = frm._sheetData.ColumnNames(DATA.ColNum)
 
 			' Get the number of values ...
 			DATA.NumValues = SpreadsheetNative.WorkspaceColumnLength(frm, DATA.ColNum)

@@ -15,7 +15,7 @@ Module PowerCalculator
             Exit Sub
         End If
         Column.ColNum = VarNos(1)
-        Column.ColName = SCRTemp._sheetData.alpx(Column.ColNum)
+        Column.ColName = SCRTemp._sheetData.ColumnNames(Column.ColNum)
         Column.NumValues = SpreadsheetNative.WorkspaceColumnLength(SCRTemp, Column.ColNum)
         If Column.NumValues < 1 Then
             Column.ErrMsg = StringTable.GetString(1826959)

@@ -13,12 +13,6 @@ Partial Friend NotInheritable Class SheetData
         End Get
     End Property
 
-    Friend ReadOnly Property alpx As String()
-        Get
-            Return ColumnLabels
-        End Get
-    End Property
-
     ''' <summary>
     ''' The upper-case column labels as a 0-based list, so the position DelimitedTextParser.ResolveColumn
     ''' finds for a name is its column number minus one.
