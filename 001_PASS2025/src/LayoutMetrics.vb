@@ -77,9 +77,6 @@ Module LayoutMetrics
     Public Sub SetContextMenuFont(ByVal menuList As ToolStrip, ByVal menuFont As Font)
         ApplyMenuFont(menuList, menuFont)
     End Sub
-    Public Sub aiwb(ByVal menuList As ToolStrip, ByVal menuFont As Font)
-        ApplyMenuFont(menuList, menuFont)
-    End Sub
 
     ''' <summary>
     ''' Scales the button images and, for a zoom other than 1, the fonts of the controls in the

@@ -174,7 +174,7 @@ Partial Public Class PanelFrm
         menuItem = WindowMenuItem
         menuFont = menuItem.Font
         ' All three lists take the font of WindowMenuItem.
-        LayoutMetrics.aiwb(menuList, menuFont)
+        LayoutMetrics.ApplyMenuFont(menuList, menuFont)
         menuItem.Font = menuFont
         '' copy over the recent
         RecentList = menuList
@@ -182,14 +182,14 @@ Partial Public Class PanelFrm
         menuList = CurrentsList
         menuItem = WindowMenuItem
         menuFont = menuItem.Font
-        LayoutMetrics.aiwb(menuList, menuFont)
+        LayoutMetrics.ApplyMenuFont(menuList, menuFont)
         menuItem.Font = menuFont
         CurrentsList = menuList
 
         menuList = FavoritesList
         menuItem = WindowMenuItem
         menuFont = menuItem.Font
-        LayoutMetrics.aiwb(menuList, menuFont)
+        LayoutMetrics.ApplyMenuFont(menuList, menuFont)
         menuItem.Font = menuFont
         '' copy over the favorites
         FavoritesList = menuList
