@@ -89,7 +89,7 @@ Public Class BorderDotFrm
 
     Private Sub RestoreSplitterDistance(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Reapplies the distance last saved in Form_W_Temp.
-        WindowHelpers.ajjt(Form_W_Temp, SplitContainerMain)
+        WindowHelpers.ApplySplitterDistance(Form_W_Temp, SplitContainerMain)
     End Sub
 
     Private Sub SplitContainerMain_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainerMain.SplitterMoved
@@ -105,7 +105,7 @@ Public Class BorderDotFrm
             End If
 
             Form_W_Temp = Me.SplitContainerMain.SplitterDistance
-            WindowHelpers.ajjt(Form_W_Temp, SplitContainerMain)
+            WindowHelpers.ApplySplitterDistance(Form_W_Temp, SplitContainerMain)
         End If
     End Sub
 

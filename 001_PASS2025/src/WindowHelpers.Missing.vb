@@ -24,10 +24,6 @@ Partial Module WindowHelpers
         ApplySplitterDistance(distance, container)
     End Sub
 
-    Public Sub ajjt(ByVal distance As Integer, ByVal container As SplitContainer)
-        ApplySplitterDistance(distance, container)
-    End Sub
-
     Public Sub SetSplitterDistance(ByVal distance As Integer, ByVal container As SplitContainer)
         ApplySplitterDistance(distance, container)
     End Sub
