@@ -141,16 +141,6 @@ Partial Module FormRegistry
             End Set
         End Property
 
-        ''' <summary>The worksheet whose data the variable-selection window lists (as a panel's anff).</summary>
-        Public Property atvw As SpreadsheetFrm
-            Get
-                Return SpreadsheetForm
-            End Get
-            Set(value As SpreadsheetFrm)
-                SpreadsheetForm = value
-            End Set
-        End Property
-
         ''' <summary>The update check of the About window.</summary>
         Public ReadOnly Property LicenseService As LicenseService
             Get

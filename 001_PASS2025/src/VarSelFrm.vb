@@ -111,7 +111,7 @@ Partial Public Class VarSelFrm
     Friend Shared Sub ShowVarSelectionWithSheet(ByRef SelectiveVars As String, ByVal MultiVarsFlag As Boolean, ByVal DefaultVars As String, ByVal DefaultColor As String, ByRef objPanelFrm As PanelFrm)
 
         ' The data comes from AppState here; objPanelFrm is used only for positioning.
-        Dim mDiaSD As New VarSelFrm(SelectiveVars, MultiVarsFlag, DefaultVars, DefaultColor, FormRegistry.AppState.atvw)
+        Dim mDiaSD As New VarSelFrm(SelectiveVars, MultiVarsFlag, DefaultVars, DefaultColor, FormRegistry.AppState.SpreadsheetForm)
         WindowHelpers.PositionFormRelativeTo(1, objPanelFrm, mDiaSD)
         If mDiaSD.CodeFlag <= 0 Then
             mDiaSD.Dispose()
