@@ -147,7 +147,7 @@ Partial Module ChartRenderer
     End Sub
     ''' <summary>
     ''' Flag keys 0 and 12 rebuild the gallery and redraw the shadow items. Any other flag only
-    ''' recomputes the sizes. aqco then decides whether the line items are redrawn.
+    ''' recomputes the sizes. ModeIncludes then decides whether the line items are redrawn.
     ''' </summary>
     Sub DrawSplitButtonLayout(ByVal ReSizeInsertionFlag As Integer, ByRef button As SplitButton)
         Dim ItemWidth As Integer = ConstantTable2.ConstantHashValue(18)
