@@ -647,7 +647,7 @@ Partial Module ChartHelpers
         y = f
         aa = a
 
-        ' This style code is passed to akjh as 2, and the endpoint ordering below is skipped.
+        ' This style code is passed to BuildArrowLinePen as 2, and the endpoint ordering below is skipped.
         If aa = ConstantTable2.ConstantHashValue(26) Then
 
             aa = 2
