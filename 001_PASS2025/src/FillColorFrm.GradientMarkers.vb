@@ -1,7 +1,7 @@
 Partial Class FillColorFrm
     Inherits System.Windows.Forms.Form
 
-    Private acwn As Integer
+    Private _selectedMarker As Integer
 
     Private Sub BringButtonsToFront()
         ' Indexes run up to Gradient.N inclusive, so _colorButtons must hold at least N+1 entries.
@@ -9,9 +9,9 @@ Partial Class FillColorFrm
             Me._colorButtons(I).BringToFront()
         Next
 
-        ' BringToFront puts each control above those raised before it, so the acwn button ends
+        ' BringToFront puts each control above those raised before it, so the _selectedMarker button ends
         ' above the other colour buttons and PreviewShape above all of them.
-        Me._colorButtons(acwn).BringToFront()
+        Me._colorButtons(_selectedMarker).BringToFront()
         Me.PreviewShape.BringToFront()
     End Sub
 
