@@ -27,15 +27,15 @@ Partial Module ButtonSetLoader
         part9 = StringTable.GetString(2713282)
         helpText = panel.ComposeText(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8 & part9, "")
         ' The helpText built above is attached only to this button.
-        buttons(ConstantTable2.ConstantHashValue(1358)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), StringTable.GetString(2713411), 0, ConstantTable2.ConstantHashValue(3945), ConstantTable2.ConstantHashValue(3946), helpText, ConstantTable2.ConstantHashValue(353), 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(1358)) = panel.BuildTypedButtonSimple(_ButtonType.Command, StringTable.GetString(2713411), 0, ConstantTable2.ConstantHashValue(3945), ConstantTable2.ConstantHashValue(3946), helpText, ConstantTable2.ConstantHashValue(353), 0, 0)
         ' Slot 7 is addressed by a literal rather than through ConstantHashValue.
         buttons(7) = panel.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(111), _RangeType), StringTable.GetString(2713159), StringTable.GetString(2713326), ConstantTable2.ConstantHashValue(2902), ConstantTable2.ConstantHashValue(3947), "", 0, 0, 0)
         ' These three rows are all type 4 and share rowHeight. They differ only in captions and
         ' the two ConstantHashValue arguments.
-        buttons(ConstantTable2.ConstantHashValue(10)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), StringTable.GetString(2713566), StringTable.GetString(2711609), ConstantTable2.ConstantHashValue(3948), ConstantTable2.ConstantHashValue(1950), rowHeight)
-        buttons(ConstantTable2.ConstantHashValue(22)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), StringTable.GetString(2688939), StringTable.GetString(2692412), ConstantTable2.ConstantHashValue(3949), ConstantTable2.ConstantHashValue(1951), rowHeight)
-        buttons(ConstantTable2.ConstantHashValue(20)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), StringTable.GetString(2713047), StringTable.GetString(2713095), ConstantTable2.ConstantHashValue(3950), ConstantTable2.ConstantHashValue(1963), rowHeight)
-        buttons(ConstantTable2.ConstantHashValue(338)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2713373), StringTable.GetString(2713438), ConstantTable2.ConstantHashValue(1274), 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(10)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, StringTable.GetString(2713566), StringTable.GetString(2711609), ConstantTable2.ConstantHashValue(3948), ConstantTable2.ConstantHashValue(1950), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(22)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, StringTable.GetString(2688939), StringTable.GetString(2692412), ConstantTable2.ConstantHashValue(3949), ConstantTable2.ConstantHashValue(1951), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(20)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, StringTable.GetString(2713047), StringTable.GetString(2713095), ConstantTable2.ConstantHashValue(3950), ConstantTable2.ConstantHashValue(1963), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(338)) = panel.BuildSpacedButtonSimple(_ButtonType.Check, StringTable.GetString(2713373), StringTable.GetString(2713438), ConstantTable2.ConstantHashValue(1274), 0, 0, 0)
     End Sub
 
     ''' <summary>
@@ -67,50 +67,50 @@ Partial Module ButtonSetLoader
         part8 = StringTable.GetString(2730393)
         ' The eight parts are joined in order, and the result goes only to the summary button.
         summaryHelp = panel.ComposeText(part1 & part2 & part3 & part4 & part5 & part6 & part7 & part8, "")
-        buttons(ConstantTable2.ConstantHashValue(45)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), StringTable.GetString(2716784), 0, ConstantTable2.ConstantHashValue(3951), ConstantTable2.ConstantHashValue(1964), summaryHelp, ConstantTable2.ConstantHashValue(297), 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(45)) = panel.BuildTypedButtonSimple(_ButtonType.Command, StringTable.GetString(2716784), 0, ConstantTable2.ConstantHashValue(3951), ConstantTable2.ConstantHashValue(1964), summaryHelp, ConstantTable2.ConstantHashValue(297), 0, 0)
         buttons(ConstantTable2.ConstantHashValue(212)) = panel.BuildRangeButtonText(CType(ConstantTable2.ConstantHashValue(279), _RangeType), StringTable.GetString(2716772), StringTable.GetString(2716737), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1965), "", 0, 0, 0)
         detailHelp = panel.ComposeText(StringTable.GetString(2716742), "")
         ' Every link button uses linkCaption and linkOffset. Only the help text differs.
-        buttons(ConstantTable2.ConstantHashValue(340)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), detailHelp, linkOffset, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(340)) = panel.BuildTypedButtonSimple(_ButtonType.Command, linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), detailHelp, linkOffset, 0, 0)
         ' These four rows take the same two ConstantHashValue arguments and rowHeight.
-        buttons(ConstantTable2.ConstantHashValue(17)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2704153), StringTable.GetString(2704244), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(135)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2710832), StringTable.GetString(2710797), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(138)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2710966), StringTable.GetString(2704244), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(328)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2711532), StringTable.GetString(2711493), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(38)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(17)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2704153), StringTable.GetString(2704244), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(135)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2710832), StringTable.GetString(2710797), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(138)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2710966), StringTable.GetString(2704244), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(328)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2711532), StringTable.GetString(2711493), ConstantTable2.ConstantHashValue(3953), ConstantTable2.ConstantHashValue(3954), "", rowHeight, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(38)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
         helpA = panel.ComposeText(StringTable.GetString(2717126), "")
-        buttons(ConstantTable2.ConstantHashValue(47)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpA, linkOffset, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(47)) = panel.BuildTypedButtonSimple(_ButtonType.Command, linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpA, linkOffset, 0, 0)
         spacing = rowHeight
         ' This is the first group of four type-5 rows. They share spacing and ConstantHashValue(1244).
-        buttons(ConstantTable2.ConstantHashValue(82)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717444), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(303)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717509), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(816)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(817)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(82)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717444), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(303)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717509), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(816)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(817)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1244), "", spacing, 0, 0)
         ' This is the only Unindent call. It sits after the first group and before the second box, so
         ' moving it changes which builds run before and after it.
         panel.Unindent()
-        buttons(ConstantTable2.ConstantHashValue(105)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(105)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
         helpB = panel.ComposeText(StringTable.GetString(2717465), "")
-        buttons(ConstantTable2.ConstantHashValue(524)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpB, linkOffset, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(524)) = panel.BuildTypedButtonSimple(_ButtonType.Command, linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpB, linkOffset, 0, 0)
         ' Same captions and help pairs as the first group, but the first and third rows use
         ' ConstantHashValue(1961) and the second and fourth use ConstantHashValue(3957).
-        buttons(ConstantTable2.ConstantHashValue(76)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717444), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1961), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(674)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717509), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3957), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(80)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1961), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(81)) = panel.BuildButtonSimple(CType(5, _ButtonType), StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3957), "", spacing, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(767)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(76)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717444), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1961), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(674)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717509), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3957), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(80)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2717607), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(1961), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(81)) = panel.BuildButtonSimple(_ButtonType.ToggleButton, StringTable.GetString(2716899), StringTable.GetString(2716964), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3957), "", spacing, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(767)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
         helpC = panel.ComposeText(StringTable.GetString(2706292), "")
-        buttons(ConstantTable2.ConstantHashValue(220)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpC, linkOffset, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(220)) = panel.BuildTypedButtonSimple(_ButtonType.Command, linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpC, linkOffset, 0, 0)
         ' These two rows pass 0 where the other type-4 rows pass rowHeight.
-        buttons(ConstantTable2.ConstantHashValue(36)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2730450), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(40)) = panel.BuildButtonSimple(CType(4, _ButtonType), StringTable.GetString(2734770), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(505)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(36)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2730450), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(40)) = panel.BuildButtonSimple(_ButtonType.CommandButton, StringTable.GetString(2734770), StringTable.GetString(2734672), ConstantTable2.ConstantHashValue(1257), ConstantTable2.ConstantHashValue(3958), "", 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(505)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
         helpD = panel.ComposeText(StringTable.GetString(2717086), "")
-        buttons(ConstantTable2.ConstantHashValue(209)) = panel.BuildTypedButtonSimple(CType(1, _ButtonType), linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpD, linkOffset, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(37)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2717152), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(39)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2711596), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)
-        buttons(ConstantTable2.ConstantHashValue(215)) = panel.BuildButtonWithHeight(CType(4, _ButtonType), boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
-        buttons(ConstantTable2.ConstantHashValue(190)) = panel.BuildSpacedButtonSimple(CType(0, _ButtonType), StringTable.GetString(2718636), StringTable.GetString(2718602), ConstantTable2.ConstantHashValue(1271), 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(209)) = panel.BuildTypedButtonSimple(_ButtonType.Command, linkCaption, 0, ConstantTable2.ConstantHashValue(3952), ConstantTable2.ConstantHashValue(1968), helpD, linkOffset, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(37)) = panel.BuildSpacedButtonSimple(_ButtonType.Check, StringTable.GetString(2717152), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(39)) = panel.BuildSpacedButtonSimple(_ButtonType.Check, StringTable.GetString(2711596), StringTable.GetString(2711554), ConstantTable2.ConstantHashValue(3959), 0, 0, 0)
+        buttons(ConstantTable2.ConstantHashValue(215)) = panel.BuildButtonWithHeight(_ButtonType.CommandButton, boxCaption, StringTable.GetString(2718557), ConstantTable2.ConstantHashValue(3955), ConstantTable2.ConstantHashValue(3956), rowHeight)
+        buttons(ConstantTable2.ConstantHashValue(190)) = panel.BuildSpacedButtonSimple(_ButtonType.Check, StringTable.GetString(2718636), StringTable.GetString(2718602), ConstantTable2.ConstantHashValue(1271), 0, 0, 0)
     End Sub
 
     ''' <summary>

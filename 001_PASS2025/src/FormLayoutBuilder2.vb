@@ -86,23 +86,23 @@ Module FormLayoutBuilder2
                 ' CType from Integer to an Enum does not check that the value names a defined
                 ' member. Any integer, including one returned by ConstantHashValue, passes through
                 ' unchanged.
-                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
+                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
                 fields(ConstantTable2.ConstantHashValue(296)) = panel.FormatRaw(StringTable.Lookup(3486769))
                 fields(ConstantTable2.ConstantHashValue(218)) = panel.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486750), StringTable.Lookup(3486825), ConstantTable2.ConstantHashValue(1863), ConstantTable2.ConstantHashValue(2510), "", ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
-                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
+                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(271)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486904), StringTable.Lookup(3486888), ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.Lookup(3486869))
 
                 Select Case formType - ConstantTable2.ConstantHashValue(386)
                     Case 0
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3477050), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3477050), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 1
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476168), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476279), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476168), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476279), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 2
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476299), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476299), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                 End Select
                 fields(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.Lookup(3485801))
 
@@ -118,7 +118,7 @@ Module FormLayoutBuilder2
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4
                 ' The prefix from StringTable.Lookup(3487545) is joined directly to combined, with
                 ' no separator between them.
-                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
 
                 fields(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3486570), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(641))
                 fields(ConstantTable2.ConstantHashValue(13)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
@@ -136,7 +136,7 @@ Module FormLayoutBuilder2
                 part5 = StringTable.Lookup(3486587)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4 & StringTable.Lookup(3488308) & part5
 
-                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 ' Slots ConstantHashValue(398) and ConstantHashValue(520) get exactly the same
                 ' arguments as slots ConstantHashValue(13) and ConstantHashValue(14) above. A
                 ' change to one of those ranges has to be repeated here. The next two calls differ
@@ -153,7 +153,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatRaw(StringTable.Lookup(3474486))
                         ' helpText is read only by the button built on the next line.
                         helpText = panel.ResolveText(StringTable.Lookup(3474545), "")
-                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2923), ConstantTable2.ConstantHashValue(4990), helpText, ConstantTable2.ConstantHashValue(728))
+                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2923), ConstantTable2.ConstantHashValue(4990), helpText, ConstantTable2.ConstantHashValue(728))
                         fields(ConstantTable2.ConstantHashValue(11)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(356), Enums._RangeType), StringTable.Lookup(3474665), StringTable.Lookup(3474635), ConstantTable2.ConstantHashValue(1126), ConstantTable2.ConstantHashValue(4991))
                         fields(ConstantTable2.ConstantHashValue(17)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(96), Enums._RangeType), StringTable.Lookup(3474625), StringTable.Lookup(3474733), ConstantTable2.ConstantHashValue(2044), ConstantTable2.ConstantHashValue(4992))
                         fields(ConstantTable2.ConstantHashValue(472)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3474718), StringTable.Lookup(3474801), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(299))
@@ -328,23 +328,23 @@ Module FormLayoutBuilder2
                 fields(ConstantTable2.ConstantHashValue(164)) = panel.FormatCellText(StringTable.Lookup(3488310), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(161), 0, 1)
                 fields(ConstantTable2.ConstantHashValue(166)) = panel.FormatCellText(StringTable.Lookup(3476909), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(68), 0, 1)
                 fields(ConstantTable2.ConstantHashValue(1850)) = panel.FormatPlain(StringTable.Lookup(3488448))
-                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
+                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
                 fields(ConstantTable2.ConstantHashValue(296)) = panel.FormatRaw(StringTable.Lookup(3486769))
                 fields(ConstantTable2.ConstantHashValue(218)) = panel.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486750), StringTable.Lookup(3486825), ConstantTable2.ConstantHashValue(1863), ConstantTable2.ConstantHashValue(2510), "", ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
-                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
+                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(271)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486904), StringTable.Lookup(3486888), ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.Lookup(3486869))
 
                 Select Case formType - ConstantTable2.ConstantHashValue(416)
                     Case 0
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3474004), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3474004), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 1
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3474108), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3474108), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 2
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476299), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476299), StringTable.Lookup(3477046), ConstantTable2.ConstantHashValue(191))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                 End Select
                 fields(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.Lookup(3485801))
                 fields(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.Lookup(3485807))
@@ -357,7 +357,7 @@ Module FormLayoutBuilder2
                 part3 = StringTable.Lookup(3487473)
                 part4 = StringTable.Lookup(3487460)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4
-                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3486570), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(641))
                 fields(ConstantTable2.ConstantHashValue(13)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
@@ -371,7 +371,7 @@ Module FormLayoutBuilder2
                 part4 = StringTable.Lookup(3486476)
                 part5 = StringTable.Lookup(3486587)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4 & StringTable.Lookup(3488308) & part5
-                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(398)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(520)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
                 fields(ConstantTable2.ConstantHashValue(521)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), Enums._RangeType), StringTable.Lookup(3485869), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(651))
@@ -383,7 +383,7 @@ Module FormLayoutBuilder2
                     Case 0
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatRaw(StringTable.Lookup(3474486))
                         helpText = panel.ResolveText(StringTable.Lookup(3474545), "")
-                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2923), ConstantTable2.ConstantHashValue(4990), helpText, ConstantTable2.ConstantHashValue(728))
+                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2923), ConstantTable2.ConstantHashValue(4990), helpText, ConstantTable2.ConstantHashValue(728))
                         fields(ConstantTable2.ConstantHashValue(11)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(356), Enums._RangeType), StringTable.Lookup(3480735), StringTable.Lookup(3485780), ConstantTable2.ConstantHashValue(1126), ConstantTable2.ConstantHashValue(4995))
                         fields(ConstantTable2.ConstantHashValue(17)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(96), Enums._RangeType), StringTable.Lookup(3474625), StringTable.Lookup(3480812), ConstantTable2.ConstantHashValue(2044), ConstantTable2.ConstantHashValue(4996))
                         fields(ConstantTable2.ConstantHashValue(472)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3480800), StringTable.Lookup(3480783), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(4997))
@@ -523,10 +523,10 @@ Module FormLayoutBuilder2
                 fields(ConstantTable2.ConstantHashValue(1850)) = panel.FormatPlain(StringTable.Lookup(3488448))
                 ' The last argument is ConstantHashValue(218) in this group. The other branches
                 ' pass ConstantHashValue(191).
-                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(218))
+                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(218))
                 fields(ConstantTable2.ConstantHashValue(296)) = panel.FormatRaw(StringTable.Lookup(3486769))
                 fields(ConstantTable2.ConstantHashValue(218)) = panel.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486750), StringTable.Lookup(3486825), ConstantTable2.ConstantHashValue(1863), ConstantTable2.ConstantHashValue(2510), "", ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
-                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
+                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(271)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486904), StringTable.Lookup(3486888), ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.Lookup(3486869))
 
@@ -535,14 +535,14 @@ Module FormLayoutBuilder2
                         ' In this group, slot ConstantHashValue(6) gets a typed button with 2 as
                         ' its third argument and per-variant range keys. Groups 0 to 2 and 6 to 8
                         ' use BuildFullButtonSize there instead.
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(5003), ConstantTable2.ConstantHashValue(5004), StringTable.Lookup(3479788), ConstantTable2.ConstantHashValue(265))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(5003), ConstantTable2.ConstantHashValue(5004), StringTable.Lookup(3479788), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 1
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(157), ConstantTable2.ConstantHashValue(2624), StringTable.Lookup(3479905), ConstantTable2.ConstantHashValue(265))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(157), ConstantTable2.ConstantHashValue(2624), StringTable.Lookup(3479905), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 2
-                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(4547), ConstantTable2.ConstantHashValue(5005), StringTable.Lookup(3479905), ConstantTable2.ConstantHashValue(265))
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486858), 2, ConstantTable2.ConstantHashValue(4547), ConstantTable2.ConstantHashValue(5005), StringTable.Lookup(3479905), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                 End Select
                 fields(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.Lookup(3485801))
                 fields(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.Lookup(3485807))
@@ -556,7 +556,7 @@ Module FormLayoutBuilder2
                 part3 = StringTable.Lookup(3487473)
                 part4 = StringTable.Lookup(3487460)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4
-                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3486570), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(641))
                 fields(ConstantTable2.ConstantHashValue(13)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
@@ -570,7 +570,7 @@ Module FormLayoutBuilder2
                 part4 = StringTable.Lookup(3486476)
                 part5 = StringTable.Lookup(3486587)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4 & StringTable.Lookup(3488308) & part5
-                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(398)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(520)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
                 fields(ConstantTable2.ConstantHashValue(521)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), Enums._RangeType), StringTable.Lookup(3485869), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(651))
@@ -584,17 +584,17 @@ Module FormLayoutBuilder2
                         ' Variant 0 writes this text to slot ConstantHashValue(298). Variants 1
                         ' and 2 write their counted text to ConstantHashValue(299).
                         fields(ConstantTable2.ConstantHashValue(298)) = panel.FormatRaw(StringTable.Lookup(3474486))
-                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(5006), ConstantTable2.ConstantHashValue(5007), helpText, ConstantTable2.ConstantHashValue(728))
+                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(5006), ConstantTable2.ConstantHashValue(5007), helpText, ConstantTable2.ConstantHashValue(728))
                         fields(ConstantTable2.ConstantHashValue(11)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(96), Enums._RangeType), StringTable.Lookup(3480422), StringTable.Lookup(3485780), ConstantTable2.ConstantHashValue(1126), ConstantTable2.ConstantHashValue(5008))
                         fields(ConstantTable2.ConstantHashValue(17)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(96), Enums._RangeType), StringTable.Lookup(3480497), StringTable.Lookup(3480460), ConstantTable2.ConstantHashValue(1126), ConstantTable2.ConstantHashValue(5009))
                         ' This button's second text is the first text key of the range button just
                         ' above it. The same pairing holds for the buttons at slot
                         ' ConstantHashValue(306) in all three variants.
-                        fields(ConstantTable2.ConstantHashValue(1885)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485924), StringTable.Lookup(3480497), ConstantTable2.ConstantHashValue(173))
+                        fields(ConstantTable2.ConstantHashValue(1885)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485924), StringTable.Lookup(3480497), ConstantTable2.ConstantHashValue(173))
                         panel.EndGroup()
                         fields(ConstantTable2.ConstantHashValue(472)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3478568), StringTable.Lookup(3480783), ConstantTable2.ConstantHashValue(4762), ConstantTable2.ConstantHashValue(2647))
                         fields(ConstantTable2.ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3478550), StringTable.Lookup(3485733), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(2627))
-                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485721), StringTable.Lookup(3478550), ConstantTable2.ConstantHashValue(173))
+                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485721), StringTable.Lookup(3478550), ConstantTable2.ConstantHashValue(173))
                         panel.EndGroup()
                         fields(ConstantTable2.ConstantHashValue(147)) = panel.BuildSpacer(ConstantTable2.ConstantHashValue(4))
                         fields(ConstantTable2.ConstantHashValue(50)) = panel.BuildLabelPlain(StringTable.Lookup(3478633))
@@ -603,7 +603,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatWithCount(StringTable.Lookup(3474981), ConstantTable2.ConstantHashValue(1562))
                         fields(ConstantTable2.ConstantHashValue(117)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), Enums._RangeType), StringTable.Lookup(3478758), StringTable.Lookup(3485895), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(5010))
                         fields(ConstantTable2.ConstantHashValue(329)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(252), Enums._RangeType), StringTable.Lookup(3478735), StringTable.Lookup(3486155), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(5011))
-                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3486011), StringTable.Lookup(3478735), ConstantTable2.ConstantHashValue(173))
+                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3486011), StringTable.Lookup(3478735), ConstantTable2.ConstantHashValue(173))
                         panel.EndGroup()
                         fields(ConstantTable2.ConstantHashValue(147)) = panel.BuildSpacer(ConstantTable2.ConstantHashValue(4))
                         fields(ConstantTable2.ConstantHashValue(52)) = panel.BuildLabelPlain(StringTable.Lookup(3478864))
@@ -611,7 +611,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatWithCount(StringTable.Lookup(3475078), ConstantTable2.ConstantHashValue(1562))
                         fields(ConstantTable2.ConstantHashValue(236)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), Enums._RangeType), StringTable.Lookup(3478978), StringTable.Lookup(3485895), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(4972))
                         fields(ConstantTable2.ConstantHashValue(80)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(252), Enums._RangeType), StringTable.Lookup(3479073), StringTable.Lookup(3486155), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(5012))
-                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3486159), StringTable.Lookup(3479073), ConstantTable2.ConstantHashValue(173))
+                        fields(ConstantTable2.ConstantHashValue(306)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3486159), StringTable.Lookup(3479073), ConstantTable2.ConstantHashValue(173))
                         panel.EndGroup()
                         fields(ConstantTable2.ConstantHashValue(147)) = panel.BuildSpacer(ConstantTable2.ConstantHashValue(4))
                         fields(ConstantTable2.ConstantHashValue(52)) = panel.BuildLabelPlain(StringTable.Lookup(3479040))
@@ -738,10 +738,10 @@ Module FormLayoutBuilder2
                 fields(ConstantTable2.ConstantHashValue(164)) = panel.FormatCellText(StringTable.Lookup(3488310), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(161), 0, 1)
                 fields(ConstantTable2.ConstantHashValue(166)) = panel.FormatCellText(StringTable.Lookup(3476909), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(68), 0, 1)
                 fields(ConstantTable2.ConstantHashValue(1850)) = panel.FormatPlain(StringTable.Lookup(3488448))
-                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
+                fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
                 fields(ConstantTable2.ConstantHashValue(296)) = panel.FormatRaw(StringTable.Lookup(3486769))
                 fields(ConstantTable2.ConstantHashValue(218)) = panel.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486750), StringTable.Lookup(3486825), ConstantTable2.ConstantHashValue(1863), ConstantTable2.ConstantHashValue(2510), "", ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
-                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
+                fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(271)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486904), StringTable.Lookup(3486888), ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
                 fields(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.Lookup(3486869))
 
@@ -750,11 +750,11 @@ Module FormLayoutBuilder2
                 ' it stays Nothing for variants 1 and 2.
                 Select Case formType - ConstantTable2.ConstantHashValue(2038)
                     Case 0
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3477011), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 1
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3474132), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                     Case 2
-                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
+                        fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3476295), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(265))
                 End Select
                 fields(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.Lookup(3485801))
                 fields(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.Lookup(3485807))
@@ -769,7 +769,7 @@ Module FormLayoutBuilder2
                 part3 = StringTable.Lookup(3487473)
                 part4 = StringTable.Lookup(3487460)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4
-                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3486570), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(641))
                 fields(ConstantTable2.ConstantHashValue(13)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(14)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
@@ -783,7 +783,7 @@ Module FormLayoutBuilder2
                 part4 = StringTable.Lookup(3486476)
                 part5 = StringTable.Lookup(3486587)
                 combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4 & StringTable.Lookup(3488308) & part5
-                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                 fields(ConstantTable2.ConstantHashValue(398)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                 fields(ConstantTable2.ConstantHashValue(520)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
                 fields(ConstantTable2.ConstantHashValue(521)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), Enums._RangeType), StringTable.Lookup(3485869), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(651))
@@ -794,7 +794,7 @@ Module FormLayoutBuilder2
                 Select Case formType - ConstantTable2.ConstantHashValue(2038)
                     Case 0
                         helpText = panel.ResolveText(StringTable.Lookup(3500199), "")
-                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(5006), ConstantTable2.ConstantHashValue(5014), helpText, ConstantTable2.ConstantHashValue(728))
+                        fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(5006), ConstantTable2.ConstantHashValue(5014), helpText, ConstantTable2.ConstantHashValue(728))
                         fields(ConstantTable2.ConstantHashValue(298)) = panel.FormatRaw(StringTable.Lookup(3500459))
                         fields(ConstantTable2.ConstantHashValue(11)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(199), Enums._RangeType), StringTable.Lookup(3500646), StringTable.Lookup(3500703), ConstantTable2.ConstantHashValue(839), ConstantTable2.ConstantHashValue(5015))
                         ' The variant select above leaves slot ConstantHashValue(6) free in this
@@ -807,7 +807,7 @@ Module FormLayoutBuilder2
                         ' above it, 3501031 here and 3474795 in the second pair. The same holds
                         ' for the grouped buttons of variants 1 and 2.
                         panel.BeginGroup()
-                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3499256), StringTable.Lookup(3501031), ConstantTable2.ConstantHashValue(420))
+                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3499256), StringTable.Lookup(3501031), ConstantTable2.ConstantHashValue(420))
                         panel.EndGroup()
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatRaw(StringTable.Lookup(3499203))
                         fields(ConstantTable2.ConstantHashValue(472)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3499288), StringTable.Lookup(3499434), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(4980))
@@ -815,7 +815,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(471)) = panel.FormatRaw(StringTable.Lookup(3499484))
                         fields(ConstantTable2.ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3474795), StringTable.Lookup(3480783), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(5016))
                         panel.BeginGroup()
-                        fields(ConstantTable2.ConstantHashValue(749)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3499582), StringTable.Lookup(3474795), ConstantTable2.ConstantHashValue(338))
+                        fields(ConstantTable2.ConstantHashValue(749)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3499582), StringTable.Lookup(3474795), ConstantTable2.ConstantHashValue(338))
                         panel.EndGroup()
                     Case 1
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatWithCount(StringTable.Lookup(3498639), ConstantTable2.ConstantHashValue(1562))
@@ -824,7 +824,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(528)) = panel.FormatRaw(StringTable.Lookup(3493464))
                         fields(ConstantTable2.ConstantHashValue(329)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), Enums._RangeType), StringTable.Lookup(3475045), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(4988))
                         panel.BeginGroup()
-                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3493564), StringTable.Lookup(3475045), ConstantTable2.ConstantHashValue(338))
+                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3493564), StringTable.Lookup(3475045), ConstantTable2.ConstantHashValue(338))
                         panel.EndGroup()
                     Case 2
                         fields(ConstantTable2.ConstantHashValue(299)) = panel.FormatWithCount(StringTable.Lookup(3493586), ConstantTable2.ConstantHashValue(1562))
@@ -833,7 +833,7 @@ Module FormLayoutBuilder2
                         fields(ConstantTable2.ConstantHashValue(528)) = panel.FormatRaw(StringTable.Lookup(3493725))
                         fields(ConstantTable2.ConstantHashValue(80)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(203), Enums._RangeType), StringTable.Lookup(3475144), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(4979))
                         panel.BeginGroup()
-                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3493806), StringTable.Lookup(3475144), ConstantTable2.ConstantHashValue(338))
+                        fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3493806), StringTable.Lookup(3475144), ConstantTable2.ConstantHashValue(338))
                         panel.EndGroup()
                 End Select
 
@@ -953,16 +953,16 @@ Module FormLayoutBuilder2
                     ' The second cell text key is 3488292 here. Every grouped branch uses 3476909.
                     fields(ConstantTable2.ConstantHashValue(166)) = panel.FormatCellText(StringTable.Lookup(3488292), ConstantTable2.ConstantHashValue(155), ConstantTable2.ConstantHashValue(68), 0, 1)
                     fields(ConstantTable2.ConstantHashValue(1850)) = panel.FormatPlain(StringTable.Lookup(3488448))
-                    fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
+                    fields(ConstantTable2.ConstantHashValue(107)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3488562), 1, ConstantTable2.ConstantHashValue(2508), ConstantTable2.ConstantHashValue(2509), StringTable.Lookup(3488540), ConstantTable2.ConstantHashValue(191))
 
                     fields(ConstantTable2.ConstantHashValue(296)) = panel.FormatRaw(StringTable.Lookup(3486769))
                     fields(ConstantTable2.ConstantHashValue(218)) = panel.BuildButtonSimple(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486750), StringTable.Lookup(3486825), ConstantTable2.ConstantHashValue(1863), ConstantTable2.ConstantHashValue(2510), "", ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
-                    fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
+                    fields(ConstantTable2.ConstantHashValue(53)) = panel.BuildFullButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486830), StringTable.Lookup(3486810), ConstantTable2.ConstantHashValue(218), 0, ConstantTable2.ConstantHashValue(1290))
                     fields(ConstantTable2.ConstantHashValue(271)) = panel.BuildFullButtonHeight(CType(ConstantTable2.ConstantHashValue(7), Enums._ButtonType), StringTable.Lookup(3486904), StringTable.Lookup(3486888), ConstantTable2.ConstantHashValue(338), 0, ConstantTable2.ConstantHashValue(1290))
                     fields(ConstantTable2.ConstantHashValue(282)) = panel.FormatPlain(StringTable.Lookup(3486869))
-                    fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3486858), 1, ConstantTable2.ConstantHashValue(1869), ConstantTable2.ConstantHashValue(2511), "", ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(6)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3486858), 1, ConstantTable2.ConstantHashValue(1869), ConstantTable2.ConstantHashValue(2511), "", ConstantTable2.ConstantHashValue(338))
 
-                    fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485710), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(191))
+                    fields(ConstantTable2.ConstantHashValue(105)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485710), StringTable.Lookup(3485817), ConstantTable2.ConstantHashValue(191))
                     fields(ConstantTable2.ConstantHashValue(23)) = panel.FormatPlain(StringTable.Lookup(3485801))
                     fields(ConstantTable2.ConstantHashValue(272)) = panel.FormatPlain(StringTable.Lookup(3485807))
                     fields(ConstantTable2.ConstantHashValue(25)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(3), Enums._RangeType), StringTable.Lookup(3486778), StringTable.Lookup(3485791), ConstantTable2.ConstantHashValue(174), ConstantTable2.ConstantHashValue(175))
@@ -974,7 +974,7 @@ Module FormLayoutBuilder2
                     part3 = StringTable.Lookup(3487473)
                     part4 = StringTable.Lookup(3487460)
                     combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4
-                    fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                    fields(ConstantTable2.ConstantHashValue(518)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3487437), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
 
                     fields(ConstantTable2.ConstantHashValue(8)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3486570), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(641))
                     fields(ConstantTable2.ConstantHashValue(13)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
@@ -990,7 +990,7 @@ Module FormLayoutBuilder2
                     part5 = StringTable.Lookup(3486587)
                     combined = part1 & StringTable.Lookup(3488308) & part2 & StringTable.Lookup(3488308) & part3 & StringTable.Lookup(3488308) & part4 & StringTable.Lookup(3488308) & part5
 
-                    fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
+                    fields(ConstantTable2.ConstantHashValue(152)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485765), StringTable.Lookup(3487545) & combined, ConstantTable2.ConstantHashValue(264))
                     fields(ConstantTable2.ConstantHashValue(398)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485873), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(670))
                     fields(ConstantTable2.ConstantHashValue(520)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(458), Enums._RangeType), StringTable.Lookup(3485865), StringTable.Lookup(3485877), ConstantTable2.ConstantHashValue(330), ConstantTable2.ConstantHashValue(671))
                     fields(ConstantTable2.ConstantHashValue(521)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(644), Enums._RangeType), StringTable.Lookup(3485869), StringTable.Lookup(3485856), ConstantTable2.ConstantHashValue(645), ConstantTable2.ConstantHashValue(651))
@@ -998,27 +998,27 @@ Module FormLayoutBuilder2
                     fields(ConstantTable2.ConstantHashValue(304)) = panel.FormatPlain(StringTable.Lookup(3485835))
 
                     fields(ConstantTable2.ConstantHashValue(233)) = panel.BuildToolButtonBasic(CType(ConstantTable2.ConstantHashValue(12), Enums._ToolButton))
-                    fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(CType(1, Enums._ButtonType), StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2512), ConstantTable2.ConstantHashValue(4982), StringTable.Lookup(3487512), ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(9)) = panel.BuildTypedButtonHeight(Enums._ButtonType.Command, StringTable.Lookup(3487532), 0, ConstantTable2.ConstantHashValue(2512), ConstantTable2.ConstantHashValue(4982), StringTable.Lookup(3487512), ConstantTable2.ConstantHashValue(338))
                     fields(ConstantTable2.ConstantHashValue(12)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3487718), StringTable.Lookup(3485733), ConstantTable2.ConstantHashValue(803), ConstantTable2.ConstantHashValue(1109))
                     ' Each grouped button below takes, as its second text, the first text key of
                     ' the range button just before it: 3487718, 3485831, 3485904 and 3486190.
                     ' Changing one key of a pair without the other makes the pair disagree.
                     panel.BeginGroup()
-                    fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485721), StringTable.Lookup(3487718), ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(654)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485721), StringTable.Lookup(3487718), ConstantTable2.ConstantHashValue(338))
                     panel.EndGroup()
 
                     fields(ConstantTable2.ConstantHashValue(17)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(356), Enums._RangeType), StringTable.Lookup(3485831), StringTable.Lookup(3485780), ConstantTable2.ConstantHashValue(1126), ConstantTable2.ConstantHashValue(4983))
                     panel.BeginGroup()
-                    fields(ConstantTable2.ConstantHashValue(749)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3485924), StringTable.Lookup(3485831), ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(749)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3485924), StringTable.Lookup(3485831), ConstantTable2.ConstantHashValue(338))
                     panel.EndGroup()
                     fields(ConstantTable2.ConstantHashValue(329)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(252), Enums._RangeType), StringTable.Lookup(3485904), StringTable.Lookup(3485895), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(2514))
                     panel.BeginGroup()
 
-                    fields(ConstantTable2.ConstantHashValue(547)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3486011), StringTable.Lookup(3485904), ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(547)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3486011), StringTable.Lookup(3485904), ConstantTable2.ConstantHashValue(338))
                     panel.EndGroup()
                     fields(ConstantTable2.ConstantHashValue(80)) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(252), Enums._RangeType), StringTable.Lookup(3486190), StringTable.Lookup(3486155), ConstantTable2.ConstantHashValue(253), ConstantTable2.ConstantHashValue(2515))
                     panel.BeginGroup()
-                    fields(ConstantTable2.ConstantHashValue(562)) = panel.BuildFullButtonSize(CType(1, Enums._ButtonType), StringTable.Lookup(3486159), StringTable.Lookup(3486190), ConstantTable2.ConstantHashValue(338))
+                    fields(ConstantTable2.ConstantHashValue(562)) = panel.BuildFullButtonSize(Enums._ButtonType.Command, StringTable.Lookup(3486159), StringTable.Lookup(3486190), ConstantTable2.ConstantHashValue(338))
                     panel.EndGroup()
 
                     fields(2) = panel.BuildRangeButton(CType(ConstantTable2.ConstantHashValue(92), Enums._RangeType), StringTable.Lookup(3488046), StringTable.Lookup(3488023), ConstantTable2.ConstantHashValue(194), ConstantTable2.ConstantHashValue(2095))
