@@ -13,7 +13,7 @@ Partial Module ButtonSetLoader
         Dim rowHeight As Integer = ConstantTable2.ConstantHashValue(137)
         toolHeight = ConstantTable2.ConstantHashValue(1232)
         buttons(ConstantTable2.ConstantHashValue(1326)) = panel.FormatRaw(StringTable.GetString(2713592))
-        buttons(ConstantTable2.ConstantHashValue(634)) = panel.BuildToolButton(CType(1, _ToolButton), toolHeight, ConstantTable2.ConstantHashValue(2198))
+        buttons(ConstantTable2.ConstantHashValue(634)) = panel.BuildToolButton(_ToolButton.btm8, toolHeight, ConstantTable2.ConstantHashValue(2198))
         ' The nine parts are joined in the order listed and passed through ComposeText as one help text.
         ' Changing the order changes the text shown.
         part1 = StringTable.GetString(2688773)
@@ -56,7 +56,7 @@ Partial Module ButtonSetLoader
         linkCaption = StringTable.GetString(2705871)
         boxCaption = StringTable.GetString(2717217)
         buttons(ConstantTable2.ConstantHashValue(339)) = panel.FormatPlain(StringTable.GetString(2717399))
-        buttons(ConstantTable2.ConstantHashValue(34)) = panel.BuildToolButton(CType(1, _ToolButton), toolHeight, ConstantTable2.ConstantHashValue(2198))
+        buttons(ConstantTable2.ConstantHashValue(34)) = panel.BuildToolButton(_ToolButton.btm8, toolHeight, ConstantTable2.ConstantHashValue(2198))
         part1 = StringTable.GetString(2710909)
         part2 = StringTable.GetString(2710872)
         part3 = StringTable.GetString(2710848)
