@@ -1373,7 +1373,7 @@ Partial Module DesignUtilities
             ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284313) & CStr(footerValue1), 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetString(1284397) & CStr(footerValue2), 0, header, 0)
         End If
-        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantSingleValue(0), ConstantSingleValue(1), ConstantSingleValue(2), 1, ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(1), ConstantSingleValue(1), ConstantSingleValue(1), ConstantSingleValue(2), ConstantSingleValue(2))
+        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Zero, ConstantSingleValue(0), ConstantSingleValue(1), ConstantSingleValue(2), 1, ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(2), ConstantSingleValue(1), ConstantSingleValue(1), ConstantSingleValue(1), ConstantSingleValue(2), ConstantSingleValue(2))
 
     End Sub
 

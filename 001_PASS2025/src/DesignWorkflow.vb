@@ -1325,7 +1325,7 @@ Partial Module DesignWorkflow
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1129965) & value3, 0, header, 0)
         End If
-        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision),
+        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Zero,
                                          ConstantTable2.ConstantFlagValue(0), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(2), 1,
                                          ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2), ConstantTable2.ConstantFlagValue(2),
                                          ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1), ConstantTable2.ConstantFlagValue(1),

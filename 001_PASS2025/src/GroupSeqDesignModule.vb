@@ -1228,7 +1228,7 @@ Partial Module GroupSeqDesignModule
             ArgumentPacker.AddFooter1Indexed("", 0, header, 0)
             ArgumentPacker.AddFooter1Indexed(StringTable.GetText(1378288) & CStr(extraValue1), 0, header, 0)
         End If
-        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision), ConstantTriStateValue(0), ConstantTriStateValue(1), ConstantTriStateValue(2), 1, ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(2), ConstantTriStateValue(2))
+        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Zero, ConstantTriStateValue(0), ConstantTriStateValue(1), ConstantTriStateValue(2), 1, ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(2), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(1), ConstantTriStateValue(2), ConstantTriStateValue(2))
     End Sub
 
     ''' <summary>

@@ -41,7 +41,7 @@ Friend Module GroupSeqReportWriters
     End Function
 
     Private Sub FlushTable(ByRef header As PassStructures.HeType)
-        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, CType(0, PASS_2025.Enums._Precision))
+        ArgumentPacker.FinishReportTable(header, 1, -1, "", "", 0, PASS_2025.Enums._Precision.Zero)
     End Sub
 
     ''' <summary>
