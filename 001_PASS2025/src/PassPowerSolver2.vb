@@ -197,15 +197,15 @@ Module PassPowerSolver2
         PropInfo.Old1 = ConstantTable2.ConstantKeyValue(9)
         PropInfo.Old2 = ConstantTable2.ConstantKeyValue(9)
         Select Case ttestinfo.AltHypo2
-            Case 1
+            Case PASS_2025.Enums._AltHypo2.PowerBeta
                 ' The direction is taken from the sign of P1 - P0. Equal proportions fall to the
                 ' second direction.
                 If PropInfo.P1 > PropInfo.P0 Then
-                    ttestinfo.AltHypo = CType(1, PASS_2025.Enums._AltHypo)
+                    ttestinfo.AltHypo = PASS_2025.Enums._AltHypo.Positive
                 Else
-                    ttestinfo.AltHypo = CType(2, PASS_2025.Enums._AltHypo)
+                    ttestinfo.AltHypo = PASS_2025.Enums._AltHypo.Negative
                 End If
-            Case 2
+            Case PASS_2025.Enums._AltHypo2.Binamial
                 ttestinfo.AltHypo = CType(ConstantTable2.ConstantHashValue(12), PASS_2025.Enums._AltHypo)
         End Select
         ' This must come after AltHypo is set because PopNQ branches on it.
@@ -223,12 +223,12 @@ Module PassPowerSolver2
         Dim Row As Integer
 
         Select Case ttestinfo.AltHypo2
-            Case 1
+            Case PASS_2025.Enums._AltHypo2.PowerBeta
                 If ttestinfo.SolveFor = 2 Then
                     If ttestinfo.Search = 1 Then
-                        ttestinfo.AltHypoDirection = CType(2, PASS_2025.Enums._AltHypoDirection2)
+                        ttestinfo.AltHypoDirection = PASS_2025.Enums._AltHypoDirection2.TwoSided
                     Else
-                        ttestinfo.AltHypoDirection = CType(1, PASS_2025.Enums._AltHypoDirection2)
+                        ttestinfo.AltHypoDirection = PASS_2025.Enums._AltHypoDirection2.Up
                     End If
                 Else
                     ' Every grid cell is scanned. The first one that resolves to direction
@@ -243,7 +243,7 @@ Module PassPowerSolver2
                         Next
                     Next
                 End If
-            Case 2
+            Case PASS_2025.Enums._AltHypo2.Binamial
                 ' With AltHypo2 other than 1 or 2, AltHypoDirection is left as it was.
                 ttestinfo.AltHypoDirection = CType(ConstantTable2.ConstantHashValue(7), PASS_2025.Enums._AltHypoDirection2)
         End Select
@@ -263,7 +263,7 @@ Module PassPowerSolver2
         ' values.
         If PropInfo.P0 > ConstantTable2.ConstantKeyValue(5) Then
             Select Case tt.AltHypo
-                Case 1
+                Case PASS_2025.Enums._AltHypo.Positive
                     AlphaLevel = ConstantTable2.ConstantKeyValue(0) - PropInfo.Alpha
                     ' For this direction the critical count is taken from the input C rather than
                     ' solved from alpha.
@@ -281,7 +281,7 @@ Module PassPowerSolver2
                         DF = ConstantTable2.ConstantKeyValue(0)
                         ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
                     End If
-                Case 2
+                Case PASS_2025.Enums._AltHypo.Negative
                     AlphaLevel = PropInfo.Alpha
                     PropInfo.R0 = CDbl(Interpolation.EvaluateRoot(AlphaLevel, PropInfo.N, PropInfo.P0, tt.PopN))
                     ' The root is stepped back by one unit and floored so the count never drops
@@ -300,7 +300,7 @@ Module PassPowerSolver2
                         DF = ConstantTable2.ConstantKeyValue(0)
                         ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
                     End If
-                Case 3
+                Case PASS_2025.Enums._AltHypo.TwoSided
                     ' Alpha is split between the two tails. R01 and R02 are the lower and upper
                     ' critical counts, swapped if needed so that R01 <= R02 holds for PoissonEq.
                     AlphaLevel = PropInfo.Alpha / ConstantTable2.ConstantKeyValue(8)
@@ -366,11 +366,11 @@ Module PassPowerSolver2
             'calc approx power for SINGLE proportion exact tests
             If P.N > tt.MaxNExactPower Then tt.ApproxUsedForExact = 1
             Select Case tt.AltHypo
-                Case 1
+                Case PASS_2025.Enums._AltHypo.Positive
                     Lambda = P.Alpha
-                Case 2
+                Case PASS_2025.Enums._AltHypo.Negative
                     Lambda = ConstantTable2.ConstantKeyValue(0) - P.Alpha
-                Case 3
+                Case PASS_2025.Enums._AltHypo.TwoSided
                     Lambda = P.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
             ZAlpha = ApproximationMath.SolveLowerBound(Lambda)
@@ -428,17 +428,17 @@ Module PassPowerSolver2
                         c = ConstantTable2.ConstantKeyValue(0)
                 End Select
                 Select Case tt.AltHypo
-                    Case 1
+                    Case PASS_2025.Enums._AltHypo.Positive
                         P.T(TestNo).Beta = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
                         If P.T(TestNo).Beta < ConstantTable2.ConstantKeyValue(5) Then P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(5)
                         If P.T(TestNo).Beta > ConstantTable2.ConstantKeyValue(0) Then P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(0)
                         P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(0) - P.T(TestNo).Beta
-                    Case 2
+                    Case PASS_2025.Enums._AltHypo.Negative
                         P.T(TestNo).Power = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt)
                         If P.T(TestNo).Power < ConstantTable2.ConstantKeyValue(5) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(5)
                         If P.T(TestNo).Power > ConstantTable2.ConstantKeyValue(0) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(0)
                         P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(0) - P.T(TestNo).Power
-                    Case 3
+                    Case PASS_2025.Enums._AltHypo.TwoSided
                         ' The two-sided power is the sum of the two one-sided tails. NSample and
                         ' P.N hold the same value here.
                         P.T(TestNo).Power = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Sqrt(P.N) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
@@ -457,13 +457,13 @@ Module PassPowerSolver2
         Else
             'calc exact power for SINGLE proportion exact tests
             Select Case tt.AltHypo
-                Case 1
+                Case PASS_2025.Enums._AltHypo.Positive
                     P.BetaTrial = Interpolation.ComputeValue(P.R0, P.N, P.P1, tt.PopN)
                     P.ConsRiskActual = P.BetaTrial
                     P.PowerTrial = ConstantTable2.ConstantKeyValue(0) - P.BetaTrial
                     P.T(0).Beta = P.BetaTrial
                     P.T(0).Power = ConstantTable2.ConstantKeyValue(0) - P.T(0).Beta
-                Case 2
+                Case PASS_2025.Enums._AltHypo.Negative
                     P.PowerTrial = Interpolation.ComputeValue(P.R0, P.N, P.P1, tt.PopN)
                     P.BetaTrial = ConstantTable2.ConstantKeyValue(0) - P.PowerTrial
                     P.T(0).Beta = P.BetaTrial
@@ -471,7 +471,7 @@ Module PassPowerSolver2
                 ' The acceptance region lies between R01 and R02, so the type II error is the
                 ' difference of the two cumulative values. This relies on PopNQ having ordered R01
                 ' below R02.
-                Case 3
+                Case PASS_2025.Enums._AltHypo.TwoSided
                     Dim RLower As Double = Interpolation.ComputeValue(P.R01, P.N, P.P1, tt.PopN)
                     RUpper = Interpolation.ComputeValue(P.R02, P.N, P.P1, tt.PopN)
                     P.BetaTrial = RUpper - RLower
@@ -502,11 +502,11 @@ Module PassPowerSolver2
                         With P.T(j)
                             InRegion = 0
                             Select Case tt.AltHypo
-                                Case 1
+                                Case PASS_2025.Enums._AltHypo.Positive
                                     If .ZCalc <= .ZCrit Then InRegion = 1
-                                Case 2
+                                Case PASS_2025.Enums._AltHypo.Negative
                                     If .ZCalc >= .ZCrit Then InRegion = 1
-                                Case 3
+                                Case PASS_2025.Enums._AltHypo.TwoSided
                                     If .ZCalc >= -.ZCrit And .ZCalc <= .ZCrit Then InRegion = 1
                             End Select
                             If InRegion = 1 Then
