@@ -178,7 +178,7 @@ Module PValueCalculator
                 If Props.SolveFor = 1 Then
                     ' When SolveFor is 1, the direction comes from Search alone and the alpha
                     ' values are not examined.
-                    If Props.Search = 2 Then AltHypoDirection = CType(2, Enums._AltHypoDirection2) Else AltHypoDirection = CType(1, Enums._AltHypoDirection2)
+                    If Props.Search = 2 Then AltHypoDirection = Enums._AltHypoDirection2.TwoSided Else AltHypoDirection = Enums._AltHypoDirection2.Up
                 Else
                     ' a is used from index 1. AlphaVals needs aSet(1) entries, and QNulls and
                     ' QSolveFors need aSet(6) entries.
@@ -203,18 +203,18 @@ Module PValueCalculator
 
                             ' The loop stops at the first value that yields direction 3, so later
                             ' sets cannot change it.
-                            If AltHypoDirection = CType(3, Enums._AltHypoDirection2) Then Exit Sub
+                            If AltHypoDirection = Enums._AltHypoDirection2.Down Then Exit Sub
                         Next j
                     Next ii
                 End If
                 Exit Sub
 
             Case Enums._AltHypo2.OneMeanGtD
-                AltHypoDirection = CType(4, Enums._AltHypoDirection2)
+                AltHypoDirection = Enums._AltHypoDirection2.Equivalence
                 Exit Sub
 
             Case Enums._AltHypo2.OneMeanLtD
-                AltHypoDirection = CType(5, Enums._AltHypoDirection2)
+                AltHypoDirection = Enums._AltHypoDirection2.UpAndDown
                 Exit Sub
         End Select
 
