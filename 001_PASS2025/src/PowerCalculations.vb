@@ -570,11 +570,11 @@ L11:
                 props.ApproxUsedForExact = ConstantTable2.ConstantHashValue(1)
             End If
             Select Case props.AltHypo
-                Case 1
+                Case PASS_2025.Enums._AltHypo.Positive
                     tailAlpha = data.Alpha
-                Case 2
+                Case PASS_2025.Enums._AltHypo.Negative
                     tailAlpha = ConstantTable2.ConstantKeyValue(0) - data.Alpha
-                Case 3
+                Case PASS_2025.Enums._AltHypo.TwoSided
                     ' The third direction uses both tails below, so alpha is divided by
                     ' ConstantKeyValue(8).
                     tailAlpha = data.Alpha / ConstantTable2.ConstantKeyValue(8)
@@ -633,7 +633,7 @@ L11:
                         continuityFactor = ConstantTable2.ConstantKeyValue(0)
                 End Select
                 Select Case props.AltHypo
-                    Case 1
+                    Case PASS_2025.Enums._AltHypo.Positive
                         z = (Math.Sqrt(nValue) * difference + continuityFactor * continuity + zAlpha * sd0) / sd1
                         data.T(testIndex).Beta = ApproximationMath.ComputeTailValue(z)
                         ' Beta is clamped between ConstantKeyValue(5) and ConstantKeyValue(0)
@@ -645,7 +645,7 @@ L11:
                             data.T(testIndex).Beta = ConstantTable2.ConstantKeyValue(0)
                         End If
                         data.T(testIndex).Power = ConstantTable2.ConstantKeyValue(0) - data.T(testIndex).Beta
-                    Case 2
+                    Case PASS_2025.Enums._AltHypo.Negative
                         z = (Math.Sqrt(nValue) * difference - continuityFactor * continuity - zAlpha * sd0) / sd1
                         data.T(testIndex).Power = ApproximationMath.ComputeTailValue(z)
                         If data.T(testIndex).Power < ConstantTable2.ConstantKeyValue(5) Then
@@ -655,7 +655,7 @@ L11:
                             data.T(testIndex).Power = ConstantTable2.ConstantKeyValue(0)
                         End If
                         data.T(testIndex).Beta = ConstantTable2.ConstantKeyValue(0) - data.T(testIndex).Power
-                    Case 3
+                    Case PASS_2025.Enums._AltHypo.TwoSided
                         z = (Math.Sqrt(nValue) * difference - continuityFactor * continuity - zAlpha * sd0) / sd1
                         ' For the third direction power combines both tails: the lower tail plus
                         ' ConstantKeyValue(0), minus the upper tail, clamped below.
@@ -686,7 +686,7 @@ L11:
         Dim state As Integer
         Dim loopState As Integer
         Select Case props.AltHypo
-            Case 1
+            Case PASS_2025.Enums._AltHypo.Positive
                 ' As in ComputeCriticalValue, a fixedCount other than -1 replaces R0.
                 If fixedCount <> -1 Then
                     data.R0 = fixedCount
@@ -695,12 +695,12 @@ L11:
                 data.PowerTrial = ConstantTable2.ConstantKeyValue(0) - data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Beta = data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Power = ConstantTable2.ConstantKeyValue(0) - data.T(ConstantTable2.ConstantHashValue(0)).Beta
-            Case 2
+            Case PASS_2025.Enums._AltHypo.Negative
                 data.PowerTrial = Interpolation.ComputeValue(data.R0, data.N, data.P1, props.PopN)
                 data.BetaTrial = ConstantTable2.ConstantKeyValue(0) - data.PowerTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Beta = data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Power = data.PowerTrial
-            Case 3
+            Case PASS_2025.Enums._AltHypo.TwoSided
                 ' The third direction uses the bounds R01 and R02, which ComputeCriticalValue does
                 ' not set, and takes beta as the difference of their cumulative values.
                 betaLower = Interpolation.ComputeValue(data.R01, data.N, data.P1, props.PopN)
@@ -776,15 +776,15 @@ L5:
                 Do While testNo <= lastTest
                     accept = ConstantTable2.ConstantHashValue(0)
                     Select Case props.AltHypo
-                        Case 1
+                        Case PASS_2025.Enums._AltHypo.Positive
                             If data.T(testNo).ZCalc <= data.T(testNo).ZCrit Then
                                 accept = ConstantTable2.ConstantHashValue(1)
                             End If
-                        Case 2
+                        Case PASS_2025.Enums._AltHypo.Negative
                             If data.T(testNo).ZCalc >= data.T(testNo).ZCrit Then
                                 accept = ConstantTable2.ConstantHashValue(1)
                             End If
-                        Case 3
+                        Case PASS_2025.Enums._AltHypo.TwoSided
                             If data.T(testNo).ZCalc >= -data.T(testNo).ZCrit And data.T(testNo).ZCalc <= data.T(testNo).ZCrit Then
                                 accept = ConstantTable2.ConstantHashValue(1)
                             End If
