@@ -15,9 +15,9 @@ Module PowerCalculator13
 
         With P2
             Select Case .AltHypo
-                Case 1
+                Case Enums._AltHypo.Positive
                     AlphaTrial = .Alpha
-                Case 2
+                Case Enums._AltHypo.Negative
                     AlphaTrial = 1 - .Alpha
                 Case Else
                     AlphaTrial = .Alpha / 2
@@ -204,9 +204,9 @@ Module PowerCalculator13
 
         With P2
             Select Case .AltHypo
-                Case 1
+                Case Enums._AltHypo.Positive
                     AlphaTrial = .Alpha
-                Case 2
+                Case Enums._AltHypo.Negative
                     AlphaTrial = 1 - .Alpha
                 Case Else
                     AlphaTrial = .Alpha / 2
@@ -356,9 +356,9 @@ Module PowerCalculator13
             If P.CalcApproxPower = 0 And (P.MaxNExactPower < N1 Or P.MaxNExactPower < N2) Then P.ApproxUsedForExact = 1
 
             Select Case P.AltHypo
-                Case 1
+                Case Enums._AltHypo.Positive
                     ZVal = P2.Alpha
-                Case 2
+                Case Enums._AltHypo.Negative
                     ZVal = 1 - P2.Alpha
                 Case Else
                     ZVal = P2.Alpha / 2
@@ -439,10 +439,10 @@ Module PowerCalculator13
                     ' error under the alternative, and H is the shift between them. Two-sided
                     ' power adds the lower tail Tail(...) to the upper tail 1 - Tail(...).
                     Select Case P.AltHypo
-                        Case 1
+                        Case Enums._AltHypo.Positive
                             POWER21 = ApproximationMath.ComputeTailValue((H - DEE * DZ - ZOneApprox * G) / F)
                             BETA21 = 1 - POWER21
-                        Case 2
+                        Case Enums._AltHypo.Negative
                             BETA21 = ApproximationMath.ComputeTailValue((H + DEE * DZ + ZOneApprox * G) / F)
                             POWER21 = 1 - BETA21
                         Case Else
@@ -543,9 +543,9 @@ Module PowerCalculator13
                                 ' Reject when ZCalc is at or below ZCrit (AltHypo 1), at or above
                                 ' it (AltHypo 2), or, for two sides, when |ZCalc| >= |ZCrit|.
                                 Select Case P2.AltHypo
-                                    Case 1
+                                    Case Enums._AltHypo.Positive
                                         If .ZCalc <= .ZCrit Then Reject = 1
-                                    Case 2
+                                    Case Enums._AltHypo.Negative
                                         If .ZCalc >= .ZCrit Then Reject = 1
                                     Case Else
                                         If Abs(.ZCalc) >= Abs(.ZCrit) Then Reject = 1
