@@ -334,10 +334,10 @@ Module PowerReportWriter
             ' with Alpha / 2.
             Select Case P2Parms.AltHypo
 
-                Case 1
+                Case PASS_2025.Enums._AltHypo.Positive
                     AlphaCrit = P2Out.Alpha
 
-                Case 2
+                Case PASS_2025.Enums._AltHypo.Negative
                     AlphaCrit = 1 - P2Out.Alpha
 
                 Case Else
@@ -437,11 +437,11 @@ Module PowerReportWriter
 
                     Select Case P2Parms.AltHypo
 
-                        Case 1
+                        Case PASS_2025.Enums._AltHypo.Positive
                             PowerFact = ApproximationMath.ComputeTailValue((THETA - Z_Exponent * COMLAM - ZCrit * DenomW) / DenomX)
                             BETAFact = 1 - PowerFact
 
-                        Case 2
+                        Case PASS_2025.Enums._AltHypo.Negative
                             BETAFact = ApproximationMath.ComputeTailValue((THETA + Z_Exponent * COMLAM + ZCrit * DenomW) / DenomX)
                             PowerFact = 1 - BETAFact
 
@@ -555,10 +555,10 @@ Module PowerReportWriter
                                 ' and any other value when |ZCalc| >= |ZCrit|.
                                 Select Case P2Out.AltHypo
 
-                                    Case 1
+                                    Case PASS_2025.Enums._AltHypo.Positive
                                         If .ZCalc <= .ZCrit Then Reject = 1
 
-                                    Case 2
+                                    Case PASS_2025.Enums._AltHypo.Negative
                                         If .ZCalc >= .ZCrit Then Reject = 1
 
                                     Case Else
@@ -759,24 +759,24 @@ Module PowerReportWriter
 
                 Select Case Direction
 
-                    Case 1
+                    Case PASS_2025.Enums._AltHypoDirection2.Up
                         Titles.T6 = StringTable.GetString(1365593) & Titles.T7 & StringTable.GetString(1365669) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1365716) & Titles.T7 & StringTable.GetString(1365669) & Titles.T7
 
-                    Case 2
+                    Case PASS_2025.Enums._AltHypoDirection2.TwoSided
                         Titles.T6 = StringTable.GetString(1365809) & Titles.T7 & StringTable.GetString(1365780) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1365870) & Titles.T7 & StringTable.GetString(1365780) & Titles.T7
 
-                    Case 3
+                    Case PASS_2025.Enums._AltHypoDirection2.Down
                         Titles.T6 = StringTable.GetString(1365809) & Titles.T7 & StringTable.GetString(1365780) & Titles.T7 &
                                     StringTable.GetString(1365930) & Titles.T7 & StringTable.GetString(1365669) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1365870) & Titles.T7 & StringTable.GetString(1365780) & Titles.T7 &
                                     StringTable.GetString(1365930) & Titles.T7 & StringTable.GetString(1365669) & Titles.T7
 
-                    Case 5
+                    Case PASS_2025.Enums._AltHypoDirection2.UpAndDown
                         Titles.T7 = StringTable.GetString(1365892)
                         Titles.T7U = StringTable.GetString(1364735)
                         Titles.T6 = StringTable.GetString(1365809) & Titles.T7 & StringTable.GetString(1364669) & Titles.T7U &
@@ -785,7 +785,7 @@ Module PowerReportWriter
                         Titles.T8 = StringTable.GetString(1365870) & Titles.T7 & StringTable.GetString(1364669) & Titles.T7U &
                                     StringTable.GetString(1364654) & Titles.T7 & StringTable.GetString(1364636) & Titles.T7U
 
-                    Case 4
+                    Case PASS_2025.Enums._AltHypoDirection2.Equivalence
                         Titles.T6 = StringTable.GetString(1364692) & Titles.T7 & StringTable.GetString(1364791) & Titles.T7 &
                                     StringTable.GetString(1364737) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1364833) & Titles.T7 & StringTable.GetString(1364791) & Titles.T7
@@ -816,22 +816,22 @@ Module PowerReportWriter
                 Select Case Direction
 
                     ' Here only T8 is set, and T6 keeps whatever value it had before.
-                    Case 1
+                    Case PASS_2025.Enums._AltHypoDirection2.Up
                         Titles.T8 = StringTable.GetString(1386011)
 
-                    Case 2
+                    Case PASS_2025.Enums._AltHypoDirection2.TwoSided
                         Titles.T6 = StringTable.GetString(1386068) & Titles.T7 & StringTable.GetString(1386161) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1386151) & Titles.T7 & StringTable.GetString(1386161) & Titles.T7
 
-                    Case 3
+                    Case PASS_2025.Enums._AltHypoDirection2.Down
                         Titles.T6 = StringTable.GetString(1386068) & Titles.T7 & StringTable.GetString(1386161) & Titles.T7 &
                                     StringTable.GetString(1386114) & Titles.T7 & StringTable.GetString(1386217) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1386151) & Titles.T7 & StringTable.GetString(1386161) & Titles.T7 &
                                     StringTable.GetString(1386114) & Titles.T7 & StringTable.GetString(1386217) & Titles.T7
 
-                    Case 5
+                    Case PASS_2025.Enums._AltHypoDirection2.UpAndDown
                         Titles.T7 = StringTable.GetString(1386185)
                         Titles.T7U = StringTable.GetString(1391052)
                         Titles.T6 = StringTable.GetString(1386068) & Titles.T7 & StringTable.GetString(1386246) & Titles.T7U &
@@ -840,7 +840,7 @@ Module PowerReportWriter
                         Titles.T8 = StringTable.GetString(1386151) & Titles.T7 & StringTable.GetString(1386246) & Titles.T7U &
                                     StringTable.GetString(1364654) & Titles.T7 & StringTable.GetString(1386347) & Titles.T7U
 
-                    Case 4
+                    Case PASS_2025.Enums._AltHypoDirection2.Equivalence
                         Titles.T6 = StringTable.GetString(1377895) & Titles.T7 & StringTable.GetString(1383883) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1383990) & Titles.T7 & StringTable.GetString(1383883) & Titles.T7
@@ -864,24 +864,24 @@ Module PowerReportWriter
 
                 Select Case Direction
 
-                    Case 1
+                    Case PASS_2025.Enums._AltHypoDirection2.Up
                         Titles.T6 = StringTable.GetString(1380789) & Titles.T7 & StringTable.GetString(1380857) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1380919) & Titles.T7 & StringTable.GetString(1380857) & Titles.T7
 
-                    Case 2
+                    Case PASS_2025.Enums._AltHypoDirection2.TwoSided
                         Titles.T6 = StringTable.GetString(1380989) & Titles.T7 & StringTable.GetString(1380937) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1381245) & Titles.T7 & StringTable.GetString(1380937) & Titles.T7
 
-                    Case 3
+                    Case PASS_2025.Enums._AltHypoDirection2.Down
                         Titles.T6 = StringTable.GetString(1380989) & Titles.T7 & StringTable.GetString(1380937) & Titles.T7 &
                                     StringTable.GetString(1381223) & Titles.T7 & StringTable.GetString(1380857) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1381245) & Titles.T7 & StringTable.GetString(1380937) & Titles.T7 &
                                     StringTable.GetString(1381223) & Titles.T7 & StringTable.GetString(1380857) & Titles.T7
 
-                    Case 5
+                    Case PASS_2025.Enums._AltHypoDirection2.UpAndDown
                         Titles.T7 = StringTable.GetString(1381271)
                         Titles.T7U = StringTable.GetString(1381375)
                         Titles.T6 = StringTable.GetString(1380989) & Titles.T7 & StringTable.GetString(1381324) & Titles.T7U &
@@ -890,7 +890,7 @@ Module PowerReportWriter
                         Titles.T8 = StringTable.GetString(1381245) & Titles.T7 & StringTable.GetString(1381324) & Titles.T7U &
                                     StringTable.GetString(1364654) & Titles.T7 & StringTable.GetString(1404822) & Titles.T7U
 
-                    Case 4
+                    Case PASS_2025.Enums._AltHypoDirection2.Equivalence
                         Titles.T6 = StringTable.GetString(1403046) & Titles.T7 & StringTable.GetString(1403022) & Titles.T7 &
                                     StringTable.GetString(1365745) & Names(NameIndex)
                         Titles.T8 = StringTable.GetString(1403086) & Titles.T7 & StringTable.GetString(1403022) & Titles.T7
