@@ -181,7 +181,7 @@ Partial Module ButtonImages
                 If U > 0 Then
                     GetFontStyle = FontStyle.Underline
                 Else
-                    GetFontStyle = 0
+                    GetFontStyle = FontStyle.Regular
                 End If
             End If
         End If
