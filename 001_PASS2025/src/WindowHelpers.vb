@@ -44,7 +44,7 @@ Module WindowHelpers
     ''' </summary>
     Public Sub PositionFormRelativeTo(ByRef LocationStyle As Integer, ByRef ParentForm As Form, ByRef NewForm As Form)
         With NewForm
-            If .WindowState <> 0 Then
+            If .WindowState <> FormWindowState.Normal Then
                 If .WindowState = FormWindowState.Minimized Then
                     RestoreWindow(NewForm)
                 End If
