@@ -70,7 +70,7 @@ Module PlotDataCalculator
                         If pt.iLegendParm <> pt.iN2_R_Perc Then
                             Dim N1, N2, NTotal, pct As Double
                             Select Case pt.SampleSizeType
-                                Case 1
+                                Case _SampleSizeType.N1andR
                                     ' Gives the ratio actually achieved once N2 is rounded to a
                                     ' whole count. For example, N1 = 12 and R = 0.3 give N2 = 4,
                                     ' so the shown ratio is 4 / 12 = 0.333.
@@ -125,7 +125,7 @@ Module PlotDataCalculator
                 End If
             Case _PlotDataInputType.TwoSampleOld
                 If iType = pt.iN2_R_Perc Then
-                    If pt.UseR <> 0 Then
+                    If pt.UseR <> _UseRType.N2 Then
                         If Not (pt.DataMatrix(pt.iN1, i) = ConstantTable2.ConstantKeyValue(9)) And Not (pt.DataMatrix(pt.iN2_R_Perc, i) = ConstantTable2.ConstantKeyValue(9)) Then
                             ' Int floors, so negating before and after rounds N1 * R up. For
                             ' example, 10 * 0.25 = 2.5 gives 3. This column then shows a group
@@ -151,7 +151,7 @@ Module PlotDataCalculator
         Select Case pt.SampleSizeType
             Case _SampleSizeType.N1andN2
                 N1 = pt.DataMatrix(pt.iN1, i)
-                If pt.UseR = 1 Then
+                If pt.UseR = _UseRType.R Then
                     ' A positive index names a separate N2 column. -1 means the R/Perc column
                     ' already holds N2. Otherwise N2 is N1 * R, left unrounded, unlike the N1andR
                     ' case.
