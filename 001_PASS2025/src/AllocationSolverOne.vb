@@ -21,7 +21,7 @@ Friend Module AllocationSolverOne
     ''' <summary>
     ''' Reads one column of values into inputs, picking every row through
     ''' ConstantTable2.ConstantHashValue, so the row layout is kept in that table. Allocation types
-    ''' outside the three Case groups load only the common fields and leave N1, askh and N as they
+    ''' outside the three Case groups load only the common fields and leave N1, N2 and N as they
     ''' were.
     ''' </summary>
     Private Sub LoadInputs(ByRef startRow As Integer, ByRef endRow As Integer, ByRef column As Integer, ByRef inputs As PassStructures.RiskInputs, ByRef values As Double(,), ByRef allocation As Integer)
@@ -44,7 +44,7 @@ Friend Module AllocationSolverOne
         allocationType = inputs.Allocation
 
         Select Case allocationType
-            ' N1 is read from the grid and the second group askh is derived from N1 times the
+            ' N1 is read from the grid and the second group N2 is derived from N1 times the
             ' ratio aski.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
@@ -59,21 +59,21 @@ Friend Module AllocationSolverOne
                 ' also keeps the division by N1 in the last branch away from them.
                 If groupSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
                     ' The rounded product is taken as a magnitude, so a negative ratio still gives
                     ' a non-negative second group before the floor. askj is recomputed from the
-                    ' rounded askh, so it holds the ratio actually achieved, not the one entered.
+                    ' rounded N2, so it holds the ratio actually achieved, not the one entered.
                     product = inputs.N1 * inputs.aski
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(product))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
                 ' In every branch N is the sum of both groups after rounding.
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             ' Both group sizes are read directly and each is rounded and floored on its own. No
             ' ratio field is set for these types.
@@ -82,11 +82,11 @@ Friend Module AllocationSolverOne
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             ' N is rounded as it is read, and askl is a share on the ConstantKeyValue(10) scale.
             Case 3, 14
@@ -95,24 +95,24 @@ Friend Module AllocationSolverOne
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                         inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                 Else
-                    ' N1 is the share of N rounded to a whole count. askh is the remainder as a
+                    ' N1 is the share of N rounded to a whole count. N2 is the remainder as a
                     ' magnitude, so N1 rounding past N cannot make it negative. askk is recomputed
                     ' from the rounded N1, so it reports the achieved share.
                     scaledSize = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
@@ -121,7 +121,7 @@ Friend Module AllocationSolverOne
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                    inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                     inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
@@ -148,11 +148,11 @@ Friend Module AllocationSolverOne
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         If inputs.RU > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
-                If inputs.RU <> inputs.R1 AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
-                    ' Both degrees of freedom come from the pooled count N1 + askh less
+                If inputs.RU <> inputs.R1 AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
+                    ' Both degrees of freedom come from the pooled count N1 + N2 less
                     ' ConstantKeyValue(8), times M less ConstantKeyValue(0), so numerator and
                     ' denominator are equal.
-                    firstDf = (inputs.N1 + inputs.askh - ConstantTable2.ConstantKeyValue(8)) * (inputs.M - ConstantTable2.ConstantKeyValue(0))
+                    firstDf = (inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)) * (inputs.M - ConstantTable2.ConstantKeyValue(0))
                     secondDf = firstDf
                     testType = settings.asko
 

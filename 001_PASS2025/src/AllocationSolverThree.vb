@@ -49,30 +49,30 @@ Friend Module AllocationSolverThree
                 groupSize = inputs.N1
                 If groupSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' The magnitude keeps askh non-negative for a negative ratio. askj is
+                    ' The magnitude keeps N2 non-negative for a negative ratio. askj is
                     ' recomputed as the ratio achieved after rounding.
                     product = inputs.N1 * inputs.aski
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(product))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             Case 1, 11, 12
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             Case 3, 14
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
@@ -80,24 +80,24 @@ Friend Module AllocationSolverThree
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                         inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                 Else
-                    ' askh is the magnitude of the remainder, so it stays non-negative if N1
+                    ' N2 is the magnitude of the remainder, so it stays non-negative if N1
                     ' rounds past N. askk holds the achieved share.
                     scaledSize = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
                     roundedSize = NumericHelpers.RoundHalfAway(scaledSize)
@@ -105,7 +105,7 @@ Friend Module AllocationSolverThree
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                    inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                     inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
@@ -123,9 +123,9 @@ Friend Module AllocationSolverThree
         ' The default remains when the guard fails.
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         ' No M condition applies here, since M plays no part in the degrees of freedom.
-        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(0) Then
+        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(0) Then
             firstDf = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
-            secondDf = inputs.askh - ConstantTable2.ConstantKeyValue(0)
+            secondDf = inputs.N2 - ConstantTable2.ConstantKeyValue(0)
             criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
             ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
             ' constant becomes the power.

@@ -20,7 +20,7 @@ Friend Module AllocationSolverTwo
 
     ''' <summary>
     ''' Reads one column into inputs through ConstantTable2.ConstantHashValue rows. Allocation types
-    ''' outside the Case groups leave N1, askh and N untouched.
+    ''' outside the Case groups leave N1, N2 and N untouched.
     ''' </summary>
     Private Sub LoadInputs(ByRef startRow As Integer, ByRef endRow As Integer, ByRef column As Integer, ByRef inputs As PassStructures.RiskInputs, ByRef values As Double(,), ByRef allocation As Integer)
         Dim allocationType As Integer
@@ -52,30 +52,30 @@ Friend Module AllocationSolverTwo
                 groupSize = inputs.N1
                 If groupSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' The magnitude keeps askh non-negative for a negative ratio. askj is then the
+                    ' The magnitude keeps N2 non-negative for a negative ratio. askj is then the
                     ' ratio achieved after rounding.
                     product = inputs.N1 * inputs.aski
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(product))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             Case 1, 11, 12
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             Case 3, 14
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
@@ -83,21 +83,21 @@ Friend Module AllocationSolverTwo
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                         inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                 Else
                     ' The remainder is taken as a magnitude so it stays non-negative if N1 rounds
@@ -108,7 +108,7 @@ Friend Module AllocationSolverTwo
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                    inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                     inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
@@ -126,10 +126,10 @@ Friend Module AllocationSolverTwo
         ' This default stays whenever the guard fails.
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         ' RU is checked against ConstantKeyValue(0) here, and RU equal to R1 is not excluded.
-        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
+        If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
             Dim factor As Double = inputs.M - ConstantTable2.ConstantKeyValue(0)
             firstDf = factor * inputs.N1
-            secondDf = factor * inputs.askh
+            secondDf = factor * inputs.N2
             criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
             ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
             ' constant becomes the power.

@@ -40,7 +40,7 @@ Module AlternateShapeCalculator
 
     ''' <summary>
     ''' Copies one design's parameters from column column of values into inputs, then derives N1,
-    ''' askh and N by the allocation code. ConstantTable2.ConstantHashValue gives each field's row.
+    ''' N2 and N by the allocation code. ConstantTable2.ConstantHashValue gives each field's row.
     ''' designIndex and optionIndex are not read.
     ''' </summary>
     Private Sub ReadInputs(ByRef designIndex As Integer, ByRef optionIndex As Integer, ByRef column As Integer, ByRef inputs As PassStructures.RiskInputs, ByRef values As Double(,), ByRef allocation As Integer)
@@ -111,7 +111,7 @@ Module AlternateShapeCalculator
             End Select
         Loop
 
-        ' Codes in 0 to 14 that are not listed below leave N1, askh and N as they were.
+        ' Codes in 0 to 14 that are not listed below leave N1, N2 and N as they were.
         Select Case mode
             ' Both sizes are read directly, rounded with NumericHelpers.RoundHalfAway and raised
             ' to at least ConstantKeyValue(0). For example, sizes 24 and 30 above that floor give
@@ -121,11 +121,11 @@ Module AlternateShapeCalculator
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
                 Return
 
             Case 0, 2, 10, 13
@@ -141,30 +141,30 @@ Module AlternateShapeCalculator
                 ' sign of aski chooses between two of them.
                 If firstSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' In the general case askh = |round(N1 * aski)| and askj = askh / N1 is the
-                    ' ratio actually achieved. For example, N1 = 20 and aski = 1.5 give askh = 30,
+                    ' In the general case N2 = |round(N1 * aski)| and askj = N2 / N1 is the
+                    ' ratio actually achieved. For example, N1 = 20 and aski = 1.5 give N2 = 30,
                     ' askj = 1.5 and N = 50.
                     temp = inputs.N1 * inputs.aski
-                    ' Math.Abs keeps askh non-negative for a negative aski.
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    ' Math.Abs keeps N2 non-negative for a negative aski.
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
                 Return
 
             Case 3, 14
                 ' The table gives the total N here. The first group gets the share askl of it, and
-                ' askh takes what is left.
+                ' N2 takes what is left.
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(12)
-                ' A total equal to ConstantKeyValue(5) sets N1, askh and askk to that value and
+                ' A total equal to ConstantKeyValue(5) sets N1, N2 and askk to that value and
                 ' returns within this loop. Only other totals leave through Exit Do.
                 Do
                     splitStage = splitStage Xor ConstantTable2.ConstantHashValue(50)
@@ -173,7 +173,7 @@ Module AlternateShapeCalculator
                             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 2
                         Case 174
-                            inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                            inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = ConstantTable2.ConstantHashValue(107)
                         Case 175
                             inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
@@ -200,18 +200,18 @@ Module AlternateShapeCalculator
                 If temp = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                         Return
                     End If
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     Return
                 End If
                 If temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                     Return
                 End If
@@ -223,8 +223,8 @@ Module AlternateShapeCalculator
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ' Math.Abs keeps askh non-negative even when N1 is larger than N.
-                inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                ' Math.Abs keeps N2 non-negative even when N1 is larger than N.
+                inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                 ' askk is recomputed from the rounded N1. It equals askl only when N * askl /
                 ' ConstantKeyValue(10) was already whole and not floored.
                 inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
@@ -242,14 +242,14 @@ Module AlternateShapeCalculator
 
         ' Set before any check, so every early exit leaves aske at ConstantKeyValue(9).
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
-        Dim totalDf As Double = inputs.N1 + inputs.askh - ConstantTable2.ConstantKeyValue(8)
+        Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
         ' asjy is tested alone first. If it is not above ConstantKeyValue(5), aske keeps its
         ' initial value.
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
             ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, so these
             ' bounds are checked before any arithmetic. Any failure ends the routine with aske
             ' unchanged.
-            If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
+            If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
                 Dim rangeFlag As Integer
                 ' And evaluates both askd comparisons. rangeFlag is 0 only when the tests against
                 ' ConstantKeyValue(49) and ConstantKeyValue(0) both yield ConstantHashValue(0),

@@ -50,9 +50,9 @@ Module BiomassPartitioner
             Case 1, 11, 12
                 G.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
                 If G.N1 < ConstantTable2.ConstantKeyValue(0) Then G.N1 = ConstantTable2.ConstantKeyValue(0)
-                G.askh = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), grp))
-                If G.askh < ConstantTable2.ConstantKeyValue(0) Then G.askh = ConstantTable2.ConstantKeyValue(0)
-                G.N = G.N1 + G.askh
+                G.N2 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), grp))
+                If G.N2 < ConstantTable2.ConstantKeyValue(0) Then G.N2 = ConstantTable2.ConstantKeyValue(0)
+                G.N = G.N1 + G.N2
             Case 0, 2, 10, 13
                 G.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
                 If G.N1 < ConstantTable2.ConstantKeyValue(0) Then G.N1 = ConstantTable2.ConstantKeyValue(0)
@@ -61,14 +61,14 @@ Module BiomassPartitioner
                 Select Case G.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         G.N1 = ConstantTable2.ConstantKeyValue(5)
-                        G.askh = ConstantTable2.ConstantKeyValue(5)
+                        G.N2 = ConstantTable2.ConstantKeyValue(5)
                         G.askj = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        G.askh = System.Math.Abs(NumericHelpers.RoundHalfAway(G.N1 * G.aski))
-                        If G.askh < ConstantTable2.ConstantKeyValue(0) Then G.askh = ConstantTable2.ConstantKeyValue(0)
-                        G.askj = G.askh / G.N1
+                        G.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(G.N1 * G.aski))
+                        If G.N2 < ConstantTable2.ConstantKeyValue(0) Then G.N2 = ConstantTable2.ConstantKeyValue(0)
+                        G.askj = G.N2 / G.N1
                 End Select
-                G.N = G.N1 + G.askh
+                G.N = G.N1 + G.N2
             Case 3, 14
                 ' N is rounded as it is read; N1 is rounded below.
                 G.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
@@ -76,23 +76,23 @@ Module BiomassPartitioner
                 Select Case G.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         G.N1 = ConstantTable2.ConstantKeyValue(5)
-                        G.askh = ConstantTable2.ConstantKeyValue(5)
+                        G.N2 = ConstantTable2.ConstantKeyValue(5)
                         G.askk = ConstantTable2.ConstantKeyValue(5)
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(0)
                         If G.askl >= ConstantTable2.ConstantKeyValue(6) Then
                             G.N1 = ConstantTable2.ConstantKeyValue(0)
-                            G.askh = ConstantTable2.ConstantKeyValue(5)
+                            G.N2 = ConstantTable2.ConstantKeyValue(5)
                             G.askk = ConstantTable2.ConstantKeyValue(10)
                         Else
                             G.N1 = ConstantTable2.ConstantKeyValue(5)
-                            G.askh = ConstantTable2.ConstantKeyValue(0)
+                            G.N2 = ConstantTable2.ConstantKeyValue(0)
                             G.askk = ConstantTable2.ConstantKeyValue(5)
                         End If
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(8)
                         G.N1 = ConstantTable2.ConstantKeyValue(0)
-                        G.askh = ConstantTable2.ConstantKeyValue(0)
+                        G.N2 = ConstantTable2.ConstantKeyValue(0)
                         G.askk = ConstantTable2.ConstantKeyValue(6)
                         Exit Sub
                     Case Else
@@ -102,7 +102,7 @@ Module BiomassPartitioner
                         NT1 = NumericHelpers.RoundHalfAway(NT2)
                         G.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NT1))
                         If G.N1 < ConstantTable2.ConstantKeyValue(0) Then G.N1 = ConstantTable2.ConstantKeyValue(0)
-                        G.askh = System.Math.Abs(G.N - G.N1)
+                        G.N2 = System.Math.Abs(G.N - G.N1)
                         ' askk is recomputed from the rounded N1, so it can differ from the askl
                         ' that was entered.
                         G.askk = G.N1 / G.N * ConstantTable2.ConstantKeyValue(10)
@@ -128,10 +128,10 @@ Module BiomassPartitioner
         If H.R1 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
         If H.Alpha = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If H.N1 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
-        If H.askh <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
+        If H.N2 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
         ' The degrees of freedom come from the rounded group sizes that passed the checks above.
         DF1 = H.N1 - ConstantTable2.ConstantKeyValue(0)
-        DF2 = H.askh - ConstantTable2.ConstantKeyValue(0)
+        DF2 = H.N2 - ConstantTable2.ConstantKeyValue(0)
         PUpper = ConstantTable2.ConstantKeyValue(0) - H.Alpha
         FUpper = ApproximationMath.NoncentralBetaQuantile(PUpper, DF1, DF2)
         FLower = ApproximationMath.NoncentralBetaQuantile(H.Alpha, DF1, DF2)

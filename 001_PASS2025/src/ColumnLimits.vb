@@ -45,11 +45,11 @@ Module ColumnLimits
                 ' size to ComputePower.
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
+                inputs.N = inputs.N1 + inputs.N2
 
-            ' Codes 0, 2, 10 and 13 read N1 and a multiplier aski, and askh comes from their
+            ' Codes 0, 2, 10 and 13 read N1 and a multiplier aski, and N2 comes from their
             ' product.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
@@ -60,17 +60,17 @@ Module ColumnLimits
                 ' the division by N1 in the Else branch.
                 If current = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' Example: N1 = 20 and aski = 1.5 give temp = 30, askh = 30, askj = 1.5 and N
-                    ' = 50. Math.Abs keeps askh non-negative when aski is negative.
+                    ' Example: N1 = 20 and aski = 1.5 give temp = 30, N2 = 30, askj = 1.5 and N
+                    ' = 50. Math.Abs keeps N2 non-negative when aski is negative.
                     temp = inputs.N1 * inputs.aski
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             ' Codes 3 and 14 read the total N and a share askl scaled by ConstantKeyValue(10). N
             ' is rounded as it is read.
@@ -80,31 +80,31 @@ Module ColumnLimits
                 temp = inputs.N
                 If temp = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                 ElseIf temp = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                         inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                 Else
-                    ' askh is the rest of N, and Math.Abs keeps it non-negative when N1 exceeds N.
+                    ' N2 is the rest of N, and Math.Abs keeps it non-negative when N1 exceeds N.
                     ' askk recomputes the share from the rounded N1, so it can differ slightly
                     ' from askl.
                     scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
                     rounded = NumericHelpers.RoundHalfAway(scaled)
                     inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                    inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                     inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
@@ -128,7 +128,7 @@ Module ColumnLimits
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
                 If inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso _
-                   inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso _
+                   inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso _
                    inputs.aska > ConstantTable2.ConstantKeyValue(5) Then
                     ' And evaluates both sides. invalid stays 0 only when askb passes its bound
                     ' and comparing aska with askb gives the ConstantHashValue(0) flag.

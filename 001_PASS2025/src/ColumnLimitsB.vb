@@ -46,11 +46,11 @@ Module ColumnLimitsB
                 ' size whole and at least that floor.
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
+                inputs.N = inputs.N1 + inputs.N2
 
-            ' Codes 0, 2, 10 and 13 take N1 and a multiplier aski, and askh is derived from them.
+            ' Codes 0, 2, 10 and 13 take N1 and a multiplier aski, and N2 is derived from them.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
@@ -60,17 +60,17 @@ Module ColumnLimitsB
                 ' runs only for other values.
                 If current = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askj = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' Example: N1 = 40 and aski = 0.5 give temp = 20, askh = 20, askj = 0.5 and N
+                    ' Example: N1 = 40 and aski = 0.5 give temp = 20, N2 = 20, askj = 0.5 and N
                     ' = 60.
                     temp = inputs.N1 * inputs.aski
-                    inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
-                    If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then inputs.askh = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askj = inputs.askh / inputs.N1
+                    inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
+                    If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
+                    inputs.askj = inputs.N2 / inputs.N1
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
 
             ' Codes 3 and 14 take the total N, rounded as it is read, and a share askl scaled by
             ' ConstantKeyValue(10).
@@ -80,30 +80,30 @@ Module ColumnLimitsB
                 temp = inputs.N
                 If temp = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                 ElseIf temp = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                         inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                 Else
-                    ' askh is the rest of N, kept non-negative by Math.Abs. askk is the share
+                    ' N2 is the rest of N, kept non-negative by Math.Abs. askk is the share
                     ' recomputed from the rounded N1, so it can differ from askl.
                     scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
                     rounded = NumericHelpers.RoundHalfAway(scaled)
                     inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                    inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                     inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
@@ -125,10 +125,10 @@ Module ColumnLimitsB
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         ' degrees is computed before the checks but only used after the block requires it to be at
         ' least ConstantKeyValue(0). It is the divisor on the alfba line.
-        degrees = inputs.N1 + inputs.askh - ConstantTable2.ConstantKeyValue(8)
+        degrees = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso _
-               inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso _
+               inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso _
                degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.aska > ConstantTable2.ConstantKeyValue(5) Then
                 ' And evaluates both sides. invalid is 0 only when askb passes and the comparison
                 ' of aska with askb gives the ConstantHashValue(0) flag.

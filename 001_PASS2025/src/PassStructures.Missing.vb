@@ -2,8 +2,8 @@ Partial Module PassStructures
 
     Partial Public Structure RiskInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
-        ' Value1 .. Value9 are asjx .. askf, Flag1 is askg (the input mode), Value10 .. Value14 are askh .. askl.
-        ' askh is the second group size (N = N1 + askh), so the files that call it N2 or E_R reach the same slot;
+        ' Value1 .. Value9 are asjx .. askf, Flag1 is askg (the input mode), Value10 .. Value14 are N2 .. askl.
+        ' N2 is the second group size (N = N1 + N2), so the files that call it N2 or E_R reach the same slot;
         ' RatioInputType is the input mode that other files store in askg.
         Public Property asjx As Double
             Get
@@ -95,7 +95,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property askh As Double
+        Public Property N2 As Double
             Get
                 Return Value10
             End Get

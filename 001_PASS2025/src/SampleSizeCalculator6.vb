@@ -99,52 +99,52 @@ L2:
         If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-        If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-            inputs.askh = ConstantTable2.ConstantKeyValue(0)
+        inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+        If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+            inputs.N2 = ConstantTable2.ConstantKeyValue(0)
         End If
-        inputs.N = inputs.N1 + inputs.askh
+        inputs.N = inputs.N1 + inputs.N2
         Return
 L3:
         inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
         If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        ' aski is kept unrounded; only the derived askh is rounded.
+        ' aski is kept unrounded; only the derived N2 is rounded.
         inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
         groupSize = inputs.N1
         ' A groupSize equal to KV(5), KV(0) or KV(8) gets fixed sizes instead of a multiple of
-        ' aski. For KV(0), comparing aski with KV(0) decides which of N1 and askh receives KV(0).
+        ' aski. For KV(0), comparing aski with KV(0) decides which of N1 and N2 receives KV(0).
         If groupSize = ConstantTable2.ConstantKeyValue(5) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-            inputs.askh = ConstantTable2.ConstantKeyValue(5)
+            inputs.N2 = ConstantTable2.ConstantKeyValue(5)
             inputs.askj = ConstantTable2.ConstantKeyValue(5)
         ElseIf groupSize = ConstantTable2.ConstantKeyValue(0) Then
             If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
                 inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                 inputs.askj = ConstantTable2.ConstantKeyValue(5)
             Else
                 inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 inputs.askj = ConstantTable2.ConstantKeyValue(9)
             End If
         ElseIf groupSize = ConstantTable2.ConstantKeyValue(8) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(8)
-            inputs.askh = ConstantTable2.ConstantKeyValue(8)
+            inputs.N2 = ConstantTable2.ConstantKeyValue(8)
             inputs.askj = ConstantTable2.ConstantKeyValue(0)
         Else
-            ' When no special case or floor applies, N1 = 20 and aski = 1.5 give total 30, askh
-            ' 30, askj 1.5 and N 50. askj is recomputed from the rounded askh, so it can differ
+            ' When no special case or floor applies, N1 = 20 and aski = 1.5 give total 30, N2
+            ' 30, askj 1.5 and N 50. askj is recomputed from the rounded N2, so it can differ
             ' from the entered aski.
             total = inputs.N1 * inputs.aski
-            inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(total))
-            If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                inputs.askh = ConstantTable2.ConstantKeyValue(0)
+            inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(total))
+            If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                inputs.N2 = ConstantTable2.ConstantKeyValue(0)
             End If
-            inputs.askj = inputs.askh / inputs.N1
+            inputs.askj = inputs.N2 / inputs.N1
         End If
-        inputs.N = inputs.N1 + inputs.askh
+        inputs.N = inputs.N1 + inputs.N2
         Return
 L4:
         ' N is rounded as it is read; N1 is rounded below.
@@ -174,7 +174,7 @@ L5:
                 splitState = -5
                 GoTo L5
             Case -178
-                inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                 splitState = -6
                 GoTo L5
             Case -177
@@ -191,18 +191,18 @@ L7:
         If total = ConstantTable2.ConstantKeyValue(0) Then
             If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                 inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                 inputs.askk = ConstantTable2.ConstantKeyValue(10)
                 Return
             End If
             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-            inputs.askh = ConstantTable2.ConstantKeyValue(0)
+            inputs.N2 = ConstantTable2.ConstantKeyValue(0)
             inputs.askk = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         If total = ConstantTable2.ConstantKeyValue(8) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-            inputs.askh = ConstantTable2.ConstantKeyValue(0)
+            inputs.N2 = ConstantTable2.ConstantKeyValue(0)
             inputs.askk = ConstantTable2.ConstantKeyValue(6)
             Return
         End If
@@ -214,8 +214,8 @@ L7:
         If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        ' Abs keeps askh nonnegative even when the floor pushes N1 above N.
-        inputs.askh = Math.Abs(inputs.N - inputs.N1)
+        ' Abs keeps N2 nonnegative even when the floor pushes N1 above N.
+        inputs.N2 = Math.Abs(inputs.N - inputs.N1)
         GoTo L9
 L8:
         fieldState = 14
@@ -257,9 +257,9 @@ L10:
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
         ' degreesFreedom counts both groups less KV(8). The guard below requires it to be at least
         ' KV(0) before shift divides by it.
-        Dim degreesFreedom As Double = inputs.N1 + inputs.askh - ConstantTable2.ConstantKeyValue(8)
+        Dim degreesFreedom As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
-            If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso degreesFreedom >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
+            If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso degreesFreedom >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
                 ' askd must pass both range checks against KV(49) and KV(0) before any variance
                 ' term is formed.
                 If If(Not (inputs.askd >= ConstantTable2.ConstantKeyValue(49)), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(Not (inputs.askd <= ConstantTable2.ConstantKeyValue(0)), 1, 0) = ConstantTable2.ConstantHashValue(0) Then

@@ -25,16 +25,16 @@ Module SectionLoader
         Data.askf = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
 
         ' Allocation was set from Comp_Col just above. Values outside the listed cases leave N, N1
-        ' and askh as they already were in Data.
+        ' and N2 as they already were in Data.
         Select Case Data.Allocation
             ' Both group sizes come straight from the row, rounded and raised to at least
             ' ConstantKeyValue(0). N is their sum.
             Case 1, 11, 12
                 Data.N1 = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row))
                 If Data.N1 < ConstantTable2.ConstantKeyValue(0) Then Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                Data.askh = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row))
-                If Data.askh < ConstantTable2.ConstantKeyValue(0) Then Data.askh = ConstantTable2.ConstantKeyValue(0)
-                Data.N = Data.N1 + Data.askh
+                Data.N2 = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row))
+                If Data.N2 < ConstantTable2.ConstantKeyValue(0) Then Data.N2 = ConstantTable2.ConstantKeyValue(0)
+                Data.N = Data.N1 + Data.N2
             ' N1 is given and the second group is derived from the ratio aski.
             Case 0, 2, 10, 13
                 Data.N1 = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row))
@@ -45,20 +45,20 @@ Module SectionLoader
                 Select Case Data.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
-                        Data.askh = ConstantTable2.ConstantKeyValue(5)
+                        Data.N2 = ConstantTable2.ConstantKeyValue(5)
                         Data.askj = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' Example: N1 = 30 and aski = 0.7 give askh = 21 and askj = 21 / 30 = 0.7.
-                        ' askj is recomputed from the rounded askh, so it reports the ratio
-                        ' actually used, not aski. Math.Abs keeps askh non-negative when the ratio
+                        ' Example: N1 = 30 and aski = 0.7 give N2 = 21 and askj = 21 / 30 = 0.7.
+                        ' askj is recomputed from the rounded N2, so it reports the ratio
+                        ' actually used, not aski. Math.Abs keeps N2 non-negative when the ratio
                         ' is negative.
-                        Data.askh = Math.Abs(NumericHelpers.RoundHalfAway(Data.N1 * Data.aski))
-                        If Data.askh < ConstantTable2.ConstantKeyValue(0) Then Data.askh = ConstantTable2.ConstantKeyValue(0)
+                        Data.N2 = Math.Abs(NumericHelpers.RoundHalfAway(Data.N1 * Data.aski))
+                        If Data.N2 < ConstantTable2.ConstantKeyValue(0) Then Data.N2 = ConstantTable2.ConstantKeyValue(0)
                         ' The special values of N1 are caught by the cases above, so this division
                         ' runs only for other values.
-                        Data.askj = Data.askh / Data.N1
+                        Data.askj = Data.N2 / Data.N1
                 End Select
-                Data.N = Data.N1 + Data.askh
+                Data.N = Data.N1 + Data.N2
             ' Here the total N is given, rounded, and askl sets N1's share of it on the scale
             ' ConstantKeyValue(10).
             Case 3, 14
@@ -67,7 +67,7 @@ Module SectionLoader
                 Select Case Data.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
-                        Data.askh = ConstantTable2.ConstantKeyValue(5)
+                        Data.N2 = ConstantTable2.ConstantKeyValue(5)
                         Data.askk = ConstantTable2.ConstantKeyValue(5)
                         ' These fixed cases must exit here, because falling through would
                         ' overwrite askk below and divide by this N.
@@ -75,25 +75,25 @@ Module SectionLoader
                     Case ConstantTable2.ConstantKeyValue(0)
                         If Data.askl >= ConstantTable2.ConstantKeyValue(6) Then
                             Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                            Data.askh = ConstantTable2.ConstantKeyValue(5)
+                            Data.N2 = ConstantTable2.ConstantKeyValue(5)
                             Data.askk = ConstantTable2.ConstantKeyValue(10)
                         Else
                             Data.N1 = ConstantTable2.ConstantKeyValue(5)
-                            Data.askh = ConstantTable2.ConstantKeyValue(0)
+                            Data.N2 = ConstantTable2.ConstantKeyValue(0)
                             Data.askk = ConstantTable2.ConstantKeyValue(5)
                         End If
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(8)
                         Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                        Data.askh = ConstantTable2.ConstantKeyValue(0)
+                        Data.N2 = ConstantTable2.ConstantKeyValue(0)
                         Data.askk = ConstantTable2.ConstantKeyValue(6)
                         Exit Sub
                     Case Else
-                        ' N1 is N times askl over ConstantKeyValue(10), rounded. askh takes the
-                        ' rest, so N1 + askh equals N whenever N1 does not exceed N.
+                        ' N1 is N times askl over ConstantKeyValue(10), rounded. N2 takes the
+                        ' rest, so N1 + N2 equals N whenever N1 does not exceed N.
                         Data.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(Data.N * Data.askl / ConstantTable2.ConstantKeyValue(10))))
                         If Data.N1 < ConstantTable2.ConstantKeyValue(0) Then Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                        Data.askh = Math.Abs(Data.N - Data.N1)
+                        Data.N2 = Math.Abs(Data.N - Data.N1)
                 End Select
                 ' askk is recomputed from the rounded N1, so it can differ slightly from askl.
                 Data.askk = Data.N1 / Data.N * ConstantTable2.ConstantKeyValue(10)
@@ -110,11 +110,11 @@ Module SectionLoader
         Data.aske = ConstantTable2.ConstantKeyValue(9)
         ' degrees is the divisor for the variance in zValue and must be at least
         ' ConstantKeyValue(0), which is checked below.
-        Dim degrees As Double = Data.N1 + Data.askh - ConstantTable2.ConstantKeyValue(8)
+        Dim degrees As Double = Data.N1 + Data.N2 - ConstantTable2.ConstantKeyValue(8)
         If Data.asjy > ConstantTable2.ConstantKeyValue(5) Then
             ' Power is computed only when every input passes these checks. Otherwise aske keeps
             ' the default.
-            If Data.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso Data.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.askh > ConstantTable2.ConstantKeyValue(5) AndAlso degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso Data.aska > ConstantTable2.ConstantKeyValue(5) Then
+            If Data.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso Data.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso Data.aska > ConstantTable2.ConstantKeyValue(5) Then
                 Dim orderError As Integer
                 ' askb must exceed ConstantKeyValue(5) and aska must not be below askb. Otherwise
                 ' orderError is 1 and no power is computed.

@@ -40,7 +40,7 @@ Module ShapeCalculator
 
     ''' <summary>
     ''' Copies one design's parameters from column column of values into inputs. It then sets the
-    ''' group sizes N1 and askh and the total N by the allocation code.
+    ''' group sizes N1 and N2 and the total N by the allocation code.
     ''' ConstantTable2.ConstantHashValue gives each field's row. designIndex and optionIndex are not
     ''' read here.
     ''' </summary>
@@ -112,7 +112,7 @@ Module ShapeCalculator
             End Select
         Loop
 
-        ' The allocation code picks how N1, askh and N are derived. Codes in 0 to 14 that are not
+        ' The allocation code picks how N1, N2 and N are derived. Codes in 0 to 14 that are not
         ' listed here leave them untouched.
         Select Case mode
             ' Both group sizes come straight from the table. Each is rounded with
@@ -123,11 +123,11 @@ Module ShapeCalculator
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askh = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                inputs.N2 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(24), column))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.N = inputs.N1 + inputs.N2
                 Return
 
             ' N1 comes from the table. aski, read from row ConstantHashValue(24), is the
@@ -141,7 +141,7 @@ Module ShapeCalculator
 
                 Dim sizeStage As Integer = ConstantTable2.ConstantHashValue(458)
                 ' A first size equal to ConstantKeyValue(5) is handled inside this loop, which
-                ' sets N1, askh and askj to that value and returns. Only a different firstSize
+                ' sets N1, N2 and askj to that value and returns. Only a different firstSize
                 ' leaves through Exit Do.
                 Do
                     sizeStage = sizeStage Xor ConstantTable2.ConstantHashValue(191)
@@ -150,7 +150,7 @@ Module ShapeCalculator
                             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                             sizeStage = 25
                         Case 173
-                            inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                            inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                             sizeStage = 4
                         Case 174
                             If firstSize <> ConstantTable2.ConstantKeyValue(5) Then
@@ -164,34 +164,34 @@ Module ShapeCalculator
                             inputs.askj = ConstantTable2.ConstantKeyValue(5)
                             sizeStage = 5
                         Case 177
-                            inputs.N = inputs.N1 + inputs.askh
+                            inputs.N = inputs.N1 + inputs.N2
                             Return
                         Case Else
                             sizeStage = ConstantTable2.ConstantHashValue(458)
                     End Select
                 Loop
 
-                ' In the general case askh = |round(N1 * aski)| and askj is the achieved ratio
-                ' askh / N1. For example, N1 = 20 and aski = 1.5 give askh = 30, askj = 1.5
+                ' In the general case N2 = |round(N1 * aski)| and askj is the achieved ratio
+                ' N2 / N1. For example, N1 = 20 and aski = 1.5 give N2 = 30, askj = 1.5
                 ' and N = 50. A product that doesn't round evenly leaves askj different from
                 ' aski.
                 temp = inputs.N1 * inputs.aski
-                ' Math.Abs keeps askh non-negative when aski is negative.
-                inputs.askh = Math.Abs(NumericHelpers.RoundHalfAway(temp))
-                If inputs.askh < ConstantTable2.ConstantKeyValue(0) Then
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                ' Math.Abs keeps N2 non-negative when aski is negative.
+                inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
+                If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askj = inputs.askh / inputs.N1
-                inputs.N = inputs.N1 + inputs.askh
+                inputs.askj = inputs.N2 / inputs.N1
+                inputs.N = inputs.N1 + inputs.N2
                 Return
 
             Case 3, 14
                 ' Here the table gives the total N. The first group takes the share askl of it,
-                ' and askh is the remainder.
+                ' and N2 is the remainder.
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(2)
-                ' A total equal to ConstantKeyValue(5) sets N1, askh and askk to that value and
+                ' A total equal to ConstantKeyValue(5) sets N1, N2 and askk to that value and
                 ' returns inside this loop. Any other total leaves through Exit Do.
                 Do
                     splitStage = splitStage Xor ConstantTable2.ConstantHashValue(50)
@@ -200,7 +200,7 @@ Module ShapeCalculator
                             inputs.askk = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 30
                         Case 173
-                            inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                            inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 0
                         Case 174
                             inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
@@ -227,18 +227,18 @@ Module ShapeCalculator
                 If temp = ConstantTable2.ConstantKeyValue(0) Then
                     If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askh = ConstantTable2.ConstantKeyValue(5)
+                        inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                         inputs.askk = ConstantTable2.ConstantKeyValue(10)
                         Return
                     End If
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(5)
                     Return
                 End If
                 If temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askh = ConstantTable2.ConstantKeyValue(0)
+                    inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     inputs.askk = ConstantTable2.ConstantKeyValue(6)
                     Return
                 End If
@@ -250,8 +250,8 @@ Module ShapeCalculator
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                ' Math.Abs keeps askh non-negative even when N1 exceeds N.
-                inputs.askh = Math.Abs(inputs.N - inputs.N1)
+                ' Math.Abs keeps N2 non-negative even when N1 exceeds N.
+                inputs.N2 = Math.Abs(inputs.N - inputs.N1)
                 ' askk is recomputed from the rounded N1. It therefore matches askl only when N *
                 ' askl / ConstantKeyValue(10) is already whole and was not raised to the floor.
                 inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
@@ -270,14 +270,14 @@ Module ShapeCalculator
         ' This is set first so that every early exit, including a failed check, leaves aske at
         ' ConstantKeyValue(9).
         inputs.aske = ConstantTable2.ConstantKeyValue(9)
-        Dim totalDf As Double = inputs.N1 + inputs.askh - ConstantTable2.ConstantKeyValue(8)
+        Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
         ' asjy is fixed here, so the first condition and every term below use this value whatever
         ' the caller stored.
         inputs.asjy = ConstantTable2.ConstantKeyValue(0)
         ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, and these checks
         ' bound those and the other factors first. If any check fails, the routine ends with aske
         ' unchanged.
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askh > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
             Dim rangeFlag As Integer
             ' Both tests are joined with And, so both are evaluated. rangeFlag is 0 only when the
             ' askd comparisons against ConstantKeyValue(49) and ConstantKeyValue(0) both yield
