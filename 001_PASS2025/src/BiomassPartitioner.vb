@@ -23,12 +23,12 @@ Module BiomassPartitioner
     ''' below switch on them.
     ''' </summary>
     Private Sub ReadInputs(ByRef Iter As Integer, ByRef Intv As Integer, ByRef grp As Integer, ByRef G As PassStructures.RiskInputs, ByRef z As Double(,), ByRef chosen As Integer, ByRef Mtd As Integer)
-        G.askg = Mtd
+        G.RatioInputType = Mtd
         G.Allocation = chosen
-        ' askg says which of RU and asjx is entered, and the other is derived as a quotient.
+        ' RatioInputType says which of RU and asjx is entered, and the other is derived as a quotient.
         ' Because / is floating-point division, a zero input gives a non-finite result instead of
-        ' an exception. Other askg values leave both fields unchanged.
-        Select Case G.askg
+        ' an exception. Other RatioInputType values leave both fields unchanged.
+        Select Case G.RatioInputType
             Case 0
                 G.RU = z(ConstantTable2.ConstantHashValue(1), grp)
                 G.asjx = z(ConstantTable2.ConstantHashValue(2), grp)

@@ -2,9 +2,8 @@ Partial Module PassStructures
 
     Partial Public Structure RiskInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
-        ' Value1 .. Value9 are asjx .. askf, Flag1 is askg (the input mode), Value10 .. Value14 are N2 .. askl.
-        ' N2 is the second group size (N = N1 + N2), so the files that call it N2 or E_R reach the same slot;
-        ' RatioInputType is the input mode that other files store in askg.
+        ' Value1 .. Value9 are asjx .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. askl.
+        ' N2 is the second group size (N = N1 + N2); the files that call it E_R reach the same slot.
         Public Property asjx As Double
             Get
                 Return Value1
@@ -83,24 +82,6 @@ Partial Module PassStructures
             End Get
             Set(value As Double)
                 Value9 = value
-            End Set
-        End Property
-
-        Public Property askg As Integer
-            Get
-                Return Flag1
-            End Get
-            Set(value As Integer)
-                Flag1 = value
-            End Set
-        End Property
-
-        Public Property N2 As Double
-            Get
-                Return Value10
-            End Get
-            Set(value As Double)
-                Value10 = value
             End Set
         End Property
 
