@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Helpers for one power setup. LoadInputs fills a RiskInputs record from one grid column,
-''' CalculatePower writes the power into aske, and ReorderLabels permutes report labels.
+''' CalculatePower writes the power into CalculatedPower, and ReorderLabels permutes report labels.
 ''' </summary>
 Friend Module AllocationSolverOne
     Private Enum AllocationIndexOne As Integer
@@ -37,9 +37,9 @@ Friend Module AllocationSolverOne
         inputs.RU = values(ConstantTable2.ConstantHashValue(1), column)
         inputs.R1 = values(ConstantTable2.ConstantHashValue(12), column)
         inputs.Alpha = values(ConstantTable2.ConstantHashValue(15), column)
-        ' aske and askf start from the same row. CalculatePower assigns aske before any check, so
+        ' CalculatedPower and askf start from the same row. CalculatePower assigns CalculatedPower before any check, so
         ' after it runs only askf still holds the loaded value.
-        inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+        inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
         inputs.askf = values(ConstantTable2.ConstantHashValue(8), column)
         allocationType = inputs.Allocation
 
@@ -128,7 +128,7 @@ Friend Module AllocationSolverOne
     End Sub
 
     ''' <summary>
-    ''' aske starts at the ConstantKeyValue(9) default and keeps it whenever a guard fails or the
+    ''' CalculatedPower starts at the ConstantKeyValue(9) default and keeps it whenever a guard fails or the
     ''' test type matches no Case.
     ''' </summary>
     Private Sub CalculatePower(ByRef inputs As PassStructures.RiskInputs, ByRef settings As PassStructures.BinaryInputSet)
@@ -145,7 +145,7 @@ Friend Module AllocationSolverOne
         Dim lowerProbability As Double
         Dim upperProbability As Double
 
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If inputs.RU > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
                 If inputs.RU <> inputs.R1 AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
@@ -164,9 +164,9 @@ Friend Module AllocationSolverOne
                             ' skips ComputeBetaRatio and sets that constant as the power.
                             oneSidedValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
                             If oneSidedValue > ConstantTable2.ConstantKeyValue(5) Then
-                                inputs.aske = ApproximationMath.ComputeBetaRatio(oneSidedValue, firstDf, secondDf)
+                                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(oneSidedValue, firstDf, secondDf)
                             Else
-                                inputs.aske = ConstantTable2.ConstantKeyValue(5)
+                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
                             End If
 
                         Case 1
@@ -175,9 +175,9 @@ Friend Module AllocationSolverOne
                             probability = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
                             lowerTailValue = ApproximationMath.NoncentralBetaQuantile(probability, firstDf, secondDf) * inputs.RU / inputs.R1
                             If lowerTailValue > ConstantTable2.ConstantKeyValue(5) Then
-                                inputs.aske = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerTailValue, firstDf, secondDf)
+                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerTailValue, firstDf, secondDf)
                             Else
-                                inputs.aske = ConstantTable2.ConstantKeyValue(5)
+                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
                             End If
 
                         Case 2
@@ -193,9 +193,9 @@ Friend Module AllocationSolverOne
                             If upperValue > ConstantTable2.ConstantKeyValue(5) And lowerValue > ConstantTable2.ConstantKeyValue(5) Then
                                 lowerProbability = ApproximationMath.ComputeBetaRatio(lowerValue, firstDf, secondDf)
                                 upperProbability = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(upperValue, firstDf, secondDf)
-                                inputs.aske = lowerProbability + upperProbability
+                                inputs.CalculatedPower = lowerProbability + upperProbability
                             Else
-                                inputs.aske = ConstantTable2.ConstantKeyValue(5)
+                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
                             End If
                     End Select
                 End If

@@ -33,8 +33,8 @@ Friend Module AllocationSolverThree
         inputs.RU = values(ConstantTable2.ConstantHashValue(1), column)
         inputs.R1 = values(ConstantTable2.ConstantHashValue(12), column)
         inputs.Alpha = values(ConstantTable2.ConstantHashValue(15), column)
-        ' aske is replaced at the start of CalculatePower, so only askf keeps this loaded value.
-        inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+        ' CalculatedPower is replaced at the start of CalculatePower, so only askf keeps this loaded value.
+        inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
         inputs.askf = values(ConstantTable2.ConstantHashValue(8), column)
         allocationType = inputs.Allocation
 
@@ -121,7 +121,7 @@ Friend Module AllocationSolverThree
         Dim criticalValue As Double
 
         ' The default remains when the guard fails.
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' No M condition applies here, since M plays no part in the degrees of freedom.
         If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(0) Then
             firstDf = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
@@ -130,9 +130,9 @@ Friend Module AllocationSolverThree
             ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.aske = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
+                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
             Else
-                inputs.aske = ConstantTable2.ConstantKeyValue(5)
+                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             End If
         End If
     End Sub

@@ -35,9 +35,9 @@ Friend Module AllocationSolverTwo
         inputs.RU = values(ConstantTable2.ConstantHashValue(1), column)
         inputs.R1 = values(ConstantTable2.ConstantHashValue(12), column)
         inputs.Alpha = values(ConstantTable2.ConstantHashValue(15), column)
-        ' aske is overwritten at the start of CalculatePower, so only askf keeps this loaded
+        ' CalculatedPower is overwritten at the start of CalculatePower, so only askf keeps this loaded
         ' value.
-        inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+        inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
         inputs.askf = values(ConstantTable2.ConstantHashValue(8), column)
         allocationType = inputs.Allocation
 
@@ -124,7 +124,7 @@ Friend Module AllocationSolverTwo
         Dim criticalValue As Double
 
         ' This default stays whenever the guard fails.
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' RU is checked against ConstantKeyValue(0) here, and RU equal to R1 is not excluded.
         If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) Then
             Dim factor As Double = inputs.M - ConstantTable2.ConstantKeyValue(0)
@@ -134,9 +134,9 @@ Friend Module AllocationSolverTwo
             ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.aske = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
+                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
             Else
-                inputs.aske = ConstantTable2.ConstantKeyValue(5)
+                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             End If
         End If
     End Sub

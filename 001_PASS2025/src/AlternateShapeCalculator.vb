@@ -59,8 +59,8 @@ Module AlternateShapeCalculator
             stage = stage Xor ConstantTable2.ConstantHashValue(208)
             Select Case stage
                 Case 179
-                    ' aske and askf both come from table row ConstantHashValue(8).
-                    inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+                    ' CalculatedPower and askf both come from table row ConstantHashValue(8).
+                    inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
                     stage = 10
                 Case 180
                     inputs.askb = values(ConstantTable2.ConstantHashValue(4), column)
@@ -232,7 +232,7 @@ Module AlternateShapeCalculator
     End Sub
 
     ''' <summary>
-    ''' Computes power into inputs.aske with normal approximations. binaryInputs.asko selects the
+    ''' Computes power into inputs.CalculatedPower with normal approximations. binaryInputs.asko selects the
     ''' form of the test.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef binaryInputs As PassStructures.BinaryInputSet)
@@ -240,14 +240,14 @@ Module AlternateShapeCalculator
         Dim sides As Integer
         Dim lowerQuantile, lowerTail, upperQuantile, upperTail, lowerPart As Double
 
-        ' Set before any check, so every early exit leaves aske at ConstantKeyValue(9).
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        ' Set before any check, so every early exit leaves CalculatedPower at ConstantKeyValue(9).
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
-        ' asjy is tested alone first. If it is not above ConstantKeyValue(5), aske keeps its
+        ' asjy is tested alone first. If it is not above ConstantKeyValue(5), CalculatedPower keeps its
         ' initial value.
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
             ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, so these
-            ' bounds are checked before any arithmetic. Any failure ends the routine with aske
+            ' bounds are checked before any arithmetic. Any failure ends the routine with CalculatedPower
             ' unchanged.
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
                 Dim rangeFlag As Integer
@@ -292,7 +292,7 @@ Module AlternateShapeCalculator
                                 Select Case sides - ConstantTable2.ConstantHashValue(1)
                                     Case 0
                                         ' The quantile at ConstantKeyValue(0) - Alpha is shifted,
-                                        ' and aske becomes ConstantKeyValue(0) minus the tail
+                                        ' and CalculatedPower becomes ConstantKeyValue(0) minus the tail
                                         ' value there.
                                         z = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
                                         Dim tailStage As Integer = Support.ValueSource.SeedKey(90)
@@ -303,7 +303,7 @@ Module AlternateShapeCalculator
                                                     lowerQuantile = ApproximationMath.SolveLowerBound(z)
                                                     tailStage = -8
                                                 Case -170
-                                                    inputs.aske = lowerTail
+                                                    inputs.CalculatedPower = lowerTail
                                                     tailStage = -9
                                                 Case -169
                                                     Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
@@ -317,15 +317,15 @@ Module AlternateShapeCalculator
                                             End Select
                                         Loop
                                     Case 1
-                                        ' The quantile at Alpha is shifted, and aske becomes the
+                                        ' The quantile at Alpha is shifted, and CalculatedPower becomes the
                                         ' tail value there.
                                         z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
                                         Dim power As Double = ApproximationMath.ComputeTailValue(z)
-                                        inputs.aske = power
+                                        inputs.CalculatedPower = power
                                         Return
                                     Case 2
                                         ' Each of the two critical values uses Alpha divided by
-                                        ' ConstantKeyValue(8), and aske is the sum of both tail
+                                        ' ConstantKeyValue(8), and CalculatedPower is the sum of both tail
                                         ' parts.
                                         z = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
                                         Dim splitStage As Integer = SampleSizeCalculator2.SelectConstant(84)
@@ -354,7 +354,7 @@ Module AlternateShapeCalculator
                                                     splitStage = SampleSizeCalculator2.SelectConstant(84)
                                             End Select
                                         Loop
-                                        inputs.aske = upperTail + lowerPart
+                                        inputs.CalculatedPower = upperTail + lowerPart
                                         Return
                                     Case Else
                                         stage = 18

@@ -41,8 +41,8 @@ Module BiomassPartitioner
         End Select
         G.R1 = z(ConstantTable2.ConstantHashValue(12), grp)
         G.Alpha = z(ConstantTable2.ConstantHashValue(15), grp)
-        ' aske and askf are both read from the same row.
-        G.aske = z(ConstantTable2.ConstantHashValue(8), grp)
+        ' CalculatedPower and askf are both read from the same row.
+        G.CalculatedPower = z(ConstantTable2.ConstantHashValue(8), grp)
         G.askf = z(ConstantTable2.ConstantHashValue(8), grp)
         ' Allocation 1, 11 and 12 read both sizes. 0, 2, 10 and 13 derive the second size from N1
         ' and the ratio aski. 3 and 14 split a total N.
@@ -119,9 +119,9 @@ Module BiomassPartitioner
         Dim RLow As Double
         Dim RHigh As Double
 
-        ' aske starts at a fixed sentinel, so every failed check below leaves that value as the
+        ' CalculatedPower starts at a fixed sentinel, so every failed check below leaves that value as the
         ' result.
-        H.aske = ConstantTable2.ConstantKeyValue(9)
+        H.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If H.RU <= ConstantTable2.ConstantKeyValue(0) Then Exit Sub
         ' asjx must lie strictly between the two key values. And evaluates both comparisons.
         If Not (H.asjx > ConstantTable2.ConstantKeyValue(5) And H.asjx < ConstantTable2.ConstantKeyValue(0)) Then Exit Sub
@@ -141,9 +141,9 @@ Module BiomassPartitioner
         ' When the two bounds do not form an interval, the result is set to a key value instead of
         ' a negative difference.
         If RHigh > RLow Then
-            H.aske = ApproximationMath.ComputeBetaRatio(RHigh, DF1, DF2) - ApproximationMath.ComputeBetaRatio(RLow, DF1, DF2)
+            H.CalculatedPower = ApproximationMath.ComputeBetaRatio(RHigh, DF1, DF2) - ApproximationMath.ComputeBetaRatio(RLow, DF1, DF2)
         Else
-            H.aske = ConstantTable2.ConstantKeyValue(5)
+            H.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
         End If
     End Sub
 

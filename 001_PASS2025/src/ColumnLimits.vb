@@ -34,7 +34,7 @@ Module ColumnLimits
         inputs.askb = values(ConstantTable2.ConstantHashValue(4), column)
         inputs.askc = values(ConstantTable2.ConstantHashValue(25), column)
         inputs.Alpha = values(ConstantTable2.ConstantHashValue(15), column)
-        inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+        inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
         inputs.askf = values(ConstantTable2.ConstantHashValue(8), column)
         selector = inputs.Allocation
         Select Case selector
@@ -112,8 +112,8 @@ Module ColumnLimits
 
 
     ''' <summary>
-    ''' Writes the power to inputs.aske and replaces whatever ReadInputs put there. A failed check
-    ''' below, or an asko value outside the three cases, leaves aske at ConstantKeyValue(9).
+    ''' Writes the power to inputs.CalculatedPower and replaces whatever ReadInputs put there. A failed check
+    ''' below, or an asko value outside the three cases, leaves CalculatedPower at ConstantKeyValue(9).
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef settings As PassStructures.BinaryInputSet)
         Dim akl As Double, efla As Double, tem2 As Double, tem3 As Double, _
@@ -123,7 +123,7 @@ Module ColumnLimits
             lowerPart As Double, upperPart As Double
         Dim invalid As Integer
 
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
 
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
@@ -169,11 +169,11 @@ Module ColumnLimits
                                     zValue = ApproximationMath.SolveLowerBound(alfb)
                                     alfb = zValue - alfba
                                     result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = result
+                                    inputs.CalculatedPower = result
                                 Case 1
                                     alfb = ApproximationMath.SolveLowerBound(inputs.Alpha) - alfba
                                     tailPower = ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = tailPower
+                                    inputs.CalculatedPower = tailPower
                                 Case 2
                                     ' Each tail gets Alpha divided by ConstantKeyValue(8).
                                     ' lowerPart and upperPart are the chances of landing beyond
@@ -186,7 +186,7 @@ Module ColumnLimits
                                     lowerPart = ApproximationMath.ComputeTailValue(alfb)
                                     alfb = zUpper - alfba
                                     upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = lowerPart + upperPart
+                                    inputs.CalculatedPower = lowerPart + upperPart
                             End Select
                         End If
                     End If

@@ -36,7 +36,7 @@ Module ColumnLimitsB
         ' askd must lie within the bounds that ComputePower checks, or no power is computed.
         inputs.askd = values(ConstantTable2.ConstantHashValue(3), column)
         inputs.Alpha = values(ConstantTable2.ConstantHashValue(15), column)
-        inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+        inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
         inputs.askf = values(ConstantTable2.ConstantHashValue(8), column)
         selector = inputs.Allocation
         Select Case selector
@@ -110,7 +110,7 @@ Module ColumnLimitsB
     End Sub
 
     ''' <summary>
-    ''' Writes the power to inputs.aske. Unlike ColumnLimits, it divides efla by degrees instead of
+    ''' Writes the power to inputs.CalculatedPower. Unlike ColumnLimits, it divides efla by degrees instead of
     ''' N1 and subtracts a cross term built from askd.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef settings As PassStructures.BinaryInputSet)
@@ -122,7 +122,7 @@ Module ColumnLimitsB
         Dim invalid As Integer, invalidD As Integer
 
         ' ConstantKeyValue(9) stays as the result when any check fails or asko matches no case.
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' degrees is computed before the checks but only used after the block requires it to be at
         ' least ConstantKeyValue(0). It is the divisor on the alfba line.
         degrees = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
@@ -140,7 +140,7 @@ Module ColumnLimitsB
                 End If
                 If invalid = 0 AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
                     ' askd is tested against ConstantKeyValue(49) and ConstantKeyValue(0).
-                    ' invalidD set to 1 skips the rest and leaves aske unchanged.
+                    ' invalidD set to 1 skips the rest and leaves CalculatedPower unchanged.
                     If If(Not (inputs.askd >= ConstantTable2.ConstantKeyValue(49)), 1, 0) = ConstantTable2.ConstantHashValue(0) And _
                        If(Not (inputs.askd <= ConstantTable2.ConstantKeyValue(0)), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
                         invalidD = 0
@@ -179,11 +179,11 @@ Module ColumnLimitsB
                                     zValue = ApproximationMath.SolveLowerBound(alfb)
                                     alfb = zValue - alfba
                                     result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = result
+                                    inputs.CalculatedPower = result
                                 Case 1
                                     alfb = ApproximationMath.SolveLowerBound(inputs.Alpha) - alfba
                                     tailPower = ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = tailPower
+                                    inputs.CalculatedPower = tailPower
                                 Case 2
                                     ' Alpha is divided by ConstantKeyValue(8) for each tail, and
                                     ' the power adds the parts beyond both shifted critical
@@ -196,7 +196,7 @@ Module ColumnLimitsB
                                     lowerPart = ApproximationMath.ComputeTailValue(alfb)
                                     alfb = zUpper - alfba
                                     upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
-                                    inputs.aske = lowerPart + upperPart
+                                    inputs.CalculatedPower = lowerPart + upperPart
                             End Select
                         End If
                     End If

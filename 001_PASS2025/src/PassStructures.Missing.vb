@@ -67,7 +67,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aske As Double
+        Public Property CalculatedPower As Double
             Get
                 Return Value8
             End Get

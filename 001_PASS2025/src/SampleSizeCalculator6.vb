@@ -30,9 +30,9 @@ L0:
                 allocationType = inputs.Allocation
                 GoTo L8
             Case 179
-                ' aske and askf are both read from row CH(8). ComputeTestPower later overwrites
-                ' aske with its result.
-                inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+                ' CalculatedPower and askf are both read from row CH(8). ComputeTestPower later overwrites
+                ' CalculatedPower with its result.
+                inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
                 fieldState = 0
                 GoTo L0
             Case 180
@@ -227,7 +227,7 @@ L10:
     End Sub
 
     ''' <summary>
-    ''' Writes only inputs.aske. It is reset to KV(9) first, so any failed guard leaves KV(9) as the
+    ''' Writes only inputs.CalculatedPower. It is reset to KV(9) first, so any failed guard leaves KV(9) as the
     ''' result.
     ''' </summary>
     Private Sub ComputeTestPower(
@@ -254,7 +254,7 @@ L10:
         Dim termState As Integer
         Dim singleState As Integer
         Dim doubleState As Integer
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' degreesFreedom counts both groups less KV(8). The guard below requires it to be at least
         ' KV(0) before shift divides by it.
         Dim degreesFreedom As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
@@ -340,7 +340,7 @@ L3:
                             singleState = 26
                             GoTo L3
                         Case 173
-                            inputs.aske = oneSided
+                            inputs.CalculatedPower = oneSided
                             singleState = 25
                             GoTo L3
                         Case 174
@@ -352,7 +352,7 @@ L4:
 L5:
                     argument = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
                     tailValue = ApproximationMath.ComputeTailValue(argument)
-                    inputs.aske = tailValue
+                    inputs.CalculatedPower = tailValue
                     Return
 L6:
                     argument = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
@@ -383,7 +383,7 @@ L8:
                     doubleState = ConstantTable2.ConstantHashValue(458)
                     GoTo L7
 L9:
-                    inputs.aske = lowerTail + upperTail
+                    inputs.CalculatedPower = lowerTail + upperTail
                 End If
             End If
         End If

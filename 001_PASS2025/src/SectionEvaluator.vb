@@ -19,7 +19,7 @@ Module SectionEvaluator
         Data.askb = NoSeg_Temp(ConstantTable2.ConstantHashValue(4), Row)
         Data.askc = NoSeg_Temp(ConstantTable2.ConstantHashValue(25), Row)
         Data.Alpha = NoSeg_Temp(ConstantTable2.ConstantHashValue(15), Row)
-        Data.aske = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
+        Data.CalculatedPower = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
         Data.askf = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
 
         ' Values outside the listed cases leave N, N1 and N2 as they already were in Data.
@@ -95,12 +95,12 @@ Module SectionEvaluator
     End Sub
 
     ''' <summary>
-    ''' Power of the two-group comparison for the loaded record. The result goes to Data.aske.
+    ''' Power of the two-group comparison for the loaded record. The result goes to Data.CalculatedPower.
     ''' </summary>
     Private Sub ComputePower(ByRef Data As PassStructures.RiskInputs, ByRef Inputs As PassStructures.BinaryInputSet)
         ' This is the default result. Every failed check below leaves it in place, and it replaces
-        ' the value the loader read into aske.
-        Data.aske = ConstantTable2.ConstantKeyValue(9)
+        ' the value the loader read into CalculatedPower.
+        Data.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If Data.asjy > ConstantTable2.ConstantKeyValue(5) Then
             If Data.R1 > ConstantTable2.ConstantKeyValue(5) Then
                 ' M must be at least ConstantKeyValue(8), which keeps the divisions by M below
@@ -128,13 +128,13 @@ Module SectionEvaluator
                             ' error sqrt(variance / N1).
                             Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / Data.N1))
                             ' asko, offset by ConstantHashValue(1), selects the test side. Any
-                            ' other value leaves aske at the default.
+                            ' other value leaves CalculatedPower at the default.
                             Select Case Inputs.asko - ConstantTable2.ConstantHashValue(1)
                                 Case 0
                                     Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha)
-                                    Data.aske = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zAlpha - zValue)
+                                    Data.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zAlpha - zValue)
                                 Case 1
-                                    Data.aske = ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(Data.Alpha) - zValue)
+                                    Data.CalculatedPower = ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(Data.Alpha) - zValue)
                                 Case 2
                                     ' Both sides: Alpha over ConstantKeyValue(8) goes to each
                                     ' tail, and power adds the mass beyond both critical values.
@@ -142,7 +142,7 @@ Module SectionEvaluator
                                     Dim zUpper As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8))
                                     Dim lowerTail As Double = ApproximationMath.ComputeTailValue(zLower - zValue)
                                     Dim upperTail As Double = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zUpper - zValue)
-                                    Data.aske = lowerTail + upperTail
+                                    Data.CalculatedPower = lowerTail + upperTail
                             End Select
                         End If
                     End If

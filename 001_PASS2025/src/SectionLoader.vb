@@ -21,7 +21,7 @@ Module SectionLoader
         Data.askc = NoSeg_Temp(ConstantTable2.ConstantHashValue(25), Row)
         Data.askd = NoSeg_Temp(ConstantTable2.ConstantHashValue(3), Row)
         Data.Alpha = NoSeg_Temp(ConstantTable2.ConstantHashValue(15), Row)
-        Data.aske = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
+        Data.CalculatedPower = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
         Data.askf = NoSeg_Temp(ConstantTable2.ConstantHashValue(8), Row)
 
         ' Allocation was set from Comp_Col just above. Values outside the listed cases leave N, N1
@@ -101,18 +101,18 @@ Module SectionLoader
     End Sub
 
     ''' <summary>
-    ''' Power of the two-group comparison for the loaded record. The result goes to Data.aske and
+    ''' Power of the two-group comparison for the loaded record. The result goes to Data.CalculatedPower and
     ''' nothing else is changed.
     ''' </summary>
     Private Sub ComputePower(ByRef Data As PassStructures.RiskInputs, ByRef Inputs As PassStructures.BinaryInputSet)
         ' This is the default result. Every failed check below leaves it in place, and it replaces
-        ' whatever the loader read into aske.
-        Data.aske = ConstantTable2.ConstantKeyValue(9)
+        ' whatever the loader read into CalculatedPower.
+        Data.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' degrees is the divisor for the variance in zValue and must be at least
         ' ConstantKeyValue(0), which is checked below.
         Dim degrees As Double = Data.N1 + Data.N2 - ConstantTable2.ConstantKeyValue(8)
         If Data.asjy > ConstantTable2.ConstantKeyValue(5) Then
-            ' Power is computed only when every input passes these checks. Otherwise aske keeps
+            ' Power is computed only when every input passes these checks. Otherwise CalculatedPower keeps
             ' the default.
             If Data.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso Data.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso Data.aska > ConstantTable2.ConstantKeyValue(5) Then
                 Dim orderError As Integer
@@ -126,7 +126,7 @@ Module SectionLoader
                 If orderError = 0 AndAlso Data.askc > ConstantTable2.ConstantKeyValue(5) Then
                     Dim rangeError As Integer
                     ' askd must fall within the range bounded by ConstantKeyValue(0) and
-                    ' ConstantKeyValue(49). Otherwise rangeError is 1 and aske keeps the default.
+                    ' ConstantKeyValue(49). Otherwise rangeError is 1 and CalculatedPower keeps the default.
                     If If(Not (Data.askd >= ConstantTable2.ConstantKeyValue(49)), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(Not (Data.askd <= ConstantTable2.ConstantKeyValue(0)), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
                         rangeError = 0
                     Else
@@ -150,18 +150,18 @@ Module SectionLoader
                             ' error sqrt(variance / degrees).
                             Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / degrees))
                             ' asko, offset by ConstantHashValue(1), selects the test side. Any
-                            ' other value leaves aske at the default.
+                            ' other value leaves CalculatedPower at the default.
                             Select Case Inputs.asko - ConstantTable2.ConstantHashValue(1)
                                 Case 0
                                     ' One side: the critical value is taken at ConstantKeyValue(0)
                                     ' - Alpha, and power is the mass beyond it once shifted by
                                     ' zValue.
                                     Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha)
-                                    Data.aske = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zAlpha - zValue)
+                                    Data.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zAlpha - zValue)
                                 Case 1
                                     ' Opposite side: the critical value is taken at Alpha, and
                                     ' power is the mass below it once shifted by zValue.
-                                    Data.aske = ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(Data.Alpha) - zValue)
+                                    Data.CalculatedPower = ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(Data.Alpha) - zValue)
                                 Case 2
                                     ' Both sides: Alpha over ConstantKeyValue(8) goes to each
                                     ' tail, and power adds the mass beyond both critical values.
@@ -169,7 +169,7 @@ Module SectionLoader
                                     Dim zUpper As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8))
                                     Dim lowerTail As Double = ApproximationMath.ComputeTailValue(zLower - zValue)
                                     Dim upperTail As Double = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zUpper - zValue)
-                                    Data.aske = lowerTail + upperTail
+                                    Data.CalculatedPower = lowerTail + upperTail
                             End Select
                         End If
                     End If

@@ -64,8 +64,8 @@ Module ShapeCalculator
                     inputs.asjz = values(ConstantTable2.ConstantHashValue(12), column)
                     stage = -25
                 Case -179
-                    ' aske and askf are both read from table row ConstantHashValue(8).
-                    inputs.aske = values(ConstantTable2.ConstantHashValue(8), column)
+                    ' CalculatedPower and askf are both read from table row ConstantHashValue(8).
+                    inputs.CalculatedPower = values(ConstantTable2.ConstantHashValue(8), column)
                     stage = -32
                 Case -178
                     inputs.askd = values(ConstantTable2.ConstantHashValue(3), column)
@@ -259,7 +259,7 @@ Module ShapeCalculator
     End Sub
 
     ''' <summary>
-    ''' Computes power into inputs.aske from the fields ReadInputs filled. It uses normal
+    ''' Computes power into inputs.CalculatedPower from the fields ReadInputs filled. It uses normal
     ''' approximations, and binaryInputs.asko picks the form of the test.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef binaryInputs As PassStructures.BinaryInputSet)
@@ -267,15 +267,15 @@ Module ShapeCalculator
         Dim sides As Integer
         Dim lowerQuantile, lowerTail, upperQuantile, upperTail, lowerPart As Double
 
-        ' This is set first so that every early exit, including a failed check, leaves aske at
+        ' This is set first so that every early exit, including a failed check, leaves CalculatedPower at
         ' ConstantKeyValue(9).
-        inputs.aske = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
         ' asjy is fixed here, so the first condition and every term below use this value whatever
         ' the caller stored.
         inputs.asjy = ConstantTable2.ConstantKeyValue(0)
         ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, and these checks
-        ' bound those and the other factors first. If any check fails, the routine ends with aske
+        ' bound those and the other factors first. If any check fails, the routine ends with CalculatedPower
         ' unchanged.
         If inputs.asjy > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
             Dim rangeFlag As Integer
@@ -325,7 +325,7 @@ Module ShapeCalculator
                                         tailStage = tailStage Xor ConstantTable2.ConstantHashValue(53)
                                         Select Case tailStage
                                             Case -174
-                                                inputs.aske = lowerTail
+                                                inputs.CalculatedPower = lowerTail
                                                 tailStage = -5
                                             Case -173
                                                 lowerQuantile = ApproximationMath.SolveLowerBound(z)
@@ -346,11 +346,11 @@ Module ShapeCalculator
                                     ' value at that quantile less shift.
                                     z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
                                     Dim power As Double = ApproximationMath.ComputeTailValue(z)
-                                    inputs.aske = power
+                                    inputs.CalculatedPower = power
                                     Return
                                 Case 2
                                     ' Alpha is divided by ConstantKeyValue(8) for each of two
-                                    ' critical values, and aske becomes the sum of the two tail
+                                    ' critical values, and CalculatedPower becomes the sum of the two tail
                                     ' parts.
                                     z = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
                                     Dim splitStage As Integer = ConstantTable2.ConstantHashValue(0)
@@ -380,7 +380,7 @@ Module ShapeCalculator
                                                 splitStage = ConstantTable2.ConstantHashValue(0)
                                         End Select
                                     Loop
-                                    inputs.aske = upperTail + lowerPart
+                                    inputs.CalculatedPower = upperTail + lowerPart
                                     Return
                                 Case Else
                                     stage = 31
