@@ -45,7 +45,7 @@ Friend Module AllocationSolverOne
 
         Select Case allocationType
             ' N1 is read from the grid and the second group N2 is derived from N1 times the
-            ' ratio aski.
+            ' ratio EnteredRatio.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 ' The floor is applied before the branch tests, so they compare the floored N1,
@@ -53,24 +53,24 @@ Friend Module AllocationSolverOne
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
                 groupSize = inputs.N1
                 ' These values of N1 are matched exactly and given fixed sizes and ratios. This
                 ' also keeps the division by N1 in the last branch away from them.
                 If groupSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 Else
                     ' The rounded product is taken as a magnitude, so a negative ratio still gives
-                    ' a non-negative second group before the floor. askj is recomputed from the
+                    ' a non-negative second group before the floor. AchievedRatio is recomputed from the
                     ' rounded N2, so it holds the ratio actually achieved, not the one entered.
-                    product = inputs.N1 * inputs.aski
+                    product = inputs.N1 * inputs.EnteredRatio
                     inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
                     If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.N2 / inputs.N1
+                    inputs.AchievedRatio = inputs.N2 / inputs.N1
                 End If
                 ' In every branch N is the sum of both groups after rounding.
                 inputs.N = inputs.N1 + inputs.N2

@@ -45,21 +45,21 @@ Friend Module AllocationSolverThree
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
                 groupSize = inputs.N1
                 If groupSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' The magnitude keeps N2 non-negative for a negative ratio. askj is
+                    ' The magnitude keeps N2 non-negative for a negative ratio. AchievedRatio is
                     ' recomputed as the ratio achieved after rounding.
-                    product = inputs.N1 * inputs.aski
+                    product = inputs.N1 * inputs.EnteredRatio
                     inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(product))
                     If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.N2 / inputs.N1
+                    inputs.AchievedRatio = inputs.N2 / inputs.N1
                 End If
                 inputs.N = inputs.N1 + inputs.N2
 

@@ -129,31 +129,31 @@ Module AlternateShapeCalculator
                 Return
 
             Case 0, 2, 10, 13
-                ' The table gives N1, and aski from row ConstantHashValue(24) scales it into the
+                ' The table gives N1, and EnteredRatio from row ConstantHashValue(24) scales it into the
                 ' second group's size.
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
                 firstSize = inputs.N1
                 ' Three first sizes get fixed splits. For N1 equal to ConstantKeyValue(0), the
-                ' sign of aski chooses between two of them.
+                ' sign of EnteredRatio chooses between two of them.
                 If firstSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' In the general case N2 = |round(N1 * aski)| and askj = N2 / N1 is the
-                    ' ratio actually achieved. For example, N1 = 20 and aski = 1.5 give N2 = 30,
-                    ' askj = 1.5 and N = 50.
-                    temp = inputs.N1 * inputs.aski
-                    ' Math.Abs keeps N2 non-negative for a negative aski.
+                    ' In the general case N2 = |round(N1 * EnteredRatio)| and AchievedRatio = N2 / N1 is the
+                    ' ratio actually achieved. For example, N1 = 20 and EnteredRatio = 1.5 give N2 = 30,
+                    ' AchievedRatio = 1.5 and N = 50.
+                    temp = inputs.N1 * inputs.EnteredRatio
+                    ' Math.Abs keeps N2 non-negative for a negative EnteredRatio.
                     inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
                     If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                     End If
-                    inputs.askj = inputs.N2 / inputs.N1
+                    inputs.AchievedRatio = inputs.N2 / inputs.N1
                 End If
                 inputs.N = inputs.N1 + inputs.N2
                 Return

@@ -45,7 +45,7 @@ Module BiomassPartitioner
         G.CalculatedPower = z(ConstantTable2.ConstantHashValue(8), grp)
         G.askf = z(ConstantTable2.ConstantHashValue(8), grp)
         ' Allocation 1, 11 and 12 read both sizes. 0, 2, 10 and 13 derive the second size from N1
-        ' and the ratio aski. 3 and 14 split a total N.
+        ' and the ratio EnteredRatio. 3 and 14 split a total N.
         Select Case G.Allocation
             Case 1, 11, 12
                 G.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
@@ -56,17 +56,17 @@ Module BiomassPartitioner
             Case 0, 2, 10, 13
                 G.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
                 If G.N1 < ConstantTable2.ConstantKeyValue(0) Then G.N1 = ConstantTable2.ConstantKeyValue(0)
-                G.aski = z(ConstantTable2.ConstantHashValue(24), grp)
+                G.EnteredRatio = z(ConstantTable2.ConstantHashValue(24), grp)
                 ' The listed N1 values are caught before Case Else, which divides by N1.
                 Select Case G.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         G.N1 = ConstantTable2.ConstantKeyValue(5)
                         G.N2 = ConstantTable2.ConstantKeyValue(5)
-                        G.askj = ConstantTable2.ConstantKeyValue(5)
+                        G.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        G.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(G.N1 * G.aski))
+                        G.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(G.N1 * G.EnteredRatio))
                         If G.N2 < ConstantTable2.ConstantKeyValue(0) Then G.N2 = ConstantTable2.ConstantKeyValue(0)
-                        G.askj = G.N2 / G.N1
+                        G.AchievedRatio = G.N2 / G.N1
                 End Select
                 G.N = G.N1 + G.N2
             Case 3, 14

@@ -49,26 +49,26 @@ Module ColumnLimits
                 If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 inputs.N = inputs.N1 + inputs.N2
 
-            ' Codes 0, 2, 10 and 13 read N1 and a multiplier aski, and N2 comes from their
+            ' Codes 0, 2, 10 and 13 read N1 and a multiplier EnteredRatio, and N2 comes from their
             ' product.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
                 current = inputs.N1
                 ' The listed N1 values get fixed triples. Only other values reach the product and
                 ' the division by N1 in the Else branch.
                 If current = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' Example: N1 = 20 and aski = 1.5 give temp = 30, N2 = 30, askj = 1.5 and N
-                    ' = 50. Math.Abs keeps N2 non-negative when aski is negative.
-                    temp = inputs.N1 * inputs.aski
+                    ' Example: N1 = 20 and EnteredRatio = 1.5 give temp = 30, N2 = 30, AchievedRatio = 1.5 and N
+                    ' = 50. Math.Abs keeps N2 non-negative when EnteredRatio is negative.
+                    temp = inputs.N1 * inputs.EnteredRatio
                     inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
                     If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askj = inputs.N2 / inputs.N1
+                    inputs.AchievedRatio = inputs.N2 / inputs.N1
                 End If
                 inputs.N = inputs.N1 + inputs.N2
 

@@ -50,25 +50,25 @@ Module ColumnLimitsB
                 If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 inputs.N = inputs.N1 + inputs.N2
 
-            ' Codes 0, 2, 10 and 13 take N1 and a multiplier aski, and N2 is derived from them.
+            ' Codes 0, 2, 10 and 13 take N1 and a multiplier EnteredRatio, and N2 is derived from them.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
                 current = inputs.N1
                 ' The listed N1 values get fixed triples, so the division by N1 in the Else branch
                 ' runs only for other values.
                 If current = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    ' Example: N1 = 40 and aski = 0.5 give temp = 20, N2 = 20, askj = 0.5 and N
+                    ' Example: N1 = 40 and EnteredRatio = 0.5 give temp = 20, N2 = 20, AchievedRatio = 0.5 and N
                     ' = 60.
-                    temp = inputs.N1 * inputs.aski
+                    temp = inputs.N1 * inputs.EnteredRatio
                     inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
                     If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askj = inputs.N2 / inputs.N1
+                    inputs.AchievedRatio = inputs.N2 / inputs.N1
                 End If
                 inputs.N = inputs.N1 + inputs.N2
 

@@ -85,7 +85,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aski As Double
+        Public Property EnteredRatio As Double
             Get
                 Return Value11
             End Get
@@ -94,7 +94,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property askj As Double
+        Public Property AchievedRatio As Double
             Get
                 Return Value12
             End Get

@@ -44,7 +44,7 @@ L0:
                 fieldState = 1
                 GoTo L0
             Case 182
-                ' Types 0, 2, 10 and 13 split N1 by the ratio aski. Types 1, 11 and 12 read both
+                ' Types 0, 2, 10 and 13 split N1 by the ratio EnteredRatio. Types 1, 11 and 12 read both
                 ' group sizes. Types 3 and 14 split a total N by askl. Types 4 to 9 end without
                 ' setting any group size.
                 Select Case allocationType
@@ -110,39 +110,39 @@ L3:
         If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        ' aski is kept unrounded; only the derived N2 is rounded.
-        inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+        ' EnteredRatio is kept unrounded; only the derived N2 is rounded.
+        inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
         groupSize = inputs.N1
         ' A groupSize equal to KV(5), KV(0) or KV(8) gets fixed sizes instead of a multiple of
-        ' aski. For KV(0), comparing aski with KV(0) decides which of N1 and N2 receives KV(0).
+        ' EnteredRatio. For KV(0), comparing EnteredRatio with KV(0) decides which of N1 and N2 receives KV(0).
         If groupSize = ConstantTable2.ConstantKeyValue(5) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
             inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-            inputs.askj = ConstantTable2.ConstantKeyValue(5)
+            inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
         ElseIf groupSize = ConstantTable2.ConstantKeyValue(0) Then
-            If inputs.aski >= ConstantTable2.ConstantKeyValue(0) Then
+            If inputs.EnteredRatio >= ConstantTable2.ConstantKeyValue(0) Then
                 inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
             Else
                 inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                 inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                inputs.askj = ConstantTable2.ConstantKeyValue(9)
+                inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(9)
             End If
         ElseIf groupSize = ConstantTable2.ConstantKeyValue(8) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(8)
             inputs.N2 = ConstantTable2.ConstantKeyValue(8)
-            inputs.askj = ConstantTable2.ConstantKeyValue(0)
+            inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(0)
         Else
-            ' When no special case or floor applies, N1 = 20 and aski = 1.5 give total 30, N2
-            ' 30, askj 1.5 and N 50. askj is recomputed from the rounded N2, so it can differ
-            ' from the entered aski.
-            total = inputs.N1 * inputs.aski
+            ' When no special case or floor applies, N1 = 20 and EnteredRatio = 1.5 give total 30, N2
+            ' 30, AchievedRatio 1.5 and N 50. AchievedRatio is recomputed from the rounded N2, so it can differ
+            ' from the entered EnteredRatio.
+            total = inputs.N1 * inputs.EnteredRatio
             inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(total))
             If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
                 inputs.N2 = ConstantTable2.ConstantKeyValue(0)
             End If
-            inputs.askj = inputs.N2 / inputs.N1
+            inputs.AchievedRatio = inputs.N2 / inputs.N1
         End If
         inputs.N = inputs.N1 + inputs.N2
         Return

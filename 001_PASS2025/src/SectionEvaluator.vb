@@ -35,22 +35,22 @@ Module SectionEvaluator
             Case 0, 2, 10, 13
                 Data.N1 = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row))
                 If Data.N1 < ConstantTable2.ConstantKeyValue(0) Then Data.N1 = ConstantTable2.ConstantKeyValue(0)
-                Data.aski = NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row)
+                Data.EnteredRatio = NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row)
                 ' N1 has already been raised to at least ConstantKeyValue(0), so any smaller input
                 ' arrives here as the ConstantKeyValue(0) case.
                 Select Case Data.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
                         Data.N2 = ConstantTable2.ConstantKeyValue(5)
-                        Data.askj = ConstantTable2.ConstantKeyValue(5)
+                        Data.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' Example: N1 = 30 and aski = 0.7 give N2 = 21 and askj = 0.7. askj is
+                        ' Example: N1 = 30 and EnteredRatio = 0.7 give N2 = 21 and AchievedRatio = 0.7. AchievedRatio is
                         ' recomputed from the rounded N2, so it reports the ratio actually used.
-                        Data.N2 = Math.Abs(NumericHelpers.RoundHalfAway(Data.N1 * Data.aski))
+                        Data.N2 = Math.Abs(NumericHelpers.RoundHalfAway(Data.N1 * Data.EnteredRatio))
                         If Data.N2 < ConstantTable2.ConstantKeyValue(0) Then Data.N2 = ConstantTable2.ConstantKeyValue(0)
                         ' The special values of N1 are caught by the cases above, so this division
                         ' runs only for other values.
-                        Data.askj = Data.N2 / Data.N1
+                        Data.AchievedRatio = Data.N2 / Data.N1
                 End Select
                 Data.N = Data.N1 + Data.N2
             ' Here the total N is given, rounded, and askl sets N1's share of it on the scale

@@ -130,18 +130,18 @@ Module ShapeCalculator
                 inputs.N = inputs.N1 + inputs.N2
                 Return
 
-            ' N1 comes from the table. aski, read from row ConstantHashValue(24), is the
+            ' N1 comes from the table. EnteredRatio, read from row ConstantHashValue(24), is the
             ' multiplier that sizes the second group.
             Case 0, 2, 10, 13
                 inputs.N1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.aski = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredRatio = values(ConstantTable2.ConstantHashValue(24), column)
 
                 Dim sizeStage As Integer = ConstantTable2.ConstantHashValue(458)
                 ' A first size equal to ConstantKeyValue(5) is handled inside this loop, which
-                ' sets N1, N2 and askj to that value and returns. Only a different firstSize
+                ' sets N1, N2 and AchievedRatio to that value and returns. Only a different firstSize
                 ' leaves through Exit Do.
                 Do
                     sizeStage = sizeStage Xor ConstantTable2.ConstantHashValue(191)
@@ -161,7 +161,7 @@ Module ShapeCalculator
                             firstSize = inputs.N1
                             sizeStage = 26
                         Case 176
-                            inputs.askj = ConstantTable2.ConstantKeyValue(5)
+                            inputs.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                             sizeStage = 5
                         Case 177
                             inputs.N = inputs.N1 + inputs.N2
@@ -171,17 +171,17 @@ Module ShapeCalculator
                     End Select
                 Loop
 
-                ' In the general case N2 = |round(N1 * aski)| and askj is the achieved ratio
-                ' N2 / N1. For example, N1 = 20 and aski = 1.5 give N2 = 30, askj = 1.5
-                ' and N = 50. A product that doesn't round evenly leaves askj different from
-                ' aski.
-                temp = inputs.N1 * inputs.aski
-                ' Math.Abs keeps N2 non-negative when aski is negative.
+                ' In the general case N2 = |round(N1 * EnteredRatio)| and AchievedRatio is the achieved ratio
+                ' N2 / N1. For example, N1 = 20 and EnteredRatio = 1.5 give N2 = 30, AchievedRatio = 1.5
+                ' and N = 50. A product that doesn't round evenly leaves AchievedRatio different from
+                ' EnteredRatio.
+                temp = inputs.N1 * inputs.EnteredRatio
+                ' Math.Abs keeps N2 non-negative when EnteredRatio is negative.
                 inputs.N2 = Math.Abs(NumericHelpers.RoundHalfAway(temp))
                 If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.askj = inputs.N2 / inputs.N1
+                inputs.AchievedRatio = inputs.N2 / inputs.N1
                 inputs.N = inputs.N1 + inputs.N2
                 Return
 
