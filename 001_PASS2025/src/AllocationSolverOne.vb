@@ -88,41 +88,41 @@ Friend Module AllocationSolverOne
                 End If
                 inputs.N = inputs.N1 + inputs.N2
 
-            ' N is rounded as it is read, and askl is a share on the ConstantKeyValue(10) scale.
+            ' N is rounded as it is read, and EnteredPercentN1 is a share on the ConstantKeyValue(10) scale.
             Case 3, 14
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
-                inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                    If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(6)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                 Else
                     ' N1 is the share of N rounded to a whole count. N2 is the remainder as a
-                    ' magnitude, so N1 rounding past N cannot make it negative. askk is recomputed
+                    ' magnitude, so N1 rounding past N cannot make it negative. AchievedPercentN1 is recomputed
                     ' from the rounded N1, so it reports the achieved share.
-                    scaledSize = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+                    scaledSize = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                     roundedSize = NumericHelpers.RoundHalfAway(scaledSize)
                     inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(roundedSize))
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     End If
                     inputs.N2 = Math.Abs(inputs.N - inputs.N1)
-                    inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+                    inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
     End Sub

@@ -79,37 +79,37 @@ Friend Module AllocationSolverTwo
 
             Case 3, 14
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
-                inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                 totalSize = inputs.N
                 If totalSize = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                    If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf totalSize = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(6)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                 Else
                     ' The remainder is taken as a magnitude so it stays non-negative if N1 rounds
-                    ' past N. askk reports the share actually achieved.
-                    scaledSize = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+                    ' past N. AchievedPercentN1 reports the share actually achieved.
+                    scaledSize = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                     roundedSize = NumericHelpers.RoundHalfAway(scaledSize)
                     inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(roundedSize))
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     End If
                     inputs.N2 = Math.Abs(inputs.N - inputs.N1)
-                    inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+                    inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
     End Sub

@@ -159,12 +159,12 @@ Module AlternateShapeCalculator
                 Return
 
             Case 3, 14
-                ' The table gives the total N here. The first group gets the share askl of it, and
+                ' The table gives the total N here. The first group gets the share EnteredPercentN1 of it, and
                 ' N2 takes what is left.
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(12)
-                ' A total equal to ConstantKeyValue(5) sets N1, N2 and askk to that value and
+                ' A total equal to ConstantKeyValue(5) sets N1, N2 and AchievedPercentN1 to that value and
                 ' returns within this loop. Only other totals leave through Exit Do.
                 Do
                     splitStage = splitStage Xor ConstantTable2.ConstantHashValue(50)
@@ -176,7 +176,7 @@ Module AlternateShapeCalculator
                             inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = ConstantTable2.ConstantHashValue(107)
                         Case 175
-                            inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                            inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                             splitStage = 28
                         Case 176
                             temp = inputs.N
@@ -187,7 +187,7 @@ Module AlternateShapeCalculator
                             End If
                             splitStage = 1
                         Case 178
-                            inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                            inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 31
                         Case 179
                             Return
@@ -198,26 +198,26 @@ Module AlternateShapeCalculator
 
                 ' Two special totals get fixed splits and return before the share formula.
                 If temp = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                    If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Return
                     End If
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     Return
                 End If
                 If temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(6)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                     Return
                 End If
-                ' N1 = round(N * askl / ConstantKeyValue(10)), where N is the rounded table
+                ' N1 = round(N * EnteredPercentN1 / ConstantKeyValue(10)), where N is the rounded table
                 ' value.
-                scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+                scaled = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                 rounded = NumericHelpers.RoundHalfAway(scaled)
                 inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
@@ -225,9 +225,9 @@ Module AlternateShapeCalculator
                 End If
                 ' Math.Abs keeps N2 non-negative even when N1 is larger than N.
                 inputs.N2 = Math.Abs(inputs.N - inputs.N1)
-                ' askk is recomputed from the rounded N1. It equals askl only when N * askl /
+                ' AchievedPercentN1 is recomputed from the rounded N1. It equals EnteredPercentN1 only when N * EnteredPercentN1 /
                 ' ConstantKeyValue(10) was already whole and not floored.
-                inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+                inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
         End Select
     End Sub
 

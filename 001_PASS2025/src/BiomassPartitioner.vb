@@ -72,40 +72,40 @@ Module BiomassPartitioner
             Case 3, 14
                 ' N is rounded as it is read; N1 is rounded below.
                 G.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), grp))
-                G.askl = z(ConstantTable2.ConstantHashValue(24), grp)
+                G.EnteredPercentN1 = z(ConstantTable2.ConstantHashValue(24), grp)
                 Select Case G.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         G.N1 = ConstantTable2.ConstantKeyValue(5)
                         G.N2 = ConstantTable2.ConstantKeyValue(5)
-                        G.askk = ConstantTable2.ConstantKeyValue(5)
+                        G.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(0)
-                        If G.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                        If G.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                             G.N1 = ConstantTable2.ConstantKeyValue(0)
                             G.N2 = ConstantTable2.ConstantKeyValue(5)
-                            G.askk = ConstantTable2.ConstantKeyValue(10)
+                            G.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Else
                             G.N1 = ConstantTable2.ConstantKeyValue(5)
                             G.N2 = ConstantTable2.ConstantKeyValue(0)
-                            G.askk = ConstantTable2.ConstantKeyValue(5)
+                            G.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         End If
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(8)
                         G.N1 = ConstantTable2.ConstantKeyValue(0)
                         G.N2 = ConstantTable2.ConstantKeyValue(0)
-                        G.askk = ConstantTable2.ConstantKeyValue(6)
+                        G.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                         Exit Sub
                     Case Else
                         Dim NT1 As Double
                         Dim NT2 As Double
-                        NT2 = G.N * G.askl / ConstantTable2.ConstantKeyValue(10)
+                        NT2 = G.N * G.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                         NT1 = NumericHelpers.RoundHalfAway(NT2)
                         G.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NT1))
                         If G.N1 < ConstantTable2.ConstantKeyValue(0) Then G.N1 = ConstantTable2.ConstantKeyValue(0)
                         G.N2 = System.Math.Abs(G.N - G.N1)
-                        ' askk is recomputed from the rounded N1, so it can differ from the askl
+                        ' AchievedPercentN1 is recomputed from the rounded N1, so it can differ from the EnteredPercentN1
                         ' that was entered.
-                        G.askk = G.N1 / G.N * ConstantTable2.ConstantKeyValue(10)
+                        G.AchievedPercentN1 = G.N1 / G.N * ConstantTable2.ConstantKeyValue(10)
                 End Select
         End Select
     End Sub

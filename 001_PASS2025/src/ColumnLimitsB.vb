@@ -72,39 +72,39 @@ Module ColumnLimitsB
                 End If
                 inputs.N = inputs.N1 + inputs.N2
 
-            ' Codes 3 and 14 take the total N, rounded as it is read, and a share askl scaled by
+            ' Codes 3 and 14 take the total N, rounded as it is read, and a share EnteredPercentN1 scaled by
             ' ConstantKeyValue(10).
             Case 3, 14
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
-                inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                 temp = inputs.N
                 If temp = ConstantTable2.ConstantKeyValue(5) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                 ElseIf temp = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                    If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                     Else
                         inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     End If
                 ElseIf temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(6)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                 Else
-                    ' N2 is the rest of N, kept non-negative by Math.Abs. askk is the share
-                    ' recomputed from the rounded N1, so it can differ from askl.
-                    scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+                    ' N2 is the rest of N, kept non-negative by Math.Abs. AchievedPercentN1 is the share
+                    ' recomputed from the rounded N1, so it can differ from EnteredPercentN1.
+                    scaled = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                     rounded = NumericHelpers.RoundHalfAway(scaled)
                     inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
                     If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = Math.Abs(inputs.N - inputs.N1)
-                    inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+                    inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
                 End If
         End Select
     End Sub

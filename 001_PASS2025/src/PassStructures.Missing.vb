@@ -2,7 +2,7 @@ Partial Module PassStructures
 
     Partial Public Structure RiskInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
-        ' Value1 .. Value9 are asjx .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. askl.
+        ' Value1 .. Value9 are asjx .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. EnteredPercentN1.
         ' N2 is the second group size (N = N1 + N2); the files that call it E_R reach the same slot.
         Public Property asjx As Double
             Get
@@ -103,7 +103,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property askk As Double
+        Public Property AchievedPercentN1 As Double
             Get
                 Return Value13
             End Get
@@ -112,7 +112,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property askl As Double
+        Public Property EnteredPercentN1 As Double
             Get
                 Return Value14
             End Get

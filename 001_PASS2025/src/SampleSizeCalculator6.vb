@@ -45,7 +45,7 @@ L0:
                 GoTo L0
             Case 182
                 ' Types 0, 2, 10 and 13 split N1 by the ratio EnteredRatio. Types 1, 11 and 12 read both
-                ' group sizes. Types 3 and 14 split a total N by askl. Types 4 to 9 end without
+                ' group sizes. Types 3 and 14 split a total N by EnteredPercentN1. Types 4 to 9 end without
                 ' setting any group size.
                 Select Case allocationType
                     Case 0, 2, 10, 13
@@ -162,7 +162,7 @@ L5:
                 splitState = -3
                 GoTo L5
             Case -181
-                inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                 splitState = -31
                 GoTo L5
             Case -180
@@ -178,7 +178,7 @@ L5:
                 splitState = -6
                 GoTo L5
             Case -177
-                inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                 splitState = -4
                 GoTo L5
             Case -176
@@ -189,26 +189,26 @@ L6:
         GoTo L5
 L7:
         If total = ConstantTable2.ConstantKeyValue(0) Then
-            If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+            If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                 inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                 Return
             End If
             inputs.N1 = ConstantTable2.ConstantKeyValue(5)
             inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-            inputs.askk = ConstantTable2.ConstantKeyValue(5)
+            inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         If total = ConstantTable2.ConstantKeyValue(8) Then
             inputs.N1 = ConstantTable2.ConstantKeyValue(0)
             inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-            inputs.askk = ConstantTable2.ConstantKeyValue(6)
+            inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
             Return
         End If
-        scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+        scaled = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
         rounded = NumericHelpers.RoundHalfAway(scaled)
-        ' Abs keeps N1 nonnegative for a negative N or askl. This second RoundHalfAway acts on an
+        ' Abs keeps N1 nonnegative for a negative N or EnteredPercentN1. This second RoundHalfAway acts on an
         ' already rounded value.
         inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
         If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
@@ -221,8 +221,8 @@ L8:
         fieldState = 14
         GoTo L0
 L9:
-        ' askk is recomputed from the rounded N1, so it can differ from the entered askl.
-        inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+        ' AchievedPercentN1 is recomputed from the rounded N1, so it can differ from the entered EnteredPercentN1.
+        inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
 L10:
     End Sub
 

@@ -59,44 +59,44 @@ Module SectionLoader
                         Data.AchievedRatio = Data.N2 / Data.N1
                 End Select
                 Data.N = Data.N1 + Data.N2
-            ' Here the total N is given, rounded, and askl sets N1's share of it on the scale
+            ' Here the total N is given, rounded, and EnteredPercentN1 sets N1's share of it on the scale
             ' ConstantKeyValue(10).
             Case 3, 14
                 Data.N = NumericHelpers.RoundHalfAway(NoSeg_Temp(ConstantTable2.ConstantHashValue(6), Row))
-                Data.askl = NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row)
+                Data.EnteredPercentN1 = NoSeg_Temp(ConstantTable2.ConstantHashValue(24), Row)
                 Select Case Data.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         Data.N1 = ConstantTable2.ConstantKeyValue(5)
                         Data.N2 = ConstantTable2.ConstantKeyValue(5)
-                        Data.askk = ConstantTable2.ConstantKeyValue(5)
+                        Data.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         ' These fixed cases must exit here, because falling through would
-                        ' overwrite askk below and divide by this N.
+                        ' overwrite AchievedPercentN1 below and divide by this N.
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(0)
-                        If Data.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                        If Data.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                             Data.N1 = ConstantTable2.ConstantKeyValue(0)
                             Data.N2 = ConstantTable2.ConstantKeyValue(5)
-                            Data.askk = ConstantTable2.ConstantKeyValue(10)
+                            Data.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Else
                             Data.N1 = ConstantTable2.ConstantKeyValue(5)
                             Data.N2 = ConstantTable2.ConstantKeyValue(0)
-                            Data.askk = ConstantTable2.ConstantKeyValue(5)
+                            Data.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         End If
                         Exit Sub
                     Case ConstantTable2.ConstantKeyValue(8)
                         Data.N1 = ConstantTable2.ConstantKeyValue(0)
                         Data.N2 = ConstantTable2.ConstantKeyValue(0)
-                        Data.askk = ConstantTable2.ConstantKeyValue(6)
+                        Data.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                         Exit Sub
                     Case Else
-                        ' N1 is N times askl over ConstantKeyValue(10), rounded. N2 takes the
+                        ' N1 is N times EnteredPercentN1 over ConstantKeyValue(10), rounded. N2 takes the
                         ' rest, so N1 + N2 equals N whenever N1 does not exceed N.
-                        Data.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(Data.N * Data.askl / ConstantTable2.ConstantKeyValue(10))))
+                        Data.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(Data.N * Data.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10))))
                         If Data.N1 < ConstantTable2.ConstantKeyValue(0) Then Data.N1 = ConstantTable2.ConstantKeyValue(0)
                         Data.N2 = Math.Abs(Data.N - Data.N1)
                 End Select
-                ' askk is recomputed from the rounded N1, so it can differ slightly from askl.
-                Data.askk = Data.N1 / Data.N * ConstantTable2.ConstantKeyValue(10)
+                ' AchievedPercentN1 is recomputed from the rounded N1, so it can differ slightly from EnteredPercentN1.
+                Data.AchievedPercentN1 = Data.N1 / Data.N * ConstantTable2.ConstantKeyValue(10)
         End Select
     End Sub
 

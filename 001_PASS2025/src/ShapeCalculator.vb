@@ -186,24 +186,24 @@ Module ShapeCalculator
                 Return
 
             Case 3, 14
-                ' Here the table gives the total N. The first group takes the share askl of it,
+                ' Here the table gives the total N. The first group takes the share EnteredPercentN1 of it,
                 ' and N2 is the remainder.
                 inputs.N = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(6), column))
 
                 Dim splitStage As Integer = ConstantTable2.ConstantHashValue(2)
-                ' A total equal to ConstantKeyValue(5) sets N1, N2 and askk to that value and
+                ' A total equal to ConstantKeyValue(5) sets N1, N2 and AchievedPercentN1 to that value and
                 ' returns inside this loop. Any other total leaves through Exit Do.
                 Do
                     splitStage = splitStage Xor ConstantTable2.ConstantHashValue(50)
                     Select Case splitStage
                         Case 172
-                            inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                            inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 30
                         Case 173
                             inputs.N2 = ConstantTable2.ConstantKeyValue(5)
                             splitStage = 0
                         Case 174
-                            inputs.askl = values(ConstantTable2.ConstantHashValue(24), column)
+                            inputs.EnteredPercentN1 = values(ConstantTable2.ConstantHashValue(24), column)
                             splitStage = 3
                         Case 175
                             temp = inputs.N
@@ -225,26 +225,26 @@ Module ShapeCalculator
 
                 ' Two special totals get fixed splits and return before the share formula below.
                 If temp = ConstantTable2.ConstantKeyValue(0) Then
-                    If inputs.askl >= ConstantTable2.ConstantKeyValue(6) Then
+                    If inputs.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                         inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                         inputs.N2 = ConstantTable2.ConstantKeyValue(5)
-                        inputs.askk = ConstantTable2.ConstantKeyValue(10)
+                        inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Return
                     End If
                     inputs.N1 = ConstantTable2.ConstantKeyValue(5)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(5)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     Return
                 End If
                 If temp = ConstantTable2.ConstantKeyValue(8) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                     inputs.N2 = ConstantTable2.ConstantKeyValue(0)
-                    inputs.askk = ConstantTable2.ConstantKeyValue(6)
+                    inputs.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                     Return
                 End If
-                ' N1 = round(N * askl / ConstantKeyValue(10)), where N is the table value without
+                ' N1 = round(N * EnteredPercentN1 / ConstantKeyValue(10)), where N is the table value without
                 ' rounding.
-                scaled = inputs.N * inputs.askl / ConstantTable2.ConstantKeyValue(10)
+                scaled = inputs.N * inputs.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10)
                 rounded = NumericHelpers.RoundHalfAway(scaled)
                 inputs.N1 = Math.Abs(NumericHelpers.RoundHalfAway(rounded))
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
@@ -252,9 +252,9 @@ Module ShapeCalculator
                 End If
                 ' Math.Abs keeps N2 non-negative even when N1 exceeds N.
                 inputs.N2 = Math.Abs(inputs.N - inputs.N1)
-                ' askk is recomputed from the rounded N1. It therefore matches askl only when N *
-                ' askl / ConstantKeyValue(10) is already whole and was not raised to the floor.
-                inputs.askk = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
+                ' AchievedPercentN1 is recomputed from the rounded N1. It therefore matches EnteredPercentN1 only when N *
+                ' EnteredPercentN1 / ConstantKeyValue(10) is already whole and was not raised to the floor.
+                inputs.AchievedPercentN1 = inputs.N1 / inputs.N * ConstantTable2.ConstantKeyValue(10)
         End Select
     End Sub
 
