@@ -154,9 +154,9 @@ Friend Module AllocationSolverOne
                     ' denominator are equal.
                     firstDf = (inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)) * (inputs.M - ConstantTable2.ConstantKeyValue(0))
                     secondDf = firstDf
-                    testType = settings.asko
+                    testType = settings.Sides
 
-                    ' settings.asko is offset by ConstantHashValue(1) to map onto Cases 0 to 2.
+                    ' settings.Sides is offset by ConstantHashValue(1) to map onto Cases 0 to 2.
                     Select Case testType - ConstantTable2.ConstantHashValue(1)
                         Case 0
                             ' The quantile at Alpha is scaled by RU / R1 and the beta ratio is

@@ -232,7 +232,7 @@ Module AlternateShapeCalculator
     End Sub
 
     ''' <summary>
-    ''' Computes power into inputs.CalculatedPower with normal approximations. binaryInputs.asko selects the
+    ''' Computes power into inputs.CalculatedPower with normal approximations. binaryInputs.Sides selects the
     ''' form of the test.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef binaryInputs As PassStructures.BinaryInputSet)
@@ -362,7 +362,7 @@ Module AlternateShapeCalculator
                             Case 186
                                 stage = ConstantTable2.ConstantHashValue(121)
                             Case 187
-                                sides = binaryInputs.asko
+                                sides = binaryInputs.Sides
                                 stage = 22
                             Case 188
                                 ' Math.Abs keeps the square root real when variance is negative.

@@ -113,7 +113,7 @@ Module ColumnLimits
 
     ''' <summary>
     ''' Writes the power to inputs.CalculatedPower and replaces whatever ReadInputs put there. A failed check
-    ''' below, or an asko value outside the three cases, leaves CalculatedPower at ConstantKeyValue(9).
+    ''' below, or an Sides value outside the three cases, leaves CalculatedPower at ConstantKeyValue(9).
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef settings As PassStructures.BinaryInputSet)
         Dim akl As Double, efla As Double, tem2 As Double, tem3 As Double, _
@@ -156,8 +156,8 @@ Module ColumnLimits
                         If Math.Sqrt(Math.Abs(efla)) > ConstantTable2.ConstantKeyValue(5) Then
                             alfba = (inputs.R1 - inputs.asjy) * inputs.aska /
                                     Math.Sqrt(Math.Abs(efla / inputs.N1))
-                            rng = settings.asko
-                            ' settings.asko, offset by ConstantHashValue(1), picks the test. Cases
+                            rng = settings.Sides
+                            ' settings.Sides, offset by ConstantHashValue(1), picks the test. Cases
                             ' 0 and 1 are the two one-sided tails, and case 2 splits Alpha across
                             ' both tails and adds them.
                             Select Case rng - ConstantTable2.ConstantHashValue(1)

@@ -121,7 +121,7 @@ Module ColumnLimitsB
         Dim degrees As Double
         Dim invalid As Integer, invalidD As Integer
 
-        ' ConstantKeyValue(9) stays as the result when any check fails or asko matches no case.
+        ' ConstantKeyValue(9) stays as the result when any check fails or Sides matches no case.
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' degrees is computed before the checks but only used after the block requires it to be at
         ' least ConstantKeyValue(0). It is the divisor on the alfba line.
@@ -167,8 +167,8 @@ Module ColumnLimitsB
                         If Math.Sqrt(Math.Abs(efla)) > ConstantTable2.ConstantKeyValue(5) Then
                             alfba = (inputs.R1 - inputs.asjy) * inputs.aska /
                                     Math.Sqrt(Math.Abs(efla / degrees))
-                            rng = settings.asko
-                            ' settings.asko, offset by ConstantHashValue(1), picks the test. Cases
+                            rng = settings.Sides
+                            ' settings.Sides, offset by ConstantHashValue(1), picks the test. Cases
                             ' 0 and 1 are the one-sided tails, and case 2 is two-sided.
                             Select Case rng - ConstantTable2.ConstantHashValue(1)
                                 Case 0

@@ -1903,10 +1903,10 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure BinaryInputSet
-        ' asko is Flag1 (after Text1, continuing from RiskInputs' slots): the test-sides code that every solver
+        ' Sides is Flag1 (after Text1, continuing from RiskInputs' slots): the test-sides code that every solver
         ' paired with a RiskInputs record reads, offset by ConstantHashValue(1). The other files call it Sides,
         ' TestType, TestDirection, Alternative, Outcome or Power2.
-        Public Property asko As Integer
+        Public Property Sides As Integer
             Get
                 Return Flag1
             End Get

@@ -269,7 +269,7 @@ L0:
                     termState = termState Xor ConstantTable2.ConstantHashValue(218)
                     Select Case termState
                         Case -182
-                            testType = binaryInputs.asko
+                            testType = binaryInputs.Sides
                             termState = -28
                             GoTo L0
                         Case -181

@@ -127,9 +127,9 @@ Module SectionEvaluator
                             ' zValue is the effect (R1 - asjy) times aska, divided by the standard
                             ' error sqrt(variance / N1).
                             Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / Data.N1))
-                            ' asko, offset by ConstantHashValue(1), selects the test side. Any
+                            ' Sides, offset by ConstantHashValue(1), selects the test side. Any
                             ' other value leaves CalculatedPower at the default.
-                            Select Case Inputs.asko - ConstantTable2.ConstantHashValue(1)
+                            Select Case Inputs.Sides - ConstantTable2.ConstantHashValue(1)
                                 Case 0
                                     Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha)
                                     Data.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zAlpha - zValue)

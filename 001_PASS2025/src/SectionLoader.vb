@@ -149,9 +149,9 @@ Module SectionLoader
                             ' zValue is the effect (R1 - asjy) times aska, divided by the standard
                             ' error sqrt(variance / degrees).
                             Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / degrees))
-                            ' asko, offset by ConstantHashValue(1), selects the test side. Any
+                            ' Sides, offset by ConstantHashValue(1), selects the test side. Any
                             ' other value leaves CalculatedPower at the default.
-                            Select Case Inputs.asko - ConstantTable2.ConstantHashValue(1)
+                            Select Case Inputs.Sides - ConstantTable2.ConstantHashValue(1)
                                 Case 0
                                     ' One side: the critical value is taken at ConstantKeyValue(0)
                                     ' - Alpha, and power is the mass beyond it once shifted by

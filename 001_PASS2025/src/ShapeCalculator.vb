@@ -260,7 +260,7 @@ Module ShapeCalculator
 
     ''' <summary>
     ''' Computes power into inputs.CalculatedPower from the fields ReadInputs filled. It uses normal
-    ''' approximations, and binaryInputs.asko picks the form of the test.
+    ''' approximations, and binaryInputs.Sides picks the form of the test.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.RiskInputs, ByRef binaryInputs As PassStructures.BinaryInputSet)
         Dim term2, term3, term4, term5, variance, shift As Double
@@ -386,7 +386,7 @@ Module ShapeCalculator
                                     stage = 31
                             End Select
                         Case 175
-                            sides = binaryInputs.asko
+                            sides = binaryInputs.Sides
                             stage = 2
                         Case 176
                             ' term5 enters with a minus sign, so variance can reach 0 or go
