@@ -123,7 +123,7 @@ Module NitrogenPartitioner
         End Select
     End Sub
     ''' <summary>
-    ''' asiq starts at a fixed sentinel. Every early exit below, and any asja other than 1, 2 or 3,
+    ''' asiq starts at a fixed sentinel. Every early exit below, and any TestType other than 1, 2 or 3,
     ''' leaves it at that value.
     ''' </summary>
     Private Sub CalculatePower(ByRef l As PassStructures.AllocationResults, ByRef lData As PassStructures.CrossoverInputSet)
@@ -157,9 +157,9 @@ Module NitrogenPartitioner
         Var2 = C2 / (l.M + l.M) + C2 * C2
         StdErr = System.Math.Sqrt(Var1 / l.N1 + Var2 / l.asis)
         Z = (l.D1 - l.D0) / StdErr
-        ' asja selects the test sides. Case 3 splits Alpha across two tails and adds both tail
+        ' TestType selects the test sides. Case 3 splits Alpha across two tails and adds both tail
         ' probabilities.
-        Select Case lData.asja
+        Select Case lData.TestType
             Case 1
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha
                 T = ApproximationMath.SolveLowerBound(A) - Z

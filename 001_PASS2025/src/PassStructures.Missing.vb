@@ -1904,17 +1904,8 @@ Partial Module PassStructures
 
     Partial Public Structure BinaryInputSet
         ' Sides is Flag1 (after Text1, continuing from RiskInputs' slots): the test-sides code that every solver
-        ' paired with a RiskInputs record reads, offset by ConstantHashValue(1). The other files call it Sides,
+        ' paired with a RiskInputs record reads, offset by ConstantHashValue(1). The other files call it
         ' TestType, TestDirection, Alternative, Outcome or Power2.
-        Public Property Sides As Integer
-            Get
-                Return Flag1
-            End Get
-            Set(value As Integer)
-                Flag1 = value
-            End Set
-        End Property
-
         Public Property Sides As Integer
             Get
                 Return Flag1
@@ -1972,18 +1963,8 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure CrossoverInputSet
-        ' asja is Flag2 (after Flag1 and Text1, continuing from AllocationResults' slots): the test-sides code
-        ' that the solvers paired with an AllocationResults record read; other files call it TestType or
-        ' TestDirection.
-        Public Property asja As Integer
-            Get
-                Return Flag2
-            End Get
-            Set(value As Integer)
-                Flag2 = value
-            End Set
-        End Property
-
+        ' TestType is Flag2 (after Flag1 and Text1, continuing from AllocationResults' slots): the test-sides code
+        ' that the solvers paired with an AllocationResults record read; other files call it TestDirection.
         Public Property TestType As Integer
             Get
                 Return Flag2
