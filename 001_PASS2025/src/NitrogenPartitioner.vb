@@ -71,24 +71,24 @@ Module NitrogenPartitioner
                 Select Case S.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         S.N1 = ConstantTable2.ConstantKeyValue(5)
-                        S.asis = ConstantTable2.ConstantKeyValue(5)
+                        S.N2 = ConstantTable2.ConstantKeyValue(5)
                         S.asiu = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' Example: N1 40 and asit 1.5 give asis 60 and asiu 1.5. asiu is
-                        ' recomputed from the rounded asis, so it can differ slightly from asit.
-                        S.asis = System.Math.Abs(NumericHelpers.RoundHalfAway(S.N1 * S.asit))
-                        If S.asis < ConstantTable2.ConstantKeyValue(0) Then S.asis = ConstantTable2.ConstantKeyValue(0)
-                        S.asiu = S.asis / S.N1
+                        ' Example: N1 40 and asit 1.5 give N2 60 and asiu 1.5. asiu is
+                        ' recomputed from the rounded N2, so it can differ slightly from asit.
+                        S.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(S.N1 * S.asit))
+                        If S.N2 < ConstantTable2.ConstantKeyValue(0) Then S.N2 = ConstantTable2.ConstantKeyValue(0)
+                        S.asiu = S.N2 / S.N1
                 End Select
                 ' N is summed after the inner Select, so it also covers the special-case sizes.
-                S.N = S.N1 + S.asis
+                S.N = S.N1 + S.N2
             ' Both group sizes are read directly, and each is rounded and clamped from below.
             Case 1, 11, 12
                 S.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), i))
                 If S.N1 < ConstantTable2.ConstantKeyValue(0) Then S.N1 = ConstantTable2.ConstantKeyValue(0)
-                S.asis = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), i))
-                If S.asis < ConstantTable2.ConstantKeyValue(0) Then S.asis = ConstantTable2.ConstantKeyValue(0)
-                S.N = S.N1 + S.asis
+                S.N2 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), i))
+                If S.N2 < ConstantTable2.ConstantKeyValue(0) Then S.N2 = ConstantTable2.ConstantKeyValue(0)
+                S.N = S.N1 + S.N2
             ' The total N is rounded as it is read and split by asiw; N1 is rounded below.
             Case 3, 14
                 S.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), i))
@@ -96,26 +96,26 @@ Module NitrogenPartitioner
                 Select Case S.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         S.N1 = ConstantTable2.ConstantKeyValue(5)
-                        S.asis = ConstantTable2.ConstantKeyValue(5)
+                        S.N2 = ConstantTable2.ConstantKeyValue(5)
                         S.asiv = ConstantTable2.ConstantKeyValue(5)
                     Case ConstantTable2.ConstantKeyValue(0)
                         If S.asiw >= ConstantTable2.ConstantKeyValue(6) Then
                             S.N1 = ConstantTable2.ConstantKeyValue(0)
-                            S.asis = ConstantTable2.ConstantKeyValue(5)
+                            S.N2 = ConstantTable2.ConstantKeyValue(5)
                             S.asiv = ConstantTable2.ConstantKeyValue(10)
                         Else
                             S.N1 = ConstantTable2.ConstantKeyValue(5)
-                            S.asis = ConstantTable2.ConstantKeyValue(0)
+                            S.N2 = ConstantTable2.ConstantKeyValue(0)
                             S.asiv = ConstantTable2.ConstantKeyValue(5)
                         End If
                     Case ConstantTable2.ConstantKeyValue(8)
                         S.N1 = ConstantTable2.ConstantKeyValue(0)
-                        S.asis = ConstantTable2.ConstantKeyValue(0)
+                        S.N2 = ConstantTable2.ConstantKeyValue(0)
                         S.asiv = ConstantTable2.ConstantKeyValue(6)
                     Case Else
                         S.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(S.N * S.asiw / ConstantTable2.ConstantKeyValue(10))))
                         If S.N1 < ConstantTable2.ConstantKeyValue(0) Then S.N1 = ConstantTable2.ConstantKeyValue(0)
-                        S.asis = System.Math.Abs(S.N - S.N1)
+                        S.N2 = System.Math.Abs(S.N - S.N1)
                         ' asiv is recomputed from the rounded N1, so it reports the split actually
                         ' used rather than the asiw that was entered.
                         S.asiv = S.N1 / S.N * ConstantTable2.ConstantKeyValue(10)
@@ -132,10 +132,10 @@ Module NitrogenPartitioner
         If l.asik = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.asip = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.Alpha = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
-        ' N1 and asis are divisors in StdErr, and M is a divisor in (M + M), which is why these
+        ' N1 and N2 are divisors in StdErr, and M is a divisor in (M + M), which is why these
         ' are checked before any arithmetic.
         If l.N1 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
-        If l.asis <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
+        If l.N2 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
         If l.M < ConstantTable2.ConstantKeyValue(8) Then Exit Sub
 
         Dim D2 As Double = l.asim * l.asim
@@ -155,7 +155,7 @@ Module NitrogenPartitioner
         ' Example: asim 0.5 gives D2 0.25. With M 5, Var1 = 0.25 / 10 + 0.0625 = 0.0875.
         Var1 = D2 / (l.M + l.M) + D2 * D2
         Var2 = C2 / (l.M + l.M) + C2 * C2
-        StdErr = System.Math.Sqrt(Var1 / l.N1 + Var2 / l.asis)
+        StdErr = System.Math.Sqrt(Var1 / l.N1 + Var2 / l.N2)
         Z = (l.D1 - l.D0) / StdErr
         ' TestType selects the test sides. Case 3 splits Alpha across two tails and adds both tail
         ' probabilities.

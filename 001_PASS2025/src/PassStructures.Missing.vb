@@ -208,8 +208,8 @@ Partial Module PassStructures
     Partial Public Structure AllocationResults
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
         ' Flag1 is asij (the input mode: which of the two values is entered and which derived), Value1 .. Value6
-        ' are asik .. asip, Value7 .. Value9 are asiq .. asis, Value10 .. Value13 are asit .. asiw. asis is the
-        ' second group size (N = N1 + asis), which the solver files call N2; they call the input mode Method or
+        ' are asik .. asip, Value7 .. Value9 are asiq .. N2, Value10 .. Value13 are asit .. asiw. N2 is the
+        ' second group size (N = N1 + N2), which the solver files call N2; they call the input mode Method or
         ' SpecificNIsD1.
         Public Property asij As Integer
             Get
@@ -292,7 +292,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asis As Double
+        Public Property N2 As Double
             Get
                 Return Value9
             End Get

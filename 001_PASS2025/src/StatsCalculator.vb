@@ -49,7 +49,7 @@ Module StatsCalculator
         ' asiq and asir both take the same cell of the column.
         results.asiq = data(ConstantTable2.ConstantHashValue(8), column)
         results.asir = data(ConstantTable2.ConstantHashValue(8), column)
-        ' Allocation codes outside the listed cases fill none of N, N1 or asis.
+        ' Allocation codes outside the listed cases fill none of N, N1 or N2.
         Select Case results.Allocation
             Case 0, 2, 10, 13
                 results.N1 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
@@ -58,53 +58,53 @@ Module StatsCalculator
                 Select Case results.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         results.N1 = ConstantTable2.ConstantKeyValue(5)
-                        results.asis = ConstantTable2.ConstantKeyValue(5)
+                        results.N2 = ConstantTable2.ConstantKeyValue(5)
                         results.asiu = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' asis is N1 scaled by asit and rounded. asiu then holds that rounded size
+                        ' N2 is N1 scaled by asit and rounded. asiu then holds that rounded size
                         ' relative to N1, so it can differ from asit.
-                        results.asis = Math.Abs(NumericHelpers.RoundHalfAway(results.N1 * results.asit))
-                        If results.asis < ConstantTable2.ConstantKeyValue(0) Then results.asis = ConstantTable2.ConstantKeyValue(0)
-                        results.asiu = results.asis / results.N1
+                        results.N2 = Math.Abs(NumericHelpers.RoundHalfAway(results.N1 * results.asit))
+                        If results.N2 < ConstantTable2.ConstantKeyValue(0) Then results.N2 = ConstantTable2.ConstantKeyValue(0)
+                        results.asiu = results.N2 / results.N1
                 End Select
                 ' N is the sum of both group sizes after the adjustments above.
-                results.N = results.N1 + results.asis
+                results.N = results.N1 + results.N2
             Case 1, 11, 12
                 ' Both sizes come straight from the column, rounded and clamped independently.
                 ' asiu is not written on this path.
                 results.N1 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
                 If results.N1 < ConstantTable2.ConstantKeyValue(0) Then results.N1 = ConstantTable2.ConstantKeyValue(0)
-                results.asis = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(24), column))
-                If results.asis < ConstantTable2.ConstantKeyValue(0) Then results.asis = ConstantTable2.ConstantKeyValue(0)
-                results.N = results.N1 + results.asis
+                results.N2 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(24), column))
+                If results.N2 < ConstantTable2.ConstantKeyValue(0) Then results.N2 = ConstantTable2.ConstantKeyValue(0)
+                results.N = results.N1 + results.N2
             Case 3, 14
-                ' N and N1 are both rounded, so asis is whole. N1 +
-                ' asis equals N only when N1 does not exceed N.
+                ' N and N1 are both rounded, so N2 is whole. N1 +
+                ' N2 equals N only when N1 does not exceed N.
                 results.N = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
                 results.asiw = data(ConstantTable2.ConstantHashValue(24), column)
                 Select Case results.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         results.N1 = ConstantTable2.ConstantKeyValue(5)
-                        results.asis = ConstantTable2.ConstantKeyValue(5)
+                        results.N2 = ConstantTable2.ConstantKeyValue(5)
                         results.asiv = ConstantTable2.ConstantKeyValue(5)
                     Case ConstantTable2.ConstantKeyValue(0)
                         If results.asiw >= ConstantTable2.ConstantKeyValue(6) Then
                             results.N1 = ConstantTable2.ConstantKeyValue(0)
-                            results.asis = ConstantTable2.ConstantKeyValue(5)
+                            results.N2 = ConstantTable2.ConstantKeyValue(5)
                             results.asiv = ConstantTable2.ConstantKeyValue(10)
                         Else
                             results.N1 = ConstantTable2.ConstantKeyValue(5)
-                            results.asis = ConstantTable2.ConstantKeyValue(0)
+                            results.N2 = ConstantTable2.ConstantKeyValue(0)
                             results.asiv = ConstantTable2.ConstantKeyValue(5)
                         End If
                     Case ConstantTable2.ConstantKeyValue(8)
                         results.N1 = ConstantTable2.ConstantKeyValue(0)
-                        results.asis = ConstantTable2.ConstantKeyValue(0)
+                        results.N2 = ConstantTable2.ConstantKeyValue(0)
                         results.asiv = ConstantTable2.ConstantKeyValue(6)
                     Case Else
                         results.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(results.N * results.asiw / ConstantTable2.ConstantKeyValue(10))))
                         If results.N1 < ConstantTable2.ConstantKeyValue(0) Then results.N1 = ConstantTable2.ConstantKeyValue(0)
-                        results.asis = Math.Abs(results.N - results.N1)
+                        results.N2 = Math.Abs(results.N - results.N1)
                         ' asiv is recomputed from the rounded N1, so it can differ from the asiw
                         ' that was read.
                         results.asiv = results.N1 / results.N * ConstantTable2.ConstantKeyValue(10)
@@ -116,13 +116,13 @@ Module StatsCalculator
         ' asiq is reset first, so a failed condition leaves it at ConstantKeyValue(9) instead of
         ' the value TransferColumn read.
         results.asiq = ConstantTable2.ConstantKeyValue(9)
-        ' All conditions are checked before the divisions by M, N1 and asis below.
+        ' All conditions are checked before the divisions by M, N1 and N2 below.
         If results.D1 <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.D0 > ConstantTable2.ConstantKeyValue(5) AndAlso
            results.asip <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso
-           results.asis > ConstantTable2.ConstantKeyValue(5) AndAlso
+           results.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso
            results.M >= ConstantTable2.ConstantKeyValue(8) Then
             results.asim = results.asip + results.D1
             ' These variances are the squares of asim and asip. Each term then adds the variance
@@ -133,7 +133,7 @@ Module StatsCalculator
             Dim variance2Sq As Double = variance2 * variance2
             Dim term1 As Double = variance1 / (results.M + results.M) + variance1Sq
             Dim term2 As Double = variance2 / (results.M + results.M) + variance2Sq
-            Dim stdErr As Double = Math.Sqrt(term1 / results.N1 + term2 / results.asis)
+            Dim stdErr As Double = Math.Sqrt(term1 / results.N1 + term2 / results.N2)
             ' zUpper is |D1 + D0| / stdErr and zLower is |D0 - D1| / stdErr. For example, D1 1, D0
             ' 3 and stdErr 0.5 give 8 and 4.
             Dim zUpper As Double = Math.Abs(-results.D1 - results.D0) / stdErr
