@@ -61,24 +61,24 @@ Module NitrogenPartitioner
         S.asir = z(ConstantTable2.ConstantHashValue(8), i)
         Select Case S.Allocation
             ' N1 is rounded half away from zero and clamped from below. The second group size
-            ' comes from N1 times the ratio asit.
+            ' comes from N1 times the ratio EnteredRatio.
             Case 0, 2, 10, 13
                 S.N1 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), i))
                 If S.N1 < ConstantTable2.ConstantKeyValue(0) Then S.N1 = ConstantTable2.ConstantKeyValue(0)
-                S.asit = z(ConstantTable2.ConstantHashValue(24), i)
+                S.EnteredRatio = z(ConstantTable2.ConstantHashValue(24), i)
                 ' Select Case takes the first matching branch, so the listed N1 values are handled
                 ' before Case Else divides by N1.
                 Select Case S.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         S.N1 = ConstantTable2.ConstantKeyValue(5)
                         S.N2 = ConstantTable2.ConstantKeyValue(5)
-                        S.asiu = ConstantTable2.ConstantKeyValue(5)
+                        S.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' Example: N1 40 and asit 1.5 give N2 60 and asiu 1.5. asiu is
-                        ' recomputed from the rounded N2, so it can differ slightly from asit.
-                        S.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(S.N1 * S.asit))
+                        ' Example: N1 40 and EnteredRatio 1.5 give N2 60 and AchievedRatio 1.5. AchievedRatio is
+                        ' recomputed from the rounded N2, so it can differ slightly from EnteredRatio.
+                        S.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(S.N1 * S.EnteredRatio))
                         If S.N2 < ConstantTable2.ConstantKeyValue(0) Then S.N2 = ConstantTable2.ConstantKeyValue(0)
-                        S.asiu = S.N2 / S.N1
+                        S.AchievedRatio = S.N2 / S.N1
                 End Select
                 ' N is summed after the inner Select, so it also covers the special-case sizes.
                 S.N = S.N1 + S.N2

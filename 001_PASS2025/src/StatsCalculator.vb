@@ -54,24 +54,24 @@ Module StatsCalculator
             Case 0, 2, 10, 13
                 results.N1 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
                 If results.N1 < ConstantTable2.ConstantKeyValue(0) Then results.N1 = ConstantTable2.ConstantKeyValue(0)
-                results.asit = data(ConstantTable2.ConstantHashValue(24), column)
+                results.EnteredRatio = data(ConstantTable2.ConstantHashValue(24), column)
                 Select Case results.N1
                     Case ConstantTable2.ConstantKeyValue(5)
                         results.N1 = ConstantTable2.ConstantKeyValue(5)
                         results.N2 = ConstantTable2.ConstantKeyValue(5)
-                        results.asiu = ConstantTable2.ConstantKeyValue(5)
+                        results.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                     Case Else
-                        ' N2 is N1 scaled by asit and rounded. asiu then holds that rounded size
-                        ' relative to N1, so it can differ from asit.
-                        results.N2 = Math.Abs(NumericHelpers.RoundHalfAway(results.N1 * results.asit))
+                        ' N2 is N1 scaled by EnteredRatio and rounded. AchievedRatio then holds that rounded size
+                        ' relative to N1, so it can differ from EnteredRatio.
+                        results.N2 = Math.Abs(NumericHelpers.RoundHalfAway(results.N1 * results.EnteredRatio))
                         If results.N2 < ConstantTable2.ConstantKeyValue(0) Then results.N2 = ConstantTable2.ConstantKeyValue(0)
-                        results.asiu = results.N2 / results.N1
+                        results.AchievedRatio = results.N2 / results.N1
                 End Select
                 ' N is the sum of both group sizes after the adjustments above.
                 results.N = results.N1 + results.N2
             Case 1, 11, 12
                 ' Both sizes come straight from the column, rounded and clamped independently.
-                ' asiu is not written on this path.
+                ' AchievedRatio is not written on this path.
                 results.N1 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
                 If results.N1 < ConstantTable2.ConstantKeyValue(0) Then results.N1 = ConstantTable2.ConstantKeyValue(0)
                 results.N2 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(24), column))
