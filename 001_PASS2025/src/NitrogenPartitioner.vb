@@ -89,36 +89,36 @@ Module NitrogenPartitioner
                 S.N2 = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(24), i))
                 If S.N2 < ConstantTable2.ConstantKeyValue(0) Then S.N2 = ConstantTable2.ConstantKeyValue(0)
                 S.N = S.N1 + S.N2
-            ' The total N is rounded as it is read and split by asiw; N1 is rounded below.
+            ' The total N is rounded as it is read and split by EnteredPercentN1; N1 is rounded below.
             Case 3, 14
                 S.N = NumericHelpers.RoundHalfAway(z(ConstantTable2.ConstantHashValue(6), i))
-                S.asiw = z(ConstantTable2.ConstantHashValue(24), i)
+                S.EnteredPercentN1 = z(ConstantTable2.ConstantHashValue(24), i)
                 Select Case S.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         S.N1 = ConstantTable2.ConstantKeyValue(5)
                         S.N2 = ConstantTable2.ConstantKeyValue(5)
-                        S.asiv = ConstantTable2.ConstantKeyValue(5)
+                        S.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     Case ConstantTable2.ConstantKeyValue(0)
-                        If S.asiw >= ConstantTable2.ConstantKeyValue(6) Then
+                        If S.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                             S.N1 = ConstantTable2.ConstantKeyValue(0)
                             S.N2 = ConstantTable2.ConstantKeyValue(5)
-                            S.asiv = ConstantTable2.ConstantKeyValue(10)
+                            S.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Else
                             S.N1 = ConstantTable2.ConstantKeyValue(5)
                             S.N2 = ConstantTable2.ConstantKeyValue(0)
-                            S.asiv = ConstantTable2.ConstantKeyValue(5)
+                            S.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         End If
                     Case ConstantTable2.ConstantKeyValue(8)
                         S.N1 = ConstantTable2.ConstantKeyValue(0)
                         S.N2 = ConstantTable2.ConstantKeyValue(0)
-                        S.asiv = ConstantTable2.ConstantKeyValue(6)
+                        S.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                     Case Else
-                        S.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(S.N * S.asiw / ConstantTable2.ConstantKeyValue(10))))
+                        S.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(S.N * S.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10))))
                         If S.N1 < ConstantTable2.ConstantKeyValue(0) Then S.N1 = ConstantTable2.ConstantKeyValue(0)
                         S.N2 = System.Math.Abs(S.N - S.N1)
-                        ' asiv is recomputed from the rounded N1, so it reports the split actually
-                        ' used rather than the asiw that was entered.
-                        S.asiv = S.N1 / S.N * ConstantTable2.ConstantKeyValue(10)
+                        ' AchievedPercentN1 is recomputed from the rounded N1, so it reports the split actually
+                        ' used rather than the EnteredPercentN1 that was entered.
+                        S.AchievedPercentN1 = S.N1 / S.N * ConstantTable2.ConstantKeyValue(10)
                 End Select
         End Select
     End Sub

@@ -208,7 +208,7 @@ Partial Module PassStructures
     Partial Public Structure AllocationResults
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
         ' Flag1 is asij (the input mode: which of the two values is entered and which derived), Value1 .. Value6
-        ' are asik .. asip, Value7 .. Value9 are asiq .. N2, Value10 .. Value13 are EnteredRatio .. asiw. N2 is the
+        ' are asik .. asip, Value7 .. Value9 are asiq .. N2, Value10 .. Value13 are EnteredRatio .. EnteredPercentN1. N2 is the
         ' second group size (N = N1 + N2), which the solver files call N2; they call the input mode Method or
         ' SpecificNIsD1.
         Public Property asij As Integer
@@ -319,7 +319,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asiv As Double
+        Public Property AchievedPercentN1 As Double
             Get
                 Return Value12
             End Get
@@ -328,7 +328,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asiw As Double
+        Public Property EnteredPercentN1 As Double
             Get
                 Return Value13
             End Get

@@ -81,33 +81,33 @@ Module StatsCalculator
                 ' N and N1 are both rounded, so N2 is whole. N1 +
                 ' N2 equals N only when N1 does not exceed N.
                 results.N = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
-                results.asiw = data(ConstantTable2.ConstantHashValue(24), column)
+                results.EnteredPercentN1 = data(ConstantTable2.ConstantHashValue(24), column)
                 Select Case results.N
                     Case ConstantTable2.ConstantKeyValue(5)
                         results.N1 = ConstantTable2.ConstantKeyValue(5)
                         results.N2 = ConstantTable2.ConstantKeyValue(5)
-                        results.asiv = ConstantTable2.ConstantKeyValue(5)
+                        results.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                     Case ConstantTable2.ConstantKeyValue(0)
-                        If results.asiw >= ConstantTable2.ConstantKeyValue(6) Then
+                        If results.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                             results.N1 = ConstantTable2.ConstantKeyValue(0)
                             results.N2 = ConstantTable2.ConstantKeyValue(5)
-                            results.asiv = ConstantTable2.ConstantKeyValue(10)
+                            results.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                         Else
                             results.N1 = ConstantTable2.ConstantKeyValue(5)
                             results.N2 = ConstantTable2.ConstantKeyValue(0)
-                            results.asiv = ConstantTable2.ConstantKeyValue(5)
+                            results.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                         End If
                     Case ConstantTable2.ConstantKeyValue(8)
                         results.N1 = ConstantTable2.ConstantKeyValue(0)
                         results.N2 = ConstantTable2.ConstantKeyValue(0)
-                        results.asiv = ConstantTable2.ConstantKeyValue(6)
+                        results.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
                     Case Else
-                        results.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(results.N * results.asiw / ConstantTable2.ConstantKeyValue(10))))
+                        results.N1 = Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(results.N * results.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10))))
                         If results.N1 < ConstantTable2.ConstantKeyValue(0) Then results.N1 = ConstantTable2.ConstantKeyValue(0)
                         results.N2 = Math.Abs(results.N - results.N1)
-                        ' asiv is recomputed from the rounded N1, so it can differ from the asiw
+                        ' AchievedPercentN1 is recomputed from the rounded N1, so it can differ from the EnteredPercentN1
                         ' that was read.
-                        results.asiv = results.N1 / results.N * ConstantTable2.ConstantKeyValue(10)
+                        results.AchievedPercentN1 = results.N1 / results.N * ConstantTable2.ConstantKeyValue(10)
                 End Select
         End Select
     End Sub
