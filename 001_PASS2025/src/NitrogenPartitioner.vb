@@ -29,10 +29,10 @@ Module NitrogenPartitioner
         S.Allocation = Alloc
         S.M = z(ConstantTable2.ConstantHashValue(7), i)
         S.asip = z(ConstantTable2.ConstantHashValue(12), i)
-        ' When asip equals this key value, asiq gets its fixed value and the sub returns. Every
+        ' When asip equals this key value, CalculatedPower gets its fixed value and the sub returns. Every
         ' later field keeps whatever S held before the call.
         If S.asip = ConstantTable2.ConstantKeyValue(9) Then
-            S.asiq = ConstantTable2.ConstantKeyValue(5)
+            S.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             Exit Sub
         End If
 
@@ -56,8 +56,8 @@ Module NitrogenPartitioner
 
         S.Alpha = z(ConstantTable2.ConstantHashValue(15), i)
 
-        ' asiq and asir are both read from the same row.
-        S.asiq = z(ConstantTable2.ConstantHashValue(8), i)
+        ' CalculatedPower and asir are both read from the same row.
+        S.CalculatedPower = z(ConstantTable2.ConstantHashValue(8), i)
         S.asir = z(ConstantTable2.ConstantHashValue(8), i)
         Select Case S.Allocation
             ' N1 is rounded half away from zero and clamped from below. The second group size
@@ -123,11 +123,11 @@ Module NitrogenPartitioner
         End Select
     End Sub
     ''' <summary>
-    ''' asiq starts at a fixed sentinel. Every early exit below, and any TestType other than 1, 2 or 3,
+    ''' CalculatedPower starts at a fixed sentinel. Every early exit below, and any TestType other than 1, 2 or 3,
     ''' leaves it at that value.
     ''' </summary>
     Private Sub CalculatePower(ByRef l As PassStructures.AllocationResults, ByRef lData As PassStructures.CrossoverInputSet)
-        l.asiq = ConstantTable2.ConstantKeyValue(9)
+        l.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If l.D1 = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.asik = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.asip = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
@@ -164,11 +164,11 @@ Module NitrogenPartitioner
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha
                 T = ApproximationMath.SolveLowerBound(A) - Z
                 P = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(T)
-                l.asiq = P
+                l.CalculatedPower = P
             Case 2
                 T = ApproximationMath.SolveLowerBound(l.Alpha) - Z
                 P = ApproximationMath.ComputeTailValue(T)
-                l.asiq = P
+                l.CalculatedPower = P
             Case 3
                 A = l.Alpha / ConstantTable2.ConstantKeyValue(8)
                 ZLow = ApproximationMath.SolveLowerBound(A)
@@ -177,7 +177,7 @@ Module NitrogenPartitioner
                 TUp = ApproximationMath.SolveLowerBound(A) - Z
                 PLow = ApproximationMath.ComputeTailValue(TLow)
                 PUp = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(TUp)
-                l.asiq = PLow + PUp
+                l.CalculatedPower = PLow + PUp
         End Select
     End Sub
     ''' <summary>

@@ -208,9 +208,8 @@ Partial Module PassStructures
     Partial Public Structure AllocationResults
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
         ' Flag1 is asij (the input mode: which of the two values is entered and which derived), Value1 .. Value6
-        ' are asik .. asip, Value7 .. Value9 are asiq .. N2, Value10 .. Value13 are EnteredRatio .. EnteredPercentN1. N2 is the
-        ' second group size (N = N1 + N2), which the solver files call N2; they call the input mode Method or
-        ' SpecificNIsD1.
+        ' are asik .. asip, Value7 .. Value9 are CalculatedPower .. N2, Value10 .. Value13 are EnteredRatio .. EnteredPercentN1. N2 is the
+        ' second group size (N = N1 + N2); the solver files call the input mode Method or SpecificNIsD1.
         Public Property asij As Integer
             Get
                 Return Flag1
@@ -274,7 +273,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asiq As Double
+        Public Property CalculatedPower As Double
             Get
                 Return Value7
             End Get
@@ -334,15 +333,6 @@ Partial Module PassStructures
             End Get
             Set(value As Double)
                 Value13 = value
-            End Set
-        End Property
-
-        Public Property N2 As Double
-            Get
-                Return Value9
-            End Get
-            Set(value As Double)
-                Value9 = value
             End Set
         End Property
 

@@ -28,15 +28,15 @@ Module StatsCalculator
         results.Allocation = allocation
         results.M = data(ConstantTable2.ConstantHashValue(7), column)
         results.asip = data(ConstantTable2.ConstantHashValue(12), column)
-        ' When asip equals ConstantKeyValue(9), only Allocation, M, asip and asiq are written. The
+        ' When asip equals ConstantKeyValue(9), only Allocation, M, asip and CalculatedPower are written. The
         ' D0 check below follows the same rule and also leaves D0 holding the raw value it read.
         If results.asip = ConstantTable2.ConstantKeyValue(9) Then
-            results.asiq = ConstantTable2.ConstantKeyValue(5)
+            results.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         results.D0 = data(ConstantTable2.ConstantHashValue(1), column)
         If results.D0 = ConstantTable2.ConstantKeyValue(9) Then
-            results.asiq = ConstantTable2.ConstantKeyValue(5)
+            results.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         ' D0 is made nonnegative only after the check, so asin and asio always lie on either side
@@ -46,8 +46,8 @@ Module StatsCalculator
         results.asio = results.asip - results.D0
         results.D1 = data(ConstantTable2.ConstantHashValue(2), column)
         results.Alpha = data(ConstantTable2.ConstantHashValue(15), column)
-        ' asiq and asir both take the same cell of the column.
-        results.asiq = data(ConstantTable2.ConstantHashValue(8), column)
+        ' CalculatedPower and asir both take the same cell of the column.
+        results.CalculatedPower = data(ConstantTable2.ConstantHashValue(8), column)
         results.asir = data(ConstantTable2.ConstantHashValue(8), column)
         ' Allocation codes outside the listed cases fill none of N, N1 or N2.
         Select Case results.Allocation
@@ -113,9 +113,9 @@ Module StatsCalculator
     End Sub
 
     Private Sub ComputePower(ByRef results As PassStructures.AllocationResults, ByRef inputSet As PassStructures.CrossoverInputSet)
-        ' asiq is reset first, so a failed condition leaves it at ConstantKeyValue(9) instead of
+        ' CalculatedPower is reset first, so a failed condition leaves it at ConstantKeyValue(9) instead of
         ' the value TransferColumn read.
-        results.asiq = ConstantTable2.ConstantKeyValue(9)
+        results.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' All conditions are checked before the divisions by M, N1 and N2 below.
         If results.D1 <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.D0 > ConstantTable2.ConstantKeyValue(5) AndAlso
@@ -143,7 +143,7 @@ Module StatsCalculator
             Dim tailLower As Double = ApproximationMath.ComputeTailValue(zLower - zAlpha)
             ' The two tail values are summed and ConstantKeyValue(0) is subtracted, giving one
             ' figure for both sides of the test.
-            results.asiq = tailUpper + tailLower - ConstantTable2.ConstantKeyValue(0)
+            results.CalculatedPower = tailUpper + tailLower - ConstantTable2.ConstantKeyValue(0)
         End If
     End Sub
 
