@@ -378,8 +378,8 @@ Partial Module PassStructures
     Partial Public Structure PrecisionInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
-        ' arxk .. arxo, Value1 .. Value16 are arxp .. arye, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
-        ' arxo is the column index, arxy (Value10, after N1) the second group size, arxk the hypothesis.
+        ' arxk .. GridColumn, Value1 .. Value16 are arxp .. arye, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
+        ' GridColumn is the column index, arxy (Value10, after N1) the second group size, arxk the hypothesis.
         Public Property arxk As Integer
             Get
                 Return Flag1
@@ -416,7 +416,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxo As Integer
+        Public Property GridColumn As Integer
             Get
                 Return Flag5
             End Get

@@ -74,19 +74,19 @@ Module SectionSolver3
         inputs.arxn = ConstantTable2.ConstantHashValue(0)
 
         'Div M or R
-        inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.arxo)
+        inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.GridColumn)
 
         inputs.arxk = CInt(settings.asah)
 
         ' Standard deviation
-        inputs.arxs = grid(ConstantTable2.ConstantHashValue(8), inputs.arxo)
+        inputs.arxs = grid(ConstantTable2.ConstantHashValue(8), inputs.GridColumn)
 
         inputs.arxl = settings.arym
         design = inputs.arxl
 
         Select Case design
             Case 0
-                inputs.arxt = grid(ConstantTable2.ConstantHashValue(6), inputs.arxo)
+                inputs.arxt = grid(ConstantTable2.ConstantHashValue(6), inputs.GridColumn)
                 ' arxt becomes a divisor only when it is above ConstantKeyValue(5).
                 If inputs.arxt > ConstantTable2.ConstantKeyValue(5) Then
                     inputs.arxu = ApproximationMath.ComputeTailValue(-inputs.arxr / inputs.arxt)
@@ -98,7 +98,7 @@ Module SectionSolver3
             ' Inputs at or above ConstantKeyValue(11) are replaced by ConstantKeyValue(34) before
             ' inversion.
             Case ConstantTable2.ConstantHashValue(1)
-                inputs.arxu = grid(ConstantTable2.ConstantHashValue(6), inputs.arxo)
+                inputs.arxu = grid(ConstantTable2.ConstantHashValue(6), inputs.GridColumn)
                 If inputs.arxu <= ConstantTable2.ConstantKeyValue(5) Then
                     inputs.arxu = ConstantTable2.ConstantKeyValue(5)
                     inputs.arxt = ConstantTable2.ConstantKeyValue(5)
@@ -112,9 +112,9 @@ Module SectionSolver3
         End Select
 
         ' Alpha
-        inputs.Alpha = grid(ConstantTable2.ConstantHashValue(2), inputs.arxo)
+        inputs.Alpha = grid(ConstantTable2.ConstantHashValue(2), inputs.GridColumn)
 
-        inputs.arxv = grid(ConstantTable2.ConstantHashValue(1), inputs.arxo)
+        inputs.arxv = grid(ConstantTable2.ConstantHashValue(1), inputs.GridColumn)
         sizeOption = settings.arys
 
         'Read sample size information
@@ -123,36 +123,36 @@ Module SectionSolver3
             Case 0
                 ' Fix truncates toward zero, so a fractional size loses its fraction and is not
                 ' rounded.
-                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo))
+                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn))
 
                 ' Keep N1 at or above its lower bound
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = Fix(grid(ConstantTable2.ConstantHashValue(7), inputs.arxo)) 'Sample size group 2.
+                inputs.arxy = Fix(grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn)) 'Sample size group 2.
 
             Case 1
                 ' Ratio of sample sizes specified.
-                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo))
+                inputs.N1 = Fix(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn))
 
                 ' Keep N1 at or above its lower bound
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = System.Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * grid(ConstantTable2.ConstantHashValue(7), inputs.arxo))) 'Sample size group 2.
+                inputs.arxy = System.Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn))) 'Sample size group 2.
 
             ' N1 comes from the rounded total, but arxy subtracts it from the unrounded grid
             ' value, so both are truncated afterwards. Abs keeps arxy non-negative when the
             ' clamped N1 exceeds the total.
             Case 2
                 ' Compute N1 and N2 from Total N
-                inputs.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo)) * grid(ConstantTable2.ConstantHashValue(7), inputs.arxo) / ConstantTable2.ConstantKeyValue(10)))
+                inputs.N1 = System.Math.Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn)) * grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn) / ConstantTable2.ConstantKeyValue(10)))
 
                 ' Keep N1 at or above its lower bound
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = System.Math.Abs(grid(ConstantTable2.ConstantHashValue(12), inputs.arxo) - inputs.N1) 'Sample size group 2.
+                inputs.arxy = System.Math.Abs(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn) - inputs.N1) 'Sample size group 2.
 
                 'Ensure that fractional N will not occur in simulation.
                 inputs.N1 = Fix(inputs.N1)
