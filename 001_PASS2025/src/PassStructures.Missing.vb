@@ -379,7 +379,7 @@ Partial Module PassStructures
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
         ' arxk .. GridColumn, Value1 .. Value16 are arxp .. arye, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
-        ' GridColumn is the column index, arxy (Value10, after N1) the second group size, arxk the hypothesis.
+        ' GridColumn is the column index, N2 (Value10, after N1) the second group size, arxk the hypothesis.
         Public Property arxk As Integer
             Get
                 Return Flag1
@@ -506,7 +506,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxy As Double
+        Public Property N2 As Double
             Get
                 Return Value10
             End Get

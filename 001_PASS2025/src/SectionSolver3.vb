@@ -9,7 +9,7 @@ Module SectionSolver3
     Private Sub ComputeStandardError(ByRef inputs As PassStructures.PrecisionInputs)
         'Purpose:   Compute the standard error and the critical value.
         '           Called by LoadPowerInputs.
-        inputs.arxz = inputs.arxs * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.arxy)
+        inputs.arxz = inputs.arxs * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
 
         'Compute z_Alpha
         Select Case inputs.arxk
@@ -38,10 +38,10 @@ Module SectionSolver3
         Dim zValue As Double
 
         'n ratio
-        Dim nRatio As Double = inputs.N1 / inputs.arxy
+        Dim nRatio As Double = inputs.N1 / inputs.N2
 
         'D
-        totalN = inputs.N1 + inputs.arxy
+        totalN = inputs.N1 + inputs.N2
         ratioFactor = (ConstantTable2.ConstantKeyValue(0) + nRatio) ^ ConstantTable2.ConstantKeyValue(8)
         scaledN = nRatio * totalN
 
@@ -129,7 +129,7 @@ Module SectionSolver3
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = Fix(grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn)) 'Sample size group 2.
+                inputs.N2 = Fix(grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn)) 'Sample size group 2.
 
             Case 1
                 ' Ratio of sample sizes specified.
@@ -139,10 +139,10 @@ Module SectionSolver3
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = System.Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn))) 'Sample size group 2.
+                inputs.N2 = System.Math.Abs(NumericHelpers.RoundHalfAway(inputs.N1 * grid(ConstantTable2.ConstantHashValue(7), inputs.GridColumn))) 'Sample size group 2.
 
-            ' N1 comes from the rounded total, but arxy subtracts it from the unrounded grid
-            ' value, so both are truncated afterwards. Abs keeps arxy non-negative when the
+            ' N1 comes from the rounded total, but N2 subtracts it from the unrounded grid
+            ' value, so both are truncated afterwards. Abs keeps N2 non-negative when the
             ' clamped N1 exceeds the total.
             Case 2
                 ' Compute N1 and N2 from Total N
@@ -152,22 +152,22 @@ Module SectionSolver3
                 If inputs.N1 < ConstantTable2.ConstantKeyValue(0) Then
                     inputs.N1 = ConstantTable2.ConstantKeyValue(0)
                 End If
-                inputs.arxy = System.Math.Abs(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn) - inputs.N1) 'Sample size group 2.
+                inputs.N2 = System.Math.Abs(grid(ConstantTable2.ConstantHashValue(12), inputs.GridColumn) - inputs.N1) 'Sample size group 2.
 
                 'Ensure that fractional N will not occur in simulation.
                 inputs.N1 = Fix(inputs.N1)
-                inputs.arxy = Fix(inputs.arxy)
+                inputs.N2 = Fix(inputs.N2)
 
         End Select
 
-        ' This clamp applies to every size option before arxy is used as a divisor.
-        If inputs.arxy < ConstantTable2.ConstantKeyValue(0) Then
-            inputs.arxy = ConstantTable2.ConstantKeyValue(0)
+        ' This clamp applies to every size option before N2 is used as a divisor.
+        If inputs.N2 < ConstantTable2.ConstantKeyValue(0) Then
+            inputs.N2 = ConstantTable2.ConstantKeyValue(0)
         End If
 
         inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.arxv
 
-        ' Runs only after N1, arxy, arxs, Alpha and arxk are set, since all of them feed the
+        ' Runs only after N1, N2, arxs, Alpha and arxk are set, since all of them feed the
         ' standard error and critical value.
         ComputeStandardError(inputs)
         inputs.arxp = ConstantTable2.ConstantKeyValue(9)
