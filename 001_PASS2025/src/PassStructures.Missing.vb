@@ -452,7 +452,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxs As Double
+        Public Property CommonSD As Double
             Get
                 Return Value4
             End Get

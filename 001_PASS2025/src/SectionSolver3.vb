@@ -9,7 +9,7 @@ Module SectionSolver3
     Private Sub ComputeStandardError(ByRef inputs As PassStructures.PrecisionInputs)
         'Purpose:   Compute the standard error and the critical value.
         '           Called by LoadPowerInputs.
-        inputs.arxz = inputs.arxs * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
+        inputs.arxz = inputs.CommonSD * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
 
         'Compute z_Alpha
         Select Case inputs.arxk
@@ -27,7 +27,7 @@ Module SectionSolver3
 
     ''' <summary>
     ''' Normal approximation: z = (|arye| * phi - arxr) / sqrt(phi^2 + arxt^2), where phi^2 scales
-    ''' arxs^2 by the group-size ratio.
+    ''' CommonSD^2 by the group-size ratio.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.PrecisionInputs)
         Dim totalN As Double
@@ -46,7 +46,7 @@ Module SectionSolver3
         scaledN = nRatio * totalN
 
         'phi square
-        Dim phiSquare As Double = inputs.arxs * inputs.arxs * ratioFactor / scaledN
+        Dim phiSquare As Double = inputs.CommonSD * inputs.CommonSD * ratioFactor / scaledN
 
         'phi
         Dim phi As Double = System.Math.Sqrt(phiSquare)
@@ -79,7 +79,7 @@ Module SectionSolver3
         inputs.arxk = CInt(settings.asah)
 
         ' Standard deviation
-        inputs.arxs = grid(ConstantTable2.ConstantHashValue(8), inputs.GridColumn)
+        inputs.CommonSD = grid(ConstantTable2.ConstantHashValue(8), inputs.GridColumn)
 
         inputs.arxl = settings.arym
         design = inputs.arxl
@@ -167,7 +167,7 @@ Module SectionSolver3
 
         inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.arxv
 
-        ' Runs only after N1, N2, arxs, Alpha and arxk are set, since all of them feed the
+        ' Runs only after N1, N2, CommonSD, Alpha and arxk are set, since all of them feed the
         ' standard error and critical value.
         ComputeStandardError(inputs)
         inputs.arxp = ConstantTable2.ConstantKeyValue(9)
