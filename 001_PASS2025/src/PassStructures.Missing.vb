@@ -515,7 +515,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxz As Double
+        Public Property StdErrDiff As Double
             Get
                 Return Value11
             End Get

@@ -9,7 +9,7 @@ Module SectionSolver3
     Private Sub ComputeStandardError(ByRef inputs As PassStructures.PrecisionInputs)
         'Purpose:   Compute the standard error and the critical value.
         '           Called by LoadPowerInputs.
-        inputs.arxz = inputs.CommonSD * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
+        inputs.StdErrDiff = inputs.CommonSD * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
 
         'Compute z_Alpha
         Select Case inputs.arxk
@@ -22,7 +22,7 @@ Module SectionSolver3
 
         End Select
         inputs.arye = ApproximationMath.SolveLowerBound(inputs.A)
-        inputs.aryb = inputs.arye * inputs.arxz
+        inputs.aryb = inputs.arye * inputs.StdErrDiff
     End Sub
 
     ''' <summary>
