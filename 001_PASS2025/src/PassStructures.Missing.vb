@@ -378,7 +378,7 @@ Partial Module PassStructures
     Partial Public Structure PrecisionInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
-        ' arxk .. GridColumn, Value1 .. Value16 are arxp .. arye, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
+        ' arxk .. GridColumn, Value1 .. Value16 are arxp .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
         ' GridColumn is the column index, N2 (Value10, after N1) the second group size, arxk the hypothesis.
         Public Property arxk As Integer
             Get
@@ -533,7 +533,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aryb As Double
+        Public Property CriticalDiff As Double
             Get
                 Return Value13
             End Get
@@ -560,7 +560,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arye As Double
+        Public Property CriticalZ As Double
             Get
                 Return Value16
             End Get

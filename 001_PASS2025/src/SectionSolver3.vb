@@ -21,12 +21,12 @@ Module SectionSolver3
                 inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
 
         End Select
-        inputs.arye = ApproximationMath.SolveLowerBound(inputs.A)
-        inputs.aryb = inputs.arye * inputs.StdErrDiff
+        inputs.CriticalZ = ApproximationMath.SolveLowerBound(inputs.A)
+        inputs.CriticalDiff = inputs.CriticalZ * inputs.StdErrDiff
     End Sub
 
     ''' <summary>
-    ''' Normal approximation: z = (|arye| * phi - arxr) / sqrt(phi^2 + arxt^2), where phi^2 scales
+    ''' Normal approximation: z = (|CriticalZ| * phi - arxr) / sqrt(phi^2 + arxt^2), where phi^2 scales
     ''' CommonSD^2 by the group-size ratio.
     ''' </summary>
     Private Sub ComputePower(ByRef inputs As PassStructures.PrecisionInputs)
@@ -52,7 +52,7 @@ Module SectionSolver3
         Dim phi As Double = System.Math.Sqrt(phiSquare)
         ' The critical value enters only as a magnitude, so the sign returned by SolveLowerBound
         ' does not change the result.
-        numerator = System.Math.Abs(inputs.arye) * phi - inputs.arxr
+        numerator = System.Math.Abs(inputs.CriticalZ) * phi - inputs.arxr
         denominator = System.Math.Sqrt(System.Math.Abs(phiSquare + inputs.arxt * inputs.arxt))
 
         zValue = numerator / denominator
