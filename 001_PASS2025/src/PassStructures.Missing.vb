@@ -488,7 +488,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxw As Double
+        Public Property CalculatedBeta As Double
             Get
                 Return Value8
             End Get
@@ -497,7 +497,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxx As Double
+        Public Property CalculatedPower As Double
             Get
                 Return Value9
             End Get

@@ -56,9 +56,9 @@ Module SectionSolver3
         denominator = System.Math.Sqrt(System.Math.Abs(phiSquare + inputs.arxt * inputs.arxt))
 
         zValue = numerator / denominator
-        inputs.arxw = ApproximationMath.ComputeTailValue(zValue)
-        ' arxx is the value CheckConvergence compares against the target Power.
-        inputs.arxx = ConstantTable2.ConstantKeyValue(0) - inputs.arxw
+        inputs.CalculatedBeta = ApproximationMath.ComputeTailValue(zValue)
+        ' CalculatedPower is the value CheckConvergence compares against the target Power.
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - inputs.CalculatedBeta
     End Sub
 
     Private Sub LoadPowerInputs(ByRef inputs As PassStructures.PrecisionInputs, ByRef grid(,) As Double, ByRef settings As PassStructures.EquivalenceInputSet)
@@ -176,10 +176,10 @@ Module SectionSolver3
 
     Private Sub CheckConvergence(ByRef inputs As PassStructures.PrecisionInputs, ByRef panel As PASS_2025.PanelFrm)
         'This performs tasks that occur at the end of the power calculations.
-        Dim isAbove As Integer = CInt(inputs.Power - inputs.arxx > ConstantTable2.ConstantKeyValue(5))
+        Dim isAbove As Integer = CInt(inputs.Power - inputs.CalculatedPower > ConstantTable2.ConstantKeyValue(5))
         Dim isBelow As Integer
 
-        isBelow = CInt(inputs.Power - inputs.arxx < ConstantTable2.ConstantKeyValue(5))
+        isBelow = CInt(inputs.Power - inputs.CalculatedPower < ConstantTable2.ConstantKeyValue(5))
 
         ' When aryf equals ConstantHashValue(2) the flags trade places, so excess power raises
         ' aryg instead of lowering aryh.
