@@ -479,7 +479,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxv As Double
+        Public Property EnteredBeta As Double
             Get
                 Return Value7
             End Get

@@ -114,7 +114,7 @@ Module SectionSolver3
         ' Alpha
         inputs.Alpha = grid(ConstantTable2.ConstantHashValue(2), inputs.GridColumn)
 
-        inputs.arxv = grid(ConstantTable2.ConstantHashValue(1), inputs.GridColumn)
+        inputs.EnteredBeta = grid(ConstantTable2.ConstantHashValue(1), inputs.GridColumn)
         sizeOption = settings.arys
 
         'Read sample size information
@@ -165,7 +165,7 @@ Module SectionSolver3
             inputs.N2 = ConstantTable2.ConstantKeyValue(0)
         End If
 
-        inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.arxv
+        inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.EnteredBeta
 
         ' Runs only after N1, N2, CommonSD, Alpha and arxk are set, since all of them feed the
         ' standard error and critical value.
