@@ -378,9 +378,9 @@ Partial Module PassStructures
     Partial Public Structure PrecisionInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
-        ' arxk .. GridColumn, Value1 .. Value16 are arxp .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
-        ' GridColumn is the column index, N2 (Value10, after N1) the second group size, arxk the hypothesis.
-        Public Property arxk As Integer
+        ' HypothesisKind .. GridColumn, Value1 .. Value16 are arxp .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
+        ' GridColumn is the column index, N2 (Value10, after N1) the second group size, HypothesisKind the hypothesis.
+        Public Property HypothesisKind As Integer
             Get
                 Return Flag1
             End Get

@@ -12,11 +12,11 @@ Module SectionSolver3
         inputs.StdErrDiff = inputs.CommonSD * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / inputs.N1 + ConstantTable2.ConstantKeyValue(0) / inputs.N2)
 
         'Compute z_Alpha
-        Select Case inputs.arxk
+        Select Case inputs.HypothesisKind
             Case 0
                 inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
 
-            ' An arxk that matches neither case leaves A at whatever value it already held.
+            ' An HypothesisKind that matches neither case leaves A at whatever value it already held.
             Case ConstantTable2.ConstantHashValue(1)
                 inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
 
@@ -76,7 +76,7 @@ Module SectionSolver3
         'Div M or R
         inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.GridColumn)
 
-        inputs.arxk = CInt(settings.asah)
+        inputs.HypothesisKind = CInt(settings.asah)
 
         ' Standard deviation
         inputs.CommonSD = grid(ConstantTable2.ConstantHashValue(8), inputs.GridColumn)
@@ -167,7 +167,7 @@ Module SectionSolver3
 
         inputs.Power = ConstantTable2.ConstantKeyValue(0) - inputs.EnteredBeta
 
-        ' Runs only after N1, N2, CommonSD, Alpha and arxk are set, since all of them feed the
+        ' Runs only after N1, N2, CommonSD, Alpha and HypothesisKind are set, since all of them feed the
         ' standard error and critical value.
         ComputeStandardError(inputs)
         inputs.arxp = ConstantTable2.ConstantKeyValue(9)
