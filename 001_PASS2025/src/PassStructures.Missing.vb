@@ -398,7 +398,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxm As Integer
+        Public Property SearchDone As Integer
             Get
                 Return Flag3
             End Get

@@ -67,8 +67,8 @@ Module SectionSolver3
         Dim sizeOption As Integer
         Dim zAlpha As Double
 
-        ' arxm is the stop flag that CheckConvergence sets to -1.
-        inputs.arxm = ConstantTable2.ConstantHashValue(0)
+        ' SearchDone is the stop flag that CheckConvergence sets to -1.
+        inputs.SearchDone = ConstantTable2.ConstantHashValue(0)
 
         'Set counter to 0
         inputs.arxn = ConstantTable2.ConstantHashValue(0)
@@ -194,16 +194,16 @@ Module SectionSolver3
             If inputs.aryg < inputs.aryj Then inputs.aryg = inputs.aryj
         Else
             ' Power is close.
-            inputs.arxm = -1
+            inputs.SearchDone = -1
         End If
 
         ' arxq holds the aryj value from two calls back, so a repeat means the search is cycling
         ' between two values and stops.
-        If inputs.arxq = inputs.aryj Then inputs.arxm = -1
+        If inputs.arxq = inputs.aryj Then inputs.SearchDone = -1
 
         'Has max iterations been exceeded.
         If inputs.arxn > inputs.aryk Then
-            inputs.arxm = -1
+            inputs.SearchDone = -1
         End If
 
         ' arxp moves into arxq before arxp is overwritten. In the other order both would hold
