@@ -378,7 +378,7 @@ Partial Module PassStructures
     Partial Public Structure PrecisionInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
-        ' HypothesisKind .. GridColumn, Value1 .. Value16 are arxp .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are aryg .. aryk.
+        ' HypothesisKind .. GridColumn, Value1 .. Value16 are LastTrial .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are SearchLow .. aryk.
         ' GridColumn is the column index, N2 (Value10, after N1) the second group size, HypothesisKind the hypothesis.
         Public Property HypothesisKind As Integer
             Get
@@ -425,7 +425,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxp As Double
+        Public Property LastTrial As Double
             Get
                 Return Value1
             End Get
@@ -434,7 +434,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxq As Double
+        Public Property TrialBeforeLast As Double
             Get
                 Return Value2
             End Get
@@ -578,7 +578,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aryg As Double
+        Public Property SearchLow As Double
             Get
                 Return Value17
             End Get
@@ -587,7 +587,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aryh As Double
+        Public Property SearchHigh As Double
             Get
                 Return Value18
             End Get
@@ -605,7 +605,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aryj As Double
+        Public Property SearchTrial As Double
             Get
                 Return Value20
             End Get

@@ -170,8 +170,8 @@ Module SectionSolver3
         ' Runs only after N1, N2, CommonSD, Alpha and HypothesisKind are set, since all of them feed the
         ' standard error and critical value.
         ComputeStandardError(inputs)
-        inputs.arxp = ConstantTable2.ConstantKeyValue(9)
-        inputs.arxq = ConstantTable2.ConstantKeyValue(9)
+        inputs.LastTrial = ConstantTable2.ConstantKeyValue(9)
+        inputs.TrialBeforeLast = ConstantTable2.ConstantKeyValue(9)
     End Sub
 
     Private Sub CheckConvergence(ByRef inputs As PassStructures.PrecisionInputs, ByRef panel As PASS_2025.PanelFrm)
@@ -182,37 +182,37 @@ Module SectionSolver3
         isBelow = CInt(inputs.Power - inputs.CalculatedPower < ConstantTable2.ConstantKeyValue(5))
 
         ' When aryf equals ConstantHashValue(2) the flags trade places, so excess power raises
-        ' aryg instead of lowering aryh.
+        ' SearchLow instead of lowering SearchHigh.
         If inputs.aryf = ConstantTable2.ConstantHashValue(2) Then
             NumericHelpers.SwapInts(isAbove, isBelow)
         End If
 
         ' Is power greater than desired?
         If isAbove <> 0 Then
-            If inputs.aryh > inputs.aryj Then inputs.aryh = inputs.aryj
+            If inputs.SearchHigh > inputs.SearchTrial Then inputs.SearchHigh = inputs.SearchTrial
         ElseIf isBelow <> 0 Then
-            If inputs.aryg < inputs.aryj Then inputs.aryg = inputs.aryj
+            If inputs.SearchLow < inputs.SearchTrial Then inputs.SearchLow = inputs.SearchTrial
         Else
             ' Power is close.
             inputs.SearchDone = -1
         End If
 
-        ' arxq holds the aryj value from two calls back, so a repeat means the search is cycling
+        ' TrialBeforeLast holds the SearchTrial value from two calls back, so a repeat means the search is cycling
         ' between two values and stops.
-        If inputs.arxq = inputs.aryj Then inputs.SearchDone = -1
+        If inputs.TrialBeforeLast = inputs.SearchTrial Then inputs.SearchDone = -1
 
         'Has max iterations been exceeded.
         If inputs.arxn > inputs.aryk Then
             inputs.SearchDone = -1
         End If
 
-        ' arxp moves into arxq before arxp is overwritten. In the other order both would hold
-        ' aryj, and the check above would compare with the previous value instead of the one two
+        ' LastTrial moves into TrialBeforeLast before LastTrial is overwritten. In the other order both would hold
+        ' SearchTrial, and the check above would compare with the previous value instead of the one two
         ' calls back.
-        inputs.arxq = inputs.arxp
-        inputs.arxp = inputs.aryj
+        inputs.TrialBeforeLast = inputs.LastTrial
+        inputs.LastTrial = inputs.SearchTrial
 
-        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(743458) & CStr(inputs.arxn) & StringTable.GetString(744147) & CStr(inputs.aryg) & StringTable.GetString(742716) & CStr(inputs.aryh))
+        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(743458) & CStr(inputs.arxn) & StringTable.GetString(744147) & CStr(inputs.SearchLow) & StringTable.GetString(742716) & CStr(inputs.SearchHigh))
     End Sub
 
     Private Enum PhaseKind As Integer
