@@ -1,7 +1,7 @@
 Friend Module AltHypoResolver
 
     ''' <summary>
-    ''' Sets nq.asai from nq.asah, nq.asak and nq.asap. Any other nq.asah value leaves nq.asai as it
+    ''' Sets nq.asai from nq.AltHypo, nq.asak and nq.asap. Any other nq.AltHypo value leaves nq.asai as it
     ''' was.
     ''' </summary>
     Public Sub ResolveAltHypoDirection(ByVal NumberGroupsAlt As Integer(), _
@@ -9,7 +9,7 @@ Friend Module AltHypoResolver
         ByVal Lah2 As Double(), _
         ByRef nq As PassStructures.EquivalenceInputSet)
 
-        Select Case CInt(nq.asah)
+        Select Case CInt(nq.AltHypo)
             Case ConstantTable2.ConstantHashValue(1)
                 Select Case nq.asak
                     Case ConstantTable2.ConstantHashValue(1)

@@ -15,11 +15,11 @@ Module HypothesisSolverA
         status = ConstantTable2.ConstantHashValue(0)
         iteration = ConstantTable2.ConstantHashValue(0)
         delta = values(ConstantTable2.ConstantHashValue(1), column)
-        ' Unless asak equals ConstantHashValue(1), asag follows asah and, for the first hypothesis
+        ' Unless asak equals ConstantHashValue(1), asag follows AltHypo and, for the first hypothesis
         ' code, the sign of delta. A delta equal to ConstantKeyValue(5) takes the Else branch. Any
-        ' other asah value leaves asag as it was.
+        ' other AltHypo value leaves asag as it was.
         If inputs.asak <> ConstantTable2.ConstantHashValue(1) Then
-            hypothesis = inputs.asah
+            hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
                     inputs.asag = ConstantTable2.ConstantHashValue(12)

@@ -14,7 +14,7 @@ Module HypothesisSolverB
         iteration = ConstantTable2.ConstantHashValue(0)
         delta = values(ConstantTable2.ConstantHashValue(1), column)
         If inputs.asak <> ConstantTable2.ConstantHashValue(1) Then
-            hypothesis = inputs.asah
+            hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
                     inputs.asag = ConstantTable2.ConstantHashValue(12)

@@ -15,7 +15,7 @@ Module HypothesisSolverC
         iteration = ConstantTable2.ConstantHashValue(0)
         delta = values(ConstantTable2.ConstantHashValue(1), column)
         If inputs.asak <> ConstantTable2.ConstantHashValue(1) Then
-            hypothesis = inputs.asah
+            hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
                     inputs.asag = ConstantTable2.ConstantHashValue(12)
@@ -165,11 +165,11 @@ Module HypothesisSolverC
     End Sub
 
     ''' <summary>
-    ''' Sets inputs.asai from asah. Any hypothesis other than the two tested here leaves asai
+    ''' Sets inputs.asai from AltHypo. Any hypothesis other than the two tested here leaves asai
     ''' unchanged.
     ''' </summary>
     Public Sub ApplyAlternativeDirection(ByVal parameterIndex As Integer, ByVal counts As Integer(), ByVal values As Double(), ByRef inputs As PassStructures.EquivalenceInputSet)
-        Dim hypothesis As _AltHypo2 = inputs.asah
+        Dim hypothesis As _AltHypo2 = inputs.AltHypo
         Dim count, index As Integer
         If hypothesis = ConstantTable2.ConstantHashValue(1) Then
             ' When asak equals parameterIndex, asai comes from asap alone and values is not read.

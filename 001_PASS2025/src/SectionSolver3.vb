@@ -76,7 +76,7 @@ Module SectionSolver3
         'Div M or R
         inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.GridColumn)
 
-        inputs.HypothesisKind = CInt(settings.asah)
+        inputs.HypothesisKind = CInt(settings.AltHypo)
 
         ' Standard deviation
         inputs.CommonSD = grid(ConstantTable2.ConstantHashValue(8), inputs.GridColumn)
