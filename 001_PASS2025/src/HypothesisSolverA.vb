@@ -30,7 +30,7 @@ Module HypothesisSolverA
                 inputs.asag = ConstantTable2.ConstantHashValue(2)
             End If
         Else
-            direction = inputs.asai
+            direction = inputs.AltHypoDirection
             ' Offsets other than 0, 1 and 3 leave asag unchanged.
             Select Case direction - ConstantTable2.ConstantHashValue(1)
                 Case 1

@@ -25,7 +25,7 @@ Module HypothesisSolverB
                 inputs.asag = ConstantTable2.ConstantHashValue(2)
             End If
         Else
-            direction = inputs.asai
+            direction = inputs.AltHypoDirection
             ' This is the same offset-to-asag mapping as the one-sample solver. Unlisted offsets
             ' leave asag unchanged.
             Select Case direction - ConstantTable2.ConstantHashValue(1)

@@ -26,7 +26,7 @@ Module HypothesisSolverC
                 inputs.asag = ConstantTable2.ConstantHashValue(2)
             End If
         Else
-            direction = inputs.asai
+            direction = inputs.AltHypoDirection
             Select Case direction - ConstantTable2.ConstantHashValue(1)
                 Case 0
                     inputs.asag = ConstantTable2.ConstantHashValue(2)
@@ -165,37 +165,37 @@ Module HypothesisSolverC
     End Sub
 
     ''' <summary>
-    ''' Sets inputs.asai from AltHypo. Any hypothesis other than the two tested here leaves asai
+    ''' Sets inputs.AltHypoDirection from AltHypo. Any hypothesis other than the two tested here leaves AltHypoDirection
     ''' unchanged.
     ''' </summary>
     Public Sub ApplyAlternativeDirection(ByVal parameterIndex As Integer, ByVal counts As Integer(), ByVal values As Double(), ByRef inputs As PassStructures.EquivalenceInputSet)
         Dim hypothesis As _AltHypo2 = inputs.AltHypo
         Dim count, index As Integer
         If hypothesis = ConstantTable2.ConstantHashValue(1) Then
-            ' When asak equals parameterIndex, asai comes from asap alone and values is not read.
+            ' When asak equals parameterIndex, AltHypoDirection comes from asap alone and values is not read.
             If inputs.asak = parameterIndex Then
                 If inputs.asap = ConstantTable2.ConstantHashValue(1) Then
-                    inputs.asai = CType(ConstantTable2.ConstantHashValue(2), _AltHypoDirection2)
+                    inputs.AltHypoDirection = CType(ConstantTable2.ConstantHashValue(2), _AltHypoDirection2)
                     Return
                 End If
-                inputs.asai = CType(ConstantTable2.ConstantHashValue(1), _AltHypoDirection2)
+                inputs.AltHypoDirection = CType(ConstantTable2.ConstantHashValue(1), _AltHypoDirection2)
                 Return
             End If
             count = counts(parameterIndex)
             ' values must hold an entry at every index up to counts(parameterIndex), or indexing
-            ' throws. Each call receives the current asai, so the result builds up across the
+            ' throws. Each call receives the current AltHypoDirection, so the result builds up across the
             ' values.
             For index = ConstantTable2.ConstantHashValue(1) To count Step ConstantTable2.ConstantHashValue(1)
-                inputs.asai = ArrayHelpers.ResolveAlternativeDirection(values(index), ConstantTable2.ConstantKeyValue(5), inputs.asai)
-                ' Once asai reaches ConstantHashValue(12), the remaining values are not examined.
-                If inputs.asai = ConstantTable2.ConstantHashValue(12) Then
+                inputs.AltHypoDirection = ArrayHelpers.ResolveAlternativeDirection(values(index), ConstantTable2.ConstantKeyValue(5), inputs.AltHypoDirection)
+                ' Once AltHypoDirection reaches ConstantHashValue(12), the remaining values are not examined.
+                If inputs.AltHypoDirection = ConstantTable2.ConstantHashValue(12) Then
                     Exit For
                 End If
             Next
             Return
         End If
         If hypothesis = ConstantTable2.ConstantHashValue(2) Then
-            inputs.asai = CType(ConstantTable2.ConstantHashValue(7), _AltHypoDirection2)
+            inputs.AltHypoDirection = CType(ConstantTable2.ConstantHashValue(7), _AltHypoDirection2)
         End If
     End Sub
 
