@@ -30,9 +30,9 @@ Module BoundaryMath
             reference = mean + ConstantTable2.ConstantKeyValue(29) * sigma
         End If
 
-        ' Only when asad = 0 are degreesOfFreedom and a sample-based noncentrality computed.
+        ' Only when UseNormal = 0 are degreesOfFreedom and a sample-based noncentrality computed.
         ' Otherwise noncentrality is the key-5 constant and the tail function is used.
-        If inputSet.asad = 0 Then
+        If inputSet.UseNormal = 0 Then
             degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)
             scaledSigma = ScaleByRoot(sigma, sampleSize, inputSet.arzi)
             If scaledSigma > ConstantTable2.ConstantKeyValue(5) Then
@@ -54,7 +54,7 @@ Module BoundaryMath
                 Else
                     criticalValue = (margin - (mean - reference)) * ConstantTable2.ConstantKeyValue(19) + noncentrality
                 End If
-                If inputSet.asad <> 0 Then
+                If inputSet.UseNormal <> 0 Then
                     complement = ApproximationMath.ComputeTailValue(criticalValue)
                 Else
                     complement = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
@@ -67,7 +67,7 @@ Module BoundaryMath
                 Else
                     criticalValue = (margin - (mean - reference)) * ConstantTable2.ConstantKeyValue(19) + noncentrality
                 End If
-                If inputSet.asad <> 0 Then
+                If inputSet.UseNormal <> 0 Then
                     probability = ApproximationMath.ComputeTailValue(criticalValue)
                 Else
                     probability = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
@@ -91,7 +91,7 @@ Module BoundaryMath
             NumericHelpers.SwapDoubleRefs(upperLimit, lowerLimit)
         End If
 
-        If inputSet.asad <> 0 Then
+        If inputSet.UseNormal <> 0 Then
             lowerValue = ApproximationMath.ComputeTailValue(lowerLimit)
             upperValue = ApproximationMath.ComputeTailValue(upperLimit)
         Else
@@ -116,7 +116,7 @@ Module BoundaryMath
                 adjustedAlpha = alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
 
-        If inputSet.asad <> 0 Then
+        If inputSet.UseNormal <> 0 Then
             quantile = ApproximationMath.SolveLowerBound(adjustedAlpha)
         Else
             degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)

@@ -88,9 +88,9 @@ Module HypothesisSolverC
             direction = inputs.asag
             If direction = ConstantTable2.ConstantHashValue(1) Then
                 statistic = (testBound - observed) / scale + noncentrality
-                ' A nonzero asad selects ComputeTailValue. Zero selects
+                ' A nonzero UseNormal selects ComputeTailValue. Zero selects
                 ' ComputeCharacteristicValue, which also takes degreesOfFreedom and noncentrality.
-                If inputs.asad <> ConstantTable2.ConstantHashValue(0) Then
+                If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     probability = ApproximationMath.ComputeTailValue(statistic)
                 Else
                     probability = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
@@ -102,7 +102,7 @@ Module HypothesisSolverC
             ' probability is derived from it.
             If direction = ConstantTable2.ConstantHashValue(2) Then
                 statistic = (testBound - observed) / scale + noncentrality
-                If inputs.asad <> ConstantTable2.ConstantHashValue(0) Then
+                If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     complement = ApproximationMath.ComputeTailValue(statistic)
                 Else
                     complement = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
@@ -118,7 +118,7 @@ Module HypothesisSolverC
             If upperStatistic < lowerStatistic Then
                 NumericHelpers.SwapDoubleRefs(upperStatistic, lowerStatistic)
             End If
-            If inputs.asad <> ConstantTable2.ConstantHashValue(0) Then
+            If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                 lowerProbability = ApproximationMath.ComputeTailValue(lowerStatistic)
                 upperProbability = ApproximationMath.ComputeTailValue(upperStatistic)
             Else
