@@ -887,7 +887,7 @@ Partial Module DesignUtilities
     End Sub
 
     ''' <summary>
-    ''' Reads one column of parms into the search inputs. When inputs.asae is non-zero, row
+    ''' Reads one column of parms into the search inputs. When inputs.EqualVariances is non-zero, row
     ''' ConstantHashValue(12) replaces row ConstantHashValue(7) both in value4 and in parms itself,
     ''' so the caller's table changes. Both limits start at ConstantKeyValue(9).
     ''' </summary>
@@ -898,7 +898,7 @@ Partial Module DesignUtilities
         value1 = parms(1, column)
         value2 = parms(ConstantHashValue(2), column)
         value3 = parms(ConstantHashValue(12), column)
-        If inputs.asae <> 0 Then
+        If inputs.EqualVariances <> 0 Then
             value4 = value3
             parms(ConstantHashValue(7), column) = value4
         Else

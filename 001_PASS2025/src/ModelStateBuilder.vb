@@ -85,9 +85,9 @@ ByRef inputs As PassStructures.EquivalenceInputSet)
 		value2 = grid(2, column)
 		value12 = grid(ConstantTable2.ConstantHashValue(12), column)
 
-		' When asae is nonzero the row 12 value overwrites row 7 in the caller's grid, so later
+		' When EqualVariances is nonzero the row 12 value overwrites row 7 in the caller's grid, so later
 		' readers of that column see the copied value.
-		If inputs.asae <> 0 Then
+		If inputs.EqualVariances <> 0 Then
 			value7 = value12
 			grid(ConstantTable2.ConstantHashValue(7), column) = value7
 		Else

@@ -630,7 +630,7 @@ Partial Module PassStructures
         ' AltHypo AltHypo, AltHypoDirection AltHypoDirection, Flag18 .. Flag24 asaj .. asap.
         ' Roles, from the solvers: arys (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
         ' ratio, 2 a total and a share); UseNormal (Flag14) non-zero uses the normal rather than the t
-        ' distribution; asae (Flag15) non-zero takes the second standard deviation equal to the first;
+        ' distribution; EqualVariances (Flag15) non-zero takes the second standard deviation equal to the first;
         ' asag (Flag17) is the tail code (1 upper, 2 lower, other two-sided) derived from AltHypo or AltHypoDirection;
         ' asak (Flag19) says which of the two (hypothesis or direction) was entered, and in the
         ' share-entry case how the share is given.
@@ -670,7 +670,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asae As Integer
+        Public Property EqualVariances As Integer
             Get
                 Return Flag15
             End Get
