@@ -47,7 +47,7 @@ Module BoundaryMath
         ' The two one-sided cases set criticalValue and return at once, leaving lowerLimit and
         ' upperLimit untouched. Between them they swap which of probability and complement
         ' receives the distribution value.
-        Select Case inputSet.asag
+        Select Case inputSet.TailCode
             Case 1
                 If scaleValue > ConstantTable2.ConstantKeyValue(5) Then
                     criticalValue = (margin - (mean - reference)) / scaleValue + noncentrality
@@ -105,9 +105,9 @@ Module BoundaryMath
     Public Sub ApplyBoundaryStep(ByRef alpha As Double, ByRef adjustedAlpha As Double, ByRef sampleSize As Double, ByRef degreesOfFreedom As Double, ByRef margin As Double, ByRef lowerBound As Double, ByRef upperBound As Double, ByRef standardError As Double, ByRef inputSet As PassStructures.EquivalenceInputSet)
         Dim quantile As Double
 
-        ' asag decides what feeds the quantile: alpha unchanged, key0 − alpha, or alpha divided by
+        ' TailCode decides what feeds the quantile: alpha unchanged, key0 − alpha, or alpha divided by
         ' the key-8 constant.
-        Select Case inputSet.asag
+        Select Case inputSet.TailCode
             Case 1
                 adjustedAlpha = alpha
             Case ConstantTable2.ConstantHashValue(2)
@@ -123,7 +123,7 @@ Module BoundaryMath
             quantile = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
         End If
 
-        Dim boundType As Integer = inputSet.asag
+        Dim boundType As Integer = inputSet.TailCode
         margin = quantile * standardError
         ' margin is always written. For types 1 and 2 the bounds keep whatever values were passed
         ' in.

@@ -1,13 +1,13 @@
 Imports PASS_2025.Enums
 
 ''' <summary>
-''' Power for a one-sample test. ReadInputs reads one column of settings and sets inputs.asag, which
+''' Power for a one-sample test. ReadInputs reads one column of settings and sets inputs.TailCode, which
 ''' ComputePower then branches on.
 ''' </summary>
 Module HypothesisSolverA
     ''' <summary>
     ''' Every parameter is ByRef so the results reach the caller's variables. inputs is a structure,
-    ''' so only ByRef lets the change to asag reach the caller.
+    ''' so only ByRef lets the change to TailCode reach the caller.
     ''' </summary>
     Private Sub ReadInputs(ByRef status As Integer, ByRef iteration As Integer, ByRef column As Integer, ByRef betaResult As Double, ByRef powerResult As Double, ByRef delta As Double, ByRef alpha As Double, ByRef power As Double, ByRef sampleSize As Double, ByRef values As Double(,), ByRef beta As Double, ByRef inputs As PassStructures.EquivalenceInputSet)
         Dim direction As _AltHypoDirection2
@@ -15,30 +15,30 @@ Module HypothesisSolverA
         status = ConstantTable2.ConstantHashValue(0)
         iteration = ConstantTable2.ConstantHashValue(0)
         delta = values(ConstantTable2.ConstantHashValue(1), column)
-        ' Unless asak equals ConstantHashValue(1), asag follows AltHypo and, for the first hypothesis
+        ' Unless asak equals ConstantHashValue(1), TailCode follows AltHypo and, for the first hypothesis
         ' code, the sign of delta. A delta equal to ConstantKeyValue(5) takes the Else branch. Any
-        ' other AltHypo value leaves asag as it was.
+        ' other AltHypo value leaves TailCode as it was.
         If inputs.asak <> ConstantTable2.ConstantHashValue(1) Then
             hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
                 End If
             ElseIf delta > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.asag = ConstantTable2.ConstantHashValue(1)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(1)
             Else
-                inputs.asag = ConstantTable2.ConstantHashValue(2)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(2)
             End If
         Else
             direction = inputs.AltHypoDirection
-            ' Offsets other than 0, 1 and 3 leave asag unchanged.
+            ' Offsets other than 0, 1 and 3 leave TailCode unchanged.
             Select Case direction - ConstantTable2.ConstantHashValue(1)
                 Case 1
-                    inputs.asag = ConstantTable2.ConstantHashValue(1)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(1)
                 Case 0
-                    inputs.asag = ConstantTable2.ConstantHashValue(2)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(2)
                 Case 3
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
             End Select
         End If
         alpha = values(ConstantTable2.ConstantHashValue(2), column)
@@ -58,7 +58,7 @@ Module HypothesisSolverA
         power = ConstantTable2.ConstantKeyValue(5)
         If effectSize <> ConstantTable2.ConstantKeyValue(5) Then
             If sampleSize > ConstantTable2.ConstantKeyValue(5) Then
-                Dim direction As Integer = inputs.asag
+                Dim direction As Integer = inputs.TailCode
                 Dim probability As Double
                 If direction = ConstantTable2.ConstantHashValue(1) Then
                     Dim shift As Double = effectSize * Math.Sqrt(sampleSize)
@@ -78,7 +78,7 @@ Module HypothesisSolverA
                     power = ConstantTable2.ConstantKeyValue(0) - beta
                     Return
                 End If
-                ' Every asag value other than the two above falls through to this two-tailed sum.
+                ' Every TailCode value other than the two above falls through to this two-tailed sum.
                 ' alpha is divided by ConstantKeyValue(8), and the same shift is moved down and up
                 ' by one quantile.
                 Dim twoSidedShift As Double = effectSize * Math.Sqrt(sampleSize)

@@ -17,24 +17,24 @@ Module HypothesisSolverB
             hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
                 End If
             ElseIf delta > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.asag = ConstantTable2.ConstantHashValue(1)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(1)
             Else
-                inputs.asag = ConstantTable2.ConstantHashValue(2)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(2)
             End If
         Else
             direction = inputs.AltHypoDirection
-            ' This is the same offset-to-asag mapping as the one-sample solver. Unlisted offsets
-            ' leave asag unchanged.
+            ' This is the same offset-to-TailCode mapping as the one-sample solver. Unlisted offsets
+            ' leave TailCode unchanged.
             Select Case direction - ConstantTable2.ConstantHashValue(1)
                 Case 0
-                    inputs.asag = ConstantTable2.ConstantHashValue(2)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(2)
                 Case 1
-                    inputs.asag = ConstantTable2.ConstantHashValue(1)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(1)
                 Case 3
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
             End Select
         End If
         alpha = values(ConstantTable2.ConstantHashValue(2), column)
@@ -97,7 +97,7 @@ Module HypothesisSolverB
                 effectiveSize = ConstantTable2.ConstantKeyValue(5)
             End If
             If effectiveSize > ConstantTable2.ConstantKeyValue(5) Then
-                Dim direction As Integer = inputs.asag
+                Dim direction As Integer = inputs.TailCode
                 Dim probability As Double
                 If direction = ConstantTable2.ConstantHashValue(1) Then
                     Dim shift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
@@ -115,7 +115,7 @@ Module HypothesisSolverB
                     power = ConstantTable2.ConstantKeyValue(0) - beta
                     Return
                 End If
-                ' Any other asag value falls through to the two-tailed sum.
+                ' Any other TailCode value falls through to the two-tailed sum.
                 Dim twoSidedShift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
                 Dim lowerShiftZ As Double = twoSidedShift - ApproximationMath.SolveLowerBound(probability)

@@ -18,22 +18,22 @@ Module HypothesisSolverC
             hypothesis = inputs.AltHypo
             If hypothesis <> ConstantTable2.ConstantHashValue(1) Then
                 If hypothesis = ConstantTable2.ConstantHashValue(2) Then
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
                 End If
             ElseIf delta > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.asag = ConstantTable2.ConstantHashValue(1)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(1)
             Else
-                inputs.asag = ConstantTable2.ConstantHashValue(2)
+                inputs.TailCode = ConstantTable2.ConstantHashValue(2)
             End If
         Else
             direction = inputs.AltHypoDirection
             Select Case direction - ConstantTable2.ConstantHashValue(1)
                 Case 0
-                    inputs.asag = ConstantTable2.ConstantHashValue(2)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(2)
                 Case 1
-                    inputs.asag = ConstantTable2.ConstantHashValue(1)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(1)
                 Case 3
-                    inputs.asag = ConstantTable2.ConstantHashValue(12)
+                    inputs.TailCode = ConstantTable2.ConstantHashValue(12)
             End Select
         End If
         alpha = values(ConstantTable2.ConstantHashValue(2), column)
@@ -68,7 +68,7 @@ Module HypothesisSolverC
         ' overwritten.
         standardError = Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize1 + ConstantTable2.ConstantKeyValue(0) / sampleSize2)
         beta = ConstantTable2.ConstantKeyValue(0) - power
-        ' This call must come after asag is set above, because ComputeBounds branches on it.
+        ' This call must come after TailCode is set above, because ComputeBounds branches on it.
         ' adjustedAlpha is local and is not returned.
         ComputeBounds(alpha, adjustedAlpha, sampleSize1, sampleSize2, degreesOfFreedom, criticalValue, lowerBound, upperBound, standardError, inputs)
         betaResult = ConstantTable2.ConstantKeyValue(9)
@@ -85,7 +85,7 @@ Module HypothesisSolverC
             ' This overwrites the degreesOfFreedom set by ComputeBounds, using the same formula.
             degreesOfFreedom = sampleSize1 + sampleSize2 - ConstantTable2.ConstantKeyValue(8)
             noncentrality = (observed - ConstantTable2.ConstantKeyValue(5)) / (ConstantTable2.ConstantKeyValue(0) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize1 + ConstantTable2.ConstantKeyValue(0) / sampleSize2))
-            direction = inputs.asag
+            direction = inputs.TailCode
             If direction = ConstantTable2.ConstantHashValue(1) Then
                 statistic = (testBound - observed) / scale + noncentrality
                 ' A nonzero UseNormal selects ComputeTailValue. Zero selects
@@ -110,7 +110,7 @@ Module HypothesisSolverC
                 probability = ConstantTable2.ConstantKeyValue(0) - complement
                 Return
             End If
-            ' Any other asag value is handled as a two-limit case using lowerLimit and upperLimit.
+            ' Any other TailCode value is handled as a two-limit case using lowerLimit and upperLimit.
             upperStatistic = (upperLimit - observed) / scale + noncentrality
             lowerStatistic = (lowerLimit - observed) / scale + noncentrality
             ' The swap puts the larger statistic in upperStatistic. probability is then the value
@@ -135,8 +135,8 @@ Module HypothesisSolverC
         Dim direction As Integer
         Dim boundsDirection As Integer
         standardError = Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize1 + ConstantTable2.ConstantKeyValue(0) / sampleSize2)
-        direction = inputs.asag
-        ' asag picks the alpha used for the quantile: its complement, alpha itself, or alpha
+        direction = inputs.TailCode
+        ' TailCode picks the alpha used for the quantile: its complement, alpha itself, or alpha
         ' divided by ConstantKeyValue(8) for every other code.
         If direction = ConstantTable2.ConstantHashValue(1) Then
             adjustedAlpha = ConstantTable2.ConstantKeyValue(0) - alpha
@@ -147,7 +147,7 @@ Module HypothesisSolverC
         End If
         degreesOfFreedom = sampleSize1 + sampleSize2 - ConstantTable2.ConstantKeyValue(8)
         quantile = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
-        boundsDirection = inputs.asag
+        boundsDirection = inputs.TailCode
         ' Offsets from 0 to ConstantHashValue(1) write only criticalValue. Other codes write only
         ' the bounds pair. Whichever output is not written keeps the value the caller held.
         Select Case boundsDirection - ConstantTable2.ConstantHashValue(1)
