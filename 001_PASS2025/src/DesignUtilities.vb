@@ -907,10 +907,10 @@ Partial Module DesignUtilities
         value5 = parms(ConstantHashValue(15), column)
         value6 = parms(ConstantHashValue(8), column)
 
-        ' After every branch, roundedValue is not below ConstantKeyValue(0). An arys value outside
+        ' After every branch, roundedValue is not below ConstantKeyValue(0). An AllocationMode value outside
         ' 0 to 2 leaves roundedValue and remainder as the caller passed them, though remainder is
         ' still clamped below.
-        Select Case inputs.arys
+        Select Case inputs.AllocationMode
             Case 0
                 roundedValue = NumericHelpers.RoundHalfAway(parms(ConstantHashValue(6), column))
                 If roundedValue < ConstantKeyValue(0) Then roundedValue = ConstantKeyValue(0)

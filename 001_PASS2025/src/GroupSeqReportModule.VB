@@ -831,7 +831,7 @@ Partial Module GroupSeqReportModule
         sd2 = arrmatrix(ConstantTable2.ConstantHashValue(2), opt)
         nT2 = arrmatrix(ConstantTable2.ConstantHashValue(12), opt)
         delta = arrmatrix(ConstantTable2.ConstantHashValue(7), opt)
-        model = nim.arys
+        model = nim.AllocationMode
         Select Case model
             Case 0
                 d_Max = NumericHelpers.RoundHalfAway(arrmatrix(ConstantTable2.ConstantHashValue(15), opt))

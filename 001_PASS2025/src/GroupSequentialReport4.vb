@@ -996,7 +996,7 @@ tableRows2, rulers, header)
         value2 = values(2, column)
         value3 = values(3, column)
         value4 = values(4, column)
-        sizeMethod = inputSet.arys
+        sizeMethod = inputSet.AllocationMode
         ' sizeMethod 0 takes both group sizes directly. Method 1 derives size2 from size1 times
         ' the row 6 ratio. Method 2 derives both sizes from row 5 and a row 6 share scaled by a
         ' stored divisor. Any other method leaves size1 as the caller passed it.

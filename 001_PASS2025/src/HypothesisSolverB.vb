@@ -39,7 +39,7 @@ Module HypothesisSolverB
         End If
         alpha = values(ConstantTable2.ConstantHashValue(2), column)
         power = values(ConstantTable2.ConstantHashValue(12), column)
-        allocation = inputs.arys
+        allocation = inputs.AllocationMode
         ' An allocation outside 0 to 2 leaves both sizes as the caller passed them.
         Select Case allocation
             Case 0

@@ -38,7 +38,7 @@ Module HypothesisSolverC
         End If
         alpha = values(ConstantTable2.ConstantHashValue(2), column)
         power = values(ConstantTable2.ConstantHashValue(12), column)
-        allocation = inputs.arys
+        allocation = inputs.AllocationMode
         Select Case allocation
             Case 0
                 sampleSize1 = NumericHelpers.RoundHalfAway(values(ConstantTable2.ConstantHashValue(7), column))

@@ -96,9 +96,9 @@ ByRef inputs As PassStructures.EquivalenceInputSet)
 
 		value15 = grid(ConstantTable2.ConstantHashValue(15), column)
 		value8 = grid(ConstantTable2.ConstantHashValue(8), column)
-		selector = inputs.arys
+		selector = inputs.AllocationMode
 
-		' Any other arys value leaves rounded and spread as they came in; only the clamp on spread
+		' Any other AllocationMode value leaves rounded and spread as they came in; only the clamp on spread
 		' below still applies.
 		Select Case selector
 			Case 0

@@ -31,9 +31,9 @@ ByRef inputs As PassStructures.EquivalenceInputSet)
 		complement2 = ConstantTable2.ConstantKeyValue(0) - value2
 		value12 = grid(ConstantTable2.ConstantHashValue(12), column)
 		value7 = grid(ConstantTable2.ConstantHashValue(7), column)
-		selector = inputs.arys
+		selector = inputs.AllocationMode
 
-		' An arys value outside 0 to 2 leaves rounded and spread unchanged from their incoming
+		' An AllocationMode value outside 0 to 2 leaves rounded and spread unchanged from their incoming
 		' values.
 		Select Case selector
 			Case 0

@@ -626,9 +626,9 @@ Partial Module PassStructures
 
     Partial Public Structure EquivalenceInputSet
         ' The obfuscated names run in step with the whole declaration, starting with Children as aryl (just
-        ' after PrecisionInputs' aryk): Flag1 is arym, Flag2 arys, Value1 arzi, Flag14 .. Flag17 UseNormal .. TailCode,
+        ' after PrecisionInputs' aryk): Flag1 is arym, Flag2 AllocationMode, Value1 arzi, Flag14 .. Flag17 UseNormal .. TailCode,
         ' AltHypo AltHypo, AltHypoDirection AltHypoDirection, Flag18 .. Flag24 asaj .. asap.
-        ' Roles, from the solvers: arys (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
+        ' Roles, from the solvers: AllocationMode (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
         ' ratio, 2 a total and a share); UseNormal (Flag14) non-zero uses the normal rather than the t
         ' distribution; EqualVariances (Flag15) non-zero takes the second standard deviation equal to the first;
         ' TailCode (Flag17) is the tail code (1 upper, 2 lower, other two-sided) derived from AltHypo or AltHypoDirection;
@@ -643,7 +643,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arys As Integer
+        Public Property AllocationMode As Integer
             Get
                 Return Flag2
             End Get

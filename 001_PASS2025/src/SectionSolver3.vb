@@ -115,7 +115,7 @@ Module SectionSolver3
         inputs.Alpha = grid(ConstantTable2.ConstantHashValue(2), inputs.GridColumn)
 
         inputs.EnteredBeta = grid(ConstantTable2.ConstantHashValue(1), inputs.GridColumn)
-        sizeOption = settings.arys
+        sizeOption = settings.AllocationMode
 
         'Read sample size information
         Select Case sizeOption
