@@ -378,7 +378,7 @@ Partial Module PassStructures
     Partial Public Structure PrecisionInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
-        ' HypothesisKind .. GridColumn, Value1 .. Value16 are LastTrial .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are SearchLow .. aryk.
+        ' HypothesisKind .. GridColumn, Value1 .. Value16 are LastTrial .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are SearchLow .. IterationMax.
         ' GridColumn is the column index, N2 (Value10, after N1) the second group size, HypothesisKind the hypothesis.
         Public Property HypothesisKind As Integer
             Get
@@ -407,7 +407,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arxn As Integer
+        Public Property IterationNo As Integer
             Get
                 Return Flag4
             End Get
@@ -614,7 +614,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aryk As Double
+        Public Property IterationMax As Double
             Get
                 Return Value21
             End Get
@@ -626,7 +626,7 @@ Partial Module PassStructures
 
     Partial Public Structure EquivalenceInputSet
         ' The obfuscated names run in step with the whole declaration, starting with Children as aryl (just
-        ' after PrecisionInputs' aryk): Flag1 is arym, Flag2 AllocationMode, Value1 arzi, Flag14 .. Flag17 UseNormal .. TailCode,
+        ' after PrecisionInputs' IterationMax): Flag1 is arym, Flag2 AllocationMode, Value1 arzi, Flag14 .. Flag17 UseNormal .. TailCode,
         ' AltHypo AltHypo, AltHypoDirection AltHypoDirection, Flag18 .. Flag24 asaj .. asap.
         ' Roles, from the solvers: AllocationMode (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
         ' ratio, 2 a total and a share); UseNormal (Flag14) non-zero uses the normal rather than the t

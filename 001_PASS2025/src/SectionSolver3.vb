@@ -71,7 +71,7 @@ Module SectionSolver3
         inputs.SearchDone = ConstantTable2.ConstantHashValue(0)
 
         'Set counter to 0
-        inputs.arxn = ConstantTable2.ConstantHashValue(0)
+        inputs.IterationNo = ConstantTable2.ConstantHashValue(0)
 
         'Div M or R
         inputs.arxr = grid(ConstantTable2.ConstantHashValue(15), inputs.GridColumn)
@@ -202,7 +202,7 @@ Module SectionSolver3
         If inputs.TrialBeforeLast = inputs.SearchTrial Then inputs.SearchDone = -1
 
         'Has max iterations been exceeded.
-        If inputs.arxn > inputs.aryk Then
+        If inputs.IterationNo > inputs.IterationMax Then
             inputs.SearchDone = -1
         End If
 
@@ -212,7 +212,7 @@ Module SectionSolver3
         inputs.TrialBeforeLast = inputs.LastTrial
         inputs.LastTrial = inputs.SearchTrial
 
-        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(743458) & CStr(inputs.arxn) & StringTable.GetString(744147) & CStr(inputs.SearchLow) & StringTable.GetString(742716) & CStr(inputs.SearchHigh))
+        RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, StringTable.GetString(743458) & CStr(inputs.IterationNo) & StringTable.GetString(744147) & CStr(inputs.SearchLow) & StringTable.GetString(742716) & CStr(inputs.SearchHigh))
     End Sub
 
     Private Enum PhaseKind As Integer
