@@ -626,8 +626,7 @@ Partial Module PassStructures
 
     Partial Public Structure EquivalenceInputSet
         ' The obfuscated names run in step with the whole declaration, starting with Children as aryl (just
-        ' after PrecisionInputs' IterationMax): Flag1 is arym, Flag2 AllocationMode, Value1 arzi, Flag14 .. Flag17 UseNormal .. TailCode,
-        ' AltHypo AltHypo, AltHypoDirection AltHypoDirection, Flag18 .. Flag24 asaj .. asap.
+        ' after PrecisionInputs' IterationMax): Flag1 is arym, Value1 arzi, Flag18 .. Flag24 asaj .. asap.
         ' Roles, from the solvers: AllocationMode (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
         ' ratio, 2 a total and a share); UseNormal (Flag14) non-zero uses the normal rather than the t
         ' distribution; EqualVariances (Flag15) non-zero takes the second standard deviation equal to the first;
@@ -643,66 +642,12 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property AllocationMode As Integer
-            Get
-                Return Flag2
-            End Get
-            Set(value As Integer)
-                Flag2 = value
-            End Set
-        End Property
-
         Public Property arzi As Double
             Get
                 Return Value1
             End Get
             Set(value As Double)
                 Value1 = value
-            End Set
-        End Property
-
-        Public Property UseNormal As Integer
-            Get
-                Return Flag14
-            End Get
-            Set(value As Integer)
-                Flag14 = value
-            End Set
-        End Property
-
-        Public Property EqualVariances As Integer
-            Get
-                Return Flag15
-            End Get
-            Set(value As Integer)
-                Flag15 = value
-            End Set
-        End Property
-
-        Public Property TailCode As Integer
-            Get
-                Return Flag17
-            End Get
-            Set(value As Integer)
-                Flag17 = value
-            End Set
-        End Property
-
-        Public Property AltHypo As PASS_2025.Enums._AltHypo2
-            Get
-                Return AltHypo
-            End Get
-            Set(value As PASS_2025.Enums._AltHypo2)
-                AltHypo = value
-            End Set
-        End Property
-
-        Public Property AltHypoDirection As PASS_2025.Enums._AltHypoDirection2
-            Get
-                Return AltHypoDirection
-            End Get
-            Set(value As PASS_2025.Enums._AltHypoDirection2)
-                AltHypoDirection = value
             End Set
         End Property
 
