@@ -23,7 +23,7 @@ Module CurveSolver
     End Enum
 
     ''' <summary>
-    ''' Fills sng from one column of data. The allocation setting decides which of N, N1 and ashf
+    ''' Fills sng from one column of data. The allocation setting decides which of N, N1 and N2
     ''' are read from the table and which are derived. ByRef means the caller's record is updated in
     ''' place.
     ''' </summary>
@@ -60,7 +60,7 @@ L0:
                         GoTo L2
                     Case 3, 14
                         GoTo L8
-                    ' These allocations exit without touching N, N1 or ashf, which keep whatever
+                    ' These allocations exit without touching N, N1 or N2, which keep whatever
                     ' the caller passed in.
                     Case 4, 5, 6, 7, 8, 9
                         GoTo L14
@@ -120,12 +120,12 @@ L2:
         If sng.N1 < ConstantTable2.ConstantKeyValue(0) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
-        sng.ashf = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(24), column))
-        If sng.ashf < ConstantTable2.ConstantKeyValue(0) Then
-            sng.ashf = ConstantTable2.ConstantKeyValue(0)
+        sng.N2 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(24), column))
+        If sng.N2 < ConstantTable2.ConstantKeyValue(0) Then
+            sng.N2 = ConstantTable2.ConstantKeyValue(0)
         End If
-        ' For example, N1 = 40 and ashf = 60 give N = 100.
-        sng.N = sng.N1 + sng.ashf
+        ' For example, N1 = 40 and N2 = 60 give N = 100.
+        sng.N = sng.N1 + sng.N2
         Return
 L3:
         sng.N1 = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
@@ -145,7 +145,7 @@ L4:
                 splitState = 27
                 GoTo L4
             Case 175
-                sng.ashf = ConstantTable2.ConstantKeyValue(5)
+                sng.N2 = ConstantTable2.ConstantKeyValue(5)
                 splitState = 24
                 GoTo L4
             Case 176
@@ -169,35 +169,35 @@ L5:
         splitState = ConstantTable2.ConstantHashValue(7)
         GoTo L4
 L6:
-        ' N1 values equal to the listed constants get fixed splits and never reach the ashf / N1
+        ' N1 values equal to the listed constants get fixed splits and never reach the N2 / N1
         ' division below.
         If n1Value = ConstantTable2.ConstantKeyValue(0) Then
             If sng.ashg >= ConstantTable2.ConstantKeyValue(0) Then
                 sng.N1 = ConstantTable2.ConstantKeyValue(0)
-                sng.ashf = ConstantTable2.ConstantKeyValue(5)
+                sng.N2 = ConstantTable2.ConstantKeyValue(5)
                 sng.ashh = ConstantTable2.ConstantKeyValue(5)
             Else
                 sng.N1 = ConstantTable2.ConstantKeyValue(5)
-                sng.ashf = ConstantTable2.ConstantKeyValue(0)
+                sng.N2 = ConstantTable2.ConstantKeyValue(0)
                 sng.ashh = ConstantTable2.ConstantKeyValue(9)
             End If
         ElseIf n1Value = ConstantTable2.ConstantKeyValue(8) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(8)
-            sng.ashf = ConstantTable2.ConstantKeyValue(8)
+            sng.N2 = ConstantTable2.ConstantKeyValue(8)
             sng.ashh = ConstantTable2.ConstantKeyValue(0)
         Else
-            ' For example, N1 = 40 and ashg = 1.5 give ashf = 60 and ashh = 1.5. Abs makes a
+            ' For example, N1 = 40 and ashg = 1.5 give N2 = 60 and ashh = 1.5. Abs makes a
             ' negative ratio give the same size as its positive.
-            sng.ashf = Abs(NumericHelpers.RoundHalfAway(sng.N1 * sng.ashg))
-            If sng.ashf < ConstantTable2.ConstantKeyValue(0) Then
-                sng.ashf = ConstantTable2.ConstantKeyValue(0)
+            sng.N2 = Abs(NumericHelpers.RoundHalfAway(sng.N1 * sng.ashg))
+            If sng.N2 < ConstantTable2.ConstantKeyValue(0) Then
+                sng.N2 = ConstantTable2.ConstantKeyValue(0)
             End If
-            ' This is recomputed from the rounded ashf, so it reflects the split actually used
+            ' This is recomputed from the rounded N2, so it reflects the split actually used
             ' rather than the ratio that was requested.
-            sng.ashh = sng.ashf / sng.N1
+            sng.ashh = sng.N2 / sng.N1
         End If
 L7:
-        sng.N = sng.N1 + sng.ashf
+        sng.N = sng.N1 + sng.N2
         Return
 L8:
         ' Here the table gives the total N, and the two groups are carved out of it using the
@@ -212,7 +212,7 @@ L9:
                 ratioState = ConstantTable2.ConstantHashValue(15)
                 GoTo L9
             Case 162
-                sng.ashf = ConstantTable2.ConstantKeyValue(5)
+                sng.N2 = ConstantTable2.ConstantKeyValue(5)
                 ratioState = 1
                 GoTo L9
             Case 163
@@ -245,18 +245,18 @@ L11:
         If nValue = ConstantTable2.ConstantKeyValue(0) Then
             If sng.ashj >= ConstantTable2.ConstantKeyValue(6) Then
                 sng.N1 = ConstantTable2.ConstantKeyValue(0)
-                sng.ashf = ConstantTable2.ConstantKeyValue(5)
+                sng.N2 = ConstantTable2.ConstantKeyValue(5)
                 sng.ashi = ConstantTable2.ConstantKeyValue(10)
                 Return
             End If
             sng.N1 = ConstantTable2.ConstantKeyValue(5)
-            sng.ashf = ConstantTable2.ConstantKeyValue(0)
+            sng.N2 = ConstantTable2.ConstantKeyValue(0)
             sng.ashi = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         If nValue = ConstantTable2.ConstantKeyValue(8) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
-            sng.ashf = ConstantTable2.ConstantKeyValue(0)
+            sng.N2 = ConstantTable2.ConstantKeyValue(0)
             sng.ashi = ConstantTable2.ConstantKeyValue(6)
             Return
         End If
@@ -265,8 +265,8 @@ L11:
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
         ' Abs keeps the second group non-negative even if N1 rounds above N. In that case N1 +
-        ' ashf no longer equals N.
-        sng.ashf = Abs(sng.N - sng.N1)
+        ' N2 no longer equals N.
+        sng.N2 = Abs(sng.N - sng.N1)
         GoTo L13
 L12:
         mainState = 4
@@ -403,7 +403,7 @@ L3:
                             stepB = -16
                             GoTo L3
                         Case -168
-                            weightSecond = Bedtype.ashf * (ConstantTable2.ConstantKeyValue(0) - Bedtype.ashc) * (ConstantTable2.ConstantKeyValue(0) - tailSecond)
+                            weightSecond = Bedtype.N2 * (ConstantTable2.ConstantKeyValue(0) - Bedtype.ashc) * (ConstantTable2.ConstantKeyValue(0) - tailSecond)
                             stepB = -3
                             GoTo L3
                         Case -167
@@ -411,7 +411,7 @@ L3:
                             stepB = -14
                             GoTo L3
                         Case -166
-                            ' Uses the group sizes N1 and ashf that LoadDesignRow derived, so the
+                            ' Uses the group sizes N1 and N2 that LoadDesignRow derived, so the
                             ' allocation path determines these weights.
                             weightFirst = Bedtype.N1 * (ConstantTable2.ConstantKeyValue(0) - Bedtype.ashb) * (ConstantTable2.ConstantKeyValue(0) - tailFirst)
                             stepB = -15

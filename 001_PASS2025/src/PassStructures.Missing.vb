@@ -1123,7 +1123,7 @@ Partial Module PassStructures
     Partial Public Structure AllocationInputs
         ' The callers (CurveSolver) reach the numbered slots by their original names, which run in step with the
         ' numbered fields: Value1 .. Value14 are asgw .. ashj (Alpha, N1, N, Flag1 and Allocation keep their names).
-        ' ashf (Value10, between N1 and N) is the second group size: N = N1 + ashf, as in RiskInputs and
+        ' N2 (Value10, between N1 and N) is the second group size: N = N1 + N2, as in RiskInputs and
         ' AllocationResults; ashd (Value8, after Alpha) receives the computed tail value.
         Public Property asgw As Double
             Get
@@ -1206,7 +1206,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property ashf As Double
+        Public Property N2 As Double
             Get
                 Return Value10
             End Get
