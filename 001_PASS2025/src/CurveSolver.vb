@@ -133,7 +133,7 @@ L3:
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
         ' Kept unrounded because it is a multiplier for N1, not a count.
-        sng.ashg = data(ConstantTable2.ConstantHashValue(24), column)
+        sng.EnteredRatio = data(ConstantTable2.ConstantHashValue(24), column)
         GoTo L5
 L4:
         Dim ratioState As Integer
@@ -159,7 +159,7 @@ L4:
                 splitState = ConstantTable2.ConstantHashValue(66)
                 GoTo L4
             Case 178
-                sng.ashh = ConstantTable2.ConstantKeyValue(5)
+                sng.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
                 splitState = 25
                 GoTo L4
             Case 179
@@ -172,29 +172,29 @@ L6:
         ' N1 values equal to the listed constants get fixed splits and never reach the N2 / N1
         ' division below.
         If n1Value = ConstantTable2.ConstantKeyValue(0) Then
-            If sng.ashg >= ConstantTable2.ConstantKeyValue(0) Then
+            If sng.EnteredRatio >= ConstantTable2.ConstantKeyValue(0) Then
                 sng.N1 = ConstantTable2.ConstantKeyValue(0)
                 sng.N2 = ConstantTable2.ConstantKeyValue(5)
-                sng.ashh = ConstantTable2.ConstantKeyValue(5)
+                sng.AchievedRatio = ConstantTable2.ConstantKeyValue(5)
             Else
                 sng.N1 = ConstantTable2.ConstantKeyValue(5)
                 sng.N2 = ConstantTable2.ConstantKeyValue(0)
-                sng.ashh = ConstantTable2.ConstantKeyValue(9)
+                sng.AchievedRatio = ConstantTable2.ConstantKeyValue(9)
             End If
         ElseIf n1Value = ConstantTable2.ConstantKeyValue(8) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(8)
             sng.N2 = ConstantTable2.ConstantKeyValue(8)
-            sng.ashh = ConstantTable2.ConstantKeyValue(0)
+            sng.AchievedRatio = ConstantTable2.ConstantKeyValue(0)
         Else
-            ' For example, N1 = 40 and ashg = 1.5 give N2 = 60 and ashh = 1.5. Abs makes a
+            ' For example, N1 = 40 and EnteredRatio = 1.5 give N2 = 60 and AchievedRatio = 1.5. Abs makes a
             ' negative ratio give the same size as its positive.
-            sng.N2 = Abs(NumericHelpers.RoundHalfAway(sng.N1 * sng.ashg))
+            sng.N2 = Abs(NumericHelpers.RoundHalfAway(sng.N1 * sng.EnteredRatio))
             If sng.N2 < ConstantTable2.ConstantKeyValue(0) Then
                 sng.N2 = ConstantTable2.ConstantKeyValue(0)
             End If
             ' This is recomputed from the rounded N2, so it reflects the split actually used
             ' rather than the ratio that was requested.
-            sng.ashh = sng.N2 / sng.N1
+            sng.AchievedRatio = sng.N2 / sng.N1
         End If
 L7:
         sng.N = sng.N1 + sng.N2

@@ -1215,7 +1215,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property ashg As Double
+        Public Property EnteredRatio As Double
             Get
                 Return Value11
             End Get
@@ -1224,7 +1224,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property ashh As Double
+        Public Property AchievedRatio As Double
             Get
                 Return Value12
             End Get
