@@ -201,7 +201,7 @@ L7:
         Return
 L8:
         ' Here the table gives the total N, and the two groups are carved out of it using the
-        ' share in ashj.
+        ' share in EnteredPercentN1.
         sng.N = NumericHelpers.RoundHalfAway(data(ConstantTable2.ConstantHashValue(6), column))
         GoTo L10
 L9:
@@ -216,7 +216,7 @@ L9:
                 ratioState = 1
                 GoTo L9
             Case 163
-                sng.ashj = data(ConstantTable2.ConstantHashValue(24), column)
+                sng.EnteredPercentN1 = data(ConstantTable2.ConstantHashValue(24), column)
                 ratioState = 3
                 GoTo L9
             Case 164
@@ -230,7 +230,7 @@ L9:
                 ratioState = 6
                 GoTo L9
             Case 166
-                sng.ashi = ConstantTable2.ConstantKeyValue(5)
+                sng.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
                 ratioState = 0
                 GoTo L9
             Case 167
@@ -243,24 +243,24 @@ L11:
         ' Totals equal to the listed constants get fixed splits and skip the N1 / N division at
         ' the end.
         If nValue = ConstantTable2.ConstantKeyValue(0) Then
-            If sng.ashj >= ConstantTable2.ConstantKeyValue(6) Then
+            If sng.EnteredPercentN1 >= ConstantTable2.ConstantKeyValue(6) Then
                 sng.N1 = ConstantTable2.ConstantKeyValue(0)
                 sng.N2 = ConstantTable2.ConstantKeyValue(5)
-                sng.ashi = ConstantTable2.ConstantKeyValue(10)
+                sng.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(10)
                 Return
             End If
             sng.N1 = ConstantTable2.ConstantKeyValue(5)
             sng.N2 = ConstantTable2.ConstantKeyValue(0)
-            sng.ashi = ConstantTable2.ConstantKeyValue(5)
+            sng.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
         If nValue = ConstantTable2.ConstantKeyValue(8) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
             sng.N2 = ConstantTable2.ConstantKeyValue(0)
-            sng.ashi = ConstantTable2.ConstantKeyValue(6)
+            sng.AchievedPercentN1 = ConstantTable2.ConstantKeyValue(6)
             Return
         End If
-        sng.N1 = Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(sng.N * sng.ashj / ConstantTable2.ConstantKeyValue(10))))
+        sng.N1 = Abs(NumericHelpers.RoundHalfAway(NumericHelpers.RoundHalfAway(sng.N * sng.EnteredPercentN1 / ConstantTable2.ConstantKeyValue(10))))
         If sng.N1 < ConstantTable2.ConstantKeyValue(0) Then
             sng.N1 = ConstantTable2.ConstantKeyValue(0)
         End If
@@ -272,9 +272,9 @@ L12:
         mainState = 4
         GoTo L0
 L13:
-        ' This maps the rounded N1 back onto the scale of ashj, so it can differ slightly from the
+        ' This maps the rounded N1 back onto the scale of EnteredPercentN1, so it can differ slightly from the
         ' requested share.
-        sng.ashi = sng.N1 / sng.N * ConstantTable2.ConstantKeyValue(10)
+        sng.AchievedPercentN1 = sng.N1 / sng.N * ConstantTable2.ConstantKeyValue(10)
 L14:
     End Sub
 

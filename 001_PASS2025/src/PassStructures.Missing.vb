@@ -1122,7 +1122,7 @@ Partial Module PassStructures
 
     Partial Public Structure AllocationInputs
         ' The callers (CurveSolver) reach the numbered slots by their original names, which run in step with the
-        ' numbered fields: Value1 .. Value14 are asgw .. ashj (Alpha, N1, N, Flag1 and Allocation keep their names).
+        ' numbered fields: Value1 .. Value14 are asgw .. EnteredPercentN1 (Alpha, N1, N, Flag1 and Allocation keep their names).
         ' N2 (Value10, between N1 and N) is the second group size: N = N1 + N2, as in RiskInputs and
         ' AllocationResults; ashd (Value8, after Alpha) receives the computed tail value.
         Public Property asgw As Double
@@ -1233,7 +1233,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property ashi As Double
+        Public Property AchievedPercentN1 As Double
             Get
                 Return Value13
             End Get
@@ -1242,7 +1242,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property ashj As Double
+        Public Property EnteredPercentN1 As Double
             Get
                 Return Value14
             End Get
@@ -1254,7 +1254,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure AllocationInputSet
-        ' ashm follows AllocationInputs' ashj .. (Flag1 ashk) and Text1 (ashl): it is Flag1 here.
+        ' ashm follows AllocationInputs' EnteredPercentN1 .. (Flag1 ashk) and Text1 (ashl): it is Flag1 here.
         Public Property ashm As Integer
             Get
                 Return Flag1
