@@ -1706,8 +1706,8 @@ Partial Module PassStructures
 
     Partial Public Structure CurveInputs
         ' The callers (PowerSolver3) reach the numbered slots by their original names, which run in step with the
-        ' numbered fields: Value1 .. Value5 are arnw .. aroa, Value6 .. Value8 arob .. arod, Flag1 .. Flag4
-        ' aroe .. aroh, Value9 aroi, Flag5 aroj. arob (after Power) is the computed power, aroc (between N1 and
+        ' numbered fields: Value1 .. Value5 are arnw .. aroa, Value6 .. Value8 CalculatedPower .. arod, Flag1 .. Flag4
+        ' aroe .. aroh, Value9 aroi, Flag5 aroj. CalculatedPower (after Power) is the computed power, aroc (between N1 and
         ' N) the second group size, arof the sides code, arog the ratio mode, aroi the standard error term.
         Public Property arnw As Double
             Get
@@ -1754,7 +1754,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arob As Double
+        Public Property CalculatedPower As Double
             Get
                 Return Value6
             End Get

@@ -26,7 +26,7 @@ Module PowerSolver3
                     trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
             End Select
             ComputePower(trial)
-            If trial.arob >= inputs.Power Then
+            If trial.CalculatedPower >= inputs.Power Then
                 upperN = trial.N1
                 found = ConstantTable2.ConstantHashValue(1)
                 Exit For
@@ -55,12 +55,12 @@ Module PowerSolver3
                         trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
                 End Select
                 ComputePower(trial)
-                If trial.arob >= inputs.Power Then
+                If trial.CalculatedPower >= inputs.Power Then
                     upperN = trial.N1
-                    upperPower = trial.arob
+                    upperPower = trial.CalculatedPower
                 Else
                     lowerN = trial.N1
-                    lowerPower = trial.arob
+                    lowerPower = trial.CalculatedPower
                 End If
                 ' Stops early once the powers at the two ends are close enough to count as
                 ' converged.
@@ -101,7 +101,7 @@ Module PowerSolver3
         For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             trial.aroc = upperN
             ComputePower(trial)
-            If trial.arob >= inputs.Power Then
+            If trial.CalculatedPower >= inputs.Power Then
                 upperN = trial.aroc
                 found = ConstantTable2.ConstantHashValue(1)
                 Exit For
@@ -117,12 +117,12 @@ Module PowerSolver3
             For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
                 trial.aroc = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
                 ComputePower(trial)
-                If trial.arob >= inputs.Power Then
+                If trial.CalculatedPower >= inputs.Power Then
                     upperN = trial.aroc
-                    upperPower = trial.arob
+                    upperPower = trial.CalculatedPower
                 Else
                     lowerN = trial.aroc
-                    lowerPower = trial.arob
+                    lowerPower = trial.CalculatedPower
                 End If
                 If upperPower - lowerPower < ConstantTable2.ConstantKeyValue(29) Then Exit For
             Next
@@ -167,17 +167,17 @@ Module PowerSolver3
         End If
         ' Resets power first so a failed guard leaves the no-result value rather than a stale
         ' power.
-        inputs.arob = ConstantTable2.ConstantKeyValue(9)
+        inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' Math.Log needs arnw to be positive.
         If inputs.aroi > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
             Dim logEffect As Double = Math.Log(inputs.arnw)
             Select Case inputs.arof
                 Case 1
                     Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
-                    inputs.arob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
+                    inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
                 Case 2
                     Dim zTwo As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
-                    inputs.arob = ApproximationMath.ComputeTailValue(zTwo)
+                    inputs.CalculatedPower = ApproximationMath.ComputeTailValue(zTwo)
                 Case 3
                     Dim zUpper As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
                     zLower = -zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
@@ -188,7 +188,7 @@ Module PowerSolver3
                     End If
                     Dim upperTail As Double = ApproximationMath.ComputeTailValue(zUpper)
                     Dim tailDiff As Double = ApproximationMath.ComputeTailValue(zLower) - upperTail
-                    inputs.arob = ConstantTable2.ConstantKeyValue(0) - tailDiff
+                    inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - tailDiff
             End Select
         End If
     End Sub
