@@ -2,7 +2,7 @@ Module PowerSolver3
 #Region "大数据"
     ''' <summary>
     ''' Finds the smallest first-group size N1 whose power reaches inputs.Power, setting the second
-    ''' group aroc from N1 and ratio according to arog on every trial.
+    ''' group N2 from N1 and ratio according to arog on every trial.
     ''' </summary>
     Private Sub SolveSampleSizeByRatio(ByVal ratio As Double, ByRef inputs As PassStructures.CurveInputs)
         Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
@@ -14,16 +14,16 @@ Module PowerSolver3
         ' lowerN so the later splitting starts from a valid bracket.
         For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             trial.N1 = upperN
-            ' aroc depends on N1 and must be recomputed for each trial. For example, with arog 1,
-            ' N1 = 40 and ratio 0.5 give aroc = 20. Any other arog value keeps aroc as copied from
+            ' N2 depends on N1 and must be recomputed for each trial. For example, with arog 1,
+            ' N1 = 40 and ratio 0.5 give N2 = 20. Any other arog value keeps N2 as copied from
             ' inputs.
             Select Case trial.arog
                 Case 0
-                    trial.aroc = ratio
+                    trial.N2 = ratio
                 Case 1
-                    trial.aroc = trial.N1 * ratio
+                    trial.N2 = trial.N1 * ratio
                 Case 2
-                    trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+                    trial.N2 = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
             End Select
             ComputePower(trial)
             If trial.CalculatedPower >= inputs.Power Then
@@ -48,11 +48,11 @@ Module PowerSolver3
                 trial.N1 = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
                 Select Case trial.arog
                     Case 0
-                        trial.aroc = ratio
+                        trial.N2 = ratio
                     Case 1
-                        trial.aroc = trial.N1 * ratio
+                        trial.N2 = trial.N1 * ratio
                     Case 2
-                        trial.aroc = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+                        trial.N2 = trial.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
                 End Select
                 ComputePower(trial)
                 If trial.CalculatedPower >= inputs.Power Then
@@ -66,16 +66,16 @@ Module PowerSolver3
                 ' converged.
                 If upperPower - lowerPower < ConstantTable2.ConstantKeyValue(29) Then Exit For
             Next
-            ' Rounds up to a whole count (37.2 becomes 38), then recomputes power and aroc so the
+            ' Rounds up to a whole count (37.2 becomes 38), then recomputes power and N2 so the
             ' returned values match the returned size.
             inputs.N1 = Math.Ceiling(upperN)
             Select Case inputs.arog
                 Case 0
-                    inputs.aroc = ratio
+                    inputs.N2 = ratio
                 Case 1
-                    inputs.aroc = inputs.N1 * ratio
+                    inputs.N2 = inputs.N1 * ratio
                 Case 2
-                    inputs.aroc = inputs.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
+                    inputs.N2 = inputs.N1 * (ConstantTable2.ConstantKeyValue(10) - ratio) / ratio
             End Select
             ComputePower(inputs)
         Else
@@ -88,7 +88,7 @@ Module PowerSolver3
 
     ''' <summary>
     ''' Same search as SolveSampleSizeByRatio, but holds N1 fixed and searches the second-group size
-    ''' aroc directly.
+    ''' N2 directly.
     ''' </summary>
     Private Sub SolveSecondSampleSize(ByRef inputs As PassStructures.CurveInputs)
         Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
@@ -99,15 +99,15 @@ Module PowerSolver3
         trial = inputs
         found = ConstantTable2.ConstantHashValue(0)
         For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
-            trial.aroc = upperN
+            trial.N2 = upperN
             ComputePower(trial)
             If trial.CalculatedPower >= inputs.Power Then
-                upperN = trial.aroc
+                upperN = trial.N2
                 found = ConstantTable2.ConstantHashValue(1)
                 Exit For
             Else
                 upperN = upperN * ConstantTable2.ConstantKeyValue(20)
-                lowerN = trial.aroc
+                lowerN = trial.N2
             End If
             If lowerN > GlobalState.SampleSizeCeiling Then Exit For
         Next
@@ -115,21 +115,21 @@ Module PowerSolver3
             Dim upperPower As Double = ConstantTable2.ConstantKeyValue(20)
             Dim lowerPower As Double = ConstantTable2.ConstantKeyValue(27)
             For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
-                trial.aroc = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
+                trial.N2 = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
                 ComputePower(trial)
                 If trial.CalculatedPower >= inputs.Power Then
-                    upperN = trial.aroc
+                    upperN = trial.N2
                     upperPower = trial.CalculatedPower
                 Else
-                    lowerN = trial.aroc
+                    lowerN = trial.N2
                     lowerPower = trial.CalculatedPower
                 End If
                 If upperPower - lowerPower < ConstantTable2.ConstantKeyValue(29) Then Exit For
             Next
-            inputs.aroc = Math.Ceiling(upperN)
+            inputs.N2 = Math.Ceiling(upperN)
             ComputePower(inputs)
         Else
-            inputs.aroc = ConstantTable2.ConstantKeyValue(9)
+            inputs.N2 = ConstantTable2.ConstantKeyValue(9)
             inputs.Alpha = ConstantTable2.ConstantKeyValue(9)
             inputs.Power = ConstantTable2.ConstantKeyValue(9)
         End If
@@ -149,7 +149,7 @@ Module PowerSolver3
                 adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
                 zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
         End Select
-        inputs.N = inputs.N1 + inputs.aroc
+        inputs.N = inputs.N1 + inputs.N2
         ratio = inputs.N1 / inputs.N
         numer = ConstantTable2.ConstantKeyValue(50) * (ConstantTable2.ConstantKeyValue(0) + inputs.arnx)
         denom = ConstantTable2.ConstantKeyValue(51) * ratio * (ConstantTable2.ConstantKeyValue(0) - ratio) * (ConstantTable2.ConstantKeyValue(0) - inputs.arnx)
