@@ -139,7 +139,7 @@ Module PowerSolver3
         Dim zAlpha As Double, ratio As Double, numer As Double, denom As Double, varRatio As Double
         Dim zLower As Double
         Dim adjAlpha As Double
-        Select Case inputs.arof
+        Select Case inputs.Sides
             Case 1
                 adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
                 zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
@@ -171,7 +171,7 @@ Module PowerSolver3
         ' Math.Log needs arnw to be positive.
         If inputs.aroi > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
             Dim logEffect As Double = Math.Log(inputs.arnw)
-            Select Case inputs.arof
+            Select Case inputs.Sides
                 Case 1
                     Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
                     inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
