@@ -1708,7 +1708,7 @@ Partial Module PassStructures
         ' The callers (PowerSolver3) reach the numbered slots by their original names, which run in step with the
         ' numbered fields: Value1 .. Value5 are arnw .. aroa, Value6 .. Value8 CalculatedPower .. arod, Flag1 .. Flag4
         ' aroe .. aroh, Value9 aroi, Flag5 aroj. CalculatedPower (after Power) is the computed power, N2 (between N1 and
-        ' N) the second group size, Sides the sides code, arog the ratio mode, aroi the standard error term.
+        ' N) the second group size, Sides the sides code, SizeRatioMode the ratio mode, aroi the standard error term.
         Public Property arnw As Double
             Get
                 Return Value1
@@ -1799,7 +1799,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arog As Integer
+        Public Property SizeRatioMode As Integer
             Get
                 Return Flag3
             End Get

@@ -2,7 +2,7 @@ Module PowerSolver3
 #Region "大数据"
     ''' <summary>
     ''' Finds the smallest first-group size N1 whose power reaches inputs.Power, setting the second
-    ''' group N2 from N1 and ratio according to arog on every trial.
+    ''' group N2 from N1 and ratio according to SizeRatioMode on every trial.
     ''' </summary>
     Private Sub SolveSampleSizeByRatio(ByVal ratio As Double, ByRef inputs As PassStructures.CurveInputs)
         Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
@@ -14,10 +14,10 @@ Module PowerSolver3
         ' lowerN so the later splitting starts from a valid bracket.
         For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
             trial.N1 = upperN
-            ' N2 depends on N1 and must be recomputed for each trial. For example, with arog 1,
-            ' N1 = 40 and ratio 0.5 give N2 = 20. Any other arog value keeps N2 as copied from
+            ' N2 depends on N1 and must be recomputed for each trial. For example, with SizeRatioMode 1,
+            ' N1 = 40 and ratio 0.5 give N2 = 20. Any other SizeRatioMode value keeps N2 as copied from
             ' inputs.
-            Select Case trial.arog
+            Select Case trial.SizeRatioMode
                 Case 0
                     trial.N2 = ratio
                 Case 1
@@ -46,7 +46,7 @@ Module PowerSolver3
             ' short, so the answer stays between them.
             For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(32)
                 trial.N1 = (lowerN + upperN) / ConstantTable2.ConstantKeyValue(8)
-                Select Case trial.arog
+                Select Case trial.SizeRatioMode
                     Case 0
                         trial.N2 = ratio
                     Case 1
@@ -69,7 +69,7 @@ Module PowerSolver3
             ' Rounds up to a whole count (37.2 becomes 38), then recomputes power and N2 so the
             ' returned values match the returned size.
             inputs.N1 = Math.Ceiling(upperN)
-            Select Case inputs.arog
+            Select Case inputs.SizeRatioMode
                 Case 0
                     inputs.N2 = ratio
                 Case 1
@@ -94,8 +94,8 @@ Module PowerSolver3
         Dim lowerN As Double = ConstantTable2.ConstantKeyValue(26)
         Dim upperN As Double, trial As PassStructures.CurveInputs, found As Integer
         upperN = ConstantTable2.ConstantKeyValue(19)
-        ' This writes arog on the caller's inputs, not only on the trial copy.
-        inputs.arog = ConstantTable2.ConstantHashValue(0)
+        ' This writes SizeRatioMode on the caller's inputs, not only on the trial copy.
+        inputs.SizeRatioMode = ConstantTable2.ConstantHashValue(0)
         trial = inputs
         found = ConstantTable2.ConstantHashValue(0)
         For i = ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(541)
