@@ -153,34 +153,34 @@ Module PowerSolver3
         ratio = inputs.N1 / inputs.N
         numer = ConstantTable2.ConstantKeyValue(50) * (ConstantTable2.ConstantKeyValue(0) + inputs.arnx)
         denom = ConstantTable2.ConstantKeyValue(51) * ratio * (ConstantTable2.ConstantKeyValue(0) - ratio) * (ConstantTable2.ConstantKeyValue(0) - inputs.arnx)
-        ' Guards the division and the square root. When the guard fails, aroi gets the no-result
+        ' Guards the division and the square root. When the guard fails, StdErrFactor gets the no-result
         ' value and power is not computed.
         If denom > ConstantTable2.ConstantKeyValue(5) Then
             varRatio = numer / denom
             If varRatio > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.aroi = Math.Sqrt(varRatio)
+                inputs.StdErrFactor = Math.Sqrt(varRatio)
             Else
-                inputs.aroi = ConstantTable2.ConstantKeyValue(9)
+                inputs.StdErrFactor = ConstantTable2.ConstantKeyValue(9)
             End If
         Else
-            inputs.aroi = ConstantTable2.ConstantKeyValue(9)
+            inputs.StdErrFactor = ConstantTable2.ConstantKeyValue(9)
         End If
         ' Resets power first so a failed guard leaves the no-result value rather than a stale
         ' power.
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         ' Math.Log needs arnw to be positive.
-        If inputs.aroi > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.StdErrFactor > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
             Dim logEffect As Double = Math.Log(inputs.arnw)
             Select Case inputs.Sides
                 Case 1
-                    Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
                     inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
                 Case 2
-                    Dim zTwo As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    Dim zTwo As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
                     inputs.CalculatedPower = ApproximationMath.ComputeTailValue(zTwo)
                 Case 3
-                    Dim zUpper As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
-                    zLower = -zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.aroi
+                    Dim zUpper As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
+                    zLower = -zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
                     ' Orders the two bounds so the tail difference is taken the same way whatever
                     ' the sign of logEffect.
                     If zLower < zUpper Then
