@@ -1706,10 +1706,10 @@ Partial Module PassStructures
 
     Partial Public Structure CurveInputs
         ' The callers (PowerSolver3) reach the numbered slots by their original names, which run in step with the
-        ' numbered fields: Value1 .. Value5 are arnw .. aroa, Value6 .. Value8 CalculatedPower .. arod, Flag1 .. Flag4
+        ' numbered fields: Value1 .. Value5 are EffectRatio .. aroa, Value6 .. Value8 CalculatedPower .. arod, Flag1 .. Flag4
         ' aroe .. aroh, Value9 StdErrFactor, Flag5 aroj. CalculatedPower (after Power) is the computed power, N2 (between N1 and
         ' N) the second group size, Sides the sides code, SizeRatioMode the ratio mode, StdErrFactor the standard error term.
-        Public Property arnw As Double
+        Public Property EffectRatio As Double
             Get
                 Return Value1
             End Get

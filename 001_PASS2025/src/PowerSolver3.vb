@@ -168,9 +168,9 @@ Module PowerSolver3
         ' Resets power first so a failed guard leaves the no-result value rather than a stale
         ' power.
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
-        ' Math.Log needs arnw to be positive.
-        If inputs.StdErrFactor > ConstantTable2.ConstantKeyValue(5) And inputs.arnw > ConstantTable2.ConstantKeyValue(5) Then
-            Dim logEffect As Double = Math.Log(inputs.arnw)
+        ' Math.Log needs EffectRatio to be positive.
+        If inputs.StdErrFactor > ConstantTable2.ConstantKeyValue(5) And inputs.EffectRatio > ConstantTable2.ConstantKeyValue(5) Then
+            Dim logEffect As Double = Math.Log(inputs.EffectRatio)
             Select Case inputs.Sides
                 Case 1
                     Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
