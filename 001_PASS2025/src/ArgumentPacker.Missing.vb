@@ -357,13 +357,13 @@ Partial Module ArgumentPacker
 
     ''' <summary>Starts the layout at the top of a page: no line of it used yet.</summary>
     Private Sub ResetPageLine()
-        GlobalState.ViewState.aqys = 0
+        GlobalState.ViewState.CurrentLine = 0
     End Sub
 
     ''' <summary>
     ''' Writes one line of text at the end of the output document. bold (or the header's Bold) sets
     ''' the weight; size is the font size in points (0 keeps the current size); with newLine False
-    ''' the caret stays on the line. A finished line moves the page position aqys on by one.
+    ''' the caret stays on the line. A finished line moves the page position CurrentLine on by one.
     ''' </summary>
     Private Sub WriteDocumentLine(ByVal bold As Boolean, ByVal size As Integer, ByVal text As String, ByVal header As PassStructures.HeType, Optional ByVal newLine As Boolean = True)
         If GlobalState.DocumentView Is Nothing Then Exit Sub
@@ -373,7 +373,7 @@ Partial Module ArgumentPacker
         tc.Selection.Bold = bold OrElse header.Bold <> 0
         If size > 0 Then tc.Selection.FontSize = size
         tc.Selection.Text = text & If(newLine, vbCrLf, "")
-        If newLine Then GlobalState.ViewState.aqys += 1
+        If newLine Then GlobalState.ViewState.CurrentLine += 1
     End Sub
 
     ''' <summary>Joins values(1 ..) with their format codes through FormatWithCode into one tab-separated line.</summary>
@@ -430,7 +430,7 @@ Partial Module ArgumentPacker
         If format.FontStyleInfo.Size > 0 Then tc.Selection.FontSize = format.FontStyleInfo.Size
         If Not format.Color1.IsEmpty Then tc.Selection.ForeColor = format.Color1
         tc.Selection.Text = text & If(newLine, vbCrLf, "")
-        If newLine Then GlobalState.ViewState.aqys += 1
+        If newLine Then GlobalState.ViewState.CurrentLine += 1
     End Sub
 
     ''' <summary>Sets ColumnJustification(columns(k)) to justifications(k) for every k.</summary>

@@ -265,19 +265,19 @@ Partial Module ArgumentPacker
         Dim d As Integer = ConstantTable2.ConstantHashValue(0)
         Select Case b
             Case 0
-                If GlobalState.ViewState.aqys <= ConstantTable2.ConstantHashValue(2) Then
+                If GlobalState.ViewState.CurrentLine <= ConstantTable2.ConstantHashValue(2) Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.aqyt - GlobalState.ViewState.aqys < a Then
-                    If GlobalState.ViewState.aqyt - GlobalState.ViewState.aqys < GlobalState.ViewState.aqyt * ConstantTable2.ConstantKeyValue(88) Then
+                ElseIf GlobalState.ViewState.aqyt - GlobalState.ViewState.CurrentLine < a Then
+                    If GlobalState.ViewState.aqyt - GlobalState.ViewState.CurrentLine < GlobalState.ViewState.aqyt * ConstantTable2.ConstantKeyValue(88) Then
                         d = ConstantTable2.ConstantHashValue(1)
                     End If
                 End If
             Case ConstantTable2.ConstantHashValue(1)
-                If GlobalState.ViewState.aqys <= ConstantTable2.ConstantHashValue(2) Then
+                If GlobalState.ViewState.CurrentLine <= ConstantTable2.ConstantHashValue(2) Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.aqys + a > GlobalState.ViewState.aqyt Then
+                ElseIf GlobalState.ViewState.CurrentLine + a > GlobalState.ViewState.aqyt Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.aqys / GlobalState.ViewState.aqyt > ConstantTable2.ConstantKeyValue(87) Then
+                ElseIf GlobalState.ViewState.CurrentLine / GlobalState.ViewState.aqyt > ConstantTable2.ConstantKeyValue(87) Then
                     d = ConstantTable2.ConstantHashValue(1)
                 End If
         End Select
@@ -466,9 +466,9 @@ Partial Module ArgumentPacker
             ComputePictureSize(a, b)
             InsertMetafileImage(a.WmfName, -1, a.DisplayRatio)
             If a.AfterLF = ConstantTable2.ConstantHashValue(1) Then
-                ' The line height is added to aqys before the line is written, so
+                ' The line height is added to CurrentLine before the line is written, so
                 ' CheckSpaceAvailable sees the current vertical position.
-                GlobalState.ViewState.aqys = GlobalState.ViewState.aqys + GlobalState.ViewState.aqyv
+                GlobalState.ViewState.CurrentLine = GlobalState.ViewState.CurrentLine + GlobalState.ViewState.aqyv
                 WriteValueRecord(StringTable.GetString(3048217), ConstantTable2.ConstantHashValue(0), a)
             End If
         End If

@@ -11,7 +11,7 @@ Module OptionDispatcher
         Dim dispatchState As Integer
 
         ' This field is reset before any routing, whatever the code turns out to be.
-        GlobalState.ViewState.aqys = ConstantTable2.ConstantHashValue(0)
+        GlobalState.ViewState.CurrentLine = ConstantTable2.ConstantHashValue(0)
         GoTo L3
 L0:
         ' This is a two-level state loop: stepState picks the step and dispatchState decides when
