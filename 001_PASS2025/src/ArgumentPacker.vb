@@ -267,17 +267,17 @@ Partial Module ArgumentPacker
             Case 0
                 If GlobalState.ViewState.CurrentLine <= ConstantTable2.ConstantHashValue(2) Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.aqyt - GlobalState.ViewState.CurrentLine < a Then
-                    If GlobalState.ViewState.aqyt - GlobalState.ViewState.CurrentLine < GlobalState.ViewState.aqyt * ConstantTable2.ConstantKeyValue(88) Then
+                ElseIf GlobalState.ViewState.MaxLines - GlobalState.ViewState.CurrentLine < a Then
+                    If GlobalState.ViewState.MaxLines - GlobalState.ViewState.CurrentLine < GlobalState.ViewState.MaxLines * ConstantTable2.ConstantKeyValue(88) Then
                         d = ConstantTable2.ConstantHashValue(1)
                     End If
                 End If
             Case ConstantTable2.ConstantHashValue(1)
                 If GlobalState.ViewState.CurrentLine <= ConstantTable2.ConstantHashValue(2) Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.CurrentLine + a > GlobalState.ViewState.aqyt Then
+                ElseIf GlobalState.ViewState.CurrentLine + a > GlobalState.ViewState.MaxLines Then
                     d = ConstantTable2.ConstantHashValue(1)
-                ElseIf GlobalState.ViewState.CurrentLine / GlobalState.ViewState.aqyt > ConstantTable2.ConstantKeyValue(87) Then
+                ElseIf GlobalState.ViewState.CurrentLine / GlobalState.ViewState.MaxLines > ConstantTable2.ConstantKeyValue(87) Then
                     d = ConstantTable2.ConstantHashValue(1)
                 End If
         End Select

@@ -1447,7 +1447,7 @@ Partial Module PassStructures
     Partial Public Structure ScaleSettings
         ' GlobalState.ViewState, the report page layout. Its slots run on from CaptionEntry: Value1 is aqyq,
         ' Flag1 .. Flag7 aqyr .. aqyx, IsSet1 aqyy (tested as a truth value in CheckSpaceAvailable), Flag8 aqyz.
-        ' CurrentLine is the current line on the page and aqyt the last usable line (the report writers call them
+        ' CurrentLine is the current line on the page and MaxLines the last usable line (the report writers call them
         ' CurrentLine / CurrentRow and MaxLines / NumberRows); aqyv is the height a picture line adds.
         ' PageWidth is the one number slot; RowLabelWidth and TitleCount have no slot of their own here.
         Public Property aqyq As Double
@@ -1477,7 +1477,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqyt As Integer
+        Public Property MaxLines As Integer
             Get
                 Return Flag3
             End Get
