@@ -468,7 +468,7 @@ Partial Module ArgumentPacker
             If a.AfterLF = ConstantTable2.ConstantHashValue(1) Then
                 ' The line height is added to CurrentLine before the line is written, so
                 ' CheckSpaceAvailable sees the current vertical position.
-                GlobalState.ViewState.CurrentLine = GlobalState.ViewState.CurrentLine + GlobalState.ViewState.aqyv
+                GlobalState.ViewState.CurrentLine = GlobalState.ViewState.CurrentLine + GlobalState.ViewState.PictureLineHeight
                 WriteValueRecord(StringTable.GetString(3048217), ConstantTable2.ConstantHashValue(0), a)
             End If
         End If

@@ -93,7 +93,7 @@ L10:
         stepState = 17
         GoTo L0
 L11:
-        GlobalState.ViewState.aqyv = ConstantTable2.ConstantHashValue(4)
+        GlobalState.ViewState.PictureLineHeight = ConstantTable2.ConstantHashValue(4)
         stepState = 28
         GoTo L0
 L12:

@@ -1448,7 +1448,7 @@ Partial Module PassStructures
         ' GlobalState.ViewState, the report page layout. Its slots run on from CaptionEntry: Value1 is aqyq,
         ' Flag1 .. Flag7 aqyr .. aqyx, IsSet1 aqyy (tested as a truth value in CheckSpaceAvailable), Flag8 aqyz.
         ' CurrentLine is the current line on the page and MaxLines the last usable line (the report writers call them
-        ' CurrentLine / CurrentRow and MaxLines / NumberRows); aqyv is the height a picture line adds.
+        ' CurrentLine / CurrentRow and MaxLines / NumberRows); PictureLineHeight is the height a picture line adds.
         ' PageWidth is the one number slot; RowLabelWidth and TitleCount have no slot of their own here.
         Public Property aqyq As Double
             Get
@@ -1495,7 +1495,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqyv As Integer
+        Public Property PictureLineHeight As Integer
             Get
                 Return Flag5
             End Get
