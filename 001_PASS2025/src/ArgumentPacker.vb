@@ -259,7 +259,7 @@ Partial Module ArgumentPacker
     ''' <summary>
     ''' Returns the flag value when the next block should start on a new page. b picks the test: 0
     ''' checks the space left, and the other mode checks fit and how full the page is. Being at or
-    ''' near the top always sets the flag, and aqyy clears it whatever the test found.
+    ''' near the top always sets the flag, and SuppressPageBreak clears it whatever the test found.
     ''' </summary>
     Public Function CheckSpaceAvailable(ByVal a As Integer, ByVal b As Integer) As Integer
         Dim d As Integer = ConstantTable2.ConstantHashValue(0)
@@ -281,7 +281,7 @@ Partial Module ArgumentPacker
                     d = ConstantTable2.ConstantHashValue(1)
                 End If
         End Select
-        If GlobalState.ViewState.aqyy Then
+        If GlobalState.ViewState.SuppressPageBreak Then
             d = ConstantTable2.ConstantHashValue(0)
         End If
         Return d

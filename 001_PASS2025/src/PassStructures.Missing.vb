@@ -1446,9 +1446,9 @@ Partial Module PassStructures
 
     Partial Public Structure ScaleSettings
         ' GlobalState.ViewState, the report page layout. Its slots run on from CaptionEntry: Value1 is aqyq,
-        ' Flag1 .. Flag7 aqyr .. aqyx, IsSet1 aqyy (tested as a truth value in CheckSpaceAvailable), Flag8 aqyz.
-        ' CurrentLine is the current line on the page and MaxLines the last usable line (the report writers call them
-        ' CurrentLine / CurrentRow and MaxLines / NumberRows); PictureLineHeight is the height a picture line adds.
+        ' Flag1 .. Flag7 aqyr .. aqyx, IsSet1 SuppressPageBreak (tested as a truth value in CheckSpaceAvailable), Flag8 aqyz.
+        ' CurrentLine is the current line on the page and MaxLines the last usable line (the report writers also call
+        ' them CurrentRow and NumberRows); PictureLineHeight is the height a picture line adds.
         ' PageWidth is the one number slot; RowLabelWidth and TitleCount have no slot of their own here.
         Public Property aqyq As Double
             Get
@@ -1465,24 +1465,6 @@ Partial Module PassStructures
             End Get
             Set(value As Integer)
                 Flag1 = value
-            End Set
-        End Property
-
-        Public Property CurrentLine As Integer
-            Get
-                Return Flag2
-            End Get
-            Set(value As Integer)
-                Flag2 = value
-            End Set
-        End Property
-
-        Public Property MaxLines As Integer
-            Get
-                Return Flag3
-            End Get
-            Set(value As Integer)
-                Flag3 = value
             End Set
         End Property
 
@@ -1522,7 +1504,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqyy As Boolean
+        Public Property SuppressPageBreak As Boolean
             Get
                 Return IsSet1
             End Get
