@@ -501,7 +501,7 @@ Partial Public Class PanelFrm
         WindowHelpers.HighlightSelectionRed()
 
         If GlobalState.ActiveProcedureFilter.sws.Contains(ProcIdNum) Then
-            If schemeSettings.aqxv > 0 Then
+            If schemeSettings.CurrentStop > 0 Then
                 anjp("Automatic macro $$$")
                 WindowHelpers.HighlightSelectionRed()
             End If

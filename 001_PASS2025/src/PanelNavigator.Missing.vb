@@ -22,11 +22,11 @@ Partial Module PanelNavigator
 	End Sub
 
 	''' <summary>
-	''' ObjectFlag is 1 when the graphic object at the current tab stop (PicShape.aqxv) is shown
+	''' ObjectFlag is 1 when the graphic object at the current tab stop (PicShape.CurrentStop) is shown
 	''' on the panel, 0 when it is hidden (XHideFlag), so StepTabNavigation steps over it.
 	''' </summary>
 	Public Sub GetGraphicObjectFlag(ByRef ObjectFlag As Integer, ByRef PanObject() As PassStructures.PanelObjType, ByRef PicShape As PassStructures.ColorScheme)
-		ObjectFlag = If(PanObject(PicShape.D(PicShape.aqxv).Value).XHideFlag, 0, 1)
+		ObjectFlag = If(PanObject(PicShape.D(PicShape.CurrentStop).Value).XHideFlag, 0, 1)
 	End Sub
 
 End Module

@@ -22,25 +22,25 @@ Partial Module PanelNavigator
 
 		' This is one less than the stored back-link because the loop adds 1 before reading, so a
 		' backward move lands exactly on aqxn.
-		If KeyHit = 2 Then PicShape.aqxv = PicShape.D(PicShape.aqxv).aqxn - 1
+		If KeyHit = 2 Then PicShape.CurrentStop = PicShape.D(PicShape.CurrentStop).aqxn - 1
 
 		Do
 			RepeatStep = 0
-			PicShape.aqxv = PicShape.aqxv + 1
-			TabType = PicShape.D(PicShape.aqxv).aqxp
+			PicShape.CurrentStop = PicShape.CurrentStop + 1
+			TabType = PicShape.D(PicShape.CurrentStop).aqxp
 
 			Select Case TabType
 
 				Case 1
-					If PanObject(PicShape.D(PicShape.aqxv).Value).Enabled = 1 Then
-						' The old stop is repainted before the new one gets focus. aqxz is updated
+					If PanObject(PicShape.D(PicShape.CurrentStop).Value).Enabled = 1 Then
+						' The old stop is repainted before the new one gets focus. PreviousStop is updated
 						' only afterwards, so this call still sees the previous stop.
-						AutoFillComboShow(PicShape.D(PicShape.aqxz).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
+						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
 						' Forward moves record the back-link that a later KeyHit 2 uses.
-						If KeyHit = 1 Then PicShape.D(PicShape.aqxv).aqxn = PicShape.aqxz
-						FocusPanelControl(PicShape.D(PicShape.aqxv).Value, PanObject, PanelInfo)
-						PicShape.aqxz = PicShape.aqxv
-						AutoFillComboShow(PicShape.D(PicShape.aqxv).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
+						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
+						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
+						PicShape.PreviousStop = PicShape.CurrentStop
+						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
 					Else
 						RepeatStep = 1
 					End If
@@ -53,15 +53,15 @@ Partial Module PanelNavigator
 					' continues from the entry after it. If none matches, the loop ends on this
 					' entry without moving focus.
 					For ComboIndex = 1 To PicShape.N
-						If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.aqxv).Value Then
-							PicShape.aqxv = ComboIndex
+						If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
+							PicShape.CurrentStop = ComboIndex
 							RepeatStep = 1
 							Exit For
 						End If
 					Next ComboIndex
 
 				Case 4
-					PicShape.D(PicShape.aqxv).aqxn = PicShape.aqxz
+					PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
 					PicShape.aqyb = 1
 
 				Case ConstantTable2.ConstantHashValue(3)
@@ -69,12 +69,12 @@ Partial Module PanelNavigator
 					GetGraphicObjectFlag(ObjectFlag, PanObject, PicShape)
 					If ObjectFlag = 0 Then
 						RepeatStep = 1
-					ElseIf PanObject(PicShape.D(PicShape.aqxv).Value).Enabled = 1 Then
-						AutoFillComboShow(PicShape.D(PicShape.aqxz).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
-						If KeyHit = 1 Then PicShape.D(PicShape.aqxv).aqxn = PicShape.aqxz
-						FocusPanelControl(PicShape.D(PicShape.aqxv).Value, PanObject, PanelInfo)
-						PicShape.aqxz = PicShape.aqxv
-						AutoFillComboShow(PicShape.D(PicShape.aqxv).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
+					ElseIf PanObject(PicShape.D(PicShape.CurrentStop).Value).Enabled = 1 Then
+						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
+						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
+						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
+						PicShape.PreviousStop = PicShape.CurrentStop
+						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
 					Else
 						RepeatStep = 1
 					End If
@@ -85,8 +85,8 @@ Partial Module PanelNavigator
 						RepeatStep = 1
 					Else
 						For ComboIndex = 1 To PicShape.N
-							If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.aqxv).Value Then
-								PicShape.aqxv = ComboIndex
+							If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
+								PicShape.CurrentStop = ComboIndex
 								RepeatStep = 1
 								Exit For
 							End If

@@ -1300,8 +1300,8 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure ColorScheme
-        ' Color1 .. Color5 are aqxq .. aqxu, Flag1 and Flag2 aqxv and aqxw, Flag3 .. Flag6 aqxx .. aqya and
-        ' Flag7 aqyb (D and N keep their names). PanelNavigator: aqxv is the current tab stop, aqxz the previous
+        ' Color1 .. Color5 are aqxq .. aqxu, Flag1 and Flag2 CurrentStop and aqxw, Flag3 .. Flag6 aqxx .. aqya and
+        ' Flag7 aqyb (D and N keep their names). PanelNavigator: CurrentStop is the current tab stop, PreviousStop the previous
         ' one, aqyb the done flag; aqxq, aqxs and aqxu are the colours it paints with.
         Public Property aqxq As Color
             Get
@@ -1348,7 +1348,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqxv As Integer
+        Public Property CurrentStop As Integer
             Get
                 Return Flag1
             End Get
@@ -1384,7 +1384,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqxz As Integer
+        Public Property PreviousStop As Integer
             Get
                 Return Flag5
             End Get
