@@ -21,13 +21,13 @@ Partial Module PanelNavigator
 		PicShape.aqyb = 0
 
 		' This is one less than the stored back-link because the loop adds 1 before reading, so a
-		' backward move lands exactly on aqxn.
-		If KeyHit = 2 Then PicShape.CurrentStop = PicShape.D(PicShape.CurrentStop).aqxn - 1
+		' backward move lands exactly on BackStop.
+		If KeyHit = 2 Then PicShape.CurrentStop = PicShape.D(PicShape.CurrentStop).BackStop - 1
 
 		Do
 			RepeatStep = 0
 			PicShape.CurrentStop = PicShape.CurrentStop + 1
-			TabType = PicShape.D(PicShape.CurrentStop).aqxp
+			TabType = PicShape.D(PicShape.CurrentStop).TabKind
 
 			Select Case TabType
 
@@ -37,7 +37,7 @@ Partial Module PanelNavigator
 						' only afterwards, so this call still sees the previous stop.
 						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
 						' Forward moves record the back-link that a later KeyHit 2 uses.
-						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
+						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).BackStop = PicShape.PreviousStop
 						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
 						PicShape.PreviousStop = PicShape.CurrentStop
 						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
@@ -53,7 +53,7 @@ Partial Module PanelNavigator
 					' continues from the entry after it. If none matches, the loop ends on this
 					' entry without moving focus.
 					For ComboIndex = 1 To PicShape.N
-						If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
+						If PicShape.D(ComboIndex).TabKind = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
 							PicShape.CurrentStop = ComboIndex
 							RepeatStep = 1
 							Exit For
@@ -61,7 +61,7 @@ Partial Module PanelNavigator
 					Next ComboIndex
 
 				Case 4
-					PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
+					PicShape.D(PicShape.CurrentStop).BackStop = PicShape.PreviousStop
 					PicShape.aqyb = 1
 
 				Case ConstantTable2.ConstantHashValue(3)
@@ -71,7 +71,7 @@ Partial Module PanelNavigator
 						RepeatStep = 1
 					ElseIf PanObject(PicShape.D(PicShape.CurrentStop).Value).Enabled = 1 Then
 						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
-						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).aqxn = PicShape.PreviousStop
+						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).BackStop = PicShape.PreviousStop
 						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
 						PicShape.PreviousStop = PicShape.CurrentStop
 						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
@@ -85,7 +85,7 @@ Partial Module PanelNavigator
 						RepeatStep = 1
 					Else
 						For ComboIndex = 1 To PicShape.N
-							If PicShape.D(ComboIndex).aqxp = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
+							If PicShape.D(ComboIndex).TabKind = 2 AndAlso PicShape.D(ComboIndex).Value = PicShape.D(PicShape.CurrentStop).Value Then
 								PicShape.CurrentStop = ComboIndex
 								RepeatStep = 1
 								Exit For

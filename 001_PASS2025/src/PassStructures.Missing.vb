@@ -1268,9 +1268,9 @@ Partial Module PassStructures
 
     Partial Public Structure ChildGroup
         ' The numbered fields of ChildSlot, ChildGroup and ColorScheme carry consecutive obfuscated names
-        ' (ChildGroup Flag1 .. Flag3 are aqxn .. aqxp, C, F and Value keep their names); PanelNavigator tests
-        ' aqxp for the tab kind and steps back to aqxn.
-        Public Property aqxn As Integer
+        ' (ChildGroup Flag1 .. Flag3 are BackStop .. TabKind, C, F and Value keep their names); PanelNavigator tests
+        ' TabKind for the tab kind and steps back to BackStop.
+        Public Property BackStop As Integer
             Get
                 Return Flag1
             End Get
@@ -1288,7 +1288,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqxp As Integer
+        Public Property TabKind As Integer
             Get
                 Return Flag3
             End Get
