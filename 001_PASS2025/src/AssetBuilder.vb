@@ -262,7 +262,7 @@ Module AssetBuilder
 
     End Sub
     ''' <summary>
-    ''' Classifies each index of .aqzd into a group (.aqzo), a family (.aqzp) and a shade (.aqzq).
+    ''' Classifies each index of .aqzd into a group (.ColorGroup), a family (.ColorFamily) and a shade (.ColorShade).
     ''' It then builds the family-and-shade table .aqzm, the per-family counts .aqzi and four group
     ''' lists. No colour values are read; everything goes by index, so these lists must follow any
     ''' index change in InitPalette.
@@ -303,17 +303,17 @@ Module AssetBuilder
                     ' the second matches nothing.
                     Select Case iw
                         Case ConstantTable2.ConstantHashValue(2226) To ConstantTable2.ConstantHashValue(750)
-                            .aqzo = ConstantTable2.ConstantHashValue(15)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(15)
                         Case ConstantTable2.ConstantHashValue(71)
-                            .aqzo = ConstantTable2.ConstantHashValue(7)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(7)
                         Case ConstantTable2.ConstantHashValue(737) To ConstantTable2.ConstantHashValue(519)
-                            .aqzo = ConstantTable2.ConstantHashValue(12)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(12)
                         Case ConstantTable2.ConstantHashValue(681) To ConstantTable2.ConstantHashValue(963), ConstantTable2.ConstantHashValue(2600), ConstantTable2.ConstantHashValue(1884)
-                            .aqzo = ConstantTable2.ConstantHashValue(2)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(2)
                         Case ConstantTable2.ConstantHashValue(708) To ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(306) To ConstantTable2.ConstantHashValue(1542)
-                            .aqzo = ConstantTable2.ConstantHashValue(1)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(1)
                         Case Else
-                            .aqzo = ConstantTable2.ConstantHashValue(0)
+                            .ColorGroup = ConstantTable2.ConstantHashValue(0)
                     End Select
 
                     ' This Select and the next have no Case Else. An index matched by neither
@@ -321,52 +321,52 @@ Module AssetBuilder
                     ' shade.
                     Select Case iw
                         Case ConstantTable2.ConstantHashValue(2226), ConstantTable2.ConstantHashValue(2046), ConstantTable2.ConstantHashValue(294), ConstantTable2.ConstantHashValue(705), ConstantTable2.ConstantHashValue(273), ConstantTable2.ConstantHashValue(518), ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(307), ConstantTable2.ConstantHashValue(1946), ConstantTable2.ConstantHashValue(274), ConstantTable2.ConstantHashValue(1854), ConstantTable2.ConstantHashValue(297), ConstantTable2.ConstantHashValue(1300), ConstantTable2.ConstantHashValue(290), ConstantTable2.ConstantHashValue(293)
-                            .aqzp = ConstantTable2.ConstantHashValue(1)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(1)
                         Case ConstantTable2.ConstantHashValue(2774), ConstantTable2.ConstantHashValue(2821), ConstantTable2.ConstantHashValue(300), ConstantTable2.ConstantHashValue(350), ConstantTable2.ConstantHashValue(282), ConstantTable2.ConstantHashValue(43), ConstantTable2.ConstantHashValue(2579), ConstantTable2.ConstantHashValue(295), ConstantTable2.ConstantHashValue(1527), ConstantTable2.ConstantHashValue(299), ConstantTable2.ConstantHashValue(1966), ConstantTable2.ConstantHashValue(287), ConstantTable2.ConstantHashValue(3145), ConstantTable2.ConstantHashValue(1309), ConstantTable2.ConstantHashValue(278)
-                            .aqzp = ConstantTable2.ConstantHashValue(2)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(2)
                         Case ConstantTable2.ConstantHashValue(156), ConstantTable2.ConstantHashValue(476), ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(2290), ConstantTable2.ConstantHashValue(395), ConstantTable2.ConstantHashValue(750), ConstantTable2.ConstantHashValue(3198), ConstantTable2.ConstantHashValue(106), ConstantTable2.ConstantHashValue(159), ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(1955), ConstantTable2.ConstantHashValue(298), ConstantTable2.ConstantHashValue(1290), ConstantTable2.ConstantHashValue(1304), ConstantTable2.ConstantHashValue(291)
-                            .aqzp = ConstantTable2.ConstantHashValue(12)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(12)
                         Case ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(2045), ConstantTable2.ConstantHashValue(304), ConstantTable2.ConstantHashValue(2288), ConstantTable2.ConstantHashValue(272), ConstantTable2.ConstantHashValue(301), ConstantTable2.ConstantHashValue(2295), ConstantTable2.ConstantHashValue(136), ConstantTable2.ConstantHashValue(1517), ConstantTable2.ConstantHashValue(180), ConstantTable2.ConstantHashValue(1958), ConstantTable2.ConstantHashValue(296), ConstantTable2.ConstantHashValue(1858), ConstantTable2.ConstantHashValue(1302), ConstantTable2.ConstantHashValue(292)
-                            .aqzp = ConstantTable2.ConstantHashValue(7)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(7)
                         Case ConstantTable2.ConstantHashValue(737) To ConstantTable2.ConstantHashValue(519)
-                            .aqzp = ConstantTable2.ConstantHashValue(15)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(15)
                         Case ConstantTable2.ConstantHashValue(107), ConstantTable2.ConstantHashValue(113), ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(103), ConstantTable2.ConstantHashValue(90), ConstantTable2.ConstantHashValue(204), ConstantTable2.ConstantHashValue(31), ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(104), ConstantTable2.ConstantHashValue(17), ConstantTable2.ConstantHashValue(215), ConstantTable2.ConstantHashValue(833), ConstantTable2.ConstantHashValue(526), ConstantTable2.ConstantHashValue(53), ConstantTable2.ConstantHashValue(2773)
-                            .aqzp = ConstantTable2.ConstantHashValue(8)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(8)
                         Case ConstantTable2.ConstantHashValue(62), ConstantTable2.ConstantHashValue(678), ConstantTable2.ConstantHashValue(26) To ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(3175)
-                            .aqzp = ConstantTable2.ConstantHashValue(6)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(6)
                         Case ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(102), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(9), ConstantTable2.ConstantHashValue(112), ConstantTable2.ConstantHashValue(10), ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(19) To ConstantTable2.ConstantHashValue(110), ConstantTable2.ConstantHashValue(507)
-                            .aqzp = ConstantTable2.ConstantHashValue(24)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(24)
                         Case ConstantTable2.ConstantHashValue(213) To ConstantTable2.ConstantHashValue(95), ConstantTable2.ConstantHashValue(2060)
-                            .aqzp = ConstantTable2.ConstantHashValue(25)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(25)
                         Case ConstantTable2.ConstantHashValue(258), ConstantTable2.ConstantHashValue(170), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(101) To ConstantTable2.ConstantHashValue(648), ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(91) To ConstantTable2.ConstantHashValue(279), ConstantTable2.ConstantHashValue(1184)
-                            .aqzp = ConstantTable2.ConstantHashValue(4)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(4)
                         Case ConstantTable2.ConstantHashValue(89) To ConstantTable2.ConstantHashValue(252), ConstantTable2.ConstantHashValue(2059)
-                            .aqzp = ConstantTable2.ConstantHashValue(3)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(3)
                         Case ConstantTable2.ConstantHashValue(644), ConstantTable2.ConstantHashValue(203), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(821), ConstantTable2.ConstantHashValue(164), ConstantTable2.ConstantHashValue(166), ConstantTable2.ConstantHashValue(3), ConstantTable2.ConstantHashValue(45) To ConstantTable2.ConstantHashValue(524), ConstantTable2.ConstantHashValue(2043)
-                            .aqzp = ConstantTable2.ConstantHashValue(31)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(31)
                         Case ConstantTable2.ConstantHashValue(46) To ConstantTable2.ConstantHashValue(631), ConstantTable2.ConstantHashValue(265)
-                            .aqzp = ConstantTable2.ConstantHashValue(48)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(48)
                         Case ConstantTable2.ConstantHashValue(16), ConstantTable2.ConstantHashValue(634), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(173), ConstantTable2.ConstantHashValue(810), ConstantTable2.ConstantHashValue(14), ConstantTable2.ConstantHashValue(25), ConstantTable2.ConstantHashValue(135) To ConstantTable2.ConstantHashValue(303), ConstantTable2.ConstantHashValue(3197)
-                            .aqzp = ConstantTable2.ConstantHashValue(18)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(18)
                         Case ConstantTable2.ConstantHashValue(335) To ConstantTable2.ConstantHashValue(523), ConstantTable2.ConstantHashValue(3173)
-                            .aqzp = ConstantTable2.ConstantHashValue(67)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(67)
                         Case ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(505), ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(105), ConstantTable2.ConstantHashValue(28), ConstantTable2.ConstantHashValue(472), ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(1009) To ConstantTable2.ConstantHashValue(58), ConstantTable2.ConstantHashValue(887)
-                            .aqzp = ConstantTable2.ConstantHashValue(26)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(26)
                         Case ConstantTable2.ConstantHashValue(59) To ConstantTable2.ConstantHashValue(262), ConstantTable2.ConstantHashValue(2038)
-                            .aqzp = ConstantTable2.ConstantHashValue(68)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(68)
                         ' The bare 0 here is the literal index zero, not a table value.
                         Case 0, ConstantTable2.ConstantHashValue(527) To ConstantTable2.ConstantHashValue(52), ConstantTable2.ConstantHashValue(24), ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(636), ConstantTable2.ConstantHashValue(61), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(208), ConstantTable2.ConstantHashValue(191), ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(364)
-                            .aqzp = ConstantTable2.ConstantHashValue(64)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(64)
                         Case ConstantTable2.ConstantHashValue(71)
-                            .aqzp = ConstantTable2.ConstantHashValue(121)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(121)
                         Case ConstantTable2.ConstantHashValue(708) To ConstantTable2.ConstantHashValue(360)
-                            .aqzp = ConstantTable2.ConstantHashValue(65)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(65)
                         Case ConstantTable2.ConstantHashValue(306) To ConstantTable2.ConstantHashValue(1542)
-                            .aqzp = ConstantTable2.ConstantHashValue(41)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(41)
                         Case ConstantTable2.ConstantHashValue(681) To ConstantTable2.ConstantHashValue(1790)
-                            .aqzp = ConstantTable2.ConstantHashValue(120)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(120)
                         Case ConstantTable2.ConstantHashValue(2399) To ConstantTable2.ConstantHashValue(963), ConstantTable2.ConstantHashValue(2600), ConstantTable2.ConstantHashValue(1884)
-                            .aqzp = ConstantTable2.ConstantHashValue(86)
+                            .ColorFamily = ConstantTable2.ConstantHashValue(86)
                     End Select
 
                     ' The fill below keeps only the first index for each family and shade pair, so
@@ -374,65 +374,65 @@ Module AssetBuilder
                     ' has.
                     Select Case iw
                         Case ConstantTable2.ConstantHashValue(107), ConstantTable2.ConstantHashValue(62), ConstantTable2.ConstantHashValue(30), ConstantTable2.ConstantHashValue(213), ConstantTable2.ConstantHashValue(258), ConstantTable2.ConstantHashValue(89), ConstantTable2.ConstantHashValue(644), ConstantTable2.ConstantHashValue(46), ConstantTable2.ConstantHashValue(16), ConstantTable2.ConstantHashValue(335), ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(59), 0
-                            .aqzq = ConstantTable2.ConstantHashValue(1)
+                            .ColorShade = ConstantTable2.ConstantHashValue(1)
                         Case ConstantTable2.ConstantHashValue(2226), ConstantTable2.ConstantHashValue(2774), ConstantTable2.ConstantHashValue(156), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(737), ConstantTable2.ConstantHashValue(71), ConstantTable2.ConstantHashValue(708), ConstantTable2.ConstantHashValue(306), ConstantTable2.ConstantHashValue(681), ConstantTable2.ConstantHashValue(2399)
-                            .aqzq = ConstantTable2.ConstantHashValue(1)
+                            .ColorShade = ConstantTable2.ConstantHashValue(1)
                         Case ConstantTable2.ConstantHashValue(113), ConstantTable2.ConstantHashValue(678), ConstantTable2.ConstantHashValue(102), ConstantTable2.ConstantHashValue(111), ConstantTable2.ConstantHashValue(170), ConstantTable2.ConstantHashValue(93), ConstantTable2.ConstantHashValue(203), ConstantTable2.ConstantHashValue(44), ConstantTable2.ConstantHashValue(634), ConstantTable2.ConstantHashValue(336), ConstantTable2.ConstantHashValue(505), ConstantTable2.ConstantHashValue(115), ConstantTable2.ConstantHashValue(527)
-                            .aqzq = ConstantTable2.ConstantHashValue(2)
+                            .ColorShade = ConstantTable2.ConstantHashValue(2)
                         Case ConstantTable2.ConstantHashValue(2045), ConstantTable2.ConstantHashValue(476), ConstantTable2.ConstantHashValue(2821), ConstantTable2.ConstantHashValue(2046), ConstantTable2.ConstantHashValue(77), ConstantTable2.ConstantHashValue(1885), ConstantTable2.ConstantHashValue(633), ConstantTable2.ConstantHashValue(1327)
-                            .aqzq = ConstantTable2.ConstantHashValue(2)
+                            .ColorShade = ConstantTable2.ConstantHashValue(2)
                         Case ConstantTable2.ConstantHashValue(7), ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(8), ConstantTable2.ConstantHashValue(118), ConstantTable2.ConstantHashValue(2), ConstantTable2.ConstantHashValue(96), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(80), ConstantTable2.ConstantHashValue(15), ConstantTable2.ConstantHashValue(54), ConstantTable2.ConstantHashValue(218)
-                            .aqzq = ConstantTable2.ConstantHashValue(12)
+                            .ColorShade = ConstantTable2.ConstantHashValue(12)
                         Case ConstantTable2.ConstantHashValue(268) To ConstantTable2.ConstantHashValue(300), ConstantTable2.ConstantHashValue(13), ConstantTable2.ConstantHashValue(740), ConstantTable2.ConstantHashValue(1529), ConstantTable2.ConstantHashValue(637), ConstantTable2.ConstantHashValue(845)
-                            .aqzq = ConstantTable2.ConstantHashValue(12)
+                            .ColorShade = ConstantTable2.ConstantHashValue(12)
                         Case ConstantTable2.ConstantHashValue(103), ConstantTable2.ConstantHashValue(68), ConstantTable2.ConstantHashValue(9), ConstantTable2.ConstantHashValue(108), ConstantTable2.ConstantHashValue(101), ConstantTable2.ConstantHashValue(356), ConstantTable2.ConstantHashValue(821), ConstantTable2.ConstantHashValue(76), ConstantTable2.ConstantHashValue(173), ConstantTable2.ConstantHashValue(81), ConstantTable2.ConstantHashValue(105), ConstantTable2.ConstantHashValue(55), ConstantTable2.ConstantHashValue(49)
-                            .aqzq = ConstantTable2.ConstantHashValue(7)
+                            .ColorShade = ConstantTable2.ConstantHashValue(7)
                         Case ConstantTable2.ConstantHashValue(2288) To ConstantTable2.ConstantHashValue(705), ConstantTable2.ConstantHashValue(745), ConstantTable2.ConstantHashValue(1528), ConstantTable2.ConstantHashValue(956), ConstantTable2.ConstantHashValue(245), ConstantTable2.ConstantHashValue(158)
-                            .aqzq = ConstantTable2.ConstantHashValue(7)
+                            .ColorShade = ConstantTable2.ConstantHashValue(7)
                         Case ConstantTable2.ConstantHashValue(90), ConstantTable2.ConstantHashValue(64), ConstantTable2.ConstantHashValue(112), ConstantTable2.ConstantHashValue(109), ConstantTable2.ConstantHashValue(206), ConstantTable2.ConstantHashValue(198), ConstantTable2.ConstantHashValue(164), ConstantTable2.ConstantHashValue(674), ConstantTable2.ConstantHashValue(810), ConstantTable2.ConstantHashValue(339), ConstantTable2.ConstantHashValue(28), ConstantTable2.ConstantHashValue(51), ConstantTable2.ConstantHashValue(50)
-                            .aqzq = ConstantTable2.ConstantHashValue(15)
+                            .ColorShade = ConstantTable2.ConstantHashValue(15)
                         Case ConstantTable2.ConstantHashValue(395) To ConstantTable2.ConstantHashValue(282), ConstantTable2.ConstantHashValue(746), ConstantTable2.ConstantHashValue(1550), ConstantTable2.ConstantHashValue(1067), ConstantTable2.ConstantHashValue(1880), ConstantTable2.ConstantHashValue(84)
-                            .aqzq = ConstantTable2.ConstantHashValue(15)
+                            .ColorShade = ConstantTable2.ConstantHashValue(15)
                         Case ConstantTable2.ConstantHashValue(204), ConstantTable2.ConstantHashValue(121), ConstantTable2.ConstantHashValue(10), ConstantTable2.ConstantHashValue(27), ConstantTable2.ConstantHashValue(648), ConstantTable2.ConstantHashValue(199), ConstantTable2.ConstantHashValue(166), ConstantTable2.ConstantHashValue(767), ConstantTable2.ConstantHashValue(14), ConstantTable2.ConstantHashValue(34), ConstantTable2.ConstantHashValue(472), ConstantTable2.ConstantHashValue(60), ConstantTable2.ConstantHashValue(52)
-                            .aqzq = ConstantTable2.ConstantHashValue(8)
+                            .ColorShade = ConstantTable2.ConstantHashValue(8)
                         Case ConstantTable2.ConstantHashValue(43) To ConstantTable2.ConstantHashValue(750), ConstantTable2.ConstantHashValue(398), ConstantTable2.ConstantHashValue(1105), ConstantTable2.ConstantHashValue(169), ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(83)
-                            .aqzq = ConstantTable2.ConstantHashValue(8)
+                            .ColorShade = ConstantTable2.ConstantHashValue(8)
                         Case ConstantTable2.ConstantHashValue(31), ConstantTable2.ConstantHashValue(65), ConstantTable2.ConstantHashValue(18), ConstantTable2.ConstantHashValue(114), ConstantTable2.ConstantHashValue(4), ConstantTable2.ConstantHashValue(221), ConstantTable2.ConstantHashValue(3), ConstantTable2.ConstantHashValue(768), ConstantTable2.ConstantHashValue(25), ConstantTable2.ConstantHashValue(35), ConstantTable2.ConstantHashValue(48), ConstantTable2.ConstantHashValue(116), ConstantTable2.ConstantHashValue(24)
-                            .aqzq = ConstantTable2.ConstantHashValue(6)
+                            .ColorShade = ConstantTable2.ConstantHashValue(6)
                         Case ConstantTable2.ConstantHashValue(2295) To ConstantTable2.ConstantHashValue(160), ConstantTable2.ConstantHashValue(112), ConstantTable2.ConstantHashValue(1370), ConstantTable2.ConstantHashValue(503), ConstantTable2.ConstantHashValue(614), ConstantTable2.ConstantHashValue(843)
-                            .aqzq = ConstantTable2.ConstantHashValue(6)
+                            .ColorShade = ConstantTable2.ConstantHashValue(6)
                         Case ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(41), ConstantTable2.ConstantHashValue(19), ConstantTable2.ConstantHashValue(119), ConstantTable2.ConstantHashValue(91), ConstantTable2.ConstantHashValue(249), ConstantTable2.ConstantHashValue(45), ConstantTable2.ConstantHashValue(420), ConstantTable2.ConstantHashValue(135), ConstantTable2.ConstantHashValue(36), ConstantTable2.ConstantHashValue(1009), ConstantTable2.ConstantHashValue(11), ConstantTable2.ConstantHashValue(271)
-                            .aqzq = ConstantTable2.ConstantHashValue(24)
+                            .ColorShade = ConstantTable2.ConstantHashValue(24)
                         Case ConstantTable2.ConstantHashValue(106) To ConstantTable2.ConstantHashValue(295), ConstantTable2.ConstantHashValue(521), ConstantTable2.ConstantHashValue(416), ConstantTable2.ConstantHashValue(3189), ConstantTable2.ConstantHashValue(615), ConstantTable2.ConstantHashValue(984)
-                            .aqzq = ConstantTable2.ConstantHashValue(24)
+                            .ColorShade = ConstantTable2.ConstantHashValue(24)
                         Case ConstantTable2.ConstantHashValue(104), ConstantTable2.ConstantHashValue(120), ConstantTable2.ConstantHashValue(20), ConstantTable2.ConstantHashValue(32), ConstantTable2.ConstantHashValue(92), ConstantTable2.ConstantHashValue(1326), ConstantTable2.ConstantHashValue(340), ConstantTable2.ConstantHashValue(499), ConstantTable2.ConstantHashValue(137), ConstantTable2.ConstantHashValue(40), ConstantTable2.ConstantHashValue(1146), ConstantTable2.ConstantHashValue(117), ConstantTable2.ConstantHashValue(636), ConstantTable2.ConstantHashValue(636)
-                            .aqzq = ConstantTable2.ConstantHashValue(25)
+                            .ColorShade = ConstantTable2.ConstantHashValue(25)
                         Case ConstantTable2.ConstantHashValue(1517) To ConstantTable2.ConstantHashValue(1946), ConstantTable2.ConstantHashValue(152), ConstantTable2.ConstantHashValue(1850), ConstantTable2.ConstantHashValue(3247), ConstantTable2.ConstantHashValue(728), ConstantTable2.ConstantHashValue(659)
-                            .aqzq = ConstantTable2.ConstantHashValue(25)
+                            .ColorShade = ConstantTable2.ConstantHashValue(25)
                         Case ConstantTable2.ConstantHashValue(17), ConstantTable2.ConstantHashValue(86), ConstantTable2.ConstantHashValue(22), ConstantTable2.ConstantHashValue(33), ConstantTable2.ConstantHashValue(146), ConstantTable2.ConstantHashValue(1358), ConstantTable2.ConstantHashValue(220), ConstantTable2.ConstantHashValue(816), ConstantTable2.ConstantHashValue(138), ConstantTable2.ConstantHashValue(37), ConstantTable2.ConstantHashValue(525), ConstantTable2.ConstantHashValue(236), ConstantTable2.ConstantHashValue(61)
-                            .aqzq = ConstantTable2.ConstantHashValue(4)
+                            .ColorShade = ConstantTable2.ConstantHashValue(4)
                         Case ConstantTable2.ConstantHashValue(299) To ConstantTable2.ConstantHashValue(42), ConstantTable2.ConstantHashValue(748), ConstantTable2.ConstantHashValue(148), ConstantTable2.ConstantHashValue(2044), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1495)
-                            .aqzq = ConstantTable2.ConstantHashValue(4)
+                            .ColorShade = ConstantTable2.ConstantHashValue(4)
                         Case ConstantTable2.ConstantHashValue(215), ConstantTable2.ConstantHashValue(87), ConstantTable2.ConstantHashValue(23), ConstantTable2.ConstantHashValue(94), ConstantTable2.ConstantHashValue(248), ConstantTable2.ConstantHashValue(141), ConstantTable2.ConstantHashValue(209), ConstantTable2.ConstantHashValue(817), ConstantTable2.ConstantHashValue(328), ConstantTable2.ConstantHashValue(39), ConstantTable2.ConstantHashValue(85), ConstantTable2.ConstantHashValue(233), ConstantTable2.ConstantHashValue(6)
-                            .aqzq = ConstantTable2.ConstantHashValue(3)
+                            .ColorShade = ConstantTable2.ConstantHashValue(3)
                         Case ConstantTable2.ConstantHashValue(1958) To ConstantTable2.ConstantHashValue(1854), ConstantTable2.ConstantHashValue(264), ConstantTable2.ConstantHashValue(316), ConstantTable2.ConstantHashValue(353), ConstantTable2.ConstantHashValue(730), ConstantTable2.ConstantHashValue(2402)
-                            .aqzq = ConstantTable2.ConstantHashValue(3)
+                            .ColorShade = ConstantTable2.ConstantHashValue(3)
                         Case ConstantTable2.ConstantHashValue(833), ConstantTable2.ConstantHashValue(88), ConstantTable2.ConstantHashValue(21), ConstantTable2.ConstantHashValue(5), ConstantTable2.ConstantHashValue(251), ConstantTable2.ConstantHashValue(967), ConstantTable2.ConstantHashValue(212), ConstantTable2.ConstantHashValue(1000), ConstantTable2.ConstantHashValue(329), ConstantTable2.ConstantHashValue(190), ConstantTable2.ConstantHashValue(57), ConstantTable2.ConstantHashValue(238), ConstantTable2.ConstantHashValue(208)
-                            .aqzq = ConstantTable2.ConstantHashValue(31)
+                            .ColorShade = ConstantTable2.ConstantHashValue(31)
                         Case ConstantTable2.ConstantHashValue(287) To ConstantTable2.ConstantHashValue(298), ConstantTable2.ConstantHashValue(654), ConstantTable2.ConstantHashValue(177), ConstantTable2.ConstantHashValue(2610), ConstantTable2.ConstantHashValue(731), ConstantTable2.ConstantHashValue(687)
-                            .aqzq = ConstantTable2.ConstantHashValue(31)
+                            .ColorShade = ConstantTable2.ConstantHashValue(31)
                         Case ConstantTable2.ConstantHashValue(526), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(147), ConstantTable2.ConstantHashValue(97), ConstantTable2.ConstantHashValue(214), ConstantTable2.ConstantHashValue(1194), ConstantTable2.ConstantHashValue(47), ConstantTable2.ConstantHashValue(338), ConstantTable2.ConstantHashValue(82), ConstantTable2.ConstantHashValue(38), ConstantTable2.ConstantHashValue(56), ConstantTable2.ConstantHashValue(261), ConstantTable2.ConstantHashValue(191)
-                            .aqzq = ConstantTable2.ConstantHashValue(48)
+                            .ColorShade = ConstantTable2.ConstantHashValue(48)
                         Case ConstantTable2.ConstantHashValue(1858) To ConstantTable2.ConstantHashValue(1300), ConstantTable2.ConstantHashValue(749), ConstantTable2.ConstantHashValue(743), ConstantTable2.ConstantHashValue(2422), ConstantTable2.ConstantHashValue(732), ConstantTable2.ConstantHashValue(963)
-                            .aqzq = ConstantTable2.ConstantHashValue(48)
+                            .ColorShade = ConstantTable2.ConstantHashValue(48)
                         Case ConstantTable2.ConstantHashValue(53), ConstantTable2.ConstantHashValue(458), ConstantTable2.ConstantHashValue(110), ConstantTable2.ConstantHashValue(95), ConstantTable2.ConstantHashValue(279), ConstantTable2.ConstantHashValue(252), ConstantTable2.ConstantHashValue(524), ConstantTable2.ConstantHashValue(631), ConstantTable2.ConstantHashValue(303), ConstantTable2.ConstantHashValue(523), ConstantTable2.ConstantHashValue(58), ConstantTable2.ConstantHashValue(262), ConstantTable2.ConstantHashValue(364)
-                            .aqzq = ConstantTable2.ConstantHashValue(18)
+                            .ColorShade = ConstantTable2.ConstantHashValue(18)
                         Case ConstantTable2.ConstantHashValue(1302) To ConstantTable2.ConstantHashValue(290), ConstantTable2.ConstantHashValue(522), ConstantTable2.ConstantHashValue(386), ConstantTable2.ConstantHashValue(1543), ConstantTable2.ConstantHashValue(584), ConstantTable2.ConstantHashValue(2600)
-                            .aqzq = ConstantTable2.ConstantHashValue(18)
+                            .ColorShade = ConstantTable2.ConstantHashValue(18)
                         Case ConstantTable2.ConstantHashValue(67), ConstantTable2.ConstantHashValue(2038) To ConstantTable2.ConstantHashValue(2773)
-                            .aqzq = ConstantTable2.ConstantHashValue(67)
+                            .ColorShade = ConstantTable2.ConstantHashValue(67)
                         Case ConstantTable2.ConstantHashValue(290) To ConstantTable2.ConstantHashValue(278), ConstantTable2.ConstantHashValue(519), ConstantTable2.ConstantHashValue(360), ConstantTable2.ConstantHashValue(1542), ConstantTable2.ConstantHashValue(1790), ConstantTable2.ConstantHashValue(1884)
-                            .aqzq = ConstantTable2.ConstantHashValue(67)
+                            .ColorShade = ConstantTable2.ConstantHashValue(67)
                     End Select
                 End With
             Next
@@ -445,7 +445,7 @@ Module AssetBuilder
                 For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
                     ' The comparison is against the loop counter, so a family value above .aqzl is
                     ' never counted and never placed in .aqzm.
-                    If .aqzd(iw).aqzp = iwb Then ippx = ippx + ConstantTable2.ConstantHashValue(1)
+                    If .aqzd(iw).ColorFamily = iwb Then ippx = ippx + ConstantTable2.ConstantHashValue(1)
                 Next
                 .aqzi(iwb) = ippx
             Next
@@ -456,7 +456,7 @@ Module AssetBuilder
             For iwb = ConstantTable2.ConstantHashValue(0) To .aqzl
                 For ippx = ConstantTable2.ConstantHashValue(1) To .aqzi(iwb)
                     For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                        If iwb = .aqzd(iw).aqzp And ippx = .aqzd(iw).aqzq Then
+                        If iwb = .aqzd(iw).ColorFamily And ippx = .aqzd(iw).ColorShade Then
                             .aqzm(iwb, ippx) = iw
                             Exit For
                         End If
@@ -464,14 +464,14 @@ Module AssetBuilder
                 Next
             Next
 
-            ' Each group list takes the indices whose .aqzo equals one value, in ascending index
+            ' Each group list takes the indices whose .ColorGroup equals one value, in ascending index
             ' order. The counter is advanced before the store, so the slot at the reset value is
             ' never written.
             iwb = ConstantTable2.ConstantHashValue(0)
             For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
                 ' Indices whose group matches none of the four values tested in these loops appear
                 ' in no list.
-                If .aqzd(iw).aqzo = ConstantTable2.ConstantHashValue(15) Then
+                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(15) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     ' .aqza is bounded by .aqzf, so more matching colours than that throws
                     ' IndexOutOfRangeException. The same holds for Begin with .aqzg, .aqzn with
@@ -481,14 +481,14 @@ Module AssetBuilder
             Next
             iwb = ConstantTable2.ConstantHashValue(0)
             For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).aqzo = ConstantTable2.ConstantHashValue(12) Then
+                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(12) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .Begin(iwb) = iw
                 End If
             Next
             iwb = ConstantTable2.ConstantHashValue(0)
             For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).aqzo = ConstantTable2.ConstantHashValue(2) Then
+                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(2) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .aqzn(iwb) = iw
                 End If
@@ -496,7 +496,7 @@ Module AssetBuilder
 
             iwb = ConstantTable2.ConstantHashValue(0)
             For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).aqzo = ConstantTable2.ConstantHashValue(1) Then
+                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(1) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .aqzb(iwb) = iw
                 End If

@@ -1375,9 +1375,9 @@ Module PassStructures
     End Structure
 
     Public Structure IndexTriple
-        Public aqzo As Integer
-        Public aqzp As Integer
-        Public aqzq As Integer
+        Public ColorGroup As Integer
+        Public ColorFamily As Integer
+        Public ColorShade As Integer
     End Structure
 
     Public Structure MomentStats
