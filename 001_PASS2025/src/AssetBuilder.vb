@@ -13,12 +13,12 @@ Module AssetBuilder
         Dim condg As Integer
         Dim condi As Integer
 
-        ' TileMap is shared with BuildTileMap, which sets .aqzh from the same table entry. Here .aqzh
+        ' TileMap is shared with BuildTileMap, which sets .TopColorIndex from the same table entry. Here .TopColorIndex
         ' bounds the snapshot used by the reordering.
         With TileMap
 
             ' Creazione blocco in 3 dimensioni
-            .aqzh = ConstantTable2.ConstantHashValue(71)
+            .TopColorIndex = ConstantTable2.ConstantHashValue(71)
             cGrad = ConstantTable2.ConstantHashValue(0)
             condg = ConstantTable2.ConstantHashValue(91)
             ' Do ... Loop Until tests at the end, so the body runs at least once even if the start
@@ -112,12 +112,12 @@ Module AssetBuilder
             PaletteColors(ConstantTable2.ConstantHashValue(678)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
 
             ' Swap
-            Dim ss(0 To .aqzh)
-            ' Snapshot of PaletteColors from the start index through .aqzh, taken before any move. ss is
-            ' sized from .aqzh, so every ss index read below must be at most .aqzh, or the read
+            Dim ss(0 To .TopColorIndex)
+            ' Snapshot of PaletteColors from the start index through .TopColorIndex, taken before any move. ss is
+            ' sized from .TopColorIndex, so every ss index read below must be at most .TopColorIndex, or the read
             ' throws IndexOutOfRangeException. Declared without a type, ss holds each colour as an
             ' Object.
-            For cGrad = ConstantTable2.ConstantHashValue(0) To .aqzh : ss(cGrad) = PaletteColors(cGrad) : Next
+            For cGrad = ConstantTable2.ConstantHashValue(0) To .TopColorIndex : ss(cGrad) = PaletteColors(cGrad) : Next
 
             ' Every read in this block comes from the snapshot ss, not from PaletteColors. A colour moved
             ' early is therefore still read at its old place by later moves. Reading PaletteColors here
@@ -251,7 +251,7 @@ Module AssetBuilder
             PaletteColors(ConstantTable2.ConstantHashValue(43)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(105), ConstantTable2.ConstantHashValue(728))
             PaletteColors(ConstantTable2.ConstantHashValue(750)) = RGB(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1542))
             PaletteColors(ConstantTable2.ConstantHashValue(301)) = RGB(ConstantTable2.ConstantHashValue(729), ConstantTable2.ConstantHashValue(1884), ConstantTable2.ConstantHashValue(953))
-            ' Same table entry as .aqzh, so this sets the highest slot of the table and is the
+            ' Same table entry as .TopColorIndex, so this sets the highest slot of the table and is the
             ' last write to it.
             PaletteColors(ConstantTable2.ConstantHashValue(71)) = RGB(ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953), ConstantTable2.ConstantHashValue(953))
 
@@ -262,7 +262,7 @@ Module AssetBuilder
 
     End Sub
     ''' <summary>
-    ''' Classifies each index of .aqzd into a group (.ColorGroup), a family (.ColorFamily) and a shade (.ColorShade).
+    ''' Classifies each index of .ColorEntries into a group (.ColorGroup), a family (.ColorFamily) and a shade (.ColorShade).
     ''' It then builds the family-and-shade table .aqzm, the per-family counts .aqzi and four group
     ''' lists. No colour values are read; everything goes by index, so these lists must follow any
     ''' index change in InitPalette.
@@ -274,7 +274,7 @@ Module AssetBuilder
         Dim iwb As Integer
 
         With TileMap
-            .aqzh = ConstantTable2.ConstantHashValue(71)
+            .TopColorIndex = ConstantTable2.ConstantHashValue(71)
             .aqzf = ConstantTable2.ConstantHashValue(206)
             .aqzg = ConstantTable2.ConstantHashValue(67)
             .aqzl = ConstantTable2.ConstantHashValue(86)
@@ -292,12 +292,12 @@ Module AssetBuilder
             ' IndexOutOfRangeException.
             ReDim .aqzm(.aqzl, .aqze)
             ReDim .aqzi(.aqzl)
-            ReDim .aqzd(.aqzh)
-            ' Same table entry as .aqzh.
+            ReDim .ColorEntries(.TopColorIndex)
+            ' Same table entry as .TopColorIndex.
             .aqzc = ConstantTable2.ConstantHashValue(71)
 
-            For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                With .aqzd(iw)
+            For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
+                With .ColorEntries(iw)
                     ' Select Case takes only the first matching Case, so where ranges or values
                     ' overlap, the earlier Case wins. A "To" range whose first table value exceeds
                     ' the second matches nothing.
@@ -442,10 +442,10 @@ Module AssetBuilder
             ' first shade value up to the count.
             For iwb = ConstantTable2.ConstantHashValue(0) To .aqzl
                 ippx = ConstantTable2.ConstantHashValue(0)
-                For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
+                For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
                     ' The comparison is against the loop counter, so a family value above .aqzl is
                     ' never counted and never placed in .aqzm.
-                    If .aqzd(iw).ColorFamily = iwb Then ippx = ippx + ConstantTable2.ConstantHashValue(1)
+                    If .ColorEntries(iw).ColorFamily = iwb Then ippx = ippx + ConstantTable2.ConstantHashValue(1)
                 Next
                 .aqzi(iwb) = ippx
             Next
@@ -455,8 +455,8 @@ Module AssetBuilder
             ' missing from the run leaves its slot at its old value.
             For iwb = ConstantTable2.ConstantHashValue(0) To .aqzl
                 For ippx = ConstantTable2.ConstantHashValue(1) To .aqzi(iwb)
-                    For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                        If iwb = .aqzd(iw).ColorFamily And ippx = .aqzd(iw).ColorShade Then
+                    For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
+                        If iwb = .ColorEntries(iw).ColorFamily And ippx = .ColorEntries(iw).ColorShade Then
                             .aqzm(iwb, ippx) = iw
                             Exit For
                         End If
@@ -468,10 +468,10 @@ Module AssetBuilder
             ' order. The counter is advanced before the store, so the slot at the reset value is
             ' never written.
             iwb = ConstantTable2.ConstantHashValue(0)
-            For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
+            For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
                 ' Indices whose group matches none of the four values tested in these loops appear
                 ' in no list.
-                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(15) Then
+                If .ColorEntries(iw).ColorGroup = ConstantTable2.ConstantHashValue(15) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     ' .aqza is bounded by .aqzf, so more matching colours than that throws
                     ' IndexOutOfRangeException. The same holds for Begin with .aqzg, .aqzn with
@@ -480,23 +480,23 @@ Module AssetBuilder
                 End If
             Next
             iwb = ConstantTable2.ConstantHashValue(0)
-            For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(12) Then
+            For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
+                If .ColorEntries(iw).ColorGroup = ConstantTable2.ConstantHashValue(12) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .Begin(iwb) = iw
                 End If
             Next
             iwb = ConstantTable2.ConstantHashValue(0)
-            For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(2) Then
+            For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
+                If .ColorEntries(iw).ColorGroup = ConstantTable2.ConstantHashValue(2) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .aqzn(iwb) = iw
                 End If
             Next
 
             iwb = ConstantTable2.ConstantHashValue(0)
-            For iw = ConstantTable2.ConstantHashValue(0) To .aqzh
-                If .aqzd(iw).ColorGroup = ConstantTable2.ConstantHashValue(1) Then
+            For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
+                If .ColorEntries(iw).ColorGroup = ConstantTable2.ConstantHashValue(1) Then
                     iwb = iwb + ConstantTable2.ConstantHashValue(1)
                     .aqzb(iwb) = iw
                 End If

@@ -156,7 +156,7 @@ Module ConstantTable2
             Case 68 : Return 17 ' machine: ButtonSetLoader.PanelFooterButtons.vb:317 CoxRegSolveFor.vb:300 (+4)
             Case 69 : Return 718 ' decided: MenuBuilder2.vb:520,577 count = upper bound of entries in Case 0 and Case 1, so it must reach every slot there (held max CHV(562)=699, CHV(448)=586, h_cca's CHV(735)=717; CHV(657)=8240 and CHV(332)=8600 excepted, held contradictions) and its own slot (:423,:676); ColorChooserFrm.Designer.vb:2172 PreviewBorderPanel y, below the OuterPanel that ends at 683; MetaDisplay3DFrm.Designer.vb:441,482,901,945,989 width of the borderless Zoom/Timer/Azimuth/Scale/SceneScale panels (their contents end at 330); ColorSwatch51.TabIndex (:1475)
             Case 70 : Return 664 ' decided: ColorChooserFrm.Designer.vb:1592 ColorSwatch64.TabIndex, its only use; any value >= 0; distinct
-            Case 71 : Return 330 ' AssetBuilder: .aqzh, the top slot (F19, last write): 331 slots = 182 generated + 149 listed in BuildTileMap
+            Case 71 : Return 330 ' AssetBuilder: .TopColorIndex, the top slot (F19, last write): 331 slots = 182 generated + 149 listed in BuildTileMap
             Case 72 : Return 331 ' decided (moved from 90, which CHV(98) holds: AssetBuilder slot 90): sizes GlobalState.PaletteColors (the AssetBuilder palette), title slot in layout arrays; 0..330 are taken, so the lowest free value
             Case 75 : Return 1206 ' decided: SigmaFrm.Designer.vb:324,2440 form ClientSize and FormBackPanel width: padding 5+5 around MainSplitter CHV(133), whose splitter sits at CHV(63)=948 and leaves the notes pane about 240 px
             Case 76 : Return 101 ' AssetBuilder shade-4 list: F13 = 98+3; colour (126,101,0) between (128,128,0) and (128,64,0) in the 128 hue wheel

@@ -1352,7 +1352,7 @@ Module PassStructures
     End Structure
 
     ''' <summary>
-    ''' Every array here, including the two-dimensional aqzm and the aqzd array, is shared when
+    ''' Every array here, including the two-dimensional aqzm and the ColorEntries array, is shared when
     ''' the record is assigned. None of the Flag fields is tied to an array length by code in this
     ''' module.
     ''' </summary>
@@ -1361,11 +1361,11 @@ Module PassStructures
         Public Begin() As Integer
         Public aqzb() As Integer
         Public aqzc As Integer
-        Public aqzd() As IndexTriple
+        Public ColorEntries() As IndexTriple
         Public aqze As Integer
         Public aqzf As Integer
         Public aqzg As Integer
-        Public aqzh As Integer
+        Public TopColorIndex As Integer
         Public aqzi() As Integer
         Public aqzj As Integer
         Public aqzk As Integer
