@@ -263,7 +263,7 @@ Module AssetBuilder
     End Sub
     ''' <summary>
     ''' Classifies each index of .ColorEntries into a group (.ColorGroup), a family (.ColorFamily) and a shade (.ColorShade).
-    ''' It then builds the family-and-shade table .aqzm, the per-family counts .aqzi and four group
+    ''' It then builds the family-and-shade table .FamilyShadeTable, the per-family counts .FamilyCounts and four group
     ''' lists. No colour values are read; everything goes by index, so these lists must follow any
     ''' index change in InitPalette.
     ''' </summary>
@@ -277,8 +277,8 @@ Module AssetBuilder
             .TopColorIndex = ConstantTable2.ConstantHashValue(71)
             .aqzf = ConstantTable2.ConstantHashValue(206)
             .aqzg = ConstantTable2.ConstantHashValue(67)
-            .aqzl = ConstantTable2.ConstantHashValue(86)
-            .aqze = ConstantTable2.ConstantHashValue(67)
+            .MaxFamily = ConstantTable2.ConstantHashValue(86)
+            .MaxShade = ConstantTable2.ConstantHashValue(67)
             .aqzk = ConstantTable2.ConstantHashValue(107)
             .aqzj = ConstantTable2.ConstantHashValue(107)
             ' ReDim without Preserve discards earlier contents, so each call rebuilds all tables
@@ -287,11 +287,11 @@ Module AssetBuilder
             ReDim .Begin(.aqzg)
             ReDim .aqzb(.aqzj)
             ReDim .aqzn(.aqzk)
-            ' The first index is the family and the second is the shade. .aqze bounds the shade,
-            ' so no family may hold more colours than .aqze, or the fill below throws
+            ' The first index is the family and the second is the shade. .MaxShade bounds the shade,
+            ' so no family may hold more colours than .MaxShade, or the fill below throws
             ' IndexOutOfRangeException.
-            ReDim .aqzm(.aqzl, .aqze)
-            ReDim .aqzi(.aqzl)
+            ReDim .FamilyShadeTable(.MaxFamily, .MaxShade)
+            ReDim .FamilyCounts(.MaxFamily)
             ReDim .ColorEntries(.TopColorIndex)
             ' Same table entry as .TopColorIndex.
             .aqzc = ConstantTable2.ConstantHashValue(71)
@@ -440,24 +440,24 @@ Module AssetBuilder
             ' Counts how many indices carry each family value. That count later bounds the shade
             ' loop for the family, so the shades in each family must run without gaps from the
             ' first shade value up to the count.
-            For iwb = ConstantTable2.ConstantHashValue(0) To .aqzl
+            For iwb = ConstantTable2.ConstantHashValue(0) To .MaxFamily
                 ippx = ConstantTable2.ConstantHashValue(0)
                 For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
-                    ' The comparison is against the loop counter, so a family value above .aqzl is
-                    ' never counted and never placed in .aqzm.
+                    ' The comparison is against the loop counter, so a family value above .MaxFamily is
+                    ' never counted and never placed in .FamilyShadeTable.
                     If .ColorEntries(iw).ColorFamily = iwb Then ippx = ippx + ConstantTable2.ConstantHashValue(1)
                 Next
-                .aqzi(iwb) = ippx
+                .FamilyCounts(iwb) = ippx
             Next
             ' For each family and each shade up to that family's count, stores the lowest index
             ' with that family and shade. Exit For keeps the first match, so a duplicate pair
             ' leaves the later index out. A shade above the count is never placed, and a shade
             ' missing from the run leaves its slot at its old value.
-            For iwb = ConstantTable2.ConstantHashValue(0) To .aqzl
-                For ippx = ConstantTable2.ConstantHashValue(1) To .aqzi(iwb)
+            For iwb = ConstantTable2.ConstantHashValue(0) To .MaxFamily
+                For ippx = ConstantTable2.ConstantHashValue(1) To .FamilyCounts(iwb)
                     For iw = ConstantTable2.ConstantHashValue(0) To .TopColorIndex
                         If iwb = .ColorEntries(iw).ColorFamily And ippx = .ColorEntries(iw).ColorShade Then
-                            .aqzm(iwb, ippx) = iw
+                            .FamilyShadeTable(iwb, ippx) = iw
                             Exit For
                         End If
                     Next

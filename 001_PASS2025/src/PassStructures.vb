@@ -1352,7 +1352,7 @@ Module PassStructures
     End Structure
 
     ''' <summary>
-    ''' Every array here, including the two-dimensional aqzm and the ColorEntries array, is shared when
+    ''' Every array here, including the two-dimensional FamilyShadeTable and the ColorEntries array, is shared when
     ''' the record is assigned. None of the Flag fields is tied to an array length by code in this
     ''' module.
     ''' </summary>
@@ -1362,15 +1362,15 @@ Module PassStructures
         Public aqzb() As Integer
         Public aqzc As Integer
         Public ColorEntries() As IndexTriple
-        Public aqze As Integer
+        Public MaxShade As Integer
         Public aqzf As Integer
         Public aqzg As Integer
         Public TopColorIndex As Integer
-        Public aqzi() As Integer
+        Public FamilyCounts() As Integer
         Public aqzj As Integer
         Public aqzk As Integer
-        Public aqzl As Integer
-        Public aqzm(,) As Integer
+        Public MaxFamily As Integer
+        Public FamilyShadeTable(,) As Integer
         Public aqzn() As Integer
     End Structure
 
