@@ -25,19 +25,19 @@ Module BiomassPartitioner
     Private Sub ReadInputs(ByRef Iter As Integer, ByRef Intv As Integer, ByRef grp As Integer, ByRef G As PassStructures.RiskInputs, ByRef z As Double(,), ByRef chosen As Integer, ByRef Mtd As Integer)
         G.RatioInputType = Mtd
         G.Allocation = chosen
-        ' RatioInputType says which of RU and asjx is entered, and the other is derived as a quotient.
+        ' RatioInputType says which of RU and RLowerLimit is entered, and the other is derived as a quotient.
         ' Because / is floating-point division, a zero input gives a non-finite result instead of
         ' an exception. Other RatioInputType values leave both fields unchanged.
         Select Case G.RatioInputType
             Case 0
                 G.RU = z(ConstantTable2.ConstantHashValue(1), grp)
-                G.asjx = z(ConstantTable2.ConstantHashValue(2), grp)
+                G.RLowerLimit = z(ConstantTable2.ConstantHashValue(2), grp)
             Case 1
                 G.RU = z(ConstantTable2.ConstantHashValue(1), grp)
-                G.asjx = ConstantTable2.ConstantKeyValue(0) / G.RU
+                G.RLowerLimit = ConstantTable2.ConstantKeyValue(0) / G.RU
             Case 2
-                G.asjx = z(ConstantTable2.ConstantHashValue(2), grp)
-                G.RU = ConstantTable2.ConstantKeyValue(0) / G.asjx
+                G.RLowerLimit = z(ConstantTable2.ConstantHashValue(2), grp)
+                G.RU = ConstantTable2.ConstantKeyValue(0) / G.RLowerLimit
         End Select
         G.R1 = z(ConstantTable2.ConstantHashValue(12), grp)
         G.Alpha = z(ConstantTable2.ConstantHashValue(15), grp)
@@ -123,8 +123,8 @@ Module BiomassPartitioner
         ' result.
         H.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If H.RU <= ConstantTable2.ConstantKeyValue(0) Then Exit Sub
-        ' asjx must lie strictly between the two key values. And evaluates both comparisons.
-        If Not (H.asjx > ConstantTable2.ConstantKeyValue(5) And H.asjx < ConstantTable2.ConstantKeyValue(0)) Then Exit Sub
+        ' RLowerLimit must lie strictly between the two key values. And evaluates both comparisons.
+        If Not (H.RLowerLimit > ConstantTable2.ConstantKeyValue(5) And H.RLowerLimit < ConstantTable2.ConstantKeyValue(0)) Then Exit Sub
         If H.R1 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
         If H.Alpha = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If H.N1 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
@@ -135,8 +135,8 @@ Module BiomassPartitioner
         PUpper = ConstantTable2.ConstantKeyValue(0) - H.Alpha
         FUpper = ApproximationMath.NoncentralBetaQuantile(PUpper, DF1, DF2)
         FLower = ApproximationMath.NoncentralBetaQuantile(H.Alpha, DF1, DF2)
-        ' Example: FUpper 2, asjx 0.8 and R1 1.6 give RLow 1.0.
-        RLow = FUpper * H.asjx / H.R1
+        ' Example: FUpper 2, RLowerLimit 0.8 and R1 1.6 give RLow 1.0.
+        RLow = FUpper * H.RLowerLimit / H.R1
         RHigh = FLower * H.RU / H.R1
         ' When the two bounds do not form an interval, the result is set to a key value instead of
         ' a negative difference.

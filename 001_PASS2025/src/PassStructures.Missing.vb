@@ -2,9 +2,9 @@ Partial Module PassStructures
 
     Partial Public Structure RiskInputs
         ' The callers reach the numbered slots by their original names, which run in step with the declaration:
-        ' Value1 .. Value9 are asjx .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. EnteredPercentN1.
+        ' Value1 .. Value9 are RLowerLimit .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. EnteredPercentN1.
         ' N2 is the second group size (N = N1 + N2); the files that call it E_R reach the same slot.
-        Public Property asjx As Double
+        Public Property RLowerLimit As Double
             Get
                 Return Value1
             End Get
