@@ -47,7 +47,7 @@ L0:
                 allocationCase = sng.Allocation
                 GoTo L12
             Case 166
-                sng.asha = data(ConstantTable2.ConstantHashValue(2), column)
+                sng.CommonSD = data(ConstantTable2.ConstantHashValue(2), column)
                 mainState = 12
                 GoTo L0
             Case 167
@@ -307,10 +307,10 @@ L14:
 
         If Bedtype.asgw <> ConstantTable2.ConstantKeyValue(9) Then
             If Bedtype.asgx <> ConstantTable2.ConstantKeyValue(9) Then
-                ' An input equal to ConstantKeyValue(9) stops the computation. asha is the divisor
+                ' An input equal to ConstantKeyValue(9) stops the computation. CommonSD is the divisor
                 ' of both z values, so it must pass the greater-than test first.
-                If Bedtype.asha > ConstantTable2.ConstantKeyValue(5) AndAlso Bedtype.asgy <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.ashb <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.ashc <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.Alpha <> ConstantTable2.ConstantKeyValue(9) Then
-                    Dim zFirst As Double = (Bedtype.asgy - Bedtype.asgw) / Bedtype.asha
+                If Bedtype.CommonSD > ConstantTable2.ConstantKeyValue(5) AndAlso Bedtype.asgy <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.ashb <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.ashc <> ConstantTable2.ConstantKeyValue(9) AndAlso Bedtype.Alpha <> ConstantTable2.ConstantKeyValue(9) Then
+                    Dim zFirst As Double = (Bedtype.asgy - Bedtype.asgw) / Bedtype.CommonSD
                     GoTo L1
 L0:
                     Dim standardError As Double
@@ -326,7 +326,7 @@ L0:
                             stepA = 12
                             GoTo L0
                         Case 169
-                            boundSecond = Bedtype.asgx + Bedtype.asha * kernelSecond / (ConstantTable2.ConstantKeyValue(0) - tailSecond)
+                            boundSecond = Bedtype.asgx + Bedtype.CommonSD * kernelSecond / (ConstantTable2.ConstantKeyValue(0) - tailSecond)
                             stepA = 23
                             GoTo L0
                         Case 170
@@ -347,7 +347,7 @@ L0:
                             stepA = 9
                             GoTo L0
                         Case 173
-                            zSecond = (Bedtype.asgy - Bedtype.asgx) / Bedtype.asha
+                            zSecond = (Bedtype.asgy - Bedtype.asgx) / Bedtype.CommonSD
                             stepA = 14
                             GoTo L0
                         Case 174
@@ -357,9 +357,9 @@ L0:
                             stepA = 15
                             GoTo L0
                         Case 175
-                            ' Shifts asgw by asha times the kernel-over-remaining-tail ratio.
+                            ' Shifts asgw by CommonSD times the kernel-over-remaining-tail ratio.
                             ' boundSecond applies the same form to asgx.
-                            boundFirst = Bedtype.asgw + Bedtype.asha * kernelFirst / (ConstantTable2.ConstantKeyValue(0) - tailFirst)
+                            boundFirst = Bedtype.asgw + Bedtype.CommonSD * kernelFirst / (ConstantTable2.ConstantKeyValue(0) - tailFirst)
                             stepA = 8
                             GoTo L0
                         Case 176
@@ -387,7 +387,7 @@ L3:
                             stepB = -11
                             GoTo L3
                         Case -171
-                            varianceSecond = Bedtype.asha * Bedtype.asha * termSecond
+                            varianceSecond = Bedtype.CommonSD * Bedtype.CommonSD * termSecond
                             stepB = -1
                             GoTo L3
                         Case -170
@@ -397,7 +397,7 @@ L3:
                             stepB = Support.ValueSource.SeedKey(93)
                             GoTo L3
                         Case -169
-                            ' termFirst scales asha squared into varianceFirst, so it must be
+                            ' termFirst scales CommonSD squared into varianceFirst, so it must be
                             ' computed before varianceFirst.
                             termFirst = ConstantTable2.ConstantKeyValue(0) + zFirst * kernelFirst / (ConstantTable2.ConstantKeyValue(0) - tailFirst) - kernelFirst * kernelFirst / (ConstantTable2.ConstantKeyValue(0) - tailFirst) ^ ConstantTable2.ConstantKeyValue(8)
                             stepB = -16
@@ -417,7 +417,7 @@ L3:
                             stepB = -15
                             GoTo L3
                         Case -165
-                            varianceFirst = Bedtype.asha * Bedtype.asha * termFirst
+                            varianceFirst = Bedtype.CommonSD * Bedtype.CommonSD * termFirst
                             stepB = -4
                             GoTo L3
                         Case -164

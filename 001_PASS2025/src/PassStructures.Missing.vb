@@ -1161,7 +1161,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asha As Double
+        Public Property CommonSD As Double
             Get
                 Return Value5
             End Get
