@@ -13,9 +13,9 @@ Module BoundaryCalculator3
     iteration = ConstantTable2.ConstantHashValue(0)
     lowerMargin = grid(ConstantTable2.ConstantHashValue(1), column)
     upperMargin = grid(ConstantTable2.ConstantHashValue(2), column)
-    allocation = inputs.arvg
+    allocation = inputs.AllocationMode
 
-    ' If inputs.arvg is not 0, 1 or 2, groupSize1 keeps the caller's value, and so does groupSize2
+    ' If inputs.AllocationMode is not 0, 1 or 2, groupSize1 keeps the caller's value, and so does groupSize2
     ' apart from the floor below.
     Select Case allocation
       Case 0

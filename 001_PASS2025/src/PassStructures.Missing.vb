@@ -1903,9 +1903,9 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure ReferenceInputSet
-        ' BoundaryCalculator3: arvg is the allocation code, arvq (non-zero: normal rather than t) and arvt (the
+        ' BoundaryCalculator3: AllocationMode is the allocation code, arvq (non-zero: normal rather than t) and arvt (the
         ' tail code) sit 10 and 13 numbered slots later, as Flag14 and Flag17 do in EquivalenceInputSet.
-        Public Property arvg As Integer
+        Public Property AllocationMode As Integer
             Get
                 Return Flag4
             End Get
