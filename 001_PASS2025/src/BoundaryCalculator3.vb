@@ -101,9 +101,9 @@ Module BoundaryCalculator3
     Select Case inputs.arvt
       Case ConstantTable2.ConstantHashValue(1)
         boundary = (upperMargin - target) / standardError + noncentrality
-        ' A nonzero arvq selects ComputeTailValue, which ignores degreesOfFreedom. Otherwise
+        ' A nonzero UseNormal selects ComputeTailValue, which ignores degreesOfFreedom. Otherwise
         ' ComputeCharacteristicValue uses the degrees of freedom and noncentrality.
-        If inputs.arvq <> ConstantTable2.ConstantHashValue(0) Then
+        If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
           beta = ApproximationMath.ComputeTailValue(boundary)
         Else
           beta = ApproximationMath.ComputeCharacteristicValue(boundary, degreesOfFreedom, noncentrality)
@@ -112,7 +112,7 @@ Module BoundaryCalculator3
         Return
       Case ConstantTable2.ConstantHashValue(2)
         boundaryValue = (upperMargin - target) / standardError + noncentrality
-        If inputs.arvq <> ConstantTable2.ConstantHashValue(0) Then
+        If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
           power = ApproximationMath.ComputeTailValue(boundaryValue)
         Else
           power = ApproximationMath.ComputeCharacteristicValue(boundaryValue, degreesOfFreedom, noncentrality)
@@ -127,7 +127,7 @@ Module BoundaryCalculator3
     ' was larger.
     If upperLimit < lowerLimit Then NumericHelpers.SwapDoubleRefs(upperLimit, lowerLimit)
 
-    If inputs.arvq <> ConstantTable2.ConstantHashValue(0) Then
+    If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
       lowerProbability = ApproximationMath.ComputeTailValue(lowerLimit)
       upperProbability = ApproximationMath.ComputeTailValue(upperLimit)
     Else
@@ -159,10 +159,10 @@ Module BoundaryCalculator3
         testAlpha = alpha / ConstantTable2.ConstantKeyValue(8)
     End Select
 
-    If inputs.arvq <> ConstantTable2.ConstantHashValue(0) Then
+    If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
       quantile = ApproximationMath.SolveLowerBound(testAlpha)
     Else
-      ' degreesOfFreedom is recalculated only here. With arvq nonzero, the ByRef value passed in
+      ' degreesOfFreedom is recalculated only here. With UseNormal nonzero, the ByRef value passed in
       ' comes back unchanged.
       degreesOfFreedom = sampleSize1 + sampleSize2 - ConstantTable2.ConstantKeyValue(8)
       quantile = ApproximationMath.EvaluateRegionA(testAlpha, degreesOfFreedom)

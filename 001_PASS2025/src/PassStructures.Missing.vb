@@ -1903,7 +1903,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure ReferenceInputSet
-        ' BoundaryCalculator3: AllocationMode is the allocation code, arvq (non-zero: normal rather than t) and arvt (the
+        ' BoundaryCalculator3: AllocationMode is the allocation code, UseNormal (non-zero: normal rather than t) and arvt (the
         ' tail code) sit 10 and 13 numbered slots later, as Flag14 and Flag17 do in EquivalenceInputSet.
         Public Property AllocationMode As Integer
             Get
@@ -1914,7 +1914,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arvq As Integer
+        Public Property UseNormal As Integer
             Get
                 Return Flag14
             End Get
