@@ -63,7 +63,7 @@ Module BoundaryCalculator3
   End Function
 
   ''' <summary>
-  ''' Fills beta and power for the test direction in inputs.arvt. For the interval case,
+  ''' Fills beta and power for the test direction in inputs.TailCode. For the interval case,
   ''' criticalValue must already come from ComputeCriticalBounds.
   ''' </summary>
   Private Sub ComputeTailProbabilities(ByRef testCode As Integer, ByRef difference As Double, ByRef degreesOfFreedom As Double, ByRef sampleSize1 As Double, ByRef sampleSize2 As Double, ByRef noncentrality As Double, ByRef sigma1 As Double, ByRef sigma2 As Double, ByRef correlation As Double, ByRef upperMargin As Double, ByRef lowerMargin As Double, ByRef criticalValue As Double, ByRef beta As Double, ByRef power As Double, ByRef inputs As PassStructures.ReferenceInputSet)
@@ -98,7 +98,7 @@ Module BoundaryCalculator3
 
     ' The two single-bound directions return early and use upperMargin. Only the remaining
     ' direction reads criticalValue and lowerMargin.
-    Select Case inputs.arvt
+    Select Case inputs.TailCode
       Case ConstantTable2.ConstantHashValue(1)
         boundary = (upperMargin - target) / standardError + noncentrality
         ' A nonzero UseNormal selects ComputeTailValue, which ignores degreesOfFreedom. Otherwise
@@ -148,7 +148,7 @@ Module BoundaryCalculator3
     Dim quantile As Double
     Dim standardError As Double
 
-    Select Case inputs.arvt
+    Select Case inputs.TailCode
       Case ConstantTable2.ConstantHashValue(1)
         testAlpha = ConstantTable2.ConstantKeyValue(0) - alpha
       Case ConstantTable2.ConstantHashValue(2)
@@ -171,9 +171,9 @@ Module BoundaryCalculator3
     standardError = CombinedVariance(sigma1, sigma2, correlation) * (ConstantTable2.ConstantKeyValue(0) / sampleSize1 + ConstantTable2.ConstantKeyValue(0) / sampleSize2)
     standardError = Math.Sqrt(Math.Abs(standardError))
 
-    code = inputs.arvt
-    ' For arvt from ConstantHashValue(1) to ConstantHashValue(1)+ConstantHashValue(1), only
-    ' criticalValue is set and the bounds are left untouched. For any other arvt, the bounds are
+    code = inputs.TailCode
+    ' For TailCode from ConstantHashValue(1) to ConstantHashValue(1)+ConstantHashValue(1), only
+    ' criticalValue is set and the bounds are left untouched. For any other TailCode, the bounds are
     ' set and criticalValue takes the upper bound.
     If code >= ConstantTable2.ConstantHashValue(1) AndAlso code <= ConstantTable2.ConstantHashValue(1) + ConstantTable2.ConstantHashValue(1) Then
       criticalValue = quantile * standardError

@@ -1903,7 +1903,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure ReferenceInputSet
-        ' BoundaryCalculator3: AllocationMode is the allocation code, UseNormal (non-zero: normal rather than t) and arvt (the
+        ' BoundaryCalculator3: AllocationMode is the allocation code, UseNormal (non-zero: normal rather than t) and TailCode (the
         ' tail code) sit 10 and 13 numbered slots later, as Flag14 and Flag17 do in EquivalenceInputSet.
         Public Property AllocationMode As Integer
             Get
@@ -1923,7 +1923,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arvt As Integer
+        Public Property TailCode As Integer
             Get
                 Return Flag17
             End Get
