@@ -34,7 +34,7 @@ Module BoundaryMath
         ' Otherwise noncentrality is the key-5 constant and the tail function is used.
         If inputSet.UseNormal = 0 Then
             degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)
-            scaledSigma = ScaleByRoot(sigma, sampleSize, inputSet.arzi)
+            scaledSigma = ScaleByRoot(sigma, sampleSize, inputSet.PopulationSize)
             If scaledSigma > ConstantTable2.ConstantKeyValue(5) Then
                 noncentrality = (mean - reference) / (scaledSigma * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize))
             Else
@@ -161,7 +161,7 @@ Module BoundaryMath
             sampleSize = ConstantTable2.ConstantKeyValue(0)
         End If
 
-        standardError = ScaleByRoot(sigma, sampleSize, inputSet.arzi) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize)
+        standardError = ScaleByRoot(sigma, sampleSize, inputSet.PopulationSize) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize)
         ' Both results start at the key-9 constant; nothing here computes them.
         lowerResult = ConstantTable2.ConstantKeyValue(9)
         upperResult = ConstantTable2.ConstantKeyValue(9)

@@ -28,7 +28,7 @@ Module LeafGrowthCalculator
         ' Nratioder is then a divisor in the Sqrt term of NR.
         Nratioder = Fix(z(ConstantTable2.ConstantHashValue(24), grp) * M)
         If Nratioder < ConstantTable2.ConstantKeyValue(0) Then Nratioder = ConstantTable2.ConstantKeyValue(0)
-        NR = BoundaryMath.ScaleByRoot(lower, Nratioder, est.arzi) * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Nratioder)
+        NR = BoundaryMath.ScaleByRoot(lower, Nratioder, est.PopulationSize) * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Nratioder)
         Spower = ConstantTable2.ConstantKeyValue(0) - J2
         Call BoundaryMath.ApplyBoundaryStep(J1, Bound, Nratioder, ese, X, xx, i, NR, est)
         Rho = ConstantTable2.ConstantKeyValue(9)

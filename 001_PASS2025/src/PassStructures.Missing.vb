@@ -626,7 +626,7 @@ Partial Module PassStructures
 
     Partial Public Structure EquivalenceInputSet
         ' The obfuscated names run in step with the whole declaration, starting with Children as aryl (just
-        ' after PrecisionInputs' IterationMax): Flag1 is arym, Value1 arzi, Flag18 .. Flag24 asaj .. asap.
+        ' after PrecisionInputs' IterationMax): Flag1 is arym, Value1 PopulationSize, Flag18 .. Flag24 asaj .. asap.
         ' Roles, from the solvers: AllocationMode (Flag2) says which sample size is entered (0 N1 only, 1 N1 and a
         ' ratio, 2 a total and a share); UseNormal (Flag14) non-zero uses the normal rather than the t
         ' distribution; EqualVariances (Flag15) non-zero takes the second standard deviation equal to the first;
@@ -642,7 +642,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property arzi As Double
+        Public Property PopulationSize As Double
             Get
                 Return Value1
             End Get

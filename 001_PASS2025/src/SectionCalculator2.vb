@@ -24,7 +24,7 @@ Module SectionCalculator2
         If SampleSize < ConstantTable2.ConstantKeyValue(0) Then
             SampleSize = ConstantTable2.ConstantKeyValue(0)
         End If
-        Scaled = BoundaryMath.ScaleByRoot(Interpolated, SampleSize, Inputs.arzi) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / SampleSize)
+        Scaled = BoundaryMath.ScaleByRoot(Interpolated, SampleSize, Inputs.PopulationSize) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / SampleSize)
         Complement = ConstantTable2.ConstantKeyValue(0) - Fraction
         BoundaryMath.ApplyBoundaryStep(Limit, Boundary, SampleSize, Param1, Param2, Param3, Param4, Scaled, Inputs)
         ' The bounds are reset to the same constant after the boundary step, not taken from its

@@ -27,7 +27,7 @@ Module ShootGrowthCalculator
         ' falling below the key value before it is used as a divisor inside Sqrt.
         Nratioder = Fix(z(ConstantTable2.ConstantHashValue(24), grp) * M)
         If Nratioder < ConstantTable2.ConstantKeyValue(0) Then Nratioder = ConstantTable2.ConstantKeyValue(0)
-        NR = BoundaryMath.ScaleByRoot(lower, Nratioder, est.arzi) * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Nratioder)
+        NR = BoundaryMath.ScaleByRoot(lower, Nratioder, est.PopulationSize) * System.Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Nratioder)
         Spower = ConstantTable2.ConstantKeyValue(0) - J2
         Call BoundaryMath.ApplyBoundaryStep(J1, Bound, Nratioder, ese, X, xx, i, NR, est)
         Rho = ConstantTable2.ConstantKeyValue(9)
