@@ -96,9 +96,9 @@ Module AlternateShapeCalculator
                     inputs.askd = values(ConstantTable2.ConstantHashValue(3), column)
                     stage = 11
                 Case 189
-                    ' asjy is taken from table row ConstantHashValue(1), and ComputePower tests it
+                    ' NullRatio is taken from table row ConstantHashValue(1), and ComputePower tests it
                     ' before anything else.
-                    inputs.asjy = values(ConstantTable2.ConstantHashValue(1), column)
+                    inputs.NullRatio = values(ConstantTable2.ConstantHashValue(1), column)
                     stage = ConstantTable2.ConstantHashValue(48)
                 Case 190
                     inputs.R1 = values(ConstantTable2.ConstantHashValue(2), column)
@@ -243,9 +243,9 @@ Module AlternateShapeCalculator
         ' Set before any check, so every early exit leaves CalculatedPower at ConstantKeyValue(9).
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
-        ' asjy is tested alone first. If it is not above ConstantKeyValue(5), CalculatedPower keeps its
+        ' NullRatio is tested alone first. If it is not above ConstantKeyValue(5), CalculatedPower keeps its
         ' initial value.
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, so these
             ' bounds are checked before any arithmetic. Any failure ends the routine with CalculatedPower
             ' unchanged.
@@ -271,17 +271,17 @@ Module AlternateShapeCalculator
                         stage = stage Xor ConstantTable2.ConstantHashValue(271)
                         Select Case stage
                             Case 180
-                                term5 = ConstantTable2.ConstantKeyValue(8) * inputs.asjy * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
+                                term5 = ConstantTable2.ConstantKeyValue(8) * inputs.NullRatio * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
                                 stage = 25
                             Case 181
-                                term2 = inputs.asjy * inputs.asjy * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
+                                term2 = inputs.NullRatio * inputs.NullRatio * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
                                 stage = 23
                             Case 182
                                 ' term5 is subtracted, so variance can reach 0 or go negative.
                                 variance = ConstantTable2.ConstantKeyValue(8) * (term1 + term2 + term3 + term4 - term5)
                                 stage = 21
                             Case 183
-                                term4 = inputs.asjy * inputs.asjy * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
+                                term4 = inputs.NullRatio * inputs.NullRatio * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
                                 stage = 27
                             Case 184
                                 term3 = inputs.askc * inputs.askc / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
@@ -366,7 +366,7 @@ Module AlternateShapeCalculator
                                 stage = 22
                             Case 188
                                 ' Math.Abs keeps the square root real when variance is negative.
-                                shift = (inputs.R1 - inputs.asjy) * inputs.asjz / Math.Sqrt(Math.Abs(variance / totalDf))
+                                shift = (inputs.R1 - inputs.NullRatio) * inputs.asjz / Math.Sqrt(Math.Abs(variance / totalDf))
                                 stage = 20
                             Case 189
                                 Return

@@ -28,7 +28,7 @@ Module ColumnLimits
         Dim selector As Integer, current As Double, temp As Double, rounded As Double, scaled As Double
         inputs.Allocation = allocationCode
         inputs.M = values(ConstantTable2.ConstantHashValue(7), column)
-        inputs.asjy = values(ConstantTable2.ConstantHashValue(1), column)
+        inputs.NullRatio = values(ConstantTable2.ConstantHashValue(1), column)
         inputs.R1 = values(ConstantTable2.ConstantHashValue(2), column)
         inputs.aska = values(ConstantTable2.ConstantHashValue(12), column)
         inputs.askb = values(ConstantTable2.ConstantHashValue(4), column)
@@ -125,7 +125,7 @@ Module ColumnLimits
 
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
 
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) Then
                 If inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso _
                    inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso _
@@ -144,17 +144,17 @@ Module ColumnLimits
                         akl = inputs.aska - inputs.askb
                         tc = Math.Pow(inputs.R1 * inputs.aska - inputs.askc + inputs.askc / inputs.M,
                                       ConstantTable2.ConstantKeyValue(8))
-                        tem3 = inputs.asjy * inputs.asjy *
+                        tem3 = inputs.NullRatio * inputs.NullRatio *
                                Math.Pow(akl + inputs.askb / inputs.M, ConstantTable2.ConstantKeyValue(8))
                         tem2 = inputs.askc * inputs.askc *
                                (inputs.M - ConstantTable2.ConstantKeyValue(0)) / (inputs.M * inputs.M)
-                        tem5 = inputs.asjy * inputs.asjy * inputs.askb * inputs.askb *
+                        tem5 = inputs.NullRatio * inputs.NullRatio * inputs.askb * inputs.askb *
                                (inputs.M - ConstantTable2.ConstantKeyValue(0)) / (inputs.M * inputs.M)
                         efla = ConstantTable2.ConstantKeyValue(8) * (tc + tem3 + tem2 + tem5)
                         ' alfba is only computed after this check. Math.Abs stops Math.Sqrt from
                         ' returning NaN when efla is negative.
                         If Math.Sqrt(Math.Abs(efla)) > ConstantTable2.ConstantKeyValue(5) Then
-                            alfba = (inputs.R1 - inputs.asjy) * inputs.aska /
+                            alfba = (inputs.R1 - inputs.NullRatio) * inputs.aska /
                                     Math.Sqrt(Math.Abs(efla / inputs.N1))
                             rng = settings.Sides
                             ' settings.Sides, offset by ConstantHashValue(1), picks the test. Cases

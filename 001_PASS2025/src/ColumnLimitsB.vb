@@ -28,7 +28,7 @@ Module ColumnLimitsB
         Dim selector As Integer, current As Double, temp As Double, rounded As Double, scaled As Double
         inputs.Allocation = allocationCode
         inputs.M = values(ConstantTable2.ConstantHashValue(7), column)
-        inputs.asjy = values(ConstantTable2.ConstantHashValue(1), column)
+        inputs.NullRatio = values(ConstantTable2.ConstantHashValue(1), column)
         inputs.R1 = values(ConstantTable2.ConstantHashValue(2), column)
         inputs.aska = values(ConstantTable2.ConstantHashValue(12), column)
         inputs.askb = values(ConstantTable2.ConstantHashValue(4), column)
@@ -126,7 +126,7 @@ Module ColumnLimitsB
         ' degrees is computed before the checks but only used after the block requires it to be at
         ' least ConstantKeyValue(0). It is the divisor on the alfba line.
         degrees = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso _
                inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso _
                degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.aska > ConstantTable2.ConstantKeyValue(5) Then
@@ -153,19 +153,19 @@ Module ColumnLimitsB
                         ' together.
                         lead = inputs.R1 * inputs.aska - inputs.askc
                         tc = Math.Pow(lead + inputs.askc / inputs.M, ConstantTable2.ConstantKeyValue(8))
-                        tem3 = inputs.asjy * inputs.asjy *
+                        tem3 = inputs.NullRatio * inputs.NullRatio *
                                Math.Pow(akl + inputs.askb / inputs.M, ConstantTable2.ConstantKeyValue(8))
                         tem2 = inputs.askc * inputs.askc *
                                (inputs.M - ConstantTable2.ConstantKeyValue(0)) / (inputs.M * inputs.M)
-                        tem5 = inputs.asjy * inputs.asjy * inputs.askb * inputs.askb *
+                        tem5 = inputs.NullRatio * inputs.NullRatio * inputs.askb * inputs.askb *
                                (inputs.M - ConstantTable2.ConstantKeyValue(0)) / (inputs.M * inputs.M)
                         ' crossTerm is subtracted from the sum, so efla can shrink or turn
                         ' negative as askd grows. Math.Abs below keeps Math.Sqrt defined.
-                        crossTerm = ConstantTable2.ConstantKeyValue(8) * inputs.asjy * lead * akl * inputs.askd * inputs.askd
+                        crossTerm = ConstantTable2.ConstantKeyValue(8) * inputs.NullRatio * lead * akl * inputs.askd * inputs.askd
                         efla = ConstantTable2.ConstantKeyValue(8) * (tc + tem3 + tem2 + tem5 - crossTerm)
                         ' alfba is only computed once this check passes.
                         If Math.Sqrt(Math.Abs(efla)) > ConstantTable2.ConstantKeyValue(5) Then
-                            alfba = (inputs.R1 - inputs.asjy) * inputs.aska /
+                            alfba = (inputs.R1 - inputs.NullRatio) * inputs.aska /
                                     Math.Sqrt(Math.Abs(efla / degrees))
                             rng = settings.Sides
                             ' settings.Sides, offset by ConstantHashValue(1), picks the test. Cases

@@ -13,7 +13,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asjy As Double
+        Public Property NullRatio As Double
             Get
                 Return Value2
             End Get

@@ -84,7 +84,7 @@ L0:
                 fieldState = ConstantTable2.ConstantHashValue(31)
                 GoTo L0
             Case 189
-                inputs.asjy = values(ConstantTable2.ConstantHashValue(1), column)
+                inputs.NullRatio = values(ConstantTable2.ConstantHashValue(1), column)
                 fieldState = 4
                 GoTo L0
             Case 190
@@ -258,7 +258,7 @@ L10:
         ' degreesFreedom counts both groups less KV(8). The guard below requires it to be at least
         ' KV(0) before shift divides by it.
         Dim degreesFreedom As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             If inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso degreesFreedom >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
                 ' askd must pass both range checks against KV(49) and KV(0) before any variance
                 ' term is formed.
@@ -277,7 +277,7 @@ L0:
                             termState = -5
                             GoTo L0
                         Case -180
-                            firstTerm = inputs.asjy * inputs.asjy * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
+                            firstTerm = inputs.NullRatio * inputs.NullRatio * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
                             termState = TrialBoundsThree.GetCaseValue(103)
                             GoTo L0
                         Case -179
@@ -307,15 +307,15 @@ L0:
                         Case -176
                             ' A zero varianceSum makes this a Double division by zero, so shift
                             ' becomes infinite or NaN instead of raising an exception.
-                            shift = (inputs.R1 - inputs.asjy) * inputs.asjz / Math.Sqrt(Math.Abs(varianceSum / degreesFreedom))
+                            shift = (inputs.R1 - inputs.NullRatio) * inputs.asjz / Math.Sqrt(Math.Abs(varianceSum / degreesFreedom))
                             termState = -32
                             GoTo L0
                         Case -175
-                            thirdTerm = inputs.asjy * inputs.asjy * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
+                            thirdTerm = inputs.NullRatio * inputs.NullRatio * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
                             termState = -8
                             GoTo L0
                         Case -174
-                            crossTerm = ConstantTable2.ConstantKeyValue(8) * inputs.asjy * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
+                            crossTerm = ConstantTable2.ConstantKeyValue(8) * inputs.NullRatio * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
                             termState = -27
                             GoTo L0
                         Case -173

@@ -13,7 +13,7 @@ Module SectionEvaluator
 
         Data.Allocation = Comp_Col
         Data.M = NoSeg_Temp(ConstantTable2.ConstantHashValue(7), Row)
-        Data.asjy = NoSeg_Temp(ConstantTable2.ConstantHashValue(1), Row)
+        Data.NullRatio = NoSeg_Temp(ConstantTable2.ConstantHashValue(1), Row)
         Data.R1 = NoSeg_Temp(ConstantTable2.ConstantHashValue(2), Row)
         Data.aska = NoSeg_Temp(ConstantTable2.ConstantHashValue(12), Row)
         Data.askb = NoSeg_Temp(ConstantTable2.ConstantHashValue(4), Row)
@@ -101,7 +101,7 @@ Module SectionEvaluator
         ' This is the default result. Every failed check below leaves it in place, and it replaces
         ' the value the loader read into CalculatedPower.
         Data.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
-        If Data.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If Data.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             If Data.R1 > ConstantTable2.ConstantKeyValue(5) Then
                 ' M must be at least ConstantKeyValue(8), which keeps the divisions by M below
                 ' away from zero.
@@ -117,16 +117,16 @@ Module SectionEvaluator
                     If orderError = 0 AndAlso Data.askc > ConstantTable2.ConstantKeyValue(5) Then
                         Dim difference As Double = Data.aska - Data.askb
                         Dim term1 As Double = Math.Pow(Data.R1 * Data.aska - Data.askc + Data.askc / Data.M, ConstantTable2.ConstantKeyValue(8))
-                        Dim term2 As Double = Data.asjy * Data.asjy * Math.Pow(difference + Data.askb / Data.M, ConstantTable2.ConstantKeyValue(8))
+                        Dim term2 As Double = Data.NullRatio * Data.NullRatio * Math.Pow(difference + Data.askb / Data.M, ConstantTable2.ConstantKeyValue(8))
                         Dim term3 As Double = Data.askc * Data.askc * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
-                        Dim term4 As Double = Data.asjy * Data.asjy * Data.askb * Data.askb * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
+                        Dim term4 As Double = Data.NullRatio * Data.NullRatio * Data.askb * Data.askb * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
                         ' variance has no subtracted term here. Math.Abs still guards the square
                         ' roots below.
                         Dim variance As Double = ConstantTable2.ConstantKeyValue(8) * (term1 + term2 + term3 + term4)
                         If Math.Sqrt(Math.Abs(variance)) > ConstantTable2.ConstantKeyValue(5) Then
-                            ' zValue is the effect (R1 - asjy) times aska, divided by the standard
+                            ' zValue is the effect (R1 - NullRatio) times aska, divided by the standard
                             ' error sqrt(variance / N1).
-                            Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / Data.N1))
+                            Dim zValue As Double = (Data.R1 - Data.NullRatio) * Data.aska / Math.Sqrt(Math.Abs(variance / Data.N1))
                             ' Sides, offset by ConstantHashValue(1), selects the test side. Any
                             ' other value leaves CalculatedPower at the default.
                             Select Case Inputs.Sides - ConstantTable2.ConstantHashValue(1)

@@ -14,7 +14,7 @@ Module SectionLoader
 
         Data.Allocation = Comp_Col
         Data.M = NoSeg_Temp(ConstantTable2.ConstantHashValue(7), Row)
-        Data.asjy = NoSeg_Temp(ConstantTable2.ConstantHashValue(1), Row)
+        Data.NullRatio = NoSeg_Temp(ConstantTable2.ConstantHashValue(1), Row)
         Data.R1 = NoSeg_Temp(ConstantTable2.ConstantHashValue(2), Row)
         Data.aska = NoSeg_Temp(ConstantTable2.ConstantHashValue(12), Row)
         Data.askb = NoSeg_Temp(ConstantTable2.ConstantHashValue(4), Row)
@@ -111,7 +111,7 @@ Module SectionLoader
         ' degrees is the divisor for the variance in zValue and must be at least
         ' ConstantKeyValue(0), which is checked below.
         Dim degrees As Double = Data.N1 + Data.N2 - ConstantTable2.ConstantKeyValue(8)
-        If Data.asjy > ConstantTable2.ConstantKeyValue(5) Then
+        If Data.NullRatio > ConstantTable2.ConstantKeyValue(5) Then
             ' Power is computed only when every input passes these checks. Otherwise CalculatedPower keeps
             ' the default.
             If Data.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso Data.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso Data.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso degrees >= ConstantTable2.ConstantKeyValue(0) AndAlso Data.aska > ConstantTable2.ConstantKeyValue(5) Then
@@ -138,17 +138,17 @@ Module SectionLoader
                         ' M divides several terms here. A zero M gives infinite or NaN terms
                         ' rather than an exception.
                         Dim term1 As Double = Math.Pow(adjusted + Data.askc / Data.M, ConstantTable2.ConstantKeyValue(8))
-                        Dim term2 As Double = Data.asjy * Data.asjy * Math.Pow(difference + Data.askb / Data.M, ConstantTable2.ConstantKeyValue(8))
+                        Dim term2 As Double = Data.NullRatio * Data.NullRatio * Math.Pow(difference + Data.askb / Data.M, ConstantTable2.ConstantKeyValue(8))
                         Dim term3 As Double = Data.askc * Data.askc * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
-                        Dim term4 As Double = Data.asjy * Data.asjy * Data.askb * Data.askb * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
+                        Dim term4 As Double = Data.NullRatio * Data.NullRatio * Data.askb * Data.askb * (Data.M - ConstantTable2.ConstantKeyValue(0)) / (Data.M * Data.M)
                         ' crossTerm is subtracted, so variance can turn negative. Math.Abs below
                         ' keeps Math.Sqrt from returning NaN.
-                        Dim crossTerm As Double = ConstantTable2.ConstantKeyValue(8) * Data.asjy * adjusted * difference * Data.askd * Data.askd
+                        Dim crossTerm As Double = ConstantTable2.ConstantKeyValue(8) * Data.NullRatio * adjusted * difference * Data.askd * Data.askd
                         Dim variance As Double = ConstantTable2.ConstantKeyValue(8) * (term1 + term2 + term3 + term4 - crossTerm)
                         If Math.Sqrt(Math.Abs(variance)) > ConstantTable2.ConstantKeyValue(5) Then
-                            ' zValue is the effect (R1 - asjy) times aska, divided by the standard
+                            ' zValue is the effect (R1 - NullRatio) times aska, divided by the standard
                             ' error sqrt(variance / degrees).
-                            Dim zValue As Double = (Data.R1 - Data.asjy) * Data.aska / Math.Sqrt(Math.Abs(variance / degrees))
+                            Dim zValue As Double = (Data.R1 - Data.NullRatio) * Data.aska / Math.Sqrt(Math.Abs(variance / degrees))
                             ' Sides, offset by ConstantHashValue(1), selects the test side. Any
                             ' other value leaves CalculatedPower at the default.
                             Select Case Inputs.Sides - ConstantTable2.ConstantHashValue(1)

@@ -71,8 +71,8 @@ Module ShapeCalculator
                     inputs.askd = values(ConstantTable2.ConstantHashValue(3), column)
                     stage = -28
                 Case -177
-                    ' asjy gets a fixed key value here, not a table entry.
-                    inputs.asjy = ConstantTable2.ConstantKeyValue(0)
+                    ' NullRatio gets a fixed key value here, not a table entry.
+                    inputs.NullRatio = ConstantTable2.ConstantKeyValue(0)
                     stage = -29
                 Case -176
                     inputs.askc = values(ConstantTable2.ConstantHashValue(25), column)
@@ -271,13 +271,13 @@ Module ShapeCalculator
         ' ConstantKeyValue(9).
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         Dim totalDf As Double = inputs.N1 + inputs.N2 - ConstantTable2.ConstantKeyValue(8)
-        ' asjy is fixed here, so the first condition and every term below use this value whatever
+        ' NullRatio is fixed here, so the first condition and every term below use this value whatever
         ' the caller stored.
-        inputs.asjy = ConstantTable2.ConstantKeyValue(0)
+        inputs.NullRatio = ConstantTable2.ConstantKeyValue(0)
         ' The terms below divide by M, by M - ConstantKeyValue(0) and by totalDf, and these checks
         ' bound those and the other factors first. If any check fails, the routine ends with CalculatedPower
         ' unchanged.
-        If inputs.asjy > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
+        If inputs.NullRatio > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso totalDf >= ConstantTable2.ConstantKeyValue(0) AndAlso inputs.M >= ConstantTable2.ConstantKeyValue(8) AndAlso inputs.asjz > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askb > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.askc > ConstantTable2.ConstantKeyValue(5) Then
             Dim rangeFlag As Integer
             ' Both tests are joined with And, so both are evaluated. rangeFlag is 0 only when the
             ' askd comparisons against ConstantKeyValue(49) and ConstantKeyValue(0) both yield
@@ -300,16 +300,16 @@ Module ShapeCalculator
                     Select Case stage
                         Case 170
                             ' Math.Abs keeps the square root real when variance is negative.
-                            shift = (inputs.R1 - inputs.asjy) * inputs.asjz / Math.Sqrt(Math.Abs(variance / totalDf))
+                            shift = (inputs.R1 - inputs.NullRatio) * inputs.asjz / Math.Sqrt(Math.Abs(variance / totalDf))
                             stage = ConstantTable2.ConstantHashValue(12)
                         Case 171
-                            term2 = inputs.asjy * inputs.asjy * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
+                            term2 = inputs.NullRatio * inputs.NullRatio * (inputs.asjz + inputs.askb / inputs.M) ^ ConstantTable2.ConstantKeyValue(8)
                             stage = 29
                         Case 172
-                            term4 = inputs.asjy * inputs.asjy * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
+                            term4 = inputs.NullRatio * inputs.NullRatio * inputs.askb * inputs.askb / (inputs.M * inputs.M * (inputs.M - ConstantTable2.ConstantKeyValue(0)))
                             stage = 1
                         Case 173
-                            term5 = ConstantTable2.ConstantKeyValue(8) * inputs.asjy * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
+                            term5 = ConstantTable2.ConstantKeyValue(8) * inputs.NullRatio * inputs.R1 * inputs.asjz * inputs.asjz * inputs.askd * inputs.askd
                             stage = 28
                         Case 174
                             ' The side code less ConstantHashValue(1) selects one of three tail
