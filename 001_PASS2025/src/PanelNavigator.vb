@@ -35,12 +35,12 @@ Partial Module PanelNavigator
 					If PanObject(PicShape.D(PicShape.CurrentStop).Value).Enabled = 1 Then
 						' The old stop is repainted before the new one gets focus. PreviousStop is updated
 						' only afterwards, so this call still sees the previous stop.
-						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
+						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.LabelBackColor, FontColor, PicShape.ItemBackColor, FontColor, PanObject, PanelInfo)
 						' Forward moves record the back-link that a later KeyHit 2 uses.
 						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).BackStop = PicShape.PreviousStop
 						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
 						PicShape.PreviousStop = PicShape.CurrentStop
-						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
+						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.FocusBackColor, PicShape.LabelBackColor, PicShape.FocusBackColor, PicShape.ItemBackColor, PanObject, PanelInfo)
 					Else
 						RepeatStep = 1
 					End If
@@ -70,11 +70,11 @@ Partial Module PanelNavigator
 					If ObjectFlag = 0 Then
 						RepeatStep = 1
 					ElseIf PanObject(PicShape.D(PicShape.CurrentStop).Value).Enabled = 1 Then
-						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.aqxq, FontColor, PicShape.aqxu, FontColor, PanObject, PanelInfo)
+						AutoFillComboShow(PicShape.D(PicShape.PreviousStop).Value, PicShape.LabelBackColor, FontColor, PicShape.ItemBackColor, FontColor, PanObject, PanelInfo)
 						If KeyHit = 1 Then PicShape.D(PicShape.CurrentStop).BackStop = PicShape.PreviousStop
 						FocusPanelControl(PicShape.D(PicShape.CurrentStop).Value, PanObject, PanelInfo)
 						PicShape.PreviousStop = PicShape.CurrentStop
-						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.aqxs, PicShape.aqxq, PicShape.aqxs, PicShape.aqxu, PanObject, PanelInfo)
+						AutoFillComboShow(PicShape.D(PicShape.CurrentStop).Value, PicShape.FocusBackColor, PicShape.LabelBackColor, PicShape.FocusBackColor, PicShape.ItemBackColor, PanObject, PanelInfo)
 					Else
 						RepeatStep = 1
 					End If

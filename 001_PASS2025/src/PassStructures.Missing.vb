@@ -1300,10 +1300,10 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure ColorScheme
-        ' Color1 .. Color5 are aqxq .. aqxu, Flag1 and Flag2 CurrentStop and aqxw, Flag3 .. Flag6 aqxx .. aqya and
+        ' Color1 .. Color5 are LabelBackColor .. ItemBackColor, Flag1 and Flag2 CurrentStop and aqxw, Flag3 .. Flag6 aqxx .. aqya and
         ' Flag7 aqyb (D and N keep their names). PanelNavigator: CurrentStop is the current tab stop, PreviousStop the previous
-        ' one, aqyb the done flag; aqxq, aqxs and aqxu are the colours it paints with.
-        Public Property aqxq As Color
+        ' one, aqyb the done flag; LabelBackColor, FocusBackColor and ItemBackColor are the colours it paints with.
+        Public Property LabelBackColor As Color
             Get
                 Return Color1
             End Get
@@ -1321,7 +1321,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqxs As Color
+        Public Property FocusBackColor As Color
             Get
                 Return Color3
             End Get
@@ -1339,7 +1339,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property aqxu As Color
+        Public Property ItemBackColor As Color
             Get
                 Return Color5
             End Get
