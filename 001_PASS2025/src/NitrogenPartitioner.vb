@@ -28,29 +28,29 @@ Module NitrogenPartitioner
     Private Sub ReadInputs(ByRef i As Integer, ByRef S As PassStructures.AllocationResults, ByRef z As Double(,), ByRef Alloc As Integer)
         S.Allocation = Alloc
         S.M = z(ConstantTable2.ConstantHashValue(7), i)
-        S.asip = z(ConstantTable2.ConstantHashValue(12), i)
-        ' When asip equals this key value, CalculatedPower gets its fixed value and the sub returns. Every
+        S.ReferenceLevel = z(ConstantTable2.ConstantHashValue(12), i)
+        ' When ReferenceLevel equals this key value, CalculatedPower gets its fixed value and the sub returns. Every
         ' later field keeps whatever S held before the call.
-        If S.asip = ConstantTable2.ConstantKeyValue(9) Then
+        If S.ReferenceLevel = ConstantTable2.ConstantKeyValue(9) Then
             S.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             Exit Sub
         End If
 
 
         ' asij says how the two inputs are entered: as levels, with the differences derived, or as
-        ' differences from asip, with the levels derived. For example, asip 0.2 and asil 0.35 give
+        ' differences from ReferenceLevel, with the levels derived. For example, ReferenceLevel 0.2 and NullLevel 0.35 give
         ' D0 0.15 either way. Any other asij leaves all four fields unchanged.
         Select Case S.asij
             Case 0
-                S.asil = z(ConstantTable2.ConstantHashValue(1), i)
-                S.asim = z(ConstantTable2.ConstantHashValue(2), i)
-                S.D0 = S.asil - S.asip
-                S.D1 = S.asim - S.asip
+                S.NullLevel = z(ConstantTable2.ConstantHashValue(1), i)
+                S.AlternativeLevel = z(ConstantTable2.ConstantHashValue(2), i)
+                S.D0 = S.NullLevel - S.ReferenceLevel
+                S.D1 = S.AlternativeLevel - S.ReferenceLevel
             Case 1
                 S.D0 = z(ConstantTable2.ConstantHashValue(1), i)
                 S.D1 = z(ConstantTable2.ConstantHashValue(2), i)
-                S.asil = S.asip + S.D0
-                S.asim = S.asip + S.D1
+                S.NullLevel = S.ReferenceLevel + S.D0
+                S.AlternativeLevel = S.ReferenceLevel + S.D1
         End Select
 
 
@@ -130,7 +130,7 @@ Module NitrogenPartitioner
         l.CalculatedPower = ConstantTable2.ConstantKeyValue(9)
         If l.D1 = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.asik = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
-        If l.asip = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
+        If l.ReferenceLevel = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         If l.Alpha = ConstantTable2.ConstantKeyValue(9) Then Exit Sub
         ' N1 and N2 are divisors in StdErr, and M is a divisor in (M + M), which is why these
         ' are checked before any arithmetic.
@@ -138,7 +138,7 @@ Module NitrogenPartitioner
         If l.N2 <= ConstantTable2.ConstantKeyValue(5) Then Exit Sub
         If l.M < ConstantTable2.ConstantKeyValue(8) Then Exit Sub
 
-        Dim D2 As Double = l.asim * l.asim
+        Dim D2 As Double = l.AlternativeLevel * l.AlternativeLevel
         Dim Var1 As Double
         Dim Var2 As Double
         Dim StdErr As Double
@@ -151,8 +151,8 @@ Module NitrogenPartitioner
         Dim TUp As Double
         Dim PLow As Double
         Dim PUp As Double
-        Dim C2 As Double = l.asip * l.asip
-        ' Example: asim 0.5 gives D2 0.25. With M 5, Var1 = 0.25 / 10 + 0.0625 = 0.0875.
+        Dim C2 As Double = l.ReferenceLevel * l.ReferenceLevel
+        ' Example: AlternativeLevel 0.5 gives D2 0.25. With M 5, Var1 = 0.25 / 10 + 0.0625 = 0.0875.
         Var1 = D2 / (l.M + l.M) + D2 * D2
         Var2 = C2 / (l.M + l.M) + C2 * C2
         StdErr = System.Math.Sqrt(Var1 / l.N1 + Var2 / l.N2)

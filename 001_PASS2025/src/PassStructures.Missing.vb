@@ -1,7 +1,7 @@
 Partial Module PassStructures
 
     Partial Public Structure RiskInputs
-        ' The callers reach the numbered slots by their original names, which run in step with the declaration:
+        ' The callers reach the numbered slots by the names below, which run in step with the declaration:
         ' Value1 .. Value9 are RLowerLimit .. askf, Flag1 is RatioInputType (the input mode), Value10 .. Value14 are N2 .. EnteredPercentN1.
         ' N2 is the second group size (N = N1 + N2); the files that call it E_R reach the same slot.
         Public Property RLowerLimit As Double
@@ -206,9 +206,9 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure AllocationResults
-        ' The callers reach the numbered slots by their original names, which run in step with the declaration:
+        ' The callers reach the numbered slots by the names below, which run in step with the declaration:
         ' Flag1 is asij (the input mode: which of the two values is entered and which derived), Value1 .. Value6
-        ' are asik .. asip, Value7 .. Value9 are CalculatedPower .. N2, Value10 .. Value13 are EnteredRatio .. EnteredPercentN1. N2 is the
+        ' are asik .. ReferenceLevel, Value7 .. Value9 are CalculatedPower .. N2, Value10 .. Value13 are EnteredRatio .. EnteredPercentN1. N2 is the
         ' second group size (N = N1 + N2); the solver files call the input mode Method or SpecificNIsD1.
         Public Property asij As Integer
             Get
@@ -228,7 +228,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asil As Double
+        Public Property NullLevel As Double
             Get
                 Return Value2
             End Get
@@ -237,7 +237,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asim As Double
+        Public Property AlternativeLevel As Double
             Get
                 Return Value3
             End Get
@@ -264,7 +264,7 @@ Partial Module PassStructures
             End Set
         End Property
 
-        Public Property asip As Double
+        Public Property ReferenceLevel As Double
             Get
                 Return Value6
             End Get
@@ -376,7 +376,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure PrecisionInputs
-        ' The callers reach the numbered slots by their original names, which run in step with the declaration
+        ' The callers reach the numbered slots by the names below, which run in step with the declaration
         ' over the numbered fields only (A, Alpha, N1 and Power keep their own names): Flag1 .. Flag5 are
         ' HypothesisKind .. GridColumn, Value1 .. Value16 are LastTrial .. CriticalZ, Flag6 is aryf, Value17 .. Value21 are SearchLow .. IterationMax.
         ' GridColumn is the column index, N2 (Value10, after N1) the second group size, HypothesisKind the hypothesis.
@@ -1121,7 +1121,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure AllocationInputs
-        ' The callers (CurveSolver) reach the numbered slots by their original names, which run in step with the
+        ' The callers (CurveSolver) reach the numbered slots by the names below, which run in step with the
         ' numbered fields: Value1 .. Value14 are asgw .. EnteredPercentN1 (Alpha, N1, N, Flag1 and Allocation keep their names).
         ' N2 (Value10, between N1 and N) is the second group size: N = N1 + N2, as in RiskInputs and
         ' AllocationResults; ashd (Value8, after Alpha) receives the computed tail value.
@@ -1687,7 +1687,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure CurveInputs
-        ' The callers (PowerSolver3) reach the numbered slots by their original names, which run in step with the
+        ' The callers (PowerSolver3) reach the numbered slots by the names below, which run in step with the
         ' numbered fields: Value1 .. Value5 are EffectRatio .. aroa, Value6 .. Value8 CalculatedPower .. arod, Flag1 .. Flag4
         ' aroe .. aroh, Value9 StdErrFactor, Flag5 aroj. CalculatedPower (after Power) is the computed power, N2 (between N1 and
         ' N) the second group size, Sides the sides code, SizeRatioMode the ratio mode, StdErrFactor the standard error term.

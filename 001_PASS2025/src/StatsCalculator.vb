@@ -27,10 +27,10 @@ Module StatsCalculator
         ' This subroutine transfers one column of input to the results.
         results.Allocation = allocation
         results.M = data(ConstantTable2.ConstantHashValue(7), column)
-        results.asip = data(ConstantTable2.ConstantHashValue(12), column)
-        ' When asip equals ConstantKeyValue(9), only Allocation, M, asip and CalculatedPower are written. The
+        results.ReferenceLevel = data(ConstantTable2.ConstantHashValue(12), column)
+        ' When ReferenceLevel equals ConstantKeyValue(9), only Allocation, M, ReferenceLevel and CalculatedPower are written. The
         ' D0 check below follows the same rule and also leaves D0 holding the raw value it read.
-        If results.asip = ConstantTable2.ConstantKeyValue(9) Then
+        If results.ReferenceLevel = ConstantTable2.ConstantKeyValue(9) Then
             results.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             Return
         End If
@@ -40,10 +40,10 @@ Module StatsCalculator
             Return
         End If
         ' D0 is made nonnegative only after the check, so asin and asio always lie on either side
-        ' of asip. For example, asip 10 with D0 -2 gives asin 12 and asio 8.
+        ' of ReferenceLevel. For example, ReferenceLevel 10 with D0 -2 gives asin 12 and asio 8.
         results.D0 = Math.Abs(results.D0)
-        results.asin = results.asip + results.D0
-        results.asio = results.asip - results.D0
+        results.asin = results.ReferenceLevel + results.D0
+        results.asio = results.ReferenceLevel - results.D0
         results.D1 = data(ConstantTable2.ConstantHashValue(2), column)
         results.Alpha = data(ConstantTable2.ConstantHashValue(15), column)
         ' CalculatedPower and asir both take the same cell of the column.
@@ -119,16 +119,16 @@ Module StatsCalculator
         ' All conditions are checked before the divisions by M, N1 and N2 below.
         If results.D1 <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.D0 > ConstantTable2.ConstantKeyValue(5) AndAlso
-           results.asip <> ConstantTable2.ConstantKeyValue(9) AndAlso
+           results.ReferenceLevel <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso
            results.N1 > ConstantTable2.ConstantKeyValue(5) AndAlso
            results.N2 > ConstantTable2.ConstantKeyValue(5) AndAlso
            results.M >= ConstantTable2.ConstantKeyValue(8) Then
-            results.asim = results.asip + results.D1
-            ' These variances are the squares of asim and asip. Each term then adds the variance
+            results.AlternativeLevel = results.ReferenceLevel + results.D1
+            ' These variances are the squares of AlternativeLevel and ReferenceLevel. Each term then adds the variance
             ' over 2M to the variance squared.
-            Dim variance1 As Double = results.asim * results.asim
-            Dim variance2 As Double = results.asip * results.asip
+            Dim variance1 As Double = results.AlternativeLevel * results.AlternativeLevel
+            Dim variance2 As Double = results.ReferenceLevel * results.ReferenceLevel
             Dim variance1Sq As Double = variance1 * variance1
             Dim variance2Sq As Double = variance2 * variance2
             Dim term1 As Double = variance1 / (results.M + results.M) + variance1Sq
