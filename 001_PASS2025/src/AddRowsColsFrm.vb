@@ -31,14 +31,14 @@ Partial Public Class AddRowsColsFrm
         Dim NumberOfColumns As Integer = CInt(Cols)
 
         ' Zero or negative counts leave the sheet unchanged.
-        If NumberOfRows > CInt(0) Then
+        If NumberOfRows > 0 Then
             ' Starting one past the current row count appends after the last row, so a 10-row
             ' sheet gets new rows from 11 onward.
-            SpreadsheetNative.InsertRows(CInt(sourcess.ActiveSheet.RowCount + 1), NumberOfRows, sourcess)
+            SpreadsheetNative.InsertRows(sourcess.ActiveSheet.RowCount + 1, NumberOfRows, sourcess)
         End If
 
-        If NumberOfColumns > CInt(0) Then
-            SpreadsheetNative.InsertColumns(CInt(sourcess.ActiveSheet.ColumnCount + 1), NumberOfColumns, sourcess)
+        If NumberOfColumns > 0 Then
+            SpreadsheetNative.InsertColumns(sourcess.ActiveSheet.ColumnCount + 1, NumberOfColumns, sourcess)
         End If
 
     End Sub
