@@ -198,9 +198,9 @@ Partial Module BoundaryCalculator
 
             ExtraSymbols.ParseSymbolGroupsText(SList(i))
             i = i + 1
-            Xfactor = CDbl(ShapeDataIo.ParseNumericOrDefault(SList(i)))
+            Xfactor = ShapeDataIo.ParseNumericOrDefault(SList(i))
             i = i + 1
-            Yfactor = CDbl(ShapeDataIo.ParseNumericOrDefault(SList(i)))
+            Yfactor = ShapeDataIo.ParseNumericOrDefault(SList(i))
             i = i + 1
             Ex.ParseLimitsText(SList(i))
             i = i + 1
