@@ -100,8 +100,8 @@ Partial Module ButtonImages
     Public Sub CreateGradientFillBrush(ByVal alpha As Integer, ByVal extent As Integer, ByRef fill As ChartModel.FillStructure, ByRef brush As Brush)
         Dim re As RectangleF = fill.Bounds
         re.Inflate(extent, extent)
-        re.Width = CSng(Math.Max(Math.Abs(re.Width), 1))
-        re.Height = CSng(Math.Max(Math.Abs(re.Height), 1))
+        re.Width = Math.Max(Math.Abs(re.Width), 1)
+        re.Height = Math.Max(Math.Abs(re.Height), 1)
         Using path As New GraphicsPath
             If fill.GradientType = 1 Then
                 path.AddEllipse(re)
@@ -651,14 +651,14 @@ Partial Module ButtonImages
                 If horizontal Then g.DrawLine(axisPen, 4, mid, width - 4, mid) Else g.DrawLine(axisPen, mid, 4, mid, height - 4)
             End Using
             If tick.Active = 0 Then Exit Sub
-            Dim len As Integer = CInt(tick.Length)
+            Dim len As Integer = tick.Length
             Dim a As Integer, b As Integer
-            Select Case CInt(tick.Position)
+            Select Case tick.Position
                 Case 0 : a = 0 : b = len
                 Case 1 : a = -len : b = 0
                 Case Else : a = -len \ 2 : b = len - len \ 2
             End Select
-            Using tickPen As New Pen(tick.TickFill.SolidColor, Math.Max(1, CInt(tick.Width)))
+            Using tickPen As New Pen(tick.TickFill.SolidColor, Math.Max(1, tick.Width))
                 For k As Integer = 1 To 5
                     If horizontal Then
                         Dim x As Integer = k * width \ 6
@@ -749,7 +749,7 @@ Partial Module ButtonImages
             Exit Sub
         End If
         Using path As New GraphicsPath
-            Select Case CInt(symbol.Shape.Value)
+            Select Case symbol.Shape.Value
                 Case 2
                     path.AddRectangle(box)
                 Case 3
