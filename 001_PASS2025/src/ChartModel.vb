@@ -366,15 +366,15 @@ Module ChartModel
             Pos = Pos + 1
             LogScaleActive = CInt(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
             Pos = Pos + 1
-            Maximum = CDbl(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
+            Maximum = ShapeDataIo.ParseNumericOrDefault(u(Pos))
             Pos = Pos + 1
-            Minimum = CDbl(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
+            Minimum = ShapeDataIo.ParseNumericOrDefault(u(Pos))
             Pos = Pos + 1
             PositionLabel = CInt(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
             Pos = Pos + 1
             ProbScale = CInt(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
             Pos = Pos + 1
-            ProbShape = CDbl(ShapeDataIo.ParseNumericOrDefault(u(Pos)))
+            ProbShape = ShapeDataIo.ParseNumericOrDefault(u(Pos))
             Pos = Pos + 1
             Ref.LoadSettings(u(Pos))
             Pos = Pos + 1
@@ -547,7 +547,7 @@ Module ChartModel
                 index += 1
                 Amounthold = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
                 index += 1
-                PercentEmpty = CDbl(ShapeDataIo.ParseNumericOrDefault(parts(index)))
+                PercentEmpty = ShapeDataIo.ParseNumericOrDefault(parts(index))
             Else
                 Version = 0
                 [Type] = 0
@@ -746,7 +746,7 @@ Module ChartModel
             Dim TempColor As Color = Color.Black
             ' Colours are kept as ARGB integers. Opaque black, FF000000, becomes -16777216 as an
             ' Int32, so negative values are normal here.
-            OutColor = CInt(TempColor.ToArgb)
+            OutColor = TempColor.ToArgb
             MedianAddEnds.SetActive(0)
             PlotFrame.SetLineGroups(1, CX1, 2, Color.Black)
             BoxFrameColorSource = 0
@@ -756,7 +756,7 @@ Module ChartModel
             OutTransparencySev = 0
             BoxWidth = 64
             TempColor = Color.Black
-            OutColorSev = CInt(TempColor.ToArgb)
+            OutColorSev = TempColor.ToArgb
             OutSizeSev = 24
             OutSize = 24
             OutTransparency = 0
@@ -838,9 +838,9 @@ Module ChartModel
             i += 1
             ' The two multipliers are doubles, the only non-integer values in the line, and are
             ' written by ToText with the current culture's number format.
-            MultInnerFence = CDbl(ShapeDataIo.ParseNumericOrDefault(t(i)))
+            MultInnerFence = ShapeDataIo.ParseNumericOrDefault(t(i))
             i += 1
-            MultOuterFence = CDbl(ShapeDataIo.ParseNumericOrDefault(t(i)))
+            MultOuterFence = ShapeDataIo.ParseNumericOrDefault(t(i))
             i += 1
             OutColor = CInt(ShapeDataIo.ParseNumericOrDefault(t(i)))
             i += 1
@@ -1758,21 +1758,21 @@ Module ChartModel
                 D = D + 1
                 ' Counts pass through Double before CInt, so a fractional count is rounded to
                 ' even. For example, 2.5 becomes 2 and 3.5 becomes 4.
-                NumGroups = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D))))
+                NumGroups = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
                 D = D + 1
-                NumSubGroups = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D))))
+                NumSubGroups = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
                 D = D + 1
-                NumPointsPerGroup = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D))))
+                NumPointsPerGroup = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
                 D = D + 1
-                XMin = CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
+                XMin = ShapeDataIo.ParseNumericOrDefault(Bsid(D))
                 D = D + 1
-                XMax = CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
+                XMax = ShapeDataIo.ParseNumericOrDefault(Bsid(D))
                 D = D + 1
                 XIntsOnly = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
                 D = D + 1
-                YMin = CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
+                YMin = ShapeDataIo.ParseNumericOrDefault(Bsid(D))
                 D = D + 1
-                YMax = CDbl(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
+                YMax = ShapeDataIo.ParseNumericOrDefault(Bsid(D))
                 D = D + 1
                 YIntsOnly = CInt(ShapeDataIo.ParseNumericOrDefault(Bsid(D)))
                 D = D + 1
@@ -3896,7 +3896,7 @@ Module ChartModel
         Count += 1
         Option3 = CInt(ShapeDataIo.ParseNumericOrDefault(vToken(Count)))
         Count += 1
-        Alpha = CDbl(ShapeDataIo.ParseNumericOrDefault(vToken(Count)))
+        Alpha = ShapeDataIo.ParseNumericOrDefault(vToken(Count))
         Count += 1
         NumCalcs = CInt(ShapeDataIo.ParseNumericOrDefault(vToken(Count)))
         Count += 1
@@ -4721,7 +4721,7 @@ Module ChartModel
                 k += ConstantTable2.ConstantHashValue(1) : Orientation = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : Overlay = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
-                k += ConstantTable2.ConstantHashValue(1) : Alpha = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : Alpha = ShapeDataIo.ParseNumericOrDefault(s(k))
                 k += ConstantTable2.ConstantHashValue(1) : SampleCount = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
                 k += ConstantTable2.ConstantHashValue(1) : ShowBackgroundFill = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
@@ -4742,14 +4742,14 @@ Module ChartModel
                 k += ConstantTable2.ConstantHashValue(1) : NumSplines = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : SmoothSize = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
-                k += ConstantTable2.ConstantHashValue(1) : XMin = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : XMax = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : XMin = ShapeDataIo.ParseNumericOrDefault(s(k))
+                k += ConstantTable2.ConstantHashValue(1) : XMax = ShapeDataIo.ParseNumericOrDefault(s(k))
 
-                k += ConstantTable2.ConstantHashValue(1) : YMin = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : YMax = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : YMin = ShapeDataIo.ParseNumericOrDefault(s(k))
+                k += ConstantTable2.ConstantHashValue(1) : YMax = ShapeDataIo.ParseNumericOrDefault(s(k))
 
-                k += ConstantTable2.ConstantHashValue(1) : ZMin = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : ZMax = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : ZMin = ShapeDataIo.ParseNumericOrDefault(s(k))
+                k += ConstantTable2.ConstantHashValue(1) : ZMax = ShapeDataIo.ParseNumericOrDefault(s(k))
 
                 k += ConstantTable2.ConstantHashValue(1) : XAxisSet = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : YAxisSet = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
@@ -4757,12 +4757,12 @@ Module ChartModel
                 k += ConstantTable2.ConstantHashValue(1) : ZAxisSet = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 ' Grid line values pass through CDbl before CInt, so a fractional value is rounded
                 ' to even. For example, 2.5 becomes 2 and 3.5 becomes 4.
-                k += ConstantTable2.ConstantHashValue(1) : iGridLine1(ConstantTable2.ConstantHashValue(1)) = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(s(k))))
+                k += ConstantTable2.ConstantHashValue(1) : iGridLine1(ConstantTable2.ConstantHashValue(1)) = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
-                k += ConstantTable2.ConstantHashValue(1) : iGridLine2(ConstantTable2.ConstantHashValue(1)) = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(s(k))))
-                k += ConstantTable2.ConstantHashValue(1) : iGridLine1(ConstantTable2.ConstantHashValue(0)) = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(s(k))))
+                k += ConstantTable2.ConstantHashValue(1) : iGridLine2(ConstantTable2.ConstantHashValue(1)) = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : iGridLine1(ConstantTable2.ConstantHashValue(0)) = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
-                k += ConstantTable2.ConstantHashValue(1) : iGridLine2(ConstantTable2.ConstantHashValue(0)) = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(s(k))))
+                k += ConstantTable2.ConstantHashValue(1) : iGridLine2(ConstantTable2.ConstantHashValue(0)) = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : NumGroups = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
 
                 k += ConstantTable2.ConstantHashValue(1) : NumGroupVars = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
@@ -4783,14 +4783,14 @@ Module ChartModel
                 k += ConstantTable2.ConstantHashValue(1) : RadiusVar = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : RadiusPctMin = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : RadiusPctMax = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : Xadd = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : Yadd = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : Xadd = ShapeDataIo.ParseNumericOrDefault(s(k))
+                k += ConstantTable2.ConstantHashValue(1) : Yadd = ShapeDataIo.ParseNumericOrDefault(s(k))
                 k += ConstantTable2.ConstantHashValue(1) : Xpower = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : Ypower = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : Xprobscale = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
                 k += ConstantTable2.ConstantHashValue(1) : Yprobscale = CInt(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : YProbshape = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
-                k += ConstantTable2.ConstantHashValue(1) : XProbShape = CDbl(ShapeDataIo.ParseNumericOrDefault(s(k)))
+                k += ConstantTable2.ConstantHashValue(1) : YProbshape = ShapeDataIo.ParseNumericOrDefault(s(k))
+                k += ConstantTable2.ConstantHashValue(1) : XProbShape = ShapeDataIo.ParseNumericOrDefault(s(k))
             End If
 
         End Sub
