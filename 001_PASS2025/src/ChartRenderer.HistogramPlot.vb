@@ -410,13 +410,13 @@ Partial Module ChartRenderer
 										Select Case HistoArray.Position
 											Case 0
 												Up = CInt(Top2 + HistoStats(I1, K).Count * BarWidth)
-												Down = CInt(Top2 + 0)
+												Down = Top2 + 0
 												' P is the baseline Y that bars grow from. It
 												' depends only on Position and Faces, so the last
 												' value set here serves every group's outline.
 												P = Top2
 											Case 1
-												Up = CInt(Bottom2 - 0)
+												Up = Bottom2 - 0
 												Down = CInt(Bottom2 - HistoStats(I1, K).Count * BarWidth)
 												P = Bottom2
 										End Select
@@ -424,12 +424,12 @@ Partial Module ChartRenderer
 										Select Case HistoArray.Position
 											Case 0
 												P = Bottom2
-												Up = CInt(Bottom2 - 0)
+												Up = Bottom2 - 0
 												Down = CInt(Bottom2 - HistoStats(I1, K).Count * BarWidth)
 											Case 1
 												P = Top2
 												Down = CInt(Top2 + HistoStats(I1, K).Count * BarWidth)
-												Up = CInt(Top2 + 0)
+												Up = Top2 + 0
 										End Select
 								End Select
 
