@@ -283,7 +283,7 @@ Partial Module ChartRenderer
         TextBrush1 = New SolidBrush(Color.FromArgb(PlotDrawingHelpers.TransparencyToAlpha(TX.Transparency), Color.FromArgb(TX.Color)))
 
         ' The rendering hint stays set on g after this call.
-        g.TextRenderingHint = CType(GlobalState.TextRenderingMode, TextRenderingHint)
+        g.TextRenderingHint = GlobalState.TextRenderingMode
 
         ShowBounds = ConstantTable2.ConstantHashValue(0)
         HortTx = DrQ
