@@ -127,7 +127,7 @@ Partial Module ChartSerializer
 			index = index + ConstantTable2.ConstantHashValue(1)
 			' PercentEmpty is converted with CDbl, so a fractional value survives, unlike the
 			' Integer members above.
-			style.PercentEmpty = CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index)))
+			style.PercentEmpty = ShapeDataIo.ParseNumericOrDefault(fields(index))
 		Else
 			'initialize to default values
 			style.Version = ConstantTable2.ConstantHashValue(0)
@@ -186,11 +186,11 @@ Partial Module ChartSerializer
 		' Margins go through CDbl before CInt, which rounds to nearest with ties to even: 2.5
 		' becomes 2 and 3.5 becomes 4. A value outside the Integer range raises an
 		' OverflowException.
-		style.MarginBetween = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.MarginBetween = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.MarginInside = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.MarginInside = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.MarginOutside = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.MarginOutside = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
 		ParseLineGroups(fields(index), style.Median)
 		index = index + ConstantTable2.ConstantHashValue(1)
@@ -199,22 +199,22 @@ Partial Module ChartSerializer
 		style.MedianColorSource = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
 		' The fence multipliers stay Double, so a fractional multiplier such as 1.5 is kept as is.
-		style.MultInnerFence = CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index)))
+		style.MultInnerFence = ShapeDataIo.ParseNumericOrDefault(fields(index))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.MultOuterFence = CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index)))
+		style.MultOuterFence = ShapeDataIo.ParseNumericOrDefault(fields(index))
 		index = index + ConstantTable2.ConstantHashValue(1)
 		' Outlier colors, sizes and transparencies are rounded the same way as the margins above.
-		style.OutColor = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutColor = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.OutColorSev = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutColorSev = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.OutSize = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutSize = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.OutSizeSev = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutSizeSev = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.OutTransparency = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutTransparency = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.OutTransparencySev = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.OutTransparencySev = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
 		ParseLineGroups(fields(index), style.PlotFrame)
 		index = index + ConstantTable2.ConstantHashValue(1)
@@ -344,9 +344,9 @@ Partial Module ChartSerializer
 		index = index + ConstantTable2.ConstantHashValue(1)
 		' Margins round through CDbl as in the box plot reader. NumCalcs and PcntData below go
 		' through CInt directly.
-		style.MarginInside = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.MarginInside = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
-		style.MarginOutside = CInt(CDbl(ShapeDataIo.ParseNumericOrDefault(fields(index))))
+		style.MarginOutside = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
 		style.NumCalcs = CInt(ShapeDataIo.ParseNumericOrDefault(fields(index)))
 		index = index + ConstantTable2.ConstantHashValue(1)
