@@ -219,7 +219,7 @@ Partial Module ChartSerializer
             .Option3 = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
             index = index + 1
             ' Alpha is the only field in this record read as a Double.
-            .Alpha = CDbl(ShapeDataIo.ParseNumericOrDefault(parts(index)))
+            .Alpha = ShapeDataIo.ParseNumericOrDefault(parts(index))
             index = index + 1
             .NumCalcs = CInt(ShapeDataIo.ParseNumericOrDefault(parts(index)))
             index = index + 1
