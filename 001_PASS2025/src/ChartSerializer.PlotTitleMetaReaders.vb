@@ -119,7 +119,7 @@ Partial Friend Module ChartSerializer
         ICurrent = ICurrent + 1
         ' Alpha, the axis limits, the line positions, the offsets and the shape values go through
         ' CDbl, so their fractions are kept. The other numeric fields are rounded by CInt.
-        Pt.Alpha = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Alpha = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
         Pt.N = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
@@ -160,17 +160,17 @@ Partial Friend Module ChartSerializer
             Pt.Zlogscale = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         End If
         ICurrent = ICurrent + 1
-        Pt.XMin = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.XMin = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.XMax = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.XMax = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.YMin = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.YMin = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.YMax = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.YMax = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.ZMin = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.ZMin = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.ZMax = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.ZMax = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
         Pt.XAxisSet = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
@@ -178,13 +178,13 @@ Partial Friend Module ChartSerializer
         ICurrent = ICurrent + 1
         Pt.ZAxisSet = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
-        Pt.Line1Vert = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Line1Vert = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.Line2Vert = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Line2Vert = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.Line1Hort = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Line1Hort = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.Line2Hort = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Line2Hort = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
         Pt.NumGroups = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
@@ -209,9 +209,9 @@ Partial Friend Module ChartSerializer
         ICurrent = ICurrent + 1
         Pt.RadiusPctMax = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
-        Pt.Xadd = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Xadd = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.Yadd = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.Yadd = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
         Pt.Xpower = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
@@ -221,9 +221,9 @@ Partial Friend Module ChartSerializer
         ICurrent = ICurrent + 1
         Pt.Yprobscale = CInt(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
         ICurrent = ICurrent + 1
-        Pt.YProbshape = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.YProbshape = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
         ICurrent = ICurrent + 1
-        Pt.XProbShape = CDbl(ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent)))
+        Pt.XProbShape = ShapeDataIo.ParseNumericOrDefault(Temps(ICurrent))
     End Sub
 
     ''' <summary>
