@@ -119,7 +119,7 @@ Partial Module ChartSerializer
         For refIndex As Integer = ConstantTable2.ConstantHashValue(1) To target.NumRefs
             index += ConstantTable2.ConstantHashValue(1)
             ' As with Rotation, the value is read through ParseNumericOrDefault.
-            target.RefValue(refIndex) = CDbl(ShapeDataIo.ParseNumericOrDefault(parts(index)))
+            target.RefValue(refIndex) = ShapeDataIo.ParseNumericOrDefault(parts(index))
             index += ConstantTable2.ConstantHashValue(1)
             target.RefLab(refIndex) = parts(index)
         Next
