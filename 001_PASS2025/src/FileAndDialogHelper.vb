@@ -67,7 +67,7 @@ Partial Module FileAndDialogHelper
         Static i As Integer
         Do
             i += 1
-            kname = SYSDIR_TEMP & "\" & pfile & CStr(Format(i)) & "." & pdir
+            kname = SYSDIR_TEMP & "\" & pfile & Format(i) & "." & pdir
             j = GetFileLength(kname)
         Loop Until j = 0
         Dim xsysname As String
