@@ -220,7 +220,7 @@ Module GeeSolver
             ' A zero total leaves every QX at 0, which makes the VP terms below infinite in Double
             ' arithmetic.
             If NDO.Ni(0) > 0.0 Then
-                QX(i) = (NDO.Ni(i) / CDbl(NDO.Ni(0))) ' Find proportion of Total N in each group
+                QX(i) = (NDO.Ni(i) / NDO.Ni(0)) ' Find proportion of Total N in each group
             Else
                 QX(i) = 0.0
             End If
