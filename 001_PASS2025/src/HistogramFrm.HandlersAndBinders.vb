@@ -122,7 +122,7 @@ DoneOpen:
             Do Until m > n
                 ' Any nonzero Active value shows the comment checked.
                 boxState = .Comments(m).Active <> 0
-                SecondChannelList.Items.Add(CType(.Comments(m).Text, String), boxState)
+                SecondChannelList.Items.Add(.Comments(m).Text, boxState)
                 m += 1
             Loop
             ' Keeps the requested row within the list; with 3 comments a request of 5 selects
@@ -161,9 +161,9 @@ DoneOpen:
     End Sub
     Private Sub BindSplitButton(ByRef sender As GALVITRO2.SplitButton, ByRef FillStyle As ChartModel.FillStructure)
         If Not IsInitializing Then
-            AddHandler CType(sender, GALVITRO2.SplitButton).ButtonClicked, AddressOf FillSplitButtonButtonClicked
-            AddHandler CType(sender, GALVITRO2.SplitButton).CustomButtonClicked, AddressOf FillSplitButtonCustomButtonClicked
-            AddHandler CType(sender, GALVITRO2.SplitButton).GetWindowReady, AddressOf OnSplitButtonWindowRequest
+            AddHandler sender.ButtonClicked, AddressOf FillSplitButtonButtonClicked
+            AddHandler sender.CustomButtonClicked, AddressOf FillSplitButtonCustomButtonClicked
+            AddHandler sender.GetWindowReady, AddressOf OnSplitButtonWindowRequest
         End If
 
         ' The fill image is set up on every call, including during initialization.
@@ -173,7 +173,7 @@ DoneOpen:
         ' Items are filled only when not initializing, so during initialization DefaultIndex must
         ' fit the items already present.
         If Not IsInitializing Then
-            AddHandler CType(sender, ComboBoxNC).SelectedIndexChanged, AddressOf ComboBxIndex_Changed
+            AddHandler sender.SelectedIndexChanged, AddressOf ComboBxIndex_Changed
             WindowHelpers.PopulateComboBox(sender, Typ)
         End If
         ' The handler is attached before this assignment, so setting the default can already raise
@@ -183,16 +183,16 @@ DoneOpen:
 
     Private Sub BindComboText(ByRef sender As ComboBoxNC, Typ As String, DefaultVal As Double)
         If Not IsInitializing Then
-            AddHandler CType(sender, ComboBoxNC).Leave, AddressOf ComboBxText_Changed
-            AddHandler CType(sender, ComboBoxNC).SelectedIndexChanged, AddressOf ComboBxSelIndex_Changed
+            AddHandler sender.Leave, AddressOf ComboBxText_Changed
+            AddHandler sender.SelectedIndexChanged, AddressOf ComboBxSelIndex_Changed
             WindowHelpers.PopulateComboBox(sender, Typ)
         End If
         CType(sender, ComboBox).Text = ButtonImages.FormatOptionalNumber(DefaultVal)
     End Sub
     Private Sub BindComboValue(ByRef sender As ComboBoxNC, Typ As String, DefaultText As String)
         If Not IsInitializing Then
-            AddHandler CType(sender, ComboBoxNC).Leave, AddressOf ComboBxSelTextIndex_Changed
-            AddHandler CType(sender, ComboBoxNC).SelectedValueChanged, AddressOf ComboBxSelTextIndex_Changed
+            AddHandler sender.Leave, AddressOf ComboBxSelTextIndex_Changed
+            AddHandler sender.SelectedValueChanged, AddressOf ComboBxSelTextIndex_Changed
         End If
         ' Unlike BindComboBox, the list is filled on every call.
         WindowHelpers.PopulateComboBox(sender, Typ)
@@ -201,7 +201,7 @@ DoneOpen:
 
     Private Sub BindComboIndex(ByRef sender As ComboBoxNC, Typ As String, DefaultIndex As Integer)
         If Not IsInitializing Then
-            AddHandler CType(sender, ComboBoxNC).SelectedIndexChanged, AddressOf ComboBxSelIndex_Changed
+            AddHandler sender.SelectedIndexChanged, AddressOf ComboBxSelIndex_Changed
         End If
         WindowHelpers.PopulateComboBox(sender, Typ)
         CType(sender, ComboBox).SelectedIndex = DefaultIndex
@@ -210,11 +210,11 @@ DoneOpen:
         ' Any error from wiring or drawing is discarded and the button keeps its previous image.
         Try
             If Not IsInitializing Then
-                AddHandler CType(sender, GALVITRO2.SplitButton).ButtonClicked, AddressOf OnSymbolButtonClicked
-                AddHandler CType(sender, GALVITRO2.SplitButton).CustomButtonClicked, AddressOf FigureSplitButtonCustomButtonClicked
-                AddHandler CType(sender, GALVITRO2.SplitButton).GetWindowReady, AddressOf OnSplitButtonWindowReady
+                AddHandler sender.ButtonClicked, AddressOf OnSymbolButtonClicked
+                AddHandler sender.CustomButtonClicked, AddressOf FigureSplitButtonCustomButtonClicked
+                AddHandler sender.GetWindowReady, AddressOf OnSplitButtonWindowReady
             End If
-            PlotDrawingHelpers.DrawSymbolByIndex(3, symStruc, CType(sender, GALVITRO2.SplitButton).Image)
+            PlotDrawingHelpers.DrawSymbolByIndex(3, symStruc, sender.Image)
         Catch
 
         End Try
