@@ -178,7 +178,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function BuildFrameManager(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -227,7 +227,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function BuildHeaderText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Heading) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -382,7 +382,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function BuildOptionList(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -628,7 +628,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function ComposeText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Sets the size of the fields that follow.</summary>
@@ -681,7 +681,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function DefaultText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Ends the row: the next item goes on a new row.</summary>
@@ -754,7 +754,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function FormatCaption(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -789,7 +789,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended after ListSeparator when both are given. Used for the captions and help texts passed to the item builders.</summary>
         Public Function FormatItems(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return JoinTexts(CleanText(CStr(text)), extra, ListSeparator)
+            Return JoinTexts(CleanText(text), extra, ListSeparator)
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -824,17 +824,17 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function FormatText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function FormatTip(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function FormatTitle(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -849,7 +849,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function GetCaption(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Label) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -859,22 +859,22 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function GetFieldValue(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function GetKeyValue(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function GetSetting(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function GetText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Splits the page into a label half and a box half.</summary>
@@ -924,12 +924,12 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended after HelpSeparator when both are given. Used for the captions and help texts passed to the item builders.</summary>
         Public Function JoinHelpText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return JoinTexts(CleanText(CStr(text)), extra, HelpSeparator)
+            Return JoinTexts(CleanText(text), extra, HelpSeparator)
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended after ListSeparator when both are given. Used for the captions and help texts passed to the item builders.</summary>
         Public Function JoinItems(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return JoinTexts(CleanText(CStr(text)), extra, ListSeparator)
+            Return JoinTexts(CleanText(text), extra, ListSeparator)
         End Function
 
         ''' <summary>Starts a column at columnLeft, columnWidth wide, with the cursor at top.</summary>
@@ -964,12 +964,12 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function LookupText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function LookupValue(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Adds one item (Heading) at the cursor and returns its encoded record for the screen's item list.</summary>
@@ -1042,17 +1042,17 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function ReadOption(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function ResolveCaption(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function ResolveText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Puts back the copy kept by BackupPage.</summary>
@@ -1089,7 +1089,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function S_Name(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Keeps the margins for RestoreMargins.</summary>
@@ -1308,7 +1308,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended. Used for the captions and help texts passed to the item builders.</summary>
         Public Function TextString(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return CleanText(CStr(text)) & extra
+            Return CleanText(text) & extra
         End Function
 
         ''' <summary>Moves the items that follow one indent step back to the left.</summary>
@@ -1319,7 +1319,7 @@ Partial Module PanelLayoutHelper
 
         ''' <summary>Text helper: the cleaned text, with extra appended after vbCrLf when both are given. Used for the captions and help texts passed to the item builders.</summary>
         Public Function WrapText(ByVal text As String, Optional ByVal extra As String = "") As String
-            Return JoinTexts(CleanText(CStr(text)), extra, vbCrLf)
+            Return JoinTexts(CleanText(text), extra, vbCrLf)
         End Function
 
         ''' <summary>The page the next item goes on; a screen may step it back.</summary>
