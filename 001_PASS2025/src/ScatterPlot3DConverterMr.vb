@@ -244,12 +244,12 @@ Partial Module ScatterPlot3DConverter
                         .iZ = SubGrp
                         If S.DataLimits.NumPointsPerCurve = 1 Then
                             .X = xst + (xen - xst) / ConstantTable2.ConstantKeyValue(8)
-                            rw = CDbl((.X - xst) / (xen - xst))
+                            rw = (.X - xst) / (xen - xst)
                         Else
                             ' Points are evenly spaced. For example, xst = 0, xen = 10 and 5
                             ' points give X = 0, 2.5, 5, 7.5, 10 and rw = 0, .25, .5, .75, 1.
                             .X = xst + (C - 1) * (xen - xst) / (S.DataLimits.NumPointsPerCurve - 1)
-                            rw = CDbl((.X - xst) / (xen - xst))
+                            rw = (.X - xst) / (xen - xst)
                         End If
                         ' Each group is lifted by yen × (Ng − 1) / NumGroups. The curve term grows
                         ' with rw raised to pw and is scaled by the subgroup position.
@@ -265,9 +265,9 @@ Partial Module ScatterPlot3DConverter
                 Dim dz() As Double = New Double(S.DataLimits.NumPointsPerCurve) {}
                 For Cb As Integer = 1 To S.DataLimits.NumPointsPerCurve
                     With SP.XYZData(Cb + CBeg - 1)
-                        dx(Cb) = CDbl(.X)
-                        dy(Cb) = CDbl(.Y)
-                        dz(Cb) = CDbl(.Z)
+                        dx(Cb) = .X
+                        dy(Cb) = .Y
+                        dz(Cb) = .Z
                     End With
                 Next
                 ' Each coordinate is sorted on its own, so points are paired by rank, not kept as
