@@ -50,7 +50,7 @@ Partial Module ChartSerializer
     Public Function FormatMeta(ByRef meta As ChartModel.MetaType) As String
 
         Dim nl As String = StringTable.GetString(2607562)
-        Dim g As String = meta.Version.ToString + nl + meta.AxisTop.ToString _
+        Return meta.Version.ToString + nl + meta.AxisTop.ToString _
             + nl + meta.AxisBottom.ToString + nl + meta.AxisLeft.ToString + nl + meta.AxisRight.ToString _
             + nl + meta.ExtendXLeft.ToString + nl + meta.ExtendXRight.ToString + nl + meta.ExtendXLeftActive.ToString _
             + nl + meta.ExtendXRightActive.ToString + nl + meta.ExtendYTop.ToString + nl + meta.ExtendYBottom.ToString _
@@ -61,8 +61,6 @@ Partial Module ChartSerializer
             + nl + meta.ShowLegend.ToString + nl + meta.TitleTop1.ToString + nl + meta.TitleTop2.ToString _
             + nl + meta.TitleBottom1.ToString + nl + meta.TitleBottom2.ToString + nl + meta.TitleLeft1.ToString _
             + nl + meta.TitleLeft2.ToString + nl + meta.TitleRight1.ToString + nl + meta.TitleRight2.ToString
-
-        Return g
     End Function
 
     Public Function FormatReferenceLines(ByRef refs As ChartModel.RefStructure) As String
@@ -211,22 +209,20 @@ Partial Module ChartSerializer
 
     Public Function FormatSunflower(ByRef sun As ChartModel.SunFlowerStructure) As String
         Dim nl As String = StringTable.GetString(2607879)
-        Dim g As String = sun.Version.ToString + nl + sun.Active.ToString + nl _
+        Return sun.Version.ToString + nl + sun.Active.ToString + nl _
             + SerializeLineGroups(sun.Line) + nl + SerializeLineAddEnds(sun.LineAddEnds) + nl + sun.MaxPetals.ToString + nl _
             + sun.NumXBins.ToString + nl + sun.NumYBins.ToString + nl + sun.NumZBins.ToString
-        Return g
     End Function
 
     Public Function FormatSymbol(ByRef symbol As ChartModel.SymbolStructure) As String
         Dim nl As String = StringTable.GetString(2608018)
         ' The border color is stored as its signed ARGB integer. For example, opaque white (FF FF
         ' FF FF) is written as -1.
-        Dim g As String = symbol.Version.ToString + nl + symbol.BorderWidth.ToString + nl + symbol.FontSize.ToString _
+        Return symbol.Version.ToString + nl + symbol.BorderWidth.ToString + nl + symbol.FontSize.ToString _
             + nl + symbol.PcntSize.ToString + nl + symbol.Radius.ToString + nl + symbol.BorderColor.ToArgb.ToString _
             + nl + symbol.Shape.Value.ToString + nl + symbol.Shape.FontName + nl + symbol.Shape.Text + nl _
             + SerializeFill(symbol.Fill) + nl + symbol.BorderColorTransparency.ToString + nl + symbol.FillTransparency.ToString _
             + nl + symbol.Shape.ShapeType.ToString + nl + symbol.Shape.CharacterSet.ToString + nl + symbol.Shape.CodePage.ToString + nl + symbol.Shape.Alphabet.ToString
-        Return g
     End Function
 
     Public Function FormatSymbolGroups(ByRef groups As ChartModel.SymbolGroupsStructure) As String
@@ -271,10 +267,9 @@ Partial Module ChartSerializer
 
     Public Function FormatSymbolType(ByRef sym As ChartModel.SymType) As String
         Dim nl As String = StringTable.GetString(2606384)
-        Dim g As String = sym.Version.ToString + nl + SerializeBrush(sym.Brsh) + nl + SerializePen(sym.PN) + nl _
+        Return sym.Version.ToString + nl + SerializeBrush(sym.Brsh) + nl + SerializePen(sym.PN) + nl _
             + sym.Fontnum.ToString + nl + sym.Radius.ToString + nl + sym.Text + nl + sym.Type.ToString + nl _
             + SerializeFill(sym.Fill)
-        Return g
     End Function
 
     Public Function FormatTextLine(ByRef textLine As ChartModel.TextLineStructure) As String
@@ -283,21 +278,18 @@ Partial Module ChartSerializer
         Dim nl As String = StringTable.GetString(2606377)
         ' The record begins with a fixed marker string followed by 16 positional fields. CInt
         ' writes a Boolean True as -1, not 1.
-        Dim g As String = sc + nl + textLine.Active.ToString + nl + textLine.Color.ToString + nl + SerializeFont(textLine.Font) _
+        Return sc + nl + textLine.Active.ToString + nl + textLine.Color.ToString + nl + SerializeFont(textLine.Font) _
               + nl + textLine.HortAlign(textLine.LayType).ToString + nl + textLine.LocationH(textLine.LayType) + nl + textLine.LocationV(textLine.LayType) + nl + textLine.MarginAbove(textLine.LayType).ToString _
               + nl + textLine.MarginBelow(textLine.LayType).ToString + nl + textLine.Rotation(textLine.LayType).ToString + nl + textLine.ShiftH(textLine.LayType).ToString _
               + nl + textLine.ShiftV(textLine.LayType).ToString + nl + textLine.Text + nl + CStr(textLine.Transparency) _
               + nl + textLine.VertAlign(textLine.LayType).ToString + nl + CInt(textLine.AutoFlip).ToString _
             + nl + textLine.LayoutType.ToString
-
-        Return g
     End Function
 
     Public Function FormatTickmarks(ByRef tick As ChartModel.TickmarkStructure) As String
         Dim nl As String = StringTable.GetString(2606368)
         ' Eight fields in a fixed order, with the tick fill nested in the fourth position.
-        Dim g As String = tick.Version.ToString & nl & tick.Active.ToString & nl & tick.AxisFill.ToString & nl & SerializeFill(tick.TickFill) & nl & tick.Width.ToString & nl & tick.Length.ToString & nl & tick.Position.ToString & nl & tick.Transparency.ToString
-        Return g
+        Return tick.Version.ToString & nl & tick.Active.ToString & nl & tick.AxisFill.ToString & nl & SerializeFill(tick.TickFill) & nl & tick.Width.ToString & nl & tick.Length.ToString & nl & tick.Position.ToString & nl & tick.Transparency.ToString
     End Function
 
     ''' <summary>
@@ -459,15 +451,15 @@ Partial Module ChartSerializer
         j += 1
         ' Maximum, Minimum and ProbShape go through CDbl and keep their fractions. The other
         ' numeric fields are converted to integers.
-        axis.Maximum = CDbl(ShapeDataIo.ParseNumericOrDefault(b(j)))
+        axis.Maximum = ShapeDataIo.ParseNumericOrDefault(b(j))
         j += 1
-        axis.Minimum = CDbl(ShapeDataIo.ParseNumericOrDefault(b(j)))
+        axis.Minimum = ShapeDataIo.ParseNumericOrDefault(b(j))
         j += 1
         axis.PositionLabel = CInt(ShapeDataIo.ParseNumericOrDefault(b(j)))
         j += 1
         axis.ProbScale = CInt(ShapeDataIo.ParseNumericOrDefault(b(j)))
         j += 1
-        axis.ProbShape = CDbl(ShapeDataIo.ParseNumericOrDefault(b(j)))
+        axis.ProbShape = ShapeDataIo.ParseNumericOrDefault(b(j))
         j += 1
         ParseReferenceLines(b(j), axis.Ref)
         j += 1
