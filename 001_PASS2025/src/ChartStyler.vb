@@ -1509,8 +1509,7 @@ Partial Module ChartStyler
             Dim S As String = StringTable.GetString(2047480)
             ' Doubles are written with ToString and no culture given, so the decimal separator
             ' follows the current culture of the machine that saves.
-            Dim S1 As String = Version.ToString + S + NumGroups.ToString + S + NumSubGroups.ToString + S + NumPointsPerCurve.ToString + S + XMin.ToString + S + XMax.ToString + S + YMin.ToString + S + YMax.ToString + S + ZMin.ToString + S + ZMax.ToString + S + Custom.ToString
-            Return S1
+            Return Version.ToString + S + NumGroups.ToString + S + NumSubGroups.ToString + S + NumPointsPerCurve.ToString + S + XMin.ToString + S + XMax.ToString + S + YMin.ToString + S + YMax.ToString + S + ZMin.ToString + S + ZMax.ToString + S + Custom.ToString
         End Function
 
 
@@ -1623,8 +1622,7 @@ Partial Module ChartStyler
             Dim S As String = StringTable.GetString(2047710)
             ' The field order here is the saved format and must stay in step with the code that
             ' reads it.
-            Dim S1 As String = Version.ToString & S & Rotation.ToString & S & Elevation.ToString & S & ViewerRotation.ToString & S & Zoom.ToString & S & PerspectiveAngle.ToString & S & CInt(Autofit).ToString & S & Height.ToString & S & Width.ToString & S & Depth.ToString & S & DisplayType.ToString
-            Return S1
+            Return Version.ToString & S & Rotation.ToString & S & Elevation.ToString & S & ViewerRotation.ToString & S & Zoom.ToString & S & PerspectiveAngle.ToString & S & CInt(Autofit).ToString & S & Height.ToString & S & Width.ToString & S & Depth.ToString & S & DisplayType.ToString
         End Function
 
         ''<summary>
@@ -1742,8 +1740,7 @@ Partial Module ChartStyler
             Dim S As String = StringTable.GetString(2045989)
             ' The field order must match ParseFromString: version, active, line, fill,
             ' transparency, width.
-            Dim S6 As String = Version.ToString() & S & CInt(Active).ToString() & S & ChartSerializer.SerializeLineGroups(Line) & S & ChartSerializer.SerializeFill(Fill) & S & Transparency.ToString() & S & Width.ToString()
-            Return S6
+            Return Version.ToString() & S & CInt(Active).ToString() & S & ChartSerializer.SerializeLineGroups(Line) & S & ChartSerializer.SerializeFill(Fill) & S & Transparency.ToString() & S & Width.ToString()
         End Function
     End Structure
 
