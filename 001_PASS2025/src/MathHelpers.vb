@@ -1093,8 +1093,7 @@ Partial Module MathHelpers
 
     Public Function RandomBetween(ByVal low As Double, ByVal high As Double) As Double
 
-        Dim result As Double = low + PseudoRandom.NextFloat() * (high - low)
-        Return result
+        Return low + PseudoRandom.NextFloat() * (high - low)
 
     End Function
 
