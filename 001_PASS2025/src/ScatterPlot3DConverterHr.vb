@@ -208,7 +208,7 @@ Partial Module ScatterPlot3DConverter
         ''' </summary>
         Friend Function Serialize() As String
             Dim seperator As String = StringTable.GetText(2034702)
-            Dim s As String = Me.Version.ToString + seperator +
+            Return Me.Version.ToString + seperator +
                 Me.NumItems.ToString + seperator +
                 Me.NumLines.ToString + seperator +
                 Me.NumSyms.ToString + seperator +
@@ -263,7 +263,6 @@ Partial Module ScatterPlot3DConverter
                 CInt(Me.Show3VarContourProjection).ToString + seperator +
                 Me.ContourProjectionType.ToString + seperator +
                 Me.DataLimits.Serialize
-            Return s
         End Function
     End Structure
     ''' <summary>
