@@ -38,7 +38,7 @@ Partial Friend Module PowerTypes
             If Me.R IsNot Nothing Then E.R = CType(Me.R.Clone, Double())
             E.N = Me.N
 
-            Return CType(E, Object)
+            Return E
 
         End Function
     End Structure
@@ -126,7 +126,7 @@ Partial Friend Module PowerTypes
             M.Loss2 = Me.Loss2
             M.WtFlag = Me.WtFlag
 
-            Return CType(M, Object)
+            Return M
 
         End Function
     End Structure
@@ -182,7 +182,7 @@ Partial Friend Module PowerTypes
             T.Interval = Me.Interval
             T.Seg = Me.Seg
 
-            Return CType(T, Object)   '=================================================================== Modified Time on 2/3/2009
+            Return T   '=================================================================== Modified Time on 2/3/2009
 
         End Function
     End Structure
@@ -234,7 +234,7 @@ Partial Friend Module PowerTypes
 
             End If
 
-            Return CType(M, Object)
+            Return M
 
         End Function
     End Structure
@@ -356,7 +356,7 @@ Partial Friend Module PowerTypes
             If Me.SetLab IsNot Nothing Then M.SetLab = CType(Me.SetLab.Clone, String())
             If Me.FirstStrataInSet IsNot Nothing Then M.FirstStrataInSet = CType(Me.FirstStrataInSet.Clone, Integer())
 
-            Return CType(M, Object)
+            Return M
 
         End Function
 
@@ -507,7 +507,7 @@ Partial Friend Module PowerTypes
             If Me.HRi IsNot Nothing Then Cu.HRi = CType(Me.HRi.Clone, Double())
             If Me.HRSet IsNot Nothing Then Cu.HRSet = CType(Me.HRSet.Clone, Double())
 
-            Return CType(Cu, Object)
+            Return Cu
         End Function
 
     End Structure
@@ -600,7 +600,7 @@ Partial Friend Module PowerTypes
             If Me.Ag IsNot Nothing Then F.Ag = CType(Me.Ag.Clone, Integer())
             If Me.Rg IsNot Nothing Then F.Rg = CType(Me.Rg.Clone, Integer())
 
-            Return CType(F, Object)
+            Return F
         End Function
 
 #End Region
@@ -629,7 +629,7 @@ Partial Friend Module PowerTypes
             S.HasStarted = Me.HasStarted
             S.Event1Censor0 = Me.Event1Censor0
 
-            Return CType(S, Object)
+            Return S
         End Function
 
     End Structure
