@@ -314,7 +314,6 @@ Partial Module BoundaryCalculator
         Dim integral As Double
         Dim point As Integer
         Dim lastPoint As Integer
-        Dim result As Double
         Dim position As Double
         Dim values(intervalCount + 1) As Double
 
@@ -326,8 +325,7 @@ Partial Module BoundaryCalculator
             values(point) = density(point) * (GaussianKernel((center - position) / stdDev) / stdDev)
         Next point
         IntegrateTrapezoid(values, intervalCount, stepSize, integral)
-        result = integral
-        Return result
+        Return integral
     End Function
 
     Public Function EvaluateKernelIntegral(ByRef center As Double, ByRef density() As Double, ByRef intervalCount As Integer, ByRef start As Double, ByRef finish As Double, ByRef drift As Double, ByRef stdDev As Double, ByRef mode As Integer) As Double
@@ -335,7 +333,6 @@ Partial Module BoundaryCalculator
         Dim point As Integer
         Dim stepSize As Double
         Dim lastPoint As Integer
-        Dim result As Double
         Dim position As Double
         Dim values(intervalCount + 1) As Double
 
@@ -347,8 +344,7 @@ Partial Module BoundaryCalculator
             values(point) = density(point) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((center - position) / stdDev))
         Next point
         IntegrateTrapezoid(values, intervalCount, stepSize, integral)
-        result = integral
-        Return result
+        Return integral
     End Function
 
     Public Sub RefineRootBracket(ByRef density() As Double, ByRef gridCounts() As Integer, ByRef stage As Integer, ByRef drift As Double, ByRef target As Double, ByRef stdDev As Double, ByRef lowerShift() As Double, ByRef upperShift() As Double, ByRef mode As Integer)
