@@ -38,13 +38,12 @@ Partial Module NumericRoutines
     End Sub
 
     Public Function ComputeStepCount(ByRef limit As Integer) As Integer
-        Dim candidate, result As Integer
+        Dim candidate As Integer
 
         Do
             candidate = CInt(ConstantTable2.ConstantBaseValue(0) + limit * PseudoRandom.NextFloat())
         Loop While candidate > limit
-        result = candidate
-        Return result
+        Return candidate
     End Function
 
     ''' <summary>
