@@ -1173,12 +1173,10 @@ Module ProbabilityFunctions2
     End Sub
 
     Public Function ComputeAbsoluteProbability(ByRef P As Double, ByRef Df As Double) As Double
-        Dim Result As Double
         Dim HalfP As Double = P / 2.0
         ' P is halved before the call, and the absolute value keeps the result non-negative
         ' whatever sign comes back.
-        Result = Math.Abs(ApproximationMath.EvaluateRegionA(HalfP, Df))
-        Return Result
+        Return Math.Abs(ApproximationMath.EvaluateRegionA(HalfP, Df))
     End Function
 
     ''' <summary>
