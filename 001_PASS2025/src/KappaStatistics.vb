@@ -182,18 +182,18 @@ Friend Module KappaStatistics
         With kt.Term
             .List = kt.Propstr
             TextFormatter.RemoveAll(.List, StringTable.GetString(1941509))
-            If SpreadsheetNative.GetNonEmptyColumnCount(panel.anff) = 0 Then
+            If SpreadsheetNative.GetNonEmptyColumnCount(panel.ColumnDataSheet) = 0 Then
                 SpreadsheetNative.ShowWorkspace(panel, "")
                 message = StringTable.GetString(1941511)
                 Return 0
             End If
             position = 0
-            PageRangeParser.ParseRanges(position, .List, .NumDDiffs, .VarNum, panel.anff)
+            PageRangeParser.ParseRanges(position, .List, .NumDDiffs, .VarNum, panel.ColumnDataSheet)
             diffCount = .NumDDiffs
             ReDim .DDiff(diffCount)
             ReDim names(diffCount)
             cell.InternalType = 0
-            rowCount = SpreadsheetNative.GetNonEmptyRowCount(panel.anff)
+            rowCount = SpreadsheetNative.GetNonEmptyRowCount(panel.ColumnDataSheet)
             ' The matrix is square and reads diffCount rows from each of the diffCount columns, so
             ' it needs at least that many non-empty rows.
             If diffCount > rowCount Then
@@ -206,11 +206,11 @@ Friend Module KappaStatistics
             For variable = 1 To diffCount
                 cell.VarNo = .VarNum(variable)
                 'Get variable name
-                names(variable) = SpreadsheetNative.GetColumnLabel(cell.VarNo, panel.anff)
+                names(variable) = SpreadsheetNative.GetColumnLabel(cell.VarNo, panel.ColumnDataSheet)
                 columnSum = 0.0
                 For dataRow = 1 To diffCount
                     cell.Row = dataRow
-                    cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.anff))
+                    cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.ColumnDataSheet))
                     ' Cells equal to this key value count as zero.
                     If cellValue = ConstantTable2.ConstantKeyValue(9) Then
                         cellValue = 0.0

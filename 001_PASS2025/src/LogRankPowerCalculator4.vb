@@ -815,7 +815,7 @@ Partial Module LogRankPowerCalculator4
                 End If
             Case 1
                 ' CInt rounds halves to even, so 2.5 becomes label 2 and 3.5 becomes label 4.
-                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.anff)
+                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.ColumnDataSheet)
             Case Else
                 RETU = N1in
         End Select
@@ -849,7 +849,7 @@ Partial Module LogRankPowerCalculator4
                     RETU = TextFormatter.FormatValue(N1, (NRepeat))
                 End If
             Case 1
-                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.anff)
+                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.ColumnDataSheet)
             Case Else
                 RETU = N1in
         End Select
@@ -884,7 +884,7 @@ Partial Module LogRankPowerCalculator4
                     RETU = TextFormatter.FormatValue(N1, (NRepeat))
                 End If
             Case 1
-                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.anff)
+                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.ColumnDataSheet)
             Case Else
                 RETU = N1in
         End Select
@@ -920,7 +920,7 @@ Partial Module LogRankPowerCalculator4
                     RETU = TextFormatter.FormatValue(N1, (NRepeat))
                 End If
             Case 1
-                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.anff)
+                RETU = SpreadsheetNative.GetColumnLabel(CInt(N), Panel.ColumnDataSheet)
             Case Else
                 RETU = N1in
         End Select

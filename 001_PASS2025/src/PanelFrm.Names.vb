@@ -369,7 +369,7 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>Raises a mouse click on button, the way ClickButton simulates one.</summary>
-    Private Sub anja(ByVal button As Button, ByVal e As MouseEventArgs)
+    Private Sub RaiseButtonClick(ByVal button As Button, ByVal e As MouseEventArgs)
         If button Is Nothing OrElse Not button.Enabled Then Return
         button.PerformClick()
     End Sub
@@ -378,7 +378,7 @@ Partial Public Class PanelFrm
     ''' Reads every row control back into PanelObjects before the settings are saved, so a value
     ''' typed into a box whose change was not yet raised is saved too.
     ''' </summary>
-    Private Sub anjr()
+    Private Sub StoreAllRowValues()
         If PanelObjects Is Nothing Then Return
         For index As Integer = 1 To Math.Min(NumFields, PanelObjects.GetUpperBound(0))
             Dim box As Control = ItemAt(Textbox1, index)
@@ -401,9 +401,9 @@ Partial Public Class PanelFrm
     ''' Writes the current settings to the macro file named macroName in the settings folder and
     ''' notes it in the notes box.
     ''' </summary>
-    Private Sub anjp(ByVal macroName As String)
+    Private Sub SaveMacroSettings(ByVal macroName As String)
         Dim saveStatus As Integer
-        anjr()
+        StoreAllRowValues()
         Dim fileName As String = System.IO.Path.Combine(PanelLayoutHelper.SettingsFolder(), PanelLayoutHelper.CleanText(macroName))
         PanelLayoutHelper.SaveSettingsFile(saveStatus, 2, fileName, NumFields, PanelObjects, ProcIdNum)
         If saveStatus = 0 Then
@@ -412,7 +412,7 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>Moves to the next tab of rows, wrapping round after the last one.</summary>
-    Private Sub anif()
+    Private Sub ShowNextTab()
         If NumTabs <= 0 OrElse TabButton1 Is Nothing Then Return
         Dim nextTab As Integer = ActiveTabIndex + 1
         If nextTab > Math.Min(NumTabs, TabButton1.GetUpperBound(0)) Then nextTab = 1
@@ -422,13 +422,13 @@ Partial Public Class PanelFrm
     End Sub
 
     ''' <summary>Puts the stored values back into every row control and repaints the window.</summary>
-    Private Sub anhj()
+    Private Sub ShowStoredValues()
         PanelLayoutHelper.ShowFieldValues(PanelObjects, NumFields, Me)
         Me.Refresh()
     End Sub
 
     ''' <summary>Sets every row back to its default value and shows the defaults.</summary>
-    Private Sub anhx()
+    Private Sub ResetRowsToDefaults()
         PanelResetStuff()
     End Sub
 
@@ -446,7 +446,7 @@ Partial Public Class PanelFrm
     ''' The data sheet the procedure reads its columns from: the sheet attached to this window, or
     ''' else the program's spreadsheet window.
     ''' </summary>
-    Friend ReadOnly Property anff() As SpreadsheetFrm
+    Friend ReadOnly Property ColumnDataSheet() As SpreadsheetFrm
         Get
             If spreadsheetForm IsNot Nothing AndAlso Not spreadsheetForm.IsDisposed Then Return spreadsheetForm
             Return FormRegistry.AppState.SpreadsheetForm
@@ -575,7 +575,7 @@ Partial Public Class PanelFrm
         NumTabs = lastPage + 1
         ' The first page is the active tab. With more than one page, one tab button per page
         ' (TabButton1 is one-based) in the left pane shows its page: TabButton_MouseDown on a mouse
-        ' press, and on a click, which is what the Navigate menu (anif) performs.
+        ' press, and on a click, which is what the Navigate menu (ShowNextTab) performs.
         ActiveTabIndex = 1
         If NumTabs > 1 Then
             ReDim TabButton1(NumTabs)

@@ -77,7 +77,7 @@ Partial Public Class PanelFrm
             If dialog.ShowDialog(Me) <> DialogResult.OK Then Return
             tfilename = dialog.FileName
         End Using
-        anjr()
+        StoreAllRowValues()
         PanelLayoutHelper.SaveSettingsFile(saveStatus, 2, tfilename, NumFields, PanelObjects, ProcIdNum)
         RichTextFormatter.InsertTaggedText(RichTextBox_Notes, If(saveStatus = 0, "Settings saved: ", "Settings not saved: ") & tfilename & vbCrLf)
     End Sub
@@ -119,7 +119,7 @@ Partial Public Class PanelFrm
     End Sub
 
     Private Sub OnNavigateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles biln.Click, Menu_Help_GuideMe_Forward.Click
-        anif()
+        ShowNextTab()
     End Sub
 
     ''' <summary>Guide Me > Start shows the first page of rows, Backward the page before the active one.</summary>
@@ -137,11 +137,11 @@ Partial Public Class PanelFrm
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bilo.Click
-        anhj()
+        ShowStoredValues()
     End Sub
 
     Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bimm.Click, NewButton.Click
-        anhx()
+        ResetRowsToDefaults()
     End Sub
 
     Private Sub OnShowAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles binz.Click
@@ -202,7 +202,7 @@ Partial Public Class PanelFrm
     Private Sub OnPanelMouseClick(ByVal sender As Object,
                      ByVal e As System.Windows.Forms.MouseEventArgs) Handles bimr.MouseDown
         If CInt(e.Button) = NumericConstants.ConstantHashValue(3205) Then
-            anhx()
+            ResetRowsToDefaults()
         End If
     End Sub
 
@@ -281,7 +281,7 @@ Partial Public Class PanelFrm
     Friend Sub ClickButton(ByRef button As Button)
 
         '' simulate a mouse click
-        anja(button,
+        RaiseButtonClick(button,
                        New _
                         MouseEventArgs(CType(NumericConstants.ConstantHashValue(3205), MouseButtons), 1, 0, 0, 0))
 
@@ -455,7 +455,7 @@ Partial Public Class PanelFrm
         ' saved.
         GlobalState.AutoSaveStatus = 0
         If GlobalState.AppSettings.aibe = 0 Then
-            anjr()
+            StoreAllRowValues()
 
             If GlobalState.AutoSaveFlag = 1 Then
                 Dim started As Date = Date.Now
@@ -502,7 +502,7 @@ Partial Public Class PanelFrm
 
         If GlobalState.ActiveProcedureFilter.sws.Contains(ProcIdNum) Then
             If schemeSettings.CurrentStop > 0 Then
-                anjp("Automatic macro $$$")
+                SaveMacroSettings("Automatic macro $$$")
                 WindowHelpers.HighlightSelectionRed()
             End If
 

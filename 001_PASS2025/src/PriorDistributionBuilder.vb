@@ -1951,7 +1951,7 @@ Friend Module PriorDistributionBuilder
             ' Trimmed and upper-cased so that case and surrounding spaces in the entry make no
             ' difference.
             rangeText = UCase(Trim(columnText))
-            PageRangeParser.ParseRanges(lastRow, rangeText, rangeCount, varNumbers, panel.anff)
+            PageRangeParser.ParseRanges(lastRow, rangeText, rangeCount, varNumbers, panel.ColumnDataSheet)
             If rangeCount < 1 Then
                 errorCode = 1
                 errorMessage = StringTable.GetString(535440)
@@ -1960,7 +1960,7 @@ Friend Module PriorDistributionBuilder
 
             ' Only the first variable named is read, and any further ones are ignored.
             cell.VarNo = varNumbers(1)
-            rowCount = SpreadsheetNative.WorkspaceColumnLength(panel.anff, cell.VarNo)
+            rowCount = SpreadsheetNative.WorkspaceColumnLength(panel.ColumnDataSheet, cell.VarNo)
             If rowCount < 1 Then
                 errorCode = 2
                 errorMessage = StringTable.GetString(533628)
@@ -1973,7 +1973,7 @@ Friend Module PriorDistributionBuilder
             lastRow = rowCount
             For row = 1 To lastRow
                 cell.Row = row
-                cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.anff))
+                cellValue = CDbl(SpreadsheetNative.ReadWorkspaceCell(cell, panel.ColumnDataSheet))
                 ' A cell equal to ConstantKeyValue(9) stops the read at that row with a message,
                 ' and the rows after it stay zero. ConstantKeyValue(9) is the same value
                 ' ReadBoundaries stores for an unused entry.

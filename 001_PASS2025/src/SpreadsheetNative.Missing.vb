@@ -110,7 +110,7 @@ Partial Friend Module SpreadsheetNative
     ''' </summary>
     Public Sub ShowWorkspace(ByVal panel As PASS_2025.PanelFrm, ByVal caption As String)
         If panel Is Nothing Then Return
-        Dim sheetForm As PASS_2025.SpreadsheetFrm = panel.anff
+        Dim sheetForm As PASS_2025.SpreadsheetFrm = panel.ColumnDataSheet
         If sheetForm Is Nothing OrElse sheetForm.IsDisposed Then Return
         If Len(caption) > 0 Then sheetForm.Text = caption
         If Not sheetForm.Visible Then sheetForm.Show()

@@ -92,7 +92,7 @@ Partial Public Class VarSelFrm
 #Region "Form Shared Subs: ShowVarSelection, ShowVarSelectionWithSheet"
     Friend Shared Sub ShowVarSelection(ByRef SelectiveVars As String, ByVal MultiVarsFlag As Boolean, ByVal DefaultVars As String, ByVal DefaultColor As String, ByRef objPanelFrm As PanelFrm)
 
-        Dim mDiaSD As New VarSelFrm(SelectiveVars, MultiVarsFlag, DefaultVars, DefaultColor, objPanelFrm.anff)
+        Dim mDiaSD As New VarSelFrm(SelectiveVars, MultiVarsFlag, DefaultVars, DefaultColor, objPanelFrm.ColumnDataSheet)
         WindowHelpers.PositionFormRelativeTo(1, objPanelFrm, mDiaSD)
         ' If CodeFlag is not positive, the dialog is never shown and SelectiveVars is left
         ' unchanged.
