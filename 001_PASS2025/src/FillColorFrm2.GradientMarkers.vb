@@ -56,14 +56,14 @@ Partial Public Class FillColorFrm2
         For i = 1 To _fillSettings.Gradient.N
             _colorButtons(i).BringToFront()
         Next
-        ' Later calls land on top, so the selected marker sits above the other markers and avzb
+        ' Later calls land on top, so the selected marker sits above the other markers and StopShape
         ' sits above everything.
         For j = 0 To 2
             Select Case j
                 Case 0
                     _colorButtons(_selectedIndex).BringToFront()
                 Case 1
-                    avzb.BringToFront()
+                    StopShape.BringToFront()
                 Case 2
                     Exit For
             End Select
@@ -71,7 +71,7 @@ Partial Public Class FillColorFrm2
     End Sub
 
     Private Sub SetPreviewVisible(ByVal visible As Boolean)
-        avyu.Visible = visible
+        PreviewPanel.Visible = visible
     End Sub
 
     Private Sub HandleStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles avut.ValueChanged
@@ -100,19 +100,19 @@ Partial Public Class FillColorFrm2
     End Sub
 
     Private Sub RelayClickFirst(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        avwd.PerformClick()
+        ImageButton1.PerformClick()
     End Sub
 
     Private Sub RelayClickSecond(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        avwe.PerformClick()
+        ImageButton2.PerformClick()
     End Sub
 
     Private Sub RelayClickThird(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        avwf.PerformClick()
+        ImageButton3.PerformClick()
 
     End Sub
 
     Private Sub RelayClickFourth(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        avwc.PerformClick()
+        ImageButton4.PerformClick()
     End Sub
 End Class
