@@ -28,26 +28,26 @@ Public Class BorderDotFrm
             Case 0
                 Select Case _plotType.Position
                     Case 0
-                        OffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(0))
-                        SecondOffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(0))
+                        OffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(0))
+                        SecondOffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(0))
                         OffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(25)
                         SecondOffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(4)
                     Case ConstantTable2.ConstantHashValue(1)
-                        OffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(0))
-                        SecondOffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(0))
+                        OffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(292), ConstantTable2.ConstantHashValue(0))
+                        SecondOffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(271), ConstantTable2.ConstantHashValue(0))
                         OffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(4)
                         SecondOffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(25)
                 End Select
             Case ConstantTable2.ConstantHashValue(1)
                 Select Case _plotType.Position
                     Case 0
-                        OffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(0))
-                        SecondOffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(0))
+                        OffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(0))
+                        SecondOffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(0))
                         OffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(25)
                         SecondOffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(4)
                     Case ConstantTable2.ConstantHashValue(1)
-                        OffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(0))
-                        SecondOffsetSpinBox.Left = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(0))
+                        OffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(268), ConstantTable2.ConstantHashValue(0))
+                        SecondOffsetSpinBox.Left = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(2397), ConstantTable2.ConstantHashValue(0))
                         OffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(4)
                         SecondOffsetSpinBox.TabIndex = ConstantTable2.ConstantHashValue(25)
                 End Select

@@ -8,7 +8,7 @@ Partial Module ChartRenderer
     ''' </summary>
     Public Sub ApplyGradientSafely(ByRef title As String, ByRef prompt As String, ByRef theGradient As GradientStructure)
         Try
-            theGradient.ParseGradient(MeasureHelper.aiwr(ConstantTable2.ConstantHashValue(0), title, prompt, StringTable.GetString(1511021), ConstantTable2.ConstantHashValue(451)))
+            theGradient.ParseGradient(MeasureHelper.ReadSetting(ConstantTable2.ConstantHashValue(0), title, prompt, StringTable.GetString(1511021), ConstantTable2.ConstantHashValue(451)))
         Catch eee As Exception
             ' This fallback parse sits outside the Try, so an exception here reaches the caller.
             ' The fallback text has to stay valid for ParseGradient.
@@ -161,8 +161,8 @@ Partial Module ChartRenderer
             ' otherwise it is an empty string. The cell size comes from the raw width and height,
             ' before they are replaced by the MeasureHelper results below.
             ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1512643), StringTable.GetString(1512745), If(ReSizeInsertionFlag = 0, StringTable.GetString(1512770), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
-            ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-            ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+            ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+            ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, so the shadows take items up to LineCount.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.LineCount Step ConstantTable2.ConstantHashValue(1)
                 ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Shadows(i), button.DDWT.B(i).Image)
@@ -170,8 +170,8 @@ Partial Module ChartRenderer
         Else
             ' Both branches compute the same sizes. The line previews below are therefore drawn at
             ' one size whether or not the gallery was rebuilt.
-            ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-            ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+            ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+            ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
         End If
         If ButtonImages.ModeIncludes(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
             ' Line i goes to item LineCount + i, after the shadow items. When the Else branch ran,
@@ -193,15 +193,15 @@ Partial Module ChartRenderer
         If ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(0) Or ReSizeInsertionFlag = ConstantTable2.ConstantHashValue(12) Then
             ButtonImages.ApplyDropDownButtonStyle(button)
             ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(309), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1512947), StringTable.GetString(1512920), If(ReSizeInsertionFlag = 0, StringTable.GetString(1513051), ""), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
-            ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-            ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+            ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+            ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
             ' Shadow i is drawn into item i, up to LineCount.
             For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.GalleryLines.LineCount Step ConstantTable2.ConstantHashValue(1)
                 ButtonImages.DrawSegmentImage(ItemWidth, ItemHeight, Thickness, Color.LightGray, ConstantTable2.ConstantHashValue(1), GlobalState.GalleryLines.Shadows(i), button.DDWT.B(i).Image)
             Next
         Else
-            ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-            ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+            ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+            ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
         End If
         If ButtonImages.ModeIncludes(ReSizeInsertionFlag, ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantHashValue(12), ConstantTable2.ConstantHashValue(1)) Then
             ' Line i goes to item LineCount + i. After the Else branch these items come from an
@@ -221,8 +221,8 @@ Partial Module ChartRenderer
         ' MeasureHelper calls, so the drawn preview need not stay square.
         Dim ItemHeight As Integer = ItemWidth
         ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1513097), StringTable.GetString(1513202), StringTable.GetString(1513162), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
-        ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-        ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+        ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+        ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxIndex Step ConstantTable2.ConstantHashValue(1)
             ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)
@@ -242,8 +242,8 @@ Partial Module ChartRenderer
         ButtonImages.ApplyDropDownButtonStyle(button)
         Dim ItemHeight As Integer = ItemWidth
         ButtonImages.ConfigureWindow(button.DDWT, ConstantTable2.ConstantHashValue(98), ConstantTable2.ConstantHashValue(4), StringTable.GetString(1513275), StringTable.GetString(1513269), StringTable.GetString(1513229), ItemWidth + ConstantTable2.ConstantHashValue(1), ItemHeight + ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(66), ConstantTable2.ConstantHashValue(6), ConstantTable2.ConstantHashValue(6), CType(ConstantTable2.ConstantHashValue(26), ContentAlignment), ConstantTable2.ConstantHashValue(0), CType(ConstantTable2.ConstantHashValue(1), FontStyle), CType(ConstantTable2.ConstantHashValue(1), FontStyle))
-        ItemWidth = MeasureHelper.aivf(ItemWidth, ConstantTable2.ConstantHashValue(0))
-        ItemHeight = MeasureHelper.aivd(ItemHeight, ConstantTable2.ConstantHashValue(0))
+        ItemWidth = MeasureHelper.ScaleX(ItemWidth, ConstantTable2.ConstantHashValue(0))
+        ItemHeight = MeasureHelper.ScaleX(ItemHeight, ConstantTable2.ConstantHashValue(0))
         ' Fill i is drawn into item i, up to MaxIndex.
         For i As Integer = ConstantTable2.ConstantHashValue(1) To GlobalState.ShapeResources.MaxIndex Step ConstantTable2.ConstantHashValue(1)
             ButtonImages.DrawStateImage(ConstantTable2.ConstantHashValue(1), ItemWidth, ItemHeight, Color.LightGray, GlobalState.ShapeResources.Fills(i), button.DDWT.B(i).Image)

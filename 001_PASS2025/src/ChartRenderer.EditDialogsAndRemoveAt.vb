@@ -258,8 +258,8 @@ Partial Module ChartRenderer
 
       RE.Text = StringTable.GetString(1402806) & g
 
-      RE.Width = MeasureHelper.aivd(ConstantTable2.ConstantHashValue(63), 0)
-      RE.Height = MeasureHelper.aivf(ConstantTable2.ConstantHashValue(1150), 0)
+      RE.Width = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(63), 0)
+      RE.Height = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(1150), 0)
 
       RE.ShowDialog()
 

@@ -214,10 +214,10 @@ Partial Module ChartRenderer
             End With
         End With
         With lst.Columns
-            ' The first column gets one eighth of the display width plus aivd(15, 0), rounded by
-            ' CInt. The second column takes the rest. For a width of 400 that is 50 plus the aivd
+            ' The first column gets one eighth of the display width plus ScaleX(15, 0), rounded by
+            ' CInt. The second column takes the rest. For a width of 400 that is 50 plus the ScaleX
             ' value.
-            Dim cw As Integer = CInt(lst.DisplayRectangle.Width / 8 + MeasureHelper.aivd(15, 0))
+            Dim cw As Integer = CInt(lst.DisplayRectangle.Width / 8 + MeasureHelper.ScaleX(15, 0))
             .Item(0).Width = cw
             .Item(1).Width = lst.DisplayRectangle.Width - cw
         End With
@@ -406,7 +406,7 @@ Partial Module ChartRenderer
         ' Widths are set by column index, so this must run after both columns are added again
         ' above.
         With lst.Columns
-            Dim cw As Integer = CInt(lst.DisplayRectangle.Width / 8 + MeasureHelper.aivd(15, 0))
+            Dim cw As Integer = CInt(lst.DisplayRectangle.Width / 8 + MeasureHelper.ScaleX(15, 0))
             .Item(0).Width = cw
             .Item(1).Width = lst.DisplayRectangle.Width - cw
         End With

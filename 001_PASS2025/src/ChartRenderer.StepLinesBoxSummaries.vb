@@ -402,7 +402,7 @@ Partial Module ChartRenderer
     Public Sub SetSymbolText(ByRef ShapeText As String, ByRef FontName As String, ByRef Symbol As SymbolStructure)
         Try
             With Symbol
-                .ParseSymbol(MeasureHelper.aiwr(0, ShapeText, FontName, StringTable.GetString(1520591), ConstantTable2.ConstantHashValue(451)))
+                .ParseSymbol(MeasureHelper.ReadSetting(0, ShapeText, FontName, StringTable.GetString(1520591), ConstantTable2.ConstantHashValue(451)))
             End With
         Catch ex As Exception
             ' Any failure while building the symbol falls back to a fixed default, so Symbol is

@@ -44,7 +44,7 @@ Module GlobalState
     ''' MeasuredCount repeats the lookup that BaseCount uses rather than reading BaseCount. Changing
     ''' BaseCount later does not change MeasuredCount.
     ''' </summary>
-    Public MeasuredCount As Integer = MeasureHelper.aivf(ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(0))
+    Public MeasuredCount As Integer = MeasureHelper.ScaleX(ConstantTable2.ConstantHashValue(149), ConstantTable2.ConstantHashValue(0))
     Public MaximumCount As Integer = ConstantTable2.ConstantHashValue(76)
     Public LineSetValue As ChartRenderer.LineSet
     Public ShapeResources As ChartRenderer.FillLayout

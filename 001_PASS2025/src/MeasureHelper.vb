@@ -4,7 +4,7 @@
 ''' is multiplied by 1.03 times the DPI ratio, and a user zoom multiplies again. With 120 DPI and
 ''' zoom 1 values pass through unchanged. The second argument of the value functions is added
 ''' after scaling, unscaled; every caller passes 0.
-''' This module must not read GlobalState: GlobalState's own initialisers call aivf.
+''' This module must not read GlobalState: GlobalState's own initialisers call ScaleX.
 ''' </summary>
 Module MeasureHelper
 
@@ -104,12 +104,6 @@ Module MeasureHelper
     Public Function ToPixels(ByVal value As Double, ByVal extra As Integer) As Integer
         Return ScaleX(value, extra)
     End Function
-    Public Function aivd(ByVal value As Double, ByVal extra As Integer) As Integer
-        Return ScaleX(value, extra)
-    End Function
-    Public Function aivf(ByVal value As Double, ByVal extra As Integer) As Integer
-        Return ScaleX(value, extra)
-    End Function
 
     ' Vertical values: heights and vertical positions.
     Public Function ScaleY(ByVal value As Double, ByVal extra As Integer) As Integer
@@ -172,9 +166,6 @@ Module MeasureHelper
         Return ReadSetting(fileKind, section, key, [default], size)
     End Function
     Public Function ReadSettingText(ByVal fileKind As Integer, ByVal section As String, ByVal key As String, ByVal [default] As String, Optional ByVal size As Integer = 0) As String
-        Return ReadSetting(fileKind, section, key, [default], size)
-    End Function
-    Public Function aiwr(ByVal fileKind As Integer, ByVal section As String, ByVal key As String, ByVal [default] As String, Optional ByVal size As Integer = 0) As String
         Return ReadSetting(fileKind, section, key, [default], size)
     End Function
     Public Function GetTextList(ByVal fileKind As Integer, ByVal section As String, ByVal key As String, ByVal [default] As String, Optional ByVal size As Integer = 0) As String
