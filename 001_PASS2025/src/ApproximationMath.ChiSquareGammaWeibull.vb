@@ -37,7 +37,7 @@ Partial Module ApproximationMath
             Dim bx As Double
             Dim g As Double = b / ConstantTable2.ConstantKeyValue(8)
             bx = a / ConstantTable2.ConstantKeyValue(8)
-            ce = SearchNoncentralityBound(bx, g)
+            ce = RegularizedLowerGamma(bx, g)
         Else
             ce = ConstantTable2.ConstantKeyValue(5)
         End If

@@ -376,7 +376,7 @@ Partial Module ApproximationMath
             FindRootSecantBrent = xNew
         Next
     End Function
-    Function SearchNoncentralityBound(ByRef x As Double, ByRef a As Double) As Double
+    Function RegularizedLowerGamma(ByRef x As Double, ByRef a As Double) As Double
         'x - the input x value
         'a - the input a value
 
@@ -387,7 +387,7 @@ Partial Module ApproximationMath
 
         'Check for invalid arguments
         If (x <= ConstantTable2.ConstantKeyValue(5)) Or (a = ConstantTable2.ConstantKeyValue(5)) Then
-            SearchNoncentralityBound = ConstantTable2.ConstantKeyValue(5) : Exit Function
+            RegularizedLowerGamma = ConstantTable2.ConstantKeyValue(5) : Exit Function
         End If
 
         ' The series converges quickly for x below the split point and the continued fraction
@@ -402,10 +402,10 @@ Partial Module ApproximationMath
         If u > ConstantTable2.ConstantKeyValue(0) Then u = ConstantTable2.ConstantKeyValue(0)
         If u < ConstantTable2.ConstantKeyValue(5) Then u = ConstantTable2.ConstantKeyValue(5)
 
-        SearchNoncentralityBound = u
+        RegularizedLowerGamma = u
     End Function
     ''' <summary>
-    ''' Inverts SearchNoncentralityBound in x for a fixed a. Upward bracketing steps by u, which
+    ''' Inverts RegularizedLowerGamma in x for a fixed a. Upward bracketing steps by u, which
     ''' grows with a; downward bracketing scales x0 by ConstantKeyValue(11). Bracketing and
     ''' bisection share the same itmax budget.
     ''' </summary>
@@ -432,13 +432,13 @@ Partial Module ApproximationMath
 
         'Find upper and lower bounds for the root
         Dim nxtc As Double
-        nxtc = SearchNoncentralityBound(x0, a)
+        nxtc = RegularizedLowerGamma(x0, a)
         ini += 1
         If nxtc < x Then
             x1 = x0 : x2 = x0 + u
             While ((nxtc < x) And (ini <= itmax)) = True
                 x0 = x2 + u
-                nxtc = SearchNoncentralityBound(x0, a)
+                nxtc = RegularizedLowerGamma(x0, a)
                 ini += 1
                 x2 = x0
             End While
@@ -446,7 +446,7 @@ Partial Module ApproximationMath
             x2 = x0 : x1 = x0
             While ((nxtc > x) And (ini <= itmax)) = True
                 x0 = x1 * ConstantTable2.ConstantKeyValue(11)
-                nxtc = SearchNoncentralityBound(x0, a)
+                nxtc = RegularizedLowerGamma(x0, a)
                 ini += 1
                 x1 = x0
             End While
@@ -457,7 +457,7 @@ Partial Module ApproximationMath
         'Refine the interval by bisection
         While ((Math.Abs(x - nxtc) > GlobalState.Tolerance) And (ini <= itmax)) = True
             x0 = (x2 + x1) / ConstantTable2.ConstantKeyValue(8)
-            nxtc = SearchNoncentralityBound(x0, a)
+            nxtc = RegularizedLowerGamma(x0, a)
             ini += 1
             If nxtc < x Then
                 x1 = x0
@@ -556,6 +556,6 @@ Partial Module ApproximationMath
         Else
             xx = a * x / b
         End If
-        NoncentralityFromRatio = SearchNoncentralityBound(xx, a)
+        NoncentralityFromRatio = RegularizedLowerGamma(xx, a)
     End Function
 End Module

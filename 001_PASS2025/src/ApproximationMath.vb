@@ -475,7 +475,7 @@ L16:
         Dim value, weight As Double
         Dim xSquared As Double = x * x
         weight = ConstantTable2.ConstantKeyValue(11)
-        value = SearchNoncentralityBound(xSquared, weight)
+        value = RegularizedLowerGamma(xSquared, weight)
         If x < ConstantTable2.ConstantKeyValue(5) Then value = -value
         ComputeMirroredValue = value
     End Function

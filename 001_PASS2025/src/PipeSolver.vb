@@ -445,7 +445,7 @@ Module PipeSolver
             ' Math.Exp overflows to PositiveInfinity once the LogGamma result passes about 709, so
             ' very large gammaValue cannot be represented.
             gammaFactor = Math.Exp(NumericHelpers.LogGamma(gammaValue))
-            boundFactor = ApproximationMath.SearchNoncentralityBound(limit, gammaValue)
+            boundFactor = ApproximationMath.RegularizedLowerGamma(limit, gammaValue)
             GammaTerm = gammaFactor * boundFactor
         End If
     End Function

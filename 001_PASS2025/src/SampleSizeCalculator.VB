@@ -380,7 +380,7 @@ Module SampleSizeCalculator
             GammaIntegral = 0
         Else
             Dim gammaValue As Double = Math.Exp(NumericHelpers.LogGamma(shape))
-            Dim fraction As Double = ApproximationMath.SearchNoncentralityBound(upper, shape)
+            Dim fraction As Double = ApproximationMath.RegularizedLowerGamma(upper, shape)
             GammaIntegral = gammaValue * fraction
         End If
     End Function

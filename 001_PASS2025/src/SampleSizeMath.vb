@@ -929,7 +929,7 @@ SetBeta:
     End Sub
 
     ''' <summary>
-    ''' Returns Exp(LogGamma(shape)) times the bound from SearchNoncentralityBound. When the limit
+    ''' Returns Exp(LogGamma(shape)) times the bound from RegularizedLowerGamma. When the limit
     ''' equals ConstantKeyValue(5), that value is returned directly and neither library call is
     ''' made.
     ''' </summary>
@@ -941,7 +941,7 @@ SetBeta:
             result = ConstantTable2.ConstantKeyValue(5)
         Else
             gammaPart = Exp(NumericHelpers.LogGamma(shape))
-            boundPart = ApproximationMath.SearchNoncentralityBound(limit, shape)
+            boundPart = ApproximationMath.RegularizedLowerGamma(limit, shape)
             result = gammaPart * boundPart
         End If
         GammaTerm = result

@@ -460,7 +460,7 @@ Module SampleSizeMath2
     End Sub
 
     ''' <summary>
-    ''' Gamma(Shape) times the value from SearchNoncentralityBound. Exp of LogGamma overflows to
+    ''' Gamma(Shape) times the value from RegularizedLowerGamma. Exp of LogGamma overflows to
     ''' Infinity for shapes above about 171.
     ''' </summary>
     Private Function IncompleteGammaTerm(ByVal Shape As Double, ByVal X As Double) As Double
@@ -469,7 +469,7 @@ Module SampleSizeMath2
             result = ConstantTable2.ConstantKeyValue(5)
         Else
             Dim gammaValue As Double = Math.Exp(NumericHelpers.LogGamma(Shape))
-            Dim boundValue As Double = ApproximationMath.SearchNoncentralityBound(X, Shape)
+            Dim boundValue As Double = ApproximationMath.RegularizedLowerGamma(X, Shape)
             result = gammaValue * boundValue
         End If
         Return result
