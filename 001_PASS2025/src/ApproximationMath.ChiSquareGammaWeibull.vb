@@ -30,7 +30,7 @@ Partial Module ApproximationMath
         End If
     End Function
 
-    Public Function ConditionalQuotient(ByRef a As Double, ByRef b As Double) As Double
+    Public Function ChiSquareCdf(ByRef a As Double, ByRef b As Double) As Double
         Dim ce As Double
         ' Both arguments must exceed key 5. Otherwise the result is key 5 and no search is made.
         If a > ConstantTable2.ConstantKeyValue(5) And b > ConstantTable2.ConstantKeyValue(5) Then
@@ -41,7 +41,7 @@ Partial Module ApproximationMath
         Else
             ce = ConstantTable2.ConstantKeyValue(5)
         End If
-        ConditionalQuotient = ce
+        ChiSquareCdf = ce
     End Function
 
     Public Function BoundedLogTerm(ByRef a As Double, ByRef b As Double) As Double
@@ -70,7 +70,7 @@ Partial Module ApproximationMath
             SeriesLogLikelihood = ConstantTable2.ConstantKeyValue(5)
         Else
             If d <= ConstantTable2.ConstantKeyValue(5) Then
-                SeriesLogLikelihood = ConditionalQuotient(a, b)
+                SeriesLogLikelihood = ChiSquareCdf(a, b)
             Else
                 Dim p, bx, dz, cw, ru, rt, ry, rx, gl, gk As Double
                 Dim i As Integer
@@ -80,7 +80,7 @@ Partial Module ApproximationMath
                 gk = -df
                 gl = System.Math.Log(df)
                 rt = Math.Exp(gk)
-                ry = ConditionalQuotient(a, b)
+                ry = ChiSquareCdf(a, b)
                 dz = NumericHelpers.LogGamma(g)
                 Dim hf As Double = g - ConstantTable2.ConstantKeyValue(0)
                 ru = System.Math.Log(a)
@@ -96,7 +96,7 @@ Partial Module ApproximationMath
                     gk = gl - System.Math.Log(bx) + gk
                     rt = Math.Exp(gk)
                     ' rx follows the same kind of log recurrence. Each cw it yields is taken off
-                    ' ry, so ry starts at the ConditionalQuotient value and shrinks term by term.
+                    ' ry, so ry starts at the ChiSquareCdf value and shrinks term by term.
                     rx = rx + ru - System.Math.Log(b + ConstantTable2.ConstantKeyValue(8) * bx - ConstantTable2.ConstantKeyValue(8))
                     cw = Math.Exp(rx)
                     ry = -cw + ry

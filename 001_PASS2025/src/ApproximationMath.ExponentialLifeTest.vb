@@ -405,7 +405,7 @@ NextTerm:
                                     GoTo NextTerm
                                 Case 180
                                     ' Only an argument above ConstantKeyValue(5) gets the
-                                    ' ConditionalQuotient factor; otherwise the term goes to
+                                    ' ChiSquareCdf factor; otherwise the term goes to
                                     ' AdvanceInner and enters alternatingSum unscaled.
                                     If Not (argument > ConstantTable2.ConstantKeyValue(5)) Then
                                         GoTo AdvanceInner
@@ -419,7 +419,7 @@ ResetTerm:
                             termState = ConstantTable2.ConstantHashValue(6)
                             GoTo NextTerm
 ScaleTerm:
-                            term *= ConstantTable2.ConstantKeyValue(0) - ConditionalQuotient(argument, doubledIndex)
+                            term *= ConstantTable2.ConstantKeyValue(0) - ChiSquareCdf(argument, doubledIndex)
 AdvanceInner:
                             alternatingSum += term * sign
                             innerIndex += ConstantTable2.ConstantKeyValue(0)

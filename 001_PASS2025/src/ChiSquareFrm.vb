@@ -338,7 +338,7 @@ Public Class ChiSquareFrm
                         ' gives w = 0.231.
                         dEffect = Sqrt(Abs(dChi / dTable(0, 0)))
                         EffectSizeBox.Text = Format(dEffect, GlobalState.NumberFormats(6))
-                        dPValue = 1 - ApproximationMath.ConditionalQuotient(dChi, dDF)
+                        dPValue = 1 - ApproximationMath.ChiSquareCdf(dChi, dDF)
                         PValueBox.Text = Format(dPValue, GlobalState.NumberFormats(6))
                     End If
 
@@ -423,7 +423,7 @@ Public Class ChiSquareFrm
                         ExpectedEffectSizeBox.Text = Format(dEffect, GlobalState.NumberFormats(6))
 
                         If dM > 0 Then
-                            dPValue = 1 - ApproximationMath.ConditionalQuotient(dChi, dM)
+                            dPValue = 1 - ApproximationMath.ChiSquareCdf(dChi, dM)
                             ExpectedPValueBox.Text = Format(dPValue, GlobalState.NumberFormats(6))
                         End If
 

@@ -84,7 +84,7 @@ Module HydraulicCalculator
             ' Equal boundaries divide by zero here, giving Infinity or NaN rather than an
             ' exception.
             Dim FbmS5 As Double = Fbmca / (cbd20 - CbdS5) ^ ConstantTable2.ConstantKeyValue(8)
-            cbdx = ApproximationMath.ConditionalQuotient(FbmS5, Falca)
+            cbdx = ApproximationMath.ChiSquareCdf(FbmS5, Falca)
         Else
 
             ' Outside the guarded range cbdx falls back to ConstantKeyValue(5).

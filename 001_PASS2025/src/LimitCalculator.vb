@@ -247,8 +247,8 @@ Module LimitCalculator
                 NullHypoTst.Ts = tbl.N * Math.Pow(System.Math.Abs(tbl.PB - tbl.PC) - System.Math.Abs(mhat) - ConstantTable2.ConstantKeyValue(0) / tbl.N, ConstantTable2.ConstantKeyValue(8)) / (tbl.PB + tbl.PC - mhat * mhat)
             End If
 
-            HypoTst.Prob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ConditionalQuotient(HypoTst.Ts, ConstantTable2.ConstantKeyValue(0))
-            NullHypoTst.Prob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ConditionalQuotient(NullHypoTst.Ts, ConstantTable2.ConstantKeyValue(0))
+            HypoTst.Prob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ChiSquareCdf(HypoTst.Ts, ConstantTable2.ConstantKeyValue(0))
+            NullHypoTst.Prob = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ChiSquareCdf(NullHypoTst.Ts, ConstantTable2.ConstantKeyValue(0))
 
             ' When C fails this guard, HypoTst.Value keeps whatever the caller passed in.
             If tbl.C > ConstantTable2.ConstantKeyValue(5) Then

@@ -123,7 +123,7 @@ Public Class ProbCalcFrm
                 Case 0
                     below = NormalBelow((x - parm(0)) / parm(1))
                 Case 1
-                    below = ApproximationMath.ConditionalQuotient(x, parm(0))
+                    below = ApproximationMath.ChiSquareCdf(x, parm(0))
                 Case 2
                     If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.ComputeScaledValue(x, parm(0))
                 Case 3

@@ -48,7 +48,7 @@ Module ProfileSolver
         ' ^ binds before / and *, so this is (Falca / Fh^K8) * (Alca / Fgs)^K8, evaluated left to
         ' right.
         edalFmb = edalFalca / edalFh ^ ConstantTable2.ConstantKeyValue(8) * (edalAlca / edalFgs) ^ ConstantTable2.ConstantKeyValue(8)
-        edalRhca = ApproximationMath.ConditionalQuotient(edalFmb, edalFalca)
+        edalRhca = ApproximationMath.ChiSquareCdf(edalFmb, edalFalca)
     End Sub
 
     Private Sub BuildWeights(ByRef n As Integer, ByRef R() As Double)

@@ -564,7 +564,7 @@ Partial Module SimulationHelpers
 
     ''' <summary>
     ''' Result1 and Result2 always sum to 1. The scaled critical points are passed through
-    ''' ConditionalQuotient to give Result1.
+    ''' ChiSquareCdf to give Result1.
     ''' </summary>
     Public Sub ComputePowerValues(ByRef Effect As Double, ByRef Scale As Double, ByRef DF As Double, ByRef Alpha As Double, ByRef Result1 As Double, ByRef Result2 As Double, ByRef Prop As PowerTypes.PassProp1Type)
         Dim Q2 As Double
@@ -595,11 +595,11 @@ Partial Module SimulationHelpers
             Case PASS_2025.Enums._AltHypo.Upper
                 Prob = 1 - Alpha
                 Crit = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
-                Result1 = ApproximationMath.ConditionalQuotient(Crit, DF2)
+                Result1 = ApproximationMath.ChiSquareCdf(Crit, DF2)
                 Result2 = 1 - Result1
             Case PASS_2025.Enums._AltHypo.Lower
                 Crit = ApproximationMath.BoundedLogTerm(Alpha, DF2) * Ratio
-                Result2 = ApproximationMath.ConditionalQuotient(Crit, DF2)
+                Result2 = ApproximationMath.ChiSquareCdf(Crit, DF2)
                 Result1 = 1 - Result2
             Case Else
                 ' The two-sided case splits alpha between both tails. For example, alpha 0.05 uses
@@ -608,8 +608,8 @@ Partial Module SimulationHelpers
                 Lower = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
                 Prob = 1 - Alpha / 2
                 Upper = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
-                Q1 = ApproximationMath.ConditionalQuotient(Lower, DF2)
-                Q2 = ApproximationMath.ConditionalQuotient(Upper, DF2)
+                Q1 = ApproximationMath.ChiSquareCdf(Lower, DF2)
+                Q2 = ApproximationMath.ChiSquareCdf(Upper, DF2)
                 Result1 = Q2 - Q1
                 Result2 = 1 - Result1
         End Select
