@@ -55,7 +55,7 @@ Friend Module ActualPowerCalc
         Psi = ApproximationMath.BoundedLogTerm(Alpha, CDbl(Ibaseg))
         Sigma2 = GeetaT1.SigmaM * GeetaT1.SigmaM * GeetaT1.Ki(ConstantTable2.ConstantHashValue(0)) * Ibaseg
 
-        GeetaT1.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesLogLikelihood(Psi, CDbl(Ibaseg), Sigma2)
+        GeetaT1.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(Psi, CDbl(Ibaseg), Sigma2)
 
     End Sub
 

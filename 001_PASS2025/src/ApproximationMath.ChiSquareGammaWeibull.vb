@@ -59,7 +59,7 @@ Partial Module ApproximationMath
         BoundedLogTerm = bx
     End Function
 
-    Public Function SeriesLogLikelihood(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
+    Public Function NoncentralChiSquareCdf(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
         Dim e As Integer
         If If(a <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0) Or If(b <= ConstantTable2.ConstantKeyValue(5), 0, 1) = ConstantTable2.ConstantHashValue(0) Then
             e = 0
@@ -67,10 +67,10 @@ Partial Module ApproximationMath
             e = 1
         End If
         If e = 0 Then
-            SeriesLogLikelihood = ConstantTable2.ConstantKeyValue(5)
+            NoncentralChiSquareCdf = ConstantTable2.ConstantKeyValue(5)
         Else
             If d <= ConstantTable2.ConstantKeyValue(5) Then
-                SeriesLogLikelihood = ChiSquareCdf(a, b)
+                NoncentralChiSquareCdf = ChiSquareCdf(a, b)
             Else
                 Dim p, bx, dz, cw, ru, rt, ry, rx, gl, gk As Double
                 Dim i As Integer
@@ -114,7 +114,7 @@ Partial Module ApproximationMath
                 ' clamped to the range key 5 to key 0.
                 If p < ConstantTable2.ConstantKeyValue(5) Then p = ConstantTable2.ConstantKeyValue(5)
                 If p > ConstantTable2.ConstantKeyValue(0) Then p = ConstantTable2.ConstantKeyValue(0)
-                SeriesLogLikelihood = p
+                NoncentralChiSquareCdf = p
             End If
         End If
     End Function
@@ -137,7 +137,7 @@ Partial Module ApproximationMath
             Dim df As Integer = ConstantTable2.ConstantHashValue(1514)
             aa = ConstantTable2.ConstantHashValue(0)
             p = ConstantTable2.ConstantKeyValue(0)
-            x = SeriesLogLikelihood(p, b, d)
+            x = NoncentralChiSquareCdf(p, b, d)
             aa += ConstantTable2.ConstantHashValue(1)
             y = b + d
             ' The bracket step is a fixed key 59 for small b + d. Otherwise it scales with b + d,
@@ -154,7 +154,7 @@ Partial Module ApproximationMath
                 ' [h, hx] spans a.
                 Do While x < a
                     p = hx + y
-                    x = SeriesLogLikelihood(p, b, d)
+                    x = NoncentralChiSquareCdf(p, b, d)
                     aa += ConstantTable2.ConstantHashValue(1)
                     hx = p
                 Loop
@@ -165,7 +165,7 @@ Partial Module ApproximationMath
                 ' the value no longer exceeds a.
                 Do While x > a
                     p = h * ConstantTable2.ConstantKeyValue(11)
-                    x = SeriesLogLikelihood(p, b, d)
+                    x = NoncentralChiSquareCdf(p, b, d)
                     aa += ConstantTable2.ConstantHashValue(1)
                     h = p
                 Loop
@@ -173,12 +173,12 @@ Partial Module ApproximationMath
                 hx = p
                 h = p
             End If
-            ' aa counts every SeriesLogLikelihood call, bracketing probes included, so a long
+            ' aa counts every NoncentralChiSquareCdf call, bracketing probes included, so a long
             ' bracket search leaves fewer bisection steps under the ConstantHashValue(1514) cap.
             ' The bracketing loops are not stopped by this cap.
             Do While Math.Abs(a - x) > GlobalState.ConvergenceTolerance And If(aa > df, 1, 0) = ConstantTable2.ConstantHashValue(0)
                 p = (hx + h) / ConstantTable2.ConstantKeyValue(8)
-                x = SeriesLogLikelihood(p, b, d)
+                x = NoncentralChiSquareCdf(p, b, d)
                 aa += ConstantTable2.ConstantHashValue(1)
                 ' A value below a means p is too low and becomes the lower end h. A value above a
                 ' makes p the upper end hx. An exact hit collapses both ends.

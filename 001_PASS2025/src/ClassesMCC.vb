@@ -49,7 +49,7 @@ Friend Module PowerSolver12
             ' Noncentrality grows with the total size Ki(0), which lets FindSampleSize search on
             ' size.
             noncentrality = detail.SigmaM * detail.SigmaM * detail.Ki(ConstantTable2.ConstantHashValue(0)) * degrees
-            detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesLogLikelihood(critical, CDbl(degrees), noncentrality)
+            detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(critical, CDbl(degrees), noncentrality)
             Return
         End If
         detail.ActualPower = ConstantTable2.ConstantKeyValue(9)

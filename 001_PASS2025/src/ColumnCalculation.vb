@@ -298,7 +298,7 @@ Module ColumnCalculation
         scale = q0 * detail.Ni(ConstantTable2.ConstantHashValue(0))
         ' The series value is subtracted from ConstantKeyValue(0) to give ActualPower.
         ' detail.Power is not changed here.
-        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesLogLikelihood(logTerm, CDbl(degrees), scale)
+        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(logTerm, CDbl(degrees), scale)
     End Sub
     ''' <summary>
     ''' Logs one bin per pass of the loop. Each pass picks an effect size between bin.BracketLow and

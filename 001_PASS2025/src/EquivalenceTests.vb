@@ -181,7 +181,7 @@ Module EquivalenceTests
         Dim LambdaOnDF As Double
         ' EffectSize is squared, so its sign has no effect on power.
         LambdaOnDF = HoldInputRSquare * EffectSize * EffectSize
-        PowerTrial = ApproximationMath.SeriesLogLikelihood(HoldInputQuantileF, DegreesOfFreedom, LambdaOnDF)
+        PowerTrial = ApproximationMath.NoncentralChiSquareCdf(HoldInputQuantileF, DegreesOfFreedom, LambdaOnDF)
         BetaOutputTrial = ConstantTable2.ConstantKeyValue(0) - PowerTrial
     End Sub
 

@@ -218,7 +218,7 @@ Module GeeCalculator
         Dim dfValue As Double = dfCount
         criticalValue = ApproximationMath.BoundedLogTerm(confidence, dfValue)
         dfValue = dfCount
-        detail.ActualPower = 1 - ApproximationMath.SeriesLogLikelihood(criticalValue, dfValue, noncentrality)
+        detail.ActualPower = 1 - ApproximationMath.NoncentralChiSquareCdf(criticalValue, dfValue, noncentrality)
     End Sub
 
     ''' <summary>

@@ -85,7 +85,7 @@ Module PowerCalculator32
             criticalValue = ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - detail.Alpha, CDbl(degreesOfFreedom))
             ' Weights are group shares of Ki(0), so the total size is multiplied back in here.
             noncentrality = ratio * detail.Ki(0)
-            detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesLogLikelihood(criticalValue, CDbl(degreesOfFreedom), noncentrality)
+            detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(criticalValue, CDbl(degreesOfFreedom), noncentrality)
         Else
             detail.ActualPower = ConstantTable2.ConstantKeyValue(9)
         End If

@@ -24,7 +24,7 @@ Module SampleSizeCalculator3
          ValidFlag = 1 - SampTemp
          LogTerm = ApproximationMath.BoundedLogTerm(ValidFlag, RI)
          Q3 = T1Equiv * DeltaOR
-         SampTempX = 1 - ApproximationMath.SeriesLogLikelihood(LogTerm, RI, Q3)
+         SampTempX = 1 - ApproximationMath.NoncentralChiSquareCdf(LogTerm, RI, Q3)
       Else
          SampTempX = ConstantTable2.ConstantKeyValue(9)
       End If
