@@ -573,10 +573,10 @@ Partial Module ApproximationMath
             If degrees Mod ConstantTable2.ConstantKeyValue(8) <> ConstantTable2.ConstantKeyValue(5) Then
                 baseProbability = ComputeTailValue(limit)
                 work = shiftedLimit / limit
-                densityR = ComputeExactStatistic(limit, work)
+                densityR = OwensT(limit, work)
                 work = offset / (ratioSquared * delta)
-                tailAtA = ComputeExactStatistic(deltaB, work)
-                crossTerm = ComputeExactStatistic(deltaB, tScaled)
+                tailAtA = OwensT(deltaB, work)
+                crossTerm = OwensT(deltaB, tScaled)
                 baseProbability -= ConstantTable2.ConstantKeyValue(8) * (densityR + tailAtA - crossTerm)
                 If delta >= ConstantTable2.ConstantKeyValue(5) Then
                     baseProbability -= ConstantTable2.ConstantKeyValue(0)

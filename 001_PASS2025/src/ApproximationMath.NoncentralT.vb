@@ -160,9 +160,9 @@ Partial Module ApproximationMath
                 scaledShift = shift * rootWeight
                 total = ConstantTable2.ConstantKeyValue(5)
                 ' This degree value returns before the recurrence and uses the
-                ' ComputeExactStatistic form directly.
+                ' OwensT form directly.
                 If degrees = ConstantTable2.ConstantKeyValue(0) Then
-                    result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + ComputeExactStatistic(scaledShift, ratio))
+                    result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + OwensT(scaledShift, ratio))
                 Else
                     evenTerm = ConstantTable2.ConstantKeyValue(5)
                     Dim baseValue As Double = ratio * rootWeight * Math.Exp(ConstantTable2.ConstantKeyValue(268) * scaledShift * scaledShift)
@@ -190,12 +190,12 @@ Partial Module ApproximationMath
                         Next
                     End If
                     ' Even parity finishes with ComputeTailValue(shift) and total scaled by
-                    ' constant. Odd parity uses scaledShift and adds the ComputeExactStatistic
+                    ' constant. Odd parity uses scaledShift and adds the OwensT
                     ' term before scaling by entry 8.
                     If parity = 0 Then
                         result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(shift) + total * constant
                     Else
-                        owenValue = ComputeExactStatistic(scaledShift, ratio)
+                        owenValue = OwensT(scaledShift, ratio)
                         result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + owenValue)
                     End If
                 End If

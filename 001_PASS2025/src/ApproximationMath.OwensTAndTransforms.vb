@@ -253,7 +253,7 @@ Finish:
     ''' scaledSquare*(c0+ratioSquare) does not exceed ConstantKeyValue(45). It returns zero when
     ''' scaled is too large or ratio too small. Otherwise it uses a fixed-node quadrature sum.
     ''' </summary>
-    Public Function ComputeExactStatistic(ByRef firstValue As Double, ByRef secondValue As Double) As Double
+    Public Function OwensT(ByRef firstValue As Double, ByRef secondValue As Double) As Double
 
         Dim plusTerm As Double, minusArg As Double, plusArg As Double, minusValue As Double, plusValue As Double
         Dim flagState As Integer
