@@ -7,7 +7,7 @@ Partial Friend Module ApproximationMath
     ''' exactly that value it returns the square root of a table constant, and below it a fixed
     ''' table value. degrees is passed ByRef but is never written here.
     ''' </summary>
-    Public Function SqrtSeriesRatio(ByRef degrees As Double) As Double
+    Public Function ControlChartC4(ByRef degrees As Double) As Double
 
         Dim counter As Double, product As Double, baseValue As Double, rounded As Double, upperLimit As Double
         Dim half As Double, limit As Double
@@ -16,9 +16,9 @@ Partial Friend Module ApproximationMath
         ' This is an exact Double equality test, so a degrees value off by a rounding error falls
         ' through to the product branch.
         If degrees = ConstantTable2.ConstantKeyValue(8) Then
-            SqrtSeriesRatio = Sqrt(ConstantTable2.ConstantKeyValue(10447))
+            ControlChartC4 = Sqrt(ConstantTable2.ConstantKeyValue(10447))
         ElseIf degrees < ConstantTable2.ConstantKeyValue(8) Then
-            SqrtSeriesRatio = ConstantTable2.ConstantKeyValue(5)
+            ControlChartC4 = ConstantTable2.ConstantKeyValue(5)
         Else
             half = (degrees - ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
             ' The labels below only route control. Each RunStep case assigns one variable and
@@ -121,7 +121,7 @@ HalfInteger:
 Finish:
             ' Both branches join here. This is Double arithmetic, so a zero denominator gives an
             ' infinity or NaN rather than an exception.
-            SqrtSeriesRatio = Sqrt(ConstantTable2.ConstantKeyValue(8) / (degrees - ConstantTable2.ConstantKeyValue(0))) * product
+            ControlChartC4 = Sqrt(ConstantTable2.ConstantKeyValue(8) / (degrees - ConstantTable2.ConstantKeyValue(0))) * product
         End If
 
     End Function

@@ -427,7 +427,7 @@ Partial Module ControlChartCalculator
                     Length = Math.Sqrt(Length / (NComb - 1))
                     RawSD = Length
                     Expected = NComb
-                    C4 = ApproximationMath.SqrtSeriesRatio(Expected)
+                    C4 = ApproximationMath.ControlChartC4(Expected)
                     ' NComb is reassigned from Expected after the call, and every later simulated
                     ' run uses it as the preliminary sample count.
                     NComb = CInt(Expected)
@@ -478,7 +478,7 @@ Partial Module ControlChartCalculator
                         Next X
                         SumS /= NComb
                         Expected = N1
-                        B1 = ApproximationMath.SqrtSeriesRatio(Expected)
+                        B1 = ApproximationMath.ControlChartC4(Expected)
                         ' N1 is reassigned from Expected after the call. That value is used for
                         ' every later draw and limit in this call, including the charts and the
                         ' later simulated runs.
@@ -1145,7 +1145,7 @@ StoreResults:
             If ((OS.TestActive(1)) <> (0)) Then Sims = (0) Else Sims = (1)
             If ((Sims) = (0)) Then
                 Expected = N1
-                C4 = ApproximationMath.SqrtSeriesRatio(Expected)
+                C4 = ApproximationMath.ControlChartC4(Expected)
                 ' N1 is reassigned from Expected after the call. The probability-limit S chart and
                 ' the simulated runs below use the reassigned value.
                 N1 = CInt(Expected)
@@ -1246,7 +1246,7 @@ StoreResults:
                     SumS /= NComb
 
                     NTemp = N1
-                    C4 = ApproximationMath.SqrtSeriesRatio(NTemp)
+                    C4 = ApproximationMath.ControlChartC4(NTemp)
                     ' N1 is reassigned from NTemp after the call, and every later draw in this
                     ' call uses it.
                     N1 = CInt(NTemp)
@@ -1285,7 +1285,7 @@ StoreResults:
                     SumS /= NComb
 
                     NTemp = N1
-                    C4 = ApproximationMath.SqrtSeriesRatio(NTemp)
+                    C4 = ApproximationMath.ControlChartC4(NTemp)
                     N1 = CInt(NTemp)
                     Divisor = SumS / C4
                     NTemp = 1 - Rs
