@@ -1,6 +1,6 @@
 Partial Module BoundaryCalculator
 
-    Public Sub UpdateChartSeries(ByRef NLooks As Integer, ByRef NSkipped As Integer, ByRef SkipLooks() As Integer, ByRef FinalTime As Double, ByRef Gamma As Double, ByRef InfoTimes() As Double, ByRef Information() As Double, ByRef Alpha As Double, ByRef NFixed As Integer, ByRef SidesOption As Integer, ByRef PowerValue As Double, ByRef WeightValues() As Double, ByRef SpendType As Integer, ByRef SpendParam As Double, ByRef SpendTimes() As Double, ByRef MaxBound As Double, ByRef TimeValues() As Double, ByRef CumAlpha() As Double, ByRef TimeIncrements() As Double, ByRef AlphaIncrements() As Double, ByRef ShiftedBounds() As Double, ByRef PriorBounds() As Double, ByRef Drift As Double, ByRef Tolerance As Double, ByRef IntegrationCount As Integer, ByRef MinIncrement As Double, ByRef Notes As PASS_2025.PanelFrm)
+    Public Sub ComputeAlphaSpendingBounds(ByRef NLooks As Integer, ByRef NSkipped As Integer, ByRef SkipLooks() As Integer, ByRef FinalTime As Double, ByRef Gamma As Double, ByRef InfoTimes() As Double, ByRef Information() As Double, ByRef Alpha As Double, ByRef NFixed As Integer, ByRef SidesOption As Integer, ByRef PowerValue As Double, ByRef WeightValues() As Double, ByRef SpendType As Integer, ByRef SpendParam As Double, ByRef SpendTimes() As Double, ByRef MaxBound As Double, ByRef TimeValues() As Double, ByRef CumAlpha() As Double, ByRef TimeIncrements() As Double, ByRef AlphaIncrements() As Double, ByRef ShiftedBounds() As Double, ByRef PriorBounds() As Double, ByRef Drift As Double, ByRef Tolerance As Double, ByRef IntegrationCount As Integer, ByRef MinIncrement As Double, ByRef Notes As PASS_2025.PanelFrm)
 
         Dim Z As String
         Dim LargeValue, StepSize As Double
@@ -300,7 +300,7 @@ Partial Module BoundaryCalculator
     End Sub
 
     ''' <summary>
-    ''' This is the lower-boundary counterpart of UpdateChartSeries. It is driven by Beta and capped
+    ''' This is the lower-boundary counterpart of ComputeAlphaSpendingBounds. It is driven by Beta and capped
     ''' by LowerLimit, and the opposite bound mirrors Bounds unless Beta equals ConstantKeyValue(0).
     ''' </summary>
     Public Sub ComputeSeriesLimits(ByRef NLooks As Integer, ByRef FinalTime As Double, ByRef SpendTimes() As Double, ByRef Information() As Double, ByRef Beta As Double, ByRef SpendType As Integer, ByRef SpendParam As Double, ByRef InfoTimes() As Double, ByRef LowerLimit As Double, ByRef CumBeta() As Double, ByRef BetaIncrements() As Double, ByRef OppositeBounds() As Double, ByRef Bounds() As Double, ByRef IntegrationCount As Integer, ByRef MinIncrement As Double, ByRef Notes As PASS_2025.PanelFrm)

@@ -56,7 +56,7 @@ Partial Module BoundaryCalculator
             If boundaryMode = 0 Then
                 BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
             Else
-                UpdateChartSeries(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
+                ComputeAlphaSpendingBounds(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
             End If
             ' In the bracketing phase, drift moves in fixed steps of initialStep until the gap at
             ' the last look changes sign. Stepping up ends when the gap goes below zero; stepping
@@ -70,7 +70,7 @@ Partial Module BoundaryCalculator
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     Else
-                        UpdateChartSeries(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
+                        ComputeAlphaSpendingBounds(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     End If
                     difference = upperBounds(lookCount) - lowerBounds(lookCount)
                     If difference < 0.0# Then Exit Do
@@ -83,7 +83,7 @@ Partial Module BoundaryCalculator
                     If boundaryMode = 0 Then
                         BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     Else
-                        UpdateChartSeries(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
+                        ComputeAlphaSpendingBounds(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                     End If
                     difference = upperBounds(lookCount) - lowerBounds(lookCount)
                 Loop Until difference > 0.0# OrElse iteration > maxIterations
@@ -100,7 +100,7 @@ Partial Module BoundaryCalculator
                 If boundaryMode = 0 Then
                     BalanceSegments(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                 Else
-                    UpdateChartSeries(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
+                    ComputeAlphaSpendingBounds(lookCount, upperSpendingType, spendingOptions, upperParameter, beta, informationTimes, adjustedTimes, alpha, lowerSpendingType, boundaryOption, spendingParameter, userSpending, testSides, lowerParameter, lowerSpending, truncationBound, cumulativeUpper, cumulativeLower, upperProbabilities, lowerProbabilities, lowerBounds, upperBounds, drift, tolerance, maxIterations, minimumSpending, panel)
                 End If
                 difference = upperBounds(lookCount) - lowerBounds(lookCount)
                 ' The loop stops when the bounds meet within tolerance or the drift has stopped
