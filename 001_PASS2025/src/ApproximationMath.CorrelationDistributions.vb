@@ -529,7 +529,7 @@ Partial Module ApproximationMath
     ''' <summary>
     ''' Noncentral t series for tValue with degrees and delta, truncated at limit.
     ''' </summary>
-    Public Function ComputeSeriesSum(ByRef degrees As Double, ByRef tValue As Double, ByRef delta As Double, ByRef limit As Double) As Double
+    Public Function OwensQ(ByRef degrees As Double, ByRef tValue As Double, ByRef delta As Double, ByRef limit As Double) As Double
         Dim tailTerm As Double, ratio As Double, crossTerm As Double
         Dim parity As Integer
         Dim sum As Double, baseProbability As Double, evenTerm As Double, oddStart As Double, current As Double, densityR As Double, previous As Double, tailAtA As Double

@@ -117,10 +117,10 @@ Friend Module ClusterPowerMath
             slope = (zLower - zUpper) / (upperValue - lowerValue)
         End If
 
-        upperValue = ApproximationMath.ComputeSeriesSum(df, upperT, zLower, slope)
+        upperValue = ApproximationMath.OwensQ(df, upperT, zLower, slope)
         ' When zUpper equals ConstantKeyValue(5), Alpha is used instead of the second series sum.
         If zUpper <> ConstantTable2.ConstantKeyValue(5) Then
-            lowerValue = ApproximationMath.ComputeSeriesSum(df, lowerT, zUpper, slope)
+            lowerValue = ApproximationMath.OwensQ(df, lowerT, zUpper, slope)
         Else
             lowerValue = cr.Alpha
         End If

@@ -179,11 +179,11 @@ L10:
         ' zero.
         Slope = (arr - ber) / (ScaledUpper - ScaledLower)
 L11:
-        ScaledUpper = ApproximationMath.ComputeSeriesSum(KeqReq, TUpper, arr, Slope)
+        ScaledUpper = ApproximationMath.OwensQ(KeqReq, TUpper, arr, Slope)
         ' When ber equals the ConstantKeyValue(5) entry, Alpha takes the place of the lower series
         ' term.
         If ber <> ConstantTable2.ConstantKeyValue(5) Then
-            ScaledLower = ApproximationMath.ComputeSeriesSum(KeqReq, TLower, ber, Slope)
+            ScaledLower = ApproximationMath.OwensQ(KeqReq, TLower, ber, Slope)
         Else
             ScaledLower = Results.Alpha
         End If

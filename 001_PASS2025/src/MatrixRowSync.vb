@@ -265,11 +265,11 @@ StartSeries:
 ComputeSlope:
         slope = (lowerDistance - upperDistance) / (firstValue - secondValue)
 SumSeries:
-        firstValue = ApproximationMath.ComputeSeriesSum(degrees, positiveCritical, lowerDistance, slope)
+        firstValue = ApproximationMath.OwensQ(degrees, positiveCritical, lowerDistance, slope)
         ' When upperDistance equals the ConstantKeyValue(5) entry, alpha replaces the second
         ' series sum.
         If upperDistance <> ConstantTable2.ConstantKeyValue(5) Then
-            secondValue = ApproximationMath.ComputeSeriesSum(degrees, negativeCritical, upperDistance, slope)
+            secondValue = ApproximationMath.OwensQ(degrees, negativeCritical, upperDistance, slope)
         Else
             secondValue = alpha
         End If

@@ -100,12 +100,12 @@ Module PowerCalculations3
         End If
         ' SC is overwritten with the right-edge sum. Its scaled-mean value was needed only for the
         ' slope.
-        SC = ApproximationMath.ComputeSeriesSum(N, MeanC, Y_RTO, Slope)
+        SC = ApproximationMath.OwensQ(N, MeanC, Y_RTO, Slope)
         ' When the left edge equals ConstantKeyValue(5) exactly, MeanS replaces the series sum.
         If Y_LTO = ConstantTable2.ConstantKeyValue(5) Then
             RS = MeanS
         Else
-            RS = ApproximationMath.ComputeSeriesSum(N, MeanR, Y_LTO, Slope)
+            RS = ApproximationMath.OwensQ(N, MeanR, Y_LTO, Slope)
         End If
         MOS2 = RS - SC
         MOS1 = ConstantTable2.ConstantKeyValue(0) - MOS2
@@ -145,11 +145,11 @@ Module PowerCalculations3
         Else
             Slope = (Y_RTO - Y_LTO) / (SB - SC)
         End If
-        SB = ApproximationMath.ComputeSeriesSum(MeanR, MeanS, Y_RTO, Slope)
+        SB = ApproximationMath.OwensQ(MeanR, MeanS, Y_RTO, Slope)
         If Y_LTO = ConstantTable2.ConstantKeyValue(5) Then
             SC = Fallback
         Else
-            SC = ApproximationMath.ComputeSeriesSum(MeanR, MeanC, Y_LTO, Slope)
+            SC = ApproximationMath.OwensQ(MeanR, MeanC, Y_LTO, Slope)
         End If
         ' Left-edge sum minus right-edge sum, the same order as MOS2 in DeriveTailBound.
         MOS2 = SC - SB

@@ -112,11 +112,11 @@ InitB:
 SplitT:
             tU = (Tbhtn - Tbhty) / (LowerValue - UpperValue)
 ComputeProbs:
-            LowerValue = ApproximationMath.ComputeSeriesSum(PASS.DF, SLLy, Tbhtn, tU)
+            LowerValue = ApproximationMath.OwensQ(PASS.DF, SLLy, Tbhtn, tU)
             ' When Tbhty equals the reference value, the upper term is taken as Alpha rather than
             ' from the series.
             If Tbhty <> ConstantTable2.ConstantKeyValue(5) Then
-                UpperValue = ApproximationMath.ComputeSeriesSum(PASS.DF, SLUy, Tbhty, tU)
+                UpperValue = ApproximationMath.OwensQ(PASS.DF, SLUy, Tbhty, tU)
             Else
                 UpperValue = PASS.Alpha
             End If

@@ -84,10 +84,10 @@ Module PowerTrialCalculator
                 Else
                     V35 = (V16 - V19) / (V113 - V78)
                 End If
-                V113 = ApproximationMath.ComputeSeriesSum(Temp.DF, V1, V16, V35)
+                V113 = ApproximationMath.OwensQ(Temp.DF, V1, V16, V35)
                 ' When V19 equals the sentinel, Alpha stands in for the upper series term.
                 If V19 <> ConstantTable2.ConstantKeyValue(5) Then
-                    V78 = ApproximationMath.ComputeSeriesSum(Temp.DF, V60, V19, V35)
+                    V78 = ApproximationMath.OwensQ(Temp.DF, V60, V19, V35)
                 Else
                     V78 = Temp.Alpha
                 End If
