@@ -1,6 +1,6 @@
 Partial Module ApproximationMath
     ''' <summary>
-    ''' Inverts ComputeSeriesSum in its last argument pair. It first brackets the target, then
+    ''' Inverts PointBiserialTProbability in its last argument pair. It first brackets the target, then
     ''' bisects. ncy counts every evaluation, bracketing included, against maxCy. The result is the
     ''' last midpoint, so it may miss GlobalState.Tolerance when maxCy runs out.
     ''' </summary>
@@ -27,13 +27,13 @@ Partial Module ApproximationMath
 
         '   Find bounds for inverse
         dx = ConstantTable2.ConstantKeyValue(51)
-        cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
+        cdf = PointBiserialTProbability(df, a, fa, 2, dx, -dx)
         ncy += 1
         If cdf < x Then
             xlo = dx : xupp = dx + ConstantTable2.ConstantKeyValue(8)
             While (cdf < x) And (ncy <= maxCy)
                 dx = xupp + ConstantTable2.ConstantKeyValue(8)
-                cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
+                cdf = PointBiserialTProbability(df, a, fa, 2, dx, -dx)
                 ncy += 1
                 xupp = dx
             End While
@@ -41,7 +41,7 @@ Partial Module ApproximationMath
             xupp = dx : xlo = dx
             While (cdf > x) And (ncy <= maxCy)
                 dx = xlo - ConstantTable2.ConstantKeyValue(8)
-                cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
+                cdf = PointBiserialTProbability(df, a, fa, 2, dx, -dx)
                 ncy += 1
                 xlo = dx
             End While
@@ -54,7 +54,7 @@ Partial Module ApproximationMath
         '  Bisection code
         While (Math.Abs(x - cdf) > GlobalState.Tolerance) And (ncy <= maxCy)
             dx = (xupp + xlo) / ConstantTable2.ConstantKeyValue(8)
-            cdf = ComputeSeriesSum(df, a, fa, 2, dx, -dx)
+            cdf = PointBiserialTProbability(df, a, fa, 2, dx, -dx)
             ncy += 1
 
             If cdf < x Then

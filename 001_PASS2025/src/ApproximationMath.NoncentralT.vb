@@ -521,7 +521,7 @@ Partial Module ApproximationMath
     ''' entry 8, with a shift that depends on successes and correlation. If the guard on trials,
     ''' probability or correlation fails, the initial total is returned.
     ''' </summary>
-    Public Function ComputeSeriesSum(ByVal trials As Integer, ByVal probability As Double, ByVal correlation As Double, ByVal mode As Integer, ByVal lowerLimit As Double, ByVal upperLimit As Double) As Double
+    Public Function PointBiserialTProbability(ByVal trials As Integer, ByVal probability As Double, ByVal correlation As Double, ByVal mode As Integer, ByVal lowerLimit As Double, ByVal upperLimit As Double) As Double
         Dim complement, degrees, logFactorial, logPartial As Double
         Dim total As Double = ConstantTable2.ConstantKeyValue(5)
         Dim scale As Double

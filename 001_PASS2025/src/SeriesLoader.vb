@@ -41,7 +41,7 @@ Module SeriesLoader
     Dim P1 As Double, P2 As Double = 0
     Select Case Method
       Case 0
-        Beta = ApproximationMath.ComputeSeriesSum(CInt(N), Alpha, Rho, Sides, Lower, Upper)
+        Beta = ApproximationMath.PointBiserialTProbability(CInt(N), Alpha, Rho, Sides, Lower, Upper)
       Case 1
         ' Rho at or above ConstantKeyValue(0), or N at or below ConstantKeyValue(51), skips the
         ' noncentral calculation and returns fixed values.
