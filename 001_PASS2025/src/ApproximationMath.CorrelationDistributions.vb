@@ -226,7 +226,7 @@ Partial Module ApproximationMath
     ''' Tail of the squared multiple correlation at point, written as a weighted mixture of beta
     ''' integrals. Summation starts at the index mode and walks upward and downward from it.
     ''' </summary>
-    Public Function ComputeTailProbability(ByVal sampleSize As Integer, ByVal predictors As Integer, ByVal point As Double, ByVal effect As Double, ByVal tolerance As Double, ByVal maxTerms As Integer) As Double
+    Public Function SquaredMultipleCorrelationCdf(ByVal sampleSize As Integer, ByVal predictors As Integer, ByVal point As Double, ByVal effect As Double, ByVal tolerance As Double, ByVal maxTerms As Integer) As Double
         Dim total As Double
         Dim mode As Integer
         Dim shapeA As Double, shapeB As Double, betaForward As Double, betaBack As Double, densityForward As Double, densityBack As Double
@@ -313,7 +313,7 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Bisection for the point at which ComputeTailProbability equals target. The bracket starts
+    ''' Bisection for the point at which SquaredMultipleCorrelationCdf equals target. The bracket starts
     ''' with boundB at the key-5 constant and boundA at the key-0 constant.
     ''' </summary>
     Public Function SearchBisectionBound(ByRef target As Double, ByVal sampleSize As Integer, ByVal predictors As Integer, ByVal effect As Double, ByVal tolerance As Double, ByVal maxTerms As Integer) As Double
@@ -336,7 +336,7 @@ Partial Module ApproximationMath
             boundA = ConstantTable2.ConstantKeyValue(0)
             While Abs(target - value) > GlobalState.Epsilon And iterations <= maxIterations
                 midpoint = (boundA + boundB) / ConstantTable2.ConstantKeyValue(8)
-                value = ComputeTailProbability(sampleSize, predictors, midpoint, effect, tolerance, maxTerms)
+                value = SquaredMultipleCorrelationCdf(sampleSize, predictors, midpoint, effect, tolerance, maxTerms)
                 iterations = iterations + ConstantTable2.ConstantHashValue(1)
                 ' As in FindRootBisection, a low value moves boundB, so the search assumes the
                 ' tail rises toward boundA.

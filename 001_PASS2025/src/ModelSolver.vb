@@ -102,7 +102,7 @@ NextState:
                     Case -176
                         ' The search and the tail probability share the same trailing table
                         ' arguments; keep them in step if either changes.
-                        power = ApproximationMath.ComputeTailProbability(CInt(errorDf), props.NumVars(ConstantTable2.ConstantHashValue(0)) _
+                        power = ApproximationMath.SquaredMultipleCorrelationCdf(CInt(errorDf), props.NumVars(ConstantTable2.ConstantHashValue(0)) _
                                      , criticalR2, props.R2(ConstantTable2.ConstantHashValue(0)) _
                                      , ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                         state = -5
@@ -132,7 +132,7 @@ NextState2:
                 state2 = state2 Xor ConstantTable2.ConstantHashValue(49)
                 Select Case state2
                     Case 182
-                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailProbability(CInt(errorDf) _
+                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SquaredMultipleCorrelationCdf(CInt(errorDf) _
                                          , props.NumVars(ConstantTable2.ConstantHashValue(0)), criticalBound _
                                          , props.R2(ConstantTable2.ConstantHashValue(0)) _
                                          , ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))

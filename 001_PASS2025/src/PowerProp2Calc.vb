@@ -58,7 +58,7 @@ Module PowerProp2Calc
                                 Case -170
                                     ' Reads Alpha4, so the bisection step must run earlier in this
                                     ' inner sequence.
-                                    Alpha = ApproximationMath.ComputeTailProbability(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha4, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                                    Alpha = ApproximationMath.SquaredMultipleCorrelationCdf(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha4, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                                     innerState = -32
                                 Case -169
                                     ' Must follow the tail step, because Beta is the complement of
@@ -98,7 +98,7 @@ Module PowerProp2Calc
                         Beta = ConstantTable2.ConstantKeyValue(0) - Alpha
                         selector = -31
                     Case -178
-                        Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailProbability(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha5, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                        Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SquaredMultipleCorrelationCdf(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha5, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                         selector = TrialBoundsThree.GetCaseValue(87)
                     Case -177
                         ' Same margin check and fallback pair as on the first path.

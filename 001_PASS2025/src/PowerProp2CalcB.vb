@@ -51,7 +51,7 @@ Module PowerProp2CalcB
                                 Case -168
                                     ' Depends on Alpha4, so the bisection step has to run earlier
                                     ' in this sequence.
-                                    Alpha = ApproximationMath.ComputeTailProbability(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha4, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                                    Alpha = ApproximationMath.SquaredMultipleCorrelationCdf(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha4, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                                     innerState = -14
                                 Case -167
                                     ' Second margin check right before the approximations. It
@@ -94,7 +94,7 @@ Module PowerProp2CalcB
                         Beta = ConstantTable2.ConstantKeyValue(0) - Alpha
                         selector = ConstantTable2.ConstantHashValue(7)
                     Case 171
-                        Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailProbability(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha5, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                        Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SquaredMultipleCorrelationCdf(CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), Alpha5, TTTE.R2(ConstantTable2.ConstantHashValue(0)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                         selector = 2
                     Case 172
                         Return

@@ -90,7 +90,7 @@ Public Class NoncentralFTests
     End Sub
 
     ''' <summary>
-    ''' ApproximationMath.ComputeTailProbability, the distribution function of the squared
+    ''' ApproximationMath.SquaredMultipleCorrelationCdf, the distribution function of the squared
     ''' multiple correlation, with a small population value (mixture mode 0) must sum the whole
     ''' negative-binomial mixture of beta integrals, not stop after the first forward term. Expected
     ''' values: sum over k of Gamma(d/2 + k) / (k! Gamma(d/2)) rho^k (1 - rho)^(d/2) I_x(p/2 + k, (d - p)/2),
@@ -101,7 +101,7 @@ Public Class NoncentralFTests
     <InlineData(20, 2, 0.3, 0.02, 0.926906872306880)>
     <InlineData(30, 3, 0.05, 0.01, 0.255917239283629)>
     Public Sub SquaredMultipleCorrelationSumsTheWholeMixture(ByVal n As Integer, ByVal p As Integer, ByVal x As Double, ByVal rho As Double, ByVal expected As Double)
-        Assert.Equal(expected, ApproximationMath.ComputeTailProbability(n, p, x, rho, 0.0000000001, 1000), 8)
+        Assert.Equal(expected, ApproximationMath.SquaredMultipleCorrelationCdf(n, p, x, rho, 0.0000000001, 1000), 8)
     End Sub
 
 End Class
