@@ -131,7 +131,7 @@ Finish:
     ''' read only by the two SearchNoncentralityLimit cases. Any kind outside the handled range
     ''' returns x unchanged.
     ''' </summary>
-    Public Function ComputeTailProbability(ByRef kind As Integer, ByRef x As Double, ByRef parameter As Double) As Double
+    Public Function StandardDistributionQuantile(ByRef kind As Integer, ByRef x As Double, ByRef parameter As Double) As Double
 
         Dim shifted As Double, value As Double
         Dim selector As Integer
@@ -243,7 +243,7 @@ LogBranch:
 Fallback:
         value = x
 Finish:
-        ComputeTailProbability = value
+        StandardDistributionQuantile = value
 
     End Function
 
