@@ -195,7 +195,7 @@ Partial Module ApproximationMath
     ''' is always clamped at the end, and an impossible rho, where one minus rho squared is
     ''' negative, returns ConstantKeyValue(5) at once.
     ''' </summary>
-    Function ComputeIntegralTerm(ByRef limitH As Double, ByRef limitK As Double, ByRef rho As Double) As Double
+    Function BivariateNormalUpperOrthant(ByRef limitH As Double, ByRef limitK As Double, ByRef rho As Double) As Double
         '------------------------------------------------------------------------------------
         '
         '     BIVARIATE NORMAL INTEGRAL
@@ -219,7 +219,7 @@ Partial Module ApproximationMath
         If rho = ConstantTable2.ConstantKeyValue(5) Then GoTo L3
         oneMinusRhoSq = ConstantTable2.ConstantKeyValue(0) - rho * rho
         If oneMinusRhoSq < ConstantTable2.ConstantKeyValue(5) Then
-            ComputeIntegralTerm = ConstantTable2.ConstantKeyValue(5)
+            BivariateNormalUpperOrthant = ConstantTable2.ConstantKeyValue(5)
             Exit Function
         End If
         ' When one minus rho squared is exactly ConstantKeyValue(5), the correlation is perfect
@@ -331,7 +331,7 @@ L16:
         ' Rounding in the series can push prob past either bound, so these two lines clamp it.
         If prob < ConstantTable2.ConstantKeyValue(5) Then prob = ConstantTable2.ConstantKeyValue(5)
         If prob - ConstantTable2.ConstantKeyValue(0) > ConstantTable2.ConstantKeyValue(5) Then prob = ConstantTable2.ConstantKeyValue(0)
-        ComputeIntegralTerm = prob
+        BivariateNormalUpperOrthant = prob
     End Function
 
     ''' <summary>

@@ -175,10 +175,10 @@ AucLowerTerm:
             skipTrial = 1
         End If
         If skipTrial = 0 Then
-            ' Each ComputeIntegralTerm pairs one AUC bound with the matching Cmax bound, linked
+            ' Each BivariateNormalUpperOrthant pairs one AUC bound with the matching Cmax bound, linked
             ' through Rho. Subtracting ConstantKeyValue(0) combines the upper-bound pair and the
             ' lower-bound pair into one value.
-            data.PowerTrial = ApproximationMath.ComputeIntegralTerm(-zAucUpper, -zCmaxUpper, data.Rho) + ApproximationMath.ComputeIntegralTerm(-zAucLower, -zCmaxLower, data.Rho) - ConstantTable2.ConstantKeyValue(0)
+            data.PowerTrial = ApproximationMath.BivariateNormalUpperOrthant(-zAucUpper, -zCmaxUpper, data.Rho) + ApproximationMath.BivariateNormalUpperOrthant(-zAucLower, -zCmaxLower, data.Rho) - ConstantTable2.ConstantKeyValue(0)
         End If
     End Sub
 
