@@ -308,7 +308,7 @@ CheckConverged:
         If mode = 0 Then
             value = ComputeBoundedProbability(probability, count, scale, rate)
         Else
-            value = ComputeIntegralTerm(probability, count, scale, rate)
+            value = CensoredExponentialMeanCdf(probability, count, scale, rate)
         End If
         Return value
     End Function
@@ -318,7 +318,7 @@ CheckConverged:
     ''' index runs to count and the inner one to the outer index, so the number of inner steps grows
     ''' like count squared over two.
     ''' </summary>
-    Public Function ComputeIntegralTerm(ByRef probability As Double, ByRef count As Double, ByRef scale As Double, ByRef rate As Double) As Double
+    Public Function CensoredExponentialMeanCdf(ByRef probability As Double, ByRef count As Double, ByRef scale As Double, ByRef rate As Double) As Double
         Dim innerIndex As Double
         Dim term As Double
         Dim outerIndex As Double

@@ -929,7 +929,7 @@ SetBeta:
     End Sub
 
     ''' <summary>
-    ''' Returns Exp(LogGamma(shape)) times the bound from RegularizedLowerGamma. When the limit
+    ''' Returns Exp(LogGamma(shape)) times the value of RegularizedLowerGamma. When the limit
     ''' equals ConstantKeyValue(5), that value is returned directly and neither library call is
     ''' made.
     ''' </summary>
