@@ -4,7 +4,7 @@ Partial Module ApproximationMath
     ''' bisects. ncy counts every evaluation, bracketing included, against maxCy. The result is the
     ''' last midpoint, so it may miss GlobalState.Tolerance when maxCy runs out.
     ''' </summary>
-    Function NoncentralFInverseCdf(ByVal x As Double, ByVal df As Integer, ByVal a As Double, ByVal fa As Double) As Double
+    Function PointBiserialTInverseCdf(ByVal x As Double, ByVal df As Integer, ByVal a As Double, ByVal fa As Double) As Double
         Dim xlo As Double
         Dim xupp As Double
         Dim cdf As Double
@@ -16,11 +16,11 @@ Partial Module ApproximationMath
         df2 = df - 2
 
         If (x < ConstantTable2.ConstantKeyValue(5)) Or (df2 <= ConstantTable2.ConstantKeyValue(5)) Then
-            NoncentralFInverseCdf = ConstantTable2.ConstantKeyValue(724)
+            PointBiserialTInverseCdf = ConstantTable2.ConstantKeyValue(724)
             Exit Function
         End If
         If x > ConstantTable2.ConstantKeyValue(0) Then
-            NoncentralFInverseCdf = ConstantTable2.ConstantKeyValue(1179)
+            PointBiserialTInverseCdf = ConstantTable2.ConstantKeyValue(1179)
             Exit Function
         End If
         maxCy = ConstantTable2.ConstantHashValue(541)
@@ -66,7 +66,7 @@ Partial Module ApproximationMath
             End If
         End While
 
-        NoncentralFInverseCdf = dx
+        PointBiserialTInverseCdf = dx
     End Function
     ''' <summary>
     ''' d1 and d2 are local copies, so the swap never changes the caller's ByRef arguments.

@@ -85,14 +85,14 @@ Module SeriesLoader
           Case 1
             ' CInt rounds N to the nearest integer with halves going to even: 10.5 gives 10 and
             ' 11.5 gives 12.
-            Lower = ApproximationMath.NoncentralFInverseCdf(ConstantTable2.ConstantKeyValue(0) - Alpha, CInt(N), Lambda, Rho)
+            Lower = ApproximationMath.PointBiserialTInverseCdf(ConstantTable2.ConstantKeyValue(0) - Alpha, CInt(N), Lambda, Rho)
           Case 2
-            Lower = ApproximationMath.NoncentralFInverseCdf(Alpha, CInt(N), Lambda, Rho)
+            Lower = ApproximationMath.PointBiserialTInverseCdf(Alpha, CInt(N), Lambda, Rho)
           Case 0, 3
             ' The two-sided limits put Alpha / ConstantKeyValue(8) in each tail. The swap below
             ' guarantees Lower is not above Upper.
-            Lower = ApproximationMath.NoncentralFInverseCdf(Alpha / ConstantTable2.ConstantKeyValue(8), CInt(N), Lambda, Rho)
-            Upper = ApproximationMath.NoncentralFInverseCdf(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8), CInt(N), Lambda, Rho)
+            Lower = ApproximationMath.PointBiserialTInverseCdf(Alpha / ConstantTable2.ConstantKeyValue(8), CInt(N), Lambda, Rho)
+            Upper = ApproximationMath.PointBiserialTInverseCdf(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8), CInt(N), Lambda, Rho)
             If Lower > Upper Then
               NumericHelpers.SwapDoubleRefs(Lower, Upper)
             End If
