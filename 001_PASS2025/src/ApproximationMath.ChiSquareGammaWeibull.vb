@@ -1,6 +1,6 @@
 Partial Module ApproximationMath
     Public Function ScaledQuotient(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Object
-        Dim qz As Double = SearchNoncentralityLimit(a, b)
+        Dim qz As Double = InverseRegularizedLowerGamma(a, b)
         ' When b equals key 5, the division is skipped and the unscaled product is returned.
         If b <> ConstantTable2.ConstantKeyValue(5) Then
             ScaledQuotient = qz * d / b
@@ -54,7 +54,7 @@ Partial Module ApproximationMath
         ElseIf a >= ConstantTable2.ConstantKeyValue(0) Then
             bx = ConstantTable2.ConstantKeyValue(1178)
         Else
-            bx = SearchNoncentralityLimit(a, g) * ConstantTable2.ConstantKeyValue(8)
+            bx = InverseRegularizedLowerGamma(a, g) * ConstantTable2.ConstantKeyValue(8)
         End If
         BoundedLogTerm = bx
     End Function

@@ -409,7 +409,7 @@ Partial Module ApproximationMath
     ''' grows with a; downward bracketing scales x0 by ConstantKeyValue(11). Bracketing and
     ''' bisection share the same itmax budget.
     ''' </summary>
-    Function SearchNoncentralityLimit(ByRef x As Double, ByRef a As Double) As Double
+    Function InverseRegularizedLowerGamma(ByRef x As Double, ByRef a As Double) As Double
         Dim u As Double
         Dim itmax As Integer
         Dim x0 As Double, x1 As Double, x2 As Double
@@ -424,10 +424,10 @@ Partial Module ApproximationMath
         ini = 0 : x0 = ConstantTable2.ConstantKeyValue(0)
 
         If x < ConstantTable2.ConstantKeyValue(5) Then
-            SearchNoncentralityLimit = ConstantTable2.ConstantKeyValue(5) : Exit Function
+            InverseRegularizedLowerGamma = ConstantTable2.ConstantKeyValue(5) : Exit Function
         End If
         If x > ConstantTable2.ConstantKeyValue(0) Then
-            SearchNoncentralityLimit = ConstantTable2.ConstantKeyValue(1240) : Exit Function
+            InverseRegularizedLowerGamma = ConstantTable2.ConstantKeyValue(1240) : Exit Function
         End If
 
         'Find upper and lower bounds for the root
@@ -470,7 +470,7 @@ Partial Module ApproximationMath
 
         ' Returns the last midpoint, which may not meet GlobalState.Tolerance if itmax was
         ' reached.
-        SearchNoncentralityLimit = x0
+        InverseRegularizedLowerGamma = x0
     End Function
     Function NoncentralGammaSeriesLower(ByRef a As Double, ByRef b As Double, ByRef itmax As Integer) As Double
         'itmax - maximum number of iterations

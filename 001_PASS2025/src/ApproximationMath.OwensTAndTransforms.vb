@@ -128,7 +128,7 @@ Finish:
 
     ''' <summary>
     ''' Applies the transform chosen by kind, offset by ConstantHashValue(1), to x. parameter is
-    ''' read only by the two SearchNoncentralityLimit cases. Any kind outside the handled range
+    ''' read only by the two InverseRegularizedLowerGamma cases. Any kind outside the handled range
     ''' returns x unchanged.
     ''' </summary>
     Public Function StandardDistributionQuantile(ByRef kind As Integer, ByRef x As Double, ByRef parameter As Double) As Double
@@ -156,14 +156,14 @@ Finish:
                 End If
                 GoTo ZeroBranch
             Case 4
-                value = SearchNoncentralityLimit(x, parameter)
+                value = InverseRegularizedLowerGamma(x, parameter)
                 value = value ^ ConstantTable2.ConstantKeyValue(940)
                 GoTo Finish
             Case 5
                 ' This case starts like the previous one, then the steps below add value to itself
                 ' and raise it to ConstantKeyValue(940). Their order is part of the result:
                 ' doubling before or after the power differs unless the exponent is one.
-                value = SearchNoncentralityLimit(x, parameter)
+                value = InverseRegularizedLowerGamma(x, parameter)
                 GoTo SeedState
 NextFirst:
                 firstState = firstState Xor ConstantTable2.ConstantHashValue(678)

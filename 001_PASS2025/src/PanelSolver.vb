@@ -799,11 +799,11 @@ Module PanelSolver
                         ' The alternative mean is the failure count times the alpha-point quotient
                         ' under meanNull, divided by the limit searched at beta.
                         quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, failures, meanNull))
-                        limit = ApproximationMath.SearchNoncentralityLimit(beta, failures)
+                        limit = ApproximationMath.InverseRegularizedLowerGamma(beta, failures)
                         meanAlternative = failures * quotient / limit
                     Case ConstantTable2.ConstantHashValue(2)
                         quotient = CDbl(ApproximationMath.ScaledQuotient(alpha, failures, meanNull))
-                        limit = ApproximationMath.SearchNoncentralityLimit(ConstantTable2.ConstantKeyValue(0) - beta, failures)
+                        limit = ApproximationMath.InverseRegularizedLowerGamma(ConstantTable2.ConstantKeyValue(0) - beta, failures)
                         meanAlternative = failures * quotient / limit
                 End Select
                 ' mean is chosen again here because meanAlternative was just solved. Without this
@@ -1075,15 +1075,15 @@ Module PanelSolver
                         ' Here the roles swap. The quotient is taken at beta under
                         ' meanAlternative, and the limit is searched at the alpha point.
                         quotient = CDbl(ApproximationMath.ScaledQuotient(beta, failures, meanAlternative))
-                        limit = ApproximationMath.SearchNoncentralityLimit(ConstantTable2.ConstantKeyValue(0) - alpha, failures)
+                        limit = ApproximationMath.InverseRegularizedLowerGamma(ConstantTable2.ConstantKeyValue(0) - alpha, failures)
                         meanNull = failures * quotient / limit
                     Case ConstantTable2.ConstantHashValue(2)
                         quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
-                        limit = ApproximationMath.SearchNoncentralityLimit(alpha, failures)
+                        limit = ApproximationMath.InverseRegularizedLowerGamma(alpha, failures)
                         meanNull = failures * quotient / limit
                     Case Else
                         quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
-                        limit = ApproximationMath.SearchNoncentralityLimit(alpha / ConstantTable2.ConstantKeyValue(8), failures)
+                        limit = ApproximationMath.InverseRegularizedLowerGamma(alpha / ConstantTable2.ConstantKeyValue(8), failures)
                         meanNull = failures * quotient / limit
                 End Select
                 ' mean is chosen after meanNull is solved, so a run using the null mean picks up

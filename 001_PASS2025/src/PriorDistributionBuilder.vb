@@ -1095,9 +1095,9 @@ Friend Module PriorDistributionBuilder
                     Dim shape As Double = PriorParmsDbl(1)
                     Dim scale As Double = PriorParmsDbl(2)
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantHigh = scale / ApproximationMath.SearchNoncentralityLimit(probArg, shape)
+                    quantHigh = scale / ApproximationMath.InverseRegularizedLowerGamma(probArg, shape)
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantLow = scale / ApproximationMath.SearchNoncentralityLimit(probArg, shape)
+                    quantLow = scale / ApproximationMath.InverseRegularizedLowerGamma(probArg, shape)
                     ' Same bounds modes and error codes as the gamma case, using the quantile
                     ' values computed just above.
                     boundsMode = CInt(PriorParmsDbl(3))
