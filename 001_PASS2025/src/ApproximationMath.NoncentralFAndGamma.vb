@@ -393,9 +393,9 @@ Partial Module ApproximationMath
         ' The series converges quickly for x below the split point and the continued fraction
         ' above it, so each branch is used only on its own side.
         If x < a + ConstantTable2.ConstantKeyValue(0) Then
-            u = NoncentralGammaSeriesLower(a, x, itmax)
+            u = LowerGammaSeries(a, x, itmax)
         Else
-            u = ConstantTable2.ConstantKeyValue(0) - NoncentralGammaSeriesUpper(a, x, itmax)
+            u = ConstantTable2.ConstantKeyValue(0) - UpperGammaContinuedFraction(a, x, itmax)
         End If
         ' Rounding can push either branch slightly outside the ConstantKeyValue(5) to
         ' ConstantKeyValue(0) range, so u is clamped.
@@ -472,7 +472,7 @@ Partial Module ApproximationMath
         ' reached.
         InverseRegularizedLowerGamma = x0
     End Function
-    Function NoncentralGammaSeriesLower(ByRef a As Double, ByRef b As Double, ByRef itmax As Integer) As Double
+    Function LowerGammaSeries(ByRef a As Double, ByRef b As Double, ByRef itmax As Integer) As Double
         'itmax - maximum number of iterations
 
         Dim u As Double
@@ -495,9 +495,9 @@ Partial Module ApproximationMath
 
         ' The prefactor is formed as the exponent of a sum of logs, so a large b or a does not
         ' overflow before the series is applied.
-        NoncentralGammaSeriesLower = y * Math.Exp(-b + a * Math.Log(b) - u)
+        LowerGammaSeries = y * Math.Exp(-b + a * Math.Log(b) - u)
     End Function
-    Function NoncentralGammaSeriesUpper(ByRef a As Double, ByRef b As Double, ByRef itmax As Integer) As Double
+    Function UpperGammaContinuedFraction(ByRef a As Double, ByRef b As Double, ByRef itmax As Integer) As Double
         '...continued fraction approximation
         'itmax - maximum iteration count
 
@@ -543,7 +543,7 @@ Partial Module ApproximationMath
             End If
         Next
 
-        NoncentralGammaSeriesUpper = Math.Exp(-b + a * Math.Log(b) - s) * g
+        UpperGammaContinuedFraction = Math.Exp(-b + a * Math.Log(b) - s) * g
     End Function
     ''' <summary>
     ''' Scales x by a, and also divides by b when b differs from ConstantKeyValue(5), then evaluates
