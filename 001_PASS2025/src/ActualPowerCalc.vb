@@ -52,7 +52,7 @@ Friend Module ActualPowerCalc
         End If
 
         Alpha = ConstantTable2.ConstantKeyValue(0) - GeetaT1.Alpha
-        Psi = ApproximationMath.BoundedLogTerm(Alpha, CDbl(Ibaseg))
+        Psi = ApproximationMath.ChiSquareInverseCdf(Alpha, CDbl(Ibaseg))
         Sigma2 = GeetaT1.SigmaM * GeetaT1.SigmaM * GeetaT1.Ki(ConstantTable2.ConstantHashValue(0)) * Ibaseg
 
         GeetaT1.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(Psi, CDbl(Ibaseg), Sigma2)

@@ -44,7 +44,7 @@ Partial Module ApproximationMath
         ChiSquareCdf = ce
     End Function
 
-    Public Function BoundedLogTerm(ByRef a As Double, ByRef b As Double) As Double
+    Public Function ChiSquareInverseCdf(ByRef a As Double, ByRef b As Double) As Double
         Dim bx As Double
         Dim g As Double = b / ConstantTable2.ConstantKeyValue(8)
         ' Values at or outside the ends return fixed keys. Only the interior is searched, and its
@@ -56,7 +56,7 @@ Partial Module ApproximationMath
         Else
             bx = InverseRegularizedLowerGamma(a, g) * ConstantTable2.ConstantKeyValue(8)
         End If
-        BoundedLogTerm = bx
+        ChiSquareInverseCdf = bx
     End Function
 
     Public Function NoncentralChiSquareCdf(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double

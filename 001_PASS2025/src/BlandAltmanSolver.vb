@@ -103,7 +103,7 @@ Module BlandAltmanSolver
         ' weights. Changing one without the other can overrun the array.
         Dim halfCount As Integer = CInt(nodeCount / ConstantTable2.ConstantKeyValue(8) - ConstantTable2.ConstantKeyValue(0))
         Dim gridStart As Double = ConstantTable2.ConstantKeyValue(32)
-        Dim gridStep As Double = (ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - gridStart, degrees) - gridStart) / nodeCount
+        Dim gridStep As Double = (ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - gridStart, degrees) - gridStart) / nodeCount
         Dim upperIndex As Integer = nodeCount + ConstantTable2.ConstantHashValue(1)
         Dim grid(upperIndex) As Double
         For gridIndex As Integer = ConstantTable2.ConstantHashValue(1) To upperIndex

@@ -45,7 +45,7 @@ Friend Module PowerSolver12
         detail.SigmaM = Math.Sqrt(Math.Abs(ConstantTable2.ConstantKeyValue(48) / degrees * total))
         ' NaN compares False here, so an undefined SigmaM falls through to the fallback power.
         If detail.SigmaM > ConstantTable2.ConstantKeyValue(5) Then
-            critical = ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - detail.Alpha, CDbl(degrees))
+            critical = ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - detail.Alpha, CDbl(degrees))
             ' Noncentrality grows with the total size Ki(0), which lets FindSampleSize search on
             ' size.
             noncentrality = detail.SigmaM * detail.SigmaM * detail.Ki(ConstantTable2.ConstantHashValue(0)) * degrees

@@ -55,11 +55,11 @@ Module CoefficientSolver
     Select Case Kind
       Case 0
         Quantile = Alpha / ConstantTable2.ConstantKeyValue(8)
-        LowerTerm = ApproximationMath.BoundedLogTerm(Quantile, DF)
+        LowerTerm = ApproximationMath.ChiSquareInverseCdf(Quantile, DF)
         ' Abs keeps Sqrt from receiving a negative ratio.
         LowerTerm = Math.Sqrt(Math.Abs(LowerTerm / DF))
         Quantile = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-        UpperTerm = ApproximationMath.BoundedLogTerm(Quantile, DF)
+        UpperTerm = ApproximationMath.ChiSquareInverseCdf(Quantile, DF)
         UpperTerm = Math.Sqrt(Math.Abs(UpperTerm / DF))
         Lower = Estimate * LowerTerm
         Upper = Estimate * UpperTerm
@@ -68,7 +68,7 @@ Module CoefficientSolver
 
       Case 1
         Quantile = ConstantTable2.ConstantKeyValue(0) - Alpha
-        CoeffTerm = ApproximationMath.BoundedLogTerm(Quantile, DF)
+        CoeffTerm = ApproximationMath.ChiSquareInverseCdf(Quantile, DF)
         CoeffTerm = Math.Sqrt(Math.Abs(CoeffTerm / DF))
         Lower = Estimate
         Upper = Estimate * CoeffTerm
@@ -76,7 +76,7 @@ Module CoefficientSolver
         Return
 
       Case 2
-        Term = ApproximationMath.BoundedLogTerm(Alpha, DF)
+        Term = ApproximationMath.ChiSquareInverseCdf(Alpha, DF)
         Term = Math.Sqrt(Math.Abs(Term / DF))
         Lower = Estimate * Term
         Upper = Estimate

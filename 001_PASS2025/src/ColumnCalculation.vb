@@ -292,7 +292,7 @@ Module ColumnCalculation
         level = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
         ' The log term depends only on Alpha and degrees. Group sizes reach the result only
         ' through scale.
-        logTerm = ApproximationMath.BoundedLogTerm(level, CDbl(degrees))
+        logTerm = ApproximationMath.ChiSquareInverseCdf(level, CDbl(degrees))
         ' scale grows in proportion to the total sample size in Ni(0), so doubling every group
         ' size doubles it.
         scale = q0 * detail.Ni(ConstantTable2.ConstantHashValue(0))

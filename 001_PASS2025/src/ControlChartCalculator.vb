@@ -297,15 +297,15 @@ Partial Module ControlChartCalculator
         If (Alt = 1) Then
             Alpha1 = Alpha
             Prob = 1 - Alpha
-            CSLow = ApproximationMath.BoundedLogTerm(Prob, Temp)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(Prob, Temp)
         ElseIf (Alt <> 2) Then
             Alpha1 = Alpha / 2
-            CSLow = ApproximationMath.BoundedLogTerm(Alpha1, Temp)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(Alpha1, Temp)
             Prob = 1 - Alpha1
-            CSHi = ApproximationMath.BoundedLogTerm(Prob, Temp)
+            CSHi = ApproximationMath.ChiSquareInverseCdf(Prob, Temp)
         Else
             Alpha1 = 1 - Alpha
-            CSLow = ApproximationMath.BoundedLogTerm(Alpha, Temp)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(Alpha, Temp)
         End If
 
         Df = N1 - 1
@@ -1162,9 +1162,9 @@ StoreResults:
             If ((Sims) = (0)) Then
                 Expected = 1 - Rs
                 NTemp = N1 - 1
-                B31 = ApproximationMath.BoundedLogTerm(Expected, NTemp)
+                B31 = ApproximationMath.ChiSquareInverseCdf(Expected, NTemp)
                 NTemp = N1 - 1
-                B32 = ApproximationMath.BoundedLogTerm(Rs, NTemp)
+                B32 = ApproximationMath.ChiSquareInverseCdf(Rs, NTemp)
                 ' Probability limits scale SD by √(B/(N1 − 1)), where B31 comes from the upper
                 ' probability 1 − Rs and B32 from Rs. N1 must be at least 2.
                 OS.UCLSProb = OC.SD * Math.Sqrt(B31 / (N1 - 1))
@@ -1290,9 +1290,9 @@ StoreResults:
                     Divisor = SumS / C4
                     NTemp = 1 - Rs
                     Expected = N1 - 1
-                    B31 = ApproximationMath.BoundedLogTerm(NTemp, Expected)
+                    B31 = ApproximationMath.ChiSquareInverseCdf(NTemp, Expected)
                     Expected = N1 - 1
-                    B32 = ApproximationMath.BoundedLogTerm(Rs, Expected)
+                    B32 = ApproximationMath.ChiSquareInverseCdf(Rs, Expected)
                     OS.UCLSProb = Divisor * Math.Sqrt(B31 / (N1 - 1))
 
                     If (OS.TwoorOne = 0) Then

@@ -188,7 +188,7 @@ Module EquivalenceTests
     Public Sub ComputePowerFromAlpha(ByRef PowerTrial As Double, ByRef BetaOutputTrial As Double, ByRef AlphaTrial As Double, ByRef BetaInputTrial As Double)
 
         BetaOutputTrial = ConstantTable2.ConstantKeyValue(0) - PowerTrial
-        BetaInputTrial = ApproximationMath.BoundedLogTerm(BetaOutputTrial, AlphaTrial)
+        BetaInputTrial = ApproximationMath.ChiSquareInverseCdf(BetaOutputTrial, AlphaTrial)
 
     End Sub
 

@@ -216,7 +216,7 @@ Module GeeCalculator
         confidence = 1 - detail.Alpha
         ' G-1 degrees of freedom are used for both the critical value and the power.
         Dim dfValue As Double = dfCount
-        criticalValue = ApproximationMath.BoundedLogTerm(confidence, dfValue)
+        criticalValue = ApproximationMath.ChiSquareInverseCdf(confidence, dfValue)
         dfValue = dfCount
         detail.ActualPower = 1 - ApproximationMath.NoncentralChiSquareCdf(criticalValue, dfValue, noncentrality)
     End Sub

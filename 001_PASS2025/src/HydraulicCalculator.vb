@@ -48,7 +48,7 @@ Module HydraulicCalculator
             Dim Dgsca As Double = ConstantTable2.ConstantKeyValue(0) - DalCa
             cbd20 = ApproximationMath.FindBoundaryB(Dgsca, Falca, cbdx15)
             cbd15 = ApproximationMath.FindBoundaryB(DalCa, Falca, cbdx15)
-            FMbm = ApproximationMath.BoundedLogTerm(cbdx, Falca)
+            FMbm = ApproximationMath.ChiSquareInverseCdf(cbdx, Falca)
             ' Math.Abs makes G independent of which boundary is larger.
             G = Fgs * Math.Abs(cbd20 - cbd15) * Math.Sqrt(FMbm / (AlCa * Falca))
 

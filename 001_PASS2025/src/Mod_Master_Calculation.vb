@@ -302,7 +302,7 @@ Module SeriesSolver
         Nm1 = a - 1
         Lo = ConstantTable2.ConstantKeyValue(206)
         Temp = 1 - Lo
-        Deriv = (ApproximationMath.BoundedLogTerm(Temp, Nm1) - Lo) / K
+        Deriv = (ApproximationMath.ChiSquareInverseCdf(Temp, Nm1) - Lo) / K
         N = K + 1
         ReDim Nc0(N)
         ReDim Ri(N)

@@ -12,7 +12,7 @@ Module PilotUclSolver
 		Dim stopFlag As Integer
 		Dim state2 As Integer
 
-		' DF comes from the pilot size Np. DF and CL are checked together before BoundedLogTerm is
+		' DF comes from the pilot size Np. DF and CL are checked together before ChiSquareInverseCdf is
 		' ever called.
 		calc.DF = calc.Np - ConstantTable2.ConstantKeyValue(8)
 		GoTo Step1
@@ -49,7 +49,7 @@ Step3:
 		If stopFlag <> 0 Then
 			GoTo Step12
 		End If
-		' Turns CL into the tail level that BoundedLogTerm takes together with DF.
+		' Turns CL into the tail level that ChiSquareInverseCdf takes together with DF.
 		level = (ConstantTable2.ConstantKeyValue(10) - calc.CL) / ConstantTable2.ConstantKeyValue(10)
 		GoTo Step5
 Step4:
@@ -62,7 +62,7 @@ Step4:
 				state2 = -1
 				GoTo Step4
 			Case -174
-				logTerm = ApproximationMath.BoundedLogTerm(level, calc.DF)
+				logTerm = ApproximationMath.ChiSquareInverseCdf(level, calc.DF)
 				state2 = TrialBoundsThree.GetCaseValue(97)
 				GoTo Step4
 			Case -173

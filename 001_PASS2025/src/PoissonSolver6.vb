@@ -160,8 +160,8 @@ Partial Module PoissonSolver6
                         For Count As Double = 1 To GlobalState.SearchLimit
                             Df = 2 * Count
                             AlphaComplement = 1 - .AlphaTarget
-                            N0 = ApproximationMath.BoundedLogTerm(AlphaComplement, Df) / (2 * .Mean0)
-                            N1 = ApproximationMath.BoundedLogTerm(.Beta, Df) / (2 * .Mean1)
+                            N0 = ApproximationMath.ChiSquareInverseCdf(AlphaComplement, Df) / (2 * .Mean0)
+                            N1 = ApproximationMath.ChiSquareInverseCdf(.Beta, Df) / (2 * .Mean1)
                             .I = Count
                             If SampleSizesMatch(N0, N1) Then Exit For
                         Next
@@ -188,8 +188,8 @@ Partial Module PoissonSolver6
                         For Count As Double = 1 To GlobalState.SearchLimit
                             Df = 2 * Count
                             .I = Count
-                            N0 = ApproximationMath.BoundedLogTerm(.AlphaTarget, Df) / (2 * .Mean0)
-                            N1 = ApproximationMath.BoundedLogTerm(.Power, Df) / (2 * .Mean1)
+                            N0 = ApproximationMath.ChiSquareInverseCdf(.AlphaTarget, Df) / (2 * .Mean0)
+                            N1 = ApproximationMath.ChiSquareInverseCdf(.Power, Df) / (2 * .Mean1)
                             If SampleSizesMatch(N1, N0) Then Exit For
                         Next
 

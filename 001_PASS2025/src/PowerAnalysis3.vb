@@ -229,7 +229,7 @@ Module PowerAnalysis3
         ' The lower end of the chi-square grid reuses the same constant that set the normal tail
         ' probability.
         Dim chiLow As Double = probability
-        Dim chiStep As Double = (ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - tailProbability, degreesOfFreedom) - chiLow) / chiPoints
+        Dim chiStep As Double = (ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - tailProbability, degreesOfFreedom) - chiLow) / chiPoints
         Dim chiScale As Double = chiStep / ConstantTable2.ConstantKeyValue(51)
         Dim chiValues As Double() = New Double(chiCount) {}
         Dim chiDensity As Double() = New Double(chiCount) {}

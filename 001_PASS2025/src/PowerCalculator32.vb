@@ -82,7 +82,7 @@ Module PowerCalculator32
         ' A non-positive variance factor skips the power calculation, so it never divides by it.
         If varianceFactor > ConstantTable2.ConstantKeyValue(5) Then
             Dim ratio As Double = effectiveSize * effectiveSize / varianceFactor * varianceTerm
-            criticalValue = ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - detail.Alpha, CDbl(degreesOfFreedom))
+            criticalValue = ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - detail.Alpha, CDbl(degreesOfFreedom))
             ' Weights are group shares of Ki(0), so the total size is multiplied back in here.
             noncentrality = ratio * detail.Ki(0)
             detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralChiSquareCdf(criticalValue, CDbl(degreesOfFreedom), noncentrality)

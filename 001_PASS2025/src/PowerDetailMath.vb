@@ -182,7 +182,7 @@ Module PowerDetailMath
 
         Dim chiLow As Double = tailProb
         Dim upperTail As Double = ConstantTable2.ConstantKeyValue(206)
-        Dim chiStep As Double = (ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - upperTail, dfError) - chiLow) / numChi2
+        Dim chiStep As Double = (ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - upperTail, dfError) - chiLow) / numChi2
         Dim chiScale As Double = chiStep / ConstantTable2.ConstantKeyValue(51)
         Dim chiBaseWeights() As Double = New Double(ConstantTable2.ConstantHashValue(1) - 1) {}
         YBase(numChi2, chiBaseWeights)

@@ -140,7 +140,7 @@ Public Class ProbCalcFrm
                 Case 0
                     percentile = parm(0) + parm(1) * NormalPercentile(p)
                 Case 1
-                    percentile = ApproximationMath.BoundedLogTerm(p, parm(0))
+                    percentile = ApproximationMath.ChiSquareInverseCdf(p, parm(0))
                 Case 2
                     If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.EvaluateRegionA(p, parm(0))
                 Case 3
@@ -165,7 +165,7 @@ Public Class ProbCalcFrm
     ''' <summary>z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).</summary>
     Private Shared Function NormalPercentile(ByVal p As Double) As Double
         Dim q As Double = Math.Abs(2.0 * p - 1.0), one As Double = 1.0
-        Return Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.BoundedLogTerm(q, one))
+        Return Math.Sign(p - 0.5) * Math.Sqrt(ApproximationMath.ChiSquareInverseCdf(q, one))
     End Function
 
     Private Function ReadValue(ByVal box As TextBox, ByRef value As Double) As Boolean

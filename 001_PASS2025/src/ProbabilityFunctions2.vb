@@ -996,11 +996,11 @@ Module ProbabilityFunctions2
                 Return Result
             End If
             LogNorm = .LGDFE
-            LowerX = Math.Sqrt(0.5 * ApproximationMath.BoundedLogTerm(LowerLimit, .DFerror))
+            LowerX = Math.Sqrt(0.5 * ApproximationMath.ChiSquareInverseCdf(LowerLimit, .DFerror))
             If Limit >= 0.0 Then
                 UpperX = Limit
             Else
-                UpperX = Math.Sqrt(0.5 * ApproximationMath.BoundedLogTerm(UpperLimit, .DFerror))
+                UpperX = Math.Sqrt(0.5 * ApproximationMath.ChiSquareInverseCdf(UpperLimit, .DFerror))
             End If
             Width = UpperX - LowerX
             HalfWidth = 0.5 * Width

@@ -35,7 +35,7 @@ Module ProfileSolver
         Dim edalFmb As Double
         Dim edalFalca As Double = edalDalca - ConstantTable2.ConstantKeyValue(0)
         edalFh = SolveCbdav(edalDalca, edalVmin, edalm)
-        edalFmb = ApproximationMath.BoundedLogTerm(edalRhca, edalFalca)
+        edalFmb = ApproximationMath.ChiSquareInverseCdf(edalRhca, edalFalca)
         ' Math.Abs keeps Sqrt real when Fmb and Falca differ in sign. A Falca of zero gives
         ' Infinity or NaN here, not an exception.
         edalAlca = edalFgs * edalFh * Math.Sqrt(Math.Abs(edalFmb / edalFalca))
@@ -94,7 +94,7 @@ Module ProfileSolver
         AlCa = DalCa - ConstantTable2.ConstantKeyValue(0)
         AlCadMin = ConstantTable2.ConstantKeyValue(206)
         Cbdx = ConstantTable2.ConstantKeyValue(0) - AlCadMin
-        Fs = (ApproximationMath.BoundedLogTerm(Cbdx, AlCa) - AlCadMin) / n
+        Fs = (ApproximationMath.ChiSquareInverseCdf(Cbdx, AlCa) - AlCadMin) / n
         mmax = n + ConstantTable2.ConstantHashValue(1)
         ReDim AlCaD(mmax), rhc(mmax)
         Fsd = Fs / ConstantTable2.ConstantKeyValue(51)

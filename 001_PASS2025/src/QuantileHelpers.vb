@@ -32,7 +32,7 @@ Module QuantileHelpers
             DELTGT = ConstantTable2.ConstantKeyValue(0)
         End If
 
-        PSMTH = ApproximationMath.BoundedLogTerm(ConstantTable2.ConstantKeyValue(0) - TMUC, DELTGT)
+        PSMTH = ApproximationMath.ChiSquareInverseCdf(ConstantTable2.ConstantKeyValue(0) - TMUC, DELTGT)
     End Sub
 
 End Module

@@ -22,7 +22,7 @@ Module SampleSizeCalculator3
       If T >= 2 Then
          Dim RI As Double = T * (T - 1) / 2
          ValidFlag = 1 - SampTemp
-         LogTerm = ApproximationMath.BoundedLogTerm(ValidFlag, RI)
+         LogTerm = ApproximationMath.ChiSquareInverseCdf(ValidFlag, RI)
          Q3 = T1Equiv * DeltaOR
          SampTempX = 1 - ApproximationMath.NoncentralChiSquareCdf(LogTerm, RI, Q3)
       Else

@@ -62,23 +62,23 @@ Friend Module ShapeSolverFive
         Select Case sideType
             Case 0
                 probability = alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                lowerQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                upperQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 ' Evaluated left to right as (ConstantKeyValue(8) * count * estimate /
                 ' upperQuantile) * logFactor. logFactor multiplies the limit; it does not divide
                 ' it.
                 lowerLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / upperQuantile * logFactor
                 upperLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / lowerQuantile * logFactor
             Case 1
-                singleQuantile = ApproximationMath.BoundedLogTerm(alpha, degrees)
+                singleQuantile = ApproximationMath.ChiSquareInverseCdf(alpha, degrees)
                 ' The fixed limit also carries logFactor, so width equals the ShapeSolverFour
                 ' width times logFactor.
                 lowerLimit = estimate * logFactor
                 upperLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / singleQuantile * logFactor
             Case 2
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                boundQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                boundQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 lowerLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / boundQuantile * logFactor
                 upperLimit = estimate * logFactor
         End Select

@@ -50,9 +50,9 @@ Friend Module ShapeSolverFour
         Select Case sideType
             Case 0
                 probability = alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                lowerQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                upperQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 ' The quantile is in the divisor, so with positive quantiles upperQuantile yields
                 ' lowerLimit. A zero quantile yields an infinite or NaN limit, not an exception.
                 lowerLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / upperQuantile
@@ -60,12 +60,12 @@ Friend Module ShapeSolverFour
             Case 1
                 ' Because of the division, the upper bound uses the alpha quantile and case 2 uses
                 ' ConstantKeyValue(0) - alpha. This is the reverse of ShapeSolverOne.
-                singleQuantile = ApproximationMath.BoundedLogTerm(alpha, degrees)
+                singleQuantile = ApproximationMath.ChiSquareInverseCdf(alpha, degrees)
                 lowerLimit = estimate
                 upperLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / singleQuantile
             Case 2
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                boundQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                boundQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 lowerLimit = ConstantTable2.ConstantKeyValue(8) * count * estimate / boundQuantile
                 upperLimit = estimate
         End Select

@@ -53,22 +53,22 @@ Friend Module ShapeSolverOne
         Select Case sideType
             Case 0
                 probability = alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                lowerQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                upperQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 ' Each limit is estimate times a quantile over ConstantKeyValue(8) * count, the
                 ' same product as degrees. The lower-tail quantile therefore gives lowerLimit.
                 lowerLimit = lowerQuantile * estimate / (ConstantTable2.ConstantKeyValue(8) * count)
                 upperLimit = upperQuantile * estimate / (ConstantTable2.ConstantKeyValue(8) * count)
             Case 1
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                singleQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                singleQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 ' The one-sided cases pin one limit to estimate itself, so width covers only the
                 ' computed side.
                 lowerLimit = estimate
                 upperLimit = singleQuantile * estimate / (ConstantTable2.ConstantKeyValue(8) * count)
             Case 2
-                Dim quantile As Double = ApproximationMath.BoundedLogTerm(alpha, degrees)
+                Dim quantile As Double = ApproximationMath.ChiSquareInverseCdf(alpha, degrees)
                 lowerLimit = quantile * estimate / (ConstantTable2.ConstantKeyValue(8) * count)
                 upperLimit = estimate
         End Select

@@ -62,9 +62,9 @@ Friend Module ShapeSolverTwo
         Select Case sideType
             Case 0
                 probability = alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                lowerQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                upperQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 lowerExponent = duration * lowerQuantile / (ConstantTable2.ConstantKeyValue(8) * count * scale)
                 upperExponent = duration * upperQuantile / (ConstantTable2.ConstantKeyValue(8) * count * scale)
                 ' Math.Exp(-x) falls as x grows, so the larger exponent gives the lower limit. The
@@ -74,13 +74,13 @@ Friend Module ShapeSolverTwo
             Case 1
                 ' For the same reason, the upper limit here uses the alpha quantile. Case 2's
                 ' lower limit uses ConstantKeyValue(0) - alpha.
-                quantile = ApproximationMath.BoundedLogTerm(alpha, degrees)
+                quantile = ApproximationMath.ChiSquareInverseCdf(alpha, degrees)
                 singleExponent = duration * quantile / (ConstantTable2.ConstantKeyValue(8) * count * scale)
                 lowerLimit = survival
                 upperLimit = Math.Exp(-singleExponent)
             Case 2
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                singleQuantile = ApproximationMath.BoundedLogTerm(probability, degrees)
+                singleQuantile = ApproximationMath.ChiSquareInverseCdf(probability, degrees)
                 oneSidedExponent = duration * singleQuantile / (ConstantTable2.ConstantKeyValue(8) * count * scale)
                 lowerLimit = Math.Exp(-oneSidedExponent)
                 upperLimit = survival

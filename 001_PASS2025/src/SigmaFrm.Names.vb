@@ -65,8 +65,8 @@ Partial Class SigmaFrm
         If s <= 0.0 OrElse df < 1.0 Then Exit Sub
         ' decided: the 95% level; the tab has no box for another.
         Dim alpha As Double = 0.05
-        SecondTextBox.Text = Format(s * Math.Sqrt(df / ApproximationMath.BoundedLogTerm(1.0 - alpha / 2.0, df)), GlobalState.NumberFormats(6))
-        FirstTextBox.Text = Format(s * Math.Sqrt(df / ApproximationMath.BoundedLogTerm(alpha / 2.0, df)), GlobalState.NumberFormats(6))
+        SecondTextBox.Text = Format(s * Math.Sqrt(df / ApproximationMath.ChiSquareInverseCdf(1.0 - alpha / 2.0, df)), GlobalState.NumberFormats(6))
+        FirstTextBox.Text = Format(s * Math.Sqrt(df / ApproximationMath.ChiSquareInverseCdf(alpha / 2.0, df)), GlobalState.NumberFormats(6))
     End Sub
 
 End Class

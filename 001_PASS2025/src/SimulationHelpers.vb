@@ -594,20 +594,20 @@ Partial Module SimulationHelpers
         Select Case Prop.AltHypo
             Case PASS_2025.Enums._AltHypo.Upper
                 Prob = 1 - Alpha
-                Crit = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
+                Crit = ApproximationMath.ChiSquareInverseCdf(Prob, DF2) * Ratio
                 Result1 = ApproximationMath.ChiSquareCdf(Crit, DF2)
                 Result2 = 1 - Result1
             Case PASS_2025.Enums._AltHypo.Lower
-                Crit = ApproximationMath.BoundedLogTerm(Alpha, DF2) * Ratio
+                Crit = ApproximationMath.ChiSquareInverseCdf(Alpha, DF2) * Ratio
                 Result2 = ApproximationMath.ChiSquareCdf(Crit, DF2)
                 Result1 = 1 - Result2
             Case Else
                 ' The two-sided case splits alpha between both tails. For example, alpha 0.05 uses
                 ' 0.025 and 0.975, and Result1 is the mass between them.
                 Prob = Alpha / 2
-                Lower = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
+                Lower = ApproximationMath.ChiSquareInverseCdf(Prob, DF2) * Ratio
                 Prob = 1 - Alpha / 2
-                Upper = ApproximationMath.BoundedLogTerm(Prob, DF2) * Ratio
+                Upper = ApproximationMath.ChiSquareInverseCdf(Prob, DF2) * Ratio
                 Q1 = ApproximationMath.ChiSquareCdf(Lower, DF2)
                 Q2 = ApproximationMath.ChiSquareCdf(Upper, DF2)
                 Result1 = Q2 - Q1

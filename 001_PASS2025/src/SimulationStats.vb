@@ -394,19 +394,19 @@ Module SimulationStats
         Select Case hypo
             Case 1
                 Alpha1 = CSAlpha
-                CSLow = ApproximationMath.BoundedLogTerm(1 - CSAlpha, _
+                CSLow = ApproximationMath.ChiSquareInverseCdf(1 - CSAlpha, _
                                                          Vf1)
             Case 2
                 Alpha1 = 1 - CSAlpha
-                CSLow = ApproximationMath.BoundedLogTerm(CSAlpha, _
+                CSLow = ApproximationMath.ChiSquareInverseCdf(CSAlpha, _
                                                          Vf1)
             ' Only this case assigns CSHi. For one-sided hypotheses the caller's CSHi is left
             ' unchanged.
             Case Else
                 Alpha1 = CSAlpha / 2
-                CSLow = ApproximationMath.BoundedLogTerm(Alpha1, _
+                CSLow = ApproximationMath.ChiSquareInverseCdf(Alpha1, _
                                                          Vf1)
-                CSHi = ApproximationMath.BoundedLogTerm(1 - _
+                CSHi = ApproximationMath.ChiSquareInverseCdf(1 - _
                                                         Alpha1, _
                                                         Vf1)
         End Select

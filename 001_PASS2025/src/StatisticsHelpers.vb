@@ -1081,15 +1081,15 @@ Partial Friend Module StatisticsHelpers
         If Hypo = ConstantTable2.ConstantHashValue(1) Then
             AlphaAdj = Alpha
             Complement = ConstantTable2.ConstantKeyValue(0) - Alpha
-            CSLow = ApproximationMath.BoundedLogTerm(Complement, TwoN)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(Complement, TwoN)
         ElseIf Hypo <> ConstantTable2.ConstantHashValue(2) Then
             AlphaAdj = Alpha / ConstantTable2.ConstantKeyValue(8)
-            CSLow = ApproximationMath.BoundedLogTerm(AlphaAdj, TwoN)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(AlphaAdj, TwoN)
             Complement = ConstantTable2.ConstantKeyValue(0) - AlphaAdj
-            CSHi = ApproximationMath.BoundedLogTerm(Complement, TwoN)
+            CSHi = ApproximationMath.ChiSquareInverseCdf(Complement, TwoN)
         Else
             AlphaAdj = ConstantTable2.ConstantKeyValue(0) - Alpha
-            CSLow = ApproximationMath.BoundedLogTerm(Alpha, TwoN)
+            CSLow = ApproximationMath.ChiSquareInverseCdf(Alpha, TwoN)
         End If
 
         DF = SampleN - ConstantTable2.ConstantKeyValue(0)

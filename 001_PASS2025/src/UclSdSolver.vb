@@ -53,7 +53,7 @@ Step4:
 Step5:
 			Select Case state1
 				Case 184
-					logTerm = ApproximationMath.BoundedLogTerm(level, criteria.DF)
+					logTerm = ApproximationMath.ChiSquareInverseCdf(level, criteria.DF)
 					state1 = 22
 					GoTo Step0
 				Case 185
