@@ -119,7 +119,7 @@ Partial Module ApproximationMath
         End If
     End Function
 
-    Public Function BisectQuantile(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
+    Public Function NoncentralChiSquareInverseCdf(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
         Dim y, x, p As Double
         Dim aa As Integer
         Dim e As Integer
@@ -129,9 +129,9 @@ Partial Module ApproximationMath
             e = 1
         End If
         If e = 0 Then
-            BisectQuantile = ConstantTable2.ConstantKeyValue(5)
+            NoncentralChiSquareInverseCdf = ConstantTable2.ConstantKeyValue(5)
         ElseIf a > ConstantTable2.ConstantKeyValue(0) Then
-            BisectQuantile = ConstantTable2.ConstantKeyValue(1179)
+            NoncentralChiSquareInverseCdf = ConstantTable2.ConstantKeyValue(1179)
         Else
             Dim h, hx As Double
             Dim df As Integer = ConstantTable2.ConstantHashValue(1514)
@@ -193,7 +193,7 @@ Partial Module ApproximationMath
             Loop
             ' If the cap ends the loop first, the last midpoint is returned without meeting the
             ' tolerance.
-            BisectQuantile = p
+            NoncentralChiSquareInverseCdf = p
         End If
     End Function
 
