@@ -182,11 +182,11 @@ Module AllocationSolver
                         Case 0
                             dAlpha = ConstantKeyValue(0) - CV.Alpha
                             dZ = SolveLowerBound(dAlpha) - dT
-                            CV.Result = ConstantKeyValue(0) - ComputeTailValue(dZ)
+                            CV.Result = ConstantKeyValue(0) - StandardNormalCdf(dZ)
                             Exit Sub
                         Case 1
                             dZ = SolveLowerBound(CV.Alpha) - dT
-                            CV.Result = ComputeTailValue(dZ)
+                            CV.Result = StandardNormalCdf(dZ)
                             Exit Sub
                         Case 2
                             ' The two-sided case splits Alpha between a lower and an upper
@@ -197,8 +197,8 @@ Module AllocationSolver
                             dZUpper = SolveLowerBound(dAlpha)
                             dLower = dZLower - dT
                             dUpper = dZUpper - dT
-                            dPowerFirst = ComputeTailValue(dLower)
-                            dPowerSecond = ConstantKeyValue(0) - ComputeTailValue(dUpper)
+                            dPowerFirst = StandardNormalCdf(dLower)
+                            dPowerSecond = ConstantKeyValue(0) - StandardNormalCdf(dUpper)
                             CV.Result = dPowerFirst + dPowerSecond
                     End Select
                 End If

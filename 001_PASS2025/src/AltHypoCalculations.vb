@@ -330,27 +330,27 @@ Module AltHypoAnalysis
             Case Enums._AltHypoDirection2.NotSet, Enums._AltHypoDirection2.TwoSided
                 shift = Sqrt(firstCount * secondCount) * Abs(mean) / sigma
                 standardized = shift - criticalValue
-                power = ApproximationMath.ComputeTailValue(standardized)
+                power = ApproximationMath.StandardNormalCdf(standardized)
             Case Enums._AltHypoDirection2.Up
                 shift = Sqrt(firstCount * secondCount) * (mean - lowerBound) / sigma
                 standardized = shift - criticalValue
-                power = ApproximationMath.ComputeTailValue(standardized)
+                power = ApproximationMath.StandardNormalCdf(standardized)
             Case Enums._AltHypoDirection2.Down
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
                 standardized = shift - criticalValue
-                power = ApproximationMath.ComputeTailValue(standardized)
+                power = ApproximationMath.StandardNormalCdf(standardized)
             Case Enums._AltHypoDirection2.Equivalence
                 ' Equivalence again uses the full alpha, so divisor has no effect in this branch.
                 adjustedAlpha = alpha
                 criticalValue = Abs(ApproximationMath.SolveLowerBound(adjustedAlpha))
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
                 standardized = shift - criticalValue
-                power = ApproximationMath.ComputeTailValue(standardized)
+                power = ApproximationMath.StandardNormalCdf(standardized)
                 shift = Sqrt(firstCount * secondCount) * (upperBound - mean) / sigma
                 ' The upper side adds the critical value instead of subtracting it, and its tail
                 ' value is subtracted from the lower-side power.
                 standardized = shift + criticalValue
-                power = power - ApproximationMath.ComputeTailValue(standardized)
+                power = power - ApproximationMath.StandardNormalCdf(standardized)
         End Select
 
         If power < ConstantTable2.ConstantKeyValue(5) Then

@@ -161,11 +161,11 @@ Module AltSectionStateSolver
                                     critical = ApproximationMath.SolveLowerBound(arg)
                                     Dim one As Double = ConstantTable2.ConstantKeyValue(0)
                                     arg = critical - shift
-                                    upperTail = one - ApproximationMath.ComputeTailValue(arg)
+                                    upperTail = one - ApproximationMath.StandardNormalCdf(arg)
                                     inputs.PowerResult = upperTail
                                 Case 1
                                     arg = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
-                                    lowerResult = ApproximationMath.ComputeTailValue(arg)
+                                    lowerResult = ApproximationMath.StandardNormalCdf(arg)
                                     inputs.PowerResult = lowerResult
                                 Case 2
                                     ' Alpha is split between a lower and an upper critical value,
@@ -175,10 +175,10 @@ Module AltSectionStateSolver
                                     arg = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
                                     upperCritical = ApproximationMath.SolveLowerBound(arg)
                                     arg = lowerCritical - shift
-                                    lowerTail = ApproximationMath.ComputeTailValue(arg)
+                                    lowerTail = ApproximationMath.StandardNormalCdf(arg)
                                     Dim unit As Double = ConstantTable2.ConstantKeyValue(0)
                                     arg = upperCritical - shift
-                                    upperTailTwo = unit - ApproximationMath.ComputeTailValue(arg)
+                                    upperTailTwo = unit - ApproximationMath.StandardNormalCdf(arg)
                                     inputs.PowerResult = lowerTail + upperTailTwo
                             End Select
                         End If

@@ -308,7 +308,7 @@ Module AlternateShapeCalculator
                                                 Case -169
                                                     Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
                                                     z = lowerQuantile - shift
-                                                    lowerTail = origin - ApproximationMath.ComputeTailValue(z)
+                                                    lowerTail = origin - ApproximationMath.StandardNormalCdf(z)
                                                     tailStage = -7
                                                 Case -168
                                                     Return
@@ -320,7 +320,7 @@ Module AlternateShapeCalculator
                                         ' The quantile at Alpha is shifted, and CalculatedPower becomes the
                                         ' tail value there.
                                         z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
-                                        Dim power As Double = ApproximationMath.ComputeTailValue(z)
+                                        Dim power As Double = ApproximationMath.StandardNormalCdf(z)
                                         inputs.CalculatedPower = power
                                         Return
                                     Case 2
@@ -333,7 +333,7 @@ Module AlternateShapeCalculator
                                             splitStage = splitStage Xor ConstantTable2.ConstantHashValue(271)
                                             Select Case splitStage
                                                 Case -170
-                                                    upperTail = ApproximationMath.ComputeTailValue(z)
+                                                    upperTail = ApproximationMath.StandardNormalCdf(z)
                                                     splitStage = -9
                                                 Case -169
                                                     ' lowerBound is saved because the next line
@@ -346,7 +346,7 @@ Module AlternateShapeCalculator
                                                 Case -168
                                                     Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
                                                     z = upperQuantile - shift
-                                                    lowerPart = origin - ApproximationMath.ComputeTailValue(z)
+                                                    lowerPart = origin - ApproximationMath.StandardNormalCdf(z)
                                                     splitStage = -10
                                                 Case -167
                                                     Exit Do

@@ -105,7 +105,7 @@ Partial Module ApproximationMath
                 zDifference = (Log((ConstantTable2.ConstantKeyValue(0) + sampleR) / (ConstantTable2.ConstantKeyValue(0) - sampleR)) - Log((ConstantTable2.ConstantKeyValue(0) + rho) / (ConstantTable2.ConstantKeyValue(0) - rho))) / ConstantTable2.ConstantKeyValue(8)
                 scale = Sqrt(ConstantTable2.ConstantKeyValue(0) / (sampleSize - ConstantTable2.ConstantKeyValue(51)))
                 zDifference /= scale
-                result = ComputeTailValue(zDifference)
+                result = StandardNormalCdf(zDifference)
                 Return result
             End If
             degrees = sampleSize * ConstantTable2.ConstantKeyValue(11)
@@ -558,20 +558,20 @@ Partial Module ApproximationMath
             scaledT = tScaled * limit
             shiftedLimit = scaledT - delta
             densityLimit = normalConstant * Exp(ConstantTable2.ConstantKeyValue(268) * limit * limit)
-            work = ComputeTailValue(product)
+            work = StandardNormalCdf(product)
             scaledLimit = offset / root
-            tailAtA = ComputeTailValue(scaledLimit)
+            tailAtA = StandardNormalCdf(scaledLimit)
             previous = tScaled * root * normalConstant * Exp(ConstantTable2.ConstantKeyValue(268) * deltaB * deltaB) * (work - tailAtA)
             work = normalConstant * Exp(ConstantTable2.ConstantKeyValue(268) * scaledLimit * scaledLimit)
             densityR = normalConstant * Exp(ConstantTable2.ConstantKeyValue(268) * product * product)
             tailAtA = normalConstant * Exp(ConstantTable2.ConstantKeyValue(268) * deltaB * deltaB)
             current = ratioSquared * (deltaT * previous + tScaled * tailAtA * (densityR - work))
-            oddStart = -densityLimit * ComputeTailValue(shiftedLimit)
+            oddStart = -densityLimit * StandardNormalCdf(shiftedLimit)
             evenTerm = limit * oddStart
             ' The parity of degrees picks the starting terms and base probability. Later, only
             ' counters matching parity add to the sum.
             If degrees Mod ConstantTable2.ConstantKeyValue(8) <> ConstantTable2.ConstantKeyValue(5) Then
-                baseProbability = ComputeTailValue(limit)
+                baseProbability = StandardNormalCdf(limit)
                 work = shiftedLimit / limit
                 densityR = OwensT(limit, work)
                 work = offset / (ratioSquared * delta)
@@ -586,7 +586,7 @@ Partial Module ApproximationMath
                 mode = ConstantTable2.ConstantHashValue(2)
             Else
                 work = -delta
-                baseProbability = ComputeTailValue(work)
+                baseProbability = StandardNormalCdf(work)
                 sum = oddStart + previous
                 parity = ConstantTable2.ConstantHashValue(0)
                 mode = ConstantTable2.ConstantHashValue(1)

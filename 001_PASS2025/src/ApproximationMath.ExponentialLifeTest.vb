@@ -460,7 +460,7 @@ Finish:
 
     ''' <summary>
     ''' Builds a score z from the relative gap between probability and scale and passes it to
-    ''' ComputeTailValue. A probability equal to ConstantKeyValue(9) returns ConstantKeyValue(5)
+    ''' StandardNormalCdf. A probability equal to ConstantKeyValue(9) returns ConstantKeyValue(5)
     ''' without evaluation.
     ''' </summary>
     Public Function ComputeBoundedProbability(ByRef probability As Double, ByRef count As Double, ByRef scale As Double, ByRef rate As Double) As Double
@@ -552,7 +552,7 @@ ComputeValue:
             ' Abs keeps Sqrt off negative arguments, where it would return NaN rather than throw.
             spread = Sqrt(Abs(ConstantTable2.ConstantKeyValue(0) - spread + decay * relativeDifference * relativeDifference))
             z = numerator / spread
-            result = ComputeTailValue(z)
+            result = StandardNormalCdf(z)
         End If
         Return result
     End Function
@@ -1047,7 +1047,7 @@ NextLarge:
                         largeState = -8
                         GoTo NextLarge
                     Case -176
-                        result = ComputeTailValue(argument)
+                        result = StandardNormalCdf(argument)
                         largeState = -29
                         GoTo NextLarge
                     Case -175

@@ -136,7 +136,7 @@ Partial Module ApproximationMath
             dof = degrees
             ' Large degrees skip the recurrence. t is standardized with an approximate mean
             ' (ratio) and a spread built from dof*(entry 0 + shift^2)/(dof - entry 8) - ratio^2,
-            ' then passed to ComputeTailValue.
+            ' then passed to StandardNormalCdf.
             If degrees > ConstantTable2.ConstantKeyValue(1137) Then
                 Dim root As Double = Math.Sqrt(ConstantTable2.ConstantKeyValue(11) * dof)
                 argument = ConstantTable2.ConstantKeyValue(11) * (dof - ConstantTable2.ConstantKeyValue(0))
@@ -146,7 +146,7 @@ Partial Module ApproximationMath
                 argument = ConstantTable2.ConstantKeyValue(11) * dof
                 ratio = root * Math.Exp(logNumerator - NumericHelpers.LogGamma(argument)) * shift
                 argument = (t - ratio) / Math.Sqrt(dof * (ConstantTable2.ConstantKeyValue(0) + shift * shift) / (dof - ConstantTable2.ConstantKeyValue(8)) - ratio * ratio)
-                result = ComputeTailValue(argument)
+                result = StandardNormalCdf(argument)
             Else
                 ' Only parity 0 or 1 selects a seed and accumulates terms. With any other parity,
                 ' total stays at its initial value.
@@ -162,12 +162,12 @@ Partial Module ApproximationMath
                 ' This degree value returns before the recurrence and uses the
                 ' OwensT form directly.
                 If degrees = ConstantTable2.ConstantKeyValue(0) Then
-                    result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + OwensT(scaledShift, ratio))
+                    result = ConstantTable2.ConstantKeyValue(0) - StandardNormalCdf(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + OwensT(scaledShift, ratio))
                 Else
                     evenTerm = ConstantTable2.ConstantKeyValue(5)
                     Dim baseValue As Double = ratio * rootWeight * Math.Exp(ConstantTable2.ConstantKeyValue(268) * scaledShift * scaledShift)
                     argument = ratio * scaledShift
-                    evenTerm = baseValue * ComputeTailValue(argument) * inverseRoot
+                    evenTerm = baseValue * StandardNormalCdf(argument) * inverseRoot
                     oddTerm = weight * shiftRatio * evenTerm
                     oddTerm += weight * ratio * reciprocal * Math.Exp(ConstantTable2.ConstantKeyValue(268) * shift * shift)
                     If parity = 0 Then total = evenTerm
@@ -189,14 +189,14 @@ Partial Module ApproximationMath
                             counter += ConstantTable2.ConstantKeyValue(8)
                         Next
                     End If
-                    ' Even parity finishes with ComputeTailValue(shift) and total scaled by
+                    ' Even parity finishes with StandardNormalCdf(shift) and total scaled by
                     ' constant. Odd parity uses scaledShift and adds the OwensT
                     ' term before scaling by entry 8.
                     If parity = 0 Then
-                        result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(shift) + total * constant
+                        result = ConstantTable2.ConstantKeyValue(0) - StandardNormalCdf(shift) + total * constant
                     Else
                         owenValue = OwensT(scaledShift, ratio)
-                        result = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + owenValue)
+                        result = ConstantTable2.ConstantKeyValue(0) - StandardNormalCdf(scaledShift) + ConstantTable2.ConstantKeyValue(8) * (total + owenValue)
                     End If
                 End If
             End If
@@ -245,7 +245,7 @@ Partial Module ApproximationMath
                 iteration = ConstantTable2.ConstantKeyValue(0)
                 Dim squareT As Double = t * t
                 ratio = squareT / (squareT + degrees)
-                ' When ratio is not positive, the series is skipped and only the ComputeTailValue
+                ' When ratio is not positive, the series is skipped and only the StandardNormalCdf
                 ' term is added.
                 If ratio > ConstantTable2.ConstantKeyValue(5) Then
                     logRatio = Math.Log(ratio)
@@ -309,7 +309,7 @@ Partial Module ApproximationMath
                     Loop While errorBound > tolerance And iteration <= maxIterations
                 End If
                 If negative = -1 Then absShift = -absShift
-                tail = ConstantTable2.ConstantKeyValue(0) - ComputeTailValue(absShift)
+                tail = ConstantTable2.ConstantKeyValue(0) - StandardNormalCdf(absShift)
                 total += tail
                 If sign <> 0 Then total = ConstantTable2.ConstantKeyValue(0) - total
                 ' Rounding in the series can push total slightly outside the range, so it is

@@ -475,9 +475,9 @@ MinusPart:
         ' values at scaled and at savedRatio*scaled, using the ratio from before any Newton
         ' update.
         If flagState <> -1 Then
-            plusValue = ComputeTailValue(scaled)
+            plusValue = StandardNormalCdf(scaled)
             product = savedRatio * scaled
-            minusValue = ComputeTailValue(product)
+            minusValue = StandardNormalCdf(product)
             total = ConstantTable2.ConstantKeyValue(11) * (plusValue + minusValue) - plusValue * minusValue - total
         End If
         ' The work above used the magnitude only, so the result is odd in secondValue; zero counts

@@ -57,17 +57,17 @@ Partial Module ApproximationMath
     ''' Below ConstantKeyValue(146) this uses ComputeMirroredValue on a scaled x. Beyond it, only
     ''' the first output of ReduceArgument is used.
     ''' </summary>
-    Function ComputeTailValue(ByRef x As Double) As Double
+    Function StandardNormalCdf(ByRef x As Double) As Double
         '     CUMULATIVE NORMAL FUNCTION
         '
         Dim exponent, lower, value, scaled As Double
         If Math.Abs(x) < ConstantTable2.ConstantKeyValue(146) Then
             scaled = x * ConstantTable2.ConstantKeyValue(1181)
             value = ComputeMirroredValue(scaled)
-            ComputeTailValue = (value + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
+            StandardNormalCdf = (value + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
         Else
             Call ReduceArgument(x, value, lower, exponent)
-            ComputeTailValue = value
+            StandardNormalCdf = value
         End If
     End Function
 
@@ -187,7 +187,7 @@ Partial Module ApproximationMath
     End Sub
 
     Function DelegateTailValue(ByRef x As Double) As Double
-        DelegateTailValue = ComputeTailValue(x)
+        DelegateTailValue = StandardNormalCdf(x)
     End Function
 
     ''' <summary>
@@ -213,9 +213,9 @@ Partial Module ApproximationMath
         prob = ConstantTable2.ConstantKeyValue(5)
         digits = ConstantTable2.ConstantHashValue(67)
         work = -limitH
-        tailH = ComputeTailValue(work) / ConstantTable2.ConstantKeyValue(8)
+        tailH = StandardNormalCdf(work) / ConstantTable2.ConstantKeyValue(8)
         work = -limitK
-        tailK = ComputeTailValue(work) / ConstantTable2.ConstantKeyValue(8)
+        tailK = StandardNormalCdf(work) / ConstantTable2.ConstantKeyValue(8)
         If rho = ConstantTable2.ConstantKeyValue(5) Then GoTo L3
         oneMinusRhoSq = ConstantTable2.ConstantKeyValue(0) - rho * rho
         If oneMinusRhoSq < ConstantTable2.ConstantKeyValue(5) Then
@@ -286,7 +286,7 @@ L8:
                 ' tail terms go into prob, so the series below runs on the inverted ratio.
                 sign = -sign
                 arg *= ratio
-                tailValue = ComputeTailValue(arg)
+                tailValue = StandardNormalCdf(arg)
                 ratio = ConstantTable2.ConstantKeyValue(0) / ratio
                 If ratio < ConstantTable2.ConstantKeyValue(5) Then prob += ConstantTable2.ConstantKeyValue(11)
                 prob = prob - (twiceTail + tailValue) / ConstantTable2.ConstantKeyValue(8) + twiceTail * tailValue
@@ -335,7 +335,7 @@ L16:
     End Function
 
     ''' <summary>
-    ''' Inverse of ComputeTailValue. It starts from the rational estimate in LoadCoefficients and
+    ''' Inverse of StandardNormalCdf. It starts from the rational estimate in LoadCoefficients and
     ''' refines it with higher-order Newton steps. Targets at or beyond the two table bounds return
     ''' fixed values without iterating.
     ''' </summary>
@@ -362,7 +362,7 @@ L16:
             iteration = ConstantTable2.ConstantHashValue(0)
             Do
                 iteration = iteration + ConstantTable2.ConstantHashValue(1)
-                cdf = ComputeTailValue(estimate)
+                cdf = StandardNormalCdf(estimate)
                 errorValue = p - cdf
                 ' This is the same density formula as GaussianKernel. Keep the two in step if
                 ' either changes.
@@ -400,7 +400,7 @@ L16:
             iteration = ConstantTable2.ConstantHashValue(0)
             Do
                 iteration = iteration + ConstantTable2.ConstantHashValue(1)
-                cdf = ComputeTailValue(estimate)
+                cdf = StandardNormalCdf(estimate)
                 errorValue = p - cdf
                 density = ConstantTable2.ConstantKeyValue(1180) * Math.Exp(-estimate / ConstantTable2.ConstantKeyValue(8) * estimate)
                 stepValue = errorValue / density
@@ -496,7 +496,7 @@ L16:
         Dim dfValue As Double = degrees
         If dfValue = ConstantTable2.ConstantKeyValue(5) Then dfValue = ConstantTable2.ConstantKeyValue(206)
         If dfValue > ConstantTable2.ConstantKeyValue(57) Then
-            prob = ComputeTailValue(t)
+            prob = StandardNormalCdf(t)
         Else
             halfDf = dfValue / ConstantTable2.ConstantKeyValue(8)
             half = ConstantTable2.ConstantKeyValue(11)

@@ -279,21 +279,21 @@ L12:
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha
             coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
             argument = coxData.ZAlpha - zEffect
-            coxData.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(argument)
+            coxData.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
             GoTo L15
 L13:
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha
             coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
             argument = -coxData.ZAlpha - zEffect
-            coxData.PowerTrial = ApproximationMath.ComputeTailValue(argument)
+            coxData.PowerTrial = ApproximationMath.StandardNormalCdf(argument)
             GoTo L15
 L14:
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha / ConstantTable2.ConstantKeyValue(8)
             coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
             argument = coxData.ZAlpha - zEffect
-            partialPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(argument)
+            partialPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
             argument = -coxData.ZAlpha - zEffect
-            coxData.PowerTrial = partialPower + ApproximationMath.ComputeTailValue(argument)
+            coxData.PowerTrial = partialPower + ApproximationMath.StandardNormalCdf(argument)
 L15:
             ' Clamps PowerTrial to the range KV(5) to KV(0) before BetaTrial is derived from it.
             If coxData.PowerTrial < ConstantTable2.ConstantKeyValue(5) Then

@@ -22,9 +22,9 @@ Module BlandAltmanSolver
                                        ByVal mean As Double, _
                                        ByVal sd As Double) As Double
         Dim z As Double = (Abs(limit) - mean) / sd
-        Dim upperProb As Double = ApproximationMath.ComputeTailValue(z)
+        Dim upperProb As Double = ApproximationMath.StandardNormalCdf(z)
         z = (-Abs(limit) - mean) / sd
-        Return upperProb - ApproximationMath.ComputeTailValue(z)
+        Return upperProb - ApproximationMath.StandardNormalCdf(z)
     End Function
 
     ''' <summary>
@@ -160,7 +160,7 @@ Module BlandAltmanSolver
             Next
             Dim total As Double = ConstantTable2.ConstantKeyValue(5)
             For node As Double = ConstantTable2.ConstantKeyValue(0) To upperIndex
-                Dim term As Double = densityWeights(CInt(node)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeTailValue(tLimit(CInt(node))) - ConstantTable2.ConstantKeyValue(0))
+                Dim term As Double = densityWeights(CInt(node)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.StandardNormalCdf(tLimit(CInt(node))) - ConstantTable2.ConstantKeyValue(0))
                 total += term
             Next
             ' This update assumes total falls as gam rises.
@@ -196,7 +196,7 @@ Module BlandAltmanSolver
             lowerArg(chiIndex) = lowerZ(chiIndex) * scale
             upperArg(chiIndex) = upperZ(chiIndex) * scale
             power += densityWeights(chiIndex) * _
-                (ApproximationMath.ComputeTailValue(upperArg(chiIndex)) - ApproximationMath.ComputeTailValue(lowerArg(chiIndex)))
+                (ApproximationMath.StandardNormalCdf(upperArg(chiIndex)) - ApproximationMath.StandardNormalCdf(lowerArg(chiIndex)))
         Next
         ' The computed power goes to PowerTrial, and Power keeps the input value.
         parms.PowerTrial = power

@@ -46,7 +46,7 @@ Module BoundCalculator
                 ' must be nonzero.
                 SUMD = (CRAVB - (VBT - DOT)) / PSMTH + AV0
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    PLATH = ApproximationMath.ComputeTailValue(SUMD)
+                    PLATH = ApproximationMath.StandardNormalCdf(SUMD)
                 Else
                     PLATH = ApproximationMath.ComputeCharacteristicValue(SUMD, D4, AV0)
                 End If
@@ -55,7 +55,7 @@ Module BoundCalculator
             Case ConstantTable2.ConstantHashValue(2)
                 SUMD = (CRAVB - (VBT - DOT)) / PSMTH + AV0
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    STTEST = ApproximationMath.ComputeTailValue(SUMD)
+                    STTEST = ApproximationMath.StandardNormalCdf(SUMD)
                 Else
                     STTEST = ApproximationMath.ComputeCharacteristicValue(SUMD, D4, AV0)
                 End If
@@ -71,8 +71,8 @@ Module BoundCalculator
                 End If
 
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    PLO = ApproximationMath.ComputeTailValue(TBAC)
-                    PHI = ApproximationMath.ComputeTailValue(TIEC)
+                    PLO = ApproximationMath.StandardNormalCdf(TBAC)
+                    PHI = ApproximationMath.StandardNormalCdf(TIEC)
                 Else
                     PLO = ApproximationMath.ComputeCharacteristicValue(TBAC, D4, AV0)
                     PHI = ApproximationMath.ComputeCharacteristicValue(TIEC, D4, AV0)

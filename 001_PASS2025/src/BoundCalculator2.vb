@@ -222,7 +222,7 @@ L8:
             Case 183
                 ' Sums the tail values at both bounds and subtracts KV(0). The result is capped at
                 ' KV(0) further on.
-                power = ApproximationMath.ComputeTailValue(zUpper) + ApproximationMath.ComputeTailValue(zLower) - ConstantTable2.ConstantKeyValue(0)
+                power = ApproximationMath.StandardNormalCdf(zUpper) + ApproximationMath.StandardNormalCdf(zLower) - ConstantTable2.ConstantKeyValue(0)
                 powerState = 6
                 GoTo L8
             Case 184

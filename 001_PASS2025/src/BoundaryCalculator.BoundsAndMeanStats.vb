@@ -66,7 +66,7 @@ Partial Module BoundaryCalculator
                 ' tail value at the capped bound. The later increment at index
                 ' ConstantHashValue(2) is then rebuilt from the cumulative values, mirroring the
                 ' handling inside the loop.
-                AlphaIncrements(1) = Alpha * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(UpperBound(1)))
+                AlphaIncrements(1) = Alpha * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(UpperBound(1)))
                 CumAlpha(1) = AlphaIncrements(1)
                 If NLooks > 1 Then
                     AlphaIncrements(ConstantTable2.ConstantHashValue(2)) = CumAlpha(ConstantTable2.ConstantHashValue(2)) - CumAlpha(1)
@@ -78,7 +78,7 @@ Partial Module BoundaryCalculator
             UpperBound(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - AlphaIncrements(1) / Alpha)
             If UpperBound(1) > MaxBound Then
                 UpperBound(1) = MaxBound
-                AlphaIncrements(1) = Alpha * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(UpperBound(1)))
+                AlphaIncrements(1) = Alpha * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(UpperBound(1)))
                 CumAlpha(1) = AlphaIncrements(1)
                 If NLooks > 1 Then
                     AlphaIncrements(ConstantTable2.ConstantHashValue(2)) = CumAlpha(ConstantTable2.ConstantHashValue(2)) - CumAlpha(1)
@@ -342,7 +342,7 @@ Partial Module BoundaryCalculator
             Bounds(1) = -LargeValue
             If Bounds(1) > LowerLimit Then
                 Bounds(1) = LowerLimit
-                BetaIncrements(1) = Beta * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Bounds(1)))
+                BetaIncrements(1) = Beta * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Bounds(1)))
                 CumBeta(1) = BetaIncrements(1)
                 If NLooks > 1 Then
                     BetaIncrements(ConstantTable2.ConstantHashValue(2)) = CumBeta(ConstantTable2.ConstantHashValue(2)) - CumBeta(1)
@@ -356,7 +356,7 @@ Partial Module BoundaryCalculator
             Bounds(1) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - BetaIncrements(1) / Beta)
             If Bounds(1) > LowerLimit Then
                 Bounds(1) = LowerLimit
-                BetaIncrements(1) = Beta * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Bounds(1)))
+                BetaIncrements(1) = Beta * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Bounds(1)))
                 CumBeta(1) = BetaIncrements(1)
                 If NLooks > 1 Then
                     BetaIncrements(ConstantTable2.ConstantHashValue(2)) = CumBeta(ConstantTable2.ConstantHashValue(2)) - CumBeta(1)

@@ -116,11 +116,11 @@ Partial Module BoundaryCalculator
         Next stage
 
         ' Stage 1 has no earlier stage to integrate over, so its probabilities come straight from
-        ' ComputeTailValue. Since sqrtIncrements(1) is the square root of times(1), the shift is
+        ' StandardNormalCdf. Since sqrtIncrements(1) is the square root of times(1), the shift is
         ' drift times that root: times(1) = 0.25 and drift = 3 give 1.5.
-        stopProb(1) = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.ComputeTailValue(upperBounds(1) - drift * times(1) / sqrtIncrements(1)) - ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * times(1) / sqrtIncrements(1)))
-        upperProb(1) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperBounds(1) - drift * times(1) / sqrtIncrements(1))
-        lowerProb(1) = ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * times(1) / sqrtIncrements(1))
+        stopProb(1) = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * times(1) / sqrtIncrements(1)) - ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * times(1) / sqrtIncrements(1)))
+        upperProb(1) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * times(1) / sqrtIncrements(1))
+        lowerProb(1) = ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * times(1) / sqrtIncrements(1))
         finalStage = stageCount
 
         For stage = 2 To finalStage
@@ -178,10 +178,10 @@ Partial Module BoundaryCalculator
             End If
         Next stage
 
-        stopProb(1) = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.ComputeTailValue(upperBounds(1) - drift * times(1) / sqrtIncrements(1)) - ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * times(1) / sqrtIncrements(1)))
-        upperProb(1) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperBounds(1) - drift * times(1) / sqrtIncrements(1))
+        stopProb(1) = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * times(1) / sqrtIncrements(1)) - ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * times(1) / sqrtIncrements(1)))
+        upperProb(1) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * times(1) / sqrtIncrements(1))
         finalStage = stageCount
-        lowerProb(1) = ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * times(1) / sqrtIncrements(1))
+        lowerProb(1) = ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * times(1) / sqrtIncrements(1))
 
         For stage = 2 To finalStage
             RichTextFormatter.InsertTaggedText(panel.RichTextBox_Notes, notePrefix & StringTable.GetString(1422131) & CStr(stage))
@@ -251,9 +251,9 @@ Partial Module BoundaryCalculator
         ' inside or above this stage's bounds, then integrated over the previous band.
         For point = 1 To lastPoint
             position = lowerShift(stage - 1) + stepSize * (point - 1)
-            lowerTerms(point) = ApproximationMath.ComputeTailValue((lowerShift(stage) - position) / stdDev) * density(point)
-            middleTerms(point) = (ApproximationMath.ComputeTailValue((upperShift(stage) - position) / stdDev) - ApproximationMath.ComputeTailValue((lowerShift(stage) - position) / stdDev)) * density(point)
-            upperTerms(point) = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((upperShift(stage) - position) / stdDev)) * density(point)
+            lowerTerms(point) = ApproximationMath.StandardNormalCdf((lowerShift(stage) - position) / stdDev) * density(point)
+            middleTerms(point) = (ApproximationMath.StandardNormalCdf((upperShift(stage) - position) / stdDev) - ApproximationMath.StandardNormalCdf((lowerShift(stage) - position) / stdDev)) * density(point)
+            upperTerms(point) = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((upperShift(stage) - position) / stdDev)) * density(point)
         Next point
 
         IntegrateTrapezoid(middleTerms, gridCounts(stage - 1), stepSize, middleIntegral)
@@ -341,7 +341,7 @@ Partial Module BoundaryCalculator
         lastPoint = intervalCount + 1
         For point = 1 To lastPoint
             position = start + stepSize * (point - 1)
-            values(point) = density(point) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((center - position) / stdDev))
+            values(point) = density(point) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((center - position) / stdDev))
         Next point
         IntegrateTrapezoid(values, intervalCount, stepSize, integral)
         Return integral

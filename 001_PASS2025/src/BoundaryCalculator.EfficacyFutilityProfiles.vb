@@ -56,7 +56,7 @@ Partial Module BoundaryCalculator
                 ' cumulativeAlpha agrees with it. The next look's increment is then rederived from
                 ' the planned cumulative total. For example, with a plan of 0.010 and then 0.025,
                 ' a capped first spend of 0.006 makes the second increment 0.019 instead of 0.015.
-                alphaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                alphaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulativeAlpha(1) = alphaSpent(1)
                 If lookCount > 1 Then
                     alphaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeAlpha(ConstantTable2.ConstantHashValue(2)) - cumulativeAlpha(1)
@@ -68,7 +68,7 @@ Partial Module BoundaryCalculator
             upperBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - alphaSpent(1) / sides)
             If upperBounds(1) > boundaryLimit Then
                 upperBounds(1) = boundaryLimit
-                alphaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                alphaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulativeAlpha(1) = alphaSpent(1)
                 If lookCount > 1 Then
                     alphaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeAlpha(ConstantTable2.ConstantHashValue(2)) - cumulativeAlpha(1)
@@ -100,7 +100,7 @@ Partial Module BoundaryCalculator
             futilityBounds(1) = -infinity
             If futilityBounds(1) > boundaryLimit Then
                 futilityBounds(1) = boundaryLimit
-                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(futilityBounds(1)))
+                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(futilityBounds(1)))
                 cumulativeBeta(1) = betaSpent(1)
                 If lookCount > 1 Then
                     betaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeBeta(ConstantTable2.ConstantHashValue(2)) - cumulativeBeta(1)
@@ -112,7 +112,7 @@ Partial Module BoundaryCalculator
             futilityBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
             If futilityBounds(1) > boundaryLimit Then
                 futilityBounds(1) = boundaryLimit
-                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(futilityBounds(1)))
+                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(futilityBounds(1)))
                 cumulativeBeta(1) = betaSpent(1)
                 If lookCount > 1 Then
                     betaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeBeta(ConstantTable2.ConstantHashValue(2)) - cumulativeBeta(1)
@@ -347,7 +347,7 @@ Partial Module BoundaryCalculator
             lowerBounds(1) = -infinity
             If lowerBounds(1) > boundaryLimit Then
                 lowerBounds(1) = boundaryLimit
-                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(lowerBounds(1)))
+                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerBounds(1)))
                 cumulativeBeta(1) = betaSpent(1)
                 If lookCount > 1 Then
                     betaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeBeta(ConstantTable2.ConstantHashValue(2)) - cumulativeBeta(1)
@@ -361,7 +361,7 @@ Partial Module BoundaryCalculator
             lowerBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
             If lowerBounds(1) > boundaryLimit Then
                 lowerBounds(1) = boundaryLimit
-                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(lowerBounds(1)))
+                betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerBounds(1)))
                 cumulativeBeta(1) = betaSpent(1)
                 If lookCount > 1 Then
                     betaSpent(ConstantTable2.ConstantHashValue(2)) = cumulativeBeta(ConstantTable2.ConstantHashValue(2)) - cumulativeBeta(1)

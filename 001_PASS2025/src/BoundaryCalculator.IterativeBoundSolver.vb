@@ -245,7 +245,7 @@ ByRef sIF() As Double, ByRef tp As Integer, ByRef cr As Double, ByRef df As PASS
                 ' When the bound is capped at bb, the spend is recomputed from the capped bound.
                 ' The next increment is then rebuilt from the cumulative totals, so cumulative
                 ' spend through the next look stays unchanged.
-                sIS(1) = sL * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(sIF(1)))
+                sIS(1) = sL * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(sIF(1)))
                 sI2(1) = sIS(1)
                 If i > 1 Then
                     sIS(ConstantTable2.ConstantHashValue(2)) = sI2(ConstantTable2.ConstantHashValue(2)) - sI2(1)
@@ -259,7 +259,7 @@ ByRef sIF() As Double, ByRef tp As Integer, ByRef cr As Double, ByRef df As PASS
             sIF(1) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - sIS(1) / sL)
             If sIF(1) > bb Then
                 sIF(1) = bb
-                sIS(1) = sL * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(sIF(1)))
+                sIS(1) = sL * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(sIF(1)))
                 sI2(1) = sIS(1)
                 If i > 1 Then
                     sIS(ConstantTable2.ConstantHashValue(2)) = sI2(ConstantTable2.ConstantHashValue(2)) - sI2(1)

@@ -352,11 +352,11 @@ Partial Friend Module BoundaryCalculator
                             ' The two-sided case adds the tail beyond each bound. The lower bound
                             ' is taken as an absolute value so that both tails are measured in the
                             ' same direction. The upper bound is used as it stands.
-                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(look).Del(delta).EffBndUp(stage)) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(looks(look).Del(delta).EffBndLow(stage)))
+                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(look).Del(delta).EffBndUp(stage)) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(looks(look).Del(delta).EffBndLow(stage)))
                         Case 1
-                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(looks(look).Del(delta).EffBndLow(stage)))
+                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(looks(look).Del(delta).EffBndLow(stage)))
                         Case 2
-                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(look).Del(delta).EffBndUp(stage))
+                            looks(look).Del(delta).AlphaNom(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(look).Del(delta).EffBndUp(stage))
                     End Select
                     ' PowerSpend is a running sum of QPos plus QNeg. For example, stage sums of
                     ' 0.1, 0.2 and 0.3 give 0.1, 0.3 and 0.6. When the bounds come from entered Z

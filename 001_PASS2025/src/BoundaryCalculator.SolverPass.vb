@@ -209,7 +209,7 @@ Partial Module BoundaryCalculator
                 ' Example: cumulative 0.010 and 0.025 with 0.004 spent here gives look 2 an
                 ' increment of 0.021 instead of 0.015.
                 upperBounds(1) = truncationBound
-                upperProbabilities(1) = alpha * (1.0# - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                upperProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulativeUpper(1) = upperProbabilities(1)
                 If lookCount > 1 Then
                     upperProbabilities(2) = cumulativeUpper(2) - cumulativeUpper(1)
@@ -222,7 +222,7 @@ Partial Module BoundaryCalculator
             upperBounds(1) = ApproximationMath.SolveUpperBound(1.0# - upperProbabilities(1) / alpha)
             If upperBounds(1) > truncationBound Then
                 upperBounds(1) = truncationBound
-                upperProbabilities(1) = alpha * (1.0# - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                upperProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulativeUpper(1) = upperProbabilities(1)
                 If lookCount > 1 Then
                     upperProbabilities(2) = cumulativeUpper(2) - cumulativeUpper(1)
@@ -256,7 +256,7 @@ Partial Module BoundaryCalculator
             lowerCritical(1) = -limitValue
             If lowerCritical(1) > truncationBound Then
                 lowerCritical(1) = truncationBound
-                lowerProbabilities(1) = alpha * (1.0# - ApproximationMath.ComputeTailValue(lowerCritical(1)))
+                lowerProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(lowerCritical(1)))
                 cumulativeLower(1) = lowerProbabilities(1)
                 If lookCount > 1 Then
                     lowerProbabilities(2) = cumulativeLower(2) - cumulativeLower(1)
@@ -268,7 +268,7 @@ Partial Module BoundaryCalculator
             lowerCritical(1) = ApproximationMath.SolveUpperBound(1.0# - lowerProbabilities(1) / alpha)
             If lowerCritical(1) > truncationBound Then
                 lowerCritical(1) = truncationBound
-                lowerProbabilities(1) = alpha * (1.0# - ApproximationMath.ComputeTailValue(lowerCritical(1)))
+                lowerProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(lowerCritical(1)))
                 cumulativeLower(1) = lowerProbabilities(1)
                 If lookCount > 1 Then
                     lowerProbabilities(2) = cumulativeLower(2) - cumulativeLower(1)

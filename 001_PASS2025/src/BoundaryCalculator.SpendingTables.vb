@@ -320,11 +320,11 @@ Partial Module BoundaryCalculator
 					' use one bound only.
 					Select Case Des(0).AlternativeHypo
 						Case 0
-							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.ComputeTailValue(Des(iMacro).Del(ii).EffBndUp(i)) + 1 - ApproximationMath.ComputeTailValue(Math.Abs(Des(iMacro).Del(ii).EffBndLow(i)))
+							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.StandardNormalCdf(Des(iMacro).Del(ii).EffBndUp(i)) + 1 - ApproximationMath.StandardNormalCdf(Math.Abs(Des(iMacro).Del(ii).EffBndLow(i)))
 						Case 1
-							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.ComputeTailValue(Math.Abs(Des(iMacro).Del(ii).EffBndLow(i)))
+							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.StandardNormalCdf(Math.Abs(Des(iMacro).Del(ii).EffBndLow(i)))
 						Case 2
-							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.ComputeTailValue(Des(iMacro).Del(ii).EffBndUp(i))
+							Des(iMacro).Del(ii).AlphaNom(i) = 1 - ApproximationMath.StandardNormalCdf(Des(iMacro).Del(ii).EffBndUp(i))
 					End Select
 					
 					'**   If boundaries entered ..................

@@ -289,11 +289,11 @@ Partial Module BoundaryCalculator
                                     ' The two-sided nominal level adds both tails. Abs lets the
                                     ' same tail function serve the negative lower bound. One-sided
                                     ' hypotheses count only the tested side.
-                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.EffectiveBoundUp(I)) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(System.Math.Abs(.EffectiveBoundLow(I)))
+                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.EffectiveBoundUp(I)) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(System.Math.Abs(.EffectiveBoundLow(I)))
                                 Case 1
-                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(System.Math.Abs(.EffectiveBoundLow(I)))
+                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(System.Math.Abs(.EffectiveBoundLow(I)))
                                 Case 2
-                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.EffectiveBoundUp(I))
+                                    .AlphaNom(I) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.EffectiveBoundUp(I))
                             End Select
 
                             ' QPos and QNeg are filled only on the spending-function path, so this
@@ -466,7 +466,7 @@ Partial Module BoundaryCalculator
 
             If BU(ConstantTable2.ConstantHashValue(1)) > BoundCap Then
                 BU(ConstantTable2.ConstantHashValue(1)) = BoundCap
-                SpendInc(ConstantTable2.ConstantHashValue(1)) = Tail * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(BU(ConstantTable2.ConstantHashValue(1))))
+                SpendInc(ConstantTable2.ConstantHashValue(1)) = Tail * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(BU(ConstantTable2.ConstantHashValue(1))))
                 SpendCum(ConstantTable2.ConstantHashValue(1)) = SpendInc(ConstantTable2.ConstantHashValue(1))
                 If NumStag > ConstantTable2.ConstantHashValue(1) Then
                     SpendInc(ConstantTable2.ConstantHashValue(2)) = SpendCum(ConstantTable2.ConstantHashValue(2)) - SpendCum(ConstantTable2.ConstantHashValue(1))
@@ -489,7 +489,7 @@ Partial Module BoundaryCalculator
             ' schedule holds and the next look absorbs the difference.
             If BU(ConstantTable2.ConstantHashValue(1)) > BoundCap Then
                 BU(ConstantTable2.ConstantHashValue(1)) = BoundCap
-                SpendInc(ConstantTable2.ConstantHashValue(1)) = Tail * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(BU(ConstantTable2.ConstantHashValue(1))))
+                SpendInc(ConstantTable2.ConstantHashValue(1)) = Tail * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(BU(ConstantTable2.ConstantHashValue(1))))
                 SpendCum(ConstantTable2.ConstantHashValue(1)) = SpendInc(ConstantTable2.ConstantHashValue(1))
                 If NumStag > ConstantTable2.ConstantHashValue(1) Then
                     SpendInc(ConstantTable2.ConstantHashValue(2)) = SpendCum(ConstantTable2.ConstantHashValue(2)) - SpendCum(ConstantTable2.ConstantHashValue(1))
@@ -716,7 +716,7 @@ Partial Module BoundaryCalculator
                 Spent = AlphaPerSide * Math.Log(ConstantTable2.ConstantKeyValue(0) + (Math.Exp(ConstantTable2.ConstantKeyValue(0)) - ConstantTable2.ConstantKeyValue(0)) * InfoFrac)
             Case 1
                 ' InfoFrac must be positive here, because the bound is divided by Sqrt(InfoFrac).
-                Spent = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - AlphaPerSide / ConstantTable2.ConstantKeyValue(8)) / Math.Sqrt(InfoFrac)))
+                Spent = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - AlphaPerSide / ConstantTable2.ConstantKeyValue(8)) / Math.Sqrt(InfoFrac)))
             Case 3
                 Spent = AlphaPerSide * InfoFrac
             Case 4

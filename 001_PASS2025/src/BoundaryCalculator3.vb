@@ -101,10 +101,10 @@ Module BoundaryCalculator3
     Select Case inputs.TailCode
       Case ConstantTable2.ConstantHashValue(1)
         boundary = (upperMargin - target) / standardError + noncentrality
-        ' A nonzero UseNormal selects ComputeTailValue, which ignores degreesOfFreedom. Otherwise
+        ' A nonzero UseNormal selects StandardNormalCdf, which ignores degreesOfFreedom. Otherwise
         ' ComputeCharacteristicValue uses the degrees of freedom and noncentrality.
         If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-          beta = ApproximationMath.ComputeTailValue(boundary)
+          beta = ApproximationMath.StandardNormalCdf(boundary)
         Else
           beta = ApproximationMath.ComputeCharacteristicValue(boundary, degreesOfFreedom, noncentrality)
         End If
@@ -113,7 +113,7 @@ Module BoundaryCalculator3
       Case ConstantTable2.ConstantHashValue(2)
         boundaryValue = (upperMargin - target) / standardError + noncentrality
         If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-          power = ApproximationMath.ComputeTailValue(boundaryValue)
+          power = ApproximationMath.StandardNormalCdf(boundaryValue)
         Else
           power = ApproximationMath.ComputeCharacteristicValue(boundaryValue, degreesOfFreedom, noncentrality)
         End If
@@ -128,8 +128,8 @@ Module BoundaryCalculator3
     If upperLimit < lowerLimit Then NumericHelpers.SwapDoubleRefs(upperLimit, lowerLimit)
 
     If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-      lowerProbability = ApproximationMath.ComputeTailValue(lowerLimit)
-      upperProbability = ApproximationMath.ComputeTailValue(upperLimit)
+      lowerProbability = ApproximationMath.StandardNormalCdf(lowerLimit)
+      upperProbability = ApproximationMath.StandardNormalCdf(upperLimit)
     Else
       lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerLimit, degreesOfFreedom, noncentrality)
       upperProbability = ApproximationMath.ComputeCharacteristicValue(upperLimit, degreesOfFreedom, noncentrality)

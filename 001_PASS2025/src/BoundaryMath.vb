@@ -55,7 +55,7 @@ Module BoundaryMath
                     criticalValue = (margin - (mean - reference)) * ConstantTable2.ConstantKeyValue(19) + noncentrality
                 End If
                 If inputSet.UseNormal <> 0 Then
-                    complement = ApproximationMath.ComputeTailValue(criticalValue)
+                    complement = ApproximationMath.StandardNormalCdf(criticalValue)
                 Else
                     complement = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
                 End If
@@ -68,7 +68,7 @@ Module BoundaryMath
                     criticalValue = (margin - (mean - reference)) * ConstantTable2.ConstantKeyValue(19) + noncentrality
                 End If
                 If inputSet.UseNormal <> 0 Then
-                    probability = ApproximationMath.ComputeTailValue(criticalValue)
+                    probability = ApproximationMath.StandardNormalCdf(criticalValue)
                 Else
                     probability = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
                 End If
@@ -92,8 +92,8 @@ Module BoundaryMath
         End If
 
         If inputSet.UseNormal <> 0 Then
-            lowerValue = ApproximationMath.ComputeTailValue(lowerLimit)
-            upperValue = ApproximationMath.ComputeTailValue(upperLimit)
+            lowerValue = ApproximationMath.StandardNormalCdf(lowerLimit)
+            upperValue = ApproximationMath.StandardNormalCdf(upperLimit)
         Else
             lowerValue = ApproximationMath.ComputeCharacteristicValue(lowerLimit, degreesOfFreedom, noncentrality)
             upperValue = ApproximationMath.ComputeCharacteristicValue(upperLimit, degreesOfFreedom, noncentrality)

@@ -63,7 +63,7 @@ Module BoundsCalculator2
         Dim scaledEffect As Double = System.Math.Sqrt(sampleN) * scaledDelta
         cumProb = ConstantTable2.ConstantKeyValue(0) - adjAlpha / mcc.Sides
         zValue = (scaledEffect - ApproximationMath.SolveLowerBound(cumProb) * sdNull) / sdAlt
-        power = ApproximationMath.ComputeTailValue(zValue)
+        power = ApproximationMath.StandardNormalCdf(zValue)
         beta = ConstantTable2.ConstantKeyValue(0) - power
     End Sub
 

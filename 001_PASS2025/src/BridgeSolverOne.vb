@@ -172,7 +172,7 @@ Module BridgeSolverOne
         Else
             Zvalue = -Temp.Delta / Math.Sqrt(Math.Abs(Variance))
             Zvalue -= Gamma
-            Tail = ApproximationMath.ComputeTailValue(Zvalue)
+            Tail = ApproximationMath.StandardNormalCdf(Zvalue)
             ' The tail is taken ConstantKeyValue(8) times, and any result below
             ' ConstantKeyValue(5) is floored there.
             Temp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * Tail

@@ -161,7 +161,7 @@ Module BridgeSolverTwo
         Else
             Zvalue = -Temp.Delta / Math.Sqrt(Math.Abs(Variance))
             Zvalue -= Gamma
-            Tail = ApproximationMath.ComputeTailValue(Zvalue)
+            Tail = ApproximationMath.StandardNormalCdf(Zvalue)
             ' A single tail is subtracted here, whereas Equivalence_Paired subtracts
             ' ConstantKeyValue(8) tails. The result is floored at ConstantKeyValue(5).
             Temp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - Tail

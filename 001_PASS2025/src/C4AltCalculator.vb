@@ -120,7 +120,7 @@ label6:
                 state = 4
                 GoTo label1
             Case 175
-                model.PowerTrial = ApproximationMath.ComputeTailValue(powerValue)
+                model.PowerTrial = ApproximationMath.StandardNormalCdf(powerValue)
                 state = 5
                 GoTo label1
             Case 176

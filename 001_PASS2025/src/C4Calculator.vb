@@ -165,7 +165,7 @@ label10:
                 state = Support.ValueSource.SeedKey(80)
                 GoTo label10
             Case -172
-                model.PowerTrial = ApproximationMath.ComputeTailValue(powerValue)
+                model.PowerTrial = ApproximationMath.StandardNormalCdf(powerValue)
                 state = -3
                 GoTo label10
             Case -171

@@ -34,7 +34,7 @@ Module C4PowerCalculator
         Dim zz As Double = ApproximationMath.SolveLowerBound(x2)
         ' Abs keeps the Sqrt argument non-negative when beth or avga is negative.
         Dim zPower As Double = vd8 * System.Math.Sqrt(System.Math.Abs(mmv.K1 * mmv.M1 * mmv.C00 * avga / (beth * ratioSum))) - zz
-        mmv.PowerTrial = ApproximationMath.ComputeTailValue(zPower)
+        mmv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)
         mmv.BetaTrial = ConstantTable2.ConstantKeyValue(0) - mmv.PowerTrial
     End Sub
 

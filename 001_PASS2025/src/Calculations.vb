@@ -275,21 +275,21 @@ Module Calculations
                             ' 0.3 gives a shift of 3. A larger N gives a larger shift and more
                             ' power.
                             ZDiff = ZAlpha - SqrtN * Detail.B2 / Detail.Sigma
-                            Detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZDiff)
+                            Detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZDiff)
 
                         Case 1
                             ZAlphaLower = ApproximationMath.SolveLowerBound(Detail.Alpha)
                             ZDiff = ZAlphaLower - SqrtN * Detail.B2 / Detail.Sigma
-                            Detail.PowerTrial = ApproximationMath.ComputeTailValue(ZDiff)
+                            Detail.PowerTrial = ApproximationMath.StandardNormalCdf(ZDiff)
 
                         Case 2
                             ZDiff = ConstantTable2.ConstantKeyValue(0) - Detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                             ZUpper = ApproximationMath.SolveLowerBound(ZDiff)
                             ZDiff = ZUpper - SqrtN * Detail.B2 / Detail.Sigma
-                            PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZDiff)
+                            PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZDiff)
                             ZDiff = Detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                             ZDiff = ApproximationMath.SolveLowerBound(ZDiff) - SqrtN * Detail.B2 / Detail.Sigma
-                            PowerLower = ApproximationMath.ComputeTailValue(ZDiff)
+                            PowerLower = ApproximationMath.StandardNormalCdf(ZDiff)
                             Detail.PowerTrial = PowerLower + PowerUpper
 
                     End Select

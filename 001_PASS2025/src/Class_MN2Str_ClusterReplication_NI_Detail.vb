@@ -99,17 +99,17 @@ Module ClusterTrialPlanner
                     Select Case .AltHypo
                         Case ConstantTable2.ConstantHashValue(1)
                             z = zCritical - .Delta / standardError
-                            .PowerTrial = ApproximationMath.ComputeTailValue(z)
+                            .PowerTrial = ApproximationMath.StandardNormalCdf(z)
                             .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
                         Case ConstantTable2.ConstantHashValue(2)
                             z = .Delta / standardError - zCritical
-                            .PowerTrial = ApproximationMath.ComputeTailValue(z)
+                            .PowerTrial = ApproximationMath.StandardNormalCdf(z)
                             .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
                         Case Else
                             z = .Delta / standardError - zUpper
-                            powerLower = ApproximationMath.ComputeTailValue(z)
+                            powerLower = ApproximationMath.StandardNormalCdf(z)
                             z = zLower - .Delta / standardError
-                            powerUpper = ApproximationMath.ComputeTailValue(z)
+                            powerUpper = ApproximationMath.StandardNormalCdf(z)
                             .PowerTrial = powerLower + powerUpper
                             .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
                     End Select
@@ -353,11 +353,11 @@ Module PoissonRateSolver
                 ' both be positive for a finite power.
                 work.Power = Sqrt(work.N1) * (Log(work.RR0) - Log(work.L21 / work.L1)) - zAlpha * Sqrt(testVariance)
                 work.Power = work.Power / Sqrt(baseVariance)
-                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(work.Power)
+                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(work.Power)
             Else
                 work.Power = Sqrt(work.N1) * (Log(work.RR0) - Log(work.L21 / work.L1)) - zAlpha * Sqrt(testVariance)
                 work.Power = work.Power / Sqrt(baseVariance)
-                work.Power = ApproximationMath.ComputeTailValue(work.Power)
+                work.Power = ApproximationMath.StandardNormalCdf(work.Power)
             End If
         Else
             work.Power = ConstantTable2.ConstantKeyValue(9)

@@ -278,7 +278,7 @@ Friend Module VarianceMath
         End If
         z = difference * Math.Sqrt(sampleSize) - ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(baseVariance)
         z /= Math.Sqrt(difference + baseVariance)
-        beta = ApproximationMath.ComputeTailValue(z)
+        beta = ApproximationMath.StandardNormalCdf(z)
         power = ConstantTable2.ConstantKeyValue(0) - beta
     End Sub
 
@@ -341,7 +341,7 @@ Friend Module ProbabilityCalc
         pooled = (ratio * proportion + (proportion + difference)) / (ConstantTable2.ConstantKeyValue(0) + ratio)
         z = difference * Math.Sqrt(ratio * sampleSize) - ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(Math.Abs((ratio + ConstantTable2.ConstantKeyValue(0)) * pooled * (ConstantTable2.ConstantKeyValue(0) - pooled)))
         z /= Math.Sqrt(Math.Abs(proportion * (ConstantTable2.ConstantKeyValue(0) - proportion) + ratio * (proportion + difference) * (ConstantTable2.ConstantKeyValue(0) - proportion - difference)))
-        beta = ApproximationMath.ComputeTailValue(z)
+        beta = ApproximationMath.StandardNormalCdf(z)
         power = ConstantTable2.ConstantKeyValue(0) - beta
     End Sub
 

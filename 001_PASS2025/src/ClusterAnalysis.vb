@@ -589,7 +589,7 @@ Module ClusterAnalysis
 			statistic = ConstantTable2.ConstantKeyValue(6)
 		End If
 
-		result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+		result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
 	End Sub
 
 	Public Function ComputeWeightFunction(ByRef useVariance As Integer, ByRef mode As Integer, ByRef logRatio As Double, ByRef lower As Double, ByRef upper As Double) As Double

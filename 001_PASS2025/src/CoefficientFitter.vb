@@ -73,7 +73,7 @@ Module CoefficientFitter
         Z = ApproximationMath.SolveLowerBound(Prob)
         ' Abs keeps Sqrt defined whatever the sign of the product.
         Arg = Sqrt(Abs(Con.Ki(0) * SumXsq)) - Z
-        Con.ActualPower = ApproximationMath.ComputeTailValue(Arg)
+        Con.ActualPower = ApproximationMath.StandardNormalCdf(Arg)
     End Sub
 
     ''' <summary>

@@ -178,11 +178,11 @@ Module ColumnLimitsB
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
                                     zValue = ApproximationMath.SolveLowerBound(alfb)
                                     alfb = zValue - alfba
-                                    result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
+                                    result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = result
                                 Case 1
                                     alfb = ApproximationMath.SolveLowerBound(inputs.Alpha) - alfba
-                                    tailPower = ApproximationMath.ComputeTailValue(alfb)
+                                    tailPower = ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = tailPower
                                 Case 2
                                     ' Alpha is divided by ConstantKeyValue(8) for each tail, and
@@ -193,9 +193,9 @@ Module ColumnLimitsB
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
                                     zUpper = ApproximationMath.SolveLowerBound(alfb)
                                     alfb = zLower - alfba
-                                    lowerPart = ApproximationMath.ComputeTailValue(alfb)
+                                    lowerPart = ApproximationMath.StandardNormalCdf(alfb)
                                     alfb = zUpper - alfba
-                                    upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(alfb)
+                                    upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = lowerPart + upperPart
                             End Select
                         End If

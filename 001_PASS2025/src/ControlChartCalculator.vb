@@ -1109,11 +1109,11 @@ StoreResults:
             If (OS.TwoorOne = 0) Then
                 Q = OC.ZorProb
                 Expected = System.Math.Abs(OC.ZorProb)
-                Rs = 1 - ApproximationMath.ComputeTailValue(Expected)
+                Rs = 1 - ApproximationMath.StandardNormalCdf(Expected)
             Else
                 Q = OC.ZorProb
                 Expected = System.Math.Abs(OC.ZorProb)
-                Rs = 1 - ApproximationMath.ComputeTailValue(Expected)
+                Rs = 1 - ApproximationMath.StandardNormalCdf(Expected)
             End If
         ElseIf (OS.TwoorOne = 0) Then
             Expected = OC.ZorProb / 2

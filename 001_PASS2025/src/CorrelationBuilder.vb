@@ -196,7 +196,7 @@ Module CorrelationBuilder
         numerator = subjects * delta * delta * sumQ * sumQ * groupVariance * timeVariance ^ 2
         denominator = sigmaSq * slopeVariance
         zPower = Math.Sqrt(numerator / denominator) - zAlpha
-        detail.ActualPower = ApproximationMath.ComputeTailValue(zPower)
+        detail.ActualPower = ApproximationMath.StandardNormalCdf(zPower)
         ' Power is overwritten with the computed value, so the input value is lost.
         detail.Power = detail.ActualPower
     End Sub
@@ -350,7 +350,7 @@ Module CorrelationBuilder
         achieved = detail.N * delta * delta * sumQ * sumQ * groupVariance * timeVariance ^ 2
         achievedVariance = sigmaSq * slopeVariance
         zActual = Math.Sqrt(achieved / achievedVariance) - zAlpha
-        detail.ActualPower = ApproximationMath.ComputeTailValue(zActual)
+        detail.ActualPower = ApproximationMath.StandardNormalCdf(zActual)
     End Sub
 
     ''' <summary>

@@ -61,7 +61,7 @@ Friend Module CorrelationCalculator
 
         Dim zScore As Double
         zScore = (zNull - zAlt + detail.Za * seNull) / seAlt
-        detail.Beta = ApproximationMath.ComputeTailValue(zScore)
+        detail.Beta = ApproximationMath.StandardNormalCdf(zScore)
         detail.Power = 1 - detail.Beta
     End Sub
     Public Sub CalculateSampleSize(ByRef detail As PowerTypes.LinsConCorrDetailType)

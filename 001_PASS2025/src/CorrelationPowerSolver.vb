@@ -232,11 +232,11 @@ Module CorrelationPowerSolver
                 Zrel = ConstantTable2.ConstantKeyValue(0) - Data.Alpha
                 Betarel = ApproximationMath.SolveLowerBound(Zrel)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
-                Data.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Zrel)
+                Data.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Zrel)
             Case 2
                 Betarel = ApproximationMath.SolveLowerBound(Data.Alpha)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
-                Data.PowerTrial = ApproximationMath.ComputeTailValue(Zrel)
+                Data.PowerTrial = ApproximationMath.StandardNormalCdf(Zrel)
             ' Power is the sum of the rejection chances beyond both critical points. Each point
             ' uses Alpha divided by the key-8 constant.
             Case 3
@@ -244,10 +244,10 @@ Module CorrelationPowerSolver
                 Zrel = ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8)
                 Betarel = ApproximationMath.SolveLowerBound(Zrel)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
-                PowerA = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Zrel)
+                PowerA = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Zrel)
                 Zrel = Data.Alpha / ConstantTable2.ConstantKeyValue(8)
                 Zrel = ApproximationMath.SolveLowerBound(Zrel) - B * Data.Diff / Data.Sigma
-                rule2payoff = ApproximationMath.ComputeTailValue(Zrel)
+                rule2payoff = ApproximationMath.StandardNormalCdf(Zrel)
                 'add rules to get final result
                 Data.PowerTrial = rule2payoff + PowerA
         End Select

@@ -95,14 +95,14 @@ Friend Module CountDetailSolver
                 Z = ConstantTable2.ConstantKeyValue(0) - .Alpha
                 Q = ApproximationMath.SolveLowerBound(Z)
                 Z = -C1 - Q
-                .PowerTrial = ApproximationMath.ComputeTailValue(Z)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(Z)
                 .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
             ElseIf Tail = ConstantTable2.ConstantHashValue(2) Then
                 Z = ConstantTable2.ConstantKeyValue(0) - .Alpha
                 U = ApproximationMath.SolveLowerBound(Z)
                 ' This branch differs from the other one only in the sign applied to C1.
                 Z = C1 - U
-                .PowerTrial = ApproximationMath.ComputeTailValue(Z)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(Z)
                 .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
             End If
 

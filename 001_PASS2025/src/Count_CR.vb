@@ -176,13 +176,13 @@ Module SampleSizeStepB
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
                 zCrit = ApproximationMath.SolveLowerBound(prob)
                 lowerArg = -effect - zCrit
-                a.PowerTrial = ApproximationMath.ComputeTailValue(lowerArg)
+                a.PowerTrial = ApproximationMath.StandardNormalCdf(lowerArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             ElseIf altHypo = ConstantTable2.ConstantHashValue(2) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
                 Dim zOneSided As Double = ApproximationMath.SolveLowerBound(prob)
                 Dim upperArg As Double = effect - zOneSided
-                a.PowerTrial = ApproximationMath.ComputeTailValue(upperArg)
+                a.PowerTrial = ApproximationMath.StandardNormalCdf(upperArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             Else
                 ' In the two-sided branch alpha is spread over both tails. Both critical values
@@ -190,11 +190,11 @@ Module SampleSizeStepB
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
                 zLower = ApproximationMath.SolveLowerBound(prob)
                 lowerTailArg = -effect - zLower
-                lowerPower = ApproximationMath.ComputeTailValue(lowerTailArg)
+                lowerPower = ApproximationMath.StandardNormalCdf(lowerTailArg)
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
                 zUpper = ApproximationMath.SolveLowerBound(prob)
                 upperTailArg = effect - zUpper
-                upperPower = ApproximationMath.ComputeTailValue(upperTailArg)
+                upperPower = ApproximationMath.StandardNormalCdf(upperTailArg)
                 ' Two-sided power counts rejection in either tail, so the two tail probabilities
                 ' are added.
                 a.PowerTrial = lowerPower + upperPower
@@ -314,23 +314,23 @@ Module SampleSizeStepC
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
                 zCrit = ApproximationMath.SolveLowerBound(prob)
                 lowerArg = -effect - zCrit
-                a.PowerTrial = ApproximationMath.ComputeTailValue(lowerArg)
+                a.PowerTrial = ApproximationMath.StandardNormalCdf(lowerArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             ElseIf altHypo = ConstantTable2.ConstantHashValue(2) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
                 Dim zOneSided As Double = ApproximationMath.SolveLowerBound(prob)
                 Dim upperArg As Double = effect - zOneSided
-                a.PowerTrial = ApproximationMath.ComputeTailValue(upperArg)
+                a.PowerTrial = ApproximationMath.StandardNormalCdf(upperArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             Else
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
                 zLower = ApproximationMath.SolveLowerBound(prob)
                 lowerTailArg = -effect - zLower
-                lowerPower = ApproximationMath.ComputeTailValue(lowerTailArg)
+                lowerPower = ApproximationMath.StandardNormalCdf(lowerTailArg)
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
                 zUpper = ApproximationMath.SolveLowerBound(prob)
                 upperTailArg = effect - zUpper
-                upperPower = ApproximationMath.ComputeTailValue(upperTailArg)
+                upperPower = ApproximationMath.StandardNormalCdf(upperTailArg)
                 a.PowerTrial = lowerPower + upperPower
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             End If

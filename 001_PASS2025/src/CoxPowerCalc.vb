@@ -298,7 +298,7 @@ AdvanceTrial:
             Case -138
                 ' The two tail terms cover each side of the interval. Subtracting
                 ' ConstantKeyValue(0) combines them into one power value.
-                cox.PowerTrial = ApproximationMath.ComputeTailValue(upperZ) + ApproximationMath.ComputeTailValue(lowerZ) - ConstantTable2.ConstantKeyValue(0)
+                cox.PowerTrial = ApproximationMath.StandardNormalCdf(upperZ) + ApproximationMath.StandardNormalCdf(lowerZ) - ConstantTable2.ConstantKeyValue(0)
                 trialStep = -6
                 GoTo AdvanceTrial
             Case -137

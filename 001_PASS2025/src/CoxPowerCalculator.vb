@@ -110,13 +110,13 @@ Module CoxPowerCalculator
         Select Case LogRankType.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
                 ZArg = (LogMargin - LogHR) * Scale - ControlType.ZAlpha
-                ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
+                ControlType.PowerTrial = ApproximationMath.StandardNormalCdf(ZArg)
             Case ConstantTable2.ConstantHashValue(2)
                 ZArg = -(LogMargin - LogHR) * Scale + ControlType.ZAlpha
-                ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
+                ControlType.PowerTrial = ApproximationMath.StandardNormalCdf(ZArg)
             Case Else
                 ZArg = Abs(LogMargin - LogHR) * Scale - ControlType.ZAlpha
-                ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
+                ControlType.PowerTrial = ApproximationMath.StandardNormalCdf(ZArg)
         End Select
 
         ' Power is clamped between ConstantKeyValue(5) and ConstantKeyValue(0) before Beta is

@@ -156,13 +156,13 @@ Module CoxPowerCalculator4
             Select Case HiHaz
                 Case 0
                     ZBetaTrial = (lnAdjVRatio - lnVRatio) * SqrtTerm - CoxReg.ZAlpha
-                    CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(ZBetaTrial)
+                    CoxReg.PowerTrial = ApproximationMath.StandardNormalCdf(ZBetaTrial)
                 Case 1
                     ZBetaTrial = -(lnAdjVRatio - lnVRatio) * SqrtTerm + CoxReg.ZAlpha
-                    CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(ZBetaTrial)
+                    CoxReg.PowerTrial = ApproximationMath.StandardNormalCdf(ZBetaTrial)
                 Case Else
                     ZBetaTrial = Abs(lnAdjVRatio - lnVRatio) * SqrtTerm - CoxReg.ZAlpha
-                    CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(ZBetaTrial)
+                    CoxReg.PowerTrial = ApproximationMath.StandardNormalCdf(ZBetaTrial)
             End Select
             ' The clamp keeps PowerTrial between the ConstantKeyValue(5) and (0) bounds, and
             ' BetaTrial stays its complement.

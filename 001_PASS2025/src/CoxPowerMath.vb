@@ -92,15 +92,15 @@ Module CoxPowerMath
         Dim param2 As Double
         If hazDir = 0 Then
             param2 = (c - param) * param1 - u.ZAlpha
-            u.PowerTrial = ApproximationMath.ComputeTailValue(param2)
+            u.PowerTrial = ApproximationMath.StandardNormalCdf(param2)
         ElseIf hazDir = ConstantTable2.ConstantHashValue(1) Then
             param2 = -(c - param) * param1 + u.ZAlpha
-            u.PowerTrial = ApproximationMath.ComputeTailValue(param2)
+            u.PowerTrial = ApproximationMath.StandardNormalCdf(param2)
         Else
             ' For any other HiHaz value, only the information term and ZAlpha are used; c and
             ' param are ignored.
             param2 = param1 - u.ZAlpha
-            u.PowerTrial = ApproximationMath.ComputeTailValue(param2)
+            u.PowerTrial = ApproximationMath.StandardNormalCdf(param2)
         End If
         ' The power is clamped into its bounds before BetaTrial is derived, so BetaTrial stays
         ' within the same bounds.

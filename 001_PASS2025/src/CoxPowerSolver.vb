@@ -90,25 +90,25 @@ Module CoxPowerSolver
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
                 design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
                 arg = design.ZAlpha - effect
-                design.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(arg)
+                design.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(arg)
             ElseIf side = ConstantTable2.ConstantHashValue(2) Then
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
                 design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
                 arg = -design.ZAlpha - effect
-                design.PowerTrial = ApproximationMath.ComputeTailValue(arg)
+                design.PowerTrial = ApproximationMath.StandardNormalCdf(arg)
             Else
                 ' Every testType other than the two single-tail values takes this branch, with
                 ' Alpha divided by ConstantKeyValue(8).
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha / ConstantTable2.ConstantKeyValue(8)
                 design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
                 arg = design.ZAlpha - effect
-                ApproximationMath.ComputeTailValue(arg)
+                ApproximationMath.StandardNormalCdf(arg)
                 arg = -design.ZAlpha - effect
-                ApproximationMath.ComputeTailValue(arg)
+                ApproximationMath.StandardNormalCdf(arg)
                 arg = design.ZAlpha - effect
-                tail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(arg)
+                tail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(arg)
                 arg = -design.ZAlpha - effect
-                design.PowerTrial = tail + ApproximationMath.ComputeTailValue(arg)
+                design.PowerTrial = tail + ApproximationMath.StandardNormalCdf(arg)
             End If
             ' PowerTrial is bounded by ConstantKeyValue(5) and ConstantKeyValue(0) before
             ' BetaTrial is derived from it.

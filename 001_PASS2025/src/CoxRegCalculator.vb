@@ -41,14 +41,14 @@ Module CoxRegCalculator
             Select Case NDOI
                 Case ConstantTable2.ConstantHashValue(1)
                     CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
-                    CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(CR.ZAlpha - PARAM)
+                    CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(CR.ZAlpha - PARAM)
                 Case ConstantTable2.ConstantHashValue(2)
                     CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
-                    CR.PowerTrial = ApproximationMath.ComputeTailValue(-CR.ZAlpha - PARAM)
+                    CR.PowerTrial = ApproximationMath.StandardNormalCdf(-CR.ZAlpha - PARAM)
                 Case Else
                     CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha / ConstantTable2.ConstantKeyValue(8))
-                    CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(CR.ZAlpha - PARAM) + _
-                        ApproximationMath.ComputeTailValue(-CR.ZAlpha - PARAM)
+                    CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(CR.ZAlpha - PARAM) + _
+                        ApproximationMath.StandardNormalCdf(-CR.ZAlpha - PARAM)
             End Select
             ' The clamp keeps PowerTrial between ConstantKeyValue(5) and ConstantKeyValue(0), so
             ' BetaTrial stays a valid complement.

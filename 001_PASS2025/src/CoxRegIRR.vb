@@ -372,7 +372,7 @@ zValue = (logHR0 - logHR1) * scale - cox.ZAlpha
 stage = -4
 GoTo L9
 Case -135
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 stage = -1
 GoTo L9
 Case -134
@@ -386,14 +386,14 @@ cox.ZAlpha = ApproximationMath.SolveLowerBound(cox.Alpha)
 ' This branch uses Alpha directly and flips the sign of the effect term compared with the other
 ' one-sided branch.
 zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 GoTo L13
 L12:
 ' Alpha is divided by ConstantKeyValue(8) here. The z value uses the size of the effect term,
 ' ignoring its sign.
 cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
 zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 L13:
 ' The lower clamp runs first, so the upper bound wins if the two cross. A NaN PowerTrial passes
 ' both tests, and BetaTrial then becomes NaN.

@@ -361,7 +361,7 @@ L9:
 stage = stage Xor ConstantTable2.ConstantHashValue(28)
 Select Case stage
 Case 144
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 stage = 2
 GoTo L9
 Case 145
@@ -377,13 +377,13 @@ GoTo L9
 L11:
 cox.ZAlpha = ApproximationMath.SolveLowerBound(cox.Alpha)
 zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 GoTo L13
 L12:
 ' The two-sided z value uses the absolute difference of logHR0 and logHR1.
 cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
 zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
-cox.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 L13:
 ' The upper clamp runs last and wins if the bounds cross. NaN passes both tests unchanged.
 If cox.PowerTrial < ConstantTable2.ConstantKeyValue(5) Then

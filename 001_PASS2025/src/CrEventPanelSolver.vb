@@ -77,7 +77,7 @@ Step3:
 				state2 = -28
 				GoTo Step3
 			Case -173
-				calc.PowerTrial = ApproximationMath.ComputeTailValue(zTwoSided)
+				calc.PowerTrial = ApproximationMath.StandardNormalCdf(zTwoSided)
 				state2 = -30
 				GoTo Step3
 			Case -172
@@ -94,7 +94,7 @@ Step6:
 		state3 = state3 Xor ConstantTable2.ConstantHashValue(49)
 		Select Case state3
 			Case -173
-				calc.PowerTrial = ApproximationMath.ComputeTailValue(zOneSided)
+				calc.PowerTrial = ApproximationMath.StandardNormalCdf(zOneSided)
 				state3 = -1
 				GoTo Step6
 			Case -172

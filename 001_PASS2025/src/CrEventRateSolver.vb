@@ -70,7 +70,7 @@ Step3:
 		state2 = state2 Xor ConstantTable2.ConstantHashValue(636)
 		Select Case state2
 			Case -179
-				calc.PowerTrial = ApproximationMath.ComputeTailValue(zTwoSided)
+				calc.PowerTrial = ApproximationMath.StandardNormalCdf(zTwoSided)
 				state2 = -2
 				GoTo Step3
 			Case -178
@@ -92,7 +92,7 @@ Step6:
 		state3 = state3 Xor ConstantTable2.ConstantHashValue(191)
 		Select Case state3
 			Case 171
-				calc.PowerTrial = ApproximationMath.ComputeTailValue(zOneSided)
+				calc.PowerTrial = ApproximationMath.StandardNormalCdf(zOneSided)
 				state3 = 24
 				GoTo Step6
 			Case 172

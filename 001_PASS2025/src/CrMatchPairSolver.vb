@@ -254,12 +254,12 @@ L8:
             altHypo2 = Pair.AltHypo
             Select Case altHypo2 - ConstantTable2.ConstantHashValue(1)
                 Case 0
-                    power = ApproximationMath.ComputeTailValue(System.Math.Sqrt(Pair.K) * logOddsDiff / stdDev - Pair.ZAlpha)
+                    power = ApproximationMath.StandardNormalCdf(System.Math.Sqrt(Pair.K) * logOddsDiff / stdDev - Pair.ZAlpha)
                 Case 1
-                    power = ApproximationMath.ComputeTailValue(-System.Math.Sqrt(Pair.K) * logOddsDiff / stdDev - Pair.ZAlpha)
+                    power = ApproximationMath.StandardNormalCdf(-System.Math.Sqrt(Pair.K) * logOddsDiff / stdDev - Pair.ZAlpha)
                 Case 2
                     shift = -System.Math.Sqrt(Pair.K) * logOddsDiff / stdDev
-                    power = ApproximationMath.ComputeTailValue(shift - Pair.ZAlpha) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(shift + Pair.ZAlpha)
+                    power = ApproximationMath.StandardNormalCdf(shift - Pair.ZAlpha) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(shift + Pair.ZAlpha)
             End Select
             Pair.PowerTrial = power
             Pair.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Pair.PowerTrial

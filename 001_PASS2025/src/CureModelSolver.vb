@@ -355,7 +355,7 @@ Module CureModelSolver
                 End If
 
                 ' PowerTrial is computed from the rounded N rather than copied from .Power.
-                .PowerTrial = ApproximationMath.ComputeTailValue(powerScore)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(powerScore)
 
             Else
 
@@ -425,7 +425,7 @@ Module CureModelSolver
 
                 End If
 
-                .PowerTrial = ApproximationMath.ComputeTailValue(powerScore)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(powerScore)
 
             Else
 

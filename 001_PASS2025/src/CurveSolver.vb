@@ -322,7 +322,7 @@ L0:
                     stepA = stepA Xor ConstantTable2.ConstantHashValue(261)
                     Select Case stepA
                         Case 168
-                            tailFirst = ApproximationMath.ComputeTailValue(zFirst)
+                            tailFirst = ApproximationMath.StandardNormalCdf(zFirst)
                             stepA = 12
                             GoTo L0
                         Case 169
@@ -330,7 +330,7 @@ L0:
                             stepA = 23
                             GoTo L0
                         Case 170
-                            tailSecond = ApproximationMath.ComputeTailValue(zSecond)
+                            tailSecond = ApproximationMath.StandardNormalCdf(zSecond)
                             stepA = 22
                             GoTo L0
                         Case 171
@@ -468,7 +468,7 @@ L8:
                             GoTo L7
 L9:
                             ' This is the only place ashd gets a computed value.
-                            Bedtype.ashd = ApproximationMath.ComputeTailValue(criticalValue)
+                            Bedtype.ashd = ApproximationMath.StandardNormalCdf(criticalValue)
                         End If
                     End If
                 End If

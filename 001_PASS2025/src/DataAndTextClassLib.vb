@@ -88,11 +88,11 @@ Module BoundsCalculator
             ' mean guard fails.
             Select Case Inputs.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    Inputs.ResultBeta = ApproximationMath.ComputeTailValue(LowerZ)
+                    Inputs.ResultBeta = ApproximationMath.StandardNormalCdf(LowerZ)
                     Inputs.ResultPower = ConstantTable2.ConstantKeyValue(0) - Inputs.ResultBeta
                     Return
                 Case ConstantTable2.ConstantHashValue(2)
-                    Inputs.ResultPower = ApproximationMath.ComputeTailValue(LowerZ)
+                    Inputs.ResultPower = ApproximationMath.StandardNormalCdf(LowerZ)
                     Inputs.ResultBeta = ConstantTable2.ConstantKeyValue(0) - Inputs.ResultPower
                     Return
                 Case Else
@@ -104,8 +104,8 @@ Module BoundsCalculator
                     If Inputs.ZHigh < Inputs.ZLow Then
                         NumericHelpers.SwapDoubleRefs(Inputs.ZHigh, Inputs.ZLow)
                     End If
-                    TailHigh = ApproximationMath.ComputeTailValue(Inputs.ZHigh)
-                    TailLow = ApproximationMath.ComputeTailValue(Inputs.ZLow)
+                    TailHigh = ApproximationMath.StandardNormalCdf(Inputs.ZHigh)
+                    TailLow = ApproximationMath.StandardNormalCdf(Inputs.ZLow)
                     Inputs.ResultPower = TailHigh - TailLow
                     Inputs.ResultBeta = ConstantTable2.ConstantKeyValue(0) - Inputs.ResultPower
                     Return
@@ -246,11 +246,11 @@ Module CorrelationSolver
             Select Case CInt(PassCorrelations2.AltHypo) - ConstantTable2.ConstantHashValue(1)
                 Case 0
                     ZRatio = Z / StdErr
-                    Power = ApproximationMath.ComputeTailValue(ZRatio)
+                    Power = ApproximationMath.StandardNormalCdf(ZRatio)
                     Beta = ConstantTable2.ConstantKeyValue(0) - Power
                 Case 1
                     ZRatio = Z / StdErr
-                    Beta = ApproximationMath.ComputeTailValue(ZRatio)
+                    Beta = ApproximationMath.StandardNormalCdf(ZRatio)
                     Power = ConstantTable2.ConstantKeyValue(0) - Beta
                 Case 2
                     HighZ = UpperZ / StdErr
@@ -258,8 +258,8 @@ Module CorrelationSolver
                     If HighZ < LowZ Then
                         NumericHelpers.SwapDoubleRefs(HighZ, LowZ)
                     End If
-                    TailLow = ApproximationMath.ComputeTailValue(LowZ)
-                    TailHigh = ApproximationMath.ComputeTailValue(HighZ)
+                    TailLow = ApproximationMath.StandardNormalCdf(LowZ)
+                    TailHigh = ApproximationMath.StandardNormalCdf(HighZ)
                     Power = TailHigh - TailLow
                     Beta = ConstantTable2.ConstantKeyValue(0) - Power
             End Select

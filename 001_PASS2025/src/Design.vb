@@ -125,7 +125,7 @@ Module PowerSolver11
             Exit Sub
         End If
         Var = Var / VarLL
-        A.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Var)
+        A.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Var)
         A.BetaTrial = ConstantTable2.ConstantKeyValue(0) - A.PowerTrial ' Current Type II Error Prob.
     End Sub
 

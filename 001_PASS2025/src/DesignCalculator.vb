@@ -74,19 +74,19 @@ Module DesignCalculator
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
                     zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                     zDiff = zStat - zCrit
-                    Mcd = ApproximationMath.ComputeTailValue(zDiff)
+                    Mcd = ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
                     zCrit = ApproximationMath.SolveLowerBound(alpha)
                     zDiff = zStat - zCrit
-                    Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.ComputeTailValue(zDiff)
+                    Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
                     zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                     zLower = zStat - zCrit
                     zUpper = zStat + zCrit
-                    Mcd = ApproximationMath.ComputeTailValue(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.ComputeTailValue(zUpper))
+                    Mcd = ApproximationMath.StandardNormalCdf(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zUpper))
                     Mab = Mcd
             End Select
         ElseIf dfValue = total Then

@@ -515,15 +515,15 @@ Partial Module DesignSheetWriter
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage) = -EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
                             Case ConstantHashValue(1)
                                 Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundUp(Stage)
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
                         End Select
                     Next
                 Next
@@ -579,7 +579,7 @@ Partial Module DesignSheetWriter
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
                         Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).AlphaNom(Stage)
-                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage))
+                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage))
                     Next
                 Next
 
@@ -658,10 +658,10 @@ Partial Module DesignSheetWriter
                                 ' calls just filled.
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryHarmSpending, Looks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityHarmSpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryHarmSpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryHarmSpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.LowBoundZ(Stage))
                             Case ConstantHashValue(1)
                                 Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundUp(Stage)
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
@@ -673,10 +673,10 @@ Partial Module DesignSheetWriter
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, FutHarmLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryHarmSpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryFutilityHarmSpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryHarmSpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryHarmSpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.HighBoundZ(Stage))
                         End Select
                     Next
                 Next
@@ -709,15 +709,15 @@ Partial Module DesignSheetWriter
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage) = -EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
                             Case ConstantHashValue(1)
                                 Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundUp(Stage)
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
                         End Select
                     Next
                 Next
@@ -763,7 +763,7 @@ Partial Module DesignSheetWriter
                         Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).AlphaNom(Stage)
                         ' Design 8 takes the magnitude of the lower bound before the tail value;
                         ' design 5's matching step uses it signed.
-                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)))
+                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)))
                     Next
                 Next
 
@@ -828,10 +828,10 @@ Partial Module DesignSheetWriter
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(Stage, FutHarmLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryHarmSpending, Looks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityHarmSpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryHarmSpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryHarmSpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.LowBoundZ(Stage))
                             Case ConstantHashValue(1)
                                 Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundUp(Stage)
                                 Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)
@@ -843,10 +843,10 @@ Partial Module DesignSheetWriter
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(Stage, FutHarmLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryHarmSpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(Stage, Looks(ScenarioIndex).BoundaryFutilityHarmSpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
-                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryHarmSpending.LowBoundZ(Stage))
-                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ApproximationMath.ComputeTailValue(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryEfficacySpending.HighBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryHarmSpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryHarmSpending.LowBoundZ(Stage))
+                                Looks(ScenarioIndex).BoundaryFutilityHarmSpending.NominalLevel(Stage) = ApproximationMath.StandardNormalCdf(Looks(ScenarioIndex).BoundaryFutilityHarmSpending.HighBoundZ(Stage))
                         End Select
                     Next
                 Next

@@ -476,15 +476,15 @@ Partial Module DesignUtilities
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next stage
                 Next lookIndex
@@ -536,7 +536,7 @@ Partial Module DesignUtilities
                         looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = efficacyLooks(lookIndex).Del(1).AlphaNom(stage)
                         ' Futility nominal levels are ConstantKeyValue(0) minus the tail value of
                         ' the signed futility z.
-                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage))
+                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage))
                     Next stage
                 Next lookIndex
 
@@ -616,10 +616,10 @@ Partial Module DesignUtilities
                                 ' totals. Each look therefore stores spending over both sides.
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryHarmSpending, looks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryFutilityEfficacySpending, looks(lookIndex).BoundaryFutilityHarmSpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
@@ -631,10 +631,10 @@ Partial Module DesignUtilities
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityHarmLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryHarmSpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryFutilityHarmSpending, looks(lookIndex).BoundaryFutilityEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next stage
                 Next lookIndex
@@ -666,15 +666,15 @@ Partial Module DesignUtilities
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next stage
                 Next lookIndex
@@ -718,7 +718,7 @@ Partial Module DesignUtilities
                         looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = efficacyLooks(lookIndex).Del(1).AlphaNom(stage)
                         ' Math.Abs makes this futility nominal level independent of the sign of
                         ' the stored lower bound, unlike design 5.
-                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)))
+                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)))
                     Next stage
                 Next lookIndex
 
@@ -786,10 +786,10 @@ Partial Module DesignUtilities
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityHarmLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryHarmSpending, looks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryFutilityEfficacySpending, looks(lookIndex).BoundaryFutilityHarmSpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
@@ -801,10 +801,10 @@ Partial Module DesignUtilities
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityHarmLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryHarmSpending, looks(lookIndex).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIndex).BoundaryFutilityHarmSpending, looks(lookIndex).BoundaryFutilityEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
-                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIndex).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookIndex).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIndex).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next stage
                 Next lookIndex

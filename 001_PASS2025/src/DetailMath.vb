@@ -165,7 +165,7 @@ Module DetailMath
 					' negative.
 					score = Math.Sqrt(Math.Abs(size * diff * sum0 * margin * margin)) - z * sum0 * Math.Sqrt(Math.Abs(shift1))
 					score /= sum1 * Math.Sqrt(Math.Abs(shift0))
-					result.ComputedPower = ApproximationMath.ComputeTailValue(score)
+					result.ComputedPower = ApproximationMath.StandardNormalCdf(score)
 				Else
 					result.ComputedPower = ConstantTable2.ConstantKeyValue(9)
 				End If

@@ -331,12 +331,12 @@ UpperTail:
             ' The critical value is scaled by the root of SE and the whole expression by the root
             ' of SE0, so the two variances must stay in these positions.
             Z1 = (Center - U1 * Math.Sqrt(SE)) / Math.Sqrt(SE0)
-            PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z1)
+            PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z1)
             GoTo Finish
 
 LowerTail:
             Z2 = (Center - U1 * Math.Sqrt(SE)) / Math.Sqrt(SE0)
-            PASS.PowerTrial = ApproximationMath.ComputeTailValue(Z2)
+            PASS.PowerTrial = ApproximationMath.StandardNormalCdf(Z2)
             GoTo Finish
 
 TwoSided:
@@ -349,7 +349,7 @@ Back3:
                 Case 140
                     ' Lb must be assigned before this sum runs; otherwise the lower tail is read
                     ' at its default of zero.
-                    PASS.PowerTrial = ApproximationMath.ComputeTailValue(Ub) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Lb)
+                    PASS.PowerTrial = ApproximationMath.StandardNormalCdf(Ub) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Lb)
                     State3 = 3
                     GoTo Back3
                 Case 141

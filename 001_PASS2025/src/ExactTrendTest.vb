@@ -460,11 +460,11 @@ Finish:
                     ' times Sqrt(VarU0), is standardised by the alternative spread Sqrt(VarU).
                     z = -data.SumNPDD + data.Delta / ConstantTable2.ConstantKeyValue(8) + data.ZAlpha * Sqrt(data.VarU0)
                     z /= Sqrt(data.VarU)
-                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(z)
+                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(z)
                 Case 1
                     z = -data.SumNPDD - data.Delta / ConstantTable2.ConstantKeyValue(8) - data.ZAlpha * Sqrt(data.VarU0)
                     z /= Sqrt(data.VarU)
-                    power = ApproximationMath.ComputeTailValue(z)
+                    power = ApproximationMath.StandardNormalCdf(z)
                 Case 2
                     z = -data.SumNPDD + data.Delta / ConstantTable2.ConstantKeyValue(8) + data.ZAlpha * Sqrt(data.VarU0)
                     ' Two-sided power is the upper term from this z plus the lower term from the
@@ -475,7 +475,7 @@ TwoSidedStep:
                     twoSidedState = twoSidedState Xor ConstantTable2.ConstantHashValue(52)
                     Select Case twoSidedState
                         Case 183
-                            power = power + ApproximationMath.ComputeTailValue(z)
+                            power = power + ApproximationMath.StandardNormalCdf(z)
                             twoSidedState = ConstantTable2.ConstantHashValue(68)
                             GoTo TwoSidedStep
                         Case 184
@@ -491,7 +491,7 @@ TwoSidedStep:
                             twoSidedState = 21
                             GoTo TwoSidedStep
                         Case 187
-                            power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(z)
+                            power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(z)
                             twoSidedState = 23
                             GoTo TwoSidedStep
                         Case 188

@@ -199,10 +199,10 @@ Module ExpoHazardDiffPowerCalc
         Select Case LogRankType.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
                 ZArg = (ControlType.h1 - ControlType.h2 + ControlType.MarginDelta) / DenomRoot - ControlType.ZAlpha
-                ControlType.PowerTrial = ApproximationMath.ComputeTailValue(ZArg)
+                ControlType.PowerTrial = ApproximationMath.StandardNormalCdf(ZArg)
             Case ConstantTable2.ConstantHashValue(2)
                 ZArg = (ControlType.h1 - ControlType.h2 - ControlType.MarginDelta) / DenomRoot - ControlType.ZAlpha
-                ControlType.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZArg)
+                ControlType.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZArg)
         End Select
 
         ControlType.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ControlType.PowerTrial

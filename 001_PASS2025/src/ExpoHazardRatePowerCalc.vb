@@ -148,8 +148,8 @@ Module ExpoHazardRatePowerCalc
         ' subtracting ConstantKeyValue(0) from their sum.
         ZUpper = (ControlType.MarginDelta - AbsDiff) / DenomRoot - ControlType.ZAlpha
         ZLower = (ControlType.MarginDelta + AbsDiff) / DenomRoot - ControlType.ZAlpha
-        PowerUpper = ApproximationMath.ComputeTailValue(ZUpper)
-        PowerLower = ApproximationMath.ComputeTailValue(ZLower)
+        PowerUpper = ApproximationMath.StandardNormalCdf(ZUpper)
+        PowerLower = ApproximationMath.StandardNormalCdf(ZLower)
         ControlType.PowerTrial = PowerUpper + PowerLower - ConstantTable2.ConstantKeyValue(0)
 
         ' The combined value is clamped between ConstantKeyValue(5) and ConstantKeyValue(0) before

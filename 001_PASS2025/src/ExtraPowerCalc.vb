@@ -590,7 +590,7 @@ L9:
                 GoTo L8
             End If
 L10:
-            result.PowerResult = ApproximationMath.ComputeTailValue(zScore)
+            result.PowerResult = ApproximationMath.StandardNormalCdf(zScore)
             Exit Sub
         End If
         result.PowerResult = ConstantTable2.ConstantKeyValue(9)

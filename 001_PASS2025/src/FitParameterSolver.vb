@@ -137,9 +137,9 @@ Module FitParameterSolver
             ' AltHypo equal to ConstantHashValue(1) uses the tail complement as is. Any other
             ' value scales it by ConstantKeyValue(8).
             If settings.AltHypo = ConstantTable2.ConstantHashValue(1) Then
-                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
             Else
-                power = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic))
+                power = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic))
             End If
         Else
             power = ConstantTable2.ConstantKeyValue(0)

@@ -20,15 +20,15 @@ Module ForceCalculator
                 zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                 posMargin = (effect * rootB - zCrit * rootA) / rootDiff
                 posShift = (effect * rootA - zCrit * rootB + (varB - varA) * shift) / rootDiff
-                Mcd = ApproximationMath.ComputeTailValue(posShift)
-                Mab = ApproximationMath.ComputeTailValue(posMargin)
+                Mcd = ApproximationMath.StandardNormalCdf(posShift)
+                Mab = ApproximationMath.StandardNormalCdf(posMargin)
             Case ConstantTable2.IntValue(2)
                 adjAlpha = ConstantTable2.DoubleValue(0) - alpha
                 zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                 negMargin = (-effect * rootB - zCrit * rootA) / rootDiff
                 negShift = (-effect * rootA - zCrit * rootB - (varB - varA) * shift) / rootDiff
-                Mcd = ApproximationMath.ComputeTailValue(negShift)
-                Mab = ApproximationMath.ComputeTailValue(negMargin)
+                Mcd = ApproximationMath.StandardNormalCdf(negShift)
+                Mab = ApproximationMath.StandardNormalCdf(negMargin)
             Case Else
                 ' Both tails: alpha is split by DoubleValue(8) before the complement, and each
                 ' output adds a positive-side and a negative-side term.
@@ -40,8 +40,8 @@ Module ForceCalculator
                 negMargin = (-Math.Abs(effect) * rootB - zCrit * rootA) / rootDiff
                 posShift = (effect * rootA - zCrit * rootB + (varB - varA) * shift) / rootDiff
                 negShift = (-effect * rootA - zCrit * rootB - (varB - varA) * shift) / rootDiff
-                Mcd = ApproximationMath.ComputeTailValue(posShift) + ApproximationMath.ComputeTailValue(negShift)
-                Mab = ApproximationMath.ComputeTailValue(posMargin) + ApproximationMath.ComputeTailValue(negMargin)
+                Mcd = ApproximationMath.StandardNormalCdf(posShift) + ApproximationMath.StandardNormalCdf(negShift)
+                Mab = ApproximationMath.StandardNormalCdf(posMargin) + ApproximationMath.StandardNormalCdf(negMargin)
         End Select
     End Sub
 
@@ -125,19 +125,19 @@ Module ForceCalculator
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
                     zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                     zDiff = zStat - zCrit
-                    Mcd = ApproximationMath.ComputeTailValue(zDiff)
+                    Mcd = ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
                     zCrit = ApproximationMath.SolveLowerBound(alpha)
                     zDiff = zStat - zCrit
-                    Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.ComputeTailValue(zDiff)
+                    Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
                     zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
                     zLower = zStat - zCrit
                     zUpper = zStat + zCrit
-                    Mcd = ApproximationMath.ComputeTailValue(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.ComputeTailValue(zUpper))
+                    Mcd = ApproximationMath.StandardNormalCdf(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zUpper))
                     Mab = Mcd
             End Select
         ElseIf minTotal = total Then

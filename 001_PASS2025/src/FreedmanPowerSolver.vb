@@ -399,7 +399,7 @@ Module FreedmanPowerSolver
         ' The critical value from TypeICases2 is subtracted before the tail value is taken.
         ValUE = ValUE - zz
 
-        Answer.PowerTrial = ApproximationMath.ComputeTailValue(ValUE)
+        Answer.PowerTrial = ApproximationMath.StandardNormalCdf(ValUE)
 
         Answer.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Answer.PowerTrial
     End Sub

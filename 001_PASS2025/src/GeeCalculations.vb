@@ -203,7 +203,7 @@ Module GeeCalculations
                 '
                 'Absolute value used to avoid problems with negative inner terms
                 zValue = Math.Sqrt(Math.Abs(detail.N * detail.DiffSlope / ratio)) - zAlpha
-                detail.ActualPower = ApproximationMath.ComputeTailValue(zValue)
+                detail.ActualPower = ApproximationMath.StandardNormalCdf(zValue)
             End If
         End If
         '
@@ -303,7 +303,7 @@ Module GeeCalculations
                     ratioCopy = ratio
                     If ratioCopy > ConstantTable2.ConstantKeyValue(5) Then
                         zValue = Math.Sqrt(Math.Abs(scaled / ratioCopy)) - zAlpha
-                        detail.ActualPower = ApproximationMath.ComputeTailValue(zValue)
+                        detail.ActualPower = ApproximationMath.StandardNormalCdf(zValue)
                     End If
                 End If
             End If

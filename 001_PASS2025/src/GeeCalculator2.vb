@@ -195,7 +195,7 @@ Module GeeCalculator2
 			If Not (RS > 0) Then Exit Do
 			If Txx.Rbar > 0.0 And Txx.Rbar < 1.0 Then Else Exit Do
 			ZZ = Math.Sqrt(Math.Abs(Txx.N * Txx.DiffSlope * Txx.DiffSlope / RS)) - YY
-			Txx.ActualPower = ApproximationMath.ComputeTailValue(ZZ)
+			Txx.ActualPower = ApproximationMath.StandardNormalCdf(ZZ)
 
 			Exit Do
 		Loop
@@ -306,7 +306,7 @@ Module GeeCalculator2
 			' Power is recomputed at the rounded N, so ActualPower can sit slightly above the
 			' target.
 			Dim ZP As Double = Math.Sqrt(Math.Abs(Tmp / RS)) - ZZ
-			Txx.ActualPower = ApproximationMath.ComputeTailValue(ZP)
+			Txx.ActualPower = ApproximationMath.StandardNormalCdf(ZP)
 
 			Exit Do
 		Loop

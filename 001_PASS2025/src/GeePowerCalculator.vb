@@ -269,7 +269,7 @@ Module GeePowerCalculator
         zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
         ' The absolute value keeps the square root real whatever the sign of the product.
         zPower = Math.Sqrt(Math.Abs(detail.Ni(0) * weightedVariance)) - zAlpha
-        detail.ActualPower = ApproximationMath.ComputeTailValue(zPower)
+        detail.ActualPower = ApproximationMath.StandardNormalCdf(zPower)
     End Sub
 
     ''' <summary>

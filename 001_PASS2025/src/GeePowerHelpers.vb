@@ -701,12 +701,12 @@ GetExit_Joined:
         Dim SS, DenomTemp As Double
         Dim altpower As Double
         ' Power inverts the sample size formula: z = sqrt(N * DiffSlope^2 / (num11/r + num12/(1 -
-        ' r))) minus the critical value, which ComputeTailValue then turns into the power.
+        ' r))) minus the critical value, which StandardNormalCdf then turns into the power.
         SS = (N1 * CntDetail.DiffSlope * CntDetail.DiffSlope)
         DenomTemp = (num11 / r + num12 / Rtemp)
         If DenomTemp > 0.0# Then
             altpower = Math.Sqrt(Math.Abs(SS / DenomTemp)) - Qinv_1_minus_siglevel_div_1_plus_alt
-            CntDetail.ActualPower = ApproximationMath.ComputeTailValue(altpower)
+            CntDetail.ActualPower = ApproximationMath.StandardNormalCdf(altpower)
         End If
 GetActualPow_Bad:
         CntDetail.Power = CntDetail.ActualPower
@@ -865,7 +865,7 @@ GetActualPow_Bad:
         DenomTemp2 = (num11 / r + num12 / Rtemp)
         If DenomTemp2 > 0.0# Then
             altpower = Math.Sqrt(Math.Abs(Nact / DenomTemp2)) - Qinv_1_minus_siglevel_div_1_plus_alt
-            CntDetail.ActualPower = ApproximationMath.ComputeTailValue(altpower)
+            CntDetail.ActualPower = ApproximationMath.StandardNormalCdf(altpower)
         End If
         Exit Sub
 GetNERROR_GEEREP:

@@ -163,7 +163,7 @@ Friend Module GeeSampleSizeHelpers
         Dim numerator As Double = sampleSize * delta * delta * qSum * qSum * binomialVariance
         denominator = variance * rhoSum
         zValue = Math.Sqrt(numerator / denominator) - zAlpha
-        detail.ActualPower = ApproximationMath.ComputeTailValue(zValue)
+        detail.ActualPower = ApproximationMath.StandardNormalCdf(zValue)
         detail.Power = detail.ActualPower
     End Sub
 
@@ -270,7 +270,7 @@ Friend Module GeeSampleSizeHelpers
         Dim powerNumerator As Double = detail.N * delta * delta * qSum * qSum * binomialVariance
         Dim powerDenominator As Double = variance * rhoSum
         zValue = Math.Sqrt(powerNumerator / powerDenominator) - zAlpha
-        detail.ActualPower = ApproximationMath.ComputeTailValue(zValue)
+        detail.ActualPower = ApproximationMath.StandardNormalCdf(zValue)
     End Sub
 
     ''' <summary>

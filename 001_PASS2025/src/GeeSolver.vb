@@ -257,7 +257,7 @@ Module GeeSolver
         ' allocation proportions.
         y2 = Math.Sqrt(Math.Abs(NDO.Ni(0) * F3)) - ZA
 
-        NDO.ActualPower = ApproximationMath.ComputeTailValue(y2)
+        NDO.ActualPower = ApproximationMath.StandardNormalCdf(y2)
 
     End Sub
 

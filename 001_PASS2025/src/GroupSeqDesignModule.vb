@@ -451,15 +451,15 @@ Partial Module GroupSeqDesignModule
                                 ' The nominal level is the tail value of the stored bound. In the
                                 ' TestDirection 1 branch it is ConstantKeyValue(0) minus the tail
                                 ' value.
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundUp(stage)
                                 looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -518,7 +518,7 @@ Partial Module GroupSeqDesignModule
                         looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = effLooks(lookNo).Del(1).AlphaNom(stage)
                         ' The futility nominal level is ConstantKeyValue(0) minus the tail value
                         ' at the futility bound.
-                        looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(effLooks(lookNo).Del(1).EffectiveBoundLow(stage))
+                        looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(effLooks(lookNo).Del(1).EffectiveBoundLow(stage))
                     Next
                 Next
             Case 5
@@ -593,10 +593,10 @@ Partial Module GroupSeqDesignModule
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityHarmLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryHarmSpending, looks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryFutilityEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundUp(stage)
                                 looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundLow(stage)
@@ -608,10 +608,10 @@ Partial Module GroupSeqDesignModule
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityHarmLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryHarmSpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryFutilityHarmSpending, looks(lookNo).BoundaryFutilityEfficacySpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -642,15 +642,15 @@ Partial Module GroupSeqDesignModule
                                 looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(lookNo).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundUp(stage)
                                 looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -697,7 +697,7 @@ Partial Module GroupSeqDesignModule
                         looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = effLooks(lookNo).Del(1).AlphaNom(stage)
                         ' Abs makes this level the same for a futility bound of +z or -z, unlike
                         ' the matching line in design case 4.
-                        looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Abs(effLooks(lookNo).Del(1).EffectiveBoundLow(stage)))
+                        looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Abs(effLooks(lookNo).Del(1).EffectiveBoundLow(stage)))
                     Next
                 Next
             Case 8
@@ -764,10 +764,10 @@ Partial Module GroupSeqDesignModule
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityHarmLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryHarmSpending, looks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryFutilityEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundUp(stage)
                                 looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookNo).Del(1).EffectiveBoundLow(stage)
@@ -779,10 +779,10 @@ Partial Module GroupSeqDesignModule
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityHarmLooks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryEfficacySpending, looks(lookNo).BoundaryHarmSpending, looks(lookNo).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookNo).BoundaryFutilityHarmSpending, looks(lookNo).BoundaryFutilityEfficacySpending, looks(lookNo).BoundaryFutilityEfficacySpending)
-                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookNo).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookNo).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookNo).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next
                 Next

@@ -506,15 +506,15 @@ Module GroupSeqDesigner2
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -569,7 +569,7 @@ Module GroupSeqDesigner2
                         looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = effLooks(lookIdx).Del(1).AlphaNom(stage)
                         ' Here the futility nominal level is derived from the bound, while the
                         ' efficacy level is taken from AlphaNom.
-                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage))
+                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage))
                     Next
                 Next
 
@@ -650,10 +650,10 @@ Module GroupSeqDesigner2
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryHarmSpending, looks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryFutilityEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
@@ -665,10 +665,10 @@ Module GroupSeqDesigner2
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryHarmSpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryFutilityHarmSpending, looks(lookIdx).BoundaryFutilityEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -700,15 +700,15 @@ Module GroupSeqDesigner2
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                             Case 1
                                 looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                         End Select
                     Next
                 Next
@@ -754,7 +754,7 @@ Module GroupSeqDesigner2
                         looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = effLooks(lookIdx).Del(1).AlphaNom(stage)
                         ' Here the futility nominal level uses the absolute value of the bound,
                         ' which design 5 does not.
-                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)))
+                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)))
                     Next
                 Next
 
@@ -819,10 +819,10 @@ Module GroupSeqDesigner2
                                 BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryHarmSpending, looks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryFutilityEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryHarmSpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryHarmSpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityHarmSpending.LowBoundZ(stage))
                             Case 1
                                 looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundUp(stage)
                                 looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)
@@ -834,10 +834,10 @@ Module GroupSeqDesigner2
                                 BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityHarmSpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryHarmSpending, looks(lookIdx).BoundaryEfficacySpending)
                                 BoundaryCalculator.SumSpending(stage, looks(lookIdx).BoundaryFutilityHarmSpending, looks(lookIdx).BoundaryFutilityEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
-                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryHarmSpending.LowBoundZ(stage))
-                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(looks(lookIdx).BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryEfficacySpending.HighBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryHarmSpending.LowBoundZ(stage))
+                                looks(lookIdx).BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(looks(lookIdx).BoundaryFutilityHarmSpending.HighBoundZ(stage))
                         End Select
                     Next
                 Next

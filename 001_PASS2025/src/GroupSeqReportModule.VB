@@ -431,15 +431,15 @@ Partial Module GroupSeqReportModule
                                     .BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(look).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         End With
                     Next
@@ -484,7 +484,7 @@ Partial Module GroupSeqReportModule
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
                             .BoundaryEfficacySpending.NominalLevel(stage) = effLooks(look).Del(1).AlphaNom(stage)
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(effLooks(look).Del(1).EffectiveBoundLow(stage))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(effLooks(look).Del(1).EffectiveBoundLow(stage))
                         End With
                     Next
                 Next
@@ -554,10 +554,10 @@ Partial Module GroupSeqReportModule
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(look).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundLow(stage)
@@ -569,10 +569,10 @@ Partial Module GroupSeqReportModule
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(look).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         End With
                     Next
@@ -604,15 +604,15 @@ Partial Module GroupSeqReportModule
                                     .BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(look).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         End With
                     Next
@@ -657,7 +657,7 @@ Partial Module GroupSeqReportModule
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
                             .BoundaryEfficacySpending.NominalLevel(stage) = effLooks(look).Del(1).AlphaNom(stage)
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(effLooks(look).Del(1).EffectiveBoundLow(stage)))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(effLooks(look).Del(1).EffectiveBoundLow(stage)))
                         End With
                     Next
                 Next
@@ -727,10 +727,10 @@ Partial Module GroupSeqReportModule
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(look).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(look).Del(1).EffectiveBoundLow(stage)
@@ -742,10 +742,10 @@ Partial Module GroupSeqReportModule
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(look).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         End With
                     Next

@@ -493,17 +493,17 @@ Partial Module GroupSequentialDesigner3
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
                                     ' The nominal level is derived from the stored, already
-                                    ' mirrored bound. Lower bounds take ComputeTailValue as it is;
+                                    ' mirrored bound. Lower bounds take StandardNormalCdf as it is;
                                     ' upper bounds take ConstantKeyValue(0) minus it.
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         Next
                     End With
@@ -558,7 +558,7 @@ Partial Module GroupSequentialDesigner3
                             .BoundaryEfficacySpending.NominalLevel(stage) = efficacyLooks(lookIndex).Del(1).AlphaNom(stage)
                             ' The efficacy level comes from AlphaNom, and the futility level from
                             ' the tail of EffectiveBoundLow.
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage))
                         Next
                     End With
                 Next
@@ -641,10 +641,10 @@ Partial Module GroupSequentialDesigner3
                                     ' holds it on the futility side.
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
@@ -658,10 +658,10 @@ Partial Module GroupSequentialDesigner3
                                     ' In direction 1, futility-harm holds the upper futility
                                     ' bound, so it goes first.
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         Next
                     End With
@@ -694,15 +694,15 @@ Partial Module GroupSequentialDesigner3
                                     .BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         Next
                     End With
@@ -751,7 +751,7 @@ Partial Module GroupSequentialDesigner3
                             .BoundaryEfficacySpending.NominalLevel(stage) = efficacyLooks(lookIndex).Del(1).AlphaNom(stage)
                             ' Math.Abs makes the futility level the same whichever sign the lower
                             ' bound has.
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Math.Abs(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)))
                         Next
                     End With
                 Next
@@ -819,10 +819,10 @@ Partial Module GroupSequentialDesigner3
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futilityHarmLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)
@@ -834,10 +834,10 @@ Partial Module GroupSequentialDesigner3
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futilityHarmLooks(lookIndex).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         Next
                     End With

@@ -34,7 +34,7 @@ Friend Module GroupSequentialReport3
         ElseIf mode = ConstantTable2.ConstantHashValue(1) Then
             result = boundary
         Else
-            Dim tailValue As Double = ApproximationMath.ComputeTailValue(boundary)
+            Dim tailValue As Double = ApproximationMath.StandardNormalCdf(boundary)
             result = ApproximationMath.EvaluateRegionB(tailValue, degreesOfFreedom)
         End If
         Return result

@@ -484,7 +484,7 @@ spendingMode, errorMessage)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                             End Select
                             ' Design 3 takes nominal levels straight from each side's AlphaNom,
-                            ' rather than from ComputeTailValue of the stored bounds as designs 4,
+                            ' rather than from StandardNormalCdf of the stored bounds as designs 4,
                             ' 6, 7 and 9 do.
                             .BoundaryEfficacySpending.NominalLevel(stage) = effLooks(scenario).Del(1).AlphaNom(stage)
                             .BoundaryHarmSpending.NominalLevel(stage) = harmLooks(scenario).Del(1).AlphaNom(stage)
@@ -518,21 +518,21 @@ spendingMode, errorMessage)
                                 Case 0
                                     ' For TestDirection 0 the solved bounds are negated onto the
                                     ' mirrored side. A lower bound's nominal level is
-                                    ' ComputeTailValue of it; an upper bound's level is the
+                                    ' StandardNormalCdf of it; an upper bound's level is the
                                     ' complement, as in the case below.
                                     .BoundaryEfficacySpending.LowBoundZ(stage) = -effLooks(scenario).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(scenario).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(scenario).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futEffLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(scenario).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futEffLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         Next stage
                     End With
@@ -587,9 +587,9 @@ spendingMode, errorMessage)
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, effLooks(scenario).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futEffLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
                             .BoundaryEfficacySpending.NominalLevel(stage) = effLooks(scenario).Del(1).AlphaNom(stage)
-                            ' The futility level is 1 minus ComputeTailValue of the raw lower
+                            ' The futility level is 1 minus StandardNormalCdf of the raw lower
                             ' bound.
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(effLooks(scenario).Del(1).EffectiveBoundLow(stage))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(effLooks(scenario).Del(1).EffectiveBoundLow(stage))
                         Next stage
                     End With
                 Next scenario
@@ -668,10 +668,10 @@ spendingMode, errorMessage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundLow(stage)
@@ -683,10 +683,10 @@ spendingMode, errorMessage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         Next stage
                     End With
@@ -719,15 +719,15 @@ spendingMode, errorMessage)
                                     .BoundaryFutilityEfficacySpending.HighBoundZ(stage) = -effLooks(scenario).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, effLooks(scenario).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futEffLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundLow(stage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, effLooks(scenario).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futEffLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
                             End Select
                         Next stage
                     End With
@@ -776,7 +776,7 @@ spendingMode, errorMessage)
                             ' Unlike design 5, the absolute value of the lower bound is taken
                             ' here, so a negative futility bound yields the same level as its
                             ' mirror.
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(Math.Abs(effLooks(scenario).Del(1).EffectiveBoundLow(stage)))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(Math.Abs(effLooks(scenario).Del(1).EffectiveBoundLow(stage)))
                         Next stage
                     End With
                 Next scenario
@@ -847,10 +847,10 @@ spendingMode, errorMessage)
                                     BoundaryCalculator.CopyLoSpentCumulativeAt(stage, futHarmLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryHarmSpending, .BoundaryEfficacySpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityEfficacySpending, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.HighBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.HighBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.LowBoundZ(stage))
                                 Case 1
                                     .BoundaryEfficacySpending.HighBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundUp(stage)
                                     .BoundaryFutilityEfficacySpending.LowBoundZ(stage) = effLooks(scenario).Del(1).EffectiveBoundLow(stage)
@@ -862,10 +862,10 @@ spendingMode, errorMessage)
                                     BoundaryCalculator.CopyHiSpentCumulativeAt(stage, futHarmLooks(scenario).BoundaryEfficacySpending, .BoundaryFutilityHarmSpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryEfficacySpending, .BoundaryHarmSpending, .BoundaryEfficacySpending)
                                     BoundaryCalculator.SumSpending(stage, .BoundaryFutilityHarmSpending, .BoundaryFutilityEfficacySpending, .BoundaryFutilityEfficacySpending)
-                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryEfficacySpending.HighBoundZ(stage))
-                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.ComputeTailValue(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
-                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryHarmSpending.LowBoundZ(stage))
-                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.ComputeTailValue(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
+                                    .BoundaryEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryEfficacySpending.HighBoundZ(stage))
+                                    .BoundaryFutilityEfficacySpending.NominalLevel(stage) = 1 - ApproximationMath.StandardNormalCdf(.BoundaryFutilityEfficacySpending.LowBoundZ(stage))
+                                    .BoundaryHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryHarmSpending.LowBoundZ(stage))
+                                    .BoundaryFutilityHarmSpending.NominalLevel(stage) = ApproximationMath.StandardNormalCdf(.BoundaryFutilityHarmSpending.HighBoundZ(stage))
                             End Select
                         Next stage
                     End With

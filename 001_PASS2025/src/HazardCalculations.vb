@@ -187,15 +187,15 @@ Friend Module HazardCalculations
                 ' one-sided hypotheses, matching the sign convention set when MarginDelta was
                 ' loaded.
                 ZValue = (ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2 - ExpoHazRateDiff.MarginDelta) / StdErr - ExpoHazRateDiff.ZAlpha
-                ExpoHazRateDiff.PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
             ElseIf AltHypo = ConstantTable2.ConstantHashValue(2) Then
                 ZValue = (ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2 + ExpoHazRateDiff.MarginDelta) / StdErr - ExpoHazRateDiff.ZAlpha
-                ExpoHazRateDiff.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZValue)
             Else
                 ' The two-sided case uses absolute values, so the sign of ZAlpha and of the
                 ' difference does not matter.
                 ZValue = Abs(ExpoHazRateDiff.h2 - ExpoHazRateDiff.h1 - ExpoHazRateDiff.MarginDelta) / StdErr - Abs(ExpoHazRateDiff.ZAlpha)
-                ExpoHazRateDiff.PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
             End If
             ExpoHazRateDiff.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ExpoHazRateDiff.PowerTrial
         Else

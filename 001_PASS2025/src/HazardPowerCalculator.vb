@@ -131,14 +131,14 @@ Friend Module HazardPowerCalculator
             AltHypo = LogRank.AltHypo
             If AltHypo = ConstantTable2.ConstantHashValue(1) Then
                 ZValue = (ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2) / StdErr - ExpoHazRateDiff.ZAlpha
-                ExpoHazRateDiff.PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
             ElseIf AltHypo = ConstantTable2.ConstantHashValue(2) Then
                 ZValue = (ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2) / StdErr - ExpoHazRateDiff.ZAlpha
-                ExpoHazRateDiff.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZValue)
             Else
                 ' Absolute values make the two-sided result independent of the sign of ZAlpha.
                 ZValue = Abs(ExpoHazRateDiff.h1 - ExpoHazRateDiff.h2) / StdErr - Abs(ExpoHazRateDiff.ZAlpha)
-                ExpoHazRateDiff.PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+                ExpoHazRateDiff.PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
             End If
             ExpoHazRateDiff.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ExpoHazRateDiff.PowerTrial
         Else

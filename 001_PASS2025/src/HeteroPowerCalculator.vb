@@ -176,13 +176,13 @@ Module HeteroPowerCalculator
                 Select Case .AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
-                        .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.ZAlpha - ZCompute)
+                        .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.ZAlpha - ZCompute)
                     Case ConstantTable2.ConstantHashValue(2)
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
-                        .PowerTrial = ApproximationMath.ComputeTailValue(-.ZAlpha - ZCompute)
+                        .PowerTrial = ApproximationMath.StandardNormalCdf(-.ZAlpha - ZCompute)
                     Case Else
                         .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha / ConstantTable2.ConstantKeyValue(8))
-                        .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(.ZAlpha - ZCompute) + ApproximationMath.ComputeTailValue(-.ZAlpha - ZCompute)
+                        .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.ZAlpha - ZCompute) + ApproximationMath.StandardNormalCdf(-.ZAlpha - ZCompute)
                 End Select
 
                 ' Clamping PowerTrial keeps BetaTrial within the same range.

@@ -52,17 +52,17 @@ Module HypothesisSolver
             ' and Down use signed differences from AltDeltaOR.
             SampleIncrement = Sqrt(T1Equiv) * Abs(Log(p2)) / ZIncrement
             AltDelta = SampleIncrement - ZSampleIncrement
-            t2 = ApproximationMath.ComputeTailValue(AltDelta)
+            t2 = ApproximationMath.StandardNormalCdf(AltDelta)
 
          Case Enums._AltHypoDirection2.Up
             SampleIncrement = Sqrt(T1Equiv) * (Log(p2) - Log(AltDeltaOR)) / ZIncrement
             AltDelta = SampleIncrement - ZSampleIncrement
-            t2 = ApproximationMath.ComputeTailValue(AltDelta)
+            t2 = ApproximationMath.StandardNormalCdf(AltDelta)
 
          Case Enums._AltHypoDirection2.Down
             SampleIncrement = Sqrt(T1Equiv) * (Log(AltDeltaOR) - Log(p2)) / ZIncrement
             AltDelta = SampleIncrement - ZSampleIncrement
-            t2 = ApproximationMath.ComputeTailValue(AltDelta)
+            t2 = ApproximationMath.StandardNormalCdf(AltDelta)
 
          ' Equivalence power is the tail at the AltDeltaOR bound minus the tail at the NullDelta
          ' bound.
@@ -71,13 +71,13 @@ Module HypothesisSolver
             ZSampleIncrement = Abs(ApproximationMath.SolveLowerBound(ZDeltaIncrement))
             SampleIncrement = Sqrt(T1Equiv) * (Log(AltDeltaOR) - Log(p2)) / ZIncrement
             AltDelta = SampleIncrement - ZSampleIncrement
-            t2 = ApproximationMath.ComputeTailValue(AltDelta)
+            t2 = ApproximationMath.StandardNormalCdf(AltDelta)
             SampleIncrement = Sqrt(T1Equiv) * (Log(NullDelta) - Log(p2)) / ZIncrement
 
             ' TempSum keeps the first tail value before t2 is overwritten.
             Dim TempSum As Double = t2
             AltDelta = SampleIncrement + ZSampleIncrement
-            t2 = TempSum - ApproximationMath.ComputeTailValue(AltDelta)
+            t2 = TempSum - ApproximationMath.StandardNormalCdf(AltDelta)
 
       End Select
       ' The result is clamped to 0..1, since the Equivalence difference can go negative.

@@ -64,7 +64,7 @@ Module HypothesisSolverA
                     Dim shift As Double = effectSize * Math.Sqrt(sampleSize)
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
                     Dim upperZ As Double = shift - ApproximationMath.SolveLowerBound(probability)
-                    power = ApproximationMath.ComputeTailValue(upperZ)
+                    power = ApproximationMath.StandardNormalCdf(upperZ)
                     beta = ConstantTable2.ConstantKeyValue(0) - power
                     Return
                 End If
@@ -74,7 +74,7 @@ Module HypothesisSolverA
                     Dim lowerShift As Double = effectSize * Math.Sqrt(sampleSize)
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
                     Dim lowerZ As Double = lowerShift + ApproximationMath.SolveLowerBound(probability)
-                    beta = ApproximationMath.ComputeTailValue(lowerZ)
+                    beta = ApproximationMath.StandardNormalCdf(lowerZ)
                     power = ConstantTable2.ConstantKeyValue(0) - beta
                     Return
                 End If
@@ -87,7 +87,7 @@ Module HypothesisSolverA
                 Dim secondShift As Double = effectSize * Math.Sqrt(sampleSize)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
                 upperShift = secondShift + ApproximationMath.SolveLowerBound(probability)
-                power = ApproximationMath.ComputeTailValue(lowerShiftZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperShift)
+                power = ApproximationMath.StandardNormalCdf(lowerShiftZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift)
                 beta = ConstantTable2.ConstantKeyValue(0) - power
             End If
         End If

@@ -88,10 +88,10 @@ Module HypothesisSolverC
             direction = inputs.TailCode
             If direction = ConstantTable2.ConstantHashValue(1) Then
                 statistic = (testBound - observed) / scale + noncentrality
-                ' A nonzero UseNormal selects ComputeTailValue. Zero selects
+                ' A nonzero UseNormal selects StandardNormalCdf. Zero selects
                 ' ComputeCharacteristicValue, which also takes degreesOfFreedom and noncentrality.
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    probability = ApproximationMath.ComputeTailValue(statistic)
+                    probability = ApproximationMath.StandardNormalCdf(statistic)
                 Else
                     probability = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
                 End If
@@ -103,7 +103,7 @@ Module HypothesisSolverC
             If direction = ConstantTable2.ConstantHashValue(2) Then
                 statistic = (testBound - observed) / scale + noncentrality
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    complement = ApproximationMath.ComputeTailValue(statistic)
+                    complement = ApproximationMath.StandardNormalCdf(statistic)
                 Else
                     complement = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
                 End If
@@ -119,8 +119,8 @@ Module HypothesisSolverC
                 NumericHelpers.SwapDoubleRefs(upperStatistic, lowerStatistic)
             End If
             If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                lowerProbability = ApproximationMath.ComputeTailValue(lowerStatistic)
-                upperProbability = ApproximationMath.ComputeTailValue(upperStatistic)
+                lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
+                upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
                 lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
                 upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)

@@ -132,7 +132,7 @@ Module IterationSolver
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
                         shifted = psi0 - critical
-                        current.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                        current.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                     Case 2
                         ' Case 2 derives P2 from both groups instead of N1 + N2 minus a constant.
                         ' The terms divide by Numtrial * N2 - ConstantKeyValue(0), which is N1 -
@@ -157,7 +157,7 @@ Module IterationSolver
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
                         shifted = psi0 - critical
-                        current.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                        current.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                 End Select
 
             Case ConstantTable2.ConstantHashValue(2)
@@ -180,7 +180,7 @@ Module IterationSolver
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
                         shifted = psi0 - critical
-                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(shifted)
+                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(shifted)
                     Case 2
                         numerator = (current.R0 ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
                         denominator = current.Lam ^ ConstantTable2.ConstantKeyValue(50) / (Numtrial ^ ConstantTable2.ConstantKeyValue(8) * (Numtrial * current.N2 - ConstantTable2.ConstantKeyValue(0))) + current.R0 ^ ConstantTable2.ConstantKeyValue(50) / (current.N2 - ConstantTable2.ConstantKeyValue(0))
@@ -198,7 +198,7 @@ Module IterationSolver
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
                         shifted = psi0 - critical
-                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(shifted)
+                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(shifted)
                 End Select
 
             Case Else
@@ -236,9 +236,9 @@ Module IterationSolver
                         psi0 *= scale
                         baseValue = ConstantTable2.ConstantKeyValue(0)
                         shifted = psi0 - critical
-                        lowerValue = baseValue - ApproximationMath.ComputeTailValue(shifted)
+                        lowerValue = baseValue - ApproximationMath.StandardNormalCdf(shifted)
                         shifted = psi0 - mirrored
-                        upperValue = ApproximationMath.ComputeTailValue(shifted)
+                        upperValue = ApproximationMath.StandardNormalCdf(shifted)
                         current.PowerTrial = upperValue + lowerValue
                     Case 2
                         numerator = (current.R0 ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
@@ -268,9 +268,9 @@ Module IterationSolver
                         psi0 *= scale
                         baseValue = ConstantTable2.ConstantKeyValue(0)
                         shifted = psi0 - critical
-                        lowerValue = baseValue - ApproximationMath.ComputeTailValue(shifted)
+                        lowerValue = baseValue - ApproximationMath.StandardNormalCdf(shifted)
                         shifted = psi0 - mirrored
-                        upperValue = ApproximationMath.ComputeTailValue(shifted)
+                        upperValue = ApproximationMath.StandardNormalCdf(shifted)
                         current.PowerTrial = lowerValue + upperValue
                 End Select
         End Select

@@ -116,7 +116,7 @@ label6:
         ' PowerTrial, and PowerTrial before BetaTrial.
         Select Case state
             Case -182
-                model.PowerTrial = ApproximationMath.ComputeTailValue(powerValue)
+                model.PowerTrial = ApproximationMath.StandardNormalCdf(powerValue)
                 state = -28
                 GoTo label0
             Case -181

@@ -31,7 +31,7 @@ Module K4PowerCalculator
         Dim zz As Double = ApproximationMath.SolveLowerBound(x2)
         ' Abs keeps the Sqrt argument non-negative, so a negative vv3 never produces NaN.
         Dim zPower As Double = vd8 * System.Math.Sqrt(System.Math.Abs(mmv.C1 * mmv.M1 * mmv.K00 / (vv3 * ratioSum))) - zz
-        mmv.PowerTrial = ApproximationMath.ComputeTailValue(zPower)
+        mmv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)
         mmv.BetaTrial = ConstantTable2.ConstantKeyValue(0) - mmv.PowerTrial
     End Sub
 

@@ -85,18 +85,18 @@ Module KappaSolver
                 Case 0
                     statistic = System.Math.Sqrt(sampleSize) * (kappaAlt - kappaNull) + zValue * altDeviation
                     statistic = statistic / nullDeviation
-                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
                 Case 1
                     statistic = System.Math.Sqrt(sampleSize) * (kappaAlt - kappaNull) - zValue * altDeviation
                     statistic = statistic / nullDeviation
-                    power = ApproximationMath.ComputeTailValue(statistic)
+                    power = ApproximationMath.StandardNormalCdf(statistic)
                 Case 2
                     statistic = System.Math.Sqrt(sampleSize) * (kappaAlt - kappaNull) + zValue * altDeviation
                     statistic = statistic / nullDeviation
-                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
                     statistic = System.Math.Sqrt(sampleSize) * (kappaAlt - kappaNull) - zValue * altDeviation
                     statistic = statistic / nullDeviation
-                    power = power + ApproximationMath.ComputeTailValue(statistic)
+                    power = power + ApproximationMath.StandardNormalCdf(statistic)
             End Select
             beta = ConstantTable2.ConstantKeyValue(0) - power
         Else

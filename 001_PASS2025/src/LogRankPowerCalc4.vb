@@ -548,7 +548,7 @@ Friend Module LogRankPowerCalc4
                 ' Power is recomputed from the rounded N, so it describes the design actually
                 ' produced rather than echoing the requested power.
                 Dim PowerTrial As Double = Math.Abs(TauL) * Math.Sqrt(.N * .P1) - z_alp
-                .PowerTrial = ApproximationMath.ComputeTailValue(PowerTrial)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(PowerTrial)
                 ' Leaving here means the fallback below runs only when a hazard is at or below the
                 ' threshold.
                 Exit Sub
@@ -608,7 +608,7 @@ Friend Module LogRankPowerCalc4
 
                 End Select
                 Dim PowerTrial As Double = Math.Abs(TauL) * Math.Sqrt(.N * .P1) - z_alp
-                .PowerTrial = ApproximationMath.ComputeTailValue(PowerTrial)
+                .PowerTrial = ApproximationMath.StandardNormalCdf(PowerTrial)
                 Exit Sub
                 '--------------------------------------------------------
             End If

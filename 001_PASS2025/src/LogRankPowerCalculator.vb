@@ -396,7 +396,7 @@ Module LogRankPowerCalculator
             ' E. Abs keeps the root defined if the variance sum rounds below zero.
             G.E = System.Math.Sqrt(NSum) * (Z1tmp / System.Math.Sqrt(System.Math.Abs(Z2tmp)))
             V1 = System.Math.Abs(G.E) - Z
-            G.PowerTrial = ApproximationMath.ComputeTailValue(V1)
+            G.PowerTrial = ApproximationMath.StandardNormalCdf(V1)
         Else
             ' When either hazard is not above the floor, power is set to the floor value without
             ' building the grid.

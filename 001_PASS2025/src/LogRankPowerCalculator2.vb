@@ -291,15 +291,15 @@ StartPower:
         GoTo DispatchPower
 UpperPower:
         tailArgument = zEffect - cox.ZAlpha
-        cox.PowerTrial = ApproximationMath.ComputeTailValue(tailArgument)
+        cox.PowerTrial = ApproximationMath.StandardNormalCdf(tailArgument)
         GoTo ClampPower
 LowerPower:
         tailArgument = zEffect + cox.ZAlpha
-        cox.PowerTrial = ApproximationMath.ComputeTailValue(tailArgument)
+        cox.PowerTrial = ApproximationMath.StandardNormalCdf(tailArgument)
         GoTo ClampPower
 TwoSidedPower:
         tailArgument = zEffect - cox.ZAlpha
-        cox.PowerTrial = ApproximationMath.ComputeTailValue(tailArgument)
+        cox.PowerTrial = ApproximationMath.StandardNormalCdf(tailArgument)
 ClampPower:
         ' Power is clamped between ConstantKeyValue(5) and ConstantKeyValue(0) before BetaTrial is
         ' taken as its complement.

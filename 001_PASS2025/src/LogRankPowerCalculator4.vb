@@ -768,15 +768,15 @@ Partial Module LogRankPowerCalculator4
                 Case 1
                     ' Cases 1 and 2 take opposite tails of the same standardized difference.
                     ZDif_Renamed = (Temp1.Xa - Temp1.E1) / System.Math.Sqrt(Temp1.V1)
-                    Temp1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZDif_Renamed)
+                    Temp1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZDif_Renamed)
                 Case 2
                     ZDif_Renamed = (Temp1.Xa - Temp1.E1) / System.Math.Sqrt(Temp1.V1)
-                    Temp1.BetaTrial = ApproximationMath.ComputeTailValue(ZDif_Renamed)
+                    Temp1.BetaTrial = ApproximationMath.StandardNormalCdf(ZDif_Renamed)
                 Case Else
                     ZUpper = (Temp1.Xa - Temp1.E1) / System.Math.Sqrt(Temp1.V1)
                     ZLower = (-Temp1.Xa - Temp1.E1) / System.Math.Sqrt(Temp1.V1)
-                    Z2 = ApproximationMath.ComputeTailValue(ZUpper)
-                    Z1 = ApproximationMath.ComputeTailValue(ZLower)
+                    Z2 = ApproximationMath.StandardNormalCdf(ZUpper)
+                    Z1 = ApproximationMath.StandardNormalCdf(ZLower)
                     ' For two-sided tests, beta is the mass between the critical values -Xa and Xa
                     ' after shifting by E1. Abs keeps it non-negative whichever tail value is
                     ' larger.
@@ -977,11 +977,11 @@ Partial Module LogRankPowerCalculator4
                     ' = 5. Abs keeps Sqrt from getting a negative argument.
                     H0 = Temp1.Z0 * System.Math.Sqrt(System.Math.Abs(Covq)) - (Covq - Temp1.HR) * System.Math.Sqrt(System.Math.Abs(aH * Phi_NU * Temp1.Events))
                     H0 = -H0 / T1
-                    Temp1.BetaTrial = ApproximationMath.ComputeTailValue(H0)
+                    Temp1.BetaTrial = ApproximationMath.StandardNormalCdf(H0)
                 Case 2
                     H0 = Temp1.Z0 * System.Math.Sqrt(System.Math.Abs(Covq)) - (Covq - Temp1.HR) * System.Math.Sqrt(System.Math.Abs(aH * Phi_NU * Temp1.Events))
                     H0 = -H0 / T1
-                    Temp1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(H0)
+                    Temp1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(H0)
             End Select
         Else
             Temp1.BetaTrial = ConstantTable2.ConstantKeyValue(0)

@@ -262,7 +262,7 @@ Module LogRankSampleSizeCalculator
 
             ' Compute power
             zValue = Math.Sqrt(Math.Abs((events1 + events2) * frac1 * frac2 * logHR ^ ConstantTable2.ConstantKeyValue(8))) - zAlpha
-            x.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+            x.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
         Else
             x.PowerTrial = ConstantTable2.ConstantKeyValue(5)
         End If

@@ -296,7 +296,7 @@ Module LogRankTrialSolver
             Else
                 ZBETA = -T / S * RS - Math.Sqrt(Temp.N) * RT / S
             End If
-            Temp.PowerTrial = ApproximationMath.ComputeTailValue(ZBETA)
+            Temp.PowerTrial = ApproximationMath.StandardNormalCdf(ZBETA)
         Else
             ' With no usable L1, no N is produced, and N is left at the reset value.
             Temp.PowerTrial = ConstantTable2.ConstantKeyValue(5)
@@ -354,7 +354,7 @@ Module LogRankTrialSolver
             Else
                 ZBETA = -T / S * RS - Math.Sqrt(Temp.N) * RT / S
             End If
-            Temp.PowerTrial = ApproximationMath.ComputeTailValue(ZBETA)
+            Temp.PowerTrial = ApproximationMath.StandardNormalCdf(ZBETA)
         Else
             Temp.PowerTrial = ConstantTable2.ConstantKeyValue(5)
         End If

@@ -142,8 +142,8 @@ Module LogRegCiCalculator
             Shift = Math.Sqrt(N) * Effect / Math.Sqrt(Variance)
             Upper = -ZAlpha + Shift
             Lower = -ZAlpha - Shift
-            UpperTail = ApproximationMath.ComputeTailValue(Upper)
-            LowerTail = ApproximationMath.ComputeTailValue(Lower)
+            UpperTail = ApproximationMath.StandardNormalCdf(Upper)
+            LowerTail = ApproximationMath.StandardNormalCdf(Lower)
             ' For a one-sided test, the tail opposite the direction of P1 relative to P0 is zeroed
             ' before being subtracted.
             If LogRegTypeR.AltHypo = 0 Then

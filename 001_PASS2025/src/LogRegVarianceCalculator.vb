@@ -92,8 +92,8 @@ Module LogRegVarianceCalculator
             Shift = Math.Sqrt(N) * LogOddsRatio / Math.Sqrt(Variance)
             Upper = -ZAlpha + Shift
             Lower = -ZAlpha - Shift
-            UpperTail = ApproximationMath.ComputeTailValue(Upper)
-            LowerTail = ApproximationMath.ComputeTailValue(Lower)
+            UpperTail = ApproximationMath.StandardNormalCdf(Upper)
+            LowerTail = ApproximationMath.StandardNormalCdf(Lower)
             If AltHypo = 0 Then
                 'One-sided test: only one tail counts
                 If OddsRatio > ConstantTable2.ConstantKeyValue(0) Then

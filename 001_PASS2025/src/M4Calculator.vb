@@ -92,7 +92,7 @@ label4:
 label5:
         Select Case state
             Case -180
-                model.PowerTrial = ApproximationMath.ComputeTailValue(powerValue)
+                model.PowerTrial = ApproximationMath.StandardNormalCdf(powerValue)
                 state = -8
                 GoTo label0
             Case -179

@@ -212,7 +212,7 @@ NormalStep:
             normalState = normalState Xor ConstantTable2.ConstantHashValue(62)
             Select Case normalState
                 Case -171
-                    firstValue = ApproximationMath.ComputeTailValue(argument)
+                    firstValue = ApproximationMath.StandardNormalCdf(argument)
                     normalState = -28
                     GoTo NormalStep
                 Case -170
@@ -220,7 +220,7 @@ NormalStep:
                     normalState = PASS_2025.ShapeFrm2.ComputeSelectorCode(116)
                     GoTo NormalStep
                 Case -169
-                    secondValue = ApproximationMath.ComputeTailValue(argument)
+                    secondValue = ApproximationMath.StandardNormalCdf(argument)
                     normalState = -22
                     GoTo NormalStep
                 Case -168

@@ -211,11 +211,11 @@ NormalStep:
             normalState = normalState Xor ConstantTable2.ConstantHashValue(52)
             Select Case normalState
                 Case 183
-                    firstValue = ApproximationMath.ComputeTailValue(argument)
+                    firstValue = ApproximationMath.StandardNormalCdf(argument)
                     normalState = 20
                     GoTo NormalStep
                 Case 184
-                    secondValue = ApproximationMath.ComputeTailValue(argument)
+                    secondValue = ApproximationMath.StandardNormalCdf(argument)
                     normalState = ConstantTable2.ConstantHashValue(86)
                     GoTo NormalStep
                 Case 185

@@ -62,7 +62,7 @@ Module MeanLevel2Solver
             ' Abs keeps Sqrt defined when powtrial is negative, for example when M is small enough
             ' to make r negative.
             alpha = rtry1 * Math.Sqrt(Math.Abs(powtrial / rtry2)) - zalpha
-            Solution.PowerTrial = ApproximationMath.ComputeTailValue(alpha)
+            Solution.PowerTrial = ApproximationMath.StandardNormalCdf(alpha)
             Solution.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Solution.PowerTrial
         Else
             Solution.PowerTrial = ConstantTable2.ConstantKeyValue(5)

@@ -48,7 +48,7 @@ Module MeanLevel2Trials
         Else
             ' Abs keeps Sqrt from returning NaN when Vary and VarZ differ in sign.
             QQ = DeltaS * Sqrt(Abs(Vary / VarZ)) - Q1
-            Q.PowerTrial = ApproximationMath.ComputeTailValue(QQ)
+            Q.PowerTrial = ApproximationMath.StandardNormalCdf(QQ)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial
         End If
         ' Uses the resolved KK2, not K2. Ceiling rounds up, e.g. (10 + 11) * 2 * 1.25 = 52.5 gives

@@ -62,7 +62,7 @@ Module MeanLevel3Solver
         If rtry2 > ConstantTable2.ConstantKeyValue(5) Then
             zalpha = ApproximationMath.SolveLowerBound(ralpha)
             alpha = rtry1 * Math.Sqrt(Math.Abs(powtrial / rtry2)) - zalpha
-            Solution.PowerTrial = ApproximationMath.ComputeTailValue(alpha)
+            Solution.PowerTrial = ApproximationMath.StandardNormalCdf(alpha)
             Solution.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Solution.PowerTrial
         Else
             Solution.PowerTrial = ConstantTable2.ConstantKeyValue(5)

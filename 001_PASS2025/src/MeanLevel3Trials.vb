@@ -62,7 +62,7 @@ Module MeanLevel3Trials
         Else
             FReturn = ApproximationMath.SolveLowerBound(Vn)
             Q1 = DeltaS * Sqrt(Abs(VarZ11 / VarZa)) - FReturn
-            Q.PowerTrial = ApproximationMath.ComputeTailValue(Q1)
+            Q.PowerTrial = ApproximationMath.StandardNormalCdf(Q1)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial
         End If
         ' Uses CC2, which is already whole after the Ceiling above.

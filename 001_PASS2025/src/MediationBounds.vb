@@ -75,7 +75,7 @@ Module MediationBounds
             Dim AlphaTerm As Double = 1.0 - MedType.Alpha / Tails
             Dim Shift As Double = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
 
-            TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+            TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
 
             ' TypeII is always the complement of TypeI on this path.
             TypeII = 1.0 - TypeI

@@ -59,7 +59,7 @@ Module MediationBoundsByDataType
                         ' Two-sided splits alpha, so 0.05 gives 0.975 against 0.95 one-sided.
                         AlphaTerm = 1.0 - MedType.Alpha / Tails
                         Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
-                        TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+                        TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                         TypeII = 1.0 - TypeI
                         Exit Sub
                     End If
@@ -117,7 +117,7 @@ Module MediationBoundsByDataType
                     ZStat = Math.Sqrt(Math.Abs(MedType.N * Num / Denom))
                     AlphaTerm = 1.0 - MedType.Alpha / Tails
                     Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
-                    TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+                    TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                     TypeII = 1.0 - TypeI
                     Exit Sub
 
@@ -148,7 +148,7 @@ Module MediationBoundsByDataType
                         End If
                         AlphaTerm = 1.0 - MedType.Alpha / Tails
                         Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
-                        TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+                        TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                         TypeII = 1.0 - TypeI
                         Exit Sub
                     End If
@@ -216,7 +216,7 @@ Module MediationBoundsByDataType
                     ZStat = Math.Sqrt(Math.Abs(MedType.N * Num / Denom))
                     AlphaTerm = 1.0 - MedType.Alpha / Tails
                     Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
-                    TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+                    TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                     TypeII = 1.0 - TypeI
                     Exit Sub
 

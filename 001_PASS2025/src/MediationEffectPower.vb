@@ -42,7 +42,7 @@ Module MediationEffectPower
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
                 Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
-                Beta = 1 - ApproximationMath.ComputeTailValue(Z)
+                Beta = 1 - ApproximationMath.StandardNormalCdf(Z)
                 Power = 1 - Beta
                 Exit Sub
             End If

@@ -54,7 +54,7 @@ Module MediationPowerCalc
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
                 Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
-                Power = ApproximationMath.ComputeTailValue(Z)
+                Power = ApproximationMath.StandardNormalCdf(Z)
                 Exit Sub
             End If
             Power = ConstantTable2.ConstantKeyValue(9)
@@ -92,7 +92,7 @@ Module MediationPowerCalc
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
                 Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
-                Power = ApproximationMath.ComputeTailValue(Z)
+                Power = ApproximationMath.StandardNormalCdf(Z)
                 Exit Sub
             End If
             Power = ConstantTable2.ConstantKeyValue(9)

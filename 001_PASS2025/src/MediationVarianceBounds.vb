@@ -85,7 +85,7 @@ Module MediationVarianceBounds
             Dim AlphaTerm As Double = 1.0 - MedType.Alpha / Tails
             Dim Shift As Double = Zab - ApproximationMath.SolveLowerBound(AlphaTerm)
 
-            TypeI = 1.0 - ApproximationMath.ComputeTailValue(Shift)
+            TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
             TypeII = 1.0 - TypeI
             Exit Sub
 

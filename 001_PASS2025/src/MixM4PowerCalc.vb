@@ -76,7 +76,7 @@ Module MixM4PowerCalc
                             state = 28
                         Case 179
                             ' Needs the Zvalue step to have run.
-                            Values.PowerTrial = ApproximationMath.ComputeTailValue(Zvalue)
+                            Values.PowerTrial = ApproximationMath.StandardNormalCdf(Zvalue)
                             state = ConstantTable2.ConstantHashValue(87)
                         Case 180
                             Ratio10 = Values.MM10 / Values.M00

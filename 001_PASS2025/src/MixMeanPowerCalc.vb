@@ -149,7 +149,7 @@ Module MixMeanPowerCalc
                                 ZAlpha = ApproximationMath.SolveLowerBound(Prob)
                                 innerState = 10
                             Case 186
-                                Values.PowerTrial = ApproximationMath.ComputeTailValue(Zvalue)
+                                Values.PowerTrial = ApproximationMath.StandardNormalCdf(Zvalue)
                                 innerState = 15
                             Case 187
                                 ' A non-positive Denominator returns a fixed PowerTrial and

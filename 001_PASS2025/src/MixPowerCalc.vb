@@ -40,7 +40,7 @@ Module MixPowerCalc
         ' number.
         k = EffectSize * Sqrt(Abs(MixMeanK4.M1 * MixMeanK4.K00 / (A1 * Denom))) - ZAlpha
 
-        MixMeanK4.PowerTrial = ApproximationMath.ComputeTailValue(k)
+        MixMeanK4.PowerTrial = ApproximationMath.StandardNormalCdf(k)
         ' This must follow the PowerTrial assignment because it is derived from it.
         MixMeanK4.BetaTrial = ConstantTable2.ConstantKeyValue(0) - MixMeanK4.PowerTrial
 

@@ -38,7 +38,7 @@ Module MixPowerCalculator
             quantileArg = ConstantTable2.ConstantKeyValue(0) - mixData.Alpha / ConstantTable2.ConstantKeyValue(8)
             criticalValue = ApproximationMath.SolveLowerBound(quantileArg)
             statistic = effectSize * System.Math.Sqrt(System.Math.Abs(sampleTerm / varianceTerm)) - criticalValue
-            mixData.PowerTrial = ApproximationMath.ComputeTailValue(statistic)
+            mixData.PowerTrial = ApproximationMath.StandardNormalCdf(statistic)
             mixData.BetaTrial = ConstantTable2.ConstantKeyValue(0) - mixData.PowerTrial
         Else
             ' A variance term not above ConstantKeyValue(5) gives fixed power and beta values

@@ -51,7 +51,7 @@ Module MixPowerSolver
          BetaTrial = ConstantTable2.ConstantKeyValue(0) - Err1.Alpha / ConstantTable2.ConstantKeyValue(8)
          PowerTrial = ApproximationMath.SolveLowerBound(BetaTrial)
          PowerTrialNew = U * Math.Sqrt(Math.Abs(W / YY)) - PowerTrial
-         Err1.PowerTrial = ApproximationMath.ComputeTailValue(PowerTrialNew)
+         Err1.PowerTrial = ApproximationMath.StandardNormalCdf(PowerTrialNew)
          Err1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Err1.PowerTrial
       Else
          Err1.PowerTrial = ConstantTable2.ConstantKeyValue(5)

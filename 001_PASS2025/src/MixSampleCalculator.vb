@@ -30,7 +30,7 @@ Module MixSampleCalculator
             Prob = 1.0# - Mix3MeanLevel1.Alpha / 2.0#
             ZAlpha = ApproximationMath.SolveLowerBound(Prob)
             Deviate = z * Sqrt(Abs(PowerTermk / Sum1)) - ZAlpha
-            Mix3MeanLevel1.PowerTrial = ApproximationMath.ComputeTailValue(Deviate)
+            Mix3MeanLevel1.PowerTrial = ApproximationMath.StandardNormalCdf(Deviate)
             Mix3MeanLevel1.BetaTrial = 1.0# - Mix3MeanLevel1.PowerTrial
         Else
             Mix3MeanLevel1.PowerTrial = 0

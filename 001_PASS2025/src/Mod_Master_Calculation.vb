@@ -333,7 +333,7 @@ Module SeriesSolver
                 ' below Lam add nothing.
                 Ind = CDbl(Nc0(CInt(Jd)) > Lam)
                 Ind = Math.Abs(Ind)
-                Term = Ri(CInt(Jd)) * (2 * ApproximationMath.ComputeTailValue(Zs(CInt(Jd))) - 1) * Ind
+                Term = Ri(CInt(Jd)) * (2 * ApproximationMath.StandardNormalCdf(Zs(CInt(Jd))) - 1) * Ind
                 Sum += Term
             Next
             ' A Sum above b means TT is too high, so the upper end moves down.

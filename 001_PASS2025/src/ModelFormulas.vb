@@ -14,7 +14,7 @@ Module ModelFormulas
         ' ConstantHashValue(0); otherwise stats is filled for the recurrence.
         If (If(Not (lowerLimit <= ConstantTable2.ConstantKeyValue(5)), 1, 0) = ConstantTable2.ConstantHashValue(0)) And (If(Not (upperLimit >= ConstantTable2.ConstantKeyValue(0)), 1, 0) = ConstantTable2.ConstantHashValue(0)) Then
             Dim scaled As Double = location / Math.Sqrt(ConstantTable2.ConstantKeyValue(0) + slope * slope)
-            result = ApproximationMath.ComputeTailValue(scaled)
+            result = ApproximationMath.StandardNormalCdf(scaled)
         Else
             Dim stepCode As Integer
             Dim branchCode As Integer
@@ -653,7 +653,7 @@ L5:
                 stepCode = -27
                 GoTo L0
             Case -183
-                probability = ApproximationMath.ComputeTailValue(standardized)
+                probability = ApproximationMath.StandardNormalCdf(standardized)
                 stepCode = -25
                 GoTo L0
             Case -182

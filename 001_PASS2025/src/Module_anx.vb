@@ -79,7 +79,7 @@ Module LogRankCalculator
         Z = Abs(ConstantTable2.ConstantKeyValue(0) - HazardRatio) * Sqrt(Abs(Z)) / (ConstantTable2.ConstantKeyValue(0) + Ratio * HazardRatio)
         ComputeAlphaZ(Alpha, ZAlpha, AnalysisIn1)
         Z = Z - ZAlpha
-        ActualPower = ApproximationMath.ComputeTailValue(Z)
+        ActualPower = ApproximationMath.StandardNormalCdf(Z)
         ActualBeta = ConstantTable2.ConstantKeyValue(0) - ActualPower
     End Sub
 
@@ -146,7 +146,7 @@ Module LogisticRegressionCalc
                 ' only, and Pct is ignored.
                 M = Abs(LogOdds) * Sqrt(Abs(NQuant * P0 * (ConstantTable2.ConstantKeyValue(0) - P0))) - ZAlpha
             End If
-            Beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(M)
+            Beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(M)
         End If
         BetaOut = Beta
     End Sub
@@ -279,8 +279,8 @@ Module MccCalculator
         ' Both limits share the mean, shift and SE and differ only by plus or minus Z times SD.
         ZLow = (MeanValue - Shift - Z * SD) / SE
         ZHigh = (MeanValue - Shift + Z * SD) / SE
-        CdfLow = ApproximationMath.ComputeTailValue(ZLow)
-        CdfHigh = ApproximationMath.ComputeTailValue(ZHigh)
+        CdfLow = ApproximationMath.StandardNormalCdf(ZLow)
+        CdfHigh = ApproximationMath.StandardNormalCdf(ZHigh)
         Power = CdfLow - CdfHigh + ConstantTable2.ConstantKeyValue(0)
         Beta = ConstantTable2.ConstantKeyValue(0) - Power
     End Sub

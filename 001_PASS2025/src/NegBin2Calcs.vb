@@ -246,7 +246,7 @@ Module NegBin2Calcs
         ' Ratio of exactly one gives no effect term.
         rrs = (System.Math.Sqrt(ss.N1) * System.Math.Abs(System.Math.Log(ss.Ratio)) - zalpha * System.Math.Sqrt(varb)) / System.Math.Sqrt(vara)
 
-        power2 = ApproximationMath.ComputeTailValue(rrs)
+        power2 = ApproximationMath.StandardNormalCdf(rrs)
 
 7350:
 

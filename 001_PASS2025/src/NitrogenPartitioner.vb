@@ -163,11 +163,11 @@ Module NitrogenPartitioner
             Case 1
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha
                 T = ApproximationMath.SolveLowerBound(A) - Z
-                P = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(T)
+                P = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(T)
                 l.CalculatedPower = P
             Case 2
                 T = ApproximationMath.SolveLowerBound(l.Alpha) - Z
-                P = ApproximationMath.ComputeTailValue(T)
+                P = ApproximationMath.StandardNormalCdf(T)
                 l.CalculatedPower = P
             Case 3
                 A = l.Alpha / ConstantTable2.ConstantKeyValue(8)
@@ -175,8 +175,8 @@ Module NitrogenPartitioner
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha / ConstantTable2.ConstantKeyValue(8)
                 TLow = ZLow - Z
                 TUp = ApproximationMath.SolveLowerBound(A) - Z
-                PLow = ApproximationMath.ComputeTailValue(TLow)
-                PUp = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(TUp)
+                PLow = ApproximationMath.StandardNormalCdf(TLow)
+                PUp = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(TUp)
                 l.CalculatedPower = PLow + PUp
         End Select
     End Sub

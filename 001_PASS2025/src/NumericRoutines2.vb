@@ -83,7 +83,7 @@ Module NumericRoutines2
                 Case 1
                     quantile = 1 - alpha / sides / 2
                     zValue = ApproximationMath.SolveLowerBound(quantile) / Math.Sqrt(infoTimes(look))
-                    cumulative(look) = 2 * (1 - ApproximationMath.ComputeTailValue(zValue))
+                    cumulative(look) = 2 * (1 - ApproximationMath.StandardNormalCdf(zValue))
                 Case 2
                     cumulative(look) = alpha / sides * Math.Log(1 + (eValue - 1) * infoTimes(look))
                 Case 3
@@ -212,9 +212,9 @@ Module NumericRoutines2
         stepSize = (upperBounds(look - 1) - lowerBounds(look - 1)) / gridCounts(look - 1)
         For point = 1 To gridCounts(look - 1) + 1
             position = lowerBounds(look - 1) + stepSize * (point - 1)
-            middleValues(point) = (ApproximationMath.ComputeTailValue((upperBounds(look) - position) / scale) - ApproximationMath.ComputeTailValue((lowerBounds(look) - position) / scale)) * density(point)
-            upperValues(point) = (1 - ApproximationMath.ComputeTailValue((upperBounds(look) - position) / scale)) * density(point)
-            lowerValues(point) = ApproximationMath.ComputeTailValue((lowerBounds(look) - position) / scale) * density(point)
+            middleValues(point) = (ApproximationMath.StandardNormalCdf((upperBounds(look) - position) / scale) - ApproximationMath.StandardNormalCdf((lowerBounds(look) - position) / scale)) * density(point)
+            upperValues(point) = (1 - ApproximationMath.StandardNormalCdf((upperBounds(look) - position) / scale)) * density(point)
+            lowerValues(point) = ApproximationMath.StandardNormalCdf((lowerBounds(look) - position) / scale) * density(point)
         Next point
         AccumulateSums(middleValues, gridCounts(look - 1), stepSize, middleSum)
         AccumulateSums(upperValues, gridCounts(look - 1), stepSize, upperSum)
@@ -301,9 +301,9 @@ Module NumericRoutines2
             End If
         Next look
 
-        exitProbs(1) = 1 - (ApproximationMath.ComputeTailValue(upperBounds(1) - drift * information(1) / stdIncrements(1)) - ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * information(1) / stdIncrements(1)))
-        upperProbs(1) = 1 - ApproximationMath.ComputeTailValue(upperBounds(1) - drift * information(1) / stdIncrements(1))
-        lowerProbs(1) = ApproximationMath.ComputeTailValue(lowerBounds(1) - drift * information(1) / stdIncrements(1))
+        exitProbs(1) = 1 - (ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * information(1) / stdIncrements(1)) - ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * information(1) / stdIncrements(1)))
+        upperProbs(1) = 1 - ApproximationMath.StandardNormalCdf(upperBounds(1) - drift * information(1) / stdIncrements(1))
+        lowerProbs(1) = ApproximationMath.StandardNormalCdf(lowerBounds(1) - drift * information(1) / stdIncrements(1))
         ' The notes text is captured once and each progress line is written on top of it, so the
         ' panel shows only the latest look instead of a growing list.
         notesText = RichTextFormatter.GetTaggedText(panel.RichTextBox_Notes)
@@ -371,7 +371,7 @@ Module NumericRoutines2
             upperBounds(1) = -boundaryLimit
             If upperBounds(1) > maxBoundary Then
                 upperBounds(1) = maxBoundary
-                increments(1) = sides * (1 - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                increments(1) = sides * (1 - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulative(1) = increments(1)
                 If lookCount > 1 Then
                     increments(2) = cumulative(2) - cumulative(1)
@@ -387,7 +387,7 @@ Module NumericRoutines2
             upperBounds(1) = ApproximationMath.SolveLowerBound(1 - increments(1) / sides)
             If upperBounds(1) > maxBoundary Then
                 upperBounds(1) = maxBoundary
-                increments(1) = sides * (1 - ApproximationMath.ComputeTailValue(upperBounds(1)))
+                increments(1) = sides * (1 - ApproximationMath.StandardNormalCdf(upperBounds(1)))
                 cumulative(1) = increments(1)
                 If lookCount > 1 Then
                     increments(2) = cumulative(2) - cumulative(1)
@@ -513,7 +513,7 @@ Module NumericRoutines2
         stepSize = (upper - lower) / gridCount
         For point = 1 To gridCount + 1
             gridPoint = lower + stepSize * (point - 1)
-            values(point) = density(point) * (1 - ApproximationMath.ComputeTailValue((position - gridPoint) / scale))
+            values(point) = density(point) * (1 - ApproximationMath.StandardNormalCdf((position - gridPoint) / scale))
         Next point
         AccumulateSums(values, gridCount, stepSize, total)
         Return total

@@ -266,7 +266,7 @@ Module OptionMath
 					' sampleSize must not be negative, or Math.Sqrt returns NaN.
 					zScore = Math.Abs(transformedNull - transformedAlt) * Math.Sqrt(sampleSize) - zCritical * sdNull
 					zScore /= sdAlt
-					power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zScore)
+					power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zScore)
 				Else
 					power = ConstantTable2.ConstantKeyValue(0)
 				End If

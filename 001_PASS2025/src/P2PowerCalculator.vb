@@ -48,8 +48,8 @@ Module P2PowerCalculator
                 If Term3 > 0 Then
                     BetaRoot = ZLower / Term3
                     Alpha2 = ZUpper / Term3
-                    Power1 = ApproximationMath.ComputeTailValue(BetaRoot)
-                    Power2 = 1 - ApproximationMath.ComputeTailValue(Alpha2)
+                    Power1 = ApproximationMath.StandardNormalCdf(BetaRoot)
+                    Power2 = 1 - ApproximationMath.StandardNormalCdf(Alpha2)
                     Select Case P2.AltHypo
                         Case 0
                             P2.PowerTrial = Power1 + Power2
@@ -100,8 +100,8 @@ Module P2PowerCalculator
                 If Term1 > 0 Then
                     BetaRoot = ZLPT / Term1
                     Alpha2 = ZUPT / Term1
-                    Power1 = ApproximationMath.ComputeTailValue(BetaRoot)
-                    Power2 = 1 - ApproximationMath.ComputeTailValue(Alpha2)
+                    Power1 = ApproximationMath.StandardNormalCdf(BetaRoot)
+                    Power2 = 1 - ApproximationMath.StandardNormalCdf(Alpha2)
                     Select Case P2.AltHypo
                         Case 0
                             P2.PowerTrial = Power1 + Power2

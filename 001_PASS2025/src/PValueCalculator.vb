@@ -135,15 +135,15 @@ Module PValueCalculator
                 ' and NaN passes through both clamps at the end unchanged.
                 zStat = Math.Sqrt(z) * Math.Abs(Math.Log(rq)) / sqrtN
                 zu = zStat - mmbf
-                GetMIN_Q = ApproximationMath.ComputeTailValue(zu)
+                GetMIN_Q = ApproximationMath.StandardNormalCdf(zu)
             Case Enums._AltHypoDirection2.Up
                 zStat = Math.Sqrt(z) * (Math.Log(rq) - Math.Log(q)) / sqrtN
                 zu = zStat - mmbf
-                GetMIN_Q = ApproximationMath.ComputeTailValue(zu)
+                GetMIN_Q = ApproximationMath.StandardNormalCdf(zu)
             Case Enums._AltHypoDirection2.Down
                 zStat = Math.Sqrt(z) * (Math.Log(q) - Math.Log(rq)) / sqrtN
                 zu = zStat - mmbf
-                GetMIN_Q = ApproximationMath.ComputeTailValue(zu)
+                GetMIN_Q = ApproximationMath.StandardNormalCdf(zu)
             ' Equivalence takes the upper-side tail minus the lower-side tail, with the shift
             ' subtracted on one side and added on the other. The difference can go negative, and
             ' the floor clamp below lifts it.
@@ -152,10 +152,10 @@ Module PValueCalculator
                 mmbf = Math.Abs(ApproximationMath.SolveLowerBound(PTSLevel))
                 zStat = Math.Sqrt(z) * (Math.Log(q) - Math.Log(rq)) / sqrtN
                 zu = zStat - mmbf
-                GetMIN_Q = ApproximationMath.ComputeTailValue(zu)
+                GetMIN_Q = ApproximationMath.StandardNormalCdf(zu)
                 zStat = Math.Sqrt(z) * (Math.Log(rq0) - Math.Log(rq)) / sqrtN
                 zu = zStat + mmbf
-                GetMIN_Q = GetMIN_Q - ApproximationMath.ComputeTailValue(zu)
+                GetMIN_Q = GetMIN_Q - ApproximationMath.StandardNormalCdf(zu)
 
         End Select
 

@@ -158,7 +158,7 @@ Module PanelSolver2
 		' is reported.
 		If sd > ConstantTable2.ConstantKeyValue(5) Then
 			z = z / sd
-			p1.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(z)
+			p1.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(z)
 			p1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - p1.PowerTrial
 		Else
 			p1.PowerTrial = ConstantTable2.ConstantKeyValue(5)

@@ -200,7 +200,7 @@ L8:
         End If
     End Sub
     ''' <summary>
-    ''' Output is replaced by ComputeTailValue only when spread, both ratios, their quotient and
+    ''' Output is replaced by StandardNormalCdf only when spread, both ratios, their quotient and
     ''' scaleRoot all pass their guards. Any failed guard jumps to L18.
     ''' </summary>
     Private Sub EstimateOutput(ByRef state As SolverState)
@@ -325,7 +325,7 @@ L16:
                 tailKey = ConstantTable2.ConstantHashValue(25)
                 GoTo L15
 L17:
-                state.Output = ApproximationMath.ComputeTailValue(zScore)
+                state.Output = ApproximationMath.StandardNormalCdf(zScore)
             End If
         End If
 L18:

@@ -80,7 +80,7 @@ Module ParameterCalculator
 		designEffect = (ConstantTable2.ConstantKeyValue(0) - cr.Rho) / cr.M + cr.Rho + cr.Rho * cr.COV * cr.COV
 		' Inverts the ComputeK relation to get z, then maps the tail value to CL.
 		z = Math.Sqrt(Math.Abs(cr.K * cr.HW * cr.HW / (cr.S * cr.S * designEffect)))
-		tail = ApproximationMath.ComputeTailValue(z)
+		tail = ApproximationMath.StandardNormalCdf(z)
 		cr.CL = ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(8) * (tail - ConstantTable2.ConstantKeyValue(0))
 
 	End Sub

@@ -249,7 +249,7 @@ TailStep:
                     tailState = 24
                     GoTo TailStep
                 Case 180
-                    lowerTail = ApproximationMath.ComputeTailValue(lowerZ)
+                    lowerTail = ApproximationMath.StandardNormalCdf(lowerZ)
                     tailState = ConstantTable2.ConstantHashValue(458)
                     GoTo TailStep
                 Case 181
@@ -265,7 +265,7 @@ TailStep:
                     tailState = 25
                     GoTo TailStep
                 Case 183
-                    upperTail = ApproximationMath.ComputeTailValue(upperZ)
+                    upperTail = ApproximationMath.StandardNormalCdf(upperZ)
                     tailState = 26
                     GoTo TailStep
                 Case 184

@@ -130,7 +130,7 @@ Module PassCalculator2
         Else
             test = ConstantTable2.ConstantKeyValue(6)
         End If
-        Pias = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(test)
+        Pias = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(test)
         If a <> 0 Then Pias = Pias * ConstantTable2.ConstantKeyValue(8)
     End Sub
 

@@ -122,15 +122,15 @@ Module PassEquivalenceModule
 		Select Case DoledTempV.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				Arg = (MeanDiff * RootN - t1 * SigmaNull + Correction) / SigmaAlt
-				DoledTempV.BetaTrial = ApproximationMath.ComputeTailValue(Arg)
+				DoledTempV.BetaTrial = ApproximationMath.StandardNormalCdf(Arg)
 			Case ConstantTable2.ConstantHashValue(2)
 				Arg = (t1 * SigmaNull - MeanDiff * RootN + Correction) / SigmaAlt
-				DoledTempV.BetaTrial = ApproximationMath.ComputeTailValue(Arg)
+				DoledTempV.BetaTrial = ApproximationMath.StandardNormalCdf(Arg)
 			Case Else
 				Arg = (MeanDiff * RootN - ZLower * SigmaNull + Correction) / SigmaAlt
-				PowerLower = ApproximationMath.ComputeTailValue(Arg)
+				PowerLower = ApproximationMath.StandardNormalCdf(Arg)
 				Arg = (ZUpper * SigmaNull - MeanDiff * RootN + Correction) / SigmaAlt
-				PowerUpper = ApproximationMath.ComputeTailValue(Arg)
+				PowerUpper = ApproximationMath.StandardNormalCdf(Arg)
 				' Beta in the two-sided case combines both tail probabilities minus
 				' ConstantKeyValue(0).
 				DoledTempV.BetaTrial = PowerLower + PowerUpper - ConstantTable2.ConstantKeyValue(0)

@@ -18,13 +18,13 @@ Module PassLogRegBounds
         LamPr = System.Math.Abs(RN0 * H) * System.Math.Sqrt(System.Math.Abs(Psig * z * (ConstantTable2.ConstantKeyValue(0) - SHRPE))) - ZX
 
         If PassLogReg.AltHypo = 0 Then
-            BSig = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(LamPr)
+            BSig = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(LamPr)
             Exit Sub
         End If
 
         ' Any AltHypo other than 0 scales the tail result and caps it with Min at
         ' ConstantKeyValue(0).
-        BSig = System.Math.Min(ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(LamPr)), ConstantTable2.ConstantKeyValue(0))
+        BSig = System.Math.Min(ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(LamPr)), ConstantTable2.ConstantKeyValue(0))
     End Sub
     '--------------------------------------------
 
@@ -42,7 +42,7 @@ Module PassLogRegBounds
         ComputeHypoPValue(Lam, PassLogReg.AltHypo, X)
 
         LamPr = System.Math.Abs(RN0 * H) * System.Math.Sqrt(System.Math.Abs(BSig * z * (ConstantTable2.ConstantKeyValue(0) - SHRPE))) - X
-        TH = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(LamPr)
+        TH = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(LamPr)
     End Sub        ' ComputeUpperBound
     '---------------------------------------
 

@@ -369,7 +369,7 @@ Step5:
 Step6:
 			Select Case state1
 				Case -179
-					power = ApproximationMath.ComputeTailValue(zStat)
+					power = ApproximationMath.StandardNormalCdf(zStat)
 					state1 = -28
 					GoTo Step0
 				Case -178
@@ -473,7 +473,7 @@ Step6:
 					state1 = 5
 					GoTo Step0
 				Case 179
-					alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zStat)
+					alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zStat)
 					state1 = 6
 					GoTo Step0
 				Case 180

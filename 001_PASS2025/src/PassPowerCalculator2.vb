@@ -142,7 +142,7 @@ Module PassPowerCalculator2
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
                 Delta = Delta * num2
                 eff = Delta - theta2
-                PR.PowerTrial = ApproximationMath.ComputeTailValue(eff)
+                PR.PowerTrial = ApproximationMath.StandardNormalCdf(eff)
             Case 2
                 Dim powerA As Double
                 Dim TNR1 As Double
@@ -172,7 +172,7 @@ Module PassPowerCalculator2
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
                 Delta = Delta * num2
                 eff = Delta - theta2
-                PR.PowerTrial = ApproximationMath.ComputeTailValue(eff)
+                PR.PowerTrial = ApproximationMath.StandardNormalCdf(eff)
 
         End Select
 

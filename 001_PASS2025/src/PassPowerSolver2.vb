@@ -429,19 +429,19 @@ Module PassPowerSolver2
                 End Select
                 Select Case tt.AltHypo
                     Case PASS_2025.Enums._AltHypo.Positive
-                        P.T(TestNo).Beta = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
+                        P.T(TestNo).Beta = ApproximationMath.StandardNormalCdf((Sqrt(NSample) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
                         If P.T(TestNo).Beta < ConstantTable2.ConstantKeyValue(5) Then P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(5)
                         If P.T(TestNo).Beta > ConstantTable2.ConstantKeyValue(0) Then P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(0)
                         P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(0) - P.T(TestNo).Beta
                     Case PASS_2025.Enums._AltHypo.Negative
-                        P.T(TestNo).Power = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt)
+                        P.T(TestNo).Power = ApproximationMath.StandardNormalCdf((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt)
                         If P.T(TestNo).Power < ConstantTable2.ConstantKeyValue(5) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(5)
                         If P.T(TestNo).Power > ConstantTable2.ConstantKeyValue(0) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(0)
                         P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(0) - P.T(TestNo).Power
                     Case PASS_2025.Enums._AltHypo.TwoSided
                         ' The two-sided power is the sum of the two one-sided tails. NSample and
                         ' P.N hold the same value here.
-                        P.T(TestNo).Power = ApproximationMath.ComputeTailValue((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Sqrt(P.N) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
+                        P.T(TestNo).Power = ApproximationMath.StandardNormalCdf((Sqrt(NSample) * direction - c * zcrit2 - ZAlpha * zrefcrit) / SigmaAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((Sqrt(P.N) * direction + c * zcrit2 + ZAlpha * zrefcrit) / SigmaAlt)
                         If P.T(TestNo).Power < ConstantTable2.ConstantKeyValue(5) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(5)
                         If P.T(TestNo).Power > ConstantTable2.ConstantKeyValue(0) Then P.T(TestNo).Power = ConstantTable2.ConstantKeyValue(0)
                         P.T(TestNo).Beta = ConstantTable2.ConstantKeyValue(0) - P.T(TestNo).Power

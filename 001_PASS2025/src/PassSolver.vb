@@ -707,7 +707,7 @@ L12:
             finalState = finalState Xor ConstantTable2.ConstantHashValue(53)
             Select Case finalState
                 Case -179
-                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
                     finalState = -31
                     GoTo L12
                 Case -178
@@ -839,7 +839,7 @@ L13:
                     finalState = 0
                     GoTo L13
                 Case 175
-                    alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic)
+                    alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic)
                     finalState = 31
                     GoTo L13
                 Case 176
@@ -851,7 +851,7 @@ L14:
 L15:
             ' The tail complement is multiplied by ConstantKeyValue(8) for every hypothesis code
             ' other than ConstantHashValue(1).
-            alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(statistic))
+            alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(statistic))
             Exit Sub
         End If
         ' If nullSpread fails its test, alpha is set to ConstantKeyValue(0) and no statistic is

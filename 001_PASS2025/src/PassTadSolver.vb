@@ -255,7 +255,7 @@ Module PassTadSolver
         ' Abs drops the sign of Zw. A zero LamR makes PXT infinite or NaN.
         Dim PXT As Double = nD * ZX / LamR - System.Math.Abs(Zw) / LamR
 
-        ECS = ApproximationMath.ComputeTailValue(PXT)
+        ECS = ApproximationMath.StandardNormalCdf(PXT)
         Psig = ConstantTable2.ConstantKeyValue(0) - ECS
 
     End Sub        ' ComputeStepOffset

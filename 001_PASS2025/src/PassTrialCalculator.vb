@@ -174,12 +174,12 @@ L3:
 
         Select Case trial.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                trial.BetaTrial = ApproximationMath.ComputeTailValue((-tjbar * w3 + rho + ssbar) / d3)
+                trial.BetaTrial = ApproximationMath.StandardNormalCdf((-tjbar * w3 + rho + ssbar) / d3)
             Case ConstantTable2.ConstantHashValue(2)
-                trial.BetaTrial = ApproximationMath.ComputeTailValue((tjbar * w3 - rho + ssbar) / d3)
+                trial.BetaTrial = ApproximationMath.StandardNormalCdf((tjbar * w3 - rho + ssbar) / d3)
             Case Else
-                betaLower = ApproximationMath.ComputeTailValue((-zLower * w3 + rho + ssbar) / d3)
-                betaUpper = ApproximationMath.ComputeTailValue((zUpper * w3 - rho + ssbar) / d3)
+                betaLower = ApproximationMath.StandardNormalCdf((-zLower * w3 + rho + ssbar) / d3)
+                betaUpper = ApproximationMath.StandardNormalCdf((zUpper * w3 - rho + ssbar) / d3)
                 trial.BetaTrial = betaLower + betaUpper - ConstantTable2.ConstantKeyValue(0)
         End Select
         trial.PowerTrial = ConstantTable2.ConstantKeyValue(0) - trial.BetaTrial
@@ -556,12 +556,12 @@ L0:
                     lowerZ = (-result.Residual - result.Median) / stdDev + result.ZValue / lowerScale
                     If upperZ - lowerZ > ConstantTable2.ConstantKeyValue(5) Then
                         result.Mean = ConstantTable2.ConstantKeyValue(0) -
-                                      (ApproximationMath.ComputeTailValue(upperZ) - ApproximationMath.ComputeTailValue(lowerZ))
+                                      (ApproximationMath.StandardNormalCdf(upperZ) - ApproximationMath.StandardNormalCdf(lowerZ))
                     Else
                         result.Mean = ConstantTable2.ConstantKeyValue(0)
                     End If
                     If result.Median > -result.Residual Then
-                        result.Sigma = ApproximationMath.ComputeTailValue(lowerZ)
+                        result.Sigma = ApproximationMath.StandardNormalCdf(lowerZ)
                         GoTo L5
                     End If
                     result.Sigma = ConstantTable2.ConstantKeyValue(0)
@@ -591,7 +591,7 @@ L2:
                 upperState = -27
                 GoTo L2
             Case -177
-                result.Sigma = ApproximationMath.ComputeTailValue(upperZ)
+                result.Sigma = ApproximationMath.StandardNormalCdf(upperZ)
                 upperState = SampleSizeCalculator2.SelectConstant(73)
                 GoTo L2
             Case -176

@@ -198,7 +198,7 @@ Module PipeSolver
         ' scales it by 10.
         lowerZ = Math.Sqrt(design.N) * (Math.Log(design.ThetaL) - Math.Log(design.Theta1)) / Math.Sqrt(totalVariance) + zAlpha
         upperZ = Math.Sqrt(design.N) * (Math.Log(design.ThetaU) - Math.Log(design.Theta1)) / Math.Sqrt(totalVariance) - zAlpha
-        design.PowerTrial = ApproximationMath.ComputeTailValue(upperZ) - ApproximationMath.ComputeTailValue(lowerZ)
+        design.PowerTrial = ApproximationMath.StandardNormalCdf(upperZ) - ApproximationMath.StandardNormalCdf(lowerZ)
         ' These two checks clamp PowerTrial between ConstantKeyValue(5) and ConstantKeyValue(0),
         ' whatever the tail difference gives.
         If design.PowerTrial < ConstantTable2.ConstantKeyValue(5) Then

@@ -250,11 +250,11 @@ Module Poisson2Model
             ' ln(RL), minus a3*sqrt(n), then scaled by sqrt(a2).
             zLower = Math.Sqrt(pPoisson2.N1) * lowDiff - a3 * Math.Sqrt(n)
             zLower /= Math.Sqrt(a2)
-            zLower = ApproximationMath.ComputeTailValue(zLower)
+            zLower = ApproximationMath.StandardNormalCdf(zLower)
             upDiff = Math.Log(pPoisson2.RU) - lnLRatio
             zUpper = Math.Sqrt(pPoisson2.N1) * upDiff - a3 * Math.Sqrt(i)
             zUpper /= Math.Sqrt(a2)
-            zUpper = ApproximationMath.ComputeTailValue(zUpper)
+            zUpper = ApproximationMath.StandardNormalCdf(zUpper)
             ' Combines the two one-sided tail values. Max keeps the result from dropping below the
             ' floor.
             pPoisson2.Power = zLower + zUpper - ConstantTable2.ConstantKeyValue(0)

@@ -216,7 +216,7 @@ Module Poisson2Solver
                 ' negative.
                 variance = Math.Sqrt(Math.Abs(variance))
                 zValue = (zCrit * variance - shift) / variance
-                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zValue)
+                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zValue)
             Case 1
                 If work.L1 < work.L21 Then
                     ratio = work.T1 * work.N1 / (work.T2 * work.N2)
@@ -237,7 +237,7 @@ Module Poisson2Solver
                     altRoot2 = Math.Sqrt(rateRatio * (ConstantTable2.ConstantKeyValue(0) + rateRatio * scaled))
                     zValue = (zCrit * nullRoot2 - effect2) / altRoot2
                 End If
-                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zValue)
+                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zValue)
             Case 2
                 If work.L1 < work.L21 Then
                     ratio = work.T1 * work.N1 / (work.T2 * work.N2)
@@ -265,7 +265,7 @@ Module Poisson2Solver
                 End If
                 variance = Math.Sqrt(Math.Abs(variance))
                 zValue = (zCrit * variance - shift) / variance
-                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zValue)
+                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zValue)
             Case 3
                 If work.L1 < work.L21 Then
                     ratio = work.T1 * work.N1 / (work.T2 * work.N2)
@@ -290,7 +290,7 @@ Module Poisson2Solver
                 End If
                 variance = Math.Sqrt(Math.Abs(variance))
                 zValue = (zCrit * variance - shift) / variance
-                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zValue)
+                work.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zValue)
             Case 4
                 If work.L1 < work.L21 Then
                     exposure1 = work.T1 * work.N1
@@ -316,7 +316,7 @@ Module Poisson2Solver
                 zValue = (gap * Math.Sqrt(total) - zCrit * rootNum) / rootDen
                 ' Unlike the other cases, power is the tail value itself, because zValue puts the
                 ' effect term first and subtracts the critical term.
-                work.Power = ApproximationMath.ComputeTailValue(zValue)
+                work.Power = ApproximationMath.StandardNormalCdf(zValue)
         End Select
         design.Power = work.Power
     End Sub

@@ -246,7 +246,7 @@ Module PoissonDiffSolver
 		End If
 
 		ZValue = CurrentX / CurrentVariance - TempPower
-		ls.Power = ApproximationMath.ComputeTailValue(ZValue)
+		ls.Power = ApproximationMath.StandardNormalCdf(ZValue)
 
 		Exit Sub
 
@@ -263,7 +263,7 @@ PoisDiffSqrtTest:
 		End If
 
 		ZValue = CurrentX / CurrentVariance - TempPower
-		ls.Power = ApproximationMath.ComputeTailValue(ZValue)
+		ls.Power = ApproximationMath.StandardNormalCdf(ZValue)
 
 	End Sub
 

@@ -207,7 +207,7 @@ Module PoissonFitter
                 ' magnitude is used instead.
                 X3b = System.Math.Sqrt(System.Math.Abs(X3b))
                 Z = (TAlp * X3b - X2) / X3b
-                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
 
             Case 1
                 If BWork.L1 < BWork.L2a Then
@@ -229,7 +229,7 @@ Module PoissonFitter
                     X1 = Math.Sqrt(Ratio * (ConstantTable2.ConstantKeyValue(0) + Ratio * Scale))
                     Z = (TAlp * X3a - X3b) / X1
                 End If
-                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
 
             Case 2
                 If BWork.L1 < BWork.L2a Then
@@ -257,7 +257,7 @@ Module PoissonFitter
                 End If
                 X3b = Math.Sqrt(System.Math.Abs(X3b))
                 Z = (TAlp * X3b - X2) / X3b
-                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
 
             Case 3
                 If BWork.L1 < BWork.L2a Then
@@ -275,7 +275,7 @@ Module PoissonFitter
                 End If
                 X3b = System.Math.Sqrt(System.Math.Abs(X3b))
                 Z = (TAlp * X3b - X2) / X3b
-                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+                BWork.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
 
             ' Here Z is built with the opposite sign, so Power is the tail value itself, not one
             ' minus it as in cases 0 to 3. X1 adds ConstantKeyValue(180) to the expected count
@@ -301,7 +301,7 @@ Module PoissonFitter
                 Root1 = System.Math.Sqrt(System.Math.Abs(Ratio2 + X2))
                 Root2 = System.Math.Sqrt(System.Math.Abs(ConstantTable2.ConstantKeyValue(0) + Ratio2))
                 Z = (Diff * System.Math.Sqrt(X1) - TAlp * Root1) / Root2
-                BWork.Power = ApproximationMath.ComputeTailValue(Z)
+                BWork.Power = ApproximationMath.StandardNormalCdf(Z)
 
         End Select
         ' Only Power is written back. Working on a deep copy keeps every other field of B

@@ -291,11 +291,11 @@ Module PoissonPowerCalculator
                     FNcr.Power = FNcr.Power / Sqrt(Var0)
                     ' Direction 0 takes the complement of the tail value; other directions use the
                     ' tail value as is.
-                    FNcr.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(FNcr.Power)
+                    FNcr.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(FNcr.Power)
                 Case Else
                     FNcr.Power = Sqrt(FNcr.N1) * (Log(FNcr.RR0) - Log(FNcr.L21 / FNcr.L1)) - ZAlpha * Sqrt(VarA)
                     FNcr.Power = FNcr.Power / Sqrt(Var0)
-                    FNcr.Power = ApproximationMath.ComputeTailValue(FNcr.Power)
+                    FNcr.Power = ApproximationMath.StandardNormalCdf(FNcr.Power)
             End Select
         Else
             FNcr.Power = ConstantTable2.ConstantKeyValue(9)

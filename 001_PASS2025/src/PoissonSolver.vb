@@ -243,11 +243,11 @@ Module PoissonSolver
                 ' Sqrt(N1). N2 enters only through Ratio in the variances.
                 Ans.Power = Math.Sqrt(Ans.N1) * (Math.Log(Ans.RR0) - Math.Log(Ans.L2a / Ans.L1)) - ZAlpha * Math.Sqrt(VarH0)
                 Ans.Power = Ans.Power / Math.Sqrt(VarH1)
-                Ans.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Ans.Power)
+                Ans.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Ans.Power)
             Else
                 Ans.Power = Math.Sqrt(Ans.N1) * (Math.Log(Ans.RR0) - Math.Log(Ans.L2a / Ans.L1)) - ZAlpha * Math.Sqrt(VarH0)
                 Ans.Power = Ans.Power / Math.Sqrt(VarH1)
-                Ans.Power = ApproximationMath.ComputeTailValue(Ans.Power)
+                Ans.Power = ApproximationMath.StandardNormalCdf(Ans.Power)
             End If
         Else
             Ans.Power = ConstantTable2.ConstantKeyValue(9)

@@ -272,11 +272,11 @@ Friend Module PoissonSolver2
                 ' tail value is complemented for Larger.
                 _f.Power = Math.Sqrt(_f.N1) * (Math.Log(_f.RR0) - Math.Log(_f.L2a / _f.L1)) - corralpha * Math.Sqrt(varis)
                 _f.Power = _f.Power / Math.Sqrt(kappa)
-                _f.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(_f.Power)
+                _f.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(_f.Power)
             Else
                 _f.Power = Math.Sqrt(_f.N1) * (Math.Log(_f.RR0) - Math.Log(_f.L2a / _f.L1)) - corralpha * Math.Sqrt(varis)
                 _f.Power = _f.Power / Math.Sqrt(kappa)
-                _f.Power = ApproximationMath.ComputeTailValue(_f.Power)
+                _f.Power = ApproximationMath.StandardNormalCdf(_f.Power)
             End If
 
         Else

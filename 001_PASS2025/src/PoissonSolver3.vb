@@ -281,11 +281,11 @@ Module PoissonSolver3
             distL = T - logRL
             zL = Math.Sqrt(work.N1) * distL - zAlpha * Math.Sqrt(DispL)
             zL /= Math.Sqrt(Disp)
-            zL = ApproximationMath.ComputeTailValue(zL)
+            zL = ApproximationMath.StandardNormalCdf(zL)
             distU = Math.Log(work.RU) - T
             zU = Math.Sqrt(work.N1) * distU - zAlpha * Math.Sqrt(DispU)
             zU /= Math.Sqrt(Disp)
-            zU = ApproximationMath.ComputeTailValue(zU)
+            zU = ApproximationMath.StandardNormalCdf(zU)
             work.Power = zL + zU - ConstantTable2.ConstantKeyValue(0)
             ' Keeps the combined value from falling below the floor constant when the two tail
             ' terms sum to less than one.

@@ -234,11 +234,11 @@ Lab44:
                 ' = 100, RR0 = 1.5 and L2a = L1 give a first term of 10*0.405 = 4.05.
                 StucCopy.Power = Math.Sqrt(StucCopy.N1) * (Math.Log(StucCopy.RR0) - Math.Log(StucCopy.L2a / StucCopy.L1)) - xB * Math.Sqrt(t11)
                 StucCopy.Power = StucCopy.Power / Math.Sqrt(Sg2)
-                StucCopy.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(StucCopy.Power)
+                StucCopy.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(StucCopy.Power)
             Else
                 StucCopy.Power = Math.Sqrt(StucCopy.N1) * (Math.Log(StucCopy.RR0) - Math.Log(StucCopy.L2a / StucCopy.L1)) - xB * Math.Sqrt(t11)
                 StucCopy.Power = StucCopy.Power / Math.Sqrt(Sg2)
-                StucCopy.Power = ApproximationMath.ComputeTailValue(StucCopy.Power)
+                StucCopy.Power = ApproximationMath.StandardNormalCdf(StucCopy.Power)
             End If
         Else
             StucCopy.Power = ConstantTable2.ConstantKeyValue(9)

@@ -246,13 +246,13 @@ Module PoissonSolver5
                             c.Power = Sqrt(c.N1) * (Log(c.RR0) - Log(c.L2a / c.L1)) - par * Sqrt(temp)
 
                             c.Power = c.Power / Sqrt(tmp)
-                            c.Power = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(c.Power))
+                            c.Power = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(c.Power))
 
                         Case Else
                             c.Power = Sqrt(c.N1) * (Log(c.RR0) - Log(c.L2a / c.L1)) - par * Sqrt(temp)
 
                             c.Power = c.Power / Sqrt(tmp)
-                            c.Power = ApproximationMath.ComputeTailValue(c.Power)
+                            c.Power = ApproximationMath.StandardNormalCdf(c.Power)
 
                     End Select
                 Case Else

@@ -258,17 +258,17 @@ PAS:
                 Select Case tempalt
                     Case _AltHypo2.OneTail1
                         incr = (len1 - alpha * Math.Sqrt(denom)) / Math.Sqrt(stdev)
-                        .Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(incr)
+                        .Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(incr)
                     Case _AltHypo2.OneTail2
                         incr = (len1 - alpha * Math.Sqrt(denom)) / Math.Sqrt(stdev)
-                        .Power = ApproximationMath.ComputeTailValue(incr)
+                        .Power = ApproximationMath.StandardNormalCdf(incr)
                     Case _AltHypo2.TwoTail
                         powerX = (len1 - alpha * Math.Sqrt(denom)) / Math.Sqrt(stdev)
 
                         X = (len1 + alpha * Math.Sqrt(denom)) / Math.Sqrt(stdev)
                         ' Two-tailed power adds the tail probabilities beyond the lower and upper
                         ' bounds.
-                        .Power = ApproximationMath.ComputeTailValue(powerX) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(X)
+                        .Power = ApproximationMath.StandardNormalCdf(powerX) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(X)
                 End Select
             Else
                 .Power = ConstantTable2.ConstantKeyValue(5)

@@ -206,7 +206,7 @@ Module PoissonSolver8
                 power2 = Math.Sqrt(Math.Abs(power2))
 
                 t2 = (expr * power2 - power1) / power2
-                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(t2)
+                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(t2)
 
             Case 1
                 If eq2.L1 < eq2.L21 Then
@@ -230,7 +230,7 @@ Module PoissonSolver8
                     t2 = (expr * sdNull - shift) / sdAlt
                 End If
 
-                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(t2)
+                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(t2)
 
             Case 2
                 If eq2.L1 < eq2.L21 Then
@@ -262,7 +262,7 @@ Module PoissonSolver8
                 End If
                 power2 = Math.Sqrt(Math.Abs(power2))
                 t2 = (expr * power2 - power1) / power2
-                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(t2)
+                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(t2)
 
             Case 3
                 If eq2.L1 < eq2.L21 Then
@@ -291,7 +291,7 @@ Module PoissonSolver8
                 power2 = Math.Sqrt(Math.Abs(power2))
 
                 t2 = (expr * power2 - power1) / power2
-                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(t2)
+                eq2.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(t2)
 
             Case 4
                 If eq2.L1 < eq2.L21 Then
@@ -320,7 +320,7 @@ Module PoissonSolver8
                 ' This is signed as effect minus the critical term, the opposite of the other
                 ' cases. So the tail value is used directly as power rather than subtracted.
                 t2 = (effect * Math.Sqrt(c) - expr * sdNull) / D
-                eq2.Power = ApproximationMath.ComputeTailValue(t2)
+                eq2.Power = ApproximationMath.StandardNormalCdf(t2)
         End Select
         Poisson2.Power = eq2.Power
     End Sub

@@ -240,7 +240,7 @@ Module PowerAnalysis2
             Dim BetaLoc As Double = ConstantTable2.ConstantKeyValue(0) - AlphaLoc
             ' Math.Abs keeps Math.Sqrt from returning NaN when VarTerm comes out negative.
             Dim ZBeta As Double = ApproximationMath.SolveUpperBound((BetaLoc)) - .Theta * Math.Sqrt(Math.Abs(VarTerm))
-            .Beta = ApproximationMath.ComputeTailValue((ZBeta))
+            .Beta = ApproximationMath.StandardNormalCdf((ZBeta))
         End With
         oc.Power = ConstantTable2.ConstantKeyValue(0) - oc.Beta
 

@@ -328,8 +328,8 @@ Module PowerAnalysis3
                 products = New Double(normalCount) {}
 
                 For z As Integer = ConstantTable2.ConstantHashValue(1) To normalCount
-                    upperTail(z) = ApproximationMath.ComputeTailValue(zNodes(z))
-                    lowerTail(z) = ApproximationMath.ComputeTailValue(zNodes(z) - shift)
+                    upperTail(z) = ApproximationMath.StandardNormalCdf(zNodes(z))
+                    lowerTail(z) = ApproximationMath.StandardNormalCdf(zNodes(z) - shift)
                     difference = upperTail(z) - lowerTail(z)
                     ' A skipped node keeps products(z) at the new array's 0, so the
                     ' multiplications below leave it at 0 and it adds nothing.
@@ -349,8 +349,8 @@ Module PowerAnalysis3
                     Dim lowerShifted() As Double = New Double(normalCount) {}
 
                     For z As Integer = ConstantTable2.ConstantHashValue(1) To normalCount
-                        upperShifted(z) = ApproximationMath.ComputeTailValue(zNodes(z) + offset)
-                        lowerShifted(z) = ApproximationMath.ComputeTailValue(zNodes(z) + offset - shift)
+                        upperShifted(z) = ApproximationMath.StandardNormalCdf(zNodes(z) + offset)
+                        lowerShifted(z) = ApproximationMath.StandardNormalCdf(zNodes(z) + offset - shift)
                         products(z) = products(z) * (upperShifted(z) - lowerShifted(z))
                     Next
                 Next

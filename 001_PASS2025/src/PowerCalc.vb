@@ -206,7 +206,7 @@ Module PowerCalc
         End If
 
         Z /= Y
-        ReqD.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+        ReqD.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
         ReqD.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ReqD.PowerTrial
     End Sub
 

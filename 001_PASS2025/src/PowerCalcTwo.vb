@@ -4,15 +4,15 @@ Friend Module PowerCalcTwo
       If E = 0.0# Then Pow = 0.0# : A = 0.0# : Exit Sub
       Select Case CurPC.AltHypo
          Case PASS_2025.Enums._AltHypo.Positive
-            S = Y0 / E : Pow = ApproximationMath.ComputeTailValue(S) : A = 1.0# - Pow
+            S = Y0 / E : Pow = ApproximationMath.StandardNormalCdf(S) : A = 1.0# - Pow
          Case PASS_2025.Enums._AltHypo.Negative
-            S = Y0 / E : A = ApproximationMath.ComputeTailValue(S) : Pow = 1.0# - A
+            S = Y0 / E : A = ApproximationMath.StandardNormalCdf(S) : Pow = 1.0# - A
          Case PASS_2025.Enums._AltHypo.TwoSided
             YP = R / E
             S = Y1 / E
             If YP < S Then NumericHelpers.SwapDoubleRefs(YP, S)
-            PS = ApproximationMath.ComputeTailValue(S)
-            PY = ApproximationMath.ComputeTailValue(YP)
+            PS = ApproximationMath.StandardNormalCdf(S)
+            PY = ApproximationMath.StandardNormalCdf(YP)
             Pow = PY - PS
             A = 1.0# - Pow
       End Select

@@ -635,7 +635,7 @@ L11:
                 Select Case props.AltHypo
                     Case PASS_2025.Enums._AltHypo.Positive
                         z = (Math.Sqrt(nValue) * difference + continuityFactor * continuity + zAlpha * sd0) / sd1
-                        data.T(testIndex).Beta = ApproximationMath.ComputeTailValue(z)
+                        data.T(testIndex).Beta = ApproximationMath.StandardNormalCdf(z)
                         ' Beta is clamped between ConstantKeyValue(5) and ConstantKeyValue(0)
                         ' before power is derived from it.
                         If data.T(testIndex).Beta < ConstantTable2.ConstantKeyValue(5) Then
@@ -647,7 +647,7 @@ L11:
                         data.T(testIndex).Power = ConstantTable2.ConstantKeyValue(0) - data.T(testIndex).Beta
                     Case PASS_2025.Enums._AltHypo.Negative
                         z = (Math.Sqrt(nValue) * difference - continuityFactor * continuity - zAlpha * sd0) / sd1
-                        data.T(testIndex).Power = ApproximationMath.ComputeTailValue(z)
+                        data.T(testIndex).Power = ApproximationMath.StandardNormalCdf(z)
                         If data.T(testIndex).Power < ConstantTable2.ConstantKeyValue(5) Then
                             data.T(testIndex).Power = ConstantTable2.ConstantKeyValue(5)
                         End If
@@ -659,9 +659,9 @@ L11:
                         z = (Math.Sqrt(nValue) * difference - continuityFactor * continuity - zAlpha * sd0) / sd1
                         ' For the third direction power combines both tails: the lower tail plus
                         ' ConstantKeyValue(0), minus the upper tail, clamped below.
-                        Dim lowerTail As Double = ApproximationMath.ComputeTailValue(z) + ConstantTable2.ConstantKeyValue(0)
+                        Dim lowerTail As Double = ApproximationMath.StandardNormalCdf(z) + ConstantTable2.ConstantKeyValue(0)
                         z = (Math.Sqrt(data.N) * difference + continuityFactor * continuity + zAlpha * sd0) / sd1
-                        data.T(testIndex).Power = lowerTail - ApproximationMath.ComputeTailValue(z)
+                        data.T(testIndex).Power = lowerTail - ApproximationMath.StandardNormalCdf(z)
                         If data.T(testIndex).Power < ConstantTable2.ConstantKeyValue(5) Then
                             data.T(testIndex).Power = ConstantTable2.ConstantKeyValue(5)
                         End If

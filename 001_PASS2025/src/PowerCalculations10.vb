@@ -160,11 +160,11 @@ Module PowerCalculations10
             ' before, and that stale value is then stored in PowerCalc for this group.
             If AltHypothesis = ConstantTable2.ConstantHashValue(1) Then
                 ZValue = (Za - ZCrit * Z0) / Zbeta
-                cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+                cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
                 cntl.T(cntl.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - cntl.T(cntl.WhichTest).PowerTrial
             ElseIf AltHypothesis = ConstantTable2.ConstantHashValue(2) Then
                 ZValue = (Za + ZCrit * Z0) / Zbeta
-                cntl.T(cntl.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(ZValue)
+                cntl.T(cntl.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(ZValue)
                 cntl.T(cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - cntl.T(cntl.WhichTest).BetaTrial
             End If
             ' cntl.T(cntl.WhichTest) is overwritten for every group. After the loop it holds only
@@ -275,11 +275,11 @@ Module PowerCalculations10
 
         If H1 = ConstantTable2.ConstantHashValue(1) Then
             ZValue = (Za - Zcrit * Z0) / Zbeta
-            cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(ZValue)
+            cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(ZValue)
             cntl.T(cntl.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - cntl.T(cntl.WhichTest).PowerTrial
         ElseIf H1 = ConstantTable2.ConstantHashValue(2) Then
             ZValue = (Za + Zcrit * Z0) / Zbeta
-            cntl.T(cntl.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(ZValue)
+            cntl.T(cntl.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(ZValue)
             cntl.T(cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - cntl.T(cntl.WhichTest).BetaTrial
         End If
         cntldetail.PowerCalc(GroupIndex) = cntl.T(cntl.WhichTest).PowerTrial

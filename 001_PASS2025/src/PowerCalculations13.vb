@@ -244,7 +244,7 @@ Friend Module PowerCalculations13
 
                 ' The result is clamped to the two constant bounds, lower first and then upper.
                 ' beta2 is stored as its complement.
-                pv = ApproximationMath.ComputeTailValue(fbeta) - ApproximationMath.ComputeTailValue(z)
+                pv = ApproximationMath.StandardNormalCdf(fbeta) - ApproximationMath.StandardNormalCdf(z)
                 If pv < ConstantTable2.ConstantKeyValue(5) Then pv = ConstantTable2.ConstantKeyValue(5)
                 If pv > ConstantTable2.ConstantKeyValue(0) Then pv = ConstantTable2.ConstantKeyValue(0)
                 beta2 = ConstantTable2.ConstantKeyValue(0) - pv
@@ -417,7 +417,7 @@ Friend Module PowerCalculations13
             z = (dU + shift * varTerm + za * seL) / sdL
             fbeta = (dL - shift * varTerm + zb * seU) / sdU
 
-            pv = ApproximationMath.ComputeTailValue(fbeta) - ApproximationMath.ComputeTailValue(z)
+            pv = ApproximationMath.StandardNormalCdf(fbeta) - ApproximationMath.StandardNormalCdf(z)
             If pv < ConstantTable2.ConstantKeyValue(5) Then pv = ConstantTable2.ConstantKeyValue(5)
             If pv > ConstantTable2.ConstantKeyValue(0) Then pv = ConstantTable2.ConstantKeyValue(0)
 

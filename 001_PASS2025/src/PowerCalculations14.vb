@@ -768,22 +768,22 @@ ComputePower:
         End If
         ' Power is the tail value at the critical bound shifted down by ZAlpha*SE0, scaled by SE1.
         Arg = (Diff - ZAlpha * SE0) / SE1
-        PowerValue = ApproximationMath.ComputeTailValue(Arg)
+        PowerValue = ApproximationMath.StandardNormalCdf(Arg)
         BetaValue = ConstantTable2.ConstantKeyValue(0) - PowerValue
         GoTo StoreResult
 UpperTail:
         ' For the opposite direction, beta is the tail value at the bound shifted up, and power is
         ' its complement.
         Arg = (Diff + ZAlpha * SE0) / SE1
-        BetaValue = ApproximationMath.ComputeTailValue(Arg)
+        BetaValue = ApproximationMath.StandardNormalCdf(Arg)
         PowerValue = ConstantTable2.ConstantKeyValue(0) - BetaValue
         GoTo StoreResult
 TwoTail:
         Arg = (Diff - ZAlpha * SE0) / SE1
         ' Two-sided power combines the tail values at both critical bounds.
-        TwoTailSum = ApproximationMath.ComputeTailValue(Arg) + ConstantTable2.ConstantKeyValue(0)
+        TwoTailSum = ApproximationMath.StandardNormalCdf(Arg) + ConstantTable2.ConstantKeyValue(0)
         Arg = (Diff + ZAlpha * SE0) / SE1
-        PowerValue = TwoTailSum - ApproximationMath.ComputeTailValue(Arg)
+        PowerValue = TwoTailSum - ApproximationMath.StandardNormalCdf(Arg)
         BetaValue = ConstantTable2.ConstantKeyValue(0) - PowerValue
 StoreResult:
         PM.PowerTrial = PowerValue

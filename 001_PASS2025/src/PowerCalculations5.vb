@@ -1074,9 +1074,9 @@ AlphaReady:
                     ' Power is the normal tail beyond the upper bound minus the tail beyond the
                     ' lower bound, so it can come out negative before the clamp below.
                     ZArg = (Sqrt(PASSProp1a.N) * Delta1 - SideWeight * ZCrit2U - ZAlpha * ZNU) / OneL
-                    Dim PowerUpper As Double = ApproximationMath.ComputeTailValue(ZArg)
+                    Dim PowerUpper As Double = ApproximationMath.StandardNormalCdf(ZArg)
                     ZArg = (Sqrt(PASSProp1a.N) * Delta2 + SideWeight * ZCrit1U + ZAlpha * ZNUL) / OneL
-                    .Power = PowerUpper - ApproximationMath.ComputeTailValue(ZArg)
+                    .Power = PowerUpper - ApproximationMath.StandardNormalCdf(ZArg)
                 End With
                 If PASSProp1a.T(TestToDo).Power < ConstantTable2.ConstantKeyValue(5) Then
                     PASSProp1a.T(TestToDo).Power = ConstantTable2.ConstantKeyValue(5)

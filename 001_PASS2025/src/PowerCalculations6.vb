@@ -160,20 +160,20 @@ Module PowerCalculations6
 				Select Case NCS1.AltHypo
 					Case 1
 						zalpha = (f0 - dp0 * A - zpow * ci_l) / ci_u
-						NCS1.T(NCS1.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(zalpha)
+						NCS1.T(NCS1.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(zalpha)
 						NCS1.T(NCS1.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - NCS1.T(NCS1.WhichTest).PowerTrial
 
 					Case ConstantTable2.ConstantHashValue(2)
 						zalpha = (f0 + dp0 * A + zpow * ci_l) / ci_u
-						NCS1.T(NCS1.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(zalpha)
+						NCS1.T(NCS1.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(zalpha)
 						NCS1.T(NCS1.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - NCS1.T(NCS1.WhichTest).BetaTrial
 
 					' The two-sided case combines the lower and upper tail terms to get power.
 					Case Else
 						zalpha = (f0 - dp0 * A - zpow * ci_l) / ci_u
-						Dim tail As Double = ApproximationMath.ComputeTailValue(zalpha) + ConstantTable2.ConstantKeyValue(0)
+						Dim tail As Double = ApproximationMath.StandardNormalCdf(zalpha) + ConstantTable2.ConstantKeyValue(0)
 						zalpha = (f0 + dp0 * A + zpow * ci_l) / ci_u
-						NCS1.T(NCS1.WhichTest).PowerTrial = tail - ApproximationMath.ComputeTailValue(zalpha)
+						NCS1.T(NCS1.WhichTest).PowerTrial = tail - ApproximationMath.StandardNormalCdf(zalpha)
 						NCS1.T(NCS1.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - NCS1.T(NCS1.WhichTest).PowerTrial
 				End Select
 
@@ -292,16 +292,16 @@ Module PowerCalculations6
 			Select Case NCS1.AltHypo
 				Case 1
 					zalpha = (f0 - dp0 * A - zpow * ci_l) / ci_u
-					PowerValue = ApproximationMath.ComputeTailValue(zalpha)
+					PowerValue = ApproximationMath.StandardNormalCdf(zalpha)
 				Case ConstantTable2.ConstantHashValue(2)
 					Dim one As Double = ConstantTable2.ConstantKeyValue(0)
 					zalpha = (f0 + dp0 * A + zpow * ci_l) / ci_u
-					PowerValue = one - ApproximationMath.ComputeTailValue(zalpha)
+					PowerValue = one - ApproximationMath.StandardNormalCdf(zalpha)
 				Case Else
 					zalpha = (f0 - dp0 * A - zpow * ci_l) / ci_u
-					Dim tail As Double = ApproximationMath.ComputeTailValue(zalpha) + ConstantTable2.ConstantKeyValue(0)
+					Dim tail As Double = ApproximationMath.StandardNormalCdf(zalpha) + ConstantTable2.ConstantKeyValue(0)
 					zalpha = (f0 + dp0 * A + zpow * ci_l) / ci_u
-					PowerValue = tail - ApproximationMath.ComputeTailValue(zalpha)
+					PowerValue = tail - ApproximationMath.StandardNormalCdf(zalpha)
 			End Select
 		Else
 			PowerValue = ConstantTable2.ConstantKeyValue(9)

@@ -394,7 +394,7 @@ Module PowerCalculations8
                         ' upper-margin statistic. It is then clamped to the range from
                         ' ConstantKeyValue(5) to ConstantKeyValue(0), with the lower clamp applied
                         ' first.
-                        cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(Temp1) - ApproximationMath.ComputeTailValue(Temp3)
+                        cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(Temp1) - ApproximationMath.StandardNormalCdf(Temp3)
                         If cntl.T(cntl.WhichTest).PowerTrial < ConstantTable2.ConstantKeyValue(5) Then
                             cntl.T(cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(5)
                         End If
@@ -654,7 +654,7 @@ Module PowerCalculations8
                     Temp3 = (Deltaback + NumBosses * ThisDelta) / ThisMDif
                     Temp1 = (Deltavar + DownBosses * ThisP) / ThisNSubI
 
-                    cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(Temp1) - ApproximationMath.ComputeTailValue(Temp3)
+                    cntl.T(cntl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(Temp1) - ApproximationMath.StandardNormalCdf(Temp3)
                     If cntl.T(cntl.WhichTest).PowerTrial < ConstantTable2.ConstantKeyValue(5) Then
                         cntl.T(cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(5)
                     End If

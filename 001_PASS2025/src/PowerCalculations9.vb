@@ -153,13 +153,13 @@ Module PowerCalculations9
             If quick.AltHypo = 1 Then
                 ' quick.T(WhichTest) is overwritten on each comparison, so only the last group's
                 ' result stays there. Per-group power is kept in F.PowerCalc.
-                quick.T(quick.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((betatrial - test * NT1) / PvarT2)
+                quick.T(quick.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((betatrial - test * NT1) / PvarT2)
                 quick.T(quick.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).PowerTrial
             ElseIf quick.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-                quick.T(quick.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((betatrial + test * NT1) / PvarT2)
+                quick.T(quick.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((betatrial + test * NT1) / PvarT2)
                 quick.T(quick.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).BetaTrial
             Else
-                quick.T(quick.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((betatrial - test * NT1) / PvarT2) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((betatrial + test * NT1) / PvarT2)
+                quick.T(quick.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((betatrial - test * NT1) / PvarT2) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((betatrial + test * NT1) / PvarT2)
                 quick.T(quick.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).PowerTrial
             End If
             F.PowerCalc(deltal) = quick.T(quick.WhichTest).PowerTrial
@@ -292,13 +292,13 @@ Module PowerCalculations9
         End Select
 
         If quick.AltHypo = 1 Then
-            quick.T(quick.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((betatrial - corrfactor * contcorr - test * NT1) / PvarT2)
+            quick.T(quick.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((betatrial - corrfactor * contcorr - test * NT1) / PvarT2)
             quick.T(quick.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).PowerTrial
         ElseIf quick.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-            quick.T(quick.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((betatrial + corrfactor * contcorr + test * NT1) / PvarT2)
+            quick.T(quick.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((betatrial + corrfactor * contcorr + test * NT1) / PvarT2)
             quick.T(quick.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).BetaTrial
         Else
-            quick.T(quick.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((betatrial - corrfactor * contcorr - test * NT1) / PvarT2) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((betatrial + corrfactor * contcorr + test * NT1) / PvarT2)
+            quick.T(quick.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((betatrial - corrfactor * contcorr - test * NT1) / PvarT2) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((betatrial + corrfactor * contcorr + test * NT1) / PvarT2)
             quick.T(quick.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - quick.T(quick.WhichTest).PowerTrial
         End If
         F.PowerCalc(deltal) = quick.T(quick.WhichTest).PowerTrial

@@ -182,7 +182,7 @@ Module PowerCalculator
                 nlb = Part5b / Th1 + Part5 / Th2
                 If nlb > 0.0 Then
                     ' Abs makes the result the same whichever group has the steeper slope.
-                    Bin.ActualPower = ApproximationMath.ComputeTailValue(Math.Sqrt(Math.Abs(Th3 / nlb)) - delta)
+                    Bin.ActualPower = ApproximationMath.StandardNormalCdf(Math.Sqrt(Math.Abs(Th3 / nlb)) - delta)
                 End If
             End If
         End If
@@ -304,7 +304,7 @@ Module PowerCalculator
                     PowerNum = Bin.N * Bin.DiffSlope * Bin.DiffSlope
                     nlb = Part5b / Th1 + Part5 / Th2
                     If nlb > 0.0 Then
-                        Bin.ActualPower = ApproximationMath.ComputeTailValue(Math.Sqrt(Math.Abs(PowerNum / nlb)) - delta)
+                        Bin.ActualPower = ApproximationMath.StandardNormalCdf(Math.Sqrt(Math.Abs(PowerNum / nlb)) - delta)
                     End If
                 End If
             End If

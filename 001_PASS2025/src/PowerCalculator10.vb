@@ -163,18 +163,18 @@ Module PowerCalculator10
                     Case 0
                         ' In every direction the result is clamped into the ConstantKeyValue(5) to
                         ' ConstantKeyValue(0) range before the complement is taken.
-                        a.T(x).Beta = ApproximationMath.ComputeTailValue((Math.Sqrt(d) * i + j * h + f * k) / m)
+                        a.T(x).Beta = ApproximationMath.StandardNormalCdf((Math.Sqrt(d) * i + j * h + f * k) / m)
                         If a.T(x).Beta < ConstantTable2.ConstantKeyValue(5) Then a.T(x).Beta = ConstantTable2.ConstantKeyValue(5)
                         If a.T(x).Beta > ConstantTable2.ConstantKeyValue(0) Then a.T(x).Beta = ConstantTable2.ConstantKeyValue(0)
                         a.T(x).Power = ConstantTable2.ConstantKeyValue(0) - a.T(x).Beta
                     Case 1
-                        a.T(x).Power = ApproximationMath.ComputeTailValue((Math.Sqrt(d) * i - j * h - f * k) / m)
+                        a.T(x).Power = ApproximationMath.StandardNormalCdf((Math.Sqrt(d) * i - j * h - f * k) / m)
                         If a.T(x).Power < ConstantTable2.ConstantKeyValue(5) Then a.T(x).Power = ConstantTable2.ConstantKeyValue(5)
                         If a.T(x).Power > ConstantTable2.ConstantKeyValue(0) Then a.T(x).Power = ConstantTable2.ConstantKeyValue(0)
                         a.T(x).Beta = ConstantTable2.ConstantKeyValue(0) - a.T(x).Power
                     Case 2
                         ' This case adds both tails.
-                        a.T(x).Power = ApproximationMath.ComputeTailValue((Math.Sqrt(d) * i - j * h - f * k) / m) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Math.Sqrt(a.N) * i + j * h + f * k) / m)
+                        a.T(x).Power = ApproximationMath.StandardNormalCdf((Math.Sqrt(d) * i - j * h - f * k) / m) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((Math.Sqrt(a.N) * i + j * h + f * k) / m)
                         If a.T(x).Power < ConstantTable2.ConstantKeyValue(5) Then a.T(x).Power = ConstantTable2.ConstantKeyValue(5)
                         If a.T(x).Power > ConstantTable2.ConstantKeyValue(0) Then a.T(x).Power = ConstantTable2.ConstantKeyValue(0)
                         a.T(x).Beta = ConstantTable2.ConstantKeyValue(0) - a.T(x).Power

@@ -589,7 +589,7 @@ Partial Module PowerCalculator11
         If P2 >= ConstantTable2.ConstantKeyValue(5) Then
             ' SumRhoGamma = 0.5, P2 = 1 and Events = 100 give 0.5 * 10 - Z0 = 5 - Z0.
             Z = sel.SumRhoGamma / P2 * Math.Sqrt(Math.Abs(sel.Events)) - sel.Z0
-            sel.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+            sel.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
             sel.BetaTrial = ConstantTable2.ConstantKeyValue(0) - sel.PowerTrial
         End If
 

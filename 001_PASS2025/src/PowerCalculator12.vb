@@ -47,7 +47,7 @@ Module PowerCalculator12
                 End If
 
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    PLARGE = ApproximationMath.ComputeTailValue(T10)
+                    PLARGE = ApproximationMath.StandardNormalCdf(T10)
                 Else
                     PLARGE = ApproximationMath.ComputeCharacteristicValue(T10, D4, D2)
                 End If
@@ -61,7 +61,7 @@ Module PowerCalculator12
                 End If
 
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    PSMALL = ApproximationMath.ComputeTailValue(T10)
+                    PSMALL = ApproximationMath.StandardNormalCdf(T10)
                 Else
                     PSMALL = ApproximationMath.ComputeCharacteristicValue(T10, D4, D2)
                 End If
@@ -80,8 +80,8 @@ Module PowerCalculator12
                 ' at it.
                 If PNEQT < PPEQT Then NumericHelpers.SwapDoubleRefs(PNEQT, PPEQT)
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-                    PLO = ApproximationMath.ComputeTailValue(PPEQT)
-                    PHI = ApproximationMath.ComputeTailValue(PNEQT)
+                    PLO = ApproximationMath.StandardNormalCdf(PPEQT)
+                    PHI = ApproximationMath.StandardNormalCdf(PNEQT)
                 Else
                     PLO = ApproximationMath.ComputeCharacteristicValue(PPEQT, D4, D2)
                     PHI = ApproximationMath.ComputeCharacteristicValue(PNEQT, D4, D2)

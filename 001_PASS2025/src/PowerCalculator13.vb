@@ -440,14 +440,14 @@ Module PowerCalculator13
                     ' power adds the lower tail Tail(...) to the upper tail 1 - Tail(...).
                     Select Case P.AltHypo
                         Case Enums._AltHypo.Positive
-                            POWER21 = ApproximationMath.ComputeTailValue((H - DEE * DZ - ZOneApprox * G) / F)
+                            POWER21 = ApproximationMath.StandardNormalCdf((H - DEE * DZ - ZOneApprox * G) / F)
                             BETA21 = 1 - POWER21
                         Case Enums._AltHypo.Negative
-                            BETA21 = ApproximationMath.ComputeTailValue((H + DEE * DZ + ZOneApprox * G) / F)
+                            BETA21 = ApproximationMath.StandardNormalCdf((H + DEE * DZ + ZOneApprox * G) / F)
                             POWER21 = 1 - BETA21
                         Case Else
-                            Upper = ApproximationMath.ComputeTailValue((H - DEE * DZ - ZOneApprox * G) / F) + 1
-                            POWER21 = Upper - ApproximationMath.ComputeTailValue((H + DEE * DZ + ZOneApprox * G) / F)
+                            Upper = ApproximationMath.StandardNormalCdf((H - DEE * DZ - ZOneApprox * G) / F) + 1
+                            POWER21 = Upper - ApproximationMath.StandardNormalCdf((H + DEE * DZ + ZOneApprox * G) / F)
                             BETA21 = 1 - POWER21
                     End Select
 
@@ -969,7 +969,7 @@ Module PowerCalculator13
                     ' Equivalence power is the probability between the two limits, Tail(ULPO) -
                     ' Tail(UHPO). When the limits cross, this goes negative, so it is clamped to
                     ' [0, 1]. BETA2 holds power and BETA1 holds its complement.
-                    BETA2 = ApproximationMath.ComputeTailValue(ULPO) - ApproximationMath.ComputeTailValue(UHPO)
+                    BETA2 = ApproximationMath.StandardNormalCdf(ULPO) - ApproximationMath.StandardNormalCdf(UHPO)
                     If BETA2 < 0 Then BETA2 = 0
                     If BETA2 > 1 Then BETA2 = 1
                     BETA1 = 1 - BETA2

@@ -175,14 +175,14 @@ Module PowerCalculator15
                 ' branch uses the complement of the shifted-up one. Any other value, 3 included,
                 ' combines both. Beta is always the complement of power.
                 If d1.AltHypo = 1 Then
-                    d1.T(d1.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((diffN - mulog * g - LB1 * t) / sd)
+                    d1.T(d1.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((diffN - mulog * g - LB1 * t) / sd)
                     d1.T(d1.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - d1.T(d1.WhichTest).PowerTrial
                 ElseIf d1.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-                    d1.T(d1.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((diffN + mulog * g + LB1 * t) / sd)
+                    d1.T(d1.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((diffN + mulog * g + LB1 * t) / sd)
                     d1.T(d1.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - d1.T(d1.WhichTest).BetaTrial
                 Else
-                    d1.T(d1.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((diffN - mulog * g - LB1 * t) / sd) + ConstantTable2.ConstantKeyValue(0) -
-                                                    ApproximationMath.ComputeTailValue((diffN + mulog * g + LB1 * t) / sd)
+                    d1.T(d1.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((diffN - mulog * g - LB1 * t) / sd) + ConstantTable2.ConstantKeyValue(0) -
+                                                    ApproximationMath.StandardNormalCdf((diffN + mulog * g + LB1 * t) / sd)
                     d1.T(d1.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - d1.T(d1.WhichTest).PowerTrial
                 End If
                 d1.T(d1.WhichTest).ActAlpha = ConstantTable2.ConstantKeyValue(9)
@@ -312,12 +312,12 @@ Module PowerCalculator15
             End Select
 
             If d1.AltHypo = 1 Then
-                powerValue = ApproximationMath.ComputeTailValue((diffN - mulog * g - LB1 * t) / sd)
+                powerValue = ApproximationMath.StandardNormalCdf((diffN - mulog * g - LB1 * t) / sd)
             ElseIf d1.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-                powerValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((diffN + mulog * g + LB1 * t) / sd)
+                powerValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((diffN + mulog * g + LB1 * t) / sd)
             Else
-                powerValue = ApproximationMath.ComputeTailValue((diffN - mulog * g - LB1 * t) / sd) + ConstantTable2.ConstantKeyValue(0) -
-                             ApproximationMath.ComputeTailValue((diffN + mulog * g + LB1 * t) / sd)
+                powerValue = ApproximationMath.StandardNormalCdf((diffN - mulog * g - LB1 * t) / sd) + ConstantTable2.ConstantKeyValue(0) -
+                             ApproximationMath.StandardNormalCdf((diffN + mulog * g + LB1 * t) / sd)
             End If
         Else
             powerValue = ConstantTable2.ConstantKeyValue(9)

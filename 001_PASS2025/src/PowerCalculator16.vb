@@ -386,17 +386,17 @@ Friend Module CoxRegressionHelpers
             Select Case hypothesis
                 Case 1
                     coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha)
-                    coxReg.PowerTrial = 1.0# - ApproximationMath.ComputeTailValue(coxReg.ZAlpha - effect)
+                    coxReg.PowerTrial = 1.0# - ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect)
                 Case 2
                     coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha)
-                    coxReg.PowerTrial = ApproximationMath.ComputeTailValue(-coxReg.ZAlpha - effect)
+                    coxReg.PowerTrial = ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)
                 Case Else
                     ' Hypotheses other than 1 and 2 are treated as two-sided and split alpha
                     ' between both tails.
                     coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha / 2.0#)
-                    ApproximationMath.ComputeTailValue(coxReg.ZAlpha - effect)
-                    ApproximationMath.ComputeTailValue(-coxReg.ZAlpha - effect)
-                    coxReg.PowerTrial = 1.0# - ApproximationMath.ComputeTailValue(coxReg.ZAlpha - effect) + ApproximationMath.ComputeTailValue(-coxReg.ZAlpha - effect)
+                    ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect)
+                    ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)
+                    coxReg.PowerTrial = 1.0# - ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect) + ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)
             End Select
             ' Power is clamped to the range 0 to 1 before beta is derived from it.
             If coxReg.PowerTrial < 0.0# Then

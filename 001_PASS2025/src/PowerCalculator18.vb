@@ -182,14 +182,14 @@ Friend Module PowerCalculator18
             ' tails from both sides.
             Select Case TestProp.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2)
+                    TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2)
                     TestProp.T(TestProp.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).PowerTrial
                 Case ConstantTable2.ConstantHashValue(2)
-                    TestProp.T(TestProp.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
+                    TestProp.T(TestProp.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
                     TestProp.T(TestProp.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).BetaTrial
                 Case Else
-                    TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2) + ConstantTable2.ConstantKeyValue(0) -
-                                                              ApproximationMath.ComputeTailValue((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
+                    TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2) + ConstantTable2.ConstantKeyValue(0) -
+                                                              ApproximationMath.StandardNormalCdf((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
                     TestProp.T(TestProp.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).PowerTrial
             End Select
             ' TestProp.T(TestProp.WhichTest) is overwritten on every pass, so after the loop it
@@ -314,14 +314,14 @@ Friend Module PowerCalculator18
 
         Select Case TestProp.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2)
+                TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2)
                 TestProp.T(TestProp.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).PowerTrial
             Case ConstantTable2.ConstantHashValue(2)
-                TestProp.T(TestProp.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
+                TestProp.T(TestProp.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
                 TestProp.T(TestProp.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).BetaTrial
             Case Else
-                TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2) + ConstantTable2.ConstantKeyValue(0) -
-                                                          ApproximationMath.ComputeTailValue((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
+                TestProp.T(TestProp.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((IntervalLo - EmpiricalSupportedLo * Term3 - Penalty * Term1) / Term2) + ConstantTable2.ConstantKeyValue(0) -
+                                                          ApproximationMath.StandardNormalCdf((IntervalLo + EmpiricalSupportedLo * Term3 + Penalty * Term1) / Term2)
                 TestProp.T(TestProp.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - TestProp.T(TestProp.WhichTest).PowerTrial
 
         End Select

@@ -398,10 +398,10 @@ L4:
                     ' power directly and the other tail gives beta.
                     Select Case settings.AltHypo
                         Case ConstantTable2.ConstantHashValue(1)
-                            settings.T(settings.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((meanDiff - zAlpha * se0) / se1)
+                            settings.T(settings.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((meanDiff - zAlpha * se0) / se1)
                             settings.T(settings.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - settings.T(settings.WhichTest).PowerTrial
                         Case ConstantTable2.ConstantHashValue(2)
-                            settings.T(settings.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((meanDiff + zAlpha * se0) / se1)
+                            settings.T(settings.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((meanDiff + zAlpha * se0) / se1)
                             settings.T(settings.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - settings.T(settings.WhichTest).BetaTrial
                     End Select
                     ' For an AltHypo not listed above, PowerTrial is not recomputed, so this
@@ -656,15 +656,15 @@ L7:
 L8:
                 Select Case settings.AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
-                        settings.T(settings.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((meanDiff - correctionFactor * correction - zAlpha * se0) / se1)
+                        settings.T(settings.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((meanDiff - correctionFactor * correction - zAlpha * se0) / se1)
                         settings.T(settings.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - settings.T(settings.WhichTest).PowerTrial
                     Case ConstantTable2.ConstantHashValue(2)
-                        settings.T(settings.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((meanDiff + correctionFactor * correction + zAlpha * se0) / se1)
+                        settings.T(settings.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((meanDiff + correctionFactor * correction + zAlpha * se0) / se1)
                         settings.T(settings.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - settings.T(settings.WhichTest).BetaTrial
                     Case Else
                         ' The two-sided case adds the upper-tail and lower-tail probabilities.
                         ' ComputeAllGroupPowers has no such case.
-                        settings.T(settings.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((meanDiff - correctionFactor * correction - zAlpha * se0) / se1) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((meanDiff + correctionFactor * correction + zAlpha * se0) / se1)
+                        settings.T(settings.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((meanDiff - correctionFactor * correction - zAlpha * se0) / se1) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((meanDiff + correctionFactor * correction + zAlpha * se0) / se1)
                         settings.T(settings.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - settings.T(settings.WhichTest).PowerTrial
                 End Select
                 ' PowerCalc is not reallocated here, so it must already hold a slot for this

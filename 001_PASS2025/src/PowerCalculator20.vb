@@ -163,11 +163,11 @@ Friend Module PowerCalculator20
             ' are stored.
             If sideCode = 1 Then
                 tailArg = (diff - zValue * nullSe) / altSe
-                control.T(control.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(tailArg)
+                control.T(control.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(tailArg)
                 control.T(control.WhichTest).BetaTrial = 1 - control.T(control.WhichTest).PowerTrial
             ElseIf sideCode = 2 Then
                 tailArg = (diff + zValue * nullSe) / altSe
-                control.T(control.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(tailArg)
+                control.T(control.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(tailArg)
                 control.T(control.WhichTest).PowerTrial = 1 - control.T(control.WhichTest).BetaTrial
             End If
             detail.PowerCalc(groupIndex) = control.T(control.WhichTest).PowerTrial
@@ -272,11 +272,11 @@ Friend Module PowerCalculator20
         sideCode = control.AltHypo
         If sideCode = 1 Then
             tailArg = (diff - zValue * nullSe) / altSe
-            control.T(control.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(tailArg)
+            control.T(control.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(tailArg)
             control.T(control.WhichTest).BetaTrial = 1 - control.T(control.WhichTest).PowerTrial
         ElseIf sideCode = 2 Then
             tailArg = (diff + zValue * nullSe) / altSe
-            control.T(control.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(tailArg)
+            control.T(control.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(tailArg)
             control.T(control.WhichTest).PowerTrial = 1 - control.T(control.WhichTest).BetaTrial
         End If
         detail.PowerCalc(targetGroup) = control.T(control.WhichTest).PowerTrial

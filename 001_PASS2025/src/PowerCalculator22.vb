@@ -165,7 +165,7 @@ Module PowerCalculator22
                 c = P - P1 * z
                 ' Cntl.T(WhichTest) is overwritten for each group, so after the loop it holds the
                 ' last group's result.
-                Cntl.T(Cntl.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((c + a * sdLo) / sdNull)
+                Cntl.T(Cntl.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((c + a * sdLo) / sdNull)
                 Cntl.T(Cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - Cntl.T(Cntl.WhichTest).BetaTrial
                 .PowerCalc(K) = Cntl.T(Cntl.WhichTest).PowerTrial
             Next K
@@ -256,7 +256,7 @@ Module PowerCalculator22
             sdLo = TrialPowerCalculator.ComputeStandardError(lo, hi, e, d, z)
             sdNull = TrialPowerCalculator.ComputeStandardError(P, P1, e, d, z)
             c = P - P1 * z
-            Cntl.T(Cntl.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((c + a * sdLo) / sdNull)
+            Cntl.T(Cntl.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((c + a * sdLo) / sdNull)
             Cntl.T(Cntl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - Cntl.T(Cntl.WhichTest).BetaTrial
             .PowerCalc(idx) = Cntl.T(Cntl.WhichTest).PowerTrial
         End With

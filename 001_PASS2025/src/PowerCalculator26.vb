@@ -160,7 +160,7 @@ Module PowerCalculator26
 
         upperStat = (upperDelta + shift * varFactor + zHigh * seUpperNull) / seUpperAlt
         lowerStat = (lowerDelta - shift * varFactor + zLow * seLowerNull) / seLowerAlt
-        power = ApproximationMath.ComputeTailValue(lowerStat) - ApproximationMath.ComputeTailValue(upperStat)
+        power = ApproximationMath.StandardNormalCdf(lowerStat) - ApproximationMath.StandardNormalCdf(upperStat)
         If power < ConstantTable2.ConstantKeyValue(5) Then power = ConstantTable2.ConstantKeyValue(5)
         If power > ConstantTable2.ConstantKeyValue(0) Then power = ConstantTable2.ConstantKeyValue(0)
         beta = ConstantTable2.ConstantKeyValue(0) - power
@@ -271,7 +271,7 @@ Module PowerCalculator26
       End If
       upperStat = (upperDelta + shift * varFactor + zHigh * seUpperNull) / seUpperAlt
       lowerStat = (lowerDelta - shift * varFactor + zLow * seLowerNull) / seLowerAlt
-      powerValue = ApproximationMath.ComputeTailValue(lowerStat) - ApproximationMath.ComputeTailValue(upperStat)
+      powerValue = ApproximationMath.StandardNormalCdf(lowerStat) - ApproximationMath.StandardNormalCdf(upperStat)
       If powerValue < ConstantTable2.ConstantKeyValue(5) Then powerValue = ConstantTable2.ConstantKeyValue(5)
       If powerValue > ConstantTable2.ConstantKeyValue(0) Then powerValue = ConstantTable2.ConstantKeyValue(0)
     Else

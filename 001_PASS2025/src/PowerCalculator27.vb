@@ -134,13 +134,13 @@ Module PowerCalculator27
                 ' tail first, and any other value adds both tails.
                 Select Case control.AltHypo
                     Case 1
-                        control.T(control.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((difference - continuity * correction - zValue * seNull) / seAlt)
+                        control.T(control.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((difference - continuity * correction - zValue * seNull) / seAlt)
                         control.T(control.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - control.T(control.WhichTest).PowerTrial
                     Case ConstantTable2.ConstantHashValue(2)
-                        control.T(control.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((difference + continuity * correction + zValue * seNull) / seAlt)
+                        control.T(control.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((difference + continuity * correction + zValue * seNull) / seAlt)
                         control.T(control.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - control.T(control.WhichTest).BetaTrial
                     Case Else
-                        control.T(control.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((difference - continuity * correction - zValue * seNull) / seAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((difference + continuity * correction + zValue * seNull) / seAlt)
+                        control.T(control.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((difference - continuity * correction - zValue * seNull) / seAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((difference + continuity * correction + zValue * seNull) / seAlt)
                         control.T(control.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - control.T(control.WhichTest).PowerTrial
                 End Select
                 ' This path produces no actual alpha, so ActAlpha is set to the no-value marker.
@@ -245,11 +245,11 @@ Module PowerCalculator27
             End If
             Select Case control.AltHypo
                 Case 1
-                    power = ApproximationMath.ComputeTailValue((difference - continuity * correction - zValue * seNull) / seAlt)
+                    power = ApproximationMath.StandardNormalCdf((difference - continuity * correction - zValue * seNull) / seAlt)
                 Case ConstantTable2.ConstantHashValue(2)
-                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((difference + continuity * correction + zValue * seNull) / seAlt)
+                    power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((difference + continuity * correction + zValue * seNull) / seAlt)
                 Case Else
-                    power = ApproximationMath.ComputeTailValue((difference - continuity * correction - zValue * seNull) / seAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((difference + continuity * correction + zValue * seNull) / seAlt)
+                    power = ApproximationMath.StandardNormalCdf((difference - continuity * correction - zValue * seNull) / seAlt) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((difference + continuity * correction + zValue * seNull) / seAlt)
             End Select
         Else
             power = ConstantTable2.ConstantKeyValue(9)

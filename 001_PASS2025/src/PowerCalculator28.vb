@@ -722,22 +722,22 @@ L13:
 		' One-sided, upper form: power is the tail value at (Shat - z*NPRIME)/PPRIME and beta is
 		' its complement.
 		Arg = (Shat - MMw * NPRIME) / PPRIME
-		POWER = ApproximationMath.ComputeTailValue(Arg)
+		POWER = ApproximationMath.StandardNormalCdf(Arg)
 		BETAP = ConstantTable2.ConstantKeyValue(0) - POWER
 		GoTo L16
 L14:
 		' Opposite side: the tail value gives beta directly and power is its complement.
 		Arg = (Shat + MMw * NPRIME) / PPRIME
-		BETAP = ApproximationMath.ComputeTailValue(Arg)
+		BETAP = ApproximationMath.StandardNormalCdf(Arg)
 		POWER = ConstantTable2.ConstantKeyValue(0) - BETAP
 		GoTo L16
 L15:
 		Arg = (Shat - MMw * NPRIME) / PPRIME
 		' Two-sided: power is the gap between the tail values at the two critical points, so both
 		' use the same Shat, NPRIME and PPRIME.
-		Lower = ApproximationMath.ComputeTailValue(Arg) + ConstantTable2.ConstantKeyValue(0)
+		Lower = ApproximationMath.StandardNormalCdf(Arg) + ConstantTable2.ConstantKeyValue(0)
 		Arg = (Shat + MMw * NPRIME) / PPRIME
-		POWER = Lower - ApproximationMath.ComputeTailValue(Arg)
+		POWER = Lower - ApproximationMath.StandardNormalCdf(Arg)
 		BETAP = ConstantTable2.ConstantKeyValue(0) - POWER
 L16:
 		Hypo.PowerTrial = POWER

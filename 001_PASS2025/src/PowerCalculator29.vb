@@ -123,7 +123,7 @@ Module PowerCalculator29
                 x.Za = (x.Xa - Diff) / x.SigmaXbar + x.NCP
                 Select Case x.TestStatistic
                     Case 0
-                        x.PowerTrial = ApproximationMath.ComputeTailValue(x.Za - x.NCP)
+                        x.PowerTrial = ApproximationMath.StandardNormalCdf(x.Za - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         x.PowerTrial = ApproximationMath.ComputeCharacteristicValue(x.Za, x.df, x.NCP)
                 End Select
@@ -132,7 +132,7 @@ Module PowerCalculator29
                 x.Za = (x.Xa - Diff) / x.SigmaXbar + x.NCP
                 Select Case x.TestStatistic
                     Case 0
-                        x.BetaTrial = ApproximationMath.ComputeTailValue(x.Za - x.NCP)
+                        x.BetaTrial = ApproximationMath.StandardNormalCdf(x.Za - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         x.BetaTrial = ApproximationMath.ComputeCharacteristicValue(x.Za, x.df, x.NCP)
                 End Select
@@ -147,8 +147,8 @@ Module PowerCalculator29
                 End If
                 Select Case x.TestStatistic
                     Case 0
-                        LowerProb = ApproximationMath.ComputeTailValue(x.Za1 - x.NCP)
-                        UpperProb = ApproximationMath.ComputeTailValue(x.Za2 - x.NCP)
+                        LowerProb = ApproximationMath.StandardNormalCdf(x.Za1 - x.NCP)
+                        UpperProb = ApproximationMath.StandardNormalCdf(x.Za2 - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         LowerProb = ApproximationMath.ComputeCharacteristicValue(x.Za1, x.df, x.NCP)
                         UpperProb = ApproximationMath.ComputeCharacteristicValue(x.Za2, x.df, x.NCP)

@@ -36,9 +36,9 @@ Module PowerCalculator31
                 ' Abs keeps Sqrt defined when MR comes out negative.
                 Drx = Sqrt(Abs(NR2 / MR))
                 B = Drx - Power2
-                Phix1 = ApproximationMath.ComputeTailValue(B)
+                Phix1 = ApproximationMath.StandardNormalCdf(B)
                 B = Power1 - Drx
-                Phix2 = ApproximationMath.ComputeTailValue(B)
+                Phix2 = ApproximationMath.StandardNormalCdf(B)
                 ' Power adds the normal tail probabilities on both sides of the test.
                 Con.PowerTrial = Phix1 + Phix2
                 Con.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Con.PowerTrial
@@ -54,9 +54,9 @@ Module PowerCalculator31
                 End If
                 Drx = Sqrt(Abs(NR2 / MR))
                 B = Drx - Power2
-                Phix1 = ApproximationMath.ComputeTailValue(B)
+                Phix1 = ApproximationMath.StandardNormalCdf(B)
                 B = Power1 - Drx
-                Phix2 = ApproximationMath.ComputeTailValue(B)
+                Phix2 = ApproximationMath.StandardNormalCdf(B)
                 Con.PowerTrial = Phix1 + Phix2
                 Con.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Con.PowerTrial
         End Select

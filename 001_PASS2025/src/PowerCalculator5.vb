@@ -44,7 +44,7 @@ Module PowerCalculator5
 
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - rates.Alpha
                 shifted = zValue - ApproximationMath.SolveLowerBound(alphaLevel)
-                rates.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                rates.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                 ' Beta is always set as the complement of power, so the two stay consistent.
                 rates.BetaTrial = ConstantTable2.ConstantKeyValue(0) - rates.PowerTrial
 
@@ -54,7 +54,7 @@ Module PowerCalculator5
                 ' other cases use the full Alpha.
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - rates.Alpha / ConstantTable2.ConstantKeyValue(8)
                 shifted = zValue - ApproximationMath.SolveLowerBound(alphaLevel)
-                rates.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                rates.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                 rates.BetaTrial = ConstantTable2.ConstantKeyValue(0) - rates.PowerTrial
 
         End Select

@@ -93,19 +93,19 @@ Module PowerCalculator8
                 Select Case spp.AltHypo
                     Case 1
                         noOne = (eff - z2 * LNK - z * sto1) / sto2
-                        powerT = ApproximationMath.ComputeTailValue(noOne)
+                        powerT = ApproximationMath.StandardNormalCdf(noOne)
                         betaT = ConstantTable2.ConstantKeyValue(0) - powerT
                     Case 2
                         noOne = (eff + z2 * LNK + z * sto1) / sto2
-                        betaT = ApproximationMath.ComputeTailValue(noOne)
+                        betaT = ApproximationMath.StandardNormalCdf(noOne)
                         powerT = ConstantTable2.ConstantKeyValue(0) - betaT
                     Case 3
                         noOne = (eff - z2 * LNK - z * sto1) / sto2
                         ' Two-sided power adds both tails: the lower-tail value is carried in nza
                         ' and the upper-tail term is applied to it.
-                        nza = ApproximationMath.ComputeTailValue(noOne) + ConstantTable2.ConstantKeyValue(0)
+                        nza = ApproximationMath.StandardNormalCdf(noOne) + ConstantTable2.ConstantKeyValue(0)
                         noOne = (eff + z2 * LNK + z * sto1) / sto2
-                        powerT = nza - ApproximationMath.ComputeTailValue(noOne)
+                        powerT = nza - ApproximationMath.StandardNormalCdf(noOne)
                         betaT = ConstantTable2.ConstantKeyValue(0) - powerT
                 End Select
                 spp.T(spp.WhichTest).BetaTrial = betaT

@@ -265,8 +265,8 @@ Module PowerDetailMath
                 ReDim lowerCdf(numNormalPts + ConstantTable2.ConstantHashValue(1) - 1)
                 ReDim product(numNormalPts + ConstantTable2.ConstantHashValue(1) - 1)
                 For z = ConstantTable2.ConstantHashValue(1) To numNormalPts Step ConstantTable2.ConstantHashValue(1)
-                    upperCdf(z) = ApproximationMath.ComputeTailValue(zNodes(z))
-                    lowerCdf(z) = ApproximationMath.ComputeTailValue(zNodes(z) - width)
+                    upperCdf(z) = ApproximationMath.StandardNormalCdf(zNodes(z))
+                    lowerCdf(z) = ApproximationMath.StandardNormalCdf(zNodes(z) - width)
                     diff = upperCdf(z) - lowerCdf(z)
                     If diff <> ConstantTable2.ConstantKeyValue(5) Then
                         product(z) = ConstantTable2.ConstantKeyValue(0) / diff
@@ -279,8 +279,8 @@ Module PowerDetailMath
                     Dim upperShift(numNormalPts + ConstantTable2.ConstantHashValue(1) - 1) As Double
                     Dim lowerShift(numNormalPts + ConstantTable2.ConstantHashValue(1) - 1) As Double
                     For z = ConstantTable2.ConstantHashValue(1) To numNormalPts Step ConstantTable2.ConstantHashValue(1)
-                        upperShift(z) = ApproximationMath.ComputeTailValue(zNodes(z) + shift)
-                        lowerShift(z) = ApproximationMath.ComputeTailValue(zNodes(z) + shift - width)
+                        upperShift(z) = ApproximationMath.StandardNormalCdf(zNodes(z) + shift)
+                        lowerShift(z) = ApproximationMath.StandardNormalCdf(zNodes(z) + shift - width)
                         product(z) = product(z) * (upperShift(z) - lowerShift(z))
                     Next z
                 Next other

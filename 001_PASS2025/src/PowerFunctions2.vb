@@ -183,19 +183,19 @@ Module PowerFunctions2
                         ' PowerTrial and BetaTrial in T(WhichTest) are overwritten for every
                         ' group, so after the loop they hold the last group's values. PowerCalc
                         ' keeps each group's result.
-                        Control1M.T(Control1M.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(Arg)
+                        Control1M.T(Control1M.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(Arg)
                         Control1M.T(Control1M.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - Control1M.T(Control1M.WhichTest).PowerTrial
                     Case ConstantTable2.ConstantHashValue(2)
                         Arg = (Imd + Tnow * Denom) / Iq2
-                        Control1M.T(Control1M.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue(Arg)
+                        Control1M.T(Control1M.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf(Arg)
                         Control1M.T(Control1M.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - Control1M.T(Control1M.WhichTest).BetaTrial
                     Case Else
                         Arg = (Imd - Tnow * Denom) / Iq2
                         ' Two-sided power is the lower-tail result minus the upper tail, built
                         ' from both shifted arguments.
-                        Lower = ApproximationMath.ComputeTailValue(Arg) + ConstantTable2.ConstantKeyValue(0)
+                        Lower = ApproximationMath.StandardNormalCdf(Arg) + ConstantTable2.ConstantKeyValue(0)
                         Arg = (Imd + Tnow * Denom) / Iq2
-                        Control1M.T(Control1M.WhichTest).PowerTrial = Lower - ApproximationMath.ComputeTailValue(Arg)
+                        Control1M.T(Control1M.WhichTest).PowerTrial = Lower - ApproximationMath.StandardNormalCdf(Arg)
                         Control1M.T(Control1M.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - Control1M.T(Control1M.WhichTest).PowerTrial
                 End Select
 
@@ -335,16 +335,16 @@ Module PowerFunctions2
                     ' Correction * Spread moves the critical point outward on each tail, which
                     ' lowers power compared with PowerCalc1M.
                     Arg = (Imd - Correction * Spread - Tnow * Denom) / Iq2
-                    Power = ApproximationMath.ComputeTailValue(Arg)
+                    Power = ApproximationMath.StandardNormalCdf(Arg)
                 Case ConstantTable2.ConstantHashValue(2)
                     Upper = ConstantTable2.ConstantKeyValue(0)
                     Arg = (Imd + Correction * Spread + Tnow * Denom) / Iq2
-                    Power = Upper - ApproximationMath.ComputeTailValue(Arg)
+                    Power = Upper - ApproximationMath.StandardNormalCdf(Arg)
                 Case Else
                     Arg = (Imd - Correction * Spread - Tnow * Denom) / Iq2
-                    Lower = ApproximationMath.ComputeTailValue(Arg) + ConstantTable2.ConstantKeyValue(0)
+                    Lower = ApproximationMath.StandardNormalCdf(Arg) + ConstantTable2.ConstantKeyValue(0)
                     Arg = (Imd + Correction * Spread + Tnow * Denom) / Iq2
-                    Power = Lower - ApproximationMath.ComputeTailValue(Arg)
+                    Power = Lower - ApproximationMath.StandardNormalCdf(Arg)
             End Select
         Else
             Power = ConstantTable2.ConstantKeyValue(9)

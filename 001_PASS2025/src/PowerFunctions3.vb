@@ -147,7 +147,7 @@ Module PowerFunctions3
                 ' chance that the estimate lands between the two margins. It is then clamped into
                 ' the range ConstantKeyValue(5) to ConstantKeyValue(0), so BetaTrial stays in that
                 ' range too.
-                props.T(props.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(zLower) - ApproximationMath.ComputeTailValue(zUpper)
+                props.T(props.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(zLower) - ApproximationMath.StandardNormalCdf(zUpper)
                 If props.T(props.WhichTest).PowerTrial < ConstantTable2.ConstantKeyValue(5) Then props.T(props.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(5)
                 If props.T(props.WhichTest).PowerTrial > ConstantTable2.ConstantKeyValue(0) Then props.T(props.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0)
                 props.T(props.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - props.T(props.WhichTest).PowerTrial
@@ -243,7 +243,7 @@ Module PowerFunctions3
             diffLower = groupP - baseP * .DL
             zUpper = (diffUpper + critHigh * seUpperNull) / seUpper
             zLower = (diffLower + critLow * seLowerNull) / seLower
-            props.T(props.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue(zLower) - ApproximationMath.ComputeTailValue(zUpper)
+            props.T(props.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf(zLower) - ApproximationMath.StandardNormalCdf(zUpper)
             If props.T(props.WhichTest).PowerTrial < ConstantTable2.ConstantKeyValue(5) Then props.T(props.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(5)
             If props.T(props.WhichTest).PowerTrial > ConstantTable2.ConstantKeyValue(0) Then props.T(props.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0)
             props.T(props.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - props.T(props.WhichTest).PowerTrial

@@ -163,13 +163,13 @@ Module PowerFunctions4
                 ' adds both tails.
                 Select Case PropCtl.AltHypo
                     Case 1
-                        PropCtl.T(PropCtl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa)
+                        PropCtl.T(PropCtl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa)
                         PropCtl.T(PropCtl.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - PropCtl.T(PropCtl.WhichTest).PowerTrial
                     Case 2
-                        PropCtl.T(PropCtl.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
+                        PropCtl.T(PropCtl.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
                         PropCtl.T(PropCtl.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - PropCtl.T(PropCtl.WhichTest).BetaTrial
                     Case Else
-                        PropCtl.T(PropCtl.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
+                        PropCtl.T(PropCtl.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
                         PropCtl.T(PropCtl.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - PropCtl.T(PropCtl.WhichTest).PowerTrial
                 End Select
                 ' PropCtl.T(WhichTest) is overwritten for every group, so after the loop it holds
@@ -315,11 +315,11 @@ Module PowerFunctions4
             End Select
             Select Case PropCtl.AltHypo
                 Case 1
-                    temppow = ApproximationMath.ComputeTailValue((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa)
+                    temppow = ApproximationMath.StandardNormalCdf((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa)
                 Case 2
-                    temppow = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
+                    temppow = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
                 Case Else
-                    temppow = ApproximationMath.ComputeTailValue((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
+                    temppow = ApproximationMath.StandardNormalCdf((tempdiff - tempcc * tempn01 - Xx * temps) / tempsa) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((tempdiff + tempcc * tempn01 + Xx * temps) / tempsa)
             End Select
             PropDetail.PowerCalc(i) = temppow
             Exit Sub

@@ -438,18 +438,18 @@ Module PowerReportWriter
                     Select Case P2Parms.AltHypo
 
                         Case PASS_2025.Enums._AltHypo.Positive
-                            PowerFact = ApproximationMath.ComputeTailValue((THETA - Z_Exponent * COMLAM - ZCrit * DenomW) / DenomX)
+                            PowerFact = ApproximationMath.StandardNormalCdf((THETA - Z_Exponent * COMLAM - ZCrit * DenomW) / DenomX)
                             BETAFact = 1 - PowerFact
 
                         Case PASS_2025.Enums._AltHypo.Negative
-                            BETAFact = ApproximationMath.ComputeTailValue((THETA + Z_Exponent * COMLAM + ZCrit * DenomW) / DenomX)
+                            BETAFact = ApproximationMath.StandardNormalCdf((THETA + Z_Exponent * COMLAM + ZCrit * DenomW) / DenomX)
                             PowerFact = 1 - BETAFact
 
                         Case Else
                             ' Two-sided power adds the rejection probabilities in the lower and
                             ' upper directions.
-                            PowerFact = ApproximationMath.ComputeTailValue((THETA - Z_Exponent * COMLAM - ZCrit * DenomW) / DenomX) + 1 -
-                                        ApproximationMath.ComputeTailValue((THETA + Z_Exponent * COMLAM + ZCrit * DenomW) / DenomX)
+                            PowerFact = ApproximationMath.StandardNormalCdf((THETA - Z_Exponent * COMLAM - ZCrit * DenomW) / DenomX) + 1 -
+                                        ApproximationMath.StandardNormalCdf((THETA + Z_Exponent * COMLAM + ZCrit * DenomW) / DenomX)
                             BETAFact = 1 - PowerFact
 
                     End Select

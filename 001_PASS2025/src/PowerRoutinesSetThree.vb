@@ -130,11 +130,11 @@ Module PowerRoutinesSetThree
                 ' receives Alpha itself, as in the next branch.
                 CalcBA(ConstantTable2.ConstantKeyValue(0) - tmpRec.Alpha, Power_r, tmpRec.AltHypo)
                 qr_r -= Power_r
-                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(qr_r)
+                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(qr_r)
             Case ConstantTable2.ConstantHashValue(1) + 1
                 CalcBA(tmpRec.Alpha, Power_r, tmpRec.AltHypo)
                 qr_r += Power_r
-                tmpRec.PowerTrial = ApproximationMath.ComputeTailValue(qr_r)
+                tmpRec.PowerTrial = ApproximationMath.StandardNormalCdf(qr_r)
             Case ConstantTable2.ConstantHashValue(1) + 2
                 ' Alpha is split across the two tails by table entry 8. The lower call's double
                 ' complement also cancels, so Power_u and Power_l both equal SolveLowerBound(Alpha
@@ -144,7 +144,7 @@ Module PowerRoutinesSetThree
                 qr_u = qr_r + Power_u
                 qr_l = qr_r - Power_l
                 ' Power is the complement of the difference between the two tail values.
-                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.ComputeTailValue(qr_l) - ApproximationMath.ComputeTailValue(qr_u))
+                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.StandardNormalCdf(qr_l) - ApproximationMath.StandardNormalCdf(qr_u))
         End Select
 
         tmpRec.BetaTrial = ConstantTable2.ConstantKeyValue(0) - tmpRec.PowerTrial

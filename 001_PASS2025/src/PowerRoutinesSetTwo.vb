@@ -133,11 +133,11 @@ Module PowerRoutinesSetTwo
             Case ConstantTable2.ConstantHashValue(1)
                 CalcBA(tmpRec.Alpha, Power_r, tmpRec.AltHypo)
                 qr_r = (tmpRec.h1 - tmpRec.h2 - tmpRec.NIM) / myZ - Power_r
-                tmpRec.PowerTrial = ApproximationMath.ComputeTailValue(qr_r)
+                tmpRec.PowerTrial = ApproximationMath.StandardNormalCdf(qr_r)
             Case ConstantTable2.ConstantHashValue(2)
                 CalcBA(tmpRec.Alpha, Power_l, tmpRec.AltHypo)
                 qr_r = (tmpRec.h1 - tmpRec.h2 + tmpRec.NIM) / myZ - Power_l
-                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(qr_r)
+                tmpRec.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(qr_r)
         End Select
 
         tmpRec.BetaTrial = ConstantTable2.ConstantKeyValue(0) - tmpRec.PowerTrial

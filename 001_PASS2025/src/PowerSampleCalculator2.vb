@@ -155,8 +155,8 @@ Module PowerSampleCalculator2
         If seAlt > ConstantTable2.ConstantKeyValue(5) Then
             zLower = lowerBound / seAlt
             zUpper = upperBound / seAlt
-            powerUpper = ApproximationMath.ComputeTailValue(zLower)
-            powerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zUpper)
+            powerUpper = ApproximationMath.StandardNormalCdf(zLower)
+            powerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zUpper)
             hypo = A.AltHypo
             ' AltHypo 0 adds both tails, 1 uses only the upper tail and 2 only the lower, matching
             ' the critical values chosen above.

@@ -136,9 +136,9 @@ Friend Module PowerSearchOne
             ' still recomputed from it.
             Select Case BAObject.AltHypoDirectionNI
                 Case PASS_2025.Enums._AltHypoDirection3.ThetaLessThanFixed
-                    BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZValue / Math.Sqrt(Variance0))
+                    BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZValue / Math.Sqrt(Variance0))
                 Case PASS_2025.Enums._AltHypoDirection3.ThetaGreaterThanFixed
-                    BAObject.PowerTrial = ApproximationMath.ComputeTailValue(ZValue / Math.Sqrt(Variance0))
+                    BAObject.PowerTrial = ApproximationMath.StandardNormalCdf(ZValue / Math.Sqrt(Variance0))
             End Select
         Else
             BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(5)

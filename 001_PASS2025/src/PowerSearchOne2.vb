@@ -247,13 +247,13 @@ L6:
 L7:
             ' One-sided case: the tail is taken at the signed ratio minus the critical value.
             ArgTemp = SignTemp * RatioTemp - SDiv
-            A.PowerTrial = ApproximationMath.ComputeTailValue(ArgTemp)
+            A.PowerTrial = ApproximationMath.StandardNormalCdf(ArgTemp)
             GoTo L13
 L8:
             ' Opposite-sided case: the complement of the tail is taken at the signed ratio plus
             ' the critical value.
             ArgTemp = SignTemp * RatioTemp + SDiv
-            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.ComputeTailValue(ArgTemp)
+            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.StandardNormalCdf(ArgTemp)
             GoTo L13
 L9:
             ' The remaining AltHypo values combine two tails, with the critical value applied on
@@ -268,7 +268,7 @@ L10:
                     asNTemp = -14
                     GoTo L10
                 Case -149
-                    A.PowerTrial = ApproximationMath.ComputeTailValue(SELTemp) + ConstantTable2.DoubleConstant(0) - ApproximationMath.ComputeTailValue(SILTemp)
+                    A.PowerTrial = ApproximationMath.StandardNormalCdf(SELTemp) + ConstantTable2.DoubleConstant(0) - ApproximationMath.StandardNormalCdf(SILTemp)
                     asNTemp = -11
                     GoTo L10
                 Case -148

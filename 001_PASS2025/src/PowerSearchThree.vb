@@ -110,16 +110,16 @@ Friend Module PowerSearchThree
             Select Case BAObject.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
                     ZLower = (Effect - Qalpha * Math.Sqrt(Variance1)) / Math.Sqrt(Variance0)
-                    BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZLower)
+                    BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZLower)
                 Case ConstantTable2.ConstantHashValue(1) + 1
                     ZUpper = (Effect - Qalpha * Math.Sqrt(Variance1)) / Math.Sqrt(Variance0)
-                    BAObject.PowerTrial = ApproximationMath.ComputeTailValue(ZUpper)
+                    BAObject.PowerTrial = ApproximationMath.StandardNormalCdf(ZUpper)
                 Case ConstantTable2.ConstantHashValue(1) + 2
                     ' Two-sided power adds the lower and upper tails, shifting Effect by Qalpha
                     ' times the square root of Variance1 in each direction.
                     ZTwoLower = (Effect - Qalpha * Math.Sqrt(Variance1)) / Math.Sqrt(Variance0)
                     ZTwoUpper = (Effect + Qalpha * Math.Sqrt(Variance1)) / Math.Sqrt(Variance0)
-                    BAObject.PowerTrial = ApproximationMath.ComputeTailValue(ZTwoLower) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ZTwoUpper)
+                    BAObject.PowerTrial = ApproximationMath.StandardNormalCdf(ZTwoLower) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZTwoUpper)
             End Select
         Else
             BAObject.PowerTrial = ConstantTable2.ConstantKeyValue(5)

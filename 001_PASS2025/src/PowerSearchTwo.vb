@@ -113,11 +113,11 @@ Friend Module PowerSearchTwo
             DiffLower = LogRatio - LogLower
             PowerLower = Math.Sqrt(BAObject.N1) * DiffLower - Qalpha * Math.Sqrt(VarianceLower)
             PowerLower /= Math.Sqrt(Variance0)
-            PowerLower = ApproximationMath.ComputeTailValue(PowerLower)
+            PowerLower = ApproximationMath.StandardNormalCdf(PowerLower)
             DiffUpper = Math.Log(BAObject.RRU) - LogRatio
             PowerUpper = Math.Sqrt(BAObject.N1) * DiffUpper - Qalpha * Math.Sqrt(VarianceUpper)
             PowerUpper /= Math.Sqrt(Variance0)
-            PowerUpper = ApproximationMath.ComputeTailValue(PowerUpper)
+            PowerUpper = ApproximationMath.StandardNormalCdf(PowerUpper)
             ' The two tail values overlap, so their combination can fall below the floor. Max
             ' clamps PowerTrial at that floor.
             BAObject.PowerTrial = PowerLower + PowerUpper - ConstantTable2.ConstantKeyValue(0)

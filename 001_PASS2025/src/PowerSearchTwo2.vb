@@ -252,11 +252,11 @@ L10:
             ' All three branches share this numerator and scale and differ only in which tail is
             ' taken.
             Z1Temp = (SELTemp - SDiv * System.Math.Sqrt(SNTemp)) / System.Math.Sqrt(SDTemp)
-            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.ComputeTailValue(Z1Temp)
+            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.StandardNormalCdf(Z1Temp)
             GoTo L17
 L11:
             Z2Temp = (SELTemp - SDiv * System.Math.Sqrt(SNTemp)) / System.Math.Sqrt(SDTemp)
-            A.PowerTrial = ApproximationMath.ComputeTailValue(Z2Temp)
+            A.PowerTrial = ApproximationMath.StandardNormalCdf(Z2Temp)
             GoTo L17
 L12:
             Z3Temp = (SELTemp - SDiv * System.Math.Sqrt(SNTemp)) / System.Math.Sqrt(SDTemp)
@@ -270,7 +270,7 @@ L13:
                     dfNTemp = 3
                     GoTo L13
                 Case 154
-                    A.PowerTrial = ApproximationMath.ComputeTailValue(Z3Temp) + ConstantTable2.DoubleConstant(0) - ApproximationMath.ComputeTailValue(Z4Temp)
+                    A.PowerTrial = ApproximationMath.StandardNormalCdf(Z3Temp) + ConstantTable2.DoubleConstant(0) - ApproximationMath.StandardNormalCdf(Z4Temp)
                     dfNTemp = 2
                     GoTo L13
                 Case 155

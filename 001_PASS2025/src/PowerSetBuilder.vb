@@ -164,13 +164,13 @@ Module PowerSetBuilder
                 ' AltHypo other than the two listed sums both tails.
                 Select Case fg.AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
-                        fg.T(fg.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((Fdf - NMin * AltPower - adj * Ess) / mn)
+                        fg.T(fg.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((Fdf - NMin * AltPower - adj * Ess) / mn)
                         fg.T(fg.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - fg.T(fg.WhichTest).PowerTrial
                     Case ConstantTable2.ConstantHashValue(2)
-                        fg.T(fg.WhichTest).BetaTrial = ApproximationMath.ComputeTailValue((Fdf + NMin * AltPower + adj * Ess) / mn)
+                        fg.T(fg.WhichTest).BetaTrial = ApproximationMath.StandardNormalCdf((Fdf + NMin * AltPower + adj * Ess) / mn)
                         fg.T(fg.WhichTest).PowerTrial = ConstantTable2.ConstantKeyValue(0) - fg.T(fg.WhichTest).BetaTrial
                     Case Else
-                        fg.T(fg.WhichTest).PowerTrial = ApproximationMath.ComputeTailValue((Fdf - NMin * AltPower - adj * Ess) / mn) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Fdf + NMin * AltPower + adj * Ess) / mn)
+                        fg.T(fg.WhichTest).PowerTrial = ApproximationMath.StandardNormalCdf((Fdf - NMin * AltPower - adj * Ess) / mn) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((Fdf + NMin * AltPower + adj * Ess) / mn)
                         fg.T(fg.WhichTest).BetaTrial = ConstantTable2.ConstantKeyValue(0) - fg.T(fg.WhichTest).PowerTrial
                 End Select
                 ' ActAlpha gets ConstantKeyValue(9) because the approximation computes no actual
@@ -289,11 +289,11 @@ Module PowerSetBuilder
             ' Only pw is produced; unlike the multi-group routine, fg.T is not updated.
             Select Case fg.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    pw = ApproximationMath.ComputeTailValue((Fdf - NMin * AltPower - adj * Ess) / mn)
+                    pw = ApproximationMath.StandardNormalCdf((Fdf - NMin * AltPower - adj * Ess) / mn)
                 Case ConstantTable2.ConstantHashValue(2)
-                    pw = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Fdf + NMin * AltPower + adj * Ess) / mn)
+                    pw = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((Fdf + NMin * AltPower + adj * Ess) / mn)
                 Case Else
-                    pw = ApproximationMath.ComputeTailValue((Fdf - NMin * AltPower - adj * Ess) / mn) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((Fdf + NMin * AltPower + adj * Ess) / mn)
+                    pw = ApproximationMath.StandardNormalCdf((Fdf - NMin * AltPower - adj * Ess) / mn) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((Fdf + NMin * AltPower + adj * Ess) / mn)
             End Select
         Else
             pw = ConstantTable2.ConstantKeyValue(9)

@@ -99,7 +99,7 @@ Module PowerSolver13
         ZAlpha = ApproximationMath.SolveLowerBound(sample)
         ' Abs keeps Sqrt defined if the product is negative.
         SigmaAMa = System.Math.Sqrt(System.Math.Abs(data.Ki(0) * NM)) - ZAlpha
-        data.ActualPower = ApproximationMath.ComputeTailValue(SigmaAMa)
+        data.ActualPower = ApproximationMath.StandardNormalCdf(SigmaAMa)
     End Sub
 
     ''' <summary>

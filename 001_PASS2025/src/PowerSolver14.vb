@@ -204,9 +204,9 @@ Module PowerSolver14
                 ' finite z rather than NaN.
                 zEffect = Math.Sqrt(Math.Abs(detail.N * logOddsDiff * logOddsDiff / varRatio))
                 tailArg = zEffect - zUpper
-                tail1 = ApproximationMath.ComputeTailValue(tailArg)
+                tail1 = ApproximationMath.StandardNormalCdf(tailArg)
                 tailArg = zLower - zEffect
-                tail2 = ApproximationMath.ComputeTailValue(tailArg)
+                tail2 = ApproximationMath.StandardNormalCdf(tailArg)
                 ' Power is the upper-tail area plus the lower-tail area, and beta is its
                 ' complement.
                 detail.PowerTrial = tail1 + tail2
@@ -228,9 +228,9 @@ Module PowerSolver14
                 varRatioB = varFactorB / clusterVarB
                 zEffectB = Math.Sqrt(Math.Abs(detail.N * logOddsDiff * logOddsDiff / varRatioB))
                 tailArg = zEffectB - zUpper
-                tail1B = ApproximationMath.ComputeTailValue(tailArg)
+                tail1B = ApproximationMath.StandardNormalCdf(tailArg)
                 tailArg = zLower - zEffectB
-                tail2B = ApproximationMath.ComputeTailValue(tailArg)
+                tail2B = ApproximationMath.StandardNormalCdf(tailArg)
                 detail.PowerTrial = tail1B + tail2B
                 detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
                 Return
@@ -393,19 +393,19 @@ Module ClusterPowerSolver
                 Select Case detail.AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
                         tailArg = zCritical - detail.Delta / standardError
-                        detail.PowerTrial = ApproximationMath.ComputeTailValue(tailArg)
+                        detail.PowerTrial = ApproximationMath.StandardNormalCdf(tailArg)
                         detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
                         Return
                     Case ConstantTable2.ConstantHashValue(2)
                         tailArg = detail.Delta / standardError - zCritical
-                        detail.PowerTrial = ApproximationMath.ComputeTailValue(tailArg)
+                        detail.PowerTrial = ApproximationMath.StandardNormalCdf(tailArg)
                         detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
                         Return
                     Case Else
                         tailArg = detail.Delta / standardError - zUpper
-                        tail1 = ApproximationMath.ComputeTailValue(tailArg)
+                        tail1 = ApproximationMath.StandardNormalCdf(tailArg)
                         tailArg = zLower - detail.Delta / standardError
-                        tail2 = ApproximationMath.ComputeTailValue(tailArg)
+                        tail2 = ApproximationMath.StandardNormalCdf(tailArg)
                         detail.PowerTrial = tail1 + tail2
                         detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
                         Return

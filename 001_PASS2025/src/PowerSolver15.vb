@@ -284,20 +284,20 @@ Module PowerSolver15
                     Select Case CInt(options.AltHypo)
                         Case 1
                             zValue = (diff - ccFactor * correction - zAlpha * seNull) / seAlt
-                            powerValue = ApproximationMath.ComputeTailValue(zValue)
+                            powerValue = ApproximationMath.StandardNormalCdf(zValue)
                             betaValue = 1 - powerValue
                         Case 2
                             zValue = (diff + ccFactor * correction + zAlpha * seNull) / seAlt
-                            betaValue = ApproximationMath.ComputeTailValue(zValue)
+                            betaValue = ApproximationMath.StandardNormalCdf(zValue)
                             powerValue = 1 - betaValue
                         Case Else
                             zValue = (diff - ccFactor * correction - zAlpha * seNull) / seAlt
                             ' The two-sided power adds the lower-tail and upper-tail terms, with
                             ' the +1 and the subtraction combining them. The same seNull and
                             ' correction apply on both sides.
-                            lowerTail = ApproximationMath.ComputeTailValue(zValue) + 1
+                            lowerTail = ApproximationMath.StandardNormalCdf(zValue) + 1
                             zValue = (diff + ccFactor * correction + zAlpha * seNull) / seAlt
-                            powerValue = lowerTail - ApproximationMath.ComputeTailValue(zValue)
+                            powerValue = lowerTail - ApproximationMath.StandardNormalCdf(zValue)
                             betaValue = 1 - powerValue
                     End Select
                     options.T(testIndex).BetaTrial = betaValue

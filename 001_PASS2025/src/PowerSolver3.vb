@@ -174,10 +174,10 @@ Module PowerSolver3
             Select Case inputs.Sides
                 Case 1
                     Dim zOne As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
-                    inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zOne)
+                    inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zOne)
                 Case 2
                     Dim zTwo As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
-                    inputs.CalculatedPower = ApproximationMath.ComputeTailValue(zTwo)
+                    inputs.CalculatedPower = ApproximationMath.StandardNormalCdf(zTwo)
                 Case 3
                     Dim zUpper As Double = zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
                     zLower = -zAlpha - logEffect * Math.Sqrt(inputs.N) / inputs.StdErrFactor
@@ -186,8 +186,8 @@ Module PowerSolver3
                     If zLower < zUpper Then
                         NumericHelpers.SwapDoubleRefs(zLower, zUpper)
                     End If
-                    Dim upperTail As Double = ApproximationMath.ComputeTailValue(zUpper)
-                    Dim tailDiff As Double = ApproximationMath.ComputeTailValue(zLower) - upperTail
+                    Dim upperTail As Double = ApproximationMath.StandardNormalCdf(zUpper)
+                    Dim tailDiff As Double = ApproximationMath.StandardNormalCdf(zLower) - upperTail
                     inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - tailDiff
             End Select
         End If

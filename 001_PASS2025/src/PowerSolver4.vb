@@ -257,7 +257,7 @@ Module PowerSolver4
             ' The absolute log makes power symmetric in direction, so HR and 1/HR give the same
             ' power.
             ZValA = Math.Abs(Math.Log(Sol.HR)) * VarA - ZValB
-            Sol.PowerTrial = ApproximationMath.ComputeTailValue(ZValA)
+            Sol.PowerTrial = ApproximationMath.StandardNormalCdf(ZValA)
 
         Else
             Sol.PowerTrial = ConstantTable2.ConstantKeyValue(5)

@@ -66,7 +66,7 @@ Module PowerSolver5
                 If useNormal <> 0 Then
                     ' The normal path sees noncentrality only through testPoint. The t path also
                     ' receives it and degreesOfFreedom separately.
-                    power = ApproximationMath.ComputeTailValue(testPoint)
+                    power = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
                     power = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
                 End If
@@ -77,7 +77,7 @@ Module PowerSolver5
             Case ConstantTable2.ConstantHashValue(2)
                 testPoint = (margin - (firstMean - secondMean)) / scale + noncentrality
                 If useNormal <> 0 Then
-                    beta = ApproximationMath.ComputeTailValue(testPoint)
+                    beta = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
                     beta = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
                 End If
@@ -93,8 +93,8 @@ Module PowerSolver5
                 End If
 
                 If useNormal <> 0 Then
-                    lowerProbability = ApproximationMath.ComputeTailValue(lowerPoint)
-                    upperProbability = ApproximationMath.ComputeTailValue(upperPoint)
+                    lowerProbability = ApproximationMath.StandardNormalCdf(lowerPoint)
+                    upperProbability = ApproximationMath.StandardNormalCdf(upperPoint)
                 Else
                     lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerPoint, degreesOfFreedom, noncentrality)
                     upperProbability = ApproximationMath.ComputeCharacteristicValue(upperPoint, degreesOfFreedom, noncentrality)
@@ -217,7 +217,7 @@ Module PowerSolver5
             Case ConstantTable2.ConstantHashValue(1)
                 testPoint = (margin - (firstMean - secondMean)) / scale + noncentrality
                 If inputs.UseNormal <> 0 Then
-                    power = ApproximationMath.ComputeTailValue(testPoint)
+                    power = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
                     power = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
                 End If
@@ -226,7 +226,7 @@ Module PowerSolver5
             Case ConstantTable2.ConstantHashValue(2)
                 testPoint = (margin - (firstMean - secondMean)) / scale + noncentrality
                 If inputs.UseNormal <> 0 Then
-                    beta = ApproximationMath.ComputeTailValue(testPoint)
+                    beta = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
                     beta = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
                 End If
@@ -240,8 +240,8 @@ Module PowerSolver5
                 End If
 
                 If inputs.UseNormal <> 0 Then
-                    lowerProbability = ApproximationMath.ComputeTailValue(lowerPoint)
-                    upperProbability = ApproximationMath.ComputeTailValue(upperPoint)
+                    lowerProbability = ApproximationMath.StandardNormalCdf(lowerPoint)
+                    upperProbability = ApproximationMath.StandardNormalCdf(upperPoint)
                 Else
                     lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerPoint, degreesOfFreedom, noncentrality)
                     upperProbability = ApproximationMath.ComputeCharacteristicValue(upperPoint, degreesOfFreedom, noncentrality)

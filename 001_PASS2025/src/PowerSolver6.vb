@@ -768,7 +768,7 @@ Compute:
         ' the tail mass between them.
         PowerL = (MiddleU + P2a * BB) / K2
         PowerL0 = (MiddleL + U2a * PowerL2) / K1
-        DIFP = ApproximationMath.ComputeTailValue(PowerL0) - ApproximationMath.ComputeTailValue(PowerL)
+        DIFP = ApproximationMath.StandardNormalCdf(PowerL0) - ApproximationMath.StandardNormalCdf(PowerL)
         ' DIFP is clamped to the range ConstantKeyValue(5) to ConstantKeyValue(0). A NaN passes
         ' both tests unchanged.
         If DIFP < ConstantTable2.ConstantKeyValue(5) Then

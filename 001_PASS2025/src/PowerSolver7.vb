@@ -587,21 +587,21 @@ Module PowerSolver7
             ' Example: delta = 0.2, z = 2 and SEBottom = SE = 0.05 give theta = (0.2 - 0.1)/0.05 =
             ' 2.
             theta = (delta - z * SEBottom) / SE
-            power = ApproximationMath.ComputeTailValue(theta)
+            power = ApproximationMath.StandardNormalCdf(theta)
             beta = ConstantTable2.ConstantKeyValue(0) - power
         ElseIf CInt(hypothesis) = ConstantTable2.ConstantHashValue(2) Then
             ' In this branch, beta is the tail value and power is derived from it, the reverse of
             ' the branch above.
             theta = (delta + z * SEBottom) / SE
-            beta = ApproximationMath.ComputeTailValue(theta)
+            beta = ApproximationMath.StandardNormalCdf(theta)
             power = ConstantTable2.ConstantKeyValue(0) - beta
         Else
             theta = (delta - z * SEBottom) / SE
             ' Power is the gap between the two tail values, offset by ConstantKeyValue(0). Both
             ' thetas share SE, so SE = 0 makes both infinite or NaN.
-            sumTail = ApproximationMath.ComputeTailValue(theta) + ConstantTable2.ConstantKeyValue(0)
+            sumTail = ApproximationMath.StandardNormalCdf(theta) + ConstantTable2.ConstantKeyValue(0)
             theta = (delta + z * SEBottom) / SE
-            power = sumTail - ApproximationMath.ComputeTailValue(theta)
+            power = sumTail - ApproximationMath.StandardNormalCdf(theta)
             beta = ConstantTable2.ConstantKeyValue(0) - power
         End If
 

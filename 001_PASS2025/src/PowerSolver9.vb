@@ -622,7 +622,7 @@ Module PowerSolver9
 
                     Case Enums._AltHypo.ApproxSLT
                         '   Get Beta
-                        Prop1aType1.T(M).Beta = ApproximationMath.ComputeTailValue((Math.Sqrt(D2) * As1 + R12 * D11 + H1 * O) / L1)
+                        Prop1aType1.T(M).Beta = ApproximationMath.StandardNormalCdf((Math.Sqrt(D2) * As1 + R12 * D11 + H1 * O) / L1)
 
                         ' Beta and power are clamped to the range ConstantKeyValue(5) to
                         ' ConstantKeyValue(0) before the complement is taken.
@@ -638,7 +638,7 @@ Module PowerSolver9
 
                     Case Enums._AltHypo.ApproxSRT
                         '   Get Power
-                        Prop1aType1.T(M).Power = ApproximationMath.ComputeTailValue((Math.Sqrt(D2) * As1 - R12 * D11 - H1 * O) / L1)
+                        Prop1aType1.T(M).Power = ApproximationMath.StandardNormalCdf((Math.Sqrt(D2) * As1 - R12 * D11 - H1 * O) / L1)
 
                         If Prop1aType1.T(M).Power < ConstantTable2.ConstantKeyValue(5) Then
                             Prop1aType1.T(M).Power = ConstantTable2.ConstantKeyValue(5)
@@ -653,9 +653,9 @@ Module PowerSolver9
                     ' Two-sided power sums the two tail areas.
                     Case Enums._AltHypo.ExactTwo
                         '   Get Power
-                        Prop1aType1.T(M).Power = ApproximationMath.ComputeTailValue((Math.Sqrt(D2) * As1 - R12 * D11 - H1 * O) / L1) + _
+                        Prop1aType1.T(M).Power = ApproximationMath.StandardNormalCdf((Math.Sqrt(D2) * As1 - R12 * D11 - H1 * O) / L1) + _
                              ConstantTable2.ConstantKeyValue(0) - _
-                             ApproximationMath.ComputeTailValue((Math.Sqrt(Prop1aType1.N) * As1 + R12 * D11 + H1 * O) / L1)
+                             ApproximationMath.StandardNormalCdf((Math.Sqrt(Prop1aType1.N) * As1 + R12 * D11 + H1 * O) / L1)
 
                         If Prop1aType1.T(M).Power < ConstantTable2.ConstantKeyValue(5) Then
                             Prop1aType1.T(M).Power = ConstantTable2.ConstantKeyValue(5)

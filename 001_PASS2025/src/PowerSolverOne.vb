@@ -116,14 +116,14 @@ Module PowerSolverOne
             NR = Math.Sqrt(PT.N1) * (Math.Log(ConstantTable2.ConstantKeyValue(0)) - Math.Log(PT.L2 / PT.L1))
             Select Case PT.AltHypo - ConstantTable2.ConstantHashValue(1)
                 Case 0
-                    PT.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((NR - Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1))
+                    PT.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((NR - Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1))
                 Case 1
-                    PT.PowerTrial = ApproximationMath.ComputeTailValue((NR - Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1))
+                    PT.PowerTrial = ApproximationMath.StandardNormalCdf((NR - Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1))
                 Case 2
                     x = (NR - Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1)
                     y = (NR + Za * Math.Sqrt(Vp2)) / Math.Sqrt(Vp1)
                     ' Two-sided power adds the two tails.
-                    PT.PowerTrial = ApproximationMath.ComputeTailValue(x) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(y)
+                    PT.PowerTrial = ApproximationMath.StandardNormalCdf(x) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(y)
             End Select
         Else
             PT.PowerTrial = ConstantTable2.ConstantKeyValue(5)

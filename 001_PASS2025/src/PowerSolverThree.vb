@@ -131,9 +131,9 @@ Module PowerSolverThree
             ' keeps the incoming PowerTrial, and BetaTrial is still derived from it.
             Select Case PT.AltHypoDirectionNI
                 Case 0
-                    PT.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Zb / Math.Sqrt(Vp1))
+                    PT.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Zb / Math.Sqrt(Vp1))
                 Case ConstantTable2.ConstantHashValue(1)
-                    PT.PowerTrial = ApproximationMath.ComputeTailValue(Zb / Math.Sqrt(Vp1))
+                    PT.PowerTrial = ApproximationMath.StandardNormalCdf(Zb / Math.Sqrt(Vp1))
             End Select
         Else
             PT.PowerTrial = ConstantTable2.ConstantKeyValue(5)

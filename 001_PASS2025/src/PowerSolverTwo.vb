@@ -159,11 +159,11 @@ Module PowerSolverTwo
             DiffL = NR - LogL
             PowL = Math.Sqrt(PT.N1) * DiffL - Za * Math.Sqrt(Vp2)
             PowL /= Math.Sqrt(Vp1)
-            PowL = ApproximationMath.ComputeTailValue(PowL)
+            PowL = ApproximationMath.StandardNormalCdf(PowL)
             DiffU = Math.Log(PT.RRU) - NR
             PowU = Math.Sqrt(PT.N1) * DiffU - Za * Math.Sqrt(Vp3)
             PowU /= Math.Sqrt(Vp1)
-            PowU = ApproximationMath.ComputeTailValue(PowU)
+            PowU = ApproximationMath.StandardNormalCdf(PowU)
             ' Joins the two one-sided powers. Math.Max keeps the result from falling below
             ' ConstantKeyValue(5) when the two together fall short.
             PT.PowerTrial = PowL + PowU - ConstantTable2.ConstantKeyValue(0)

@@ -351,7 +351,7 @@ L2:
         ' On the z path the NCP added to Za is removed again, so the central tail function sees
         ' only the standardized distance.
         shifted = detail.Za - detail.NCP
-        detail.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+        detail.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
         GoTo L4
 L3:
         detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
@@ -375,7 +375,7 @@ L5:
         End If
         shifted = detail.Za - detail.NCP
         ' In this branch beta comes from the distribution and power is its complement.
-        detail.BetaTrial = ApproximationMath.ComputeTailValue(shifted)
+        detail.BetaTrial = ApproximationMath.StandardNormalCdf(shifted)
         GoTo L7
 L6:
         detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
@@ -432,11 +432,11 @@ L13:
                 step3 = -12
                 GoTo L13
             Case -172
-                lowerTail = ApproximationMath.ComputeTailValue(shifted)
+                lowerTail = ApproximationMath.StandardNormalCdf(shifted)
                 step3 = SampleSizeCalculator2.SelectConstant(82)
                 GoTo L13
             Case -171
-                upperTail = ApproximationMath.ComputeTailValue(shifted)
+                upperTail = ApproximationMath.StandardNormalCdf(shifted)
                 step3 = -9
                 GoTo L13
             Case -170

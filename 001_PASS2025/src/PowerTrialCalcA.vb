@@ -125,7 +125,7 @@ PowerLoop:
                 GoTo PowerLoop
             Case -179
                 ' This reads rhs, so it must run after the step that computes rhs.
-                meanPlan.PowerTrial = ApproximationMath.ComputeTailValue(rhs)
+                meanPlan.PowerTrial = ApproximationMath.StandardNormalCdf(rhs)
                 powerState = TrialBoundsThree.GetCaseValue(97)
                 GoTo PowerLoop
             Case -178

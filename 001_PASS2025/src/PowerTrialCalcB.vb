@@ -104,7 +104,7 @@ PowerLoop:
         Select Case powerState
             Case -180
                 ' This reads rhs, so it must run after the rhs step.
-                meanPlan.PowerTrial = ApproximationMath.ComputeTailValue(rhs)
+                meanPlan.PowerTrial = ApproximationMath.StandardNormalCdf(rhs)
                 powerState = -3
                 GoTo PowerLoop
             Case -179

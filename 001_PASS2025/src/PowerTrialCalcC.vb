@@ -117,7 +117,7 @@ PowerLoop:
                 GoTo PowerLoop
             Case -183
                 ' This reads rhs, so it must follow the rhs step.
-                meanPlan.PowerTrial = ApproximationMath.ComputeTailValue(rhs)
+                meanPlan.PowerTrial = ApproximationMath.StandardNormalCdf(rhs)
                 powerState = -30
                 GoTo PowerLoop
             Case -182

@@ -171,7 +171,7 @@ Module PowerUtilities
                 Dim zL As Double = (diffLower - offset * correction + zLower * seLower) / seNullLower
                 ' Power is the normal mass between the two shifted boundaries, tail(zL) minus
                 ' tail(zU).
-                Dim power As Double = ApproximationMath.ComputeTailValue(zL) - ApproximationMath.ComputeTailValue(zU)
+                Dim power As Double = ApproximationMath.StandardNormalCdf(zL) - ApproximationMath.StandardNormalCdf(zU)
                 ' The clamp keeps tail rounding from producing a power, and so a beta, outside the
                 ' table's range.
                 If power < ConstantTable2.ConstantKeyValue(5) Then
@@ -301,7 +301,7 @@ Module PowerUtilities
             Dim zU As Double = (diffUpper + offset * correction + zUpper * seUpper) / seNullUpper
             Dim zL As Double = (diffLower - offset * correction + zLower * seLower) / seNullLower
             ' Unlike the loop in PowerAllGroups, this value is stored without the range clamp.
-            powerValue = ApproximationMath.ComputeTailValue(zL) - ApproximationMath.ComputeTailValue(zU)
+            powerValue = ApproximationMath.StandardNormalCdf(zL) - ApproximationMath.StandardNormalCdf(zU)
             gc.PowerCalc(n3) = powerValue
             ' Returning here skips the fallback assignment below, which runs only when the
             ' approximation path is not taken.

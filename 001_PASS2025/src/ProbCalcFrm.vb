@@ -153,8 +153,8 @@ Public Class ProbCalcFrm
     End Sub
 
     ''' <summary>
-    ''' Phi(z) = (1 + P(chi-square(1) &lt;= z^2) * sign z) / 2, as ComputeTailValue's first branch
-    ''' (ComputeTailValue itself reaches ReduceArgument from |z| = ConstantKeyValue(146) on, whose
+    ''' Phi(z) = (1 + P(chi-square(1) &lt;= z^2) * sign z) / 2, as StandardNormalCdf's first branch
+    ''' (StandardNormalCdf itself reaches ReduceArgument from |z| = ConstantKeyValue(146) on, whose
     ''' coefficients are not held).
     ''' </summary>
     Private Shared Function NormalBelow(ByVal z As Double) As Double

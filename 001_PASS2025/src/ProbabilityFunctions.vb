@@ -145,7 +145,7 @@ Module ProbabilityFunctions
                 KRAT = NUMER / DENOM
             End If
 
-            RESULT = ApproximationMath.ComputeTailValue(KRAT)
+            RESULT = ApproximationMath.StandardNormalCdf(KRAT)
         End If
 
         RichTextFormatter.InsertTaggedText(pnlFrm.RichTextBox_Notes, NOTES)

@@ -1168,7 +1168,7 @@ Module ProbabilityFunctions2
             Return
         End If
         For I = 1 To N
-            Q(I) = 1.0 - ApproximationMath.ComputeTailValue(X(I))
+            Q(I) = 1.0 - ApproximationMath.StandardNormalCdf(X(I))
         Next
     End Sub
 

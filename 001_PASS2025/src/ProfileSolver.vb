@@ -132,7 +132,7 @@ Module ProfileSolver
                 ' ConstantHashValue(0), and Math.Abs undoes the negation.
                 Vdif = -If(If(AlCaD(CInt(i)) > RhCa, 1, 0) > ConstantTable2.ConstantHashValue(0), 1, 0)
                 Vdif = Math.Abs(Vdif)
-                CbdD = rhc(CInt(i)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeTailValue(Rhcd15(CInt(i))) - ConstantTable2.ConstantKeyValue(0)) * Vdif
+                CbdD = rhc(CInt(i)) * (ConstantTable2.ConstantKeyValue(8) * ApproximationMath.StandardNormalCdf(Rhcd15(CInt(i))) - ConstantTable2.ConstantKeyValue(0)) * Vdif
                 SumFsd = SumFsd + CbdD
             Next i
 

@@ -54,7 +54,7 @@ Module PropLevel1Trials
         Else
             Q1 = ApproximationMath.SolveLowerBound(varB)
             QQ = (VarZ - Q1 * varW) / varY
-            Q.PowerTrial = ApproximationMath.ComputeTailValue(QQ)
+            Q.PowerTrial = ApproximationMath.StandardNormalCdf(QQ)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial
         End If
         ' The total size uses K here, where the two-level files use M.

@@ -51,7 +51,7 @@ Module PropLevel2Trials
         Else
             Q1 = ApproximationMath.SolveLowerBound(varA)
             QQ = (VarZ - Q1 * varW) / varY
-            Q.PowerTrial = ApproximationMath.ComputeTailValue(QQ)
+            Q.PowerTrial = ApproximationMath.StandardNormalCdf(QQ)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial
         End If
         ' Ceiling rounds a fractional total up, e.g. (12 + 13) * 3 * 1.3 = 97.5 gives 98.

@@ -426,7 +426,7 @@ Module ProportionPowerCalc
                     Else
                         zValue = numer / denom
                     End If
-                    power = ApproximationMath.ComputeTailValue(zValue)
+                    power = ApproximationMath.StandardNormalCdf(zValue)
                 End If
             End If
         End If

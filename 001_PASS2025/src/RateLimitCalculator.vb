@@ -30,12 +30,12 @@ Module RateLimitCalculator
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha
             ZA = ApproximationMath.SolveLowerBound(Prob)
             ZB = NCP - ZA
-            Power = ApproximationMath.ComputeTailValue(ZB)
+            Power = ApproximationMath.StandardNormalCdf(ZB)
             PowerOut = Power
           Case 2
             ZLim = ApproximationMath.SolveLowerBound(Alpha)
             Dev = NCP - ZLim
-            Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Dev)
+            Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Dev)
             PowerOut = Power
           ' Any Sides value other than 1 or 2 is treated as two-sided, and the power sums both
           ' tails.
@@ -44,7 +44,7 @@ Module RateLimitCalculator
             ZC = ApproximationMath.SolveLowerBound(Prob)
             Lo = NCP - ZC
             Hi = NCP + ZC
-            Power = ApproximationMath.ComputeTailValue(Lo) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Hi))
+            Power = ApproximationMath.StandardNormalCdf(Lo) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Hi))
             PowerOut = Power
         End Select
       ' Here power is ConstantKeyValue(0) or ConstantKeyValue(5), depending on whether TestStat

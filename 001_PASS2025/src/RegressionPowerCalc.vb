@@ -247,7 +247,7 @@ Module RegressionPowerCalc
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha
                 HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
                 PowerArg = ABS_Delta_ - HoldCox.ZAlpha
-                HoldCox.PowerTrial = ApproximationMath.ComputeTailValue(PowerArg)
+                HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
             Else
                 HoldCox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             End If
@@ -256,7 +256,7 @@ Module RegressionPowerCalc
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha
                 HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
                 PowerArg = ABS_Delta_ - HoldCox.ZAlpha
-                HoldCox.PowerTrial = ApproximationMath.ComputeTailValue(PowerArg)
+                HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
             Else
                 HoldCox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             End If
@@ -264,7 +264,7 @@ Module RegressionPowerCalc
             AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha / ConstantTable2.ConstantKeyValue(8)
             HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
             PowerArg = ABS_Delta_ - HoldCox.ZAlpha
-            HoldCox.PowerTrial = ApproximationMath.ComputeTailValue(PowerArg)
+            HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
         End If
 
         ' Clamps PowerTrial between ConstantKeyValue(5) and ConstantKeyValue(0) before BetaTrial

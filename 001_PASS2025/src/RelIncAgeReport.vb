@@ -105,7 +105,7 @@ Module RelIncAgeReport
             If Det.Detail.B > 0 Then
                 ' Abs keeps both square roots defined; power is the normal tail at Zt.
                 Zt = (Math.Sqrt(System.Math.Abs(Det.Detail.N * Det.Detail.A)) - ZCrit) / Math.Sqrt(System.Math.Abs(Det.Detail.B))
-                Det.Detail.PowerTrial = ApproximationMath.ComputeTailValue(Zt)
+                Det.Detail.PowerTrial = ApproximationMath.StandardNormalCdf(Zt)
             Else
                 Det.Detail.PowerTrial = ConstantTable2.ConstantKeyValue(9)
             End If

@@ -384,7 +384,7 @@ L12:
                     GoTo L12
                 Case 146
                     ArgTemp = SignTemp * ZTemp - SDiv
-                    A.PowerTrial = ApproximationMath.ComputeTailValue(ArgTemp)
+                    A.PowerTrial = ApproximationMath.StandardNormalCdf(ArgTemp)
                     byNTemp = 5
                     GoTo L12
                 Case 147
@@ -417,13 +417,13 @@ L13:
             GoTo L12
 L14:
             ArgTemp = SignTemp * ZTemp + SDiv
-            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.ComputeTailValue(ArgTemp)
+            A.PowerTrial = ConstantTable2.DoubleConstant(0) - ApproximationMath.StandardNormalCdf(ArgTemp)
             GoTo L16
 L15:
             ArgTemp = SignTemp * ZTemp - SDiv
-            PartTemp = ApproximationMath.ComputeTailValue(ArgTemp) + ConstantTable2.DoubleConstant(0)
+            PartTemp = ApproximationMath.StandardNormalCdf(ArgTemp) + ConstantTable2.DoubleConstant(0)
             ArgTemp = SignTemp * ZTemp + SDiv
-            A.PowerTrial = PartTemp - ApproximationMath.ComputeTailValue(ArgTemp)
+            A.PowerTrial = PartTemp - ApproximationMath.StandardNormalCdf(ArgTemp)
 L16:
             ' On every computed path, BetaTrial is the table constant minus PowerTrial.
             A.BetaTrial = ConstantTable2.DoubleConstant(0) - A.PowerTrial

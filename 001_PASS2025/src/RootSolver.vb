@@ -30,11 +30,11 @@ Module RootSolver
       Select Case Sides
         Case 1
           EN = ZA - PS2
-          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(EN)
+          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(EN)
         Case 2
           QE = -ZA - PS2
           ES = ZA - PS2
-          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ES) + ApproximationMath.ComputeTailValue(QE)
+          PS1 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ES) + ApproximationMath.StandardNormalCdf(QE)
       End Select
     Else
       PS1 = Alpha

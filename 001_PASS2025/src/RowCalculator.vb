@@ -233,7 +233,7 @@ L4:
                 Select Case stateR
                     Case -178
                         arg = spread + lowerF
-                        z.Ring_Force = ApproximationMath.ComputeTailValue(arg)
+                        z.Ring_Force = ApproximationMath.StandardNormalCdf(arg)
                         stateR = -28
                         GoTo L4
                     Case -177
@@ -271,13 +271,13 @@ L6:
                     stateM = -3
                     GoTo L6
                 Case -174
-                    cdfHighK = ApproximationMath.ComputeTailValue(arg)
+                    cdfHighK = ApproximationMath.StandardNormalCdf(arg)
                     stateM = -1
                     GoTo L6
                 Case -173
                     Dim zero As Double = ConstantTable2.ValueAt(0)
                     arg = spread - lowerI
-                    cdfLowJ = zero - ApproximationMath.ComputeTailValue(arg)
+                    cdfLowJ = zero - ApproximationMath.StandardNormalCdf(arg)
                     stateM = -2
                     GoTo L6
                 Case -172

@@ -358,15 +358,15 @@ Module SampleSizeCalculator
             Select Case .AltHypo
                 Case 1
                     statistic = Math.Sqrt(.N) * (Math.Log(.Theta1) - Math.Log(.Theta0)) / Math.Sqrt(variance) - zAlpha
-                    powerValue = ApproximationMath.ComputeTailValue(statistic)
+                    powerValue = ApproximationMath.StandardNormalCdf(statistic)
                 Case 2
                     statistic = Math.Sqrt(.N) * (Math.Log(.Theta0) - Math.Log(.Theta1)) / Math.Sqrt(variance) - zAlpha
-                    powerValue = ApproximationMath.ComputeTailValue(statistic)
+                    powerValue = ApproximationMath.StandardNormalCdf(statistic)
                 Case 3
                     Dim centre As Double = Math.Sqrt(.N) * (Math.Log(.Theta0) - Math.Log(.Theta1)) / Math.Sqrt(variance)
                     lowerStatistic = centre - zAlpha
                     upperStatistic = centre + zAlpha
-                    powerValue = ApproximationMath.ComputeTailValue(lowerStatistic) + 1 - ApproximationMath.ComputeTailValue(upperStatistic)
+                    powerValue = ApproximationMath.StandardNormalCdf(lowerStatistic) + 1 - ApproximationMath.StandardNormalCdf(upperStatistic)
             End Select
 
             .PowerTrial = powerValue

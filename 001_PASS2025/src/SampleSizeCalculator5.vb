@@ -309,7 +309,7 @@ Module SampleSizeCalculator5
 			Pr.E2 = events2
 			Pr.ET = events1 + events2
 			zValue = zStat - zAlpha
-			Pr.PowerTrial = ApproximationMath.ComputeTailValue(zValue)
+			Pr.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 		Else
 			Pr.PowerTrial = ConstantTable2.ConstantKeyValue(5)
 		End If

@@ -336,7 +336,7 @@ L3:
                             GoTo L3
                         Case 172
                             argument = zValue - shift
-                            oneSided = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(argument)
+                            oneSided = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
                             singleState = 26
                             GoTo L3
                         Case 173
@@ -351,7 +351,7 @@ L4:
                     GoTo L3
 L5:
                     argument = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
-                    tailValue = ApproximationMath.ComputeTailValue(argument)
+                    tailValue = ApproximationMath.StandardNormalCdf(argument)
                     inputs.CalculatedPower = tailValue
                     Return
 L6:
@@ -362,11 +362,11 @@ L7:
                     Select Case doubleState
                         Case 173
                             argument = zUpper - shift
-                            upperTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(argument)
+                            upperTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
                             doubleState = 4
                             GoTo L7
                         Case 174
-                            lowerTail = ApproximationMath.ComputeTailValue(argument)
+                            lowerTail = ApproximationMath.StandardNormalCdf(argument)
                             doubleState = ConstantTable2.ConstantHashValue(88)
                             GoTo L7
                         Case 175

@@ -384,7 +384,7 @@ Module SampleSizeCalculator7
 
         ZP = (HR0 + XHR) * SQ - CoxRegVals.ZAlpha
 
-        CoxRegVals.PowerTrial = ApproximationMath.ComputeTailValue(ZK) + ApproximationMath.ComputeTailValue(ZP) - ConstantTable2.ConstantKeyValue(0)
+        CoxRegVals.PowerTrial = ApproximationMath.StandardNormalCdf(ZK) + ApproximationMath.StandardNormalCdf(ZP) - ConstantTable2.ConstantKeyValue(0)
 
         ' Power is clamped to the range ConstantKeyValue(5) to ConstantKeyValue(0). BetaTrial is
         ' recomputed after clamping so the two values stay complementary.

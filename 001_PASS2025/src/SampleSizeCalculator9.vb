@@ -233,7 +233,7 @@ Module SampleSizeCalculator9
                                     BAD.Gamma = SurvivalSolver.SolveRootValue(BAD.ATime, BAD.PR)
                                     flowM = 47
                                 Case 162
-                                    tailLower = ApproximationMath.ComputeTailValue(zLower)
+                                    tailLower = ApproximationMath.StandardNormalCdf(zLower)
                                     flowM = 43
                                 Case 163
                                     ' Taking the absolute difference makes the result symmetric in
@@ -241,7 +241,7 @@ Module SampleSizeCalculator9
                                     hazardDiff = System.Math.Abs(BAD.h1 - BAD.h2)
                                     flowM = 16
                                 Case 164
-                                    tailUpper = ApproximationMath.ComputeTailValue(zUpper)
+                                    tailUpper = ApproximationMath.StandardNormalCdf(zUpper)
                                     flowM = 17
                                 Case 165
                                     ' This loop floors PowerTrial at ConstantKeyValue(5). A NaN

@@ -331,7 +331,7 @@ Module SampleSizeFunctions
             sd = Math.Sqrt(Math.Abs(p.Sigma2))
             ' Abs on Mu gives the same power whichever group has the higher rate.
             z = Math.Sqrt(p.N) * Math.Abs(p.Mu) / sd - zAlpha
-            p.PowerTrial = ApproximationMath.ComputeTailValue(z)
+            p.PowerTrial = ApproximationMath.StandardNormalCdf(z)
         Else
             p.PowerTrial = ConstantTable2.ConstantKeyValue(5)
         End If

@@ -512,16 +512,16 @@ PowerByHypo:
                 ' Math.Log gives -Infinity for zero and NaN for negative input, so Theta0 and
                 ' Theta1 must both be positive.
                 argLower = Sqrt(aa.N) * (Log(aa.Theta1) - Log(aa.Theta0)) / Sqrt(Variance) - ZAo
-                PowerValue = ApproximationMath.ComputeTailValue(argLower)
+                PowerValue = ApproximationMath.StandardNormalCdf(argLower)
             Case 1
                 argUpper = Sqrt(aa.N) * (Log(aa.Theta0) - Log(aa.Theta1)) / Sqrt(Variance) - ZAo
-                PowerValue = ApproximationMath.ComputeTailValue(argUpper)
+                PowerValue = ApproximationMath.StandardNormalCdf(argUpper)
             Case 2
                 stat = Sqrt(aa.N) * (Log(aa.Theta0) - Log(aa.Theta1)) / Sqrt(Variance)
                 argA = stat - ZAo
                 argB = stat + ZAo
                 ' Two-sided power adds the probability mass of both tails.
-                PowerValue = ApproximationMath.ComputeTailValue(argA) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(argB)
+                PowerValue = ApproximationMath.StandardNormalCdf(argA) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argB)
         End Select
         GoTo SetPower
 ResetSetup:

@@ -190,16 +190,16 @@ Module SampleSizeMath2
                 ' Theta0 and Theta1 must be positive, because Math.Log of zero or a negative
                 ' number gives -Infinity or NaN.
                 Dim rx As Double = Math.Sqrt(BobD.N) * (Math.Log(BobD.Theta1) - Math.Log(BobD.Theta0)) / Math.Sqrt(rb) - Zab
-                powerValue = ApproximationMath.ComputeTailValue(rx)
+                powerValue = ApproximationMath.StandardNormalCdf(rx)
             Case 2
                 Dim rx As Double = Math.Sqrt(BobD.N) * (Math.Log(BobD.Theta0) - Math.Log(BobD.Theta1)) / Math.Sqrt(rb) - Zab
-                powerValue = ApproximationMath.ComputeTailValue(rx)
+                powerValue = ApproximationMath.StandardNormalCdf(rx)
             Case 3
                 Dim rx As Double = Math.Sqrt(BobD.N) * (Math.Log(BobD.Theta0) - Math.Log(BobD.Theta1)) / Math.Sqrt(rb)
                 Dim rz As Double = rx - Zab
                 Dim ry As Double = rx + Zab
                 ' Two-sided power adds the probability in both tails.
-                powerValue = ApproximationMath.ComputeTailValue(rz) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ry)
+                powerValue = ApproximationMath.StandardNormalCdf(rz) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ry)
         End Select
 
         BobD.PowerTrial = powerValue

@@ -97,7 +97,7 @@ Module SampleSizeMath3
                 Dum1 = Math.Abs(ApproximationMath.SolveLowerBound(CRM.Alpha))
                 'Get Power
                 Dum2 = ((AltDum) - (Dum1 * CRM.SigmaXbar)) / CRM.SigmaXbar
-                CRM.PowerTrial = ApproximationMath.ComputeTailValue(Dum2)
+                CRM.PowerTrial = ApproximationMath.StandardNormalCdf(Dum2)
                 CRM.BetaTrial = ConstantTable2.ConstantKeyValue(0) - CRM.PowerTrial
             Case ConstantTable2.ConstantHashValue(2)
                 AltDum = (CRM.PT1 - CRM.PC - CRM.D0)
@@ -107,7 +107,7 @@ Module SampleSizeMath3
                 ' Here the critical value is added, so the tail gives beta first and power is its
                 ' complement.
                 Dum2 = ((AltDum) + (Dum3 * CRM.SigmaXbar)) / CRM.SigmaXbar
-                CRM.BetaTrial = ApproximationMath.ComputeTailValue(Dum2)
+                CRM.BetaTrial = ApproximationMath.StandardNormalCdf(Dum2)
                 CRM.PowerTrial = ConstantTable2.ConstantKeyValue(0) - CRM.BetaTrial
         End Select
     End Sub

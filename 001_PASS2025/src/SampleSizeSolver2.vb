@@ -553,7 +553,7 @@ DispatchPowerStage:
             Case 184
                 ' Beta is derived after this step, so the two always sum to the complement pair
                 ' for this design.
-                design.Power = ApproximationMath.ComputeTailValue(zValue)
+                design.Power = ApproximationMath.StandardNormalCdf(zValue)
                 GoTo NextPowerStage
             Case 185
                 Exit Sub

@@ -128,7 +128,7 @@ Module PowerCalculator3
                 ' A nonzero UseNormal selects the one-argument tail function. Zero selects the
                 ' function that also takes degreesOfFreedom and noncentrality.
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    beta = ApproximationMath.ComputeTailValue(testStatistic)
+                    beta = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
                     beta = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
                 End If
@@ -137,7 +137,7 @@ Module PowerCalculator3
             ElseIf tailCode = ConstantTable2.ConstantHashValue(2) Then
                 testStatistic = (criticalValue - diff) / scaleFactor + noncentrality
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    power = ApproximationMath.ComputeTailValue(testStatistic)
+                    power = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
                     power = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
                 End If
@@ -156,8 +156,8 @@ Module PowerCalculator3
             End If
 
             If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                lowerProbability = ApproximationMath.ComputeTailValue(lowerStatistic)
-                upperProbability = ApproximationMath.ComputeTailValue(upperStatistic)
+                lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
+                upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
                 lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
                 upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)
@@ -342,7 +342,7 @@ Module SampleSizeCalculator4
                 ' so both must use the same sample size.
                 testStatistic = (criticalValue - diff) / scaleFactor + noncentrality
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    beta = ApproximationMath.ComputeTailValue(testStatistic)
+                    beta = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
                     beta = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
                 End If
@@ -351,7 +351,7 @@ Module SampleSizeCalculator4
             ElseIf tailCode = ConstantTable2.ConstantHashValue(2) Then
                 testStatistic = (criticalValue - diff) / scaleFactor + noncentrality
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                    power = ApproximationMath.ComputeTailValue(testStatistic)
+                    power = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
                     power = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
                 End If
@@ -368,8 +368,8 @@ Module SampleSizeCalculator4
             End If
 
             If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-                lowerProbability = ApproximationMath.ComputeTailValue(lowerStatistic)
-                upperProbability = ApproximationMath.ComputeTailValue(upperStatistic)
+                lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
+                upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
                 lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
                 upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)

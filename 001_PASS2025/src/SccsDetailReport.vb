@@ -45,6 +45,6 @@ Module SccsDetailReport
         If Not (B > 0) Then Exit Sub
         ' Zt is (sqrt(N * A) - ZCrit) / sqrt(B).
         Zt = (Math.Sqrt(N) * Math.Sqrt(A) - ZCrit) / Math.Sqrt(B)
-        Det.PowerTrial = ApproximationMath.ComputeTailValue(Zt)
+        Det.PowerTrial = ApproximationMath.StandardNormalCdf(Zt)
     End Sub
 End Module

@@ -166,12 +166,12 @@ Module SecondSolverModule
                 ' This tail uses the complement of Alpha, so only one rejection region counts.
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
                 LowerArg = ApproximationMath.SolveLowerBound(AlphaArg) - ZValue
-                PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(LowerArg)
+                PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(LowerArg)
                 Temp.Power = PowerLower
               Case 1
                 ' The opposite tail uses Alpha itself.
                 UpperArg = ApproximationMath.SolveLowerBound(Temp.Alpha) - ZValue
-                UpperPower = ApproximationMath.ComputeTailValue(UpperArg)
+                UpperPower = ApproximationMath.StandardNormalCdf(UpperArg)
                 Temp.Power = UpperPower
               Case 2
                 ' This is the two-sided form, matching ProportionCalculatePower but with the D1 -
@@ -182,8 +182,8 @@ Module SecondSolverModule
                 ZLower = ApproximationMath.SolveLowerBound(AlphaArg)
                 Upper = ZUpper - ZValue
                 Lower = ZLower - ZValue
-                PowerUpper = ApproximationMath.ComputeTailValue(Upper)
-                PowerBoth = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Lower)
+                PowerUpper = ApproximationMath.StandardNormalCdf(Upper)
+                PowerBoth = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Lower)
                 Temp.Power = PowerUpper + PowerBoth
             End Select
           End If

@@ -378,7 +378,7 @@ L3:
                                 ' The lower-tail branch takes the complement of the tail beyond
                                 ' zValue − shift.
                                 arg = zValue - shift
-                                lowerTail = unit - ApproximationMath.ComputeTailValue(arg)
+                                lowerTail = unit - ApproximationMath.StandardNormalCdf(arg)
                                 stateOne = 1
                                 GoTo L3
                             Case 168
@@ -393,7 +393,7 @@ L4:
                         GoTo L3
 L5:
                         arg = ApproximationMath.SolveLowerBound(DAKm8.Alpha) - shift
-                        tail = ApproximationMath.ComputeTailValue(arg)
+                        tail = ApproximationMath.StandardNormalCdf(arg)
                         DAKm8.Result = tail
                         Return
 L6:
@@ -403,7 +403,7 @@ L7:
                         stateTwo = stateTwo Xor ConstantTable2.ConstantHashValue(49)
                         Select Case stateTwo
                             Case 166
-                                upperPart = ApproximationMath.ComputeTailValue(arg)
+                                upperPart = ApproximationMath.StandardNormalCdf(arg)
                                 stateTwo = 3
                                 GoTo L7
                             Case 167
@@ -419,7 +419,7 @@ L7:
                             Case 168
                                 unitTwo = ConstantTable2.ConstantKeyValue(0)
                                 arg = zLower - shift
-                                lowerPart = unitTwo - ApproximationMath.ComputeTailValue(arg)
+                                lowerPart = unitTwo - ApproximationMath.StandardNormalCdf(arg)
                                 stateTwo = ConstantTable2.ConstantHashValue(2)
                                 GoTo L7
                             Case 169

@@ -141,7 +141,7 @@ Module SectionCalculator3
     ' With no usable spread there is no Z, so fixed power and beta values are stored instead.
     If SE > ConstantTable2.ConstantKeyValue(5) Then
       Z = LogDiff / SE - C.ZCrit
-      C.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+      C.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
       C.BetaTrial = ConstantTable2.ConstantKeyValue(0) - C.PowerTrial
     Else
       C.PowerTrial = ConstantTable2.ConstantKeyValue(5)

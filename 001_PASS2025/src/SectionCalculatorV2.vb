@@ -123,18 +123,18 @@ Module SectionCalculatorV2
                                 Case 1
                                     'upper one-sided test
                                     xl = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - M4.Alpha)
-                                    xu = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(xl - H)
+                                    xu = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(xl - H)
                                     M4.F = xu
                                 Case 2
                                     'lower one-sided test
-                                    cdf = ApproximationMath.ComputeTailValue(ApproximationMath.SolveLowerBound(M4.Alpha) - H)
+                                    cdf = ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(M4.Alpha) - H)
                                     M4.F = cdf
                                 Case 3
                                     'two-sided test
                                     zUpper = ApproximationMath.SolveLowerBound(M4.Alpha / ConstantTable2.ConstantKeyValue(8))
                                     ddf = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - M4.Alpha / ConstantTable2.ConstantKeyValue(8))
-                                    upperTail = ApproximationMath.ComputeTailValue(zUpper - H)
-                                    lowerTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ddf - H)
+                                    upperTail = ApproximationMath.StandardNormalCdf(zUpper - H)
+                                    lowerTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ddf - H)
                                     M4.F = upperTail + lowerTail
                             End Select
                         End If

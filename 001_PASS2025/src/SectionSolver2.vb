@@ -36,7 +36,7 @@ Module SectionSolver2
                     Else
                         zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha / 2.0)
                     End If
-                    power = 1.0 - ApproximationMath.ComputeTailValue(zValue - zAlpha)
+                    power = 1.0 - ApproximationMath.StandardNormalCdf(zValue - zAlpha)
                     Return
                 End If
                 power = 0

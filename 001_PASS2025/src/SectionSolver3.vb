@@ -56,7 +56,7 @@ Module SectionSolver3
         denominator = System.Math.Sqrt(System.Math.Abs(phiSquare + inputs.arxt * inputs.arxt))
 
         zValue = numerator / denominator
-        inputs.CalculatedBeta = ApproximationMath.ComputeTailValue(zValue)
+        inputs.CalculatedBeta = ApproximationMath.StandardNormalCdf(zValue)
         ' CalculatedPower is the value CheckConvergence compares against the target Power.
         inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - inputs.CalculatedBeta
     End Sub
@@ -89,7 +89,7 @@ Module SectionSolver3
                 inputs.arxt = grid(ConstantTable2.ConstantHashValue(6), inputs.GridColumn)
                 ' arxt becomes a divisor only when it is above ConstantKeyValue(5).
                 If inputs.arxt > ConstantTable2.ConstantKeyValue(5) Then
-                    inputs.arxu = ApproximationMath.ComputeTailValue(-inputs.arxr / inputs.arxt)
+                    inputs.arxu = ApproximationMath.StandardNormalCdf(-inputs.arxr / inputs.arxt)
                 Else
                     inputs.arxu = ConstantTable2.ConstantKeyValue(5)
                 End If

@@ -333,7 +333,7 @@ Module ShapeCalculator
                                             Case -172
                                                 Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
                                                 z = lowerQuantile - shift
-                                                lowerTail = origin - ApproximationMath.ComputeTailValue(z)
+                                                lowerTail = origin - ApproximationMath.StandardNormalCdf(z)
                                                 tailStage = TrialBoundsThree.GetCaseValue(87)
                                             Case -171
                                                 Return
@@ -345,7 +345,7 @@ Module ShapeCalculator
                                     ' This branch takes the quantile at Alpha and returns the tail
                                     ' value at that quantile less shift.
                                     z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
-                                    Dim power As Double = ApproximationMath.ComputeTailValue(z)
+                                    Dim power As Double = ApproximationMath.StandardNormalCdf(z)
                                     inputs.CalculatedPower = power
                                     Return
                                 Case 2
@@ -358,7 +358,7 @@ Module ShapeCalculator
                                         splitStage = splitStage Xor ConstantTable2.ConstantHashValue(678)
                                         Select Case splitStage
                                             Case 180
-                                                upperTail = ApproximationMath.ComputeTailValue(z)
+                                                upperTail = ApproximationMath.StandardNormalCdf(z)
                                                 splitStage = 3
                                             Case 181
                                                 ' lowerBound is held in its own variable because the
@@ -372,7 +372,7 @@ Module ShapeCalculator
                                             Case 182
                                                 Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
                                                 z = upperQuantile - shift
-                                                lowerPart = origin - ApproximationMath.ComputeTailValue(z)
+                                                lowerPart = origin - ApproximationMath.StandardNormalCdf(z)
                                                 splitStage = ConstantTable2.ConstantHashValue(2)
                                             Case 183
                                                 Exit Do

@@ -72,9 +72,9 @@ Module ShapeParameters
         Dim inverseScale As Double = ConstantTable2.ConstantKeyValue(0) / shapeScale
         Dim complement As Double = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(0) / shapeScale
         argument = rootSize * lowerZ
-        Dim lowerTail As Double = ApproximationMath.ComputeTailValue(argument)
+        Dim lowerTail As Double = ApproximationMath.StandardNormalCdf(argument)
         argument = rootSize * upperZ
-        combined = inverseScale + complement * (lowerTail + ApproximationMath.ComputeTailValue(argument) - ConstantTable2.ConstantKeyValue(0))
+        combined = inverseScale + complement * (lowerTail + ApproximationMath.StandardNormalCdf(argument) - ConstantTable2.ConstantKeyValue(0))
         ' Fixed table coefficients weight the transformed tail value, Scale squared, Weight and
         ' its reciprocal.
         result = Math.Exp(ApproximationMath.LogitTransform(combined) * ConstantTable2.ConstantKeyValue(164) + ConstantTable2.ConstantKeyValue(165) - shapeScale * shapeScale * ConstantTable2.ConstantKeyValue(166) - ConstantTable2.ConstantKeyValue(89) * weightValue - ConstantTable2.ConstantKeyValue(167) / weightValue)

@@ -162,7 +162,7 @@ Module ShapeSolver2
         ' A SampleCount below ConstantKeyValue(0) makes this Sqrt return NaN.
         Arg = ((T3 * Math.Sqrt(q.SampleCount - ConstantTable2.ConstantKeyValue(0)) - T1) ^ ConstantTable2.ConstantKeyValue(8) - T1 * T1) / Den
 
-        q.Pivot = ApproximationMath.ComputeTailValue(Arg)
+        q.Pivot = ApproximationMath.StandardNormalCdf(Arg)
         q.PrevPivot = q.Pivot
         q.Offset = ConstantTable2.ConstantKeyValue(0) - q.Pivot
 

@@ -309,7 +309,7 @@ Module OrderPowerCalculator
         ' Abs on LogOR makes the result independent of effect direction. Abs on NDewT keeps Sqrt
         ' defined.
         ZScore = ApproximationMath.SolveUpperBound(ZBeta) - Abs(A.LogOR) * Sqrt(Abs(NDewT))
-        A.Beta = ApproximationMath.ComputeTailValue(ZScore)
+        A.Beta = ApproximationMath.StandardNormalCdf(ZScore)
 
         A.Power = ConstantTable2.ConstantKeyValue(0) - A.Beta
     End Sub

@@ -215,16 +215,16 @@ Module TrialStateMapper
         ' Double divisions.
         Select Case P2.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                Power = ApproximationMath.ComputeTailValue((Diff - Z * SE0) / SE1)
+                Power = ApproximationMath.StandardNormalCdf((Diff - Z * SE0) / SE1)
                 Beta = ConstantTable2.ConstantKeyValue(0) - Power
             Case ConstantTable2.ConstantHashValue(2)
-                Beta = ApproximationMath.ComputeTailValue((Diff + Z * SE0) / SE1)
+                Beta = ApproximationMath.StandardNormalCdf((Diff + Z * SE0) / SE1)
                 Power = ConstantTable2.ConstantKeyValue(0) - Beta
             Case Else
                 ' The two-sided power is the upper tail plus ConstantKeyValue(0), minus the lower
                 ' tail.
-                Tail = ApproximationMath.ComputeTailValue((Diff - Z * SE0) / SE1) + ConstantTable2.ConstantKeyValue(0)
-                Power = Tail - ApproximationMath.ComputeTailValue((Diff + Z * SE0) / SE1)
+                Tail = ApproximationMath.StandardNormalCdf((Diff - Z * SE0) / SE1) + ConstantTable2.ConstantKeyValue(0)
+                Power = Tail - ApproximationMath.StandardNormalCdf((Diff + Z * SE0) / SE1)
                 Beta = ConstantTable2.ConstantKeyValue(0) - Power
         End Select
         P2.PowerTrial = Power

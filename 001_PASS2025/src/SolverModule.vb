@@ -166,8 +166,8 @@ Module SolverModule
         ZLower = ApproximationMath.SolveLowerBound(AlphaArg)
         Upper = ZUpper - ZValue
         Lower = ZLower - ZValue
-        PowerUpper = ApproximationMath.ComputeTailValue(Upper)
-        PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Lower)
+        PowerUpper = ApproximationMath.StandardNormalCdf(Upper)
+        PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Lower)
         ' Power is the sum of both rejection regions, each shifted by ZValue.
         Temp.Power = PowerUpper + PowerLower
       End If

@@ -65,7 +65,7 @@ Module SolverParams
             ' dividing by zero.
             If Temp > NUM0 Then
                 X = Z / Temp
-                Y = ApproximationMath.ComputeTailValue(X)
+                Y = ApproximationMath.StandardNormalCdf(X)
                 .CL = NUM1 - (NUM1 - Y) * NUM2
             End If
             .Events = .N * (NUM1 - .PropCensored)

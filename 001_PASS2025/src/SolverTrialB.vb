@@ -176,13 +176,13 @@ Module SolverTrialB
             Select Case TestType
                 Case 1
                     CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha)
-                    CoxReg.PowerTrial = 1 - ApproximationMath.ComputeTailValue(CoxReg.ZAlpha - Effect)
+                    CoxReg.PowerTrial = 1 - ApproximationMath.StandardNormalCdf(CoxReg.ZAlpha - Effect)
                 Case 2
                     CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha)
-                    CoxReg.PowerTrial = ApproximationMath.ComputeTailValue(-CoxReg.ZAlpha - Effect)
+                    CoxReg.PowerTrial = ApproximationMath.StandardNormalCdf(-CoxReg.ZAlpha - Effect)
                 Case Else
                     CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha / 2)
-                    CoxReg.PowerTrial = 1 - ApproximationMath.ComputeTailValue(CoxReg.ZAlpha - Effect) + ApproximationMath.ComputeTailValue(-CoxReg.ZAlpha - Effect)
+                    CoxReg.PowerTrial = 1 - ApproximationMath.StandardNormalCdf(CoxReg.ZAlpha - Effect) + ApproximationMath.StandardNormalCdf(-CoxReg.ZAlpha - Effect)
             End Select
 
             ' Clamping keeps PowerTrial in the range 0 to 1.

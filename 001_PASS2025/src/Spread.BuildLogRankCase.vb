@@ -299,7 +299,7 @@ AdvanceUpper:
                 trialStep = -9
                 GoTo AdvanceUpper
             Case -130
-                cox.PowerTrial = ApproximationMath.ComputeTailValue(shiftedZ)
+                cox.PowerTrial = ApproximationMath.StandardNormalCdf(shiftedZ)
                 trialStep = -10
                 GoTo AdvanceUpper
             Case -129
@@ -314,7 +314,7 @@ LowerTail:
         If logHR1 < ConstantTable2.ConstantKeyValue(5) Then
             cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             shiftedZ = effect - cox.ZAlpha
-            cox.PowerTrial = ApproximationMath.ComputeTailValue(shiftedZ)
+            cox.PowerTrial = ApproximationMath.StandardNormalCdf(shiftedZ)
             GoTo ClampPower
         End If
         cox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
@@ -323,7 +323,7 @@ TwoTail:
         ' The two-sided test splits Alpha by ConstantKeyValue(8) but keeps only one tail term.
         cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
         shiftedZ = effect - cox.ZAlpha
-        cox.PowerTrial = ApproximationMath.ComputeTailValue(shiftedZ)
+        cox.PowerTrial = ApproximationMath.StandardNormalCdf(shiftedZ)
 ClampPower:
         ' Every branch except no-effect ends here, so PowerTrial always stays between
         ' ConstantKeyValue(5) and ConstantKeyValue(0).

@@ -364,7 +364,7 @@ L3:
                             Case 182
                                 Dim zero1 As Double = ConstantTable2.ValueAt(0)
                                 arg = lower - shift
-                                tail = zero1 - ApproximationMath.ComputeTailValue(arg)
+                                tail = zero1 - ApproximationMath.StandardNormalCdf(arg)
                                 state2 = 12
                                 GoTo L3
                             Case 183
@@ -384,7 +384,7 @@ L4:
 L5:
                         ' The result is the tail value at (critical value for Alpha) - shift.
                         arg = ApproximationMath.SolveLowerBound(z.Alpha) - shift
-                        cdf = ApproximationMath.ComputeTailValue(arg)
+                        cdf = ApproximationMath.StandardNormalCdf(arg)
                         z.RINGGEAR_FORCE = cdf
                         Return
 L6:
@@ -396,13 +396,13 @@ L7:
                         state3 = state3 Xor ConstantTable2.IndexAt(62)
                         Select Case state3
                             Case -182
-                                cdfHigh = ApproximationMath.ComputeTailValue(arg)
+                                cdfHigh = ApproximationMath.StandardNormalCdf(arg)
                                 state3 = -7
                                 GoTo L7
                             Case -181
                                 Dim zero2 As Double = ConstantTable2.ValueAt(0)
                                 arg = lowerNeg - shift
-                                cdfLow = zero2 - ApproximationMath.ComputeTailValue(arg)
+                                cdfLow = zero2 - ApproximationMath.StandardNormalCdf(arg)
                                 state3 = -1
                                 GoTo L7
                             Case -180

@@ -798,7 +798,7 @@ Partial Friend Module StatisticsHelpers
     End Sub
 
     ''' <summary>
-    ''' Standardises each value with mean_ and StdDev, maps it through ComputeTailValue, and takes
+    ''' Standardises each value with mean_ and StdDev, maps it through StandardNormalCdf, and takes
     ''' C3 from ComputeLikelihoodStatistics as ModifyLMRatio. That ratio is then size-corrected and
     ''' turned into Pval.
     ''' </summary>
@@ -814,7 +814,7 @@ Partial Friend Module StatisticsHelpers
             ' When StdDev is not above ConstantKeyValue(5), Z keeps its default zero.
             ' ComputeLikelihoodStatistics then raises it to its minimum clamp value.
             If StdDev > ConstantTable2.ConstantKeyValue(5) Then
-                Z(I) = ApproximationMath.ComputeTailValue((OrigData(I) - mean_) / StdDev)
+                Z(I) = ApproximationMath.StandardNormalCdf((OrigData(I) - mean_) / StdDev)
             End If
         Next I
         ' The argument order places C3 in ModifyLMRatio and ICode in RCandidate. SupNorm, U1, U2

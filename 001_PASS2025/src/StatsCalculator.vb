@@ -139,8 +139,8 @@ Module StatsCalculator
             Dim zUpper As Double = Math.Abs(-results.D1 - results.D0) / stdErr
             Dim zLower As Double = Math.Abs(-results.D1 + results.D0) / stdErr
             Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - results.Alpha)
-            Dim tailUpper As Double = ApproximationMath.ComputeTailValue(zUpper - zAlpha)
-            Dim tailLower As Double = ApproximationMath.ComputeTailValue(zLower - zAlpha)
+            Dim tailUpper As Double = ApproximationMath.StandardNormalCdf(zUpper - zAlpha)
+            Dim tailLower As Double = ApproximationMath.StandardNormalCdf(zLower - zAlpha)
             ' The two tail values are summed and ConstantKeyValue(0) is subtracted, giving one
             ' figure for both sides of the test.
             results.CalculatedPower = tailUpper + tailLower - ConstantTable2.ConstantKeyValue(0)

@@ -122,10 +122,10 @@ Module StrataBounds
 
 			Select Case inputs.Sides
 				Case ConstantTable2.ConstantHashValue(1)
-					inputs.BetaResult = ApproximationMath.ComputeTailValue(zLow)
+					inputs.BetaResult = ApproximationMath.StandardNormalCdf(zLow)
 					inputs.PowerResult = ConstantTable2.ConstantKeyValue(0) - inputs.BetaResult
 				Case ConstantTable2.ConstantHashValue(2)
-					inputs.PowerResult = ApproximationMath.ComputeTailValue(zLow)
+					inputs.PowerResult = ApproximationMath.StandardNormalCdf(zLow)
 					inputs.BetaResult = ConstantTable2.ConstantKeyValue(0) - inputs.PowerResult
 				Case Else
 					inputs.LowerZ = zLow
@@ -135,8 +135,8 @@ Module StrataBounds
 					If inputs.LowerZ < inputs.UpperZ Then
 						NumericHelpers.SwapDoubleRefs(inputs.LowerZ, inputs.UpperZ)
 					End If
-					tailLower = ApproximationMath.ComputeTailValue(inputs.LowerZ)
-					tailUpper = ApproximationMath.ComputeTailValue(inputs.UpperZ)
+					tailLower = ApproximationMath.StandardNormalCdf(inputs.LowerZ)
+					tailUpper = ApproximationMath.StandardNormalCdf(inputs.UpperZ)
 					inputs.PowerResult = tailLower - tailUpper
 					inputs.BetaResult = ConstantTable2.ConstantKeyValue(0) - inputs.PowerResult
 			End Select

@@ -124,7 +124,7 @@ Module StringMapper
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                 psi0 *= scale
                 shifted = psi0 - critical
-                current.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                current.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
             Case 2
                 numerator = (current.RL ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
                 ' As in IterationSolver, a size equal to ConstantKeyValue(0) gives a zero divisor
@@ -147,7 +147,7 @@ Module StringMapper
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                 psi0 *= scale
                 shifted = psi0 - critical
-                current.PowerTrial = ApproximationMath.ComputeTailValue(shifted)
+                current.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
         End Select
 
         ' Only PowerTrial is assigned back to trial. The exchanged sizes and ratios on current are

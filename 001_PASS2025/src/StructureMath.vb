@@ -94,7 +94,7 @@ Module StructureMath
 
     ''' <summary>
     ''' Forward form of the same relation: the z-distance from |log RR| and N, less the alpha
-    ''' quantile, goes through ComputeTailValue.
+    ''' quantile, goes through StandardNormalCdf.
     ''' </summary>
     Private Sub SolvePower(ByRef RR As Double, ByRef L1 As Double, ByRef RR0 As Double, ByRef Disp As Double, ByRef Frac As Double, _
                            ByRef N As Double, ByRef Alpha As Double, ByRef Power As Double, ByRef Sides As Double)
@@ -109,7 +109,7 @@ Module StructureMath
             Share = Frac / (Disp + Frac)
             RightHalf = Math.Sqrt(Math.Abs(L1 * L1 * (ConstantTable2.ConstantKeyValue(0) - RR0) * N * Disp * Share))
             Area = RightSide * RightHalf - y1
-            Power = ApproximationMath.ComputeTailValue(Area)
+            Power = ApproximationMath.StandardNormalCdf(Area)
         Else
             Power = ConstantTable2.ConstantKeyValue(9)
         End If
@@ -128,7 +128,7 @@ Module StructureMath
             Share = Frac / (Disp + Frac)
             RightHalf = Math.Sqrt(Math.Abs(L1 * L1 * (ConstantTable2.ConstantKeyValue(0) - RR0) * N * Disp * Share))
             Area = RightSide * RightHalf - y2
-            Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Area)
+            Alpha = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Area)
             ' The tail value is scaled by Sides only when Sides equals ConstantKeyValue(8).
             If Sides = ConstantTable2.ConstantKeyValue(8) Then Alpha = Alpha * Sides
         Else

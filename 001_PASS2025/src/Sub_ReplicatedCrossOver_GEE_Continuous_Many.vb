@@ -84,13 +84,13 @@ Module CountPowerModule
 			If IAlt = ConstantTable2.ConstantHashValue(1) Then
 				ZCrit = ApproximationMath.SolveLowerBound(FAlphaBetaPowerTemp.Alpha)
 				Arg = Delta_No - ZCrit
-				FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Arg)
+				FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = FAlphaBetaPowerTemp.PowerTrial
 			ElseIf IAlt = ConstantTable2.ConstantHashValue(2) Then
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha
 				ZCrit = ApproximationMath.SolveLowerBound(Prob)
 				Arg = Delta_No - ZCrit
-				FAlphaBetaPowerTemp.PowerTrial = ApproximationMath.ComputeTailValue(Arg)
+				FAlphaBetaPowerTemp.PowerTrial = ApproximationMath.StandardNormalCdf(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.PowerTrial
 			Else
 				' In the two-sided case Alpha is divided by ConstantKeyValue(8) for each tail, and
@@ -98,11 +98,11 @@ Module CountPowerModule
 				Prob = FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
 				ZLower = ApproximationMath.SolveLowerBound(Prob)
 				ArgLower = Delta_No - ZLower
-				PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(ArgLower)
+				PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ArgLower)
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
 				ZUpper = ApproximationMath.SolveLowerBound(Prob)
 				ArgUpper = Delta_No - ZUpper
-				PowerUpper = ApproximationMath.ComputeTailValue(ArgUpper)
+				PowerUpper = ApproximationMath.StandardNormalCdf(ArgUpper)
 				' Abs keeps the combined power non-negative whichever tail term is larger.
 				FAlphaBetaPowerTemp.PowerTrial = System.Math.Abs(-PowerLower + PowerUpper)
 				FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.PowerTrial
@@ -203,10 +203,10 @@ Module GeeDetailModule
 		Numerator = ClusterCount * EffectiveSize * EffectiveSize * RbarVar
 		Denominator = SigmaSquared * ClusterVar
 		' aaa is an Object under Option Strict Off, so it is passed late-bound to
-		' ComputeTailValue. Abs makes the direction of Delta irrelevant.
+		' StandardNormalCdf. Abs makes the direction of Delta irrelevant.
 		aaa = System.Math.Abs(DeltaValue) * System.Math.Sqrt(Numerator / Denominator) - ZCrit
 
-		FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(aaa)
+		FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(aaa)
 		FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.BetaTrial
 
 	End Sub

@@ -51,7 +51,7 @@ Module SurvivalPowerCalc
             zAlpha = ApproximationMath.SolveLowerBound(probability)
             ' Abs keeps Sqrt defined if the ratio comes out negative.
             zPower = Math.Sqrt(Math.Abs(numerator / denominator)) - zAlpha
-            surv.PowerTrial = ApproximationMath.ComputeTailValue(zPower)
+            surv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)
             surv.BetaTrial = ConstantTable2.ConstantKeyValue(0) - surv.PowerTrial
             Return
 

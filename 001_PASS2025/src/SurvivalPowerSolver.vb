@@ -117,19 +117,19 @@ Module SurvivalPowerSolver
                         Select Case a.Sides
                             Case 1
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
-                                lowerPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
+                                lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
                                 ' With Sides 3 ZAlpha is overwritten, so afterwards it holds the
                                 ' upper Alpha/2 critical value.
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
-                                upperPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
+                                upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)
                                 a.ComputedBeta = 1 - a.ComputedPower
                         End Select
@@ -142,17 +142,17 @@ Module SurvivalPowerSolver
                         Select Case a.Sides
                             Case 1
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
-                                lowerPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
+                                lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
-                                upperPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
+                                upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)
                                 a.ComputedBeta = 1 - a.ComputedPower
                         End Select
@@ -169,22 +169,22 @@ Module SurvivalPowerSolver
                             Case 1
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
                                 Dim shiftLower As Double = (Math.Log(a.HazardRatio) - histShift) / seNew
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha - shiftLower)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - shiftLower)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
                                 ' The upper side uses the negated log hazard ratio, so the same
                                 ' histShift works against either direction.
                                 Dim shiftUpper As Double = (-Math.Log(a.HazardRatio) - histShift) / seNew
-                                a.ComputedPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha - shiftUpper)
+                                a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha - shiftUpper)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
                                 Dim shiftLower As Double = (Math.Log(a.HazardRatio) - histShift) / seNew
-                                lowerPower = 1 - ApproximationMath.ComputeTailValue(-a.ZAlpha - shiftLower)
+                                lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - shiftLower)
                                 a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
                                 Dim shiftUpper As Double = (-Math.Log(a.HazardRatio) - histShift) / seNew
-                                upperPower = 1 - ApproximationMath.ComputeTailValue(a.ZAlpha - shiftUpper)
+                                upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha - shiftUpper)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)
                                 a.ComputedBeta = 1 - a.ComputedPower
                         End Select

@@ -307,13 +307,13 @@ ByRef options As PowerTypes.PASSLogRankType)
 
 		' AltHypo 1 and 2 each use a single tail; any other value adds both tails.
 		If hypothesis = 1 Then
-			beta = ApproximationMath.ComputeTailValue((meanShift - critical * nullSd) / altSd)
+			beta = ApproximationMath.StandardNormalCdf((meanShift - critical * nullSd) / altSd)
 		ElseIf hypothesis = 2 Then
-			beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue((meanShift + critical * nullSd) / altSd)
+			beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf((meanShift + critical * nullSd) / altSd)
 		Else
 			lowerZ = (meanShift - critical * nullSd) / altSd
 			upperZ = (meanShift + critical * nullSd) / altSd
-			beta = ApproximationMath.ComputeTailValue(lowerZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperZ)
+			beta = ApproximationMath.StandardNormalCdf(lowerZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperZ)
 		End If
 
 		power = ConstantTable2.ConstantKeyValue(0) - beta

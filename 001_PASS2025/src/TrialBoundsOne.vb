@@ -120,7 +120,7 @@ Friend Module TrialBoundsOne
                 A.Za = (A.Xa - NullValue) / A.SigmaXbar + A.NCP
                 Select Case A.TestStatistic
                     Case 0
-                        A.PowerTrial = ApproximationMath.ComputeTailValue(A.Za - A.NCP)
+                        A.PowerTrial = ApproximationMath.StandardNormalCdf(A.Za - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         A.PowerTrial = ApproximationMath.ComputeCharacteristicValue(A.Za, A.df, A.NCP)
                 End Select
@@ -131,7 +131,7 @@ Friend Module TrialBoundsOne
                 A.Za = (A.Xa - NullValue) / A.SigmaXbar + A.NCP
                 Select Case A.TestStatistic
                     Case 0
-                        A.BetaTrial = ApproximationMath.ComputeTailValue(A.Za - A.NCP)
+                        A.BetaTrial = ApproximationMath.StandardNormalCdf(A.Za - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         A.BetaTrial = ApproximationMath.ComputeCharacteristicValue(A.Za, A.df, A.NCP)
                 End Select
@@ -147,8 +147,8 @@ Friend Module TrialBoundsOne
                 Dim c1, c2 As Double
                 Select Case A.TestStatistic
                     Case 0
-                        c1 = ApproximationMath.ComputeTailValue(A.Za1 - A.NCP)
-                        c2 = ApproximationMath.ComputeTailValue(A.Za2 - A.NCP)
+                        c1 = ApproximationMath.StandardNormalCdf(A.Za1 - A.NCP)
+                        c2 = ApproximationMath.StandardNormalCdf(A.Za2 - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         c1 = ApproximationMath.ComputeCharacteristicValue(A.Za1, A.df, A.NCP)
                         c2 = ApproximationMath.ComputeCharacteristicValue(A.Za2, A.df, A.NCP)

@@ -115,11 +115,11 @@ Friend Module TrialBoundsThree
                 Alpha1 = ConstantTable2.ConstantKeyValue(0) - A.Alpha
                 ComputeZAlpha(Alpha1, z1Beta, A.AltHypo)
                 ZNeg = -(sd - ca) * sdh + z1Beta
-                A.PowerTrial = ApproximationMath.ComputeTailValue(ZNeg)
+                A.PowerTrial = ApproximationMath.StandardNormalCdf(ZNeg)
             Case ConstantTable2.ConstantHashValue(2)
                 ComputeZAlpha(A.Alpha, z1Beta, A.AltHypo)
                 Z = (sd - ca) * sdh + z1Beta
-                A.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+                A.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
         End Select
 
         A.BetaTrial = ConstantTable2.ConstantKeyValue(0) - A.PowerTrial

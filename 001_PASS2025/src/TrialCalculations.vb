@@ -47,7 +47,7 @@ Module TrialCalculations
       ' instead of dividing by zero.
       If SPrime > 0 Then
          ZPower = DeltaPrime / SPrime
-         PP.PowerTrial = ApproximationMath.ComputeTailValue(ZPower)
+         PP.PowerTrial = ApproximationMath.StandardNormalCdf(ZPower)
          PP.BetaTrial = 1 - PP.PowerTrial
       Else
          PP.PowerTrial = 0

@@ -121,14 +121,14 @@ Module TrialPower
 
 		Select Case hold.E.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
-				hold.E.BetaTrial = ApproximationMath.ComputeTailValue((-zAlpha * nullSd - effect * rootN + offset) / altSd)
+				hold.E.BetaTrial = ApproximationMath.StandardNormalCdf((-zAlpha * nullSd - effect * rootN + offset) / altSd)
 				hold.E.PowerTrial = ConstantTable2.ConstantKeyValue(0) - hold.E.BetaTrial
 			Case ConstantTable2.ConstantHashValue(2)
-				hold.E.BetaTrial = ApproximationMath.ComputeTailValue((zAlpha * nullSd - effect * rootN + offset) / altSd)
+				hold.E.BetaTrial = ApproximationMath.StandardNormalCdf((zAlpha * nullSd - effect * rootN + offset) / altSd)
 				hold.E.PowerTrial = ConstantTable2.ConstantKeyValue(0) - hold.E.BetaTrial
 			Case Else
-				tailLow = ApproximationMath.ComputeTailValue((effect * rootN - zLow * nullSd + offset) / altSd)
-				tailHigh = ApproximationMath.ComputeTailValue((zHigh * nullSd - effect * rootN + offset) / altSd)
+				tailLow = ApproximationMath.StandardNormalCdf((effect * rootN - zLow * nullSd + offset) / altSd)
+				tailHigh = ApproximationMath.StandardNormalCdf((zHigh * nullSd - effect * rootN + offset) / altSd)
 				' The two-sided beta is the two tail values added, less ConstantKeyValue(0).
 				hold.E.BetaTrial = tailLow + tailHigh - ConstantTable2.ConstantKeyValue(0)
 				hold.E.PowerTrial = ConstantTable2.ConstantKeyValue(0) - hold.E.BetaTrial

@@ -60,15 +60,15 @@ Module TrialPowerCalculator2
             Select Case MatchPairDetail.AltHypo - ConstantTable2.ConstantHashValue(1)
                 Case 0
                     ZAlphaDivR = Sqrt(MatchPairDetail.K) * MatchPairDetail.Delta / StdErr - MatchPairDetail.ZAlpha
-                    PowerValue = ApproximationMath.ComputeTailValue(ZAlphaDivR)
+                    PowerValue = ApproximationMath.StandardNormalCdf(ZAlphaDivR)
                 Case 1
                     ZAlphaDivR = -Sqrt(MatchPairDetail.K) * MatchPairDetail.Delta / StdErr - MatchPairDetail.ZAlpha
-                    PowerValue = ApproximationMath.ComputeTailValue(ZAlphaDivR)
+                    PowerValue = ApproximationMath.StandardNormalCdf(ZAlphaDivR)
                 Case 2
                     ShiftZ = -Sqrt(MatchPairDetail.K) * MatchPairDetail.Delta / StdErr
                     LowerZ = ShiftZ - MatchPairDetail.ZAlpha
                     UpperZ = ShiftZ + MatchPairDetail.ZAlpha
-                    PowerValue = ApproximationMath.ComputeTailValue(LowerZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(UpperZ)
+                    PowerValue = ApproximationMath.StandardNormalCdf(LowerZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(UpperZ)
             End Select
             MatchPairDetail.PowerTrial = PowerValue
             MatchPairDetail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - MatchPairDetail.PowerTrial

@@ -289,7 +289,7 @@ c7:
                 stepC = -13
                 GoTo c7
             Case -165
-                A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.ComputeTailValue(ZLower) - ApproximationMath.ComputeTailValue(ZUpper))
+                A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.StandardNormalCdf(ZLower) - ApproximationMath.StandardNormalCdf(ZUpper))
                 stepC = -52
                 GoTo c7
             Case -164
@@ -319,13 +319,13 @@ c8:
 c9:
         GetCriticalValue(A2.Alpha, Crit, A2.AltHypo)
         Z += Crit
-        A2.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+        A2.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
         GoTo c12
 c10:
         AlphaLevel = ConstantTable2.ConstantKeyValue(0) - A2.Alpha
         GetCriticalValue(AlphaLevel, Crit, A2.AltHypo)
         Z -= Crit
-        A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+        A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
         GoTo c12
 c11:
         stepA = -61

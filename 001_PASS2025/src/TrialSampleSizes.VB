@@ -329,7 +329,7 @@ cos3:
                 y = ConstantTable2.ConstantHashValue(7)
                 GoTo cos3
             Case 164
-                A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.ComputeTailValue(SED1) - ApproximationMath.ComputeTailValue(SED2))
+                A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (ApproximationMath.StandardNormalCdf(SED1) - ApproximationMath.StandardNormalCdf(SED2))
                 y = 1
                 GoTo cos3
             Case 165
@@ -349,7 +349,7 @@ cos4:
 cos5:
         GetCriticalValue(A2.Alpha, B, A2.AltHypo)
         Z = (A2.h1 - A2.h2) / SE + B
-        A2.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+        A2.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
         GoTo cos10
 cos6:
         A = ConstantTable2.ConstantKeyValue(0) - A2.Alpha
@@ -372,7 +372,7 @@ cos8:
         step3 = ConstantTable2.ConstantHashValue(1)
         GoTo cos7
 cos9:
-        A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(Z)
+        A2.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Z)
 cos10:
         A2.BetaTrial = ConstantTable2.ConstantKeyValue(0) - A2.PowerTrial
         Exit Sub

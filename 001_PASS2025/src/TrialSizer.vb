@@ -49,7 +49,7 @@ Module TrialSizer
             ' Two-sided test: alpha 0.05 gives Prob 0.975.
             ZAlpha = ApproximationMath.SolveLowerBound(Prob)
             Z = (Shift - ZAlpha * Sd) / SdAlt
-            t.PowerTrial = ApproximationMath.ComputeTailValue(Z)
+            t.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
             t.BetaTrial = 1 - t.PowerTrial
         Else
             t.PowerTrial = 0

@@ -140,7 +140,7 @@ Module TwoSampleBetaSolver
                     detail.SigmaXbar + detail.NCP
                 Select Case detail.TestStatistic
                     Case 0
-                        detail.BetaTrial = ApproximationMath.ComputeTailValue(detail.Za - detail.NCP)
+                        detail.BetaTrial = ApproximationMath.StandardNormalCdf(detail.Za - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
                 End Select
@@ -150,7 +150,7 @@ Module TwoSampleBetaSolver
                     detail.SigmaXbar + detail.NCP
                 Select Case detail.TestStatistic
                     Case 0
-                        detail.PowerTrial = ApproximationMath.ComputeTailValue(detail.Za - detail.NCP)
+                        detail.PowerTrial = ApproximationMath.StandardNormalCdf(detail.Za - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
                 End Select
@@ -168,8 +168,8 @@ Module TwoSampleBetaSolver
                 ' makes BetaTrial 0.
                 Select Case detail.TestStatistic
                     Case 0
-                        lowerArea = ApproximationMath.ComputeTailValue(detail.Za1 - detail.NCP)
-                        upperArea = ApproximationMath.ComputeTailValue(detail.Za2 - detail.NCP)
+                        lowerArea = ApproximationMath.StandardNormalCdf(detail.Za1 - detail.NCP)
+                        upperArea = ApproximationMath.StandardNormalCdf(detail.Za2 - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
                         lowerArea = ApproximationMath.ComputeCharacteristicValue(detail.Za1, detail.df, _
                             detail.NCP)

@@ -90,7 +90,7 @@ Module ValuationCalculator
         ' A zero spread makes this ratio infinite, or NaN when the numerator is also zero. No
         ' exception is raised because every operand is Double.
         z = Math.Sqrt(Math.Abs(cr.K * cr.HW * cr.HW / (spread * spread * designEffect)))
-        tail = ApproximationMath.ComputeTailValue(z)
+        tail = ApproximationMath.StandardNormalCdf(z)
         cr.CL = ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(8) * (tail - ConstantTable2.ConstantKeyValue(0))
 
     End Sub

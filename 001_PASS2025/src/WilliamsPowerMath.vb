@@ -142,9 +142,9 @@ Friend Module WilliamsPowerMath
         ' and fixed Power and Beta values are returned.
         If df >= ConstantTable2.ConstantHashValue(15) Then
             ' A zero Sigma or N makes this Double division give infinity or NaN, not an exception,
-            ' and that value is passed on to ComputeTailValue.
+            ' and that value is passed on to StandardNormalCdf.
             Dim z As Double = ComputeCoefficient(ws.AlphaType, comparisons, df) - ws.Delta / (ws.Sigma * Math.Sqrt(ConstantTable2.ConstantKeyValue(8) / ws.N))
-            ws.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(z)
+            ws.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(z)
             ws.Beta = ConstantTable2.ConstantKeyValue(0) - ws.Power
         Else
             ws.Power = ConstantTable2.ConstantKeyValue(5)

@@ -603,11 +603,11 @@ CheckSkip:
         Select Case detail.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
                 upperArgument = zAlpha - zStatistic
-                detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperArgument)
+                detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperArgument)
                 Return
             Case 1
                 lowerArgument = zAlpha - zStatistic
-                detail.PowerTrial = ApproximationMath.ComputeTailValue(lowerArgument)
+                detail.PowerTrial = ApproximationMath.StandardNormalCdf(lowerArgument)
                 Return
             Case 2
                 lowerBound = -zAlpha - zStatistic
@@ -617,8 +617,8 @@ CheckSkip:
                 If upperBound < lowerBound Then
                     NumericHelpers.SwapDoubleRefs(upperBound, lowerBound)
                 End If
-                lowerTail = ApproximationMath.ComputeTailValue(lowerBound)
-                twoSidedProbability = ApproximationMath.ComputeTailValue(upperBound) - lowerTail
+                lowerTail = ApproximationMath.StandardNormalCdf(lowerBound)
+                twoSidedProbability = ApproximationMath.StandardNormalCdf(upperBound) - lowerTail
                 ' This case ends at Done. Case Else returns with PowerTrial unchanged.
                 detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - twoSidedProbability
             Case Else

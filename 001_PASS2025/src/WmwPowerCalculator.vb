@@ -55,7 +55,7 @@ Partial Friend Module WmwPowerCalculator
         Else
             ZP = -smi * Math.Sqrt(Math.Abs(calc.ValuesR(0) / vsmi)) - Zb
         End If
-        calc.Power = ApproximationMath.ComputeTailValue(ZP)
+        calc.Power = ApproximationMath.StandardNormalCdf(ZP)
     End Sub
 
     ''' <summary>

@@ -38,7 +38,7 @@ Module MixMeanTrialSolver
         ' = 1, Rho = 0 and v1 = v2 = 20, the first term is 0.5 * Sqrt(10), about 1.58, before
         ' zCrit is subtracted.
         ZBeta = ZAlpha_2 * Math.Sqrt(Math.Abs(VarScale * TVar)) - zCrit
-        s2.PowerTrial = ApproximationMath.ComputeTailValue(ZBeta)
+        s2.PowerTrial = ApproximationMath.StandardNormalCdf(ZBeta)
         s2.BetaTrial = 1 - s2.PowerTrial
 
     End Sub
@@ -149,7 +149,7 @@ Module MixMeanSlopeSolver
         zA = 1 - s2.Alpha / 2
         zCrit = ApproximationMath.SolveLowerBound(zA)
         zBeta = ZAlpha_2 * Math.Sqrt(Math.Abs(m1 / m2)) - zCrit
-        s2.PowerTrial = ApproximationMath.ComputeTailValue(zBeta)
+        s2.PowerTrial = ApproximationMath.StandardNormalCdf(zBeta)
         s2.BetaTrial = 1 - s2.PowerTrial
 
     End Sub
@@ -263,7 +263,7 @@ Module MixMeanRhoSolver
         zA = 1 - s2.Alpha / 2
         zCrit = ApproximationMath.SolveLowerBound(zA)
         zBeta = ZAlpha_2 * Math.Sqrt(Math.Abs(A1 / M2E)) - zCrit
-        s2.PowerTrial = ApproximationMath.ComputeTailValue(zBeta)
+        s2.PowerTrial = ApproximationMath.StandardNormalCdf(zBeta)
         s2.BetaTrial = 1 - s2.PowerTrial
 
     End Sub
@@ -363,7 +363,7 @@ Module ProportionTrialSolver
         ' denom is 0 only when each proportion is 0 or 1. That case, like NaN, gives power 0.
         If denom > 0 Then
             zStat = numer / denom
-            s.PowerTrial = ApproximationMath.ComputeTailValue(zStat)
+            s.PowerTrial = ApproximationMath.StandardNormalCdf(zStat)
             s.BetaTrial = 1 - s.PowerTrial
         Else
             s.PowerTrial = 0

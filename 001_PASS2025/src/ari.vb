@@ -163,7 +163,7 @@ Friend Module CompetingRiskMath
         ' same power. hazardRatio must be positive, since Log returns -Infinity at zero and NaN
         ' below it.
         Dim statistic As Double = Sqrt(totalEvents * controlProportion * (ConstantTable2.ConstantKeyValue(0) - controlProportion)) * Abs(Log(hazardRatio)) - zAlpha
-        power = ApproximationMath.ComputeTailValue(statistic)
+        power = ApproximationMath.StandardNormalCdf(statistic)
         beta = ConstantTable2.ConstantKeyValue(0) - power
     End Sub
 
@@ -393,14 +393,14 @@ Friend Module BoundaryCalculator2
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
                         criticalValue = ApproximationMath.SolveLowerBound(probability)
                         shiftedValue = centered - criticalValue
-                        power = ApproximationMath.ComputeTailValue(shiftedValue)
+                        power = ApproximationMath.StandardNormalCdf(shiftedValue)
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
                         ' The lower one-sided test takes the quantile at alpha itself rather than
                         ' at ConstantKeyValue(0) minus alpha.
                         lowerCritical = ApproximationMath.SolveLowerBound(alpha)
                         lowerDifference = centered - lowerCritical
-                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(lowerDifference)
+                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerDifference)
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
@@ -409,7 +409,7 @@ Friend Module BoundaryCalculator2
                         upperShift = centered + twoSidedCritical
                         ' Two-sided power adds the two tails, taken at centered minus and centered
                         ' plus the critical value.
-                        power = ApproximationMath.ComputeTailValue(lowerShift) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperShift))
+                        power = ApproximationMath.StandardNormalCdf(lowerShift) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift))
                         secondPower = power
                 End Select
             ' When the two variances are equal, power depends on the observed statistic alone. It
@@ -537,19 +537,19 @@ Friend Module BoundaryCalculatorAlt
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
                         criticalValue = ApproximationMath.SolveLowerBound(probability)
                         shiftedValue = centered - criticalValue
-                        power = ApproximationMath.ComputeTailValue(shiftedValue)
+                        power = ApproximationMath.StandardNormalCdf(shiftedValue)
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
                         lowerCritical = ApproximationMath.SolveLowerBound(alpha)
                         lowerDifference = centered - lowerCritical
-                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(lowerDifference)
+                        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerDifference)
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
                         twoSidedCritical = ApproximationMath.SolveLowerBound(probability)
                         lowerShift = centered - twoSidedCritical
                         upperShift = centered + twoSidedCritical
-                        power = ApproximationMath.ComputeTailValue(lowerShift) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(upperShift))
+                        power = ApproximationMath.StandardNormalCdf(lowerShift) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift))
                         secondPower = power
                 End Select
             Case nullVariance

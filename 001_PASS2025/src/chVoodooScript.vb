@@ -106,7 +106,7 @@ SkipStep:
             zPower = Math.Abs(logOddsRatio) * Math.Sqrt(Math.Abs(sampleSize * p1 * (ConstantTable2.ConstantKeyValue(0) - p1))) - zAlpha
 ComputeTail:
             ' result always mirrors beta on exit, whichever branch ran.
-            beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeTailValue(zPower)
+            beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zPower)
         End If
         result = beta
     End Sub
@@ -537,7 +537,7 @@ ScaleCorrection:
         End If
         ' Math.Abs keeps Math.Sqrt from returning NaN when correction exceeds N1.
         zValue = Math.Sqrt(Math.Abs(model.N1 - correction) / varianceTerm) - model.Zalf
-        model.Power = ApproximationMath.ComputeTailValue(zValue)
+        model.Power = ApproximationMath.StandardNormalCdf(zValue)
         model.Beta = ConstantTable2.ConstantKeyValue(0) - model.Power
         Return
 RetryState:

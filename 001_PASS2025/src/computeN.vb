@@ -103,7 +103,7 @@ Module ClusterPowerCalc2
                 ' Math.Abs makes the sign of the returned quantile irrelevant. The bound is then
                 ' taken off the distance from the null margin D0.
                 Z = Math.Abs(ApproximationMath.SolveLowerBound(C.Alpha))
-                C.PowerTrial = ApproximationMath.ComputeTailValue((AltHypoQuote - Z * C.SigmaXbar) / C.SigmaXbar)
+                C.PowerTrial = ApproximationMath.StandardNormalCdf((AltHypoQuote - Z * C.SigmaXbar) / C.SigmaXbar)
                 C.BetaTrial = ConstantTable2.ConstantKeyValue(0) - C.PowerTrial
 
             Case ConstantTable2.ConstantHashValue(2)
@@ -112,7 +112,7 @@ Module ClusterPowerCalc2
                 ' complement, the reverse of the branch above. Any other AltHypo value leaves both
                 ' untouched.
                 Z = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - C.Alpha))
-                C.BetaTrial = ApproximationMath.ComputeTailValue((AltHypoQuote + Z * C.SigmaXbar) / C.SigmaXbar)
+                C.BetaTrial = ApproximationMath.StandardNormalCdf((AltHypoQuote + Z * C.SigmaXbar) / C.SigmaXbar)
                 C.PowerTrial = ConstantTable2.ConstantKeyValue(0) - C.BetaTrial
         End Select
     End Sub
@@ -328,7 +328,7 @@ Module ClusterPowerCalcSplit
         zAlphaMinusM2 = (alphaMinus + zMinus * C.SigmaXbar) / C.SigmaXbar
         ' Power is the difference of two tail values, one per margin (D0L and D0U). Both use the
         ' same SigmaXbar.
-        C.PowerTrial = ApproximationMath.ComputeTailValue(zAlphaMinusM2) - ApproximationMath.ComputeTailValue(zAlphaPlusM2)
+        C.PowerTrial = ApproximationMath.StandardNormalCdf(zAlphaMinusM2) - ApproximationMath.StandardNormalCdf(zAlphaPlusM2)
         C.BetaTrial = ConstantTable2.ConstantKeyValue(0) - C.PowerTrial
 
     End Sub

@@ -353,7 +353,7 @@ L4:
                     intStep = intStep Xor ConstantTable2.ConstantHashValue(52)
                     Select Case intStep
                         Case 176
-                            power = ApproximationMath.ComputeTailValue(zArg)
+                            power = ApproximationMath.StandardNormalCdf(zArg)
                             intStep = 31
                             GoTo L4
 
@@ -376,12 +376,12 @@ L5:
                     ' directions flips the sign of zEffect.
                     zEffect = Math.Sqrt(s) * (Math.Log(N1) - Math.Log(N2)) / sdY
                     zArg = zEffect - zAlpha
-                    power = ApproximationMath.ComputeTailValue(zArg)
+                    power = ApproximationMath.StandardNormalCdf(zArg)
 
                 Case _AltHypoDirection2.Down
                     zEffect = Math.Sqrt(s) * (Math.Log(N2) - Math.Log(N1)) / sdY
                     zArg = zEffect - zAlpha
-                    power = ApproximationMath.ComputeTailValue(zArg)
+                    power = ApproximationMath.StandardNormalCdf(zArg)
 
                 Case _AltHypoDirection2.Equivalence
                     alphaShare = est
@@ -395,7 +395,7 @@ L6:
                             GoTo L6
 
                         Case -170
-                            power = ApproximationMath.ComputeTailValue(zArg)
+                            power = ApproximationMath.StandardNormalCdf(zArg)
                             intEquiv = -25
                             GoTo L6
 
@@ -426,7 +426,7 @@ L8:
                     ' Equivalence power is the difference of two tail evaluations, one at zEffect
                     ' - zAlpha and one at zEffect + zAlpha. The clamp below bounds the result
                     ' whatever that difference is.
-                    power = lowerPower - ApproximationMath.ComputeTailValue(zArg)
+                    power = lowerPower - ApproximationMath.StandardNormalCdf(zArg)
             End Select
 L9:
             ' Every computed power is held between the constants at keys 5 and 0.
@@ -1008,7 +1008,7 @@ L9:
                 ' same power.
                 estvar = Math.Sqrt(ConstantTable2.ConstantKeyValue(8) * jj) * Math.Abs(N1) / D1
                 t = estvar - ms
-                l1 = ApproximationMath.ComputeTailValue(t)
+                l1 = ApproximationMath.StandardNormalCdf(t)
 
             Case _AltHypoDirection2.Up
                 estvar = Math.Sqrt(ConstantTable2.ConstantKeyValue(8) * jj) * (N1 - N2) / D1
@@ -1017,7 +1017,7 @@ L0:
                 intUp = intUp Xor ConstantTable2.ConstantHashValue(208)
                 Select Case intUp
                     Case 174
-                        l1 = ApproximationMath.ComputeTailValue(t)
+                        l1 = ApproximationMath.StandardNormalCdf(t)
                         intUp = 3
                         GoTo L0
 
@@ -1045,7 +1045,7 @@ L2:
                         GoTo L2
 
                     Case -169
-                        l1 = ApproximationMath.ComputeTailValue(t)
+                        l1 = ApproximationMath.StandardNormalCdf(t)
                         intDown = -13
                         GoTo L2
 
@@ -1083,7 +1083,7 @@ L4:
                         GoTo L4
 
                     Case -179
-                        l1 = ApproximationMath.ComputeTailValue(t)
+                        l1 = ApproximationMath.StandardNormalCdf(t)
                         intEquiv = -26
                         GoTo L4
 
@@ -1098,7 +1098,7 @@ L6:
                 t = estvar + ms
                 ' As in the ratio version, equivalence power is the lower tail minus the tail at
                 ' estvar + ms, and the clamp below bounds it.
-                l1 = u - ApproximationMath.ComputeTailValue(t)
+                l1 = u - ApproximationMath.StandardNormalCdf(t)
         End Select
 
 L7:
