@@ -70,25 +70,25 @@ Module AltHypoCalculations
                 ' TwoSided ignores both bounds and uses only the magnitude of mean. For example,
                 ' firstCount 4, secondCount 9, mean -0.5 and sigma 1 give shift = 6 * 0.5 / 1 = 3.
                 shift = Sqrt(firstCount * secondCount) * Abs(mean) / sigma
-                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(criticalValue, degrees, shift)
+                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(criticalValue, degrees, shift)
             Case Enums._AltHypoDirection2.Up
                 shift = Sqrt(firstCount * secondCount) * (mean - lowerBound) / sigma
-                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(criticalValue, degrees, shift)
+                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(criticalValue, degrees, shift)
             Case Enums._AltHypoDirection2.Down
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
-                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(criticalValue, degrees, shift)
+                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(criticalValue, degrees, shift)
             Case Enums._AltHypoDirection2.Equivalence
                 ' Equivalence replaces the divided alpha with the full alpha and recomputes the
                 ' critical value, so divisor has no effect in this branch.
                 adjustedAlpha = alpha
                 criticalValue = Abs(ApproximationMath.EvaluateRegionA(adjustedAlpha, degrees))
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
-                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(criticalValue, degrees, shift)
+                power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(criticalValue, degrees, shift)
                 shift = Sqrt(firstCount * secondCount) * (upperBound - mean) / sigma
                 ' The upper side uses the negated critical value, and its result is subtracted
                 ' from the lower-side power. The difference can fall below ConstantKeyValue(5),
                 ' which the clamp below absorbs.
-                power = power - (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(-criticalValue, degrees, shift))
+                power = power - (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(-criticalValue, degrees, shift))
             Case Enums._AltHypoDirection2.UpAndDown
 
         End Select

@@ -83,9 +83,9 @@ Partial Module ApproximationMath
 
     ''' <summary>
     ''' Chooses a method by shift. Shift equal to entry 5 uses ComputeScaledValue. A small absolute
-    ''' shift uses the series in ComputeLogIntegral. Anything larger uses IntegrateCharacteristic.
+    ''' shift uses the series in ComputeLogIntegral. Anything larger uses NoncentralTCdfWholeDegrees.
     ''' </summary>
-    Public Function ComputeCharacteristicValue(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTCdf(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim result, fraction As Double
         If shift = ConstantTable2.ConstantKeyValue(5) Then
             result = ComputeScaledValue(t, degrees)
@@ -96,14 +96,14 @@ Partial Module ApproximationMath
             Dim lowerValue, upperValue As Double
             Dim whole As Double = Fix(degrees)
             fraction = degrees - whole
-            ' IntegrateCharacteristic selects its recurrence by degree parity, so fractional
+            ' NoncentralTCdfWholeDegrees selects its recurrence by degree parity, so fractional
             ' degrees are never passed to it. They are handled by evaluating at the truncated
             ' degrees and one step above.
             If fraction = ConstantTable2.ConstantKeyValue(5) Then
-                result = IntegrateCharacteristic(t, degrees, shift)
+                result = NoncentralTCdfWholeDegrees(t, degrees, shift)
             Else
-                lowerValue = IntegrateCharacteristic(t, whole, shift)
-                upperValue = IntegrateCharacteristic(t, whole + ConstantTable2.ConstantKeyValue(0), shift)
+                lowerValue = NoncentralTCdfWholeDegrees(t, whole, shift)
+                upperValue = NoncentralTCdfWholeDegrees(t, whole + ConstantTable2.ConstantKeyValue(0), shift)
                 ' Linear blend driven by fraction. As fraction grows, the weight moves from
                 ' lowerValue to upperValue.
                 result = (ConstantTable2.ConstantKeyValue(0) - fraction) * (lowerValue - upperValue) + upperValue
@@ -116,7 +116,7 @@ Partial Module ApproximationMath
     ''' Parameters are ByRef but never written here. The recursive calls pass negated expressions,
     ''' so the caller's variables stay unchanged.
     ''' </summary>
-    Public Function IntegrateCharacteristic(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTCdfWholeDegrees(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim result, oddTerm, total, shiftRatio, weight, ratio, rootWeight, scaledShift As Double
         Dim owenValue, previous As Double
         Dim index, parity As Integer
@@ -124,7 +124,7 @@ Partial Module ApproximationMath
         ' Reflection: the value at (t, shift) is entry 0 minus the value at (-t, -shift). The body
         ' below therefore only ever sees shift at or above entry 5.
         If shift < ConstantTable2.ConstantKeyValue(5) Then
-            result = ConstantTable2.ConstantKeyValue(0) - IntegrateCharacteristic(-t, degrees, -shift)
+            result = ConstantTable2.ConstantKeyValue(0) - NoncentralTCdfWholeDegrees(-t, degrees, -shift)
         Else
             ' After these lines, reciprocal and inverseRoot derive from entry 269. constant is
             ' then overwritten with the inverse of inverseRoot, and only that overwritten value is
@@ -323,7 +323,7 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Finds t where IntegrateCharacteristic reaches probability, assuming that value rises with t.
+    ''' Finds t where NoncentralTCdfWholeDegrees reaches probability, assuming that value rises with t.
     ''' It starts at entry 51 and steps outward by entry 8 until the target is bracketed, then
     ''' bisects.
     ''' </summary>
@@ -347,7 +347,7 @@ Partial Module ApproximationMath
         Else
             Dim limit As Integer = ConstantTable2.ConstantHashValue(541)
             estimate = ConstantTable2.ConstantKeyValue(51)
-            current = IntegrateCharacteristic(estimate, degrees, shift)
+            current = NoncentralTCdfWholeDegrees(estimate, degrees, shift)
             count += 1
             ' lower stays at the start value and upper follows the last probe, so the bracket
             ' covers the whole expansion. The first probe lands two steps above the start.
@@ -356,7 +356,7 @@ Partial Module ApproximationMath
                 upper = estimate + ConstantTable2.ConstantKeyValue(8)
                 Do While current < probability
                     estimate = upper + ConstantTable2.ConstantKeyValue(8)
-                    current = IntegrateCharacteristic(estimate, degrees, shift)
+                    current = NoncentralTCdfWholeDegrees(estimate, degrees, shift)
                     count += 1
                     upper = estimate
                 Loop
@@ -365,7 +365,7 @@ Partial Module ApproximationMath
                 lower = estimate
                 Do While current > probability
                     estimate = lower - ConstantTable2.ConstantKeyValue(8)
-                    current = IntegrateCharacteristic(estimate, degrees, shift)
+                    current = NoncentralTCdfWholeDegrees(estimate, degrees, shift)
                     count += 1
                     lower = estimate
                 Loop
@@ -378,7 +378,7 @@ Partial Module ApproximationMath
             ' ConstantHashValue(541).
             Do While Math.Abs(probability - current) > GlobalState.Tolerance And count <= limit
                 estimate = (upper + lower) / ConstantTable2.ConstantKeyValue(8)
-                current = IntegrateCharacteristic(estimate, degrees, shift)
+                current = NoncentralTCdfWholeDegrees(estimate, degrees, shift)
                 count += 1
                 If current < probability Then
                     lower = estimate
@@ -397,7 +397,7 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Same search as FindBoundaryA, but through ComputeCharacteristicValue, so fractional degrees
+    ''' Same search as FindBoundaryA, but through NoncentralTCdf, so fractional degrees
     ''' are accepted.
     ''' </summary>
     Public Function FindBoundaryB(ByRef probability As Double, ByRef degrees As Double, ByRef shift As Double) As Double
@@ -418,14 +418,14 @@ Partial Module ApproximationMath
         Else
             Dim limit As Integer = ConstantTable2.ConstantHashValue(541)
             estimate = ConstantTable2.ConstantKeyValue(51)
-            current = ComputeCharacteristicValue(estimate, degrees, shift)
+            current = NoncentralTCdf(estimate, degrees, shift)
             count += 1
             If current < probability Then
                 lower = estimate
                 upper = estimate + ConstantTable2.ConstantKeyValue(8)
                 Do While current < probability
                     estimate = upper + ConstantTable2.ConstantKeyValue(8)
-                    current = ComputeCharacteristicValue(estimate, degrees, shift)
+                    current = NoncentralTCdf(estimate, degrees, shift)
                     count += 1
                     upper = estimate
                 Loop
@@ -434,7 +434,7 @@ Partial Module ApproximationMath
                 lower = estimate
                 Do While current > probability
                     estimate = lower - ConstantTable2.ConstantKeyValue(8)
-                    current = ComputeCharacteristicValue(estimate, degrees, shift)
+                    current = NoncentralTCdf(estimate, degrees, shift)
                     count += 1
                     lower = estimate
                 Loop
@@ -444,7 +444,7 @@ Partial Module ApproximationMath
             End If
             Do While Math.Abs(probability - current) > GlobalState.Tolerance And count <= limit
                 estimate = (upper + lower) / ConstantTable2.ConstantKeyValue(8)
-                current = ComputeCharacteristicValue(estimate, degrees, shift)
+                current = NoncentralTCdf(estimate, degrees, shift)
                 count += 1
                 If current < probability Then
                     lower = estimate
@@ -464,7 +464,7 @@ Partial Module ApproximationMath
     ''' Degrees at or below entry 5 return entry 5, which also keeps the division by degrees below
     ''' from running. At t equal to entry 5, a closed form is used instead of the difference
     ''' quotient. Otherwise the result is degrees/t times the change between two
-    ''' ComputeCharacteristicValue calls, the second at degrees + entry 8 with t rescaled.
+    ''' NoncentralTCdf calls, the second at degrees + entry 8 with t rescaled.
     ''' </summary>
     Public Function ComputeScaledPrice(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim argument, upperValue As Double
@@ -482,16 +482,16 @@ Partial Module ApproximationMath
             ' values.
             result = Math.Exp(logGammaUpper + exponent - logScale - logGammaLower)
         Else
-            Dim baseValue As Double = ComputeCharacteristicValue(t, degrees, shift)
+            Dim baseValue As Double = NoncentralTCdf(t, degrees, shift)
             argument = t * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(8) / degrees)
-            upperValue = ComputeCharacteristicValue(argument, degrees + ConstantTable2.ConstantKeyValue(8), shift)
+            upperValue = NoncentralTCdf(argument, degrees + ConstantTable2.ConstantKeyValue(8), shift)
             result = degrees / t * (upperValue - baseValue)
         End If
         Return result
     End Function
 
     ''' <summary>
-    ''' Same as ComputeScaledPrice but through IntegrateCharacteristic, whose parity recurrence
+    ''' Same as ComputeScaledPrice but through NoncentralTCdfWholeDegrees, whose parity recurrence
     ''' needs whole degrees.
     ''' </summary>
     Public Function ComputeScaledPriceAlt(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
@@ -508,9 +508,9 @@ Partial Module ApproximationMath
             Dim exponent As Double = -shift * shift / ConstantTable2.ConstantKeyValue(8)
             result = Math.Exp(logGammaUpper + exponent - logScale - logGammaLower)
         Else
-            Dim baseValue As Double = IntegrateCharacteristic(t, degrees, shift)
+            Dim baseValue As Double = NoncentralTCdfWholeDegrees(t, degrees, shift)
             argument = t * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(8) / degrees)
-            upperValue = IntegrateCharacteristic(argument, degrees + ConstantTable2.ConstantKeyValue(8), shift)
+            upperValue = NoncentralTCdfWholeDegrees(argument, degrees + ConstantTable2.ConstantKeyValue(8), shift)
             result = degrees / t * (upperValue - baseValue)
         End If
         Return result
@@ -583,12 +583,12 @@ Partial Module ApproximationMath
                 ' 5.
                 Select Case mode
                     Case 2
-                        chance = ComputeCharacteristicValue(lowerLimit, degrees, shiftValue)
+                        chance = NoncentralTCdf(lowerLimit, degrees, shiftValue)
                     Case 1
-                        chance = ConstantTable2.ConstantKeyValue(0) - ComputeCharacteristicValue(lowerLimit, degrees, shiftValue)
+                        chance = ConstantTable2.ConstantKeyValue(0) - NoncentralTCdf(lowerLimit, degrees, shiftValue)
                     Case 3
-                        lowerValue = ComputeCharacteristicValue(lowerLimit, degrees, shiftValue)
-                        upperValue = ComputeCharacteristicValue(upperLimit, degrees, shiftValue)
+                        lowerValue = NoncentralTCdf(lowerLimit, degrees, shiftValue)
+                        upperValue = NoncentralTCdf(upperLimit, degrees, shiftValue)
                         ' The difference is ordered by the limits, so mode 3 accepts the limits in
                         ' either order.
                         If lowerLimit < upperLimit Then

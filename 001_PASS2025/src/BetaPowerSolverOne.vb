@@ -152,12 +152,12 @@ Module BetaPowerSolverOne
             Case ConstantTable2.ConstantHashValue(1)
                 detail.Za = (detail.Xa - difference) / _
                     detail.SigmaXbar + detail.NCP
-                detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                detail.BetaTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - detail.BetaTrial
             Case ConstantTable2.ConstantHashValue(2)
                 detail.Za = (detail.Xa - difference) / _
                     detail.SigmaXbar + detail.NCP
-                detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                detail.PowerTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
         End Select
     End Sub

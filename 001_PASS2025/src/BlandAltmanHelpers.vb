@@ -156,7 +156,7 @@ Step11:
                 GoTo Step11
             Case -154
                 degreesOfFreedom = t.N - ConstantTable2.ConstantKeyValue(0)
-                upperTail = ApproximationMath.ComputeCharacteristicValue(regionValue, degreesOfFreedom, upperRatio)
+                upperTail = ApproximationMath.NoncentralTCdf(regionValue, degreesOfFreedom, upperRatio)
                 stepState = -49
                 GoTo Step11
             Case -153
@@ -165,7 +165,7 @@ Step11:
                 GoTo Step11
             Case -152
                 degreesOfFreedom = t.N - ConstantTable2.ConstantKeyValue(0)
-                lowerTail = ApproximationMath.ComputeCharacteristicValue(regionValue, degreesOfFreedom, lowerRatio)
+                lowerTail = ApproximationMath.NoncentralTCdf(regionValue, degreesOfFreedom, lowerRatio)
                 stepState = -54
                 GoTo Step11
             Case -151

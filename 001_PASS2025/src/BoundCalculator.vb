@@ -48,7 +48,7 @@ Module BoundCalculator
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
                     PLATH = ApproximationMath.StandardNormalCdf(SUMD)
                 Else
-                    PLATH = ApproximationMath.ComputeCharacteristicValue(SUMD, D4, AV0)
+                    PLATH = ApproximationMath.NoncentralTCdf(SUMD, D4, AV0)
                 End If
                 STTEST = ConstantTable2.ConstantKeyValue(0) - PLATH
 
@@ -57,7 +57,7 @@ Module BoundCalculator
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
                     STTEST = ApproximationMath.StandardNormalCdf(SUMD)
                 Else
-                    STTEST = ApproximationMath.ComputeCharacteristicValue(SUMD, D4, AV0)
+                    STTEST = ApproximationMath.NoncentralTCdf(SUMD, D4, AV0)
                 End If
                 PLATH = ConstantTable2.ConstantKeyValue(0) - STTEST
 
@@ -74,8 +74,8 @@ Module BoundCalculator
                     PLO = ApproximationMath.StandardNormalCdf(TBAC)
                     PHI = ApproximationMath.StandardNormalCdf(TIEC)
                 Else
-                    PLO = ApproximationMath.ComputeCharacteristicValue(TBAC, D4, AV0)
-                    PHI = ApproximationMath.ComputeCharacteristicValue(TIEC, D4, AV0)
+                    PLO = ApproximationMath.NoncentralTCdf(TBAC, D4, AV0)
+                    PHI = ApproximationMath.NoncentralTCdf(TIEC, D4, AV0)
                 End If
 
                 PLATH = PHI - PLO

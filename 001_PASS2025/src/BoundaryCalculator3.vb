@@ -102,11 +102,11 @@ Module BoundaryCalculator3
       Case ConstantTable2.ConstantHashValue(1)
         boundary = (upperMargin - target) / standardError + noncentrality
         ' A nonzero UseNormal selects StandardNormalCdf, which ignores degreesOfFreedom. Otherwise
-        ' ComputeCharacteristicValue uses the degrees of freedom and noncentrality.
+        ' NoncentralTCdf uses the degrees of freedom and noncentrality.
         If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
           beta = ApproximationMath.StandardNormalCdf(boundary)
         Else
-          beta = ApproximationMath.ComputeCharacteristicValue(boundary, degreesOfFreedom, noncentrality)
+          beta = ApproximationMath.NoncentralTCdf(boundary, degreesOfFreedom, noncentrality)
         End If
         power = ConstantTable2.ConstantKeyValue(0) - beta
         Return
@@ -115,7 +115,7 @@ Module BoundaryCalculator3
         If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
           power = ApproximationMath.StandardNormalCdf(boundaryValue)
         Else
-          power = ApproximationMath.ComputeCharacteristicValue(boundaryValue, degreesOfFreedom, noncentrality)
+          power = ApproximationMath.NoncentralTCdf(boundaryValue, degreesOfFreedom, noncentrality)
         End If
         beta = ConstantTable2.ConstantKeyValue(0) - power
         Return
@@ -131,8 +131,8 @@ Module BoundaryCalculator3
       lowerProbability = ApproximationMath.StandardNormalCdf(lowerLimit)
       upperProbability = ApproximationMath.StandardNormalCdf(upperLimit)
     Else
-      lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerLimit, degreesOfFreedom, noncentrality)
-      upperProbability = ApproximationMath.ComputeCharacteristicValue(upperLimit, degreesOfFreedom, noncentrality)
+      lowerProbability = ApproximationMath.NoncentralTCdf(lowerLimit, degreesOfFreedom, noncentrality)
+      upperProbability = ApproximationMath.NoncentralTCdf(upperLimit, degreesOfFreedom, noncentrality)
     End If
     beta = upperProbability - lowerProbability
     power = ConstantTable2.ConstantKeyValue(0) - beta

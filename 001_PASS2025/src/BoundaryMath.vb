@@ -57,7 +57,7 @@ Module BoundaryMath
                 If inputSet.UseNormal <> 0 Then
                     complement = ApproximationMath.StandardNormalCdf(criticalValue)
                 Else
-                    complement = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
+                    complement = ApproximationMath.NoncentralTCdf(criticalValue, degreesOfFreedom, noncentrality)
                 End If
                 probability = ConstantTable2.ConstantKeyValue(0) - complement
                 Return
@@ -70,7 +70,7 @@ Module BoundaryMath
                 If inputSet.UseNormal <> 0 Then
                     probability = ApproximationMath.StandardNormalCdf(criticalValue)
                 Else
-                    probability = ApproximationMath.ComputeCharacteristicValue(criticalValue, degreesOfFreedom, noncentrality)
+                    probability = ApproximationMath.NoncentralTCdf(criticalValue, degreesOfFreedom, noncentrality)
                 End If
                 complement = ConstantTable2.ConstantKeyValue(0) - probability
                 Return
@@ -95,8 +95,8 @@ Module BoundaryMath
             lowerValue = ApproximationMath.StandardNormalCdf(lowerLimit)
             upperValue = ApproximationMath.StandardNormalCdf(upperLimit)
         Else
-            lowerValue = ApproximationMath.ComputeCharacteristicValue(lowerLimit, degreesOfFreedom, noncentrality)
-            upperValue = ApproximationMath.ComputeCharacteristicValue(upperLimit, degreesOfFreedom, noncentrality)
+            lowerValue = ApproximationMath.NoncentralTCdf(lowerLimit, degreesOfFreedom, noncentrality)
+            upperValue = ApproximationMath.NoncentralTCdf(upperLimit, degreesOfFreedom, noncentrality)
         End If
         probability = upperValue - lowerValue
         complement = ConstantTable2.ConstantKeyValue(0) - probability

@@ -140,9 +140,9 @@ Module BridgeSolverThree
                 ' the value at TCrit and adds back the value at -TCrit.
                 Prob = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
                 TCrit = ApproximationMath.EvaluateRegionA(Prob, DF)
-                PUpper = ApproximationMath.ComputeCharacteristicValue(TCrit, DF, EffectSize)
+                PUpper = ApproximationMath.NoncentralTCdf(TCrit, DF, EffectSize)
                 Prob = -TCrit
-                PLower = ApproximationMath.ComputeCharacteristicValue(Prob, DF, EffectSize)
+                PLower = ApproximationMath.NoncentralTCdf(Prob, DF, EffectSize)
                 Temp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PUpper + PLower
             Else
                 Temp.PowerTrial = ConstantTable2.ConstantKeyValue(9)
@@ -157,9 +157,9 @@ Module BridgeSolverThree
                 DF0 = Temp.M1 + Temp.M2 - ConstantTable2.ConstantKeyValue(8)
                 Prob = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
                 TCrit0 = ApproximationMath.EvaluateRegionA(Prob, DF0)
-                PUpper0 = ApproximationMath.ComputeCharacteristicValue(TCrit0, DF0, EffectSize0)
+                PUpper0 = ApproximationMath.NoncentralTCdf(TCrit0, DF0, EffectSize0)
                 Prob = -TCrit0
-                PLower0 = ApproximationMath.ComputeCharacteristicValue(Prob, DF0, EffectSize0)
+                PLower0 = ApproximationMath.NoncentralTCdf(Prob, DF0, EffectSize0)
                 Temp.PowerOriginal = ConstantTable2.ConstantKeyValue(0) - PUpper0 + PLower0
             Else
                 Temp.PowerOriginal = ConstantTable2.ConstantKeyValue(9)

@@ -119,14 +119,14 @@ Module ClusterDesignCalc
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				' This reduces to TCrit apart from rounding, because Xa = TCrit * SigmaXbar.
 				criticalUpper = (calc.Xa - (margin - shift)) / calc.SigmaXbar + noncentrality
-				calc.PowerTrial = ApproximationMath.ComputeCharacteristicValue(criticalUpper, distParam, noncentrality)
+				calc.PowerTrial = ApproximationMath.NoncentralTCdf(criticalUpper, distParam, noncentrality)
 				calc.BetaTrial = ConstantTable2.ConstantKeyValue(0) - calc.PowerTrial
 
 			Case ConstantTable2.ConstantHashValue(2)
 				calc.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				criticalLower = (calc.Xa - (margin - shift)) / calc.SigmaXbar + noncentrality
-				calc.BetaTrial = ApproximationMath.ComputeCharacteristicValue(criticalLower, distParam, noncentrality)
+				calc.BetaTrial = ApproximationMath.NoncentralTCdf(criticalLower, distParam, noncentrality)
 				calc.PowerTrial = ConstantTable2.ConstantKeyValue(0) - calc.BetaTrial
 		End Select
 	End Sub

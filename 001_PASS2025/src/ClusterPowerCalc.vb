@@ -114,14 +114,14 @@ Module ClusterPowerCalc
 				' Because Xa = TCrit * SigmaXbar and noncentrality = shift / SigmaXbar, this
 				' reduces to TCrit apart from rounding.
 				criticalUpper = (calc.Xa - shift) / calc.SigmaXbar + noncentrality
-				calc.BetaTrial = ApproximationMath.ComputeCharacteristicValue(criticalUpper, distParam, noncentrality)
+				calc.BetaTrial = ApproximationMath.NoncentralTCdf(criticalUpper, distParam, noncentrality)
 				calc.PowerTrial = ConstantTable2.ConstantKeyValue(0) - calc.BetaTrial
 
 			Case 1
 				calc.TCrit = ApproximationMath.EvaluateRegionA(calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				criticalLower = (calc.Xa - shift) / calc.SigmaXbar + noncentrality
-				calc.PowerTrial = ApproximationMath.ComputeCharacteristicValue(criticalLower, distParam, noncentrality)
+				calc.PowerTrial = ApproximationMath.NoncentralTCdf(criticalLower, distParam, noncentrality)
 				calc.BetaTrial = ConstantTable2.ConstantKeyValue(0) - calc.PowerTrial
 
 			Case 2
@@ -138,8 +138,8 @@ Module ClusterPowerCalc
 				If upperZ < lowerZ Then
 					NumericHelpers.SwapDoubleRefs(upperZ, lowerZ)
 				End If
-				lowerProb = ApproximationMath.ComputeCharacteristicValue(lowerZ, distParam, noncentrality)
-				upperProb = ApproximationMath.ComputeCharacteristicValue(upperZ, distParam, noncentrality)
+				lowerProb = ApproximationMath.NoncentralTCdf(lowerZ, distParam, noncentrality)
+				upperProb = ApproximationMath.NoncentralTCdf(upperZ, distParam, noncentrality)
 				' Beta is the probability between the two critical points, and power is its
 				' complement.
 				calc.BetaTrial = upperProb - lowerProb

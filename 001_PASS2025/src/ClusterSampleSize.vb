@@ -89,13 +89,13 @@ Friend Module ClusterSampleSize
                 cr.TCrit = ApproximationMath.EvaluateRegionA(cr.Alpha, distParam)
                 cr.Xa = cr.TCrit * cr.SigmaXbar
                 powerZ = (cr.Xa - (margin - difference)) / cr.SigmaXbar + shift
-                cr.PowerTrial = ApproximationMath.ComputeCharacteristicValue(powerZ, distParam, shift)
+                cr.PowerTrial = ApproximationMath.NoncentralTCdf(powerZ, distParam, shift)
                 cr.BetaTrial = ConstantTable2.ConstantKeyValue(0) - cr.PowerTrial
             Case 2
                 cr.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - cr.Alpha, distParam)
                 cr.Xa = cr.TCrit * cr.SigmaXbar
                 betaZ = (cr.Xa - (margin - difference)) / cr.SigmaXbar + shift
-                cr.BetaTrial = ApproximationMath.ComputeCharacteristicValue(betaZ, distParam, shift)
+                cr.BetaTrial = ApproximationMath.NoncentralTCdf(betaZ, distParam, shift)
                 cr.PowerTrial = ConstantTable2.ConstantKeyValue(0) - cr.BetaTrial
         End Select
     End Sub

@@ -85,13 +85,13 @@ Module ConditionalPowerCalculator
                     ' The Delta terms cancel, so X1 equals TCrit. For example, TCrit = 1.8 gives
                     ' X1 = 1.8.
                     X1 = (.Xa - Delta) / .SigmaXbar + SigmaD1
-                    .BetaTrial = ApproximationMath.ComputeCharacteristicValue(X1, mu1, SigmaD1)
+                    .BetaTrial = ApproximationMath.NoncentralTCdf(X1, mu1, SigmaD1)
                     .PowerTrial = ConstantTable2.ConstantKeyValue(0) - .BetaTrial
                 Case _AltHypo2.OneTail2
                     .TCrit = ApproximationMath.EvaluateRegionA(.Alpha, mu1)
                     .Xa = .TCrit * .SigmaXbar
                     X1 = (.Xa - Delta) / .SigmaXbar + SigmaD1
-                    .PowerTrial = ApproximationMath.ComputeCharacteristicValue(X1, mu1, SigmaD1)
+                    .PowerTrial = ApproximationMath.NoncentralTCdf(X1, mu1, SigmaD1)
                     .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
                 Case _AltHypo2.TwoTail
                     .TCrit = ApproximationMath.EvaluateRegionA(.Alpha / ConstantTable2.ConstantKeyValue(8), mu1)
@@ -104,8 +104,8 @@ Module ConditionalPowerCalculator
                     mu2 = (.Xa2 - Delta) / .SigmaXbar + SigmaD1
                     X1 = (.Xa1 - Delta) / .SigmaXbar + SigmaD1
                     If mu2 < X1 Then Call NumericHelpers.SwapDoubleRefs(mu2, X1)
-                    .BetaTrial = ApproximationMath.ComputeCharacteristicValue(X1, mu1, SigmaD1)
-                    mu2 = ApproximationMath.ComputeCharacteristicValue(mu2, mu1, SigmaD1)
+                    .BetaTrial = ApproximationMath.NoncentralTCdf(X1, mu1, SigmaD1)
+                    mu2 = ApproximationMath.NoncentralTCdf(mu2, mu1, SigmaD1)
                     .BetaTrial = mu2 - .BetaTrial
                     .PowerTrial = ConstantTable2.ConstantKeyValue(0) - .BetaTrial
             End Select

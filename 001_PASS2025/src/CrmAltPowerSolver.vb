@@ -141,12 +141,12 @@ L6:
         ' When t2 holds (u - v) / SigmaXbar for the same SigmaXbar, T1 reduces to Xa / SigmaXbar,
         ' which equals TCrit.
         T1 = (Results.Xa - (u - v)) / Results.SigmaXbar + t2
-        Results.PowerTrial = ApproximationMath.ComputeCharacteristicValue(T1, KeqReq, t2)
+        Results.PowerTrial = ApproximationMath.NoncentralTCdf(T1, KeqReq, t2)
         Results.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Results.PowerTrial
         Exit Sub
 L7:
         ' This alternative uses the ConstantKeyValue(0) entry minus Alpha. BetaTrial comes from
-        ' ComputeCharacteristicValue, and PowerTrial is derived from BetaTrial.
+        ' NoncentralTCdf, and PowerTrial is derived from BetaTrial.
         Results.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - Results.Alpha, KeqReq)
         GoTo L9
 L8:
@@ -166,7 +166,7 @@ L8:
                 StepC = ConstantTable2.ConstantHashValue(120)
                 GoTo L8
             Case 187
-                Results.BetaTrial = ApproximationMath.ComputeCharacteristicValue(u2, KeqReq, t2)
+                Results.BetaTrial = ApproximationMath.NoncentralTCdf(u2, KeqReq, t2)
                 GoTo L11
             Case 188
                 Exit Sub

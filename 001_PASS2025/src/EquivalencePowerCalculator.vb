@@ -176,10 +176,10 @@ SkipCode:
         ' other AltHypo it is taken as power.
         Select Case PASS.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                PASS.BetaTrial = ApproximationMath.ComputeCharacteristicValue(B, PASS.DF, D)
+                PASS.BetaTrial = ApproximationMath.NoncentralTCdf(B, PASS.DF, D)
                 PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PASS.BetaTrial
             Case Else
-                PASS.PowerTrial = ApproximationMath.ComputeCharacteristicValue(B, PASS.DF, D)
+                PASS.PowerTrial = ApproximationMath.NoncentralTCdf(B, PASS.DF, D)
                 PASS.BetaTrial = ConstantTable2.ConstantKeyValue(0) - PASS.PowerTrial
         End Select
 
@@ -345,7 +345,7 @@ SkipCode:
                 Else
                     B = (PASS.Xa - (m0 - P)) * ConstantTable2.ConstantKeyValue(19) + Z
                 End If
-                PASS.PowerTrial = ApproximationMath.ComputeCharacteristicValue(B, PASS.DF, Z)
+                PASS.PowerTrial = ApproximationMath.NoncentralTCdf(B, PASS.DF, Z)
                 PASS.BetaTrial = ConstantTable2.ConstantKeyValue(0) - PASS.PowerTrial
                 Exit Sub
             Case ConstantTable2.ConstantHashValue(2)
@@ -354,7 +354,7 @@ SkipCode:
                 Else
                     B = (PASS.Xa - (m0 - P)) * ConstantTable2.ConstantKeyValue(19) + Z
                 End If
-                PASS.BetaTrial = ApproximationMath.ComputeCharacteristicValue(B, PASS.DF, Z)
+                PASS.BetaTrial = ApproximationMath.NoncentralTCdf(B, PASS.DF, Z)
                 PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PASS.BetaTrial
                 Exit Sub
         End Select
@@ -372,8 +372,8 @@ SkipCode:
         ' the lower one.
         If B2 < B1 Then NumericHelpers.SwapDoubleRefs(B2, B1)
 
-        P = ApproximationMath.ComputeCharacteristicValue(B1, PASS.DF, Z)
-        Dim Q As Double = ApproximationMath.ComputeCharacteristicValue(B2, PASS.DF, Z)
+        P = ApproximationMath.NoncentralTCdf(B1, PASS.DF, Z)
+        Dim Q As Double = ApproximationMath.NoncentralTCdf(B2, PASS.DF, Z)
 
         PASS.BetaTrial = Q - P
         PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PASS.BetaTrial

@@ -50,11 +50,11 @@ Module EquivalenceTests
             ' Shift cancels the log difference, so Edge equals Xa / SigmaXbar. For example, Xa =
             ' 0.3 and SigmaXbar = 0.1 give 3 whatever the ratios.
             Edge = (p.Xa - (p.LnR0Val - p.LnRVal)) / p.SigmaXbar + Shift
-            p.BetaTrial = ApproximationMath.ComputeCharacteristicValue(Edge, p.DF, Shift)
+            p.BetaTrial = ApproximationMath.NoncentralTCdf(Edge, p.DF, Shift)
             p.PowerTrial = ConstantTable2.ConstantKeyValue(0) - p.BetaTrial
         ElseIf AltHypo = ConstantTable2.ConstantHashValue(2) Then
             Edge = (p.Xa - (p.LnR0Val - p.LnRVal)) / p.SigmaXbar + Shift
-            p.PowerTrial = ApproximationMath.ComputeCharacteristicValue(Edge, p.DF, Shift)
+            p.PowerTrial = ApproximationMath.NoncentralTCdf(Edge, p.DF, Shift)
             p.BetaTrial = ConstantTable2.ConstantKeyValue(0) - p.PowerTrial
         Else
             Upper = (p.Xa2 - (p.LnR0Val - p.LnRVal)) / p.SigmaXbar + Shift
@@ -64,8 +64,8 @@ Module EquivalenceTests
             If Upper < Lower Then
                 NumericHelpers.SwapDoubleRefs(Upper, Lower)
             End If
-            BetaLow = ApproximationMath.ComputeCharacteristicValue(Lower, p.DF, Shift)
-            BetaHigh = ApproximationMath.ComputeCharacteristicValue(Upper, p.DF, Shift)
+            BetaLow = ApproximationMath.NoncentralTCdf(Lower, p.DF, Shift)
+            BetaHigh = ApproximationMath.NoncentralTCdf(Upper, p.DF, Shift)
             p.BetaTrial = BetaHigh - BetaLow
             p.PowerTrial = ConstantTable2.ConstantKeyValue(0) - p.BetaTrial
         End If

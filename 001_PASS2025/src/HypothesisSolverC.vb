@@ -89,11 +89,11 @@ Module HypothesisSolverC
             If direction = ConstantTable2.ConstantHashValue(1) Then
                 statistic = (testBound - observed) / scale + noncentrality
                 ' A nonzero UseNormal selects StandardNormalCdf. Zero selects
-                ' ComputeCharacteristicValue, which also takes degreesOfFreedom and noncentrality.
+                ' NoncentralTCdf, which also takes degreesOfFreedom and noncentrality.
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     probability = ApproximationMath.StandardNormalCdf(statistic)
                 Else
-                    probability = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
+                    probability = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, noncentrality)
                 End If
                 complement = ConstantTable2.ConstantKeyValue(0) - probability
                 Return
@@ -105,7 +105,7 @@ Module HypothesisSolverC
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     complement = ApproximationMath.StandardNormalCdf(statistic)
                 Else
-                    complement = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, noncentrality)
+                    complement = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, noncentrality)
                 End If
                 probability = ConstantTable2.ConstantKeyValue(0) - complement
                 Return
@@ -122,8 +122,8 @@ Module HypothesisSolverC
                 lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
                 upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
-                lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
-                upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)
+                lowerProbability = ApproximationMath.NoncentralTCdf(lowerStatistic, degreesOfFreedom, noncentrality)
+                upperProbability = ApproximationMath.NoncentralTCdf(upperStatistic, degreesOfFreedom, noncentrality)
             End If
             probability = upperProbability - lowerProbability
             complement = ConstantTable2.ConstantKeyValue(0) - probability

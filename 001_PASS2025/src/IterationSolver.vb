@@ -124,7 +124,7 @@ Module IterationSolver
                         ' happens when Numtrial is negative.
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 1 ' normal
                         critical = ApproximationMath.SolveLowerBound(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
@@ -148,7 +148,7 @@ Module IterationSolver
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                        current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 3
                         critical = ApproximationMath.SolveLowerBound(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
@@ -172,7 +172,7 @@ Module IterationSolver
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        current.PowerTrial = ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                        current.PowerTrial = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 1 ' normal
                         critical = ApproximationMath.SolveLowerBound(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
@@ -190,7 +190,7 @@ Module IterationSolver
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        current.PowerTrial = ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                        current.PowerTrial = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 3
                         critical = ApproximationMath.SolveLowerBound(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
@@ -219,8 +219,8 @@ Module IterationSolver
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        upperValue = ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
-                        lowerValue = ApproximationMath.ComputeCharacteristicValue(mirrored, P2, psi0)
+                        upperValue = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
+                        lowerValue = ApproximationMath.NoncentralTCdf(mirrored, P2, psi0)
                         ' Power comes from the difference between the values at the two bounds. It
                         ' relies on the ordering critical <= mirrored set by the swap above.
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (lowerValue - upperValue)
@@ -253,8 +253,8 @@ Module IterationSolver
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                         psi0 *= scale
-                        upperValue = ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
-                        lowerValue = ApproximationMath.ComputeCharacteristicValue(mirrored, P2, psi0)
+                        upperValue = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
+                        lowerValue = ApproximationMath.NoncentralTCdf(mirrored, P2, psi0)
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (lowerValue - upperValue)
                     Case 3
                         critical = ApproximationMath.SolveLowerBound(Varjunk)

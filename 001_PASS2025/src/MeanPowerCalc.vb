@@ -108,7 +108,7 @@ Module MeanPowerCalc
                 ' Because ncp = effect / SigmaXbar, this bound reduces to TCrit, apart from
                 ' rounding.
                 bound = (means.Xa - effect) / means.SigmaXbar + ncp
-                means.BetaTrial = ApproximationMath.ComputeCharacteristicValue(bound, degrees, ncp)
+                means.BetaTrial = ApproximationMath.NoncentralTCdf(bound, degrees, ncp)
                 means.PowerTrial = ConstantTable2.ConstantKeyValue(0) - means.BetaTrial
 
             Case 2
@@ -116,7 +116,7 @@ Module MeanPowerCalc
                 means.TCrit = ApproximationMath.EvaluateRegionA(means.Alpha, degrees)
                 means.Xa = means.TCrit * means.SigmaXbar
                 bound = (means.Xa - effect) / means.SigmaXbar + ncp
-                means.PowerTrial = ApproximationMath.ComputeCharacteristicValue(bound, degrees, ncp)
+                means.PowerTrial = ApproximationMath.NoncentralTCdf(bound, degrees, ncp)
                 means.BetaTrial = ConstantTable2.ConstantKeyValue(0) - means.PowerTrial
 
             Case 3
@@ -139,8 +139,8 @@ Module MeanPowerCalc
                     NumericHelpers.SwapDoubleRefs(upperBound, lowerBound)
                 End If
 
-                lowerCdf = ApproximationMath.ComputeCharacteristicValue(lowerBound, degrees, ncp)
-                upperCdf = ApproximationMath.ComputeCharacteristicValue(upperBound, degrees, ncp)
+                lowerCdf = ApproximationMath.NoncentralTCdf(lowerBound, degrees, ncp)
+                upperCdf = ApproximationMath.NoncentralTCdf(upperBound, degrees, ncp)
                 means.BetaTrial = upperCdf - lowerCdf
                 means.PowerTrial = ConstantTable2.ConstantKeyValue(0) - means.BetaTrial
 

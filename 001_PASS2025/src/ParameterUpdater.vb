@@ -318,7 +318,7 @@ L6:
                 innerState = innerState Xor ConstantTable2.ConstantHashValue(262)
                 Select Case innerState
                     Case -160
-                        result = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeCharacteristicValue(critical, degrees, zValue)
+                        result = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * ApproximationMath.NoncentralTCdf(critical, degrees, zValue)
                         innerState = -58
                         GoTo L6
                     Case -159

@@ -64,7 +64,7 @@ Module PassEquivalenceSolver
         TempN = (Integral + TempDiff) * ConstantTable2.ConstantKeyValue(19) + K
       End If
 
-      ParameterValue.PowerTrial = ApproximationMath.ComputeCharacteristicValue(TempN, ParameterValue.DF, K)
+      ParameterValue.PowerTrial = ApproximationMath.NoncentralTCdf(TempN, ParameterValue.DF, K)
       ParameterValue.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ParameterValue.PowerTrial
 
     Else

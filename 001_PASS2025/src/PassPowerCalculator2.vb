@@ -130,7 +130,7 @@ Module PassPowerCalculator2
                 denom = PR.Lam * PR.Lam / Temp + PR.RL * PR.RL
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
                 Delta = Delta * num2
-                PR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Region, zzr, Delta)
+                PR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Region, zzr, Delta)
             Case 1
                 Dim denom As Double
                 Dim num2 As Double
@@ -159,7 +159,7 @@ Module PassPowerCalculator2
                 denom = PR.Lam * PR.Lam / Temp + PR.RL * PR.RL
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
                 Delta = Delta * num2
-                PR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Region, zzr, Delta)
+                PR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Region, zzr, Delta)
             Case 3
                 Dim denom As Double
                 Dim num2 As Double

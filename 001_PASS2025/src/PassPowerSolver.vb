@@ -48,7 +48,7 @@ Module PassPowerSolver
         TempN = (Integral + TempDiff) * ConstantTable2.ConstantKeyValue(19) + K
       End If
 
-      ParameterValue.PowerTrial = ApproximationMath.ComputeCharacteristicValue(TempN, ParameterValue.DF, K)
+      ParameterValue.PowerTrial = ApproximationMath.NoncentralTCdf(TempN, ParameterValue.DF, K)
       ' BetaTrial is recomputed after the clamp below.
       ParameterValue.BetaTrial = ConstantTable2.ConstantKeyValue(0) - ParameterValue.PowerTrial
 

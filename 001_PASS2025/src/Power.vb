@@ -141,7 +141,7 @@ Module SampleSizeHelpers
             DenDiff = DenDiff * ScaleFactor
             ' T(0) is overwritten on every pass and ends up holding the last group. Per-group
             ' results are kept only in PowerCalc.
-            p.T(0).PowerTrial = 1 - ApproximationMath.ComputeCharacteristicValue(TCutoff1, DFE, DenDiff)
+            p.T(0).PowerTrial = 1 - ApproximationMath.NoncentralTCdf(TCutoff1, DFE, DenDiff)
             p.T(0).BetaTrial = 1 - p.T(0).PowerTrial
             p.T(0).ActAlpha = ConstantTable2.ConstantKeyValue(9)
             PropDn.PowerCalc(j) = p.T(0).PowerTrial
@@ -248,7 +248,7 @@ Module SampleSizeHelpers
         DenEf1 = NumEf1 * NumEf1 / NRatio + NIM * NIM
         ScaleFactor = Math.Sqrt(Math.Abs(NE1 / DenEf1))
         DenDif = DenDif * ScaleFactor
-        p.T(0).PowerTrial = 1 - ApproximationMath.ComputeCharacteristicValue(TCutoff1, DFE, DenDif)
+        p.T(0).PowerTrial = 1 - ApproximationMath.NoncentralTCdf(TCutoff1, DFE, DenDif)
         p.T(0).BetaTrial = 1 - p.T(0).PowerTrial
         p.T(0).ActAlpha = ConstantTable2.ConstantKeyValue(9)
         PropDn.PowerCalc(PCnt) = p.T(0).PowerTrial
@@ -393,12 +393,12 @@ Module PowerHelpers
                 ' Algebraically TValue equals TCrit, because the shift (LogR1 - LogR0) / SE
                 ' cancels against NonCent.
                 TValue = (TCrit * SE - (LogR1 - LogR0)) / SE + NonCent
-                Power = 1 - ApproximationMath.ComputeCharacteristicValue(TValue, DFE, NonCent)
+                Power = 1 - ApproximationMath.NoncentralTCdf(TValue, DFE, NonCent)
                 Exit Sub
             End If
             If AltCase = 2 Then
                 TValue = (TCrit * SE - (LogR1 - LogR0)) / SE + NonCent
-                Power = ApproximationMath.ComputeCharacteristicValue(TValue, DFE, NonCent)
+                Power = ApproximationMath.NoncentralTCdf(TValue, DFE, NonCent)
                 Exit Sub
             End If
             HighCut = TCrit * SE
@@ -413,8 +413,8 @@ Module PowerHelpers
             If Upper < Lower Then
                 Call NumericHelpers.SwapDoubleRefs(Upper, Lower)
             End If
-            Prob1 = ApproximationMath.ComputeCharacteristicValue(Lower, DFE, NonCent)
-            Prob2 = ApproximationMath.ComputeCharacteristicValue(Upper, DFE, NonCent)
+            Prob1 = ApproximationMath.NoncentralTCdf(Lower, DFE, NonCent)
+            Prob2 = ApproximationMath.NoncentralTCdf(Upper, DFE, NonCent)
             ' Power is the mass outside Lower..Upper.
             Power = 1 - (Prob2 - Prob1)
             Exit Sub

@@ -149,11 +149,11 @@ Module PowerCalculations11
 						' This reduces to criticalValue, because shift is (groupP - baseP) /
 						' standardError and the two terms cancel.
 						statistic = (criticalValue * standardError - (groupP - baseP)) / standardError + shift
-						control.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, shift)
+						control.T(0).BetaTrial = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, shift)
 						control.T(0).PowerTrial = ConstantTable2.ConstantKeyValue(0) - control.T(0).BetaTrial
 					Case 2
 						statistic = (criticalValue * standardError - (groupP - baseP)) / standardError + shift
-						control.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, shift)
+						control.T(0).PowerTrial = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, shift)
 						control.T(0).BetaTrial = ConstantTable2.ConstantKeyValue(0) - control.T(0).PowerTrial
 					Case Else
 						upperLimit = criticalValue * standardError
@@ -166,8 +166,8 @@ Module PowerCalculations11
 						' After the cancellation these are roughly criticalValue and
 						' -criticalValue. The swap orders them so beta does not come out negative.
 						If upperStatistic < lowerStatistic Then NumericHelpers.SwapDoubleRefs(upperStatistic, lowerStatistic)
-						lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, shift)
-						upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, shift)
+						lowerProbability = ApproximationMath.NoncentralTCdf(lowerStatistic, degreesOfFreedom, shift)
+						upperProbability = ApproximationMath.NoncentralTCdf(upperStatistic, degreesOfFreedom, shift)
 						' Beta is the probability mass between the two ordered limits. Power is
 						' ConstantKeyValue(0) minus that mass.
 						control.T(0).BetaTrial = upperProbability - lowerProbability
@@ -282,11 +282,11 @@ Module PowerCalculations11
 			Select Case control.AltHypo
 				Case 1
 					statistic = (criticalValue * standardError - (groupP - baseP)) / standardError + shift
-					control.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, shift)
+					control.T(0).BetaTrial = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, shift)
 					control.T(0).PowerTrial = ConstantTable2.ConstantKeyValue(0) - control.T(0).BetaTrial
 				Case 2
 					statistic = (criticalValue * standardError - (groupP - baseP)) / standardError + shift
-					control.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue(statistic, degreesOfFreedom, shift)
+					control.T(0).PowerTrial = ApproximationMath.NoncentralTCdf(statistic, degreesOfFreedom, shift)
 					control.T(0).BetaTrial = ConstantTable2.ConstantKeyValue(0) - control.T(0).PowerTrial
 				Case Else
 					upperLimit = criticalValue * standardError
@@ -295,8 +295,8 @@ Module PowerCalculations11
 					upperStatistic = (upperLimit - (groupP - baseP)) / standardError + shift
 					lowerStatistic = (lowerLimit - (groupP - baseP)) / standardError + shift
 					If upperStatistic < lowerStatistic Then NumericHelpers.SwapDoubleRefs(upperStatistic, lowerStatistic)
-					lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, shift)
-					upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, shift)
+					lowerProbability = ApproximationMath.NoncentralTCdf(lowerStatistic, degreesOfFreedom, shift)
+					upperProbability = ApproximationMath.NoncentralTCdf(upperStatistic, degreesOfFreedom, shift)
 					control.T(0).BetaTrial = upperProbability - lowerProbability
 					control.T(0).PowerTrial = ConstantTable2.ConstantKeyValue(0) - control.T(0).BetaTrial
 			End Select

@@ -157,13 +157,13 @@ Module PowerCalculations12
                         ' The bracketed term divided by NumSE equals testT, so alph2 works out to
                         ' ks.
                         alph2 = (ks * NumSE - (ui - (c1 + ivy))) / NumSE + testT
-                        mcp.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue(alph2, Nt, testT)
+                        mcp.T(0).PowerTrial = ApproximationMath.NoncentralTCdf(alph2, Nt, testT)
                         mcp.T(0).BetaTrial = ConstantTable2.ConstantKeyValue(0) - mcp.T(0).PowerTrial
                     Case ConstantTable2.ConstantHashValue(2) 'less than
                         alph2 = (ks * NumSE - (ui - (c1 + ivy))) / NumSE + testT
                         ' Here the characteristic value is taken as beta, and power is its
                         ' complement.
-                        mcp.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue(alph2, Nt, testT)
+                        mcp.T(0).BetaTrial = ApproximationMath.NoncentralTCdf(alph2, Nt, testT)
                         mcp.T(0).PowerTrial = ConstantTable2.ConstantKeyValue(0) - mcp.T(0).BetaTrial
                 End Select
                 mcp.T(0).ActAlpha = ConstantTable2.ConstantKeyValue(9)
@@ -279,11 +279,11 @@ Module PowerCalculations12
             Select Case mcp.AltHypo
                 Case AlternativeHypothesis.GreaterThan
                     alph2 = (ks * NumSE - (ui - (c1 + ivy))) / NumSE + testT
-                    mcp.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue(alph2, Nt, testT)
+                    mcp.T(0).PowerTrial = ApproximationMath.NoncentralTCdf(alph2, Nt, testT)
                     mcp.T(0).BetaTrial = ConstantTable2.ConstantKeyValue(0) - mcp.T(0).PowerTrial
                 Case ConstantTable2.ConstantHashValue(2)
                     alph2 = (ks * NumSE - (ui - (c1 + ivy))) / NumSE + testT
-                    mcp.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue(alph2, Nt, testT)
+                    mcp.T(0).BetaTrial = ApproximationMath.NoncentralTCdf(alph2, Nt, testT)
                     mcp.T(0).PowerTrial = ConstantTable2.ConstantKeyValue(0) - mcp.T(0).BetaTrial
             End Select
             mcp.T(0).ActAlpha = ConstantTable2.ConstantKeyValue(9)

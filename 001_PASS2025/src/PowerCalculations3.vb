@@ -38,7 +38,7 @@ Module PowerCalculations3
                 ' gives an infinite or NaN R.
                 R = (CVActual - CVTarget) / DF
                 R = R * Math.Sqrt(MeanBound / (ConstantTable2.ConstantKeyValue(0) + CVTarget * CVTarget))
-                ActualPower = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * ApproximationMath.ComputeCharacteristicValue(Threshold, ArcMeanCV, R)
+                ActualPower = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * ApproximationMath.NoncentralTCdf(Threshold, ArcMeanCV, R)
                 ' Only this case clamps, lower limit first, then upper limit. Cases 1 and 2 return
                 ' ComputeScaledValue unclamped.
                 If ActualPower < ConstantTable2.ConstantKeyValue(5) Then

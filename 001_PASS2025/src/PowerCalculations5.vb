@@ -277,7 +277,7 @@ EstimateDone:
                         Tcalc = (MeanU - (ThetaL - MeanL)) * ConstantTable2.ConstantKeyValue(19) + tal
                     End If
 
-                    PASS.PowerTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, PASS.DF, tal)
+                    PASS.PowerTrial = ApproximationMath.NoncentralTCdf(Tcalc, PASS.DF, tal)
                     PASS.BetaTrial = ConstantTable2.ConstantKeyValue(0) - PASS.PowerTrial
                 ' The opposite tail yields beta first, and power is taken as its complement.
                 Case ConstantTable2.ConstantHashValue(2)
@@ -289,7 +289,7 @@ EstimateDone:
                         Tcalc = (MeanU - (ThetaL - MeanL)) * ConstantTable2.ConstantKeyValue(19) + tal
                     End If
 
-                    PASS.BetaTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, PASS.DF, tal)
+                    PASS.BetaTrial = ApproximationMath.NoncentralTCdf(Tcalc, PASS.DF, tal)
                     PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PASS.BetaTrial
             End Select
         Else
@@ -505,7 +505,7 @@ FlagChosen:
                     Else
                         Tcalc = (MeanU - (ThetaL - MeanL)) * ConstantTable2.ConstantKeyValue(19) + tal
                     End If
-                    PASS.PowerTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, PASS.DF, tal)
+                    PASS.PowerTrial = ApproximationMath.NoncentralTCdf(Tcalc, PASS.DF, tal)
                     PASS.BetaTrial = ConstantTable2.ConstantKeyValue(0) - PASS.PowerTrial
                 Case ConstantTable2.ConstantHashValue(2)
                     mtal = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
@@ -515,7 +515,7 @@ FlagChosen:
                     Else
                         Tcalc = (MeanU - (ThetaL - MeanL)) * ConstantTable2.ConstantKeyValue(19) + tal
                     End If
-                    PASS.BetaTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, PASS.DF, tal)
+                    PASS.BetaTrial = ApproximationMath.NoncentralTCdf(Tcalc, PASS.DF, tal)
                     PASS.PowerTrial = ConstantTable2.ConstantKeyValue(0) - PASS.BetaTrial
             End Select
         Else
@@ -767,7 +767,7 @@ ChooseAlt:
                 Else
                     Tcalc = (CritDiff - (ThetaValue - MeanValue)) * ConstantTable2.ConstantKeyValue(19) + tal
                 End If
-                PowerTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, DF, tal)
+                PowerTrial = ApproximationMath.NoncentralTCdf(Tcalc, DF, tal)
                 BetaTrial = ConstantTable2.ConstantKeyValue(0) - PowerTrial
                 Exit Sub
             Case ConstantTable2.ConstantHashValue(2)
@@ -776,7 +776,7 @@ ChooseAlt:
                 Else
                     Tcalc = (CritDiff - (ThetaValue - MeanValue)) * ConstantTable2.ConstantKeyValue(19) + tal
                 End If
-                BetaTrial = ApproximationMath.ComputeCharacteristicValue(Tcalc, DF, tal)
+                BetaTrial = ApproximationMath.NoncentralTCdf(Tcalc, DF, tal)
                 PowerTrial = ConstantTable2.ConstantKeyValue(0) - BetaTrial
                 Exit Sub
         End Select
@@ -791,13 +791,13 @@ ChooseAlt:
         If THigh < TLow Then
             NumericHelpers.SwapDoubleRefs(THigh, TLow)
         End If
-        ProbLow = ApproximationMath.ComputeCharacteristicValue(TLow, DF, tal)
+        ProbLow = ApproximationMath.NoncentralTCdf(TLow, DF, tal)
         GoTo InitC
 StepC:
         stateC = stateC Xor ConstantTable2.ConstantHashValue(681)
         Select Case stateC
             Case -176
-                ProbHigh = ApproximationMath.ComputeCharacteristicValue(THigh, DF, tal)
+                ProbHigh = ApproximationMath.NoncentralTCdf(THigh, DF, tal)
                 stateC = -28
                 GoTo StepC
             Case -175

@@ -20,7 +20,7 @@ Module PowerCalculator12
 
         Select Case T9.SigmasKnown
             Case 0
-                ' D4 is set only when sigmas are unknown. Only ComputeCharacteristicValue reads
+                ' D4 is set only when sigmas are unknown. Only NoncentralTCdf reads
                 ' it, and that also runs only in that case.
                 D4 = D1 - ConstantTable2.ConstantKeyValue(0)
                 ZC = BoundaryMath.ScaleByRoot(D42, D1, T9.PopN)
@@ -49,7 +49,7 @@ Module PowerCalculator12
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
                     PLARGE = ApproximationMath.StandardNormalCdf(T10)
                 Else
-                    PLARGE = ApproximationMath.ComputeCharacteristicValue(T10, D4, D2)
+                    PLARGE = ApproximationMath.NoncentralTCdf(T10, D4, D2)
                 End If
                 PSMALL = ConstantTable2.ConstantKeyValue(0) - PLARGE
 
@@ -63,7 +63,7 @@ Module PowerCalculator12
                 If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
                     PSMALL = ApproximationMath.StandardNormalCdf(T10)
                 Else
-                    PSMALL = ApproximationMath.ComputeCharacteristicValue(T10, D4, D2)
+                    PSMALL = ApproximationMath.NoncentralTCdf(T10, D4, D2)
                 End If
                 PLARGE = ConstantTable2.ConstantKeyValue(0) - PSMALL
 
@@ -83,8 +83,8 @@ Module PowerCalculator12
                     PLO = ApproximationMath.StandardNormalCdf(PPEQT)
                     PHI = ApproximationMath.StandardNormalCdf(PNEQT)
                 Else
-                    PLO = ApproximationMath.ComputeCharacteristicValue(PPEQT, D4, D2)
-                    PHI = ApproximationMath.ComputeCharacteristicValue(PNEQT, D4, D2)
+                    PLO = ApproximationMath.NoncentralTCdf(PPEQT, D4, D2)
+                    PHI = ApproximationMath.NoncentralTCdf(PNEQT, D4, D2)
                 End If
 
                 PSMALL = PHI - PLO

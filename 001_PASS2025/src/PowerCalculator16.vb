@@ -145,10 +145,10 @@ Module PowerCalculator16
                     Case 1
                         ' Algebraically the first argument reduces to criticalValue, because the
                         ' difference term cancels against effect.
-                        settings.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
+                        settings.T(0).PowerTrial = ApproximationMath.NoncentralTCdf((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
                         settings.T(0).BetaTrial = 1.0# - settings.T(0).PowerTrial
                     Case 2
-                        settings.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
+                        settings.T(0).BetaTrial = ApproximationMath.NoncentralTCdf((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
                         settings.T(0).PowerTrial = 1.0# - settings.T(0).BetaTrial
                 End Select
                 settings.T(0).ActAlpha = 0.0#
@@ -257,10 +257,10 @@ Module PowerCalculator16
             settings.ApproxUsedForExact = 1
             Select Case settings.AltHypo
                 Case 1
-                    settings.T(0).PowerTrial = ApproximationMath.ComputeCharacteristicValue((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
+                    settings.T(0).PowerTrial = ApproximationMath.NoncentralTCdf((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
                     settings.T(0).BetaTrial = 1.0# - settings.T(0).PowerTrial
                 Case 2
-                    settings.T(0).BetaTrial = ApproximationMath.ComputeCharacteristicValue((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
+                    settings.T(0).BetaTrial = ApproximationMath.NoncentralTCdf((criticalValue * standardError - (groupProportion - (controlProportion + margin))) / standardError + effect, degreesOfFreedom, effect)
                     settings.T(0).PowerTrial = 1.0# - settings.T(0).BetaTrial
             End Select
             settings.T(0).ActAlpha = 0.0#

@@ -125,7 +125,7 @@ Module PowerCalculator29
                     Case 0
                         x.PowerTrial = ApproximationMath.StandardNormalCdf(x.Za - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        x.PowerTrial = ApproximationMath.ComputeCharacteristicValue(x.Za, x.df, x.NCP)
+                        x.PowerTrial = ApproximationMath.NoncentralTCdf(x.Za, x.df, x.NCP)
                 End Select
                 x.BetaTrial = ConstantTable2.ConstantKeyValue(0) - x.PowerTrial
             Case 1
@@ -134,7 +134,7 @@ Module PowerCalculator29
                     Case 0
                         x.BetaTrial = ApproximationMath.StandardNormalCdf(x.Za - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        x.BetaTrial = ApproximationMath.ComputeCharacteristicValue(x.Za, x.df, x.NCP)
+                        x.BetaTrial = ApproximationMath.NoncentralTCdf(x.Za, x.df, x.NCP)
                 End Select
                 x.PowerTrial = ConstantTable2.ConstantKeyValue(0) - x.BetaTrial
             Case 2
@@ -150,8 +150,8 @@ Module PowerCalculator29
                         LowerProb = ApproximationMath.StandardNormalCdf(x.Za1 - x.NCP)
                         UpperProb = ApproximationMath.StandardNormalCdf(x.Za2 - x.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        LowerProb = ApproximationMath.ComputeCharacteristicValue(x.Za1, x.df, x.NCP)
-                        UpperProb = ApproximationMath.ComputeCharacteristicValue(x.Za2, x.df, x.NCP)
+                        LowerProb = ApproximationMath.NoncentralTCdf(x.Za1, x.df, x.NCP)
+                        UpperProb = ApproximationMath.NoncentralTCdf(x.Za2, x.df, x.NCP)
                 End Select
                 x.BetaTrial = UpperProb - LowerProb
                 x.PowerTrial = ConstantTable2.ConstantKeyValue(0) - x.BetaTrial

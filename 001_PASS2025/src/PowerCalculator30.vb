@@ -128,18 +128,18 @@ Module PowerCalculator30
                 Select Case detail.AltHypo - ConstantTable2.ConstantHashValue(1)
                     Case 0
                         quantile = ApproximationMath.EvaluateRegionA(detail.Alpha, degrees)
-                        detail.ActualPower = ApproximationMath.ComputeCharacteristicValue(quantile, degrees, detail.Delta)
+                        detail.ActualPower = ApproximationMath.NoncentralTCdf(quantile, degrees, detail.Delta)
                     Case 1
                         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
                         quantile = ApproximationMath.EvaluateRegionA(probability, degrees)
-                        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(quantile, degrees, detail.Delta)
+                        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(quantile, degrees, detail.Delta)
                     Case 2
                         probability = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                         lowerQuantile = ApproximationMath.EvaluateRegionA(probability, degrees)
-                        lowerPower = ApproximationMath.ComputeCharacteristicValue(lowerQuantile, degrees, detail.Delta)
+                        lowerPower = ApproximationMath.NoncentralTCdf(lowerQuantile, degrees, detail.Delta)
                         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                         upperQuantile = ApproximationMath.EvaluateRegionA(probability, degrees)
-                        upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(upperQuantile, degrees, detail.Delta)
+                        upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperQuantile, degrees, detail.Delta)
                         detail.ActualPower = lowerPower + upperPower
                 End Select
             End If

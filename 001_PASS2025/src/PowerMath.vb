@@ -90,10 +90,10 @@ Friend Module PowerMath
                     ' Algebraically Deltahat equals Tcrit, because the (ti - cle)/z1 term cancels
                     ' Delta.
                     Deltahat = (Tcrit * z1 - (ti - cle)) / z1 + Delta
-                    Pow = ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Deltahat, the, Delta)
+                    Pow = ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Deltahat, the, Delta)
                 Case ConstantHashValue(2)
                     Deltahat = (Tcrit * z1 - (ti - cle)) / z1 + Delta
-                    Pow = ApproximationMath.ComputeCharacteristicValue(Deltahat, the, Delta)
+                    Pow = ApproximationMath.NoncentralTCdf(Deltahat, the, Delta)
                 Case Else
                     Umpz = Tcrit * z1
                     Lmpz = -Tcrit * z1
@@ -107,8 +107,8 @@ Friend Module PowerMath
                     If zu < zle Then
                         NumericHelpers.SwapDoubleRefs(zu, zle)
                     End If
-                    LR = ApproximationMath.ComputeCharacteristicValue(zle, the, Delta)
-                    HR = ApproximationMath.ComputeCharacteristicValue(zu, the, Delta)
+                    LR = ApproximationMath.NoncentralTCdf(zle, the, Delta)
+                    HR = ApproximationMath.NoncentralTCdf(zu, the, Delta)
                     Pow = ConstantKeyValue(0) - (HR - LR)
             End Select
         Else

@@ -155,14 +155,14 @@ Friend Module PowerReports
                     ' Abs keeps Math.Sqrt defined whatever the sign of LambdaDen.
                     LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                     TmpR = TmpR * LambdaR
-                    MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.ComputeCharacteristicValue(Tcrit, N, TmpR)
+                    MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                     MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
                 Case ConstantHashValue(2)
                     Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
                     LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                     LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                     TmpR = TmpR * LambdaR
-                    MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Tcrit, N, TmpR)
+                    MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                     MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
                 Case Else
                     _U = ApproximationMath.EvaluateRegionA(TargetPower, N)
@@ -176,8 +176,8 @@ Friend Module PowerReports
                     LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                     LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                     TmpR = TmpR * LambdaR
-                    HR = ApproximationMath.ComputeCharacteristicValue(_U, N, TmpR)
-                    LR = ApproximationMath.ComputeCharacteristicValue(_L, N, TmpR)
+                    HR = ApproximationMath.NoncentralTCdf(_U, N, TmpR)
+                    LR = ApproximationMath.NoncentralTCdf(_L, N, TmpR)
                     MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - (LR - HR)
                     MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
             End Select
@@ -300,14 +300,14 @@ Friend Module PowerReports
                 LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                 LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                 TmpR = TmpR * LambdaR
-                MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.ComputeCharacteristicValue(Tcrit, N, TmpR)
+                MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                 MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
             Case ConstantHashValue(2)
                 Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
                 LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                 LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                 TmpR = TmpR * LambdaR
-                MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Tcrit, N, TmpR)
+                MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                 MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
             Case Else
                 _U = ApproximationMath.EvaluateRegionA(TargetPower, N)
@@ -318,8 +318,8 @@ Friend Module PowerReports
                 LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                 LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                 TmpR = TmpR * LambdaR
-                HR = ApproximationMath.ComputeCharacteristicValue(_U, N, TmpR)
-                LR = ApproximationMath.ComputeCharacteristicValue(_L, N, TmpR)
+                HR = ApproximationMath.NoncentralTCdf(_U, N, TmpR)
+                LR = ApproximationMath.NoncentralTCdf(_L, N, TmpR)
                 MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - (LR - HR)
                 MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
         End Select

@@ -148,7 +148,7 @@ Friend Module PowerSolver
                         ' For example, TCrit = 2, SigmaXbar = 0.5 and nim - delta = 0.3 give Xa =
                         ' 1 and (1 - 0.3) / 0.5 + 0.6 = 2.
                         tValue = (outk.Xa - (nim - delta)) / outk.SigmaXbar + ncp
-                        outk.PowerTrial = ApproximationMath.ComputeCharacteristicValue(tValue, degFree, ncp)
+                        outk.PowerTrial = ApproximationMath.NoncentralTCdf(tValue, degFree, ncp)
                         outk.BetaTrial = ConstantTable2.ConstantKeyValue(0) - outk.PowerTrial
                         Return
                     End If
@@ -179,7 +179,7 @@ Friend Module PowerSolver
                     tValue2 = (outk.Xa - (nim - delta)) / outk.SigmaXbar + ncp
                     tailState = TrialBoundsThree.GetCaseValue(103)
                 Case -178
-                    outk.BetaTrial = ApproximationMath.ComputeCharacteristicValue(tValue2, degFree, ncp)
+                    outk.BetaTrial = ApproximationMath.NoncentralTCdf(tValue2, degFree, ncp)
                     tailState = -28
                 Case -177
                     Return

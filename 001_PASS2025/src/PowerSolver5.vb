@@ -68,7 +68,7 @@ Module PowerSolver5
                     ' receives it and degreesOfFreedom separately.
                     power = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
-                    power = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
+                    power = ApproximationMath.NoncentralTCdf(testPoint, degreesOfFreedom, noncentrality)
                 End If
                 beta = ConstantTable2.ConstantKeyValue(0) - power
 
@@ -79,7 +79,7 @@ Module PowerSolver5
                 If useNormal <> 0 Then
                     beta = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
-                    beta = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
+                    beta = ApproximationMath.NoncentralTCdf(testPoint, degreesOfFreedom, noncentrality)
                 End If
                 power = ConstantTable2.ConstantKeyValue(0) - beta
 
@@ -96,8 +96,8 @@ Module PowerSolver5
                     lowerProbability = ApproximationMath.StandardNormalCdf(lowerPoint)
                     upperProbability = ApproximationMath.StandardNormalCdf(upperPoint)
                 Else
-                    lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerPoint, degreesOfFreedom, noncentrality)
-                    upperProbability = ApproximationMath.ComputeCharacteristicValue(upperPoint, degreesOfFreedom, noncentrality)
+                    lowerProbability = ApproximationMath.NoncentralTCdf(lowerPoint, degreesOfFreedom, noncentrality)
+                    upperProbability = ApproximationMath.NoncentralTCdf(upperPoint, degreesOfFreedom, noncentrality)
                 End If
                 power = upperProbability - lowerProbability
                 beta = ConstantTable2.ConstantKeyValue(0) - power
@@ -219,7 +219,7 @@ Module PowerSolver5
                 If inputs.UseNormal <> 0 Then
                     power = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
-                    power = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
+                    power = ApproximationMath.NoncentralTCdf(testPoint, degreesOfFreedom, noncentrality)
                 End If
                 beta = ConstantTable2.ConstantKeyValue(0) - power
 
@@ -228,7 +228,7 @@ Module PowerSolver5
                 If inputs.UseNormal <> 0 Then
                     beta = ApproximationMath.StandardNormalCdf(testPoint)
                 Else
-                    beta = ApproximationMath.ComputeCharacteristicValue(testPoint, degreesOfFreedom, noncentrality)
+                    beta = ApproximationMath.NoncentralTCdf(testPoint, degreesOfFreedom, noncentrality)
                 End If
                 power = ConstantTable2.ConstantKeyValue(0) - beta
 
@@ -243,8 +243,8 @@ Module PowerSolver5
                     lowerProbability = ApproximationMath.StandardNormalCdf(lowerPoint)
                     upperProbability = ApproximationMath.StandardNormalCdf(upperPoint)
                 Else
-                    lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerPoint, degreesOfFreedom, noncentrality)
-                    upperProbability = ApproximationMath.ComputeCharacteristicValue(upperPoint, degreesOfFreedom, noncentrality)
+                    lowerProbability = ApproximationMath.NoncentralTCdf(lowerPoint, degreesOfFreedom, noncentrality)
+                    upperProbability = ApproximationMath.NoncentralTCdf(upperPoint, degreesOfFreedom, noncentrality)
                 End If
                 power = upperProbability - lowerProbability
                 beta = ConstantTable2.ConstantKeyValue(0) - power

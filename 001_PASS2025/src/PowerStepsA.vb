@@ -354,7 +354,7 @@ L3:
                 step2 = -14
                 GoTo L3
             Case -173
-                detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                detail.BetaTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 step2 = -12
                 GoTo L3
             Case -172
@@ -376,7 +376,7 @@ L6:
             Case 165
                 ' This is the reverse of the other one-sided branch: power comes from the
                 ' distribution and beta is its complement.
-                detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                detail.PowerTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 step3 = 2
                 GoTo L6
             Case 166

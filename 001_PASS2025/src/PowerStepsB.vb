@@ -354,7 +354,7 @@ L2:
         detail.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
         GoTo L4
 L3:
-        detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+        detail.PowerTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
 L4:
         ' BetaTrial must follow PowerTrial, because it is derived from it.
         detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
@@ -378,7 +378,7 @@ L5:
         detail.BetaTrial = ApproximationMath.StandardNormalCdf(shifted)
         GoTo L7
 L6:
-        detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+        detail.BetaTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
 L7:
         detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - detail.BetaTrial
         Return
@@ -447,8 +447,8 @@ L14:
         GoTo L13
 L15:
         ' The t path uses the noncentral value at each bound with the same df and NCP.
-        lowerTail = ApproximationMath.ComputeCharacteristicValue(detail.Za1, detail.df, detail.NCP)
-        upperTail = ApproximationMath.ComputeCharacteristicValue(detail.Za2, detail.df, detail.NCP)
+        lowerTail = ApproximationMath.NoncentralTCdf(detail.Za1, detail.df, detail.NCP)
+        upperTail = ApproximationMath.NoncentralTCdf(detail.Za2, detail.df, detail.NCP)
 L16:
         ' Beta is the probability between the two bounds, and power is its complement.
         detail.BetaTrial = upperTail - lowerTail

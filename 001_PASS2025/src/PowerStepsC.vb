@@ -333,7 +333,7 @@ L0:
                     Case -169
                         ' Here power comes from the distribution and beta is its complement, so
                         ' PowerTrial must be set first.
-                        detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                        detail.PowerTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                         step1 = -9
                         GoTo L0
                     Case -168
@@ -351,7 +351,7 @@ L2:
                     Case 160
                         ' This branch is the reverse: beta comes from the distribution and power
                         ' is derived from it.
-                        detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                        detail.BetaTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                         step2 = 1
                         GoTo L2
                     Case 161
@@ -391,8 +391,8 @@ L5:
 L6:
                 NumericHelpers.SwapDoubleRefs(detail.Za2, detail.Za1)
 L7:
-                lowerTail = ApproximationMath.ComputeCharacteristicValue(detail.Za1, detail.df, detail.NCP)
-                upperTail = ApproximationMath.ComputeCharacteristicValue(detail.Za2, detail.df, detail.NCP)
+                lowerTail = ApproximationMath.NoncentralTCdf(detail.Za1, detail.df, detail.NCP)
+                upperTail = ApproximationMath.NoncentralTCdf(detail.Za2, detail.df, detail.NCP)
                 ' Beta is the probability between the bounds, and power is its complement.
                 detail.BetaTrial = upperTail - lowerTail
                 detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - detail.BetaTrial

@@ -130,7 +130,7 @@ Module PowerCalculator3
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     beta = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
-                    beta = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
+                    beta = ApproximationMath.NoncentralTCdf(testStatistic, degreesOfFreedom, noncentrality)
                 End If
                 power = ConstantTable2.ConstantKeyValue(0) - beta
                 Return
@@ -139,7 +139,7 @@ Module PowerCalculator3
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     power = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
-                    power = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
+                    power = ApproximationMath.NoncentralTCdf(testStatistic, degreesOfFreedom, noncentrality)
                 End If
                 beta = ConstantTable2.ConstantKeyValue(0) - power
                 Return
@@ -159,8 +159,8 @@ Module PowerCalculator3
                 lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
                 upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
-                lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
-                upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)
+                lowerProbability = ApproximationMath.NoncentralTCdf(lowerStatistic, degreesOfFreedom, noncentrality)
+                upperProbability = ApproximationMath.NoncentralTCdf(upperStatistic, degreesOfFreedom, noncentrality)
             End If
             beta = upperProbability - lowerProbability
             power = ConstantTable2.ConstantKeyValue(0) - beta
@@ -344,7 +344,7 @@ Module SampleSizeCalculator4
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     beta = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
-                    beta = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
+                    beta = ApproximationMath.NoncentralTCdf(testStatistic, degreesOfFreedom, noncentrality)
                 End If
                 power = ConstantTable2.ConstantKeyValue(0) - beta
                 Return
@@ -353,7 +353,7 @@ Module SampleSizeCalculator4
                 If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
                     power = ApproximationMath.StandardNormalCdf(testStatistic)
                 Else
-                    power = ApproximationMath.ComputeCharacteristicValue(testStatistic, degreesOfFreedom, noncentrality)
+                    power = ApproximationMath.NoncentralTCdf(testStatistic, degreesOfFreedom, noncentrality)
                 End If
                 beta = ConstantTable2.ConstantKeyValue(0) - power
                 Return
@@ -371,8 +371,8 @@ Module SampleSizeCalculator4
                 lowerProbability = ApproximationMath.StandardNormalCdf(lowerStatistic)
                 upperProbability = ApproximationMath.StandardNormalCdf(upperStatistic)
             Else
-                lowerProbability = ApproximationMath.ComputeCharacteristicValue(lowerStatistic, degreesOfFreedom, noncentrality)
-                upperProbability = ApproximationMath.ComputeCharacteristicValue(upperStatistic, degreesOfFreedom, noncentrality)
+                lowerProbability = ApproximationMath.NoncentralTCdf(lowerStatistic, degreesOfFreedom, noncentrality)
+                upperProbability = ApproximationMath.NoncentralTCdf(upperStatistic, degreesOfFreedom, noncentrality)
             End If
             beta = upperProbability - lowerProbability
             power = ConstantTable2.ConstantKeyValue(0) - beta

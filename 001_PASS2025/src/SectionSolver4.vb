@@ -4,7 +4,7 @@ Module SectionSolver4
         'Solve for the standard deviations and R-squared, then compute power
         Dim Prob As Double = 0, Crit As Double = 0, Crit_Low As Double = 0, Crit_High As Double = 0
         ' Deg_Free is derived once from the clamped N and shared by the critical-value lookup and
-        ' every later ComputeCharacteristicValue call.
+        ' every later NoncentralTCdf call.
         Dim Deg_Free As Double = A.N - ConstantTable2.ConstantKeyValue(8)
         Dim T_Crit, SE As Double
         Dim NonCent As Double
@@ -113,12 +113,12 @@ Module SectionSolver4
                         T_One = (Crit - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
                         ' In this case the returned value is taken as Beta, and power is its
                         ' complement.
-                        A.Beta_Calc = ApproximationMath.ComputeCharacteristicValue(T_One, Deg_Free, NonCent)
+                        A.Beta_Calc = ApproximationMath.NoncentralTCdf(T_One, Deg_Free, NonCent)
                         A.Power_Calc = ConstantTable2.ConstantKeyValue(0) - A.Beta_Calc
                     Case 1
                         T_Other = (Crit - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
                         ' Here the returned value is taken directly as power.
-                        A.Power_Calc = ApproximationMath.ComputeCharacteristicValue(T_Other, Deg_Free, NonCent)
+                        A.Power_Calc = ApproximationMath.NoncentralTCdf(T_Other, Deg_Free, NonCent)
                         A.Beta_Calc = ConstantTable2.ConstantKeyValue(0) - A.Power_Calc
                     Case 2
                         T_High = (Crit_High - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
@@ -128,8 +128,8 @@ Module SectionSolver4
                         If T_High < T_Low Then
                             NumericHelpers.SwapDoubleRefs(T_High, T_Low)
                         End If
-                        Cdf_Low = ApproximationMath.ComputeCharacteristicValue(T_Low, Deg_Free, NonCent)
-                        Cdf_High = ApproximationMath.ComputeCharacteristicValue(T_High, Deg_Free, NonCent)
+                        Cdf_Low = ApproximationMath.NoncentralTCdf(T_Low, Deg_Free, NonCent)
+                        Cdf_High = ApproximationMath.NoncentralTCdf(T_High, Deg_Free, NonCent)
                         ' Beta_Calc is the difference of the two returned values, and Power_Calc
                         ' is its complement.
                         A.Beta_Calc = Cdf_High - Cdf_Low

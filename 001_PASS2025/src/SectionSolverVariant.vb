@@ -108,11 +108,11 @@ Module SectionSolverVariant
                         ' The slope shift and NonCent cancel, leaving Crit / SE apart from
                         ' rounding.
                         T_One = (Crit - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
-                        A.Beta_Calc = ApproximationMath.ComputeCharacteristicValue(T_One, Deg_Free, NonCent)
+                        A.Beta_Calc = ApproximationMath.NoncentralTCdf(T_One, Deg_Free, NonCent)
                         A.Power_Calc = ConstantTable2.ConstantKeyValue(0) - A.Beta_Calc
                     Case 1
                         T_Other = (Crit - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
-                        A.Power_Calc = ApproximationMath.ComputeCharacteristicValue(T_Other, Deg_Free, NonCent)
+                        A.Power_Calc = ApproximationMath.NoncentralTCdf(T_Other, Deg_Free, NonCent)
                         A.Beta_Calc = ConstantTable2.ConstantKeyValue(0) - A.Power_Calc
                     Case 2
                         T_High = (Crit_High - (A.Slope_Alt - A.Slope_Null) * A.StDev_X) / SE + NonCent
@@ -121,8 +121,8 @@ Module SectionSolverVariant
                         If T_High < T_Low Then
                             NumericHelpers.SwapDoubleRefs(T_High, T_Low)
                         End If
-                        Cdf_Low = ApproximationMath.ComputeCharacteristicValue(T_Low, Deg_Free, NonCent)
-                        Cdf_High = ApproximationMath.ComputeCharacteristicValue(T_High, Deg_Free, NonCent)
+                        Cdf_Low = ApproximationMath.NoncentralTCdf(T_Low, Deg_Free, NonCent)
+                        Cdf_High = ApproximationMath.NoncentralTCdf(T_High, Deg_Free, NonCent)
                         ' Beta is the difference of the two returned values, and Power is its
                         ' complement.
                         A.Beta_Calc = Cdf_High - Cdf_Low

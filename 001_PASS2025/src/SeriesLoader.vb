@@ -57,16 +57,16 @@ Module SeriesLoader
           DF = N - ConstantTable2.ConstantKeyValue(8)
           Select Case Sides
             Case 1
-              Power = ApproximationMath.ComputeCharacteristicValue(Lower, DF, NCP)
+              Power = ApproximationMath.NoncentralTCdf(Lower, DF, NCP)
               Beta = ConstantTable2.ConstantKeyValue(0) - Power
             Case 2
-              Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(Lower, DF, NCP)
+              Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Lower, DF, NCP)
               Beta = ConstantTable2.ConstantKeyValue(0) - Power
             ' Sides 0 and 3 both take the probability between the two limits; Abs keeps it
             ' nonnegative whichever limit is larger.
             Case 0, 3
-              P1 = ApproximationMath.ComputeCharacteristicValue(Lower, DF, NCP)
-              P2 = ApproximationMath.ComputeCharacteristicValue(Upper, DF, NCP)
+              P1 = ApproximationMath.NoncentralTCdf(Lower, DF, NCP)
+              P2 = ApproximationMath.NoncentralTCdf(Upper, DF, NCP)
               Power = Math.Abs(P2 - P1)
               Beta = ConstantTable2.ConstantKeyValue(0) - Power
           End Select

@@ -122,20 +122,20 @@ Module SigmaPowerCalc
                 Select Case altHypothesis - ConstantTable2.ConstantHashValue(1)
                     Case 0
                         oneSidedCritical = ApproximationMath.EvaluateRegionA(detail.Alpha, degreesOfFreedom)
-                        detail.ActualPower = ApproximationMath.ComputeCharacteristicValue(oneSidedCritical, degreesOfFreedom, detail.Delta)
+                        detail.ActualPower = ApproximationMath.NoncentralTCdf(oneSidedCritical, degreesOfFreedom, detail.Delta)
                     Case 1
                         level = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
                         upperSideCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
-                        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(upperSideCritical, degreesOfFreedom, detail.Delta)
+                        detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperSideCritical, degreesOfFreedom, detail.Delta)
                     Case 2
                         ' Alpha is divided by ConstantKeyValue(8) for each tail, and the two tail
                         ' powers are added.
                         level = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                         lowerCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
-                        lowerPower = ApproximationMath.ComputeCharacteristicValue(lowerCritical, degreesOfFreedom, detail.Delta)
+                        lowerPower = ApproximationMath.NoncentralTCdf(lowerCritical, degreesOfFreedom, detail.Delta)
                         level = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
                         upperCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
-                        upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(upperCritical, degreesOfFreedom, detail.Delta)
+                        upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperCritical, degreesOfFreedom, detail.Delta)
                         detail.ActualPower = lowerPower + upperPower
                 End Select
             End If

@@ -671,9 +671,9 @@ Module DetailPowerCalculator
                     NcPDenom = Sqrt(ErrorVariance * SigmaM_Theta_1 * (ConstantTable2.ConstantKeyValue(0) + C(J) ^ ConstantTable2.ConstantKeyValue(8) / Theta0))
                     Prob = -TCrit
                     NcpArg = Ncp0 / NcPDenom
-                    PowerLower = ApproximationMath.ComputeCharacteristicValue(Prob, DF, NcpArg)
+                    PowerLower = ApproximationMath.NoncentralTCdf(Prob, DF, NcpArg)
                     NcpArg = Ncp0 / NcPDenom
-                    PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(TCrit, DF, NcpArg)
+                    PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(TCrit, DF, NcpArg)
                     ' Rejection in either tail counts toward power, so both tail probabilities are
                     ' added before weighting.
                     YY1 += Wt(J) * (PowerLower + PowerUpper)
@@ -698,8 +698,8 @@ Module DetailPowerCalculator
                     ' variance.
                     NcpArg = Sqrt(V(J)) * Ncp0 / SigmaScale
                     Prob = -TCrit
-                    PowerLower = ApproximationMath.ComputeCharacteristicValue(Prob, DF, NcpArg)
-                    PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(TCrit, DF, NcpArg)
+                    PowerLower = ApproximationMath.NoncentralTCdf(Prob, DF, NcpArg)
+                    PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(TCrit, DF, NcpArg)
                     YY1 += WtV(J) * (PowerLower + PowerUpper)
                 Next J
             End If

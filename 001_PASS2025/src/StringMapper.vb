@@ -115,7 +115,7 @@ Module StringMapper
                 ZCOV = current.Lam * current.Lam / Numtrial + current.RL * current.RL
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                 psi0 *= scale
-                current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
             Case 1 ' normal
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
                 critical = ApproximationMath.SolveLowerBound(Varjunk)
@@ -137,7 +137,7 @@ Module StringMapper
                 ZCOV = current.Lam * current.Lam / Numtrial + current.RL * current.RL
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
                 psi0 *= scale
-                current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeCharacteristicValue(critical, P2, psi0)
+                current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
             Case 3
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
                 critical = ApproximationMath.SolveLowerBound(Varjunk)

@@ -122,7 +122,7 @@ Friend Module TrialBoundsOne
                     Case 0
                         A.PowerTrial = ApproximationMath.StandardNormalCdf(A.Za - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        A.PowerTrial = ApproximationMath.ComputeCharacteristicValue(A.Za, A.df, A.NCP)
+                        A.PowerTrial = ApproximationMath.NoncentralTCdf(A.Za, A.df, A.NCP)
                 End Select
                 A.BetaTrial = ConstantTable2.ConstantKeyValue(0) - A.PowerTrial
             ' In this branch the tail value is beta rather than power, so power is taken as its
@@ -133,7 +133,7 @@ Friend Module TrialBoundsOne
                     Case 0
                         A.BetaTrial = ApproximationMath.StandardNormalCdf(A.Za - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        A.BetaTrial = ApproximationMath.ComputeCharacteristicValue(A.Za, A.df, A.NCP)
+                        A.BetaTrial = ApproximationMath.NoncentralTCdf(A.Za, A.df, A.NCP)
                 End Select
                 A.PowerTrial = ConstantTable2.ConstantKeyValue(0) - A.BetaTrial
             Case ConstantTable2.ConstantHashValue(1) + 2
@@ -150,8 +150,8 @@ Friend Module TrialBoundsOne
                         c1 = ApproximationMath.StandardNormalCdf(A.Za1 - A.NCP)
                         c2 = ApproximationMath.StandardNormalCdf(A.Za2 - A.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        c1 = ApproximationMath.ComputeCharacteristicValue(A.Za1, A.df, A.NCP)
-                        c2 = ApproximationMath.ComputeCharacteristicValue(A.Za2, A.df, A.NCP)
+                        c1 = ApproximationMath.NoncentralTCdf(A.Za1, A.df, A.NCP)
+                        c2 = ApproximationMath.NoncentralTCdf(A.Za2, A.df, A.NCP)
                 End Select
                 A.BetaTrial = c2 - c1
                 A.PowerTrial = ConstantTable2.ConstantKeyValue(0) - A.BetaTrial

@@ -142,7 +142,7 @@ Module TwoSampleBetaSolver
                     Case 0
                         detail.BetaTrial = ApproximationMath.StandardNormalCdf(detail.Za - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        detail.BetaTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                        detail.BetaTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 End Select
                 detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - detail.BetaTrial
             Case 1
@@ -152,7 +152,7 @@ Module TwoSampleBetaSolver
                     Case 0
                         detail.PowerTrial = ApproximationMath.StandardNormalCdf(detail.Za - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        detail.PowerTrial = ApproximationMath.ComputeCharacteristicValue(detail.Za, detail.df, detail.NCP)
+                        detail.PowerTrial = ApproximationMath.NoncentralTCdf(detail.Za, detail.df, detail.NCP)
                 End Select
                 detail.BetaTrial = ConstantTable2.ConstantKeyValue(0) - detail.PowerTrial
             Case 2
@@ -171,9 +171,9 @@ Module TwoSampleBetaSolver
                         lowerArea = ApproximationMath.StandardNormalCdf(detail.Za1 - detail.NCP)
                         upperArea = ApproximationMath.StandardNormalCdf(detail.Za2 - detail.NCP)
                     Case ConstantTable2.ConstantHashValue(1)
-                        lowerArea = ApproximationMath.ComputeCharacteristicValue(detail.Za1, detail.df, _
+                        lowerArea = ApproximationMath.NoncentralTCdf(detail.Za1, detail.df, _
                             detail.NCP)
-                        upperArea = ApproximationMath.ComputeCharacteristicValue(detail.Za2, detail.df, _
+                        upperArea = ApproximationMath.NoncentralTCdf(detail.Za2, detail.df, _
                             detail.NCP)
                 End Select
                 detail.BetaTrial = upperArea - lowerArea

@@ -43,12 +43,12 @@ Public Class MeansProcedureTests
 
         Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
         Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
-        ' Back through the t probability (the power routines' ComputeCharacteristicValue, shift 0).
-        Assert.Equal(0.975, ApproximationMath.ComputeCharacteristicValue(2.100922040241, 18.0, 0.0), 9)
+        ' Back through the t probability (the power routines' NoncentralTCdf, shift 0).
+        Assert.Equal(0.975, ApproximationMath.NoncentralTCdf(2.100922040241, 18.0, 0.0), 9)
         ' Two-sample t test, 10 a group (18 df), noncentrality 2.5, alpha 0.025 upper: the power is
         ' the noncentral t tail above the quantile.
         Dim tCrit As Double = ApproximationMath.EvaluateRegionA(0.975, 18.0)
-        Assert.Equal(0.657318789549, 1 - ApproximationMath.ComputeCharacteristicValue(tCrit, 18.0, 2.5), 9)
+        Assert.Equal(0.657318789549, 1 - ApproximationMath.NoncentralTCdf(tCrit, 18.0, 2.5), 9)
     End Sub
 
     ''' <summary>
