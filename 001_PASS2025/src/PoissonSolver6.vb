@@ -169,8 +169,8 @@ Partial Module PoissonSolver6
                         ' Rounding up keeps N whole. The lower test rejects counts of at most I -
                         ' 1, so both probabilities use I - 1.
                         .N = CInt(Math.Ceiling(N0))
-                        .AlphaActual = ComputeTailProbability(0, .I - 1, .N * .Mean0)
-                        .Power = ComputeTailProbability(0, .I - 1, .N * .Mean1)
+                        .AlphaActual = PoissonTailProbability(0, .I - 1, .N * .Mean0)
+                        .Power = PoissonTailProbability(0, .I - 1, .N * .Mean1)
 
                     Else
 
@@ -194,8 +194,8 @@ Partial Module PoissonSolver6
                         Next
 
                         .N = CInt(Math.Ceiling(N1))
-                        .AlphaActual = ComputeTailProbability(1, .I, .N * .Mean0)
-                        .Power = ComputeTailProbability(1, .I, .N * .Mean1)
+                        .AlphaActual = PoissonTailProbability(1, .I, .N * .Mean0)
+                        .Power = PoissonTailProbability(1, .I, .N * .Mean1)
 
                     Else
 
@@ -238,7 +238,7 @@ Partial Module PoissonSolver6
 
                     Dim Done As Boolean = False
                     Do Until Done
-                        .AlphaActual = ComputeTailProbability(0, .I, LambdaN)
+                        .AlphaActual = PoissonTailProbability(0, .I, LambdaN)
                         If .AlphaActual > .AlphaTarget Then
                             .I = .I - 1
                             If .I < 0 Then
@@ -251,13 +251,13 @@ Partial Module PoissonSolver6
                     Loop
 
                     ' Power is the chance, under N * Mean1, of a count at or below I.
-                    .Power = ComputeTailProbability(0, .I, .N * .Mean1)
+                    .Power = PoissonTailProbability(0, .I, .N * .Mean1)
 
                 Case ConstantTable2.ConstantHashValue(2) 'One tailed Mean0 < Mean1
 
                     .I = ComputeCriticalValue(1, .AlphaTarget, LambdaN)
-                    .AlphaActual = ComputeTailProbability(1, .I, LambdaN)
-                    .Power = ComputeTailProbability(1, .I, .N * .Mean1)
+                    .AlphaActual = PoissonTailProbability(1, .I, LambdaN)
+                    .Power = PoissonTailProbability(1, .I, .N * .Mean1)
 
             End Select
 
@@ -273,7 +273,7 @@ Partial Module PoissonSolver6
     ''' ln i. With LambdaN 2, p(0) ≈ 0.1353 and p(1) = p(2) ≈ 0.2707, so the lower tail at 2 is
     ''' about 0.6767. A nonpositive LambdaN returns 0 for either tail.
     ''' </summary>
-    Public Function ComputeTailProbability(ByVal LorU As Integer, ByVal LU As Double, ByVal LambdaN As Double) As Double
+    Public Function PoissonTailProbability(ByVal LorU As Integer, ByVal LU As Double, ByVal LambdaN As Double) As Double
 
         'Function computes the one-tailed area under the Poisson with mean LambdaN.
         'When the function is called, LorU will be 0 for Lower and 1 for Upper.
@@ -283,7 +283,7 @@ Partial Module PoissonSolver6
 
         If LambdaN <= 0 Then
 
-            ComputeTailProbability = 0
+            PoissonTailProbability = 0
 
         Else
 
@@ -292,27 +292,27 @@ Partial Module PoissonSolver6
                 Case 0 'Lower
 
                     If LU < 0 Then
-                        ComputeTailProbability = 0
+                        PoissonTailProbability = 0
                     Else
                         LnLambdaN = System.Math.Log(LambdaN)
-                        ComputeTailProbability = 0
+                        PoissonTailProbability = 0
                         For I As Double = 0 To LU
                             If I > 0 Then 'This "if" prevents errors in logs.
                                 LnPdf = LnPdf + LnLambdaN - System.Math.Log(I)
                             Else
                                 LnPdf = -LambdaN
                             End If
-                            ComputeTailProbability = ComputeTailProbability + System.Math.Exp(LnPdf)
+                            PoissonTailProbability = PoissonTailProbability + System.Math.Exp(LnPdf)
                         Next
                     End If
 
                 Case 1 'Upper
 
                     If LU < 0 Then
-                        ComputeTailProbability = 1
+                        PoissonTailProbability = 1
                     Else
                         LnLambdaN = System.Math.Log(LambdaN)
-                        ComputeTailProbability = 0
+                        PoissonTailProbability = 0
                         ' The upper tail is 1 - P(X ≤ LU - 1) = P(X ≥ LU); LU = 0 sums no terms
                         ' and gives 1.
                         For I As Double = 0 To LU - 1
@@ -321,17 +321,17 @@ Partial Module PoissonSolver6
                             Else
                                 LnPdf = -LambdaN
                             End If
-                            ComputeTailProbability = ComputeTailProbability + System.Math.Exp(LnPdf)
+                            PoissonTailProbability = PoissonTailProbability + System.Math.Exp(LnPdf)
                         Next
-                        ComputeTailProbability = 1 - ComputeTailProbability
+                        PoissonTailProbability = 1 - PoissonTailProbability
                     End If
 
             End Select
 
             'Make sure areas are between 0 and 1
-            If ComputeTailProbability < 0 Then ComputeTailProbability = 0
+            If PoissonTailProbability < 0 Then PoissonTailProbability = 0
             ' Clamping absorbs rounding in the summed exponentials.
-            If ComputeTailProbability > 1 Then ComputeTailProbability = 1
+            If PoissonTailProbability > 1 Then PoissonTailProbability = 1
 
         End If
 
