@@ -158,7 +158,7 @@ Module PowerCalculator12
         DIST = BoundaryMath.ScaleByRoot(AMEAN, Y, T9.PopN) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Y)
         SE = ConstantTable2.ConstantKeyValue(0) - D4
         ComputeCriticalLimits(D3, TMUC, Y, D41, D42, T10, TCRIT, DIST, T9)
-        ' TBAR and VAR get the same preset value that ComputeTailProbability returns from its
+        ' TBAR and VAR get the same preset value that McNemarTestPower returns from its
         ' guards.
         TBAR = ConstantTable2.ConstantKeyValue(9)
         VAR = ConstantTable2.ConstantKeyValue(9)

@@ -1,6 +1,6 @@
 Module ProbabilityFunctions
 
-    Public Function ComputeTailProbability(ByRef XMID As Double, ByRef PROB As Double, ByRef DF1 As Double, ByRef DF2 As Double,
+    Public Function McNemarTestPower(ByRef XMID As Double, ByRef PROB As Double, ByRef DF1 As Double, ByRef DF2 As Double,
         ByRef BETA As Double, ByRef ICASE As Integer, ByRef pnlFrm As PASS_2025.PanelFrm) As Double
 
         Dim RESULT As Double,

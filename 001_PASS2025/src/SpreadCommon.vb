@@ -17,7 +17,7 @@ Friend Module PowerCalculations2
     End Function
 
     Private Sub ComputeTrialPower(ByRef sens As PowerTypes.Sens2CType, ByRef panel As PASS_2025.PanelFrm)
-        sens.PowerTrial = ProbabilityFunctions.ComputeTailProbability(sens.ApproxN, sens.N, sens.P10, sens.P01, sens.Alpha, sens.AltHypo, panel)
+        sens.PowerTrial = ProbabilityFunctions.McNemarTestPower(sens.ApproxN, sens.N, sens.P10, sens.P01, sens.Alpha, sens.AltHypo, panel)
     End Sub
 
     Private Sub ComputeCellProbabilities(ByRef sens As PowerTypes.Sens2CType)
