@@ -592,7 +592,7 @@ Partial Friend Module StatisticsHelpers
                 .ACut2(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.ConstantKeyValue(1095)
                 .ACut2(ConstantTable2.ConstantHashValue(12)) = ConstantTable2.ConstantKeyValue(88)
                 .ACut2(ConstantTable2.ConstantHashValue(7)) = ConstantTable2.ConstantKeyValue(20)
-                ' Rows of ACoef2 are picked by ComputeTailProbability's region index. Columns hold
+                ' Rows of ACoef2 are picked by AndersonDarlingPValue's region index. Columns hold
                 ' the constant, linear and quadratic terms of the exponent.
                 .ACoef2 = New Double(ConstantTable2.ConstantHashValue(15) - 1, ConstantTable2.ConstantHashValue(7) - 1) {}
                 .ACoef2(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(1)) = ConstantTable2.ConstantKeyValue(1096)
@@ -704,7 +704,7 @@ Partial Friend Module StatisticsHelpers
     ''' points c_ lies below. ACut2 and ACoef2 come from InitializeNormalityState, which must have
     ''' run first.
     ''' </summary>
-    Public Function ComputeTailProbability(ByRef c_ As Double) As Double
+    Public Function AndersonDarlingPValue(ByRef c_ As Double) As Double
         Dim z As Double
         Dim Prob As Double
         Dim I As Integer
@@ -824,7 +824,7 @@ Partial Friend Module StatisticsHelpers
         ' ConstantKeyValue(188)/N². NumOrig * NumOrig is Integer arithmetic, so NumOrig above
         ' 46340 throws OverflowException under default overflow checking.
         ModifyLMRatio = ModifyLMRatio * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(142) / NumOrig + ConstantTable2.ConstantKeyValue(188) / (NumOrig * NumOrig))
-        Pval = ComputeTailProbability(ModifyLMRatio)
+        Pval = AndersonDarlingPValue(ModifyLMRatio)
     End Sub
 
     ''' <summary>
