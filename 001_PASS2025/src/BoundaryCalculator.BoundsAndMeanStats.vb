@@ -300,8 +300,10 @@ Partial Module BoundaryCalculator
     End Sub
 
     ''' <summary>
-    ''' This is the lower-boundary counterpart of ComputeAlphaSpendingBounds. It is driven by Beta and capped
-    ''' by LowerLimit, and the opposite bound mirrors Bounds unless Beta equals ConstantKeyValue(0).
+    ''' The drift-free counterpart of ComputeAlphaSpendingBounds: it solves the upper Bounds look by look
+    ''' from the increments of ComputeSeriesDifferences, each divided by Beta (RunSolverPass passes the
+    ''' number of sides there), capped by LowerLimit, and the opposite bound mirrors Bounds unless Beta
+    ''' equals ConstantKeyValue(0).
     ''' </summary>
     Public Sub ComputeSeriesLimits(ByRef NLooks As Integer, ByRef FinalTime As Double, ByRef SpendTimes() As Double, ByRef Information() As Double, ByRef Beta As Double, ByRef SpendType As Integer, ByRef SpendParam As Double, ByRef InfoTimes() As Double, ByRef LowerLimit As Double, ByRef CumBeta() As Double, ByRef BetaIncrements() As Double, ByRef OppositeBounds() As Double, ByRef Bounds() As Double, ByRef IntegrationCount As Integer, ByRef MinIncrement As Double, ByRef Notes As PASS_2025.PanelFrm)
 

@@ -595,7 +595,7 @@ Module ModelCalculations
         End If
 
         ' Logs are taken once here instead of once per table. Where a proportion is on a boundary
-        ' the log is not taken and ConstantKeyValue(724) is stored. ComputeIntegralTerm tests the
+        ' the log is not taken and ConstantKeyValue(724) is stored. LogBinomialProbability tests the
         ' same boundaries before it reads these logs.
         If stats.Coef12 > ConstantTable2.ConstantKeyValue(5) Then
             stats.Coef14 = Math.Log(stats.Coef12)
@@ -667,12 +667,12 @@ Module ModelCalculations
         Dim size As Double = Int(stats.Spec.N1)
 
         count = Int(stats.Spec.Success1)
-        firstTerm = ComputeIntegralTerm(size, stats.Coef12, stats.Coef14, stats.Coef16, count)
+        firstTerm = LogBinomialProbability(size, stats.Coef12, stats.Coef14, stats.Coef16, count)
         count = Int(stats.Spec.N2)
         size = Int(stats.Spec.Success2)
-        ' The arguments follow ComputeIntegralTerm's order, with trials first and successes last,
+        ' The arguments follow LogBinomialProbability's order, with trials first and successes last,
         ' even though the local names swap roles from the first call.
-        secondTerm = ComputeIntegralTerm(count, stats.Coef13, stats.Coef15, stats.Coef17, size)
+        secondTerm = LogBinomialProbability(count, stats.Coef13, stats.Coef15, stats.Coef17, size)
         logSum = firstTerm + secondTerm
         ' Only a sum below ConstantKeyValue(5) is exponentiated. Any other sum sets Coef5 to
         ' ConstantKeyValue(0).
@@ -882,7 +882,7 @@ Module ModelCalculations
     ''' the caller. A boundary prob returns ConstantKeyValue(5) when the outcome is the only one
     ''' possible and ConstantKeyValue(724) otherwise, so those logs are never read.
     ''' </summary>
-    Public Function ComputeIntegralTerm(ByRef trials As Double, ByRef prob As Double, ByRef logP As Double, ByRef logQ As Double, ByRef successes As Double) As Double
+    Public Function LogBinomialProbability(ByRef trials As Double, ByRef prob As Double, ByRef logP As Double, ByRef logQ As Double, ByRef successes As Double) As Double
         Dim result As Double
         ' Trials at or below ConstantKeyValue(5) return ConstantKeyValue(5) without looking at
         ' prob.
