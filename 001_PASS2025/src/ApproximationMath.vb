@@ -54,7 +54,7 @@ Partial Module ApproximationMath
 
 
     ''' <summary>
-    ''' Below ConstantKeyValue(146) this uses ComputeMirroredValue on a scaled x. Beyond it, only
+    ''' Below ConstantKeyValue(146) this uses ErrorFunction on a scaled x. Beyond it, only
     ''' the first output of ReduceArgument is used.
     ''' </summary>
     Function StandardNormalCdf(ByRef x As Double) As Double
@@ -63,7 +63,7 @@ Partial Module ApproximationMath
         Dim exponent, lower, value, scaled As Double
         If Math.Abs(x) < ConstantTable2.ConstantKeyValue(146) Then
             scaled = x * ConstantTable2.ConstantKeyValue(1181)
-            value = ComputeMirroredValue(scaled)
+            value = ErrorFunction(scaled)
             StandardNormalCdf = (value + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
         Else
             Call ReduceArgument(x, value, lower, exponent)
@@ -471,13 +471,13 @@ L16:
     ''' The value is computed from x squared and then given the sign of x, so the result is odd in
     ''' x.
     ''' </summary>
-    Function ComputeMirroredValue(ByRef x As Double) As Double
+    Function ErrorFunction(ByRef x As Double) As Double
         Dim value, weight As Double
         Dim xSquared As Double = x * x
         weight = ConstantTable2.ConstantKeyValue(11)
         value = RegularizedLowerGamma(xSquared, weight)
         If x < ConstantTable2.ConstantKeyValue(5) Then value = -value
-        ComputeMirroredValue = value
+        ErrorFunction = value
     End Function
 
     ''' <summary>

@@ -159,7 +159,7 @@ Public Class ProbCalcFrm
     ''' </summary>
     Private Shared Function NormalBelow(ByVal z As Double) As Double
         Dim scaled As Double = z * Math.Sqrt(0.5)
-        Return (1.0 + ApproximationMath.ComputeMirroredValue(scaled)) / 2.0
+        Return (1.0 + ApproximationMath.ErrorFunction(scaled)) / 2.0
     End Function
 
     ''' <summary>z(p) = sign(p - 1/2) * Sqrt(chi-square(1) percentile of |2p - 1|).</summary>
