@@ -78,10 +78,10 @@ Partial Module ApproximationMath
             result = ConstantTable2.ConstantKeyValue(5)
         ElseIf rho = ConstantTable2.ConstantKeyValue(5) Then
             ' When rho equals the key-5 constant, r is rescaled by the sample size and handed to
-            ' ComputeScaledValue, and no series is summed.
+            ' StudentTCdf, and no series is summed.
             shiftedDegrees = sampleSize - ConstantTable2.ConstantKeyValue(8)
             scaledR = rValue * Sqrt(sampleSize - ConstantTable2.ConstantKeyValue(8)) / Sqrt(ConstantTable2.ConstantKeyValue(0) - rValue * rValue)
-            result = ComputeScaledValue(scaledR, shiftedDegrees)
+            result = StudentTCdf(scaledR, shiftedDegrees)
         Else
             rhoValue = rho
             ' Both signs are flipped together so the series always sees a non-negative r. sampleR

@@ -82,13 +82,13 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Chooses a method by shift. Shift equal to entry 5 uses ComputeScaledValue. A small absolute
+    ''' Chooses a method by shift. Shift equal to entry 5 uses StudentTCdf. A small absolute
     ''' shift uses the series in ComputeLogIntegral. Anything larger uses NoncentralTCdfWholeDegrees.
     ''' </summary>
     Public Function NoncentralTCdf(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim result, fraction As Double
         If shift = ConstantTable2.ConstantKeyValue(5) Then
-            result = ComputeScaledValue(t, degrees)
+            result = StudentTCdf(t, degrees)
         ElseIf Math.Abs(shift) < ConstantTable2.ConstantKeyValue(1237) Then
             ' ComputeLogIntegral returns its Double boxed in an Object, so CDbl is needed here.
             result = CDbl(ComputeLogIntegral(t, degrees, shift))

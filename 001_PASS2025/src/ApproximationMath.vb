@@ -485,7 +485,7 @@ L16:
     ''' reach the caller's variable. Above ConstantKeyValue(57), the normal function is used
     ''' instead.
     ''' </summary>
-    Function ComputeScaledValue(ByRef t As Double, ByRef degrees As Double) As Double
+    Function StudentTCdf(ByRef t As Double, ByRef degrees As Double) As Double
         '------------------------------------------------------------------------------------------
         '
         '     PROBABILITY FOR STUDENT T
@@ -508,7 +508,7 @@ L16:
                 prob /= ConstantTable2.ConstantKeyValue(8)
             End If
         End If
-        ComputeScaledValue = prob
+        StudentTCdf = prob
     End Function
 
     ''' <summary>

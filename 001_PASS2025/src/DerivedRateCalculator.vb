@@ -16,11 +16,11 @@ Module DerivedRateCalculator
     shift = Math.Sqrt(Math.Abs(effect * effect * sampleSize / (ConstantTable2.ConstantKeyValue(8) * variance))) - quantile
 
     ' With too few degrees of freedom, beta is pinned to ConstantKeyValue(0), so
-    ' ComputeScaledValue never sees degrees at or below ConstantKeyValue(5).
+    ' StudentTCdf never sees degrees at or below ConstantKeyValue(5).
     If degrees <= ConstantTable2.ConstantKeyValue(5) Then
       beta = ConstantTable2.ConstantKeyValue(0)
     Else
-      beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeScaledValue(shift, degrees)
+      beta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StudentTCdf(shift, degrees)
     End If
 
     power = ConstantTable2.ConstantKeyValue(0) - beta

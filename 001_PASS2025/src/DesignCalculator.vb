@@ -58,7 +58,7 @@ Module DesignCalculator
                 ' This dfValue serves only the conversion. It is reassigned to min1 + min2 below,
                 ' so the conversion must stay ahead of that line.
                 dfValue = min1 + min2 - ConstantTable2.DoubleValue(8)
-                scaled = ApproximationMath.ComputeScaledValue(rawValue, dfValue)
+                scaled = ApproximationMath.StudentTCdf(rawValue, dfValue)
                 critical = ApproximationMath.SolveLowerBound(scaled)
         End Select
 

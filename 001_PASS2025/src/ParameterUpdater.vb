@@ -350,7 +350,7 @@ L9:
                 spreadAbs = secondSpread ^ ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) + lowerBound ^ ConstantTable2.ConstantKeyValue(8)) + firstSpread ^ ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - lowerBound) ^ ConstantTable2.ConstantKeyValue(8)
                 spreadAbs = Math.Sqrt(spreadAbs / (ConstantTable2.ConstantKeyValue(8) * sampleSize))
                 ratioAbs = absDiff / spreadAbs - critical
-                result = ApproximationMath.ComputeScaledValue(ratioAbs, degrees)
+                result = ApproximationMath.StudentTCdf(ratioAbs, degrees)
                 Return
             Case 2
                 GoTo L12
@@ -373,7 +373,7 @@ L12:
         spreadUpper = secondSpread ^ ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) + upperBound ^ ConstantTable2.ConstantKeyValue(8)) + firstSpread ^ ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - upperBound) ^ ConstantTable2.ConstantKeyValue(8)
         spreadUpper = Math.Sqrt(spreadUpper / (ConstantTable2.ConstantKeyValue(8) * sampleSize))
         ratioUpper = absDiffUpper / spreadUpper - critical
-        result = ApproximationMath.ComputeScaledValue(ratioUpper, degrees)
+        result = ApproximationMath.StudentTCdf(ratioUpper, degrees)
 
 L13:
     End Sub

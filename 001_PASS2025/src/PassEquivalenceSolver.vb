@@ -111,7 +111,7 @@ Module PassEquivalenceSolver
       Else
         Term = ParameterValue.RMean * ConstantTable2.ConstantKeyValue(10) / Math.Sqrt(Math.Abs(UpperBound / PDash)) - Critical
       End If
-      PowerNormal = ApproximationMath.ComputeScaledValue(Term, LowerBound)
+      PowerNormal = ApproximationMath.StudentTCdf(Term, LowerBound)
 
       ParameterValue.PowerTrial = PowerNormal
 

@@ -103,7 +103,7 @@ Module PassPowerSolver
       Critical = ApproximationMath.EvaluateRegionA(TempPower, LowerBound)
       Term = ParameterValue.Diff / ParameterValue.Sigma / Math.Sqrt(Math.Abs(UpperBound / PDash)) _
             - Critical
-      PowerNormal = ApproximationMath.ComputeScaledValue(Term, LowerBound)
+      PowerNormal = ApproximationMath.StudentTCdf(Term, LowerBound)
 
       ParameterValue.PowerTrial = PowerNormal
     End If

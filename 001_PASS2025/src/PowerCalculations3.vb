@@ -40,7 +40,7 @@ Module PowerCalculations3
                 R = R * Math.Sqrt(MeanBound / (ConstantTable2.ConstantKeyValue(0) + CVTarget * CVTarget))
                 ActualPower = ConstantTable2.ConstantKeyValue(0) - ConstantTable2.ConstantKeyValue(8) * ApproximationMath.NoncentralTCdf(Threshold, ArcMeanCV, R)
                 ' Only this case clamps, lower limit first, then upper limit. Cases 1 and 2 return
-                ' ComputeScaledValue unclamped.
+                ' StudentTCdf unclamped.
                 If ActualPower < ConstantTable2.ConstantKeyValue(5) Then
                     ActualPower = ConstantTable2.ConstantKeyValue(5)
                 End If
@@ -49,12 +49,12 @@ Module PowerCalculations3
                 End If
             Case 1
                 X = Math.Abs(CVActual - CVTarget) / DF * Math.Sqrt(MeanBound / (ConstantTable2.ConstantKeyValue(0) + CVTarget * CVTarget)) - Threshold
-                ActualPower = ApproximationMath.ComputeScaledValue(X, ArcMeanCV)
+                ActualPower = ApproximationMath.StudentTCdf(X, ArcMeanCV)
             Case 2
                 ' Same form as case 1, but measured against CVBound in both the difference and the
                 ' square-root scale.
                 Y = Math.Abs(CVActual - CVBound) / DF * Math.Sqrt(MeanBound / (ConstantTable2.ConstantKeyValue(0) + CVBound * CVBound)) - Threshold
-                ActualPower = ApproximationMath.ComputeScaledValue(Y, ArcMeanCV)
+                ActualPower = ApproximationMath.StudentTCdf(Y, ArcMeanCV)
         End Select
     End Sub
 

@@ -167,7 +167,7 @@ StepC:
                     stateC = -30
                     GoTo StepC
                 Case -171
-                    UpperValue = ApproximationMath.ComputeScaledValue(DeltaL, DFAdj)
+                    UpperValue = ApproximationMath.StudentTCdf(DeltaL, DFAdj)
                     stateC = -18
                     GoTo StepC
                 Case -170
@@ -180,7 +180,7 @@ StepC:
                     stateC = -25
                     GoTo StepC
                 Case -168
-                    LowerValue = ApproximationMath.ComputeScaledValue(DeltaU, DFAdj)
+                    LowerValue = ApproximationMath.StudentTCdf(DeltaU, DFAdj)
                     stateC = -31
                     GoTo StepC
                 Case -167
@@ -346,7 +346,7 @@ StepB:
                         stateB = -31
                         GoTo StepB
                     Case -169
-                        MeanProb = ApproximationMath.ComputeScaledValue(ShiftValue, ThetaN)
+                        MeanProb = ApproximationMath.StudentTCdf(ShiftValue, ThetaN)
                         stateB = -17
                         GoTo StepB
                     Case -168
@@ -378,7 +378,7 @@ StepC:
                     stateC = ConstantTable2.ConstantHashValue(15)
                     GoTo StepC
                 Case 172
-                    MeanProb = ApproximationMath.ComputeScaledValue(ShiftValue, ThetaN)
+                    MeanProb = ApproximationMath.StudentTCdf(ShiftValue, ThetaN)
                     stateC = 2
                     GoTo StepC
                 Case 173
@@ -546,7 +546,7 @@ FlagChosen:
                 Zeff = (PASS.RMean - PASS.ThetaL) / PASS.Sm
                 Zeff /= Sqrt(Abs(N1nn / ThetaN))
                 ShiftValue = Zeff - CritValue
-                MeanProb = ApproximationMath.ComputeScaledValue(ShiftValue, DFAdj)
+                MeanProb = ApproximationMath.StudentTCdf(ShiftValue, DFAdj)
                 PASS.PowerTrial = MeanProb
             Else
                 Zeff = -(PASS.RMean - PASS.ThetaL) / PASS.Sm
@@ -555,7 +555,7 @@ StepB:
                 stateB = stateB Xor ConstantTable2.ConstantHashValue(636)
                 Select Case stateB
                     Case 171
-                        MeanProb = ApproximationMath.ComputeScaledValue(ShiftValue, DFAdj)
+                        MeanProb = ApproximationMath.StudentTCdf(ShiftValue, DFAdj)
                         stateB = 30
                         GoTo StepB
                     Case 172

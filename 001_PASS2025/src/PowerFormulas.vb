@@ -250,12 +250,12 @@ L6:
         ' or Neq here.
         Select Case ActiveRow - ConstantTable2.ConstantHashValue(1)
             Case 0
-                NreqN = ApproximationMath.ComputeScaledValue(N1 - NN, Offset)
+                NreqN = ApproximationMath.StudentTCdf(N1 - NN, Offset)
                 ' On these exits Neq and NreqN always sum to the ConstantKeyValue(0) entry.
                 Neq = ConstantTable2.ConstantKeyValue(0) - NreqN
                 Exit Sub
             Case 1
-                NreqN = ApproximationMath.ComputeScaledValue(-N1 - NN, Offset)
+                NreqN = ApproximationMath.StudentTCdf(-N1 - NN, Offset)
                 Neq = ConstantTable2.ConstantKeyValue(0) - NreqN
                 Exit Sub
             Case 2
@@ -274,7 +274,7 @@ L7:
             Case -175
                 ' Both tails use the same Offset, which must hold lambda + M1b minus the
                 ' ConstantKeyValue(50) entry.
-                NreqN = ApproximationMath.ComputeScaledValue(DelE1, Offset) + ApproximationMath.ComputeScaledValue(DelE2, Offset)
+                NreqN = ApproximationMath.StudentTCdf(DelE1, Offset) + ApproximationMath.StudentTCdf(DelE2, Offset)
                 StepC = -32
                 GoTo L7
             Case -174

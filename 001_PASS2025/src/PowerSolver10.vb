@@ -42,8 +42,8 @@ Module PowerSolver10
             Dim Critical As Double = Math.Abs(ApproximationMath.EvaluateRegionA(HalfAlpha, DF))
             PowerSlope = Math.Abs(SlopeDiff) * SS / SlopeScale / Root2 - Critical
             PowerIntercept = Math.Abs(InterceptDiff) * SS / InterceptScale / Root2 - Critical
-            .PowerTrialB = ApproximationMath.ComputeScaledValue(PowerSlope, DF)
-            .PowerTrialA = ApproximationMath.ComputeScaledValue(PowerIntercept, DF)
+            .PowerTrialB = ApproximationMath.StudentTCdf(PowerSlope, DF)
+            .PowerTrialA = ApproximationMath.StudentTCdf(PowerIntercept, DF)
             ' When Search is 2 the smaller power is kept, so the result holds for both tests at
             ' once.
             Select Case .Search

@@ -96,7 +96,7 @@ Module PowerTrialCalculator
             Case 1
                 ' Cases 1 to 4 share one chain. V31 is the per-group size, so N = 40 and NumNs = 2
                 ' give V31 = 20. V56 takes the place of DF in EvaluateRegionA and
-                ' ComputeScaledValue, and V51 is a design constant. In this case the XOR dispatch
+                ' StudentTCdf, and V51 is a design constant. In this case the XOR dispatch
                 ' fixes the step order: V15 must be set, and V19 and V16 divided, before V6 and
                 ' V21 read them.
                 V31 = Temp.N / Temp.NumNs
@@ -105,7 +105,7 @@ Module PowerTrialCalculator
                     State = State Xor ConstantTable2.ConstantHashValue(271)
                     Select Case State
                         Case 170
-                            V113 = ApproximationMath.ComputeScaledValue(V6, V56)
+                            V113 = ApproximationMath.StudentTCdf(V6, V56)
                             State = 1
                         Case 171
                             V51 = ConstantTable2.ConstantKeyValue(142)
@@ -123,7 +123,7 @@ Module PowerTrialCalculator
                             V16 /= Sqrt(Abs(V51 / V31))
                             State = 3
                         Case 176
-                            V78 = ApproximationMath.ComputeScaledValue(V21, V56)
+                            V78 = ApproximationMath.StudentTCdf(V21, V56)
                             State = 28
                         Case 177
                             V56 = ConstantTable2.ConstantKeyValue(50) * V31 - ConstantTable2.ConstantKeyValue(50)
@@ -159,7 +159,7 @@ Module PowerTrialCalculator
                     State = State Xor ConstantTable2.ConstantHashValue(633)
                     Select Case State
                         Case -182
-                            V113 = ApproximationMath.ComputeScaledValue(V6, V56)
+                            V113 = ApproximationMath.StudentTCdf(V6, V56)
                             State = -30
                         Case -181
                             V56 = ConstantTable2.ConstantKeyValue(14) * V31 - ConstantTable2.ConstantKeyValue(154)
@@ -168,7 +168,7 @@ Module PowerTrialCalculator
                             V16 /= Sqrt(Abs(V51 / V31))
                             State = -8
                         Case -179
-                            V78 = ApproximationMath.ComputeScaledValue(V21, V56)
+                            V78 = ApproximationMath.StudentTCdf(V21, V56)
                             State = -31
                         Case -178
                             V6 = V19 - V15
@@ -217,11 +217,11 @@ Module PowerTrialCalculator
                 ' Abs keeps the square root real whatever the sign of V51 / V31.
                 V19 /= Sqrt(Abs(V51 / V31))
                 V6 = V19 - V15
-                V113 = ApproximationMath.ComputeScaledValue(V6, V56)
+                V113 = ApproximationMath.StudentTCdf(V6, V56)
                 V16 = (-Temp.ThetaL + Abs(Temp.LnRVal - Temp.RMean)) / Temp.Sigma
                 V16 /= Sqrt(Abs(V51 / V31))
                 V21 = V15 - V16
-                V78 = ApproximationMath.ComputeScaledValue(V21, V56)
+                V78 = ApproximationMath.StudentTCdf(V21, V56)
                 Temp.PowerTrial = V113 - V78
             ' This case differs from case 3 only in the constants for V56 and V51.
             Case 4
@@ -233,11 +233,11 @@ Module PowerTrialCalculator
                 V19 = (Temp.ThetaU - Abs(Temp.LnRVal - Temp.RMean)) / Temp.Sigma
                 V19 /= Sqrt(Abs(V51 / V31))
                 V6 = V19 - V15
-                V113 = ApproximationMath.ComputeScaledValue(V6, V56)
+                V113 = ApproximationMath.StudentTCdf(V6, V56)
                 V16 = (-Temp.ThetaL + Abs(Temp.LnRVal - Temp.RMean)) / Temp.Sigma
                 V16 /= Sqrt(Abs(V51 / V31))
                 V21 = V15 - V16
-                V78 = ApproximationMath.ComputeScaledValue(V21, V56)
+                V78 = ApproximationMath.StudentTCdf(V21, V56)
                 Temp.PowerTrial = V113 - V78
         End Select
 

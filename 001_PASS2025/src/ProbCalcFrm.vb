@@ -97,7 +97,7 @@ Public Class ProbCalcFrm
     ''' <summary>
     ''' Normal: Prob(X &lt;= x) = Phi((x - mean) / sd), percentile mean + sd * z(p), both through the
     ''' chi-square with 1 degree of freedom. Chi-square: its distribution function and percentile
-    ''' with the given degrees of freedom. Student's t: ApproximationMath.ComputeScaledValue and the
+    ''' with the given degrees of freedom. Student's t: ApproximationMath.StudentTCdf and the
     ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
     ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.Integrate
@@ -125,7 +125,7 @@ Public Class ProbCalcFrm
                 Case 1
                     below = ApproximationMath.ChiSquareCdf(x, parm(0))
                 Case 2
-                    If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.ComputeScaledValue(x, parm(0))
+                    If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.StudentTCdf(x, parm(0))
                 Case 3
                     below = ApproximationMath.ComputeBetaRatio(x, parm(0), parm(1))
                 Case 4

@@ -116,7 +116,7 @@ Module RateLimitCalculator
         ScaleArg = J1(ConstantTable2.ConstantHashValue(4), Col)
         ' DF uses NHigh after rounding. A ScaleType other than 0 or 1 leaves Critical unchanged.
         DF = NHigh - ConstantTable2.ConstantKeyValue(0)
-        ZArg = ApproximationMath.ComputeScaledValue(ScaleArg, DF)
+        ZArg = ApproximationMath.StudentTCdf(ScaleArg, DF)
         Critical = ApproximationMath.SolveLowerBound(ZArg)
     End Select
   End Sub

@@ -60,7 +60,7 @@ Module SolverMath
             ' out of the division.
             If testStatistic > ConstantTable2.ConstantKeyValue(5) Then
                 testStatistic = Math.Abs(r) / testStatistic
-                pValue = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeScaledValue(testStatistic, sampleSize - ConstantTable2.ConstantKeyValue(8))) * ConstantTable2.ConstantKeyValue(8)
+                pValue = (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StudentTCdf(testStatistic, sampleSize - ConstantTable2.ConstantKeyValue(8))) * ConstantTable2.ConstantKeyValue(8)
             Else
                 testStatistic = ConstantTable2.ConstantKeyValue(9)
                 pValue = ConstantTable2.ConstantKeyValue(9)

@@ -494,14 +494,14 @@ Friend Module BoundaryCalculator2
         method = inputs.BoundMethod
         ' BoundMethod 0 reads the critical value straight from the row. ConstantHashValue(1)
         ' instead reads an alpha from the same row, passes it with count minus ConstantKeyValue(0)
-        ' to ComputeScaledValue, and takes the quantile of the result. Any other method leaves
+        ' to StudentTCdf, and takes the quantile of the result. Any other method leaves
         ' criticalValue as it was passed in.
         If method = 0 Then
             criticalValue = values(ConstantTable2.ConstantHashValue(24), column)
         ElseIf method = ConstantTable2.ConstantHashValue(1) Then
             alphaValue = values(ConstantTable2.ConstantHashValue(24), column)
             stepCount = count - ConstantTable2.ConstantKeyValue(0)
-            adjustedAlpha = ApproximationMath.ComputeScaledValue(alphaValue, stepCount)
+            adjustedAlpha = ApproximationMath.StudentTCdf(alphaValue, stepCount)
             criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
         End If
     End Sub
@@ -636,7 +636,7 @@ Friend Module BoundaryCalculatorAlt
         ElseIf method = ConstantTable2.ConstantHashValue(1) Then
             alphaValue = values(ConstantTable2.ConstantHashValue(4), column)
             stepCount = count - ConstantTable2.ConstantKeyValue(0)
-            adjustedAlpha = ApproximationMath.ComputeScaledValue(alphaValue, stepCount)
+            adjustedAlpha = ApproximationMath.StudentTCdf(alphaValue, stepCount)
             criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
         End If
     End Sub
