@@ -83,15 +83,15 @@ Partial Module ApproximationMath
 
     ''' <summary>
     ''' Chooses a method by shift. Shift equal to entry 5 uses StudentTCdf. A small absolute
-    ''' shift uses the series in ComputeLogIntegral. Anything larger uses NoncentralTCdfWholeDegrees.
+    ''' shift uses the series in NoncentralTCdfSeries. Anything larger uses NoncentralTCdfWholeDegrees.
     ''' </summary>
     Public Function NoncentralTCdf(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim result, fraction As Double
         If shift = ConstantTable2.ConstantKeyValue(5) Then
             result = StudentTCdf(t, degrees)
         ElseIf Math.Abs(shift) < ConstantTable2.ConstantKeyValue(1237) Then
-            ' ComputeLogIntegral returns its Double boxed in an Object, so CDbl is needed here.
-            result = CDbl(ComputeLogIntegral(t, degrees, shift))
+            ' NoncentralTCdfSeries returns its Double boxed in an Object, so CDbl is needed here.
+            result = CDbl(NoncentralTCdfSeries(t, degrees, shift))
         Else
             Dim lowerValue, upperValue As Double
             Dim whole As Double = Fix(degrees)
@@ -209,7 +209,7 @@ Partial Module ApproximationMath
     ''' terms that are advanced by recurrences in log space. The result is a boxed Double clamped
     ''' between entries 5 and 0.
     ''' </summary>
-    Public Function ComputeLogIntegral(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Object
+    Public Function NoncentralTCdfSeries(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Object
         Dim logEvenTerm, betaEven, logOddTerm, logComplementPower, betaOdd, logBeta, logGammaSum, work, logGammaBeta, complement, beta, alpha, logPoissonOdd, logPoisson, logSquared, lowerLimit As Double
         Dim result As Object
         Dim tail, errorBound, remaining, oddWeight, poissonWeight, squared, logRatio, ratio, iteration As Double
@@ -218,7 +218,7 @@ Partial Module ApproximationMath
         Dim sign As Integer
         Dim total, logConstant, logFactor, tolerance, maxIterations As Double
         If lowerLimit < ConstantTable2.ConstantKeyValue(5) Then
-            result = CDbl(ConstantTable2.ConstantKeyValue(0) - ComputeLogIntegral(-t, degrees, -shift))
+            result = CDbl(ConstantTable2.ConstantKeyValue(0) - NoncentralTCdfSeries(-t, degrees, -shift))
         Else
             maxIterations = ConstantTable2.ConstantKeyValue(57)
             tolerance = GlobalState.Tolerance
