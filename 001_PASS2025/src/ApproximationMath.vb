@@ -515,7 +515,7 @@ L16:
     ''' The Student t density is built from log terms and then exponentiated, so the gamma values
     ''' for large dfValue do not overflow before they cancel.
     ''' </summary>
-    Function ComputeLogDensity(ByRef t As Double, ByRef degrees As Double) As Double
+    Function StudentTDensity(ByRef t As Double, ByRef degrees As Double) As Double
         '------------------------------------------------------------------------------
         '
         '     STUDENT T DENSITY FUNCTION
@@ -530,7 +530,7 @@ L16:
         halfDf = dfValue / ConstantTable2.ConstantKeyValue(8)
         logGammaHalf = NumericHelpers.LogGamma(halfDf)
         density = Math.Exp(logGammaTop + logPower - logScale - logGammaHalf)
-        ComputeLogDensity = density
+        StudentTDensity = density
     End Function
 
 

@@ -662,7 +662,7 @@ Module DetailPowerCalculator
 
                 For M = ConstantTable2.ConstantHashValue(1) To NumIntNormalP1
                     C(M) = ZDelta + DeltaZc * (M - ConstantTable2.ConstantHashValue(1))
-                    Wt(M) = YY2(M) * DeltaCDivN * ApproximationMath.ComputeLogDensity(C(M), Theta0)
+                    Wt(M) = YY2(M) * DeltaCDivN * ApproximationMath.StudentTDensity(C(M), Theta0)
                 Next M
 
                 For J = ConstantTable2.ConstantHashValue(1) To NumIntNormalP1
