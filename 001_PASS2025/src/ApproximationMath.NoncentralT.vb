@@ -466,7 +466,7 @@ Partial Module ApproximationMath
     ''' quotient. Otherwise the result is degrees/t times the change between two
     ''' NoncentralTCdf calls, the second at degrees + entry 8 with t rescaled.
     ''' </summary>
-    Public Function ComputeScaledPrice(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTDensity(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim argument, upperValue As Double
         Dim result As Double
         If degrees <= ConstantTable2.ConstantKeyValue(5) Then
@@ -491,10 +491,10 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Same as ComputeScaledPrice but through NoncentralTCdfWholeDegrees, whose parity recurrence
+    ''' Same as NoncentralTDensity but through NoncentralTCdfWholeDegrees, whose parity recurrence
     ''' needs whole degrees.
     ''' </summary>
-    Public Function ComputeScaledPriceAlt(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTDensityWholeDegrees(ByRef t As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim argument, upperValue As Double
         Dim result As Double
         If degrees <= ConstantTable2.ConstantKeyValue(5) Then

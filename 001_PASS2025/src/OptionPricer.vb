@@ -136,7 +136,7 @@ Module OptionPricer
 					Dim scaleFactor As Double = Math.Sqrt((ConstantTable2.ConstantKeyValue(0) + point ^ ConstantTable2.ConstantKeyValue(8) / dfTotal) / nTotal)
 					Select Case kind
 						Case 0
-							weightTerm = weights(index) * stepWeight * ApproximationMath.ComputeScaledPrice(point, dfTotal, noncentrality)
+							weightTerm = weights(index) * stepWeight * ApproximationMath.NoncentralTDensity(point, dfTotal, noncentrality)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor
 							lowerBound = ApproximationMath.FindBoundaryB(temp, dfError, temp2)
@@ -144,7 +144,7 @@ Module OptionPricer
 							temp = zValue / scaleFactor
 							upperBound = ApproximationMath.FindBoundaryB(temp2, dfError, temp)
 						Case ConstantTable2.ConstantHashValue(1)
-							weightTerm = weights(index) * stepWeight * ApproximationMath.ComputeScaledPriceAlt(point, dfTotal, noncentrality)
+							weightTerm = weights(index) * stepWeight * ApproximationMath.NoncentralTDensityWholeDegrees(point, dfTotal, noncentrality)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor
 							lowerBound = ApproximationMath.FindBoundaryA(temp, dfError, temp2)

@@ -137,7 +137,7 @@ xg9:
           Dim SD As Double = Sqrt((ConstantTable2.ConstantKeyValue(0) + XI ^ ConstantTable2.ConstantKeyValue(8) / DFN) / n)
           Select Case u
             Case 0
-              DensV = W(P) * StepC * ApproximationMath.ComputeScaledPrice(XI, DFN, Lambda)
+              DensV = W(P) * StepC * ApproximationMath.NoncentralTDensity(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
               PLo = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
@@ -145,7 +145,7 @@ xg9:
               Tmp = ZA / SD
               PHi = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
-              DensV = W(P) * StepC * ApproximationMath.ComputeScaledPriceAlt(XI, DFN, Lambda)
+              DensV = W(P) * StepC * ApproximationMath.NoncentralTDensityWholeDegrees(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
               PLo = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
@@ -298,7 +298,7 @@ xg9:
           Dim SD As Double = Sqrt((ConstantTable2.ConstantKeyValue(0) + XI ^ ConstantTable2.ConstantKeyValue(8) / DFN) / n)
           Select Case u
             Case 0
-              DensV = W(P) * StepC * ApproximationMath.ComputeScaledPrice(XI, DFN, Lambda)
+              DensV = W(P) * StepC * ApproximationMath.NoncentralTDensity(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
               PLo = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
@@ -306,7 +306,7 @@ xg9:
               Tmp = ZA / SD
               PHi = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
-              DensV = W(P) * StepC * ApproximationMath.ComputeScaledPriceAlt(XI, DFN, Lambda)
+              DensV = W(P) * StepC * ApproximationMath.NoncentralTDensityWholeDegrees(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
               PLo = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
