@@ -43,7 +43,7 @@ Partial Module ApproximationMath
 	''' Incomplete beta probability by series. x at or past either end returns that end's value, and
 	''' non-positive shapes return the floor value.
 	''' </summary>
-	Public Function EvaluateIntegralSeries(ByRef x As Double, ByRef p As Double, ByRef q As Double) As Double
+	Public Function IncompleteBetaRatio(ByRef x As Double, ByRef p As Double, ByRef q As Double) As Double
 		Dim iterations As Integer
 		Dim remaining As Double
 		Dim index As Double
@@ -148,11 +148,11 @@ Partial Module ApproximationMath
 				result = sum
 			End If
 		End If
-		EvaluateIntegralSeries = result
+		IncompleteBetaRatio = result
 	End Function
 
 	''' <summary>
-	''' Inverts EvaluateIntegralSeries by bisection over the whole x interval for a probability
+	''' Inverts IncompleteBetaRatio by bisection over the whole x interval for a probability
 	''' target.
 	''' </summary>
 	Public Function IterateToTolerance(ByRef target As Double, ByRef p As Double, ByRef q As Double) As Double
@@ -192,7 +192,7 @@ Partial Module ApproximationMath
 				Do While iteration < maxIterations
 					iteration += ConstantTable2.ConstantHashValue(1)
 					midpoint = (lower + upper) / ConstantTable2.ConstantKeyValue(8)
-					value = EvaluateIntegralSeries(midpoint, p, q) - target
+					value = IncompleteBetaRatio(midpoint, p, q) - target
 					If value * lowerValue > ConstantTable2.ConstantKeyValue(5) Then
 						lower = midpoint
 						lowerValue = value
@@ -266,7 +266,7 @@ Partial Module ApproximationMath
 			lgQ = NumericHelpers.LogGamma(q)
 			lgTotal = NumericHelpers.LogGamma(total)
 			logBeta = lgP + lgQ - lgTotal
-			cdf = EvaluateIntegralSeries(x, p, q)
+			cdf = IncompleteBetaRatio(x, p, q)
 			' increment is how much the central probability drops when the first shape rises by
 			' one. It is updated by a ratio instead of new LogGamma calls.
 			logIncrement = p * System.Math.Log(x) + q * System.Math.Log(ConstantTable2.ConstantKeyValue(0) - x) - logBeta - System.Math.Log(p)

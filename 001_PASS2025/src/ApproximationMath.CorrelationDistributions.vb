@@ -259,7 +259,7 @@ Partial Module ApproximationMath
                 mode = CInt(degrees * effectValue / (ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - effectValue)))
                 shapeA = (numeratorCount - ConstantTable2.ConstantHashValue(1)) / ConstantTable2.ConstantKeyValue(8) + mode
                 shapeB = (degrees - numeratorCount + ConstantTable2.ConstantHashValue(1)) / ConstantTable2.ConstantKeyValue(8)
-                betaForward = EvaluateIntegralSeries(point, shapeA, shapeB)
+                betaForward = IncompleteBetaRatio(point, shapeA, shapeB)
                 betaBack = betaForward
                 densityForward = Exp((shapeA - ConstantTable2.ConstantKeyValue(0)) * Log(point) + shapeB * Log(ConstantTable2.ConstantKeyValue(0) - point) + NumericHelpers.LogGamma(shapeA + shapeB - ConstantTable2.ConstantKeyValue(0)) - NumericHelpers.LogGamma(shapeA) - NumericHelpers.LogGamma(shapeB))
                 densityBack = densityForward * (shapeA + shapeB - ConstantTable2.ConstantKeyValue(0)) * point / shapeA
@@ -396,10 +396,10 @@ Partial Module ApproximationMath
             upper = trials
         End If
         If lower < trials And upper > ConstantTable2.ConstantKeyValue(0) And mean >= ConstantTable2.ConstantKeyValue(0) And failed = ConstantTable2.ConstantHashValue(0) Then
-            ' The term at lower is taken as a difference of two EvaluateIntegralSeries calls.
+            ' The term at lower is taken as a difference of two IncompleteBetaRatio calls.
             ' Later terms come from the ratio recurrence, not from fresh integrals.
-            cumulative = EvaluateIntegralSeries(complement, trials - lower, lower + ConstantTable2.ConstantKeyValue(0))
-            upperTail = EvaluateIntegralSeries(complement, trials - lower + ConstantTable2.ConstantKeyValue(0), lower)
+            cumulative = IncompleteBetaRatio(complement, trials - lower, lower + ConstantTable2.ConstantKeyValue(0))
+            upperTail = IncompleteBetaRatio(complement, trials - lower + ConstantTable2.ConstantKeyValue(0), lower)
             coverage = cumulative - upperTail
             term = coverage
             lowerTerm = term
@@ -474,12 +474,12 @@ Partial Module ApproximationMath
                 End If
             Loop Until coverage > targetCoverage Or failed = -1
             ' After widening, lower is tried one step higher with coverage recomputed from
-            ' EvaluateIntegralSeries. The step is kept only if coverage still exceeds
+            ' IncompleteBetaRatio. The step is kept only if coverage still exceeds
             ' targetCoverage.
             If lower < upper - ConstantTable2.ConstantKeyValue(0) Then
                 lower = lower + ConstantTable2.ConstantKeyValue(0)
-                lowerTail = ConstantTable2.ConstantKeyValue(0) - EvaluateIntegralSeries(probability, lower, trials - lower + ConstantTable2.ConstantKeyValue(0))
-                withUpper = ConstantTable2.ConstantKeyValue(0) - EvaluateIntegralSeries(probability, upper, trials - upper + ConstantTable2.ConstantKeyValue(0)) - lowerTail
+                lowerTail = ConstantTable2.ConstantKeyValue(0) - IncompleteBetaRatio(probability, lower, trials - lower + ConstantTable2.ConstantKeyValue(0))
+                withUpper = ConstantTable2.ConstantKeyValue(0) - IncompleteBetaRatio(probability, upper, trials - upper + ConstantTable2.ConstantKeyValue(0)) - lowerTail
                 If withUpper > targetCoverage Then
                     coverage = withUpper
                 Else

@@ -102,7 +102,7 @@ Partial Module ApproximationMath
         ratio = d1 * fv / (d2 + d1 * fv)
         half1 = d1 / ConstantTable2.ConstantKeyValue(8)
         half2 = d2 / ConstantTable2.ConstantKeyValue(8)
-        prob = EvaluateIntegralSeries(ratio, half1, half2)
+        prob = IncompleteBetaRatio(ratio, half1, half2)
         If df1 <> d1 Then prob = ConstantTable2.ConstantKeyValue(0) - prob
         ComputeBetaRatio = prob
     End Function

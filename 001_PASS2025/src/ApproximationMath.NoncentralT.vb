@@ -274,7 +274,7 @@ Partial Module ApproximationMath
                     work = alpha + beta
                     logGammaSum = NumericHelpers.LogGamma(work)
                     logBeta = logConstant + logGammaBeta - logGammaSum
-                    betaOdd = EvaluateIntegralSeries(ratio, alpha, beta)
+                    betaOdd = IncompleteBetaRatio(ratio, alpha, beta)
                     logComplementPower = beta * Math.Log(complement)
                     logOddTerm = Math.Log(ConstantTable2.ConstantKeyValue(8)) + logComplementPower + alpha * logRatio - logBeta
                     betaEven = ConstantTable2.ConstantKeyValue(0) - complement ^ beta

@@ -501,7 +501,7 @@ L16:
             halfDf = dfValue / ConstantTable2.ConstantKeyValue(8)
             half = ConstantTable2.ConstantKeyValue(11)
             ratio = dfValue / (dfValue + t * t)
-            prob = EvaluateIntegralSeries(ratio, halfDf, half)
+            prob = IncompleteBetaRatio(ratio, halfDf, half)
             If t >= ConstantTable2.ConstantKeyValue(5) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - prob + prob / ConstantTable2.ConstantKeyValue(8)
             Else

@@ -372,7 +372,7 @@ Module Interpolation
 				' bottom value, without calling the series.
 				If x < n Then
 					If x >= ConstantTable2.ConstantKeyValue(5) Then
-						tail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.EvaluateIntegralSeries(p, x + ConstantTable2.ConstantKeyValue(0), n - x)
+						tail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.IncompleteBetaRatio(p, x + ConstantTable2.ConstantKeyValue(0), n - x)
 					Else
 						tail = ConstantTable2.ConstantKeyValue(5)
 					End If
