@@ -155,7 +155,7 @@ Partial Module ApproximationMath
 	''' Inverts IncompleteBetaRatio by bisection over the whole x interval for a probability
 	''' target.
 	''' </summary>
-	Public Function IterateToTolerance(ByRef target As Double, ByRef p As Double, ByRef q As Double) As Double
+	Public Function InverseIncompleteBetaRatio(ByRef target As Double, ByRef p As Double, ByRef q As Double) As Double
 		Dim result As Double
 		Dim value As Double
 		Dim midpoint As Double
@@ -209,7 +209,7 @@ Partial Module ApproximationMath
 				result = midpoint
 			End If
 		End If
-		IterateToTolerance = result
+		InverseIncompleteBetaRatio = result
 	End Function
 
 	''' <summary>

@@ -120,7 +120,7 @@ Partial Module ApproximationMath
         End If
 
         half1 = df1 / ConstantTable2.ConstantKeyValue(8) : half2 = df2 / ConstantTable2.ConstantKeyValue(8)
-        q = IterateToTolerance(p, half1, half2)
+        q = InverseIncompleteBetaRatio(p, half1, half2)
         ' A q at or above ConstantKeyValue(0) would make the divisor below zero or negative, so it
         ' gets the same cap as p at the upper bound.
         If q < ConstantTable2.ConstantKeyValue(0) Then

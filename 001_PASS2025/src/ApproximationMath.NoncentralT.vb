@@ -4,7 +4,7 @@ Partial Module ApproximationMath
     ''' Returns a signed statistic for a probability and degrees. Probabilities at or beyond the
     ''' table bounds, and degrees below entry 5, return fixed table entries without iterating.
     ''' Degrees above entry 1236 go to SolveLowerBound. All other inputs are inverted through
-    ''' IterateToTolerance.
+    ''' InverseIncompleteBetaRatio.
     ''' </summary>
     Public Function EvaluateRegionA(ByRef probability As Double, ByRef degrees As Double) As Double
         Dim value As Double
@@ -32,8 +32,8 @@ Partial Module ApproximationMath
                 flag = -1
                 argument = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - probability) - ConstantTable2.ConstantKeyValue(0)
             End If
-            ratio = IterateToTolerance(argument, shape, halfDegrees)
-            ' The ratio from IterateToTolerance becomes degrees*ratio/(entry 0 - ratio). This
+            ratio = InverseIncompleteBetaRatio(argument, shape, halfDegrees)
+            ' The ratio from InverseIncompleteBetaRatio becomes degrees*ratio/(entry 0 - ratio). This
             ' divides by zero if ratio equals entry 0, so the iteration has to return a ratio
             ' below it.
             value = degrees * ratio / (ConstantTable2.ConstantKeyValue(0) - ratio)
@@ -72,7 +72,7 @@ Partial Module ApproximationMath
                 flag = -1
                 argument = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - probability) - ConstantTable2.ConstantKeyValue(0)
             End If
-            ratio = IterateToTolerance(argument, shape, halfDegrees)
+            ratio = InverseIncompleteBetaRatio(argument, shape, halfDegrees)
             value = degrees * ratio / (ConstantTable2.ConstantKeyValue(0) - ratio)
             value = Math.Sqrt(value)
             If flag <> 0 Then value = -value

@@ -525,7 +525,7 @@ SkipCode:
                 IITRIAL = -1
                 n = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - X) - ConstantTable2.ConstantKeyValue(0)
             End If
-            YTRIAL = ApproximationMath.IterateToTolerance(n, A, Q)
+            YTRIAL = ApproximationMath.InverseIncompleteBetaRatio(n, A, Q)
 
             Y = P2 * YTRIAL / (ConstantTable2.ConstantKeyValue(0) - YTRIAL)
             Y = Sqrt(Y)
