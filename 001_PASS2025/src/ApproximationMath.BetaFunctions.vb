@@ -8,7 +8,7 @@ Partial Module ApproximationMath
 	''' do not overflow Gamma. x outside the open interval and non-positive shapes all return the
 	''' floor value (ConstantKeyValue(5)), the same result as an underflowed density.
 	''' </summary>
-	Public Function EvaluateLogTerms(ByRef x As Double, ByRef p As Double, ByRef q As Double) As Double
+	Public Function BetaDensity(ByRef x As Double, ByRef p As Double, ByRef q As Double) As Double
 		Dim logBeta As Double
 		Dim logDensity As Double
 		Dim density As Double
@@ -36,7 +36,7 @@ Partial Module ApproximationMath
 			End If
 			result = density
 		End If
-		EvaluateLogTerms = result
+		BetaDensity = result
 	End Function
 
 	''' <summary>

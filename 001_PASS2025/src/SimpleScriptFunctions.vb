@@ -689,7 +689,7 @@ Module DetailPowerCalculator
 
                 For M = ConstantTable2.ConstantHashValue(1) To NumIntNormalP1
                     V(M) = StartC + DeltaC * (M - ConstantTable2.ConstantHashValue(1))
-                    WtV(M) = YY2(M) * DeltaCDivN * ApproximationMath.EvaluateLogTerms(V(M), HalfDF, HalfCovars)
+                    WtV(M) = YY2(M) * DeltaCDivN * ApproximationMath.BetaDensity(V(M), HalfDF, HalfCovars)
                 Next M
 
                 SigmaScale = Sqrt(ErrorVariance * SigmaM_Theta_1)
