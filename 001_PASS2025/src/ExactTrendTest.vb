@@ -535,7 +535,7 @@ CellStep:
                     cellState = cellState Xor ConstantTable2.ConstantHashValue(681)
                     Select Case cellState
                         Case 180
-                            ' The cell probability is the difference of two Integrate results, at
+                            ' The cell probability is the difference of two BinomialTailProbability results, at
                             ' k and at k minus ConstantKeyValue(0), for that group's size and
                             ' proportion.
                             probabilities(m, CInt(k)) = upperTail - lowerTail
@@ -543,7 +543,7 @@ CellStep:
                             GoTo CellStep
                         Case 181
                             position = CDbl(k)
-                            upperTail = Interpolation.Integrate(order, position, data.Ni(m), data.Prop(m))
+                            upperTail = Interpolation.BinomialTailProbability(order, position, data.Ni(m), data.Prop(m))
                             cellState = 0
                             GoTo CellStep
                         Case 182
@@ -552,7 +552,7 @@ CellStep:
                             GoTo CellStep
                         Case 183
                             position = CDbl(k) - ConstantTable2.ConstantKeyValue(0)
-                            lowerTail = Interpolation.Integrate(order, position, data.Ni(m), data.Prop(m))
+                            lowerTail = Interpolation.BinomialTailProbability(order, position, data.Ni(m), data.Prop(m))
                             cellState = 2
                             GoTo CellStep
                         Case 184

@@ -72,7 +72,7 @@ Module Interpolation
 	Public Function ComputeValue(ByRef value As Double, ByRef limit As Double, ByRef param As Double, ByRef rate As Double) As Double
 		Dim result As Double
 		If rate = ConstantTable2.ConstantKeyValue(5) Then
-			result = Integrate(ConstantTable2.ConstantHashValue(0), value, limit, param)
+			result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), value, limit, param)
 		Else
 			result = ApproximationMath.IncompleteBetaSum(value, rate, limit, MaxScaledValue(param, rate))
 		End If
@@ -175,7 +175,7 @@ Module Interpolation
 			Else
 				probability = GlobalState.SecondProbability
 			End If
-			result = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
+			result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
 		End If
 		Return result
 	End Function
@@ -208,10 +208,10 @@ Module Interpolation
 				probability = GlobalState.SecondProbability
 			End If
 			If x > ConstantTable2.ConstantHashValue(0) Then
-				Dim upperTail As Double = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
-				result = upperTail - Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x - ConstantTable2.ConstantHashValue(1)), CDbl(n), probability)
+				Dim upperTail As Double = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
+				result = upperTail - BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x - ConstantTable2.ConstantHashValue(1)), CDbl(n), probability)
 			Else
-				result = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
+				result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), probability)
 			End If
 		End If
 		Return result
@@ -345,9 +345,9 @@ Module Interpolation
 			result = ConstantTable2.ConstantKeyValue(5)
 		ElseIf x <= n Then
 			If x <= ConstantTable2.ConstantHashValue(0) Then
-				result = Integrate(ConstantTable2.ConstantHashValue(0), x, n, p)
+				result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), x, n, p)
 			Else
-				result = Integrate(ConstantTable2.ConstantHashValue(0), x, n, p) - Integrate(ConstantTable2.ConstantHashValue(0), x - ConstantTable2.ConstantHashValue(1), n, p)
+				result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), x, n, p) - BinomialTailProbability(ConstantTable2.ConstantHashValue(0), x - ConstantTable2.ConstantHashValue(1), n, p)
 			End If
 		Else
 			result = ConstantTable2.ConstantKeyValue(5)
@@ -359,7 +359,7 @@ Module Interpolation
 	''' Flag 0 gives the lower cumulative value through the incomplete-beta series. Any other flag
 	''' gives the upper tail as the complement of the lower cumulative value one step down.
 	''' </summary>
-	Public Function Integrate(ByRef flag As Integer, ByRef x As Double, ByRef n As Double, ByRef p As Double) As Double
+	Public Function BinomialTailProbability(ByRef flag As Integer, ByRef x As Double, ByRef n As Double, ByRef p As Double) As Double
 		Dim tail As Double
 		Dim result As Double
 		If flag = 0 Then
@@ -382,7 +382,7 @@ Module Interpolation
 				result = tail
 			End If
 		Else
-			result = ConstantTable2.ConstantKeyValue(0) - Integrate(ConstantTable2.ConstantHashValue(0), x - ConstantTable2.ConstantKeyValue(0), n, p)
+			result = ConstantTable2.ConstantKeyValue(0) - BinomialTailProbability(ConstantTable2.ConstantHashValue(0), x - ConstantTable2.ConstantKeyValue(0), n, p)
 		End If
 		Return result
 	End Function
@@ -616,16 +616,16 @@ Module Interpolation
 						index = CInt(n * (n + ConstantTable2.ConstantHashValue(1)) / ConstantTable2.ConstantKeyValue(8) + x)
 						result = cachedDensity(slot - ConstantTable2.ConstantHashValue(1), index)
 					ElseIf x > ConstantTable2.ConstantHashValue(0) Then
-						Dim upperTail As Double = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
-						result = upperTail - Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x - ConstantTable2.ConstantHashValue(1)), CDbl(n), p)
+						Dim upperTail As Double = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
+						result = upperTail - BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x - ConstantTable2.ConstantHashValue(1)), CDbl(n), p)
 					Else
-						result = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
+						result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
 					End If
 				ElseIf n <= cacheSize And slot <> ConstantTable2.ConstantHashValue(0) Then
 					index = CInt(n * (n + ConstantTable2.ConstantHashValue(1)) / ConstantTable2.ConstantKeyValue(8) + x)
 					result = cachedCumulative(slot - ConstantTable2.ConstantHashValue(1), index)
 				Else
-					result = Integrate(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
+					result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), CDbl(x), CDbl(n), p)
 				End If
 			End If
 		End If

@@ -128,8 +128,8 @@ Module PanelSolver
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
-                                actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
-                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
+                                actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
+                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
                             Case ConstantTable2.ConstantHashValue(2)
                                 failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha, sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 ' A unit can fail only once without replacement, so the critical
@@ -141,8 +141,8 @@ Module PanelSolver
                                 ' ConstantKeyValue(5), the tail sums are not evaluated and fixed
                                 ' levels are reported instead.
                                 If failures - ConstantTable2.ConstantKeyValue(0) >= ConstantTable2.ConstantKeyValue(5) Then
-                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
-                                    actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
+                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
+                                    actualBeta = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
                                 Else
                                     actualAlpha = ConstantTable2.ConstantKeyValue(0)
                                     actualBeta = ConstantTable2.ConstantKeyValue(5)
@@ -159,13 +159,13 @@ Module PanelSolver
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If
-                                lowerTail = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
-                                upperTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
+                                lowerTail = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
+                                upperTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
                                 ' The attained two-sided alpha is the sum of both tails under the
                                 ' null probability.
                                 actualAlpha = lowerTail + upperTail
-                                lowerValue = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
-                                upperValue = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
+                                lowerValue = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
+                                upperValue = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
                                 actualBeta = ConstantTable2.ConstantKeyValue(0) - (upperValue + lowerValue)
                         End Select
                     End If
@@ -361,12 +361,12 @@ Module PanelSolver
                                 ' The scan starts at the failure count because a sample cannot
                                 ' hold fewer units than the failures it must produce.
                                 For size = failures To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
-                                    actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, size, probNull)
+                                    actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, size, probNull)
                                     ' Beta is only evaluated for sizes whose attained alpha is
                                     ' already under the target, so the size returned meets both
                                     ' limits.
                                     If actualAlpha < alpha Then
-                                        actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, size, probAlternative)
+                                        actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, size, probAlternative)
                                         If actualBeta < beta Then
                                             sampleSize = size
                                             Exit For
@@ -376,9 +376,9 @@ Module PanelSolver
                             Case ConstantTable2.ConstantHashValue(2)
                                 sampleSize = ConstantTable2.ConstantKeyValue(9)
                                 For size = failures To GlobalState.SizeScanLimit Step ConstantTable2.ConstantKeyValue(0)
-                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probNull)
+                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probNull)
                                     If actualAlpha < alpha Then
-                                        actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probAlternative)
+                                        actualBeta = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), size, probAlternative)
                                         If actualBeta < beta Then
                                             sampleSize = size
                                             Exit For
@@ -643,9 +643,9 @@ Module PanelSolver
                                 ' the smallest. failures stays at the sentinel if none up to
                                 ' sampleSize qualifies.
                                 For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                                    actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), count, sampleSize, probNull)
+                                    actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), count, sampleSize, probNull)
                                     If actualAlpha < alpha Then
-                                        actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), count, sampleSize, probAlternative)
+                                        actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), count, sampleSize, probAlternative)
                                         If actualBeta < beta Then
                                             failures = count
                                             Exit For
@@ -655,9 +655,9 @@ Module PanelSolver
                             Case ConstantTable2.ConstantHashValue(2)
                                 failures = ConstantTable2.ConstantKeyValue(9)
                                 For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), count - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
+                                    actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), count - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
                                     If actualAlpha < alpha Then
-                                        actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), count - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
+                                        actualBeta = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), count - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
                                         If actualBeta < beta Then
                                             failures = count
                                             Exit For
@@ -899,9 +899,9 @@ Module PanelSolver
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
-                                actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
+                                actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
                                 root = Interpolation.ComputeParameterized(failures, sampleSize, ConstantTable2.ConstantKeyValue(0) - beta)
-                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
+                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
                                 ' root must lie strictly between ConstantKeyValue(5) and
                                 ' ConstantKeyValue(0). Outside that range the log below would get
                                 ' a non-positive argument or give a non-finite mean, so the
@@ -921,9 +921,9 @@ Module PanelSolver
                                 If failures > sampleSize Then
                                     failures = sampleSize
                                 End If
-                                actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
+                                actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
                                 root = Interpolation.ComputeParameterized(failures - ConstantTable2.ConstantKeyValue(0), sampleSize, beta)
-                                actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
+                                actualBeta = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
                                 If root <= ConstantTable2.ConstantKeyValue(5) Then
                                     meanAlternative = ConstantTable2.ConstantKeyValue(9)
                                 ElseIf root >= ConstantTable2.ConstantKeyValue(0) Then
@@ -936,12 +936,12 @@ Module PanelSolver
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
-                                lowerTail = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
+                                lowerTail = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
                                 upperFailures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If
-                                upperTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
+                                upperTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probNull)
                                 actualAlpha = lowerTail + upperTail
                                 ' This is a smaller array with a different layout: slot
                                 ' ConstantHashValue(1) holds sampleSize here, not meanNull. Only
@@ -962,8 +962,8 @@ Module PanelSolver
                                 ' returned a positive probability. Otherwise the sentinel is
                                 ' stored.
                                 If root > ConstantTable2.ConstantKeyValue(5) Then
-                                    lowerValue = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
-                                    upperValue = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
+                                    lowerValue = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
+                                    upperValue = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
                                     actualBeta = ConstantTable2.ConstantKeyValue(0) - (upperValue + lowerValue)
                                     If root <= ConstantTable2.ConstantKeyValue(5) Then
                                         meanAlternative = ConstantTable2.ConstantKeyValue(9)
@@ -1162,12 +1162,12 @@ Module PanelSolver
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
-                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
+                                actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
                                 ' The failure probability giving the target alpha at the fixed
                                 ' count is solved and then inverted to a null mean in the same way
                                 ' as the alternative mean elsewhere.
                                 root = Interpolation.ComputeParameterized(failures, sampleSize, alpha)
-                                actualAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
+                                actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
                                 If root <= ConstantTable2.ConstantKeyValue(5) Then
                                     meanNull = ConstantTable2.ConstantKeyValue(9)
                                 ElseIf root >= ConstantTable2.ConstantKeyValue(0) Then
@@ -1180,9 +1180,9 @@ Module PanelSolver
                                 If failures > sampleSize Then
                                     failures = sampleSize
                                 End If
-                                actualBeta = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
+                                actualBeta = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
                                 root = Interpolation.ComputeParameterized(failures - ConstantTable2.ConstantKeyValue(0), sampleSize, ConstantTable2.ConstantKeyValue(0) - alpha)
-                                actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
+                                actualAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
                                 If root <= ConstantTable2.ConstantKeyValue(5) Then
                                     meanNull = ConstantTable2.ConstantKeyValue(9)
                                 ElseIf root >= ConstantTable2.ConstantKeyValue(0) Then
@@ -1204,8 +1204,8 @@ Module PanelSolver
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If
-                                lowerBetaTail = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
-                                upperBetaTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
+                                lowerBetaTail = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
+                                upperBetaTail = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, probAlternative)
                                 actualBeta = ConstantTable2.ConstantKeyValue(0) - (upperBetaTail + lowerBetaTail)
                                 lowerRoot = Interpolation.ComputeParameterized(failures, sampleSize, alpha / ConstantTable2.ConstantKeyValue(8))
                                 upperRoot = Interpolation.ComputeParameterized(upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8))
@@ -1213,8 +1213,8 @@ Module PanelSolver
                                 ' midpoint is used for both tails. The attained alpha below is
                                 ' then the sum of the two tail probabilities at that single point.
                                 root = (lowerRoot + upperRoot) / ConstantTable2.ConstantKeyValue(8)
-                                lowerAlpha = Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
-                                upperAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
+                                lowerAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, root)
+                                upperAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), upperFailures - ConstantTable2.ConstantKeyValue(0), sampleSize, root)
                                 actualAlpha = lowerAlpha + upperAlpha
                                 If root <= ConstantTable2.ConstantKeyValue(5) Then
                                     meanNull = ConstantTable2.ConstantKeyValue(9)

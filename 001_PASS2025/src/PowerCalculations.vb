@@ -507,7 +507,7 @@ L6:
         ' keeps the last tail that stayed within alphaLimit, and that value is what
         ' tailProbability returns. If none stayed within it, the return is its starting value.
         Do While count <= lastCount
-            tailProbability = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(1), count, sampleSize, ConstantTable2.ConstantKeyValue(0) - p0Value)
+            tailProbability = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(1), count, sampleSize, ConstantTable2.ConstantKeyValue(0) - p0Value)
             GoTo L8
 L7:
             stateY = stateY Xor ConstantTable2.ConstantHashValue(50)
@@ -535,7 +535,7 @@ L9:
 L10:
         tailProbability = bestTail
         ' Power uses the same tail sum as the scan, with p1Value in place of p0Value.
-        power = ConstantTable2.ConstantKeyValue(0) - Interpolation.Integrate(ConstantTable2.ConstantHashValue(1), criticalCount, sampleSize, ConstantTable2.ConstantKeyValue(0) - p1Value)
+        power = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(1), criticalCount, sampleSize, ConstantTable2.ConstantKeyValue(0) - p1Value)
         Exit Sub
 L11:
         stateB = 0

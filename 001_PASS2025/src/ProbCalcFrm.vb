@@ -100,7 +100,7 @@ Public Class ProbCalcFrm
     ''' with the given degrees of freedom. Student's t: ApproximationMath.StudentTCdf and the
     ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
-    ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.Integrate
+    ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
     ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative, shown as
     ''' a whole count.
     ''' </summary>
@@ -130,7 +130,7 @@ Public Class ProbCalcFrm
                     below = ApproximationMath.ComputeBetaRatio(x, parm(0), parm(1))
                 Case 4
                     Dim count As Double = Int(x)
-                    below = Interpolation.Integrate(0, count, parm(0), parm(1))
+                    below = Interpolation.BinomialTailProbability(0, count, parm(0), parm(1))
             End Select
             RegOutBoxes(0).Text = Format(below, GlobalState.NumberFormats(6))
             RegOutBoxes(1).Text = Format(1.0 - below, GlobalState.NumberFormats(6))

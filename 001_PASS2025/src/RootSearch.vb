@@ -14,7 +14,7 @@ Module RootSearch
     End Enum
 
     ''' <summary>
-    ''' Integer bisection for the point where the tail 1 minus Integrate at 1 - prob reaches level.
+    ''' Integer bisection for the point where the tail 1 minus BinomialTailProbability at 1 - prob reaches level.
     ''' Result, achieved and secondAchieved are all written back to the caller.
     ''' </summary>
     Private Sub SearchBoundary(ByRef result As Double, ByRef prob As Double, ByRef secondProb As Double, ByRef level As Double, ByRef achieved As Double, ByRef secondAchieved As Double, ByRef steps As Integer, ByRef panel As PASS_2025.PanelFrm)
@@ -55,9 +55,9 @@ InRange:
 
             If Math.Abs(low - high) <= 1 Then
 
-                highValue = 1 - Interpolation.Integrate(1, steps, high, 1 - prob)
+                highValue = 1 - Interpolation.BinomialTailProbability(1, steps, high, 1 - prob)
 
-                lowValue = 1 - Interpolation.Integrate(1, steps, low, 1 - prob)
+                lowValue = 1 - Interpolation.BinomialTailProbability(1, steps, low, 1 - prob)
 
                 If lowValue <= level Then
                     middle = low
@@ -76,7 +76,7 @@ InRange:
             ' Math.Floor keeps every probe on a whole number.
             middle = Math.Floor((low + high) / 2)
 
-            achieved = 1 - Interpolation.Integrate(1, steps, middle, 1 - prob)
+            achieved = 1 - Interpolation.BinomialTailProbability(1, steps, middle, 1 - prob)
 
             ' This update direction relies on the tail falling as the point grows.
             If achieved < level Then
@@ -92,7 +92,7 @@ InRange:
         result = middle
 
         If secondProb > 0 Then
-            secondAchieved = 1 - Interpolation.Integrate(1, steps, result, 1 - secondProb)
+            secondAchieved = 1 - Interpolation.BinomialTailProbability(1, steps, result, 1 - secondProb)
         Else
             secondAchieved = ConstantTable2.ConstantKeyValue(9)
         End If
@@ -102,11 +102,11 @@ InRange:
 
     Private Sub EvaluateTails(ByRef point As Double, ByRef prob As Double, ByRef secondProb As Double, ByRef level As Double, ByRef secondLevel As Double, ByRef steps As Integer)
 
-        level = 1 - Interpolation.Integrate(1, steps, point, 1 - prob)
+        level = 1 - Interpolation.BinomialTailProbability(1, steps, point, 1 - prob)
 
         If secondProb > 0 Then
 
-            secondLevel = 1 - Interpolation.Integrate(1, steps, point, 1 - secondProb)
+            secondLevel = 1 - Interpolation.BinomialTailProbability(1, steps, point, 1 - secondProb)
 
         Else
 
