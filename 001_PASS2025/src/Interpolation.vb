@@ -29,7 +29,7 @@ Module Interpolation
 		Dim result As Object
 		Dim scale As Double
 		If rate = ConstantTable2.ConstantKeyValue(5) Then
-			result = SolveCumulative(ConstantTable2.ConstantHashValue(0), target, limit, probability)
+			result = BinomialQuantile(ConstantTable2.ConstantHashValue(0), target, limit, probability)
 		Else
 			If limit > rate Then
 				estimate = ConstantTable2.ConstantKeyValue(5)
@@ -40,7 +40,7 @@ Module Interpolation
 				ElseIf target <= ConstantTable2.ConstantKeyValue(5) Or probability <= ConstantTable2.ConstantKeyValue(5) Or limit <= ConstantTable2.ConstantKeyValue(5) Then
 					estimate = ConstantTable2.ConstantKeyValue(5)
 				Else
-					estimate = SolveCumulative(ConstantTable2.ConstantHashValue(0), target, limit, probability)
+					estimate = BinomialQuantile(ConstantTable2.ConstantHashValue(0), target, limit, probability)
 					level = ApproximationMath.IncompleteBetaSum(estimate, rate, limit, scale)
 					' When the start already meets the target, step down until it no longer does,
 					' then step back up one. Without the final increment the result would be one
@@ -392,7 +392,7 @@ Module Interpolation
 	''' within Tolerance. The first pass seeds the sum with the first term and later passes update
 	''' the log term by a ratio.
 	''' </summary>
-	Public Function SolveCumulative(ByRef flag As Integer, ByRef target As Double, ByRef n As Double, ByRef p As Double) As Double
+	Public Function BinomialQuantile(ByRef flag As Integer, ByRef target As Double, ByRef n As Double, ByRef p As Double) As Double
 		Dim cumulative As Double
 		Dim logTerm As Double
 		Dim logOdds As Double
@@ -433,7 +433,7 @@ Module Interpolation
 		Else
 			' Upper-tail quantiles are reflected through the complements of target and p, then
 			' subtracted from n.
-			result = n - SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - target, n, ConstantTable2.ConstantKeyValue(0) - p)
+			result = n - BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - target, n, ConstantTable2.ConstantKeyValue(0) - p)
 		End If
 		Return result
 	End Function

@@ -124,14 +124,14 @@ Module PanelSolver
                                 ' The critical count sits one step below the quantile returned for
                                 ' alpha. It is floored at ConstantKeyValue(5) so the count passed
                                 ' on is never below that.
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), alpha, sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), alpha, sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
                                 actualAlpha = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
                                 actualBeta = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probAlternative)
                             Case ConstantTable2.ConstantHashValue(2)
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha, sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha, sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 ' A unit can fail only once without replacement, so the critical
                                 ' count is capped at the sample size.
                                 If failures > sampleSize Then
@@ -148,14 +148,14 @@ Module PanelSolver
                                     actualBeta = ConstantTable2.ConstantKeyValue(5)
                                 End If
                             Case Else
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
                                 ' The upper critical count is one step above its quantile and
                                 ' capped at the sample size, in the same way as the one-sided
                                 ' upper test.
-                                upperFailures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
+                                upperFailures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If
@@ -895,7 +895,7 @@ Module PanelSolver
                                 ' The critical count comes from alpha under meanNull and is never
                                 ' allowed below ConstantKeyValue(5). The failure probability is
                                 ' then solved to give the target beta at that count.
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), alpha, sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), alpha, sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
@@ -917,7 +917,7 @@ Module PanelSolver
                                     meanAlternative = -testDuration / Math.Log(ConstantTable2.ConstantKeyValue(0) - root)
                                 End If
                             Case ConstantTable2.ConstantHashValue(2)
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha, sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha, sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 If failures > sampleSize Then
                                     failures = sampleSize
                                 End If
@@ -932,12 +932,12 @@ Module PanelSolver
                                     meanAlternative = -testDuration / Math.Log(ConstantTable2.ConstantKeyValue(0) - root)
                                 End If
                             Case Else
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
                                 lowerTail = Interpolation.BinomialTailProbability(ConstantTable2.ConstantHashValue(0), failures, sampleSize, probNull)
-                                upperFailures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
+                                upperFailures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8), sampleSize, probNull) + ConstantTable2.ConstantKeyValue(0)
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If
@@ -1158,7 +1158,7 @@ Module PanelSolver
                         probAlternative = ConstantTable2.ConstantKeyValue(0) - Math.Exp(-testDuration / meanAlternative)
                         Select Case hypothesis
                             Case ConstantTable2.ConstantHashValue(1)
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, sampleSize, probAlternative) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, sampleSize, probAlternative) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
@@ -1176,7 +1176,7 @@ Module PanelSolver
                                     meanNull = -testDuration / Math.Log(ConstantTable2.ConstantKeyValue(0) - root)
                                 End If
                             Case ConstantTable2.ConstantHashValue(2)
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), beta, sampleSize, probAlternative) + ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), beta, sampleSize, probAlternative) + ConstantTable2.ConstantKeyValue(0)
                                 If failures > sampleSize Then
                                     failures = sampleSize
                                 End If
@@ -1196,11 +1196,11 @@ Module PanelSolver
                                 ' ConstantKeyValue(8) sit symmetrically about ConstantKeyValue(0)
                                 ' / ConstantKeyValue(8). The band between them holds beta divided
                                 ' evenly across both sides.
-                                failures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), (ConstantTable2.ConstantKeyValue(0) - beta) / ConstantTable2.ConstantKeyValue(8), sampleSize, probAlternative) - ConstantTable2.ConstantKeyValue(0)
+                                failures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), (ConstantTable2.ConstantKeyValue(0) - beta) / ConstantTable2.ConstantKeyValue(8), sampleSize, probAlternative) - ConstantTable2.ConstantKeyValue(0)
                                 If failures < ConstantTable2.ConstantKeyValue(5) Then
                                     failures = ConstantTable2.ConstantKeyValue(5)
                                 End If
-                                upperFailures = Interpolation.SolveCumulative(ConstantTable2.ConstantHashValue(0), (ConstantTable2.ConstantKeyValue(0) + beta) / ConstantTable2.ConstantKeyValue(8), sampleSize, probAlternative) + ConstantTable2.ConstantKeyValue(0)
+                                upperFailures = Interpolation.BinomialQuantile(ConstantTable2.ConstantHashValue(0), (ConstantTable2.ConstantKeyValue(0) + beta) / ConstantTable2.ConstantKeyValue(8), sampleSize, probAlternative) + ConstantTable2.ConstantKeyValue(0)
                                 If upperFailures > sampleSize Then
                                     upperFailures = sampleSize
                                 End If

@@ -101,7 +101,7 @@ Public Class ProbCalcFrm
     ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
     ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
-    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.SolveCumulative, shown as
+    ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.BinomialQuantile, shown as
     ''' a whole count.
     ''' </summary>
     Private Sub Calculate()
@@ -146,7 +146,7 @@ Public Class ProbCalcFrm
                 Case 3
                     percentile = ApproximationMath.NoncentralBetaQuantile(p, parm(0), parm(1))
                 Case 4
-                    percentile = Interpolation.SolveCumulative(0, p, parm(0), parm(1))
+                    percentile = Interpolation.BinomialQuantile(0, p, parm(0), parm(1))
             End Select
             InvOutBox.Text = Format(percentile, GlobalState.NumberFormats(If(t.HelpId = 4, 0, 6)))
         End If
