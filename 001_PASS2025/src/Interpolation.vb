@@ -339,7 +339,7 @@ Module Interpolation
 	''' Point probability taken as a difference of cumulative values. Negative counts give the
 	''' bottom value.
 	''' </summary>
-	Public Function EvaluateInterval(ByRef x As Integer, ByRef n As Integer, ByRef p As Double) As Double
+	Public Function BinomialPointProbability(ByRef x As Integer, ByRef n As Integer, ByRef p As Double) As Double
 		Dim result As Double
 		If x < ConstantTable2.ConstantHashValue(0) Then
 			result = ConstantTable2.ConstantKeyValue(5)
