@@ -325,7 +325,7 @@ Module Interpolation
 					cumulativeSecond = ConstantTable2.ConstantKeyValue(0)
 				End If
 				' Slots are filled row by row and column by column with one running index. The
-				' offset computed in EvaluateLeft, EvaluateRight and GetCachedValue must match
+				' offset computed in EvaluateLeft, EvaluateRight and CachedBinomialProbability must match
 				' this order.
 				GlobalState.MatrixA(ConstantTable2.ConstantHashValue(0), index) = cumulativeFirst
 				GlobalState.MatrixA(ConstantTable2.ConstantHashValue(1), index) = cumulativeSecond
@@ -460,7 +460,7 @@ Module Interpolation
 	''' mode -1 resets the cache, mode 0 returns a density, and any other mode returns a cumulative
 	''' value. Degenerate p values are answered without touching the cache.
 	''' </summary>
-	Public Function GetCachedValue(ByRef mode As Integer, ByRef x As Integer, ByRef n As Integer, ByRef p As Double) As Double
+	Public Function CachedBinomialProbability(ByRef mode As Integer, ByRef x As Integer, ByRef n As Integer, ByRef p As Double) As Double
 		Dim result As Double
 		Dim index As Integer
 		Dim entryCount As Integer

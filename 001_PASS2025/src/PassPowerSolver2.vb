@@ -515,11 +515,11 @@ Module PassPowerSolver2
                                 ' outcome independent of NumTests.
                                 If BetaFound = 0 Then
                                     BetaFound = 1
-                                    BetaTerm = Interpolation.GetCachedValue(0, i, ni, P.P1)
+                                    BetaTerm = Interpolation.CachedBinomialProbability(0, i, ni, P.P1)
                                 End If
                                 If AlphaFound = 0 Then
                                     AlphaFound = 1
-                                    AlphaTerm = Interpolation.GetCachedValue(0, i, ni, P.P0)
+                                    AlphaTerm = Interpolation.CachedBinomialProbability(0, i, ni, P.P0)
                                 End If
                                 .Beta += BetaTerm
                                 .ActAlpha += AlphaTerm

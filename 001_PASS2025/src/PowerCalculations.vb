@@ -795,11 +795,11 @@ L5:
                         ' there.
                         If p1Cached = 0 Then
                             p1Cached = ConstantTable2.ConstantHashValue(1)
-                            p1Prob = Interpolation.GetCachedValue(ConstantTable2.ConstantHashValue(0), count, nCount, data.P1)
+                            p1Prob = Interpolation.CachedBinomialProbability(ConstantTable2.ConstantHashValue(0), count, nCount, data.P1)
                         End If
                         If p0Cached = 0 Then
                             p0Cached = ConstantTable2.ConstantHashValue(1)
-                            p0Prob = Interpolation.GetCachedValue(ConstantTable2.ConstantHashValue(0), count, nCount, data.P0)
+                            p0Prob = Interpolation.CachedBinomialProbability(ConstantTable2.ConstantHashValue(0), count, nCount, data.P0)
                         End If
                         ' Beta and ActAlpha collect the acceptance-region probability under P1 and
                         ' P0. ActAlpha becomes a rejection probability only after the loop.

@@ -231,10 +231,10 @@ Module PowerCalculator10
                             End Select
                             If w = ConstantTable2.ConstantHashValue(1) Then
                                 If u = 0 Then
-                                    u = ConstantTable2.ConstantHashValue(1) : g = ConstantTable2.ConstantHashValue(0) : p = Interpolation.GetCachedValue(g, z, q, a.P1)
+                                    u = ConstantTable2.ConstantHashValue(1) : g = ConstantTable2.ConstantHashValue(0) : p = Interpolation.CachedBinomialProbability(g, z, q, a.P1)
                                 End If
                                 If v = 0 Then
-                                    v = ConstantTable2.ConstantHashValue(1) : g = ConstantTable2.ConstantHashValue(0) : s = Interpolation.GetCachedValue(g, z, q, a.P0)
+                                    v = ConstantTable2.ConstantHashValue(1) : g = ConstantTable2.ConstantHashValue(0) : s = Interpolation.CachedBinomialProbability(g, z, q, a.P0)
                                 End If
                                 .Beta += p
                                 .ActAlpha += s

@@ -780,12 +780,12 @@ Module PowerSolver9
 
                             If Not CBool(BugBeta) Then
                                 BugBeta = ConstantTable2.ConstantHashValue(1)
-                                QBeta = Interpolation.GetCachedValue(ConstantTable2.ConstantHashValue(0), CK, N2, Prop1aType1.P1)
+                                QBeta = Interpolation.CachedBinomialProbability(ConstantTable2.ConstantHashValue(0), CK, N2, Prop1aType1.P1)
                             End If
 
                             If Not CBool(BugAlpha) Then
                                 BugAlpha = ConstantTable2.ConstantHashValue(1)
-                                QR = Interpolation.GetCachedValue(ConstantTable2.ConstantHashValue(0), CK, N2, Prop1aType1.P0)
+                                QR = Interpolation.CachedBinomialProbability(ConstantTable2.ConstantHashValue(0), CK, N2, Prop1aType1.P0)
                             End If
 
                             .Beta += QBeta
