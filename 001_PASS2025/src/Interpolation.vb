@@ -97,7 +97,7 @@ Module Interpolation
 		Dim outerIndex As Integer
 		Dim innerIndex As Integer
 		Dim offset As Integer
-		Dim baseLeft As Double = EvaluateLeft(lowest, firstSize, group)
+		Dim baseLeft As Double = GroupBinomialCdf(lowest, firstSize, group)
 		baseValue = baseLeft
 		firstSum = ConstantTable2.ConstantKeyValue(5)
 		If firstLimit >= firstSize Then
@@ -107,8 +107,8 @@ Module Interpolation
 		End If
 		For outerIndex = lowest + ConstantTable2.ConstantHashValue(1) To upper
 			offset = firstLimit - outerIndex
-			outerValue = EvaluateLeft(offset, secondSize, group)
-			innerValue = EvaluateRight(outerIndex, firstSize, group)
+			outerValue = GroupBinomialCdf(offset, secondSize, group)
+			innerValue = GroupBinomialPointProbability(outerIndex, firstSize, group)
 			firstSum += outerValue * innerValue
 		Next
 		partialTotal = baseLeft + firstSum
@@ -119,7 +119,7 @@ Module Interpolation
 			upper = totalLimit
 		End If
 		For outerIndex = lowest + ConstantTable2.ConstantHashValue(1) To upper
-			outerValue = EvaluateRight(outerIndex, firstSize, group)
+			outerValue = GroupBinomialPointProbability(outerIndex, firstSize, group)
 			If secondSize < totalLimit - outerIndex Then
 				innerUpper = secondSize
 			Else
@@ -132,10 +132,10 @@ Module Interpolation
 				lowerBound = ConstantTable2.ConstantHashValue(0)
 			End If
 			For innerIndex = lowerBound To innerUpper
-				innerValue = EvaluateRight(innerIndex, secondSize, group)
+				innerValue = GroupBinomialPointProbability(innerIndex, secondSize, group)
 				' The third group receives the left tail for whatever is left of totalLimit.
 				remainder = totalLimit - outerIndex - innerIndex
-				thirdValue = EvaluateLeft(remainder, thirdSize, group)
+				thirdValue = GroupBinomialCdf(remainder, thirdSize, group)
 				secondSum += outerValue * innerValue * thirdValue
 			Next
 		Next
@@ -146,7 +146,7 @@ Module Interpolation
 	''' Returns the cumulative value for group 1 or 2. Tables are grown on demand. When the needed
 	''' size exceeds the cap, the value is computed directly from the group's probability instead.
 	''' </summary>
-	Public Function EvaluateLeft(ByRef x As Integer, ByRef n As Integer, ByRef group As Integer) As Double
+	Public Function GroupBinomialCdf(ByRef x As Integer, ByRef n As Integer, ByRef group As Integer) As Double
 		Dim needed As Integer
 		Dim result As Double
 		Dim probability As Double
@@ -184,7 +184,7 @@ Module Interpolation
 	''' Returns the point probability for group 1 or 2. Outside the table it is the difference of
 	''' adjacent cumulative values.
 	''' </summary>
-	Public Function EvaluateRight(ByRef x As Integer, ByRef n As Integer, ByRef group As Integer) As Double
+	Public Function GroupBinomialPointProbability(ByRef x As Integer, ByRef n As Integer, ByRef group As Integer) As Double
 		Dim needed As Integer
 		Dim result As Double
 		Dim probability As Double
@@ -229,7 +229,7 @@ Module Interpolation
 		Dim upper As Integer
 		Dim offset As Integer
 		Dim difference As Integer
-		Dim baseLeft As Double = EvaluateLeft(lowest, firstSize, group)
+		Dim baseLeft As Double = GroupBinomialCdf(lowest, firstSize, group)
 		baseValue = baseLeft
 		segmentSum = ConstantTable2.ConstantKeyValue(5)
 		If firstSize < secondSize Then
@@ -241,8 +241,8 @@ Module Interpolation
 			For index = lowest + ConstantTable2.ConstantHashValue(1) To upper
 				offset = limit - index
 				difference = secondSize - firstSize
-				leftValue = EvaluateLeft(offset, difference, group)
-				rightValue = EvaluateRight(index, firstSize, group)
+				leftValue = GroupBinomialCdf(offset, difference, group)
+				rightValue = GroupBinomialPointProbability(index, firstSize, group)
 				segmentSum += rightValue * leftValue
 			Next
 		End If
@@ -325,7 +325,7 @@ Module Interpolation
 					cumulativeSecond = ConstantTable2.ConstantKeyValue(0)
 				End If
 				' Slots are filled row by row and column by column with one running index. The
-				' offset computed in EvaluateLeft, EvaluateRight and CachedBinomialProbability must match
+				' offset computed in GroupBinomialCdf, GroupBinomialPointProbability and CachedBinomialProbability must match
 				' this order.
 				GlobalState.MatrixA(ConstantTable2.ConstantHashValue(0), index) = cumulativeFirst
 				GlobalState.MatrixA(ConstantTable2.ConstantHashValue(1), index) = cumulativeSecond
