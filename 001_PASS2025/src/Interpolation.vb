@@ -69,7 +69,7 @@ Module Interpolation
 	''' Gives the plain cumulative value when rate equals the special value, and otherwise the
 	''' incomplete-beta sum at the adjusted parameter.
 	''' </summary>
-	Public Function ComputeValue(ByRef value As Double, ByRef limit As Double, ByRef param As Double, ByRef rate As Double) As Double
+	Public Function BinomialOrHypergeometricCdf(ByRef value As Double, ByRef limit As Double, ByRef param As Double, ByRef rate As Double) As Double
 		Dim result As Double
 		If rate = ConstantTable2.ConstantKeyValue(5) Then
 			result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), value, limit, param)

@@ -203,7 +203,7 @@ Module ModelSolver2
                 bound = ConstantTable2.ConstantKeyValue(9)
                 Return
             End If
-            probability = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(bound, sampleSize, proportion1, settings.PopN)
+            probability = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(bound, sampleSize, proportion1, settings.PopN)
         End If
     End Sub
 

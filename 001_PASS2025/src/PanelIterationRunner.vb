@@ -55,7 +55,7 @@ Module PanelIterationRunner
                 Exit Sub
             End If
             ' Power uses the Crit and N left by the final passing iteration.
-            Power = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(Crit, N, Prop_Null, PropInfo.PopN)
+            Power = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(Crit, N, Prop_Null, PropInfo.PopN)
         End If
     End Sub
 

@@ -132,7 +132,7 @@ Module PassMath
                 power = ConstantTable2.ConstantKeyValue(9)
                 Return
             End If
-            power = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(lowerLimit, sampleSize, p1, props.PopN)
+            power = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(lowerLimit, sampleSize, p1, props.PopN)
         End If
     End Sub
 End Module

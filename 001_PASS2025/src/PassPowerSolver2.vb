@@ -268,7 +268,7 @@ Module PassPowerSolver2
                     ' For this direction the critical count is taken from the input C rather than
                     ' solved from alpha.
                     PropInfo.R0 = PropInfo.C
-                    PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
+                    PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
                     PropInfo.ProdRiskActual = PropInfo.ActAlpha
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
                     ZAlpha = ApproximationMath.SolveLowerBound(AlphaLevel)
@@ -290,7 +290,7 @@ Module PassPowerSolver2
                     If PropInfo.R0 < ConstantTable2.ConstantKeyValue(5) Then
                         PropInfo.R0 = ConstantTable2.ConstantKeyValue(5)
                     End If
-                    PropInfo.ActAlpha = Interpolation.ComputeValue(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
+                    PropInfo.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
                     ZAlpha = ApproximationMath.SolveLowerBound(AlphaLevel)
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -316,7 +316,7 @@ Module PassPowerSolver2
                     End If
                     ' The attained alpha is the probability mass outside the band between R01 and
                     ' R02 under P0.
-                    PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.ComputeValue(PropInfo.R02, PropInfo.N, PropInfo.P0, tt.PopN) - Interpolation.ComputeValue(PropInfo.R01, PropInfo.N, PropInfo.P0, tt.PopN))
+                    PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(PropInfo.R02, PropInfo.N, PropInfo.P0, tt.PopN) - Interpolation.BinomialOrHypergeometricCdf(PropInfo.R01, PropInfo.N, PropInfo.P0, tt.PopN))
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
                     ZAlpha = Abs(ApproximationMath.SolveLowerBound(AlphaLevel))
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -458,13 +458,13 @@ Module PassPowerSolver2
             'calc exact power for SINGLE proportion exact tests
             Select Case tt.AltHypo
                 Case PASS_2025.Enums._AltHypo.Positive
-                    P.BetaTrial = Interpolation.ComputeValue(P.R0, P.N, P.P1, tt.PopN)
+                    P.BetaTrial = Interpolation.BinomialOrHypergeometricCdf(P.R0, P.N, P.P1, tt.PopN)
                     P.ConsRiskActual = P.BetaTrial
                     P.PowerTrial = ConstantTable2.ConstantKeyValue(0) - P.BetaTrial
                     P.T(0).Beta = P.BetaTrial
                     P.T(0).Power = ConstantTable2.ConstantKeyValue(0) - P.T(0).Beta
                 Case PASS_2025.Enums._AltHypo.Negative
-                    P.PowerTrial = Interpolation.ComputeValue(P.R0, P.N, P.P1, tt.PopN)
+                    P.PowerTrial = Interpolation.BinomialOrHypergeometricCdf(P.R0, P.N, P.P1, tt.PopN)
                     P.BetaTrial = ConstantTable2.ConstantKeyValue(0) - P.PowerTrial
                     P.T(0).Beta = P.BetaTrial
                     P.T(0).Power = P.PowerTrial
@@ -472,8 +472,8 @@ Module PassPowerSolver2
                 ' difference of the two cumulative values. This relies on PopNQ having ordered R01
                 ' below R02.
                 Case PASS_2025.Enums._AltHypo.TwoSided
-                    Dim RLower As Double = Interpolation.ComputeValue(P.R01, P.N, P.P1, tt.PopN)
-                    RUpper = Interpolation.ComputeValue(P.R02, P.N, P.P1, tt.PopN)
+                    Dim RLower As Double = Interpolation.BinomialOrHypergeometricCdf(P.R01, P.N, P.P1, tt.PopN)
+                    RUpper = Interpolation.BinomialOrHypergeometricCdf(P.R02, P.N, P.P1, tt.PopN)
                     P.BetaTrial = RUpper - RLower
                     P.PowerTrial = ConstantTable2.ConstantKeyValue(0) - P.BetaTrial
                     P.T(0).Beta = P.BetaTrial

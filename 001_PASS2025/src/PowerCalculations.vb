@@ -413,7 +413,7 @@ L6:
 L7:
             data.R0 = fixedCount
 L8:
-            data.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(data.R0, data.N, data.P0, props.PopN)
+            data.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(data.R0, data.N, data.P0, props.PopN)
             ' Also written to the T entry that ComputePower's exact path copies back when
             ' WhichTest is ConstantHashValue(0).
             data.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = data.ActAlpha
@@ -449,7 +449,7 @@ L11:
 L12:
             data.R0 = ConstantTable2.ConstantKeyValue(5)
 L13:
-            data.ActAlpha = Interpolation.ComputeValue(data.R0, data.N, data.P0, props.PopN)
+            data.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(data.R0, data.N, data.P0, props.PopN)
             data.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = data.ActAlpha
         End If
     End Sub
@@ -691,19 +691,19 @@ L11:
                 If fixedCount <> -1 Then
                     data.R0 = fixedCount
                 End If
-                data.BetaTrial = Interpolation.ComputeValue(data.R0, data.N, data.P1, props.PopN)
+                data.BetaTrial = Interpolation.BinomialOrHypergeometricCdf(data.R0, data.N, data.P1, props.PopN)
                 data.PowerTrial = ConstantTable2.ConstantKeyValue(0) - data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Beta = data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Power = ConstantTable2.ConstantKeyValue(0) - data.T(ConstantTable2.ConstantHashValue(0)).Beta
             Case PASS_2025.Enums._AltHypo.Negative
-                data.PowerTrial = Interpolation.ComputeValue(data.R0, data.N, data.P1, props.PopN)
+                data.PowerTrial = Interpolation.BinomialOrHypergeometricCdf(data.R0, data.N, data.P1, props.PopN)
                 data.BetaTrial = ConstantTable2.ConstantKeyValue(0) - data.PowerTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Beta = data.BetaTrial
                 data.T(ConstantTable2.ConstantHashValue(0)).Power = data.PowerTrial
             Case PASS_2025.Enums._AltHypo.TwoSided
                 ' The third direction uses the bounds R01 and R02, which ComputeCriticalValue does
                 ' not set, and takes beta as the difference of their cumulative values.
-                betaLower = Interpolation.ComputeValue(data.R01, data.N, data.P1, props.PopN)
+                betaLower = Interpolation.BinomialOrHypergeometricCdf(data.R01, data.N, data.P1, props.PopN)
                 GoTo L1
 L0:
                 state = state Xor ConstantTable2.ConstantHashValue(53)
@@ -717,7 +717,7 @@ L0:
                         state = ConstantTable2.ConstantHashValue(7)
                         GoTo L0
                     Case 172
-                        betaUpper = Interpolation.ComputeValue(data.R02, data.N, data.P1, props.PopN)
+                        betaUpper = Interpolation.BinomialOrHypergeometricCdf(data.R02, data.N, data.P1, props.PopN)
                         state = 3
                         GoTo L0
                     Case 173

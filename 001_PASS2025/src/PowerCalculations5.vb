@@ -908,13 +908,13 @@ InitB:
 FloorR02:
             PASSProp1a.R02 = ConstantTable2.ConstantKeyValue(5)
 R02Ready:
-            AlphaLow = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(R01Saved, PASSProp1a.N, PASSProp1a.P01, RInfo.PopN)
+            AlphaLow = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(R01Saved, PASSProp1a.N, PASSProp1a.P01, RInfo.PopN)
             GoTo InitC
 StepC:
             stateC = stateC Xor ConstantTable2.ConstantHashValue(637)
             Select Case stateC
                 Case 182
-                    AlphaHigh = Interpolation.ComputeValue(PASSProp1a.R02, PASSProp1a.N, PASSProp1a.P02, RInfo.PopN)
+                    AlphaHigh = Interpolation.BinomialOrHypergeometricCdf(PASSProp1a.R02, PASSProp1a.N, PASSProp1a.P02, RInfo.PopN)
                     stateC = 15
                     GoTo StepC
                 Case 183
@@ -1107,8 +1107,8 @@ AlphaReady:
             PASSProp1a.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             PASSProp1a.BetaTrial = ConstantTable2.ConstantKeyValue(0)
         Else
-            ProbLow = Interpolation.ComputeValue(R01Low, PASSProp1a.N, PASSProp1a.P1, RInfo.PopN)
-            ProbHigh = Interpolation.ComputeValue(PASSProp1a.R02, PASSProp1a.N, PASSProp1a.P1, RInfo.PopN)
+            ProbLow = Interpolation.BinomialOrHypergeometricCdf(R01Low, PASSProp1a.N, PASSProp1a.P1, RInfo.PopN)
+            ProbHigh = Interpolation.BinomialOrHypergeometricCdf(PASSProp1a.R02, PASSProp1a.N, PASSProp1a.P1, RInfo.PopN)
             PASSProp1a.PowerTrial = ProbHigh - ProbLow
             ' A negative difference sets both power and beta to the same fixed value instead of
             ' making beta the complement.

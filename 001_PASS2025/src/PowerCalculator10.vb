@@ -188,11 +188,11 @@ Module PowerCalculator10
             ' Reads R0, R01 and R02, which ComputeRejectionThresholds sets, so that routine must
             ' run first.
             Select Case b.AltHypo - ConstantTable2.ConstantHashValue(1)
-                Case 0 : a.BetaTrial = Interpolation.ComputeValue(a.R0, a.N, a.P1, b.PopN) : a.PowerTrial = ConstantTable2.ConstantKeyValue(0) - a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Power = ConstantTable2.ConstantKeyValue(0) - a.T(ConstantTable2.ConstantHashValue(0)).Beta
-                Case 1 : a.PowerTrial = Interpolation.ComputeValue(a.R0, a.N, a.P1, b.PopN) : a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Power = a.PowerTrial
+                Case 0 : a.BetaTrial = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P1, b.PopN) : a.PowerTrial = ConstantTable2.ConstantKeyValue(0) - a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Power = ConstantTable2.ConstantKeyValue(0) - a.T(ConstantTable2.ConstantHashValue(0)).Beta
+                Case 1 : a.PowerTrial = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P1, b.PopN) : a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Power = a.PowerTrial
                 Case 2
-                    l = Interpolation.ComputeValue(a.R01, a.N, a.P1, b.PopN)
-                    n = Interpolation.ComputeValue(a.R02, a.N, a.P1, b.PopN) : a.BetaTrial = n - l : a.PowerTrial = ConstantTable2.ConstantKeyValue(0) - a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial
+                    l = Interpolation.BinomialOrHypergeometricCdf(a.R01, a.N, a.P1, b.PopN)
+                    n = Interpolation.BinomialOrHypergeometricCdf(a.R02, a.N, a.P1, b.PopN) : a.BetaTrial = n - l : a.PowerTrial = ConstantTable2.ConstantKeyValue(0) - a.BetaTrial : a.T(ConstantTable2.ConstantHashValue(0)).Beta = a.BetaTrial
                     a.T(ConstantTable2.ConstantHashValue(0)).Power = a.PowerTrial
             End Select
             ' CInt rounds to the nearest integer, with ties to even. Every count from 0 to q is
@@ -270,11 +270,11 @@ Module PowerCalculator10
     Public Sub ComputeConfidenceBounds(ByRef a As Double, ByRef b As Double, ByRef d As Double, ByRef e As Double, ByRef f As Double, ByRef h As Double, ByRef i As Double, ByRef j As Double, ByRef k As PowerTypes.PassProp1Type)
         Dim m, n As Double
         Select Case k.AltHypo - ConstantTable2.ConstantHashValue(1)
-            Case Is = 0 : i = Interpolation.ComputeValue(e, d, b, k.PopN) : j = ConstantTable2.ConstantKeyValue(0) - i
-            Case Is = 1 : j = Interpolation.ComputeValue(e, d, b, k.PopN) : i = ConstantTable2.ConstantKeyValue(0) - j
+            Case Is = 0 : i = Interpolation.BinomialOrHypergeometricCdf(e, d, b, k.PopN) : j = ConstantTable2.ConstantKeyValue(0) - i
+            Case Is = 1 : j = Interpolation.BinomialOrHypergeometricCdf(e, d, b, k.PopN) : i = ConstantTable2.ConstantKeyValue(0) - j
             Case Is = 2
-                n = Interpolation.ComputeValue(f, d, b, k.PopN)
-                m = Interpolation.ComputeValue(h, d, b, k.PopN)
+                n = Interpolation.BinomialOrHypergeometricCdf(f, d, b, k.PopN)
+                m = Interpolation.BinomialOrHypergeometricCdf(h, d, b, k.PopN)
                 i = m - n
                 j = ConstantTable2.ConstantKeyValue(0) - i
         End Select
@@ -288,7 +288,7 @@ Module PowerCalculator10
                 Case 0
                     m = ConstantTable2.ConstantKeyValue(0) - a
                     f = Interpolation.EvaluateRoot(m, d, e, j.PopN)
-                    b = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(f, d, e, j.PopN)
+                    b = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(f, d, e, j.PopN)
                 Case 1
                     m = a
                     f = Interpolation.EvaluateRoot(m, d, e, j.PopN)
@@ -296,7 +296,7 @@ Module PowerCalculator10
                     ' ConstantKeyValue(5). ComputeRejectionThresholds applies the same rule.
                     f = f - ConstantTable2.ConstantKeyValue(0)
                     If f < ConstantTable2.ConstantKeyValue(5) Then f = ConstantTable2.ConstantKeyValue(5)
-                    b = Interpolation.ComputeValue(f, d, e, j.PopN)
+                    b = Interpolation.BinomialOrHypergeometricCdf(f, d, e, j.PopN)
                 Case 2
                     m = a / ConstantTable2.ConstantKeyValue(8)
                     h = Interpolation.EvaluateRoot(m, d, e, j.PopN)
@@ -306,7 +306,7 @@ Module PowerCalculator10
                     i = Interpolation.EvaluateRoot(k, d, e, j.PopN)
                     ' This keeps h at or below i, so the difference below is not negative.
                     If h > i Then NumericHelpers.SwapDoubleRefs(h, i)
-                    b = ConstantTable2.ConstantKeyValue(0) - (Interpolation.ComputeValue(i, d, e, j.PopN) - Interpolation.ComputeValue(h, d, e, j.PopN))
+                    b = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(i, d, e, j.PopN) - Interpolation.BinomialOrHypergeometricCdf(h, d, e, j.PopN))
             End Select
         End If
     End Sub
@@ -320,13 +320,13 @@ Module PowerCalculator10
                 Case Is = 0
                     e = a.Alpha : a.R0 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.R0 = a.R0 - ConstantTable2.ConstantKeyValue(0)
                     If a.R0 < ConstantTable2.ConstantKeyValue(5) Then a.R0 = ConstantTable2.ConstantKeyValue(5)
-                    a.ActAlpha = Interpolation.ComputeValue(a.R0, a.N, a.P0, b.PopN) : a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
+                    a.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN) : a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
                     d = ApproximationMath.SolveLowerBound(e)
                     ' EvaluateRegionA receives N - ConstantKeyValue(0) only from
                     ' ConstantKeyValue(8) upward; smaller N passes ConstantKeyValue(0).
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 1
-                    e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(a.R0, a.N, a.P0, b.PopN)
+                    e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN)
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha : d = ApproximationMath.SolveLowerBound(e)
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 2
@@ -334,7 +334,7 @@ Module PowerCalculator10
                     If a.R01 < ConstantTable2.ConstantKeyValue(5) Then a.R01 = ConstantTable2.ConstantKeyValue(5)
                     f = ConstantTable2.ConstantKeyValue(0) - e : a.R02 = Interpolation.EvaluateRoot(f, a.N, a.P0, b.PopN)
                     If a.R01 > a.R02 Then NumericHelpers.SwapDoubles(a.R01, a.R02)
-                    a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.ComputeValue(a.R02, a.N, a.P0, b.PopN) - Interpolation.ComputeValue(a.R01, a.N, a.P0, b.PopN))
+                    a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(a.R02, a.N, a.P0, b.PopN) - Interpolation.BinomialOrHypergeometricCdf(a.R01, a.N, a.P0, b.PopN))
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
                     ' Absolute values let the two-sided test in ComputeTestPower compare against
                     ' plus and minus ZCrit.

@@ -413,7 +413,7 @@ Module PowerSolver9
                     ' EvaluateRoot.
                     Prop1aType1.R0 = Prop1aType1.C
                     Prop1aType1.ActAlpha = ConstantTable2.ConstantKeyValue(0) - _
-                        Interpolation.ComputeValue(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
+                        Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
                     Prop1aType1.ProdRiskActual = Prop1aType1.ActAlpha
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
@@ -436,7 +436,7 @@ Module PowerSolver9
                         Prop1aType1.R0 = ConstantTable2.ConstantKeyValue(5)
                     End If
 
-                    Prop1aType1.ActAlpha = Interpolation.ComputeValue(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
+                    Prop1aType1.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
                     ZCritD = ApproximationMath.SolveLowerBound(ProdAlpha)
@@ -464,9 +464,9 @@ Module PowerSolver9
                     If Prop1aType1.R01 > Prop1aType1.R02 Then NumericHelpers.SwapDoubles(Prop1aType1.R01, Prop1aType1.R02)
 
                     Prop1aType1.ActAlpha = _
-                      ConstantTable2.ConstantKeyValue(0) - (Interpolation.ComputeValue(Prop1aType1.R02, Prop1aType1.N, Prop1aType1.P0, _
+                      ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R02, Prop1aType1.N, Prop1aType1.P0, _
                            Prop1Type.PopN) _
-                           - Interpolation.ComputeValue(Prop1aType1.R01, Prop1aType1.N, Prop1aType1.P0, _
+                           - Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R01, Prop1aType1.N, Prop1aType1.P0, _
                            Prop1Type.PopN))
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
@@ -689,7 +689,7 @@ Module PowerSolver9
             ' enumeration below fills the other tests.
             Case Enums._AltHypo.ApproxSLT
                 Prop1aType1.BetaTrial = _
-                  Interpolation.ComputeValue(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P1, _
+                  Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P1, _
                    Prop1Type.PopN)
 
                 Prop1aType1.ConsRiskActual = Prop1aType1.BetaTrial
@@ -702,7 +702,7 @@ Module PowerSolver9
 
             Case Enums._AltHypo.ApproxSRT
                 Prop1aType1.PowerTrial = _
-                 Interpolation.ComputeValue(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P1, _
+                 Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P1, _
                   Prop1Type.PopN)
 
                 Prop1aType1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Prop1aType1.PowerTrial
@@ -713,9 +713,9 @@ Module PowerSolver9
 
             Case Enums._AltHypo.ExactTwo
                 D4 = _
-                 Interpolation.ComputeValue(Prop1aType1.R01, Prop1aType1.N, Prop1aType1.P1, _
+                 Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R01, Prop1aType1.N, Prop1aType1.P1, _
                      Prop1Type.PopN)
-                Q = Interpolation.ComputeValue(Prop1aType1.R02, Prop1aType1.N, _
+                Q = Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R02, Prop1aType1.N, _
                      Prop1aType1.P1, Prop1Type.PopN)
 
                 ' Beta is the P1 mass between R01 and R02.

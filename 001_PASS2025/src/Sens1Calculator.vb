@@ -62,18 +62,18 @@ Module Sens1Calculator
     ' Otherwise, beta is the value at R02 minus the value at R01.
     Select Case subType.AltHypo
       Case ConstantTable2.ConstantHashValue(1)
-        subType.BetaTrial = Interpolation.ComputeValue(subType.R0, subType.N, subType.P1, subType.PopN)
+        subType.BetaTrial = Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P1, subType.PopN)
         subType.PowerTrial = ConstantTable2.ConstantKeyValue(0) - subType.BetaTrial
         subType.T(ConstantTable2.ConstantHashValue(0)).Beta = subType.BetaTrial
         subType.T(ConstantTable2.ConstantHashValue(0)).Power = ConstantTable2.ConstantKeyValue(0) - subType.T(ConstantTable2.ConstantHashValue(0)).Beta
       Case ConstantTable2.ConstantHashValue(2)
-        subType.PowerTrial = Interpolation.ComputeValue(subType.R0, subType.N, subType.P1, subType.PopN)
+        subType.PowerTrial = Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P1, subType.PopN)
         subType.BetaTrial = ConstantTable2.ConstantKeyValue(0) - subType.PowerTrial
         subType.T(ConstantTable2.ConstantHashValue(0)).Beta = subType.BetaTrial
         subType.T(ConstantTable2.ConstantHashValue(0)).Power = subType.PowerTrial
       Case Else
-        lowerValue = Interpolation.ComputeValue(subType.R01, subType.N, subType.P1, subType.PopN)
-        upperValue = Interpolation.ComputeValue(subType.R02, subType.N, subType.P1, subType.PopN)
+        lowerValue = Interpolation.BinomialOrHypergeometricCdf(subType.R01, subType.N, subType.P1, subType.PopN)
+        upperValue = Interpolation.BinomialOrHypergeometricCdf(subType.R02, subType.N, subType.P1, subType.PopN)
         subType.BetaTrial = upperValue - lowerValue
         subType.PowerTrial = ConstantTable2.ConstantKeyValue(0) - subType.BetaTrial
         subType.T(ConstantTable2.ConstantHashValue(0)).Beta = subType.BetaTrial
@@ -159,7 +159,7 @@ Module Sens1Calculator
         Case ConstantTable2.ConstantHashValue(1)
           alphaLevel = ConstantTable2.ConstantKeyValue(0) - subType.Alpha
           subType.R0 = CDbl(Interpolation.EvaluateRoot(alphaLevel, subType.N, subType.P0, subType.PopN))
-          subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.ComputeValue(subType.R0, subType.N, subType.P0, subType.PopN)
+          subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P0, subType.PopN)
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
           ApproximationMath.SolveLowerBound(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -178,7 +178,7 @@ Module Sens1Calculator
           ' before the achieved alpha is read.
           subType.R0 = subType.R0 - ConstantTable2.ConstantKeyValue(0)
           If subType.R0 < ConstantTable2.ConstantKeyValue(5) Then subType.R0 = ConstantTable2.ConstantKeyValue(5)
-          subType.ActAlpha = Interpolation.ComputeValue(subType.R0, subType.N, subType.P0, subType.PopN)
+          subType.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P0, subType.PopN)
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
           ApproximationMath.SolveLowerBound(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -199,7 +199,7 @@ Module Sens1Calculator
           upperAlpha = ConstantTable2.ConstantKeyValue(0) - alphaLevel
           subType.R02 = CDbl(Interpolation.EvaluateRoot(upperAlpha, subType.N, subType.P0, subType.PopN))
           If subType.R01 > subType.R02 Then NumericHelpers.SwapDoubles(subType.R01, subType.R02)
-          subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.ComputeValue(subType.R02, subType.N, subType.P0, subType.PopN) - Interpolation.ComputeValue(subType.R01, subType.N, subType.P0, subType.PopN))
+          subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(subType.R02, subType.N, subType.P0, subType.PopN) - Interpolation.BinomialOrHypergeometricCdf(subType.R01, subType.N, subType.P0, subType.PopN))
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
           Math.Abs(ApproximationMath.SolveLowerBound(alphaLevel))
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then

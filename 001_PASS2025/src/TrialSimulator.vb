@@ -155,7 +155,7 @@ Module TrialSimulator
                 Zeta = 999.0#
                 Exit Sub
             End If
-            Zeta = 1.0# - Interpolation.ComputeValue(Accuracy, N, a1, Series.PopN)
+            Zeta = 1.0# - Interpolation.BinomialOrHypergeometricCdf(Accuracy, N, a1, Series.PopN)
         End If
     End Sub
     Public Sub ComputeTailArea(ByRef Alpha As Double, ByRef AlphaAdj As Double, ByRef K As Integer, ByRef NumContrasts As Integer, ByRef N() As Double, ByRef Q() As Double)
