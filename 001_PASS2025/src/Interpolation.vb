@@ -23,7 +23,7 @@ Module Interpolation
 	''' within Tolerance. The plain binomial quantile gives the starting point, and the search steps
 	''' from there.
 	''' </summary>
-	Public Function EvaluateRoot(ByRef target As Double, ByRef limit As Double, ByRef probability As Double, ByRef rate As Double) As Object
+	Public Function BinomialOrHypergeometricQuantile(ByRef target As Double, ByRef limit As Double, ByRef probability As Double, ByRef rate As Double) As Object
 		Dim level As Double
 		Dim estimate As Double
 		Dim result As Object

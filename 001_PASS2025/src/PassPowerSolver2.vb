@@ -283,7 +283,7 @@ Module PassPowerSolver2
                     End If
                 Case PASS_2025.Enums._AltHypo.Negative
                     AlphaLevel = PropInfo.Alpha
-                    PropInfo.R0 = CDbl(Interpolation.EvaluateRoot(AlphaLevel, PropInfo.N, PropInfo.P0, tt.PopN))
+                    PropInfo.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(AlphaLevel, PropInfo.N, PropInfo.P0, tt.PopN))
                     ' The root is stepped back by one unit and floored so the count never drops
                     ' below the lower bound before the attained alpha is computed.
                     PropInfo.R0 = PropInfo.R0 - ConstantTable2.ConstantKeyValue(0)
@@ -304,13 +304,13 @@ Module PassPowerSolver2
                     ' Alpha is split between the two tails. R01 and R02 are the lower and upper
                     ' critical counts, swapped if needed so that R01 <= R02 holds for PoissonEq.
                     AlphaLevel = PropInfo.Alpha / ConstantTable2.ConstantKeyValue(8)
-                    PropInfo.R01 = CDbl(Interpolation.EvaluateRoot(AlphaLevel, PropInfo.N, PropInfo.P0, tt.PopN))
+                    PropInfo.R01 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(AlphaLevel, PropInfo.N, PropInfo.P0, tt.PopN))
                     PropInfo.R01 = PropInfo.R01 - ConstantTable2.ConstantKeyValue(0)
                     If PropInfo.R01 < ConstantTable2.ConstantKeyValue(5) Then
                         PropInfo.R01 = ConstantTable2.ConstantKeyValue(5)
                     End If
                     UpperAlpha = ConstantTable2.ConstantKeyValue(0) - AlphaLevel
-                    PropInfo.R02 = CDbl(Interpolation.EvaluateRoot(UpperAlpha, PropInfo.N, PropInfo.P0, tt.PopN))
+                    PropInfo.R02 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(UpperAlpha, PropInfo.N, PropInfo.P0, tt.PopN))
                     If PropInfo.R01 > PropInfo.R02 Then
                         NumericHelpers.SwapDoubles(PropInfo.R01, PropInfo.R02)
                     End If

@@ -405,7 +405,7 @@ L4:
             stateI = 25
             GoTo L0
 L5:
-            data.R0 = CDbl(Interpolation.EvaluateRoot(alphaLevel, data.N, data.P0, props.PopN))
+            data.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, data.N, data.P0, props.PopN))
             stateI = 6
             GoTo L0
 L6:
@@ -425,7 +425,7 @@ L10:
             stateH = stateH Xor ConstantTable2.ConstantHashValue(49)
             Select Case stateH
                 Case -180
-                    data.R0 = CDbl(Interpolation.EvaluateRoot(alphaLevel, data.N, data.P0, props.PopN))
+                    data.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, data.N, data.P0, props.PopN))
                     stateH = PASS_2025.ShapeFrm2.ComputeSelectorCode(116)
                     GoTo L10
                 Case -179

@@ -853,7 +853,7 @@ StepA:
                     stateA = 0
                     GoTo StepA
                 Case 171
-                    PASSProp1a.R01 = CDbl(Interpolation.EvaluateRoot(OneMinusAlpha, PASSProp1a.N, PASSProp1a.P01, RInfo.PopN))
+                    PASSProp1a.R01 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(OneMinusAlpha, PASSProp1a.N, PASSProp1a.P01, RInfo.PopN))
                     stateA = 1
                     GoTo StepA
                 Case 172
@@ -890,7 +890,7 @@ StepB:
                     stateB = -5
                     GoTo StepB
                 Case -183
-                    PASSProp1a.R02 = CDbl(Interpolation.EvaluateRoot(AlphaUpper, PASSProp1a.N, PASSProp1a.P02, RInfo.PopN))
+                    PASSProp1a.R02 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(AlphaUpper, PASSProp1a.N, PASSProp1a.P02, RInfo.PopN))
                     stateB = -6
                     GoTo StepB
                 Case -182

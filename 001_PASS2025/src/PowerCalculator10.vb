@@ -287,11 +287,11 @@ Module PowerCalculator10
             Select Case j.AltHypo - ConstantTable2.ConstantHashValue(1)
                 Case 0
                     m = ConstantTable2.ConstantKeyValue(0) - a
-                    f = Interpolation.EvaluateRoot(m, d, e, j.PopN)
+                    f = Interpolation.BinomialOrHypergeometricQuantile(m, d, e, j.PopN)
                     b = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(f, d, e, j.PopN)
                 Case 1
                     m = a
-                    f = Interpolation.EvaluateRoot(m, d, e, j.PopN)
+                    f = Interpolation.BinomialOrHypergeometricQuantile(m, d, e, j.PopN)
                     ' The boundary steps one below the root and never goes under
                     ' ConstantKeyValue(5). ComputeRejectionThresholds applies the same rule.
                     f = f - ConstantTable2.ConstantKeyValue(0)
@@ -299,11 +299,11 @@ Module PowerCalculator10
                     b = Interpolation.BinomialOrHypergeometricCdf(f, d, e, j.PopN)
                 Case 2
                     m = a / ConstantTable2.ConstantKeyValue(8)
-                    h = Interpolation.EvaluateRoot(m, d, e, j.PopN)
+                    h = Interpolation.BinomialOrHypergeometricQuantile(m, d, e, j.PopN)
                     h = h - ConstantTable2.ConstantKeyValue(0)
                     If h < ConstantTable2.ConstantKeyValue(5) Then h = ConstantTable2.ConstantKeyValue(5)
                     k = ConstantTable2.ConstantKeyValue(0) - m
-                    i = Interpolation.EvaluateRoot(k, d, e, j.PopN)
+                    i = Interpolation.BinomialOrHypergeometricQuantile(k, d, e, j.PopN)
                     ' This keeps h at or below i, so the difference below is not negative.
                     If h > i Then NumericHelpers.SwapDoubleRefs(h, i)
                     b = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(i, d, e, j.PopN) - Interpolation.BinomialOrHypergeometricCdf(h, d, e, j.PopN))
@@ -318,7 +318,7 @@ Module PowerCalculator10
         If a.P0 > ConstantTable2.ConstantKeyValue(5) Then
             Select Case b.AltHypo - ConstantTable2.ConstantHashValue(1)
                 Case Is = 0
-                    e = a.Alpha : a.R0 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.R0 = a.R0 - ConstantTable2.ConstantKeyValue(0)
+                    e = a.Alpha : a.R0 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.R0 = a.R0 - ConstantTable2.ConstantKeyValue(0)
                     If a.R0 < ConstantTable2.ConstantKeyValue(5) Then a.R0 = ConstantTable2.ConstantKeyValue(5)
                     a.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN) : a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
                     d = ApproximationMath.SolveLowerBound(e)
@@ -326,13 +326,13 @@ Module PowerCalculator10
                     ' ConstantKeyValue(8) upward; smaller N passes ConstantKeyValue(0).
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 1
-                    e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN)
+                    e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN)
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha : d = ApproximationMath.SolveLowerBound(e)
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 2
-                    e = a.Alpha / ConstantTable2.ConstantKeyValue(8) : a.R01 = Interpolation.EvaluateRoot(e, a.N, a.P0, b.PopN) : a.R01 = a.R01 - ConstantTable2.ConstantKeyValue(0)
+                    e = a.Alpha / ConstantTable2.ConstantKeyValue(8) : a.R01 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.R01 = a.R01 - ConstantTable2.ConstantKeyValue(0)
                     If a.R01 < ConstantTable2.ConstantKeyValue(5) Then a.R01 = ConstantTable2.ConstantKeyValue(5)
-                    f = ConstantTable2.ConstantKeyValue(0) - e : a.R02 = Interpolation.EvaluateRoot(f, a.N, a.P0, b.PopN)
+                    f = ConstantTable2.ConstantKeyValue(0) - e : a.R02 = Interpolation.BinomialOrHypergeometricQuantile(f, a.N, a.P0, b.PopN)
                     If a.R01 > a.R02 Then NumericHelpers.SwapDoubles(a.R01, a.R02)
                     a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(a.R02, a.N, a.P0, b.PopN) - Interpolation.BinomialOrHypergeometricCdf(a.R01, a.N, a.P0, b.PopN))
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha

@@ -410,7 +410,7 @@ Module PowerSolver9
                     ProdAlpha = ConstantTable2.ConstantKeyValue(0) - Prop1aType1.Alpha
 
                     ' For ApproxSLT the critical count comes straight from C, not from
-                    ' EvaluateRoot.
+                    ' BinomialOrHypergeometricQuantile.
                     Prop1aType1.R0 = Prop1aType1.C
                     Prop1aType1.ActAlpha = ConstantTable2.ConstantKeyValue(0) - _
                         Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
@@ -429,7 +429,7 @@ Module PowerSolver9
                 Case Enums._AltHypo.ApproxSRT
                     ProdAlpha = Prop1aType1.Alpha
 
-                    Prop1aType1.R0 = CDbl(Interpolation.EvaluateRoot(ProdAlpha, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN))
+                    Prop1aType1.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(ProdAlpha, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN))
                     Prop1aType1.R0 -= ConstantTable2.ConstantKeyValue(0)
                     ' The critical count is clamped from below at ConstantKeyValue(5).
                     If Prop1aType1.R0 < ConstantTable2.ConstantKeyValue(5) Then
@@ -450,13 +450,13 @@ Module PowerSolver9
                     ' Two-sided tests split alpha evenly between the two tails.
                     ProdAlpha = Prop1aType1.Alpha / ConstantTable2.ConstantKeyValue(8)
 
-                    Prop1aType1.R01 = CDbl(Interpolation.EvaluateRoot(ProdAlpha, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN))
+                    Prop1aType1.R01 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(ProdAlpha, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN))
                     Prop1aType1.R01 -= ConstantTable2.ConstantKeyValue(0)
                     If Prop1aType1.R01 < ConstantTable2.ConstantKeyValue(5) Then
                         Prop1aType1.R01 = ConstantTable2.ConstantKeyValue(5)
                     End If
 
-                    Prop1aType1.R02 = CDbl(Interpolation.EvaluateRoot(ConstantTable2.ConstantKeyValue(0) - ProdAlpha, _
+                    Prop1aType1.R02 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(ConstantTable2.ConstantKeyValue(0) - ProdAlpha, _
                                      Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN))
 
                     ' The swap keeps R01 <= R02, so the difference in ActAlpha is taken in the

@@ -158,7 +158,7 @@ Module Sens1Calculator
       Select Case subType.AltHypo
         Case ConstantTable2.ConstantHashValue(1)
           alphaLevel = ConstantTable2.ConstantKeyValue(0) - subType.Alpha
-          subType.R0 = CDbl(Interpolation.EvaluateRoot(alphaLevel, subType.N, subType.P0, subType.PopN))
+          subType.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, subType.N, subType.P0, subType.PopN))
           subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P0, subType.PopN)
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
           ApproximationMath.SolveLowerBound(alphaLevel)
@@ -173,7 +173,7 @@ Module Sens1Calculator
 
         Case ConstantTable2.ConstantHashValue(2)
           alphaLevel = subType.Alpha
-          subType.R0 = CDbl(Interpolation.EvaluateRoot(alphaLevel, subType.N, subType.P0, subType.PopN))
+          subType.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, subType.N, subType.P0, subType.PopN))
           ' The root is stepped down by ConstantKeyValue(0) and floored at ConstantKeyValue(5)
           ' before the achieved alpha is read.
           subType.R0 = subType.R0 - ConstantTable2.ConstantKeyValue(0)
@@ -193,11 +193,11 @@ Module Sens1Calculator
         Case Else
           ' Alpha is split by ConstantKeyValue(8) across the lower and upper cut-offs.
           alphaLevel = subType.Alpha / ConstantTable2.ConstantKeyValue(8)
-          subType.R01 = CDbl(Interpolation.EvaluateRoot(alphaLevel, subType.N, subType.P0, subType.PopN))
+          subType.R01 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, subType.N, subType.P0, subType.PopN))
           subType.R01 = subType.R01 - ConstantTable2.ConstantKeyValue(0)
           If subType.R01 < ConstantTable2.ConstantKeyValue(5) Then subType.R01 = ConstantTable2.ConstantKeyValue(5)
           upperAlpha = ConstantTable2.ConstantKeyValue(0) - alphaLevel
-          subType.R02 = CDbl(Interpolation.EvaluateRoot(upperAlpha, subType.N, subType.P0, subType.PopN))
+          subType.R02 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(upperAlpha, subType.N, subType.P0, subType.PopN))
           If subType.R01 > subType.R02 Then NumericHelpers.SwapDoubles(subType.R01, subType.R02)
           subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(subType.R02, subType.N, subType.P0, subType.PopN) - Interpolation.BinomialOrHypergeometricCdf(subType.R01, subType.N, subType.P0, subType.PopN))
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
