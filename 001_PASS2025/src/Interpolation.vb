@@ -12,7 +12,7 @@ Module Interpolation
 	''' <summary>
 	''' Rounds p * n half away from zero and never returns less than the floor constant.
 	''' </summary>
-	Public Function MaxScaledValue(ByRef n As Double, ByRef p As Double) As Double
+	Public Function PopulationSuccessCount(ByRef n As Double, ByRef p As Double) As Double
 		Dim result As Double
 		result = System.Math.Max(NumericHelpers.RoundHalfAway(p * n), ConstantTable2.ConstantKeyValue(0))
 		Return result
@@ -34,7 +34,7 @@ Module Interpolation
 			If limit > rate Then
 				estimate = ConstantTable2.ConstantKeyValue(5)
 			Else
-				scale = MaxScaledValue(probability, rate)
+				scale = PopulationSuccessCount(probability, rate)
 				If target > ConstantTable2.ConstantKeyValue(0) - GlobalState.Tolerance Or probability > ConstantTable2.ConstantKeyValue(0) - GlobalState.Tolerance Then
 					estimate = limit
 				ElseIf target <= ConstantTable2.ConstantKeyValue(5) Or probability <= ConstantTable2.ConstantKeyValue(5) Or limit <= ConstantTable2.ConstantKeyValue(5) Then
@@ -74,7 +74,7 @@ Module Interpolation
 		If rate = ConstantTable2.ConstantKeyValue(5) Then
 			result = BinomialTailProbability(ConstantTable2.ConstantHashValue(0), value, limit, param)
 		Else
-			result = ApproximationMath.IncompleteBetaSum(value, rate, limit, MaxScaledValue(param, rate))
+			result = ApproximationMath.IncompleteBetaSum(value, rate, limit, PopulationSuccessCount(param, rate))
 		End If
 		Return result
 	End Function
