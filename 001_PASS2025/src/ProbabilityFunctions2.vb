@@ -871,8 +871,8 @@ Module ProbabilityFunctions2
                         ' that is about 0.9830, making the argument about 0.9915.
                         Lower = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Math.Exp(Math.Log(Alpha) / NComp))
                     Else
-                        Upper = ComputeAbsoluteProbability(1.0 - Alpha, .DFerror)
-                        Lower = ComputeAbsoluteProbability(1.0 - Math.Exp(Math.Log(Alpha) / NComp), .DFerror)
+                        Upper = TwoSidedTCriticalValue(1.0 - Alpha, .DFerror)
+                        Lower = TwoSidedTCriticalValue(1.0 - Math.Exp(Math.Log(Alpha) / NComp), .DFerror)
                     End If
                 End If
             ElseIf Sides = 1 Then
@@ -884,9 +884,9 @@ Module ProbabilityFunctions2
                     ' Prob is 2(1 - Alpha): 0.1 for 0.95, and 0.0333 after dividing by 3
                     ' comparisons.
                     Prob = 2.0 - Alpha - Alpha
-                    Upper = ComputeAbsoluteProbability(Prob, .DFerror)
+                    Upper = TwoSidedTCriticalValue(Prob, .DFerror)
                     Prob = Prob / NComp
-                    Lower = ComputeAbsoluteProbability(Prob, .DFerror)
+                    Lower = TwoSidedTCriticalValue(Prob, .DFerror)
                 End If
             ElseIf .DFerror > .DFErrorMax Then
                 Upper = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Alpha)
@@ -894,9 +894,9 @@ Module ProbabilityFunctions2
                 Lower = ApproximationMath.SolveLowerBound(1.0 - 0.5 * (1.0 - Alpha) / NComp)
             Else
                 Prob = 1.0 - Alpha
-                Upper = ComputeAbsoluteProbability(Prob, .DFerror)
+                Upper = TwoSidedTCriticalValue(Prob, .DFerror)
                 Prob = Prob / NComp
-                Lower = ComputeAbsoluteProbability(Prob, .DFerror)
+                Lower = TwoSidedTCriticalValue(Prob, .DFerror)
             End If
         End With
     End Sub
@@ -1172,7 +1172,7 @@ Module ProbabilityFunctions2
         Next
     End Sub
 
-    Public Function ComputeAbsoluteProbability(ByRef P As Double, ByRef Df As Double) As Double
+    Public Function TwoSidedTCriticalValue(ByRef P As Double, ByRef Df As Double) As Double
         Dim HalfP As Double = P / 2.0
         ' P is halved before the call, and the absolute value keeps the result non-negative
         ' whatever sign comes back.
