@@ -1054,7 +1054,7 @@ Module ProbabilityFunctions2
                         Args(I) = -Ax * .CoefC(1)
                         Args(I + .PD) = -(Ax - Shift) * .CoefC(1)
                     Next
-                    ApplyNormalQuantiles(.PD + .PD, Args, Quant, .Precision)
+                    FillNormalUpperTails(.PD + .PD, Args, Quant, .Precision)
                     Sum = 0.0
                     For I = 1 To .PD
                         ' The bracket is raised to the power NGroups - 1, and the sum is then
@@ -1079,7 +1079,7 @@ Module ProbabilityFunctions2
                             ' quantile per node rather than a difference.
                             Args(I) = -(Ax + Shift) * .CoefC(Row)
                         Next
-                        ApplyNormalQuantiles(.PD, Args, Quant, .Precision)
+                        FillNormalUpperTails(.PD, Args, Quant, .Precision)
                         For I = 1 To .PD
                             Prods(I) = Prods(I) * Quant(I)
                         Next
@@ -1113,7 +1113,7 @@ Module ProbabilityFunctions2
                             Args(I + 1) = -(ATerm + BTerm + Shift) * .CoefC(Row)
                             Args(I + Half + 1) = -(ATerm + BTerm - Shift) * .CoefC(Row)
                         Next
-                        ApplyNormalQuantiles(Count, Args, PairQuant, .Precision)
+                        FillNormalUpperTails(Count, Args, PairQuant, .Precision)
                         For I = 1 To Half
                             Pairs(I) = Pairs(I) * (PairQuant(I) - PairQuant(I + Half))
                         Next
@@ -1140,7 +1140,7 @@ Module ProbabilityFunctions2
                             Args(I) = -(Ax + Shift) * .CoefC(Row)
                             Args(I + .PD) = -(Ax - Shift) * .CoefC(Row)
                         Next
-                        ApplyNormalQuantiles(.PD + .PD, Args, Quant, .Precision)
+                        FillNormalUpperTails(.PD + .PD, Args, Quant, .Precision)
                         For I = 1 To .PD
                             Prods(I) = Prods(I) * (Quant(I) - Quant(I + .PD))
                         Next
@@ -1157,7 +1157,7 @@ Module ProbabilityFunctions2
         Return Result
     End Function
 
-    Public Sub ApplyNormalQuantiles(ByRef N As Integer, ByRef X() As Double, ByRef Q() As Double, ByRef Precision As Integer)
+    Public Sub FillNormalUpperTails(ByRef N As Integer, ByRef X() As Double, ByRef Q() As Double, ByRef Precision As Integer)
         Dim I As Integer
         If Precision = 0 Then
             For I = 1 To N
