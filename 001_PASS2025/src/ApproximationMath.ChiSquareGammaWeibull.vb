@@ -431,8 +431,8 @@ Partial Module ApproximationMath
             rt = System.Math.Log(ConstantTable2.ConstantKeyValue(0) - f)
             ry = System.Math.Log(h)
             j = System.Math.Log(ConstantTable2.ConstantKeyValue(0) - h)
-            gk = NumericalMethods.LogBinomialSum(t, i)
-            hx = NumericalMethods.LogBinomialSum(dz, cw)
+            gk = NumericalMethods.LogBinomialCoefficient(t, i)
+            hx = NumericalMethods.LogBinomialCoefficient(dz, cw)
             rp = i * ru + cw * ry + (t - i) * rt + (dz - cw) * j
             c = gk + hx + rp
             ' A log total at or above key 5 returns key 0 instead of its exponential.

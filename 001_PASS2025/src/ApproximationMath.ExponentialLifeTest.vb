@@ -396,7 +396,7 @@ NextTerm:
                                     termState = 0
                                     GoTo NextTerm
                                 Case 178
-                                    term = Exp(NumericalMethods.LogBinomialSum(outerIndex, innerIndex) - rate / scale * offset)
+                                    term = Exp(NumericalMethods.LogBinomialCoefficient(outerIndex, innerIndex) - rate / scale * offset)
                                     termState = 5
                                     GoTo NextTerm
                                 Case 179
@@ -424,7 +424,7 @@ AdvanceInner:
                             alternatingSum += term * sign
                             innerIndex += ConstantTable2.ConstantKeyValue(0)
                         Loop
-                        total += Exp(NumericalMethods.LogBinomialSum(count, outerIndex)) * alternatingSum
+                        total += Exp(NumericalMethods.LogBinomialCoefficient(count, outerIndex)) * alternatingSum
                         outerIndex += ConstantTable2.ConstantKeyValue(0)
                     Loop
                     total /= ConstantTable2.ConstantKeyValue(0) - Exp(-count * rate / scale)

@@ -903,7 +903,7 @@ Module ModelCalculations
                     result = ConstantTable2.ConstantKeyValue(724)
                 End If
             Else
-                Dim logCoef As Double = NumericalMethods.LogBinomialSum(trials, successes)
+                Dim logCoef As Double = NumericalMethods.LogBinomialCoefficient(trials, successes)
                 logTerm = successes * logP + (trials - successes) * logQ
                 result = logCoef + logTerm
             End If

@@ -112,7 +112,7 @@ Module ModelSolver2
         Dim result As Double = ConstantTable2.ConstantKeyValue(5)
         If trials > ConstantTable2.ConstantKeyValue(5) AndAlso successes >= ConstantTable2.ConstantHashValue(0) AndAlso successes <= trials AndAlso (probability > ConstantTable2.ConstantKeyValue(5) And probability < ConstantTable2.ConstantKeyValue(0)) Then
             Dim successCount As Double = successes
-            Dim logCoefficient As Double = NumericalMethods.LogBinomialSum(trials, successCount)
+            Dim logCoefficient As Double = NumericalMethods.LogBinomialCoefficient(trials, successCount)
             Dim logP As Double = Log(probability)
             Dim logQ As Double = Log(ConstantTable2.ConstantKeyValue(0) - probability)
             result = Exp(logCoefficient + logP * successCount + logQ * (trials - successCount))

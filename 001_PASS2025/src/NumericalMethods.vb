@@ -5,9 +5,9 @@ Partial Module NumericalMethods
 
     ''' <summary>
     ''' Natural log of the binomial coefficient C(n, k), from log-gamma so large n stays finite:
-    ''' LogBinomialSum(4, 2) = log 6. Returns minus infinity when k is outside 0..n.
+    ''' LogBinomialCoefficient(4, 2) = log 6. Returns minus infinity when k is outside 0..n.
     ''' </summary>
-    Public Function LogBinomialSum(ByVal n As Double, ByVal k As Double) As Double
+    Public Function LogBinomialCoefficient(ByVal n As Double, ByVal k As Double) As Double
         If k < 0 OrElse k > n OrElse n < 0 Then Return Double.NegativeInfinity
         If k = 0 OrElse k = n Then Return 0.0
         Return LogGammaValue(n + 1.0) - LogGammaValue(k + 1.0) - LogGammaValue(n - k + 1.0)

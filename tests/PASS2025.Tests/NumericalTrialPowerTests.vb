@@ -93,8 +93,8 @@ Public Class NumericalTrialPowerTests
 
     <Fact>
     Public Sub LogBinomialIsLogOfTheCoefficient()
-        Assert.Equal(Math.Log(120), NumericalMethods.LogBinomialSum(10.0, 3.0), 10)
-        Assert.Equal(Math.Log(252), NumericalMethods.LogBinomialSum(10.0, 5.0), 10)
+        Assert.Equal(Math.Log(120), NumericalMethods.LogBinomialCoefficient(10.0, 3.0), 10)
+        Assert.Equal(Math.Log(252), NumericalMethods.LogBinomialCoefficient(10.0, 5.0), 10)
     End Sub
 
     <Fact>
