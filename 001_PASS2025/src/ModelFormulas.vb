@@ -113,17 +113,17 @@ L9:
             Else
                 stats.UpperBound = ApproximationMath.SolveLowerBound(upperLimit)
             End If
-            ' The mapped bounds can come out reversed; swapping guarantees ComputeRecurrence
+            ' The mapped bounds can come out reversed; swapping guarantees IntegrateNormalCdfOverNormal
             ' receives LowerBound <= UpperBound.
             If stats.UpperBound < stats.LowerBound Then
                 NumericHelpers.SwapDoublePair(stats.LowerBound, stats.UpperBound)
             End If
             ' Equal bounds give an empty range, so ConstantKeyValue(5) is returned without running
-            ' the recurrence.
+            ' the integral.
             If stats.LowerBound = stats.UpperBound Then
                 result = ConstantTable2.ConstantKeyValue(5)
             Else
-                result = NumericalMethods.ComputeRecurrence(stats)
+                result = NumericalMethods.IntegrateNormalCdfOverNormal(stats)
             End If
         End If
         Return result

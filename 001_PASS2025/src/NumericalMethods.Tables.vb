@@ -49,7 +49,7 @@ Partial Module NumericalMethods
     ''' two quantiles; with infinite bounds it equals Phi(A / sqrt(1 + B^2))). stats.Tolerance is
     ''' the accuracy asked for.
     ''' </summary>
-    Public Function ComputeRecurrence(ByRef stats As PassStructures.MomentStats) As Double
+    Public Function IntegrateNormalCdfOverNormal(ByRef stats As PassStructures.MomentStats) As Double
         Dim a As Double = stats.A
         Dim b As Double = stats.B
         Dim lower As Double = Math.Max(stats.LowerBound, -40.0)

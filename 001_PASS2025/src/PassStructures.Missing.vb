@@ -940,7 +940,7 @@ Partial Module PassStructures
     End Structure
 
     Partial Public Structure MomentStats
-        ' The names ModelFormulas.ComputeProbabilityBounds and NumericalMethods.ComputeRecurrence give the
+        ' The names ModelFormulas.ComputeProbabilityBounds and NumericalMethods.IntegrateNormalCdfOverNormal give the
         ' leading slots: the integration range LowerBound, UpperBound (Value1, Value2), the accuracy Tolerance
         ' (Value3), then MethodCode and IterationLimit (Flag1, Flag2); A and B keep their names.
         Public Property LowerBound As Double
