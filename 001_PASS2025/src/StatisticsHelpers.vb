@@ -832,7 +832,7 @@ Partial Friend Module StatisticsHelpers
     ''' log(1 - W). Status is set to ConstantHashValue(0) on every early exit and to
     ''' ConstantHashValue(1) only when ZValue is produced.
     ''' </summary>
-    Public Sub ComputeSignificanceBounds(ByRef N As Integer, ByRef Data() As Double, ByRef WStat As Double, ByRef PValue As Double, ByRef ZValue As Double, ByRef Status As Integer)
+    Public Sub ShapiroWilkTest(ByRef N As Integer, ByRef Data() As Double, ByRef WStat As Double, ByRef PValue As Double, ByRef ZValue As Double, ByRef Status As Integer)
         Dim OneMinusW As Double
         Dim Gamma As Double
         Dim LogW As Double
@@ -1279,7 +1279,7 @@ Partial Friend Module StatisticsHelpers
     ''' Runs the normality tests firstTest .. NumTests of GlobalState.States(0) on data(1..n) and
     ''' sets, per test, computed = 1 when the test could be formed and rejected = 1 when its p-value
     ''' is below alpha (PrepareTestSettings), both 0 otherwise; the two arrays are allocated here. The
-    ''' tests are 0 Shapiro-Wilk (ComputeSignificanceBounds), 1 Anderson-Darling
+    ''' tests are 0 Shapiro-Wilk (ShapiroWilkTest), 1 Anderson-Darling
     ''' (ComputeTestStatistics with the sample mean and standard deviation), 2 D'Agostino skewness,
     ''' 3 Anscombe-Glynn kurtosis, 4 the D'Agostino-Pearson omnibus of the two and 5 Jarque-Bera.
     ''' Other test numbers are not computed. A test whose NMin/NMax range is set and excludes n is
@@ -1325,7 +1325,7 @@ Partial Friend Module StatisticsHelpers
             Select Case test
                 Case 0
                     Dim w As Double, z As Double, status As Integer
-                    ComputeSignificanceBounds(n, sorted, w, pValue, z, status)
+                    ShapiroWilkTest(n, sorted, w, pValue, z, status)
                     If status <> ConstantTable2.ConstantHashValue(1) Then pValue = -1.0
                 Case 1
                     If sd > 0.0 Then
