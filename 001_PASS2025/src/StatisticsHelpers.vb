@@ -767,7 +767,7 @@ Partial Friend Module StatisticsHelpers
         IMax = N
         For I = ConstantTable2.ConstantHashValue(1) To IMax Step ConstantTable2.ConstantHashValue(1)
             ' C1 is added to, not reset, so the caller must pass it in at zero.
-            ' ComputeTestStatistics does this by passing a fresh local.
+            ' AndersonDarlingTest does this by passing a fresh local.
             C1 = C1 + (A(I) - (Factor * I - Offset) / Denom) ^ ConstantTable2.ConstantKeyValue(8)
             SumA += A(I)
         Next I
@@ -802,7 +802,7 @@ Partial Friend Module StatisticsHelpers
     ''' C3 from ComputeLikelihoodStatistics as ModifyLMRatio. That ratio is then size-corrected and
     ''' turned into Pval.
     ''' </summary>
-    Public Sub ComputeTestStatistics(ByRef NumOrig As Integer, ByRef OrigData() As Double, ByRef mean_ As Double, ByRef StdDev As Double, ByRef ModifyLMRatio As Double, ByRef Pval As Double, ByRef RCandidate As Integer)
+    Public Sub AndersonDarlingTest(ByRef NumOrig As Integer, ByRef OrigData() As Double, ByRef mean_ As Double, ByRef StdDev As Double, ByRef ModifyLMRatio As Double, ByRef Pval As Double, ByRef RCandidate As Integer)
         Dim U1 As Double
         Dim U2 As Double
         Dim U3 As Double
@@ -1280,7 +1280,7 @@ Partial Friend Module StatisticsHelpers
     ''' sets, per test, computed = 1 when the test could be formed and rejected = 1 when its p-value
     ''' is below alpha (PrepareTestSettings), both 0 otherwise; the two arrays are allocated here. The
     ''' tests are 0 Shapiro-Wilk (ShapiroWilkTest), 1 Anderson-Darling
-    ''' (ComputeTestStatistics with the sample mean and standard deviation), 2 D'Agostino skewness,
+    ''' (AndersonDarlingTest with the sample mean and standard deviation), 2 D'Agostino skewness,
     ''' 3 Anscombe-Glynn kurtosis, 4 the D'Agostino-Pearson omnibus of the two and 5 Jarque-Bera.
     ''' Other test numbers are not computed. A test whose NMin/NMax range is set and excludes n is
     ''' not computed either.
@@ -1330,7 +1330,7 @@ Partial Friend Module StatisticsHelpers
                 Case 1
                     If sd > 0.0 Then
                         Dim ratio As Double, candidate As Integer
-                        ComputeTestStatistics(n, sorted, mean, sd, ratio, pValue, candidate)
+                        AndersonDarlingTest(n, sorted, mean, sd, ratio, pValue, candidate)
                     End If
                 Case 2
                     If n >= 8 And m2 > 0.0 Then pValue = 2.0 * (1.0 - NumericalMethods.NormalCdf(Math.Abs(zSkew)))
