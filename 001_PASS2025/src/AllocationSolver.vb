@@ -181,20 +181,20 @@ Module AllocationSolver
                     Select Case iTest - ConstantHashValue(1)
                         Case 0
                             dAlpha = ConstantKeyValue(0) - CV.Alpha
-                            dZ = SolveLowerBound(dAlpha) - dT
+                            dZ = StandardNormalQuantile(dAlpha) - dT
                             CV.Result = ConstantKeyValue(0) - StandardNormalCdf(dZ)
                             Exit Sub
                         Case 1
-                            dZ = SolveLowerBound(CV.Alpha) - dT
+                            dZ = StandardNormalQuantile(CV.Alpha) - dT
                             CV.Result = StandardNormalCdf(dZ)
                             Exit Sub
                         Case 2
                             ' The two-sided case splits Alpha between a lower and an upper
                             ' critical value and adds both tail terms.
                             dAlpha = CV.Alpha / ConstantKeyValue(8)
-                            dZLower = SolveLowerBound(dAlpha)
+                            dZLower = StandardNormalQuantile(dAlpha)
                             dAlpha = ConstantKeyValue(0) - CV.Alpha / ConstantKeyValue(8)
-                            dZUpper = SolveLowerBound(dAlpha)
+                            dZUpper = StandardNormalQuantile(dAlpha)
                             dLower = dZLower - dT
                             dUpper = dZUpper - dT
                             dPowerFirst = StandardNormalCdf(dLower)

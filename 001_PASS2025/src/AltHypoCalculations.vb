@@ -322,9 +322,9 @@ Module AltHypoAnalysis
 
         Dim power, shift, standardized As Double
         Dim adjustedAlpha As Double = alpha / divisor
-        ' Abs makes the sign of the SolveLowerBound result irrelevant. Alpha 0.05 with divisor 2
+        ' Abs makes the sign of the StandardNormalQuantile result irrelevant. Alpha 0.05 with divisor 2
         ' solves at 0.025.
-        Dim criticalValue As Double = Abs(ApproximationMath.SolveLowerBound(adjustedAlpha))
+        Dim criticalValue As Double = Abs(ApproximationMath.StandardNormalQuantile(adjustedAlpha))
 
         Select Case direction
             Case Enums._AltHypoDirection2.NotSet, Enums._AltHypoDirection2.TwoSided
@@ -342,7 +342,7 @@ Module AltHypoAnalysis
             Case Enums._AltHypoDirection2.Equivalence
                 ' Equivalence again uses the full alpha, so divisor has no effect in this branch.
                 adjustedAlpha = alpha
-                criticalValue = Abs(ApproximationMath.SolveLowerBound(adjustedAlpha))
+                criticalValue = Abs(ApproximationMath.StandardNormalQuantile(adjustedAlpha))
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
                 standardized = shift - criticalValue
                 power = ApproximationMath.StandardNormalCdf(standardized)

@@ -18,7 +18,7 @@ Friend Module AltLogRankPowerCalc
                 Z = ConstantTable2.ConstantKeyValue(0) - Alpha
         End Select
 
-        ZAlpha = ApproximationMath.SolveLowerBound(Z)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Z)
 
     End Sub
 

@@ -158,22 +158,22 @@ Module AltSectionStateSolver
                             Select Case sides - ConstantTable2.ConstantHashValue(1)
                                 Case 0
                                     arg = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
-                                    critical = ApproximationMath.SolveLowerBound(arg)
+                                    critical = ApproximationMath.StandardNormalQuantile(arg)
                                     Dim one As Double = ConstantTable2.ConstantKeyValue(0)
                                     arg = critical - shift
                                     upperTail = one - ApproximationMath.StandardNormalCdf(arg)
                                     inputs.PowerResult = upperTail
                                 Case 1
-                                    arg = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
+                                    arg = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - shift
                                     lowerResult = ApproximationMath.StandardNormalCdf(arg)
                                     inputs.PowerResult = lowerResult
                                 Case 2
                                     ' Alpha is split between a lower and an upper critical value,
                                     ' and the two tail probabilities are summed.
                                     arg = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    lowerCritical = ApproximationMath.SolveLowerBound(arg)
+                                    lowerCritical = ApproximationMath.StandardNormalQuantile(arg)
                                     arg = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    upperCritical = ApproximationMath.SolveLowerBound(arg)
+                                    upperCritical = ApproximationMath.StandardNormalQuantile(arg)
                                     arg = lowerCritical - shift
                                     lowerTail = ApproximationMath.StandardNormalCdf(arg)
                                     Dim unit As Double = ConstantTable2.ConstantKeyValue(0)

@@ -300,7 +300,7 @@ Module AlternateShapeCalculator
                                             tailStage = tailStage Xor ConstantTable2.ConstantHashValue(271)
                                             Select Case tailStage
                                                 Case -171
-                                                    lowerQuantile = ApproximationMath.SolveLowerBound(z)
+                                                    lowerQuantile = ApproximationMath.StandardNormalQuantile(z)
                                                     tailStage = -8
                                                 Case -170
                                                     inputs.CalculatedPower = lowerTail
@@ -319,7 +319,7 @@ Module AlternateShapeCalculator
                                     Case 1
                                         ' The quantile at Alpha is shifted, and CalculatedPower becomes the
                                         ' tail value there.
-                                        z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
+                                        z = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - shift
                                         Dim power As Double = ApproximationMath.StandardNormalCdf(z)
                                         inputs.CalculatedPower = power
                                         Return
@@ -338,9 +338,9 @@ Module AlternateShapeCalculator
                                                 Case -169
                                                     ' lowerBound is saved because the next line
                                                     ' overwrites z with the second quantile's argument.
-                                                    Dim lowerBound As Double = ApproximationMath.SolveLowerBound(z)
+                                                    Dim lowerBound As Double = ApproximationMath.StandardNormalQuantile(z)
                                                     z = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                                    upperQuantile = ApproximationMath.SolveLowerBound(z)
+                                                    upperQuantile = ApproximationMath.StandardNormalQuantile(z)
                                                     z = lowerBound - shift
                                                     splitStage = -7
                                                 Case -168

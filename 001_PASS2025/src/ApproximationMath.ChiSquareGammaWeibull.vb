@@ -10,7 +10,7 @@ Partial Module ApproximationMath
     End Function
 
     Public Function ExponentialLink(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
-        Dim u As Double = SolveLowerBound(a) * d + b
+        Dim u As Double = StandardNormalQuantile(a) * d + b
         ' The exponent is capped at key 184, so the result never exceeds Exp of that key, and
         ' every larger exponent gives that same value.
         If u < ConstantTable2.ConstantKeyValue(184) Then

@@ -510,7 +510,7 @@ Partial Module ApproximationMath
         correctionB = ConstantTable2.ConstantKeyValue(10445)
         offset = ConstantTable2.ConstantKeyValue(274)
         Dim probabilityArg As Double = ConstantTable2.ConstantKeyValue(11) + ConstantTable2.ConstantKeyValue(11) * level
-        quantile = SolveLowerBound(probabilityArg)
+        quantile = StandardNormalQuantile(probabilityArg)
         ' Below threshold, both quantile and slope get size-dependent corrections. At or above it,
         ' both corrections are skipped.
         If size < threshold Then

@@ -559,7 +559,7 @@ ComputeValue:
 
     ''' <summary>
     ''' The closed-form path solves a quadratic in the relative deviation and keeps the root on the
-    ''' same side as the score from SolveLowerBound. The search path brackets the answer with two
+    ''' same side as the score from StandardNormalQuantile. The search path brackets the answer with two
     ''' closed-form evaluations and calls FindZero. Every recursive call passes mode
     ''' ConstantHashValue(0), which always takes the closed-form path, so recursion is one level
     ''' deep.
@@ -610,7 +610,7 @@ NextQuadratic:
                     quadraticState = 2
                     GoTo NextQuadratic
                 Case 172
-                    zValue = SolveLowerBound(probability)
+                    zValue = StandardNormalQuantile(probability)
                     quadraticState = 31
                     GoTo NextQuadratic
                 Case 173

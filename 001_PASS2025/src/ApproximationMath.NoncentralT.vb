@@ -3,7 +3,7 @@ Partial Module ApproximationMath
     ''' <summary>
     ''' Returns a signed statistic for a probability and degrees. Probabilities at or beyond the
     ''' table bounds, and degrees below entry 5, return fixed table entries without iterating.
-    ''' Degrees above entry 1236 go to SolveLowerBound. All other inputs are inverted through
+    ''' Degrees above entry 1236 go to StandardNormalQuantile. All other inputs are inverted through
     ''' InverseIncompleteBetaRatio.
     ''' </summary>
     Public Function EvaluateRegionA(ByRef probability As Double, ByRef degrees As Double) As Double
@@ -16,7 +16,7 @@ Partial Module ApproximationMath
         ElseIf probability <= ConstantTable2.ConstantKeyValue(5) Then
             result = ConstantTable2.ConstantKeyValue(5)
         ElseIf degrees > ConstantTable2.ConstantKeyValue(1236) Then
-            result = SolveLowerBound(probability)
+            result = StandardNormalQuantile(probability)
         ElseIf degrees < ConstantTable2.ConstantKeyValue(5) Then
             result = ConstantTable2.ConstantKeyValue(5)
         Else

@@ -140,7 +140,7 @@ Finish:
         selector = kind
         Select Case selector - ConstantTable2.ConstantHashValue(1)
             Case 0
-                value = SolveLowerBound(x)
+                value = StandardNormalQuantile(x)
                 GoTo Finish
             Case 1
                 value = ComplementaryLogLogTransform(x)
@@ -222,7 +222,7 @@ Advance:
             Case 6
                 ' x is rescaled and shifted before going to the same solver the first case uses.
                 shifted = x / ConstantTable2.ConstantKeyValue(8) + ConstantTable2.ConstantKeyValue(11)
-                value = SolveLowerBound(shifted)
+                value = StandardNormalQuantile(shifted)
                 GoTo Finish
             Case Else
                 GoTo Fallback

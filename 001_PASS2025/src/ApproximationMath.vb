@@ -382,7 +382,7 @@ L16:
     ''' <summary>
     ''' Same iteration as SolveUpperBound, but here the shared tolerance is used without a cap.
     ''' </summary>
-    Function SolveLowerBound(ByRef p As Double) As Double
+    Function StandardNormalQuantile(ByRef p As Double) As Double
         '------------------------------------------------------------------------
         '
         '     INVERSE NORMAL CDF BY NEWTON ITERATION
@@ -410,7 +410,7 @@ L16:
             Loop Until Math.Abs(errorValue) < tolerance Or If(iteration < maxIter, 1, 0) = ConstantTable2.ConstantHashValue(0)
             result = estimate
         End If
-        SolveLowerBound = result
+        StandardNormalQuantile = result
     End Function
 
     ''' <summary>

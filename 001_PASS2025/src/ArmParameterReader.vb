@@ -277,19 +277,19 @@ L12:
                 GoTo L14
             End If
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha
-            coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
+            coxData.ZAlpha = ApproximationMath.StandardNormalQuantile(argument)
             argument = coxData.ZAlpha - zEffect
             coxData.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
             GoTo L15
 L13:
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha
-            coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
+            coxData.ZAlpha = ApproximationMath.StandardNormalQuantile(argument)
             argument = -coxData.ZAlpha - zEffect
             coxData.PowerTrial = ApproximationMath.StandardNormalCdf(argument)
             GoTo L15
 L14:
             argument = ConstantTable2.ConstantKeyValue(0) - coxData.Alpha / ConstantTable2.ConstantKeyValue(8)
-            coxData.ZAlpha = ApproximationMath.SolveLowerBound(argument)
+            coxData.ZAlpha = ApproximationMath.StandardNormalQuantile(argument)
             argument = coxData.ZAlpha - zEffect
             partialPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(argument)
             argument = -coxData.ZAlpha - zEffect

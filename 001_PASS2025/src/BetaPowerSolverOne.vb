@@ -112,7 +112,7 @@ Module BetaPowerSolverOne
                 End Select
                 z = ApproximationMath.EvaluateRegionA(detail.A, detail.df)
             Case Else
-                z = ApproximationMath.SolveLowerBound(detail.A)
+                z = ApproximationMath.StandardNormalQuantile(detail.A)
         End Select
 
         ' The range covers both one-sided hypotheses. Any other value gets symmetric limits, which

@@ -136,7 +136,7 @@ Step11:
                 stepState = -59
                 GoTo Step11
             Case -158
-                zValue = ApproximationMath.SolveLowerBound(probability)
+                zValue = ApproximationMath.StandardNormalQuantile(probability)
                 stepState = -64
                 GoTo Step11
             Case -157

@@ -87,10 +87,10 @@ Module BlandAltmanSolver
         End Select
         delta = parms.Delta
         Dim cp1 As Double = parms.CP1
-        ' prob depends on cp0 alone and only feeds SolveLowerBound.
+        ' prob depends on cp0 alone and only feeds StandardNormalQuantile.
         Dim prob As Double = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - cp0) / ConstantTable2.ConstantKeyValue(8)
         parms.LoAP = ConstantTable2.ConstantKeyValue(0) - parms.CP0
-        Dim zAlpha As Double = ApproximationMath.SolveLowerBound(prob)
+        Dim zAlpha As Double = ApproximationMath.StandardNormalQuantile(prob)
         Dim lowerLimit As Double = -delta
         Dim upperLimit As Double = delta
         parms.CP1 = cp1

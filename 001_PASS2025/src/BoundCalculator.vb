@@ -100,7 +100,7 @@ Module BoundCalculator
         End Select
 
         If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-            QCRIT = ApproximationMath.SolveLowerBound(VBAR)
+            QCRIT = ApproximationMath.StandardNormalQuantile(VBAR)
         Else
             If T9.SigmasEqual <> ConstantTable2.ConstantHashValue(0) Then
                 T10 = D3 + D22 - ConstantTable2.ConstantKeyValue(8)

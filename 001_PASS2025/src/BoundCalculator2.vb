@@ -64,7 +64,7 @@ L6:
                 resultState = 2
                 GoTo L0
             Case 179
-                z = ApproximationMath.SolveLowerBound(tailArea)
+                z = ApproximationMath.StandardNormalQuantile(tailArea)
                 GoTo L9
             Case 180
                 Return
@@ -206,7 +206,7 @@ L8:
                 upperNoncentral = scaledN * (meanDifference - upperCopy) ^ ConstantTable2.ConstantKeyValue(8)
                 Dim lowerNoncentral As Double = scaledN * (meanDifference - lowerCopy) ^ ConstantTable2.ConstantKeyValue(8)
                 tailArgument = ConstantTable2.ConstantKeyValue(0) - alpha
-                zAlpha = ApproximationMath.SolveLowerBound(tailArgument)
+                zAlpha = ApproximationMath.StandardNormalQuantile(tailArgument)
                 ' Abs keeps Math.Sqrt defined when the ratio is negative. Both bounds share the
                 ' same zAlpha, taken at KV(0) minus alpha.
                 zUpper = Math.Sign(upperCopy - meanDifference) * Math.Sqrt(Math.Abs(upperNoncentral / varianceSum)) - zAlpha

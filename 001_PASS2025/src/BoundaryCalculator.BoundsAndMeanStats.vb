@@ -355,7 +355,7 @@ Partial Module BoundaryCalculator
             Bounds(1) = ConstantTable2.ConstantKeyValue(5)
             UpperScaled(1) = Bounds(1) * SqrtInfo(1)
         Else
-            Bounds(1) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - BetaIncrements(1) / Beta)
+            Bounds(1) = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - BetaIncrements(1) / Beta)
             If Bounds(1) > LowerLimit Then
                 Bounds(1) = LowerLimit
                 BetaIncrements(1) = Beta * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Bounds(1)))

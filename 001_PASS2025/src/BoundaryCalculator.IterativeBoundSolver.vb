@@ -166,7 +166,7 @@ Ori_55:
         ' 1 assembles with the current [iS]. Any other value skips this assembly.
         Select Case i - ConstantTable2.ConstantHashValue(2)
             Case 0
-                [iS] = (RI(B) + ApproximationMath.SolveLowerBound(nZa)) / Math.Sqrt(nZ(B))
+                [iS] = (RI(B) + ApproximationMath.StandardNormalQuantile(nZa)) / Math.Sqrt(nZ(B))
                 RegulaFalsiSearch(B, nZ, [oR], RI, nZa, [iS], [aS], GRP, gvs)
                 AssembleBoundaryRows(B, nZ, [oR], RI, [iS], NZb, [aND], [FOR], Y1NEXT, Y1LAST, Y6, gvs)
             Case 1
@@ -256,7 +256,7 @@ ByRef sIF() As Double, ByRef tp As Integer, ByRef cr As Double, ByRef df As PASS
             sIF(1) = ConstantTable2.ConstantKeyValue(5)
             sIHi(1) = sIF(1) * BP2(1)
         Else
-            sIF(1) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - sIS(1) / sL)
+            sIF(1) = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - sIS(1) / sL)
             If sIF(1) > bb Then
                 sIF(1) = bb
                 sIS(1) = sL * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(sIF(1)))

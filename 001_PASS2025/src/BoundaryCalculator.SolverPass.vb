@@ -117,12 +117,12 @@ Partial Module BoundaryCalculator
                 stepSize = stepSize / ConstantTable2.ConstantKeyValue(8)
             Loop While iteration <= maxIterations
         End If
-        ' Mode 2 restarts from the final upper bound using SolveLowerBound and refines before
+        ' Mode 2 restarts from the final upper bound using StandardNormalQuantile and refines before
         ' tabulating. Mode 3 tabulates at the drift found above. Mode 4 and any other value skip
         ' the drift-based tabulation.
         Select Case resultMode
             Case 2
-                drift = (upperBounds(lookCount) + ApproximationMath.SolveLowerBound(power)) / Math.Sqrt(informationTimes(lookCount))
+                drift = (upperBounds(lookCount) + ApproximationMath.StandardNormalQuantile(power)) / Math.Sqrt(informationTimes(lookCount))
                 RegulaFalsiSearch(lookCount, informationTimes, lowerBounds, upperBounds, power, drift, maxIterations, tolerance, panel)
                 AssembleBoundaryRows(lookCount, informationTimes, lowerBounds, upperBounds, drift, crossingProbabilities, upperExitProbabilities, lowerExitProbabilities, maximumValue, expectedValue, varianceValue, panel)
             Case 3

@@ -374,10 +374,10 @@ Partial Module BoundaryCalculator
             Case 0
 
                 ' This is the starting drift for the search: the final bound plus
-                ' SolveLowerBound(ZPower), divided by the square root of the last look's
+                ' StandardNormalQuantile(ZPower), divided by the square root of the last look's
                 ' information. A zero InfoInc(NumStag) makes it infinite or NaN, because Double
                 ' division does not throw.
-                Drift = (BU(NumStag) + ApproximationMath.SolveLowerBound(ZPower)) / Math.Sqrt(InfoInc(NumStag))
+                Drift = (BU(NumStag) + ApproximationMath.StandardNormalQuantile(ZPower)) / Math.Sqrt(InfoInc(NumStag))
 
                 RegulaFalsiSearch(NumStag, InfoInc, BL, BU, ZPower, Drift, NumGrid, SearchParm, frmPnlTemp)
                 AssembleSystem(NumStag, InfoInc, BL, BU, Drift, ZscoreNow, UP, UN, WorkValue1, WorkValue2, frmPnlTemp)
@@ -482,7 +482,7 @@ Partial Module BoundaryCalculator
 
         Else
 
-            BU(ConstantTable2.ConstantHashValue(1)) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - SpendInc(ConstantTable2.ConstantHashValue(1)) / Tail)
+            BU(ConstantTable2.ConstantHashValue(1)) = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - SpendInc(ConstantTable2.ConstantHashValue(1)) / Tail)
 
             ' A bound above BoundCap is clipped and the spend is recomputed from the clipped
             ' bound. The next increment is then taken again from SpendCum, so the cumulative
@@ -716,7 +716,7 @@ Partial Module BoundaryCalculator
                 Spent = AlphaPerSide * Math.Log(ConstantTable2.ConstantKeyValue(0) + (Math.Exp(ConstantTable2.ConstantKeyValue(0)) - ConstantTable2.ConstantKeyValue(0)) * InfoFrac)
             Case 1
                 ' InfoFrac must be positive here, because the bound is divided by Sqrt(InfoFrac).
-                Spent = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - AlphaPerSide / ConstantTable2.ConstantKeyValue(8)) / Math.Sqrt(InfoFrac)))
+                Spent = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - AlphaPerSide / ConstantTable2.ConstantKeyValue(8)) / Math.Sqrt(InfoFrac)))
             Case 3
                 Spent = AlphaPerSide * InfoFrac
             Case 4

@@ -160,7 +160,7 @@ Module BoundaryCalculator3
     End Select
 
     If inputs.UseNormal <> ConstantTable2.ConstantHashValue(0) Then
-      quantile = ApproximationMath.SolveLowerBound(testAlpha)
+      quantile = ApproximationMath.StandardNormalQuantile(testAlpha)
     Else
       ' degreesOfFreedom is recalculated only here. With UseNormal nonzero, the ByRef value passed in
       ' comes back unchanged.

@@ -117,7 +117,7 @@ Module BoundaryMath
         End Select
 
         If inputSet.UseNormal <> 0 Then
-            quantile = ApproximationMath.SolveLowerBound(adjustedAlpha)
+            quantile = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         Else
             degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)
             quantile = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)

@@ -37,7 +37,7 @@ Module BoundaryMath2
 
         halfAlpha = alpha / ConstantTable2.ConstantKeyValue(8)
         ' Abs makes z positive whichever tail the quantile at halfAlpha falls in.
-        z = Math.Abs(ApproximationMath.SolveLowerBound(halfAlpha))
+        z = Math.Abs(ApproximationMath.StandardNormalQuantile(halfAlpha))
         lower = estimate - z * se
         upper = estimate + z * se
         If lower < ConstantTable2.ConstantKeyValue(49) Then lower = ConstantTable2.ConstantKeyValue(49)

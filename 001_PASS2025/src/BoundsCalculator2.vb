@@ -24,9 +24,9 @@ Module BoundsCalculator2
         ' Dividing by mcc.Sides spreads the adjusted alpha over the tails before the quantile is
         ' solved.
         cumProb = ConstantTable2.ConstantKeyValue(0) - adjAlpha / mcc.Sides
-        zAlpha = ApproximationMath.SolveLowerBound(cumProb)
+        zAlpha = ApproximationMath.StandardNormalQuantile(cumProb)
         cumProb = ConstantTable2.ConstantKeyValue(0) - beta
-        zBeta = ApproximationMath.SolveLowerBound(cumProb)
+        zBeta = ApproximationMath.StandardNormalQuantile(cumProb)
         delta = prop - pBar
         ' Abs keeps the Sqrt argument non-negative, so a rounding-level negative product cannot
         ' turn the standard deviation into NaN.
@@ -62,7 +62,7 @@ Module BoundsCalculator2
         sdAlt = System.Math.Sqrt(Math.Abs(prop * (ConstantTable2.ConstantKeyValue(0) - prop) + kRatio * pBar * (ConstantTable2.ConstantKeyValue(0) - pBar)))
         Dim scaledEffect As Double = System.Math.Sqrt(sampleN) * scaledDelta
         cumProb = ConstantTable2.ConstantKeyValue(0) - adjAlpha / mcc.Sides
-        zValue = (scaledEffect - ApproximationMath.SolveLowerBound(cumProb) * sdNull) / sdAlt
+        zValue = (scaledEffect - ApproximationMath.StandardNormalQuantile(cumProb) * sdNull) / sdAlt
         power = ApproximationMath.StandardNormalCdf(zValue)
         beta = ConstantTable2.ConstantKeyValue(0) - power
     End Sub

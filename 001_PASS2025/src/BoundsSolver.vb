@@ -52,7 +52,7 @@ Module BoundsSolver
             ' overflow.
             TT = Lg - NumericHelpers.LogGamma(A) + System.Math.Log(D / 2) / 2
             TT = System.Math.Exp(TT)
-            Z = ApproximationMath.SolveLowerBound(drp_Fw)
+            Z = ApproximationMath.StandardNormalQuantile(drp_Fw)
             Nc = Math.Sqrt(drp_Ni) * Z
             A = 1 - R
             Upper = ApproximationMath.FindBoundaryB(A, D, Nc)

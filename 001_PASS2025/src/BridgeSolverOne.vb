@@ -122,7 +122,7 @@ Module BridgeSolverOne
         Dim Variance As Double
         Dim Zvalue As Double
         Dim Tail As Double
-        Dim Gamma As Double = ApproximationMath.SolveLowerBound(Temp.Alpha)
+        Dim Gamma As Double = ApproximationMath.StandardNormalQuantile(Temp.Alpha)
         ' A second group sitting at the floor value is counted as ConstantKeyValue(0) in the ratio
         ' and in the total below.
         If Temp.N2 = ConstantTable2.ConstantKeyValue(5) Then

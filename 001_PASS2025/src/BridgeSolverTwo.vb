@@ -119,7 +119,7 @@ Module BridgeSolverTwo
         Dim Variance As Double
         Dim Zvalue As Double
         Dim Tail As Double
-        Dim Gamma As Double = ApproximationMath.SolveLowerBound(Temp.Alpha)
+        Dim Gamma As Double = ApproximationMath.StandardNormalQuantile(Temp.Alpha)
         ' A floored second group counts as ConstantKeyValue(0) in NCombo and N.
         If Temp.N2 = ConstantTable2.ConstantKeyValue(5) Then
             Temp.N2 = ConstantTable2.ConstantKeyValue(0)

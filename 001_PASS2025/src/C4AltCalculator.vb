@@ -126,7 +126,7 @@ label6:
             Case 176
                 Dim zDelta As Double = Math.Abs(model.Delta / model.Sigma)
                 quantileArgument = ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(quantileArgument)
+                zAlpha = ApproximationMath.StandardNormalQuantile(quantileArgument)
                 ' Abs on the effect size makes Delta's sign irrelevant. The Abs inside Sqrt stops
                 ' a negative quotient from becoming NaN.
                 powerValue = zDelta * Math.Sqrt(Math.Abs(model.M1 * model.C00 * icFactor / (rhoFactor * sumRatios))) - zAlpha

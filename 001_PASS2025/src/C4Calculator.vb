@@ -158,7 +158,7 @@ label10:
             Case -173
                 Dim zDelta As Double = Math.Abs(model.Delta / model.Sigma)
                 quantileArgument = ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(quantileArgument)
+                zAlpha = ApproximationMath.StandardNormalQuantile(quantileArgument)
                 ' The Abs inside Sqrt stops a negative quotient, for example from a negative
                 ' rhoFactor, from becoming NaN.
                 powerValue = zDelta * Math.Sqrt(Math.Abs(model.M1 * model.C00 * icFactor / (rhoFactor * sumRatios))) - zAlpha

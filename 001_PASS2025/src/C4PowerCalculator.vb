@@ -31,7 +31,7 @@ Module C4PowerCalculator
         Dim beth As Double = ConstantTable2.ConstantKeyValue(0) - mmv.Rho1 + mmv.Rho2 * mmv.M1 * avga
         Dim vd8 As Double = System.Math.Abs(mmv.Delta / mmv.Sigma)
         Dim x2 As Double = ConstantTable2.ConstantKeyValue(0) - mmv.Alpha / ConstantTable2.ConstantKeyValue(8)
-        Dim zz As Double = ApproximationMath.SolveLowerBound(x2)
+        Dim zz As Double = ApproximationMath.StandardNormalQuantile(x2)
         ' Abs keeps the Sqrt argument non-negative when beth or avga is negative.
         Dim zPower As Double = vd8 * System.Math.Sqrt(System.Math.Abs(mmv.K1 * mmv.M1 * mmv.C00 * avga / (beth * ratioSum))) - zz
         mmv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)

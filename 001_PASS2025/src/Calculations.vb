@@ -270,7 +270,7 @@ Module Calculations
                     Select Case Detail.AltHypo - ConstantTable2.ConstantHashValue(1)
                         Case 0
                             ZDiff = ConstantTable2.ConstantKeyValue(0) - Detail.Alpha
-                            ZAlpha = ApproximationMath.SolveLowerBound(ZDiff)
+                            ZAlpha = ApproximationMath.StandardNormalQuantile(ZDiff)
                             ' The shift is Sqrt(N)·B2/Sigma. For example, N = 100 with B2/Sigma =
                             ' 0.3 gives a shift of 3. A larger N gives a larger shift and more
                             ' power.
@@ -278,17 +278,17 @@ Module Calculations
                             Detail.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZDiff)
 
                         Case 1
-                            ZAlphaLower = ApproximationMath.SolveLowerBound(Detail.Alpha)
+                            ZAlphaLower = ApproximationMath.StandardNormalQuantile(Detail.Alpha)
                             ZDiff = ZAlphaLower - SqrtN * Detail.B2 / Detail.Sigma
                             Detail.PowerTrial = ApproximationMath.StandardNormalCdf(ZDiff)
 
                         Case 2
                             ZDiff = ConstantTable2.ConstantKeyValue(0) - Detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            ZUpper = ApproximationMath.SolveLowerBound(ZDiff)
+                            ZUpper = ApproximationMath.StandardNormalQuantile(ZDiff)
                             ZDiff = ZUpper - SqrtN * Detail.B2 / Detail.Sigma
                             PowerUpper = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ZDiff)
                             ZDiff = Detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            ZDiff = ApproximationMath.SolveLowerBound(ZDiff) - SqrtN * Detail.B2 / Detail.Sigma
+                            ZDiff = ApproximationMath.StandardNormalQuantile(ZDiff) - SqrtN * Detail.B2 / Detail.Sigma
                             PowerLower = ApproximationMath.StandardNormalCdf(ZDiff)
                             Detail.PowerTrial = PowerLower + PowerUpper
 

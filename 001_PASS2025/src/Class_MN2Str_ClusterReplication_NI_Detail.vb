@@ -76,17 +76,17 @@ Module ClusterTrialPlanner
             altHypo = hold.Detail.AltHypo
             If altHypo = ConstantTable2.ConstantHashValue(1) Then
                 prob = hold.Detail.Alpha
-                zCritical = ApproximationMath.SolveLowerBound(prob)
+                zCritical = ApproximationMath.StandardNormalQuantile(prob)
             ElseIf altHypo = ConstantTable2.ConstantHashValue(2) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - hold.Detail.Alpha
-                zCritical = ApproximationMath.SolveLowerBound(prob)
+                zCritical = ApproximationMath.StandardNormalQuantile(prob)
             Else
                 ' The two-sided case divides Alpha across both tails, and the power of each tail
                 ' is summed below.
                 prob = hold.Detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zLower = ApproximationMath.SolveLowerBound(prob)
+                zLower = ApproximationMath.StandardNormalQuantile(prob)
                 Dim upperProb As Double = ConstantTable2.ConstantKeyValue(0) - prob
-                zUpper = ApproximationMath.SolveLowerBound(upperProb)
+                zUpper = ApproximationMath.StandardNormalQuantile(upperProb)
             End If
             With hold.Detail
                 ' A non-positive standard error, like a failed input guard, leaves BetaTrial and

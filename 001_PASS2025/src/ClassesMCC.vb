@@ -250,7 +250,7 @@ End Module
 Friend Module VarianceMath
 
     ''' <summary>
-    ''' Computes n = ((a*sqrt(v) + b*sqrt(v + d)) / d)^2, where a and b are SolveLowerBound values.
+    ''' Computes n = ((a*sqrt(v) + b*sqrt(v + d)) / d)^2, where a and b are StandardNormalQuantile values.
     ''' Example: a sum of 2.8 with d of 0.5 gives 5.6, and squaring gives 31.36.
     ''' </summary>
     Private Sub CalculateSampleSize(ByRef baseVariance As Double, ByRef difference As Double, ByRef sampleSize As Double, ByRef alpha As Double, ByRef power As Double, ByRef beta As Double, ByRef ratio As Double, ByRef mcc As PowerTypes.PASSMCCType, ByRef panel As PASS_2025.PanelFrm)
@@ -260,7 +260,7 @@ Friend Module VarianceMath
         If mcc.BonferroniT > ConstantTable2.ConstantHashValue(1) Then
             adjustedAlpha = alpha / mcc.BonferroniT
         End If
-        sampleSize = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(baseVariance) + ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - power) * Math.Sqrt(baseVariance + difference)
+        sampleSize = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(baseVariance) + ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - power) * Math.Sqrt(baseVariance + difference)
         ' A difference of zero makes the result non-finite.
         sampleSize = sampleSize / difference
         sampleSize = sampleSize * sampleSize
@@ -276,7 +276,7 @@ Friend Module VarianceMath
         If mcc.BonferroniT > ConstantTable2.ConstantHashValue(1) Then
             adjustedAlpha = alpha / mcc.BonferroniT
         End If
-        z = difference * Math.Sqrt(sampleSize) - ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(baseVariance)
+        z = difference * Math.Sqrt(sampleSize) - ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(baseVariance)
         z /= Math.Sqrt(difference + baseVariance)
         beta = ApproximationMath.StandardNormalCdf(z)
         power = ConstantTable2.ConstantKeyValue(0) - beta
@@ -322,8 +322,8 @@ Friend Module ProbabilityCalc
         pooled = (ratio * proportion + (proportion + difference)) / (ConstantTable2.ConstantKeyValue(0) + ratio)
         ' Abs keeps Sqrt real when proportion + difference leaves the range where the variance
         ' product is non-negative.
-        sampleSize = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(Math.Abs((ratio + ConstantTable2.ConstantKeyValue(0)) * pooled * (ConstantTable2.ConstantKeyValue(0) - pooled)))
-        sampleSize += ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - power) * Math.Sqrt(Math.Abs(proportion * (ConstantTable2.ConstantKeyValue(0) - proportion) + ratio * (proportion + difference) * (ConstantTable2.ConstantKeyValue(0) - proportion - difference)))
+        sampleSize = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(Math.Abs((ratio + ConstantTable2.ConstantKeyValue(0)) * pooled * (ConstantTable2.ConstantKeyValue(0) - pooled)))
+        sampleSize += ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - power) * Math.Sqrt(Math.Abs(proportion * (ConstantTable2.ConstantKeyValue(0) - proportion) + ratio * (proportion + difference) * (ConstantTable2.ConstantKeyValue(0) - proportion - difference)))
         sampleSize = sampleSize / difference
         sampleSize = sampleSize * sampleSize / ratio
     End Sub
@@ -339,7 +339,7 @@ Friend Module ProbabilityCalc
             adjustedAlpha = alpha / mcc.BonferroniT
         End If
         pooled = (ratio * proportion + (proportion + difference)) / (ConstantTable2.ConstantKeyValue(0) + ratio)
-        z = difference * Math.Sqrt(ratio * sampleSize) - ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(Math.Abs((ratio + ConstantTable2.ConstantKeyValue(0)) * pooled * (ConstantTable2.ConstantKeyValue(0) - pooled)))
+        z = difference * Math.Sqrt(ratio * sampleSize) - ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - adjustedAlpha / mcc.Sides) * Math.Sqrt(Math.Abs((ratio + ConstantTable2.ConstantKeyValue(0)) * pooled * (ConstantTable2.ConstantKeyValue(0) - pooled)))
         z /= Math.Sqrt(Math.Abs(proportion * (ConstantTable2.ConstantKeyValue(0) - proportion) + ratio * (proportion + difference) * (ConstantTable2.ConstantKeyValue(0) - proportion - difference)))
         beta = ApproximationMath.StandardNormalCdf(z)
         power = ConstantTable2.ConstantKeyValue(0) - beta

@@ -70,7 +70,7 @@ Module CoefficientFitter
         Next I
         SumXsq = FGH * FGH / (DR * SumXsq) 'Non-central chi square noncentrality parameter
         Prob = ConstantTable2.ConstantKeyValue(0) - Con.Alpha / ConstantTable2.ConstantKeyValue(8)
-        Z = ApproximationMath.SolveLowerBound(Prob)
+        Z = ApproximationMath.StandardNormalQuantile(Prob)
         ' Abs keeps Sqrt defined whatever the sign of the product.
         Arg = Sqrt(Abs(Con.Ki(0) * SumXsq)) - Z
         Con.ActualPower = ApproximationMath.StandardNormalCdf(Arg)

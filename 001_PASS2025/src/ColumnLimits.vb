@@ -162,16 +162,16 @@ Module ColumnLimits
                             ' both tails and adds them.
                             Select Case rng - ConstantTable2.ConstantHashValue(1)
                                 Case 0
-                                    ' The critical value comes from SolveLowerBound at
+                                    ' The critical value comes from StandardNormalQuantile at
                                     ' ConstantKeyValue(0) - Alpha. Shifting it by alfba and taking
                                     ' ConstantKeyValue(0) minus the tail gives the power.
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
-                                    zValue = ApproximationMath.SolveLowerBound(alfb)
+                                    zValue = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = zValue - alfba
                                     result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = result
                                 Case 1
-                                    alfb = ApproximationMath.SolveLowerBound(inputs.Alpha) - alfba
+                                    alfb = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - alfba
                                     tailPower = ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = tailPower
                                 Case 2
@@ -179,9 +179,9 @@ Module ColumnLimits
                                     ' lowerPart and upperPart are the chances of landing beyond
                                     ' each critical value after the shift by alfba.
                                     alfb = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    zLower = ApproximationMath.SolveLowerBound(alfb)
+                                    zLower = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    zUpper = ApproximationMath.SolveLowerBound(alfb)
+                                    zUpper = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = zLower - alfba
                                     lowerPart = ApproximationMath.StandardNormalCdf(alfb)
                                     alfb = zUpper - alfba

@@ -176,12 +176,12 @@ Module ColumnLimitsB
                                     ' critical value at ConstantKeyValue(0) - Alpha, shifted by
                                     ' alfba.
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
-                                    zValue = ApproximationMath.SolveLowerBound(alfb)
+                                    zValue = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = zValue - alfba
                                     result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = result
                                 Case 1
-                                    alfb = ApproximationMath.SolveLowerBound(inputs.Alpha) - alfba
+                                    alfb = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - alfba
                                     tailPower = ApproximationMath.StandardNormalCdf(alfb)
                                     inputs.CalculatedPower = tailPower
                                 Case 2
@@ -189,9 +189,9 @@ Module ColumnLimitsB
                                     ' the power adds the parts beyond both shifted critical
                                     ' values.
                                     alfb = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    zLower = ApproximationMath.SolveLowerBound(alfb)
+                                    zLower = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                    zUpper = ApproximationMath.SolveLowerBound(alfb)
+                                    zUpper = ApproximationMath.StandardNormalQuantile(alfb)
                                     alfb = zLower - alfba
                                     lowerPart = ApproximationMath.StandardNormalCdf(alfb)
                                     alfb = zUpper - alfba

@@ -2364,7 +2364,7 @@ Module ConstantTable2
             Case 1225 : Return 3.54388924762 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d1
             Case 1226 : Return 1.63706781897 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND d2
             Case 1227 : Return 0.42 ' AS 111 (Beasley-Springer 1977, inverse normal to 1E-7, checked) PPND split
-            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.NoncentralT.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (SolveLowerBound, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
+            Case 1236 : Return 10000000.0 ' decided: ApproximationMath.NoncentralT.vb:18 and EquivalencePowerCalculator.vb:511 degrees of freedom above which the t quantile is taken as the normal quantile (StandardNormalQuantile, AS 111 to 1E-7): at 1E7 df the t and normal quantiles differ by about z^3/(4 df) < 1E-7
             Case 1237 : Return 37.62 ' from the mathematics: ApproximationMath.NoncentralT.vb:92 |shift| below which the noncentral t probability is the AS 243 series (its Poisson weight exp(-shift^2/2) underflows beyond sqrt(2 ln 2 * 1021) = 37.62), above it the recursion; ApproximationMath.CorrelationDistributions.vb:506 size threshold of the small-size corrections (any positive value)
             Case 1238 : Return 0.7978845608028654 ' certain: ApproximationMath.NoncentralT.vb:225 r2pi = sqrt(2/pi) of AS 243 (the odd Poisson weight's factor)
             Case 1239 : Return 0.5723649429247001 ' certain: ApproximationMath.NoncentralT.vb:226 alnrpi = ln(sqrt(pi)) = ln Gamma(1/2) of AS 243 (log B(1/2, df/2))

@@ -47,7 +47,7 @@ Partial Module ControlChartCalculator
         runLength = 0.0 : runLengthLo = 0.0 : runLengthHi = 0.0
         If count < 1 Then Exit Sub
 
-        Dim z As Double = ApproximationMath.SolveLowerBound(0.975)
+        Dim z As Double = ApproximationMath.StandardNormalQuantile(0.975)
         If OS.PercentorAvg = 0 Then
             Dim sum As Double = 0.0, sumSq As Double = 0.0
             For k As Integer = 1 To count

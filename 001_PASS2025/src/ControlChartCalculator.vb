@@ -382,7 +382,7 @@ Partial Module ControlChartCalculator
             ' passed as 0.00135, and the absolute value makes Q positive whatever sign the call
             ' returns.
             Expected = OC.ZorProb / 2
-            Q = Math.Abs(ApproximationMath.SolveLowerBound(Expected))
+            Q = Math.Abs(ApproximationMath.StandardNormalQuantile(Expected))
         End If
 
         If (OS.CLsSpecBy = 0) AndAlso (OS.HasShewhart = 1) Then
@@ -1117,10 +1117,10 @@ StoreResults:
             End If
         ElseIf (OS.TwoorOne = 0) Then
             Expected = OC.ZorProb / 2
-            Q = Math.Abs(ApproximationMath.SolveLowerBound(Expected))
+            Q = Math.Abs(ApproximationMath.StandardNormalQuantile(Expected))
             Rs = OC.ZorProb / 2
         Else
-            Q = Math.Abs(ApproximationMath.SolveLowerBound(OC.ZorProb))
+            Q = Math.Abs(ApproximationMath.StandardNormalQuantile(OC.ZorProb))
             Rs = OC.ZorProb
         End If
 

@@ -120,8 +120,8 @@ Module ControlLimits
             Select Case Hypo
 
                 Case ConstantTable2.ConstantHashValue(1)
-                    ' Abs makes the sign returned by SolveLowerBound irrelevant.
-                    .ZCritical = System.Math.Abs(ApproximationMath.SolveLowerBound(Control.CL))
+                    ' Abs makes the sign returned by StandardNormalQuantile irrelevant.
+                    .ZCritical = System.Math.Abs(ApproximationMath.StandardNormalQuantile(Control.CL))
                     .FTest.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Control.CL)
 
                     ' A Method outside 0 to 5 leaves Upper and Lower at zero, and the limits below
@@ -183,8 +183,8 @@ Module ControlLimits
 
                 Case ConstantTable2.ConstantHashValue(12)
                     ' Unlike the other two branches, this one passes a transformed level to
-                    ' SolveLowerBound and sets Alpha without the ConstantKeyValue(8) factor.
-                    .ZCritical = System.Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Control.CL) / ConstantTable2.ConstantKeyValue(8)))
+                    ' StandardNormalQuantile and sets Alpha without the ConstantKeyValue(8) factor.
+                    .ZCritical = System.Math.Abs(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Control.CL) / ConstantTable2.ConstantKeyValue(8)))
                     .FTest.Alpha = ConstantTable2.ConstantKeyValue(0) - Control.CL
 
                     Select Case Control.Method
@@ -242,7 +242,7 @@ Module ControlLimits
                     End If
 
                 Case Else
-                    .ZCritical = System.Math.Abs(ApproximationMath.SolveLowerBound(Control.CL))
+                    .ZCritical = System.Math.Abs(ApproximationMath.StandardNormalQuantile(Control.CL))
                     .FTest.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Control.CL)
 
                     Select Case Control.Method

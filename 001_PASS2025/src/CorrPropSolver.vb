@@ -9,9 +9,9 @@ Friend Module CorrPropSolver
 
             .ECode = ConstantTable2.ConstantHashValue(0)
             Area = (ConstantTable2.ConstantKeyValue(0) - .CL) / ConstantTable2.ConstantKeyValue(8)
-            ' Math.Abs makes CC the positive critical value whichever tail SolveLowerBound
+            ' Math.Abs makes CC the positive critical value whichever tail StandardNormalQuantile
             ' returns; C, its square, is used by type 4.
-            CC = Math.Abs(ApproximationMath.SolveLowerBound(Area))
+            CC = Math.Abs(ApproximationMath.StandardNormalQuantile(Area))
             C = CC * CC
 
             ' Rejected proportions set the error code and the ConstantKeyValue(9) width marker,

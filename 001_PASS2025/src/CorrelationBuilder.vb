@@ -143,10 +143,10 @@ Module CorrelationBuilder
         Dim row As Integer
         Dim col As Integer
         ' AltHypo + 1 sets how alpha is split. Example: AltHypo = 1 and Alpha = 0.05 pass 0.975 to
-        ' SolveLowerBound.
+        ' StandardNormalQuantile.
         sides = detail.AltHypo + 1
         probability = 1 - detail.Alpha / sides
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
         delta = detail.Delta
         ' Largest at Rbar = 0.5, giving 0.25.
         groupVariance = detail.Rbar * (1 - detail.Rbar)
@@ -228,8 +228,8 @@ Module CorrelationBuilder
         Dim col As Integer
         sides = detail.AltHypo + 1
         probability = 1 - detail.Alpha / sides
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
-        zPower = ApproximationMath.SolveLowerBound(detail.Power)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
+        zPower = ApproximationMath.StandardNormalQuantile(detail.Power)
         ' Delta is cleared first, so it reads 0 if the correlation matrix fails.
         detail.Delta = 0
         groupVariance = detail.Rbar * (1 - detail.Rbar)
@@ -305,8 +305,8 @@ Module CorrelationBuilder
         Dim col As Integer
         sides = detail.AltHypo + 1
         probability = 1 - detail.Alpha / sides
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
-        zPower = ApproximationMath.SolveLowerBound(detail.Power)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
+        zPower = ApproximationMath.StandardNormalQuantile(detail.Power)
         delta = detail.Delta
         groupVariance = detail.Rbar * (1 - detail.Rbar)
         sigmaSq = detail.Sigma * detail.Sigma

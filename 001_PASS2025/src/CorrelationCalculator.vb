@@ -34,7 +34,7 @@ Friend Module CorrelationCalculator
         ' These BigN defaults remain whenever a later check exits early.
         detail.Power = BigN
         detail.Beta = BigN
-        detail.Za = ApproximationMath.SolveLowerBound(1 - detail.Alpha)
+        detail.Za = ApproximationMath.StandardNormalQuantile(1 - detail.Alpha)
         ' The N-2 divisor below needs N > 2.
         If Not (detail.N > 2) Then Exit Sub
         Dim inputType = detail.InputType
@@ -69,8 +69,8 @@ Friend Module CorrelationCalculator
         'Remember that the z transformation is Fisher's z. This is just coincidental.
         Dim seNull, seAlt As Double
         detail.N = BigN
-        detail.Za = ApproximationMath.SolveLowerBound(1 - detail.Alpha)
-        detail.Zb = ApproximationMath.SolveLowerBound(detail.Beta)
+        detail.Za = ApproximationMath.StandardNormalQuantile(1 - detail.Alpha)
+        detail.Zb = ApproximationMath.StandardNormalQuantile(detail.Beta)
         Dim inputType = detail.InputType
         If inputType = 0 Then
             detail.CCC0 = detail.Rho0

@@ -230,11 +230,11 @@ Module CorrelationPowerSolver
             Case 1
                 'Sigma is a const. so Powers mirror image of each other
                 Zrel = ConstantTable2.ConstantKeyValue(0) - Data.Alpha
-                Betarel = ApproximationMath.SolveLowerBound(Zrel)
+                Betarel = ApproximationMath.StandardNormalQuantile(Zrel)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
                 Data.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Zrel)
             Case 2
-                Betarel = ApproximationMath.SolveLowerBound(Data.Alpha)
+                Betarel = ApproximationMath.StandardNormalQuantile(Data.Alpha)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
                 Data.PowerTrial = ApproximationMath.StandardNormalCdf(Zrel)
             ' Power is the sum of the rejection chances beyond both critical points. Each point
@@ -242,11 +242,11 @@ Module CorrelationPowerSolver
             Case 3
                 'PT# PS# AlpHA/2
                 Zrel = ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8)
-                Betarel = ApproximationMath.SolveLowerBound(Zrel)
+                Betarel = ApproximationMath.StandardNormalQuantile(Zrel)
                 Zrel = Betarel - B * Data.Diff / Data.Sigma
                 PowerA = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Zrel)
                 Zrel = Data.Alpha / ConstantTable2.ConstantKeyValue(8)
-                Zrel = ApproximationMath.SolveLowerBound(Zrel) - B * Data.Diff / Data.Sigma
+                Zrel = ApproximationMath.StandardNormalQuantile(Zrel) - B * Data.Diff / Data.Sigma
                 rule2payoff = ApproximationMath.StandardNormalCdf(Zrel)
                 'add rules to get final result
                 Data.PowerTrial = rule2payoff + PowerA

@@ -93,13 +93,13 @@ Friend Module CountDetailSolver
 
             If Tail = ConstantTable2.ConstantHashValue(1) Then
                 Z = ConstantTable2.ConstantKeyValue(0) - .Alpha
-                Q = ApproximationMath.SolveLowerBound(Z)
+                Q = ApproximationMath.StandardNormalQuantile(Z)
                 Z = -C1 - Q
                 .PowerTrial = ApproximationMath.StandardNormalCdf(Z)
                 .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
             ElseIf Tail = ConstantTable2.ConstantHashValue(2) Then
                 Z = ConstantTable2.ConstantKeyValue(0) - .Alpha
-                U = ApproximationMath.SolveLowerBound(Z)
+                U = ApproximationMath.StandardNormalQuantile(Z)
                 ' This branch differs from the other one only in the sign applied to C1.
                 Z = C1 - U
                 .PowerTrial = ApproximationMath.StandardNormalCdf(Z)

@@ -174,13 +174,13 @@ Module SampleSizeStepB
             ' two-sided.
             If altHypo = ConstantTable2.ConstantHashValue(1) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
-                zCrit = ApproximationMath.SolveLowerBound(prob)
+                zCrit = ApproximationMath.StandardNormalQuantile(prob)
                 lowerArg = -effect - zCrit
                 a.PowerTrial = ApproximationMath.StandardNormalCdf(lowerArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             ElseIf altHypo = ConstantTable2.ConstantHashValue(2) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
-                Dim zOneSided As Double = ApproximationMath.SolveLowerBound(prob)
+                Dim zOneSided As Double = ApproximationMath.StandardNormalQuantile(prob)
                 Dim upperArg As Double = effect - zOneSided
                 a.PowerTrial = ApproximationMath.StandardNormalCdf(upperArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
@@ -188,11 +188,11 @@ Module SampleSizeStepB
                 ' In the two-sided branch alpha is spread over both tails. Both critical values
                 ' come from the same probability, so zLower and zUpper are equal.
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zLower = ApproximationMath.SolveLowerBound(prob)
+                zLower = ApproximationMath.StandardNormalQuantile(prob)
                 lowerTailArg = -effect - zLower
                 lowerPower = ApproximationMath.StandardNormalCdf(lowerTailArg)
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zUpper = ApproximationMath.SolveLowerBound(prob)
+                zUpper = ApproximationMath.StandardNormalQuantile(prob)
                 upperTailArg = effect - zUpper
                 upperPower = ApproximationMath.StandardNormalCdf(upperTailArg)
                 ' Two-sided power counts rejection in either tail, so the two tail probabilities
@@ -312,23 +312,23 @@ Module SampleSizeStepC
             Dim prob As Double
             If altHypo = ConstantTable2.ConstantHashValue(1) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
-                zCrit = ApproximationMath.SolveLowerBound(prob)
+                zCrit = ApproximationMath.StandardNormalQuantile(prob)
                 lowerArg = -effect - zCrit
                 a.PowerTrial = ApproximationMath.StandardNormalCdf(lowerArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             ElseIf altHypo = ConstantTable2.ConstantHashValue(2) Then
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha
-                Dim zOneSided As Double = ApproximationMath.SolveLowerBound(prob)
+                Dim zOneSided As Double = ApproximationMath.StandardNormalQuantile(prob)
                 Dim upperArg As Double = effect - zOneSided
                 a.PowerTrial = ApproximationMath.StandardNormalCdf(upperArg)
                 a.BetaTrial = ConstantTable2.ConstantKeyValue(0) - a.PowerTrial
             Else
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zLower = ApproximationMath.SolveLowerBound(prob)
+                zLower = ApproximationMath.StandardNormalQuantile(prob)
                 lowerTailArg = -effect - zLower
                 lowerPower = ApproximationMath.StandardNormalCdf(lowerTailArg)
                 prob = ConstantTable2.ConstantKeyValue(0) - a.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zUpper = ApproximationMath.SolveLowerBound(prob)
+                zUpper = ApproximationMath.StandardNormalQuantile(prob)
                 upperTailArg = effect - zUpper
                 upperPower = ApproximationMath.StandardNormalCdf(upperTailArg)
                 a.PowerTrial = lowerPower + upperPower

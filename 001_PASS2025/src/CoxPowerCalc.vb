@@ -282,7 +282,7 @@ CheckTrial:
         If skipTrial = 0 Then
             ' Alpha is used whole here. The log-rank two-sided path divides it by
             ' ConstantKeyValue(8).
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             GoTo StartTrial
         End If
         cox.BetaTrial = ConstantTable2.ConstantKeyValue(0)

@@ -197,7 +197,7 @@ Module CoxPowerCalculator4
                 HR = ConstantTable2.ConstantKeyValue(0) - Value / ConstantTable2.ConstantKeyValue(8)
         End Select
 
-        VE = ApproximationMath.SolveLowerBound(HR)
+        VE = ApproximationMath.StandardNormalQuantile(HR)
     End Sub
 
 End Module

@@ -124,7 +124,7 @@ Module CoxPowerMath
             ' Any tails value other than the two handled ones falls through to this branch.
             rh = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
         End If
-        z = ApproximationMath.SolveLowerBound(rh)
+        z = ApproximationMath.StandardNormalQuantile(rh)
     End Sub
 
     Private Enum LoadStage As Integer

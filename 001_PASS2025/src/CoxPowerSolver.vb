@@ -88,19 +88,19 @@ Module CoxPowerSolver
             side = testType
             If side = ConstantTable2.ConstantHashValue(1) Then
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = design.ZAlpha - effect
                 design.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(arg)
             ElseIf side = ConstantTable2.ConstantHashValue(2) Then
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = -design.ZAlpha - effect
                 design.PowerTrial = ApproximationMath.StandardNormalCdf(arg)
             Else
                 ' Every testType other than the two single-tail values takes this branch, with
                 ' Alpha divided by ConstantKeyValue(8).
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha / ConstantTable2.ConstantKeyValue(8)
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = design.ZAlpha - effect
                 ApproximationMath.StandardNormalCdf(arg)
                 arg = -design.ZAlpha - effect

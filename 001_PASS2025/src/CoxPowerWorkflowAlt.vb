@@ -116,15 +116,15 @@ Module CoxPowerWorkflowAlt
         If effect <> ConstantTable2.ConstantKeyValue(9) Then
             Select Case tailType
                 Case ConstantTable2.ConstantHashValue(1)
-                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+                    cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
                     cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect)
                 Case ConstantTable2.ConstantHashValue(2)
-                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+                    cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
                     cox.PowerTrial = ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
                 Case Else
                     ' Only this branch divides Alpha by ConstantKeyValue(8) and adds both tail
                     ' terms.
-                    cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+                    cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
                     cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect) + ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
             End Select
             ' The clamp keeps PowerTrial between ConstantKeyValue(5) and ConstantKeyValue(0), so

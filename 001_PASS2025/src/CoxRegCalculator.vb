@@ -40,13 +40,13 @@ Module CoxRegCalculator
             ' and adds the power from both tails.
             Select Case NDOI
                 Case ConstantTable2.ConstantHashValue(1)
-                    CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
+                    CR.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
                     CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(CR.ZAlpha - PARAM)
                 Case ConstantTable2.ConstantHashValue(2)
-                    CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
+                    CR.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - CR.Alpha)
                     CR.PowerTrial = ApproximationMath.StandardNormalCdf(-CR.ZAlpha - PARAM)
                 Case Else
-                    CR.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CR.Alpha / ConstantTable2.ConstantKeyValue(8))
+                    CR.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - CR.Alpha / ConstantTable2.ConstantKeyValue(8))
                     CR.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(CR.ZAlpha - PARAM) + _
                         ApproximationMath.StandardNormalCdf(-CR.ZAlpha - PARAM)
             End Select

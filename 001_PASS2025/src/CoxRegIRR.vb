@@ -362,7 +362,7 @@ L7:
 state = PASS_2025.ShapeFrm2.ComputeSelectorCode(124)
 GoTo L6
 L8:
-cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
 GoTo L10
 L9:
 stage = stage Xor ConstantTable2.ConstantHashValue(36)
@@ -382,7 +382,7 @@ L10:
 stage = TrialBoundsThree.GetCaseValue(97)
 GoTo L9
 L11:
-cox.ZAlpha = ApproximationMath.SolveLowerBound(cox.Alpha)
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(cox.Alpha)
 ' This branch uses Alpha directly and flips the sign of the effect term compared with the other
 ' one-sided branch.
 zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
@@ -391,7 +391,7 @@ GoTo L13
 L12:
 ' Alpha is divided by ConstantKeyValue(8) here. The z value uses the size of the effect term,
 ' ignoring its sign.
-cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
 zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
 cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 L13:

@@ -355,7 +355,7 @@ L7:
 state = ConstantTable2.ConstantHashValue(26)
 GoTo L6
 L8:
-cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
 GoTo L10
 L9:
 stage = stage Xor ConstantTable2.ConstantHashValue(28)
@@ -375,13 +375,13 @@ L10:
 stage = ConstantTable2.ConstantHashValue(1)
 GoTo L9
 L11:
-cox.ZAlpha = ApproximationMath.SolveLowerBound(cox.Alpha)
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(cox.Alpha)
 zValue = -(logHR0 - logHR1) * scale + cox.ZAlpha
 cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 GoTo L13
 L12:
 ' The two-sided z value uses the absolute difference of logHR0 and logHR1.
-cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
 zValue = Math.Abs(logHR0 - logHR1) * scale - cox.ZAlpha
 cox.PowerTrial = ApproximationMath.StandardNormalCdf(zValue)
 L13:

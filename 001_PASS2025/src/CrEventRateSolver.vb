@@ -64,7 +64,7 @@ Step1:
 		GoTo Step0
 Step2:
 		alphaWork = ConstantTable2.ConstantKeyValue(0) - calc.Alpha
-		zTwoSided = zStat - ApproximationMath.SolveLowerBound(alphaWork)
+		zTwoSided = zStat - ApproximationMath.StandardNormalQuantile(alphaWork)
 		GoTo Step4
 Step3:
 		state2 = state2 Xor ConstantTable2.ConstantHashValue(636)
@@ -86,7 +86,7 @@ Step4:
 		GoTo Step3
 Step5:
 		alphaWork = ConstantTable2.ConstantKeyValue(0) - calc.Alpha / ConstantTable2.ConstantKeyValue(8)
-		zOneSided = zStat - ApproximationMath.SolveLowerBound(alphaWork)
+		zOneSided = zStat - ApproximationMath.StandardNormalQuantile(alphaWork)
 		GoTo Step7
 Step6:
 		state3 = state3 Xor ConstantTable2.ConstantHashValue(191)

@@ -56,11 +56,11 @@ Module CrMatchPairSolver
         ' leaves ZAlpha unchanged.
         Select Case altHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
-                Pair.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha)
+                Pair.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha)
             Case 1
-                Pair.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha)
+                Pair.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha)
             Case 2
-                Pair.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha / ConstantTable2.ConstantKeyValue(8))
+                Pair.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Pair.Alpha / ConstantTable2.ConstantKeyValue(8))
                 GoTo L9
         End Select
 L0:

@@ -325,10 +325,10 @@ Module CureModelSolver
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - .Alpha / sides
 
                 Dim zAlpha As Double
-                zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+                zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
 
                 Dim zPower As Double
-                zPower = ApproximationMath.SolveLowerBound(.Power)
+                zPower = ApproximationMath.StandardNormalQuantile(.Power)
 
                 ' The result is rounded up to a whole patient count. If eventRate equals baseRate,
                 ' effect is zero and N becomes infinite or NaN.
@@ -411,7 +411,7 @@ Module CureModelSolver
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - .Alpha / sides
 
                 Dim zAlpha As Double
-                zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+                zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
 
                 Dim powerScore As Double
 

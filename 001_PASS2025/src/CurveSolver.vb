@@ -450,7 +450,7 @@ L7:
                                     stepC = -4
                                     GoTo L7
                                 Case -165
-                                    criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha) + zStatistic
+                                    criticalValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha) + zStatistic
                                     stepC = TrialBoundsThree.GetCaseValue(97)
                                     GoTo L7
                                 Case -164

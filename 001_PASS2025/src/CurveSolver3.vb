@@ -134,17 +134,17 @@ Module CurveSolver3
                         ' Any other value leaves the sentinel in place.
                         Select Case testType - ConstantTable2.ConstantHashValue(1)
                             Case 0
-                                zCritical = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - inputs.Alpha)
+                                zCritical = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - inputs.Alpha)
                                 tailValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zCritical - shift)
                                 inputs.PowerValue = tailValue
                             Case 1
-                                inputs.PowerValue = ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(inputs.Alpha) - shift)
+                                inputs.PowerValue = ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(inputs.Alpha) - shift)
                             Case 2
                                 ' For the two-sided test, alpha is split between a lower and an
                                 ' upper critical value, and power adds the rejection probability
                                 ' beyond each one.
-                                zLower = ApproximationMath.SolveLowerBound(inputs.Alpha / ConstantTable2.ConstantKeyValue(8))
-                                zUpper = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                zLower = ApproximationMath.StandardNormalQuantile(inputs.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                zUpper = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8))
                                 lowerTail = ApproximationMath.StandardNormalCdf(zLower - shift)
                                 upperTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zUpper - shift)
                                 inputs.PowerValue = lowerTail + upperTail

@@ -37,7 +37,7 @@ Module BoundsCalculator
         ' Each If yields 1 when its mean equals the key-9 constant. Power is computed only when
         ' both flags equal hash 0; any other case drops to the key-9 results at the end.
         If If(Inputs.Mean1 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) And If(Inputs.Mean2 = ConstantTable2.ConstantKeyValue(9), 1, 0) = ConstantTable2.ConstantHashValue(0) Then
-            ' The value passed to SolveLowerBound depends on the test direction. The first case
+            ' The value passed to StandardNormalQuantile depends on the test direction. The first case
             ' uses the key-0 constant minus Alpha, and the second uses Alpha as is. Every other
             ' direction divides Alpha by the key-8 constant.
             Select Case Inputs.AltHypo
@@ -48,7 +48,7 @@ Module BoundsCalculator
                 Case Else
                     Inputs.A = Inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
-            Inputs.ZAlpha = ApproximationMath.SolveLowerBound(Inputs.A)
+            Inputs.ZAlpha = ApproximationMath.StandardNormalQuantile(Inputs.A)
             Inputs.MeanDiff = Inputs.Mean1 - Inputs.Mean2
             VarM = Inputs.SD1 * Inputs.SD1 / Inputs.N1
             VarN = Inputs.SD2 * Inputs.SD2 / Inputs.N2
@@ -72,8 +72,8 @@ Module BoundsCalculator
                     ' The margin is the sum of the Prob1 and Prob2 quantiles scaled by the group-2
                     ' standard error. The one-sided branches fill only LowerZ, because the result
                     ' step reads only LowerZ for those directions.
-                    ZProb2 = ApproximationMath.SolveLowerBound(Inputs.Prob2)
-                    Margin = (ApproximationMath.SolveLowerBound(Inputs.Prob1) + ZProb2) * Sqrt(VarN)
+                    ZProb2 = ApproximationMath.StandardNormalQuantile(Inputs.Prob2)
+                    Margin = (ApproximationMath.StandardNormalQuantile(Inputs.Prob1) + ZProb2) * Sqrt(VarN)
                     Select Case Inputs.AltHypo
                         Case ConstantTable2.ConstantHashValue(1)
                             LowerZ = (-Margin + Inputs.MeanDiff) / Sqrt(VarM) - Inputs.ZAlpha
@@ -305,7 +305,7 @@ Module CorrelationSolver
             Case 1 : AlphaTail = Alpha
             Case 2 : AlphaTail = Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        ZAlpha = ApproximationMath.SolveLowerBound(AlphaTail)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaTail)
     End Sub
 
     Private Sub SetAltHypoDirection(Counts As Integer(), R1Values As Double(), R2Values As Double(), ByRef PassCorrelations2 As PowerTypes.PassCorr2Type)

@@ -104,7 +104,7 @@ Module PowerSolver11
         Dim VarLL As Double
 
         ' ZCrit is recomputed on every call, so Alpha must be set before any trial.
-        A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
+        A.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
         LltN = (A.P2 - A.P11) / A.P2
         GltN = A.N2 / A.N1
         N1P2 = A.N1 * A.P2

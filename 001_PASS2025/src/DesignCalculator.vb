@@ -59,7 +59,7 @@ Module DesignCalculator
                 ' so the conversion must stay ahead of that line.
                 dfValue = min1 + min2 - ConstantTable2.DoubleValue(8)
                 scaled = ApproximationMath.StudentTCdf(rawValue, dfValue)
-                critical = ApproximationMath.SolveLowerBound(scaled)
+                critical = ApproximationMath.StandardNormalQuantile(scaled)
         End Select
 
         total = n1 + n2
@@ -72,18 +72,18 @@ Module DesignCalculator
             Select Case LFlag.Sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zDiff = zStat - zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     zDiff = zStat - zCrit
                     Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zLower = zStat - zCrit
                     zUpper = zStat + zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zUpper))
@@ -93,7 +93,7 @@ Module DesignCalculator
             Select Case LFlag.Sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     ' Fixed-size case: Mcd is one of two constants, set only by critical against
                     ' zCrit.
                     If critical > zCrit Then
@@ -103,7 +103,7 @@ Module DesignCalculator
                     End If
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     If critical < zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else
@@ -112,7 +112,7 @@ Module DesignCalculator
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     If critical > zCrit Or critical < -zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else

@@ -48,7 +48,7 @@ Module DetailMath
 		result.Alpha = values(ConstantTable2.ConstantHashValue(8), column)
 		result.Power = values(ConstantTable2.ConstantHashValue(6), column)
 		' Same critical-value level as ComputeResultPower uses for Mode ConstantHashValue(1).
-		result.ZValue = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
+		result.ZValue = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
 
 	End Sub
 
@@ -160,7 +160,7 @@ Module DetailMath
 				size = result.N
 
 				If result.Mode = ConstantTable2.ConstantHashValue(1) Then
-					z = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
+					z = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
 					' Math.Abs inside each root keeps Sqrt from returning NaN when a product turns
 					' negative.
 					score = Math.Sqrt(Math.Abs(size * diff * sum0 * margin * margin)) - z * sum0 * Math.Sqrt(Math.Abs(shift1))

@@ -222,13 +222,13 @@ Record:
         ' its default of zero.
         Select Case PASS.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
-                U1 = ApproximationMath.SolveLowerBound(PASS.Alpha)
+                U1 = ApproximationMath.StandardNormalQuantile(PASS.Alpha)
             Case 1
                 Temp = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
-                U1 = ApproximationMath.SolveLowerBound(Temp)
+                U1 = ApproximationMath.StandardNormalQuantile(Temp)
             Case 2
                 Temp = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha / ConstantTable2.ConstantKeyValue(8)
-                U1 = ApproximationMath.SolveLowerBound(Temp)
+                U1 = ApproximationMath.StandardNormalQuantile(Temp)
         End Select
 
         ' RR is the allocation ratio N2/N1; for example, N1 = 50 and N2 = 100 gives RR = 2. The

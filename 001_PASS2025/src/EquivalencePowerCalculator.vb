@@ -509,7 +509,7 @@ SkipCode:
         ElseIf X <= ConstantTable2.ConstantKeyValue(41) Then
             Y = ConstantTable2.ConstantKeyValue(724)
         ElseIf P2 > ConstantTable2.ConstantKeyValue(1236) Then
-            Y = ApproximationMath.SolveLowerBound(X)
+            Y = ApproximationMath.StandardNormalQuantile(X)
         ElseIf P2 < ConstantTable2.ConstantKeyValue(5) Then
             Y = ConstantTable2.ConstantKeyValue(5)
         Else
@@ -551,11 +551,11 @@ SkipCode:
             ' lower bound is solved.
             If IIBB = ConstantTable2.ConstantHashValue(2) Then
                 ScaledP2 = P2 / ConstantTable2.ConstantKeyValue(8)
-                P1 = Abs(ApproximationMath.SolveLowerBound(ScaledP2))
+                P1 = Abs(ApproximationMath.StandardNormalQuantile(ScaledP2))
             Else
-                P1 = Abs(ApproximationMath.SolveLowerBound(P2))
+                P1 = Abs(ApproximationMath.StandardNormalQuantile(P2))
             End If
-            YY = Abs(ApproximationMath.SolveLowerBound(B))
+            YY = Abs(ApproximationMath.StandardNormalQuantile(B))
 
             X = (P1 * Sqrt(A * (ConstantTable2.ConstantKeyValue(0) - A)) + YY * Sqrt(D * (ConstantTable2.ConstantKeyValue(0) - D))) / P
             X = X * X

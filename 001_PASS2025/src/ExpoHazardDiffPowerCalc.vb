@@ -224,7 +224,7 @@ Module ExpoHazardDiffPowerCalc
                 Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
 
-        ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
 
     End Sub
 

@@ -171,7 +171,7 @@ Module ExpoHazardRatePowerCalc
     Private Sub CalculateCriticalValue(ByRef Alpha As Double, ByRef ZAlpha As Double)
 
         Dim Prob As Double = ConstantTable2.ConstantKeyValue(0) - Alpha
-        ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
 
     End Sub
 

@@ -154,7 +154,7 @@ L7:
                 GoTo L7
             Case 107
                 ' ZAlpha uses the one-sided quantile of Alpha; no alternative splits it here.
-                result.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
+                result.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - result.Alpha)
                 GoTo L10
             Case 108
                 Exit Sub
@@ -578,7 +578,7 @@ L8:
                         powerState = -18
                         GoTo L8
                     Case -101
-                        zValue = ApproximationMath.SolveLowerBound(zArg)
+                        zValue = ApproximationMath.StandardNormalQuantile(zArg)
                         powerState = -24
                         GoTo L8
                     Case -100

@@ -113,7 +113,7 @@ Module FitParameterSolver
 
         confidence = ConstantTable2.ConstantKeyValue(0) - alpha
 
-        zAlpha = ApproximationMath.SolveLowerBound(confidence)
+        zAlpha = ApproximationMath.StandardNormalQuantile(confidence)
         transformed1 = ModelFormulas.ComputeBoundedValue(auc1, settings.FPR1, settings.FPR2)
         transformed2 = ModelFormulas.ComputeBoundedValue(auc2, settings.FPR1, settings.FPR2)
         deviation1 = ModelFormulas.ComputeVolatilityEstimate(settings.DataType, transformed1, ratio, settings.B, settings.FPR1, settings.FPR2, settings.MaxIters, panel)
@@ -182,7 +182,7 @@ Module FitParameterSolver
 
                 zAlpha = OptionMath.EvaluateNormalizedLog(alpha, settings.AltHypo)
                 betaProbability = ConstantTable2.ConstantKeyValue(0) - power
-                zBeta = ApproximationMath.SolveLowerBound(betaProbability)
+                zBeta = ApproximationMath.StandardNormalQuantile(betaProbability)
                 ' The value is squared next, so the sign of the difference drops out. For example,
                 ' a numerator of 3 and a difference of 0.2 give 15 and n1 = Int(225) = 225; ratio
                 ' 1.5 then gives n2 = Int(337.5) = 337. Int truncates both sizes.

@@ -17,14 +17,14 @@ Module ForceCalculator
         Select Case sides
             Case ConstantTable2.IntValue(1)
                 adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                 posMargin = (effect * rootB - zCrit * rootA) / rootDiff
                 posShift = (effect * rootA - zCrit * rootB + (varB - varA) * shift) / rootDiff
                 Mcd = ApproximationMath.StandardNormalCdf(posShift)
                 Mab = ApproximationMath.StandardNormalCdf(posMargin)
             Case ConstantTable2.IntValue(2)
                 adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                 negMargin = (-effect * rootB - zCrit * rootA) / rootDiff
                 negShift = (-effect * rootA - zCrit * rootB - (varB - varA) * shift) / rootDiff
                 Mcd = ApproximationMath.StandardNormalCdf(negShift)
@@ -33,7 +33,7 @@ Module ForceCalculator
                 ' Both tails: alpha is split by DoubleValue(8) before the complement, and each
                 ' output adds a positive-side and a negative-side term.
                 adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                 ' The margins use the magnitude of effect while the shifts keep its sign, so
                 ' flipping the sign of effect can change Mcd but not Mab.
                 posMargin = (Math.Abs(effect) * rootB - zCrit * rootA) / rootDiff
@@ -123,18 +123,18 @@ Module ForceCalculator
             Select Case LFlag.Sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zDiff = zStat - zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     zDiff = zStat - zCrit
                     Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zLower = zStat - zCrit
                     zUpper = zStat + zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zUpper))
@@ -144,7 +144,7 @@ Module ForceCalculator
             Select Case LFlag.Sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     If critical > zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else
@@ -152,7 +152,7 @@ Module ForceCalculator
                     End If
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     If critical < zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else
@@ -161,7 +161,7 @@ Module ForceCalculator
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     If critical > zCrit Or critical < -zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else

@@ -419,7 +419,7 @@ Module FreedmanPowerSolver
             Case Else
                 B = ConstantTable2.ConstantKeyValue(0) - W / ConstantTable2.ConstantKeyValue(8)
         End Select
-        X = ApproximationMath.SolveLowerBound(B)
+        X = ApproximationMath.StandardNormalQuantile(B)
     End Sub
 
 End Module

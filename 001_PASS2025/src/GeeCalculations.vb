@@ -151,7 +151,7 @@ Module GeeCalculations
         'Get first component
         '
         alphaArg = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / hypotheses
-        zAlpha = ApproximationMath.SolveLowerBound(alphaArg)
+        zAlpha = ApproximationMath.StandardNormalQuantile(alphaArg)
         logitP11 = LogTransform(detail.P11)
         logitP21 = LogTransform(detail.P21)
         ' DiffSlope is stored on detail because the power step later scales N by it.
@@ -242,9 +242,9 @@ Module GeeCalculations
         'Get start values
         '
         alphaArg = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / hypotheses
-        zAlpha = ApproximationMath.SolveLowerBound(alphaArg)
+        zAlpha = ApproximationMath.StandardNormalQuantile(alphaArg)
         ' zBeta is taken from the target Power supplied on input, not from a computed power.
-        zBeta = ApproximationMath.SolveLowerBound(detail.Power)
+        zBeta = ApproximationMath.StandardNormalQuantile(detail.Power)
         logitP11 = LogTransform(detail.P11)
         logitP21 = LogTransform(detail.P21)
         detail.DiffSlope = (logitP21 - logitP11) ^ ConstantTable2.ConstantKeyValue(8)

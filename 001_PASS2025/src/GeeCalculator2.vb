@@ -156,7 +156,7 @@ Module GeeCalculator2
 			' Now calculate the quantity we need for Power ...
 			Dim imi As Double
 			imi = 1 - Txx.Alpha / Rho4
-			YY = ApproximationMath.SolveLowerBound(imi)
+			YY = ApproximationMath.StandardNormalQuantile(imi)
 
 			' On failure here the routine returns with Power and ActualPower unchanged.
 			Call PanelCalculator.BuildRhoMatrix(Txx.Tm, Txx.Rhoo)
@@ -251,7 +251,7 @@ Module GeeCalculator2
 		Do
 
 			Tmp = 1 - Txx.Alpha / Rho4
-			ZZ = ApproximationMath.SolveLowerBound(Tmp)
+			ZZ = ApproximationMath.StandardNormalQuantile(Tmp)
 
 			Call PanelCalculator.BuildRhoMatrix(Txx.Tm, Txx.Rhoo)
 			If Txx.Rhoo.ErrFlag = 1 Then
@@ -263,7 +263,7 @@ Module GeeCalculator2
 			V1 = Logit(Txx.P11)
 			Txx.DiffSlope = V2 - V1
 			Txx.ErrFlag = 1
-			x1 = ApproximationMath.SolveLowerBound(Txx.Power)
+			x1 = ApproximationMath.StandardNormalQuantile(Txx.Power)
 			Call BuildQMatrices(Txx.Tm.M, Txx.Tm.Times, Txx.Qs)
 
 			Dim RESTM As Double = (1 - Txx.Rbar) * Txx.P21 * (1 - Txx.P21) + Txx.Rbar * Txx.P11 * (1 - Txx.P11)

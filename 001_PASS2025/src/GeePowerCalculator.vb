@@ -266,7 +266,7 @@ Module GeePowerCalculator
 
         ' Alpha is divided by ConstantKeyValue(8) before the lower-bound quantile is solved.
         alphaLevel = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-        zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+        zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
         ' The absolute value keeps the square root real whatever the sign of the product.
         zPower = Math.Sqrt(Math.Abs(detail.Ni(0) * weightedVariance)) - zAlpha
         detail.ActualPower = ApproximationMath.StandardNormalCdf(zPower)

@@ -572,7 +572,7 @@ GetExit_Joined:
         ' 0.975. With AltHypo = 0 it gives 0.95.
         zalphahalfsided = 1.0# - CntDetail.Alpha / (CntDetail.AltHypo + 1)
         Dim Qinv_1_minus_siglevel_div_1_plus_alt As Double
-        Qinv_1_minus_siglevel_div_1_plus_alt = ApproximationMath.SolveLowerBound(zalphahalfsided)
+        Qinv_1_minus_siglevel_div_1_plus_alt = ApproximationMath.StandardNormalQuantile(zalphahalfsided)
         Dim N1 As Double
         Dim Gamma1_0, Gamma2_0, Gamma1_1, Gamma2_1 As Double
         Dim Tm_min, Tm_max As Double
@@ -738,9 +738,9 @@ GetActualPow_Bad:
         Dim zalphahalfsided As Double
         zalphahalfsided = 1.0# - CntDetail.Alpha / (CntDetail.AltHypo + 1)
         Dim Qinv_1_minus_siglevel_div_1_plus_alt As Double
-        Qinv_1_minus_siglevel_div_1_plus_alt = ApproximationMath.SolveLowerBound(zalphahalfsided)
+        Qinv_1_minus_siglevel_div_1_plus_alt = ApproximationMath.StandardNormalQuantile(zalphahalfsided)
         Dim Qinv_PWR As Double
-        Qinv_PWR = ApproximationMath.SolveLowerBound(CntDetail.Power)
+        Qinv_PWR = ApproximationMath.StandardNormalQuantile(CntDetail.Power)
         'Also compute the slopes with the givens.
         Dim Gamma1_0, Gamma2_0, Gamma1_1, Gamma2_1 As Double
         Dim Tm_min, Tm_max As Double

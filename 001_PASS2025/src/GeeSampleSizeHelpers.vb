@@ -125,7 +125,7 @@ Friend Module GeeSampleSizeHelpers
         ' changes the critical value zAlpha.
         Dim groups As Double = detail.AltHypo + ConstantTable2.ConstantHashValue(1)
         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / groups
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
         delta = detail.Delta
         ' This product is zero when Rbar is zero or equals ConstantKeyValue(0). The later Double
         ' divisions then give infinity or NaN instead of raising an exception.
@@ -182,8 +182,8 @@ Friend Module GeeSampleSizeHelpers
 
         Dim groups As Double = detail.AltHypo + ConstantTable2.ConstantHashValue(1)
         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / groups
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
-        zBeta = ApproximationMath.SolveLowerBound(detail.Power)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
+        zBeta = ApproximationMath.StandardNormalQuantile(detail.Power)
         binomialVariance = detail.Rbar * (ConstantTable2.ConstantKeyValue(0) - detail.Rbar)
         variance = detail.Sigma * detail.Sigma
         sampleSize = detail.N
@@ -235,8 +235,8 @@ Friend Module GeeSampleSizeHelpers
 
         Dim groups As Double = detail.AltHypo + ConstantTable2.ConstantHashValue(1)
         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / groups
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
-        zBeta = ApproximationMath.SolveLowerBound(detail.Power)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
+        zBeta = ApproximationMath.StandardNormalQuantile(detail.Power)
         delta = detail.Delta
         binomialVariance = detail.Rbar * (ConstantTable2.ConstantKeyValue(0) - detail.Rbar)
         variance = detail.Sigma * detail.Sigma

@@ -251,7 +251,7 @@ Module GeeSolver
 
         ' Two-sided test: alpha 0.05 gives y1 = 0.975.
         y1 = 1.0 - NDO.Alpha / 2.0
-        ZA = ApproximationMath.SolveLowerBound(y1)
+        ZA = ApproximationMath.StandardNormalQuantile(y1)
 
         ' Power is taken at the total Ni(0), so the same F3 applies to any total with the same
         ' allocation proportions.

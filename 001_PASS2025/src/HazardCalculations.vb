@@ -223,7 +223,7 @@ Friend Module HazardCalculations
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
         End If
 
-        ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
 
     End Sub
 End Module

@@ -165,7 +165,7 @@ Friend Module HazardPowerCalculator
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
         End If
 
-        ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
 
     End Sub
 End Module

@@ -175,13 +175,13 @@ Module HeteroPowerCalculator
                 ' Any other value is two-sided, with Alpha divided by ConstantKeyValue(8).
                 Select Case .AltHypo
                     Case ConstantTable2.ConstantHashValue(1)
-                        .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
+                        .ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                         .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.ZAlpha - ZCompute)
                     Case ConstantTable2.ConstantHashValue(2)
-                        .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
+                        .ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                         .PowerTrial = ApproximationMath.StandardNormalCdf(-.ZAlpha - ZCompute)
                     Case Else
-                        .ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha / ConstantTable2.ConstantKeyValue(8))
+                        .ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha / ConstantTable2.ConstantKeyValue(8))
                         .PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(.ZAlpha - ZCompute) + ApproximationMath.StandardNormalCdf(-.ZAlpha - ZCompute)
                 End Select
 

@@ -42,7 +42,7 @@ Module HydraulicCalculator
         ' ConstantKeyValue(207).
         If (DalCa < ConstantTable2.ConstantKeyValue(11) And Falca > ConstantTable2.ConstantKeyValue(0) And Fgs > ConstantTable2.ConstantKeyValue(5)) Then
 
-            Dim Fwsm15 As Double = ApproximationMath.SolveLowerBound(m)
+            Dim Fwsm15 As Double = ApproximationMath.StandardNormalQuantile(m)
             Dim cbdx15, cbd15, cbd20, FMbm As Double
             cbdx15 = Math.Sqrt(AlCa) * Fwsm15
             Dim Dgsca As Double = ConstantTable2.ConstantKeyValue(0) - DalCa
@@ -73,7 +73,7 @@ Module HydraulicCalculator
         Dim DalCa As Double = (ConstantTable2.ConstantKeyValue(0) - Vmin) / ConstantTable2.ConstantKeyValue(8)
         Dim Falca As Double = AlCa - ConstantTable2.ConstantKeyValue(0)
         If (DalCa < ConstantTable2.ConstantKeyValue(11) And Falca > ConstantTable2.ConstantKeyValue(0) And Fgs > ConstantTable2.ConstantKeyValue(5)) Then
-            Dim Fwsm15 As Double = ApproximationMath.SolveLowerBound(m)
+            Dim Fwsm15 As Double = ApproximationMath.StandardNormalQuantile(m)
             Dim cbdx15 As Double = Math.Sqrt(AlCa) * Fwsm15
             Dim Fbmca As Double = AlCa * Falca * (G / Fgs) ^ ConstantTable2.ConstantKeyValue(8)
             ' Here cbd15 holds the complement that CalculateG calls Dgsca, and CbdS5 matches

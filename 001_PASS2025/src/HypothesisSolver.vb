@@ -42,7 +42,7 @@ Module HypothesisSolver
       ' One- and two-sided cases divide DeltaIncrement by LookupRow, e.g. 0.05 and 2 give 0.025;
       ' Equivalence uses it undivided.
       Dim ZDeltaIncrement As Double = DeltaIncrement / LookupRow
-      Dim ZSampleIncrement As Double = Abs(ApproximationMath.SolveLowerBound(ZDeltaIncrement))
+      Dim ZSampleIncrement As Double = Abs(ApproximationMath.StandardNormalQuantile(ZDeltaIncrement))
 
       Dim Direction2 As Enums._AltHypoDirection2 = Direction
       ' Range has no case here, so t2 stays 0 and the function returns 0.
@@ -68,7 +68,7 @@ Module HypothesisSolver
          ' bound.
          Case Enums._AltHypoDirection2.Equivalence
             ZDeltaIncrement = DeltaIncrement
-            ZSampleIncrement = Abs(ApproximationMath.SolveLowerBound(ZDeltaIncrement))
+            ZSampleIncrement = Abs(ApproximationMath.StandardNormalQuantile(ZDeltaIncrement))
             SampleIncrement = Sqrt(T1Equiv) * (Log(AltDeltaOR) - Log(p2)) / ZIncrement
             AltDelta = SampleIncrement - ZSampleIncrement
             t2 = ApproximationMath.StandardNormalCdf(AltDelta)

@@ -63,7 +63,7 @@ Module HypothesisSolverA
                 If direction = ConstantTable2.ConstantHashValue(1) Then
                     Dim shift As Double = effectSize * Math.Sqrt(sampleSize)
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                    Dim upperZ As Double = shift - ApproximationMath.SolveLowerBound(probability)
+                    Dim upperZ As Double = shift - ApproximationMath.StandardNormalQuantile(probability)
                     power = ApproximationMath.StandardNormalCdf(upperZ)
                     beta = ConstantTable2.ConstantKeyValue(0) - power
                     Return
@@ -73,7 +73,7 @@ Module HypothesisSolverA
                 If direction = ConstantTable2.ConstantHashValue(2) Then
                     Dim lowerShift As Double = effectSize * Math.Sqrt(sampleSize)
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                    Dim lowerZ As Double = lowerShift + ApproximationMath.SolveLowerBound(probability)
+                    Dim lowerZ As Double = lowerShift + ApproximationMath.StandardNormalQuantile(probability)
                     beta = ApproximationMath.StandardNormalCdf(lowerZ)
                     power = ConstantTable2.ConstantKeyValue(0) - beta
                     Return
@@ -83,10 +83,10 @@ Module HypothesisSolverA
                 ' by one quantile.
                 Dim twoSidedShift As Double = effectSize * Math.Sqrt(sampleSize)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                Dim lowerShiftZ As Double = twoSidedShift - ApproximationMath.SolveLowerBound(probability)
+                Dim lowerShiftZ As Double = twoSidedShift - ApproximationMath.StandardNormalQuantile(probability)
                 Dim secondShift As Double = effectSize * Math.Sqrt(sampleSize)
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperShift = secondShift + ApproximationMath.SolveLowerBound(probability)
+                upperShift = secondShift + ApproximationMath.StandardNormalQuantile(probability)
                 power = ApproximationMath.StandardNormalCdf(lowerShiftZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift)
                 beta = ConstantTable2.ConstantKeyValue(0) - power
             End If

@@ -102,7 +102,7 @@ Module HypothesisSolverB
                 If direction = ConstantTable2.ConstantHashValue(1) Then
                     Dim shift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                    Dim upperZ As Double = shift - ApproximationMath.SolveLowerBound(probability)
+                    Dim upperZ As Double = shift - ApproximationMath.StandardNormalQuantile(probability)
                     power = ApproximationMath.StandardNormalCdf(upperZ)
                     beta = ConstantTable2.ConstantKeyValue(0) - power
                     Return
@@ -110,7 +110,7 @@ Module HypothesisSolverB
                 If direction = ConstantTable2.ConstantHashValue(2) Then
                     Dim lowerShift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
                     probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                    Dim lowerZ As Double = lowerShift + ApproximationMath.SolveLowerBound(probability)
+                    Dim lowerZ As Double = lowerShift + ApproximationMath.StandardNormalQuantile(probability)
                     beta = ApproximationMath.StandardNormalCdf(lowerZ)
                     power = ConstantTable2.ConstantKeyValue(0) - beta
                     Return
@@ -118,10 +118,10 @@ Module HypothesisSolverB
                 ' Any other TailCode value falls through to the two-tailed sum.
                 Dim twoSidedShift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                Dim lowerShiftZ As Double = twoSidedShift - ApproximationMath.SolveLowerBound(probability)
+                Dim lowerShiftZ As Double = twoSidedShift - ApproximationMath.StandardNormalQuantile(probability)
                 Dim secondShift As Double = effectSize * Math.Sqrt(effectiveSize / ConstantTable2.ConstantKeyValue(8))
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                upperShift = secondShift + ApproximationMath.SolveLowerBound(probability)
+                upperShift = secondShift + ApproximationMath.StandardNormalQuantile(probability)
                 power = ApproximationMath.StandardNormalCdf(lowerShiftZ) + ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift)
                 beta = ConstantTable2.ConstantKeyValue(0) - power
             End If

@@ -642,7 +642,7 @@ Module Interpolation
 		lower = ConstantTable2.ConstantKeyValue(9)
 		upper = ConstantTable2.ConstantKeyValue(9)
 		If p > ConstantTable2.ConstantKeyValue(5) And n > ConstantTable2.ConstantHashValue(0) Then
-			z = System.Math.Abs(ApproximationMath.SolveLowerBound(alpha / ConstantTable2.ConstantKeyValue(8)))
+			z = System.Math.Abs(ApproximationMath.StandardNormalQuantile(alpha / ConstantTable2.ConstantKeyValue(8)))
 			' Abs keeps the square root defined if p * (complement of p) comes out slightly
 			' negative.
 			margin = z * System.Math.Sqrt(System.Math.Abs(p * (ConstantTable2.ConstantKeyValue(0) - p) / n))

@@ -126,7 +126,7 @@ Module IterationSolver
                         psi0 *= scale
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 1 ' normal
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -150,7 +150,7 @@ Module IterationSolver
                         psi0 *= scale
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 3
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ' Case 3 evaluates the variance term with R1 where the other cases use R0.
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R1 * current.R1
@@ -174,7 +174,7 @@ Module IterationSolver
                         psi0 *= scale
                         current.PowerTrial = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 1 ' normal
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -192,7 +192,7 @@ Module IterationSolver
                         psi0 *= scale
                         current.PowerTrial = ApproximationMath.NoncentralTCdf(critical, P2, psi0)
                     Case 3
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R1 * current.R1
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -225,7 +225,7 @@ Module IterationSolver
                         ' relies on the ordering critical <= mirrored set by the swap above.
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (lowerValue - upperValue)
                     Case 1 ' normal
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         mirrored = -critical
                         If mirrored < critical Then
                             NumericHelpers.SwapDoubleRefs(mirrored, critical)
@@ -257,7 +257,7 @@ Module IterationSolver
                         lowerValue = ApproximationMath.NoncentralTCdf(mirrored, P2, psi0)
                         current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - (lowerValue - upperValue)
                     Case 3
-                        critical = ApproximationMath.SolveLowerBound(Varjunk)
+                        critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                         mirrored = -critical
                         If mirrored < critical Then
                             NumericHelpers.SwapDoubleRefs(mirrored, critical)

@@ -134,7 +134,7 @@ label6:
                 ' Sigma = 6 both give zDelta = 0.5. A Sigma of zero gives Infinity.
                 Dim zDelta As Double = Math.Abs(model.Delta / model.Sigma)
                 quantileArgument = ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(quantileArgument)
+                zAlpha = ApproximationMath.StandardNormalQuantile(quantileArgument)
                 ' The Abs inside Sqrt stops a negative quotient, such as one from a negative
                 ' rhoFactor, from becoming NaN. Its magnitude is used instead.
                 powerValue = zDelta * Math.Sqrt(Math.Abs(model.M1 * model.K00 / (rhoFactor * sumRatios))) - zAlpha

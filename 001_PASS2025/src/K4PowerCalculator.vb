@@ -28,7 +28,7 @@ Module K4PowerCalculator
         ' Only the magnitude matters: Delta = -3 and Sigma = 2 give vd8 = 1.5.
         Dim vd8 As Double = System.Math.Abs(mmv.Delta / mmv.Sigma)
         Dim x2 As Double = ConstantTable2.ConstantKeyValue(0) - mmv.Alpha / ConstantTable2.ConstantKeyValue(8)
-        Dim zz As Double = ApproximationMath.SolveLowerBound(x2)
+        Dim zz As Double = ApproximationMath.StandardNormalQuantile(x2)
         ' Abs keeps the Sqrt argument non-negative, so a negative vv3 never produces NaN.
         Dim zPower As Double = vd8 * System.Math.Sqrt(System.Math.Abs(mmv.C1 * mmv.M1 * mmv.K00 / (vv3 * ratioSum))) - zz
         mmv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)

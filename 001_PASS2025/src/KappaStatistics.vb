@@ -149,19 +149,19 @@ Friend Module KappaStatistics
                 ' Splits 1 - CC over two tails, so CC 0.95 gives 0.975. The width is the full
                 ' interval, 2*z*SE.
                 Dim level As Double = (detail.CC + 1.0) / 2.0
-                zValue = Math.Abs(ApproximationMath.SolveLowerBound(level))
+                zValue = Math.Abs(ApproximationMath.StandardNormalQuantile(level))
                 detail.CI.UpperCL = detail.Kappa + zValue * detail.SE
                 detail.CI.LowerCL = detail.Kappa - zValue * detail.SE
                 detail.WTrial = detail.CI.UpperCL - detail.CI.LowerCL
             Case 1
                 'Upper limit
-                zValue = Math.Abs(ApproximationMath.SolveLowerBound(detail.CC))
+                zValue = Math.Abs(ApproximationMath.StandardNormalQuantile(detail.CC))
                 detail.CI.UpperCL = detail.Kappa + zValue * detail.SE
                 detail.CI.LowerCL = ConstantTable2.ConstantKeyValue(49)
                 detail.WTrial = detail.CI.UpperCL - detail.Kappa
             Case 2
                 'Lower limit
-                zValue = Math.Abs(ApproximationMath.SolveLowerBound(detail.CC))
+                zValue = Math.Abs(ApproximationMath.StandardNormalQuantile(detail.CC))
                 ' Kappa cannot exceed 1, so 1 is the fixed upper limit.
                 detail.CI.UpperCL = 1.0
                 detail.CI.LowerCL = detail.Kappa - zValue * detail.SE

@@ -345,7 +345,7 @@ Module LimitCalculator
                 Case ConstantTable2.ConstantHashValue(1)
                     CLim.Value = Count1 / Count2
                     logRatio = Math.Log(CLim.Value)
-                    zValue = ApproximationMath.SolveLowerBound(tailProb)
+                    zValue = ApproximationMath.StandardNormalQuantile(tailProb)
                     seLog = Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / Count1 + ConstantTable2.ConstantKeyValue(0) / Count2)
                     CLim.Lower = logRatio - zValue * seLog
                     ' Limits on the log scale are brought back with Exp only below the

@@ -10,7 +10,7 @@ Friend Module LogRankPowerCalc2
     Private Sub ComputeCriticalZ(ByRef Alpha As Double, ByRef ZAlpha As Double)
 
         Dim Complement As Double = ConstantTable2.ConstantKeyValue(0) - Alpha
-        ZAlpha = ApproximationMath.SolveLowerBound(Complement)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Complement)
 
     End Sub
 #End Region

@@ -509,8 +509,8 @@ Friend Module LogRankPowerCalc4
 
                 Dim p_alp As Double = ConstantTable2.ConstantKeyValue(0) - .Alpha / lpsen
 
-                z_alp = ApproximationMath.SolveLowerBound(p_alp)
-                z_bet = ApproximationMath.SolveLowerBound(.Power)
+                z_alp = ApproximationMath.StandardNormalQuantile(p_alp)
+                z_bet = ApproximationMath.StandardNormalQuantile(.Power)
 
                 .E1 = ((z_alp + z_bet) / TauL) ^ ConstantTable2.ConstantKeyValue(8) 'set the variance to obtain 1-beta
 
@@ -585,7 +585,7 @@ Friend Module LogRankPowerCalc4
 
                 Dim p_alp As Double = ConstantTable2.ConstantKeyValue(0) - .Alpha / lpsen
 
-                z_alp = ApproximationMath.SolveLowerBound(p_alp)
+                z_alp = ApproximationMath.StandardNormalQuantile(p_alp)
 
                 QmAccType = .AccType
 

@@ -241,7 +241,7 @@ Module LogRankPowerCalculator
             ' value Z depends on the hypothesis side.
             If G.AltHypo = ConstantTable2.ConstantHashValue(12) Then T1 = ConstantTable2.ConstantKeyValue(8)
             Dim Z1 As Double = ConstantTable2.ConstantKeyValue(0) - G.Alpha / T1
-            Dim Z As Double = ApproximationMath.SolveLowerBound(Z1)
+            Dim Z As Double = ApproximationMath.StandardNormalQuantile(Z1)
             Dim U1 As Double
             Dim N1G2 As Double
             Dim N2G2 As Double

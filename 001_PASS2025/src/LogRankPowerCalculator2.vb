@@ -397,6 +397,6 @@ LowerTail:
 BothTails:
         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
 Solve:
-        zValue = ApproximationMath.SolveLowerBound(probability)
+        zValue = ApproximationMath.StandardNormalQuantile(probability)
     End Sub
 End Module

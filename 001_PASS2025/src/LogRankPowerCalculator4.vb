@@ -426,7 +426,7 @@ Partial Module LogRankPowerCalculator4
             Case Else
                 ZALT = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        RETU = ApproximationMath.SolveLowerBound(ZALT)
+        RETU = ApproximationMath.StandardNormalQuantile(ZALT)
         ComputeAlphaQuantile = RETU
     End Function
     '

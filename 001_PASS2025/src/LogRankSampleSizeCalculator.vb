@@ -214,7 +214,7 @@ Module LogRankSampleSizeCalculator
             ' critical z is found.
             Dim alphaTail As Double = ConstantTable2.ConstantKeyValue(0) - x.Alpha / sides
 
-            zAlpha = ApproximationMath.SolveLowerBound(alphaTail)
+            zAlpha = ApproximationMath.StandardNormalQuantile(alphaTail)
 
             ' Mean event chance for a patient entering uniformly over the accrual time Ta and then
             ' followed for Tf, under exponential hazard L1: 1 - (exp(-L1*Tf) - exp(-L1*(Ta+Tf))) /

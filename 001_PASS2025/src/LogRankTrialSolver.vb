@@ -280,8 +280,8 @@ Module LogRankTrialSolver
             ' critical value is taken at a different level for that hypothesis type.
             OALPHA = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / Sides
 
-            RS = ApproximationMath.SolveLowerBound(OALPHA)
-            XX = ApproximationMath.SolveLowerBound(Temp.Power)
+            RS = ApproximationMath.StandardNormalQuantile(OALPHA)
+            XX = ApproximationMath.StandardNormalQuantile(Temp.Power)
             ' Ceiling rounds N up, so it never falls short of the value the formula gives. Power
             ' below is then evaluated at this whole N, not the fractional one.
             Temp.N = Math.Ceiling(((T * RS + S * XX) / RT) ^ ConstantTable2.ConstantKeyValue(8))
@@ -348,7 +348,7 @@ Module LogRankTrialSolver
 
             OALPHA = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / Sides
 
-            RS = ApproximationMath.SolveLowerBound(OALPHA)
+            RS = ApproximationMath.StandardNormalQuantile(OALPHA)
             If Temp.L0 < Temp.L1 Then
                 ZBETA = -T / S * RS + Math.Sqrt(Temp.N) * RT / S
             Else

@@ -75,12 +75,12 @@ Module LogRegCiCalculator
         ' AltHypo 0 uses the whole Alpha in one tail. Any other value divides Alpha by
         ' ConstantKeyValue(8) across both tails.
         If (LogRegTypeR.AltHypo = 0) Then
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha)
         Else
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
         End If
 
-        ZBeta = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Power)
+        ZBeta = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Power)
         ' BinaryTable receives P1 and OddsRatio ByRef, so it can overwrite the caller's P1 or
         ' OddsRatio depending on P1orOR.
         BinaryTable(P0, P1, OddsRatio, LogOddsRatio, LogRegTypeR.P1orOR)
@@ -123,9 +123,9 @@ Module LogRegCiCalculator
         End If
 
         If (LogRegTypeR.AltHypo = 0) Then
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha)
         Else
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
         End If
 
         BinaryTable(P0, P1, OddsRatio, LogOddsRatio, LogRegTypeR.P1orOR)

@@ -126,7 +126,7 @@ TwoSidedState:
                 state2 = 12
                 GoTo TwoSidedState
             Case 187
-                zValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+                zValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
                 state2 = 9
                 GoTo TwoSidedState
             Case 188
@@ -147,7 +147,7 @@ TwoSidedStart:
         GoTo TwoSidedState
 
 UpperStart:
-        zOneSided = ApproximationMath.SolveLowerBound(alpha)
+        zOneSided = ApproximationMath.StandardNormalQuantile(alpha)
         GoTo UpperInit
 UpperState:
         state3 = state3 Xor ConstantTable2.ConstantHashValue(61)
@@ -176,7 +176,7 @@ UpperInit:
 ' The lower one-sided case runs straight through: difference is oddsRatio minus lowerBound, and
 ' upperBound is left untouched.
 LowerStart:
-        zLower = ApproximationMath.SolveLowerBound(alpha)
+        zLower = ApproximationMath.StandardNormalQuantile(alpha)
         lowerOneSided = logOdds - zLower * stdError
         lowerBound = Exp(lowerOneSided)
         GoTo SetDifference

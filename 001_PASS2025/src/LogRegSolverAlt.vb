@@ -129,7 +129,7 @@ TwoSidedState:
                 state2 = 6
                 GoTo TwoSidedState
             Case 176
-                zValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+                zValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
                 state2 = ConstantTable2.ConstantHashValue(0)
                 GoTo TwoSidedState
             Case 177
@@ -140,7 +140,7 @@ TwoSidedStart:
         GoTo TwoSidedState
 
 UpperStart:
-        zOneSided = ApproximationMath.SolveLowerBound(alpha)
+        zOneSided = ApproximationMath.StandardNormalQuantile(alpha)
         GoTo UpperInit
 UpperState:
         state3 = state3 Xor ConstantTable2.ConstantHashValue(681)
@@ -168,7 +168,7 @@ UpperInit:
 
 ' The lower one-sided difference is oddsRatio minus lowerBound; upperBound is untouched.
 LowerStart:
-        zLower = ApproximationMath.SolveLowerBound(alpha)
+        zLower = ApproximationMath.StandardNormalQuantile(alpha)
         lowerOneSided = logOdds - zLower * stdError
         lowerBound = Exp(lowerOneSided)
         GoTo SetDifference

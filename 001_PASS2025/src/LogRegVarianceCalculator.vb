@@ -27,12 +27,12 @@ Module LogRegVarianceCalculator
         N = ConstantTable2.ConstantKeyValue(0)
         If OddsRatio <> ConstantTable2.ConstantKeyValue(0) Then
             If (AltHypo = 0) Then
-                ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha)
+                ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha)
             Else
-                ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
+                ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
             End If
 
-            ZBeta = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Power)
+            ZBeta = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Power)
             Variance = ConstantTable2.ConstantKeyValue(9)
             LogOddsRatio = ConstantTable2.ConstantKeyValue(9)
             CalcCellVariance(PropA, PropB, BaseProb, OddsRatio, Factor, AssocRatio, Variance, LogOddsRatio)
@@ -78,9 +78,9 @@ Module LogRegVarianceCalculator
         End If
 
         If (AltHypo = 0) Then
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha)
         Else
-            ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
+            ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8))
         End If
 
         Variance = ConstantTable2.ConstantKeyValue(9)

@@ -117,7 +117,7 @@ label5:
             Case -175
                 Dim zDelta As Double = Math.Abs(model.Delta / model.Sigma)
                 quantileArgument = ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(quantileArgument)
+                zAlpha = ApproximationMath.StandardNormalQuantile(quantileArgument)
                 ' rhoFactor and sumRatios must already be set here. The Abs inside Sqrt stops a
                 ' negative quotient from becoming NaN.
                 powerValue = zDelta * Math.Sqrt(Math.Abs(model.C1 * model.K1 * model.M00 / (rhoFactor * sumRatios))) - zAlpha

@@ -129,7 +129,7 @@ ContinueTail:
 
     ''' <summary>
     ''' Computes power and beta for mean against both lowerLimit and upperLimit. When useNormal is
-    ''' set, SolveLowerBound gives the critical value. Otherwise EvaluateRegionA gives it, with
+    ''' set, StandardNormalQuantile gives the critical value. Otherwise EvaluateRegionA gives it, with
     ''' degrees = sampleSize minus the ConstantKeyValue(0) entry. Only power and beta are written.
     ''' </summary>
     Private Sub ComputeProbability(ByRef alpha As Double, ByRef mean As Double, ByRef lowerLimit As Double, ByRef upperLimit As Double, ByRef deviation As Double, ByRef sampleSize As Double, ByRef power As Double, ByRef beta As Double, ByVal useNormal As Boolean)
@@ -157,7 +157,7 @@ ContinueTail:
         Dim argument As Double
         If normalFlag = 0 Then
             argument = ConstantTable2.ConstantKeyValue(0) - alpha
-            criticalValue = ApproximationMath.SolveLowerBound(argument)
+            criticalValue = ApproximationMath.StandardNormalQuantile(argument)
         Else
             degrees = sampleSize - ConstantTable2.ConstantKeyValue(0)
             argument = ConstantTable2.ConstantKeyValue(0) - alpha

@@ -157,7 +157,7 @@ ContinueTail:
         Dim argument As Double
         If normalFlag = 0 Then
             argument = ConstantTable2.ConstantKeyValue(0) - alpha
-            criticalValue = ApproximationMath.SolveLowerBound(argument)
+            criticalValue = ApproximationMath.StandardNormalQuantile(argument)
         Else
             degrees = sampleSize - ConstantTable2.ConstantKeyValue(0)
             argument = ConstantTable2.ConstantKeyValue(0) - alpha

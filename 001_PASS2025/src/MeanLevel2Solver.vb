@@ -58,7 +58,7 @@ Module MeanLevel2Solver
         ' Power is evaluated only for a positive variance factor. Otherwise the fixed power/beta
         ' pair below is stored.
         If rtry2 > ConstantTable2.ConstantKeyValue(5) Then
-            zalpha = ApproximationMath.SolveLowerBound(ralpha)
+            zalpha = ApproximationMath.StandardNormalQuantile(ralpha)
             ' Abs keeps Sqrt defined when powtrial is negative, for example when M is small enough
             ' to make r negative.
             alpha = rtry1 * Math.Sqrt(Math.Abs(powtrial / rtry2)) - zalpha

@@ -35,7 +35,7 @@ Module MeanLevel2Trials
         A = ConstantTable2.ConstantKeyValue(0) - Q.Alpha / ConstantTable2.ConstantKeyValue(8)
         ' The critical value depends only on Alpha, so it is solved once, before any variance
         ' terms.
-        Q1 = ApproximationMath.SolveLowerBound(A)
+        Q1 = ApproximationMath.StandardNormalQuantile(A)
         Sigmastar = ConstantTable2.ConstantKeyValue(0) + (Q.M - ConstantTable2.ConstantKeyValue(0)) * Q.Rho1 - Q.M * Q.Rho2
         DeltaS = Abs(Q.Delta / Q.Sigma)
         Vary = Q.C * DeltaStar * Q.M

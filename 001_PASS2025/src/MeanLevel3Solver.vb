@@ -60,7 +60,7 @@ Module MeanLevel3Solver
         rtry2 = (Solution.Rho2 * Solution.M * r + r3) * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / rttr)
         ' With a nonpositive factor, the fixed power/beta pair is stored instead of a square root.
         If rtry2 > ConstantTable2.ConstantKeyValue(5) Then
-            zalpha = ApproximationMath.SolveLowerBound(ralpha)
+            zalpha = ApproximationMath.StandardNormalQuantile(ralpha)
             alpha = rtry1 * Math.Sqrt(Math.Abs(powtrial / rtry2)) - zalpha
             Solution.PowerTrial = ApproximationMath.StandardNormalCdf(alpha)
             Solution.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Solution.PowerTrial

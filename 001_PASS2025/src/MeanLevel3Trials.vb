@@ -60,7 +60,7 @@ Module MeanLevel3Trials
             Q.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0)
         Else
-            FReturn = ApproximationMath.SolveLowerBound(Vn)
+            FReturn = ApproximationMath.StandardNormalQuantile(Vn)
             Q1 = DeltaS * Sqrt(Abs(VarZ11 / VarZa)) - FReturn
             Q.PowerTrial = ApproximationMath.StandardNormalCdf(Q1)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial

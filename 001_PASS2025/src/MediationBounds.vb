@@ -73,7 +73,7 @@ Module MediationBounds
             ' AltHypo 1 splits alpha over two tails. Alpha 0.05 gives 0.975, against 0.95
             ' one-sided.
             Dim AlphaTerm As Double = 1.0 - MedType.Alpha / Tails
-            Dim Shift As Double = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
+            Dim Shift As Double = ZStat - ApproximationMath.StandardNormalQuantile(AlphaTerm)
 
             TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
 

@@ -58,7 +58,7 @@ Module MediationBoundsByDataType
                         End If
                         ' Two-sided splits alpha, so 0.05 gives 0.975 against 0.95 one-sided.
                         AlphaTerm = 1.0 - MedType.Alpha / Tails
-                        Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
+                        Shift = ZStat - ApproximationMath.StandardNormalQuantile(AlphaTerm)
                         TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                         TypeII = 1.0 - TypeI
                         Exit Sub
@@ -116,7 +116,7 @@ Module MediationBoundsByDataType
 
                     ZStat = Math.Sqrt(Math.Abs(MedType.N * Num / Denom))
                     AlphaTerm = 1.0 - MedType.Alpha / Tails
-                    Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
+                    Shift = ZStat - ApproximationMath.StandardNormalQuantile(AlphaTerm)
                     TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                     TypeII = 1.0 - TypeI
                     Exit Sub
@@ -147,7 +147,7 @@ Module MediationBoundsByDataType
                             Tails = 1.0
                         End If
                         AlphaTerm = 1.0 - MedType.Alpha / Tails
-                        Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
+                        Shift = ZStat - ApproximationMath.StandardNormalQuantile(AlphaTerm)
                         TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                         TypeII = 1.0 - TypeI
                         Exit Sub
@@ -215,7 +215,7 @@ Module MediationBoundsByDataType
 
                     ZStat = Math.Sqrt(Math.Abs(MedType.N * Num / Denom))
                     AlphaTerm = 1.0 - MedType.Alpha / Tails
-                    Shift = ZStat - ApproximationMath.SolveLowerBound(AlphaTerm)
+                    Shift = ZStat - ApproximationMath.StandardNormalQuantile(AlphaTerm)
                     TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
                     TypeII = 1.0 - TypeI
                     Exit Sub

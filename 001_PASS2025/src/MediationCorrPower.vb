@@ -39,7 +39,7 @@ Module MediationCorrPower
                 End If
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
-                Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
+                Dim Z As Double = Delta - ApproximationMath.StandardNormalQuantile(Prob)
                 Beta = 1 - ApproximationMath.StandardNormalCdf(Z)
                 Power = 1 - Beta
                 Exit Sub

@@ -53,7 +53,7 @@ Module MediationPowerCalc
                 End If
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
-                Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
+                Dim Z As Double = Delta - ApproximationMath.StandardNormalQuantile(Prob)
                 Power = ApproximationMath.StandardNormalCdf(Z)
                 Exit Sub
             End If
@@ -91,7 +91,7 @@ Module MediationPowerCalc
                 End If
                 Dim Delta As Double = Sqrt(Abs(Numer / Denom))
                 Dim Prob As Double = 1 - MT.Alpha / Sides
-                Dim Z As Double = Delta - ApproximationMath.SolveLowerBound(Prob)
+                Dim Z As Double = Delta - ApproximationMath.StandardNormalQuantile(Prob)
                 Power = ApproximationMath.StandardNormalCdf(Z)
                 Exit Sub
             End If

@@ -83,7 +83,7 @@ Module MediationVarianceBounds
             ' Example: A 0.5, B 0.5 and SigmaAB 0.1 give Zab 2.5.
             Dim Zab As Double = A * B / MedType.SigmaAB
             Dim AlphaTerm As Double = 1.0 - MedType.Alpha / Tails
-            Dim Shift As Double = Zab - ApproximationMath.SolveLowerBound(AlphaTerm)
+            Dim Shift As Double = Zab - ApproximationMath.StandardNormalQuantile(AlphaTerm)
 
             TypeI = 1.0 - ApproximationMath.StandardNormalCdf(Shift)
             TypeII = 1.0 - TypeI

@@ -12,7 +12,7 @@ Partial Module MichaelisMentenSolver
 
     UnadjConf = (NonStdMM.CC + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
 
-    TempDifY = Math.Abs(ApproximationMath.SolveLowerBound(UnadjConf))
+    TempDifY = Math.Abs(ApproximationMath.StandardNormalQuantile(UnadjConf))
 
     ComputeGroupSizes(MM.AllocType, NonStdMM.N, NonStdMM.NGroups, MM.Ri, NonStdMM.Ni)
 

@@ -71,7 +71,7 @@ Module MixM4PowerCalc
                             ' RhoComplement and RatioSum, so both must be computed earlier.
                             Dim EffectSize As Double = Math.Abs(Values.Delta / Values.Sigma)
                             Prob = ConstantTable2.ConstantKeyValue(0) - Values.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+                            ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
                             Zvalue = EffectSize * Math.Sqrt(Math.Abs(Values.K1 * Values.M00 / (RhoComplement * RatioSum))) - ZAlpha
                             state = 28
                         Case 179

@@ -142,11 +142,11 @@ Module MixMeanPowerCalc
                                 innerState = 1
                             Case 184
                                 ' Abs keeps the root real. ZAlpha must already come from
-                                ' SolveLowerBound, and Numerator and Denominator from their steps.
+                                ' StandardNormalQuantile, and Numerator and Denominator from their steps.
                                 Zvalue = Math.Sqrt(Math.Abs(Numerator / Denominator)) - ZAlpha
                                 innerState = 8
                             Case 185
-                                ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+                                ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
                                 innerState = 10
                             Case 186
                                 Values.PowerTrial = ApproximationMath.StandardNormalCdf(Zvalue)

@@ -35,7 +35,7 @@ Module MixPowerCalc
 
         EffectSize = Abs(MixMeanK4.Delta / MixMeanK4.Sigma)
         Prob = ConstantTable2.ConstantKeyValue(0) - MixMeanK4.Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
         ' Abs keeps the Sqrt argument non-negative, so a negative ratio still yields a real
         ' number.
         k = EffectSize * Sqrt(Abs(MixMeanK4.M1 * MixMeanK4.K00 / (A1 * Denom))) - ZAlpha

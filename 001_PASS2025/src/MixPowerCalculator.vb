@@ -36,7 +36,7 @@ Module MixPowerCalculator
         If varianceTerm > ConstantTable2.ConstantKeyValue(5) Then
             '--------------------Power
             quantileArg = ConstantTable2.ConstantKeyValue(0) - mixData.Alpha / ConstantTable2.ConstantKeyValue(8)
-            criticalValue = ApproximationMath.SolveLowerBound(quantileArg)
+            criticalValue = ApproximationMath.StandardNormalQuantile(quantileArg)
             statistic = effectSize * System.Math.Sqrt(System.Math.Abs(sampleTerm / varianceTerm)) - criticalValue
             mixData.PowerTrial = ApproximationMath.StandardNormalCdf(statistic)
             mixData.BetaTrial = ConstantTable2.ConstantKeyValue(0) - mixData.PowerTrial

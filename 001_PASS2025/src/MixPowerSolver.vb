@@ -49,7 +49,7 @@ Module MixPowerSolver
       ' A NaN YY fails this test and takes the else branch.
       If YY > ConstantTable2.ConstantKeyValue(5) Then
          BetaTrial = ConstantTable2.ConstantKeyValue(0) - Err1.Alpha / ConstantTable2.ConstantKeyValue(8)
-         PowerTrial = ApproximationMath.SolveLowerBound(BetaTrial)
+         PowerTrial = ApproximationMath.StandardNormalQuantile(BetaTrial)
          PowerTrialNew = U * Math.Sqrt(Math.Abs(W / YY)) - PowerTrial
          Err1.PowerTrial = ApproximationMath.StandardNormalCdf(PowerTrialNew)
          Err1.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Err1.PowerTrial

@@ -28,7 +28,7 @@ Module MixSampleCalculator
         If Sum1 > 0 Then
             ' Alpha is split over two tails: 0.05 gives 0.975.
             Prob = 1.0# - Mix3MeanLevel1.Alpha / 2.0#
-            ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
             Deviate = z * Sqrt(Abs(PowerTermk / Sum1)) - ZAlpha
             Mix3MeanLevel1.PowerTrial = ApproximationMath.StandardNormalCdf(Deviate)
             Mix3MeanLevel1.BetaTrial = 1.0# - Mix3MeanLevel1.PowerTrial

@@ -298,7 +298,7 @@ Module SeriesSolver
         K = ConstantTable2.ConstantHashValue(541)
         ReDim Re(0)
         Temp = (c + 1) / 2
-        Z = ApproximationMath.SolveLowerBound(Temp)
+        Z = ApproximationMath.StandardNormalQuantile(Temp)
         Nm1 = a - 1
         Lo = ConstantTable2.ConstantKeyValue(206)
         Temp = 1 - Lo

@@ -184,7 +184,7 @@ Module ModelCalculations
 
     ''' <summary>
     ''' Chooses the method by sample size. At or above ConstantHashValue(2449) trials it uses method
-    ''' ConstantHashValue(1) with z from SolveLowerBound. Below that it uses method
+    ''' ConstantHashValue(1) with z from StandardNormalQuantile. Below that it uses method
     ''' ConstantHashValue(0), and zValue is passed at its default without being computed. count and
     ''' total are copied to Double locals, so the ByRef calls cannot write back into the caller's
     ''' integers.
@@ -198,7 +198,7 @@ Module ModelCalculations
         totalValue = total
         If total >= ConstantTable2.ConstantHashValue(2449) Then
             probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-            zValue = ApproximationMath.SolveLowerBound(probability)
+            zValue = ApproximationMath.StandardNormalQuantile(probability)
             method = ConstantTable2.ConstantHashValue(1)
             ComputeConfidenceLimits(method, countValue, totalValue, alpha, zValue, limits)
             Exit Sub

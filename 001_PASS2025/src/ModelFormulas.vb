@@ -99,11 +99,11 @@ L7:
             GoTo L0
 L8:
             ' A lowerLimit at or above ConstantKeyValue(0) gets the fixed ConstantKeyValue(137).
-            ' Otherwise it is mapped through SolveLowerBound.
+            ' Otherwise it is mapped through StandardNormalQuantile.
             If lowerLimit >= ConstantTable2.ConstantKeyValue(0) Then
                 stats.LowerBound = ConstantTable2.ConstantKeyValue(137)
             Else
-                stats.LowerBound = ApproximationMath.SolveLowerBound(lowerLimit)
+                stats.LowerBound = ApproximationMath.StandardNormalQuantile(lowerLimit)
             End If
 L9:
             If upperLimit <= ConstantTable2.ConstantKeyValue(5) Then
@@ -111,7 +111,7 @@ L9:
             ElseIf upperLimit >= ConstantTable2.ConstantKeyValue(0) Then
                 stats.UpperBound = ConstantTable2.ConstantKeyValue(137)
             Else
-                stats.UpperBound = ApproximationMath.SolveLowerBound(upperLimit)
+                stats.UpperBound = ApproximationMath.StandardNormalQuantile(upperLimit)
             End If
             ' The mapped bounds can come out reversed; swapping guarantees IntegrateNormalCdfOverNormal
             ' receives LowerBound <= UpperBound.
@@ -317,7 +317,7 @@ L9:
         ' This is an exact Double comparison, and And evaluates both sides. Only that precise
         ' limit pair takes the closed form; any other pair is integrated numerically.
         If lowerLimit = ConstantTable2.ConstantKeyValue(5) And upperLimit = ConstantTable2.ConstantKeyValue(0) Then
-            result = ApproximationMath.SolveLowerBound(location) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) + slope * slope)
+            result = ApproximationMath.StandardNormalQuantile(location) * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) + slope * slope)
         Else
             Dim startIndex As Integer
             Dim lowerEdge As Double
@@ -593,7 +593,7 @@ L9:
     End Function
 
     Public Sub ComputeNormalTerms(ByRef location As Double, ByRef slope As Double, ByRef variance As Double, ByRef limit As Double, ByRef probability As Double, ByRef density As Double)
-        ' The two endpoint limits return fixed probability and density, so SolveLowerBound is
+        ' The two endpoint limits return fixed probability and density, so StandardNormalQuantile is
         ' never called with them.
         If limit = ConstantTable2.ConstantKeyValue(5) Then
             probability = ConstantTable2.ConstantKeyValue(5)
@@ -610,7 +610,7 @@ L9:
         Dim dispatchCode As Integer
         ' variance both divides location * slope and rescales by its square root. Callers pass
         ' spread here.
-        Dim standardized As Double = (ApproximationMath.SolveLowerBound(limit) + location * slope / variance) * Math.Sqrt(variance)
+        Dim standardized As Double = (ApproximationMath.StandardNormalQuantile(limit) + location * slope / variance) * Math.Sqrt(variance)
         GoTo L6
 L0:
         stepCode = stepCode Xor ConstantTable2.ConstantHashValue(271)

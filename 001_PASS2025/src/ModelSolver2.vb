@@ -10,7 +10,7 @@ Module ModelSolver2
     ''' structure.
     ''' </summary>
     Private Sub ComputeFlemingDesign(stageCount As Integer, ByRef design As PowerTypes.FlemingMultiStageType)
-        Dim z As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - design.Alpha)
+        Dim z As Double = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - design.Alpha)
         Dim cumulative As Double = ConstantTable2.ConstantKeyValue(5)
         Dim total As Integer = ConstantTable2.ConstantHashValue(0)
         For stage As Integer = ConstantTable2.ConstantHashValue(1) To stageCount Step ConstantTable2.ConstantHashValue(1)

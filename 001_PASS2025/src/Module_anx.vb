@@ -31,7 +31,7 @@ Module LogRankCalculator
         If Msg = ConstantTable2.ConstantHashValue(2) Then
             ComputeAlphaZ(Alpha, ZAlpha, AnalysisIn1)
             Arg = ConstantTable2.ConstantKeyValue(0) - Beta
-            ZBeta = ApproximationMath.SolveLowerBound(Arg)
+            ZBeta = ApproximationMath.StandardNormalQuantile(Arg)
             NEvents = (ZAlpha + ZBeta) * (ConstantTable2.ConstantKeyValue(0) + RC * HazardRatio) / (ConstantTable2.ConstantKeyValue(0) - HazardRatio)
             NEvents = NEvents * NEvents / RC
             NQuant = (ConstantTable2.ConstantKeyValue(0) + RC) * NEvents / (RC * (ConstantTable2.ConstantKeyValue(0) - S2) + (ConstantTable2.ConstantKeyValue(0) - S1))
@@ -94,7 +94,7 @@ Module LogRankCalculator
             Case Else
                 Arg = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        ZAlpha = ApproximationMath.SolveLowerBound(Arg)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(Arg)
     End Sub
 
     Public Sub FillLogRankOutput(ByRef Index1 As Integer, ByRef Index2 As Integer, ByRef Index3 As Integer, ByRef Test As Double, ByRef Tside As Double, ByRef P0 As Double, ByRef P1 As Double, ByRef P2 As Double, ByRef NQuant As Double, ByRef NRepet As Double, ByRef Loss1 As Double, ByRef Loss2 As Double, ByRef RunArray1(,) As Double, ByRef AnalysisIn1 As PowerTypes.PASSLogRankType)
@@ -127,10 +127,10 @@ Module LogisticRegressionCalc
             Dim PMix, ZAlpha, Arg As Double
             If AnalysisIn1.AltHypo = 0 Then
                 Arg = ConstantTable2.ConstantKeyValue(0) - Alpha
-                ZAlpha = ApproximationMath.SolveLowerBound(Arg)
+                ZAlpha = ApproximationMath.StandardNormalQuantile(Arg)
             Else
                 Arg = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-                ZAlpha = ApproximationMath.SolveLowerBound(Arg)
+                ZAlpha = ApproximationMath.StandardNormalQuantile(Arg)
             End If
             ' With UseR set, this call overwrites P1 from OddsRatio. It must run before P1 is used
             ' in the XType 0 formula below.
@@ -287,14 +287,14 @@ Module MccCalculator
 
     Public Sub ClampAndTransform(ByRef Alpha As Double, ByRef ZValue As Double, ByRef AnalysisIn1 As PowerTypes.PASSMCCType)
         ' Alpha at or beyond either bound is replaced by a default before the quantile is taken,
-        ' so SolveLowerBound only sees values from the open range.
+        ' so StandardNormalQuantile only sees values from the open range.
         Dim Below As Integer = If(Alpha <= ConstantTable2.ConstantKeyValue(5), 0, 1)
         Dim Above As Integer = If(Alpha >= ConstantTable2.ConstantKeyValue(0), 0, 1)
         If Below = ConstantTable2.ConstantHashValue(0) Or Above = ConstantTable2.ConstantHashValue(0) Then
             Alpha = ConstantTable2.ConstantKeyValue(55)
         End If
         Dim Arg As Double = Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZValue = -ApproximationMath.SolveLowerBound(Arg)
+        ZValue = -ApproximationMath.StandardNormalQuantile(Arg)
     End Sub
 
     Public Sub LoadMccInputs(ByRef Index1 As Integer, ByRef Index2 As Integer, ByRef Index3 As Integer, ByRef Test As Double, ByRef Tside As Double, ByRef P0 As Double, ByRef P1 As Double, ByRef P2 As Double, ByRef NQuant As Double, ByRef NRepet As Double, ByRef RunArray1(,) As Double, ByRef R As Double, ByRef Delta As Double, ByRef Y As Double, ByRef T As Double, ByRef AnalysisIn1 As PowerTypes.PASSMCCType)

@@ -162,19 +162,19 @@ Module NitrogenPartitioner
         Select Case lData.TestType
             Case 1
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha
-                T = ApproximationMath.SolveLowerBound(A) - Z
+                T = ApproximationMath.StandardNormalQuantile(A) - Z
                 P = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(T)
                 l.CalculatedPower = P
             Case 2
-                T = ApproximationMath.SolveLowerBound(l.Alpha) - Z
+                T = ApproximationMath.StandardNormalQuantile(l.Alpha) - Z
                 P = ApproximationMath.StandardNormalCdf(T)
                 l.CalculatedPower = P
             Case 3
                 A = l.Alpha / ConstantTable2.ConstantKeyValue(8)
-                ZLow = ApproximationMath.SolveLowerBound(A)
+                ZLow = ApproximationMath.StandardNormalQuantile(A)
                 A = ConstantTable2.ConstantKeyValue(0) - l.Alpha / ConstantTable2.ConstantKeyValue(8)
                 TLow = ZLow - Z
-                TUp = ApproximationMath.SolveLowerBound(A) - Z
+                TUp = ApproximationMath.StandardNormalQuantile(A) - Z
                 PLow = ApproximationMath.StandardNormalCdf(TLow)
                 PUp = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(TUp)
                 l.CalculatedPower = PLow + PUp

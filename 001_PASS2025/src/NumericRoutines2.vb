@@ -40,7 +40,7 @@ Module NumericRoutines2
                 ' Starting drift from the fixed-sample approximation: the final upper bound plus
                 ' the power quantile, over the square root of final information. SolveRootAndLog
                 ' then refines it.
-                drift = (upperBounds(lookCount) + ApproximationMath.SolveLowerBound(targetPower)) / Math.Sqrt(infoTimes(lookCount))
+                drift = (upperBounds(lookCount) + ApproximationMath.StandardNormalQuantile(targetPower)) / Math.Sqrt(infoTimes(lookCount))
                 SolveRootAndLog(lookCount, infoTimes, lowerBounds, upperBounds, targetPower, drift, maxIterations, tolerance, panel)
                 ComputeLayerResults(lookCount, infoTimes, lowerBounds, upperBounds, drift, exitProbs, upperProbs, lowerProbs, unusedSum, crossSum, panel)
             Case 3
@@ -82,7 +82,7 @@ Module NumericRoutines2
             Select Case spendingType
                 Case 1
                     quantile = 1 - alpha / sides / 2
-                    zValue = ApproximationMath.SolveLowerBound(quantile) / Math.Sqrt(infoTimes(look))
+                    zValue = ApproximationMath.StandardNormalQuantile(quantile) / Math.Sqrt(infoTimes(look))
                     cumulative(look) = 2 * (1 - ApproximationMath.StandardNormalCdf(zValue))
                 Case 2
                     cumulative(look) = alpha / sides * Math.Log(1 + (eValue - 1) * infoTimes(look))
@@ -383,8 +383,8 @@ Module NumericRoutines2
             upperScaled(1) = upperBounds(1) * stdIncrements(1)
         Else
             ' Per-side split: with increments(1) = 0.05 and sides = 2 this is
-            ' SolveLowerBound(0.975).
-            upperBounds(1) = ApproximationMath.SolveLowerBound(1 - increments(1) / sides)
+            ' StandardNormalQuantile(0.975).
+            upperBounds(1) = ApproximationMath.StandardNormalQuantile(1 - increments(1) / sides)
             If upperBounds(1) > maxBoundary Then
                 upperBounds(1) = maxBoundary
                 increments(1) = sides * (1 - ApproximationMath.StandardNormalCdf(upperBounds(1)))

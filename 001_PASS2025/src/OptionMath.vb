@@ -150,7 +150,7 @@ Module OptionMath
 				logNeither = Math.Log(probNeither)
 				' The absolute value lets one magnitude serve as both the upper and lower
 				' rejection bounds below.
-				criticalValue = Math.Abs(ApproximationMath.SolveLowerBound(alpha))
+				criticalValue = Math.Abs(ApproximationMath.StandardNormalQuantile(alpha))
 				probability1 = ConstantTable2.ConstantKeyValue(5)
 				maxBoth% = total
 				both% = ConstantTable2.ConstantHashValue(0)
@@ -234,10 +234,10 @@ Module OptionMath
 				Dim sides% = hypothesisType%
 				If sides% <> ConstantTable2.ConstantHashValue(1) Then
 					probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-					zValue = ApproximationMath.SolveLowerBound(probability)
+					zValue = ApproximationMath.StandardNormalQuantile(probability)
 				Else
 					probability = ConstantTable2.ConstantKeyValue(0) - alpha
-					zValue = ApproximationMath.SolveLowerBound(probability)
+					zValue = ApproximationMath.StandardNormalQuantile(probability)
 				End If
 		Return zValue
 	End Function

@@ -91,7 +91,7 @@ Module OptionPricer
 			' large df overflows a Double.
 			gammaRatio = logGammaA - NumericHelpers.LogGamma(temp) + Math.Log(dfError / ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
 			gammaRatio = Math.Exp(gammaRatio)
-			zValue = ApproximationMath.SolveLowerBound(alpha)
+			zValue = ApproximationMath.StandardNormalQuantile(alpha)
 			scale = ConstantTable2.ConstantKeyValue(8) * Math.Abs(zValue) * gammaRatio
 			widthSquared = width * width
 			lowerProb = ConstantTable2.ConstantKeyValue(58)
@@ -261,7 +261,7 @@ Module OptionPricer
 				temp = (dfError + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
 				gammaRatio = logGammaA - NumericHelpers.LogGamma(temp) + Math.Log(dfError / ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
 				gammaRatio = Math.Exp(gammaRatio)
-				estimate = ConstantTable2.ConstantKeyValue(8) * Math.Abs(ApproximationMath.SolveLowerBound(alpha)) * gammaRatio
+				estimate = ConstantTable2.ConstantKeyValue(8) * Math.Abs(ApproximationMath.StandardNormalQuantile(alpha)) * gammaRatio
 				If estimate > ConstantTable2.ConstantKeyValue(5) Then
 					result = factor * estimate
 				End If

@@ -34,11 +34,11 @@ Module P2PowerCalculator
                 ' was.
                 Select Case P2.AltHypo
                     Case 0
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha / 2)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha / 2)
                     Case PASS_2025.Enums._AltHypo.OneSidedRight
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha)
                     Case PASS_2025.Enums._AltHypo.OneSidedLeft
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha)
                 End Select
 
                 ZLower = Mean - P2.ZCrit * Term2
@@ -86,11 +86,11 @@ Module P2PowerCalculator
 
                 Select Case P2.AltHypo
                     Case 0
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha / 2)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha / 2)
                     Case PASS_2025.Enums._AltHypo.OneSidedRight
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha)
                     Case PASS_2025.Enums._AltHypo.OneSidedLeft
-                        P2.ZCrit = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
+                        P2.ZCrit = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha)
                 End Select
 
                 Dim ZLPT = (Term3 - P2.ZCrit * Quad)

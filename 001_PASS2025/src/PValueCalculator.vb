@@ -125,9 +125,9 @@ Module PValueCalculator
         ' PT undivided. N must be nonzero, since PT / 0 gives infinity.
         PTSLevel = PT / N
 
-        ' The absolute value keeps the shift positive whatever sign SolveLowerBound returns, so it
+        ' The absolute value keeps the shift positive whatever sign StandardNormalQuantile returns, so it
         ' always moves zu toward a smaller statistic.
-        mmbf = Math.Abs(ApproximationMath.SolveLowerBound(PTSLevel))
+        mmbf = Math.Abs(ApproximationMath.StandardNormalQuantile(PTSLevel))
 
         Select Case iWhichA
             Case Enums._AltHypoDirection2.NotSet, Enums._AltHypoDirection2.TwoSided
@@ -149,7 +149,7 @@ Module PValueCalculator
             ' the floor clamp below lifts it.
             Case Enums._AltHypoDirection2.Equivalence
                 PTSLevel = PT
-                mmbf = Math.Abs(ApproximationMath.SolveLowerBound(PTSLevel))
+                mmbf = Math.Abs(ApproximationMath.StandardNormalQuantile(PTSLevel))
                 zStat = Math.Sqrt(z) * (Math.Log(q) - Math.Log(rq)) / sqrtN
                 zu = zStat - mmbf
                 GetMIN_Q = ApproximationMath.StandardNormalCdf(zu)

@@ -142,7 +142,7 @@ Module PanelSolver2
 	''' </summary>
 	Private Sub ComputeTrialPower(ByRef p1 As PowerTypes.VEDetailType, ByRef n1 As PASS_2025.PanelFrm)
 		Dim d, power, r, x, y, z, sd, orTrial, ratioTrial As Double
-		p1.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - p1.Alpha)
+		p1.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - p1.Alpha)
 		orTrial = (p1.P2 - p1.P11) / p1.P2
 		ratioTrial = p1.N2 / p1.N1
 		d = p1.N1 * p1.P10

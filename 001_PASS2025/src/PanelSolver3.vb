@@ -209,7 +209,7 @@ L8:
         Dim stepKey, tailKey, dispatchKey, mode As Integer
         ' criticalValue is computed once from Input and subtracted from every zScore, so Input
         ' must already be loaded.
-        Dim criticalValue As Double = ApproximationMath.SolveLowerBound(state.Input)
+        Dim criticalValue As Double = ApproximationMath.StandardNormalQuantile(state.Input)
         GoTo L3
 L0:
         stepKey = stepKey Xor ConstantTable2.ConstantHashValue(526)
@@ -540,7 +540,7 @@ L5:
                 stepKey = 10
                 GoTo L0
             Case 179
-                gradientBound = ApproximationMath.SolveLowerBound(state.Gradient)
+                gradientBound = ApproximationMath.StandardNormalQuantile(state.Gradient)
                 stepKey = 20
                 GoTo L0
             Case 180
@@ -563,7 +563,7 @@ L5:
                 stepKey = 21
                 GoTo L0
             Case 184
-                inputBound = ApproximationMath.SolveLowerBound(state.Input)
+                inputBound = ApproximationMath.StandardNormalQuantile(state.Input)
                 GoTo L9
             Case 185
                 GoTo L10
@@ -752,7 +752,7 @@ L11:
         Dim trial As SolverState
         Dim logRatio As Double
         Dim stepKey, tailKey, dispatchKey, mode As Integer
-        Dim inputBound As Double = ApproximationMath.SolveLowerBound(state.Input)
+        Dim inputBound As Double = ApproximationMath.StandardNormalQuantile(state.Input)
         GoTo L3
 L0:
         stepKey = stepKey Xor ConstantTable2.ConstantHashValue(236)
@@ -805,7 +805,7 @@ L6:
         stepKey = 4
         GoTo L0
 L7:
-        gradientBound = ApproximationMath.SolveLowerBound(state.Gradient)
+        gradientBound = ApproximationMath.StandardNormalQuantile(state.Gradient)
         stepKey = 2
         GoTo L0
 L8:

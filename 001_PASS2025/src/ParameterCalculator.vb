@@ -32,7 +32,7 @@ Module ParameterCalculator
 
 		halfAlpha = (ConstantTable2.ConstantKeyValue(0) - cr.CL) / ConstantTable2.ConstantKeyValue(8)
 		prob = ConstantTable2.ConstantKeyValue(0) - halfAlpha
-		z = ApproximationMath.SolveLowerBound(prob)
+		z = ApproximationMath.StandardNormalQuantile(prob)
 		numerator = (cr.S * z) ^ ConstantTable2.ConstantKeyValue(8)
 		hwSquared = cr.HW * cr.HW
 
@@ -61,7 +61,7 @@ Module ParameterCalculator
 
 		halfAlpha = (ConstantTable2.ConstantKeyValue(0) - cr.CL) / ConstantTable2.ConstantKeyValue(8)
 		prob = ConstantTable2.ConstantKeyValue(0) - halfAlpha
-		z = ApproximationMath.SolveLowerBound(prob)
+		z = ApproximationMath.StandardNormalQuantile(prob)
 		value = ((ConstantTable2.ConstantKeyValue(0) - cr.Rho) / cr.M + cr.Rho + cr.Rho * cr.COV * cr.COV) * (cr.S * z) ^ ConstantTable2.ConstantKeyValue(8) / cr.K
 
 		' Abs keeps an out-of-range product from giving NaN, but its sign is lost.

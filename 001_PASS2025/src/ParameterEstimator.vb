@@ -25,19 +25,19 @@ Module ParameterEstimator
             Dim altHypo As Integer = settings.AltHypo
             If altHypo = 0 Then
                 Dim level As Double = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - confidence) / ConstantTable2.ConstantKeyValue(8)
-                Dim zValue As Double = ApproximationMath.SolveLowerBound(level)
+                Dim zValue As Double = ApproximationMath.StandardNormalQuantile(level)
                 Dim upperLog As Double = logOdds + zValue * standardError
                 Dim lowerLog As Double = logOdds - zValue * standardError
                 upperLimit = Exp(upperLog)
                 lowerLimit = Exp(lowerLog)
                 width = upperLimit - lowerLimit
             ElseIf altHypo = ConstantTable2.ConstantHashValue(1) Then
-                Dim zUpper As Double = ApproximationMath.SolveLowerBound(confidence)
+                Dim zUpper As Double = ApproximationMath.StandardNormalQuantile(confidence)
                 Dim upperLog As Double = logOdds + zUpper * standardError
                 upperLimit = Exp(upperLog)
                 width = upperLimit - oddsRatio
             Else
-                Dim zLower As Double = ApproximationMath.SolveLowerBound(confidence)
+                Dim zLower As Double = ApproximationMath.StandardNormalQuantile(confidence)
                 Dim lowerLog As Double = logOdds - zLower * standardError
                 lowerLimit = Exp(lowerLog)
                 width = oddsRatio - lowerLimit

@@ -30,10 +30,10 @@ Module ParameterSolver
             ' ConstantKeyValue(8) entry.
             If sides = 0 Then
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                zAlpha = ApproximationMath.SolveLowerBound(probability)
+                zAlpha = ApproximationMath.StandardNormalQuantile(probability)
             Else
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(probability)
+                zAlpha = ApproximationMath.StandardNormalQuantile(probability)
             End If
             ' probability now holds the power argument, and ComputeBeta reads it later. zAlpha has
             ' to be solved before this line reuses the variable.
@@ -79,7 +79,7 @@ ComputeTerms:
             stepState = 5
             GoTo AdvanceStep
 ComputeBeta:
-            zBeta = ApproximationMath.SolveLowerBound(probability)
+            zBeta = ApproximationMath.StandardNormalQuantile(probability)
             stepState = ConstantTable2.ConstantHashValue(12)
             GoTo AdvanceStep
 CheckTerms:
@@ -168,10 +168,10 @@ Done:
         Dim probability As Double
         If sides = 0 Then
             probability = ConstantTable2.ConstantKeyValue(0) - alpha
-            zAlpha = ApproximationMath.SolveLowerBound(probability)
+            zAlpha = ApproximationMath.StandardNormalQuantile(probability)
         Else
             probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-            zAlpha = ApproximationMath.SolveLowerBound(probability)
+            zAlpha = ApproximationMath.StandardNormalQuantile(probability)
         End If
         varianceSum = ConstantTable2.ConstantKeyValue(9)
         GoTo StartSteps

@@ -112,7 +112,7 @@ Module PassCalculator2
         Dim Xtranslate As Integer
 
         OneMinusPias = ConstantTable2.ConstantKeyValue(0) - p1Xtxm
-        Zx = ApproximationMath.SolveLowerBound(OneMinusPias)
+        Zx = ApproximationMath.StandardNormalQuantile(OneMinusPias)
         ' X must be positive; otherwise the log gives NaN or -Infinity.
         logX = Math.Log(X)
         Xtranslate = ConstantTable2.ConstantHashValue(0)
@@ -145,7 +145,7 @@ Module PassCalculator2
 
         PassLogRegBounds.ComputeHypoPValue(Pr, LogRegData.AltHypo, PiasAlt0)
         Pia = ConstantTable2.ConstantKeyValue(0) - Pias
-        Ytx = ApproximationMath.SolveLowerBound(Pia)
+        Ytx = ApproximationMath.StandardNormalQuantile(Pia)
         ' Cp must be positive. If Cp is 1, logCp is zero and the divisions below give Infinity.
         logCp = Math.Log(Cp)
         idx = ConstantTable2.ConstantHashValue(0)

@@ -107,15 +107,15 @@ Module PassEquivalenceModule
 		Select Case DoledTempV.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				prob1 = DoledTempV.Alpha
-				t1 = ApproximationMath.SolveLowerBound(prob1)
+				t1 = ApproximationMath.StandardNormalQuantile(prob1)
 			Case ConstantTable2.ConstantHashValue(2)
 				prob1 = ConstantTable2.ConstantKeyValue(0) - DoledTempV.Alpha
-				t1 = ApproximationMath.SolveLowerBound(prob1)
+				t1 = ApproximationMath.StandardNormalQuantile(prob1)
 			Case Else
 				prob1 = DoledTempV.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZLower = ApproximationMath.SolveLowerBound(prob1)
+				ZLower = ApproximationMath.StandardNormalQuantile(prob1)
 				Arg = ConstantTable2.ConstantKeyValue(0) - prob1
-				ZUpper = ApproximationMath.SolveLowerBound(Arg)
+				ZUpper = ApproximationMath.StandardNormalQuantile(Arg)
 		End Select
 
 		RootN = System.Math.Sqrt(System.Math.Abs(DoledTempV.N))

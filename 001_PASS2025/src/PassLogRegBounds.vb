@@ -12,7 +12,7 @@ Module PassLogRegBounds
         End If
 
         X = ConstantTable2.ConstantKeyValue(0) - TH
-        ZX = ApproximationMath.SolveLowerBound(X)
+        ZX = ApproximationMath.StandardNormalQuantile(X)
         ' Abs inside Sqrt keeps a negative product from producing NaN, and Abs(RN0 * H) makes the
         ' sign of H irrelevant.
         LamPr = System.Math.Abs(RN0 * H) * System.Math.Sqrt(System.Math.Abs(Psig * z * (ConstantTable2.ConstantKeyValue(0) - SHRPE))) - ZX
@@ -51,9 +51,9 @@ Module PassLogRegBounds
     Public Sub ComputeHypoPValue(ByRef H As Double, ByRef T As Integer, ByRef PLam As Double)
         ' Any non-zero T takes the divided form.
         If (T = 0) Then
-            PLam = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - H)
+            PLam = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - H)
         Else
-            PLam = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - H / ConstantTable2.ConstantKeyValue(8))
+            PLam = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - H / ConstantTable2.ConstantKeyValue(8))
         End If
     End Sub        ' ComputeHypoPValue
 

@@ -167,7 +167,7 @@ Step6:
 					state1 = ConstantTable2.ConstantHashValue(2)
 					GoTo Step0
 				Case 175
-					zBeta = ApproximationMath.SolveLowerBound(beta)
+					zBeta = ApproximationMath.StandardNormalQuantile(beta)
 					state1 = 6
 					GoTo Step0
 				Case 176
@@ -187,7 +187,7 @@ Step6:
 					state1 = 3
 					GoTo Step0
 				Case 179
-					zAlpha = ApproximationMath.SolveLowerBound(alphaWork)
+					zAlpha = ApproximationMath.StandardNormalQuantile(alphaWork)
 					state1 = 25
 					GoTo Step0
 				Case 180
@@ -263,7 +263,7 @@ Step4:
 Step5:
 			Select Case state1
 				Case -170
-					zBeta = ApproximationMath.SolveLowerBound(beta)
+					zBeta = ApproximationMath.StandardNormalQuantile(beta)
 					state1 = -3
 					GoTo Step0
 				Case -169
@@ -286,7 +286,7 @@ Step5:
 					state1 = Support.ValueSource.SeedKey(83)
 					GoTo Step0
 				Case -166
-					zAlpha = ApproximationMath.SolveLowerBound(alphaWork)
+					zAlpha = ApproximationMath.StandardNormalQuantile(alphaWork)
 					state1 = -4
 					GoTo Step0
 				Case -165
@@ -382,7 +382,7 @@ Step6:
 					state1 = -7
 					GoTo Step0
 				Case -177
-					zAlpha = ApproximationMath.SolveLowerBound(alphaWork)
+					zAlpha = ApproximationMath.StandardNormalQuantile(alphaWork)
 					state1 = Support.ValueSource.SeedKey(90)
 					GoTo Step0
 				Case -176
@@ -411,7 +411,7 @@ Step7:
 		End If
 		If runFlag = 0 Then
 			' zBeta depends only on beta, so it is found once before the dispatch.
-			Dim zBeta As Double = ApproximationMath.SolveLowerBound(beta)
+			Dim zBeta As Double = ApproximationMath.StandardNormalQuantile(beta)
 			Dim share As Double, spread As Double
 			Dim state1 As Integer, state2 As Integer, state3 As Integer
 			GoTo Step5

@@ -136,7 +136,7 @@ Module PassPowerCalculator2
                 Dim num2 As Double
 
                 theta1 = ConstantTable2.ConstantKeyValue(0) - PR.Alpha
-                theta2 = ApproximationMath.SolveLowerBound(theta1)
+                theta2 = ApproximationMath.StandardNormalQuantile(theta1)
                 Delta = (PR.R1 - PR.RL) / PR.COV
                 denom = PR.Lam * PR.Lam / Temp + PR.RL * PR.RL
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
@@ -165,7 +165,7 @@ Module PassPowerCalculator2
                 Dim num2 As Double
 
                 theta1 = ConstantTable2.ConstantKeyValue(0) - PR.Alpha
-                theta2 = ApproximationMath.SolveLowerBound(theta1)
+                theta2 = ApproximationMath.StandardNormalQuantile(theta1)
                 Delta = (PR.R1 - PR.RL) / PR.COV
                 ' Unlike case 1, the denominator uses R1 in place of RL.
                 denom = PR.Lam * PR.Lam / Temp + PR.R1 * PR.R1

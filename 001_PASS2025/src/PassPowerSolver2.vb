@@ -271,7 +271,7 @@ Module PassPowerSolver2
                     PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
                     PropInfo.ProdRiskActual = PropInfo.ActAlpha
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
-                    ZAlpha = ApproximationMath.SolveLowerBound(AlphaLevel)
+                    ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaLevel)
                     ' Small samples use a fixed DF instead of N minus one unit, so the t quantile
                     ' always gets that fixed DF whenever N is below the cutoff.
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -292,7 +292,7 @@ Module PassPowerSolver2
                     End If
                     PropInfo.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(PropInfo.R0, PropInfo.N, PropInfo.P0, tt.PopN)
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
-                    ZAlpha = ApproximationMath.SolveLowerBound(AlphaLevel)
+                    ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaLevel)
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
                         DF = PropInfo.N - ConstantTable2.ConstantKeyValue(0)
                         ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
@@ -318,7 +318,7 @@ Module PassPowerSolver2
                     ' R02 under P0.
                     PropInfo.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(PropInfo.R02, PropInfo.N, PropInfo.P0, tt.PopN) - Interpolation.BinomialOrHypergeometricCdf(PropInfo.R01, PropInfo.N, PropInfo.P0, tt.PopN))
                     PropInfo.T(0).ActAlpha = PropInfo.ActAlpha
-                    ZAlpha = Abs(ApproximationMath.SolveLowerBound(AlphaLevel))
+                    ZAlpha = Abs(ApproximationMath.StandardNormalQuantile(AlphaLevel))
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
                         DF = PropInfo.N - ConstantTable2.ConstantKeyValue(0)
                         ZAlphaT = Abs(ApproximationMath.EvaluateRegionA(AlphaLevel, DF))
@@ -373,7 +373,7 @@ Module PassPowerSolver2
                 Case PASS_2025.Enums._AltHypo.TwoSided
                     Lambda = P.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
-            ZAlpha = ApproximationMath.SolveLowerBound(Lambda)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(Lambda)
             ZAlpha = Abs(ZAlpha)
 
             zcrit2 = ConstantTable2.ConstantKeyValue(11) / Sqrt(P.N)

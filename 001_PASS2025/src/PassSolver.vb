@@ -428,7 +428,7 @@ L0:
                     state = 31
                     GoTo L0
                 Case 181
-                    zBeta = ApproximationMath.SolveLowerBound(betaComplement)
+                    zBeta = ApproximationMath.StandardNormalQuantile(betaComplement)
                     state = 21
                     GoTo L0
                 Case 182
@@ -793,7 +793,7 @@ L6:
         stepState = 1
         GoTo L0
 L7:
-        zBeta = ApproximationMath.SolveLowerBound(betaValue)
+        zBeta = ApproximationMath.StandardNormalQuantile(betaValue)
         stepState = 12
         GoTo L0
 L8:

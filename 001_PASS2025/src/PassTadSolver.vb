@@ -244,11 +244,11 @@ Module PassTadSolver
         Select Case AltHypo
             Case 0
                 X = ConstantTable2.ConstantKeyValue(0) - LTCH
-                ZX = ApproximationMath.SolveLowerBound(X)
+                ZX = ApproximationMath.StandardNormalQuantile(X)
 
             Case ConstantTable2.ConstantHashValue(1)
                 X = ConstantTable2.ConstantKeyValue(0) - LTCH / ConstantTable2.ConstantKeyValue(8)
-                ZX = ApproximationMath.SolveLowerBound(X)
+                ZX = ApproximationMath.StandardNormalQuantile(X)
 
         End Select
 
@@ -277,13 +277,13 @@ Module PassTadSolver
         ' For an AltHypo outside these cases, ZAlpha stays zero.
         Select Case AltHypo
             Case 0
-                ZAlpha = ApproximationMath.SolveLowerBound(Alpha)
+                ZAlpha = ApproximationMath.StandardNormalQuantile(Alpha)
 
             Case ConstantTable2.ConstantHashValue(1)
-                ZAlpha = ApproximationMath.SolveLowerBound(Alpha / ConstantTable2.ConstantKeyValue(8))
+                ZAlpha = ApproximationMath.StandardNormalQuantile(Alpha / ConstantTable2.ConstantKeyValue(8))
         End Select
 
-        ZBeta = ApproximationMath.SolveLowerBound(Beta)
+        ZBeta = ApproximationMath.StandardNormalQuantile(Beta)
 
         BestDiff = ConstantTable2.ConstantKeyValue(4)
         Diff = BestDiff

@@ -162,14 +162,14 @@ L3:
         Select Case trial.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
                 alphaLevel = trial.Alpha
-                tjbar = ApproximationMath.SolveLowerBound(alphaLevel)
+                tjbar = ApproximationMath.StandardNormalQuantile(alphaLevel)
             Case ConstantTable2.ConstantHashValue(2)
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - trial.Alpha
-                tjbar = ApproximationMath.SolveLowerBound(alphaLevel)
+                tjbar = ApproximationMath.StandardNormalQuantile(alphaLevel)
             Case Else
                 alphaLevel = trial.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zLower = ApproximationMath.SolveLowerBound(alphaLevel)
-                zUpper = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - alphaLevel)
+                zLower = ApproximationMath.StandardNormalQuantile(alphaLevel)
+                zUpper = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - alphaLevel)
         End Select
 
         Select Case trial.AltHypo

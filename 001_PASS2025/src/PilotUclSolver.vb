@@ -91,7 +91,7 @@ Step7:
 				state3 = 0
 				GoTo Step7
 			Case 178
-				zAlpha = ApproximationMath.SolveLowerBound(work)
+				zAlpha = ApproximationMath.StandardNormalQuantile(work)
 				state3 = 2
 				GoTo Step7
 			Case 179
@@ -124,7 +124,7 @@ Step7:
 				state3 = 11
 				GoTo Step7
 			Case 184
-				zPower = ApproximationMath.SolveLowerBound(calc.Power)
+				zPower = ApproximationMath.StandardNormalQuantile(calc.Power)
 				GoTo Step10
 			Case 185
 				GoTo Step11

@@ -192,7 +192,7 @@ Module PipeSolver
         totalVariance = term1 + term2 + ConstantTable2.ConstantKeyValue(8) * (term3 + term4)
         ' Compute Normal Quantiles
         confidence = ConstantTable2.ConstantKeyValue(0) - design.Alpha
-        zAlpha = ApproximationMath.SolveLowerBound(confidence)
+        zAlpha = ApproximationMath.StandardNormalQuantile(confidence)
         ' Math.Log needs ThetaL, ThetaU and Theta1 to be positive: zero gives negative infinity
         ' and a negative value gives NaN. The distance is scaled by the square root of N, so N 100
         ' scales it by 10.

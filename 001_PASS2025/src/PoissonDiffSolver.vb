@@ -221,7 +221,7 @@ Module PoissonDiffSolver
 			TempAlpha = ls.Alpha
 		End If
 
-		TempPower = -ApproximationMath.SolveLowerBound(TempAlpha)
+		TempPower = -ApproximationMath.StandardNormalQuantile(TempAlpha)
 
 		Select Case ls.TestType
 			Case Is = 0

@@ -207,11 +207,11 @@ Module PoissonSolver7
             ' leaves alpha at zero.
             Select Case .AltHypo
                 Case _AltHypo2.OneTail1
-                    alpha = ApproximationMath.SolveLowerBound(.Alpha)
+                    alpha = ApproximationMath.StandardNormalQuantile(.Alpha)
                 Case _AltHypo2.OneTail2
-                    alpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha)
+                    alpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha)
                 Case _AltHypo2.TwoTail
-                    alpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - .Alpha / ConstantTable2.ConstantKeyValue(8))
+                    alpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha / ConstantTable2.ConstantKeyValue(8))
             End Select
             ' Group-size ratio, for example N1 = 40 and N2 = 60 gives 1.5. The division is only
             ' done when N1 passes the guard.

@@ -210,7 +210,7 @@ Module SampleSizeHelpers
         End Select
         PropDn.AdjAlpha = p.AdjAlpha
         Dim AdjAlpha As Double = p.AdjAlpha / PropDn.Sides
-        Call ApproximationMath.SolveLowerBound(AdjAlpha)
+        Call ApproximationMath.StandardNormalQuantile(AdjAlpha)
         Dim ATyp As Integer = p.AltHypo
         Select Case ATyp
             Case 3

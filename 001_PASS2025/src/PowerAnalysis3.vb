@@ -209,7 +209,7 @@ Module PowerAnalysis3
         Dim probability As Double = ConstantTable2.ConstantKeyValue(25)
         Dim normalWeights As Double() = New Double(0) {}
         BuildIntegrationWeights(normalPoints, normalWeights)
-        Dim zLow As Double = ApproximationMath.SolveLowerBound(probability)
+        Dim zLow As Double = ApproximationMath.StandardNormalQuantile(probability)
         ' The grid is symmetric from zLow to -zLow with normalPoints intervals; for example, zLow
         ' = -6 and 100 points give a step of 0.12.
         Dim zStep As Double = (-zLow - zLow) / normalPoints

@@ -182,7 +182,7 @@ Module PowerCalc
                                   ByRef pannelForm As PASS_2025.PanelFrm)
 
         Dim TP0 As Double, TP1 As Double, Old21 As Double, Old20 As Double, Y As Double, Z As Double
-        ReqD.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - ReqD.Alpha)
+        ReqD.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - ReqD.Alpha)
 
         Dim TP2 As Double = ReqD.N1 * ReqD.P10
         TP1 = ReqD.N2 * ReqD.P2

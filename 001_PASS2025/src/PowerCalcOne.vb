@@ -54,7 +54,7 @@ Friend Module PowerCalcOne
             ' Alpha 0.05 gives P = 0.025.
             P = Alpha / 2.0#
       End Select
-      Z = ApproximationMath.SolveLowerBound(P)
+      Z = ApproximationMath.StandardNormalQuantile(P)
    End Sub
    Private Function CalcNonOverlapSE(ByVal N As Double, ByVal R12 As Double, ByVal R34 As Double, ByVal R13 As Double, ByVal R14 As Double, ByVal R23 As Double, ByVal R24 As Double) As Double
       Dim SE As Double, Psi As Double, Num As Double, Den As Double

@@ -40,7 +40,7 @@ Friend Module PowerCalcTwo
          Case PASS_2025.Enums._AltHypo.TwoSided
             P = Alpha / 2.0#
       End Select
-      Z = ApproximationMath.SolveLowerBound(P)
+      Z = ApproximationMath.StandardNormalQuantile(P)
    End Sub
    Private Function CalcOverlapSE(ByVal N As Double, ByVal R12 As Double, ByVal R13 As Double, ByVal R23 As Double) As Double
       Dim SE As Double, Psi As Double, Num As Double, Den As Double

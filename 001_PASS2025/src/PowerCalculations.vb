@@ -579,7 +579,7 @@ L11:
                     ' ConstantKeyValue(8).
                     tailAlpha = data.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
-            zAlpha = ApproximationMath.SolveLowerBound(tailAlpha)
+            zAlpha = ApproximationMath.StandardNormalQuantile(tailAlpha)
             ' The sign is dropped here, and each direction below adds or subtracts zAlpha
             ' explicitly.
             zAlpha = Math.Abs(zAlpha)

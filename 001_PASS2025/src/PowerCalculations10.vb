@@ -130,8 +130,8 @@ Module PowerCalculations10
             Case 2
                 CritVal = cntldetail.AdjAlpha / cntldetail.Sides
         End Select
-        ZCrit = ApproximationMath.SolveLowerBound(CritVal)
-        ' Abs makes ZCrit non-negative whichever tail SolveLowerBound returns. The sign is applied
+        ZCrit = ApproximationMath.StandardNormalQuantile(CritVal)
+        ' Abs makes ZCrit non-negative whichever tail StandardNormalQuantile returns. The sign is applied
         ' by the hypothesis branch below.
         ZCrit = Abs(ZCrit)
 
@@ -254,7 +254,7 @@ Module PowerCalculations10
             Case 2
                 CritVal = cntldetail.AdjAlpha / cntldetail.Sides
         End Select
-        Dim Zcrit As Double = ApproximationMath.SolveLowerBound(CritVal)
+        Dim Zcrit As Double = ApproximationMath.StandardNormalQuantile(CritVal)
         Zcrit = Abs(Zcrit)
 
         Dim Z As Double = cntldetail.P(ConstantTable2.ConstantHashValue(1))               'Proportion of the control group

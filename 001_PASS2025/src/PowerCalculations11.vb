@@ -257,7 +257,7 @@ Module PowerCalculations11
 		End Select
 		detail.AdjAlpha = control.AdjAlpha
 		halfAlpha = control.AdjAlpha / detail.Sides
-		statistic = ApproximationMath.SolveLowerBound(halfAlpha)
+		statistic = ApproximationMath.StandardNormalQuantile(halfAlpha)
 
 		Select Case control.AltHypo
 			Case 1

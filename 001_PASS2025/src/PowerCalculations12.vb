@@ -245,7 +245,7 @@ Module PowerCalculations12
                 mcp.AdjAlpha = mcpd.Alpha / mcp.BonferroniValue
         End Select
         mcpd.AdjAlpha = mcp.AdjAlpha
-        alph2 = ApproximationMath.SolveLowerBound(mcp.AdjAlpha / mcpd.Sides)
+        alph2 = ApproximationMath.StandardNormalQuantile(mcp.AdjAlpha / mcpd.Sides)
         Select Case mcp.AltHypo
             Case AlternativeHypothesis.GreaterThan
                 sep = mcpd.AdjAlpha

@@ -140,8 +140,8 @@ Friend Module PowerCalculations13
         End Select
         cd.AdjAlpha = selalph.AdjAlpha
 
-        ApproximationMath.SolveLowerBound(selalph.AdjAlpha)
-        Abs(ApproximationMath.SolveLowerBound(selalph.AdjAlpha))
+        ApproximationMath.StandardNormalQuantile(selalph.AdjAlpha)
+        Abs(ApproximationMath.StandardNormalQuantile(selalph.AdjAlpha))
 
         'Do for each group
         For g = ConstantTable2.ConstantHashValue(2) To cd.NumGroups
@@ -154,10 +154,10 @@ Friend Module PowerCalculations13
             nB = cd.Ni(g)
             varTerm = (ConstantTable2.ConstantKeyValue(0) / nB + ConstantTable2.ConstantKeyValue(0) / nA) * ConstantTable2.ConstantKeyValue(11)
             a = ConstantTable2.ConstantKeyValue(0) - selalph.AdjAlpha
-            za = ApproximationMath.SolveLowerBound(a)
-            zb = ApproximationMath.SolveLowerBound(selalph.AdjAlpha)
+            za = ApproximationMath.StandardNormalQuantile(a)
+            zb = ApproximationMath.StandardNormalQuantile(selalph.AdjAlpha)
             varTerm = (ConstantTable2.ConstantKeyValue(0) / nB + ConstantTable2.ConstantKeyValue(0) / nA) * ConstantTable2.ConstantKeyValue(11)
-            ' The sign is forced rather than taken from SolveLowerBound, so za stays in the upper
+            ' The sign is forced rather than taken from StandardNormalQuantile, so za stays in the upper
             ' tail and zb in the lower tail whichever tail the quantile is returned for.
             za = Abs(za)
             zb = -Abs(zb)
@@ -347,8 +347,8 @@ Friend Module PowerCalculations13
         nB = capd.Ni(i)
         varTerm = (ConstantTable2.ConstantKeyValue(0) / nB + ConstantTable2.ConstantKeyValue(0) / nA) * ConstantTable2.ConstantKeyValue(11)
         a = ConstantTable2.ConstantKeyValue(0) - capd.AdjAlpha
-        za = ApproximationMath.SolveLowerBound(a)
-        zb = ApproximationMath.SolveLowerBound(capd.AdjAlpha)
+        za = ApproximationMath.StandardNormalQuantile(a)
+        zb = ApproximationMath.StandardNormalQuantile(capd.AdjAlpha)
         varTerm = (ConstantTable2.ConstantKeyValue(0) / nB + ConstantTable2.ConstantKeyValue(0) / nA) * ConstantTable2.ConstantKeyValue(11)
         za = Abs(za)
         zb = -Abs(zb)

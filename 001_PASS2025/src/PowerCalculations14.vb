@@ -640,7 +640,7 @@ UpperAlpha:
 HalfAlpha:
         AlphaLevel = PM.Alpha / ConstantTable2.ConstantKeyValue(8)
 FindZ:
-        ZAlpha = ApproximationMath.SolveLowerBound(AlphaLevel)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaLevel)
         ' Abs makes ZAlpha non-negative whichever tail the alpha level came from. The power step
         ' then adds or subtracts ZAlpha*SE0 explicitly.
         ZAlpha = Abs(ZAlpha)

@@ -941,7 +941,7 @@ AlphaReady:
             ' Only test slot ConstantHashValue(0) receives the actual alpha here. The loop below
             ' fills ZCrit only from ConstantHashValue(1) upward.
             PASSProp1a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = PASSProp1a.ActAlpha
-            ZCrit1L = Abs(ApproximationMath.SolveLowerBound(OneMinusAlpha))
+            ZCrit1L = Abs(ApproximationMath.StandardNormalQuantile(OneMinusAlpha))
             ' For small N the degrees of freedom are a fixed value, so the df argument never comes
             ' from N - ConstantKeyValue(0) when N is that small.
             If PASSProp1a.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -1008,7 +1008,7 @@ AlphaReady:
             ' Do approximate method here.
             '
             AlphaValue = PASSProp1a.Alpha
-            ZAlpha = ApproximationMath.SolveLowerBound(AlphaValue)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaValue)
             ZAlpha = Abs(ZAlpha)
             ZCrit1U = ConstantTable2.ConstantKeyValue(11) / Sqrt(PASSProp1a.N)
             ZCrit2U = ConstantTable2.ConstantKeyValue(11) / Sqrt(PASSProp1a.N)

@@ -109,7 +109,7 @@ Module PowerCalculations6
 		End Select
 		MCsum.AdjAlpha = NCS1.AdjAlpha
 		zalpha = NCS1.AdjAlpha / MCsum.Sides
-		ApproximationMath.SolveLowerBound(zalpha)
+		ApproximationMath.StandardNormalQuantile(zalpha)
 		Select Case NCS1.AltHypo
 			Case 1
 				zbeta = MCsum.AdjAlpha
@@ -120,7 +120,7 @@ Module PowerCalculations6
 			Case 3
 				zbeta = MCsum.AdjAlpha / MCsum.Sides
 		End Select
-		zpow = ApproximationMath.SolveLowerBound(zbeta)
+		zpow = ApproximationMath.StandardNormalQuantile(zbeta)
 		' Only the magnitude of the quantile is kept; the sign of each bound comes from the Select
 		' Case below.
 		zpow = Math.Abs(zpow)
@@ -252,7 +252,7 @@ Module PowerCalculations6
 		End Select
 		MCsum.AdjAlpha = NCS1.AdjAlpha
 		zalpha = NCS1.AdjAlpha / MCsum.Sides
-		ApproximationMath.SolveLowerBound(zalpha)
+		ApproximationMath.StandardNormalQuantile(zalpha)
 		Select Case NCS1.AltHypo
 			Case 1
 				zbeta = MCsum.AdjAlpha
@@ -263,7 +263,7 @@ Module PowerCalculations6
 			Case 3
 				zbeta = MCsum.AdjAlpha / MCsum.Sides
 		End Select
-		zpow = ApproximationMath.SolveLowerBound(zbeta)
+		zpow = ApproximationMath.StandardNormalQuantile(zbeta)
 		zpow = Math.Abs(zpow)
 		P0 = MCsum.P(1)
 		P1 = MCsum.P(SetNum)

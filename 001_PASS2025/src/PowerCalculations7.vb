@@ -284,17 +284,17 @@ Module PowerCalculations7
 		AltHypo = props.AltHypo
 		If AltHypo = 1 Then
 			'Use a normal table to get Z
-			props.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - props.Alpha)
+			props.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - props.Alpha)
 			z = (vmin - m) * n - props.ZAlpha
 			props.PowerTrial = ApproximationMath.StandardNormalCdf(z)
 		ElseIf AltHypo = ConstantTable2.ConstantHashValue(2) Then
 			'Use a normal table to get Z
-			props.ZAlpha = ApproximationMath.SolveLowerBound(props.Alpha)
+			props.ZAlpha = ApproximationMath.StandardNormalQuantile(props.Alpha)
 			z = (-(vmin - m) * n) + props.ZAlpha
 			props.PowerTrial = ApproximationMath.StandardNormalCdf(z)
 		Else
 			' Two-sided case: alpha is divided before the critical value is looked up.
-			props.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - props.Alpha / ConstantTable2.ConstantKeyValue(8))
+			props.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - props.Alpha / ConstantTable2.ConstantKeyValue(8))
 			z = System.Math.Abs(vmin - m) * n - props.ZAlpha
 			props.PowerTrial = ApproximationMath.StandardNormalCdf(z)
 		End If

@@ -294,10 +294,10 @@ Module PowerCalculations8
                     cd.AdjAlpha = cntl.AdjAlpha
 
                     argValue = ConstantTable2.ConstantKeyValue(0) - cd.AdjAlpha
-                    NumBosses = ApproximationMath.SolveLowerBound(argValue)
-                    DownBosses = ApproximationMath.SolveLowerBound(cd.AdjAlpha)
+                    NumBosses = ApproximationMath.StandardNormalQuantile(argValue)
+                    DownBosses = ApproximationMath.StandardNormalQuantile(cd.AdjAlpha)
                     ' The critical values are forced to opposite signs, upper positive and lower
-                    ' negative, whatever sign SolveLowerBound returns.
+                    ' negative, whatever sign StandardNormalQuantile returns.
                     NumBosses = Math.Abs(NumBosses)
                     DownBosses = -Math.Abs(DownBosses)
 
@@ -560,7 +560,7 @@ Module PowerCalculations8
                     End Select
                     cd.AdjAlpha = cntl.AdjAlpha
 
-                    ' The dispatch must set argValue before SolveLowerBound reads it. It must also
+                    ' The dispatch must set argValue before StandardNormalQuantile reads it. It must also
                     ' compute Mubar before Phisq and Phiprime divide by it, and set testKind
                     ' before the case that chooses useFirst.
                     lb2 = Support.ValueSource.SeedKey(80)
@@ -568,7 +568,7 @@ Module PowerCalculations8
                         lb2 = lb2 Xor ConstantTable2.ConstantHashValue(215)
                         Select Case lb2
                             Case -145
-                                DownBosses = ApproximationMath.SolveLowerBound(cd.AdjAlpha)
+                                DownBosses = ApproximationMath.StandardNormalQuantile(cd.AdjAlpha)
                                 lb2 = -10
                             Case -144
                                 DownBosses = -Math.Abs(DownBosses)
@@ -595,7 +595,7 @@ Module PowerCalculations8
                                 End If
                                 lb2 = -13
                             Case -138
-                                NumBosses = ApproximationMath.SolveLowerBound(argValue)
+                                NumBosses = ApproximationMath.StandardNormalQuantile(argValue)
                                 lb2 = TrialBoundsThree.GetCaseValue(103)
                             Case -137
                                 Talpha = cd.P(psigroup)

@@ -116,7 +116,7 @@ Module PowerCalculations9
         End Select
         ' The sign is dropped so one critical value serves both tails. Any AltHypo outside 1 to 3
         ' leaves z at its initial zero.
-        test = ApproximationMath.SolveLowerBound(z)
+        test = ApproximationMath.StandardNormalQuantile(z)
         test = Math.Abs(test)
         For deltal = ConstantTable2.ConstantHashValue(2) To F.NumGroups
             pt1 = F.P(1)
@@ -244,7 +244,7 @@ Module PowerCalculations9
             Case 3
                 z = F.AdjAlpha / F.Sides
         End Select
-        test = ApproximationMath.SolveLowerBound(z)
+        test = ApproximationMath.StandardNormalQuantile(z)
         test = Math.Abs(test)
 
         pt1 = F.P(1)

@@ -85,7 +85,7 @@ Module PowerCalculator
         AltFactor = Bin.AltHypo + 1
         ' Alpha is divided by AltHypo + 1. With AltHypo = 1 and Alpha = 0.05, the argument is 1 -
         ' 0.025 = 0.975.
-        delta = ApproximationMath.SolveLowerBound(1.0 - Bin.Alpha / AltFactor)
+        delta = ApproximationMath.StandardNormalQuantile(1.0 - Bin.Alpha / AltFactor)
         SampleN = Bin.N
         P1HatLog = Logit(Bin.P10)
         P210Log = Logit(Bin.P20) 'log transformed values
@@ -217,8 +217,8 @@ Module PowerCalculator
         Dim i As Integer, j As Integer
 
         AltFactor = Bin.AltHypo + 1
-        delta = ApproximationMath.SolveLowerBound(1.0 - Bin.Alpha / AltFactor)
-        tic = ApproximationMath.SolveLowerBound(Bin.Power)
+        delta = ApproximationMath.StandardNormalQuantile(1.0 - Bin.Alpha / AltFactor)
+        tic = ApproximationMath.StandardNormalQuantile(Bin.Power)
         P1HatLog = Logit(Bin.P10)
         P210Log = Logit(Bin.P20) 'log transformed values
         P1BarLog = Logit(Bin.P11) 'log transformed values

@@ -138,7 +138,7 @@ Module PowerCalculator10
                 Case 2 : e = a.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
             ''find z critical
-            f = ApproximationMath.SolveLowerBound(e) : f = Math.Abs(f) 'z-critical
+            f = ApproximationMath.StandardNormalQuantile(e) : f = Math.Abs(f) 'z-critical
             h = ConstantTable2.ConstantKeyValue(11) / Math.Sqrt(a.N) 'deviation boundary
             If Math.Abs(a.P1 - a.P0) < (ConstantTable2.ConstantKeyValue(11) / a.N) Then h = ConstantTable2.ConstantKeyValue(5) 'for approximation if p1 and p0 are close
             ' Only x from 0 to 4 set i, k, m and j. Any higher x keeps the values left by the
@@ -321,13 +321,13 @@ Module PowerCalculator10
                     e = a.Alpha : a.R0 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.R0 = a.R0 - ConstantTable2.ConstantKeyValue(0)
                     If a.R0 < ConstantTable2.ConstantKeyValue(5) Then a.R0 = ConstantTable2.ConstantKeyValue(5)
                     a.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN) : a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
-                    d = ApproximationMath.SolveLowerBound(e)
+                    d = ApproximationMath.StandardNormalQuantile(e)
                     ' EvaluateRegionA receives N - ConstantKeyValue(0) only from
                     ' ConstantKeyValue(8) upward; smaller N passes ConstantKeyValue(0).
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 1
                     e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN)
-                    a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha : d = ApproximationMath.SolveLowerBound(e)
+                    a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha : d = ApproximationMath.StandardNormalQuantile(e)
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
                 Case Is = 2
                     e = a.Alpha / ConstantTable2.ConstantKeyValue(8) : a.R01 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.R01 = a.R01 - ConstantTable2.ConstantKeyValue(0)
@@ -338,7 +338,7 @@ Module PowerCalculator10
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
                     ' Absolute values let the two-sided test in ComputeTestPower compare against
                     ' plus and minus ZCrit.
-                    d = Math.Abs(ApproximationMath.SolveLowerBound(e))
+                    d = Math.Abs(ApproximationMath.StandardNormalQuantile(e))
                     If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.EvaluateRegionA(e, k)) Else k = ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.EvaluateRegionA(e, k))
             End Select
         End If

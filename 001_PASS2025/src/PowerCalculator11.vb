@@ -523,11 +523,11 @@ Partial Module PowerCalculator11
         ' including one left from an earlier step, takes the third form.
         DI = ParentSel.AltHypo
         If DI = ConstantTable2.ConstantHashValue(1) Then
-            sel.Z0 = ApproximationMath.SolveLowerBound(sel.Alpha)
+            sel.Z0 = ApproximationMath.StandardNormalQuantile(sel.Alpha)
         ElseIf DI = ConstantTable2.ConstantHashValue(2) Then
-            sel.Z0 = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - sel.Alpha)
+            sel.Z0 = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - sel.Alpha)
         Else
-            sel.Z0 = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - sel.Alpha / ConstantTable2.ConstantKeyValue(8))
+            sel.Z0 = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - sel.Alpha / ConstantTable2.ConstantKeyValue(8))
         End If
         ' Old1 and Old2 are reset for every scenario, so values from an earlier step do not carry
         ' into this one.

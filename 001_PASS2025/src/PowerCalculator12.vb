@@ -107,7 +107,7 @@ Module PowerCalculator12
         End Select
 
         If T9.SigmasKnown <> ConstantTable2.ConstantHashValue(0) Then
-            XSE = ApproximationMath.SolveLowerBound(DIST)
+            XSE = ApproximationMath.StandardNormalQuantile(DIST)
         Else
             ' D41 is written only in the unknown-sigma branch.
             D41 = SE - ConstantTable2.ConstantKeyValue(0)

@@ -22,7 +22,7 @@ Module PowerCalculator13
                 Case Else
                     AlphaTrial = .Alpha / 2
             End Select
-            .ZCrit = ApproximationMath.SolveLowerBound(AlphaTrial)
+            .ZCrit = ApproximationMath.StandardNormalQuantile(AlphaTrial)
         End With
 
     End Sub
@@ -211,7 +211,7 @@ Module PowerCalculator13
                 Case Else
                     AlphaTrial = .Alpha / 2
             End Select
-            .ZCrit = ApproximationMath.SolveLowerBound(AlphaTrial)
+            .ZCrit = ApproximationMath.StandardNormalQuantile(AlphaTrial)
 
             ' Degrees of freedom N1 + N2 - 2, floored at 1. N1 = N2 = 10 gives 18; N1 = N2 = 1
             ' gives 0, raised to 1.
@@ -363,7 +363,7 @@ Module PowerCalculator13
                 Case Else
                     ZVal = P2.Alpha / 2
             End Select
-            ZOneApprox = ApproximationMath.SolveLowerBound(ZVal)
+            ZOneApprox = ApproximationMath.StandardNormalQuantile(ZVal)
             DZ = (1 / N1 + 1 / N2) * ConstantTable2.ConstantKeyValue(11)
             ZOneApprox = Abs(ZOneApprox)
 
@@ -603,7 +603,7 @@ Module PowerCalculator13
         Dim K As Double
 
         With P2
-            .ZCrit = Abs(ApproximationMath.SolveLowerBound(.Alpha))
+            .ZCrit = Abs(ApproximationMath.StandardNormalQuantile(.Alpha))
 
             K = Int(.N1 + .N2 - 2)
             If K < 1 Then K = 1
@@ -870,8 +870,8 @@ Module PowerCalculator13
             '   Normal approximation
             If P.CalcApproxPower = 0 And (P.MaxNExactPower < N1 Or P.MaxNExactPower < N2) Then P.ApproxUsedForExact = 1
 
-            ZZApprox = ApproximationMath.SolveLowerBound(1 - P2.Alpha)
-            ZOneApprox = ApproximationMath.SolveLowerBound(P2.Alpha)
+            ZZApprox = ApproximationMath.StandardNormalQuantile(1 - P2.Alpha)
+            ZOneApprox = ApproximationMath.StandardNormalQuantile(P2.Alpha)
             DZ = (1 / N1 + 1 / N2) * ConstantTable2.ConstantKeyValue(11)
 
             ZZApprox = Abs(ZZApprox)

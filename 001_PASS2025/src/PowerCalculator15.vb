@@ -94,7 +94,7 @@ Module PowerCalculator15
         End Select
 
         d2.AdjAlpha = d1.AdjAlpha
-        ApproximationMath.SolveLowerBound(d1.AdjAlpha / d2.Sides)
+        ApproximationMath.StandardNormalQuantile(d1.AdjAlpha / d2.Sides)
 
         Select Case d1.AltHypo
             Case 1
@@ -104,9 +104,9 @@ Module PowerCalculator15
             Case 3
                 AlphaLow = d2.AdjAlpha / d2.Sides
         End Select
-        LB1 = ApproximationMath.SolveLowerBound(AlphaLow)
+        LB1 = ApproximationMath.StandardNormalQuantile(AlphaLow)
         ' LB1 is kept as a magnitude so the power formulas add or subtract it explicitly, whatever
-        ' sign SolveLowerBound returns.
+        ' sign StandardNormalQuantile returns.
         LB1 = Math.Abs(LB1)
 
         ' Group 1 is the reference in every comparison. mn1 and term2 come from group 1, and mn2
@@ -251,7 +251,7 @@ Module PowerCalculator15
         End Select
 
         d2.AdjAlpha = d1.AdjAlpha
-        ApproximationMath.SolveLowerBound(d1.AdjAlpha / d2.Sides)
+        ApproximationMath.StandardNormalQuantile(d1.AdjAlpha / d2.Sides)
 
         Select Case d1.AltHypo
             Case 1
@@ -261,7 +261,7 @@ Module PowerCalculator15
             Case 3
                 tAlphaLow = d2.AdjAlpha / d2.Sides
         End Select
-        LB1 = ApproximationMath.SolveLowerBound(tAlphaLow)
+        LB1 = ApproximationMath.StandardNormalQuantile(tAlphaLow)
         LB1 = Math.Abs(LB1)
 
         pn = d2.P(1)

@@ -233,7 +233,7 @@ Module PowerCalculator16
                 settings.AdjAlpha = detail.Alpha / settings.BonferroniValue
         End Select
         detail.AdjAlpha = settings.AdjAlpha
-        zValue = ApproximationMath.SolveLowerBound(settings.AdjAlpha / detail.Sides)
+        zValue = ApproximationMath.StandardNormalQuantile(settings.AdjAlpha / detail.Sides)
 
         Select Case settings.AltHypo
             Case 1
@@ -385,15 +385,15 @@ Friend Module CoxRegressionHelpers
         If effect <> 0.0# Then
             Select Case hypothesis
                 Case 1
-                    coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha)
+                    coxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1.0# - coxReg.Alpha)
                     coxReg.PowerTrial = 1.0# - ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect)
                 Case 2
-                    coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha)
+                    coxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1.0# - coxReg.Alpha)
                     coxReg.PowerTrial = ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)
                 Case Else
                     ' Hypotheses other than 1 and 2 are treated as two-sided and split alpha
                     ' between both tails.
-                    coxReg.ZAlpha = ApproximationMath.SolveLowerBound(1.0# - coxReg.Alpha / 2.0#)
+                    coxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1.0# - coxReg.Alpha / 2.0#)
                     ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect)
                     ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)
                     coxReg.PowerTrial = 1.0# - ApproximationMath.StandardNormalCdf(coxReg.ZAlpha - effect) + ApproximationMath.StandardNormalCdf(-coxReg.ZAlpha - effect)

@@ -139,9 +139,9 @@ Friend Module PowerCalculator18
             Case 2
                 Zbeta = CntlsProp.AdjAlpha / CntlsProp.Sides
         End Select
-        ' Math.Abs keeps Penalty non-negative whatever sign SolveLowerBound returns, so the power
+        ' Math.Abs keeps Penalty non-negative whatever sign StandardNormalQuantile returns, so the power
         ' formulas below choose the direction themselves.
-        Penalty = Math.Abs(ApproximationMath.SolveLowerBound(Zbeta))
+        Penalty = Math.Abs(ApproximationMath.StandardNormalQuantile(Zbeta))
         ' Each group from ConstantHashValue(2) upward is compared with group ConstantHashValue(1),
         ' whose proportion is always La2.
         For i = ConstantTable2.ConstantHashValue(2) To CntlsProp.NumGroups Step ConstantTable2.ConstantHashValue(1)
@@ -277,7 +277,7 @@ Friend Module PowerCalculator18
             Case 2
                 Zbeta = CntlsProp.AdjAlpha / CntlsProp.Sides
         End Select
-        Dim Penalty As Double = Math.Abs(ApproximationMath.SolveLowerBound(Zbeta))
+        Dim Penalty As Double = Math.Abs(ApproximationMath.StandardNormalQuantile(Zbeta))
         Dim La1, Omega, La2, Ui, V1, Vi, Xmed As Double
         Dim IntervalLo As Double
         Dim EmpiricalSupportedLo As Double

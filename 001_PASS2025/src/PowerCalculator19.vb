@@ -310,7 +310,7 @@ L0:
                     Case 2
                         alphaLevel = detail.AdjAlpha / detail.Sides
                 End Select
-                zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+                zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
                 ' Only the size of the critical value is used. The direction of the test is
                 ' handled by the sign in the power formulas below.
                 zAlpha = Math.Abs(zAlpha)
@@ -554,7 +554,7 @@ L0:
                     Case 2
                         alphaLevel = detail.AdjAlpha / detail.Sides
                 End Select
-                zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+                zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
                 GoTo L2
 L1:
                 flow = flow Xor ConstantTable2.ConstantHashValue(1146)

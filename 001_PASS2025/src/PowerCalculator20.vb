@@ -137,7 +137,7 @@ Friend Module PowerCalculator20
             Case PowerTypes.PopAltHypoEnum.LessThan
                 alphaArg = detail.AdjAlpha / detail.Sides
         End Select
-        zValue = ApproximationMath.SolveLowerBound(alphaArg)
+        zValue = ApproximationMath.StandardNormalQuantile(alphaArg)
         ' Taking the absolute value keeps z positive whichever tail the solver returns.
         zValue = System.Math.Abs(zValue)
         For groupIndex = 2 To detail.NumGroups
@@ -255,7 +255,7 @@ Friend Module PowerCalculator20
             Case PowerTypes.PopAltHypoEnum.LessThan
                 alphaArg = detail.AdjAlpha / detail.Sides
         End Select
-        zValue = ApproximationMath.SolveLowerBound(alphaArg)
+        zValue = ApproximationMath.StandardNormalQuantile(alphaArg)
         zValue = System.Math.Abs(zValue)
         ' When targetGroup is 1, the reference is compared with itself.
         refP = detail.P(1)

@@ -137,7 +137,7 @@ Module PowerCalculator22
                 ' leaves i at 0.
                 Case 3 : i = Prop.AdjAlpha / Prop.Sides
             End Select
-            a = ApproximationMath.SolveLowerBound(i)
+            a = ApproximationMath.StandardNormalQuantile(i)
             ' The sign is dropped so that the same critical magnitude serves every tail choice.
             a = Math.Abs(a)
 
@@ -235,7 +235,7 @@ Module PowerCalculator22
                 Case 2 : i = ConstantTable2.ConstantKeyValue(0) - Prop.AdjAlpha
                 Case 3 : i = Prop.AdjAlpha / Prop.Sides
             End Select
-            a = ApproximationMath.SolveLowerBound(i)
+            a = ApproximationMath.StandardNormalQuantile(i)
             a = Math.Abs(a)
 
             P1 = .P(1)

@@ -112,7 +112,7 @@ Module PowerCalculator26
         x.AdjAlpha = y.Alpha / x.BonferroniValue
     End Select
     y.AdjAlpha = x.AdjAlpha
-    Abs(ApproximationMath.SolveLowerBound(x.AdjAlpha))
+    Abs(ApproximationMath.StandardNormalQuantile(x.AdjAlpha))
 
     For j = 2 To y.NumGroups
       pControl = y.P(1)
@@ -124,10 +124,10 @@ Module PowerCalculator26
       nTreat = y.Ni(j)
       varFactor = (ConstantTable2.ConstantKeyValue(0) / nTreat + ConstantTable2.ConstantKeyValue(0) / nControl) * ConstantTable2.ConstantKeyValue(11)
       oneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - x.AdjAlpha
-      zHigh = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-      zLow = ApproximationMath.SolveLowerBound(x.AdjAlpha)
+      zHigh = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+      zLow = ApproximationMath.StandardNormalQuantile(x.AdjAlpha)
       ' The signs are forced so the upper critical value is positive and the lower one negative,
-      ' whatever sign SolveLowerBound returns.
+      ' whatever sign StandardNormalQuantile returns.
       zHigh = Abs(zHigh)
       zLow = -Abs(zLow)
 
@@ -239,8 +239,8 @@ Module PowerCalculator26
     End Select
     y.AdjAlpha = x.AdjAlpha
     oneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - y.AdjAlpha
-    zHigh = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-    zLow = ApproximationMath.SolveLowerBound(y.AdjAlpha)
+    zHigh = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+    zLow = ApproximationMath.StandardNormalQuantile(y.AdjAlpha)
     zHigh = Abs(zHigh)
     zLow = -Abs(zLow)
     pControl = y.P(1)

@@ -92,7 +92,7 @@ Module PowerCalculator27
                 control.AdjAlpha = detail.Alpha / control.BonferroniValue
         End Select
         detail.AdjAlpha = control.AdjAlpha
-        ApproximationMath.SolveLowerBound(control.AdjAlpha / detail.Sides)
+        ApproximationMath.StandardNormalQuantile(control.AdjAlpha / detail.Sides)
         Select Case control.AltHypo
             Case 1
                 alphaArg = detail.AdjAlpha
@@ -103,7 +103,7 @@ Module PowerCalculator27
         End Select
         ' The absolute value makes zValue non-negative whichever tail alphaArg is on, so the sign
         ' is supplied in each power formula.
-        zValue = ApproximationMath.SolveLowerBound(alphaArg)
+        zValue = ApproximationMath.StandardNormalQuantile(alphaArg)
         zValue = Math.Abs(zValue)
 
         For groupIndex = ConstantTable2.ConstantHashValue(2) To detail.NumGroups
@@ -213,7 +213,7 @@ Module PowerCalculator27
                 control.AdjAlpha = detail.Alpha / control.BonferroniValue
         End Select
         detail.AdjAlpha = control.AdjAlpha
-        ApproximationMath.SolveLowerBound(control.AdjAlpha / detail.Sides)
+        ApproximationMath.StandardNormalQuantile(control.AdjAlpha / detail.Sides)
         Select Case control.AltHypo
             Case 1
                 alphaArg = detail.AdjAlpha
@@ -222,7 +222,7 @@ Module PowerCalculator27
             Case 3
                 alphaArg = detail.AdjAlpha / detail.Sides
         End Select
-        zValue = ApproximationMath.SolveLowerBound(alphaArg)
+        zValue = ApproximationMath.StandardNormalQuantile(alphaArg)
         zValue = Math.Abs(zValue)
         pRef = detail.P(1)
         pGroup = detail.P(groupIndex)

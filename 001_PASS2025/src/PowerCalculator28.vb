@@ -590,7 +590,7 @@ L1:
 		' is treated as the split-alpha case.
 		pp1 = Hypo.Alpha / ConstantTable2.ConstantKeyValue(8)
 L2:
-		MMw = ApproximationMath.SolveLowerBound(pp1)
+		MMw = ApproximationMath.StandardNormalQuantile(pp1)
 		' The absolute value keeps the critical value non-negative whichever tail the quantile
 		' routine returns, so the signs below come only from the branch taken.
 		MMw = Abs(MMw)

@@ -71,7 +71,7 @@ Module PowerCalculator29
         End Select
         Select Case x.TestStatistic
             Case 0
-                x.Z0 = ApproximationMath.SolveLowerBound(Prop)
+                x.Z0 = ApproximationMath.StandardNormalQuantile(Prop)
             Case ConstantTable2.ConstantHashValue(1)
                 x.df = x.N1 + x.N2 - ConstantTable2.ConstantKeyValue(8)
                 x.Z0 = ApproximationMath.EvaluateRegionA(Prop, x.df)

@@ -12,9 +12,9 @@ Module PowerCalculator31
         Dim Phix1 As Double, Phix2 As Double
         'Both N and M are pairs; design has N*M pairs
         A = Con.Alpha / ConstantTable2.ConstantKeyValue(8)
-        Power1 = ApproximationMath.SolveLowerBound(A)
+        Power1 = ApproximationMath.StandardNormalQuantile(A)
         B = ConstantTable2.ConstantKeyValue(0) - A
-        Power2 = ApproximationMath.SolveLowerBound(B)
+        Power2 = ApproximationMath.StandardNormalQuantile(B)
         ' ES is derived only when Sigma is above the table threshold; otherwise a fixed table
         ' value is stored.
         If Con.Sigma > ConstantTable2.ConstantKeyValue(5) Then

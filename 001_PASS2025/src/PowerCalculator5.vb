@@ -43,7 +43,7 @@ Module PowerCalculator5
             Case 1, 2
 
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - rates.Alpha
-                shifted = zValue - ApproximationMath.SolveLowerBound(alphaLevel)
+                shifted = zValue - ApproximationMath.StandardNormalQuantile(alphaLevel)
                 rates.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                 ' Beta is always set as the complement of power, so the two stay consistent.
                 rates.BetaTrial = ConstantTable2.ConstantKeyValue(0) - rates.PowerTrial
@@ -53,7 +53,7 @@ Module PowerCalculator5
                 ' This case divides Alpha by ConstantKeyValue(8) before taking the quantile. The
                 ' other cases use the full Alpha.
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - rates.Alpha / ConstantTable2.ConstantKeyValue(8)
-                shifted = zValue - ApproximationMath.SolveLowerBound(alphaLevel)
+                shifted = zValue - ApproximationMath.StandardNormalQuantile(alphaLevel)
                 rates.PowerTrial = ApproximationMath.StandardNormalCdf(shifted)
                 rates.BetaTrial = ConstantTable2.ConstantKeyValue(0) - rates.PowerTrial
 

@@ -41,7 +41,7 @@ Module PowerCalculator8
             End Select
             ' Abs below makes z sign-free, so each alternative supplies its own sign in the power
             ' formula.
-            Dim z As Double = ApproximationMath.SolveLowerBound(t)
+            Dim z As Double = ApproximationMath.StandardNormalQuantile(t)
             Dim LNK As Double
             ' LNK is proportional to 1/n1 + 1/n2, and z2 sets how much of it each test uses. Tests
             ' 0, 3 and 4 get a different z2 from the rest, and tests 3 and 4 subtract a term of
@@ -357,7 +357,7 @@ Module PowerCalculator8
             Case 3
                 noOne = P.Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        P.ZCrit = ApproximationMath.SolveLowerBound(noOne)
+        P.ZCrit = ApproximationMath.StandardNormalQuantile(noOne)
     End Sub
 
     ''' <summary>

@@ -383,7 +383,7 @@ Module PowerCalculator9
     End Sub
 
     ''' <summary>
-    ''' Same layout as ComputeConvertedValue but solved with SolveLowerBound.
+    ''' Same layout as ComputeConvertedValue but solved with StandardNormalQuantile.
     ''' </summary>
     Public Sub ComputeSecondaryValue(ByRef Alpha As Double, ByRef AlphaUsed As Double,
         ByRef Unused As Double, ByRef CriticalValue As Double,
@@ -394,15 +394,15 @@ Module PowerCalculator9
         Select Case AltHypo
             Case 1
                 AlphaUsed = ConstantTable2.ConstantKeyValue(0) - Alpha
-                CriticalValue = ApproximationMath.SolveLowerBound(AlphaUsed)
+                CriticalValue = ApproximationMath.StandardNormalQuantile(AlphaUsed)
             Case 2
                 AlphaUsed = Alpha
-                CriticalValue = ApproximationMath.SolveLowerBound(AlphaUsed)
+                CriticalValue = ApproximationMath.StandardNormalQuantile(AlphaUsed)
             Case 0, 3
                 AlphaUsed = Alpha / ConstantTable2.ConstantKeyValue(8)
-                LowerCritical = ApproximationMath.SolveLowerBound(AlphaUsed)
+                LowerCritical = ApproximationMath.StandardNormalQuantile(AlphaUsed)
                 NegAlpha = ConstantTable2.ConstantKeyValue(0) - AlphaUsed
-                UpperCritical = ApproximationMath.SolveLowerBound(NegAlpha)
+                UpperCritical = ApproximationMath.StandardNormalQuantile(NegAlpha)
                 ' The swap leaves UpperCritical holding the smaller value, the opposite of
                 ' ComputeConvertedValue.
                 If UpperCritical > LowerCritical Then

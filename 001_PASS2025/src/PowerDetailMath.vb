@@ -164,7 +164,7 @@ Module PowerDetailMath
         Dim tailProb As Double = ConstantTable2.ConstantKeyValue(25)
         Dim normalWeights() As Double = New Double(ConstantTable2.ConstantHashValue(1) - 1) {}
         YBase(numNormal, normalWeights)
-        Dim zLow As Double = ApproximationMath.SolveLowerBound(tailProb)
+        Dim zLow As Double = ApproximationMath.StandardNormalQuantile(tailProb)
         ' The nodes span zLow to -zLow in numNormal steps, which gives numNormal+1 points. For
         ' example, zLow = -4 with numNormal = 100 gives a step of 0.08.
         Dim zStep As Double = (-zLow - zLow) / numNormal

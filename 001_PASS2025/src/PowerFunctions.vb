@@ -258,7 +258,7 @@ OneSided:
 Compute:
             ' A negative product under the root, such as from a negative R2, makes Math.Sqrt
             ' return NaN, and z becomes NaN.
-            z = Math.Sqrt(info.N * info.R2 * info.PC * (ConstantTable2.ConstantKeyValue(0) - info.PC)) * logOdds - ApproximationMath.SolveLowerBound(quantileArg)
+            z = Math.Sqrt(info.N * info.R2 * info.PC * (ConstantTable2.ConstantKeyValue(0) - info.PC)) * logOdds - ApproximationMath.StandardNormalQuantile(quantileArg)
             info.PowerTrial = ApproximationMath.StandardNormalCdf(z)
             ' This Return keeps the computed PowerTrial from being overwritten by the assignment
             ' that follows the If block.

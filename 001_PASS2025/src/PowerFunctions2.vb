@@ -124,7 +124,7 @@ Module PowerFunctions2
 
         Detail1M.AdjAlpha = Control1M.AdjAlpha
         Arg = Control1M.AdjAlpha / Detail1M.Sides
-        ApproximationMath.SolveLowerBound(Arg)
+        ApproximationMath.StandardNormalQuantile(Arg)
 
         Select Case Control1M.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
@@ -136,7 +136,7 @@ Module PowerFunctions2
                 TrialAlpha = Detail1M.AdjAlpha / Detail1M.Sides
         End Select
 
-        Tnow = ApproximationMath.SolveLowerBound(TrialAlpha)
+        Tnow = ApproximationMath.StandardNormalQuantile(TrialAlpha)
         ' Tnow is made non-negative so each tail below can add or subtract it explicitly.
         Tnow = Math.Abs(Tnow)
 
@@ -287,7 +287,7 @@ Module PowerFunctions2
 
         Detail2M.AdjAlpha = Control2M.AdjAlpha
         Arg = Control2M.AdjAlpha / Detail2M.Sides
-        ApproximationMath.SolveLowerBound(Arg)
+        ApproximationMath.StandardNormalQuantile(Arg)
 
         Select Case Control2M.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
@@ -298,7 +298,7 @@ Module PowerFunctions2
                 TrialAlpha = Detail2M.AdjAlpha / Detail2M.Sides
         End Select
 
-        Tnow = ApproximationMath.SolveLowerBound(TrialAlpha)
+        Tnow = ApproximationMath.StandardNormalQuantile(TrialAlpha)
         Tnow = Math.Abs(Tnow)
 
         P0 = Detail2M.P(ConstantTable2.ConstantHashValue(1))

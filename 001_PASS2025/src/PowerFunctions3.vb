@@ -107,12 +107,12 @@ Module PowerFunctions3
             End Select
             TestSelect.AdjAlpha = props.AdjAlpha
             oneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - .AdjAlpha
-            ' critHigh and critLow both come from SolveLowerBound, one at oneMinusAlpha and one at
+            ' critHigh and critLow both come from StandardNormalQuantile, one at oneMinusAlpha and one at
             ' AdjAlpha. The Abs calls below then force critHigh to be non-negative and critLow to
             ' be non-positive, so the two margins are tested on opposite sides whatever sign the
             ' solver returns.
-            critHigh = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-            critLow = ApproximationMath.SolveLowerBound(.AdjAlpha)
+            critHigh = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+            critLow = ApproximationMath.StandardNormalQuantile(.AdjAlpha)
             critHigh = System.Math.Abs(critHigh)
             critLow = -System.Math.Abs(critLow)
             For lnum = ConstantTable2.ConstantHashValue(2) To .NumGroups
@@ -221,8 +221,8 @@ Module PowerFunctions3
             End Select
             TestSelect.AdjAlpha = props.AdjAlpha
             oneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - .AdjAlpha
-            critHigh = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-            critLow = ApproximationMath.SolveLowerBound(.AdjAlpha)
+            critHigh = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+            critLow = ApproximationMath.StandardNormalQuantile(.AdjAlpha)
             critHigh = System.Math.Abs(critHigh)
             critLow = -System.Math.Abs(critLow)
             baseP = .P(1)

@@ -97,15 +97,15 @@ Module PowerFunctions4
         End Select
         PropDetail.AdjAlpha = PropCtl.AdjAlpha
         temp = PropCtl.AdjAlpha / PropDetail.Sides
-        ApproximationMath.SolveLowerBound(temp)
+        ApproximationMath.StandardNormalQuantile(temp)
         Select Case PropCtl.AltHypo
             Case 1 : xs01 = PropDetail.AdjAlpha
             Case 2 : xs01 = ConstantTable2.ConstantKeyValue(0) - PropDetail.AdjAlpha
             Case 3 : xs01 = PropDetail.AdjAlpha / PropDetail.Sides
         End Select
         ' Abs turns the critical value into a magnitude, so the formulas below add or subtract it
-        ' by direction whatever sign SolveLowerBound returns.
-        Xx = ApproximationMath.SolveLowerBound(xs01)
+        ' by direction whatever sign StandardNormalQuantile returns.
+        Xx = ApproximationMath.StandardNormalQuantile(xs01)
         Xx = System.Math.Abs(Xx)
 
         For grp = 2 To PropDetail.NumGroups
@@ -260,13 +260,13 @@ Module PowerFunctions4
         End Select
         PropDetail.AdjAlpha = PropCtl.AdjAlpha
         temp = PropCtl.AdjAlpha / PropDetail.Sides
-        ApproximationMath.SolveLowerBound(temp)
+        ApproximationMath.StandardNormalQuantile(temp)
         Select Case PropCtl.AltHypo
             Case 1 : xs01 = PropDetail.AdjAlpha
             Case 2 : xs01 = ConstantTable2.ConstantKeyValue(0) - PropDetail.AdjAlpha
             Case 3 : xs01 = PropDetail.AdjAlpha / PropDetail.Sides
         End Select
-        Xx = ApproximationMath.SolveLowerBound(xs01)
+        Xx = ApproximationMath.StandardNormalQuantile(xs01)
         Xx = System.Math.Abs(Xx)
         tempp1 = PropDetail.P(1) : tempp2 = PropDetail.P(i)
         tempn1 = PropDetail.Ni(1) : tempn2 = PropDetail.Ni(i)

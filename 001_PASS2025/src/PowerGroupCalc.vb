@@ -70,7 +70,7 @@ Module PowerGroupCalc
         Dtl.AdjAlpha = Ctl0.AdjAlpha
         ' Per-tail level, e.g. 0.05 two-sided gives 0.025.
         Dim Dx As Double = Ctl0.AdjAlpha / Dtl.Sides
-        ApproximationMath.SolveLowerBound(Dx)
+        ApproximationMath.StandardNormalQuantile(Dx)
 
         P = Dtl.P(1)
         PX = Dtl.P(I)

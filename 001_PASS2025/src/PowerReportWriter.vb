@@ -345,7 +345,7 @@ Module PowerReportWriter
 
             End Select
 
-            ZCrit = ApproximationMath.SolveLowerBound(AlphaCrit)
+            ZCrit = ApproximationMath.StandardNormalQuantile(AlphaCrit)
             ' COMLAM only takes effect where Z_Exponent = 1. For N1 = N2 = 50 it is 0.04 times
             ' ConstantKeyValue(11).
             COMLAM = (1 / N1 + 1 / N2) * ConstantTable2.ConstantKeyValue(11)

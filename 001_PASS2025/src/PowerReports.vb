@@ -270,7 +270,7 @@ Friend Module PowerReports
 
         MCDet.AdjAlpha = MCProp.AdjAlpha
         AdjAlpha = MCProp.AdjAlpha / MCDet.Sides
-        ApproximationMath.SolveLowerBound(AdjAlpha)
+        ApproximationMath.StandardNormalQuantile(AdjAlpha)
 
         ' An AltHypo outside these cases leaves TargetPower at zero.
         Select Case MCProp.AltHypo - ConstantHashValue(1)

@@ -86,7 +86,7 @@ Module PowerRoutinesSetOne
         sum(ConstantTable2.ConstantHashValue(12), tmpRec.J) = tmpRec.Beta
     End Sub
     ''' <summary>
-    ''' Maps k to the probability passed to SolveLowerBound. Hash 1 takes the complement of ttemp
+    ''' Maps k to the probability passed to StandardNormalQuantile. Hash 1 takes the complement of ttemp
     ''' against table entry 0, hash 2 uses ttemp itself, and any other k passes 0. Only ttemp2 is
     ''' written.
     ''' </summary>
@@ -100,7 +100,7 @@ Module PowerRoutinesSetOne
                 temp = ttemp
         End Select
 
-        ttemp2 = ApproximationMath.SolveLowerBound(temp)
+        ttemp2 = ApproximationMath.StandardNormalQuantile(temp)
 
     End Sub
     ''' <summary>

@@ -96,7 +96,7 @@ Module PowerRoutinesSetThree
                 temp = ConstantTable2.ConstantKeyValue(0) - ttemp / ConstantTable2.ConstantKeyValue(8)
         End Select
 
-        ttemp2 = ApproximationMath.SolveLowerBound(temp)
+        ttemp2 = ApproximationMath.StandardNormalQuantile(temp)
 
     End Sub
     Private Sub getBA(ByRef tmpRec As AdjustmentModels.BADetailType)
@@ -126,7 +126,7 @@ Module PowerRoutinesSetThree
 
         Select Case tmpRec.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                ' Taking the complement here and again inside CalcBA cancels, so SolveLowerBound
+                ' Taking the complement here and again inside CalcBA cancels, so StandardNormalQuantile
                 ' receives Alpha itself, as in the next branch.
                 CalcBA(ConstantTable2.ConstantKeyValue(0) - tmpRec.Alpha, Power_r, tmpRec.AltHypo)
                 qr_r -= Power_r
@@ -137,7 +137,7 @@ Module PowerRoutinesSetThree
                 tmpRec.PowerTrial = ApproximationMath.StandardNormalCdf(qr_r)
             Case ConstantTable2.ConstantHashValue(1) + 2
                 ' Alpha is split across the two tails by table entry 8. The lower call's double
-                ' complement also cancels, so Power_u and Power_l both equal SolveLowerBound(Alpha
+                ' complement also cancels, so Power_u and Power_l both equal StandardNormalQuantile(Alpha
                 ' / entry 8).
                 CalcBA(tmpRec.Alpha / ConstantTable2.ConstantKeyValue(8), Power_u, ConstantTable2.ConstantHashValue(2))
                 CalcBA(ConstantTable2.ConstantKeyValue(0) - tmpRec.Alpha / ConstantTable2.ConstantKeyValue(8), Power_l, ConstantTable2.ConstantHashValue(1))

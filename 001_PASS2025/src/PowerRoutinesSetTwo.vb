@@ -86,7 +86,7 @@ Module PowerRoutinesSetTwo
         sum(ConstantTable2.ConstantHashValue(12), tmpRec.J) = tmpRec.Beta
     End Sub
     ''' <summary>
-    ''' Hash 1 passes the complement of ttemp to SolveLowerBound and hash 2 passes ttemp unchanged.
+    ''' Hash 1 passes the complement of ttemp to StandardNormalQuantile and hash 2 passes ttemp unchanged.
     ''' Any other k passes 0.
     ''' </summary>
     Private Sub CalcBA(ByRef ttemp As Double, ByRef ttemp2 As Double, ByRef k As Integer)
@@ -99,7 +99,7 @@ Module PowerRoutinesSetTwo
                 temp = ttemp
         End Select
 
-        ttemp2 = ApproximationMath.SolveLowerBound(temp)
+        ttemp2 = ApproximationMath.StandardNormalQuantile(temp)
 
     End Sub
     Private Sub getBA(ByRef tmpRec As AdjustmentModels.BADetailType)

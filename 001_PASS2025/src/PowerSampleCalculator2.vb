@@ -135,11 +135,11 @@ Module PowerSampleCalculator2
         Dim hypo As Integer
         Select Case A.AltHypo
             Case 0
-                A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha / ConstantTable2.ConstantKeyValue(8))
+                A.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - A.Alpha / ConstantTable2.ConstantKeyValue(8))
             Case 1
-                A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
+                A.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
             Case 2
-                A.ZCrit = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
+                A.ZCrit = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - A.Alpha)
         End Select
         diff = A.P2 * A.U2 - A.P1 * A.U1
         ' The null variance gives both groups the second group's rate and mean, while each keeps

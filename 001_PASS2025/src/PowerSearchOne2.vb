@@ -173,7 +173,7 @@ L14:
                 SBaseTemp = ConstantTable2.DoubleConstant(0) - A.Alpha / ConstantTable2.DoubleConstant(8)
         End Select
         ' SDiv is the critical value shared by all three power formulas below.
-        SDiv = ApproximationMath.SolveLowerBound(SBaseTemp)
+        SDiv = ApproximationMath.StandardNormalQuantile(SBaseTemp)
         SignTemp = ConstantTable2.DoubleConstant(0)
         ' SignTemp flips the standardized difference when L1 exceeds L2.
         If A.L1 > A.L2 Then

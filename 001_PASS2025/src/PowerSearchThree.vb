@@ -63,12 +63,12 @@ Friend Module PowerSearchThree
         ' AltHypo leaves Qalpha at zero, and if the guard passes, PowerTrial is left unchanged.
         Select Case BAObject.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                Qalpha = ApproximationMath.SolveLowerBound(BAObject.Alpha)
+                Qalpha = ApproximationMath.StandardNormalQuantile(BAObject.Alpha)
             Case ConstantTable2.ConstantHashValue(1) + 1
-                Qalpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
+                Qalpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
             Case ConstantTable2.ConstantHashValue(1) + 2
                 ' The two-sided case divides Alpha across both tails before taking the quantile.
-                Qalpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha / ConstantTable2.ConstantKeyValue(8))
+                Qalpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha / ConstantTable2.ConstantKeyValue(8))
         End Select
 
         ' Nratio is N2 per N1. When N1 fails this check, Nratio takes the threshold value and then

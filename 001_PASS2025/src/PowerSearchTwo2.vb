@@ -149,17 +149,17 @@ L14:
         Dim SELTemp As Double, Z1Temp As Double, Z2Temp As Double, Z3Temp As Double
         Dim ccNTemp As Integer, doNTemp As Integer, dfNTemp As Integer
         AltHypoTemp = A.AltHypo
-        ' Unlike DB1, the first case passes Alpha straight to SolveLowerBound. The other two cases
+        ' Unlike DB1, the first case passes Alpha straight to StandardNormalQuantile. The other two cases
         ' pass the table constant minus Alpha, and the third divides Alpha first.
         Select Case AltHypoTemp - ConstantTable2.IntConstant(1)
             Case 0
-                SDiv = ApproximationMath.SolveLowerBound(A.Alpha)
+                SDiv = ApproximationMath.StandardNormalQuantile(A.Alpha)
             Case 1
                 SBaseTemp = ConstantTable2.DoubleConstant(0) - A.Alpha
-                SDiv = ApproximationMath.SolveLowerBound(SBaseTemp)
+                SDiv = ApproximationMath.StandardNormalQuantile(SBaseTemp)
             Case 2
                 SBaseTemp = ConstantTable2.DoubleConstant(0) - A.Alpha / ConstantTable2.DoubleConstant(8)
-                SDiv = ApproximationMath.SolveLowerBound(SBaseTemp)
+                SDiv = ApproximationMath.StandardNormalQuantile(SBaseTemp)
         End Select
         ' SRatio is N2/N1 only when N1 clears the threshold, which avoids dividing by a zero or
         ' tiny N1. For example, N1 = 40, N2 = 80 gives 2.

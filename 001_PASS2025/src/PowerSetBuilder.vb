@@ -86,8 +86,8 @@ Module PowerSetBuilder
                 fg.AdjAlpha = gkd.Alpha / fg.BonferroniValue
         End Select
         gkd.AdjAlpha = fg.AdjAlpha
-        ApproximationMath.SolveLowerBound(fg.AdjAlpha / gkd.Sides)
-        ' Wshare is the tail area handed to SolveLowerBound, and case 3 splits the adjusted alpha
+        ApproximationMath.StandardNormalQuantile(fg.AdjAlpha / gkd.Sides)
+        ' Wshare is the tail area handed to StandardNormalQuantile, and case 3 splits the adjusted alpha
         ' across gkd.Sides. An AltHypo outside 1 to 3 leaves Wshare at 0.
         Select Case fg.AltHypo
             Case 1
@@ -97,7 +97,7 @@ Module PowerSetBuilder
             Case 3
                 Wshare = gkd.AdjAlpha / gkd.Sides
         End Select
-        adj = ApproximationMath.SolveLowerBound(Wshare)
+        adj = ApproximationMath.StandardNormalQuantile(Wshare)
         ' Abs fixes the critical value as positive, so the formulas below can add or subtract it
         ' explicitly.
         adj = Abs(adj)
@@ -226,7 +226,7 @@ Module PowerSetBuilder
                 fg.AdjAlpha = mgp.Alpha / fg.BonferroniValue
         End Select
         mgp.AdjAlpha = fg.AdjAlpha
-        ApproximationMath.SolveLowerBound(fg.AdjAlpha / mgp.Sides)
+        ApproximationMath.StandardNormalQuantile(fg.AdjAlpha / mgp.Sides)
 
         Select Case fg.AltHypo
             Case 1
@@ -236,7 +236,7 @@ Module PowerSetBuilder
             Case 3
                 group1 = mgp.AdjAlpha / mgp.Sides
         End Select
-        adj = ApproximationMath.SolveLowerBound(group1)
+        adj = ApproximationMath.StandardNormalQuantile(group1)
         adj = Abs(adj)
 
         inc = mgp.P(ConstantTable2.ConstantHashValue(1))

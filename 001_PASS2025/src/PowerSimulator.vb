@@ -504,7 +504,7 @@ Module PowerSimulator
     End Sub
 
     ''' <summary>
-    ''' Q(0) comes from RunProbabilityCalculation at 1 - Alpha. Q(1) comes from SolveLowerBound at 1
+    ''' Q(0) comes from RunProbabilityCalculation at 1 - Alpha. Q(1) comes from StandardNormalQuantile at 1
     ''' - Alpha / (2 * Ngroups - 2). For example, Alpha 0.05 with 3 groups gives 0.9875.
     ''' </summary>
     Private Sub GetQ(ByRef Alpha As Double, ByRef Ngroups As Integer, ByRef N As Double(), ByRef Q As Double())
@@ -523,7 +523,7 @@ Module PowerSimulator
                     Call ProbabilityFunctions2.RunProbabilityCalculation(3, Ngroups, 1 - Alpha, Ni, Q(K))
                 Case 1
                     Dim F As Double = Alpha / (Ngroups + Ngroups - 2)
-                    Q(K) = ApproximationMath.SolveLowerBound(1 - F)
+                    Q(K) = ApproximationMath.StandardNormalQuantile(1 - F)
             End Select
         Next 'K
     End Sub

@@ -96,7 +96,7 @@ Module PowerSolver13
 
         NM = SUMaMu * SUMaMu / NM
         sample = ConstantTable2.ConstantKeyValue(0) - data.Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZAlpha = ApproximationMath.SolveLowerBound(sample)
+        ZAlpha = ApproximationMath.StandardNormalQuantile(sample)
         ' Abs keeps Sqrt defined if the product is negative.
         SigmaAMa = System.Math.Sqrt(System.Math.Abs(data.Ki(0) * NM)) - ZAlpha
         data.ActualPower = ApproximationMath.StandardNormalCdf(SigmaAMa)

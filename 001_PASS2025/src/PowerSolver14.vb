@@ -175,9 +175,9 @@ Module PowerSolver14
         ComputeProportions(detail.ParmType, detail.H1, detail.H1Out, detail.P1, detail.P2, detail.Delta, detail.Ratio, detail.OddsRatio, errorCode)
         If errorCode = 0 Then
             Dim halfAlpha As Double = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-            zLower = ApproximationMath.SolveLowerBound(halfAlpha)
+            zLower = ApproximationMath.StandardNormalQuantile(halfAlpha)
             tailArg = ConstantTable2.ConstantKeyValue(0) - halfAlpha
-            zUpper = ApproximationMath.SolveLowerBound(tailArg)
+            zUpper = ApproximationMath.StandardNormalQuantile(tailArg)
             q1 = ConstantTable2.ConstantKeyValue(0) - detail.P1
             q2 = ConstantTable2.ConstantKeyValue(0) - detail.P2
             Dim logOdds1 As Double = Math.Log(detail.P1 / q1)
@@ -376,15 +376,15 @@ Module ClusterPowerSolver
             Select Case detail.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
                     probValue = detail.Alpha
-                    zCritical = ApproximationMath.SolveLowerBound(probValue)
+                    zCritical = ApproximationMath.StandardNormalQuantile(probValue)
                 Case ConstantTable2.ConstantHashValue(2)
                     probValue = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
-                    zCritical = ApproximationMath.SolveLowerBound(probValue)
+                    zCritical = ApproximationMath.StandardNormalQuantile(probValue)
                 Case Else
                     probValue = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                    zLower = ApproximationMath.SolveLowerBound(probValue)
+                    zLower = ApproximationMath.StandardNormalQuantile(probValue)
                     tailArg = ConstantTable2.ConstantKeyValue(0) - probValue
-                    zUpper = ApproximationMath.SolveLowerBound(tailArg)
+                    zUpper = ApproximationMath.StandardNormalQuantile(tailArg)
             End Select
 
             ' A standard error that is not above ConstantKeyValue(5) falls through, and both

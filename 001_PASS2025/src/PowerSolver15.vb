@@ -216,7 +216,7 @@ Module PowerSolver15
                     critProb = calc.Alpha / 2
             End Select
 
-            zAlpha = ApproximationMath.SolveLowerBound(critProb)
+            zAlpha = ApproximationMath.StandardNormalQuantile(critProb)
             ' The continuity correction grows as the groups shrink. With n1 = n2 = 50 the factor
             ' is 1/50 + 1/50 = 0.04 before scaling. Only tests 2 and 3 apply it, through ccFactor.
             correction = (1 / n1 + 1 / n2) * ConstantTable2.ConstantKeyValue(11)

@@ -142,12 +142,12 @@ Module PowerSolver3
         Select Case inputs.Sides
             Case 1
                 adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
-                zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
+                zAlpha = ApproximationMath.StandardNormalQuantile(adjAlpha)
             Case 2
-                zAlpha = ApproximationMath.SolveLowerBound(inputs.Alpha)
+                zAlpha = ApproximationMath.StandardNormalQuantile(inputs.Alpha)
             Case 3
                 adjAlpha = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(adjAlpha)
+                zAlpha = ApproximationMath.StandardNormalQuantile(adjAlpha)
         End Select
         inputs.N = inputs.N1 + inputs.N2
         ratio = inputs.N1 / inputs.N

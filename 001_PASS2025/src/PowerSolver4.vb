@@ -218,7 +218,7 @@ Module PowerSolver4
             Dim Mu2 As Double
             Dim Mu1 As Double = ConstantTable2.ConstantKeyValue(0) - Sol.Alpha / dLineSearchAdjust
 
-            ZValB = ApproximationMath.SolveLowerBound(Mu1)
+            ZValB = ApproximationMath.StandardNormalQuantile(Mu1)
             ' The subtracted term is the mean of exp(-L1*t) for t spread evenly over [Tf, Ta+Tf],
             ' i.e. average survival under steady accrual. Example: L1 = 0.1, Ta = 2, Tf = 3 gives
             ' (0.7408 - 0.6065) / 0.2 ≈ 0.672. Only the hazard is guarded, so Ta must be nonzero.

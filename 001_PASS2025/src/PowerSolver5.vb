@@ -137,7 +137,7 @@ Module PowerSolver5
         ' On the normal path, degreesOfFreedom is not written and the caller's value passes
         ' through.
         If useNormal <> 0 Then
-            criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+            criticalValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         Else
             If equalVariances <> 0 Then
                 degreesOfFreedom = n1 + n2 - ConstantTable2.ConstantKeyValue(8)
@@ -279,7 +279,7 @@ Module PowerSolver5
         End Select
 
         If inputs.UseNormal <> 0 Then
-            criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+            criticalValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         Else
             If inputs.EqualVariances <> 0 Then
                 degreesOfFreedom = n1 + n2 - ConstantTable2.ConstantKeyValue(8)

@@ -619,13 +619,13 @@ Back0:
 
             Case -144
                 ' U2a is forced non-positive and P2a non-negative, so the lower bound subtracts
-                ' and the upper bound adds whatever sign SolveLowerBound returns.
+                ' and the upper bound adds whatever sign StandardNormalQuantile returns.
                 U2a = -Math.Abs(U2a)
                 State = -7
                 GoTo Back0
 
             Case -143
-                U2a = ApproximationMath.SolveLowerBound(PT.Alpha)
+                U2a = ApproximationMath.StandardNormalQuantile(PT.Alpha)
                 State = SampleSizeCalculator2.SelectConstant(71)
                 GoTo Back0
 
@@ -642,7 +642,7 @@ Back0:
                 GoTo Back0
 
             Case -140
-                P2a = ApproximationMath.SolveLowerBound(TempA)
+                P2a = ApproximationMath.StandardNormalQuantile(TempA)
                 State = -26
                 GoTo Back0
 

@@ -477,8 +477,8 @@ Module PowerSolver7
             alphaLevel = P2Ty.Alpha / ConstantTable2.ConstantKeyValue(8)
         End If
 
-        z = ApproximationMath.SolveLowerBound(alphaLevel)
-        ' Taking the absolute value makes the sign returned by SolveLowerBound irrelevant. The
+        z = ApproximationMath.StandardNormalQuantile(alphaLevel)
+        ' Taking the absolute value makes the sign returned by StandardNormalQuantile irrelevant. The
         ' power formulas add or subtract z themselves.
         z = System.Math.Abs(z)
 

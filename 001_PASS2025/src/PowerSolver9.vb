@@ -417,7 +417,7 @@ Module PowerSolver9
                     Prop1aType1.ProdRiskActual = Prop1aType1.ActAlpha
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
-                    ZCritD = ApproximationMath.SolveLowerBound(ProdAlpha)
+                    ZCritD = ApproximationMath.StandardNormalQuantile(ProdAlpha)
                     ' Below N = ConstantKeyValue(8), EvaluateRegionA gets ConstantKeyValue(0)
                     ' instead of N minus ConstantKeyValue(0).
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
@@ -439,7 +439,7 @@ Module PowerSolver9
                     Prop1aType1.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(Prop1aType1.R0, Prop1aType1.N, Prop1aType1.P0, Prop1Type.PopN)
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
-                    ZCritD = ApproximationMath.SolveLowerBound(ProdAlpha)
+                    ZCritD = ApproximationMath.StandardNormalQuantile(ProdAlpha)
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
                         ZCritU = ApproximationMath.EvaluateRegionA(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0))
                     Else
@@ -472,7 +472,7 @@ Module PowerSolver9
 
                     ' Absolute values are stored because the two-sided check compares ZCalc
                     ' against -ZCrit and +ZCrit.
-                    ZCritD = Math.Abs(ApproximationMath.SolveLowerBound(ProdAlpha))
+                    ZCritD = Math.Abs(ApproximationMath.StandardNormalQuantile(ProdAlpha))
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
                         ZCritU = Math.Abs(ApproximationMath.EvaluateRegionA(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0)))
                     Else
@@ -556,7 +556,7 @@ Module PowerSolver9
             End Select
 
             ' H1 is stored as an absolute value. Each formula below adds its own sign.
-            H1 = ApproximationMath.SolveLowerBound(BetaTarg)
+            H1 = ApproximationMath.StandardNormalQuantile(BetaTarg)
             H1 = Math.Abs(H1)
 
             D11 = ConstantTable2.ConstantKeyValue(11) / Math.Sqrt(Prop1aType1.N)

@@ -76,11 +76,11 @@ Module PowerSolverOne
         ' zero.
         Select Case PT.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
-                Za = ApproximationMath.SolveLowerBound(PT.Alpha)
+                Za = ApproximationMath.StandardNormalQuantile(PT.Alpha)
             Case 1
-                Za = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
+                Za = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
             Case 2
-                Za = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - PT.Alpha / ConstantTable2.ConstantKeyValue(8))
+                Za = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - PT.Alpha / ConstantTable2.ConstantKeyValue(8))
         End Select
 
         ' Example: N1 = 100 and N2 = 150 give NT = 1.5. When N1 fails the check, NT takes the

@@ -212,7 +212,7 @@ L5:
             knownFlag = 1
         End If
         If knownFlag = 0 Then
-            criticalValue = ApproximationMath.SolveLowerBound(detail.A)
+            criticalValue = ApproximationMath.StandardNormalQuantile(detail.A)
         Else
             If (CLng(detail.SigmasEqual) And &HFFFFFFFFL) > (CLng(ConstantTable2.ConstantHashValue(0)) And &HFFFFFFFFL) Then
                 equalFlag = 0

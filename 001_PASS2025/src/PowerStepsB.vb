@@ -187,7 +187,7 @@ L1:
             End If
             GoTo L3
         End If
-        detail.Z0 = ApproximationMath.SolveLowerBound(alphaLevel)
+        detail.Z0 = ApproximationMath.StandardNormalQuantile(alphaLevel)
         GoTo L3
 L2:
         ' The pooled degrees of freedom are set only on the t path; the z path leaves df

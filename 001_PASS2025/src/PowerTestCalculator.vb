@@ -50,7 +50,7 @@ Partial Module PowerTestCalculator
         ' ZaValue depends only on Alpha1 and is only refreshed when TestActive(HashValue(7)) is
         ' nonzero.
         If pSim.TestActive(ConstantTable2.ConstantHashValue(7)) <> ConstantTable2.ConstantHashValue(0) Then
-            md.ZaValue = ApproximationMath.SolveLowerBound(md.Alpha1)
+            md.ZaValue = ApproximationMath.StandardNormalQuantile(md.Alpha1)
         End If
     End Sub
 
@@ -855,7 +855,7 @@ Partial Module PowerTestCalculator
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
                                 ' This critical value depends only on Alpha1, so every trial gets
                                 ' the same value.
-                                Prob = ApproximationMath.SolveLowerBound(md.Alpha1)
+                                Prob = ApproximationMath.StandardNormalQuantile(md.Alpha1)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -874,7 +874,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(7), n1, n2, tr, s1Null, s2Null, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.SolveLowerBound(md.Alpha1)
+                                Prob = ApproximationMath.StandardNormalQuantile(md.Alpha1)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then

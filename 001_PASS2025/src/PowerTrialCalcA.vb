@@ -113,10 +113,10 @@ PowerLoop:
                 ' Only the magnitude of Delta/Sigma counts, so the direction of the mean
                 ' difference does not change power. A zero Sigma makes this Infinity.
                 Dim effect As Double = Math.Abs(meanPlan.Delta / meanPlan.Sigma)
-                ' Alpha is divided by ConstantKeyValue(8) before SolveLowerBound turns the tail
+                ' Alpha is divided by ConstantKeyValue(8) before StandardNormalQuantile turns the tail
                 ' value into zAlpha.
                 tail = ConstantTable2.ConstantKeyValue(0) - meanPlan.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(tail)
+                zAlpha = ApproximationMath.StandardNormalQuantile(tail)
                 ' Math.Abs keeps the Sqrt argument non-negative, so the result is never NaN from a
                 ' negative quotient. Larger K1, M1 or C00 raise rhs; larger etaSq or ratioSum
                 ' lower it.

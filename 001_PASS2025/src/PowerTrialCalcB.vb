@@ -117,7 +117,7 @@ PowerLoop:
                 ' Infinity.
                 Dim effect As Double = Math.Abs(meanPlan.Delta / meanPlan.Sigma)
                 tail = ConstantTable2.ConstantKeyValue(0) - meanPlan.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(tail)
+                zAlpha = ApproximationMath.StandardNormalQuantile(tail)
                 ' designEffect starts at 0, so this must run after the designEffect step.
                 ' Otherwise the divisor is zero and rhs becomes Infinity. Math.Abs keeps Sqrt away
                 ' from NaN when the quotient is negative.

@@ -124,10 +124,10 @@ PowerLoop:
                 ' Only the size of the standardized difference enters. A zero Sigma gives
                 ' Infinity.
                 Dim effect As Double = Math.Abs(meanPlan.Delta / meanPlan.Sigma)
-                ' Alpha is divided by ConstantKeyValue(8) before SolveLowerBound converts the tail
+                ' Alpha is divided by ConstantKeyValue(8) before StandardNormalQuantile converts the tail
                 ' value to zAlpha.
                 tail = ConstantTable2.ConstantKeyValue(0) - meanPlan.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(tail)
+                zAlpha = ApproximationMath.StandardNormalQuantile(tail)
                 ' Math.Abs keeps the Sqrt argument non-negative. A zero designEffect or ratioSum
                 ' makes the quotient Infinity, and a larger designEffect lowers rhs and power.
                 rhs = effect * Math.Sqrt(Math.Abs(meanPlan.K1 * meanPlan.M1 * meanPlan.C00 * etaSq / (designEffect * ratioSum))) - zAlpha

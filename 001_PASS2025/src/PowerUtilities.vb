@@ -117,7 +117,7 @@ Module PowerUtilities
                 cProp.AdjAlpha = gc.Alpha / cProp.BonferroniValue
         End Select
         gc.AdjAlpha = cProp.AdjAlpha
-        ApproximationMath.SolveLowerBound(cProp.AdjAlpha)
+        ApproximationMath.StandardNormalQuantile(cProp.AdjAlpha)
 
         ' The group at index ConstantHashValue(1) is the control, and each later group is compared
         ' against it.
@@ -130,11 +130,11 @@ Module PowerUtilities
             Dim nTreat As Double = gc.Ni(trt)
             Dim correction As Double = (ConstantTable2.ConstantKeyValue(0) / nTreat + ConstantTable2.ConstantKeyValue(0) / nControl) * ConstantTable2.ConstantKeyValue(11)
             Dim oneMinusAlpha As Double = ConstantTable2.ConstantKeyValue(0) - cProp.AdjAlpha
-            Dim zUpper As Double = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-            Dim zLower As Double = ApproximationMath.SolveLowerBound(cProp.AdjAlpha)
+            Dim zUpper As Double = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+            Dim zLower As Double = ApproximationMath.StandardNormalQuantile(cProp.AdjAlpha)
             correction = (ConstantTable2.ConstantKeyValue(0) / nTreat + ConstantTable2.ConstantKeyValue(0) / nControl) * ConstantTable2.ConstantKeyValue(11)
             ' Forcing opposite signs keeps the upper critical value at or above zero and the lower
-            ' one at or below zero, whatever sign SolveLowerBound returns.
+            ' one at or below zero, whatever sign StandardNormalQuantile returns.
             zUpper = Math.Abs(zUpper)
             zLower = -Math.Abs(zLower)
 
@@ -262,8 +262,8 @@ Module PowerUtilities
         gc.AdjAlpha = cProp.AdjAlpha
 
         Dim oneMinusAlpha As Double = ConstantTable2.ConstantKeyValue(0) - gc.AdjAlpha
-        Dim zUpper As Double = ApproximationMath.SolveLowerBound(oneMinusAlpha)
-        Dim zLower As Double = ApproximationMath.SolveLowerBound(gc.AdjAlpha)
+        Dim zUpper As Double = ApproximationMath.StandardNormalQuantile(oneMinusAlpha)
+        Dim zLower As Double = ApproximationMath.StandardNormalQuantile(gc.AdjAlpha)
         zUpper = Math.Abs(zUpper)
         zLower = -Math.Abs(zLower)
         Dim pControl As Double = gc.P(ConstantTable2.ConstantHashValue(1))

@@ -104,7 +104,7 @@ xg9:
       CF = LG - NumericHelpers.LogGamma(Tmp) + Log(DFE / ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
       CF = Exp(CF)
       EffSq = Eff * Eff
-      ZA = ApproximationMath.SolveLowerBound(Y1)
+      ZA = ApproximationMath.StandardNormalQuantile(Y1)
       Scale = ConstantTable2.ConstantKeyValue(8) * Abs(ZA) * CF
       Limit = ConstantTable2.ConstantKeyValue(58)
       DFN = n - ConstantTable2.ConstantKeyValue(0)
@@ -267,7 +267,7 @@ xg9:
       CF = LG - NumericHelpers.LogGamma(Tmp) + Log(DFE / ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
       CF = Exp(CF)
       EffSq = Eff * Eff
-      ZA = ApproximationMath.SolveLowerBound(Y0)
+      ZA = ApproximationMath.StandardNormalQuantile(Y0)
       Scale = ConstantTable2.ConstantKeyValue(8) * Abs(ZA) * CF
       Limit = ConstantTable2.ConstantKeyValue(58)
       DFN = n - ConstantTable2.ConstantKeyValue(0)
@@ -384,7 +384,7 @@ xg9:
         Half = (A + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
         CF = LG - NumericHelpers.LogGamma(Half) + Log(A / ConstantTable2.ConstantKeyValue(8)) / ConstantTable2.ConstantKeyValue(8)
         CF = Exp(CF)
-        Sc = ConstantTable2.ConstantKeyValue(8) * Abs(ApproximationMath.SolveLowerBound(G)) * CF
+        Sc = ConstantTable2.ConstantKeyValue(8) * Abs(ApproximationMath.StandardNormalQuantile(G)) * CF
         ' Unless Sc exceeds the table value, the default W is returned.
         If Sc > ConstantTable2.ConstantKeyValue(5) Then
           W = F2 * Sc

@@ -1417,9 +1417,9 @@ Friend Module PriorDistributionBuilder
                     probArg = ConstantTable2.ConstantKeyValue(53)
                     ' The helper's result is scaled by sd and shifted by mean, as in the logistic
                     ' case.
-                    quantLow = ApproximationMath.SolveLowerBound(probArg) * sd + mean
+                    quantLow = ApproximationMath.StandardNormalQuantile(probArg) * sd + mean
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = ApproximationMath.SolveLowerBound(probArg) * sd + mean
+                    quantHigh = ApproximationMath.StandardNormalQuantile(probArg) * sd + mean
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0

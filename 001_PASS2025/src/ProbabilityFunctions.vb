@@ -128,7 +128,7 @@ Module ProbabilityFunctions
 
             RESULT = SUM3
         Else
-            ZVAL = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - PALPHA)
+            ZVAL = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - PALPHA)
             If DF1 > DF2 Then
                 RATIO = DF1 / DF2
             Else

@@ -440,7 +440,7 @@ Module ProbabilityFunctions2
             ExpScores(SortIdx(I)) = Scores(Pos)
             ' The argument is Pos/(Total + 1), computed in floating point. For Total 4 it gives
             ' 0.2, 0.4, 0.6 and 0.8.
-            Quantiles(Pos) = ApproximationMath.SolveLowerBound(Pos / (Total + 1))
+            Quantiles(Pos) = ApproximationMath.StandardNormalQuantile(Pos / (Total + 1))
             WScores(SortIdx(I)) = Quantiles(Pos)
         Next
         Pos = 0
@@ -866,10 +866,10 @@ Module ProbabilityFunctions2
             If Kind = 1 Then
                 If Sides <> 1 Then
                     If .DFerror > .DFErrorMax Then
-                        Upper = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Alpha)
+                        Upper = ApproximationMath.StandardNormalQuantile(0.5 + 0.5 * Alpha)
                         ' Exp(Log(Alpha)/NComp) is Alpha^(1/NComp). For 0.95 and 3 comparisons
                         ' that is about 0.9830, making the argument about 0.9915.
-                        Lower = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Math.Exp(Math.Log(Alpha) / NComp))
+                        Lower = ApproximationMath.StandardNormalQuantile(0.5 + 0.5 * Math.Exp(Math.Log(Alpha) / NComp))
                     Else
                         Upper = TwoSidedTCriticalValue(1.0 - Alpha, .DFerror)
                         Lower = TwoSidedTCriticalValue(1.0 - Math.Exp(Math.Log(Alpha) / NComp), .DFerror)
@@ -877,9 +877,9 @@ Module ProbabilityFunctions2
                 End If
             ElseIf Sides = 1 Then
                 If .DFerror > .DFErrorMax Then
-                    Upper = ApproximationMath.SolveLowerBound(Alpha)
+                    Upper = ApproximationMath.StandardNormalQuantile(Alpha)
                     ' For 0.95 and 3 comparisons this is 1 - 0.05/3, about 0.9833.
-                    Lower = ApproximationMath.SolveLowerBound(1.0 - (1.0 - Alpha) / NComp)
+                    Lower = ApproximationMath.StandardNormalQuantile(1.0 - (1.0 - Alpha) / NComp)
                 Else
                     ' Prob is 2(1 - Alpha): 0.1 for 0.95, and 0.0333 after dividing by 3
                     ' comparisons.
@@ -889,9 +889,9 @@ Module ProbabilityFunctions2
                     Lower = TwoSidedTCriticalValue(Prob, .DFerror)
                 End If
             ElseIf .DFerror > .DFErrorMax Then
-                Upper = ApproximationMath.SolveLowerBound(0.5 + 0.5 * Alpha)
+                Upper = ApproximationMath.StandardNormalQuantile(0.5 + 0.5 * Alpha)
                 ' For 0.95 and 3 comparisons this is 1 - 0.025/3, about 0.9917.
-                Lower = ApproximationMath.SolveLowerBound(1.0 - 0.5 * (1.0 - Alpha) / NComp)
+                Lower = ApproximationMath.StandardNormalQuantile(1.0 - 0.5 * (1.0 - Alpha) / NComp)
             Else
                 Prob = 1.0 - Alpha
                 Upper = TwoSidedTCriticalValue(Prob, .DFerror)

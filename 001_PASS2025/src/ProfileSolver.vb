@@ -90,7 +90,7 @@ Module ProfileSolver
         n = ConstantTable2.ConstantHashValue(541)
         ReDim Fws(0)
         Cbdx = (m + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
-        Rhc15val = ApproximationMath.SolveLowerBound(Cbdx)
+        Rhc15val = ApproximationMath.StandardNormalQuantile(Cbdx)
         AlCa = DalCa - ConstantTable2.ConstantKeyValue(0)
         AlCadMin = ConstantTable2.ConstantKeyValue(206)
         Cbdx = ConstantTable2.ConstantKeyValue(0) - AlCadMin

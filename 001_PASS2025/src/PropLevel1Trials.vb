@@ -52,7 +52,7 @@ Module PropLevel1Trials
             Q.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0)
         Else
-            Q1 = ApproximationMath.SolveLowerBound(varB)
+            Q1 = ApproximationMath.StandardNormalQuantile(varB)
             QQ = (VarZ - Q1 * varW) / varY
             Q.PowerTrial = ApproximationMath.StandardNormalCdf(QQ)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial

@@ -49,7 +49,7 @@ Module PropLevel2Trials
             Q.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0)
         Else
-            Q1 = ApproximationMath.SolveLowerBound(varA)
+            Q1 = ApproximationMath.StandardNormalQuantile(varA)
             QQ = (VarZ - Q1 * varW) / varY
             Q.PowerTrial = ApproximationMath.StandardNormalCdf(QQ)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0) - Q.PowerTrial

@@ -412,7 +412,7 @@ Module ProportionPowerCalc
                     End If
 
                     cumProb = ConstantTable2.ConstantKeyValue(0) - adjAlpha
-                    zCrit = ApproximationMath.SolveLowerBound(cumProb)
+                    zCrit = ApproximationMath.StandardNormalQuantile(cumProb)
                     ' Using the larger-over-smaller ratio keeps the numerator's effect positive
                     ' whichever cell is larger.
                     If p10 > p01 Then ratio = p10 / p01 Else ratio = p01 / p10

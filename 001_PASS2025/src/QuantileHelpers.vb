@@ -16,7 +16,7 @@ Module QuantileHelpers
                     PSMALL(EL) = ApproximationMath.FindRootSecantBrent(ConstantTable2.ConstantKeyValue(0) - TMUC, SD, DELTAT)
                 Case 1
                     RAWT = TMUC / (SD * (SD - ConstantTable2.ConstantHashValue(1)))
-                    PSMALL(EL) = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - RAWT)
+                    PSMALL(EL) = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - RAWT)
             End Select
         Next
     End Sub

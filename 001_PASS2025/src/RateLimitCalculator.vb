@@ -28,12 +28,12 @@ Module RateLimitCalculator
         Select Case Inputs.Sides
           Case 1
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha
-            ZA = ApproximationMath.SolveLowerBound(Prob)
+            ZA = ApproximationMath.StandardNormalQuantile(Prob)
             ZB = NCP - ZA
             Power = ApproximationMath.StandardNormalCdf(ZB)
             PowerOut = Power
           Case 2
-            ZLim = ApproximationMath.SolveLowerBound(Alpha)
+            ZLim = ApproximationMath.StandardNormalQuantile(Alpha)
             Dev = NCP - ZLim
             Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Dev)
             PowerOut = Power
@@ -41,7 +41,7 @@ Module RateLimitCalculator
           ' tails.
           Case Else
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-            ZC = ApproximationMath.SolveLowerBound(Prob)
+            ZC = ApproximationMath.StandardNormalQuantile(Prob)
             Lo = NCP - ZC
             Hi = NCP + ZC
             Power = ApproximationMath.StandardNormalCdf(Lo) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Hi))
@@ -53,7 +53,7 @@ Module RateLimitCalculator
         Select Case Inputs.Sides
           Case 1
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha
-            ZLim = ApproximationMath.SolveLowerBound(Prob)
+            ZLim = ApproximationMath.StandardNormalQuantile(Prob)
             If TestStat > ZLim Then
               Power = ConstantTable2.ConstantKeyValue(0)
             Else
@@ -61,7 +61,7 @@ Module RateLimitCalculator
             End If
             PowerOut = Power
           Case 2
-            ZLim = ApproximationMath.SolveLowerBound(Alpha)
+            ZLim = ApproximationMath.StandardNormalQuantile(Alpha)
             If TestStat < ZLim Then
               Power = ConstantTable2.ConstantKeyValue(0)
             Else
@@ -70,7 +70,7 @@ Module RateLimitCalculator
             PowerOut = Power
           Case Else
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-            ZLim = ApproximationMath.SolveLowerBound(Prob)
+            ZLim = ApproximationMath.StandardNormalQuantile(Prob)
             If TestStat > ZLim Or TestStat < -ZLim Then
               Power = ConstantTable2.ConstantKeyValue(0)
             Else
@@ -117,7 +117,7 @@ Module RateLimitCalculator
         ' DF uses NHigh after rounding. A ScaleType other than 0 or 1 leaves Critical unchanged.
         DF = NHigh - ConstantTable2.ConstantKeyValue(0)
         ZArg = ApproximationMath.StudentTCdf(ScaleArg, DF)
-        Critical = ApproximationMath.SolveLowerBound(ZArg)
+        Critical = ApproximationMath.StandardNormalQuantile(ZArg)
     End Select
   End Sub
 

@@ -245,7 +245,7 @@ Module RegressionPowerCalc
         If AltHypo = ConstantTable2.ConstantHashValue(1) Then
             If Beta_ > ConstantTable2.ConstantKeyValue(5) Then
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha
-                HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
+                HoldCox.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaArg)
                 PowerArg = ABS_Delta_ - HoldCox.ZAlpha
                 HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
             Else
@@ -254,7 +254,7 @@ Module RegressionPowerCalc
         ElseIf AltHypo = ConstantTable2.ConstantHashValue(2) Then
             If Beta_ < ConstantTable2.ConstantKeyValue(5) Then
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha
-                HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
+                HoldCox.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaArg)
                 PowerArg = ABS_Delta_ - HoldCox.ZAlpha
                 HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
             Else
@@ -262,7 +262,7 @@ Module RegressionPowerCalc
             End If
         Else
             AlphaArg = ConstantTable2.ConstantKeyValue(0) - HoldCox.Alpha / ConstantTable2.ConstantKeyValue(8)
-            HoldCox.ZAlpha = ApproximationMath.SolveLowerBound(AlphaArg)
+            HoldCox.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaArg)
             PowerArg = ABS_Delta_ - HoldCox.ZAlpha
             HoldCox.PowerTrial = ApproximationMath.StandardNormalCdf(PowerArg)
         End If

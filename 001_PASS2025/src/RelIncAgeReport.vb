@@ -101,7 +101,7 @@ Module RelIncAgeReport
             ' B is scaled by Beta squared over A, so A must already be summed and doubled.
             Det.Detail.B = Det.Detail.B * (Det.Detail.Beta * Det.Detail.Beta / Det.Detail.A)
 
-            ZCrit = ApproximationMath.SolveLowerBound(1 - Det.Detail.Alpha / 2)
+            ZCrit = ApproximationMath.StandardNormalQuantile(1 - Det.Detail.Alpha / 2)
             If Det.Detail.B > 0 Then
                 ' Abs keeps both square roots defined; power is the normal tail at Zt.
                 Zt = (Math.Sqrt(System.Math.Abs(Det.Detail.N * Det.Detail.A)) - ZCrit) / Math.Sqrt(System.Math.Abs(Det.Detail.B))

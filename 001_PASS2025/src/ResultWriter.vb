@@ -279,7 +279,7 @@ L6:
             Case 2
                 SBaseTemp = ConstantTable2.DoubleConstant(0) - A.Alpha / ConstantTable2.DoubleConstant(8)
         End Select
-        SDiv = ApproximationMath.SolveLowerBound(SBaseTemp)
+        SDiv = ApproximationMath.StandardNormalQuantile(SBaseTemp)
         ' This call precedes the guard, so the guard reads N1 and N2 as this call leaves them.
         SurvivalPowerCalc.SumOfCeilingProducts(A.K1, A.K2, A.KK2, A.K, A.M1, A.M2, A.MM2, A.N1, A.N2, A.N)
         ' S1 and S2 must lie between the table bounds, and S1 may equal the lower one. Otherwise

@@ -111,17 +111,17 @@ Module RhoPowerSolver
             ' other testType splits Alpha by ConstantKeyValue(8) and sums both tails.
             If side = ConstantTable2.ConstantHashValue(1) Then
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = design.ZAlpha - effect
                 design.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(arg)
             ElseIf side = ConstantTable2.ConstantHashValue(2) Then
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = -design.ZAlpha - effect
                 design.PowerTrial = ApproximationMath.StandardNormalCdf(arg)
             Else
                 arg = ConstantTable2.ConstantKeyValue(0) - design.Alpha / ConstantTable2.ConstantKeyValue(8)
-                design.ZAlpha = ApproximationMath.SolveLowerBound(arg)
+                design.ZAlpha = ApproximationMath.StandardNormalQuantile(arg)
                 arg = design.ZAlpha - effect
                 tail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(arg)
                 arg = -design.ZAlpha - effect

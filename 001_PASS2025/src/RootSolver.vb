@@ -24,7 +24,7 @@ Module RootSolver
     If NNE > ConstantTable2.ConstantKeyValue(5) Then
       PS2 = PSCV / NNE
       PA = ConstantTable2.ConstantKeyValue(0) - Alpha / KSDR
-      ZA = ApproximationMath.SolveLowerBound(PA)
+      ZA = ApproximationMath.StandardNormalQuantile(PA)
       Sides = KSDR
       'Use the correct side of the distribution
       Select Case Sides

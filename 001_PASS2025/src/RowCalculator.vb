@@ -226,7 +226,7 @@ L3:
                     Return
                 End If
             Else
-                lowerF = ApproximationMath.SolveLowerBound(z.Alpha)
+                lowerF = ApproximationMath.StandardNormalQuantile(z.Alpha)
                 GoTo L5
 L4:
                 stateR = stateR Xor ConstantTable2.IndexAt(49)
@@ -255,7 +255,7 @@ L6:
             stateM = stateM Xor ConstantTable2.IndexAt(271)
             Select Case stateM
                 Case -178
-                    lowerI = ApproximationMath.SolveLowerBound(arg)
+                    lowerI = ApproximationMath.StandardNormalQuantile(arg)
                     stateM = -4
                     GoTo L6
                 Case -177

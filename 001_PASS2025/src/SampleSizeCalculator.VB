@@ -346,13 +346,13 @@ Module SampleSizeCalculator
             Select Case .AltHypo
                 Case 1
                     zInput = 1 - .Alpha
-                    zAlpha = ApproximationMath.SolveLowerBound(zInput)
+                    zAlpha = ApproximationMath.StandardNormalQuantile(zInput)
                 Case 2
                     zInput = 1 - .Alpha
-                    zAlpha = ApproximationMath.SolveLowerBound(zInput)
+                    zAlpha = ApproximationMath.StandardNormalQuantile(zInput)
                 Case 3
                     zInput = 1 - .Alpha / 2
-                    zAlpha = ApproximationMath.SolveLowerBound(zInput)
+                    zAlpha = ApproximationMath.StandardNormalQuantile(zInput)
             End Select
 
             Select Case .AltHypo

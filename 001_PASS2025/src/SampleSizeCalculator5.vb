@@ -267,7 +267,7 @@ Module SampleSizeCalculator5
 			Dim hazardRatio As Double
 			Dim allocation As Double
 			Dim quantile As Double = ConstantTable2.ConstantKeyValue(0) - Pr.Alpha / sides
-			zAlpha = ApproximationMath.SolveLowerBound(quantile)
+			zAlpha = ApproximationMath.StandardNormalQuantile(quantile)
 			' Group 1 is paired with L1 and group 2 with L0; events1 and events2 below follow that
 			' same pairing. The expression uses the follow-up window Tf and the full span Ta + Tf.
 			Pr.P1 = Exp(-Pr.L1 * Pr.Tf) - Exp(-Pr.L1 * (Pr.Ta + Pr.Tf))

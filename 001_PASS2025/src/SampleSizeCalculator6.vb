@@ -331,7 +331,7 @@ L3:
                     singleState = singleState Xor ConstantTable2.ConstantHashValue(633)
                     Select Case singleState
                         Case 171
-                            zValue = ApproximationMath.SolveLowerBound(argument)
+                            zValue = ApproximationMath.StandardNormalQuantile(argument)
                             singleState = 27
                             GoTo L3
                         Case 172
@@ -350,7 +350,7 @@ L4:
                     singleState = ConstantTable2.ConstantHashValue(30)
                     GoTo L3
 L5:
-                    argument = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
+                    argument = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - shift
                     tailValue = ApproximationMath.StandardNormalCdf(argument)
                     inputs.CalculatedPower = tailValue
                     Return
@@ -370,9 +370,9 @@ L7:
                             doubleState = ConstantTable2.ConstantHashValue(88)
                             GoTo L7
                         Case 175
-                            Dim zLower As Double = ApproximationMath.SolveLowerBound(argument)
+                            Dim zLower As Double = ApproximationMath.StandardNormalQuantile(argument)
                             argument = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            zUpper = ApproximationMath.SolveLowerBound(argument)
+                            zUpper = ApproximationMath.StandardNormalQuantile(argument)
                             argument = zLower - shift
                             doubleState = 26
                             GoTo L7

@@ -376,7 +376,7 @@ Module SampleSizeCalculator7
 
         AlphaC = ConstantTable2.ConstantKeyValue(0) - CoxRegVals.Alpha
 
-        CoxRegVals.ZAlpha = ApproximationMath.SolveLowerBound(AlphaC)
+        CoxRegVals.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaC)
 
         ' ZK and ZP cover shifts of the log hazard ratio in both directions from HR0, and their
         ' tail values are combined.

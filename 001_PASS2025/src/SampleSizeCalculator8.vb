@@ -262,17 +262,17 @@ Module SampleSizeCalculator8
         If sqp >= ConstantTable2.ConstantKeyValue(5) Then
             Select Case CoxRegLoc.AltHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    CoxRegLoc.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CoxRegLoc.Alpha)
+                    CoxRegLoc.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - CoxRegLoc.Alpha)
                     BR = (HRTemp - LogHR1) * sqp - CoxRegLoc.ZAlpha
                     CoxRegLoc.PowerTrial = ApproximationMath.StandardNormalCdf(BR)
                 Case ConstantTable2.ConstantHashValue(2)
-                    CoxRegLoc.ZAlpha = ApproximationMath.SolveLowerBound(CoxRegLoc.Alpha)
+                    CoxRegLoc.ZAlpha = ApproximationMath.StandardNormalQuantile(CoxRegLoc.Alpha)
                     BR = -(HRTemp - LogHR1) * sqp + CoxRegLoc.ZAlpha
                     CoxRegLoc.PowerTrial = ApproximationMath.StandardNormalCdf(BR)
                 ' The two-sided case divides Alpha by ConstantKeyValue(8) before inverting, while
                 ' the one-sided cases invert Alpha or its complement directly.
                 Case Else
-                    CoxRegLoc.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - CoxRegLoc.Alpha / ConstantTable2.ConstantKeyValue(8))
+                    CoxRegLoc.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - CoxRegLoc.Alpha / ConstantTable2.ConstantKeyValue(8))
                     BR = Abs(HRTemp - LogHR1) * sqp - CoxRegLoc.ZAlpha
                     CoxRegLoc.PowerTrial = ApproximationMath.StandardNormalCdf(BR)
             End Select

@@ -194,7 +194,7 @@ Module SampleSizeCalculator9
                         Case 154
                             Select Case flowM
                                 Case 152
-                                    zAlpha = ApproximationMath.SolveLowerBound(alphaLevel)
+                                    zAlpha = ApproximationMath.StandardNormalQuantile(alphaLevel)
                                     flowM = ConstantTable2.ConstantHashValue(121)
                                 Case 153
                                     BAD.E2 = BAD.Ed2 * BAD.N2

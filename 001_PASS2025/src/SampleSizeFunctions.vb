@@ -262,8 +262,8 @@ Module SampleSizeFunctions
             If (p.AltHypo = ConstantTable2.ConstantHashValue(12)) Then sides = ConstantTable2.ConstantKeyValue(8)
             Dim alphaTail As Double = ConstantTable2.ConstantKeyValue(0) - p.Alpha / sides
 
-            zAlpha = ApproximationMath.SolveLowerBound(alphaTail)
-            zBeta = ApproximationMath.SolveLowerBound(p.Power)
+            zAlpha = ApproximationMath.StandardNormalQuantile(alphaTail)
+            zBeta = ApproximationMath.StandardNormalQuantile(p.Power)
             ' Ta0 keeps the accrual time that this sample size was computed with.
             p.Ta0 = p.Ta
             ComputeMoments(p)
@@ -320,7 +320,7 @@ Module SampleSizeFunctions
             If (p.AltHypo = ConstantTable2.ConstantHashValue(12)) Then sides = ConstantTable2.ConstantKeyValue(8)
             Dim alphaTail As Double = ConstantTable2.ConstantKeyValue(0) - p.Alpha / sides
 
-            zAlpha = ApproximationMath.SolveLowerBound(alphaTail)
+            zAlpha = ApproximationMath.StandardNormalQuantile(alphaTail)
             ' Each group's event fraction assumes entry spread over Ta and follow-up Tf. L times
             ' Ta is a divisor, so Ta must be nonzero; only the rates are checked above.
             events1 = ConstantTable2.ConstantKeyValue(0) - Math.Exp(-p.L1 * p.Tf) / (p.L1 * p.Ta) * (ConstantTable2.ConstantKeyValue(0) - Math.Exp(-p.Ta * p.L1))

@@ -493,16 +493,16 @@ LowerOneSided:
         alphaArg = ConstantTable2.ConstantKeyValue(0) - aa.Alpha
         ' Both one-sided cases use the same critical value. Direction is decided later by the sign
         ' of the log ratio in PowerByHypo.
-        ZAo = ApproximationMath.SolveLowerBound(alphaArg)
+        ZAo = ApproximationMath.StandardNormalQuantile(alphaArg)
         GoTo PowerByHypo
 UpperOneSided:
         alphaArg = ConstantTable2.ConstantKeyValue(0) - aa.Alpha
-        ZAo = ApproximationMath.SolveLowerBound(alphaArg)
+        ZAo = ApproximationMath.StandardNormalQuantile(alphaArg)
         GoTo PowerByHypo
 TwoSided:
         ' Alpha is divided between the two tails before the critical value is found.
         alphaArg = ConstantTable2.ConstantKeyValue(0) - aa.Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZAo = ApproximationMath.SolveLowerBound(alphaArg)
+        ZAo = ApproximationMath.StandardNormalQuantile(alphaArg)
 PowerByHypo:
         hypoCase = aa.AltHypo
         ' An AltHypo outside the three cases matches nothing, so PowerValue keeps its default of 0

@@ -176,13 +176,13 @@ Module SampleSizeMath2
         Select Case BobD.AltHypo
             Case 1
                 Za = ConstantTable2.ConstantKeyValue(0) - BobD.Alpha
-                Zab = ApproximationMath.SolveLowerBound(Za)
+                Zab = ApproximationMath.StandardNormalQuantile(Za)
             Case 2
                 Za = ConstantTable2.ConstantKeyValue(0) - BobD.Alpha
-                Zab = ApproximationMath.SolveLowerBound(Za)
+                Zab = ApproximationMath.StandardNormalQuantile(Za)
             Case 3
                 Za = ConstantTable2.ConstantKeyValue(0) - BobD.Alpha / ConstantTable2.ConstantKeyValue(8)
-                Zab = ApproximationMath.SolveLowerBound(Za)
+                Zab = ApproximationMath.StandardNormalQuantile(Za)
         End Select
 
         Select Case BobD.AltHypo

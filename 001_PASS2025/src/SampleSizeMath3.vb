@@ -94,7 +94,7 @@ Module SampleSizeMath3
                 AltDum = CRM.PT1 - CRM.PC - CRM.D0
                 ' One-sided test: the critical value from Alpha is subtracted from the
                 ' standardized shift.
-                Dum1 = Math.Abs(ApproximationMath.SolveLowerBound(CRM.Alpha))
+                Dum1 = Math.Abs(ApproximationMath.StandardNormalQuantile(CRM.Alpha))
                 'Get Power
                 Dum2 = ((AltDum) - (Dum1 * CRM.SigmaXbar)) / CRM.SigmaXbar
                 CRM.PowerTrial = ApproximationMath.StandardNormalCdf(Dum2)
@@ -103,7 +103,7 @@ Module SampleSizeMath3
                 AltDum = (CRM.PT1 - CRM.PC - CRM.D0)
                 'Get |B-zA|
                 Dum2 = ConstantTable2.ConstantKeyValue(0) - CRM.Alpha
-                Dum3 = Math.Abs(ApproximationMath.SolveLowerBound(Dum2))
+                Dum3 = Math.Abs(ApproximationMath.StandardNormalQuantile(Dum2))
                 ' Here the critical value is added, so the tail gives beta first and power is its
                 ' complement.
                 Dum2 = ((AltDum) + (Dum3 * CRM.SigmaXbar)) / CRM.SigmaXbar

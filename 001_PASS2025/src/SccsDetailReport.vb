@@ -26,7 +26,7 @@ Module SccsDetailReport
         A = 0
         B = 0
         Prob = 1 - Det.Alpha / 2
-        ZCrit = ApproximationMath.SolveLowerBound(Prob)
+        ZCrit = ApproximationMath.StandardNormalQuantile(Prob)
         If Not (Det.Rho > 0) Then Exit Sub
         Dim Rho As Double = Det.Rho
         Beta = Math.Log(Rho)

@@ -165,21 +165,21 @@ Module SecondSolverModule
               Case 0
                 ' This tail uses the complement of Alpha, so only one rejection region counts.
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
-                LowerArg = ApproximationMath.SolveLowerBound(AlphaArg) - ZValue
+                LowerArg = ApproximationMath.StandardNormalQuantile(AlphaArg) - ZValue
                 PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(LowerArg)
                 Temp.Power = PowerLower
               Case 1
                 ' The opposite tail uses Alpha itself.
-                UpperArg = ApproximationMath.SolveLowerBound(Temp.Alpha) - ZValue
+                UpperArg = ApproximationMath.StandardNormalQuantile(Temp.Alpha) - ZValue
                 UpperPower = ApproximationMath.StandardNormalCdf(UpperArg)
                 Temp.Power = UpperPower
               Case 2
                 ' This is the two-sided form, matching ProportionCalculatePower but with the D1 -
                 ' D0 shift.
                 AlphaArg = Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-                ZUpper = ApproximationMath.SolveLowerBound(AlphaArg)
+                ZUpper = ApproximationMath.StandardNormalQuantile(AlphaArg)
                 AlphaArg = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-                ZLower = ApproximationMath.SolveLowerBound(AlphaArg)
+                ZLower = ApproximationMath.StandardNormalQuantile(AlphaArg)
                 Upper = ZUpper - ZValue
                 Lower = ZLower - ZValue
                 PowerUpper = ApproximationMath.StandardNormalCdf(Upper)

@@ -382,7 +382,7 @@ L3:
                                 stateOne = 1
                                 GoTo L3
                             Case 168
-                                zValue = ApproximationMath.SolveLowerBound(arg)
+                                zValue = ApproximationMath.StandardNormalQuantile(arg)
                                 stateOne = 0
                                 GoTo L3
                             Case 169
@@ -392,7 +392,7 @@ L4:
                         stateOne = ConstantTable2.ConstantHashValue(67)
                         GoTo L3
 L5:
-                        arg = ApproximationMath.SolveLowerBound(DAKm8.Alpha) - shift
+                        arg = ApproximationMath.StandardNormalQuantile(DAKm8.Alpha) - shift
                         tail = ApproximationMath.StandardNormalCdf(arg)
                         DAKm8.Result = tail
                         Return
@@ -410,9 +410,9 @@ L7:
                                 ' arg is reused as scratch. zUpper must be taken while arg still
                                 ' holds Alpha divided by ConstantKeyValue(8), before it is
                                 ' overwritten with the opposite-end level.
-                                zUpper = ApproximationMath.SolveLowerBound(arg)
+                                zUpper = ApproximationMath.StandardNormalQuantile(arg)
                                 arg = ConstantTable2.ConstantKeyValue(0) - DAKm8.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                zLower = ApproximationMath.SolveLowerBound(arg)
+                                zLower = ApproximationMath.StandardNormalQuantile(arg)
                                 arg = zUpper - shift
                                 stateTwo = 13
                                 GoTo L7

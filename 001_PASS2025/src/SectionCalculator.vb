@@ -122,17 +122,17 @@ Module SectionCalculator
                             Select Case Apriori
                                 Case 1
                                     'upper one-sided test
-                                    xl = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - M4.Alpha)
+                                    xl = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - M4.Alpha)
                                     xu = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(xl - H)
                                     M4.F = xu
                                 Case 2
                                     'lower one-sided test
-                                    cdf = ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(M4.Alpha) - H)
+                                    cdf = ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(M4.Alpha) - H)
                                     M4.F = cdf
                                 Case 3
                                     'two-sided test
-                                    zUpper = ApproximationMath.SolveLowerBound(M4.Alpha / ConstantTable2.ConstantKeyValue(8))
-                                    ddf = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - M4.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                    zUpper = ApproximationMath.StandardNormalQuantile(M4.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                    ddf = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - M4.Alpha / ConstantTable2.ConstantKeyValue(8))
                                     upperTail = ApproximationMath.StandardNormalCdf(zUpper - H)
                                     lowerTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ddf - H)
                                     M4.F = upperTail + lowerTail

@@ -123,10 +123,10 @@ Module SectionCalculator3
     ' alpha is used.
     If C.AltHypo = 0 Then
       Temp = ConstantTable2.ConstantKeyValue(0) - C.Alpha / ConstantTable2.ConstantKeyValue(8)
-      C.ZCrit = ApproximationMath.SolveLowerBound(Temp)
+      C.ZCrit = ApproximationMath.StandardNormalQuantile(Temp)
     Else
       Temp = ConstantTable2.ConstantKeyValue(0) - C.Alpha
-      C.ZCrit = ApproximationMath.SolveLowerBound(Temp)
+      C.ZCrit = ApproximationMath.StandardNormalQuantile(Temp)
     End If
     Mean1 = C.P1 * C.U1
     Mean2 = C.P2 * C.U2

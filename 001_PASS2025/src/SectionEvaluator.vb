@@ -131,15 +131,15 @@ Module SectionEvaluator
                             ' other value leaves CalculatedPower at the default.
                             Select Case Inputs.Sides - ConstantTable2.ConstantHashValue(1)
                                 Case 0
-                                    Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha)
+                                    Dim zAlpha As Double = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Data.Alpha)
                                     Data.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zAlpha - zValue)
                                 Case 1
-                                    Data.CalculatedPower = ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(Data.Alpha) - zValue)
+                                    Data.CalculatedPower = ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(Data.Alpha) - zValue)
                                 Case 2
                                     ' Both sides: Alpha over ConstantKeyValue(8) goes to each
                                     ' tail, and power adds the mass beyond both critical values.
-                                    Dim zLower As Double = ApproximationMath.SolveLowerBound(Data.Alpha / ConstantTable2.ConstantKeyValue(8))
-                                    Dim zUpper As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                    Dim zLower As Double = ApproximationMath.StandardNormalQuantile(Data.Alpha / ConstantTable2.ConstantKeyValue(8))
+                                    Dim zUpper As Double = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - Data.Alpha / ConstantTable2.ConstantKeyValue(8))
                                     Dim lowerTail As Double = ApproximationMath.StandardNormalCdf(zLower - zValue)
                                     Dim upperTail As Double = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(zUpper - zValue)
                                     Data.CalculatedPower = lowerTail + upperTail

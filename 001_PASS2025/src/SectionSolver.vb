@@ -24,12 +24,12 @@ Module SectionSolver
             Select Case sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zDiff = zStat - zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     zDiff = zStat - zCrit
                     Mcd = ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zDiff)
                     Mab = Mcd
@@ -37,7 +37,7 @@ Module SectionSolver
                     ' The two-tail form divides alpha before taking the complement. It then shifts
                     ' zStat down and up by the same zCrit and adds one term from each tail.
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     zLower = zStat - zCrit
                     zUpper = zStat + zCrit
                     Mcd = ApproximationMath.StandardNormalCdf(zLower) + (ConstantTable2.DoubleValue(0) - ApproximationMath.StandardNormalCdf(zUpper))
@@ -47,7 +47,7 @@ Module SectionSolver
             Select Case LFlag.Sides
                 Case ConstantTable2.IntValue(1)
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     ' No spread enters here: Mcd is one of two constants, chosen only by where
                     ' testValue falls against zCrit.
                     If testValue > zCrit Then
@@ -57,7 +57,7 @@ Module SectionSolver
                     End If
                     Mab = Mcd
                 Case ConstantTable2.IntValue(2)
-                    zCrit = ApproximationMath.SolveLowerBound(alpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(alpha)
                     If testValue < zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else
@@ -66,7 +66,7 @@ Module SectionSolver
                     Mab = Mcd
                 Case Else
                     adjAlpha = ConstantTable2.DoubleValue(0) - alpha / ConstantTable2.DoubleValue(8)
-                    zCrit = ApproximationMath.SolveLowerBound(adjAlpha)
+                    zCrit = ApproximationMath.StandardNormalQuantile(adjAlpha)
                     If testValue > zCrit Or testValue < -zCrit Then
                         Mcd = ConstantTable2.DoubleValue(0)
                     Else

@@ -32,9 +32,9 @@ Module SectionSolver2
                     ' TestType 0 puts all of alpha in one tail. Any other value splits it, using
                     ' alpha/2.
                     If passTAD.TestType = 0 Then
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha)
                     Else
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha / 2.0)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha / 2.0)
                     End If
                     power = 1.0 - ApproximationMath.StandardNormalCdf(zValue - zAlpha)
                     Return
@@ -44,11 +44,11 @@ Module SectionSolver2
             Case 2
                 If variance <> 0 Then
                     If passTAD.TestType = 0 Then
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha)
                     Else
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha / 2.0)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha / 2.0)
                     End If
-                    zBeta = ApproximationMath.SolveLowerBound(1.0 - power)
+                    zBeta = ApproximationMath.StandardNormalQuantile(1.0 - power)
                     If passTAD.UseR = 0 Then
                         ' nCalc is the size that satisfies 1/n1 + 1/n2 = 1/nCalc. Solving that
                         ' with n2 held fixed gives n1.
@@ -82,11 +82,11 @@ Module SectionSolver2
                     totalN = n1 + n2
                     prop1 = n1 / totalN
                     If passTAD.TestType = 0 Then
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha)
                     Else
-                        zAlpha = ApproximationMath.SolveLowerBound(1.0 - alpha / 2.0)
+                        zAlpha = ApproximationMath.StandardNormalQuantile(1.0 - alpha / 2.0)
                     End If
-                    zBeta = ApproximationMath.SolveLowerBound(1.0 - power)
+                    zBeta = ApproximationMath.StandardNormalQuantile(1.0 - power)
                     numer = (zAlpha + zBeta) ^ 2 * variance
                     denom = (prop1 - prop1 ^ 2) * totalN
                     delta = Sqrt(numer / denom)

@@ -21,7 +21,7 @@ Module SectionSolver3
                 inputs.A = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
 
         End Select
-        inputs.CriticalZ = ApproximationMath.SolveLowerBound(inputs.A)
+        inputs.CriticalZ = ApproximationMath.StandardNormalQuantile(inputs.A)
         inputs.CriticalDiff = inputs.CriticalZ * inputs.StdErrDiff
     End Sub
 
@@ -50,7 +50,7 @@ Module SectionSolver3
 
         'phi
         Dim phi As Double = System.Math.Sqrt(phiSquare)
-        ' The critical value enters only as a magnitude, so the sign returned by SolveLowerBound
+        ' The critical value enters only as a magnitude, so the sign returned by StandardNormalQuantile
         ' does not change the result.
         numerator = System.Math.Abs(inputs.CriticalZ) * phi - inputs.arxr
         denominator = System.Math.Sqrt(System.Math.Abs(phiSquare + inputs.arxt * inputs.arxt))
@@ -103,10 +103,10 @@ Module SectionSolver3
                     inputs.arxu = ConstantTable2.ConstantKeyValue(5)
                     inputs.arxt = ConstantTable2.ConstantKeyValue(5)
                 ElseIf inputs.arxu < ConstantTable2.ConstantKeyValue(11) Then
-                    zAlpha = ApproximationMath.SolveLowerBound(inputs.arxu)
+                    zAlpha = ApproximationMath.StandardNormalQuantile(inputs.arxu)
                     inputs.arxt = System.Math.Abs(inputs.arxr / zAlpha)
                 Else
-                    zAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(34))
+                    zAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(34))
                     inputs.arxt = System.Math.Abs(inputs.arxr / zAlpha)
                 End If
         End Select

@@ -161,7 +161,7 @@ Module Sens1Calculator
           subType.R0 = CDbl(Interpolation.BinomialOrHypergeometricQuantile(alphaLevel, subType.N, subType.P0, subType.PopN))
           subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P0, subType.PopN)
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
-          ApproximationMath.SolveLowerBound(alphaLevel)
+          ApproximationMath.StandardNormalQuantile(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
             ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
@@ -180,7 +180,7 @@ Module Sens1Calculator
           If subType.R0 < ConstantTable2.ConstantKeyValue(5) Then subType.R0 = ConstantTable2.ConstantKeyValue(5)
           subType.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(subType.R0, subType.N, subType.P0, subType.PopN)
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
-          ApproximationMath.SolveLowerBound(alphaLevel)
+          ApproximationMath.StandardNormalQuantile(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
             ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
@@ -201,7 +201,7 @@ Module Sens1Calculator
           If subType.R01 > subType.R02 Then NumericHelpers.SwapDoubles(subType.R01, subType.R02)
           subType.ActAlpha = ConstantTable2.ConstantKeyValue(0) - (Interpolation.BinomialOrHypergeometricCdf(subType.R02, subType.N, subType.P0, subType.PopN) - Interpolation.BinomialOrHypergeometricCdf(subType.R01, subType.N, subType.P0, subType.PopN))
           subType.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = subType.ActAlpha
-          Math.Abs(ApproximationMath.SolveLowerBound(alphaLevel))
+          Math.Abs(ApproximationMath.StandardNormalQuantile(alphaLevel))
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
             Math.Abs(ApproximationMath.EvaluateRegionA(alphaLevel, degrees))

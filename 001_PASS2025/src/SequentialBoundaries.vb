@@ -47,17 +47,17 @@ Module SequentialBoundaries
 
             Case 1
 
-                seqParms.Zb(1) = ApproximationMath.SolveLowerBound(1 - seqParms.Alphab(1))
+                seqParms.Zb(1) = ApproximationMath.StandardNormalQuantile(1 - seqParms.Alphab(1))
 
             ' Only this case passes Alphab(1) unchanged. If ConstantHashValue(2) returned 1, the
             ' first case would win.
             Case ConstantTable2.ConstantHashValue(2)
 
-                seqParms.Zb(1) = ApproximationMath.SolveLowerBound(seqParms.Alphab(1))
+                seqParms.Zb(1) = ApproximationMath.StandardNormalQuantile(seqParms.Alphab(1))
 
             Case Else
 
-                seqParms.Zb(1) = ApproximationMath.SolveLowerBound(1 - seqParms.Alphab(1))
+                seqParms.Zb(1) = ApproximationMath.StandardNormalQuantile(1 - seqParms.Alphab(1))
 
         End Select
 

@@ -1120,7 +1120,7 @@ L5:
                             End If
                         Case 1
                             ' This form depends on the look only through the square root of Props.
-                            parms.AlphabCum(look) = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - alphaShare / ConstantTable2.ConstantKeyValue(8)) / System.Math.Sqrt(parms.Props(look))))
+                            parms.AlphabCum(look) = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - alphaShare / ConstantTable2.ConstantKeyValue(8)) / System.Math.Sqrt(parms.Props(look))))
                         Case 2
                             parms.AlphabCum(look) = alphaShare * System.Math.Log(ConstantTable2.ConstantKeyValue(0) + (expBase - ConstantTable2.ConstantKeyValue(0)) * parms.Props(look))
                         Case 3
@@ -1252,7 +1252,7 @@ L5:
                                 parms.BetaaCum(look) = beta * (ConstantTable2.ConstantKeyValue(0) - expBase ^ (-parms.BetaC * parms.Props(look))) / (ConstantTable2.ConstantKeyValue(0) - expBase ^ (-parms.BetaC))
                             End If
                         Case 1
-                            parms.BetaaCum(look) = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - beta / ConstantTable2.ConstantKeyValue(8)) / System.Math.Sqrt(parms.Props(look))))
+                            parms.BetaaCum(look) = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - beta / ConstantTable2.ConstantKeyValue(8)) / System.Math.Sqrt(parms.Props(look))))
                         Case 2
                             parms.BetaaCum(look) = beta * System.Math.Log(ConstantTable2.ConstantKeyValue(0) + (expBase - ConstantTable2.ConstantKeyValue(0)) * parms.Props(look))
                         Case 3

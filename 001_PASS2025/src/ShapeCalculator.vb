@@ -328,7 +328,7 @@ Module ShapeCalculator
                                                 inputs.CalculatedPower = lowerTail
                                                 tailStage = -5
                                             Case -173
-                                                lowerQuantile = ApproximationMath.SolveLowerBound(z)
+                                                lowerQuantile = ApproximationMath.StandardNormalQuantile(z)
                                                 tailStage = -6
                                             Case -172
                                                 Dim origin As Double = ConstantTable2.ConstantKeyValue(0)
@@ -344,7 +344,7 @@ Module ShapeCalculator
                                 Case 1
                                     ' This branch takes the quantile at Alpha and returns the tail
                                     ' value at that quantile less shift.
-                                    z = ApproximationMath.SolveLowerBound(inputs.Alpha) - shift
+                                    z = ApproximationMath.StandardNormalQuantile(inputs.Alpha) - shift
                                     Dim power As Double = ApproximationMath.StandardNormalCdf(z)
                                     inputs.CalculatedPower = power
                                     Return
@@ -364,9 +364,9 @@ Module ShapeCalculator
                                                 ' lowerBound is held in its own variable because the
                                                 ' next line overwrites z with the argument of the
                                                 ' second quantile.
-                                                Dim lowerBound As Double = ApproximationMath.SolveLowerBound(z)
+                                                Dim lowerBound As Double = ApproximationMath.StandardNormalQuantile(z)
                                                 z = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                                                upperQuantile = ApproximationMath.SolveLowerBound(z)
+                                                upperQuantile = ApproximationMath.StandardNormalQuantile(z)
                                                 z = lowerBound - shift
                                                 splitStage = 1
                                             Case 182

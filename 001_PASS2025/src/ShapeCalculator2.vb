@@ -138,7 +138,7 @@ ReadCommon:
                 Case -170
                     bound = ConstantTable2.ConstantKeyValue(0) - result.Alpha
                     ' CriticalValue is solved from ConstantKeyValue(0) minus Alpha.
-                    result.CriticalValue = ApproximationMath.SolveLowerBound(bound)
+                    result.CriticalValue = ApproximationMath.StandardNormalQuantile(bound)
                     selector = Support.ValueSource.SeedKey(89)
                 Case -169
                     ' When Shading matches, Maximum is not computed and keeps whatever value it
@@ -159,7 +159,7 @@ ReadCommon:
         Loop
 SetMaximum:
         bound = ConstantTable2.ConstantKeyValue(0) - result.LowerBound
-        result.Maximum = ApproximationMath.SolveLowerBound(bound)
+        result.Maximum = ApproximationMath.StandardNormalQuantile(bound)
 SetPower:
         ' A LowerBound exactly equal to ConstantKeyValue(9) is carried into Power unchanged
         ' instead of being subtracted from ConstantKeyValue(0).

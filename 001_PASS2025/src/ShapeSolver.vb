@@ -106,19 +106,19 @@ Module ShapeSolver
         ' Only the two-sided case transforms the level before taking the quantile; the one-sided
         ' cases pass SumSqX directly.
         MeanY = (SumSqX + ConstantTable2.ConstantKeyValue(0)) / ConstantTable2.ConstantKeyValue(8)
-        MeanX = Math.Abs(ApproximationMath.SolveLowerBound(MeanY))
+        MeanX = Math.Abs(ApproximationMath.StandardNormalQuantile(MeanY))
         Result.Upper = SumTManti + MeanX * Result.StdError
         Result.Lower = SumTManti - MeanX * Result.StdError
         SumSqError = Result.Upper - Result.Lower
 
       Case 1
-        ZValue = Math.Abs(ApproximationMath.SolveLowerBound(SumSqX))
+        ZValue = Math.Abs(ApproximationMath.StandardNormalQuantile(SumSqX))
         Result.Upper = SumTManti + ZValue * Result.StdError
         Result.Lower = ConstantTable2.ConstantKeyValue(5)
         SumSqError = Math.Abs(SumTManti - Result.Upper)
 
       Case 2
-        TrialSlope = Math.Abs(ApproximationMath.SolveLowerBound(SumSqX))
+        TrialSlope = Math.Abs(ApproximationMath.StandardNormalQuantile(SumSqX))
         Result.Upper = ConstantTable2.ConstantKeyValue(0)
         Result.Lower = SumTManti - TrialSlope * Result.StdError
         SumSqError = Math.Abs(SumTManti - Result.Lower)

@@ -98,10 +98,10 @@ Module ShapeSolver2
         ' the two must change together.
         Dim Prob As Double = (ConstantTable2.ConstantKeyValue(0) - q.InitialRate) / ConstantTable2.ConstantKeyValue(8)
 
-        ZA = -ApproximationMath.SolveLowerBound(Prob)
+        ZA = -ApproximationMath.StandardNormalQuantile(Prob)
 
         Prob = ConstantTable2.ConstantKeyValue(0) - q.Reference
-        ZB = -ApproximationMath.SolveLowerBound(Prob)
+        ZB = -ApproximationMath.StandardNormalQuantile(Prob)
 
         ' T1 and T2 repeat T0 and T2 of ComputePivot. Edit both places together or N and the pivot
         ' will disagree.
@@ -140,7 +140,7 @@ Module ShapeSolver2
         Dim Arg As Double
         Dim Prob As Double = (ConstantTable2.ConstantKeyValue(0) - q.InitialRate) / ConstantTable2.ConstantKeyValue(8)
 
-        ZA = -ApproximationMath.SolveLowerBound(Prob)
+        ZA = -ApproximationMath.StandardNormalQuantile(Prob)
 
         T0 = (ConstantTable2.ConstantKeyValue(0) - q.Ratio) * _
              (ConstantTable2.ConstantKeyValue(0) + (q.Curvature - ConstantTable2.ConstantKeyValue(0)) * q.Ratio)

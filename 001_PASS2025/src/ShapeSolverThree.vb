@@ -15,7 +15,7 @@ Friend Module ShapeSolverThree
     End Sub
 
     ''' <summary>
-    ''' Interval around mean using z values from SolveLowerBound. A sampleSize below
+    ''' Interval around mean using z values from StandardNormalQuantile. A sampleSize below
     ''' ConstantKeyValue(8) is rejected.
     ''' </summary>
     Private Sub ComputeInterval(ByVal intervalType As Integer, ByRef sampleSize As Double, ByRef mean As Double, ByRef confidence As Double, ByRef lowerLimit As Double, ByRef upperLimit As Double, ByRef width As Double)
@@ -51,7 +51,7 @@ Friend Module ShapeSolverThree
         Select Case sideType
             Case 0
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                zValue = ApproximationMath.SolveLowerBound(probability)
+                zValue = ApproximationMath.StandardNormalQuantile(probability)
                 ' The two values swap when mean or zValue is negative. MinDouble and MaxDouble fix
                 ' the final order.
                 lowerValue = mean * (ConstantTable2.ConstantKeyValue(0) - spread * zValue)
@@ -61,7 +61,7 @@ Friend Module ShapeSolverThree
                 width = upperLimit - lowerLimit
             Case 1
                 probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                singleZ = ApproximationMath.SolveLowerBound(probability)
+                singleZ = ApproximationMath.StandardNormalQuantile(probability)
                 singleLower = mean * (ConstantTable2.ConstantKeyValue(0) - spread * singleZ)
                 singleUpper = mean * (ConstantTable2.ConstantKeyValue(0) + spread * singleZ)
                 upperLimit = NumericHelpers.MaxDouble(singleLower, singleUpper)
@@ -71,7 +71,7 @@ Friend Module ShapeSolverThree
             Case 2
                 ' alpha is passed, not its complement, for the opposite tail. MinDouble still
                 ' picks the lower value whatever the signs.
-                boundZ = ApproximationMath.SolveLowerBound(alpha)
+                boundZ = ApproximationMath.StandardNormalQuantile(alpha)
                 boundLower = mean * (ConstantTable2.ConstantKeyValue(0) - spread * boundZ)
                 boundUpper = mean * (ConstantTable2.ConstantKeyValue(0) + spread * boundZ)
                 upperLimit = mean

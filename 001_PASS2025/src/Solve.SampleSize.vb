@@ -175,7 +175,7 @@ Module TrialStateMapper
             Case Else
                 A = P2.Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        Z = ApproximationMath.SolveLowerBound(A)
+        Z = ApproximationMath.StandardNormalQuantile(A)
         ' Z is made non-negative, so the direction comes only from the plus or minus in the power
         ' formulas.
         Z = Math.Abs(Z)

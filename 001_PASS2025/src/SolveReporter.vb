@@ -12,7 +12,7 @@ Module PilotUclCalculator
         Dim k, m, n, r As Double
         If iteration = ConstantTable2.ConstantHashValue(1) Then
             r = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-            k = ApproximationMath.SolveLowerBound(r)
+            k = ApproximationMath.StandardNormalQuantile(r)
         Else
             r = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
             Dim x As Double = previousN - ConstantTable2.ConstantKeyValue(8)

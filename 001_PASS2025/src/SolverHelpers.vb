@@ -52,7 +52,7 @@ Friend Module SolverHelpers
             ' zArg is built from Mean1Value in the same way in all three routines here, so keep
             ' them matching.
             zArg = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-            state.Weight1 = ApproximationMath.SolveLowerBound(zArg)
+            state.Weight1 = ApproximationMath.StandardNormalQuantile(zArg)
             ' Mean2Value and Variance1 are the two ends, symmetric about the pooled value at a
             ' distance of Weight1 times Variance2. ThresholdValue is their width divided by
             ' ConstantKeyValue(8).
@@ -85,7 +85,7 @@ Friend Module SolverHelpers
         total = state.M(ConstantTable2.ConstantHashValue(0)) * weightedSum
 
         zArg = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-        z = ApproximationMath.SolveLowerBound(zArg)
+        z = ApproximationMath.StandardNormalQuantile(zArg)
         ' A root equal to ConstantKeyValue(5) is replaced before it becomes the divisor of
         ' Weight2.
         If z = ConstantTable2.ConstantKeyValue(5) Then
@@ -196,7 +196,7 @@ Friend Module SolverHelpers
         Next n
 
         zArg = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-        z = ApproximationMath.SolveLowerBound(zArg)
+        z = ApproximationMath.StandardNormalQuantile(zArg)
         If z = ConstantTable2.ConstantKeyValue(5) Then
             z = ConstantTable2.ConstantKeyValue(0)
         End If

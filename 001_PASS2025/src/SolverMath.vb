@@ -88,7 +88,7 @@ Module SolverMath
                 standardError = Math.Sqrt(ConstantTable2.ConstantKeyValue(708) / (sampleSize - ConstantTable2.ConstantKeyValue(50)))
         End Select
 
-        zCritical = Math.Abs(ApproximationMath.SolveLowerBound(halfAlpha))
+        zCritical = Math.Abs(ApproximationMath.StandardNormalQuantile(halfAlpha))
 
         ' A z below entry 5 is handled by its magnitude. The negated results are taken in crossed
         ' order, so upperZ feeds the lower limit.

@@ -161,9 +161,9 @@ Module SolverModule
         ' Alpha is split between the two tails, one critical point at Alpha / ConstantKeyValue(8)
         ' and the other at its complement.
         AlphaArg = Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZUpper = ApproximationMath.SolveLowerBound(AlphaArg)
+        ZUpper = ApproximationMath.StandardNormalQuantile(AlphaArg)
         AlphaArg = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-        ZLower = ApproximationMath.SolveLowerBound(AlphaArg)
+        ZLower = ApproximationMath.StandardNormalQuantile(AlphaArg)
         Upper = ZUpper - ZValue
         Lower = ZLower - ZValue
         PowerUpper = ApproximationMath.StandardNormalCdf(Upper)

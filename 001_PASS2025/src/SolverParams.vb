@@ -81,7 +81,7 @@ Module SolverParams
         With R
             .C22 = F_Weibull_Shape(NUM1 - .PropCensored)
             Temp = (NUM1 - .CL) / NUM2
-            X = ApproximationMath.SolveLowerBound(Temp)
+            X = ApproximationMath.StandardNormalQuantile(Temp)
             Y = -X
             XMX = NUM1 + Math.Sqrt(.C22 / .N) * X
             XPX = NUM1 + Math.Sqrt(.C22 / .N) * Y
@@ -108,7 +108,7 @@ Module SolverParams
         With R
             .C22 = F_Weibull_Shape(NUM1 - .PropCensored)
             TolP = (NUM1 - .CL) / NUM2
-            B = ApproximationMath.SolveLowerBound(TolP)
+            B = ApproximationMath.StandardNormalQuantile(TolP)
             D = .HalfWidth * NUM2
             A = .C22 * (D * B) ^ NUM2
             X = (Math.Sqrt(Math.Abs(NUM1 + D * D)) - NUM1) ^ NUM2

@@ -46,7 +46,7 @@ Partial Friend Module SolverSteps
       variance = total / sampleTotal / sampleTotal
 
       level = 1 - (1 - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-      state.Weight1 = ApproximationMath.SolveLowerBound(level)
+      state.Weight1 = ApproximationMath.StandardNormalQuantile(level)
       ' Abs keeps Sqrt from returning NaN when the variance comes out negative.
       state.Variance2 = Math.Sqrt(Math.Abs(variance))
 
@@ -74,7 +74,7 @@ Partial Friend Module SolverSteps
     numerator = state.MatrixM(0) * moment
 
     level = 1 - (1 - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-    quantile = ApproximationMath.SolveLowerBound(level)
+    quantile = ApproximationMath.StandardNormalQuantile(level)
     ' A zero quantile is replaced by 1 so that the division below cannot fail.
     If quantile = 0 Then
       quantile = 1
@@ -183,7 +183,7 @@ Partial Friend Module SolverSteps
     Next index
 
     level = 1 - (1 - state.Mean1Value) / ConstantTable2.ConstantKeyValue(8)
-    quantile = ApproximationMath.SolveLowerBound(level)
+    quantile = ApproximationMath.StandardNormalQuantile(level)
     If quantile = 0 Then
       quantile = 1
     End If

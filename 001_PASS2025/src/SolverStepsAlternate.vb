@@ -240,7 +240,7 @@ Partial Module SolverStepsAlternate
                         ' zInput uses only OffsetU, so ShapeW does not change with group sizes
                         ' between trials.
                         zInput = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - state.OffsetU) / ConstantTable2.ConstantKeyValue(8)
-                        state.ShapeW = ApproximationMath.SolveLowerBound(zInput)
+                        state.ShapeW = ApproximationMath.StandardNormalQuantile(zInput)
                         finalKey = -7
                         GoTo 10003
                     Case -163

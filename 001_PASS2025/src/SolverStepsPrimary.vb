@@ -237,7 +237,7 @@ Partial Module SolverStepsPrimary
                         ' zInput depends only on OffsetU, so ShapeW is the same for every trial
                         ' with the same OffsetU, whatever the group sizes are.
                         zInput = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - state.OffsetU) / ConstantTable2.ConstantKeyValue(8)
-                        state.ShapeW = ApproximationMath.SolveLowerBound(zInput)
+                        state.ShapeW = ApproximationMath.StandardNormalQuantile(zInput)
                         finalKey = SampleSizeCalculator2.SelectConstant(70)
                         GoTo 10003
                     Case -167

@@ -175,13 +175,13 @@ Module SolverTrialB
             ' and splits Alpha in half.
             Select Case TestType
                 Case 1
-                    CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha)
+                    CoxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - CoxReg.Alpha)
                     CoxReg.PowerTrial = 1 - ApproximationMath.StandardNormalCdf(CoxReg.ZAlpha - Effect)
                 Case 2
-                    CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha)
+                    CoxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - CoxReg.Alpha)
                     CoxReg.PowerTrial = ApproximationMath.StandardNormalCdf(-CoxReg.ZAlpha - Effect)
                 Case Else
-                    CoxReg.ZAlpha = ApproximationMath.SolveLowerBound(1 - CoxReg.Alpha / 2)
+                    CoxReg.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - CoxReg.Alpha / 2)
                     CoxReg.PowerTrial = 1 - ApproximationMath.StandardNormalCdf(CoxReg.ZAlpha - Effect) + ApproximationMath.StandardNormalCdf(-CoxReg.ZAlpha - Effect)
             End Select
 

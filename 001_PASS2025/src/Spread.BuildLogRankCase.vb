@@ -286,7 +286,7 @@ UpperTail:
         ' The upper tail only has power when logHR1 is above ConstantKeyValue(5). Otherwise
         ' PowerTrial is ConstantKeyValue(5).
         If logHR1 > ConstantTable2.ConstantKeyValue(5) Then
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             GoTo StartUpper
         End If
         cox.PowerTrial = ConstantTable2.ConstantKeyValue(5)
@@ -312,7 +312,7 @@ LowerTail:
         ' The lower tail needs logHR1 below ConstantKeyValue(5). Because effect is unsigned, the
         ' same shiftedZ form serves both tails.
         If logHR1 < ConstantTable2.ConstantKeyValue(5) Then
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             shiftedZ = effect - cox.ZAlpha
             cox.PowerTrial = ApproximationMath.StandardNormalCdf(shiftedZ)
             GoTo ClampPower
@@ -321,7 +321,7 @@ LowerTail:
         GoTo ClampPower
 TwoTail:
         ' The two-sided test splits Alpha by ConstantKeyValue(8) but keeps only one tail term.
-        cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+        cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
         shiftedZ = effect - cox.ZAlpha
         cox.PowerTrial = ApproximationMath.StandardNormalCdf(shiftedZ)
 ClampPower:

@@ -368,7 +368,7 @@ L3:
                                 state2 = 12
                                 GoTo L3
                             Case 183
-                                lower = ApproximationMath.SolveLowerBound(arg)
+                                lower = ApproximationMath.StandardNormalQuantile(arg)
                                 state2 = ConstantTable2.IndexAt(2)
                                 GoTo L3
                             Case 184
@@ -383,7 +383,7 @@ L4:
                         GoTo L3
 L5:
                         ' The result is the tail value at (critical value for Alpha) - shift.
-                        arg = ApproximationMath.SolveLowerBound(z.Alpha) - shift
+                        arg = ApproximationMath.StandardNormalQuantile(z.Alpha) - shift
                         cdf = ApproximationMath.StandardNormalCdf(arg)
                         z.RINGGEAR_FORCE = cdf
                         Return
@@ -408,9 +408,9 @@ L7:
                             Case -180
                                 ' arg still holds Alpha / ValueAt(8) here. lowerPos must be solved
                                 ' before arg is overwritten on the next line.
-                                Dim lowerPos As Double = ApproximationMath.SolveLowerBound(arg)
+                                Dim lowerPos As Double = ApproximationMath.StandardNormalQuantile(arg)
                                 arg = ConstantTable2.ValueAt(0) - z.Alpha / ConstantTable2.ValueAt(8)
-                                lowerNeg = ApproximationMath.SolveLowerBound(arg)
+                                lowerNeg = ApproximationMath.StandardNormalQuantile(arg)
                                 arg = lowerPos - shift
                                 state3 = -8
                                 GoTo L7

@@ -627,13 +627,13 @@ Partial Friend Module StatisticsHelpers
                     .A(ConstantTable2.ConstantHashValue(1)) = Math.Sqrt(ConstantTable2.ConstantKeyValue(11))
                     Exit Sub
                 End If
-                ' ED is the denominator of the position T for each index. SolveLowerBound maps
+                ' ED is the denominator of the position T for each index. StandardNormalQuantile maps
                 ' each T to a raw weight.
                 ED = .N + ConstantTable2.ConstantKeyValue(267)
                 SumAISq = ConstantTable2.ConstantKeyValue(5)
                 For I = ConstantTable2.ConstantHashValue(1) To .N2 Step ConstantTable2.ConstantHashValue(1)
                     T = (I - ConstantTable2.ConstantKeyValue(180)) / ED
-                    .A(I) = ApproximationMath.SolveLowerBound(T)
+                    .A(I) = ApproximationMath.StandardNormalQuantile(T)
                     SumAISq += .A(I) * .A(I)
                 Next I
                 ' The sum of squares covers only the N2 stored weights. It is scaled by

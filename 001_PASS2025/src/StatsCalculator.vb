@@ -138,7 +138,7 @@ Module StatsCalculator
             ' 3 and stdErr 0.5 give 8 and 4.
             Dim zUpper As Double = Math.Abs(-results.D1 - results.D0) / stdErr
             Dim zLower As Double = Math.Abs(-results.D1 + results.D0) / stdErr
-            Dim zAlpha As Double = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - results.Alpha)
+            Dim zAlpha As Double = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - results.Alpha)
             Dim tailUpper As Double = ApproximationMath.StandardNormalCdf(zUpper - zAlpha)
             Dim tailLower As Double = ApproximationMath.StandardNormalCdf(zLower - zAlpha)
             ' The two tail values are summed and ConstantKeyValue(0) is subtracted, giving one

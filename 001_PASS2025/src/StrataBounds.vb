@@ -79,7 +79,7 @@ Module StrataBounds
 					inputs.A = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
 			End Select
 
-			inputs.ZCritical = ApproximationMath.SolveLowerBound(inputs.A)
+			inputs.ZCritical = ApproximationMath.StandardNormalQuantile(inputs.A)
 			inputs.Difference = inputs.P1 - inputs.P2
 
 			Select Case inputs.Metric
@@ -107,8 +107,8 @@ Module StrataBounds
 					zLow = effect / Math.Sqrt(var1) - inputs.ZCritical * ratio
 					zHigh = effect / Math.Sqrt(var1) + inputs.ZCritical * ratio
 				Case 2
-					zBeta2 = ApproximationMath.SolveLowerBound(inputs.Level2)
-					shift = (ApproximationMath.SolveLowerBound(inputs.Level1) + zBeta2) * Math.Sqrt(var2)
+					zBeta2 = ApproximationMath.StandardNormalQuantile(inputs.Level2)
+					shift = (ApproximationMath.StandardNormalQuantile(inputs.Level1) + zBeta2) * Math.Sqrt(var2)
 					Select Case inputs.Sides
 						Case ConstantTable2.ConstantHashValue(1)
 							zLow = (-shift + effect) / Math.Sqrt(var1) - inputs.ZCritical

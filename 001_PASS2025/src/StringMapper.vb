@@ -118,7 +118,7 @@ Module StringMapper
                 current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
             Case 1 ' normal
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
-                critical = ApproximationMath.SolveLowerBound(Varjunk)
+                critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                 psi0 = (current.R1 - current.RL) / current.COV
                 ZCOV = current.Lam * current.Lam / Numtrial + current.RL * current.RL
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -140,7 +140,7 @@ Module StringMapper
                 current.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(critical, P2, psi0)
             Case 3
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
-                critical = ApproximationMath.SolveLowerBound(Varjunk)
+                critical = ApproximationMath.StandardNormalQuantile(Varjunk)
                 psi0 = (current.R1 - current.RL) / current.COV
                 ' Case 3 uses R1 rather than RL in the variance term.
                 ZCOV = current.Lam * current.Lam / Numtrial + current.R1 * current.R1

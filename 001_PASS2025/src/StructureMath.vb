@@ -48,8 +48,8 @@ Module StructureMath
             Share = Frac / (Disp + Frac)
             Area = N * (L1 * L1 * (ConstantTable2.ConstantKeyValue(0) - RR0) * Disp * Share)
             If Area > ConstantTable2.ConstantKeyValue(5) Then
-                y1 = ApproximationMath.SolveLowerBound(I1)
-                y2 = ApproximationMath.SolveLowerBound(Power)
+                y1 = ApproximationMath.StandardNormalQuantile(I1)
+                y2 = ApproximationMath.StandardNormalQuantile(Power)
                 Ans = Math.Sqrt(Math.Abs((y1 + y2) * (y1 + y2) / Area))
                 RR = Math.Exp(Ans)
             Else
@@ -77,8 +77,8 @@ Module StructureMath
             Share = Frac / (Disp + Frac)
             Area = LogRR * LogRR * (L1 * L1 * (ConstantTable2.ConstantKeyValue(0) - RR0) * Disp * Share)
             If Area > ConstantTable2.ConstantKeyValue(5) Then
-                y1 = ApproximationMath.SolveLowerBound(I1)
-                y2 = ApproximationMath.SolveLowerBound(Power)
+                y1 = ApproximationMath.StandardNormalQuantile(I1)
+                y2 = ApproximationMath.StandardNormalQuantile(Power)
                 Ans = (y1 + y2) * (y1 + y2) / Area
             Else
                 Ans = ConstantTable2.ConstantKeyValue(5)
@@ -104,7 +104,7 @@ Module StructureMath
             Dim Share As Double, RightHalf As Double
             Dim I1 As Double = ConstantTable2.ConstantKeyValue(0) - Alpha / Sides
 
-            y1 = ApproximationMath.SolveLowerBound(I1)
+            y1 = ApproximationMath.StandardNormalQuantile(I1)
             Dim RightSide As Double = Math.Abs(Math.Log(RR))
             Share = Frac / (Disp + Frac)
             RightHalf = Math.Sqrt(Math.Abs(L1 * L1 * (ConstantTable2.ConstantKeyValue(0) - RR0) * N * Disp * Share))
@@ -122,7 +122,7 @@ Module StructureMath
 
         If Disp > ConstantTable2.ConstantKeyValue(5) And Frac > ConstantTable2.ConstantKeyValue(5) Then
             Dim Share As Double, RightHalf As Double
-            Dim y2 As Double = ApproximationMath.SolveLowerBound(Power)
+            Dim y2 As Double = ApproximationMath.StandardNormalQuantile(Power)
 
             Dim RightSide As Double = Math.Abs(Math.Log(RR))
             Share = Frac / (Disp + Frac)

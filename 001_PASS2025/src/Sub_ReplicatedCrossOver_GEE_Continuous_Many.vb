@@ -82,13 +82,13 @@ Module CountPowerModule
 			IAlt = FAlphaBetaPowerTemp.AltHypo
 
 			If IAlt = ConstantTable2.ConstantHashValue(1) Then
-				ZCrit = ApproximationMath.SolveLowerBound(FAlphaBetaPowerTemp.Alpha)
+				ZCrit = ApproximationMath.StandardNormalQuantile(FAlphaBetaPowerTemp.Alpha)
 				Arg = Delta_No - ZCrit
 				FAlphaBetaPowerTemp.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = FAlphaBetaPowerTemp.PowerTrial
 			ElseIf IAlt = ConstantTable2.ConstantHashValue(2) Then
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha
-				ZCrit = ApproximationMath.SolveLowerBound(Prob)
+				ZCrit = ApproximationMath.StandardNormalQuantile(Prob)
 				Arg = Delta_No - ZCrit
 				FAlphaBetaPowerTemp.PowerTrial = ApproximationMath.StandardNormalCdf(Arg)
 				FAlphaBetaPowerTemp.BetaTrial = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.PowerTrial
@@ -96,11 +96,11 @@ Module CountPowerModule
 				' In the two-sided case Alpha is divided by ConstantKeyValue(8) for each tail, and
 				' power is taken from the lower and upper critical values separately.
 				Prob = FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZLower = ApproximationMath.SolveLowerBound(Prob)
+				ZLower = ApproximationMath.StandardNormalQuantile(Prob)
 				ArgLower = Delta_No - ZLower
 				PowerLower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(ArgLower)
 				Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / ConstantTable2.ConstantKeyValue(8)
-				ZUpper = ApproximationMath.SolveLowerBound(Prob)
+				ZUpper = ApproximationMath.StandardNormalQuantile(Prob)
 				ArgUpper = Delta_No - ZUpper
 				PowerUpper = ApproximationMath.StandardNormalCdf(ArgUpper)
 				' Abs keeps the combined power non-negative whichever tail term is larger.
@@ -185,7 +185,7 @@ Module GeeDetailModule
 		Divisor = FAlphaBetaPowerTemp.AltHypo + ConstantTable2.ConstantHashValue(1)
 
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / Divisor
-		ZCrit = ApproximationMath.SolveLowerBound(Prob)
+		ZCrit = ApproximationMath.StandardNormalQuantile(Prob)
 
 		DeltaValue = FAlphaBetaPowerTemp.Delta
 		' Rbar is the K1 share of all clusters. For example, K1 = 10 and KK2 = 30 give Rbar = 10 /
@@ -225,9 +225,9 @@ Module GeeDetailModule
 		Divisor = FAlphaBetaPowerTemp.AltHypo + ConstantTable2.ConstantHashValue(1)
 
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Alpha / Divisor
-		ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+		ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
 		Prob = ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Beta
-		ZBeta = ApproximationMath.SolveLowerBound(Prob)
+		ZBeta = ApproximationMath.StandardNormalQuantile(Prob)
 
 		FAlphaBetaPowerTemp.Rbar = FAlphaBetaPowerTemp.K1 / (FAlphaBetaPowerTemp.K1 + FAlphaBetaPowerTemp.KK2)
 		RbarVar = FAlphaBetaPowerTemp.Rbar * (ConstantTable2.ConstantKeyValue(0) - FAlphaBetaPowerTemp.Rbar)

@@ -48,7 +48,7 @@ Module SurvivalPowerCalc
             End If
 
             probability = ConstantTable2.ConstantKeyValue(0) - alphaLevel
-            zAlpha = ApproximationMath.SolveLowerBound(probability)
+            zAlpha = ApproximationMath.StandardNormalQuantile(probability)
             ' Abs keeps Sqrt defined if the ratio comes out negative.
             zPower = Math.Sqrt(Math.Abs(numerator / denominator)) - zAlpha
             surv.PowerTrial = ApproximationMath.StandardNormalCdf(zPower)

@@ -116,19 +116,19 @@ Module SurvivalPowerSolver
                     If seDiff > 0 Then
                         Select Case a.Sides
                             Case 1
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha)
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha)
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha / 2)
                                 lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - Math.Log(a.HazardRatio) / seDiff)
                                 ' With Sides 3 ZAlpha is overwritten, so afterwards it holds the
                                 ' upper Alpha/2 critical value.
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha / 2)
                                 upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha + Math.Log(a.HazardRatio) / seDiff)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)
                                 a.ComputedBeta = 1 - a.ComputedPower
@@ -141,17 +141,17 @@ Module SurvivalPowerSolver
                     If seNew > 0 Then
                         Select Case a.Sides
                             Case 1
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha)
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha)
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha / 2)
                                 lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha * seDiff / seNew - Math.Log(a.HazardRatio) / seNew)
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha / 2)
                                 upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha * seDiff / seNew + Math.Log(a.HazardRatio) / seNew)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)
                                 a.ComputedBeta = 1 - a.ComputedPower
@@ -164,25 +164,25 @@ Module SurvivalPowerSolver
                     If seNew > 0 And a.HistEvents > 0 Then
                         ' Historical margin: the sum of the critical values for HistAlpha and
                         ' HistBeta times the historical standard error sqrt(1/HistEvents).
-                        Dim histShift As Double = (ApproximationMath.SolveLowerBound(a.HistAlpha) + ApproximationMath.SolveLowerBound(a.HistBeta)) * Math.Sqrt(1 / a.HistEvents)
+                        Dim histShift As Double = (ApproximationMath.StandardNormalQuantile(a.HistAlpha) + ApproximationMath.StandardNormalQuantile(a.HistBeta)) * Math.Sqrt(1 / a.HistEvents)
                         Select Case a.Sides
                             Case 1
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha)
                                 Dim shiftLower As Double = (Math.Log(a.HazardRatio) - histShift) / seNew
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - shiftLower)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 2
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha)
                                 ' The upper side uses the negated log hazard ratio, so the same
                                 ' histShift works against either direction.
                                 Dim shiftUpper As Double = (-Math.Log(a.HazardRatio) - histShift) / seNew
                                 a.ComputedPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha - shiftUpper)
                                 a.ComputedBeta = 1 - a.ComputedPower
                             Case 3
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(a.Alpha / 2)
                                 Dim shiftLower As Double = (Math.Log(a.HazardRatio) - histShift) / seNew
                                 lowerPower = 1 - ApproximationMath.StandardNormalCdf(-a.ZAlpha - shiftLower)
-                                a.ZAlpha = ApproximationMath.SolveLowerBound(1 - a.Alpha / 2)
+                                a.ZAlpha = ApproximationMath.StandardNormalQuantile(1 - a.Alpha / 2)
                                 Dim shiftUpper As Double = (-Math.Log(a.HazardRatio) - histShift) / seNew
                                 upperPower = 1 - ApproximationMath.StandardNormalCdf(a.ZAlpha - shiftUpper)
                                 a.ComputedPower = NumericHelpers.MaxDouble(lowerPower, upperPower)

@@ -337,7 +337,7 @@ ByRef options As PowerTypes.PASSLogRankType)
 				level = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
 		End Select
 
-		critical = ApproximationMath.SolveLowerBound(level)
+		critical = ApproximationMath.StandardNormalQuantile(level)
 	End Sub
 
 	''' <summary>

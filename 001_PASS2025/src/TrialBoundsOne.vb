@@ -72,7 +72,7 @@ Friend Module TrialBoundsOne
 
         Select Case A.TestStatistic
             Case 0
-                A.Z0 = ApproximationMath.SolveLowerBound(Alpha1)
+                A.Z0 = ApproximationMath.StandardNormalQuantile(Alpha1)
             Case ConstantTable2.ConstantHashValue(1)
                 A.df = A.N1 + A.N2 - ConstantTable2.ConstantKeyValue(8)
                 A.Z0 = ApproximationMath.EvaluateRegionA(Alpha1, A.df)

@@ -46,7 +46,7 @@ Friend Module TrialBoundsThree
     End Sub
 
     ''' <summary>
-    ''' Turns Alpha into the point handed to SolveLowerBound for the given tail. The two-sided case
+    ''' Turns Alpha into the point handed to StandardNormalQuantile for the given tail. The two-sided case
     ''' splits Alpha across both tails.
     ''' </summary>
     Private Sub ComputeZAlpha(
@@ -63,7 +63,7 @@ Friend Module TrialBoundsThree
             Case ConstantTable2.ConstantHashValue(1) + 2
                 za = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        zAlpha = ApproximationMath.SolveLowerBound(za)
+        zAlpha = ApproximationMath.StandardNormalQuantile(za)
     End Sub
 
     ''' <summary>
@@ -110,7 +110,7 @@ Friend Module TrialBoundsThree
         '   Compute z_Alpha
         Select Case A.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                ' Alpha is complemented here and again inside ComputeZAlpha, so SolveLowerBound
+                ' Alpha is complemented here and again inside ComputeZAlpha, so StandardNormalQuantile
                 ' receives Alpha itself.
                 Alpha1 = ConstantTable2.ConstantKeyValue(0) - A.Alpha
                 ComputeZAlpha(Alpha1, z1Beta, A.AltHypo)

@@ -26,7 +26,7 @@ Module TrialCalculations
 
       ' BetaPrime is the upper two-sided level, e.g. Alpha 0.05 gives 0.975.
       BetaPrime = 1 - PP.Alpha / 2
-      Z1mAlphaOver2 = ApproximationMath.SolveLowerBound(BetaPrime)
+      Z1mAlphaOver2 = ApproximationMath.StandardNormalQuantile(BetaPrime)
       ICC = PP.ICC
       P1 = PP.P1
       P2 = PP.P2

@@ -106,14 +106,14 @@ Module TrialPower
 		Select Case hold.E.AltHypo
 			Case ConstantTable2.ConstantHashValue(1)
 				level = hold.E.Alpha
-				zAlpha = ApproximationMath.SolveLowerBound(level)
+				zAlpha = ApproximationMath.StandardNormalQuantile(level)
 			Case ConstantTable2.ConstantHashValue(2)
 				level = ConstantTable2.ConstantKeyValue(0) - hold.E.Alpha
-				zAlpha = ApproximationMath.SolveLowerBound(level)
+				zAlpha = ApproximationMath.StandardNormalQuantile(level)
 			Case Else
 				level = hold.E.Alpha / ConstantTable2.ConstantKeyValue(8)
-				zLow = ApproximationMath.SolveLowerBound(level)
-				zHigh = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - level)
+				zLow = ApproximationMath.StandardNormalQuantile(level)
+				zHigh = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - level)
 		End Select
 
 		rootN = Math.Sqrt(Math.Abs(hold.E.N))

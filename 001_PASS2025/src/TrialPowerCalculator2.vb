@@ -19,13 +19,13 @@ Module TrialPowerCalculator2
         Select Case MatchPairDetail.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 0
                 AlphaTail = ConstantTable2.ConstantKeyValue(0) - MatchPairDetail.Alpha
-                MatchPairDetail.ZAlpha = ApproximationMath.SolveLowerBound(AlphaTail)
+                MatchPairDetail.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaTail)
             Case 1
                 AlphaTail = ConstantTable2.ConstantKeyValue(0) - MatchPairDetail.Alpha
-                MatchPairDetail.ZAlpha = ApproximationMath.SolveLowerBound(AlphaTail)
+                MatchPairDetail.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaTail)
             Case 2
                 AlphaTail = ConstantTable2.ConstantKeyValue(0) - MatchPairDetail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                MatchPairDetail.ZAlpha = ApproximationMath.SolveLowerBound(AlphaTail)
+                MatchPairDetail.ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaTail)
         End Select
         ' These defaults are set before the guard, so the invalid path below still reads defined
         ' values.

@@ -345,7 +345,7 @@ c12:
             Case 0
                 Temp = ConstantTable2.ConstantKeyValue(0) - Alpha
         End Select
-        D = ApproximationMath.SolveLowerBound(Temp)
+        D = ApproximationMath.StandardNormalQuantile(Temp)
     End Sub
 
 End Module

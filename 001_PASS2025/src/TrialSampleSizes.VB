@@ -223,7 +223,7 @@ cos9:
         j = 1
         GoTo cos2
 cos10:
-        D = ApproximationMath.SolveLowerBound(Temp)
+        D = ApproximationMath.StandardNormalQuantile(Temp)
     End Sub
 
     Private Sub ComputeTrialPower(ByRef A2 As AdjustmentModels.BADetailType)

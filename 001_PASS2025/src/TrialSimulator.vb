@@ -181,9 +181,9 @@ Module TrialSimulator
             Q(0) = Math.Abs(ApproximationMath.EvaluateRegionA(P, Df))
         Else
             P = 1.0# - AlphaAdj
-            ' Without positive degrees of freedom, the quantile comes from SolveLowerBound, which
+            ' Without positive degrees of freedom, the quantile comes from StandardNormalQuantile, which
             ' takes no Df.
-            Q(0) = Math.Abs(ApproximationMath.SolveLowerBound(P))
+            Q(0) = Math.Abs(ApproximationMath.StandardNormalQuantile(P))
         End If
     End Sub
     Public Sub TabulateCounts(ByRef Alpha As Double, ByRef Alpha1 As Double, ByRef TestActive() As Integer, ByRef C As AdjustmentModels.ContrastSpec, ByRef XI(,) As Double, ByRef N() As Double, ByRef Q() As Double, ByRef Status() As Integer, ByRef Sim() As PowerTypes.MCSimDetailTypec)

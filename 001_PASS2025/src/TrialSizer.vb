@@ -47,7 +47,7 @@ Module TrialSizer
         If SdAlt > 0 Then
             Prob = 1 - t.Alpha / 2
             ' Two-sided test: alpha 0.05 gives Prob 0.975.
-            ZAlpha = ApproximationMath.SolveLowerBound(Prob)
+            ZAlpha = ApproximationMath.StandardNormalQuantile(Prob)
             Z = (Shift - ZAlpha * Sd) / SdAlt
             t.PowerTrial = ApproximationMath.StandardNormalCdf(Z)
             t.BetaTrial = 1 - t.PowerTrial

@@ -87,7 +87,7 @@ Module TwoSampleBetaSolver
         ' unchanged.
         Select Case detail.TestStatistic
             Case 0
-                detail.Z0 = ApproximationMath.SolveLowerBound(tailArea)
+                detail.Z0 = ApproximationMath.StandardNormalQuantile(tailArea)
             Case ConstantTable2.ConstantHashValue(1)
                 detail.df = detail.N1 + detail.N2 - ConstantTable2.ConstantKeyValue(8)
                 detail.Z0 = ApproximationMath.EvaluateRegionA(tailArea, detail.df)

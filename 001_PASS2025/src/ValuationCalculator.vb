@@ -32,7 +32,7 @@ Module ValuationCalculator
 
         halfAlpha = (ConstantTable2.ConstantKeyValue(0) - cr.CL) / ConstantTable2.ConstantKeyValue(8)
         prob = ConstantTable2.ConstantKeyValue(0) - halfAlpha
-        z = ApproximationMath.SolveLowerBound(prob)
+        z = ApproximationMath.StandardNormalQuantile(prob)
         hwSquared = cr.HW * cr.HW
 
         ' The half-width is checked before the numerator is built. NaN fails this test as well as
@@ -65,7 +65,7 @@ Module ValuationCalculator
 
         halfAlpha = (ConstantTable2.ConstantKeyValue(0) - cr.CL) / ConstantTable2.ConstantKeyValue(8)
         prob = ConstantTable2.ConstantKeyValue(0) - halfAlpha
-        z = ApproximationMath.SolveLowerBound(prob)
+        z = ApproximationMath.StandardNormalQuantile(prob)
         Dim designEffect As Double = (ConstantTable2.ConstantKeyValue(0) - cr.Rho) / cr.M + cr.Rho + cr.Rho * cr.COV * cr.COV
         spread = Math.Sqrt(Math.Abs(cr.P * (ConstantTable2.ConstantKeyValue(0) - cr.P)))
         ' The same design-effect factor as ComputeK, so the two stay exact inverses apart from the

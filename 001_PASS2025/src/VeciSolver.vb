@@ -140,7 +140,7 @@ Module VeciSolver
                 Case ConstantTable2.ConstantHashValue(1)
 
                     'One-sided upper limit
-                    .ZValue = Math.Abs(ApproximationMath.SolveLowerBound(g.CL))
+                    .ZValue = Math.Abs(ApproximationMath.StandardNormalQuantile(g.CL))
                     ' Alpha is the tail area multiplied by the constant that the two-sided branch
                     ' divides by for its ZValue. This keeps the alpha passed to the stratum
                     ' routines on the same scale in every branch.
@@ -208,7 +208,7 @@ Module VeciSolver
                 Case ConstantTable2.ConstantHashValue(12)
 
                     'Two-sided limits
-                    .ZValue = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - _
+                    .ZValue = Math.Abs(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - _
                               (ConstantTable2.ConstantKeyValue(0) - g.CL) / ConstantTable2.ConstantKeyValue(8)))
                     .FTest.Alpha = ConstantTable2.ConstantKeyValue(0) - g.CL
 
@@ -271,7 +271,7 @@ Module VeciSolver
                 Case Else
 
                     'One-sided lower limit
-                    .ZValue = Math.Abs(ApproximationMath.SolveLowerBound(g.CL))
+                    .ZValue = Math.Abs(ApproximationMath.StandardNormalQuantile(g.CL))
                     .FTest.Alpha = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - g.CL)
 
                     Select Case g.Method

@@ -130,7 +130,7 @@ Module WidthTrialCalculator
             Select Case Temp11.AltHypo
 
                 Case ConstantTable2.ConstantHashValue(1)
-                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
+                    .ZCritical = Math.Abs(ApproximationMath.StandardNormalQuantile(Temp11.CL))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Temp11.CL)
 
                     ' Methods 1 and 2 use the critical value in ZCritical. The other methods read their
@@ -183,9 +183,9 @@ Module WidthTrialCalculator
                     End If
 
                 Case ConstantTable2.ConstantHashValue(12)
-                    ' Unlike the other two branches, this one gives SolveLowerBound and aszf a
+                    ' Unlike the other two branches, this one gives StandardNormalQuantile and aszf a
                     ' level derived differently from CL.
-                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Temp11.CL) / ConstantTable2.ConstantKeyValue(8)))
+                    .ZCritical = Math.Abs(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - Temp11.CL) / ConstantTable2.ConstantKeyValue(8)))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(0) - Temp11.CL
 
                     Select Case Temp11.Method
@@ -235,7 +235,7 @@ Module WidthTrialCalculator
                     End If
 
                 Case Else
-                    .ZCritical = Math.Abs(ApproximationMath.SolveLowerBound(Temp11.CL))
+                    .ZCritical = Math.Abs(ApproximationMath.StandardNormalQuantile(Temp11.CL))
                     .FTest.aszf = ConstantTable2.ConstantKeyValue(8) * (ConstantTable2.ConstantKeyValue(0) - Temp11.CL)
 
                     Select Case Temp11.Method

@@ -463,13 +463,13 @@ FindLargestGap:
         ' Any other value leaves zAlpha at its default of zero.
         Select Case detail.AltHypo - ConstantTable2.ConstantHashValue(1)
             Case 1
-                zAlpha = ApproximationMath.SolveLowerBound(detail.Alpha)
+                zAlpha = ApproximationMath.StandardNormalQuantile(detail.Alpha)
             Case 0
                 probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
-                zAlpha = ApproximationMath.SolveLowerBound(probability)
+                zAlpha = ApproximationMath.StandardNormalQuantile(probability)
             Case 2
                 probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(probability)
+                zAlpha = ApproximationMath.StandardNormalQuantile(probability)
         End Select
         ' These slots accumulate totals across strata, so they are cleared first. N is then
         ' replaced by the stratum total.

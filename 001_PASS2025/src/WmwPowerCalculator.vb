@@ -44,7 +44,7 @@ Partial Friend Module WmwPowerCalculator
             zalpha = calc.Alpha
         End If
         Dim Za As Double = ConstantTable2.ConstantKeyValue(0) - zalpha
-        Dim Zb As Double = ApproximationMath.SolveLowerBound(Za)
+        Dim Zb As Double = ApproximationMath.StandardNormalQuantile(Za)
         Dim ZP As Double
         ' Taking the magnitude of smi gives the same power whichever direction the deviations
         ' point.

@@ -33,7 +33,7 @@ Module MixMeanTrialSolver
         Dim zA, zCrit As Double
         ' Alpha is split over both tails, so Alpha 0.05 passes 0.975.
         zA = 1 - s2.Alpha / 2
-        zCrit = ApproximationMath.SolveLowerBound(zA)
+        zCrit = ApproximationMath.StandardNormalQuantile(zA)
         ' Math.Abs keeps the square root defined if K1 is negative. With |Delta / Sigma| = 0.5, K1
         ' = 1, Rho = 0 and v1 = v2 = 20, the first term is 0.5 * Sqrt(10), about 1.58, before
         ' zCrit is subtracted.
@@ -147,7 +147,7 @@ Module MixMeanSlopeSolver
             Exit Sub
         End If
         zA = 1 - s2.Alpha / 2
-        zCrit = ApproximationMath.SolveLowerBound(zA)
+        zCrit = ApproximationMath.StandardNormalQuantile(zA)
         zBeta = ZAlpha_2 * Math.Sqrt(Math.Abs(m1 / m2)) - zCrit
         s2.PowerTrial = ApproximationMath.StandardNormalCdf(zBeta)
         s2.BetaTrial = 1 - s2.PowerTrial
@@ -261,7 +261,7 @@ Module MixMeanRhoSolver
             Exit Sub
         End If
         zA = 1 - s2.Alpha / 2
-        zCrit = ApproximationMath.SolveLowerBound(zA)
+        zCrit = ApproximationMath.StandardNormalQuantile(zA)
         zBeta = ZAlpha_2 * Math.Sqrt(Math.Abs(A1 / M2E)) - zCrit
         s2.PowerTrial = ApproximationMath.StandardNormalCdf(zBeta)
         s2.BetaTrial = 1 - s2.PowerTrial
@@ -342,7 +342,7 @@ Module ProportionTrialSolver
         mSize = s.M1
         mm2 = s.MM2
         zA = 1 - s.Alpha / 2
-        zCrit = ApproximationMath.SolveLowerBound(zA)
+        zCrit = ApproximationMath.StandardNormalQuantile(zA)
         icc = s.ICC
         p1 = s.P1
         p2 = s.P2

@@ -292,7 +292,7 @@ Friend Module CompetingRiskMath
         Else
             probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
         End If
-        zAlpha = ApproximationMath.SolveLowerBound(probability)
+        zAlpha = ApproximationMath.StandardNormalQuantile(probability)
     End Sub
 
     Public Sub ComputeCumulativeHazard(ByVal incidence As Double,
@@ -391,20 +391,20 @@ Friend Module BoundaryCalculator2
                 Select Case inputs.TestDirection
                     Case ConstantTable2.ConstantHashValue(1)
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                        criticalValue = ApproximationMath.SolveLowerBound(probability)
+                        criticalValue = ApproximationMath.StandardNormalQuantile(probability)
                         shiftedValue = centered - criticalValue
                         power = ApproximationMath.StandardNormalCdf(shiftedValue)
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
                         ' The lower one-sided test takes the quantile at alpha itself rather than
                         ' at ConstantKeyValue(0) minus alpha.
-                        lowerCritical = ApproximationMath.SolveLowerBound(alpha)
+                        lowerCritical = ApproximationMath.StandardNormalQuantile(alpha)
                         lowerDifference = centered - lowerCritical
                         power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerDifference)
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                        twoSidedCritical = ApproximationMath.SolveLowerBound(probability)
+                        twoSidedCritical = ApproximationMath.StandardNormalQuantile(probability)
                         lowerShift = centered - twoSidedCritical
                         upperShift = centered + twoSidedCritical
                         ' Two-sided power adds the two tails, taken at centered minus and centered
@@ -418,7 +418,7 @@ Friend Module BoundaryCalculator2
                 Select Case inputs.TestDirection
                     Case ConstantTable2.ConstantHashValue(1)
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                        upperBound = ApproximationMath.SolveLowerBound(probability)
+                        upperBound = ApproximationMath.StandardNormalQuantile(probability)
                         If statistic > upperBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -426,7 +426,7 @@ Friend Module BoundaryCalculator2
                         End If
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
-                        lowerBound = ApproximationMath.SolveLowerBound(alpha)
+                        lowerBound = ApproximationMath.StandardNormalQuantile(alpha)
                         If statistic < lowerBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -435,7 +435,7 @@ Friend Module BoundaryCalculator2
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                        twoSidedBound = ApproximationMath.SolveLowerBound(probability)
+                        twoSidedBound = ApproximationMath.StandardNormalQuantile(probability)
                         If statistic > twoSidedBound Or statistic < -twoSidedBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -502,7 +502,7 @@ Friend Module BoundaryCalculator2
             alphaValue = values(ConstantTable2.ConstantHashValue(24), column)
             stepCount = count - ConstantTable2.ConstantKeyValue(0)
             adjustedAlpha = ApproximationMath.StudentTCdf(alphaValue, stepCount)
-            criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+            criticalValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         End If
     End Sub
 
@@ -535,18 +535,18 @@ Friend Module BoundaryCalculatorAlt
                 Select Case inputs.TestDirection
                     Case ConstantTable2.ConstantHashValue(1)
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                        criticalValue = ApproximationMath.SolveLowerBound(probability)
+                        criticalValue = ApproximationMath.StandardNormalQuantile(probability)
                         shiftedValue = centered - criticalValue
                         power = ApproximationMath.StandardNormalCdf(shiftedValue)
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
-                        lowerCritical = ApproximationMath.SolveLowerBound(alpha)
+                        lowerCritical = ApproximationMath.StandardNormalQuantile(alpha)
                         lowerDifference = centered - lowerCritical
                         power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerDifference)
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                        twoSidedCritical = ApproximationMath.SolveLowerBound(probability)
+                        twoSidedCritical = ApproximationMath.StandardNormalQuantile(probability)
                         lowerShift = centered - twoSidedCritical
                         upperShift = centered + twoSidedCritical
                         power = ApproximationMath.StandardNormalCdf(lowerShift) + (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperShift))
@@ -556,7 +556,7 @@ Friend Module BoundaryCalculatorAlt
                 Select Case inputs.TestDirection
                     Case ConstantTable2.ConstantHashValue(1)
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha
-                        upperBound = ApproximationMath.SolveLowerBound(probability)
+                        upperBound = ApproximationMath.StandardNormalQuantile(probability)
                         If statistic > upperBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -564,7 +564,7 @@ Friend Module BoundaryCalculatorAlt
                         End If
                         secondPower = power
                     Case ConstantTable2.ConstantHashValue(2)
-                        lowerBound = ApproximationMath.SolveLowerBound(alpha)
+                        lowerBound = ApproximationMath.StandardNormalQuantile(alpha)
                         If statistic < lowerBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -573,7 +573,7 @@ Friend Module BoundaryCalculatorAlt
                         secondPower = power
                     Case Else
                         probability = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                        twoSidedBound = ApproximationMath.SolveLowerBound(probability)
+                        twoSidedBound = ApproximationMath.StandardNormalQuantile(probability)
                         If statistic > twoSidedBound Or statistic < -twoSidedBound Then
                             power = ConstantTable2.ConstantKeyValue(0)
                         Else
@@ -637,7 +637,7 @@ Friend Module BoundaryCalculatorAlt
             alphaValue = values(ConstantTable2.ConstantHashValue(4), column)
             stepCount = count - ConstantTable2.ConstantKeyValue(0)
             adjustedAlpha = ApproximationMath.StudentTCdf(alphaValue, stepCount)
-            criticalValue = ApproximationMath.SolveLowerBound(adjustedAlpha)
+            criticalValue = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         End If
     End Sub
 

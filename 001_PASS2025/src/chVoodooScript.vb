@@ -21,10 +21,10 @@ Module PowerMathHelpers
             ' divides alpha by ConstantKeyValue(8).
             If options.AltHypo = 0 Then
                 level = ConstantTable2.ConstantKeyValue(0) - alpha
-                zAlpha = ApproximationMath.SolveLowerBound(level)
+                zAlpha = ApproximationMath.StandardNormalQuantile(level)
             Else
                 level = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                zAlpha = ApproximationMath.SolveLowerBound(level)
+                zAlpha = ApproximationMath.StandardNormalQuantile(level)
             End If
             ' This must run before pooled and both z expressions. When options.UseR is nonzero it
             ' rewrites p2 from oddsRatio, and it always sets the logOddsRatio used on the
@@ -457,7 +457,7 @@ Dispatch:
             Case -170
                 ' Alpha is always divided by ConstantKeyValue(8); unlike ComputeBeta, there is no
                 ' AltHypo switch.
-                model.Zalf = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8))
+                model.Zalf = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8))
                 state = -28
                 GoTo Dispatch
             Case -169
@@ -626,7 +626,7 @@ CheckPy1:
         stepState = -3
         GoTo AdvanceStep
 ZAlphaStep:
-        model.Zalf = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8))
+        model.Zalf = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - model.Alpha / ConstantTable2.ConstantKeyValue(8))
         stepState = -7
         GoTo AdvanceStep
 Var1Step:
@@ -651,7 +651,7 @@ Var0Step:
         GoTo AdvanceStep
 ZPowerStep:
         ' Power is an input here, turned into Zpwr by the same quantile routine used for Zalf.
-        model.Zpwr = ApproximationMath.SolveLowerBound(model.Power)
+        model.Zpwr = ApproximationMath.StandardNormalQuantile(model.Power)
         stepState = -32
         GoTo AdvanceStep
 StepsDone:
@@ -1057,7 +1057,7 @@ Dispatch:
                 tail = (ConstantTable2.ConstantKeyValue(0) - confidence) / ConstantTable2.ConstantKeyValue(8)
                 GoTo ContinueDispatch
             Case -180
-                zValue = ApproximationMath.SolveLowerBound(work)
+                zValue = ApproximationMath.StandardNormalQuantile(work)
                 dispatchState = -2
                 GoTo Dispatch
             Case -179
@@ -1065,7 +1065,7 @@ Dispatch:
                 dispatchState = -32
                 GoTo Dispatch
             Case -178
-                ' This needs zValue, so SolveLowerBound must already have run.
+                ' This needs zValue, so StandardNormalQuantile must already have run.
                 noncentrality = -Math.Sqrt(sampleSize) * zValue
                 dispatchState = -3
                 GoTo Dispatch

@@ -433,15 +433,15 @@ L8:
                 If altType = ConstantTable2.ConstantHashValue(2) Then GoTo L9
                 GoTo L10
             End If
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect)
             GoTo L11
 L9:
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             cox.PowerTrial = ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
             GoTo L11
 L10:
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
             cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect) + ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
 L11:
             ' The result is kept between KeyValue(5) and KeyValue(0), and BetaTrial is always its
@@ -902,15 +902,15 @@ L8:
                 If altType = ConstantTable2.ConstantHashValue(2) Then GoTo L9
                 GoTo L10
             End If
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect)
             GoTo L11
 L9:
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha)
             cox.PowerTrial = ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
             GoTo L11
 L10:
-            cox.ZAlpha = ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
+            cox.ZAlpha = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - cox.Alpha / ConstantTable2.ConstantKeyValue(8))
             cox.PowerTrial = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(cox.ZAlpha - effect) + ApproximationMath.StandardNormalCdf(-cox.ZAlpha - effect)
 L11:
             If cox.PowerTrial < ConstantTable2.ConstantKeyValue(5) Then

@@ -102,7 +102,7 @@ Module ClusterPowerCalc2
                 AltHypoQuote = C.PT1 - C.PC - C.D0
                 ' Math.Abs makes the sign of the returned quantile irrelevant. The bound is then
                 ' taken off the distance from the null margin D0.
-                Z = Math.Abs(ApproximationMath.SolveLowerBound(C.Alpha))
+                Z = Math.Abs(ApproximationMath.StandardNormalQuantile(C.Alpha))
                 C.PowerTrial = ApproximationMath.StandardNormalCdf((AltHypoQuote - Z * C.SigmaXbar) / C.SigmaXbar)
                 C.BetaTrial = ConstantTable2.ConstantKeyValue(0) - C.PowerTrial
 
@@ -111,7 +111,7 @@ Module ClusterPowerCalc2
                 ' This branch computes BetaTrial from the tail first and gets PowerTrial as its
                 ' complement, the reverse of the branch above. Any other AltHypo value leaves both
                 ' untouched.
-                Z = Math.Abs(ApproximationMath.SolveLowerBound(ConstantTable2.ConstantKeyValue(0) - C.Alpha))
+                Z = Math.Abs(ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - C.Alpha))
                 C.BetaTrial = ApproximationMath.StandardNormalCdf((AltHypoQuote + Z * C.SigmaXbar) / C.SigmaXbar)
                 C.PowerTrial = ConstantTable2.ConstantKeyValue(0) - C.BetaTrial
         End Select
@@ -317,10 +317,10 @@ Module ClusterPowerCalcSplit
         Dim Z As Double
         Z = ConstantTable2.ConstantKeyValue(0) - C.Alpha
         Dim alphaPlus, alphaMinus, zPlus, zMinus As Double
-        zPlus = ApproximationMath.SolveLowerBound(Z)
-        ' Unlike the one-sided version there is no Math.Abs, so the signs SolveLowerBound returns
+        zPlus = ApproximationMath.StandardNormalQuantile(Z)
+        ' Unlike the one-sided version there is no Math.Abs, so the signs StandardNormalQuantile returns
         ' carry straight into both bounds.
-        zMinus = ApproximationMath.SolveLowerBound(C.Alpha)
+        zMinus = ApproximationMath.StandardNormalQuantile(C.Alpha)
         alphaPlus = C.PT1 - C.PC - C.D0U
         alphaMinus = C.PT1 - C.PC - C.D0L
         Dim zAlphaPlusM2, zAlphaMinusM2 As Double

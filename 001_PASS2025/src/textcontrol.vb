@@ -335,7 +335,7 @@ L3:
         ' gives alphaShare 0.025. The equivalence branch recomputes zAlpha from est undivided. n0
         ' must be nonzero.
         alphaShare = est / n0
-        zAlpha = Math.Abs(ApproximationMath.SolveLowerBound(alphaShare))
+        zAlpha = Math.Abs(ApproximationMath.StandardNormalQuantile(alphaShare))
 
         ' When either standard deviation is the sentinel, the function returns the sentinel
         ' itself. The clamp below applies only to computed powers, so a missing result is never
@@ -410,7 +410,7 @@ L6:
                             GoTo L6
 
                         Case -167
-                            zAlpha = Math.Abs(ApproximationMath.SolveLowerBound(alphaShare))
+                            zAlpha = Math.Abs(ApproximationMath.StandardNormalQuantile(alphaShare))
                             intEquiv = -27
                             GoTo L6
 
@@ -999,7 +999,7 @@ L9:
         ' The sided and two-sided branches divide smd by n0; for example, smd 0.05 with n0 2 gives
         ' 0.025. The equivalence branch resets est to smd undivided.
         est = smd / n0
-        ms = Math.Abs(ApproximationMath.SolveLowerBound(est))
+        ms = Math.Abs(ApproximationMath.StandardNormalQuantile(est))
         direction = d11
 
         Select Case direction
@@ -1063,7 +1063,7 @@ L4:
                 intEquiv = intEquiv Xor ConstantTable2.ConstantHashValue(52)
                 Select Case intEquiv
                     Case -183
-                        ms = Math.Abs(ApproximationMath.SolveLowerBound(est))
+                        ms = Math.Abs(ApproximationMath.StandardNormalQuantile(est))
                         intEquiv = -31
                         GoTo L4
 
