@@ -46,7 +46,7 @@ Partial Module ApproximationMath
 
     ''' <summary>
     ''' Same steps as EvaluateRegionA, except that degrees above entry 635 switch to
-    ''' SolveUpperBound.
+    ''' StandardNormalQuantileCappedTolerance.
     ''' </summary>
     Public Function EvaluateRegionB(ByRef probability As Double, ByRef degrees As Double) As Double
         Dim value As Double
@@ -58,7 +58,7 @@ Partial Module ApproximationMath
         ElseIf probability <= ConstantTable2.ConstantKeyValue(5) Then
             result = ConstantTable2.ConstantKeyValue(5)
         ElseIf degrees > ConstantTable2.ConstantKeyValue(635) Then
-            result = SolveUpperBound(probability)
+            result = StandardNormalQuantileCappedTolerance(probability)
         ElseIf degrees < ConstantTable2.ConstantKeyValue(5) Then
             result = ConstantTable2.ConstantKeyValue(5)
         Else

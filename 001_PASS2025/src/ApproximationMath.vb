@@ -339,7 +339,7 @@ L16:
     ''' refines it with higher-order Newton steps. Targets at or beyond the two table bounds return
     ''' fixed values without iterating.
     ''' </summary>
-    Function SolveUpperBound(ByRef p As Double) As Double
+    Function StandardNormalQuantileCappedTolerance(ByRef p As Double) As Double
         '------------------------------------------------------------------------
         '
         '     INVERSE NORMAL CDF BY NEWTON ITERATION
@@ -376,11 +376,11 @@ L16:
             Loop Until Math.Abs(errorValue) < tolerance Or If(iteration < maxIter, 1, 0) = ConstantTable2.ConstantHashValue(0)
             result = estimate
         End If
-        SolveUpperBound = result
+        StandardNormalQuantileCappedTolerance = result
     End Function
 
     ''' <summary>
-    ''' Same iteration as SolveUpperBound, but here the shared tolerance is used without a cap.
+    ''' Same iteration as StandardNormalQuantileCappedTolerance, but here the shared tolerance is used without a cap.
     ''' </summary>
     Function StandardNormalQuantile(ByRef p As Double) As Double
         '------------------------------------------------------------------------

@@ -75,7 +75,7 @@ Partial Module BoundaryCalculator
         ElseIf AlphaIncrements(1) = ConstantTable2.ConstantKeyValue(0) Then
             UpperBound(1) = ConstantTable2.ConstantKeyValue(5)
         Else
-            UpperBound(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - AlphaIncrements(1) / Alpha)
+            UpperBound(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - AlphaIncrements(1) / Alpha)
             If UpperBound(1) > MaxBound Then
                 UpperBound(1) = MaxBound
                 AlphaIncrements(1) = Alpha * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(UpperBound(1)))

@@ -65,7 +65,7 @@ Partial Module BoundaryCalculator
         ElseIf alphaSpent(1) = ConstantTable2.ConstantKeyValue(0) Then
             upperBounds(1) = ConstantTable2.ConstantKeyValue(5)
         Else
-            upperBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - alphaSpent(1) / sides)
+            upperBounds(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - alphaSpent(1) / sides)
             If upperBounds(1) > boundaryLimit Then
                 upperBounds(1) = boundaryLimit
                 alphaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(upperBounds(1)))
@@ -109,7 +109,7 @@ Partial Module BoundaryCalculator
         ElseIf betaSpent(1) = ConstantTable2.ConstantKeyValue(0) Then
             futilityBounds(1) = ConstantTable2.ConstantKeyValue(5)
         Else
-            futilityBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
+            futilityBounds(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
             If futilityBounds(1) > boundaryLimit Then
                 futilityBounds(1) = boundaryLimit
                 betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(futilityBounds(1)))
@@ -358,7 +358,7 @@ Partial Module BoundaryCalculator
         Else
             ' This solves the first futility bound from the per-side spend, as in
             ' ComputeBendingProfile.
-            lowerBounds(1) = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
+            lowerBounds(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - betaSpent(1) / sides)
             If lowerBounds(1) > boundaryLimit Then
                 lowerBounds(1) = boundaryLimit
                 betaSpent(1) = sides * (ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(lowerBounds(1)))

@@ -64,7 +64,7 @@ ByRef [FOR]() As Double, ByRef get1 As Double, ByRef GRP As Double, ByRef gvs As
 
         ' The starting shift scales the last look's boundary by the square root of its
         ' information. For example, nZ(B) = 4 divides the sum by 2.
-        [iS] = (segBnd(B) + ApproximationMath.SolveUpperBound(nZa)) / Math.Sqrt(nZ(B))
+        [iS] = (segBnd(B) + ApproximationMath.StandardNormalQuantileCappedTolerance(nZa)) / Math.Sqrt(nZ(B))
 
         If mI = 1 Then
 

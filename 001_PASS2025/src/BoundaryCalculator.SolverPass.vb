@@ -44,7 +44,7 @@ Partial Module BoundaryCalculator
             ' The starting drift is the final initial bound plus the solved value for the power,
             ' divided by the square root of the final information time. Example: 2.0 and 0.84 with
             ' time 1.0 give 2.84; with time 4.0 they give 1.42.
-            drift = (initialUpperBounds(lookCount) + ApproximationMath.SolveUpperBound(power)) / Math.Sqrt(informationTimes(lookCount))
+            drift = (initialUpperBounds(lookCount) + ApproximationMath.StandardNormalQuantileCappedTolerance(power)) / Math.Sqrt(informationTimes(lookCount))
             ' In mode 1 the upper bounds start from the series limits before the first bound pass.
             If boundaryMode = 1 Then
                 RegulaFalsiSearch(lookCount, informationTimes, initialLowerBounds, initialUpperBounds, power, drift, maxIterations, tolerance, panel)
@@ -219,7 +219,7 @@ Partial Module BoundaryCalculator
             ' Spending the whole amount at a look puts its bound at 0.
             upperBounds(1) = 0.0#
         Else
-            upperBounds(1) = ApproximationMath.SolveUpperBound(1.0# - upperProbabilities(1) / alpha)
+            upperBounds(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(1.0# - upperProbabilities(1) / alpha)
             If upperBounds(1) > truncationBound Then
                 upperBounds(1) = truncationBound
                 upperProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(upperBounds(1)))
@@ -265,7 +265,7 @@ Partial Module BoundaryCalculator
         ElseIf lowerProbabilities(1) = 1.0# Then
             lowerCritical(1) = 0.0#
         Else
-            lowerCritical(1) = ApproximationMath.SolveUpperBound(1.0# - lowerProbabilities(1) / alpha)
+            lowerCritical(1) = ApproximationMath.StandardNormalQuantileCappedTolerance(1.0# - lowerProbabilities(1) / alpha)
             If lowerCritical(1) > truncationBound Then
                 lowerCritical(1) = truncationBound
                 lowerProbabilities(1) = alpha * (1.0# - ApproximationMath.StandardNormalCdf(lowerCritical(1)))

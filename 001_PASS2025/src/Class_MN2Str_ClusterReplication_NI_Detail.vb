@@ -297,10 +297,10 @@ Module PoissonRateSolver
         ' tail value at the end. The other direction takes the complement of Alpha and uses the
         ' tail value as is. Both parts must change together.
         If work.AltHypoDirectionNI = _AltHypoDirection3.Positive Then
-            zAlpha = ApproximationMath.SolveUpperBound(work.Alpha)
+            zAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(work.Alpha)
         Else
             Dim complement As Double = ConstantTable2.ConstantKeyValue(0) - work.Alpha
-            zAlpha = ApproximationMath.SolveUpperBound(complement)
+            zAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(complement)
         End If
         If work.N1 > ConstantTable2.ConstantKeyValue(5) Then
             ratio = work.N2 / work.N1

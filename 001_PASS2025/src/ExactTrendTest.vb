@@ -377,9 +377,9 @@ MiddleStep:
                         GoTo MiddleStep
                     Case 177
                         halfAlpha = alpha / ConstantTable2.ConstantKeyValue(8)
-                        ' Abs makes ZAlpha non-negative whichever sign SolveUpperBound returns.
+                        ' Abs makes ZAlpha non-negative whichever sign StandardNormalQuantileCappedTolerance returns.
                         ' Callers test against both ZAlpha and -ZAlpha.
-                        data.ZAlpha = Abs(ApproximationMath.SolveUpperBound(halfAlpha))
+                        data.ZAlpha = Abs(ApproximationMath.StandardNormalQuantileCappedTolerance(halfAlpha))
                         middleState = ConstantTable2.ConstantHashValue(2)
                         GoTo MiddleStep
                     Case 178
@@ -393,7 +393,7 @@ MiddleStart:
                 middleState = ConstantTable2.ConstantHashValue(12)
                 GoTo MiddleStep
 OneSided:
-                data.ZAlpha = Abs(ApproximationMath.SolveUpperBound(alpha))
+                data.ZAlpha = Abs(ApproximationMath.StandardNormalQuantileCappedTolerance(alpha))
 ReadTarget:
                 target = settings(ConstantTable2.ConstantHashValue(7), column)
                 GoTo InnerStart

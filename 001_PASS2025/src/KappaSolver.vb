@@ -125,10 +125,10 @@ Module KappaSolver
         alpha = parameters(ConstantTable2.ConstantHashValue(12), column)
         rate = parameters(ConstantTable2.ConstantHashValue(7), column)
         If settings.AltHyp = ConstantTable2.ConstantHashValue(2) Then
-            ' The absolute value makes zValue independent of which tail SolveUpperBound returns.
-            zValue = System.Math.Abs(ApproximationMath.SolveUpperBound(alpha / ConstantTable2.ConstantKeyValue(8)))
+            ' The absolute value makes zValue independent of which tail StandardNormalQuantileCappedTolerance returns.
+            zValue = System.Math.Abs(ApproximationMath.StandardNormalQuantileCappedTolerance(alpha / ConstantTable2.ConstantKeyValue(8)))
         Else
-            zValue = System.Math.Abs(ApproximationMath.SolveUpperBound(alpha))
+            zValue = System.Math.Abs(ApproximationMath.StandardNormalQuantileCappedTolerance(alpha))
         End If
         lowerValue = parameters(ConstantTable2.ConstantHashValue(15), column)
         upperValue = parameters(ConstantTable2.ConstantHashValue(8), column)

@@ -232,14 +232,14 @@ Module NegBin2Calcs
 
         Dim cyw As Double
 
-        ' AltHypo decides how alpha is turned into the level passed to SolveUpperBound for the
+        ' AltHypo decides how alpha is turned into the level passed to StandardNormalQuantileCappedTolerance for the
         ' critical value zalpha.
         If CInt(ss.AltHypo) = ConstantTable2.ConstantHashValue(2) Then
             cyw = ConstantTable2.ConstantKeyValue(0) - ss.Alpha / ConstantTable2.ConstantKeyValue(8)
-            zalpha = ApproximationMath.SolveUpperBound(cyw)
+            zalpha = ApproximationMath.StandardNormalQuantileCappedTolerance(cyw)
         Else
             cyw = ConstantTable2.ConstantKeyValue(0) - ss.Alpha
-            zalpha = ApproximationMath.SolveUpperBound(cyw)
+            zalpha = ApproximationMath.StandardNormalQuantileCappedTolerance(cyw)
         End If
 
         ' Abs of the log rate ratio makes the result independent of the direction of the effect. A

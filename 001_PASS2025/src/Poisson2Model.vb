@@ -199,7 +199,7 @@ Module Poisson2Model
         pPoisson2 = CType(WindowHelpers.DeepCopy(Pois2), PassStructures.Poisson2Structure)
         Test = ConstantTable2.ConstantKeyValue(0) - pPoisson2.Alpha
         ' a3 is the critical value derived from Alpha.
-        a3 = ApproximationMath.SolveUpperBound(Test)
+        a3 = ApproximationMath.StandardNormalQuantileCappedTolerance(Test)
 
         ' The N2/N1 ratio is formed only when N1 passes the guard. Otherwise it takes the guard
         ' value, which the next check rejects, so a2 becomes the marker.

@@ -190,9 +190,9 @@ Module Poisson2Solver
         ' An AltHypo equal to hash(2) divides Alpha by KeyValue(8) before the critical value is
         ' solved; any other value uses Alpha whole.
         If CInt(work.AltHypo) = ConstantTable2.ConstantHashValue(2) Then
-            zCrit = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - work.Alpha / ConstantTable2.ConstantKeyValue(8))
+            zCrit = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - work.Alpha / ConstantTable2.ConstantKeyValue(8))
         Else
-            zCrit = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - work.Alpha)
+            zCrit = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - work.Alpha)
         End If
         Select Case work.TestType
             Case 0

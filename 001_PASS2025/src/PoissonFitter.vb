@@ -177,9 +177,9 @@ Module PoissonFitter
         ' For this AltHypo value alpha is divided by ConstantKeyValue(8) before the critical value
         ' is solved. Every other value uses the whole alpha.
         If BWork.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-            TAlp = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - BWork.Alpha / ConstantTable2.ConstantKeyValue(8))
+            TAlp = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - BWork.Alpha / ConstantTable2.ConstantKeyValue(8))
         Else
-            TAlp = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - BWork.Alpha)
+            TAlp = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - BWork.Alpha)
         End If
 
         ' TestType picks the test statistic. There is no Case Else, so for any other value Power

@@ -224,14 +224,14 @@ Module PoissonPowerCalculator
 
         FNcr = CType(WindowHelpers.DeepCopy(FNc), PassStructures.Poisson2Structure)
 
-        ' Direction 0 passes Alpha to SolveUpperBound, and any other direction passes its
+        ' Direction 0 passes Alpha to StandardNormalQuantileCappedTolerance, and any other direction passes its
         ' complement.
         Select Case FNcr.AltHypoDirectionNI
             Case 0
-                ZAlpha = ApproximationMath.SolveUpperBound(FNcr.Alpha)
+                ZAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(FNcr.Alpha)
             Case Else
                 AlphaComplement = ConstantTable2.ConstantKeyValue(0) - FNcr.Alpha
-                ZAlpha = ApproximationMath.SolveUpperBound(AlphaComplement)
+                ZAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(AlphaComplement)
         End Select
 
         ' N12 is the ratio of N2 to N1; for example N1 = 40 and N2 = 60 give 1.5.

@@ -181,10 +181,10 @@ Module PoissonSolver
         ' Otherwise the quantile comes from ConstantKeyValue(0) - Alpha and the tail is used
         ' directly.
         If Ans.AltHypoDirectionNI = _AltHypoDirection3.Shift Then
-            ZAlpha = ApproximationMath.SolveUpperBound(Ans.Alpha)
+            ZAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(Ans.Alpha)
         Else
             OneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - Ans.Alpha
-            ZAlpha = ApproximationMath.SolveUpperBound(OneMinusAlpha)
+            ZAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(OneMinusAlpha)
         End If
 
         If Ans.N1 > ConstantTable2.ConstantKeyValue(5) Then

@@ -194,9 +194,9 @@ Friend Module PoissonSolver2
         ' The critical value depends on the test direction: alpha is used directly for Larger, and
         ' its complement otherwise.
         If _f.AltHypoDirectionNI = _AltHypoDirection3.Larger Then
-            corralpha = ApproximationMath.SolveUpperBound(_f.Alpha)
+            corralpha = ApproximationMath.StandardNormalQuantileCappedTolerance(_f.Alpha)
         Else
-            corralpha = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - _f.Alpha)
+            corralpha = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - _f.Alpha)
         End If
 
         'figure out the value of kappa

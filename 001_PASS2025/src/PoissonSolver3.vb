@@ -191,7 +191,7 @@ Module PoissonSolver3
         Dim zU As Double
         Dim work As PassStructures.Poisson2Structure
         work = CType(WindowHelpers.DeepCopy(target), PassStructures.Poisson2Structure)
-        zAlpha = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - work.Alpha)
+        zAlpha = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - work.Alpha)
         ' RA is the allocation ratio N2/N1. For example, N1 = 40 and N2 = 60 give RA = 1.5.
         If work.N1 > ConstantTable2.ConstantKeyValue(5) Then
             RA = work.N2 / work.N1

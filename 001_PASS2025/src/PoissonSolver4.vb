@@ -193,9 +193,9 @@ Lab44:
         ' The critical value comes from Alpha for the lower-tailed alternative and from its
         ' complement for the other direction.
         If StucCopy.AltHypoDirectionNI = _AltHypoDirection3.AltIsLT Then
-            xB = ApproximationMath.SolveUpperBound(StucCopy.Alpha)
+            xB = ApproximationMath.StandardNormalQuantileCappedTolerance(StucCopy.Alpha)
         Else
-            xB = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - StucCopy.Alpha)
+            xB = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - StucCopy.Alpha)
         End If
 
         ' A is the N2/N1 allocation ratio. When N1 is not above ConstantKeyValue(5), A takes that

@@ -194,12 +194,12 @@ Module PoissonSolver5
             Dim c As PassStructures.Poisson2Structure
             c = WindowHelpers.DeepCopy(b)
 
-            ' The one-sided and two-sided cases pass different arguments to SolveUpperBound for
+            ' The one-sided and two-sided cases pass different arguments to StandardNormalQuantileCappedTolerance for
             ' the critical value.
             If c.AltHypoDirectionNI = _AltHypoDirection3.OneTail Then
-                par = ApproximationMath.SolveUpperBound(c.Alpha)
+                par = ApproximationMath.StandardNormalQuantileCappedTolerance(c.Alpha)
             Else
-                par = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - c.Alpha)
+                par = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - c.Alpha)
             End If
 
             Dim ap9 As Double

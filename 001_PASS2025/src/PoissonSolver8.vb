@@ -174,9 +174,9 @@ Module PoissonSolver8
         ' Only this AltHypo value divides Alpha before the critical value is solved. Every
         ' other value uses Alpha as given.
         If eq2.AltHypo = ConstantTable2.ConstantHashValue(2) Then
-            expr = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - eq2.Alpha / ConstantTable2.ConstantKeyValue(8))
+            expr = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - eq2.Alpha / ConstantTable2.ConstantKeyValue(8))
         Else
-            expr = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - eq2.Alpha)
+            expr = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - eq2.Alpha)
         End If
 
         Select Case eq2.TestType

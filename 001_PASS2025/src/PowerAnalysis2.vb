@@ -239,7 +239,7 @@ Module PowerAnalysis2
             If .AltHypo = ConstantTable2.ConstantHashValue(12) Then AlphaLoc = AlphaLoc / ConstantTable2.ConstantKeyValue(8)
             Dim BetaLoc As Double = ConstantTable2.ConstantKeyValue(0) - AlphaLoc
             ' Math.Abs keeps Math.Sqrt from returning NaN when VarTerm comes out negative.
-            Dim ZBeta As Double = ApproximationMath.SolveUpperBound((BetaLoc)) - .Theta * Math.Sqrt(Math.Abs(VarTerm))
+            Dim ZBeta As Double = ApproximationMath.StandardNormalQuantileCappedTolerance((BetaLoc)) - .Theta * Math.Sqrt(Math.Abs(VarTerm))
             .Beta = ApproximationMath.StandardNormalCdf((ZBeta))
         End With
         oc.Power = ConstantTable2.ConstantKeyValue(0) - oc.Beta

@@ -77,9 +77,9 @@ Friend Module PowerSearchOne
         ' The critical value switches tail with the direction, so one ZValue formula serves both
         ' directions.
         If BAObject.AltHypoDirectionNI = PASS_2025.Enums._AltHypoDirection3.ThetaLessThanFixed Then
-            Qalpha = ApproximationMath.SolveUpperBound(BAObject.Alpha)
+            Qalpha = ApproximationMath.StandardNormalQuantileCappedTolerance(BAObject.Alpha)
         Else
-            Qalpha = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
+            Qalpha = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
         End If
 
         ' Nratio is N2 per N1; for example, N1 = 20 and N2 = 30 give 1.5. When N1 fails this

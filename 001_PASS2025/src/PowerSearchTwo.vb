@@ -62,7 +62,7 @@ Friend Module PowerSearchTwo
         Dim LogRatio As Double
 
         ' One critical value serves both one-sided tests, each at level Alpha.
-        Qalpha = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
+        Qalpha = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - BAObject.Alpha)
 
         If BAObject.N1 > ConstantTable2.ConstantKeyValue(5) Then
             Nratio = BAObject.N2 / BAObject.N1

@@ -73,9 +73,9 @@ Module PowerSolverThree
         ' Direction 0 takes the bound at Alpha. Every other direction takes the bound at its
         ' complement.
         If (PT.AltHypoDirectionNI = 0) Then
-            Za = ApproximationMath.SolveUpperBound(PT.Alpha)
+            Za = ApproximationMath.StandardNormalQuantileCappedTolerance(PT.Alpha)
         Else
-            Za = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
+            Za = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
         End If
 
         If (PT.N1 > ConstantTable2.ConstantKeyValue(5)) Then

@@ -77,7 +77,7 @@ Module PowerSolverTwo
         Dim PowU As Double
 
         ' Both one-sided tests share this one critical value, so Alpha is not split.
-        Za = ApproximationMath.SolveUpperBound(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
+        Za = ApproximationMath.StandardNormalQuantileCappedTolerance(ConstantTable2.ConstantKeyValue(0) - PT.Alpha)
         If (PT.N1 > ConstantTable2.ConstantKeyValue(5)) Then
             NT = PT.N2 / PT.N1
         Else

@@ -547,7 +547,7 @@ DispatchPowerStage:
                 GoTo DispatchPowerStage
             Case 183
                 ' The critical value is the one for the upper-tail probability built from alpha.
-                criticalValue = ApproximationMath.SolveUpperBound(upperTail)
+                criticalValue = ApproximationMath.StandardNormalQuantileCappedTolerance(upperTail)
                 powerStage = 7
                 GoTo DispatchPowerStage
             Case 184

@@ -308,7 +308,7 @@ Module OrderPowerCalculator
         ZBeta = ConstantTable2.ConstantKeyValue(0) - Alfa
         ' Abs on LogOR makes the result independent of effect direction. Abs on NDewT keeps Sqrt
         ' defined.
-        ZScore = ApproximationMath.SolveUpperBound(ZBeta) - Abs(A.LogOR) * Sqrt(Abs(NDewT))
+        ZScore = ApproximationMath.StandardNormalQuantileCappedTolerance(ZBeta) - Abs(A.LogOR) * Sqrt(Abs(NDewT))
         A.Beta = ApproximationMath.StandardNormalCdf(ZScore)
 
         A.Power = ConstantTable2.ConstantKeyValue(0) - A.Beta
