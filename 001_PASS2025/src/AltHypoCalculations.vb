@@ -61,9 +61,9 @@ Module AltHypoCalculations
         ' alpha is split across divisor: alpha 0.05 with divisor 2 gives 0.025. A divisor of 0
         ' gives infinity, because the division is floating point.
         adjustedAlpha = alpha / divisor
-        ' Abs makes the critical value positive whatever sign EvaluateRegionA returns. The
+        ' Abs makes the critical value positive whatever sign StudentTQuantile returns. The
         ' Equivalence branch depends on this when it negates the value.
-        criticalValue = Abs(ApproximationMath.EvaluateRegionA(adjustedAlpha, degrees))
+        criticalValue = Abs(ApproximationMath.StudentTQuantile(adjustedAlpha, degrees))
 
         Select Case direction
             Case Enums._AltHypoDirection2.NotSet, Enums._AltHypoDirection2.TwoSided
@@ -81,7 +81,7 @@ Module AltHypoCalculations
                 ' Equivalence replaces the divided alpha with the full alpha and recomputes the
                 ' critical value, so divisor has no effect in this branch.
                 adjustedAlpha = alpha
-                criticalValue = Abs(ApproximationMath.EvaluateRegionA(adjustedAlpha, degrees))
+                criticalValue = Abs(ApproximationMath.StudentTQuantile(adjustedAlpha, degrees))
                 shift = Sqrt(firstCount * secondCount) * (lowerBound - mean) / sigma
                 power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(criticalValue, degrees, shift)
                 shift = Sqrt(firstCount * secondCount) * (upperBound - mean) / sigma

@@ -53,7 +53,7 @@ Public Module ProgramStart
         ' .5.vb's incomplete and noncentral beta series and bisections, the inverse normal's Newton
         ' steps ApproximationMath.vb:353,392, PassMath.vb:119). decided: 1E-12; no stored setting
         ' gives it in this build, and at 0 the incomplete beta series can stall on the smallest
-        ' denormal term and never end (the t quantile EvaluateRegionA(0.975, 18) did).
+        ' denormal term and never end (the t quantile StudentTQuantile(0.975, 18) did).
         GlobalState.IterationTolerance = 0.000000000001
         ' The colour chooser's recent and custom colours: one slot per swatch of its rows
         ' (ColorChooserFrm.InitRecentColorBoxes sizes them alike); none is in use before a pick.

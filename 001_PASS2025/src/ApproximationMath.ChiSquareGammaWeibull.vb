@@ -21,8 +21,8 @@ Partial Module ApproximationMath
     End Function
 
     Public Function ExponentialLinkScaled(ByRef a As Double, ByRef b As Double, ByRef d As Double, ByRef e As Double) As Double
-        Dim f As Double = EvaluateRegionA(a, e) * d + b
-        ' The same cap as ExponentialLink, applied to the EvaluateRegionA result.
+        Dim f As Double = StudentTQuantile(a, e) * d + b
+        ' The same cap as ExponentialLink, applied to the StudentTQuantile result.
         If f < ConstantTable2.ConstantKeyValue(184) Then
             ExponentialLinkScaled = Math.Exp(f)
         Else

@@ -6,7 +6,7 @@ Partial Module ApproximationMath
     ''' Degrees above entry 1236 go to StandardNormalQuantile. All other inputs are inverted through
     ''' InverseIncompleteBetaRatio.
     ''' </summary>
-    Public Function EvaluateRegionA(ByRef probability As Double, ByRef degrees As Double) As Double
+    Public Function StudentTQuantile(ByRef probability As Double, ByRef degrees As Double) As Double
         Dim value As Double
         Dim flag As Integer
         Dim argument, halfDegrees As Double
@@ -45,10 +45,10 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Same steps as EvaluateRegionA, except that degrees above entry 635 switch to
+    ''' Same steps as StudentTQuantile, except that degrees above entry 635 switch to
     ''' StandardNormalQuantileCappedTolerance.
     ''' </summary>
-    Public Function EvaluateRegionB(ByRef probability As Double, ByRef degrees As Double) As Double
+    Public Function StudentTQuantileCappedNormalFallback(ByRef probability As Double, ByRef degrees As Double) As Double
         Dim value As Double
         Dim flag As Integer
         Dim argument, halfDegrees As Double

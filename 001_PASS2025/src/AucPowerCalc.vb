@@ -62,7 +62,7 @@ CheckAuc:
 FindCritical:
         ' This uses AUC.DF only. The same criticalValue is also subtracted in both Cmax terms
         ' below.
-        criticalValue = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - data.Alpha, data.AUC.DF)
+        criticalValue = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - data.Alpha, data.AUC.DF)
         stepA = -12
         GoTo AdvanceA
 AucDone:

@@ -110,7 +110,7 @@ Module BetaPowerSolverOne
                     Case Else
                         detail.df = detail.N1 + detail.N2 - ConstantTable2.ConstantKeyValue(8)
                 End Select
-                z = ApproximationMath.EvaluateRegionA(detail.A, detail.df)
+                z = ApproximationMath.StudentTQuantile(detail.A, detail.df)
             Case Else
                 z = ApproximationMath.StandardNormalQuantile(detail.A)
         End Select

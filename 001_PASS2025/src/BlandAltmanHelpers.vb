@@ -114,7 +114,7 @@ Step11:
                 ' Degrees of freedom are recomputed next to each use, so this case does not depend
                 ' on another case having set them.
                 degreesOfFreedom = t.N - ConstantTable2.ConstantKeyValue(0)
-                regionValue = ApproximationMath.EvaluateRegionA(probability, degreesOfFreedom)
+                regionValue = ApproximationMath.StudentTQuantile(probability, degreesOfFreedom)
                 stepState = -60
                 GoTo Step11
             Case -162

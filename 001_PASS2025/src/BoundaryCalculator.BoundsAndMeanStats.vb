@@ -578,16 +578,16 @@ Partial Module BoundaryCalculator
         Stats.StdDev = Math.Sqrt(Variance)
         Stats.SE = Math.Sqrt(Variance / Stats.N)
         DegreesFree = Stats.N - ConstantTable2.ConstantKeyValue(0)
-        ' The degrees of freedom are capped so EvaluateRegionA never receives more than
+        ' The degrees of freedom are capped so StudentTQuantile never receives more than
         ' ConstantKeyValue(106).
         If DegreesFree > ConstantTable2.ConstantKeyValue(106) Then
             DegreesFree = ConstantTable2.ConstantKeyValue(106)
         End If
 
-        ' Taking the absolute value keeps LCL at or below UCL whatever sign EvaluateRegionA
+        ' Taking the absolute value keeps LCL at or below UCL whatever sign StudentTQuantile
         ' returns. For example, Variance 4 with N 16 gives StdDev 2 and SE 0.5, and a TAlpha of 2
         ' puts the limits at Mean ± 1.
-        Stats.TAlpha = Math.Abs(ApproximationMath.EvaluateRegionA(Stats.Alpha / ConstantTable2.ConstantKeyValue(8), DegreesFree))
+        Stats.TAlpha = Math.Abs(ApproximationMath.StudentTQuantile(Stats.Alpha / ConstantTable2.ConstantKeyValue(8), DegreesFree))
         Stats.LCL = Stats.Mean - Stats.TAlpha * Stats.SE
         Stats.UCL = Stats.Mean + Stats.TAlpha * Stats.SE
 

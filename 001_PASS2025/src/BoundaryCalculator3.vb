@@ -165,7 +165,7 @@ Module BoundaryCalculator3
       ' degreesOfFreedom is recalculated only here. With UseNormal nonzero, the ByRef value passed in
       ' comes back unchanged.
       degreesOfFreedom = sampleSize1 + sampleSize2 - ConstantTable2.ConstantKeyValue(8)
-      quantile = ApproximationMath.EvaluateRegionA(testAlpha, degreesOfFreedom)
+      quantile = ApproximationMath.StudentTQuantile(testAlpha, degreesOfFreedom)
     End If
 
     standardError = CombinedVariance(sigma1, sigma2, correlation) * (ConstantTable2.ConstantKeyValue(0) / sampleSize1 + ConstantTable2.ConstantKeyValue(0) / sampleSize2)

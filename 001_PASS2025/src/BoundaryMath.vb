@@ -120,7 +120,7 @@ Module BoundaryMath
             quantile = ApproximationMath.StandardNormalQuantile(adjustedAlpha)
         Else
             degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)
-            quantile = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
+            quantile = ApproximationMath.StudentTQuantile(adjustedAlpha, degreesOfFreedom)
         End If
 
         Dim boundType As Integer = inputSet.TailCode

@@ -139,7 +139,7 @@ Module BridgeSolverThree
                 ' The critical value uses Alpha divided by ConstantKeyValue(8). Power subtracts
                 ' the value at TCrit and adds back the value at -TCrit.
                 Prob = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-                TCrit = ApproximationMath.EvaluateRegionA(Prob, DF)
+                TCrit = ApproximationMath.StudentTQuantile(Prob, DF)
                 PUpper = ApproximationMath.NoncentralTCdf(TCrit, DF, EffectSize)
                 Prob = -TCrit
                 PLower = ApproximationMath.NoncentralTCdf(Prob, DF, EffectSize)
@@ -156,7 +156,7 @@ Module BridgeSolverThree
                 EffectSize0 *= Temp.Rsnr
                 DF0 = Temp.M1 + Temp.M2 - ConstantTable2.ConstantKeyValue(8)
                 Prob = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha / ConstantTable2.ConstantKeyValue(8)
-                TCrit0 = ApproximationMath.EvaluateRegionA(Prob, DF0)
+                TCrit0 = ApproximationMath.StudentTQuantile(Prob, DF0)
                 PUpper0 = ApproximationMath.NoncentralTCdf(TCrit0, DF0, EffectSize0)
                 Prob = -TCrit0
                 PLower0 = ApproximationMath.NoncentralTCdf(Prob, DF0, EffectSize0)

@@ -115,7 +115,7 @@ Module ClusterDesignCalc
 		Select Case calc.AltHypo
 
 			Case ConstantTable2.ConstantHashValue(1)
-				calc.TCrit = ApproximationMath.EvaluateRegionA(calc.Alpha, distParam)
+				calc.TCrit = ApproximationMath.StudentTQuantile(calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				' This reduces to TCrit apart from rounding, because Xa = TCrit * SigmaXbar.
 				criticalUpper = (calc.Xa - (margin - shift)) / calc.SigmaXbar + noncentrality
@@ -123,7 +123,7 @@ Module ClusterDesignCalc
 				calc.BetaTrial = ConstantTable2.ConstantKeyValue(0) - calc.PowerTrial
 
 			Case ConstantTable2.ConstantHashValue(2)
-				calc.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - calc.Alpha, distParam)
+				calc.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				criticalLower = (calc.Xa - (margin - shift)) / calc.SigmaXbar + noncentrality
 				calc.BetaTrial = ApproximationMath.NoncentralTCdf(criticalLower, distParam, noncentrality)

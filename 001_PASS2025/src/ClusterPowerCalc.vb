@@ -109,7 +109,7 @@ Module ClusterPowerCalc
 		' leaves TCrit, PowerTrial and BetaTrial as they were.
 		Select Case calc.AltHypo - ConstantTable2.ConstantHashValue(1)
 			Case 0
-				calc.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - calc.Alpha, distParam)
+				calc.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				' Because Xa = TCrit * SigmaXbar and noncentrality = shift / SigmaXbar, this
 				' reduces to TCrit apart from rounding.
@@ -118,14 +118,14 @@ Module ClusterPowerCalc
 				calc.PowerTrial = ConstantTable2.ConstantKeyValue(0) - calc.BetaTrial
 
 			Case 1
-				calc.TCrit = ApproximationMath.EvaluateRegionA(calc.Alpha, distParam)
+				calc.TCrit = ApproximationMath.StudentTQuantile(calc.Alpha, distParam)
 				calc.Xa = calc.TCrit * calc.SigmaXbar
 				criticalLower = (calc.Xa - shift) / calc.SigmaXbar + noncentrality
 				calc.PowerTrial = ApproximationMath.NoncentralTCdf(criticalLower, distParam, noncentrality)
 				calc.BetaTrial = ConstantTable2.ConstantKeyValue(0) - calc.PowerTrial
 
 			Case 2
-				calc.TCrit = ApproximationMath.EvaluateRegionA(calc.Alpha / ConstantTable2.ConstantKeyValue(8), distParam)
+				calc.TCrit = ApproximationMath.StudentTQuantile(calc.Alpha / ConstantTable2.ConstantKeyValue(8), distParam)
 				calc.Xa1 = calc.TCrit * calc.SigmaXbar
 				calc.Xa2 = -calc.TCrit * calc.SigmaXbar
 				' Ensures Xa1 <= Xa2 whatever the sign of TCrit.

@@ -97,7 +97,7 @@ Friend Module ClusterPowerMath
         variance1 = cr.Sigma * cr.Sigma * cr.DE1 / cr.RE1
         variance2 = cr.Sigma * cr.Sigma * cr.DE2 / cr.RE2
         cr.SigmaXbar = Math.Sqrt(variance1 / n1Size + variance2 / n2Size)
-        cr.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - cr.Alpha, df)
+        cr.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - cr.Alpha, df)
 
         Dim dfTotal As Double = n1Size + n2Size - ConstantTable2.ConstantKeyValue(8)
         upperT = cr.TCrit

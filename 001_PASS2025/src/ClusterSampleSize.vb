@@ -86,13 +86,13 @@ Friend Module ClusterSampleSize
             ' uses the complement of Alpha and yields beta. Any other value leaves PowerTrial and
             ' BetaTrial untouched.
             Case 1
-                cr.TCrit = ApproximationMath.EvaluateRegionA(cr.Alpha, distParam)
+                cr.TCrit = ApproximationMath.StudentTQuantile(cr.Alpha, distParam)
                 cr.Xa = cr.TCrit * cr.SigmaXbar
                 powerZ = (cr.Xa - (margin - difference)) / cr.SigmaXbar + shift
                 cr.PowerTrial = ApproximationMath.NoncentralTCdf(powerZ, distParam, shift)
                 cr.BetaTrial = ConstantTable2.ConstantKeyValue(0) - cr.PowerTrial
             Case 2
-                cr.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - cr.Alpha, distParam)
+                cr.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - cr.Alpha, distParam)
                 cr.Xa = cr.TCrit * cr.SigmaXbar
                 betaZ = (cr.Xa - (margin - difference)) / cr.SigmaXbar + shift
                 cr.BetaTrial = ApproximationMath.NoncentralTCdf(betaZ, distParam, shift)

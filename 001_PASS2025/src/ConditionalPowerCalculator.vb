@@ -80,7 +80,7 @@ Module ConditionalPowerCalculator
 
             Select Case .AltHypo
                 Case _AltHypo2.OneTail1
-                    .TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - .Alpha, mu1)
+                    .TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, mu1)
                     .Xa = .TCrit * .SigmaXbar
                     ' The Delta terms cancel, so X1 equals TCrit. For example, TCrit = 1.8 gives
                     ' X1 = 1.8.
@@ -88,13 +88,13 @@ Module ConditionalPowerCalculator
                     .BetaTrial = ApproximationMath.NoncentralTCdf(X1, mu1, SigmaD1)
                     .PowerTrial = ConstantTable2.ConstantKeyValue(0) - .BetaTrial
                 Case _AltHypo2.OneTail2
-                    .TCrit = ApproximationMath.EvaluateRegionA(.Alpha, mu1)
+                    .TCrit = ApproximationMath.StudentTQuantile(.Alpha, mu1)
                     .Xa = .TCrit * .SigmaXbar
                     X1 = (.Xa - Delta) / .SigmaXbar + SigmaD1
                     .PowerTrial = ApproximationMath.NoncentralTCdf(X1, mu1, SigmaD1)
                     .BetaTrial = ConstantTable2.ConstantKeyValue(0) - .PowerTrial
                 Case _AltHypo2.TwoTail
-                    .TCrit = ApproximationMath.EvaluateRegionA(.Alpha / ConstantTable2.ConstantKeyValue(8), mu1)
+                    .TCrit = ApproximationMath.StudentTQuantile(.Alpha / ConstantTable2.ConstantKeyValue(8), mu1)
                     .Xa1 = .TCrit * .SigmaXbar
                     .Xa2 = -.TCrit * .SigmaXbar
                     ' The bounds are ordered so the cumulative value at the lower bound is

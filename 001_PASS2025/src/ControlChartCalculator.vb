@@ -309,7 +309,7 @@ Partial Module ControlChartCalculator
         End If
 
         Df = N1 - 1
-        J = ApproximationMath.EvaluateRegionA(Alpha1, Df)
+        J = ApproximationMath.StudentTQuantile(Alpha1, Df)
         Alt = OS.AltHypo
         ' The sign of J is kept for one-sided settings and dropped for the two-sided split.
         Select Case Alt

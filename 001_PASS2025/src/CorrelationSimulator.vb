@@ -154,25 +154,25 @@ Module CorrelationSimulator
             ' Alpha1Y is ByRef, so the caller's Iter.Alpha1 is overwritten here.
             Alpha1Y = 1.0# - Alpha1X
 
-            Corr12 = ApproximationMath.EvaluateRegionA(Alpha1Y, TempUpper)
+            Corr12 = ApproximationMath.StudentTQuantile(Alpha1Y, TempUpper)
 
          Case 2
 
             Alpha1Y = Alpha1X
 
-            Corr12 = ApproximationMath.EvaluateRegionA(Alpha1Y, TempUpper)
+            Corr12 = ApproximationMath.StudentTQuantile(Alpha1Y, TempUpper)
 
          Case 0, 3
 
             Alpha1Y = Alpha1X / 2.0#
 
-            Upper = ApproximationMath.EvaluateRegionA(Alpha1Y, TempUpper)
+            Upper = ApproximationMath.StudentTQuantile(Alpha1Y, TempUpper)
 
             Temp = 1.0# - Alpha1Y
 
-            Lower = ApproximationMath.EvaluateRegionA(Temp, TempUpper)
+            Lower = ApproximationMath.StudentTQuantile(Temp, TempUpper)
 
-            ' Makes sure Lower is not above Upper whatever order EvaluateRegionA returns them in.
+            ' Makes sure Lower is not above Upper whatever order StudentTQuantile returns them in.
             If (Lower > Upper) Then
 
                Call NumericHelpers.SwapDoubleRefs(Lower, Upper)

@@ -136,7 +136,7 @@ L5:
 L6:
         ' This alternative takes the critical value at Alpha and computes PowerTrial directly, so
         ' on this exit PowerTrial and BetaTrial sum to the ConstantKeyValue(0) entry.
-        Results.TCrit = ApproximationMath.EvaluateRegionA(Results.Alpha, KeqReq)
+        Results.TCrit = ApproximationMath.StudentTQuantile(Results.Alpha, KeqReq)
         Results.Xa = Results.TCrit * Results.SigmaXbar
         ' When t2 holds (u - v) / SigmaXbar for the same SigmaXbar, T1 reduces to Xa / SigmaXbar,
         ' which equals TCrit.
@@ -147,7 +147,7 @@ L6:
 L7:
         ' This alternative uses the ConstantKeyValue(0) entry minus Alpha. BetaTrial comes from
         ' NoncentralTCdf, and PowerTrial is derived from BetaTrial.
-        Results.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - Results.Alpha, KeqReq)
+        Results.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - Results.Alpha, KeqReq)
         GoTo L9
 L8:
         StepC = StepC Xor ConstantTable2.ConstantHashValue(218)

@@ -128,7 +128,7 @@ L8:
                 GoTo L8
             Case -178
                 ' The critical value takes KeqReq, which depends on TestType.
-                Results.TCrit = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - Results.Alpha, KeqReq)
+                Results.TCrit = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - Results.Alpha, KeqReq)
                 StepC = -29
                 GoTo L8
             Case -177

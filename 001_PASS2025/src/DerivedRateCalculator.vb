@@ -9,7 +9,7 @@ Module DerivedRateCalculator
     Dim degrees As Double = groups * ConstantTable2.ConstantHashValue(2) - ConstantTable2.ConstantHashValue(12)
 
     confidence = ConstantTable2.ConstantKeyValue(0) - alpha
-    quantile = ApproximationMath.EvaluateRegionA(confidence, degrees)
+    quantile = ApproximationMath.StudentTQuantile(confidence, degrees)
     Dim effect As Double = scale * NumericHelpers.Log10Safe(ratio)
     ' This is effect squared times sampleSize, divided by the product of
     ' ConstantKeyValue(8) and variance.

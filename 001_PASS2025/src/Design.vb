@@ -438,17 +438,17 @@ Module OneWayStatistics
         ' AltHypo, ActualPower is left unchanged.
         Select Case G.AltHypo
             Case 1
-                G.ActualPower = ApproximationMath.NoncentralTCdf(ApproximationMath.EvaluateRegionA(G.Alpha, LRing), LRing, G.Delta)
+                G.ActualPower = ApproximationMath.NoncentralTCdf(ApproximationMath.StudentTQuantile(G.Alpha, LRing), LRing, G.Delta)
             Case 2
                 AInv = ConstantTable2.ConstantKeyValue(0) - G.Alpha
-                G.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(ApproximationMath.EvaluateRegionA(AInv, LRing), LRing, G.Delta)
+                G.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(ApproximationMath.StudentTQuantile(AInv, LRing), LRing, G.Delta)
             Case 3
                 G.Delta = Abs(G.Delta)
                 AInv = G.Alpha / ConstantTable2.ConstantKeyValue(8)
-                B1 = ApproximationMath.EvaluateRegionA(AInv, LRing)
+                B1 = ApproximationMath.StudentTQuantile(AInv, LRing)
                 B3 = ApproximationMath.NoncentralTCdf(B1, LRing, G.Delta)
                 AInv = ConstantTable2.ConstantKeyValue(0) - G.Alpha / ConstantTable2.ConstantKeyValue(8)
-                B2 = ApproximationMath.EvaluateRegionA(AInv, LRing)
+                B2 = ApproximationMath.StudentTQuantile(AInv, LRing)
                 B4 = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(B2, LRing, G.Delta)
                 G.ActualPower = B3 + B4
         End Select

@@ -1057,7 +1057,7 @@ Partial Module DesignWorkflow
             result = bound
         Else
             Dim tail As Double = ApproximationMath.StandardNormalCdf(bound)
-            result = ApproximationMath.EvaluateRegionB(tail, limitValue)
+            result = ApproximationMath.StudentTQuantileCappedNormalFallback(tail, limitValue)
         End If
         Return result
     End Function

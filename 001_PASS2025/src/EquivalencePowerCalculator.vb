@@ -96,13 +96,13 @@ SkipCode:
         ' ConstantKeyValue(154) and scale by Sigma, not SigmaXbar.
         If PASS.N1 > ConstantTable2.ConstantKeyValue(5) And PASS.N2 > ConstantTable2.ConstantKeyValue(5) And PASS.N1 + PASS.N2 > ConstantTable2.ConstantKeyValue(8) Then GoTo Skip1
 
-        PASS.Xa = ApproximationMath.EvaluateRegionA(M, ConstantTable2.ConstantKeyValue(154)) * PASS.Sigma
+        PASS.Xa = ApproximationMath.StudentTQuantile(M, ConstantTable2.ConstantKeyValue(154)) * PASS.Sigma
         GoTo SkipCode1
 
 Skip1:
         PASS.SigmaXbar = PASS.Sigma * Sqrt(ConstantTable2.ConstantKeyValue(0) / PASS.N1 + ConstantTable2.ConstantKeyValue(0) / PASS.N2)
         PASS.DF = PASS.N1 + PASS.N2 - ConstantTable2.ConstantKeyValue(8)
-        PASS.Xa = ApproximationMath.EvaluateRegionA(M, PASS.DF) * PASS.SigmaXbar
+        PASS.Xa = ApproximationMath.StudentTQuantile(M, PASS.DF) * PASS.SigmaXbar
 SkipCode1:
 
     End Sub
@@ -308,7 +308,7 @@ SkipCode:
                 ' below.
                 D = PASS.Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        D = ApproximationMath.EvaluateRegionA(D, PASS.DF)
+        D = ApproximationMath.StudentTQuantile(D, PASS.DF)
 
         Select Case PASS.AltHypo
             Case ConstantTable2.ConstantHashValue(1) To ConstantTable2.ConstantHashValue(1) + ConstantTable2.ConstantHashValue(1)

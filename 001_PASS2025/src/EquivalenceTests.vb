@@ -94,11 +94,11 @@ Module EquivalenceTests
         If p.N1 > ConstantTable2.ConstantKeyValue(5) And p.N2 > ConstantTable2.ConstantKeyValue(5) And p.N1 + p.N2 > ConstantTable2.ConstantKeyValue(8) Then
             p.SigmaXbar = p.Sigma * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / p.N1 + ConstantTable2.ConstantKeyValue(0) / p.N2)
             p.DF = p.N1 + p.N2 - ConstantTable2.ConstantKeyValue(8)
-            T0 = ApproximationMath.EvaluateRegionA(T1, p.DF)
+            T0 = ApproximationMath.StudentTQuantile(T1, p.DF)
         Else
             ' When the size guard fails, p.DF keeps its previous value and the quantile uses
             ' ConstantKeyValue(154) degrees of freedom.
-            T0 = ApproximationMath.EvaluateRegionA(T1, ConstantTable2.ConstantKeyValue(154))
+            T0 = ApproximationMath.StudentTQuantile(T1, ConstantTable2.ConstantKeyValue(154))
             p.SigmaXbar = p.Sigma
         End If
 

@@ -1128,7 +1128,7 @@ Partial Module GroupSequentialDesigner5
             ' Other values are turned into a tail probability first, and the shape is applied to
             ' that probability, not to the z value.
             Dim tail As Double = ApproximationMath.StandardNormalCdf(value)
-            result = ApproximationMath.EvaluateRegionB(tail, shape)
+            result = ApproximationMath.StudentTQuantileCappedNormalFallback(tail, shape)
         End If
         Return result
     End Function

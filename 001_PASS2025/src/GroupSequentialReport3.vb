@@ -35,7 +35,7 @@ Friend Module GroupSequentialReport3
             result = boundary
         Else
             Dim tailValue As Double = ApproximationMath.StandardNormalCdf(boundary)
-            result = ApproximationMath.EvaluateRegionB(tailValue, degreesOfFreedom)
+            result = ApproximationMath.StudentTQuantileCappedNormalFallback(tailValue, degreesOfFreedom)
         End If
         Return result
     End Function

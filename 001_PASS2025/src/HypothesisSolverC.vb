@@ -146,7 +146,7 @@ Module HypothesisSolverC
             adjustedAlpha = alpha / ConstantTable2.ConstantKeyValue(8)
         End If
         degreesOfFreedom = sampleSize1 + sampleSize2 - ConstantTable2.ConstantKeyValue(8)
-        quantile = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
+        quantile = ApproximationMath.StudentTQuantile(adjustedAlpha, degreesOfFreedom)
         boundsDirection = inputs.TailCode
         ' Offsets from 0 to ConstantHashValue(1) write only criticalValue. Other codes write only
         ' the bounds pair. Whichever output is not written keeps the value the caller held.

@@ -115,7 +115,7 @@ Module IterationSolver
                 Select Case current.TestStatistic
                     Case 0 ' t-test
                         P2 = current.N1 + current.N2 - ConstantTable2.ConstantKeyValue(8)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         ' A zero COV divides to an infinity or NaN in Double arithmetic rather
                         ' than raising an error, and that value flows into PowerTrial.
                         psi0 = (current.R1 - current.R0) / current.COV
@@ -141,9 +141,9 @@ Module IterationSolver
                         numerator = (current.R0 ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
                         denominator = current.Lam ^ ConstantTable2.ConstantKeyValue(50) / (Numtrial ^ ConstantTable2.ConstantKeyValue(8) * (Numtrial * current.N2 - ConstantTable2.ConstantKeyValue(0))) + current.R0 ^ ConstantTable2.ConstantKeyValue(50) / (current.N2 - ConstantTable2.ConstantKeyValue(0))
                         ' Ceiling turns the ratio into a whole number before it is passed to
-                        ' EvaluateRegionA.
+                        ' StudentTQuantile.
                         P2 = Math.Ceiling(numerator / denominator)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -167,7 +167,7 @@ Module IterationSolver
                 Select Case current.TestStatistic
                     Case 0 ' t-test
                         P2 = current.N1 + current.N2 - ConstantTable2.ConstantKeyValue(8)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -185,7 +185,7 @@ Module IterationSolver
                         numerator = (current.R0 ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
                         denominator = current.Lam ^ ConstantTable2.ConstantKeyValue(50) / (Numtrial ^ ConstantTable2.ConstantKeyValue(8) * (Numtrial * current.N2 - ConstantTable2.ConstantKeyValue(0))) + current.R0 ^ ConstantTable2.ConstantKeyValue(50) / (current.N2 - ConstantTable2.ConstantKeyValue(0))
                         P2 = Math.Ceiling(numerator / denominator)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         psi0 = (current.R1 - current.R0) / current.COV
                         ZCOV = current.Lam * current.Lam / Numtrial + current.R0 * current.R0
                         scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -208,9 +208,9 @@ Module IterationSolver
                 Select Case current.TestStatistic
                     Case 0 ' t-test
                         P2 = current.N1 + current.N2 - ConstantTable2.ConstantKeyValue(8)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         mirrored = -critical
-                        ' After this swap critical <= mirrored, whatever sign EvaluateRegionA
+                        ' After this swap critical <= mirrored, whatever sign StudentTQuantile
                         ' returns. So critical is always the lower bound and mirrored the upper.
                         If mirrored < critical Then
                             NumericHelpers.SwapDoubleRefs(mirrored, critical)
@@ -244,7 +244,7 @@ Module IterationSolver
                         numerator = (current.R0 ^ ConstantTable2.ConstantKeyValue(8) + current.Lam ^ ConstantTable2.ConstantKeyValue(8) / Numtrial) ^ ConstantTable2.ConstantKeyValue(8)
                         denominator = current.Lam ^ ConstantTable2.ConstantKeyValue(50) / (Numtrial ^ ConstantTable2.ConstantKeyValue(8) * (Numtrial * current.N2 - ConstantTable2.ConstantKeyValue(0))) + current.R0 ^ ConstantTable2.ConstantKeyValue(50) / (current.N2 - ConstantTable2.ConstantKeyValue(0))
                         P2 = Math.Ceiling(numerator / denominator)
-                        critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                        critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                         mirrored = -critical
                         If mirrored < critical Then
                             NumericHelpers.SwapDoubleRefs(mirrored, critical)

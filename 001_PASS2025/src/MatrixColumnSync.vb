@@ -129,7 +129,7 @@ ContinueTail:
 
     ''' <summary>
     ''' Computes power and beta for mean against both lowerLimit and upperLimit. When useNormal is
-    ''' set, StandardNormalQuantile gives the critical value. Otherwise EvaluateRegionA gives it, with
+    ''' set, StandardNormalQuantile gives the critical value. Otherwise StudentTQuantile gives it, with
     ''' degrees = sampleSize minus the ConstantKeyValue(0) entry. Only power and beta are written.
     ''' </summary>
     Private Sub ComputeProbability(ByRef alpha As Double, ByRef mean As Double, ByRef lowerLimit As Double, ByRef upperLimit As Double, ByRef deviation As Double, ByRef sampleSize As Double, ByRef power As Double, ByRef beta As Double, ByVal useNormal As Boolean)
@@ -161,7 +161,7 @@ ContinueTail:
         Else
             degrees = sampleSize - ConstantTable2.ConstantKeyValue(0)
             argument = ConstantTable2.ConstantKeyValue(0) - alpha
-            criticalValue = ApproximationMath.EvaluateRegionA(argument, degrees)
+            criticalValue = ApproximationMath.StudentTQuantile(argument, degrees)
         End If
         standardError = deviation * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize)
         GoTo StartSetup

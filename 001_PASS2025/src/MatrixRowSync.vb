@@ -161,7 +161,7 @@ ContinueTail:
         Else
             degrees = sampleSize - ConstantTable2.ConstantKeyValue(0)
             argument = ConstantTable2.ConstantKeyValue(0) - alpha
-            criticalValue = ApproximationMath.EvaluateRegionA(argument, degrees)
+            criticalValue = ApproximationMath.StudentTQuantile(argument, degrees)
         End If
         standardError = deviation * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / sampleSize)
         GoTo StartSetup

@@ -103,7 +103,7 @@ Module MeanPowerCalc
             Case 1
 
                 alphaLevel = ConstantTable2.ConstantKeyValue(0) - means.Alpha
-                means.TCrit = ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+                means.TCrit = ApproximationMath.StudentTQuantile(alphaLevel, degrees)
                 means.Xa = means.TCrit * means.SigmaXbar
                 ' Because ncp = effect / SigmaXbar, this bound reduces to TCrit, apart from
                 ' rounding.
@@ -113,7 +113,7 @@ Module MeanPowerCalc
 
             Case 2
 
-                means.TCrit = ApproximationMath.EvaluateRegionA(means.Alpha, degrees)
+                means.TCrit = ApproximationMath.StudentTQuantile(means.Alpha, degrees)
                 means.Xa = means.TCrit * means.SigmaXbar
                 bound = (means.Xa - effect) / means.SigmaXbar + ncp
                 means.PowerTrial = ApproximationMath.NoncentralTCdf(bound, degrees, ncp)
@@ -122,7 +122,7 @@ Module MeanPowerCalc
             Case 3
 
                 alphaLevel = means.Alpha / ConstantTable2.ConstantKeyValue(8)
-                means.TCrit = ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+                means.TCrit = ApproximationMath.StudentTQuantile(alphaLevel, degrees)
                 means.Xa1 = means.TCrit * means.SigmaXbar
                 means.Xa2 = -means.TCrit * means.SigmaXbar
 

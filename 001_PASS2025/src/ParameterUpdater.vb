@@ -234,7 +234,7 @@ L16:
 
     ''' <summary>
     ''' Computes result from alpha, the per-group sampleSize, the two limits, the ratio and the two
-    ''' spreads. The critical value comes from EvaluateRegionA, using ConstantKeyValue(0) minus
+    ''' spreads. The critical value comes from StudentTQuantile, using ConstantKeyValue(0) minus
     ''' alpha and the degrees below. All arguments are ByRef, but only result is assigned.
     ''' </summary>
     Public Sub ComputeResidual(ByRef alpha As Double, ByRef sampleSize As Double, ByRef lowerBound As Double, ByRef upperBound As Double, ByRef ratio As Double, ByRef firstSpread As Double, ByRef secondSpread As Double, ByRef result As Double)
@@ -360,7 +360,7 @@ L9:
         End Select
 
 L10:
-        critical = ApproximationMath.EvaluateRegionA(tail, degrees)
+        critical = ApproximationMath.StudentTQuantile(tail, degrees)
         outerState = 9
         GoTo L0
 

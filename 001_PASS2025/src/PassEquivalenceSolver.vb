@@ -46,13 +46,13 @@ Module PassEquivalenceSolver
       ' An AltHypo other than hash 1 or 2 leaves Integral at the Double default of zero.
       Select Case AltHypo
         Case ConstantTable2.ConstantHashValue(1)
-          Integral = ApproximationMath.EvaluateRegionA(ParameterValue.Alpha, ParameterValue.DF) * NTC
+          Integral = ApproximationMath.StudentTQuantile(ParameterValue.Alpha, ParameterValue.DF) * NTC
 
         Case ConstantTable2.ConstantHashValue(2)
 
           '             Type 2 CI.
           TempZN = ParameterValue.Alpha / ConstantTable2.ConstantKeyValue(8)
-          Integral = ApproximationMath.EvaluateRegionA(TempZN, ParameterValue.DF) * NTC
+          Integral = ApproximationMath.StudentTQuantile(TempZN, ParameterValue.DF) * NTC
 
       End Select
 
@@ -103,7 +103,7 @@ Module PassEquivalenceSolver
       End Select
       TempPower = ConstantTable2.ConstantKeyValue(0) - Temp1
 
-      Critical = ApproximationMath.EvaluateRegionA(TempPower, LowerBound)
+      Critical = ApproximationMath.StudentTQuantile(TempPower, LowerBound)
       ' RMean and Sm take the places of Diff and Sigma in the normal-approximation term.
       ' When Sm is not above entry 5, RMean is multiplied by entry 10 instead of divided by Sm.
       If (ParameterValue.Sm > ConstantTable2.ConstantKeyValue(5)) Then

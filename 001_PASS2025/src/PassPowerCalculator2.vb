@@ -125,7 +125,7 @@ Module PassPowerCalculator2
                 ' The degrees of freedom come from the total size less ConstantKeyValue(8).
                 zzr = PR.N1 + PR.N2 - ConstantTable2.ConstantKeyValue(8)
                 theta1 = ConstantTable2.ConstantKeyValue(0) - PR.Alpha
-                Region = ApproximationMath.EvaluateRegionA(theta1, zzr)
+                Region = ApproximationMath.StudentTQuantile(theta1, zzr)
                 Delta = (PR.R1 - PR.RL) / PR.COV
                 denom = PR.Lam * PR.Lam / Temp + PR.RL * PR.RL
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))
@@ -154,7 +154,7 @@ Module PassPowerCalculator2
                 ' Here the degrees of freedom are derived from the variance terms and rounded up.
                 zzr = Math.Ceiling(powerA / TNR1)
                 theta1 = ConstantTable2.ConstantKeyValue(0) - PR.Alpha
-                Region = ApproximationMath.EvaluateRegionA(theta1, zzr)
+                Region = ApproximationMath.StudentTQuantile(theta1, zzr)
                 Delta = (PR.R1 - PR.RL) / PR.COV
                 denom = PR.Lam * PR.Lam / Temp + PR.RL * PR.RL
                 num2 = Math.Sqrt(Math.Abs(PR.N2 / denom))

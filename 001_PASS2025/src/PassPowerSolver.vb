@@ -31,13 +31,13 @@ Module PassPowerSolver
       ' An AltHypo other than hash 1 or 2 leaves Integral at the Double default of zero.
       Select Case AltHypo
         Case ConstantTable2.ConstantHashValue(1)
-          Integral = ApproximationMath.EvaluateRegionA(ParameterValue.Alpha, ParameterValue.DF) * NTC
+          Integral = ApproximationMath.StudentTQuantile(ParameterValue.Alpha, ParameterValue.DF) * NTC
 
         Case ConstantTable2.ConstantHashValue(2)
 
           '             Type 2 CI.
           TempZN = ParameterValue.Alpha / ConstantTable2.ConstantKeyValue(8)
-          Integral = ApproximationMath.EvaluateRegionA(TempZN, ParameterValue.DF) * NTC
+          Integral = ApproximationMath.StudentTQuantile(TempZN, ParameterValue.DF) * NTC
       End Select
 
       ' When NTC is not above entry 5, the sum is multiplied by entry 19 instead of divided by
@@ -100,7 +100,7 @@ Module PassPowerSolver
       End Select
       TempPower = ConstantTable2.ConstantKeyValue(0) - Temp1
       ' LowerBound stands in the argument where the COType 0 path passes DF.
-      Critical = ApproximationMath.EvaluateRegionA(TempPower, LowerBound)
+      Critical = ApproximationMath.StudentTQuantile(TempPower, LowerBound)
       Term = ParameterValue.Diff / ParameterValue.Sigma / Math.Sqrt(Math.Abs(UpperBound / PDash)) _
             - Critical
       PowerNormal = ApproximationMath.StudentTCdf(Term, LowerBound)

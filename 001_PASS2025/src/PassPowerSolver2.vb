@@ -276,10 +276,10 @@ Module PassPowerSolver2
                     ' always gets that fixed DF whenever N is below the cutoff.
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
                         DF = PropInfo.N - ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
+                        ZAlphaT = ApproximationMath.StudentTQuantile(AlphaLevel, DF)
                     Else
                         DF = ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
+                        ZAlphaT = ApproximationMath.StudentTQuantile(AlphaLevel, DF)
                     End If
                 Case PASS_2025.Enums._AltHypo.Negative
                     AlphaLevel = PropInfo.Alpha
@@ -295,10 +295,10 @@ Module PassPowerSolver2
                     ZAlpha = ApproximationMath.StandardNormalQuantile(AlphaLevel)
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
                         DF = PropInfo.N - ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
+                        ZAlphaT = ApproximationMath.StudentTQuantile(AlphaLevel, DF)
                     Else
                         DF = ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = ApproximationMath.EvaluateRegionA(AlphaLevel, DF)
+                        ZAlphaT = ApproximationMath.StudentTQuantile(AlphaLevel, DF)
                     End If
                 Case PASS_2025.Enums._AltHypo.TwoSided
                     ' Alpha is split between the two tails. R01 and R02 are the lower and upper
@@ -321,10 +321,10 @@ Module PassPowerSolver2
                     ZAlpha = Abs(ApproximationMath.StandardNormalQuantile(AlphaLevel))
                     If PropInfo.N >= ConstantTable2.ConstantKeyValue(8) Then
                         DF = PropInfo.N - ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = Abs(ApproximationMath.EvaluateRegionA(AlphaLevel, DF))
+                        ZAlphaT = Abs(ApproximationMath.StudentTQuantile(AlphaLevel, DF))
                     Else
                         DF = ConstantTable2.ConstantKeyValue(0)
-                        ZAlphaT = Abs(ApproximationMath.EvaluateRegionA(AlphaLevel, DF))
+                        ZAlphaT = Abs(ApproximationMath.StudentTQuantile(AlphaLevel, DF))
                     End If
             End Select
         End If

@@ -132,7 +132,7 @@ Module SampleSizeHelpers
                 Sd = tsd * tef / tp
             End If
             Check = 1 - PropDn.AdjAlpha
-            TCutoff1 = ApproximationMath.EvaluateRegionA(Check, DFE)
+            TCutoff1 = ApproximationMath.StudentTQuantile(Check, DFE)
             DenDiff = (NumDiff - NIM) / Sd
             DenEf1 = NumEf1 * NumEf1 / NRatio + NIM * NIM
             ' The standardised difference is scaled by sqrt(NE1 / (1/NRatio + NIM²)). For example,
@@ -243,7 +243,7 @@ Module SampleSizeHelpers
         ' AdjAlpha is reused here. The Sides-divided value passed above is replaced, so the cutoff
         ' uses 1 - PropDn.AdjAlpha, as in CalcGroupPowers.
         AdjAlpha = 1 - PropDn.AdjAlpha
-        TCutoff1 = ApproximationMath.EvaluateRegionA(AdjAlpha, DFE)
+        TCutoff1 = ApproximationMath.StudentTQuantile(AdjAlpha, DFE)
         DenDif = (NumDiff - NIM) / Sd
         DenEf1 = NumEf1 * NumEf1 / NRatio + NIM * NIM
         ScaleFactor = Math.Sqrt(Math.Abs(NE1 / DenEf1))
@@ -386,7 +386,7 @@ Module PowerHelpers
                 LogR0 = LogR1 + ConstantTable2.ConstantKeyValue(15) * (SigmaLog + SigmaLog)
             End If
             DFE = N1 + N2 - 2
-            TCrit = ApproximationMath.EvaluateRegionA(AlphaLevel, DFE)
+            TCrit = ApproximationMath.StudentTQuantile(AlphaLevel, DFE)
             NonCent = (LogR1 - LogR0) / SE
             AltCase = AltType
             If AltCase = 1 Then

@@ -135,7 +135,7 @@ Module PowerCalculations11
 			baseN = detail.Ni(1)
 			groupN = detail.Ni(groupIndex)
 			degreesOfFreedom = baseN + groupN - ConstantTable2.ConstantKeyValue(8)
-			criticalValue = ApproximationMath.EvaluateRegionA(testAlpha, degreesOfFreedom)
+			criticalValue = ApproximationMath.StudentTQuantile(testAlpha, degreesOfFreedom)
 			' A zero count in either group makes this term infinite, which drives shift to zero.
 			standardError = detail.SD * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / groupN + ConstantTable2.ConstantKeyValue(0) / baseN)
 			shift = (groupP - baseP) / standardError
@@ -273,7 +273,7 @@ Module PowerCalculations11
 		baseN = detail.Ni(1)
 		groupN = detail.Ni(group)
 		degreesOfFreedom = baseN + groupN - ConstantTable2.ConstantKeyValue(8)
-		criticalValue = ApproximationMath.EvaluateRegionA(testAlpha, degreesOfFreedom)
+		criticalValue = ApproximationMath.StudentTQuantile(testAlpha, degreesOfFreedom)
 		standardError = detail.SD * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / groupN + ConstantTable2.ConstantKeyValue(0) / baseN)
 		shift = (groupP - baseP) / standardError
 

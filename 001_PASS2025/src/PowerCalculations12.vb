@@ -143,7 +143,7 @@ Module PowerCalculations12
             ' 0.40) / 0.05 = 3.
             testT = (ui - (c1 + ivy)) / NumSE
             'Calculate the critical value for the null hypothesis
-            ks = ApproximationMath.EvaluateRegionA(sep, Nt)
+            ks = ApproximationMath.StudentTQuantile(sep, Nt)
 
             If mcp.ForceApprox Or mcp.CalcApproxPower Then
                 bb = 0
@@ -267,7 +267,7 @@ Module PowerCalculations12
         ui = mcpd.P(col)
 
         testT = (ui - (c1 + ivy)) / NumSE
-        ks = ApproximationMath.EvaluateRegionA(sep, Nt)
+        ks = ApproximationMath.StudentTQuantile(sep, Nt)
 
         If mcp.ForceApprox Or mcp.CalcApproxPower Then
             bb = 0

@@ -27,7 +27,7 @@ Module PowerCalculations3
         End If
         ArcMeanCV = MeanBound + MeanBound - ConstantTable2.ConstantKeyValue(8)
         Tail = ConstantTable2.ConstantKeyValue(0) - v
-        Threshold = ApproximationMath.EvaluateRegionA(Tail, ArcMeanCV)
+        Threshold = ApproximationMath.StudentTQuantile(Tail, ArcMeanCV)
 
         ' Case 0 is the equality branch. Whether the less-than and greater-than branches reach
         ' cases 1 and 2 depends on the ConstantHashValue table. An unmatched difference leaves
@@ -167,7 +167,7 @@ Module PowerCalculations3
 
         DF = N1 + N2 - ConstantTable2.ConstantKeyValue(8)
         Tail = ConstantTable2.ConstantKeyValue(0) - Alpha
-        Limit = ApproximationMath.EvaluateRegionA(Tail, DF)
+        Limit = ApproximationMath.StudentTQuantile(Tail, DF)
         UpperLimit = Limit
         LowerLimit = -Limit
     End Sub
@@ -194,7 +194,7 @@ Module PowerCalculations3
             DF = Term / (n1Term * n1Term / (N1 - ConstantTable2.ConstantKeyValue(0)) + n2Term * n2Term / (N2 - ConstantTable2.ConstantKeyValue(0))) * Term
         End If
         Tail = ConstantTable2.ConstantKeyValue(0) - Alpha
-        Limit = ApproximationMath.EvaluateRegionA(Tail, DF)
+        Limit = ApproximationMath.StudentTQuantile(Tail, DF)
         UpperLimit = Limit
         LowerLimit = -Limit
     End Sub

@@ -40,7 +40,7 @@ StepA:
                     stateA = 7
                     GoTo StepA
                 Case 179
-                    SL = ApproximationMath.EvaluateRegionA(Tb, PASS.DF)
+                    SL = ApproximationMath.StudentTQuantile(Tb, PASS.DF)
                     stateA = 3
                     GoTo StepA
                 Case 180
@@ -188,7 +188,7 @@ StepC:
                     stateC = -26
                     GoTo StepC
                 Case -166
-                    CritValue = ApproximationMath.EvaluateRegionA(Tb, DFAdj)
+                    CritValue = ApproximationMath.StudentTQuantile(Tb, DFAdj)
                     stateC = -29
                     GoTo StepC
                 Case -165
@@ -270,7 +270,7 @@ EstimateDone:
             ' as it came in, and it is then only clamped.
             Select Case altHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    MeanU = ApproximationMath.EvaluateRegionA(PASS.Alpha, PASS.DF) * Tc
+                    MeanU = ApproximationMath.StudentTQuantile(PASS.Alpha, PASS.DF) * Tc
                     If Tc > ConstantTable2.ConstantKeyValue(5) Then
                         Tcalc = (MeanU - (ThetaL - MeanL)) / Tc + tal
                     Else
@@ -282,7 +282,7 @@ EstimateDone:
                 ' The opposite tail yields beta first, and power is taken as its complement.
                 Case ConstantTable2.ConstantHashValue(2)
                     mtal = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
-                    MeanU = ApproximationMath.EvaluateRegionA(mtal, PASS.DF) * Tc
+                    MeanU = ApproximationMath.StudentTQuantile(mtal, PASS.DF) * Tc
                     If Tc > ConstantTable2.ConstantKeyValue(5) Then
                         Tcalc = (MeanU - (ThetaL - MeanL)) / Tc + tal
                     Else
@@ -331,8 +331,8 @@ InitA:
 CritStep:
             mtal = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
             ' ThetaN is passed where the degrees of freedom go in the other calls to
-            ' EvaluateRegionA.
-            CritValue = ApproximationMath.EvaluateRegionA(mtal, ThetaN)
+            ' StudentTQuantile.
+            CritValue = ApproximationMath.StudentTQuantile(mtal, ThetaN)
             ' HighMeans chooses the tail. For the other tail Zeff is negated and power is the
             ' complement of the scaled value.
             If PASS.HighMeans = 0 Then
@@ -499,7 +499,7 @@ FlagChosen:
             altHypo = PASS.AltHypo
             Select Case altHypo
                 Case ConstantTable2.ConstantHashValue(1)
-                    MeanU = ApproximationMath.EvaluateRegionA(PASS.Alpha, PASS.DF) * Tc
+                    MeanU = ApproximationMath.StudentTQuantile(PASS.Alpha, PASS.DF) * Tc
                     If Tc > ConstantTable2.ConstantKeyValue(5) Then
                         Tcalc = (MeanU - (ThetaL - MeanL)) / Tc + tal
                     Else
@@ -509,7 +509,7 @@ FlagChosen:
                     PASS.BetaTrial = ConstantTable2.ConstantKeyValue(0) - PASS.PowerTrial
                 Case ConstantTable2.ConstantHashValue(2)
                     mtal = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
-                    MeanU = ApproximationMath.EvaluateRegionA(mtal, PASS.DF) * Tc
+                    MeanU = ApproximationMath.StudentTQuantile(mtal, PASS.DF) * Tc
                     If Tc > ConstantTable2.ConstantKeyValue(5) Then
                         Tcalc = (MeanU - (ThetaL - MeanL)) / Tc + tal
                     Else
@@ -540,7 +540,7 @@ FlagChosen:
             End Select
 
             mtal = ConstantTable2.ConstantKeyValue(0) - PASS.Alpha
-            CritValue = ApproximationMath.EvaluateRegionA(mtal, DFAdj)
+            CritValue = ApproximationMath.StudentTQuantile(mtal, DFAdj)
 
             If PASS.HighMeans = 0 Then
                 Zeff = (PASS.RMean - PASS.ThetaL) / PASS.Sm
@@ -642,7 +642,7 @@ StartSteps:
         stateA = 23
         GoTo StepA
 FindCrit:
-        TCrit = ApproximationMath.EvaluateRegionA(AlphaAdj, DF)
+        TCrit = ApproximationMath.StudentTQuantile(AlphaAdj, DF)
         stepCode = -25
         GoTo NextStep
 CheckAlt:
@@ -946,10 +946,10 @@ AlphaReady:
             ' from N - ConstantKeyValue(0) when N is that small.
             If PASSProp1a.N >= ConstantTable2.ConstantKeyValue(8) Then
                 ZcritU = PASSProp1a.N - ConstantTable2.ConstantKeyValue(0)
-                ZcritL = Abs(ApproximationMath.EvaluateRegionA(OneMinusAlpha, ZcritU))
+                ZcritL = Abs(ApproximationMath.StudentTQuantile(OneMinusAlpha, ZcritU))
             Else
                 ZcritU = ConstantTable2.ConstantKeyValue(0)
-                ZcritL = Abs(ApproximationMath.EvaluateRegionA(OneMinusAlpha, ZcritU))
+                ZcritL = Abs(ApproximationMath.StudentTQuantile(OneMinusAlpha, ZcritU))
             End If
         End If
         lastTest = PASSProp1a.NumTests

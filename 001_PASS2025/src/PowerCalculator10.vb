@@ -322,13 +322,13 @@ Module PowerCalculator10
                     If a.R0 < ConstantTable2.ConstantKeyValue(5) Then a.R0 = ConstantTable2.ConstantKeyValue(5)
                     a.ActAlpha = Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN) : a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha
                     d = ApproximationMath.StandardNormalQuantile(e)
-                    ' EvaluateRegionA receives N - ConstantKeyValue(0) only from
+                    ' StudentTQuantile receives N - ConstantKeyValue(0) only from
                     ' ConstantKeyValue(8) upward; smaller N passes ConstantKeyValue(0).
-                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
+                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.StudentTQuantile(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.StudentTQuantile(e, k)
                 Case Is = 1
                     e = ConstantTable2.ConstantKeyValue(0) - a.Alpha : a.R0 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.ActAlpha = ConstantTable2.ConstantKeyValue(0) - Interpolation.BinomialOrHypergeometricCdf(a.R0, a.N, a.P0, b.PopN)
                     a.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = a.ActAlpha : d = ApproximationMath.StandardNormalQuantile(e)
-                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.EvaluateRegionA(e, k)
+                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.StudentTQuantile(e, k) Else k = ConstantTable2.ConstantKeyValue(0) : h = ApproximationMath.StudentTQuantile(e, k)
                 Case Is = 2
                     e = a.Alpha / ConstantTable2.ConstantKeyValue(8) : a.R01 = Interpolation.BinomialOrHypergeometricQuantile(e, a.N, a.P0, b.PopN) : a.R01 = a.R01 - ConstantTable2.ConstantKeyValue(0)
                     If a.R01 < ConstantTable2.ConstantKeyValue(5) Then a.R01 = ConstantTable2.ConstantKeyValue(5)
@@ -339,7 +339,7 @@ Module PowerCalculator10
                     ' Absolute values let the two-sided test in ComputeTestPower compare against
                     ' plus and minus ZCrit.
                     d = Math.Abs(ApproximationMath.StandardNormalQuantile(e))
-                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.EvaluateRegionA(e, k)) Else k = ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.EvaluateRegionA(e, k))
+                    If a.N >= ConstantTable2.ConstantKeyValue(8) Then k = a.N - ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.StudentTQuantile(e, k)) Else k = ConstantTable2.ConstantKeyValue(0) : h = Math.Abs(ApproximationMath.StudentTQuantile(e, k))
             End Select
         End If
         For i = ConstantTable2.ConstantHashValue(1) To a.NumTests Step ConstantTable2.ConstantHashValue(1)

@@ -111,7 +111,7 @@ Module PowerCalculator12
         Else
             ' D41 is written only in the unknown-sigma branch.
             D41 = SE - ConstantTable2.ConstantKeyValue(0)
-            XSE = ApproximationMath.EvaluateRegionA(DIST, D41)
+            XSE = ApproximationMath.StudentTQuantile(DIST, D41)
         End If
 
         ' Directional cases write DF0 only. Other AltHypo values write TQAN and TCRIT and leave

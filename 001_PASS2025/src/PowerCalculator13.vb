@@ -217,7 +217,7 @@ Module PowerCalculator13
             ' gives 0, raised to 1.
             K = Int(.N1 + .N2 - 2)
             If K < 1 Then K = 1
-            .TCrit = ApproximationMath.EvaluateRegionA(AlphaTrial, K)
+            .TCrit = ApproximationMath.StudentTQuantile(AlphaTrial, K)
         End With
 
     End Sub
@@ -608,7 +608,7 @@ Module PowerCalculator13
             K = Int(.N1 + .N2 - 2)
             If K < 1 Then K = 1
 
-            .TCrit = Abs(ApproximationMath.EvaluateRegionA(.Alpha, K))
+            .TCrit = Abs(ApproximationMath.StudentTQuantile(.Alpha, K))
         End With
 
     End Sub

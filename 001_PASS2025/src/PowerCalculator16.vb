@@ -136,7 +136,7 @@ Module PowerCalculator16
             ' Distance past the margin in standard-error units, e.g. (0.6 - (0.5 + 0.05)) / 0.1 =
             ' 0.5.
             effect = (groupProportion - (controlProportion + margin)) / standardError
-            criticalValue = ApproximationMath.EvaluateRegionA(alphaLevel, degreesOfFreedom)
+            criticalValue = ApproximationMath.StudentTQuantile(alphaLevel, degreesOfFreedom)
             If settings.ForceApprox Or settings.CalcApproxPower Then
                 settings.ApproxUsedForExact = 1
                 ' AltHypo 3 sets neither trial value here, so T(0) keeps its earlier PowerTrial
@@ -252,7 +252,7 @@ Module PowerCalculator16
         degreesOfFreedom = controlSize + groupSize - 2.0#
         standardError = detail.SD * Math.Sqrt(1.0# / groupSize + 1.0# / controlSize)
         effect = (groupProportion - (controlProportion + margin)) / standardError
-        criticalValue = ApproximationMath.EvaluateRegionA(alphaLevel, degreesOfFreedom)
+        criticalValue = ApproximationMath.StudentTQuantile(alphaLevel, degreesOfFreedom)
         If settings.ForceApprox Or settings.CalcApproxPower Then
             settings.ApproxUsedForExact = 1
             Select Case settings.AltHypo

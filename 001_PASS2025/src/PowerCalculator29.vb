@@ -74,7 +74,7 @@ Module PowerCalculator29
                 x.Z0 = ApproximationMath.StandardNormalQuantile(Prop)
             Case ConstantTable2.ConstantHashValue(1)
                 x.df = x.N1 + x.N2 - ConstantTable2.ConstantKeyValue(8)
-                x.Z0 = ApproximationMath.EvaluateRegionA(Prop, x.df)
+                x.Z0 = ApproximationMath.StudentTQuantile(Prop, x.df)
         End Select
 
         ' N1 and N2 must be nonzero here. A zero makes SigmaXbar infinite, and that carries into

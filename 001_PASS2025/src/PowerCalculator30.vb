@@ -127,18 +127,18 @@ Module PowerCalculator30
                 ' split alpha.
                 Select Case detail.AltHypo - ConstantTable2.ConstantHashValue(1)
                     Case 0
-                        quantile = ApproximationMath.EvaluateRegionA(detail.Alpha, degrees)
+                        quantile = ApproximationMath.StudentTQuantile(detail.Alpha, degrees)
                         detail.ActualPower = ApproximationMath.NoncentralTCdf(quantile, degrees, detail.Delta)
                     Case 1
                         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
-                        quantile = ApproximationMath.EvaluateRegionA(probability, degrees)
+                        quantile = ApproximationMath.StudentTQuantile(probability, degrees)
                         detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(quantile, degrees, detail.Delta)
                     Case 2
                         probability = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                        lowerQuantile = ApproximationMath.EvaluateRegionA(probability, degrees)
+                        lowerQuantile = ApproximationMath.StudentTQuantile(probability, degrees)
                         lowerPower = ApproximationMath.NoncentralTCdf(lowerQuantile, degrees, detail.Delta)
                         probability = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                        upperQuantile = ApproximationMath.EvaluateRegionA(probability, degrees)
+                        upperQuantile = ApproximationMath.StudentTQuantile(probability, degrees)
                         upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperQuantile, degrees, detail.Delta)
                         detail.ActualPower = lowerPower + upperPower
                 End Select

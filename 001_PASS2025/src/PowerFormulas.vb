@@ -294,7 +294,7 @@ L10:
         GoTo L7
     End Sub
     ''' <summary>
-    ''' Picks the probability argument for EvaluateRegionA from the row kind in ActiveRow, and the
+    ''' Picks the probability argument for StudentTQuantile from the row kind in ActiveRow, and the
     ''' offset DELE from DeltaStd and DeltaA.
     ''' </summary>
     Private Sub CalculateCriticalValue(ByRef ActiveRow As Integer, ByRef Xact As Double, ByRef DeltaStd As Double,
@@ -382,7 +382,7 @@ L11:
 L12:
         ' DL1 keeps its initial 0 on any path that arrives here without one of the three branches.
         ' TCrit is always written.
-        TCrit = ApproximationMath.EvaluateRegionA(DL1, DELE)
+        TCrit = ApproximationMath.StudentTQuantile(DL1, DELE)
     End Sub
     ''' <summary>
     ''' Only Alpha, Power and Ratio have names; the other members are identified by position.

@@ -83,7 +83,7 @@ Friend Module PowerMath
             End If
             the = NmRep + NiRep - ConstantKeyValue(8)
 
-            Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, the)
+            Tcrit = ApproximationMath.StudentTQuantile(TargetPower, the)
             Delta = (ti - cle) / z1
             Select Case GroupIndex
                 Case ConstantHashValue(1)

@@ -141,7 +141,7 @@ Friend Module PowerReports
             N = Temp + NiK - ConstantKeyValue(8)
             Mu = MCDet.R0
             Ratio = D2 / D1
-            ApproximationMath.EvaluateRegionA(TargetPower, N)
+            ApproximationMath.StudentTQuantile(TargetPower, N)
             Sigma = MCDet.SD / D1
             Factor = NiK / Temp
             ' This is the distance of the ratio from R0 in units of SD/D1, and LambdaR scales it
@@ -150,7 +150,7 @@ Friend Module PowerReports
 
             Select Case MCProp.AltHypo
                 Case ConstantHashValue(1)
-                    Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                    Tcrit = ApproximationMath.StudentTQuantile(TargetPower, N)
                     LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                     ' Abs keeps Math.Sqrt defined whatever the sign of LambdaDen.
                     LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
@@ -158,14 +158,14 @@ Friend Module PowerReports
                     MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                     MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
                 Case ConstantHashValue(2)
-                    Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                    Tcrit = ApproximationMath.StudentTQuantile(TargetPower, N)
                     LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                     LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                     TmpR = TmpR * LambdaR
                     MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                     MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
                 Case Else
-                    _U = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                    _U = ApproximationMath.StudentTQuantile(TargetPower, N)
                     _L = -_U
                     ' Unlike LogRatioPower, this swap leaves _L holding the larger bound. LR is
                     ' therefore the evaluation at the upper bound, and LR - HR spans the two
@@ -289,28 +289,28 @@ Friend Module PowerReports
         N = Temp + NiK - ConstantKeyValue(8)
         Mu = MCDet.R0
         Ratio = D2 / D1
-        ApproximationMath.EvaluateRegionA(TargetPower, N)
+        ApproximationMath.StudentTQuantile(TargetPower, N)
         Sigma = MCDet.SD / D1
         Factor = NiK / Temp
         TmpR = (Ratio - Mu) / Sigma
 
         Select Case MCProp.AltHypo
             Case ConstantHashValue(1)
-                Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                Tcrit = ApproximationMath.StudentTQuantile(TargetPower, N)
                 LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                 LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                 TmpR = TmpR * LambdaR
                 MCProp.T(ConstantHashValue(0)).PowerTrial = ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                 MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
             Case ConstantHashValue(2)
-                Tcrit = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                Tcrit = ApproximationMath.StudentTQuantile(TargetPower, N)
                 LambdaDen = ConstantKeyValue(0) / Factor + Mu * Mu
                 LambdaR = Math.Sqrt(Math.Abs(Temp / LambdaDen))
                 TmpR = TmpR * LambdaR
                 MCProp.T(ConstantHashValue(0)).PowerTrial = ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(Tcrit, N, TmpR)
                 MCProp.T(ConstantHashValue(0)).BetaTrial = ConstantKeyValue(0) - MCProp.T(ConstantHashValue(0)).PowerTrial
             Case Else
-                _U = ApproximationMath.EvaluateRegionA(TargetPower, N)
+                _U = ApproximationMath.StudentTQuantile(TargetPower, N)
                 _L = -_U
                 If _L < _U Then
                     NumericHelpers.SwapDoubleRefs(_L, _U)

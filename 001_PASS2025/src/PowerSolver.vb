@@ -142,7 +142,7 @@ Friend Module PowerSolver
                     ' value is reported as power. The other branch takes it at ConstantKeyValue(0)
                     ' minus Alpha and reports beta instead.
                     If altHypo = ConstantTable2.ConstantHashValue(1) Then
-                        outk.TCrit = ApproximationMath.EvaluateRegionA(outk.Alpha, degFree)
+                        outk.TCrit = ApproximationMath.StudentTQuantile(outk.Alpha, degFree)
                         outk.Xa = outk.TCrit * outk.SigmaXbar
                         ' The ncp term cancels the shift, so tValue equals TCrit up to rounding.
                         ' For example, TCrit = 2, SigmaXbar = 0.5 and nim - delta = 0.3 give Xa =
@@ -161,7 +161,7 @@ Friend Module PowerSolver
         Loop
 
         oneMinusAlpha = ConstantTable2.ConstantKeyValue(0) - outk.Alpha
-        outk.TCrit = ApproximationMath.EvaluateRegionA(oneMinusAlpha, degFree)
+        outk.TCrit = ApproximationMath.StudentTQuantile(oneMinusAlpha, degFree)
 
         tailState = PASS_2025.ShapeFrm2.ComputeSelectorCode(117)
         Do

@@ -39,7 +39,7 @@ Module PowerSolver10
             ' Two-sided test: half of Alpha sets the critical value, which is taken from each
             ' standardized effect before conversion to power.
             Dim HalfAlpha As Double = .Alpha / NUM2
-            Dim Critical As Double = Math.Abs(ApproximationMath.EvaluateRegionA(HalfAlpha, DF))
+            Dim Critical As Double = Math.Abs(ApproximationMath.StudentTQuantile(HalfAlpha, DF))
             PowerSlope = Math.Abs(SlopeDiff) * SS / SlopeScale / Root2 - Critical
             PowerIntercept = Math.Abs(InterceptDiff) * SS / InterceptScale / Root2 - Critical
             .PowerTrialB = ApproximationMath.StudentTCdf(PowerSlope, DF)

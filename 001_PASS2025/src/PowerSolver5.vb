@@ -147,7 +147,7 @@ Module PowerSolver5
                 varianceSum = variance1Term + variance2Term
                 degreesOfFreedom = varianceSum / (variance1Term * variance1Term / (n1 - ConstantTable2.ConstantKeyValue(0)) + variance2Term * variance2Term / (n2 - ConstantTable2.ConstantKeyValue(0))) * varianceSum
             End If
-            criticalValue = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
+            criticalValue = ApproximationMath.StudentTQuantile(adjustedAlpha, degreesOfFreedom)
         End If
 
         ' Codes from ConstantHashValue(1) up to twice that value set only limit. All other codes
@@ -289,7 +289,7 @@ Module PowerSolver5
                 varianceSum = variance1Term + variance2Term
                 degreesOfFreedom = varianceSum / (variance1Term * variance1Term / (n1 - ConstantTable2.ConstantKeyValue(0)) + variance2Term * variance2Term / (n2 - ConstantTable2.ConstantKeyValue(0))) * varianceSum
             End If
-            criticalValue = ApproximationMath.EvaluateRegionA(adjustedAlpha, degreesOfFreedom)
+            criticalValue = ApproximationMath.StudentTQuantile(adjustedAlpha, degreesOfFreedom)
         End If
 
         Select Case inputs.HypothesisCode - ConstantTable2.ConstantHashValue(1)

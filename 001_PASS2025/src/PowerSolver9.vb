@@ -418,12 +418,12 @@ Module PowerSolver9
                     Prop1aType1.T(ConstantTable2.ConstantHashValue(0)).ActAlpha = Prop1aType1.ActAlpha
 
                     ZCritD = ApproximationMath.StandardNormalQuantile(ProdAlpha)
-                    ' Below N = ConstantKeyValue(8), EvaluateRegionA gets ConstantKeyValue(0)
+                    ' Below N = ConstantKeyValue(8), StudentTQuantile gets ConstantKeyValue(0)
                     ' instead of N minus ConstantKeyValue(0).
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
-                        ZCritU = ApproximationMath.EvaluateRegionA(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0))
+                        ZCritU = ApproximationMath.StudentTQuantile(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0))
                     Else
-                        ZCritU = ApproximationMath.EvaluateRegionA(ProdAlpha, ConstantTable2.ConstantKeyValue(0))
+                        ZCritU = ApproximationMath.StudentTQuantile(ProdAlpha, ConstantTable2.ConstantKeyValue(0))
                     End If
 
                 Case Enums._AltHypo.ApproxSRT
@@ -441,9 +441,9 @@ Module PowerSolver9
 
                     ZCritD = ApproximationMath.StandardNormalQuantile(ProdAlpha)
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
-                        ZCritU = ApproximationMath.EvaluateRegionA(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0))
+                        ZCritU = ApproximationMath.StudentTQuantile(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0))
                     Else
-                        ZCritU = ApproximationMath.EvaluateRegionA(ProdAlpha, ConstantTable2.ConstantKeyValue(0))
+                        ZCritU = ApproximationMath.StudentTQuantile(ProdAlpha, ConstantTable2.ConstantKeyValue(0))
                     End If
 
                 Case Enums._AltHypo.ExactTwo
@@ -474,9 +474,9 @@ Module PowerSolver9
                     ' against -ZCrit and +ZCrit.
                     ZCritD = Math.Abs(ApproximationMath.StandardNormalQuantile(ProdAlpha))
                     If Prop1aType1.N >= ConstantTable2.ConstantKeyValue(8) Then
-                        ZCritU = Math.Abs(ApproximationMath.EvaluateRegionA(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0)))
+                        ZCritU = Math.Abs(ApproximationMath.StudentTQuantile(ProdAlpha, Prop1aType1.N - ConstantTable2.ConstantKeyValue(0)))
                     Else
-                        ZCritU = Math.Abs(ApproximationMath.EvaluateRegionA(ProdAlpha, ConstantTable2.ConstantKeyValue(0)))
+                        ZCritU = Math.Abs(ApproximationMath.StudentTQuantile(ProdAlpha, ConstantTable2.ConstantKeyValue(0)))
                     End If
 
             End Select

@@ -250,7 +250,7 @@ L8:
                 ' denominator term divide by zero.
                 detail.df = detail.W / (detail.V * detail.V / (detail.N1 - ConstantTable2.ConstantKeyValue(0)) + detail.U * detail.U / (detail.N2 - ConstantTable2.ConstantKeyValue(0))) * detail.W
             End If
-            criticalValue = ApproximationMath.EvaluateRegionA(detail.A, detail.df)
+            criticalValue = ApproximationMath.StudentTQuantile(detail.A, detail.df)
         End If
         hypothesis = detail.AltHypo
         ' Unsigned range check: AltHypo values from ConstantHashValue(1) up to

@@ -193,7 +193,7 @@ L2:
         ' The pooled degrees of freedom are set only on the t path; the z path leaves df
         ' unchanged.
         detail.df = detail.N1 + detail.N2 - ConstantTable2.ConstantKeyValue(8)
-        detail.Z0 = ApproximationMath.EvaluateRegionA(alphaLevel, detail.df)
+        detail.Z0 = ApproximationMath.StudentTQuantile(alphaLevel, detail.df)
 L3:
         ' Both groups share SD. A zero N1 or N2 makes this infinite, because Double division does
         ' not throw.

@@ -254,7 +254,7 @@ L11:
         GoTo L2
 L12:
         ' This must follow the df step, because the quantile depends on df.
-        detail.Z0 = ApproximationMath.EvaluateRegionA(alphaLevel, detail.df)
+        detail.Z0 = ApproximationMath.StudentTQuantile(alphaLevel, detail.df)
         step1 = 3
         GoTo L2
 L13:

@@ -21,7 +21,7 @@ Partial Module PowerTestCalculator
         ' the sizes rather than adjusting this value.
         Dim f As Double = md.Size1 + md.Size2 - ConstantTable2.ConstantKeyValue(8)
         md.Alpha1 = md.Alpha
-        md.XaValue = ApproximationMath.EvaluateRegionA(md.Alpha1, f)
+        md.XaValue = ApproximationMath.StudentTQuantile(md.Alpha1, f)
         ' XgValue is only computed when TestActive(HashValue(2)) is nonzero; otherwise it keeps
         ' whatever it held before.
         If pSim.TestActive(ConstantTable2.ConstantHashValue(2)) <> ConstantTable2.ConstantHashValue(0) Then
@@ -42,7 +42,7 @@ Partial Module PowerTestCalculator
             ' Heavy trimming can drive f below KeyValue(0). XgValue then falls back to XaValue
             ' instead of being evaluated at that f.
             If f >= ConstantTable2.ConstantKeyValue(0) Then
-                md.XgValue = ApproximationMath.EvaluateRegionA(md.Alpha1, f)
+                md.XgValue = ApproximationMath.StudentTQuantile(md.Alpha1, f)
             Else
                 md.XgValue = md.XaValue
             End If
@@ -143,12 +143,12 @@ Partial Module PowerTestCalculator
                             SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             ' These types return their degrees of freedom in z. A trial is
                             ' therefore also skipped when z is below KeyValue(0), since that value
-                            ' would otherwise go to EvaluateRegionA.
+                            ' would otherwise go to StudentTQuantile.
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
                                 ' The critical value depends on this trial's z, so it is
                                 ' recomputed per trial instead of using XaValue.
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, z)
                                 If tLower > Math.Abs(Prob) And -tUpper > Math.Abs(Prob) Then
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
@@ -156,7 +156,7 @@ Partial Module PowerTestCalculator
                             SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(1), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, z)
                                 If tLower > Math.Abs(Prob) And -tUpper > Math.Abs(Prob) Then
                                     AP(r) = AP(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
@@ -183,7 +183,7 @@ Partial Module PowerTestCalculator
                             SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1, s2, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, z)
                                 If tLower > Math.Abs(Prob) And -tUpper > Math.Abs(Prob) Then
                                     t2(r) = t2(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
@@ -191,7 +191,7 @@ Partial Module PowerTestCalculator
                             SimulationMath2.ComputeEquivalenceStatistics(ConstantTable2.ConstantHashValue(12), n1, n2, md.EqLower, md.EqUpper, s1Null, s2Null, pSim.AltHypo, tLower, tUpper, pSim.Trim_Renamed, z)
                             If tLower <> ConstantTable2.ConstantKeyValue(9) And tUpper <> ConstantTable2.ConstantKeyValue(9) And z >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, z)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, z)
                                 If tLower > Math.Abs(Prob) And -tUpper > Math.Abs(Prob) Then
                                     AP(r) = AP(r) + ConstantTable2.ConstantHashValue(1)
                                 End If
@@ -736,7 +736,7 @@ Partial Module PowerTestCalculator
                             ' from this trial's dfValue.
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -755,7 +755,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(1), n1, n2, tr, s1Null, s2Null, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -775,7 +775,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(2), n1, n2, tr, s1, s2, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -794,7 +794,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(2), n1, n2, tr, s1Null, s2Null, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -814,7 +814,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(12), n1, n2, tr, s1, s2, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 t1(r) = t1(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -833,7 +833,7 @@ Partial Module PowerTestCalculator
                             ComputeTestStatistic(ConstantTable2.ConstantHashValue(12), n1, n2, tr, s1Null, s2Null, pSim.AltHypo, tStat, pSim.Trim_Renamed, dfValue)
                             If tStat <> ConstantTable2.ConstantKeyValue(9) And dfValue >= ConstantTable2.ConstantKeyValue(0) Then
                                 CUD(r) = CUD(r) + ConstantTable2.ConstantHashValue(1)
-                                Prob = ApproximationMath.EvaluateRegionA(md.Alpha1, dfValue)
+                                Prob = ApproximationMath.StudentTQuantile(md.Alpha1, dfValue)
                                 Select Case pSim.AltHypo
                                     Case ConstantTable2.ConstantHashValue(1)
                                         If Math.Abs(Prob) > tStat Then
@@ -941,7 +941,7 @@ Partial Module PowerTestCalculator
             Case Else
                 md.Alpha1 = md.Alpha / ConstantTable2.ConstantKeyValue(8)
         End Select
-        Ga1 = ApproximationMath.EvaluateRegionA(md.Alpha1, G0)
+        Ga1 = ApproximationMath.StudentTQuantile(md.Alpha1, G0)
         typeAlt = pSim.AltHypo
         Select Case typeAlt
             ' The range HashValue(1) To HashValue(2) also matches any value between them. These

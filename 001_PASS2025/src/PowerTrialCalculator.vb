@@ -54,7 +54,7 @@ Module PowerTrialCalculator
                 ' from Alpha at DF, and it is used with both signs for the two one-sided bounds.
                 Temp.DF = Temp.N - ConstantTable2.ConstantKeyValue(8)
                 V13 = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
-                V7 = ApproximationMath.EvaluateRegionA(V13, Temp.DF)
+                V7 = ApproximationMath.StudentTQuantile(V13, Temp.DF)
                 V1 = V7
                 V60 = -V7
                 ' V78 holds Sqrt(DF) only until both bounds are scaled. V113 must be computed
@@ -95,7 +95,7 @@ Module PowerTrialCalculator
                 Temp.PowerTrial = V78 - V113
             Case 1
                 ' Cases 1 to 4 share one chain. V31 is the per-group size, so N = 40 and NumNs = 2
-                ' give V31 = 20. V56 takes the place of DF in EvaluateRegionA and
+                ' give V31 = 20. V56 takes the place of DF in StudentTQuantile and
                 ' StudentTCdf, and V51 is a design constant. In this case the XOR dispatch
                 ' fixes the step order: V15 must be set, and V19 and V16 divided, before V6 and
                 ' V21 read them.
@@ -141,7 +141,7 @@ Module PowerTrialCalculator
                             V19 /= Sqrt(Abs(V51 / V31))
                             State = 2
                         Case 182
-                            V15 = ApproximationMath.EvaluateRegionA(V13, V56)
+                            V15 = ApproximationMath.StudentTQuantile(V13, V56)
                             State = 27
                         Case 183
                             Exit Do
@@ -180,7 +180,7 @@ Module PowerTrialCalculator
                             V19 /= Sqrt(Abs(V51 / V31))
                             State = -7
                         Case -175
-                            V15 = ApproximationMath.EvaluateRegionA(V13, V56)
+                            V15 = ApproximationMath.StudentTQuantile(V13, V56)
                             State = -28
                         Case -174
                             V13 = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
@@ -211,7 +211,7 @@ Module PowerTrialCalculator
                 V56 = ConstantTable2.ConstantKeyValue(50) * V31 - ConstantTable2.ConstantKeyValue(51)
                 V51 = ConstantTable2.ConstantKeyValue(8)
                 V13 = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
-                V15 = ApproximationMath.EvaluateRegionA(V13, V56)
+                V15 = ApproximationMath.StudentTQuantile(V13, V56)
                 ' Abs makes the distance the same whichever side of RMean the log ratio lies on.
                 V19 = (Temp.ThetaU - Abs(Temp.LnRVal - Temp.RMean)) / Temp.Sigma
                 ' Abs keeps the square root real whatever the sign of V51 / V31.
@@ -229,7 +229,7 @@ Module PowerTrialCalculator
                 V56 = ConstantTable2.ConstantKeyValue(138) * V31 - ConstantTable2.ConstantKeyValue(154)
                 V51 = ConstantTable2.ConstantKeyValue(267)
                 V13 = ConstantTable2.ConstantKeyValue(0) - Temp.Alpha
-                V15 = ApproximationMath.EvaluateRegionA(V13, V56)
+                V15 = ApproximationMath.StudentTQuantile(V13, V56)
                 V19 = (Temp.ThetaU - Abs(Temp.LnRVal - Temp.RMean)) / Temp.Sigma
                 V19 /= Sqrt(Abs(V51 / V31))
                 V6 = V19 - V15

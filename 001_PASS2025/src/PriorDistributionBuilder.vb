@@ -1488,9 +1488,9 @@ Friend Module PriorDistributionBuilder
                     Dim scale As Double = PriorParmsDbl(2)
                     Dim degFree As Double = PriorParmsDbl(3)
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantLow = ApproximationMath.EvaluateRegionA(probArg, degFree) * scale + location
+                    quantLow = ApproximationMath.StudentTQuantile(probArg, degFree) * scale + location
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = ApproximationMath.EvaluateRegionA(probArg, degFree) * scale + location
+                    quantHigh = ApproximationMath.StudentTQuantile(probArg, degFree) * scale + location
                     ' As for log-t, slot 3 holds the degrees of freedom, so the mode is in 4 and
                     ' the user ends are in 5 and 6.
                     boundsMode = CInt(PriorParmsDbl(4))

@@ -98,7 +98,7 @@ Public Class ProbCalcFrm
     ''' Normal: Prob(X &lt;= x) = Phi((x - mean) / sd), percentile mean + sd * z(p), both through the
     ''' chi-square with 1 degree of freedom. Chi-square: its distribution function and percentile
     ''' with the given degrees of freedom. Student's t: ApproximationMath.StudentTCdf and the
-    ''' percentile EvaluateRegionA (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
+    ''' percentile StudentTQuantile (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
     ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
     ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.BinomialQuantile, shown as
@@ -142,7 +142,7 @@ Public Class ProbCalcFrm
                 Case 1
                     percentile = ApproximationMath.ChiSquareInverseCdf(p, parm(0))
                 Case 2
-                    If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.EvaluateRegionA(p, parm(0))
+                    If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.StudentTQuantile(p, parm(0))
                 Case 3
                     percentile = ApproximationMath.NoncentralBetaQuantile(p, parm(0), parm(1))
                 Case 4

@@ -1176,7 +1176,7 @@ Module ProbabilityFunctions2
         Dim HalfP As Double = P / 2.0
         ' P is halved before the call, and the absolute value keeps the result non-negative
         ' whatever sign comes back.
-        Return Math.Abs(ApproximationMath.EvaluateRegionA(HalfP, Df))
+        Return Math.Abs(ApproximationMath.StudentTQuantile(HalfP, Df))
     End Function
 
     ''' <summary>

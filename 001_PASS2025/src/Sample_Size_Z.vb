@@ -205,7 +205,7 @@ Module PowerCalculator3
         ' This reads inputs.TailCode again and gets the same value as tailCode, since nothing in
         ' between writes to inputs.
         tailCodeForBounds = inputs.TailCode
-        quantile = ApproximationMath.EvaluateRegionA(probability, degreesOfFreedom)
+        quantile = ApproximationMath.StudentTQuantile(probability, degreesOfFreedom)
 
         Select Case tailCodeForBounds
             ' One-sided codes set only criticalValue, and the two-sided branch sets only the
@@ -412,7 +412,7 @@ Module SampleSizeCalculator4
 
         degreesOfFreedom = sampleSize - ConstantTable2.ConstantKeyValue(0)
 
-        quantile = ApproximationMath.EvaluateRegionA(probability, degreesOfFreedom)
+        quantile = ApproximationMath.StudentTQuantile(probability, degreesOfFreedom)
         tailCodeForBounds = inputs.TailCode
 
         ' Any code other than the two one-sided ones is treated as two-sided and sets only the

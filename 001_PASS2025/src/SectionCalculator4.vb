@@ -228,39 +228,39 @@ Module SectionCalculator4
                         ' ConstantKeyValue(51).
                         M.DegFree1 = M.CountT + M.CountP - ConstantTable2.ConstantKeyValue(8)
                         M.DegFree2 = M.CountT + M.CountR - ConstantTable2.ConstantKeyValue(8)
-                        M.Xb1 = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
-                        M.XbL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
+                        M.Xb1 = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
+                        M.XbL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
                         ' Upper and lower use the same alpha and degrees of freedom, so the lower
                         ' value is copied instead of evaluated twice.
                         M.XbU = M.XbL
                     Case 1
                         M.DegFree1 = M.CountT + M.CountP - ConstantTable2.ConstantKeyValue(8)
                         M.DegFree2 = M.CountT + M.CountR + M.CountP - ConstantTable2.ConstantKeyValue(51)
-                        M.Xc1 = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
-                        M.XcL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
+                        M.Xc1 = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
+                        M.XcL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
                         M.XcU = M.XcL
                     Case 0
                         M.DegFree2 = M.CountT + M.CountR + M.CountP - ConstantTable2.ConstantKeyValue(51)
-                        M.XdL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree2)
-                        M.XdU = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
+                        M.XdL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree2)
+                        M.XdU = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2)
                 End Select
             ' TestType 1 computes no degrees of freedom; DegFree1, DegFree2Lower and DegFree2Upper
             ' must already be set on M.
             Case 1
                 Select Case M.EquivTestType
                     Case 2
-                        M.Xb1 = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
-                        M.XbL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Lower)
-                        M.XbU = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
+                        M.Xb1 = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
+                        M.XbL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Lower)
+                        M.XbU = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
 
                     Case 1
-                        M.Xc1 = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
-                        M.XcL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Lower)
-                        M.XcU = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
+                        M.Xc1 = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree1)
+                        M.XcL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Lower)
+                        M.XcU = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
 
                     Case 0
-                        M.XdL = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree2Lower)
-                        M.XdU = ApproximationMath.EvaluateRegionA(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
+                        M.XdL = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaLower, M.DegFree2Lower)
+                        M.XdU = ApproximationMath.StudentTQuantile(ConstantTable2.ConstantKeyValue(0) - M.AlphaUpper, M.DegFree2Upper)
                 End Select
         End Select
     End Sub

@@ -82,7 +82,7 @@ Module SectionSolverVariant
                 Case 2
                     Prob = A.Alpha / ConstantTable2.ConstantKeyValue(8)
             End Select
-            T_Crit = ApproximationMath.EvaluateRegionA(Prob, Deg_Free)
+            T_Crit = ApproximationMath.StudentTQuantile(Prob, Deg_Free)
             ' For example, a residual SD of 3 with N = 9 gives SE = 1.
             SE = A.StDev_Resid / System.Math.Sqrt(A.N)
             If SE > ConstantTable2.ConstantKeyValue(5) Then

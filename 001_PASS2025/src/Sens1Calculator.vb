@@ -164,11 +164,11 @@ Module Sens1Calculator
           ApproximationMath.StandardNormalQuantile(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
-            ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+            ApproximationMath.StudentTQuantile(alphaLevel, degrees)
             Return
           End If
           degrees = ConstantTable2.ConstantKeyValue(0)
-          ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+          ApproximationMath.StudentTQuantile(alphaLevel, degrees)
           Return
 
         Case ConstantTable2.ConstantHashValue(2)
@@ -183,11 +183,11 @@ Module Sens1Calculator
           ApproximationMath.StandardNormalQuantile(alphaLevel)
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
-            ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+            ApproximationMath.StudentTQuantile(alphaLevel, degrees)
             Return
           End If
           degrees = ConstantTable2.ConstantKeyValue(0)
-          ApproximationMath.EvaluateRegionA(alphaLevel, degrees)
+          ApproximationMath.StudentTQuantile(alphaLevel, degrees)
           Return
 
         Case Else
@@ -204,11 +204,11 @@ Module Sens1Calculator
           Math.Abs(ApproximationMath.StandardNormalQuantile(alphaLevel))
           If subType.N >= ConstantTable2.ConstantKeyValue(8) Then
             degrees = subType.N - ConstantTable2.ConstantKeyValue(0)
-            Math.Abs(ApproximationMath.EvaluateRegionA(alphaLevel, degrees))
+            Math.Abs(ApproximationMath.StudentTQuantile(alphaLevel, degrees))
             Return
           End If
           degrees = ConstantTable2.ConstantKeyValue(0)
-          Math.Abs(ApproximationMath.EvaluateRegionA(alphaLevel, degrees))
+          Math.Abs(ApproximationMath.StudentTQuantile(alphaLevel, degrees))
       End Select
     End If
 

@@ -428,7 +428,7 @@ L11:
 
     ''' <summary>
     ''' Sets sim.Alpha1 from sim.Alpha according to seq.AltHypo. It then gets a critical value from
-    ''' ApproximationMath.EvaluateRegionA for that level and the degrees of freedom, and stores it
+    ''' ApproximationMath.StudentTQuantile for that level and the degrees of freedom, and stores it
     ''' in sim.XaValue.
     ''' </summary>
     Public Sub ComputeAlphaCorrection(ByRef sim As SimulationMath.PASSM1SimType, ByRef seq As PowerTypes.PassTSimSeqType)
@@ -510,7 +510,7 @@ L10:
         sim.Alpha1 = sim.Alpha / ConstantTable2.ConstantKeyValue(8)
 L11:
         ' The critical value depends only on Alpha1 and the degrees of freedom from entry.
-        criticalValue = ApproximationMath.EvaluateRegionA(sim.Alpha1, degreesOfFreedom)
+        criticalValue = ApproximationMath.StudentTQuantile(sim.Alpha1, degreesOfFreedom)
         GoTo L13
 L12:
         resultState = resultState Xor ConstantTable2.ConstantHashValue(62)

@@ -121,20 +121,20 @@ Module SigmaPowerCalc
                 ' upper tail, case 2 both tails.
                 Select Case altHypothesis - ConstantTable2.ConstantHashValue(1)
                     Case 0
-                        oneSidedCritical = ApproximationMath.EvaluateRegionA(detail.Alpha, degreesOfFreedom)
+                        oneSidedCritical = ApproximationMath.StudentTQuantile(detail.Alpha, degreesOfFreedom)
                         detail.ActualPower = ApproximationMath.NoncentralTCdf(oneSidedCritical, degreesOfFreedom, detail.Delta)
                     Case 1
                         level = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
-                        upperSideCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
+                        upperSideCritical = ApproximationMath.StudentTQuantile(level, degreesOfFreedom)
                         detail.ActualPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperSideCritical, degreesOfFreedom, detail.Delta)
                     Case 2
                         ' Alpha is divided by ConstantKeyValue(8) for each tail, and the two tail
                         ' powers are added.
                         level = detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                        lowerCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
+                        lowerCritical = ApproximationMath.StudentTQuantile(level, degreesOfFreedom)
                         lowerPower = ApproximationMath.NoncentralTCdf(lowerCritical, degreesOfFreedom, detail.Delta)
                         level = ConstantTable2.ConstantKeyValue(0) - detail.Alpha / ConstantTable2.ConstantKeyValue(8)
-                        upperCritical = ApproximationMath.EvaluateRegionA(level, degreesOfFreedom)
+                        upperCritical = ApproximationMath.StudentTQuantile(level, degreesOfFreedom)
                         upperPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralTCdf(upperCritical, degreesOfFreedom, detail.Delta)
                         detail.ActualPower = lowerPower + upperPower
                 End Select

@@ -633,7 +633,7 @@ Module DetailPowerCalculator
             DF = NumGroups - K - NumCovars
             ' Two-sided critical value, so alpha is split across both tails.
             Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-            TCrit = ApproximationMath.EvaluateRegionA(Prob, DF)
+            TCrit = ApproximationMath.StudentTQuantile(Prob, DF)
             SigmaM_Theta_1 = ConstantTable2.ConstantKeyValue(5)
             For G = ConstantTable2.ConstantHashValue(1) To K
                 If Nj(G) > ConstantTable2.ConstantKeyValue(5) Then
@@ -654,7 +654,7 @@ Module DetailPowerCalculator
             SimpsonWeights(NumIntNormal, YY2)
             If NumCovars = ConstantTable2.ConstantKeyValue(0) Then
                 Theta0 = DF + ConstantTable2.ConstantKeyValue(0)
-                ZDelta = ApproximationMath.EvaluateRegionA(B, Theta0)
+                ZDelta = ApproximationMath.StudentTQuantile(B, Theta0)
                 DeltaZc = (-ZDelta - ZDelta) / NumIntNormal
                 DeltaCDivN = DeltaZc / ConstantTable2.ConstantKeyValue(51)
                 ReDim C(NumIntNormalP1)

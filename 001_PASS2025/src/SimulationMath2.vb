@@ -268,7 +268,7 @@ Module SimulationMath2
 		
 		' Only the magnitude is kept, so the tests compare each statistic against a positive
 		' critical value.
-		Xa = System.Math.Abs(ApproximationMath.EvaluateRegionA(DN1, Alpha - ConstantTable2.ConstantKeyValue(0)))
+		Xa = System.Math.Abs(ApproximationMath.StudentTQuantile(DN1, Alpha - ConstantTable2.ConstantKeyValue(0)))
 		
 	End Sub
 	

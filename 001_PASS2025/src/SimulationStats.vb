@@ -411,7 +411,7 @@ Module SimulationStats
                                                         Vf1)
         End Select
         Vf2 = N1 - 1
-        critical = ApproximationMath.EvaluateRegionA(Alpha1, _
+        critical = ApproximationMath.StudentTQuantile(Alpha1, _
                                                      Vf2)
         altType = PassT.AltHypo
         ' One-sided hypotheses keep the sign of the critical value. The two-sided case stores its

@@ -18,7 +18,7 @@ Module PilotUclCalculator
             Dim x As Double = previousN - ConstantTable2.ConstantKeyValue(8)
             ' Later passes derive the critical value from previousN, not the first-pass lower
             ' bound.
-            k = ApproximationMath.EvaluateRegionA(r, x)
+            k = ApproximationMath.StudentTQuantile(r, x)
         End If
         m = ApproximationMath.FindBoundaryB(power, df, k)
         ' Effect size scaled by the pilot standard deviation.

@@ -1093,7 +1093,7 @@ Partial Friend Module StatisticsHelpers
         End If
 
         DF = SampleN - ConstantTable2.ConstantKeyValue(0)
-        Crit = ApproximationMath.EvaluateRegionA(AlphaAdj, DF)
+        Crit = ApproximationMath.StudentTQuantile(AlphaAdj, DF)
         Side = TSim.AltHypo
         Select Case Side
             ' For the two codes starting at ConstantHashValue(1), Xa keeps Crit's sign. All other

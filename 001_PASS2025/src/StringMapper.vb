@@ -110,7 +110,7 @@ Module StringMapper
                 ' Every case uses ConstantKeyValue(0) - Alpha. This module computes only the
                 ' one-sided test, with no AltHypo choice.
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
-                critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                 psi0 = (current.R1 - current.RL) / current.COV
                 ZCOV = current.Lam * current.Lam / Numtrial + current.RL * current.RL
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))
@@ -132,7 +132,7 @@ Module StringMapper
                 denominator = current.Lam ^ ConstantTable2.ConstantKeyValue(50) / (Numtrial ^ ConstantTable2.ConstantKeyValue(8) * (Numtrial * current.N2 - ConstantTable2.ConstantKeyValue(0))) + current.RL ^ ConstantTable2.ConstantKeyValue(50) / (current.N2 - ConstantTable2.ConstantKeyValue(0))
                 P2 = Math.Ceiling(numerator / denominator)
                 Varjunk = ConstantTable2.ConstantKeyValue(0) - current.Alpha
-                critical = ApproximationMath.EvaluateRegionA(Varjunk, P2)
+                critical = ApproximationMath.StudentTQuantile(Varjunk, P2)
                 psi0 = (current.R1 - current.RL) / current.COV
                 ZCOV = current.Lam * current.Lam / Numtrial + current.RL * current.RL
                 scale = Math.Sqrt(Math.Abs(current.N2 / ZCOV))

@@ -1346,7 +1346,7 @@ Module SurvivalSimulationModule
             Case Else
                 SS.Alpha1 = SS.Alpha / 2
         End Select
-        ZalphOzn = ApproximationMath.EvaluateRegionA(SS.Alpha1, Nr)
+        ZalphOzn = ApproximationMath.StudentTQuantile(SS.Alpha1, Nr)
         Select Case Sim.AltHypo
             Case 1, 2
                 SS.XaValue = ZalphOzn

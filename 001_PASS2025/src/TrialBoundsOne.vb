@@ -75,7 +75,7 @@ Friend Module TrialBoundsOne
                 A.Z0 = ApproximationMath.StandardNormalQuantile(Alpha1)
             Case ConstantTable2.ConstantHashValue(1)
                 A.df = A.N1 + A.N2 - ConstantTable2.ConstantKeyValue(8)
-                A.Z0 = ApproximationMath.EvaluateRegionA(Alpha1, A.df)
+                A.Z0 = ApproximationMath.StudentTQuantile(Alpha1, A.df)
         End Select
         A.SigmaXbar = A.SD * Math.Sqrt(ConstantTable2.ConstantKeyValue(0) / A.N1 + ConstantTable2.ConstantKeyValue(0) / A.N2)
 

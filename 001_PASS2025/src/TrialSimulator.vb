@@ -178,7 +178,7 @@ Module TrialSimulator
             P = 1.0# - AlphaAdj
             ' Only Q(0) is written, and the two-sided test in TabulateCounts reads only Q(0).
             ' Entries from 1 up stay as the caller left them.
-            Q(0) = Math.Abs(ApproximationMath.EvaluateRegionA(P, Df))
+            Q(0) = Math.Abs(ApproximationMath.StudentTQuantile(P, Df))
         Else
             P = 1.0# - AlphaAdj
             ' Without positive degrees of freedom, the quantile comes from StandardNormalQuantile, which
@@ -299,7 +299,7 @@ Module TrialSimulator
                 Sim(J).NCount(I) = Sim(J).NCount(I) + 1
                 If PExact > 0.0# Then
                     Temp = 1.0# - Alpha1
-                    Temp = Math.Abs(ApproximationMath.EvaluateRegionA(Temp, PExact))
+                    Temp = Math.Abs(ApproximationMath.StudentTQuantile(Temp, PExact))
                     PETemp = Math.Sqrt(Math.Abs(PETemp))
                     If PETemp > 0.0# Then
                         If Math.Abs(NITemp / PETemp) <= Temp Then

@@ -90,7 +90,7 @@ Module TwoSampleBetaSolver
                 detail.Z0 = ApproximationMath.StandardNormalQuantile(tailArea)
             Case ConstantTable2.ConstantHashValue(1)
                 detail.df = detail.N1 + detail.N2 - ConstantTable2.ConstantKeyValue(8)
-                detail.Z0 = ApproximationMath.EvaluateRegionA(tailArea, detail.df)
+                detail.Z0 = ApproximationMath.StudentTQuantile(tailArea, detail.df)
         End Select
 
         ' SigmaXbar is the common SD scaled by both group sizes, so N1 and N2 must be non-zero.

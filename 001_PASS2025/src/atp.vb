@@ -24,7 +24,7 @@ Module DistanceCalculator
         Prob = ConstantTable2.ConstantKeyValue(0) - (ConstantTable2.ConstantKeyValue(0) - A.Alpha) / ConstantTable2.ConstantKeyValue(8)
     End Select
 
-    Z = ApproximationMath.EvaluateRegionA(Prob, DENOM)
+    Z = ApproximationMath.StudentTQuantile(Prob, DENOM)
     ' Abs keeps the square root real when CVC / N is negative.
     A.Dist = Z * Math.Sqrt(Math.Abs(A.CVC / A.N))
 

@@ -29,7 +29,7 @@ Public Class MeansProcedureTests
     End Sub
 
     ''' <summary>
-    ''' The t quantile of the t-test routines (ApproximationMath.EvaluateRegionA: the inverse
+    ''' The t quantile of the t-test routines (ApproximationMath.StudentTQuantile: the inverse
     ''' incomplete beta I^-1(2p - 1; 1/2, df/2) turned into t) with the tolerance the start gives:
     ''' the series under it must end. mpmath: the root of the t distribution function (the
     ''' chi-mixture integral of the normal) gives t(0.975, 18) = 2.100922040241 and t(0.95, 38) =
@@ -41,13 +41,13 @@ Public Class MeansProcedureTests
     Public Sub TheTTestQuantileAndPowerEndAndAgreeAfterTheStart()
         ProgramUnderTest.StartBehindTheGate()
 
-        Assert.Equal(2.100922040241, ApproximationMath.EvaluateRegionA(0.975, 18.0), 9)
-        Assert.Equal(1.685954460167, ApproximationMath.EvaluateRegionA(0.95, 38.0), 9)
+        Assert.Equal(2.100922040241, ApproximationMath.StudentTQuantile(0.975, 18.0), 9)
+        Assert.Equal(1.685954460167, ApproximationMath.StudentTQuantile(0.95, 38.0), 9)
         ' Back through the t probability (the power routines' NoncentralTCdf, shift 0).
         Assert.Equal(0.975, ApproximationMath.NoncentralTCdf(2.100922040241, 18.0, 0.0), 9)
         ' Two-sample t test, 10 a group (18 df), noncentrality 2.5, alpha 0.025 upper: the power is
         ' the noncentral t tail above the quantile.
-        Dim tCrit As Double = ApproximationMath.EvaluateRegionA(0.975, 18.0)
+        Dim tCrit As Double = ApproximationMath.StudentTQuantile(0.975, 18.0)
         Assert.Equal(0.657318789549, 1 - ApproximationMath.NoncentralTCdf(tCrit, 18.0, 2.5), 9)
     End Sub
 
