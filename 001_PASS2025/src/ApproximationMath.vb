@@ -76,7 +76,7 @@ Partial Module ApproximationMath
     ''' A polynomial in t, where t depends on the absolute value of value, gives the tail. Positive
     ''' inputs return its complement.
     ''' </summary>
-    Function ComputeCentralValue(ByRef value As Double) As Double
+    Function StandardNormalCdfApprox(ByRef value As Double) As Double
         Dim exponent, lower, poly, density, t5, t4, t3, t2, t, rate, absValue As Double
         '     CUMULATIVE NORMAL FUNCTION (INTEGRAL FROM THE LEFT)
         If Math.Abs(value) < ConstantTable2.ConstantKeyValue(137) Then
@@ -97,13 +97,13 @@ Partial Module ApproximationMath
             ' The absolute value above uses >= but this test uses >, so an input exactly at
             ' ConstantKeyValue(5) returns density * poly.
             If value > ConstantTable2.ConstantKeyValue(5) Then
-                ComputeCentralValue = ConstantTable2.ConstantKeyValue(0) - density * poly
+                StandardNormalCdfApprox = ConstantTable2.ConstantKeyValue(0) - density * poly
             Else
-                ComputeCentralValue = density * poly
+                StandardNormalCdfApprox = density * poly
             End If
         Else
             Call ReduceArgument(value, rate, lower, exponent)
-            ComputeCentralValue = rate
+            StandardNormalCdfApprox = rate
         End If
     End Function
 

@@ -1161,9 +1161,9 @@ Module ProbabilityFunctions2
         Dim I As Integer
         If Precision = 0 Then
             For I = 1 To N
-                ' InitializeProbabilityTables sets Precision to 0, so ComputeCentralValue is the
+                ' InitializeProbabilityTables sets Precision to 0, so StandardNormalCdfApprox is the
                 ' path taken after it. X and Q are 1-based.
-                Q(I) = 1.0 - ApproximationMath.ComputeCentralValue(X(I))
+                Q(I) = 1.0 - ApproximationMath.StandardNormalCdfApprox(X(I))
             Next
             Return
         End If
