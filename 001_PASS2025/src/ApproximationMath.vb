@@ -186,8 +186,8 @@ Partial Module ApproximationMath
         End If
     End Sub
 
-    Function DelegateTailValue(ByRef x As Double) As Double
-        DelegateTailValue = StandardNormalCdf(x)
+    Function StandardNormalCdfPassThrough(ByRef x As Double) As Double
+        StandardNormalCdfPassThrough = StandardNormalCdf(x)
     End Function
 
     ''' <summary>
