@@ -161,10 +161,10 @@ Friend Module AllocationSolverOne
                         Case 0
                             ' The quantile at Alpha is scaled by RU / R1 and the beta ratio is
                             ' evaluated there. A scaled value at or below ConstantKeyValue(5)
-                            ' skips ComputeBetaRatio and sets that constant as the power.
+                            ' skips FDistributionCdf and sets that constant as the power.
                             oneSidedValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
                             If oneSidedValue > ConstantTable2.ConstantKeyValue(5) Then
-                                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(oneSidedValue, firstDf, secondDf)
+                                inputs.CalculatedPower = ApproximationMath.FDistributionCdf(oneSidedValue, firstDf, secondDf)
                             Else
                                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
                             End If
@@ -175,7 +175,7 @@ Friend Module AllocationSolverOne
                             probability = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
                             lowerTailValue = ApproximationMath.NoncentralBetaQuantile(probability, firstDf, secondDf) * inputs.RU / inputs.R1
                             If lowerTailValue > ConstantTable2.ConstantKeyValue(5) Then
-                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerTailValue, firstDf, secondDf)
+                                inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerTailValue, firstDf, secondDf)
                             Else
                                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
                             End If
@@ -191,8 +191,8 @@ Friend Module AllocationSolverOne
                             lowerValue = lowerQuantile * inputs.RU / inputs.R1
                             upperValue = upperQuantile * inputs.RU / inputs.R1
                             If upperValue > ConstantTable2.ConstantKeyValue(5) And lowerValue > ConstantTable2.ConstantKeyValue(5) Then
-                                lowerProbability = ApproximationMath.ComputeBetaRatio(lowerValue, firstDf, secondDf)
-                                upperProbability = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(upperValue, firstDf, secondDf)
+                                lowerProbability = ApproximationMath.FDistributionCdf(lowerValue, firstDf, secondDf)
+                                upperProbability = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(upperValue, firstDf, secondDf)
                                 inputs.CalculatedPower = lowerProbability + upperProbability
                             Else
                                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)

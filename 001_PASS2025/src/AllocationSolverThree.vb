@@ -127,10 +127,10 @@ Friend Module AllocationSolverThree
             firstDf = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
             secondDf = inputs.N2 - ConstantTable2.ConstantKeyValue(0)
             criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
-            ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
+            ' At or below ConstantKeyValue(5) the scaled quantile skips FDistributionCdf and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
+                inputs.CalculatedPower = ApproximationMath.FDistributionCdf(criticalValue, firstDf, secondDf)
             Else
                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             End If

@@ -131,10 +131,10 @@ Friend Module AllocationSolverTwo
             firstDf = factor * inputs.N1
             secondDf = factor * inputs.N2
             criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
-            ' At or below ConstantKeyValue(5) the scaled quantile skips ComputeBetaRatio and that
+            ' At or below ConstantKeyValue(5) the scaled quantile skips FDistributionCdf and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then
-                inputs.CalculatedPower = ApproximationMath.ComputeBetaRatio(criticalValue, firstDf, secondDf)
+                inputs.CalculatedPower = ApproximationMath.FDistributionCdf(criticalValue, firstDf, secondDf)
             Else
                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
             End If

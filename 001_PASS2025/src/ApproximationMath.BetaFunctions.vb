@@ -362,7 +362,7 @@ Partial Module ApproximationMath
 	End Function
 
 	''' <summary>
-	''' Scales value by difference / (limit * count) before ComputeBetaRatio. ComputeRatioTerm
+	''' Scales value by difference / (limit * count) before FDistributionCdf. ComputeRatioTerm
 	''' applies the reciprocal factor, so the two scalings must change together.
 	''' </summary>
 	Public Function ComputeFractionTerm(ByRef value As Double, ByRef count As Integer, ByRef limit As Double) As Double
@@ -381,7 +381,7 @@ Partial Module ApproximationMath
 				result = ConstantTable2.ConstantKeyValue(5)
 			Else
 				scaled = difference / limit / count * value
-				result = ComputeBetaRatio(scaled, countValue, difference)
+				result = FDistributionCdf(scaled, countValue, difference)
 			End If
 		End If
 		ComputeFractionTerm = result

@@ -114,12 +114,12 @@ Partial Module ApproximationMath
             weightA = ConstantTable2.ConstantKeyValue(11) * power
             weightB = Exp(logGammaFull - logGammaHalf) / normalizer * rhoValue * power
             degrees = sampleSize - ConstantTable2.ConstantKeyValue(8)
-            Dim baseTerm As Double = ComputeBetaRatio(lambda, ConstantTable2.ConstantKeyValue(0), degrees)
+            Dim baseTerm As Double = FDistributionCdf(lambda, ConstantTable2.ConstantKeyValue(0), degrees)
             betaArg = lambda * ConstantTable2.ConstantKeyValue(11)
-            betaValue = ComputeBetaRatio(betaArg, ConstantTable2.ConstantKeyValue(8), degrees)
+            betaValue = FDistributionCdf(betaArg, ConstantTable2.ConstantKeyValue(8), degrees)
             betaArg = (sampleSize - ConstantTable2.ConstantKeyValue(0)) * rhoSquared / (ConstantTable2.ConstantKeyValue(0) - rhoSquared)
             shapeB = sampleSize - ConstantTable2.ConstantKeyValue(0)
-            betaTail = ComputeBetaRatio(betaArg, ConstantTable2.ConstantKeyValue(0), shapeB)
+            betaTail = FDistributionCdf(betaArg, ConstantTable2.ConstantKeyValue(0), shapeB)
             If rhoValue < ConstantTable2.ConstantKeyValue(5) Then
                 complement = ConstantTable2.ConstantKeyValue(11) * (ConstantTable2.ConstantKeyValue(0) - betaTail)
             Else
@@ -139,8 +139,8 @@ Partial Module ApproximationMath
                 shapeB = twiceIndex + ConstantTable2.ConstantKeyValue(8)
                 betaArg = lambda / shapeA
                 ratioB = lambda / shapeB
-                Dim betaA As Double = ComputeBetaRatio(betaArg, shapeA, degrees)
-                betaValue = ComputeBetaRatio(ratioB, shapeB, degrees)
+                Dim betaA As Double = FDistributionCdf(betaArg, shapeA, degrees)
+                betaValue = FDistributionCdf(ratioB, shapeB, degrees)
                 increment = betaA * termA + betaValue * termB
                 total += increment
                 ' Convergence is armed only after some increment exceeds Epsilon. A run of tiny

@@ -71,7 +71,7 @@ Partial Module ApproximationMath
     ''' <summary>
     ''' d1 and d2 are local copies, so the swap never changes the caller's ByRef arguments.
     ''' </summary>
-    Public Function ComputeBetaRatio(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double) As Double
+    Public Function FDistributionCdf(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double) As Double
         Dim d1 As Double
         Dim d2 As Double
         Dim fv As Double
@@ -81,11 +81,11 @@ Partial Module ApproximationMath
         Dim prob As Double
 
         If (df1 <= ConstantTable2.ConstantKeyValue(5)) Or (df2 <= ConstantTable2.ConstantKeyValue(5)) Then
-            ComputeBetaRatio = ConstantTable2.ConstantKeyValue(0) : Exit Function
+            FDistributionCdf = ConstantTable2.ConstantKeyValue(0) : Exit Function
         End If
 
         If x <= ConstantTable2.ConstantKeyValue(5) Then
-            ComputeBetaRatio = ConstantTable2.ConstantKeyValue(5) : Exit Function
+            FDistributionCdf = ConstantTable2.ConstantKeyValue(5) : Exit Function
         End If
         d1 = df1
         d2 = df2
@@ -104,7 +104,7 @@ Partial Module ApproximationMath
         half2 = d2 / ConstantTable2.ConstantKeyValue(8)
         prob = IncompleteBetaRatio(ratio, half1, half2)
         If df1 <> d1 Then prob = ConstantTable2.ConstantKeyValue(0) - prob
-        ComputeBetaRatio = prob
+        FDistributionCdf = prob
     End Function
     Function NoncentralBetaQuantile(ByRef p As Double, ByRef df1 As Double, ByRef df2 As Double) As Double
         Dim half1 As Double

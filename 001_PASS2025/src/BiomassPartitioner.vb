@@ -141,7 +141,7 @@ Module BiomassPartitioner
         ' When the two bounds do not form an interval, the result is set to a key value instead of
         ' a negative difference.
         If RHigh > RLow Then
-            H.CalculatedPower = ApproximationMath.ComputeBetaRatio(RHigh, DF1, DF2) - ApproximationMath.ComputeBetaRatio(RLow, DF1, DF2)
+            H.CalculatedPower = ApproximationMath.FDistributionCdf(RHigh, DF1, DF2) - ApproximationMath.FDistributionCdf(RLow, DF1, DF2)
         Else
             H.CalculatedPower = ConstantTable2.ConstantKeyValue(5)
         End If

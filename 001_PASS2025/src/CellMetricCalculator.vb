@@ -290,11 +290,11 @@ L2:
                     ' as checked by the guard above, before this division runs.
                     critical = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, degrees1, degrees2) * inputs.RU / inputs.R1
                     If critical > ConstantTable2.ConstantKeyValue(5) Then
-                        inputs.Power = ApproximationMath.ComputeBetaRatio(critical, degrees1, degrees2)
+                        inputs.Power = ApproximationMath.FDistributionCdf(critical, degrees1, degrees2)
                         Exit Sub
                     End If
                     ' A critical value not above ConstantKeyValue(5) gives power
-                    ' ConstantKeyValue(5) without calling ComputeBetaRatio.
+                    ' ConstantKeyValue(5) without calling FDistributionCdf.
                     inputs.Power = ConstantTable2.ConstantKeyValue(5)
                     Exit Sub
 L3:
@@ -314,9 +314,9 @@ L4:
                             tailState = -10
                             GoTo L4
                         Case -163
-                            ' This branch reports ConstantKeyValue(0) minus ComputeBetaRatio at
+                            ' This branch reports ConstantKeyValue(0) minus FDistributionCdf at
                             ' the critical value.
-                            inputs.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerCriticalOneSided, degrees1, degrees2)
+                            inputs.Power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerCriticalOneSided, degrees1, degrees2)
                             tailState = -13
                             GoTo L4
                         Case -162
@@ -370,10 +370,10 @@ L10:
                     useBoth = 1
 L11:
                     If useBoth = 0 Then
-                        ' Power adds ComputeBetaRatio at the lower critical value to the
+                        ' Power adds FDistributionCdf at the lower critical value to the
                         ' complement at the upper one.
-                        lowerPart = ApproximationMath.ComputeBetaRatio(lowerCritical, degrees1, degrees2)
-                        upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(upperCritical, degrees1, degrees2)
+                        lowerPart = ApproximationMath.FDistributionCdf(lowerCritical, degrees1, degrees2)
+                        upperPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(upperCritical, degrees1, degrees2)
                         inputs.Power = lowerPart + upperPart
                         Exit Sub
                     End If

@@ -538,7 +538,7 @@ SkipOffDiagonal:
 		If b.L.Rank > 0 Then
 			b.F.Value = b.Lambda * z / b.L.Rank
 			b.F.LBMean = mg(0)
-			b.F.ProbLevel = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(b.F.Value, b.F.NumDF, b.F.DenDF)
+			b.F.ProbLevel = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(b.F.Value, b.F.NumDF, b.F.DenDF)
 		Else
 			b.F.Value = ConstantTable2.ConstantKeyValue(9)
 			b.F.ProbLevel = ConstantTable2.ConstantKeyValue(9)

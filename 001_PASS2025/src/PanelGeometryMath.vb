@@ -21,19 +21,19 @@ Module PanelGeometryMath
         Select Case sides
             Case ConstantTable2.ConstantHashValue(1)
                 quantile = ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
-                result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(quantile / ratio, shape1 + shape1, shape2 + shape2)
+                result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(quantile / ratio, shape1 + shape1, shape2 + shape2)
             Case ConstantTable2.ConstantHashValue(2)
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha
                 quantile = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
-                result = ApproximationMath.ComputeBetaRatio(quantile / ratio, shape1 + shape1, shape2 + shape2)
+                result = ApproximationMath.FDistributionCdf(quantile / ratio, shape1 + shape1, shape2 + shape2)
             Case Else
                 ' Two-sided: alpha is divided by ConstantKeyValue(8) and placed in each tail. The
                 ' power is then the difference of the two tail probabilities.
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerTail = ApproximationMath.ComputeBetaRatio(ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2) / ratio, shape1 + shape1, shape2 + shape2)
+                lowerTail = ApproximationMath.FDistributionCdf(ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2) / ratio, shape1 + shape1, shape2 + shape2)
                 tail = alpha / ConstantTable2.ConstantKeyValue(8)
                 upperQuantile = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
-                result = lowerTail - ApproximationMath.ComputeBetaRatio(upperQuantile / ratio, shape1 + shape1, shape2 + shape2)
+                result = lowerTail - ApproximationMath.FDistributionCdf(upperQuantile / ratio, shape1 + shape1, shape2 + shape2)
         End Select
     End Sub
 
@@ -247,10 +247,10 @@ Module PanelGeometryMath
         Select Case mode
             Case ConstantTable2.ConstantHashValue(1)
                 scaled = ratio * ApproximationMath.NoncentralBetaQuantile(ConstantTable2.ConstantKeyValue(0) - alpha, shape1 + shape1, shape2 + shape2)
-                result = ApproximationMath.ComputeBetaRatio(scaled, shape1 + shape1, shape2 + shape2)
+                result = ApproximationMath.FDistributionCdf(scaled, shape1 + shape1, shape2 + shape2)
             Case ConstantTable2.ConstantHashValue(2)
                 scaled = ratio * ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
-                result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(scaled, shape1 + shape1, shape2 + shape2)
+                result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(scaled, shape1 + shape1, shape2 + shape2)
             Case Else
                 samples(ConstantTable2.ConstantHashValue(1)) = value
                 samples(ConstantTable2.ConstantHashValue(2)) = divisor

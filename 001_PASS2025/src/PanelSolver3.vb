@@ -174,7 +174,7 @@ L5:
                     stepKey = -6
                     GoTo L0
                 Case -160
-                    state.Factor = ApproximationMath.ComputeBetaRatio(quantile * ratio, freedom, scale)
+                    state.Factor = ApproximationMath.FDistributionCdf(quantile * ratio, freedom, scale)
                     stepKey = -5
                     GoTo L0
                 Case -159

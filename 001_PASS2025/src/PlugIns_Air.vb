@@ -362,7 +362,7 @@ L5:
                         stepState = 10
                         GoTo L0
                     Case 175
-                        inputs.Result = ApproximationMath.ComputeBetaRatio(upperBound, df1, df2) - ApproximationMath.ComputeBetaRatio(lowerBound, df1, df2)
+                        inputs.Result = ApproximationMath.FDistributionCdf(upperBound, df1, df2) - ApproximationMath.FDistributionCdf(lowerBound, df1, df2)
                         stepState = ConstantTable2.ConstantHashValue(26)
                         GoTo L0
                     Case 176
@@ -771,7 +771,7 @@ L2:
                     ' A bound not above ConstantKeyValue(5) gives Result ConstantKeyValue(5)
                     ' without evaluating the beta ratio.
                     If bound > ConstantTable2.ConstantKeyValue(5) Then
-                        inputs.Result = ApproximationMath.ComputeBetaRatio(bound, df1, df2)
+                        inputs.Result = ApproximationMath.FDistributionCdf(bound, df1, df2)
                         Return
                     End If
                     inputs.Result = ConstantTable2.ConstantKeyValue(5)
@@ -795,7 +795,7 @@ L4:
                         Case -172
                             ' Power for this direction is the complement of the beta ratio at
                             ' lowerBound.
-                            inputs.Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerBound, df1, df2)
+                            inputs.Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerBound, df1, df2)
                             oneSidedState = -8
                             GoTo L4
                         Case -171
@@ -851,8 +851,8 @@ L11:
                     If boundsCheck = 0 Then
                         ' Two-sided power adds the beta ratio at firstBound to the complement of
                         ' the beta ratio at secondBound.
-                        firstPart = ApproximationMath.ComputeBetaRatio(firstBound, df1, df2)
-                        secondPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(secondBound, df1, df2)
+                        firstPart = ApproximationMath.FDistributionCdf(firstBound, df1, df2)
+                        secondPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(secondBound, df1, df2)
                         inputs.Result = firstPart + secondPart
                         Return
                     End If
@@ -1272,11 +1272,11 @@ L11:
         powerState = powerState Xor ConstantTable2.ConstantHashValue(116)
         Select Case powerState
             Case 174
-                upperPart = ApproximationMath.ComputeBetaRatio(upperBound, df1, df2)
+                upperPart = ApproximationMath.FDistributionCdf(upperBound, df1, df2)
                 powerState = 15
                 GoTo L11
             Case 175
-                lowerPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerBound, df1, df2)
+                lowerPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerBound, df1, df2)
                 powerState = 19
                 GoTo L11
             Case 176

@@ -161,7 +161,7 @@ Module PowerCalculator9
                 Z_Beta_Low = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA21)
                 Z_Beta_Low *= Z_Beta_Over
 
-                P.BetaTrial = ApproximationMath.ComputeBetaRatio(Z_Beta_Low, Phi2_H_B, Var_F_1)
+                P.BetaTrial = ApproximationMath.FDistributionCdf(Z_Beta_Low, Phi2_H_B, Var_F_1)
                 P.PowerTrial = ConstantTable2.ConstantKeyValue(0) - P.BetaTrial
             Case ConstantTable2.ConstantHashValue(2)
                 phiq = ConstantTable2.ConstantKeyValue(0) - P.Alpha
@@ -174,7 +174,7 @@ Module PowerCalculator9
                 Z_Beta_Low = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA21)
                 Z_Beta_Low *= Z_Beta_Over
 
-                P.PowerTrial = ApproximationMath.ComputeBetaRatio(Z_Beta_Low, Phi2_H_B, Var_F_1)
+                P.PowerTrial = ApproximationMath.FDistributionCdf(Z_Beta_Low, Phi2_H_B, Var_F_1)
                 P.BetaTrial = ConstantTable2.ConstantKeyValue(0) - P.PowerTrial
             Case Else
                 'Two-sided test: split alpha over both tails.
@@ -188,7 +188,7 @@ Module PowerCalculator9
                 Z_Beta_Low = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA21)
                 Z_Beta_Low *= Z_Beta_Over
 
-                Z_BetaC = ApproximationMath.ComputeBetaRatio(Z_Beta_Low, Phi2_H_B, Var_F_1)
+                Z_BetaC = ApproximationMath.FDistributionCdf(Z_Beta_Low, Phi2_H_B, Var_F_1)
 
                 phiq = ConstantTable2.ConstantKeyValue(0) - Z_AlphaB15
 
@@ -200,7 +200,7 @@ Module PowerCalculator9
                 Z_Beta_Low = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA21)
                 Z_Beta_Low *= Z_Beta_Over
 
-                Z_BetaD = ApproximationMath.ComputeBetaRatio(Z_Beta_Low, Phi2_H_B, Var_F_1)
+                Z_BetaD = ApproximationMath.FDistributionCdf(Z_Beta_Low, Phi2_H_B, Var_F_1)
 
                 ' The lower-tail ratio minus the upper-tail ratio gives beta.
                 ' SolveDesignParameters subtracts in the opposite order.
@@ -298,13 +298,13 @@ Module PowerCalculator9
                 Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
-                Beta = ApproximationMath.ComputeBetaRatio(Z_BetaArg, Shape1, Shape2)
+                Beta = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 Power = ConstantTable2.ConstantKeyValue(0) - Beta
             Case ConstantTable2.ConstantHashValue(2)
                 Z_Alpha = ApproximationMath.NoncentralBetaQuantile(Alpha, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
-                Power = ApproximationMath.ComputeBetaRatio(Z_BetaArg, Shape1, Shape2)
+                Power = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 Beta = ConstantTable2.ConstantKeyValue(0) - Power
             Case Else
                 'Two-sided test: split alpha over both tails.
@@ -312,12 +312,12 @@ Module PowerCalculator9
                 Z_Alpha = ApproximationMath.NoncentralBetaQuantile(Z_AlphaHalf, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
-                Z_BetaLow = ApproximationMath.ComputeBetaRatio(Z_BetaArg, Shape1, Shape2)
+                Z_BetaLow = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 phiq = ConstantTable2.ConstantKeyValue(0) - Z_AlphaHalf
                 Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
-                Z_BetaHigh = ApproximationMath.ComputeBetaRatio(Z_BetaArg, Shape1, Shape2)
+                Z_BetaHigh = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 ' High minus low, the reverse of the subtraction in ComputeTrialPower.
                 Beta = Z_BetaHigh - Z_BetaLow
                 Power = ConstantTable2.ConstantKeyValue(0) - Beta

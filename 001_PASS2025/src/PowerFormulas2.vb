@@ -20,7 +20,7 @@ Module PowerFormulas2
             ' is the complement of the beta probability at the shifted point.
             k = ApproximationMath.NoncentralBetaQuantile(x, n, m)
             x = k * r
-            Prob = ApproximationMath.ComputeBetaRatio(x, n, m)
+            Prob = ApproximationMath.FDistributionCdf(x, n, m)
             Power = ConstantTable2.ConstantKeyValue(0) - Prob
         End If
     End Sub

@@ -99,7 +99,7 @@ Public Class ProbCalcFrm
     ''' chi-square with 1 degree of freedom. Chi-square: its distribution function and percentile
     ''' with the given degrees of freedom. Student's t: ApproximationMath.StudentTCdf and the
     ''' percentile StudentTQuantile (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
-    ''' freedom those routines take the normal one, which is the normal here too). F: ComputeBetaRatio
+    ''' freedom those routines take the normal one, which is the normal here too). F: FDistributionCdf
     ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
     ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.BinomialQuantile, shown as
     ''' a whole count.
@@ -127,7 +127,7 @@ Public Class ProbCalcFrm
                 Case 2
                     If parm(0) > ConstantTable2.ConstantKeyValue(57) Then below = NormalBelow(x) Else below = ApproximationMath.StudentTCdf(x, parm(0))
                 Case 3
-                    below = ApproximationMath.ComputeBetaRatio(x, parm(0), parm(1))
+                    below = ApproximationMath.FDistributionCdf(x, parm(0), parm(1))
                 Case 4
                     Dim count As Double = Int(x)
                     below = Interpolation.BinomialTailProbability(0, count, parm(0), parm(1))

@@ -338,7 +338,7 @@ L11:
                 calcState = 20
                 GoTo L11
             Case 175
-                upperPower = ApproximationMath.ComputeBetaRatio(upperBound, degrees1, degrees2)
+                upperPower = ApproximationMath.FDistributionCdf(upperBound, degrees1, degrees2)
                 calcState = 16
                 GoTo L11
             Case 176
@@ -350,20 +350,20 @@ L11:
                 calcState = 14
                 GoTo L11
             Case 177
-                lowerPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerBound, degrees1, degrees2)
+                lowerPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerBound, degrees1, degrees2)
                 calcState = 18
                 GoTo L11
             Case 178
                 upperQuantile = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2)
                 ' The quantiles are scaled by R1 into the bounds that are passed to
-                ' ComputeBetaRatio.
+                ' FDistributionCdf.
                 lowerBound = lowerQuantile * inputs.R1
                 upperBound = upperQuantile * inputs.R1
                 calcState = ConstantTable2.ConstantHashValue(68)
                 GoTo L11
             Case 179
-                ' Power adds ComputeBetaRatio at upperBound to ConstantKeyValue(0) minus
-                ' ComputeBetaRatio at lowerBound.
+                ' Power adds FDistributionCdf at upperBound to ConstantKeyValue(0) minus
+                ' FDistributionCdf at lowerBound.
                 inputs.Power = upperPower + lowerPower
                 calcState = 23
                 GoTo L11

@@ -795,10 +795,10 @@ L1:
 L2:
                     ' The quantile is scaled by RU/R1 before the probability is taken. Example: RU
                     ' = 2 and R1 = 4 halve it. A scaled value not above ConstantKeyValue(5) gives
-                    ' Result = ConstantKeyValue(5) instead of calling ComputeBetaRatio.
+                    ' Result = ConstantKeyValue(5) instead of calling FDistributionCdf.
                     scaled = ApproximationMath.NoncentralBetaQuantile(DAKm8.Alpha, df1, df2) * DAKm8.RU / DAKm8.R1
                     If scaled > ConstantTable2.ConstantKeyValue(5) Then
-                        DAKm8.Result = ApproximationMath.ComputeBetaRatio(scaled, df1, df2)
+                        DAKm8.Result = ApproximationMath.FDistributionCdf(scaled, df1, df2)
                         Return
                     End If
                     DAKm8.Result = ConstantTable2.ConstantKeyValue(5)
@@ -810,7 +810,7 @@ L4:
                     stateTwo = stateTwo Xor ConstantTable2.ConstantHashValue(238)
                     Select Case stateTwo
                         Case 170
-                            DAKm8.Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(scaledLower, df1, df2)
+                            DAKm8.Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(scaledLower, df1, df2)
                             stateTwo = ConstantTable2.ConstantHashValue(24)
                             GoTo L4
                         Case 171
@@ -871,8 +871,8 @@ L10:
                     outsideRange = 1
 L11:
                     If outsideRange = 0 Then
-                        upperPart = ApproximationMath.ComputeBetaRatio(upperScaled, df1, df2)
-                        lowerPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.ComputeBetaRatio(lowerScaled, df1, df2)
+                        upperPart = ApproximationMath.FDistributionCdf(upperScaled, df1, df2)
+                        lowerPart = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerScaled, df1, df2)
                         DAKm8.Result = upperPart + lowerPart
                         Return
                     End If
