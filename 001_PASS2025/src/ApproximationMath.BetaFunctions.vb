@@ -217,7 +217,7 @@ Partial Module ApproximationMath
 	''' with the first shape raised one step per index. Negative lambda, or non-positive or NaN
 	''' shapes, give the floor value.
 	''' </summary>
-	Public Function AccumulateLogIntegral(ByRef x As Double, ByRef p As Double, ByRef q As Double, ByRef lambda As Double) As Double
+	Public Function NoncentralBetaCdf(ByRef x As Double, ByRef p As Double, ByRef q As Double, ByRef lambda As Double) As Double
 		Dim logTerm As Double
 		Dim remainingWeight As Double
 		Dim index As Double
@@ -303,11 +303,11 @@ Partial Module ApproximationMath
 			sum = System.Math.Min(sum, ConstantTable2.ConstantKeyValue(0))
 			result = sum
 		End If
-		AccumulateLogIntegral = result
+		NoncentralBetaCdf = result
 	End Function
 
 	''' <summary>
-	''' Noncentral beta quantile by bisection on AccumulateLogIntegral, which must rise with x for
+	''' Noncentral beta quantile by bisection on NoncentralBetaCdf, which must rise with x for
 	''' the half choice to hold. Each probe is a full series evaluation, so the cap bounds the run
 	''' time.
 	''' </summary>
@@ -329,7 +329,7 @@ Partial Module ApproximationMath
 			Dim maxIterations As Integer = ConstantTable2.ConstantHashValue(541)
 			iteration = ConstantTable2.ConstantHashValue(0)
 			midpoint = ConstantTable2.ConstantKeyValue(11)
-			value = AccumulateLogIntegral(midpoint, p, q, lambda)
+			value = NoncentralBetaCdf(midpoint, p, q, lambda)
 			iteration += ConstantTable2.ConstantHashValue(1)
 			If value < target Then
 				lower = midpoint
@@ -345,7 +345,7 @@ Partial Module ApproximationMath
 			' midpoint probed.
 			Do While System.Math.Abs(target - value) > GlobalState.IterationTolerance And iteration <= maxIterations
 				midpoint = (upper + lower) / ConstantTable2.ConstantKeyValue(8)
-				value = AccumulateLogIntegral(midpoint, p, q, lambda)
+				value = NoncentralBetaCdf(midpoint, p, q, lambda)
 				iteration += ConstantTable2.ConstantHashValue(1)
 				If value < target Then
 					lower = midpoint

@@ -146,7 +146,7 @@ Partial Module ApproximationMath
         ' ConstantKeyValue(0) is returned without evaluating the integral.
         If y1 + df2 > ConstantTable2.ConstantKeyValue(5) Then
             y1 /= y1 + df2
-            prob = AccumulateLogIntegral(y1, half1, half2, ncp)
+            prob = NoncentralBetaCdf(y1, half1, half2, ncp)
         Else
             prob = ConstantTable2.ConstantKeyValue(0)
         End If
