@@ -311,7 +311,7 @@ Partial Module ApproximationMath
 	''' the half choice to hold. Each probe is a full series evaluation, so the cap bounds the run
 	''' time.
 	''' </summary>
-	Public Function BisectionSearch(ByRef target As Double, ByRef p As Double, ByRef q As Double, ByRef lambda As Double) As Double
+	Public Function NoncentralBetaInverseCdf(ByRef target As Double, ByRef p As Double, ByRef q As Double, ByRef lambda As Double) As Double
 		Dim upper As Double
 		Dim lower As Double
 		Dim value As Double
@@ -358,7 +358,7 @@ Partial Module ApproximationMath
 			Loop
 			result = midpoint
 		End If
-		BisectionSearch = result
+		NoncentralBetaInverseCdf = result
 	End Function
 
 	''' <summary>

@@ -180,7 +180,7 @@ Partial Module ApproximationMath
             NoncentralFSupportValue = ConstantTable2.ConstantHashValue(4866) : Exit Function
         End If
         half1 = df1 / ConstantTable2.ConstantKeyValue(8) : half2 = df2 / ConstantTable2.ConstantKeyValue(8)
-        prob = BisectionSearch(x, half1, half2, ncp)
+        prob = NoncentralBetaInverseCdf(x, half1, half2, ncp)
         ' Guards the divisor ConstantKeyValue(0) - prob used below.
         If ConstantTable2.ConstantKeyValue(0) - prob = ConstantTable2.ConstantKeyValue(5) Then
             NoncentralFSupportValue = ConstantTable2.ConstantKeyValue(5)
