@@ -162,7 +162,7 @@ Friend Module AllocationSolverOne
                             ' The quantile at Alpha is scaled by RU / R1 and the beta ratio is
                             ' evaluated there. A scaled value at or below ConstantKeyValue(5)
                             ' skips FDistributionCdf and sets that constant as the power.
-                            oneSidedValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
+                            oneSidedValue = ApproximationMath.FDistributionQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
                             If oneSidedValue > ConstantTable2.ConstantKeyValue(5) Then
                                 inputs.CalculatedPower = ApproximationMath.FDistributionCdf(oneSidedValue, firstDf, secondDf)
                             Else
@@ -173,7 +173,7 @@ Friend Module AllocationSolverOne
                             ' For the opposite tail the quantile is taken at the complement of
                             ' Alpha, and the power is the complement of the ratio at that point.
                             probability = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha
-                            lowerTailValue = ApproximationMath.NoncentralBetaQuantile(probability, firstDf, secondDf) * inputs.RU / inputs.R1
+                            lowerTailValue = ApproximationMath.FDistributionQuantile(probability, firstDf, secondDf) * inputs.RU / inputs.R1
                             If lowerTailValue > ConstantTable2.ConstantKeyValue(5) Then
                                 inputs.CalculatedPower = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(lowerTailValue, firstDf, secondDf)
                             Else
@@ -185,9 +185,9 @@ Friend Module AllocationSolverOne
                             ' the lower-tail ratio plus the upper-tail complement, and both scaled
                             ' values must pass the check or the fallback constant is used.
                             probability = inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            lowerQuantile = ApproximationMath.NoncentralBetaQuantile(probability, firstDf, secondDf)
+                            lowerQuantile = ApproximationMath.FDistributionQuantile(probability, firstDf, secondDf)
                             probability = ConstantTable2.ConstantKeyValue(0) - inputs.Alpha / ConstantTable2.ConstantKeyValue(8)
-                            upperQuantile = ApproximationMath.NoncentralBetaQuantile(probability, firstDf, secondDf)
+                            upperQuantile = ApproximationMath.FDistributionQuantile(probability, firstDf, secondDf)
                             lowerValue = lowerQuantile * inputs.RU / inputs.R1
                             upperValue = upperQuantile * inputs.RU / inputs.R1
                             If upperValue > ConstantTable2.ConstantKeyValue(5) And lowerValue > ConstantTable2.ConstantKeyValue(5) Then

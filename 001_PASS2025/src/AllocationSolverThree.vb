@@ -126,7 +126,7 @@ Friend Module AllocationSolverThree
         If inputs.RU > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.R1 > ConstantTable2.ConstantKeyValue(5) AndAlso inputs.Alpha <> ConstantTable2.ConstantKeyValue(9) AndAlso inputs.N1 > ConstantTable2.ConstantKeyValue(0) AndAlso inputs.N2 > ConstantTable2.ConstantKeyValue(0) Then
             firstDf = inputs.N1 - ConstantTable2.ConstantKeyValue(0)
             secondDf = inputs.N2 - ConstantTable2.ConstantKeyValue(0)
-            criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
+            criticalValue = ApproximationMath.FDistributionQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
             ' At or below ConstantKeyValue(5) the scaled quantile skips FDistributionCdf and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then

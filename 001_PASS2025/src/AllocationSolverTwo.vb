@@ -130,7 +130,7 @@ Friend Module AllocationSolverTwo
             Dim factor As Double = inputs.M - ConstantTable2.ConstantKeyValue(0)
             firstDf = factor * inputs.N1
             secondDf = factor * inputs.N2
-            criticalValue = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
+            criticalValue = ApproximationMath.FDistributionQuantile(inputs.Alpha, firstDf, secondDf) * inputs.RU / inputs.R1
             ' At or below ConstantKeyValue(5) the scaled quantile skips FDistributionCdf and that
             ' constant becomes the power.
             If criticalValue > ConstantTable2.ConstantKeyValue(5) Then

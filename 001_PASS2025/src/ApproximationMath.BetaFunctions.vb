@@ -403,7 +403,7 @@ Partial Module ApproximationMath
 			Else
 				' Example: with limit 20, count 3 and difference d, the quantile is multiplied by
 				' 60 / d.
-				result = NoncentralBetaQuantile(value, countValue, difference) * limit * count / difference
+				result = FDistributionQuantile(value, countValue, difference) * limit * count / difference
 			End If
 		End If
 		ComputeRatioTerm = result

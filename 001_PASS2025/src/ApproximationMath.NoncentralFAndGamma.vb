@@ -106,17 +106,17 @@ Partial Module ApproximationMath
         If df1 <> d1 Then prob = ConstantTable2.ConstantKeyValue(0) - prob
         FDistributionCdf = prob
     End Function
-    Function NoncentralBetaQuantile(ByRef p As Double, ByRef df1 As Double, ByRef df2 As Double) As Double
+    Function FDistributionQuantile(ByRef p As Double, ByRef df1 As Double, ByRef df2 As Double) As Double
         Dim half1 As Double
         Dim half2 As Double
         Dim q As Double
 
-        NoncentralBetaQuantile = ConstantTable2.ConstantKeyValue(5)
+        FDistributionQuantile = ConstantTable2.ConstantKeyValue(5)
         If p <= ConstantTable2.ConstantKeyValue(5) Then Exit Function
         If (df1 <= ConstantTable2.ConstantKeyValue(5)) Or (df2 <= ConstantTable2.ConstantKeyValue(5)) Then Exit Function
 
         If p >= ConstantTable2.ConstantKeyValue(0) Then
-            NoncentralBetaQuantile = ConstantTable2.ConstantKeyValue(1240) : Exit Function
+            FDistributionQuantile = ConstantTable2.ConstantKeyValue(1240) : Exit Function
         End If
 
         half1 = df1 / ConstantTable2.ConstantKeyValue(8) : half2 = df2 / ConstantTable2.ConstantKeyValue(8)
@@ -124,9 +124,9 @@ Partial Module ApproximationMath
         ' A q at or above ConstantKeyValue(0) would make the divisor below zero or negative, so it
         ' gets the same cap as p at the upper bound.
         If q < ConstantTable2.ConstantKeyValue(0) Then
-            NoncentralBetaQuantile = df2 * q / (df1 * (ConstantTable2.ConstantKeyValue(0) - q))
+            FDistributionQuantile = df2 * q / (df1 * (ConstantTable2.ConstantKeyValue(0) - q))
         Else
-            NoncentralBetaQuantile = ConstantTable2.ConstantKeyValue(1240)
+            FDistributionQuantile = ConstantTable2.ConstantKeyValue(1240)
         End If
     End Function
     Function NoncentralBetaDensity(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Double

@@ -133,8 +133,8 @@ Module BiomassPartitioner
         DF1 = H.N1 - ConstantTable2.ConstantKeyValue(0)
         DF2 = H.N2 - ConstantTable2.ConstantKeyValue(0)
         PUpper = ConstantTable2.ConstantKeyValue(0) - H.Alpha
-        FUpper = ApproximationMath.NoncentralBetaQuantile(PUpper, DF1, DF2)
-        FLower = ApproximationMath.NoncentralBetaQuantile(H.Alpha, DF1, DF2)
+        FUpper = ApproximationMath.FDistributionQuantile(PUpper, DF1, DF2)
+        FLower = ApproximationMath.FDistributionQuantile(H.Alpha, DF1, DF2)
         ' Example: FUpper 2, RLowerLimit 0.8 and R1 1.6 give RLow 1.0.
         RLow = FUpper * H.RLowerLimit / H.R1
         RHigh = FLower * H.RU / H.R1

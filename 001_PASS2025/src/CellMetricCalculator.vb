@@ -288,7 +288,7 @@ L1:
 L2:
                     ' The quantile is multiplied by RU / R1. R1 must exceed ConstantKeyValue(5),
                     ' as checked by the guard above, before this division runs.
-                    critical = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, degrees1, degrees2) * inputs.RU / inputs.R1
+                    critical = ApproximationMath.FDistributionQuantile(inputs.Alpha, degrees1, degrees2) * inputs.RU / inputs.R1
                     If critical > ConstantTable2.ConstantKeyValue(5) Then
                         inputs.Power = ApproximationMath.FDistributionCdf(critical, degrees1, degrees2)
                         Exit Sub
@@ -310,7 +310,7 @@ L4:
                             tailState = -16
                             GoTo L4
                         Case -164
-                            lowerCriticalOneSided = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2) * inputs.RU / inputs.R1
+                            lowerCriticalOneSided = ApproximationMath.FDistributionQuantile(probability, degrees1, degrees2) * inputs.RU / inputs.R1
                             tailState = -10
                             GoTo L4
                         Case -163
@@ -335,14 +335,14 @@ L8:
                     sideState = sideState Xor ConstantTable2.ConstantHashValue(116)
                     Select Case sideState
                         Case 166
-                            lowerQuantile = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2)
+                            lowerQuantile = ApproximationMath.FDistributionQuantile(probability, degrees1, degrees2)
                             sideState = 8
                             GoTo L8
                         Case 167
                             ' Both quantiles read the shared probability. Each must follow its own
                             ' probability assignment, and the step order decides which tail each
                             ' one gets.
-                            upperQuantile = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2)
+                            upperQuantile = ApproximationMath.FDistributionQuantile(probability, degrees1, degrees2)
                             lowerCritical = lowerQuantile * inputs.RU / inputs.R1
                             upperCritical = upperQuantile * inputs.RU / inputs.R1
                             sideState = 9

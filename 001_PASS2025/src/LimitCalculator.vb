@@ -334,10 +334,10 @@ Module LimitCalculator
                     ' freedom, so each limit uses its own pair.
                     df2 = Count2 + Count2 + ConstantTable2.ConstantKeyValue(8)
                     df1 = Count1 + Count1
-                    qLow = ApproximationMath.NoncentralBetaQuantile(tailProb, df2, df1)
+                    qLow = ApproximationMath.FDistributionQuantile(tailProb, df2, df1)
                     df1 = Count1 + Count1 + ConstantTable2.ConstantKeyValue(8)
                     df2 = Count2 + Count2
-                    qHigh = ApproximationMath.NoncentralBetaQuantile(tailProb, df1, df2)
+                    qHigh = ApproximationMath.FDistributionQuantile(tailProb, df1, df2)
                     CLim.Lower = Count1 / ((Count2 + ConstantTable2.ConstantKeyValue(0)) * qLow)
                     CLim.Upper = (Count1 + ConstantTable2.ConstantKeyValue(0)) / Count2 * qHigh
                     CLim.Value = Count1 / Count2

@@ -75,7 +75,7 @@ Module ModelCalculations
 
 
     ''' <summary>
-    ''' Method 0 uses NoncentralBetaQuantile. Method 1 uses a centre-and-spread formula in zValue.
+    ''' Method 0 uses FDistributionQuantile. Method 1 uses a centre-and-spread formula in zValue.
     ''' Methods 2 and 3 use a standard-error interval, and method 3 is widened by correction. Any
     ''' other method returns the cleared limits. limits.SE is written only by methods 2 and 3 and is
     ''' not cleared here, so after methods 0 and 1 it still holds its earlier value.
@@ -106,10 +106,10 @@ Module ModelCalculations
                         ' successes side.
                         dfA = scratch + scratch + ConstantTable2.ConstantKeyValue(8)
                         dfB = count + count
-                        lowerF = ApproximationMath.NoncentralBetaQuantile(tailProb, dfA, dfB)
+                        lowerF = ApproximationMath.FDistributionQuantile(tailProb, dfA, dfB)
                         dfB = count + count + ConstantTable2.ConstantKeyValue(8)
                         dfA = scratch + scratch
-                        upperF = ApproximationMath.NoncentralBetaQuantile(tailProb, dfB, dfA)
+                        upperF = ApproximationMath.FDistributionQuantile(tailProb, dfB, dfA)
                         limits.Value = count / total
                         limits.Lower = count / (count + (scratch + ConstantTable2.ConstantKeyValue(0)) * lowerF)
                         limits.Upper = (count + ConstantTable2.ConstantKeyValue(0)) * upperF / (scratch + (count + ConstantTable2.ConstantKeyValue(0)) * upperF)

@@ -191,7 +191,7 @@ NextState3:
                         Case 184
                             ' The quantile is taken at confidence with Df1 and Df2 set above, so
                             ' all three must be assigned before this step.
-                            criticalValue = ApproximationMath.NoncentralBetaQuantile(confidence, props.Df1, props.Df2)
+                            criticalValue = ApproximationMath.FDistributionQuantile(confidence, props.Df1, props.Df2)
                             state3 = ConstantTable2.ConstantHashValue(87)
                             GoTo NextState3
                         Case 185

@@ -91,7 +91,7 @@ Friend Module OneWayStatsPartA
         N2 = Tempp - E.G - E.NumCovars
         Lambda = Tempp * E.F1 * E.F1
         Prob = 1.0 - E.Alpha
-        FCrit = ApproximationMath.NoncentralBetaQuantile(Prob, N1, N2)
+        FCrit = ApproximationMath.FDistributionQuantile(Prob, N1, N2)
         Power = 1.0 - ApproximationMath.NoncentralBetaDensity(FCrit, N1, N2, Lambda)
         E.ActualPower = Power
     End Sub

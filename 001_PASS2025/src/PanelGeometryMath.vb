@@ -20,19 +20,19 @@ Module PanelGeometryMath
         End If
         Select Case sides
             Case ConstantTable2.ConstantHashValue(1)
-                quantile = ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
+                quantile = ApproximationMath.FDistributionQuantile(alpha, shape1 + shape1, shape2 + shape2)
                 result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(quantile / ratio, shape1 + shape1, shape2 + shape2)
             Case ConstantTable2.ConstantHashValue(2)
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha
-                quantile = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
+                quantile = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
                 result = ApproximationMath.FDistributionCdf(quantile / ratio, shape1 + shape1, shape2 + shape2)
             Case Else
                 ' Two-sided: alpha is divided by ConstantKeyValue(8) and placed in each tail. The
                 ' power is then the difference of the two tail probabilities.
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha / ConstantTable2.ConstantKeyValue(8)
-                lowerTail = ApproximationMath.FDistributionCdf(ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2) / ratio, shape1 + shape1, shape2 + shape2)
+                lowerTail = ApproximationMath.FDistributionCdf(ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2) / ratio, shape1 + shape1, shape2 + shape2)
                 tail = alpha / ConstantTable2.ConstantKeyValue(8)
-                upperQuantile = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
+                upperQuantile = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
                 result = lowerTail - ApproximationMath.FDistributionCdf(upperQuantile / ratio, shape1 + shape1, shape2 + shape2)
         End Select
     End Sub
@@ -50,9 +50,9 @@ Module PanelGeometryMath
         Dim samples(ConstantTable2.ConstantHashValue(24) - 1) As Double
         Select Case mode
             Case ConstantTable2.ConstantHashValue(1)
-                quantileA = ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
+                quantileA = ApproximationMath.FDistributionQuantile(alpha, shape1 + shape1, shape2 + shape2)
                 tail = ConstantTable2.ConstantKeyValue(0) - beta
-                quantileB = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
+                quantileB = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
                 ' quantileB is the divisor of the ratio, so it must exceed ConstantKeyValue(5).
                 ' Otherwise result gets the fallback ConstantKeyValue(9) instead of a division.
                 If quantileB > ConstantTable2.ConstantKeyValue(5) Then
@@ -63,8 +63,8 @@ Module PanelGeometryMath
                 End If
             Case ConstantTable2.ConstantHashValue(2)
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha
-                quantileA = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
-                quantileB = ApproximationMath.NoncentralBetaQuantile(beta, shape1 + shape1, shape2 + shape2)
+                quantileA = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
+                quantileB = ApproximationMath.FDistributionQuantile(beta, shape1 + shape1, shape2 + shape2)
                 If quantileB > ConstantTable2.ConstantKeyValue(5) Then
                     ratio = quantileA / quantileB
                     result = value / ratio
@@ -105,9 +105,9 @@ Module PanelGeometryMath
         Dim samples(ConstantTable2.ConstantHashValue(24) - 1) As Double
         Select Case mode
             Case ConstantTable2.ConstantHashValue(1)
-                quantileA = ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
+                quantileA = ApproximationMath.FDistributionQuantile(alpha, shape1 + shape1, shape2 + shape2)
                 tail = ConstantTable2.ConstantKeyValue(0) - beta
-                quantileB = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
+                quantileB = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
                 If quantileB > ConstantTable2.ConstantKeyValue(5) Then
                     ratio = quantileA / quantileB
                     result = value * ratio
@@ -116,8 +116,8 @@ Module PanelGeometryMath
                 End If
             Case ConstantTable2.ConstantHashValue(2)
                 tail = ConstantTable2.ConstantKeyValue(0) - alpha
-                quantileA = ApproximationMath.NoncentralBetaQuantile(tail, shape1 + shape1, shape2 + shape2)
-                quantileB = ApproximationMath.NoncentralBetaQuantile(beta, shape1 + shape1, shape2 + shape2)
+                quantileA = ApproximationMath.FDistributionQuantile(tail, shape1 + shape1, shape2 + shape2)
+                quantileB = ApproximationMath.FDistributionQuantile(beta, shape1 + shape1, shape2 + shape2)
                 If quantileB > ConstantTable2.ConstantKeyValue(5) Then
                     ratio = quantileA / quantileB
                     result = value * ratio
@@ -246,10 +246,10 @@ Module PanelGeometryMath
         End If
         Select Case mode
             Case ConstantTable2.ConstantHashValue(1)
-                scaled = ratio * ApproximationMath.NoncentralBetaQuantile(ConstantTable2.ConstantKeyValue(0) - alpha, shape1 + shape1, shape2 + shape2)
+                scaled = ratio * ApproximationMath.FDistributionQuantile(ConstantTable2.ConstantKeyValue(0) - alpha, shape1 + shape1, shape2 + shape2)
                 result = ApproximationMath.FDistributionCdf(scaled, shape1 + shape1, shape2 + shape2)
             Case ConstantTable2.ConstantHashValue(2)
-                scaled = ratio * ApproximationMath.NoncentralBetaQuantile(alpha, shape1 + shape1, shape2 + shape2)
+                scaled = ratio * ApproximationMath.FDistributionQuantile(alpha, shape1 + shape1, shape2 + shape2)
                 result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.FDistributionCdf(scaled, shape1 + shape1, shape2 + shape2)
             Case Else
                 samples(ConstantTable2.ConstantHashValue(1)) = value

@@ -178,7 +178,7 @@ L5:
                     stepKey = -5
                     GoTo L0
                 Case -159
-                    quantile = ApproximationMath.NoncentralBetaQuantile(state.Input, freedom, scale)
+                    quantile = ApproximationMath.FDistributionQuantile(state.Input, freedom, scale)
                     stepKey = -57
                     GoTo L0
                 Case -158

@@ -55,8 +55,8 @@ Module ParameterReader
       Level = (ConstantTable2.ConstantKeyValue(0) + Km) / ConstantTable2.ConstantKeyValue(8)
       ' The two quantiles swap the order of the degrees of freedom. The lower ratio divides by its
       ' quantile, and the upper ratio multiplies by its own.
-      QuantileUpper = ApproximationMath.NoncentralBetaQuantile(Level, DF2, DF1)
-      QuantileLower = ApproximationMath.NoncentralBetaQuantile(Level, DF1, DF2)
+      QuantileUpper = ApproximationMath.FDistributionQuantile(Level, DF2, DF1)
+      QuantileLower = ApproximationMath.FDistributionQuantile(Level, DF1, DF2)
       RatioLower = Factor / QuantileLower
       RatioUpper = Factor * QuantileUpper
       Denom = RatioLower + N - ConstantTable2.ConstantKeyValue(0)
@@ -79,7 +79,7 @@ Module ParameterReader
 
     If (Sides = ConstantTable2.ConstantKeyValue(0)) Then
       ' One-sided cases pass Km directly as the level; the two-sided case transforms it first.
-      RatioOne = Factor * ApproximationMath.NoncentralBetaQuantile(Km, DF2, DF1)
+      RatioOne = Factor * ApproximationMath.FDistributionQuantile(Km, DF2, DF1)
       Denom = RatioOne + N - ConstantTable2.ConstantKeyValue(0)
       If (Denom = ConstantTable2.ConstantKeyValue(5)) Then
         Denom = ConstantTable2.ConstantKeyValue(175)
@@ -94,7 +94,7 @@ Module ParameterReader
     End If
 
     If (Sides = ConstantTable2.ConstantKeyValue(8)) Then
-      RatioLower = Factor / ApproximationMath.NoncentralBetaQuantile(Km, DF1, DF2)
+      RatioLower = Factor / ApproximationMath.FDistributionQuantile(Km, DF1, DF2)
       Denom = RatioLower + N - ConstantTable2.ConstantKeyValue(0)
       If (Denom = ConstantTable2.ConstantKeyValue(5)) Then
         Denom = ConstantTable2.ConstantKeyValue(175)

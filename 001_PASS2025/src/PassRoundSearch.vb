@@ -47,7 +47,7 @@ Module PassRoundSearch
 				' Evaluated left to right, this is scale·(SigmaM/Sigma)². For example, scale 10,
 				' SigmaM 2 and Sigma 4 give 2.5. Sigma must be nonzero.
 				noncentrality = scale * block.SigmaM(index) / block.Sigma * block.SigmaM(index) / block.Sigma
-				critical = ApproximationMath.NoncentralBetaQuantile(probability, termDf, errorDf)
+				critical = ApproximationMath.FDistributionQuantile(probability, termDf, errorDf)
 
 				If ApproximationMath.NoncentralBetaDensity(critical, termDf, errorDf, noncentrality) > block.BetaIn Then
 					result = ConstantTable2.ConstantHashValue(0)

@@ -335,7 +335,7 @@ L4:
 L5:
                 Select Case stepState
                     Case 171
-                        quantile = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, df1, df2)
+                        quantile = ApproximationMath.FDistributionQuantile(inputs.Alpha, df1, df2)
                         ' lowerQuantile must already hold the quantile at level =
                         ' ConstantKeyValue(0) − Alpha. The lower bound is scaled by
                         ' RatioReciprocal and the upper bound by RU, both divided by R1, which the
@@ -358,7 +358,7 @@ L5:
                         stepState = 14
                         GoTo L0
                     Case 174
-                        lowerQuantile = ApproximationMath.NoncentralBetaQuantile(level, df1, df2)
+                        lowerQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
                         stepState = 10
                         GoTo L0
                     Case 175
@@ -767,7 +767,7 @@ L1:
                     state = PASS_2025.ShapeFrm2.ComputeSelectorCode(106)
                     GoTo L0
 L2:
-                    bound = ApproximationMath.NoncentralBetaQuantile(inputs.Alpha, df1, df2) * inputs.RU / inputs.R1
+                    bound = ApproximationMath.FDistributionQuantile(inputs.Alpha, df1, df2) * inputs.RU / inputs.R1
                     ' A bound not above ConstantKeyValue(5) gives Result ConstantKeyValue(5)
                     ' without evaluating the beta ratio.
                     If bound > ConstantTable2.ConstantKeyValue(5) Then
@@ -783,7 +783,7 @@ L4:
                     oneSidedState = oneSidedState Xor ConstantTable2.ConstantHashValue(52)
                     Select Case oneSidedState
                         Case -174
-                            lowerBound = ApproximationMath.NoncentralBetaQuantile(level, df1, df2) * inputs.RU / inputs.R1
+                            lowerBound = ApproximationMath.FDistributionQuantile(level, df1, df2) * inputs.RU / inputs.R1
                             oneSidedState = -2
                             GoTo L4
                         Case -173
@@ -817,7 +817,7 @@ L8:
                             ' Both quantiles read the shared variable level, which another step
                             ' overwrites. Which tail each quantile represents is therefore fixed
                             ' by the step order; reordering the cases swaps or merges them.
-                            secondQuantile = ApproximationMath.NoncentralBetaQuantile(level, df1, df2)
+                            secondQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
                             firstBound = firstQuantile * inputs.RU / inputs.R1
                             secondBound = secondQuantile * inputs.RU / inputs.R1
                             twoSidedState = Support.ValueSource.SeedKey(93)
@@ -835,7 +835,7 @@ L8:
                             twoSidedState = -14
                             GoTo L8
                         Case -161
-                            firstQuantile = ApproximationMath.NoncentralBetaQuantile(level, df1, df2)
+                            firstQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
                             twoSidedState = -16
                             GoTo L8
                         Case -160
@@ -1280,7 +1280,7 @@ L11:
                 powerState = 19
                 GoTo L11
             Case 176
-                upperQuantile = ApproximationMath.NoncentralBetaQuantile(level, df1, df2)
+                upperQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
                 ' Here the bounds are multiplied by R1, whereas the other modules divide by R1.
                 ' Both quantiles read the shared level, so their tails depend on the step order.
                 lowerBound = lowerQuantile * inputs.R1
@@ -1292,7 +1292,7 @@ L11:
                 powerState = 16
                 GoTo L11
             Case 178
-                lowerQuantile = ApproximationMath.NoncentralBetaQuantile(level, df1, df2)
+                lowerQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
                 powerState = 17
                 GoTo L11
             Case 179

@@ -48,7 +48,7 @@ Module PoissonHelpers
         End If
 
         Df2 = Total - Groups - Offset
-        Result = ApproximationMath.NoncentralBetaQuantile(Prob, Df1, Df2)
+        Result = ApproximationMath.FDistributionQuantile(Prob, Df1, Df2)
 
     End Sub
 

@@ -152,7 +152,7 @@ Module PowerCalculator9
         ' power. Any other code runs both tails.
         Select Case P.AltHypo
             Case ConstantTable2.ConstantHashValue(1)
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(P.Alpha, Phi2_H_B, Var_F_1)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(P.Alpha, Phi2_H_B, Var_F_1)
 
                 ' The quantile divides here, so a zero Z_Alpha gives an infinite argument.
                 Z_Beta_Over = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA20)
@@ -166,7 +166,7 @@ Module PowerCalculator9
             Case ConstantTable2.ConstantHashValue(2)
                 phiq = ConstantTable2.ConstantKeyValue(0) - P.Alpha
 
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Phi2_H_B, Var_F_1)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(phiq, Phi2_H_B, Var_F_1)
 
                 Z_Beta_Over = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA20)
                 Z_Beta_Over /= Z_Alpha
@@ -180,7 +180,7 @@ Module PowerCalculator9
                 'Two-sided test: split alpha over both tails.
                 Dim Z_AlphaB15 As Double = P.Alpha / ConstantTable2.ConstantKeyValue(8)
 
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(Z_AlphaB15, Phi2_H_B, Var_F_1)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(Z_AlphaB15, Phi2_H_B, Var_F_1)
 
                 Z_Beta_Over = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA20)
                 Z_Beta_Over /= Z_Alpha
@@ -192,7 +192,7 @@ Module PowerCalculator9
 
                 phiq = ConstantTable2.ConstantKeyValue(0) - Z_AlphaB15
 
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Phi2_H_B, Var_F_1)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(phiq, Phi2_H_B, Var_F_1)
 
                 Z_Beta_Over = (ConstantTable2.ConstantKeyValue(0) - P.CA1) / (ConstantTable2.ConstantKeyValue(0) - P.CA20)
                 Z_Beta_Over /= Z_Alpha
@@ -295,13 +295,13 @@ Module PowerCalculator9
         Select Case AltHypo
             Case ConstantTable2.ConstantHashValue(1)
                 phiq = ConstantTable2.ConstantKeyValue(0) - Alpha
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Shape1, Shape2)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(phiq, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
                 Beta = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 Power = ConstantTable2.ConstantKeyValue(0) - Beta
             Case ConstantTable2.ConstantHashValue(2)
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(Alpha, Shape1, Shape2)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(Alpha, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
                 Power = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
@@ -309,12 +309,12 @@ Module PowerCalculator9
             Case Else
                 'Two-sided test: split alpha over both tails.
                 Z_AlphaHalf = Alpha / ConstantTable2.ConstantKeyValue(8)
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(Z_AlphaHalf, Shape1, Shape2)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(Z_AlphaHalf, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
                 Z_BetaLow = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)
                 phiq = ConstantTable2.ConstantKeyValue(0) - Z_AlphaHalf
-                Z_Alpha = ApproximationMath.NoncentralBetaQuantile(phiq, Shape1, Shape2)
+                Z_Alpha = ApproximationMath.FDistributionQuantile(phiq, Shape1, Shape2)
                 Z_Shifted = (Z_Alpha - ConstantTable2.ConstantKeyValue(0) + Shift) / Z_Alpha
                 Z_BetaArg = (ConstantTable2.ConstantKeyValue(0) - Ratio) / (ConstantTable2.ConstantKeyValue(0) - Z_Shifted)
                 Z_BetaHigh = ApproximationMath.FDistributionCdf(Z_BetaArg, Shape1, Shape2)

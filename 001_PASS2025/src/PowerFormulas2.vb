@@ -18,7 +18,7 @@ Module PowerFormulas2
             x = ConstantTable2.ConstantKeyValue(0) - Level
             ' The quantile is taken at the complement of Level. It is then shifted by r, and Power
             ' is the complement of the beta probability at the shifted point.
-            k = ApproximationMath.NoncentralBetaQuantile(x, n, m)
+            k = ApproximationMath.FDistributionQuantile(x, n, m)
             x = k * r
             Prob = ApproximationMath.FDistributionCdf(x, n, m)
             Power = ConstantTable2.ConstantKeyValue(0) - Prob

@@ -100,7 +100,7 @@ Public Class ProbCalcFrm
     ''' with the given degrees of freedom. Student's t: ApproximationMath.StudentTCdf and the
     ''' percentile StudentTQuantile (above ConstantKeyValue(57) and ConstantKeyValue(1236) degrees of
     ''' freedom those routines take the normal one, which is the normal here too). F: FDistributionCdf
-    ''' and NoncentralBetaQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
+    ''' and FDistributionQuantile. Binomial (x taken down to a whole count): Interpolation.BinomialTailProbability
     ''' and the smallest count whose Prob(X &lt;= x) reaches p, Interpolation.BinomialQuantile, shown as
     ''' a whole count.
     ''' </summary>
@@ -144,7 +144,7 @@ Public Class ProbCalcFrm
                 Case 2
                     If parm(0) > ConstantTable2.ConstantKeyValue(1236) Then percentile = NormalPercentile(p) Else percentile = ApproximationMath.StudentTQuantile(p, parm(0))
                 Case 3
-                    percentile = ApproximationMath.NoncentralBetaQuantile(p, parm(0), parm(1))
+                    percentile = ApproximationMath.FDistributionQuantile(p, parm(0), parm(1))
                 Case 4
                     percentile = Interpolation.BinomialQuantile(0, p, parm(0), parm(1))
             End Select

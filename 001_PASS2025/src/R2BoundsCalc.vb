@@ -62,7 +62,7 @@ Module R2BoundsCalc
                                 Alpha2 = ConstantTable2.ConstantKeyValue(0) - TTTE.Alpha
                                 innerState = 2
                             Case 186
-                                Size1 = ApproximationMath.NoncentralBetaQuantile(Alpha2, TTTE.Df1, TTTE.Df2)
+                                Size1 = ApproximationMath.FDistributionQuantile(Alpha2, TTTE.Df1, TTTE.Df2)
                                 innerState = ConstantTable2.ConstantHashValue(67)
                             Case 187
                                 Return

@@ -334,7 +334,7 @@ L11:
                 ' lowerQuantile and upperQuantile both read the shared probability variable. Each
                 ' must run after its own probability assignment, and the step order decides which
                 ' tail each one gets.
-                lowerQuantile = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2)
+                lowerQuantile = ApproximationMath.FDistributionQuantile(probability, degrees1, degrees2)
                 calcState = 20
                 GoTo L11
             Case 175
@@ -354,7 +354,7 @@ L11:
                 calcState = 18
                 GoTo L11
             Case 178
-                upperQuantile = ApproximationMath.NoncentralBetaQuantile(probability, degrees1, degrees2)
+                upperQuantile = ApproximationMath.FDistributionQuantile(probability, degrees1, degrees2)
                 ' The quantiles are scaled by R1 into the bounds that are passed to
                 ' FDistributionCdf.
                 lowerBound = lowerQuantile * inputs.R1

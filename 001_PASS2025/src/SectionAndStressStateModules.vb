@@ -796,7 +796,7 @@ L2:
                     ' The quantile is scaled by RU/R1 before the probability is taken. Example: RU
                     ' = 2 and R1 = 4 halve it. A scaled value not above ConstantKeyValue(5) gives
                     ' Result = ConstantKeyValue(5) instead of calling FDistributionCdf.
-                    scaled = ApproximationMath.NoncentralBetaQuantile(DAKm8.Alpha, df1, df2) * DAKm8.RU / DAKm8.R1
+                    scaled = ApproximationMath.FDistributionQuantile(DAKm8.Alpha, df1, df2) * DAKm8.RU / DAKm8.R1
                     If scaled > ConstantTable2.ConstantKeyValue(5) Then
                         DAKm8.Result = ApproximationMath.FDistributionCdf(scaled, df1, df2)
                         Return
@@ -814,7 +814,7 @@ L4:
                             stateTwo = ConstantTable2.ConstantHashValue(24)
                             GoTo L4
                         Case 171
-                            scaledLower = ApproximationMath.NoncentralBetaQuantile(arg, df1, df2) * DAKm8.RU / DAKm8.R1
+                            scaledLower = ApproximationMath.FDistributionQuantile(arg, df1, df2) * DAKm8.RU / DAKm8.R1
                             stateTwo = 9
                             GoTo L4
                         Case 172
@@ -837,7 +837,7 @@ L8:
                     stateThree = stateThree Xor ConstantTable2.ConstantHashValue(117)
                     Select Case stateThree
                         Case 170
-                            lowerQuantile = ApproximationMath.NoncentralBetaQuantile(arg, df1, df2)
+                            lowerQuantile = ApproximationMath.FDistributionQuantile(arg, df1, df2)
                             upperScaled = upperQuantile * DAKm8.RU / DAKm8.R1
                             lowerScaled = lowerQuantile * DAKm8.RU / DAKm8.R1
                             stateThree = ConstantTable2.ConstantHashValue(67)
@@ -846,7 +846,7 @@ L8:
                             ' upperQuantile must be read while arg holds Alpha divided by
                             ' ConstantKeyValue(8). The next step overwrites arg with
                             ' ConstantKeyValue(0) minus that value for the lower quantile.
-                            upperQuantile = ApproximationMath.NoncentralBetaQuantile(arg, df1, df2)
+                            upperQuantile = ApproximationMath.FDistributionQuantile(arg, df1, df2)
                             stateThree = 14
                             GoTo L8
                         Case 172

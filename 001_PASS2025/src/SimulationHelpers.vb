@@ -36,7 +36,7 @@ Partial Module SimulationHelpers
             DF1 = 1
         End If
         DF2 = NTotal - NGroups
-        FRatio = ApproximationMath.NoncentralBetaQuantile(Prob, DF1, DF2)
+        FRatio = ApproximationMath.FDistributionQuantile(Prob, DF1, DF2)
     End Sub
 
     ''' <summary>

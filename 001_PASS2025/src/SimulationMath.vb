@@ -459,7 +459,7 @@ Module SimulationMath
             If block.Model(index) = 1 Then
                 termDf = block.Dfs(index)
                 noncentrality = totalCells * block.ES(index) * block.ES(index)
-                quantile = ApproximationMath.NoncentralBetaQuantile(lowerTail, termDf, errorDf)
+                quantile = ApproximationMath.FDistributionQuantile(lowerTail, termDf, errorDf)
                 If ApproximationMath.NoncentralBetaDensity(quantile, termDf, errorDf, noncentrality) > block.BetaIn Then
                     found = 0
                     Return

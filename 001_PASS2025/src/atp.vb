@@ -52,7 +52,7 @@ Module PowerCalculator6
     Else
       Dim LAMBDA As Double = A.N * A.Delta * A.Delta
       Prob = ConstantTable2.ConstantKeyValue(0) - A.Alpha
-      Crit = ApproximationMath.NoncentralBetaQuantile(Prob, NUMER, DENOM)
+      Crit = ApproximationMath.FDistributionQuantile(Prob, NUMER, DENOM)
       A.BetaTrial = ApproximationMath.NoncentralBetaDensity(Crit, NUMER, DENOM, LAMBDA)
     End If
 
