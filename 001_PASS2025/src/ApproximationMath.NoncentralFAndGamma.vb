@@ -129,14 +129,14 @@ Partial Module ApproximationMath
             FDistributionQuantile = ConstantTable2.ConstantKeyValue(1240)
         End If
     End Function
-    Function NoncentralBetaDensity(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Double
+    Function NoncentralFCdf(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Double
         Dim y1 As Double
         Dim half1 As Double
         Dim half2 As Double
         Dim prob As Double
 
         If (x < ConstantTable2.ConstantKeyValue(5)) Or (df1 <= ConstantTable2.ConstantKeyValue(5)) Or (df2 <= ConstantTable2.ConstantKeyValue(5)) Or (ncp < ConstantTable2.ConstantKeyValue(5)) Then
-            NoncentralBetaDensity = ConstantTable2.ConstantKeyValue(5) : Exit Function
+            NoncentralFCdf = ConstantTable2.ConstantKeyValue(5) : Exit Function
         End If
 
         half1 = df1 / ConstantTable2.ConstantKeyValue(8)
@@ -150,7 +150,7 @@ Partial Module ApproximationMath
         Else
             prob = ConstantTable2.ConstantKeyValue(0)
         End If
-        NoncentralBetaDensity = prob
+        NoncentralFCdf = prob
     End Function
     Function NoncentralFDensity(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Double
         'Compute the density of the non-central F distribution

@@ -25,7 +25,7 @@ Module CorrCalcs
         vnc = sst.N * sst.Delta * sst.Delta
 
         quantile = ApproximationMath.FDistributionQuantile(ConstantTable2.ConstantKeyValue(0) - sst.Alpha, ratrm, df)
-        sst.BetaTrial = ApproximationMath.NoncentralBetaDensity(quantile, ratrm, df, vnc)
+        sst.BetaTrial = ApproximationMath.NoncentralFCdf(quantile, ratrm, df, vnc)
 
 14050:  sst.PowerTrial = ConstantTable2.ConstantKeyValue(0) - sst.BetaTrial
     End Sub

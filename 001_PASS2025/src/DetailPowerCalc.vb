@@ -103,7 +103,7 @@ Module DetailPowerCalc
 
         confidence = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
         criticalValue = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, numeratorDf, denominatorDf, nullLambda))
-        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralBetaDensity(criticalValue, numeratorDf, denominatorDf, altLambda)
+        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralFCdf(criticalValue, numeratorDf, denominatorDf, altLambda)
         detail.ActualPower = power
     End Sub
 

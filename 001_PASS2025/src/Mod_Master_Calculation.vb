@@ -125,7 +125,7 @@ Module PowerFitting
         aa = NTotal * Sdf
         bb = CDbl(ApproximationMath.NoncentralFSupportValue(Alpha2, df, Noncentrality, aa))
         aa = NTotal * Sumd2
-        x = 1 - ApproximationMath.NoncentralBetaDensity(bb, df, Noncentrality, aa)
+        x = 1 - ApproximationMath.NoncentralFCdf(bb, df, Noncentrality, aa)
 
         Dto.ActualPower = x
     End Sub

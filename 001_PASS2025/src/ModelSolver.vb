@@ -185,7 +185,7 @@ NextState3:
                         Case 183
                             ' Lambda is stored in props, so the caller sees the noncentrality used
                             ' for this power.
-                            power = ApproximationMath.NoncentralBetaDensity(criticalValue, props.Df1, props.Df2, props.Lambda)
+                            power = ApproximationMath.NoncentralFCdf(criticalValue, props.Df1, props.Df2, props.Lambda)
                             state3 = 25
                             GoTo NextState3
                         Case 184

@@ -366,15 +366,15 @@ Module ModelSolver3
             ' Tests 0 and 3 get values here only when yec lies within ConstantKeyValue(15) of
             ' ConstantKeyValue(0). Otherwise their beta and power are set to ConstantKeyValue(9).
             If Math.Abs(.yec - ConstantTable2.ConstantKeyValue(0)) < ConstantTable2.ConstantKeyValue(15) Then
-                .ydx(0) = ApproximationMath.NoncentralBetaDensity(.yef(0), .ydy(0), .ydz(0), .Buffer(0))
+                .ydx(0) = ApproximationMath.NoncentralFCdf(.yef(0), .ydy(0), .ydz(0), .Buffer(0))
                 .Power(0) = ConstantTable2.ConstantKeyValue(0) - .ydx(0)
                 If respDim > 1 Then
                     ' With more than one response, the test-3 noncentrality is divided by respDim,
                     ' because its degrees of freedom lack the respDim factor.
-                    .ydx(3) = ApproximationMath.NoncentralBetaDensity(.yef(3), .ydy(3), .ydz(3), .Buffer(3) / respDim)
+                    .ydx(3) = ApproximationMath.NoncentralFCdf(.yef(3), .ydy(3), .ydz(3), .Buffer(3) / respDim)
                     .Power(3) = ConstantTable2.ConstantKeyValue(0) - .ydx(3)
                 Else
-                    .ydx(3) = ApproximationMath.NoncentralBetaDensity(.yef(3), .ydy(3), .ydz(3), .Buffer(3))
+                    .ydx(3) = ApproximationMath.NoncentralFCdf(.yef(3), .ydy(3), .ydz(3), .Buffer(3))
                     .Power(3) = ConstantTable2.ConstantKeyValue(0) - .ydx(3)
                 End If
             Else
@@ -388,19 +388,19 @@ Module ModelSolver3
             critScale = scaleG / scaleT * dfDenom / dfNumer * hypDf / .yer
             .yef(1) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(1) * adjust1, .ydz(1) * adjust1, ConstantTable2.ConstantKeyValue(5)))
             adjCrit1 = .yef(1) * critScale
-            .ydx(1) = ApproximationMath.NoncentralBetaDensity(adjCrit1, dfNumer, dfDenom, noncentrality)
+            .ydx(1) = ApproximationMath.NoncentralFCdf(adjCrit1, dfNumer, dfDenom, noncentrality)
             .Power(1) = ConstantTable2.ConstantKeyValue(0) - .ydx(1)
             .yef(2) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(2) * adjust2, .ydz(2) * adjust2, ConstantTable2.ConstantKeyValue(5)))
             adjCrit2 = .yef(2) * critScale
-            .ydx(2) = ApproximationMath.NoncentralBetaDensity(adjCrit2, dfNumer, dfDenom, noncentrality)
+            .ydx(2) = ApproximationMath.NoncentralFCdf(adjCrit2, dfNumer, dfDenom, noncentrality)
             .Power(2) = ConstantTable2.ConstantKeyValue(0) - .ydx(2)
             .yef(3) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(3), .ydz(3), ConstantTable2.ConstantKeyValue(5)))
             adjCrit3 = .yef(3) * critScale
-            .ydx(3) = ApproximationMath.NoncentralBetaDensity(adjCrit3, dfNumer, dfDenom, noncentrality)
+            .ydx(3) = ApproximationMath.NoncentralFCdf(adjCrit3, dfNumer, dfDenom, noncentrality)
             .Power(3) = ConstantTable2.ConstantKeyValue(0) - .ydx(3)
             .yef(0) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(0), .ydz(0), ConstantTable2.ConstantKeyValue(5)))
             adjCrit0 = .yef(0) * critScale
-            .ydx(0) = ApproximationMath.NoncentralBetaDensity(adjCrit0, dfNumer, dfDenom, noncentrality)
+            .ydx(0) = ApproximationMath.NoncentralFCdf(adjCrit0, dfNumer, dfDenom, noncentrality)
             .Power(0) = ConstantTable2.ConstantKeyValue(0) - .ydx(0)
             ' S = min(A, B). ydu and ydw hold A squared and B squared for scaleFactor below.
             .A = hypDf
@@ -453,7 +453,7 @@ Module ModelSolver3
                     .Buffer(4) = .Buffer2(4) * .ydz(4) / .ydy(4)
                 End If
                 .yef(4) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(4), .ydz(4), ConstantTable2.ConstantKeyValue(5)))
-                .ydx(4) = ApproximationMath.NoncentralBetaDensity(.yef(4), .ydy(4), .ydz(4), .Buffer(4))
+                .ydx(4) = ApproximationMath.NoncentralFCdf(.yef(4), .ydy(4), .ydz(4), .Buffer(4))
                 .Power(4) = ConstantTable2.ConstantKeyValue(0) - .ydx(4)
                 .ydy(5) = .ydy(4)
                 .ydz(5) = .ydz(4)
@@ -508,7 +508,7 @@ Module ModelSolver3
                         .Buffer2(row) = .yeu(row) / .ydy(row) / ((ConstantTable2.ConstantKeyValue(0) - .yeu(row)) / .ydz(row))
                         .yef(row) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(row), .ydz(row), ConstantTable2.ConstantKeyValue(5)))
                         .Buffer(row) = .ydy(row) * .Buffer2(row)
-                        .ydx(row) = ApproximationMath.NoncentralBetaDensity(.yef(row), .ydy(row), .ydz(row), .Buffer(row))
+                        .ydx(row) = ApproximationMath.NoncentralFCdf(.yef(row), .ydy(row), .ydz(row), .Buffer(row))
                         .Power(row) = ConstantTable2.ConstantKeyValue(0) - .ydx(row)
                     Else
                         .Buffer2(row) = ConstantTable2.ConstantKeyValue(9)

@@ -92,7 +92,7 @@ Friend Module OneWayStatsPartA
         Lambda = Tempp * E.F1 * E.F1
         Prob = 1.0 - E.Alpha
         FCrit = ApproximationMath.FDistributionQuantile(Prob, N1, N2)
-        Power = 1.0 - ApproximationMath.NoncentralBetaDensity(FCrit, N1, N2, Lambda)
+        Power = 1.0 - ApproximationMath.NoncentralFCdf(FCrit, N1, N2, Lambda)
         E.ActualPower = Power
     End Sub
 

@@ -106,7 +106,7 @@ Friend Module OneWayStatsPartC
         Lambda = Tempp * SsE
         FCrit = CDbl(ApproximationMath.NoncentralFSupportValue(E.Alpha, Df1, Df2, Lambda))
         Lambda = Tempp * SsMu
-        Power = ApproximationMath.NoncentralBetaDensity(FCrit, Df1, Df2, Lambda)
+        Power = ApproximationMath.NoncentralFCdf(FCrit, Df1, Df2, Lambda)
         E.ActualPower = Power
     End Sub
 

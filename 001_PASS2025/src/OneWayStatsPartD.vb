@@ -101,7 +101,7 @@ Friend Module OneWayStatsPartD
         ' With Alpha 0.05, the call receives 0.95.
         Prob = 1.0 - E.Alpha
         FCrit = CDbl(ApproximationMath.NoncentralFSupportValue(Prob, N1, N2, Lambda0))
-        Power = 1.0 - ApproximationMath.NoncentralBetaDensity(FCrit, N1, N2, Lambda1)
+        Power = 1.0 - ApproximationMath.NoncentralFCdf(FCrit, N1, N2, Lambda1)
         E.ActualPower = Power
     End Sub
 

@@ -183,7 +183,7 @@ Module OptimizationSolver
                     .Beta(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.ConstantKeyValue(0)
                     .Power(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.ConstantKeyValue(5)
                 Else
-                    .Beta(ConstantTable2.ConstantHashValue(2)) = ApproximationMath.NoncentralBetaDensity(.CriticalValue(ConstantTable2.ConstantHashValue(2)), .Df1(ConstantTable2.ConstantHashValue(2)), .Df2(ConstantTable2.ConstantHashValue(2)), .Noncentrality(ConstantTable2.ConstantHashValue(2)))
+                    .Beta(ConstantTable2.ConstantHashValue(2)) = ApproximationMath.NoncentralFCdf(.CriticalValue(ConstantTable2.ConstantHashValue(2)), .Df1(ConstantTable2.ConstantHashValue(2)), .Df2(ConstantTable2.ConstantHashValue(2)), .Noncentrality(ConstantTable2.ConstantHashValue(2)))
                     .Power(ConstantTable2.ConstantHashValue(2)) = ConstantTable2.ConstantKeyValue(0) - .Beta(ConstantTable2.ConstantHashValue(2))
                 End If
 
@@ -251,7 +251,7 @@ Module OptimizationSolver
                         .EffectSize(I) = .TestStatistic(I) / .Df1(I) / ((ConstantTable2.ConstantKeyValue(0) - .TestStatistic(I)) / .Df2(I))
                         .CriticalValue(I) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .Df1(I), .Df2(I), ConstantTable2.ConstantKeyValue(5)))
                         .Noncentrality(I) = .Df1(I) * .EffectSize(I)
-                        .Beta(I) = ApproximationMath.NoncentralBetaDensity(.CriticalValue(I), .Df1(I), .Df2(I), .Noncentrality(I))
+                        .Beta(I) = ApproximationMath.NoncentralFCdf(.CriticalValue(I), .Df1(I), .Df2(I), .Noncentrality(I))
                         .Power(I) = ConstantTable2.ConstantKeyValue(0) - .Beta(I)
                     Else
                         .EffectSize(I) = ConstantTable2.ConstantKeyValue(9)

@@ -157,7 +157,7 @@ Module PanelPowerCalc
         ' The critical value comes from the null distribution at the confidence level derived from
         ' Alpha. Power is the alternative's mass beyond it.
         criticalValue = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, numeratorDf, denominatorDf, nullLambda))
-        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralBetaDensity(criticalValue, numeratorDf, denominatorDf, altLambda)
+        power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralFCdf(criticalValue, numeratorDf, denominatorDf, altLambda)
         detail.ActualPower = power
     End Sub
 

@@ -49,7 +49,7 @@ Module PassRoundSearch
 				noncentrality = scale * block.SigmaM(index) / block.Sigma * block.SigmaM(index) / block.Sigma
 				critical = ApproximationMath.FDistributionQuantile(probability, termDf, errorDf)
 
-				If ApproximationMath.NoncentralBetaDensity(critical, termDf, errorDf, noncentrality) > block.BetaIn Then
+				If ApproximationMath.NoncentralFCdf(critical, termDf, errorDf, noncentrality) > block.BetaIn Then
 					result = ConstantTable2.ConstantHashValue(0)
 					Return
 				End If

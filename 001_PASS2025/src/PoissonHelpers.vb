@@ -69,7 +69,7 @@ Module PoissonHelpers
         If Df2 <= 0 Then
             Area = 1
         Else
-            Area = ApproximationMath.NoncentralBetaDensity(Critical, Df1, Df2, Noncentrality)
+            Area = ApproximationMath.NoncentralFCdf(Critical, Df1, Df2, Noncentrality)
         End If
 
         Complement = 1 - Area

@@ -50,7 +50,7 @@ Module R2BoundsCalc
                         innerState = innerState Xor ConstantTable2.ConstantHashValue(637)
                         Select Case innerState
                             Case 183
-                                Alpha = ApproximationMath.NoncentralBetaDensity(Size1, TTTE.Df1, TTTE.Df2, TTTE.Lambda)
+                                Alpha = ApproximationMath.NoncentralFCdf(Size1, TTTE.Df1, TTTE.Df2, TTTE.Lambda)
                                 innerState = 0
                             Case 184
                                 Beta = ConstantTable2.ConstantKeyValue(0) - Alpha

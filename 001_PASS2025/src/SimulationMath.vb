@@ -460,7 +460,7 @@ Module SimulationMath
                 termDf = block.Dfs(index)
                 noncentrality = totalCells * block.ES(index) * block.ES(index)
                 quantile = ApproximationMath.FDistributionQuantile(lowerTail, termDf, errorDf)
-                If ApproximationMath.NoncentralBetaDensity(quantile, termDf, errorDf, noncentrality) > block.BetaIn Then
+                If ApproximationMath.NoncentralFCdf(quantile, termDf, errorDf, noncentrality) > block.BetaIn Then
                     found = 0
                     Return
                 End If

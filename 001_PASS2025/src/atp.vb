@@ -53,7 +53,7 @@ Module PowerCalculator6
       Dim LAMBDA As Double = A.N * A.Delta * A.Delta
       Prob = ConstantTable2.ConstantKeyValue(0) - A.Alpha
       Crit = ApproximationMath.FDistributionQuantile(Prob, NUMER, DENOM)
-      A.BetaTrial = ApproximationMath.NoncentralBetaDensity(Crit, NUMER, DENOM, LAMBDA)
+      A.BetaTrial = ApproximationMath.NoncentralFCdf(Crit, NUMER, DENOM, LAMBDA)
     End If
 
     A.PowerTrial = ConstantTable2.ConstantKeyValue(0) - A.BetaTrial

@@ -3,7 +3,7 @@ Imports PASS_2025
 ''' <summary>
 ''' The one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
 ''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFSupportValue
-''' with non-centrality 0) and the power is 1 - NoncentralBetaDensity(critical value, G - 1, N - G,
+''' with non-centrality 0) and the power is 1 - NoncentralFCdf(critical value, G - 1, N - G,
 ''' N f^2). The numbers were worked out without the program (python3 mpmath: the noncentral F
 ''' distribution function as the Poisson(lambda/2) mixture of regularized incomplete beta functions,
 ''' its critical value by root search), for group means 10, 12, 14, sigma 4 (f^2 = 1/6); the same
@@ -22,7 +22,7 @@ Public Class MeansProcedureTests
         Dim lambda As Double = totalN / 6
 
         Dim fCrit As Double = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, df1, df2, 0.0))
-        Dim result As Double = 1 - ApproximationMath.NoncentralBetaDensity(fCrit, df1, df2, lambda)
+        Dim result As Double = 1 - ApproximationMath.NoncentralFCdf(fCrit, df1, df2, lambda)
 
         Assert.Equal(3.354130829, fCrit, 6)
         Assert.Equal(0.457992275183, result, 6)
