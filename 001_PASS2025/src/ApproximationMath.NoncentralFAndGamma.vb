@@ -167,25 +167,25 @@ Partial Module ApproximationMath
     ''' <summary>
     ''' Declared As Object, so every result reaches the caller boxed and must be converted there.
     ''' </summary>
-    Function NoncentralFSupportValue(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Object
+    Function NoncentralFQuantile(ByRef x As Double, ByRef df1 As Double, ByRef df2 As Double, ByRef ncp As Double) As Object
         Dim half1 As Double
         Dim half2 As Double
         Dim prob As Double
 
         If (x <= ConstantTable2.ConstantKeyValue(5)) Or (df1 <= ConstantTable2.ConstantKeyValue(5)) Or (df2 <= ConstantTable2.ConstantKeyValue(5)) Or (ncp < ConstantTable2.ConstantKeyValue(5)) Then
-            NoncentralFSupportValue = ConstantTable2.ConstantKeyValue(5) : Exit Function
+            NoncentralFQuantile = ConstantTable2.ConstantKeyValue(5) : Exit Function
         End If
 
         If x >= ConstantTable2.ConstantKeyValue(0) Then
-            NoncentralFSupportValue = ConstantTable2.ConstantHashValue(4866) : Exit Function
+            NoncentralFQuantile = ConstantTable2.ConstantHashValue(4866) : Exit Function
         End If
         half1 = df1 / ConstantTable2.ConstantKeyValue(8) : half2 = df2 / ConstantTable2.ConstantKeyValue(8)
         prob = NoncentralBetaInverseCdf(x, half1, half2, ncp)
         ' Guards the divisor ConstantKeyValue(0) - prob used below.
         If ConstantTable2.ConstantKeyValue(0) - prob = ConstantTable2.ConstantKeyValue(5) Then
-            NoncentralFSupportValue = ConstantTable2.ConstantKeyValue(5)
+            NoncentralFQuantile = ConstantTable2.ConstantKeyValue(5)
         Else
-            NoncentralFSupportValue = df2 / df1 * prob / (ConstantTable2.ConstantKeyValue(0) - prob)
+            NoncentralFQuantile = df2 / df1 * prob / (ConstantTable2.ConstantKeyValue(0) - prob)
         End If
     End Function
     Function NoncentralGammaLogProbability(ByRef x As Double, ByRef p As Double, ByRef n As Double) As Double

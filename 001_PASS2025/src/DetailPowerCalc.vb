@@ -102,7 +102,7 @@ Module DetailPowerCalc
         altLambda = totalN * factorSquared
 
         confidence = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
-        criticalValue = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, numeratorDf, denominatorDf, nullLambda))
+        criticalValue = CDbl(ApproximationMath.NoncentralFQuantile(confidence, numeratorDf, denominatorDf, nullLambda))
         power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralFCdf(criticalValue, numeratorDf, denominatorDf, altLambda)
         detail.ActualPower = power
     End Sub

@@ -123,7 +123,7 @@ Module PowerFitting
         ' The support value is taken at 1 - Alpha with G - 1 degrees of freedom.
         Alpha2 = 1 - Dto.Alpha
         aa = NTotal * Sdf
-        bb = CDbl(ApproximationMath.NoncentralFSupportValue(Alpha2, df, Noncentrality, aa))
+        bb = CDbl(ApproximationMath.NoncentralFQuantile(Alpha2, df, Noncentrality, aa))
         aa = NTotal * Sumd2
         x = 1 - ApproximationMath.NoncentralFCdf(bb, df, Noncentrality, aa)
 

@@ -361,8 +361,8 @@ Module ModelSolver3
                 .StepSize = ConstantTable2.ConstantKeyValue(9)
                 .SD = ConstantTable2.ConstantKeyValue(9)
             End If
-            .yef(0) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(0), .ydz(0), ConstantTable2.ConstantKeyValue(5)))
-            .yef(3) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(3), .ydz(3), ConstantTable2.ConstantKeyValue(5)))
+            .yef(0) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(0), .ydz(0), ConstantTable2.ConstantKeyValue(5)))
+            .yef(3) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(3), .ydz(3), ConstantTable2.ConstantKeyValue(5)))
             ' Tests 0 and 3 get values here only when yec lies within ConstantKeyValue(15) of
             ' ConstantKeyValue(0). Otherwise their beta and power are set to ConstantKeyValue(9).
             If Math.Abs(.yec - ConstantTable2.ConstantKeyValue(0)) < ConstantTable2.ConstantKeyValue(15) Then
@@ -386,19 +386,19 @@ Module ModelSolver3
             ' critScale maps each critical value onto the dfNumer/dfDenom scale that tests 0 to 3
             ' use in the calls below.
             critScale = scaleG / scaleT * dfDenom / dfNumer * hypDf / .yer
-            .yef(1) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(1) * adjust1, .ydz(1) * adjust1, ConstantTable2.ConstantKeyValue(5)))
+            .yef(1) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(1) * adjust1, .ydz(1) * adjust1, ConstantTable2.ConstantKeyValue(5)))
             adjCrit1 = .yef(1) * critScale
             .ydx(1) = ApproximationMath.NoncentralFCdf(adjCrit1, dfNumer, dfDenom, noncentrality)
             .Power(1) = ConstantTable2.ConstantKeyValue(0) - .ydx(1)
-            .yef(2) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(2) * adjust2, .ydz(2) * adjust2, ConstantTable2.ConstantKeyValue(5)))
+            .yef(2) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(2) * adjust2, .ydz(2) * adjust2, ConstantTable2.ConstantKeyValue(5)))
             adjCrit2 = .yef(2) * critScale
             .ydx(2) = ApproximationMath.NoncentralFCdf(adjCrit2, dfNumer, dfDenom, noncentrality)
             .Power(2) = ConstantTable2.ConstantKeyValue(0) - .ydx(2)
-            .yef(3) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(3), .ydz(3), ConstantTable2.ConstantKeyValue(5)))
+            .yef(3) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(3), .ydz(3), ConstantTable2.ConstantKeyValue(5)))
             adjCrit3 = .yef(3) * critScale
             .ydx(3) = ApproximationMath.NoncentralFCdf(adjCrit3, dfNumer, dfDenom, noncentrality)
             .Power(3) = ConstantTable2.ConstantKeyValue(0) - .ydx(3)
-            .yef(0) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(0), .ydz(0), ConstantTable2.ConstantKeyValue(5)))
+            .yef(0) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(0), .ydz(0), ConstantTable2.ConstantKeyValue(5)))
             adjCrit0 = .yef(0) * critScale
             .ydx(0) = ApproximationMath.NoncentralFCdf(adjCrit0, dfNumer, dfDenom, noncentrality)
             .Power(0) = ConstantTable2.ConstantKeyValue(0) - .ydx(0)
@@ -452,7 +452,7 @@ Module ModelSolver3
                     .Buffer2(4) = (ConstantTable2.ConstantKeyValue(0) - .yeu(4)) / .yeu(4)
                     .Buffer(4) = .Buffer2(4) * .ydz(4) / .ydy(4)
                 End If
-                .yef(4) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(4), .ydz(4), ConstantTable2.ConstantKeyValue(5)))
+                .yef(4) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(4), .ydz(4), ConstantTable2.ConstantKeyValue(5)))
                 .ydx(4) = ApproximationMath.NoncentralFCdf(.yef(4), .ydy(4), .ydz(4), .Buffer(4))
                 .Power(4) = ConstantTable2.ConstantKeyValue(0) - .ydx(4)
                 .ydy(5) = .ydy(4)
@@ -506,7 +506,7 @@ Module ModelSolver3
                 For row = startTest To 6
                     If .ydz(row) > ConstantTable2.ConstantKeyValue(5) Then
                         .Buffer2(row) = .yeu(row) / .ydy(row) / ((ConstantTable2.ConstantKeyValue(0) - .yeu(row)) / .ydz(row))
-                        .yef(row) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(row), .ydz(row), ConstantTable2.ConstantKeyValue(5)))
+                        .yef(row) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .ydy(row), .ydz(row), ConstantTable2.ConstantKeyValue(5)))
                         .Buffer(row) = .ydy(row) * .Buffer2(row)
                         .ydx(row) = ApproximationMath.NoncentralFCdf(.yef(row), .ydy(row), .ydz(row), .Buffer(row))
                         .Power(row) = ConstantTable2.ConstantKeyValue(0) - .ydx(row)

@@ -70,7 +70,7 @@ Friend Module OneWayStatsPartB
         Lambda1 = Tempp * F1Sq
         ' Alpha is passed as is and the density result is used directly as power, with no
         ' complement taken.
-        FCrit = CDbl(ApproximationMath.NoncentralFSupportValue(E.Alpha, N1, N2, Lambda0))
+        FCrit = CDbl(ApproximationMath.NoncentralFQuantile(E.Alpha, N1, N2, Lambda0))
         Power = ApproximationMath.NoncentralFCdf(FCrit, N1, N2, Lambda1)
         E.ActualPower = Power
     End Sub

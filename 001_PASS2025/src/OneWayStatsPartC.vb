@@ -104,7 +104,7 @@ Friend Module OneWayStatsPartC
         ' Lambda is reused: first from SsE to set FCrit, then from SsMu for power. This order must
         ' be kept.
         Lambda = Tempp * SsE
-        FCrit = CDbl(ApproximationMath.NoncentralFSupportValue(E.Alpha, Df1, Df2, Lambda))
+        FCrit = CDbl(ApproximationMath.NoncentralFQuantile(E.Alpha, Df1, Df2, Lambda))
         Lambda = Tempp * SsMu
         Power = ApproximationMath.NoncentralFCdf(FCrit, Df1, Df2, Lambda)
         E.ActualPower = Power

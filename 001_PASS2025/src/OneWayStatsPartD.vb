@@ -100,7 +100,7 @@ Friend Module OneWayStatsPartD
         Lambda1 = Tempp * F1Sq
         ' With Alpha 0.05, the call receives 0.95.
         Prob = 1.0 - E.Alpha
-        FCrit = CDbl(ApproximationMath.NoncentralFSupportValue(Prob, N1, N2, Lambda0))
+        FCrit = CDbl(ApproximationMath.NoncentralFQuantile(Prob, N1, N2, Lambda0))
         Power = 1.0 - ApproximationMath.NoncentralFCdf(FCrit, N1, N2, Lambda1)
         E.ActualPower = Power
     End Sub

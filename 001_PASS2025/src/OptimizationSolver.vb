@@ -175,7 +175,7 @@ Module OptimizationSolver
                 ' Scales the quadratic form by n1 * n2 / (n1 + n2), e.g. sizes 10 and 15 give 150
                 ' / 25 = 6.
                 .Noncentrality(ConstantTable2.ConstantHashValue(2)) = .Noncentrality(ConstantTable2.ConstantHashValue(2)) * .GroupSizes(ConstantTable2.ConstantHashValue(1)) * .GroupSizes(ConstantTable2.ConstantHashValue(2)) / (.GroupSizes(ConstantTable2.ConstantHashValue(1)) + .GroupSizes(ConstantTable2.ConstantHashValue(2)))
-                .CriticalValue(ConstantTable2.ConstantHashValue(2)) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .Df1(ConstantTable2.ConstantHashValue(2)), .Df2(ConstantTable2.ConstantHashValue(2)), ConstantTable2.ConstantKeyValue(5)))
+                .CriticalValue(ConstantTable2.ConstantHashValue(2)) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .Df1(ConstantTable2.ConstantHashValue(2)), .Df2(ConstantTable2.ConstantHashValue(2)), ConstantTable2.ConstantKeyValue(5)))
 
                 ' A Df2 not above ConstantKeyValue(5) skips the distribution call and stores fixed
                 ' beta and power.
@@ -249,7 +249,7 @@ Module OptimizationSolver
                     ' the same fill value instead.
                     If .Df2(I) > ConstantTable2.ConstantKeyValue(5) Then
                         .EffectSize(I) = .TestStatistic(I) / .Df1(I) / ((ConstantTable2.ConstantKeyValue(0) - .TestStatistic(I)) / .Df2(I))
-                        .CriticalValue(I) = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - .Alpha, .Df1(I), .Df2(I), ConstantTable2.ConstantKeyValue(5)))
+                        .CriticalValue(I) = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - .Alpha, .Df1(I), .Df2(I), ConstantTable2.ConstantKeyValue(5)))
                         .Noncentrality(I) = .Df1(I) * .EffectSize(I)
                         .Beta(I) = ApproximationMath.NoncentralFCdf(.CriticalValue(I), .Df1(I), .Df2(I), .Noncentrality(I))
                         .Power(I) = ConstantTable2.ConstantKeyValue(0) - .Beta(I)

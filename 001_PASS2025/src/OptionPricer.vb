@@ -164,9 +164,9 @@ Module OptionPricer
 				If noncentrality2 = ConstantTable2.ConstantKeyValue(5) Then
 					noncentrality2 = ConstantTable2.ConstantKeyValue(32)
 				End If
-				Dim startValue As Double = CDbl(ApproximationMath.NoncentralFSupportValue(lowerProb, nGroups, dfError, noncentrality2))
+				Dim startValue As Double = CDbl(ApproximationMath.NoncentralFQuantile(lowerProb, nGroups, dfError, noncentrality2))
 				temp = ConstantTable2.ConstantKeyValue(0) - lowerProb
-				stepSize2 = (CDbl(ApproximationMath.NoncentralFSupportValue(temp, nGroups, dfError, noncentrality2)) - startValue) / steps
+				stepSize2 = (CDbl(ApproximationMath.NoncentralFQuantile(temp, nGroups, dfError, noncentrality2)) - startValue) / steps
 				stepWeight2 = stepSize2 / ConstantTable2.ConstantKeyValue(51)
 				Dim pointLimit As Integer = steps + ConstantTable2.ConstantHashValue(1)
 				result = ConstantTable2.ConstantKeyValue(5)

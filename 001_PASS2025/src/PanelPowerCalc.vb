@@ -156,7 +156,7 @@ Module PanelPowerCalc
         confidence = ConstantTable2.ConstantKeyValue(0) - detail.Alpha
         ' The critical value comes from the null distribution at the confidence level derived from
         ' Alpha. Power is the alternative's mass beyond it.
-        criticalValue = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, numeratorDf, denominatorDf, nullLambda))
+        criticalValue = CDbl(ApproximationMath.NoncentralFQuantile(confidence, numeratorDf, denominatorDf, nullLambda))
         power = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralFCdf(criticalValue, numeratorDf, denominatorDf, altLambda)
         detail.ActualPower = power
     End Sub

@@ -185,11 +185,11 @@ xg9:
         ' its square root instead.
         Dim Lambda2 As Double = n * EffSq
         If Lambda2 = ConstantTable2.ConstantKeyValue(5) Then Lambda2 = ConstantTable2.ConstantKeyValue(32)
-        Dim VStart As Double = CDbl(ApproximationMath.NoncentralFSupportValue(Limit, Y, DFE, Lambda2))
+        Dim VStart As Double = CDbl(ApproximationMath.NoncentralFQuantile(Limit, Y, DFE, Lambda2))
         Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
         ' The far end of the grid uses ConstantKeyValue(0) - Limit with the same support routine.
         ' VStep is negative if that end lies below VStart.
-        VStep = (CDbl(ApproximationMath.NoncentralFSupportValue(Tmp, Y, DFE, Lambda2)) - VStart) / Y3
+        VStep = (CDbl(ApproximationMath.NoncentralFQuantile(Tmp, Y, DFE, Lambda2)) - VStart) / Y3
         VStepC = VStep / ConstantTable2.ConstantKeyValue(51)
         Pts2 = Y3 + ConstantTable2.ConstantHashValue(1)
         ReDim Crit2(Pts2)
@@ -322,9 +322,9 @@ xg9:
       Else
         Dim Lambda2 As Double = n * EffSq
         If Lambda2 = ConstantTable2.ConstantKeyValue(5) Then Lambda2 = ConstantTable2.ConstantKeyValue(32)
-        Dim VStart As Double = CDbl(ApproximationMath.NoncentralFSupportValue(Limit, Y, DFE, Lambda2))
+        Dim VStart As Double = CDbl(ApproximationMath.NoncentralFQuantile(Limit, Y, DFE, Lambda2))
         Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
-        VStep = (CDbl(ApproximationMath.NoncentralFSupportValue(Tmp, Y, DFE, Lambda2)) - VStart) / K
+        VStep = (CDbl(ApproximationMath.NoncentralFQuantile(Tmp, Y, DFE, Lambda2)) - VStart) / K
         VStepC = VStep / ConstantTable2.ConstantKeyValue(51)
         Dim Pts2 As Integer = K + ConstantTable2.ConstantHashValue(1)
         Y3 = ConstantTable2.ConstantKeyValue(5)

@@ -633,7 +633,7 @@ Module SimulationMath2
 		
 		' F is the critical value at one minus Alpha. The value at that point is taken as beta,
 		' and Power is its complement.
-		Pow1.F = CDbl(ApproximationMath.NoncentralFSupportValue(ConstantTable2.ConstantKeyValue(0) - Pow1.Alpha, Pow1.DFNum, Pow1.DFDen, ConstantTable2.ConstantKeyValue(5)))
+		Pow1.F = CDbl(ApproximationMath.NoncentralFQuantile(ConstantTable2.ConstantKeyValue(0) - Pow1.Alpha, Pow1.DFNum, Pow1.DFDen, ConstantTable2.ConstantKeyValue(5)))
 		Pow1.Beta = ApproximationMath.NoncentralFCdf(Pow1.F, Pow1.DFNum, Pow1.DFDen, Pow1.Effect)
 		Pow1.Power = ConstantTable2.ConstantKeyValue(0) - Pow1.Beta
 		

@@ -2,7 +2,7 @@ Imports PASS_2025
 
 ''' <summary>
 ''' The one-way ANOVA power of PanelPowerCalc.ComputeOneWayPower (key 722) as that routine
-''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFSupportValue
+''' takes it: the critical value is the (1 - alpha) point of the central F (NoncentralFQuantile
 ''' with non-centrality 0) and the power is 1 - NoncentralFCdf(critical value, G - 1, N - G,
 ''' N f^2). The numbers were worked out without the program (python3 mpmath: the noncentral F
 ''' distribution function as the Poisson(lambda/2) mixture of regularized incomplete beta functions,
@@ -21,7 +21,7 @@ Public Class MeansProcedureTests
         Dim confidence As Double = 1 - alpha
         Dim lambda As Double = totalN / 6
 
-        Dim fCrit As Double = CDbl(ApproximationMath.NoncentralFSupportValue(confidence, df1, df2, 0.0))
+        Dim fCrit As Double = CDbl(ApproximationMath.NoncentralFQuantile(confidence, df1, df2, 0.0))
         Dim result As Double = 1 - ApproximationMath.NoncentralFCdf(fCrit, df1, df2, lambda)
 
         Assert.Equal(3.354130829, fCrit, 6)
