@@ -1,11 +1,11 @@
 Partial Module ApproximationMath
-    Public Function ScaledQuotient(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Object
+    Public Function GammaQuantileWithMean(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Object
         Dim qz As Double = InverseRegularizedLowerGamma(a, b)
         ' When b equals key 5, the division is skipped and the unscaled product is returned.
         If b <> ConstantTable2.ConstantKeyValue(5) Then
-            ScaledQuotient = qz * d / b
+            GammaQuantileWithMean = qz * d / b
         Else
-            ScaledQuotient = qz * d
+            GammaQuantileWithMean = qz * d
         End If
     End Function
 

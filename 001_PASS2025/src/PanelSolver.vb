@@ -34,10 +34,10 @@ Module PanelSolver
                         ' The two one-sided directions mirror each other. One uses the quotient at
                         ' ConstantKeyValue(0) - alpha and reads beta directly. The other uses
                         ' alpha and takes the complement.
-                        ratio = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, failures, meanNull))
+                        ratio = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - alpha, failures, meanNull))
                         actualBeta = ApproximationMath.NoncentralityFromRatio(ratio, failures, meanAlternative)
                     Case ConstantTable2.ConstantHashValue(2)
-                        ratio = CDbl(ApproximationMath.ScaledQuotient(alpha, failures, meanNull))
+                        ratio = CDbl(ApproximationMath.GammaQuantileWithMean(alpha, failures, meanNull))
                         actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralityFromRatio(ratio, failures, meanAlternative)
                 End Select
                 ' The quotient is formed at alpha itself, so the attained alpha is taken as the
@@ -236,7 +236,7 @@ Module PanelSolver
                         ' Counts are scanned upward, so the first count whose beta falls below
                         ' target is the smallest one. The scan never goes past sampleSize.
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
                             actualBeta = ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -247,7 +247,7 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(2)
                         failures = ConstantTable2.ConstantKeyValue(9)
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(alpha, count, meanNull))
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -578,7 +578,7 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(1)
                         failures = ConstantTable2.ConstantKeyValue(9)
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
                             actualBeta = ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -589,7 +589,7 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(2)
                         failures = ConstantTable2.ConstantKeyValue(9)
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(alpha, count, meanNull))
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -725,7 +725,7 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(1)
                         failures = ConstantTable2.ConstantKeyValue(9)
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - alpha, count, meanNull))
                             actualBeta = ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -736,7 +736,7 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(2)
                         failures = ConstantTable2.ConstantKeyValue(9)
                         For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                            ratio = CDbl(ApproximationMath.ScaledQuotient(alpha, count, meanNull))
+                            ratio = CDbl(ApproximationMath.GammaQuantileWithMean(alpha, count, meanNull))
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.NoncentralityFromRatio(ratio, count, meanAlternative)
                             If actualBeta < beta Then
                                 failures = count
@@ -798,11 +798,11 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(1)
                         ' The alternative mean is the failure count times the alpha-point quotient
                         ' under meanNull, divided by the limit searched at beta.
-                        quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - alpha, failures, meanNull))
+                        quotient = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - alpha, failures, meanNull))
                         limit = ApproximationMath.InverseRegularizedLowerGamma(beta, failures)
                         meanAlternative = failures * quotient / limit
                     Case ConstantTable2.ConstantHashValue(2)
-                        quotient = CDbl(ApproximationMath.ScaledQuotient(alpha, failures, meanNull))
+                        quotient = CDbl(ApproximationMath.GammaQuantileWithMean(alpha, failures, meanNull))
                         limit = ApproximationMath.InverseRegularizedLowerGamma(ConstantTable2.ConstantKeyValue(0) - beta, failures)
                         meanAlternative = failures * quotient / limit
                 End Select
@@ -1074,15 +1074,15 @@ Module PanelSolver
                     Case ConstantTable2.ConstantHashValue(1)
                         ' Here the roles swap. The quotient is taken at beta under
                         ' meanAlternative, and the limit is searched at the alpha point.
-                        quotient = CDbl(ApproximationMath.ScaledQuotient(beta, failures, meanAlternative))
+                        quotient = CDbl(ApproximationMath.GammaQuantileWithMean(beta, failures, meanAlternative))
                         limit = ApproximationMath.InverseRegularizedLowerGamma(ConstantTable2.ConstantKeyValue(0) - alpha, failures)
                         meanNull = failures * quotient / limit
                     Case ConstantTable2.ConstantHashValue(2)
-                        quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
+                        quotient = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
                         limit = ApproximationMath.InverseRegularizedLowerGamma(alpha, failures)
                         meanNull = failures * quotient / limit
                     Case Else
-                        quotient = CDbl(ApproximationMath.ScaledQuotient(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
+                        quotient = CDbl(ApproximationMath.GammaQuantileWithMean(ConstantTable2.ConstantKeyValue(0) - beta, failures, meanAlternative))
                         limit = ApproximationMath.InverseRegularizedLowerGamma(alpha / ConstantTable2.ConstantKeyValue(8), failures)
                         meanNull = failures * quotient / limit
                 End Select

@@ -1011,9 +1011,9 @@ Friend Module PriorDistributionBuilder
                     ' quantLow and quantHigh come from the same call with ConstantKeyValue(53) and
                     ' ConstantKeyValue(52). They cap the grid on both sides in every bounds mode.
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantLow = CDbl(ApproximationMath.ScaledQuotient(probArg, shape, scale))
+                    quantLow = CDbl(ApproximationMath.GammaQuantileWithMean(probArg, shape, scale))
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = CDbl(ApproximationMath.ScaledQuotient(probArg, shape, scale))
+                    quantHigh = CDbl(ApproximationMath.GammaQuantileWithMean(probArg, shape, scale))
                     ' PriorParmsDbl(3) picks the range. Mode 0 uses both quantile values. Mode 1
                     ' takes a user lower end from PriorParmsDbl(4), mode 2 a user upper end from
                     ' PriorParmsDbl(5), and mode 3 both. A user end is never allowed past the
