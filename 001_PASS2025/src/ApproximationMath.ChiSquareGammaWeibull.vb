@@ -9,24 +9,24 @@ Partial Module ApproximationMath
         End If
     End Function
 
-    Public Function ExponentialLink(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
+    Public Function LogNormalQuantile(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
         Dim u As Double = StandardNormalQuantile(a) * d + b
         ' The exponent is capped at key 184, so the result never exceeds Exp of that key, and
         ' every larger exponent gives that same value.
         If u < ConstantTable2.ConstantKeyValue(184) Then
-            ExponentialLink = Math.Exp(u)
+            LogNormalQuantile = Math.Exp(u)
         Else
-            ExponentialLink = Math.Exp(ConstantTable2.ConstantKeyValue(184))
+            LogNormalQuantile = Math.Exp(ConstantTable2.ConstantKeyValue(184))
         End If
     End Function
 
-    Public Function ExponentialLinkScaled(ByRef a As Double, ByRef b As Double, ByRef d As Double, ByRef e As Double) As Double
+    Public Function LogStudentTQuantile(ByRef a As Double, ByRef b As Double, ByRef d As Double, ByRef e As Double) As Double
         Dim f As Double = StudentTQuantile(a, e) * d + b
-        ' The same cap as ExponentialLink, applied to the StudentTQuantile result.
+        ' The same cap as LogNormalQuantile, applied to the StudentTQuantile result.
         If f < ConstantTable2.ConstantKeyValue(184) Then
-            ExponentialLinkScaled = Math.Exp(f)
+            LogStudentTQuantile = Math.Exp(f)
         Else
-            ExponentialLinkScaled = Math.Exp(ConstantTable2.ConstantKeyValue(184))
+            LogStudentTQuantile = Math.Exp(ConstantTable2.ConstantKeyValue(184))
         End If
     End Function
 

@@ -1261,9 +1261,9 @@ Friend Module PriorDistributionBuilder
                         NumericHelpers.SwapDoubleRefs(lower, upper)
                     End If
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantLow = ApproximationMath.ExponentialLink(probArg, mu, sigma)
+                    quantLow = ApproximationMath.LogNormalQuantile(probArg, mu, sigma)
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = ApproximationMath.ExponentialLink(probArg, mu, sigma)
+                    quantHigh = ApproximationMath.LogNormalQuantile(probArg, mu, sigma)
                     boundsMode = CInt(PriorParmsDbl(3))
                     Select Case boundsMode
                         Case 0
@@ -1342,9 +1342,9 @@ Friend Module PriorDistributionBuilder
                     Dim degFree As Double = PriorParmsDbl(3)
                     Dim kernel As Double
                     probArg = ConstantTable2.ConstantKeyValue(53)
-                    quantLow = ApproximationMath.ExponentialLinkScaled(probArg, mu, sigma, degFree)
+                    quantLow = ApproximationMath.LogStudentTQuantile(probArg, mu, sigma, degFree)
                     probArg = ConstantTable2.ConstantKeyValue(52)
-                    quantHigh = ApproximationMath.ExponentialLinkScaled(probArg, mu, sigma, degFree)
+                    quantHigh = ApproximationMath.LogStudentTQuantile(probArg, mu, sigma, degFree)
                     ' For log-t, PriorParmsDbl(3) holds the degrees of freedom. The bounds mode
                     ' and the user range ends therefore sit one slot later than for the
                     ' two-parameter priors: mode in 4, lower end in 5, upper end in 6.
