@@ -204,11 +204,11 @@ Partial Module ApproximationMath
         GammaDensity = Math.Exp((ty - ConstantTable2.ConstantKeyValue(0)) * Math.Log(a) - a / ConstantTable2.ConstantKeyValue(8) - (ty * Math.Log(ConstantTable2.ConstantKeyValue(8)) + NumericHelpers.LogGamma(ty)))
     End Function
 
-    Public Function SeriesTailProbability(ByVal a As Integer, ByVal b As Double, ByVal d As Double) As Double
+    Public Function PoissonCdfOrUpperTail(ByVal a As Integer, ByVal b As Double, ByVal d As Double) As Double
         If d <= ConstantTable2.ConstantKeyValue(5) Then
-            SeriesTailProbability = ConstantTable2.ConstantKeyValue(5)
+            PoissonCdfOrUpperTail = ConstantTable2.ConstantKeyValue(5)
         ElseIf b < ConstantTable2.ConstantKeyValue(5) Then
-            SeriesTailProbability = ConstantTable2.ConstantKeyValue(5)
+            PoissonCdfOrUpperTail = ConstantTable2.ConstantKeyValue(5)
         Else
             Dim e, p, bx As Double
             Dim t As Double
@@ -252,7 +252,7 @@ Partial Module ApproximationMath
             If e > ConstantTable2.ConstantKeyValue(0) Then
                 e = ConstantTable2.ConstantKeyValue(0)
             End If
-            SeriesTailProbability = e
+            PoissonCdfOrUpperTail = e
         End If
     End Function
 

@@ -177,26 +177,26 @@ Module PanelSolver
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                         Case ConstantTable2.ConstantHashValue(2)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
                             ' Capped so the critical count reported never exceeds the sample size.
                             If failures > sampleSize Then
                                 failures = sampleSize
                             End If
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
                         Case Else
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
-                            lowerTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
-                            lowerValue = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                            lowerTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
+                            lowerValue = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                             upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                             If upperFailures > sampleSize Then
                                 upperFailures = sampleSize
                             End If
-                            upperTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
-                            upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
+                            upperTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
+                            upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
                             actualAlpha = lowerTail + upperTail
                             actualBeta = upperValue - lowerValue
                     End Select
@@ -528,12 +528,12 @@ Module PanelSolver
                                 If upperFailures > size Then
                                     upperFailures = size
                                 End If
-                                actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaNull) + ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
+                                actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull) + ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
                                 ' Beta is only checked when the combined two-tail alpha at this
                                 ' size is under the target.
                                 If actualAlpha < alpha Then
-                                    lowerValue = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
-                                    upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
+                                    lowerValue = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                                    upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
                                     actualBeta = upperValue - lowerValue
                                     If actualBeta < beta Then
                                         sampleSize = size
@@ -675,9 +675,9 @@ Module PanelSolver
                         Case ConstantTable2.ConstantHashValue(1)
                             failures = ConstantTable2.ConstantKeyValue(9)
                             For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                                actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), count, lambdaNull)
+                                actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), count, lambdaNull)
                                 If actualAlpha < alpha Then
-                                    actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), count, lambdaAlternative)
+                                    actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), count, lambdaAlternative)
                                     If actualBeta < beta Then
                                         failures = count
                                         Exit For
@@ -687,9 +687,9 @@ Module PanelSolver
                         Case ConstantTable2.ConstantHashValue(2)
                             failures = ConstantTable2.ConstantKeyValue(9)
                             For count = ConstantTable2.ConstantKeyValue(0) To sampleSize Step ConstantTable2.ConstantKeyValue(0)
-                                actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), count, lambdaNull)
+                                actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), count, lambdaNull)
                                 If actualAlpha < alpha Then
-                                    actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), count, lambdaAlternative)
+                                    actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), count, lambdaAlternative)
                                     If actualBeta < beta Then
                                         failures = count
                                         Exit For
@@ -984,12 +984,12 @@ Module PanelSolver
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
                             ' The value returned here is used as an expected failure count lambda.
                             ' The mean then follows from lambda = sampleSize * testDuration /
                             ' mean.
                             probAlternative = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(0), failures, ConstantTable2.ConstantKeyValue(0) - beta)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, probAlternative)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, probAlternative)
                             If probAlternative > ConstantTable2.ConstantKeyValue(5) Then
                                 ' For example, 10 units run for 200 hours with lambda 4 give a
                                 ' mean of 500.
@@ -999,9 +999,9 @@ Module PanelSolver
                             End If
                         Case ConstantTable2.ConstantHashValue(2)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
                             probAlternative = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), failures, ConstantTable2.ConstantKeyValue(0) - beta)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, probAlternative)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, probAlternative)
                             If probAlternative > ConstantTable2.ConstantKeyValue(5) Then
                                 meanAlternative = sampleSize * testDuration / probAlternative
                             Else
@@ -1009,9 +1009,9 @@ Module PanelSolver
                             End If
                         Case Else
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
-                            lowerTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
+                            lowerTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
                             upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
-                            upperTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
+                            upperTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
                             actualAlpha = lowerTail + upperTail
                             ' This is the with-replacement layout for the two-sided search: both
                             ' critical counts and beta, with no sample size or means.
@@ -1031,8 +1031,8 @@ Module PanelSolver
                                 probAlternative = NumericalMethods.SearchRoot(ConstantTable2.ConstantHashValue(26), ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(206), lambdaNull * ConstantTable2.ConstantKeyValue(98), ConstantTable2.ConstantKeyValue(29), values, statusCode, form)
                             End If
                             If probAlternative > ConstantTable2.ConstantKeyValue(5) Then
-                                lowerValue = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, probAlternative)
-                                upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, probAlternative)
+                                lowerValue = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, probAlternative)
+                                upperValue = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, probAlternative)
                                 actualBeta = upperValue - lowerValue
                                 If probAlternative > ConstantTable2.ConstantKeyValue(5) Then
                                     meanAlternative = sampleSize * testDuration / probAlternative
@@ -1233,12 +1233,12 @@ Module PanelSolver
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                             ' The value returned here is used as the expected failure count under
                             ' the null. meanNull then follows as sampleSize * testDuration over
                             ' it.
                             combined = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(0), failures, alpha)
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, combined)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, combined)
                             If combined > ConstantTable2.ConstantKeyValue(5) Then
                                 meanNull = sampleSize * testDuration / combined
                             Else
@@ -1246,9 +1246,9 @@ Module PanelSolver
                             End If
                         Case ConstantTable2.ConstantHashValue(2)
                             failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
-                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
+                            actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
                             combined = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), failures, alpha)
-                            actualAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), failures, combined)
+                            actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, combined)
                             If combined > ConstantTable2.ConstantKeyValue(5) Then
                                 meanNull = sampleSize * testDuration / combined
                             Else
@@ -1260,7 +1260,7 @@ Module PanelSolver
                             ' other, the upper count is set and the lower count is pulled inward.
                             If searchFlag = 0 Then
                                 failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
-                                lowerBetaTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                                lowerBetaTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                                 ' Whatever beta the lower tail does not use is given to the upper
                                 ' tail. Math.Abs keeps that amount non-negative if the lower tail
                                 ' already exceeds beta.
@@ -1276,12 +1276,12 @@ Module PanelSolver
                                 ' moved ConstantKeyValue(106) from its start, so it cannot run
                                 ' forever.
                                 Do
-                                    upperBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
+                                    upperBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
                                     actualBeta = upperBetaTail - lowerBetaTail
                                     upperEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), upperFailures, alpha / ConstantTable2.ConstantKeyValue(8))
                                     combined = (lowerEstimate + upperEstimate) / ConstantTable2.ConstantKeyValue(8)
-                                    lowerAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, combined)
-                                    upperAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, combined)
+                                    lowerAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, combined)
+                                    upperAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, combined)
                                     actualAlpha = lowerAlpha + upperAlpha
                                     If actualAlpha > alpha Then
                                         upperFailures = upperFailures + ConstantTable2.ConstantKeyValue(0)
@@ -1289,7 +1289,7 @@ Module PanelSolver
                                 Loop While actualAlpha > alpha And Math.Abs(upperFailures - startFailures) < ConstantTable2.ConstantKeyValue(106)
                             Else
                                 upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
-                                upperBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
+                                upperBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
                                 lowerBetaTail = Math.Abs(beta - upperBetaTail)
                                 failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), lowerBetaTail, lambdaAlternative)
                                 upperEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), upperFailures, alpha / ConstantTable2.ConstantKeyValue(8))
@@ -1297,12 +1297,12 @@ Module PanelSolver
                                 ' stepped down while alpha stays above target, and the loop stops
                                 ' when alpha is met or the count drops below ConstantKeyValue(5).
                                 Do
-                                    lowerBetaTail = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
+                                    lowerBetaTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                                     actualBeta = upperBetaTail - lowerBetaTail
                                     lowerEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(0), failures, alpha / ConstantTable2.ConstantKeyValue(8))
                                     combined = (lowerEstimate + upperEstimate) / ConstantTable2.ConstantKeyValue(8)
-                                    lowerAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(0), failures, combined)
-                                    upperAlpha = ApproximationMath.SeriesTailProbability(ConstantTable2.ConstantHashValue(1), upperFailures, combined)
+                                    lowerAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, combined)
+                                    upperAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, combined)
                                     actualAlpha = lowerAlpha + upperAlpha
                                     If actualAlpha > alpha Then
                                         failures = failures - ConstantTable2.ConstantKeyValue(0)
