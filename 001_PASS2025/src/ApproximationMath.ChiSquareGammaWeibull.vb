@@ -256,7 +256,7 @@ Partial Module ApproximationMath
         End If
     End Function
 
-    Public Function GammaSeriesCdf(ByVal a As Integer, ByVal b As Double, ByVal d As Double) As Double
+    Public Function PoissonCriticalCount(ByVal a As Integer, ByVal b As Double, ByVal d As Double) As Double
         Dim c, bx, t, i, msg, j, end1 As Double
         c = ConstantTable2.ConstantKeyValue(5)
         Select Case a
@@ -304,7 +304,7 @@ Partial Module ApproximationMath
         If c < ConstantTable2.ConstantKeyValue(5) Then
             c = ConstantTable2.ConstantKeyValue(5)
         End If
-        GammaSeriesCdf = c
+        PoissonCriticalCount = c
     End Function
 
     Public Function WeibullDistributionCdf(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double

@@ -176,11 +176,11 @@ Module PanelSolver
                     lambdaAlternative = sampleSize * testDuration / meanAlternative
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
                             actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                         Case ConstantTable2.ConstantHashValue(2)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
                             ' Capped so the critical count reported never exceeds the sample size.
                             If failures > sampleSize Then
                                 failures = sampleSize
@@ -188,10 +188,10 @@ Module PanelSolver
                             actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
                         Case Else
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                             lowerTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
                             lowerValue = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
-                            upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                            upperFailures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                             If upperFailures > sampleSize Then
                                 upperFailures = sampleSize
                             End If
@@ -523,8 +523,8 @@ Module PanelSolver
                                 lambdaAlternative = size * testDuration
                                 lambdaNull = lambdaAlternative / meanNull
                                 lambdaAlternative /= meanAlternative
-                                failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
-                                upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                                failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                                upperFailures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                                 If upperFailures > size Then
                                     upperFailures = size
                                 End If
@@ -983,7 +983,7 @@ Module PanelSolver
                     lambdaNull = sampleSize * testDuration / meanNull
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), alpha, lambdaNull)
                             actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
                             ' The value returned here is used as an expected failure count lambda.
                             ' The mean then follows from lambda = sampleSize * testDuration /
@@ -998,7 +998,7 @@ Module PanelSolver
                                 meanAlternative = ConstantTable2.ConstantKeyValue(9)
                             End If
                         Case ConstantTable2.ConstantHashValue(2)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), alpha, lambdaNull)
                             actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaNull)
                             probAlternative = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), failures, ConstantTable2.ConstantKeyValue(0) - beta)
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, probAlternative)
@@ -1008,9 +1008,9 @@ Module PanelSolver
                                 meanAlternative = ConstantTable2.ConstantKeyValue(9)
                             End If
                         Case Else
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                             lowerTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaNull)
-                            upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
+                            upperFailures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), alpha / ConstantTable2.ConstantKeyValue(8), lambdaNull)
                             upperTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaNull)
                             actualAlpha = lowerTail + upperTail
                             ' This is the with-replacement layout for the two-sided search: both
@@ -1232,7 +1232,7 @@ Module PanelSolver
                     lambdaAlternative = sampleSize * testDuration / meanAlternative
                     Select Case hypothesis
                         Case ConstantTable2.ConstantHashValue(1)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                             ' The value returned here is used as the expected failure count under
                             ' the null. meanNull then follows as sampleSize * testDuration over
@@ -1245,7 +1245,7 @@ Module PanelSolver
                                 meanNull = ConstantTable2.ConstantKeyValue(9)
                             End If
                         Case ConstantTable2.ConstantHashValue(2)
-                            failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
+                            failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
                             actualBeta = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, lambdaAlternative)
                             combined = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), failures, alpha)
                             actualAlpha = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), failures, combined)
@@ -1259,13 +1259,13 @@ Module PanelSolver
                             ' count is set from beta and the upper count is pushed outward. In the
                             ' other, the upper count is set and the lower count is pulled inward.
                             If searchFlag = 0 Then
-                                failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
+                                failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
                                 lowerBetaTail = ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(0), failures, lambdaAlternative)
                                 ' Whatever beta the lower tail does not use is given to the upper
                                 ' tail. Math.Abs keeps that amount non-negative if the lower tail
                                 ' already exceeds beta.
                                 upperBetaTail = Math.Abs(beta - lowerBetaTail)
-                                upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), upperBetaTail, lambdaAlternative)
+                                upperFailures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), upperBetaTail, lambdaAlternative)
                                 lowerEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(0), failures, alpha / ConstantTable2.ConstantKeyValue(8))
                                 ' startFailures records where the upward scan began, so the step
                                 ' bound in the loop condition is measured from it.
@@ -1288,10 +1288,10 @@ Module PanelSolver
                                     End If
                                 Loop While actualAlpha > alpha And Math.Abs(upperFailures - startFailures) < ConstantTable2.ConstantKeyValue(106)
                             Else
-                                upperFailures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
+                                upperFailures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantKeyValue(0) - beta, lambdaAlternative)
                                 upperBetaTail = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.PoissonCdfOrUpperTail(ConstantTable2.ConstantHashValue(1), upperFailures, lambdaAlternative)
                                 lowerBetaTail = Math.Abs(beta - upperBetaTail)
-                                failures = ApproximationMath.GammaSeriesCdf(ConstantTable2.ConstantHashValue(0), lowerBetaTail, lambdaAlternative)
+                                failures = ApproximationMath.PoissonCriticalCount(ConstantTable2.ConstantHashValue(0), lowerBetaTail, lambdaAlternative)
                                 upperEstimate = ProbabilityFunctions2.ComputeBivariateProbability(ConstantTable2.ConstantHashValue(1), upperFailures, alpha / ConstantTable2.ConstantKeyValue(8))
                                 ' This is the mirror of the other branch. The lower count is
                                 ' stepped down while alpha stays above target, and the loop stops

@@ -379,9 +379,9 @@ Partial Module PoissonSolver6
             Case 1 'Upper
 
                 Target = 1 - Alpha
-                ' For the upper tail, the result is one above the GammaSeriesCdf value at 1 -
+                ' For the upper tail, the result is one above the PoissonCriticalCount value at 1 -
                 ' Alpha; RefreshPowerValues uses it without adjusting.
-                ComputeCriticalValue = ApproximationMath.GammaSeriesCdf(0, Target, LambdaN) + 1
+                ComputeCriticalValue = ApproximationMath.PoissonCriticalCount(0, Target, LambdaN) + 1
 
         End Select
 
