@@ -376,18 +376,18 @@ Partial Module ApproximationMath
         ComplementaryLogLogTransform = b
     End Function
 
-    Public Function BetaSeriesSum(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
+    Public Function NegativeBinomialCdf(ByRef a As Double, ByRef b As Double, ByRef d As Double) As Double
         Dim e, p As Double
         ' d must lie strictly between key 5 and key 0. Values at the ends return those ends
         ' directly.
         If b < ConstantTable2.ConstantKeyValue(0) Then
-            BetaSeriesSum = ConstantTable2.ConstantKeyValue(5)
+            NegativeBinomialCdf = ConstantTable2.ConstantKeyValue(5)
         ElseIf d <= ConstantTable2.ConstantKeyValue(5) Then
-            BetaSeriesSum = ConstantTable2.ConstantKeyValue(5)
+            NegativeBinomialCdf = ConstantTable2.ConstantKeyValue(5)
         ElseIf d >= ConstantTable2.ConstantKeyValue(0) Then
-            BetaSeriesSum = ConstantTable2.ConstantKeyValue(0)
+            NegativeBinomialCdf = ConstantTable2.ConstantKeyValue(0)
         ElseIf a < ConstantTable2.ConstantKeyValue(5) Then
-            BetaSeriesSum = ConstantTable2.ConstantKeyValue(5)
+            NegativeBinomialCdf = ConstantTable2.ConstantKeyValue(5)
         Else
             Dim bx, t As Double
             t = System.Math.Log(ConstantTable2.ConstantKeyValue(0) - d)
@@ -404,7 +404,7 @@ Partial Module ApproximationMath
                     e += p
                 Next c
             End If
-            BetaSeriesSum = e
+            NegativeBinomialCdf = e
         End If
     End Function
 
