@@ -58,7 +58,7 @@ Partial Module ApproximationMath
     ''' handles special cases directly, uses an approximation for large samples when the weights
     ''' collapse, and otherwise sums a series of beta ratios.
     ''' </summary>
-    Public Function EvaluateConvergingSum(ByRef sampleR As Double, ByRef sampleSize As Double, ByRef rho As Double) As Double
+    Public Function CorrelationCoefficientCdf(ByRef sampleR As Double, ByRef sampleSize As Double, ByRef rho As Double) As Double
         Dim result As Double, ratioB As Double, shapeA As Double, termB As Double, termA As Double, twiceIndex As Double, increment As Double, scale As Double
         Dim converged As Integer
         Dim index As Double, total As Double, complement As Double, betaTail As Double, shapeB As Double, betaValue As Double, betaArg As Double
@@ -171,7 +171,7 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Bisection for the sampleR at which EvaluateConvergingSum equals target. The result is a
+    ''' Bisection for the sampleR at which CorrelationCoefficientCdf equals target. The result is a
     ''' Double boxed in an Object, so callers must convert it.
     ''' </summary>
     Public Function FindRootBisection(ByRef target As Double, ByRef sampleSize As Double, ByRef rho As Double) As Object
@@ -200,7 +200,7 @@ Partial Module ApproximationMath
                 boundA = ConstantTable2.ConstantKeyValue(0)
                 While Abs(target - value) > GlobalState.Epsilon And iterations <= maxIterations
                     midpoint = (boundA + boundB) / ConstantTable2.ConstantKeyValue(8)
-                    value = EvaluateConvergingSum(midpoint, sampleSize, rho)
+                    value = CorrelationCoefficientCdf(midpoint, sampleSize, rho)
                     iterations = iterations + ConstantTable2.ConstantHashValue(1)
                     ' Moving boundB on a low value assumes the sum rises as the midpoint moves
                     ' toward boundA. A function ordered the other way would push the bracket away

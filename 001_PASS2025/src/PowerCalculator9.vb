@@ -338,14 +338,14 @@ Module PowerCalculator9
         Select Case HypoType
             Case ConstantTable2.ConstantHashValue(1)
                 ' ShapeB is passed before ShapeA, so swapping the arguments changes the result.
-                Result = ApproximationMath.EvaluateConvergingSum(OneSidedValue, ShapeB, ShapeA)
+                Result = ApproximationMath.CorrelationCoefficientCdf(OneSidedValue, ShapeB, ShapeA)
                 Complement = ConstantTable2.ConstantKeyValue(0) - Result
             Case ConstantTable2.ConstantHashValue(2)
-                Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.EvaluateConvergingSum(OneSidedValue, ShapeB, ShapeA)
+                Result = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.CorrelationCoefficientCdf(OneSidedValue, ShapeB, ShapeA)
                 Complement = ConstantTable2.ConstantKeyValue(0) - Result
             Case Else
-                LowerSum = ApproximationMath.EvaluateConvergingSum(LowerValue, ShapeB, ShapeA)
-                UpperSum = ApproximationMath.EvaluateConvergingSum(UpperValue, ShapeB, ShapeA)
+                LowerSum = ApproximationMath.CorrelationCoefficientCdf(LowerValue, ShapeB, ShapeA)
+                UpperSum = ApproximationMath.CorrelationCoefficientCdf(UpperValue, ShapeB, ShapeA)
                 Result = UpperSum - LowerSum
                 Complement = ConstantTable2.ConstantKeyValue(0) - Result
         End Select

@@ -116,7 +116,7 @@ Module SolverMath
                 searchLower = (lowBound + highBound) / ConstantTable2.ConstantKeyValue(8)
                 ' This search keeps the half where the complement of the sum exceeds halfAlpha.
                 ' The second search tests the sum itself.
-                If ConstantTable2.ConstantKeyValue(0) - ApproximationMath.EvaluateConvergingSum(r, sampleSize, searchLower) > halfAlpha Then
+                If ConstantTable2.ConstantKeyValue(0) - ApproximationMath.CorrelationCoefficientCdf(r, sampleSize, searchLower) > halfAlpha Then
                     lowBound = searchLower
                 Else
                     highBound = searchLower
@@ -132,7 +132,7 @@ Module SolverMath
             iteration = ConstantTable2.ConstantHashValue(1)
             Do
                 searchUpper = (lowBound + highBound) / ConstantTable2.ConstantKeyValue(8)
-                If ApproximationMath.EvaluateConvergingSum(r, sampleSize, searchUpper) > halfAlpha Then
+                If ApproximationMath.CorrelationCoefficientCdf(r, sampleSize, searchUpper) > halfAlpha Then
                     highBound = searchUpper
                 Else
                     lowBound = searchUpper
