@@ -174,7 +174,7 @@ Partial Module ApproximationMath
     ''' Bisection for the sampleR at which CorrelationCoefficientCdf equals target. The result is a
     ''' Double boxed in an Object, so callers must convert it.
     ''' </summary>
-    Public Function FindRootBisection(ByRef target As Double, ByRef sampleSize As Double, ByRef rho As Double) As Object
+    Public Function CorrelationCoefficientInverseCdf(ByRef target As Double, ByRef sampleSize As Double, ByRef rho As Double) As Object
         Dim result As Object = Nothing
         Dim midpoint As Double
         Dim iterations As Integer
@@ -338,7 +338,7 @@ Partial Module ApproximationMath
                 midpoint = (boundA + boundB) / ConstantTable2.ConstantKeyValue(8)
                 value = SquaredMultipleCorrelationCdf(sampleSize, predictors, midpoint, effect, tolerance, maxTerms)
                 iterations = iterations + ConstantTable2.ConstantHashValue(1)
-                ' As in FindRootBisection, a low value moves boundB, so the search assumes the
+                ' As in CorrelationCoefficientInverseCdf, a low value moves boundB, so the search assumes the
                 ' tail rises toward boundA.
                 If value < target Then
                     boundB = midpoint

@@ -366,15 +366,15 @@ Module PowerCalculator9
         Select Case AltHypo
             Case 1
                 AlphaUsed = ConstantTable2.ConstantKeyValue(0) - Alpha
-                CriticalValue = CDbl(ApproximationMath.FindRootBisection(AlphaUsed, Df1, Df2))
+                CriticalValue = CDbl(ApproximationMath.CorrelationCoefficientInverseCdf(AlphaUsed, Df1, Df2))
             Case 2
                 AlphaUsed = Alpha
-                CriticalValue = CDbl(ApproximationMath.FindRootBisection(AlphaUsed, Df1, Df2))
+                CriticalValue = CDbl(ApproximationMath.CorrelationCoefficientInverseCdf(AlphaUsed, Df1, Df2))
             Case 0, 3
                 AlphaUsed = Alpha / ConstantTable2.ConstantKeyValue(8)
-                LowerCritical = CDbl(ApproximationMath.FindRootBisection(AlphaUsed, Df1, Df2))
+                LowerCritical = CDbl(ApproximationMath.CorrelationCoefficientInverseCdf(AlphaUsed, Df1, Df2))
                 NegAlpha = ConstantTable2.ConstantKeyValue(0) - AlphaUsed
-                UpperCritical = CDbl(ApproximationMath.FindRootBisection(NegAlpha, Df1, Df2))
+                UpperCritical = CDbl(ApproximationMath.CorrelationCoefficientInverseCdf(NegAlpha, Df1, Df2))
                 ' After this swap LowerCritical is never above UpperCritical.
                 If LowerCritical > UpperCritical Then
                     NumericHelpers.SwapDoubleRefs(LowerCritical, UpperCritical)
