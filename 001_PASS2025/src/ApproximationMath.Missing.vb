@@ -102,7 +102,7 @@ Partial Module ApproximationMath
     ''' the scale s, whose density is that of sqrt(chi-square(df) / df); above 25000 degrees of
     ''' freedom the scale is taken as 1. Both integrals use Simpson's rule.
     ''' </summary>
-    Public Function EvaluateProbability(ByVal q As Double, ByVal groups As Double, ByVal df As Double) As Double
+    Public Function StudentizedRangeCdf(ByVal q As Double, ByVal groups As Double, ByVal df As Double) As Double
         If q <= 0.0 Or groups < 2.0 Or df < 1.0 Then Return 0.0
         If df > 25000.0 Then Return StudentizedRangeInfiniteDf(q, groups)
 

@@ -230,8 +230,8 @@ Partial Module ApproximationMath
         halfWidth = ConstantTable2.ConstantKeyValue(73) + x * ConstantTable2.ConstantKeyValue(11) - Math.Log(effDf) - ConstantTable2.ConstantKeyValue(0) / Math.Sqrt(x)
         If (halfWidth < ConstantTable2.ConstantKeyValue(5)) Or (x < ConstantTable2.ConstantKeyValue(0)) Then
             ' When the window is empty or x is below ConstantKeyValue(0), the quadrature is
-            ' skipped and the complement of EvaluateProbability is returned instead.
-            NoncentralGammaLogProbability = ConstantTable2.ConstantKeyValue(0) - EvaluateProbability(x, p, n) : Exit Function
+            ' skipped and the complement of StudentizedRangeCdf is returned instead.
+            NoncentralGammaLogProbability = ConstantTable2.ConstantKeyValue(0) - StudentizedRangeCdf(x, p, n) : Exit Function
         End If
 
         If halfWidth < ConstantTable2.ConstantKeyValue(278) Then halfWidth = ConstantTable2.ConstantKeyValue(278)
@@ -307,7 +307,7 @@ Partial Module ApproximationMath
         NoncentralGammaLogProbability = outerSum
     End Function
     ''' <summary>
-    ''' Secant iteration on EvaluateProbability, starting from ComputeLogLikelihood. Out-of-range
+    ''' Secant iteration on StudentizedRangeCdf, starting from ComputeLogLikelihood. Out-of-range
     ''' cdf returns ConstantKeyValue(9), while bad p or ndf returns ConstantKeyValue(5), so callers
     ''' can tell the two apart.
     ''' </summary>
@@ -336,7 +336,7 @@ Partial Module ApproximationMath
 
         'Find bounds for the root
         x1 = ComputeLogLikelihood(cdf, ndf, p)
-        y1 = EvaluateProbability(x1, ndf, p)
+        y1 = StudentizedRangeCdf(x1, ndf, p)
         xNew = x1
         FindRootSecantBrent = x1
         ' The starting guess is returned as is when it already meets tol.
@@ -357,7 +357,7 @@ Partial Module ApproximationMath
 
         'Use Secant method to find root
         For cy = 2 To maxCy
-            y2 = EvaluateProbability(x2, ndf, p)
+            y2 = StudentizedRangeCdf(x2, ndf, p)
             d2 = y1 - cdf
             d1 = y2 - cdf
             ' Equal residuals would divide by zero, so xNew then keeps its previous value.
