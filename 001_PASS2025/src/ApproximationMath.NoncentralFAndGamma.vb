@@ -188,7 +188,7 @@ Partial Module ApproximationMath
             NoncentralFQuantile = df2 / df1 * prob / (ConstantTable2.ConstantKeyValue(0) - prob)
         End If
     End Function
-    Function NoncentralGammaLogProbability(ByRef x As Double, ByRef p As Double, ByRef n As Double) As Double
+    Function StudentizedRangeUpperTail(ByRef x As Double, ByRef p As Double, ByRef n As Double) As Double
         'Compute the distribution function of the studentized range distribution
 
         Dim innerIdx As Integer
@@ -212,7 +212,7 @@ Partial Module ApproximationMath
         End If
 
         If x <= ConstantTable2.ConstantKeyValue(5) Then
-            NoncentralGammaLogProbability = ConstantTable2.ConstantKeyValue(0) : Exit Function
+            StudentizedRangeUpperTail = ConstantTable2.ConstantKeyValue(0) : Exit Function
         End If
 
         logConst = ConstantTable2.ConstantKeyValue(1241)
@@ -231,7 +231,7 @@ Partial Module ApproximationMath
         If (halfWidth < ConstantTable2.ConstantKeyValue(5)) Or (x < ConstantTable2.ConstantKeyValue(0)) Then
             ' When the window is empty or x is below ConstantKeyValue(0), the quadrature is
             ' skipped and the complement of StudentizedRangeCdf is returned instead.
-            NoncentralGammaLogProbability = ConstantTable2.ConstantKeyValue(0) - StudentizedRangeCdf(x, p, n) : Exit Function
+            StudentizedRangeUpperTail = ConstantTable2.ConstantKeyValue(0) - StudentizedRangeCdf(x, p, n) : Exit Function
         End If
 
         If halfWidth < ConstantTable2.ConstantKeyValue(278) Then halfWidth = ConstantTable2.ConstantKeyValue(278)
@@ -304,7 +304,7 @@ Partial Module ApproximationMath
         ' absorbs quadrature and rounding error.
         If outerSum < ConstantTable2.ConstantKeyValue(5) Then outerSum = ConstantTable2.ConstantKeyValue(5)
         If outerSum > ConstantTable2.ConstantKeyValue(0) Then outerSum = ConstantTable2.ConstantKeyValue(0)
-        NoncentralGammaLogProbability = outerSum
+        StudentizedRangeUpperTail = outerSum
     End Function
     ''' <summary>
     ''' Secant iteration on StudentizedRangeCdf, starting from ComputeLogLikelihood. Out-of-range
