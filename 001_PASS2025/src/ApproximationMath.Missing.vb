@@ -96,7 +96,7 @@ Partial Module ApproximationMath
     ''' <summary>
     ''' Distribution function of the studentized range: the probability that the range of groups
     ''' independent standard normal values, divided by an independent root-mean-square estimate
-    ''' with df degrees of freedom, is at most q. FindRootSecantBrent inverts it for the critical
+    ''' with df degrees of freedom, is at most q. StudentizedRangeQuantile inverts it for the critical
     ''' values of the multiple-comparison procedures. The range part
     ''' W(w) = groups * integral of phi(z) (Phi(z) - Phi(z - w))^(groups - 1) dz is integrated over
     ''' the scale s, whose density is that of sqrt(chi-square(df) / df); above 25000 degrees of

@@ -311,7 +311,7 @@ Partial Module ApproximationMath
     ''' cdf returns ConstantKeyValue(9), while bad p or ndf returns ConstantKeyValue(5), so callers
     ''' can tell the two apart.
     ''' </summary>
-    Function FindRootSecantBrent(ByRef cdf As Double, ByRef ndf As Integer, ByRef p As Double) As Double
+    Function StudentizedRangeQuantile(ByRef cdf As Double, ByRef ndf As Integer, ByRef p As Double) As Double
         ' cdf - the input cdf (probability) value.
         ' ndf - the input numerator degrees of freedom
 
@@ -323,7 +323,7 @@ Partial Module ApproximationMath
 
         maxCy = ConstantTable2.ConstantHashValue(65)
         tol = ConstantTable2.ConstantKeyValue(32)
-        FindRootSecantBrent = ConstantTable2.ConstantKeyValue(5)
+        StudentizedRangeQuantile = ConstantTable2.ConstantKeyValue(5)
         xNew = ConstantTable2.ConstantKeyValue(5)
 
         If (p < ConstantTable2.ConstantKeyValue(0)) Or (ndf < 2) Then
@@ -331,14 +331,14 @@ Partial Module ApproximationMath
         End If
 
         If (cdf < ConstantTable2.ConstantKeyValue(5)) Or (cdf > ConstantTable2.ConstantKeyValue(0)) Then
-            FindRootSecantBrent = ConstantTable2.ConstantKeyValue(9) : Exit Function
+            StudentizedRangeQuantile = ConstantTable2.ConstantKeyValue(9) : Exit Function
         End If
 
         'Find bounds for the root
         x1 = ComputeLogLikelihood(cdf, ndf, p)
         y1 = StudentizedRangeCdf(x1, ndf, p)
         xNew = x1
-        FindRootSecantBrent = x1
+        StudentizedRangeQuantile = x1
         ' The starting guess is returned as is when it already meets tol.
         If Math.Abs(y1 - cdf) < tol Then Exit Function
 
@@ -364,7 +364,7 @@ Partial Module ApproximationMath
             If d1 - d2 <> ConstantTable2.ConstantKeyValue(5) Then
                 xNew = (d1 * x1 - d2 * x2) / (d1 - d2)
             End If
-            FindRootSecantBrent = xNew
+            StudentizedRangeQuantile = xNew
             ' The point with the smaller residual is kept as the anchor for the next secant step.
             If Math.Abs(d2) >= Math.Abs(d1) Then
                 x1 = x2 : y1 = y2
@@ -373,7 +373,7 @@ Partial Module ApproximationMath
             ' the last xNew is returned without any convergence.
             If Math.Abs(y1 - cdf) < tol * ConstantTable2.ConstantKeyValue(154) Then Exit Function
             x2 = xNew
-            FindRootSecantBrent = xNew
+            StudentizedRangeQuantile = xNew
         Next
     End Function
     Function RegularizedLowerGamma(ByRef x As Double, ByRef a As Double) As Double

@@ -161,7 +161,7 @@ Module PowerSimulator
             For i = 1 To 1
                 For ii = i + 1 To sd.NGroups
                     Df = m1.Sizes(i) + m1.Sizes(ii) - ConstantTable2.ConstantKeyValue(8)
-                    PMtx(i, ii) = ApproximationMath.FindRootSecantBrent(1 - sd.Alpha, sd.NGroups, Df)
+                    PMtx(i, ii) = ApproximationMath.StudentizedRangeQuantile(1 - sd.Alpha, sd.NGroups, Df)
                     PMtx(ii, i) = PMtx(i, ii)
                 Next 'ii
             Next 'i

@@ -13,7 +13,7 @@ Module QuantileHelpers
             Select Case EL
                 Case 0
                     DELTAT = DBAR - SD
-                    PSMALL(EL) = ApproximationMath.FindRootSecantBrent(ConstantTable2.ConstantKeyValue(0) - TMUC, SD, DELTAT)
+                    PSMALL(EL) = ApproximationMath.StudentizedRangeQuantile(ConstantTable2.ConstantKeyValue(0) - TMUC, SD, DELTAT)
                 Case 1
                     RAWT = TMUC / (SD * (SD - ConstantTable2.ConstantHashValue(1)))
                     PSMALL(EL) = ApproximationMath.StandardNormalQuantile(ConstantTable2.ConstantKeyValue(0) - RAWT)

@@ -101,7 +101,7 @@ Partial Module SimulationHelpers
             For Grp1 = 1 To Setup.NGroups - 1
                 For k = Grp1 + 1 To Setup.NGroups
                     NTotal = Sim.Sizes(Grp1) + Sim.Sizes(k) - 2
-                    CritQ(Grp1, k) = ApproximationMath.FindRootSecantBrent(1 - Setup.Alpha, Setup.NGroups, NTotal)
+                    CritQ(Grp1, k) = ApproximationMath.StudentizedRangeQuantile(1 - Setup.Alpha, Setup.NGroups, NTotal)
                     CritQ(k, Grp1) = CritQ(Grp1, k)
                 Next k
             Next Grp1

@@ -631,7 +631,7 @@ Module SimulationMath
                                 Else
                                     welchDf = sizes(first) + sizes(second) - ConstantTable2.ConstantKeyValue(8)
                                 End If
-                                critValue = ApproximationMath.FindRootSecantBrent(ConstantTable2.ConstantKeyValue(0) - alpha, groups, welchDf)
+                                critValue = ApproximationMath.StudentizedRangeQuantile(ConstantTable2.ConstantKeyValue(0) - alpha, groups, welchDf)
                             End If
                             If testStat <= critValue Then
                                 details(method).PCount(first, second) += 1
