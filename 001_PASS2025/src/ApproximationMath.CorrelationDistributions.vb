@@ -501,7 +501,7 @@ Partial Module ApproximationMath
     ''' Approximation built from a quantile at a level-derived probability, with extra terms when
     ''' size is below threshold.
     ''' </summary>
-    Public Function ComputeLogLikelihood(ByRef level As Double, ByRef count As Integer, ByRef size As Double) As Double
+    Public Function StudentizedRangeQuantileApprox(ByRef level As Double, ByRef count As Integer, ByRef size As Double) As Double
         Dim result As Double, slope As Double, quantile As Double, offset As Double, correctionB As Double, correctionA As Double, factor As Double
         Dim threshold As Double = ConstantTable2.ConstantKeyValue(1237)
         Dim baseValue As Double = ConstantTable2.ConstantKeyValue(10442)

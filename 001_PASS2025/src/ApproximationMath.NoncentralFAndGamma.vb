@@ -189,7 +189,7 @@ Partial Module ApproximationMath
         End If
     End Function
     Function StudentizedRangeUpperTail(ByRef x As Double, ByRef p As Double, ByRef n As Double) As Double
-        'Compute the distribution function of the studentized range distribution
+        'Compute the upper tail (one minus the distribution function) of the studentized range distribution
 
         Dim innerIdx As Integer
         Dim logTwoP As Double, innerWeight As Double, innerStep As Double, halfPoint As Double
@@ -307,7 +307,7 @@ Partial Module ApproximationMath
         StudentizedRangeUpperTail = outerSum
     End Function
     ''' <summary>
-    ''' Secant iteration on StudentizedRangeCdf, starting from ComputeLogLikelihood. Out-of-range
+    ''' Secant iteration on StudentizedRangeCdf, starting from StudentizedRangeQuantileApprox. Out-of-range
     ''' cdf returns ConstantKeyValue(9), while bad p or ndf returns ConstantKeyValue(5), so callers
     ''' can tell the two apart.
     ''' </summary>
@@ -335,7 +335,7 @@ Partial Module ApproximationMath
         End If
 
         'Find bounds for the root
-        x1 = ComputeLogLikelihood(cdf, ndf, p)
+        x1 = StudentizedRangeQuantileApprox(cdf, ndf, p)
         y1 = StudentizedRangeCdf(x1, ndf, p)
         xNew = x1
         StudentizedRangeQuantile = x1
@@ -353,7 +353,7 @@ Partial Module ApproximationMath
 
         If y2 < ConstantTable2.ConstantKeyValue(5) Then y2 = ConstantTable2.ConstantKeyValue(5)
         If y2 > ConstantTable2.ConstantKeyValue(0) Then y2 = ConstantTable2.ConstantKeyValue(98)
-        x2 = ComputeLogLikelihood(y2, ndf, p)
+        x2 = StudentizedRangeQuantileApprox(y2, ndf, p)
 
         'Use Secant method to find root
         For cy = 2 To maxCy
