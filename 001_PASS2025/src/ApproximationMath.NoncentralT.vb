@@ -327,7 +327,7 @@ Partial Module ApproximationMath
     ''' It starts at entry 51 and steps outward by entry 8 until the target is bracketed, then
     ''' bisects.
     ''' </summary>
-    Public Function FindBoundaryA(ByRef probability As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTQuantileWholeDegrees(ByRef probability As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim upper, lower As Double
         Dim count As Integer
         Dim current, estimate As Double
@@ -397,10 +397,10 @@ Partial Module ApproximationMath
     End Function
 
     ''' <summary>
-    ''' Same search as FindBoundaryA, but through NoncentralTCdf, so fractional degrees
+    ''' Same search as NoncentralTQuantileWholeDegrees, but through NoncentralTCdf, so fractional degrees
     ''' are accepted.
     ''' </summary>
-    Public Function FindBoundaryB(ByRef probability As Double, ByRef degrees As Double, ByRef shift As Double) As Double
+    Public Function NoncentralTQuantile(ByRef probability As Double, ByRef degrees As Double, ByRef shift As Double) As Double
         Dim upper, lower As Double
         Dim count As Integer
         Dim current, estimate As Double

@@ -55,8 +55,8 @@ Module BoundsSolver
             Z = ApproximationMath.StandardNormalQuantile(drp_Fw)
             Nc = Math.Sqrt(drp_Ni) * Z
             A = 1 - R
-            Upper = ApproximationMath.FindBoundaryB(A, D, Nc)
-            Lower = ApproximationMath.FindBoundaryB(R, D, Nc)
+            Upper = ApproximationMath.NoncentralTQuantile(A, D, Nc)
+            Lower = ApproximationMath.NoncentralTQuantile(R, D, Nc)
             ' The width is the spread between the boundaries at R and 1 - R for noncentrality
             ' sqrt(n)*Z, scaled by drp_Pr / (TT * sqrt(n)).
             drp_Pw = (Upper - Lower) * drp_Pr / (TT * Math.Sqrt(drp_Ni))

@@ -46,8 +46,8 @@ Module HydraulicCalculator
             Dim cbdx15, cbd15, cbd20, FMbm As Double
             cbdx15 = Math.Sqrt(AlCa) * Fwsm15
             Dim Dgsca As Double = ConstantTable2.ConstantKeyValue(0) - DalCa
-            cbd20 = ApproximationMath.FindBoundaryB(Dgsca, Falca, cbdx15)
-            cbd15 = ApproximationMath.FindBoundaryB(DalCa, Falca, cbdx15)
+            cbd20 = ApproximationMath.NoncentralTQuantile(Dgsca, Falca, cbdx15)
+            cbd15 = ApproximationMath.NoncentralTQuantile(DalCa, Falca, cbdx15)
             FMbm = ApproximationMath.ChiSquareInverseCdf(cbdx, Falca)
             ' Math.Abs makes G independent of which boundary is larger.
             G = Fgs * Math.Abs(cbd20 - cbd15) * Math.Sqrt(FMbm / (AlCa * Falca))
@@ -79,8 +79,8 @@ Module HydraulicCalculator
             ' Here cbd15 holds the complement that CalculateG calls Dgsca, and CbdS5 matches
             ' CalculateG's cbd15. So cbd20 - CbdS5 is the same gap.
             Dim cbd15 As Double = ConstantTable2.ConstantKeyValue(0) - DalCa
-            Dim cbd20 As Double = ApproximationMath.FindBoundaryB(cbd15, Falca, cbdx15)
-            Dim CbdS5 As Double = ApproximationMath.FindBoundaryB(DalCa, Falca, cbdx15)
+            Dim cbd20 As Double = ApproximationMath.NoncentralTQuantile(cbd15, Falca, cbdx15)
+            Dim CbdS5 As Double = ApproximationMath.NoncentralTQuantile(DalCa, Falca, cbdx15)
             ' Equal boundaries divide by zero here, giving Infinity or NaN rather than an
             ' exception.
             Dim FbmS5 As Double = Fbmca / (cbd20 - CbdS5) ^ ConstantTable2.ConstantKeyValue(8)

@@ -49,7 +49,7 @@ Module OptionPricer
 	End Sub
 
 	''' <summary>
-	''' kind chooses FindBoundaryA or FindBoundaryB, and the matching density for a single group.
+	''' kind chooses NoncentralTQuantileWholeDegrees or NoncentralTQuantile, and the matching density for a single group.
 	''' Only 0 and ConstantHashValue(1) have branches.
 	''' </summary>
 	Private Sub ComputeResult(ByVal kind As Integer, ByRef nTotal As Double, ByVal nGroups As Double, ByRef confidence As Double, ByRef alpha As Double, ByRef width As Double, ByRef result As Double, ByRef steps As Integer)
@@ -111,13 +111,13 @@ Module OptionPricer
 
 				Select Case kind
 					Case 0
-						startPoint = ApproximationMath.FindBoundaryA(lowerProb, dfTotal, noncentrality)
+						startPoint = ApproximationMath.NoncentralTQuantileWholeDegrees(lowerProb, dfTotal, noncentrality)
 						temp = ConstantTable2.ConstantKeyValue(0) - lowerProb
-						endPoint = ApproximationMath.FindBoundaryA(temp, dfTotal, noncentrality)
+						endPoint = ApproximationMath.NoncentralTQuantileWholeDegrees(temp, dfTotal, noncentrality)
 					Case ConstantTable2.ConstantHashValue(1)
-						startPoint = ApproximationMath.FindBoundaryB(lowerProb, dfTotal, noncentrality)
+						startPoint = ApproximationMath.NoncentralTQuantile(lowerProb, dfTotal, noncentrality)
 						temp = ConstantTable2.ConstantKeyValue(0) - lowerProb
-						endPoint = ApproximationMath.FindBoundaryB(temp, dfTotal, noncentrality)
+						endPoint = ApproximationMath.NoncentralTQuantile(temp, dfTotal, noncentrality)
 				End Select
 
 				' The grid runs between the quantiles at lowerProb and its complement. steps
@@ -139,18 +139,18 @@ Module OptionPricer
 							weightTerm = weights(index) * stepWeight * ApproximationMath.NoncentralTDensity(point, dfTotal, noncentrality)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor
-							lowerBound = ApproximationMath.FindBoundaryB(temp, dfError, temp2)
+							lowerBound = ApproximationMath.NoncentralTQuantile(temp, dfError, temp2)
 							temp2 = ConstantTable2.ConstantKeyValue(0) - tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp = zValue / scaleFactor
-							upperBound = ApproximationMath.FindBoundaryB(temp2, dfError, temp)
+							upperBound = ApproximationMath.NoncentralTQuantile(temp2, dfError, temp)
 						Case ConstantTable2.ConstantHashValue(1)
 							weightTerm = weights(index) * stepWeight * ApproximationMath.NoncentralTDensityWholeDegrees(point, dfTotal, noncentrality)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor
-							lowerBound = ApproximationMath.FindBoundaryA(temp, dfError, temp2)
+							lowerBound = ApproximationMath.NoncentralTQuantileWholeDegrees(temp, dfError, temp2)
 							temp2 = ConstantTable2.ConstantKeyValue(0) - tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp = zValue / scaleFactor
-							upperBound = ApproximationMath.FindBoundaryA(temp2, dfError, temp)
+							upperBound = ApproximationMath.NoncentralTQuantileWholeDegrees(temp2, dfError, temp)
 					End Select
 					' Contribution = weight × density × the spread between the
 					' tailProb/ConstantKeyValue(8) quantile and its complement, times
@@ -181,18 +181,18 @@ Module OptionPricer
 							weightTerm2 = weights(index2) * stepWeight2 * ApproximationMath.NoncentralFDensity(point2, nGroups, dfError, noncentrality2)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor2
-							lowerBound2 = ApproximationMath.FindBoundaryB(temp, dfError, temp2)
+							lowerBound2 = ApproximationMath.NoncentralTQuantile(temp, dfError, temp2)
 							temp2 = ConstantTable2.ConstantKeyValue(0) - tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp = zValue / scaleFactor2
-							upperBound2 = ApproximationMath.FindBoundaryB(temp2, dfError, temp)
+							upperBound2 = ApproximationMath.NoncentralTQuantile(temp2, dfError, temp)
 						Case ConstantTable2.ConstantHashValue(1)
 							weightTerm2 = weights(index2) * stepWeight2 * ApproximationMath.NoncentralFDensity(point2, nGroups, dfError, noncentrality2)
 							temp = tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp2 = zValue / scaleFactor2
-							lowerBound2 = ApproximationMath.FindBoundaryA(temp, dfError, temp2)
+							lowerBound2 = ApproximationMath.NoncentralTQuantileWholeDegrees(temp, dfError, temp2)
 							temp2 = ConstantTable2.ConstantKeyValue(0) - tailProb / ConstantTable2.ConstantKeyValue(8)
 							temp = zValue / scaleFactor2
-							upperBound2 = ApproximationMath.FindBoundaryA(temp2, dfError, temp)
+							upperBound2 = ApproximationMath.NoncentralTQuantileWholeDegrees(temp2, dfError, temp)
 					End Select
 					result = result + weightTerm2 * (upperBound2 - lowerBound2) * scaleFactor2 / scale
 				Next

@@ -117,13 +117,13 @@ xg9:
         If Lambda = ConstantTable2.ConstantKeyValue(5) Then Lambda = ConstantTable2.ConstantKeyValue(32)
         Select Case u
           Case 0
-            LowB = ApproximationMath.FindBoundaryA(Limit, DFN, Lambda)
+            LowB = ApproximationMath.NoncentralTQuantileWholeDegrees(Limit, DFN, Lambda)
             Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
-            HighB = ApproximationMath.FindBoundaryA(Tmp, DFN, Lambda)
+            HighB = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFN, Lambda)
           Case ConstantTable2.ConstantHashValue(1)
-            LowB = ApproximationMath.FindBoundaryB(Limit, DFN, Lambda)
+            LowB = ApproximationMath.NoncentralTQuantile(Limit, DFN, Lambda)
             Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
-            HighB = ApproximationMath.FindBoundaryB(Tmp, DFN, Lambda)
+            HighB = ApproximationMath.NoncentralTQuantile(Tmp, DFN, Lambda)
         End Select
         ' For example, a span of 6 over 60 intervals gives a step of 0.1, and the grid has one
         ' more point than it has intervals.
@@ -140,18 +140,18 @@ xg9:
               DensV = W(P) * StepC * ApproximationMath.NoncentralTDensity(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
-              PLo = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
+              PLo = ApproximationMath.NoncentralTQuantile(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD
-              PHi = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
+              PHi = ApproximationMath.NoncentralTQuantile(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
               DensV = W(P) * StepC * ApproximationMath.NoncentralTDensityWholeDegrees(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
-              PLo = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
+              PLo = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD
-              PHi = ApproximationMath.FindBoundaryA(Tmp2, DFE, Tmp)
+              PHi = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp2, DFE, Tmp)
           End Select
           Dim CritV As Double = (PHi - PLo) * SD / Scale
           Crit(P) = CritV
@@ -202,18 +202,18 @@ xg9:
               DensV2 = W(P2) * VStepC * ApproximationMath.NoncentralFDensity(V, Y, DFE, Lambda2)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD2
-              PLo2 = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
+              PLo2 = ApproximationMath.NoncentralTQuantile(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD2
-              PHi2 = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
+              PHi2 = ApproximationMath.NoncentralTQuantile(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
               DensV2 = W(P2) * VStepC * ApproximationMath.NoncentralFDensity(V, Y, DFE, Lambda2)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD2
-              PLo2 = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
+              PLo2 = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD2
-              PHi2 = ApproximationMath.FindBoundaryA(Tmp2, DFE, Tmp)
+              PHi2 = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp2, DFE, Tmp)
           End Select
           Dim CritV2 As Double = (PHi2 - PLo2) * SD2 / Scale
           Crit2(P2) = CritV2
@@ -280,13 +280,13 @@ xg9:
         If Lambda = ConstantTable2.ConstantKeyValue(5) Then Lambda = ConstantTable2.ConstantKeyValue(32)
         Select Case u
           Case 0
-            LowB = ApproximationMath.FindBoundaryA(Limit, DFN, Lambda)
+            LowB = ApproximationMath.NoncentralTQuantileWholeDegrees(Limit, DFN, Lambda)
             Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
-            HighB = ApproximationMath.FindBoundaryA(Tmp, DFN, Lambda)
+            HighB = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFN, Lambda)
           Case ConstantTable2.ConstantHashValue(1)
-            LowB = ApproximationMath.FindBoundaryB(Limit, DFN, Lambda)
+            LowB = ApproximationMath.NoncentralTQuantile(Limit, DFN, Lambda)
             Tmp = ConstantTable2.ConstantKeyValue(0) - Limit
-            HighB = ApproximationMath.FindBoundaryB(Tmp, DFN, Lambda)
+            HighB = ApproximationMath.NoncentralTQuantile(Tmp, DFN, Lambda)
         End Select
         Dim StepW As Double = (HighB - LowB) / K
         Dim StepC As Double = StepW / ConstantTable2.ConstantKeyValue(51)
@@ -301,18 +301,18 @@ xg9:
               DensV = W(P) * StepC * ApproximationMath.NoncentralTDensity(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
-              PLo = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
+              PLo = ApproximationMath.NoncentralTQuantile(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD
-              PHi = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
+              PHi = ApproximationMath.NoncentralTQuantile(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
               DensV = W(P) * StepC * ApproximationMath.NoncentralTDensityWholeDegrees(XI, DFN, Lambda)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD
-              PLo = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
+              PLo = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD
-              PHi = ApproximationMath.FindBoundaryA(Tmp2, DFE, Tmp)
+              PHi = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp2, DFE, Tmp)
           End Select
           ' Only grid points whose scaled width falls below Y2 add their weighted density.
           If (PHi - PLo) * SD / Scale < Y2 Then
@@ -336,18 +336,18 @@ xg9:
               DensV2 = W(P2) * VStepC * ApproximationMath.NoncentralFDensity(V, Y, DFE, Lambda2)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD2
-              PLo2 = ApproximationMath.FindBoundaryB(Tmp, DFE, Tmp2)
+              PLo2 = ApproximationMath.NoncentralTQuantile(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD2
-              PHi2 = ApproximationMath.FindBoundaryB(Tmp2, DFE, Tmp)
+              PHi2 = ApproximationMath.NoncentralTQuantile(Tmp2, DFE, Tmp)
             Case ConstantTable2.ConstantHashValue(1)
               DensV2 = W(P2) * VStepC * ApproximationMath.NoncentralFDensity(V, Y, DFE, Lambda2)
               Tmp = RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp2 = ZA / SD2
-              PLo2 = ApproximationMath.FindBoundaryA(Tmp, DFE, Tmp2)
+              PLo2 = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp, DFE, Tmp2)
               Tmp2 = ConstantTable2.ConstantKeyValue(0) - RZ / ConstantTable2.ConstantKeyValue(8)
               Tmp = ZA / SD2
-              PHi2 = ApproximationMath.FindBoundaryA(Tmp2, DFE, Tmp)
+              PHi2 = ApproximationMath.NoncentralTQuantileWholeDegrees(Tmp2, DFE, Tmp)
           End Select
           If (PHi2 - PLo2) * SD2 / Scale < Y2 Then
             Y3 = Y3 + DensV2

@@ -111,14 +111,14 @@ Module SeriesLoader
           Select Case Sides
             Case 1
               Prob = ConstantTable2.ConstantKeyValue(0) - Alpha
-              Lower = ApproximationMath.FindBoundaryB(Prob, DF, NCP)
+              Lower = ApproximationMath.NoncentralTQuantile(Prob, DF, NCP)
             Case 2
-              Lower = ApproximationMath.FindBoundaryB(Alpha, DF, NCP)
+              Lower = ApproximationMath.NoncentralTQuantile(Alpha, DF, NCP)
             Case 0, 3
               Prob = Alpha / ConstantTable2.ConstantKeyValue(8)
-              Lower = ApproximationMath.FindBoundaryB(Prob, DF, NCP)
+              Lower = ApproximationMath.NoncentralTQuantile(Prob, DF, NCP)
               Prob = ConstantTable2.ConstantKeyValue(0) - Alpha / ConstantTable2.ConstantKeyValue(8)
-              Upper = ApproximationMath.FindBoundaryB(Prob, DF, NCP)
+              Upper = ApproximationMath.NoncentralTQuantile(Prob, DF, NCP)
               If Lower > Upper Then
                 NumericHelpers.SwapDoubleRefs(Lower, Upper)
               End If

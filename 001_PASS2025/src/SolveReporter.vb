@@ -20,7 +20,7 @@ Module PilotUclCalculator
             ' bound.
             k = ApproximationMath.StudentTQuantile(r, x)
         End If
-        m = ApproximationMath.FindBoundaryB(power, df, k)
+        m = ApproximationMath.NoncentralTQuantile(power, df, k)
         ' Effect size scaled by the pilot standard deviation.
         n = delta / sdPilot
         Return y * (m / n) ^ ConstantTable2.ConstantKeyValue(8)

@@ -1038,7 +1038,7 @@ RetryDispatch:
     End Sub
 
     ''' <summary>
-    ''' Computes a limit from FindBoundaryB quantiles with sampleSize - ConstantKeyValue(0) degrees
+    ''' Computes a limit from NoncentralTQuantile quantiles with sampleSize - ConstantKeyValue(0) degrees
     ''' and noncentrality -Math.Sqrt(sampleSize) * zValue. sampleSize must be positive, since it is
     ''' used under Math.Sqrt and as a divisor.
     ''' </summary>
@@ -1088,7 +1088,7 @@ BoundStep:
                 boundState = boundState Xor ConstantTable2.ConstantHashValue(681)
                 Select Case boundState
                     Case 177
-                        lowerQuantile = ApproximationMath.FindBoundaryB(tail, degrees, noncentrality)
+                        lowerQuantile = ApproximationMath.NoncentralTQuantile(tail, degrees, noncentrality)
                         boundState = ConstantTable2.ConstantHashValue(7)
                         GoTo BoundStep
                     Case 178
@@ -1099,7 +1099,7 @@ BoundStep:
                         boundState = 3
                         GoTo BoundStep
                     Case 179
-                        upperQuantile = ApproximationMath.FindBoundaryB(upperTail, degrees, noncentrality)
+                        upperQuantile = ApproximationMath.NoncentralTQuantile(upperTail, degrees, noncentrality)
                         boundState = 7
                         GoTo BoundStep
                     Case 180
@@ -1119,7 +1119,7 @@ EnterDispatch:
 CheckSides:
         If work = ConstantTable2.ConstantKeyValue(0) Then
             tail = ConstantTable2.ConstantKeyValue(0) - confidence
-            lowerQuantile = ApproximationMath.FindBoundaryB(tail, degrees, noncentrality)
+            lowerQuantile = ApproximationMath.NoncentralTQuantile(tail, degrees, noncentrality)
             limit = -lowerQuantile * scale / Math.Sqrt(sampleSize) - zValue * scale
             Return
         End If
@@ -1136,7 +1136,7 @@ TwoSidedStep:
                 twoSidedState = -27
                 GoTo TwoSidedStep
             Case -172
-                upperQuantile = ApproximationMath.FindBoundaryB(upperTail, degrees, noncentrality)
+                upperQuantile = ApproximationMath.NoncentralTQuantile(upperTail, degrees, noncentrality)
                 GoTo RetryTwoSided
             Case -171
                 GoTo ApplyTwoSided
