@@ -316,7 +316,7 @@ Partial Module ApproximationMath
     ''' Bisection for the point at which SquaredMultipleCorrelationCdf equals target. The bracket starts
     ''' with boundB at the key-5 constant and boundA at the key-0 constant.
     ''' </summary>
-    Public Function SearchBisectionBound(ByRef target As Double, ByVal sampleSize As Integer, ByVal predictors As Integer, ByVal effect As Double, ByVal tolerance As Double, ByVal maxTerms As Integer) As Double
+    Public Function SquaredMultipleCorrelationInverseCdf(ByRef target As Double, ByVal sampleSize As Integer, ByVal predictors As Integer, ByVal effect As Double, ByVal tolerance As Double, ByVal maxTerms As Integer) As Double
         Dim result As Double, midpoint As Double, value As Double
         Dim maxIterations As Integer
         Dim boundA As Double, boundB As Double

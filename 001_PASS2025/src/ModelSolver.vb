@@ -75,7 +75,7 @@ NextState:
                     Case -180
                         ' The critical R2 is searched at confidence, so confidence must be set
                         ' earlier in the sequence.
-                        criticalR2 = ApproximationMath.SearchBisectionBound(confidence, CInt(errorDf) _
+                        criticalR2 = ApproximationMath.SquaredMultipleCorrelationInverseCdf(confidence, CInt(errorDf) _
                                      , props.NumVars(ConstantTable2.ConstantHashValue(0)), props.R2(ConstantTable2.ConstantHashValue(1)) _
                                      , ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                         state = Support.ValueSource.SeedKey(80)
@@ -124,7 +124,7 @@ InvalidDf:
                 beta = ConstantTable2.ConstantKeyValue(5)
                 Return
 CriticalRegion:
-                criticalBound = ApproximationMath.SearchBisectionBound(props.Alpha, CInt(errorDf) _
+                criticalBound = ApproximationMath.SquaredMultipleCorrelationInverseCdf(props.Alpha, CInt(errorDf) _
                              , props.NumVars(ConstantTable2.ConstantHashValue(0)), props.R2(ConstantTable2.ConstantHashValue(1)) _
                              , ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                 GoTo StartStates2

@@ -53,7 +53,7 @@ Module PowerProp2Calc
                                     ' The bound is searched with one R² entry and then evaluated
                                     ' against the other in the tail step. Swapping the two indexes
                                     ' changes the result.
-                                    Alpha4 = ApproximationMath.SearchBisectionBound(Alpha3, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                                    Alpha4 = ApproximationMath.SquaredMultipleCorrelationInverseCdf(Alpha3, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                                     innerState = -17
                                 Case -170
                                     ' Reads Alpha4, so the bisection step must run earlier in this
@@ -88,7 +88,7 @@ Module PowerProp2Calc
             ' Reached only through the Exit Do above. This path searches the bound with TTTE.Alpha
             ' itself and stores the complement of the tail probability in Alpha, the mirror of the
             ' first path.
-            Alpha5 = ApproximationMath.SearchBisectionBound(TTTE.Alpha, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+            Alpha5 = ApproximationMath.SquaredMultipleCorrelationInverseCdf(TTTE.Alpha, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
             Dim selector As Integer = SampleSizeCalculator2.SelectConstant(70)
             Do
                 selector = selector Xor ConstantTable2.ConstantHashValue(61)

@@ -63,7 +63,7 @@ Module PowerProp2CalcB
                                     End If
                                     innerState = -3
                                 Case -166
-                                    Alpha4 = ApproximationMath.SearchBisectionBound(Alpha3, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+                                    Alpha4 = ApproximationMath.SquaredMultipleCorrelationInverseCdf(Alpha3, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
                                     innerState = -4
                                 Case -165
                                     Return
@@ -77,7 +77,7 @@ Module PowerProp2CalcB
             Loop
             ' Only reached when the R² comparison fails. Alpha ends up as the complement of the
             ' tail probability, the mirror of the first path.
-            Alpha5 = ApproximationMath.SearchBisectionBound(TTTE.Alpha, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
+            Alpha5 = ApproximationMath.SquaredMultipleCorrelationInverseCdf(TTTE.Alpha, CInt(dfDiff), TTTE.NumVars(ConstantTable2.ConstantHashValue(0)), TTTE.R2(ConstantTable2.ConstantHashValue(1)), ConstantTable2.ConstantKeyValue(225), ConstantTable2.ConstantHashValue(541))
             Dim selector As Integer = ConstantTable2.ConstantHashValue(1)
             Do
                 selector = selector Xor ConstantTable2.ConstantHashValue(526)
