@@ -258,7 +258,7 @@ Partial Module ApproximationMath
             For innerIdx = 1 To nInner
                 innerPoint = (innerIdx - ConstantTable2.ConstantKeyValue(0)) * innerStep + halfPoint
                 innerTerm = ConstantTable2.ConstantKeyValue(5)
-                probDiff = StandardNormalCdfPassThrough(innerPoint) - StandardNormalCdfPassThrough(innerPoint - xPoint)
+                probDiff = StandardNormalCdf(innerPoint) - StandardNormalCdf(innerPoint - xPoint)
                 If probDiff > ConstantTable2.ConstantKeyValue(5) Then
                     logInner = logConst - innerPoint * innerPoint / ConstantTable2.ConstantKeyValue(8) + Math.Log(probDiff) * (p - ConstantTable2.ConstantKeyValue(0)) + logTwoP
                     ' Terms whose log is below the expFloor cutoff stay zero rather than going
@@ -275,7 +275,7 @@ Partial Module ApproximationMath
                 If probDiff > ConstantTable2.ConstantKeyValue(5) Then innerSum += innerWeight * innerTerm
             Next
             innerSum = innerStep * innerSum / ConstantTable2.ConstantKeyValue(51)
-            innerSum = innerSum + Math.Pow(ConstantTable2.ConstantKeyValue(8) * (StandardNormalCdfPassThrough(xPoint / ConstantTable2.ConstantKeyValue(8)) - ConstantTable2.ConstantKeyValue(11)), p)
+            innerSum = innerSum + Math.Pow(ConstantTable2.ConstantKeyValue(8) * (StandardNormalCdf(xPoint / ConstantTable2.ConstantKeyValue(8)) - ConstantTable2.ConstantKeyValue(11)), p)
 
             outerTerm = ConstantTable2.ConstantKeyValue(5)
             ratio = (ConstantTable2.ConstantKeyValue(0) - innerSum) / xPoint

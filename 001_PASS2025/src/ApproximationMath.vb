@@ -186,10 +186,6 @@ Partial Module ApproximationMath
         End If
     End Sub
 
-    Function StandardNormalCdfPassThrough(ByRef x As Double) As Double
-        StandardNormalCdfPassThrough = StandardNormalCdf(x)
-    End Function
-
     ''' <summary>
     ''' Bivariate normal probability for limits limitH and limitK with correlation rho. The result
     ''' is always clamped at the end, and an impossible rho, where one minus rho squared is
