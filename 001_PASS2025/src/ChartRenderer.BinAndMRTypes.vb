@@ -30,25 +30,25 @@ Partial Module ChartRenderer
                 ' the ranges.
                 Select Case j
                     Case 0
-                        ' The one-argument Color.FromArgb reads its Integer as a packed 32-bit
-                        ' ARGB value with alpha in the top byte. It does not take a palette index.
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(215), FS2)
+                        ' The line colours are RGB values; alpha 255 makes them opaque (the
+                        ' one-argument Color.FromArgb alone would leave alpha 0, an unseen line).
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(215)), FS2)
                     Case 1
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(215), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(215)), FS2)
                     Case 2
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(219), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(219)), FS2)
                     Case 12
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(218), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(218)), FS2)
                     Case 7
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(220), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(220)), FS2)
                     Case 15
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(216), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(216)), FS2)
                     Case 8
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(217), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(217)), FS2)
                     Case 6
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(226), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(226)), FS2)
                     Case 24
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(227), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(227)), FS2)
                     Case 25
                         Symbols(j).ApplyStyleWithFill(8545, Color.Black, FS2)
                     Case 4
@@ -66,13 +66,13 @@ Partial Module ChartRenderer
                     Case 26
                         Symbols(j).ApplyStyleWithFill(8545, Color.Black, FS2)
                     Case 68
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(199), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(199)), FS2)
                     Case 64
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(204), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(204)), FS2)
                     Case 121
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(202), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(202)), FS2)
                     Case 65
-                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(205), FS2)
+                        Symbols(j).ApplyStyleWithFill(8545, Color.FromArgb(255, Color.FromArgb(205)), FS2)
                     Case 76
                         Symbols(j).ApplyStyleWithFill(8545, Color.Black, FS2)
                     ' Covers the j values from 41 to Count5 that no single Case above has claimed.
