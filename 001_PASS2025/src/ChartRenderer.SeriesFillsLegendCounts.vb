@@ -419,7 +419,7 @@ Partial Module ChartRenderer
         Loop
     End Sub
 
-    Friend Sub CountVisibleSymbols(ByVal nf As Integer, ByRef Legend As LegendType, ByRef symbolgroup As SymbolGroupsStructure)
+    Friend Sub CountVisibleSymbols(ByRef nf As Integer, ByRef Legend As LegendType, ByRef symbolgroup As SymbolGroupsStructure)
 
         Dim topl As Integer = Legend.NumSLab
         Dim n As Integer = 1

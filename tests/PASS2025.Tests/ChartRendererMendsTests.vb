@@ -37,4 +37,33 @@ Public Class ChartRendererMendsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two series labels are shown; the first symbol reference is active at a numeric location, the
+    ''' second at a location that is no number. The caller's count grows by the one visible entry.
+    ''' </summary>
+    <Fact>
+    Public Sub CountVisibleSymbolsAddsTheVisibleEntriesToTheCallersCount()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim legend As ChartModel.LegendType
+        legend.NumSLab = 2
+        ReDim legend.SeriesLabels(2)
+        legend.SeriesLabels(1).Show = 1
+        legend.SeriesLabels(2).Show = 1
+        Dim symbols As ChartModel.SymbolGroupsStructure
+        ReDim symbols.Ref(2)
+        symbols.Ref(1).Active = 1
+        symbols.Ref(1).LocationX = "1.5"
+        symbols.Ref(1).LocationY = "2"
+        symbols.Ref(2).Active = 1
+        symbols.Ref(2).LocationX = "left"
+        symbols.Ref(2).LocationY = "2"
+
+        Dim count As Integer = 3
+        ChartRenderer.CountVisibleSymbols(count, legend, symbols)
+
+        Assert.Equal(4, count)
+        Assert.Equal(1, symbols.Ref(1).Valid)
+        Assert.Equal(0, symbols.Ref(2).Valid)
+    End Sub
+
 End Class
