@@ -146,7 +146,7 @@ Partial Module ChartRenderer
                         Fil = CType(GlobalState.ShapeResources.Fills(Num).Clone, FillStructure)
                         FillType(Fil)
                     Case ConstantTable2.ConstantHashValue(93) To ConstantTable2.ConstantHashValue(98)
-                        Fil = CType(GlobalState.ShapeResources.Labels2(Num - ConstantTable2.ConstantHashValue(98)).Clone, FillStructure)
+                        Fil = CType(GlobalState.ShapeResources.Labels2(Num - ConstantTable2.ConstantHashValue(89)).Clone, FillStructure)
                         FillType(Fil)
                 End Select
         End Select

@@ -66,4 +66,44 @@ Public Class ChartRendererMendsTests
         Assert.Equal(0, symbols.Ref(2).Valid)
     End Sub
 
+    ''' <summary>
+    ''' The fill button's gallery shows the fills 1 to MaxIndex, then the label fills at items
+    ''' MaxIndex + 1 on (PaintSplitButtonIcons); the tick mark dialog passes the picked item number
+    ''' (SelectedIndex + 1). Picking the third label fill takes Labels2(3).
+    ''' </summary>
+    <Fact>
+    Public Sub ApplyFillPresetTakesTheLabelFillOfThePickedGalleryItem()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim saved As ChartRenderer.FillLayout = GlobalState.ShapeResources
+        Try
+            With GlobalState.ShapeResources
+                .MaxIndex = CH(89)
+                .MaxCount2 = CH(98) - CH(89)
+                ReDim .Fills(.MaxIndex)
+                ReDim .Labels2(.MaxCount2)
+                For i As Integer = 1 To .MaxIndex
+                    .Fills(i).SetColor(Color.FromArgb(255, 0, 0, i))
+                Next
+                For i As Integer = 1 To .MaxCount2
+                    .Labels2(i).SetColor(Color.FromArgb(255, 10 * i, 0, 0))
+                Next
+            End With
+            Using button As New GALVITRO.SplitButton()
+                button.Size = New Size(80, 40)
+                For Each item As Integer In {CH(93), CH(93) + 2, CH(98) - 1, CH(98)}
+                    Dim fill As ChartModel.FillStructure
+                    ChartRenderer.ApplyFillPreset(1, item, button, fill)
+                    Dim expected As Color = GlobalState.ShapeResources.Labels2(item - GlobalState.ShapeResources.MaxIndex).SolidColor
+                    Assert.Equal(expected.ToArgb(), fill.SolidColor.ToArgb())
+                Next
+                ' The fills below the label fills keep their own numbers.
+                Dim plain As ChartModel.FillStructure
+                ChartRenderer.ApplyFillPreset(1, 5, button, plain)
+                Assert.Equal(GlobalState.ShapeResources.Fills(5).SolidColor.ToArgb(), plain.SolidColor.ToArgb())
+            End Using
+        Finally
+            GlobalState.ShapeResources = saved
+        End Try
+    End Sub
+
 End Class
