@@ -288,7 +288,7 @@ Partial Module ChartRenderer
         ' Modify Text List Line
         MeasureHelper.ListButtonPosition(window, X1, Y1, X2, Y2, StringTable.GetString(1394616))
         ' Read the entered text into Result
-        Result = CStr(Val(MeasureHelper.GetTextList(3, StringTable.GetString(1394616), StringTable.GetString(1392756), TX, ConstantTable2.ConstantHashValue(451))))
+        Result = MeasureHelper.GetTextList(3, StringTable.GetString(1394616), StringTable.GetString(1392756), TX, ConstantTable2.ConstantHashValue(451))
 
     End Sub
 

@@ -106,4 +106,20 @@ Public Class ChartRendererMendsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A text line entered as ordinary words comes back as those words.
+    ''' </summary>
+    <Theory>
+    <InlineData("Treatment group")>
+    <InlineData("12 mg")>
+    Public Sub SetFormTextFromInputKeepsTheEnteredText(ByVal entered As String)
+        ProgramUnderTest.StartBehindTheGate()
+        Using window As New Form()
+            Dim result As String = Nothing
+            ChartRenderer.SetFormTextFromInput(window, 10, 20, 210, 120, result, entered)
+            Assert.Equal(entered, result)
+            Assert.Equal(New Rectangle(10, 20, 200, 100), window.Bounds)
+        End Using
+    End Sub
+
 End Class
