@@ -346,6 +346,7 @@ Partial Module ChartStyler
         ' An inactive line group gets a different scale level shape and a fixed width, but its
         ' stroke is still built from the group's current entry.
         Shape = CType(If(LineGroup.Active <> 0, ConstantTable2.ConstantHashValue(1), ConstantTable2.ConstantHashValue(0)), ScaleLevelShape)
+        FillColor = Color.FromArgb(PlotDrawingHelpers.TransparencyToAlpha(LineGroup.Group(LineGroup.Grp).Transparency), LineGroup.Group(LineGroup.Grp).Fill.SolidColor)
         Fill = New NColorFillStyle(FillColor)
         SetStrokeFromLineFormat(LineGroup.Group(LineGroup.Grp), Stroke)
         Width = ToPoints(If(LineGroup.Active <> 0, LineGroup.Group(LineGroup.Grp).Style.Width, ConstantTable2.ConstantSingleValue(0)))

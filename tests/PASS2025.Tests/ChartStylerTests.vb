@@ -144,4 +144,22 @@ Public Class ChartStylerTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A ruler built from an active one-group line group (SetLineGroups) is filled in that
+    ''' group's colour, as its border is stroked in it.
+    ''' </summary>
+    <Fact>
+    Public Sub RulerStyleIsFilledInTheLineGroupsColour()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim lines As ChartModel.LineGroupsStructure
+        lines.SetLineGroups(1, CType(0, PASS_2025.Enums._LineDirection), 2, Color.SteelBlue)
+        lines.Active = 1
+        lines.Grp = 0
+        Dim ruler As NRulerStyle = Nothing
+        ChartStyler.BuildRulerStyle(lines, ruler)
+
+        Assert.Equal(Color.SteelBlue.ToArgb(), ruler.BorderStyle.Color.ToArgb())
+        Assert.Equal(Color.SteelBlue.ToArgb(), ruler.FillStyle.Color.ToArgb())
+    End Sub
+
 End Class
