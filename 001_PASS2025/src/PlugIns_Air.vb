@@ -957,7 +957,7 @@ End Module
 
 ''' <summary>
 ''' Reads M like the first module. Degrees of freedom scale each group size by M −
-''' ConstantKeyValue(0), bounds are scaled by R1 alone, and power is always two-sided.
+''' ConstantKeyValue(0), bounds are divided by R1 alone, and power is always two-sided.
 ''' </summary>
 Module SectionStressSolverC
     ''' <summary>
@@ -1281,10 +1281,10 @@ L11:
                 GoTo L11
             Case 176
                 upperQuantile = ApproximationMath.FDistributionQuantile(level, df1, df2)
-                ' Here the bounds are multiplied by R1, whereas the other modules divide by R1.
+                ' The statistic over R1 follows the central F, so both bounds are divided by R1.
                 ' Both quantiles read the shared level, so their tails depend on the step order.
-                lowerBound = lowerQuantile * inputs.R1
-                upperBound = upperQuantile * inputs.R1
+                lowerBound = lowerQuantile / inputs.R1
+                upperBound = upperQuantile / inputs.R1
                 powerState = ConstantTable2.ConstantHashValue(65)
                 GoTo L11
             Case 177
