@@ -96,9 +96,8 @@ Partial Module NumericRoutines
             For position = start To offset + orderCount
                 current = order(position)
                 currentValue = values(current)
-                ' Exchanges happen only between points whose group value from this expression
-                ' matches.
-                group = CInt(current / groupSize)
+                ' Exchanges happen only between points with the same remainder modulo groupSize.
+                group = current \ groupSize
                 group = current - group * groupSize
 
                 For index = 1 To size
@@ -116,7 +115,7 @@ Partial Module NumericRoutines
 
                 For index = start To offset + poolCount
                     candidate = pool(index)
-                    candidateGroup = CInt(candidate / groupSize)
+                    candidateGroup = candidate \ groupSize
                     candidateGroup = candidate - candidateGroup * groupSize
                     If group = candidateGroup Then
                         product = 0
