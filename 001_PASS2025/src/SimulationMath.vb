@@ -416,8 +416,8 @@ Module SimulationMath
     End Function
 
     ''' <summary>
-    ''' Sets found to 1 when no scanned model term has a density above BetaIn. Otherwise it sets
-    ''' found to 0 and returns at the first such term.
+    ''' Sets found to 1 when no scanned model term has a beta error (NoncentralFCdf at the critical
+    ''' F) above BetaIn. Otherwise it sets found to 0 and returns at the first such term.
     ''' </summary>
     Public Sub ScanRandomBlock(ByVal fraction As Double, ByVal block As PowerTypes.PassRndBlkType, ByRef found As Integer)
         Dim lowerTail As Double
