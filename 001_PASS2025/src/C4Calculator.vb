@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Routines for the C design using MixMeanC4Type. Unlike the K design, CalculatePower also sets C
-''' and N and scales the power term by icFactor. LoadParameters here fixes Rho2 instead of reading
-''' it.
+''' and N and scales the power term by icFactor.
 ''' </summary>
 Module C4Calculator
     ''' <summary>
@@ -169,9 +168,7 @@ label10:
                 state = -3
                 GoTo label10
             Case -171
-                ' rhoFactor reads icFactor. In this module LoadParameters always sets Rho2 to
-                ' ConstantKeyValue(5), so the Rho2 term uses that constant rather than a grid
-                ' value.
+                ' rhoFactor reads icFactor and the grid's Rho2.
                 rhoFactor = ConstantTable2.ConstantKeyValue(0) - model.Rho1 + model.Rho2 * model.M1 * icFactor
                 GoTo label13
             Case -170
@@ -335,9 +332,8 @@ label4:
                 checkState = -16
                 GoTo label4
             Case -157
-                ' Rho2 is never read from the grid in this module and is always
-                ' ConstantKeyValue(5). C4AltCalculator reads it from the grid instead.
-                model.Rho2 = ConstantTable2.ConstantKeyValue(5)
+                ' Rho2 comes from row ConstantHashValue(3), as C4AltCalculator reads it.
+                model.Rho2 = values(ConstantTable2.ConstantHashValue(3), column)
                 checkState = -13
                 GoTo label4
             Case -156

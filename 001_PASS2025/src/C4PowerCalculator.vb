@@ -59,9 +59,8 @@ Module C4PowerCalculator
         mmv.Delta = arr(ConstantTable2.ConstantHashValue(1), id)
         mmv.Sigma = arr(C4ParamIndex.C4Slot2, id)
         mmv.Rho1 = arr(ConstantTable2.ConstantHashValue(3), id)
-        ' Rho2 is fixed here instead of being read from the table, so beth depends on the table
-        ' only through Rho1.
-        mmv.Rho2 = ConstantTable2.ConstantKeyValue(5)
+        ' Rho2 is read from row ConstantHashValue(31), as C4TrialPowerCalculator reads it.
+        mmv.Rho2 = arr(ConstantTable2.ConstantHashValue(31), id)
         mmv.K1 = arr(ConstantTable2.ConstantHashValue(15), id)
         mmv.C00 = arr(ConstantTable2.ConstantHashValue(8), id)
         mmv.C01 = arr(ConstantTable2.ConstantHashValue(6), id)

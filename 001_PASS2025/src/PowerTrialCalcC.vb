@@ -270,7 +270,7 @@ ValueLoop:
                 valueState = -19
                 GoTo ValueLoop
             Case -156
-                meanplantimecurve.Rho2 = ConstantTable2.ConstantKeyValue(5)
+                meanplantimecurve.Rho2 = dimPlan(ConstantTable2.ConstantHashValue(31), col)
                 valueState = Support.ValueSource.SeedKey(76)
                 GoTo ValueLoop
             Case -155
