@@ -52,10 +52,10 @@ Module MeanLevel3Trials
         End If
         DeltaS = Abs(DeltaStar / Q.Sigma)
         Vn = ConstantTable2.ConstantKeyValue(0) - Q.Alpha / ConstantTable2.ConstantKeyValue(8)
-        VarZa = A * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / Ratio)
+        VarZa = (Q.Rho2 * Q.M * ExtP + A) * (ConstantTable2.ConstantKeyValue(0) + ConstantTable2.ConstantKeyValue(0) / Ratio)
         VarZ11 = M2 * Q.K * Q.M * ExtP
-        ' Not (>) also routes a NaN VarZa to zero power. VarZa is built from A =
-        ' ConstantKeyValue(0) - Rho1.
+        ' Not (>) also routes a NaN VarZa to zero power. VarZa is built from the Rho2 term and A
+        ' = ConstantKeyValue(0) - Rho1, as in MeanLevel3Solver.
         If Not (VarZa > ConstantTable2.ConstantKeyValue(5)) Then
             Q.PowerTrial = ConstantTable2.ConstantKeyValue(5)
             Q.BetaTrial = ConstantTable2.ConstantKeyValue(0)
@@ -89,6 +89,7 @@ Module MeanLevel3Trials
         Q.Delta = PowerArray(ConstantTable2.ConstantHashValue(1), Calc)
         Q.Sigma = PowerArray(ConstantTable2.ConstantHashValue(2), Calc)
         Q.Rho1 = PowerArray(ConstantTable2.ConstantHashValue(25), Calc)
+        Q.Rho2 = PowerArray(ConstantTable2.ConstantHashValue(4), Calc)
         Q.C1 = PowerArray(ConstantTable2.ConstantHashValue(15), Calc)
         Q.C2 = PowerArray(ConstantTable2.ConstantHashValue(8), Calc)
         Q.K = PowerArray(ConstantTable2.ConstantHashValue(6), Calc)

@@ -80,4 +80,28 @@ Public Class PowerCalculatorMendsTests
         Assert.Equal(0.900510250574, model.PowerTrial, 6)
     End Sub
 
+    ''' <summary>
+    ''' Two arms of three and two clusters of two subjects, slope difference 1.2 (table as
+    ''' MeanLevel3Solver reads it: Delta 1, Sigma 2, Alpha 3, Power 4, C1 5, C2 6, K 7, M 8, Rho1
+    ''' 9, Rho2 10): GLS variance 0.316667, power 0.568475 (0.699955 were Rho2 dropped).
+    ''' </summary>
+    <Fact>
+    Public Sub ThreeLevelTrialPowerCountsTheLevelThreeCorrelation()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim arr(13, 0) As Double
+        arr(1, 0) = 1.2 : arr(2, 0) = 2.0 : arr(3, 0) = 0.05 : arr(4, 0) = 0.8
+        arr(5, 0) = 3 : arr(6, 0) = 2 : arr(7, 0) = 2 : arr(8, 0) = 4
+        arr(9, 0) = 0.3 : arr(10, 0) = 0.05
+        Dim settings As New PowerTypes.MixM2Type
+        settings.SlopeType = ConstantTable2.ConstantHashValue(1)
+        Dim args() As Object = RunPrivate("MeanLevel3Trials", "LoadTrialParameters", New Object() {0, 0, 0, 0.0, 0.0, New PowerTypes.Mix3MeanLevel3Type, arr, settings})
+        Dim q As PowerTypes.Mix3MeanLevel3Type = CType(args(5), PowerTypes.Mix3MeanLevel3Type)
+        Assert.Equal(0.05, q.Rho2)
+
+        q = CType(RunPrivate("MeanLevel3Trials", "ComputePowerTrial", New Object() {q, Nothing})(0), PowerTypes.Mix3MeanLevel3Type)
+
+        Assert.Equal(0.568474615240, q.PowerTrial, 6)
+        Assert.Equal(40.0, q.N)
+    End Sub
+
 End Class
