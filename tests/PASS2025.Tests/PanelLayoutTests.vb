@@ -205,6 +205,35 @@ Public Class PanelLayoutTests
     End Sub
 
     ''' <summary>
+    ''' The screens of procedures ConstantHashValue(657) + 2 and + 3 (MenuBuilder, branches 2 and 3)
+    ''' each build two range buttons of range type ConstantHashValue(360) after one another; the
+    ''' procedure window gets a row for each of them.
+    ''' </summary>
+    <Fact>
+    Public Sub BothRangeButtonsOfAMenuBuilderScreenBecomeRows()
+        For Each offset As Integer In New Integer() {2, 3}
+            ProgramUnderTest.StartBehindTheGate()
+            GlobalState.Settings.SuppressShow = True
+            Dim id As Integer = ConstantTable2.ConstantHashValue(657) + offset
+
+            FormNavigator.OpenPanelForm(id)
+
+            Dim form As PanelFrm = GlobalState.PanelForms(id)
+            Try
+                Assert.True(form.PanelLoaded)
+                Dim captions As New List(Of String)
+                For index As Integer = 1 To form.NumFields
+                    If form.PanelObjects(index).ControlType IsNot Nothing Then captions.Add(form.PanelObjects(index).LblCaption)
+                Next
+                Assert.Contains(StringTable.GetString(2047555), captions)
+                Assert.Contains(StringTable.GetString(1983046), captions)
+            Finally
+                If form IsNot Nothing Then form.Dispose()
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
     ''' J26/J27: a screen that puts its rows on two pages (procedure ConstantHashValue(109),
     ''' ControlLayoutBuilder2) gets one tab button per page, and a tab shows its own page.
     ''' </summary>
