@@ -95,9 +95,6 @@ Partial Module FormNavigator
 
     'Verifies that acrit is not too large
     Public Sub ClampToRange(ByRef acrit As Double)
-        ' The incoming value is always replaced by GlobalState.CriticalLimit before the bounds are
-        ' applied.
-        acrit = GlobalState.CriticalLimit
         ' The lower check runs first, so a value at or below ConstantKeyValue(5) becomes
         ' ConstantKeyValue(0) and is then still capped at ConstantKeyValue(93).
         If acrit <= ConstantTable2.ConstantKeyValue(5) Then acrit = ConstantTable2.ConstantKeyValue(0)
