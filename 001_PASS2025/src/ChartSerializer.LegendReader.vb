@@ -13,7 +13,7 @@ Partial Module ChartSerializer
             Legend.EntryOrder(0) = 0
             Legend.EntryOrder(1) = 1
             Legend.EntryOrder(2) = 2
-            Legend.EntryOrder(12) = 12
+            Legend.EntryOrder(ConstantTable2.ConstantHashValue(12)) = ConstantTable2.ConstantHashValue(12)
             ReadTextLine("", Legend.Label)
             ReadTextLine("", Legend.Label2)
             ParseLineGroups("", Legend.Frame)
