@@ -151,7 +151,7 @@ Partial Module ChartSerializer
         I3 += 1 : Legend.ActiveOnlyIfMultiGroups = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.EntryDirection = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3)))
         ReDim Legend.EntryOrder(6) : I3 += 1 : Legend.EntryOrder(0) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
         Legend.EntryOrder(1) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.EntryOrder(2) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
-        Legend.EntryOrder(12) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : LoadFill(S(I3), Legend.Fill) : I3 += 1
+        Legend.EntryOrder(ConstantTable2.ConstantHashValue(12)) = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : LoadFill(S(I3), Legend.Fill) : I3 += 1
         ParseLineGroups(S(I3), Legend.Frame) : I3 += 1 : ParseLineAddEnds(S(I3), Legend.FrameAddEnds) : I3 += 1
         Legend.Height = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1 : Legend.Inside = CInt(ShapeDataIo.ParseNumericOrDefault(S(I3))) : I3 += 1
         ReadTextLine(S(I3), Legend.Label) : I3 += 1 : ReadTextLine(S(I3), Legend.Label2) : I3 += 1

@@ -38,4 +38,34 @@ Public Class PlotSettingsMendsTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The legend header in the order SerializeLegend writes it, the nested records empty (their
+    ''' readers' defaults), then empty entries for one label of each section. Fields are joined by
+    ''' the first character of the writer's separator, the character parse splits on.
+    ''' </summary>
+    Private Shared Function LegendRecord(ByVal entryOrder() As String, ByVal height As String, ByVal width As String) As String
+        Dim fields As New List(Of String)
+        fields.AddRange({"", "", "", ""})                      ' Version, Active, ActiveOnlyIfMultiGroups, EntryDirection
+        fields.AddRange(entryOrder)                            ' EntryOrder 0 to 3
+        fields.AddRange({"", "", "", height, ""})              ' Fill, Frame, FrameAddEnds, Height, Inside
+        fields.AddRange({"", ""})                              ' Label, Label2
+        fields.AddRange(Enumerable.Repeat("", 11))             ' the margins
+        fields.AddRange(Enumerable.Repeat("", 12))             ' NumGroups to Transparency
+        fields.Add(width)                                      ' Width
+        fields.AddRange(Enumerable.Repeat("", 6))              ' GLabColorSource to VertSpacingType
+        fields.AddRange(Enumerable.Repeat("", 13 + 3 + 17 + 3 + 14 + 4 + 11))
+        Dim sep As String = StringTable.GetString(2607196).Substring(0, 1)
+        Return String.Join(sep, fields)
+    End Function
+
+    ''' <summary>A saved legend record loads: its fourth entry order and the fields after it.</summary>
+    <Fact>
+    Public Sub SavedLegendRecordLoads()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim legend As ChartModel.LegendType
+        ReadLegendUpToTheLabels(LegendRecord({"", "", "", "8"}, "88", "888"), legend)
+        Assert.Equal(8, legend.EntryOrder(CH(12)))
+        Assert.Equal(88, legend.Height)
+    End Sub
+
 End Class
