@@ -3,7 +3,7 @@ Partial Module ChartSerializer
         Dim S() As String = {"Legend"}
         ' A split count of 3 or less is treated as no saved legend. The whole structure is then
         ' filled with defaults instead of parsed.
-        If DelimitedTextParser.SplitFields(PSData, "/Version,/Active,/ActiveOnlyIfMultiGroups,/NumColumns,/EntryDirection,/EntryOrder(0),/EntryOrder(1),/EntryOrder(2),/EntryOrder(3),/EntryOrder(4),/EntryOrder(5),/EntryOrder(6),/Label,/Label2,/Frame,/FrameAddEnds,/Fill,/GLabColorSource,/GLabTextSource,/NumGLab,/GLab(0),/GLabDisplayAsSquares,/GLabUseActualSymSize,/VertSpacingType,/TLabColorSource,/TLabWidthSource,/NumTLab,/TLab(0),/VLabColorSource,/VLabWidthSource,/NumVLab,/VLab(0),/SLabColorSource,/SLabDisplayAsSquares,/SLabUseActualSymSize,/NumSLab,/SLab(0),/ShowGroups,/Inside,/NumGroups,/Position,/Width,/Height,/Transparency,/ShiftH,/ShiftV,/MarginBottom,/MarginLeft,/MarginRight,/MarginTop,/MarginBetweenRowSections,/MarginInsideBetweenColumns,/MarginInsideBetweenSymText,/MarginInsideBottom,/MarginInsideLeft,/MarginInsideRight,/MarginInsideTop,/SpacingAfter,/SpacingBefore,/Order", S) <= 3 Then
+        If DelimitedTextParser.SplitFields(PSData, StringTable.GetString(2607196), S) <= 3 Then
             Legend.Version = 0
             Legend.Active = 0
             Legend.ActiveOnlyIfMultiGroups = 1

@@ -68,4 +68,17 @@ Public Class PlotSettingsMendsTests
         Assert.Equal(88, legend.Height)
     End Sub
 
+    ''' <summary>
+    ''' The record is split on the separator SerializeLegend joins it with, so each value keeps
+    ''' its digits and lands in its own field.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedLegendRecordIsSplitOnTheWritersSeparator()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim legend As ChartModel.LegendType
+        ReadLegendUpToTheLabels(LegendRecord({"", "", "", "3"}, "345", "450"), legend)
+        Assert.Equal(3, legend.EntryOrder(CH(12)))
+        Assert.Equal(345, legend.Height)
+    End Sub
+
 End Class
