@@ -123,11 +123,9 @@ Partial Public Class GSPlotFrm
                                 Case 29, 31
                                     PlotSettings.Legend.SeriesLabels(ConstantTable2.ConstantHashValue(0)).TxT = CType(TextLineStyle.Clone(), ChartModel.TextLineStructure)
                                 Case 30, 32
-                                    ' Series text labels use the list position plus a table offset
-                                    ' directly. The Title reset for offsets 40 and 41 maps the
-                                    ' same list position through _columnWidths, so the two resets
-                                    ' can reach different SeriesLabels entries.
-                                    PlotSettings.Legend.SeriesLabels(CheckedList41.SelectedIndex + ConstantTable2.ConstantHashValue(1)).TxT = CType(TextLineStyle.Clone(), ChartModel.TextLineStructure)
+                                    ' Series labels are mapped through _columnWidths in the same
+                                    ' way, as the Title reset for offsets 40 and 41 does.
+                                    PlotSettings.Legend.SeriesLabels(_columnWidths(CheckedList41.SelectedIndex + ConstantTable2.ConstantHashValue(1))).TxT = CType(TextLineStyle.Clone(), ChartModel.TextLineStructure)
                                 Case 33
                                     PlotSettings.Legend.Label2 = CType(TextLineStyle.Clone(), ChartModel.TextLineStructure)
                                 Case 34, 35
