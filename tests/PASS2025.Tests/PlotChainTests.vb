@@ -152,4 +152,52 @@ Public Class PlotChainTests
         Assert.False(String.IsNullOrEmpty(axis.Ref.RefLab(2)))
     End Sub
 
+    ''' <summary>
+    ''' A 3D scatter plot as the plot window and the report build it (ScatterPlot3DConverter.BuildPlot):
+    ''' the axis data ranges are the smallest and largest accepted values, each range gets
+    ''' rounded bounds around it, and the chart holds each group's points. The settings are made by
+    ''' the program's own setters, as in ChartStylerTests.
+    ''' </summary>
+    <Fact>
+    Public Sub ScatterPlot3DBuildsItsAxesAndPoints()
+        ProgramUnderTest.StartBehindTheGate()
+        Using control As New Nevron.Chart.WinForm.NChartControl()
+            control.Size = New Size(400, 300)
+            Dim plotIn As ScatterPlot3DConverter.ScatterPlot3DInType
+            plotIn.Parameters.NumRows = 3
+            plotIn.Parameters.NumGroups = 2
+            ReDim plotIn.Parameters.GroupName(2)
+            ReDim plotIn.XYZData(3)
+            Dim rows As Double(,) = {{0, 0, 0, 0}, {1, 2, 3, 1}, {4, 5, 6, 1}, {7, 8, 9, 2}}
+            For r As Integer = 1 To 3
+                plotIn.XYZData(r).X = rows(r, 0) : plotIn.XYZData(r).Y = rows(r, 1) : plotIn.XYZData(r).Z = rows(r, 2) : plotIn.XYZData(r).Group = CInt(rows(r, 3))
+            Next
+            Dim plot As ScatterPlot3DConverter.ScatterPlot3DType
+            ReDim plot.Wall(ConstantTable2.ConstantHashValue(8) - 1)
+            For i As Integer = 0 To plot.Wall.GetUpperBound(0)
+                plot.Wall(i).ApplyWallDefaults(PASS_2025.Enums._YesNo.Yes, Color.White)
+            Next
+            ReDim plot.Symbols.Group(2)
+            plot.Layout3D.ApplyLayoutDefaults(True)
+            plot.MFName = ""
+            plot.AxisXBack.Label.Text = "" : plot.AxisXFront.Label.Text = "" : plot.AxisYFront.Label.Text = "" : plot.AxisYBack.Label.Text = "" : plot.AxisZ.Label.Text = ""
+            With plot.Labs
+                .TitleTop1.Text = "" : .TitleTop2.Text = "" : .TitleBottom1.Text = "" : .TitleBottom2.Text = "" : .TitleLeft1.Text = "" : .TitleLeft2.Text = ""
+                .TitleRight1.Text = "" : .TitleRight2.Text = "" : .TitleDepth1.Text = "" : .TitleDepth2.Text = ""
+            End With
+            plot.Legend.Label.Text = "" : plot.Legend.Label2.Text = ""
+
+            ScatterPlot3DConverter.BuildPlot(plotIn, plot, control)
+
+            Assert.Equal(3, plot.PlotData.N)
+            Assert.Equal({1.0, 7.0}, {plot.AxisXBack.Ref.DataMin, plot.AxisXBack.Ref.DataMax})
+            Assert.Equal({2.0, 8.0}, {plot.AxisYFront.Ref.DataMin, plot.AxisYFront.Ref.DataMax})
+            Assert.Equal({3.0, 9.0}, {plot.AxisZ.Ref.DataMin, plot.AxisZ.Ref.DataMax})
+            Assert.True(plot.AxisZ.Ref.DataMinNice <= 3 AndAlso plot.AxisZ.Ref.DataMaxNice >= 9)
+            Dim chart As Nevron.Chart.NChart = control.Charts(0)
+            Assert.Equal(New Double() {1, 4}, CType(chart.Series(0), Nevron.Chart.NPointSeries).XValues.ToArray())
+            Assert.Equal(New Double() {9}, CType(chart.Series(1), Nevron.Chart.NPointSeries).ZValues.ToArray())
+        End Using
+    End Sub
+
 End Class
