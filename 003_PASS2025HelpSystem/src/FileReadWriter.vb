@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Serialization
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports Microsoft.VisualBasic.FileIO
 Class FileReadWriter
@@ -35,7 +37,7 @@ Class FileReadWriter
             Case FileOpenMode.Object_Input
                 'Opens object File for Read
                 BinaryFileStream = New FileStream(FileName, FileMode.Open, FileAccess.Read)
-                BinaryFormatter = New BinaryFormatter
+                BinaryFormatter = New BinaryFormatter With {.Binder = New ObjectFileBinder}
             Case FileOpenMode.Object_Output
                 'Opens Object File for Write
                 BinaryFileStream = New FileStream(FileName, FileMode.Create, FileAccess.Write)
@@ -330,7 +332,8 @@ Class FileReadWriter
     End Sub
     Friend Sub FileGetObject(ByRef Struct As Object)
         'Reads a structure that has been turned into a public object from the file. The object must be 
-        'set up with a type for each variable in the structure
+        'set up with a type for each variable in the structure. Only the types ObjectFileBinder admits
+        'are read; a file naming any other type throws and is closed.
         Try
             Struct = BinaryFormatter.Deserialize(BinaryFileStream)
         Catch ex As Exception
@@ -351,4 +354,20 @@ Class FileReadWriter
             Err.Raise(Err.Number)
         End Try
     End Sub
+    Private Class ObjectFileBinder
+        Inherits SerializationBinder
+        'An object file holds the help viewer's own serializable structures (such as Brush0Type) and
+        'the values in them: primitives, strings, the System.Drawing structures Brush0Type holds,
+        'and arrays of these. Any other type the file names is refused before it is loaded or made.
+        Private Shared ReadOnly FrameworkTypes() As Type = {GetType(Boolean), GetType(Byte), GetType(SByte), GetType(Char), GetType(Short), GetType(UShort), GetType(Integer), GetType(UInteger), GetType(Long), GetType(ULong), GetType(Single), GetType(Double), GetType(Decimal), GetType(Date), GetType(String), GetType(Color), GetType(PointF), GetType(RectangleF)}
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            Dim ElementName As String = typeName.TrimEnd("["c, "]"c, ","c)
+            Dim Admitted As Type = Array.Find(FrameworkTypes, Function(T) T.FullName = ElementName)
+            If Admitted Is Nothing Then Admitted = Array.Find(GetType(FileReadWriter).Assembly.GetTypes(), Function(T) T.FullName = ElementName AndAlso T.IsSerializable)
+            If Admitted Is Nothing OrElse New AssemblyName(assemblyName).Name <> Admitted.Assembly.GetName().Name Then
+                Throw New SerializationException("The object file holds a type it may not hold: " & typeName)
+            End If
+            Return Admitted.Assembly.GetType(typeName, True)
+        End Function
+    End Class
 End Class

@@ -142,4 +142,41 @@ Public Class HelpViewerTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An object file written by FilePutObject reads back through FileGetObject with the values it holds; a file that holds a type
+    ''' an object file does not hold (here a System.Version) is refused and the file closed.
+    ''' </summary>
+    <Fact>
+    Public Sub ObjectFilesReadTheirValuesAndRefuseOtherTypes()
+        Dim FileName As String = Path.Combine(Path.GetTempPath(), "HelpViewerTests_" & Guid.NewGuid().ToString("N") & ".obj")
+        Try
+            ' The values a Brush0Type holds: colours, bounds, a centre, positions, a number and a text.
+            Dim Written As Object() = {New Color() {Color.Red, Color.FromArgb(10, 20, 30, 40)}, New RectangleF(1, 2, 3, 4), New PointF(5, 6), New Single() {0.0F, 0.5F, 1.0F}, 2, "Nodes", FileOpenMode.Object_Input}
+            Dim Writer As New FileReadWriter
+            Writer.FileOpen(FileOpenMode.Object_Output, FileName)
+            Writer.FilePutObject(CType(Written, Object))
+            Writer.FileClose()
+
+            Dim Reader As New FileReadWriter
+            Dim Read As Object = Nothing
+            Reader.FileOpen(FileOpenMode.Object_Input, FileName)
+            Reader.FileGetObject(Read)
+            Reader.FileClose()
+            Assert.Equal(Written, CType(Read, Object()))
+
+            Writer = New FileReadWriter
+            Writer.FileOpen(FileOpenMode.Object_Output, FileName)
+            Writer.FilePutObject(CType(New Version(1, 2), Object))
+            Writer.FileClose()
+            Reader = New FileReadWriter
+            Read = Nothing
+            Reader.FileOpen(FileOpenMode.Object_Input, FileName)
+            Assert.Throws(Of Runtime.Serialization.SerializationException)(Sub() Reader.FileGetObject(Read))
+            Assert.Null(Read)
+            Assert.False(Reader.FileIsOpen)
+        Finally
+            File.Delete(FileName)
+        End Try
+    End Sub
+
 End Class
