@@ -26,6 +26,20 @@ Public Class FavoritesFrm
     End Sub
 
 
+    Private Sub cmdMoveUp_Click(sender As Object, e As EventArgs) Handles MoveUpButton.Click
+        '	Sub to move the highlighted procedure one place up the list, its ProcNum with it
+
+        Dim ProcIdx As Integer
+
+        ProcIdx = FavoritesList.SelectedIndex
+        If ProcIdx < 1 Then Exit Sub
+        FavoritesList.Items.Insert(ProcIdx - 1, FavoritesList.Items(ProcIdx))
+        FavoritesList.Items.RemoveAt(ProcIdx + 1)
+        Array.Reverse(ProcNum, ProcIdx - 1, 2)
+        FavoritesList.SelectedIndex = ProcIdx - 1
+    End Sub
+
+
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
         Close()
     End Sub
