@@ -223,8 +223,9 @@ Public Class GradientFrm
         Close()
     End Sub
 
-    Private Sub ValueMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SavePresetMenuItem.Click, LoadPresetMenuItem.Click, SortStopsMenuItem.Click, ReverseMenuItem.Click, InvertMenuItem.Click, RandomMenuItem.Click, ClearMenuItem.Click, SmoothMenuItem.Click, SharpMenuItem.Click, GrayscaleMenuItem.Click, SepiaMenuItem.Click
-        ' Every handled item's Text must convert to an integer, or CInt throws.
+    Private Sub ValueMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' For a menu item whose caption is a stop position number. The preset menu's items are
+        ' commands, not numbers, so none of them is wired here.
         PositionSpinBox.Value = CInt(CType(sender, ToolStripMenuItem).Text)
     End Sub
 

@@ -46,4 +46,16 @@ Public Class DialogMendsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub GradientPresetCommandsDoNotSetTheStopPositionFromTheirCaption()
+        ProgramUnderTest.StartBehindTheGate()
+        Using Frm As New GradientFrm()
+            Frm.PositionSpinBox.Value = 25
+            For Each Item As ToolStripMenuItem In {Frm.SavePresetMenuItem, Frm.SortStopsMenuItem, Frm.ReverseMenuItem, Frm.ClearMenuItem}
+                Item.PerformClick()
+            Next
+            Assert.Equal(25D, Frm.PositionSpinBox.Value)
+        End Using
+    End Sub
+
 End Class
