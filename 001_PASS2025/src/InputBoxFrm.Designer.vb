@@ -60,7 +60,6 @@ Partial Class InputBoxFrm
         'CancelButton2
         '
         Me.CancelButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CancelButton2.Enabled = False
         Me.CancelButton2.Location = New System.Drawing.Point(154, 34)
         Me.CancelButton2.Name = "CancelButton2"
         Me.CancelButton2.Size = New System.Drawing.Size(90, 25)
@@ -70,6 +69,7 @@ Partial Class InputBoxFrm
         'OkButton
         '
         Me.OkButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.OkButton.Enabled = False
         Me.OkButton.Location = New System.Drawing.Point(250, 34)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(90, 25)
@@ -78,10 +78,10 @@ Partial Class InputBoxFrm
         '
         'InputBoxFrm
         '
-        Me.AcceptButton = Me.CancelButton2
+        Me.AcceptButton = Me.OkButton
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.CancelButton = Me.OkButton
+        Me.CancelButton = Me.CancelButton2
         Me.ClientSize = New System.Drawing.Size(360, 80)
         Me.Controls.Add(Me.BackPanel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog

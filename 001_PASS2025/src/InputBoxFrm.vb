@@ -45,20 +45,20 @@ Public Class InputBoxFrm
 
 #Region " Event Handlers "
 
-    Private Sub ButtonOKClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton2.Click
+    Private Sub ButtonOKClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         DialogResult = DialogResult.OK
         Close()
     End Sub 'ButtonOKClick
 
-    Private Sub ButtonCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
+    Private Sub ButtonCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton2.Click
         DialogResult = DialogResult.Cancel
         Close()
     End Sub 'ButtonCancelClick
 
     Private Sub TextBoxNC_TextChanged(sender As Object, e As EventArgs) Handles TextBoxN.TextChanged
 
-        ' Empty text disables CancelButton2, so that path needs at least one character.
-        CancelButton2.Enabled = TextBoxN.Text.Length > 0
+        ' Empty text disables OkButton, so OK needs at least one character.
+        OkButton.Enabled = TextBoxN.Text.Length > 0
     End Sub
 
 #End Region 'Event Handlers

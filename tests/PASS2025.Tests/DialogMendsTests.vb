@@ -58,4 +58,24 @@ Public Class DialogMendsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub InputBoxOkReturnsTheTextAndCancelKeepsTheInput()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim Input As String = "unchanged"
+        Answer(Of InputBoxFrm)(Sub(w)
+                                   w.Controls.Find("TextBoxN", True).Single().Text = "typed"
+                                   w.OkButton.PerformClick()
+                               End Sub)
+        Assert.True(InputBoxFrm.ShowInputBox("Caption", Input))
+        Assert.Equal("typed", Input)
+
+        Input = "unchanged"
+        Answer(Of InputBoxFrm)(Sub(w)
+                                   w.Controls.Find("TextBoxN", True).Single().Text = "typed"
+                                   w.CancelButton2.PerformClick()
+                               End Sub)
+        Assert.False(InputBoxFrm.ShowInputBox("Caption", Input))
+        Assert.Equal("unchanged", Input)
+    End Sub
+
 End Class
