@@ -35,7 +35,7 @@ Public Class FavoritesFrm
         If ProcIdx < 1 Then Exit Sub
         FavoritesList.Items.Insert(ProcIdx - 1, FavoritesList.Items(ProcIdx))
         FavoritesList.Items.RemoveAt(ProcIdx + 1)
-        Array.Reverse(ProcNum, ProcIdx - 1, 2)
+        NumericHelpers.SwapInts(ProcNum(ProcIdx - 1), ProcNum(ProcIdx))
         FavoritesList.SelectedIndex = ProcIdx - 1
     End Sub
 
