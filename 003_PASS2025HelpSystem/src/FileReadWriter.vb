@@ -363,8 +363,8 @@ Class FileReadWriter
         Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
             Dim ElementName As String = typeName.TrimEnd("["c, "]"c, ","c)
             Dim Admitted As Type = Array.Find(FrameworkTypes, Function(T) T.FullName = ElementName)
-            If Admitted Is Nothing Then Admitted = Array.Find(GetType(FileReadWriter).Assembly.GetTypes(), Function(T) T.FullName = ElementName AndAlso T.IsSerializable)
-            If Admitted Is Nothing OrElse New AssemblyName(assemblyName).Name <> Admitted.Assembly.GetName().Name Then
+            If Admitted Is Nothing Then Admitted = GetType(FileReadWriter).Assembly.GetType(ElementName)
+            If Admitted Is Nothing OrElse Not Admitted.IsSerializable OrElse New AssemblyName(assemblyName).Name <> Admitted.Assembly.GetName().Name Then
                 Throw New SerializationException("The object file holds a type it may not hold: " & typeName)
             End If
             Return Admitted.Assembly.GetType(typeName, True)
