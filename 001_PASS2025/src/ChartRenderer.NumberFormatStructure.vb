@@ -69,9 +69,9 @@ Partial Module ChartRenderer
         Friend Sub LoadFormat(ByVal S As String)
             Dim N As Integer
             Dim V() As String = {vbTab}
-            ' The format record needs more than 26 parsed fields. Otherwise SetDefaults(0)
+            ' The format record needs the twenty fields SaveFormat writes. Otherwise SetDefaults(0)
             ' replaces all of it, never just the missing fields.
-            If DelimitedTextParser.ParseString(S, GlobalState.FormatFieldSeparator, V) > 26 Then
+            If DelimitedTextParser.ParseString(S, GlobalState.FormatFieldSeparator, V) > 19 Then
                 N = 0
                 N = N + 1
                 ' Twenty fields are read from V(1) on, in the order SaveFormat writes them.

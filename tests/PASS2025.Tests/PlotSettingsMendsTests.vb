@@ -81,4 +81,34 @@ Public Class PlotSettingsMendsTests
         Assert.Equal(345, legend.Height)
     End Sub
 
+    ''' <summary>
+    ''' A number format saved by SaveFormat (the field RefStructure writes for an axis) loads back
+    ''' with its options: percent, three fixed decimals, a lower-case e, a currency symbol.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedNumberFormatLoadsItsOptions()
+        ProgramUnderTest.StartBehindTheGate()
+        Dim saved As String = GlobalState.FormatFieldSeparator
+        Try
+            GlobalState.FormatFieldSeparator = "|"
+            Dim format As ChartRenderer.NumberFormatStructure
+            format.SetDefaults(4)
+            format.DecimalsAuto = False
+            format.NumDecimals = 3
+            format.LowerCaseE = True
+            format.CurrencySymbol = "kr"
+            format.ConstructNumberFormatString()
+            Dim loaded As ChartRenderer.NumberFormatStructure
+            loaded.LoadFormat(format.SaveFormat())
+            Assert.Equal(4, loaded.NumFormatCategory)
+            Assert.False(loaded.DecimalsAuto)
+            Assert.Equal(3, loaded.NumDecimals)
+            Assert.True(loaded.LowerCaseE)
+            Assert.Equal("kr", loaded.CurrencySymbol)
+            Assert.Equal("0.000%", loaded.OutNumberFormatString)
+        Finally
+            GlobalState.FormatFieldSeparator = saved
+        End Try
+    End Sub
+
 End Class
