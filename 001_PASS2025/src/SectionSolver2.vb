@@ -54,8 +54,9 @@ Module SectionSolver2
                         ' with n2 held fixed gives n1.
                         nCalc = (zAlpha + zBeta) ^ 2 * variance / delta ^ 2
                         n1 = nCalc * n2 / (n2 - nCalc)
-                        ' Abs(Int(-x)) rounds a positive x up: 12.3 becomes 13.
-                        n1 = Abs(Int(-n1))
+                        ' Abs(Int(-x)) rounds a positive x up: 12.3 becomes 13. An n2 not above
+                        ' nCalc reaches the power with no n1, and n1 is 0 as for a zero variance.
+                        n1 = If(n2 > nCalc, Abs(Int(-n1)), 0)
                         Return
                     End If
                     ' With ratio r = n2/n1, group 1 holds 1/(1+r) of the total. For r=2, p=1/3 and

@@ -31,4 +31,22 @@ Public Class SearchAndContrastMendsTests
         Assert.Equal(expected, SolverCPower(m, n1, n2, alpha, r1), 6)
     End Sub
 
+    ''' <summary>
+    ''' Two-group normal sample size with n2 fixed (UseR 0), two-sided alpha 0.05, power 0.8 (the
+    ''' slot holds 1 - power, as the power branch writes it), delta 1, variance 1: the harmonic size
+    ''' nCalc = (z(0.975) + z(0.8))^2 = 7.848880 (mpmath) and n1 = nCalc n2 / (n2 - nCalc), 12.918775
+    ''' at n2 20, so 13; no n1 reaches the power with n2 5, and n1 is 0.
+    ''' </summary>
+    <Theory>
+    <InlineData(20.0, 13.0)>
+    <InlineData(5.0, 0.0)>
+    Public Sub FixedSecondGroupSampleSizeIsZeroWhereNoFirstGroupReachesThePower(ByVal n2 As Double, ByVal expected As Double)
+        ProgramUnderTest.StartBehindTheGate()
+        Dim tad As New PowerTypes.PassTADType
+        tad.TestType = 1
+        Dim args As Object() = {2, 0.0, n2, 1.0, 1.0, 1.0, 0.05, 0.2, tad}
+        GetType(PanelFrm).Assembly.GetType("PASS_2025.SectionSolver2").GetMethod("SolveForParameter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, args)
+        Assert.Equal(expected, CDbl(args(1)))
+    End Sub
+
 End Class
