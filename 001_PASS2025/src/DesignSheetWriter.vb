@@ -761,9 +761,7 @@ Partial Module DesignSheetWriter
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(Stage, EffLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryEfficacySpending)
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(Stage, FutLooks(ScenarioIndex).BoundaryEfficacySpending, Looks(ScenarioIndex).BoundaryFutilityEfficacySpending)
                         Looks(ScenarioIndex).BoundaryEfficacySpending.NominalLevel(Stage) = EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).AlphaNom(Stage)
-                        ' Design 8 takes the magnitude of the lower bound before the tail value;
-                        ' design 5's matching step uses it signed.
-                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage)))
+                        Looks(ScenarioIndex).BoundaryFutilityEfficacySpending.NominalLevel(Stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(EffLooks(ScenarioIndex).Del(ConstantHashValue(1)).EffectiveBoundLow(Stage))
                     Next
                 Next
 

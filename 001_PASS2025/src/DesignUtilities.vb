@@ -716,9 +716,7 @@ Partial Module DesignUtilities
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, efficacyLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryEfficacySpending)
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futilityLooks(lookIndex).BoundaryEfficacySpending, looks(lookIndex).BoundaryFutilityEfficacySpending)
                         looks(lookIndex).BoundaryEfficacySpending.NominalLevel(stage) = efficacyLooks(lookIndex).Del(1).AlphaNom(stage)
-                        ' Math.Abs makes this futility nominal level independent of the sign of
-                        ' the stored lower bound, unlike design 5.
-                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage)))
+                        looks(lookIndex).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(efficacyLooks(lookIndex).Del(1).EffectiveBoundLow(stage))
                     Next stage
                 Next lookIndex
 

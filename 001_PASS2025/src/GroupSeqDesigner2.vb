@@ -752,9 +752,7 @@ Module GroupSeqDesigner2
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, effLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryEfficacySpending)
                         BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futLooks(lookIdx).BoundaryEfficacySpending, looks(lookIdx).BoundaryFutilityEfficacySpending)
                         looks(lookIdx).BoundaryEfficacySpending.NominalLevel(stage) = effLooks(lookIdx).Del(1).AlphaNom(stage)
-                        ' Here the futility nominal level uses the absolute value of the bound,
-                        ' which design 5 does not.
-                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage)))
+                        looks(lookIdx).BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(effLooks(lookIdx).Del(1).EffectiveBoundLow(stage))
                     Next
                 Next
 

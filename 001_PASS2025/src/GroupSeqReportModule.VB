@@ -657,7 +657,7 @@ Partial Module GroupSeqReportModule
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, effLooks(look).BoundaryEfficacySpending, .BoundaryEfficacySpending)
                             BoundaryCalculator.ComputeTotalSpentCumulativeAt(stage, futLooks(look).BoundaryEfficacySpending, .BoundaryFutilityEfficacySpending)
                             .BoundaryEfficacySpending.NominalLevel(stage) = effLooks(look).Del(1).AlphaNom(stage)
-                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(Math.Abs(effLooks(look).Del(1).EffectiveBoundLow(stage)))
+                            .BoundaryFutilityEfficacySpending.NominalLevel(stage) = ConstantTable2.ConstantKeyValue(0) - ApproximationMath.StandardNormalCdf(effLooks(look).Del(1).EffectiveBoundLow(stage))
                         End With
                     Next
                 Next
